@@ -1,0 +1,65 @@
+Partial Class frmPatternSpecSheet
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents colCut As System.Windows.Forms.ColumnHeader
+    Friend WithEvents colNotes As System.Windows.Forms.ColumnHeader
+    Friend WithEvents txtPatternComments As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtCut As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtTrimSize As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents colSize As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cboUnits As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents cboStyleNums As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents XtraScrollableControl13 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkPatternsPic As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtPatternName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabPatterns As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabTrims As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents cboSizeUnits As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents colNote As System.Windows.Forms.ColumnHeader
+    Friend WithEvents txtTrimComments As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents colFuse As System.Windows.Forms.ColumnHeader
+    Friend WithEvents txtFuse As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents XtraScrollableControl4 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
+    Friend WithEvents BarDockControl3 As DevExpress.XtraBars.BarDockControl
+
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnBack As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btrnReport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDone As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl2 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents BarDockControl4 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents PrintableComponentLink1 As DevExpress.XtraPrinting.PrintableComponentLink
+    Friend WithEvents btnClear1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtDateCreated As FocusedTextBox.FocusedTextBox
+    Friend WithEvents CD1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents rtfEdit As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtNotes As FocusedTextBox.FocusedTextBox
+    Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
+    Friend WithEvents CutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CopyToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SelectAllToolStripMenuItem As ToolStripMenuItem
+End Class

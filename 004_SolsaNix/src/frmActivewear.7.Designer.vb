@@ -1,0 +1,657 @@
+Partial Class frmActivewear
+	Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart7()
+        Me.cmbPocket1.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket1.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket1.Properties.DropDownRows = 25
+        Me.cmbPocket1.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket1.TabIndex = 20
+        Me.cmbPocket1.Tag = "1"
+        '
+        'cmbPktWidth2
+        '
+        Me.cmbPktWidth2.Enabled = False
+        Me.cmbPktWidth2.Location = New System.Drawing.Point(248, 102)
+        Me.cmbPktWidth2.Name = "cmbPktWidth2"
+        Me.cmbPktWidth2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth2.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth2.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth2.Properties.DropDownRows = 15
+        Me.cmbPktWidth2.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth2.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth2.TabIndex = 34
+        Me.cmbPktWidth2.Tag = "2"
+        '
+        'cmbPktHeight2
+        '
+        Me.cmbPktHeight2.Enabled = False
+        Me.cmbPktHeight2.Location = New System.Drawing.Point(172, 102)
+        Me.cmbPktHeight2.Name = "cmbPktHeight2"
+        Me.cmbPktHeight2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight2.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight2.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight2.Properties.DropDownRows = 15
+        Me.cmbPktHeight2.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight2.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight2.TabIndex = 33
+        Me.cmbPktHeight2.Tag = "2"
+        '
+        'LabelControl116
+        '
+        Me.LabelControl116.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl116.Appearance.Options.UseFont = True
+        Me.LabelControl116.Location = New System.Drawing.Point(18, 83)
+        Me.LabelControl116.Name = "LabelControl116"
+        Me.LabelControl116.Size = New System.Drawing.Size(64, 16)
+        Me.LabelControl116.TabIndex = 35
+        Me.LabelControl116.Text = "Pocket 2:"
+        '
+        'cmbPocket8
+        '
+        Me.cmbPocket8.Location = New System.Drawing.Point(18, 459)
+        Me.cmbPocket8.Name = "cmbPocket8"
+        Me.cmbPocket8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket8.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket8.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket8.Properties.DropDownRows = 25
+        Me.cmbPocket8.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket8.TabIndex = 56
+        Me.cmbPocket8.Tag = "8"
+        '
+        'cmbPocket2
+        '
+        Me.cmbPocket2.Location = New System.Drawing.Point(18, 102)
+        Me.cmbPocket2.Name = "cmbPocket2"
+        Me.cmbPocket2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket2.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket2.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket2.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket2.Properties.DropDownRows = 25
+        Me.cmbPocket2.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket2.TabIndex = 32
+        Me.cmbPocket2.Tag = "2"
+        '
+        'LabelControl117
+        '
+        Me.LabelControl117.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl117.Appearance.Options.UseFont = True
+        Me.LabelControl117.Location = New System.Drawing.Point(18, 440)
+        Me.LabelControl117.Name = "LabelControl117"
+        Me.LabelControl117.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl117.TabIndex = 59
+        Me.LabelControl117.Text = "Flap 4:"
+        '
+        'cmbPktWidth3
+        '
+        Me.cmbPktWidth3.Enabled = False
+        Me.cmbPktWidth3.Location = New System.Drawing.Point(248, 160)
+        Me.cmbPktWidth3.Name = "cmbPktWidth3"
+        Me.cmbPktWidth3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth3.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth3.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth3.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth3.Properties.DropDownRows = 15
+        Me.cmbPktWidth3.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth3.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth3.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth3.TabIndex = 38
+        Me.cmbPktWidth3.Tag = "3"
+        '
+        'cmbPktHeight8
+        '
+        Me.cmbPktHeight8.Enabled = False
+        Me.cmbPktHeight8.Location = New System.Drawing.Point(172, 459)
+        Me.cmbPktHeight8.Name = "cmbPktHeight8"
+        Me.cmbPktHeight8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight8.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight8.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight8.Properties.DropDownRows = 15
+        Me.cmbPktHeight8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight8.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight8.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight8.TabIndex = 57
+        Me.cmbPktHeight8.Tag = "8"
+        '
+        'cmbPktHeight3
+        '
+        Me.cmbPktHeight3.Enabled = False
+        Me.cmbPktHeight3.Location = New System.Drawing.Point(172, 160)
+        Me.cmbPktHeight3.Name = "cmbPktHeight3"
+        Me.cmbPktHeight3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight3.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight3.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight3.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight3.Properties.DropDownRows = 15
+        Me.cmbPktHeight3.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight3.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight3.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight3.TabIndex = 37
+        Me.cmbPktHeight3.Tag = "3"
+        '
+        'cmbPktWidth8
+        '
+        Me.cmbPktWidth8.Enabled = False
+        Me.cmbPktWidth8.Location = New System.Drawing.Point(248, 459)
+        Me.cmbPktWidth8.Name = "cmbPktWidth8"
+        Me.cmbPktWidth8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth8.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth8.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth8.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth8.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth8.Properties.DropDownRows = 15
+        Me.cmbPktWidth8.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth8.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth8.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth8.TabIndex = 58
+        Me.cmbPktWidth8.Tag = "8"
+        '
+        'LabelControl118
+        '
+        Me.LabelControl118.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl118.Appearance.Options.UseFont = True
+        Me.LabelControl118.Location = New System.Drawing.Point(18, 141)
+        Me.LabelControl118.Name = "LabelControl118"
+        Me.LabelControl118.Size = New System.Drawing.Size(64, 16)
+        Me.LabelControl118.TabIndex = 39
+        Me.LabelControl118.Text = "Pocket 3:"
+        '
+        'cmbPocket7
+        '
+        Me.cmbPocket7.Location = New System.Drawing.Point(18, 400)
+        Me.cmbPocket7.Name = "cmbPocket7"
+        Me.cmbPocket7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket7.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket7.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket7.Properties.DropDownRows = 25
+        Me.cmbPocket7.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket7.TabIndex = 52
+        Me.cmbPocket7.Tag = "7"
+        '
+        'cmbPocket3
+        '
+        Me.cmbPocket3.Location = New System.Drawing.Point(18, 160)
+        Me.cmbPocket3.Name = "cmbPocket3"
+        Me.cmbPocket3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket3.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket3.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket3.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket3.Properties.DropDownRows = 25
+        Me.cmbPocket3.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket3.TabIndex = 36
+        Me.cmbPocket3.Tag = "3"
+        '
+        'LabelControl119
+        '
+        Me.LabelControl119.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl119.Appearance.Options.UseFont = True
+        Me.LabelControl119.Location = New System.Drawing.Point(18, 381)
+        Me.LabelControl119.Name = "LabelControl119"
+        Me.LabelControl119.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl119.TabIndex = 55
+        Me.LabelControl119.Text = "Flap 3:"
+        '
+        'cmbPktWidth4
+        '
+        Me.cmbPktWidth4.Enabled = False
+        Me.cmbPktWidth4.Location = New System.Drawing.Point(248, 221)
+        Me.cmbPktWidth4.Name = "cmbPktWidth4"
+        Me.cmbPktWidth4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth4.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth4.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth4.Properties.DropDownRows = 15
+        Me.cmbPktWidth4.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth4.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth4.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth4.TabIndex = 42
+        Me.cmbPktWidth4.Tag = "4"
+        '
+        'cmbPktHeight7
+        '
+        Me.cmbPktHeight7.Enabled = False
+        Me.cmbPktHeight7.Location = New System.Drawing.Point(172, 400)
+        Me.cmbPktHeight7.Name = "cmbPktHeight7"
+        Me.cmbPktHeight7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight7.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight7.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight7.Properties.DropDownRows = 15
+        Me.cmbPktHeight7.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight7.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight7.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight7.TabIndex = 53
+        Me.cmbPktHeight7.Tag = "7"
+        '
+        'cmbPktHeight4
+        '
+        Me.cmbPktHeight4.Enabled = False
+        Me.cmbPktHeight4.Location = New System.Drawing.Point(172, 221)
+        Me.cmbPktHeight4.Name = "cmbPktHeight4"
+        Me.cmbPktHeight4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight4.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight4.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight4.Properties.DropDownRows = 15
+        Me.cmbPktHeight4.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight4.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight4.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight4.TabIndex = 41
+        Me.cmbPktHeight4.Tag = "4"
+        '
+        'cmbPktWidth7
+        '
+        Me.cmbPktWidth7.Enabled = False
+        Me.cmbPktWidth7.Location = New System.Drawing.Point(248, 400)
+        Me.cmbPktWidth7.Name = "cmbPktWidth7"
+        Me.cmbPktWidth7.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth7.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth7.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth7.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth7.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth7.Properties.DropDownRows = 15
+        Me.cmbPktWidth7.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth7.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth7.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth7.TabIndex = 54
+        Me.cmbPktWidth7.Tag = "7"
+        '
+        'LabelControl120
+        '
+        Me.LabelControl120.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl120.Appearance.Options.UseFont = True
+        Me.LabelControl120.Location = New System.Drawing.Point(18, 202)
+        Me.LabelControl120.Name = "LabelControl120"
+        Me.LabelControl120.Size = New System.Drawing.Size(64, 16)
+        Me.LabelControl120.TabIndex = 43
+        Me.LabelControl120.Text = "Pocket 4:"
+        '
+        'cmbPocket6
+        '
+        Me.cmbPocket6.Location = New System.Drawing.Point(18, 340)
+        Me.cmbPocket6.Name = "cmbPocket6"
+        Me.cmbPocket6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket6.Properties.DropDownRows = 25
+        Me.cmbPocket6.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket6.TabIndex = 48
+        Me.cmbPocket6.Tag = "6"
+        '
+        'cmbPocket4
+        '
+        Me.cmbPocket4.Location = New System.Drawing.Point(18, 221)
+        Me.cmbPocket4.Name = "cmbPocket4"
+        Me.cmbPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket4.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket4.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket4.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket4.Properties.DropDownRows = 25
+        Me.cmbPocket4.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket4.TabIndex = 40
+        Me.cmbPocket4.Tag = "4"
+        '
+        'LabelControl121
+        '
+        Me.LabelControl121.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl121.Appearance.Options.UseFont = True
+        Me.LabelControl121.Location = New System.Drawing.Point(18, 321)
+        Me.LabelControl121.Name = "LabelControl121"
+        Me.LabelControl121.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl121.TabIndex = 51
+        Me.LabelControl121.Text = "Flap 2:"
+        '
+        'cmbPktWidth5
+        '
+        Me.cmbPktWidth5.Enabled = False
+        Me.cmbPktWidth5.Location = New System.Drawing.Point(248, 279)
+        Me.cmbPktWidth5.Name = "cmbPktWidth5"
+        Me.cmbPktWidth5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth5.Properties.DropDownRows = 15
+        Me.cmbPktWidth5.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth5.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth5.TabIndex = 46
+        Me.cmbPktWidth5.Tag = "5"
+        '
+        'cmbPktHeight6
+        '
+        Me.cmbPktHeight6.Enabled = False
+        Me.cmbPktHeight6.Location = New System.Drawing.Point(172, 340)
+        Me.cmbPktHeight6.Name = "cmbPktHeight6"
+        Me.cmbPktHeight6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight6.Properties.DropDownRows = 15
+        Me.cmbPktHeight6.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight6.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight6.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight6.TabIndex = 49
+        Me.cmbPktHeight6.Tag = "6"
+        '
+        'cmbPktHeight5
+        '
+        Me.cmbPktHeight5.Enabled = False
+        Me.cmbPktHeight5.Location = New System.Drawing.Point(172, 279)
+        Me.cmbPktHeight5.Name = "cmbPktHeight5"
+        Me.cmbPktHeight5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktHeight5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktHeight5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktHeight5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktHeight5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktHeight5.Properties.DropDownRows = 15
+        Me.cmbPktHeight5.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktHeight5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktHeight5.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktHeight5.TabIndex = 45
+        Me.cmbPktHeight5.Tag = "5"
+        '
+        'cmbPktWidth6
+        '
+        Me.cmbPktWidth6.Enabled = False
+        Me.cmbPktWidth6.Location = New System.Drawing.Point(248, 340)
+        Me.cmbPktWidth6.Name = "cmbPktWidth6"
+        Me.cmbPktWidth6.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktWidth6.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktWidth6.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktWidth6.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktWidth6.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktWidth6.Properties.DropDownRows = 15
+        Me.cmbPktWidth6.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktWidth6.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktWidth6.Size = New System.Drawing.Size(63, 22)
+        Me.cmbPktWidth6.TabIndex = 50
+        Me.cmbPktWidth6.Tag = "6"
+        '
+        'LabelControl122
+        '
+        Me.LabelControl122.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl122.Appearance.Options.UseFont = True
+        Me.LabelControl122.Location = New System.Drawing.Point(18, 260)
+        Me.LabelControl122.Name = "LabelControl122"
+        Me.LabelControl122.Size = New System.Drawing.Size(46, 16)
+        Me.LabelControl122.TabIndex = 47
+        Me.LabelControl122.Text = "Flap 1:"
+        '
+        'cmbPocket5
+        '
+        Me.cmbPocket5.Location = New System.Drawing.Point(18, 279)
+        Me.cmbPocket5.Name = "cmbPocket5"
+        Me.cmbPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPocket5.Properties.Appearance.Options.UseFont = True
+        Me.cmbPocket5.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPocket5.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPocket5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPocket5.Properties.DropDownRows = 25
+        Me.cmbPocket5.Size = New System.Drawing.Size(126, 22)
+        Me.cmbPocket5.TabIndex = 44
+        Me.cmbPocket5.Tag = "5"
+        '
+        'optLPocket5
+        '
+        Me.optLPocket5.Location = New System.Drawing.Point(416, 454)
+        Me.optLPocket5.Name = "optLPocket5"
+        Me.optLPocket5.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket5.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket5.Properties.Caption = "Trouser"
+        Me.optLPocket5.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket5.Properties.RadioGroupIndex = 1
+        Me.optLPocket5.Size = New System.Drawing.Size(105, 20)
+        Me.optLPocket5.TabIndex = 43
+        Me.optLPocket5.TabStop = False
+        Me.optLPocket5.Tag = "5"
+        Me.optLPocket5.Visible = False
+        '
+        'optLPocket4
+        '
+        Me.optLPocket4.Location = New System.Drawing.Point(416, 429)
+        Me.optLPocket4.Name = "optLPocket4"
+        Me.optLPocket4.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket4.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket4.Properties.Caption = "Control"
+        Me.optLPocket4.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket4.Properties.RadioGroupIndex = 1
+        Me.optLPocket4.Size = New System.Drawing.Size(87, 20)
+        Me.optLPocket4.TabIndex = 42
+        Me.optLPocket4.TabStop = False
+        Me.optLPocket4.Tag = "4"
+        Me.optLPocket4.Visible = False
+        '
+        'GroupControl33
+        '
+        Me.GroupControl33.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl33.Appearance.Options.UseBackColor = True
+        Me.GroupControl33.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl33.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl33.Controls.Add(Me.XtraScrollableControl32)
+        Me.GroupControl33.Location = New System.Drawing.Point(389, 18)
+        Me.GroupControl33.Name = "GroupControl33"
+        Me.GroupControl33.Size = New System.Drawing.Size(195, 373)
+        Me.GroupControl33.TabIndex = 16
+        Me.GroupControl33.Text = "Integrated Pocket"
+        '
+        'XtraScrollableControl32
+        '
+        Me.XtraScrollableControl32.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl32.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket8)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket2)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket1)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket0)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbLPocketHeight)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl28)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl32)
+        Me.XtraScrollableControl32.Controls.Add(Me.optLPocket3)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktBag)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl25)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl29)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl30)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktDepth)
+        Me.XtraScrollableControl32.Controls.Add(Me.cmbPktOpen)
+        Me.XtraScrollableControl32.Controls.Add(Me.LabelControl31)
+        Me.XtraScrollableControl32.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.XtraScrollableControl32.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.XtraScrollableControl32.Location = New System.Drawing.Point(2, 23)
+        Me.XtraScrollableControl32.LookAndFeel.UseDefaultLookAndFeel = False
+        Me.XtraScrollableControl32.Name = "XtraScrollableControl32"
+        Me.XtraScrollableControl32.Size = New System.Drawing.Size(191, 348)
+        Me.XtraScrollableControl32.TabIndex = 0
+        '
+        'optLPocket8
+        '
+        Me.optLPocket8.Location = New System.Drawing.Point(25, 90)
+        Me.optLPocket8.Name = "optLPocket8"
+        Me.optLPocket8.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket8.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket8.Properties.Caption = "Slash"
+        Me.optLPocket8.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket8.Properties.RadioGroupIndex = 1
+        Me.optLPocket8.Size = New System.Drawing.Size(134, 20)
+        Me.optLPocket8.TabIndex = 45
+        Me.optLPocket8.TabStop = False
+        Me.optLPocket8.Tag = "8"
+        '
+        'optLPocket2
+        '
+        Me.optLPocket2.Location = New System.Drawing.Point(25, 65)
+        Me.optLPocket2.Name = "optLPocket2"
+        Me.optLPocket2.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket2.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket2.Properties.Caption = "Welt"
+        Me.optLPocket2.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket2.Properties.RadioGroupIndex = 1
+        Me.optLPocket2.Size = New System.Drawing.Size(134, 20)
+        Me.optLPocket2.TabIndex = 37
+        Me.optLPocket2.TabStop = False
+        Me.optLPocket2.Tag = "2"
+        '
+        'optLPocket1
+        '
+        Me.optLPocket1.Location = New System.Drawing.Point(25, 40)
+        Me.optLPocket1.Name = "optLPocket1"
+        Me.optLPocket1.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket1.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket1.Properties.Caption = "Zip Pouch"
+        Me.optLPocket1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket1.Properties.RadioGroupIndex = 1
+        Me.optLPocket1.Size = New System.Drawing.Size(134, 20)
+        Me.optLPocket1.TabIndex = 36
+        Me.optLPocket1.TabStop = False
+        Me.optLPocket1.Tag = "1"
+        '
+        'optLPocket0
+        '
+        Me.optLPocket0.EditValue = True
+        Me.optLPocket0.Location = New System.Drawing.Point(25, 15)
+        Me.optLPocket0.Name = "optLPocket0"
+        Me.optLPocket0.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket0.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket0.Properties.Caption = "No Pocket"
+        Me.optLPocket0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket0.Properties.RadioGroupIndex = 1
+        Me.optLPocket0.Size = New System.Drawing.Size(134, 20)
+        Me.optLPocket0.TabIndex = 35
+        Me.optLPocket0.Tag = "0"
+        '
+        'cmbLPocketHeight
+        '
+        Me.cmbLPocketHeight.Enabled = False
+        Me.cmbLPocketHeight.Location = New System.Drawing.Point(104, 176)
+        Me.cmbLPocketHeight.Name = "cmbLPocketHeight"
+        Me.cmbLPocketHeight.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbLPocketHeight.Properties.Appearance.Options.UseFont = True
+        Me.cmbLPocketHeight.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbLPocketHeight.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbLPocketHeight.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbLPocketHeight.Properties.DropDownRows = 15
+        Me.cmbLPocketHeight.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbLPocketHeight.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbLPocketHeight.Size = New System.Drawing.Size(70, 22)
+        Me.cmbLPocketHeight.TabIndex = 23
+        '
+        'LabelControl28
+        '
+        Me.LabelControl28.Appearance.BackColor = System.Drawing.Color.Gainsboro
+        Me.LabelControl28.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl28.Appearance.Options.UseBackColor = True
+        Me.LabelControl28.Appearance.Options.UseFont = True
+        Me.LabelControl28.AutoSizeMode = DevExpress.XtraEditors.LabelAutoSizeMode.None
+        Me.LabelControl28.Location = New System.Drawing.Point(22, 157)
+        Me.LabelControl28.Name = "LabelControl28"
+        Me.LabelControl28.Size = New System.Drawing.Size(130, 2)
+        Me.LabelControl28.TabIndex = 22
+        '
+        'LabelControl32
+        '
+        Me.LabelControl32.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl32.Appearance.Options.UseFont = True
+        Me.LabelControl32.Location = New System.Drawing.Point(19, 298)
+        Me.LabelControl32.Name = "LabelControl32"
+        Me.LabelControl32.Size = New System.Drawing.Size(74, 16)
+        Me.LabelControl32.TabIndex = 33
+        Me.LabelControl32.Text = "Bag Depth:"
+        '
+        'optLPocket3
+        '
+        Me.optLPocket3.Location = New System.Drawing.Point(25, 115)
+        Me.optLPocket3.Name = "optLPocket3"
+        Me.optLPocket3.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.optLPocket3.Properties.Appearance.Options.UseFont = True
+        Me.optLPocket3.Properties.Caption = "Inseam"
+        Me.optLPocket3.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+        Me.optLPocket3.Properties.RadioGroupIndex = 1
+        Me.optLPocket3.Size = New System.Drawing.Size(134, 20)
+        Me.optLPocket3.TabIndex = 41
+        Me.optLPocket3.TabStop = False
+        Me.optLPocket3.Tag = "3"
+        '
+        'cmbPktBag
+        '
+        Me.cmbPktBag.Enabled = False
+        Me.cmbPktBag.Location = New System.Drawing.Point(104, 295)
+        Me.cmbPktBag.Name = "cmbPktBag"
+        Me.cmbPktBag.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktBag.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktBag.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.cmbPktBag.Properties.AppearanceDropDown.Options.UseFont = True
+        Me.cmbPktBag.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cmbPktBag.Properties.DropDownRows = 15
+        Me.cmbPktBag.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.cmbPktBag.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.cmbPktBag.Size = New System.Drawing.Size(70, 22)
+        Me.cmbPktBag.TabIndex = 32
+        '
+        'LabelControl25
+        '
+        Me.LabelControl25.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl25.Appearance.Options.UseFont = True
+        Me.LabelControl25.Location = New System.Drawing.Point(19, 179)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(48, 16)
+        Me.LabelControl25.TabIndex = 26
+        Me.LabelControl25.Text = "Height:"
+        '
+        'LabelControl29
+        '
+        Me.LabelControl29.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl29.Appearance.Options.UseFont = True
+        Me.LabelControl29.Location = New System.Drawing.Point(19, 237)
+        Me.LabelControl29.Name = "LabelControl29"
+        Me.LabelControl29.Size = New System.Drawing.Size(59, 16)
+        Me.LabelControl29.TabIndex = 31
+        Me.LabelControl29.Text = "Opening:"
+        '
+        'LabelControl30
+        '
+        Me.LabelControl30.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelControl30.Appearance.Options.UseFont = True
+        Me.LabelControl30.Location = New System.Drawing.Point(19, 264)
+        Me.LabelControl30.Name = "LabelControl30"
+        Me.LabelControl30.Size = New System.Drawing.Size(45, 16)
+        Me.LabelControl30.TabIndex = 30
+        Me.LabelControl30.Text = "Depth:"
+        '
+        'cmbPktDepth
+        '
+        Me.cmbPktDepth.Enabled = False
+        Me.cmbPktDepth.Location = New System.Drawing.Point(104, 265)
+        Me.cmbPktDepth.Name = "cmbPktDepth"
+        Me.cmbPktDepth.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbPktDepth.Properties.Appearance.Options.UseFont = True
+        Me.cmbPktDepth.Properties.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10.0!)
+    End Sub
+
+End Class

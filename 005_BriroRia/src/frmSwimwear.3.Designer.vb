@@ -1,0 +1,55 @@
+Partial Class frmSwimwear
+  Inherits DevExpress.XtraEditors.XtraForm
+
+  Friend WithEvents CAD3 As CADEngine.NET.CADControl
+  Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+  Friend WithEvents CAD2 As CADEngine.NET.CADControl
+  Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+  Friend WithEvents webPrint As WebBrowser
+  Friend WithEvents tabDefaults As DevExpress.XtraTab.XtraTabPage
+  Friend WithEvents tabDimensions As DevExpress.XtraTab.XtraTabPage
+  Friend WithEvents cmbRuffleWidth As DevExpress.XtraEditors.ComboBoxEdit
+  Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+  Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents LabelControl108 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents XtraScrollableControl48 As DevExpress.XtraEditors.XtraScrollableControl
+  Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+  Friend WithEvents LabelControl91 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents LabelControl92 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents LabelControl93 As DevExpress.XtraEditors.LabelControl
+  Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+  Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
+  Friend WithEvents GroupControl22 As DevExpress.XtraEditors.GroupControl
+  Friend WithEvents lstMainStyles As DevExpress.XtraEditors.ImageListBoxControl
+  Friend WithEvents imgStyles As System.Windows.Forms.ImageList
+  Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+  Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+  Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+  Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+  Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+End Class

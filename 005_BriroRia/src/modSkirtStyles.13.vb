@@ -1,0 +1,531 @@
+Partial Module modSkirtStyles
+
+#Region "Asymmetrical Skirts"
+    Friend Sub AsymmetricalSkirtFront()
+        Dim dHeight As Double
+        Dim dFLength As Double
+        Dim dBLength As Double
+        ' These locals shadow the module fields of the same names, so the mirrored back-side
+        ' points set here never reach the module-level BSideWaist, BSideHip or BSideHem.
+        Dim BSideWaist As Point2d, BSideHip As Point2d
+        Dim BSideHem As Point2d
+        Try
+
+            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetColor(-1, colLFront)
+
+            GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip,
+                               FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+
+            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+
+            giFBodySide = 0
+            ' The wrap point sits halfway down the waist-to-hip depth. For example, HipDepth 9 and
+            ' CfDrop 1 give 4.
+            dHeight = (udtSetting.HipDepth - udtSetting.CfDrop) / 2
+            ' P0 is the wrap corner, half the front waist across from centre front and 4 below
+            ' dHeight.
+            P0.X = CfWaistPt.X + FWaist / 2
+            P0.Y = CfWaistPt.Y - dHeight - 4
+            ' The arc's middle point sits 0.25 above the hip. FSideWaist is passed as both input
+            ' and output, so it is moved onto that arc at distance dHeight.
+            dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
+            LocatePtArc(FSideWaist, dpP1, FSideHip, dHeight, FSideWaist)
+            ' The right front is the left front mirrored about X = 0.
+            BSideWaist.X = -FSideWaist.X
+            BSideWaist.Y = FSideWaist.Y
+            BSideHip.X = -FSideHip.X
+            BSideHip.Y = FSideHip.Y
+            BSideHem.X = -FSideHem.X
+            BSideHem.Y = FSideHem.Y
+
+            ' Giving CfHem the wrap point's X makes the wrap edge from P0 to the hem vertical.
+            CfHem.X = P0.X
+            AddLineBP(P0, FSideWaist)
+            ' Last must follow AddLineBP directly so the handle is the waist line just drawn. The
+            ' XData flag is set only when the handle was found.
+            bReturnVal = gActiveCAD.Last(glEHandle0)
+            If bReturnVal = True Then SetDoNotCopyXData(glEHandle0)
+            dFLength = LINELENGTH(P0, FSideWaist)
+
+            AddLineBP(P0, CfHem)
+            ' The front edge length is saved in the shared settings as the godet height before the
+            ' calls at the end of this routine.
+            udtSetting.GodetHeight = LINELENGTH(P0, CfHem)
+
+            dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
+            AddArcBP(FSideWaist, dpP1, FSideHip)
+            FilledRectangleMarking(FSideHip)
+            ' For HemlineSweep 3 the hem widens by 1 outward. The mirrored right front below uses
+            ' -1 for the same reason.
+            If udtStyle.HemlineSweep = 3 Then
+                FSideHem.X = FSideHip.X + 1
+            Else
+                FSideHem.X = FSideHip.X
+            End If
+            FSideHem.Y = 0
+            AddLineBP(FSideHip, FSideHem)
+            DrawHemline(FSideHem, CfHem)
+
+            dpP0.X = -6 : dpP0.Y = CfHem.Y + 4
+            gsPieceName = "Left Front"
+            DrawStyleText(dpP0, 108)
+
+            ' Hem extension lines are drawn only when there is no hemline treatment, and any seam
+            ' allowance is added only when SeamAll is positive.
+            If udtSetting.SeamAll > 0 Then
+                If udtStyleText.HemlineTreatment = "None" Then
+                    DrawStraightFrontHemline(FSideHem)
+                    dpP0.X = 0 : dpP0.Y = CfHem.Y - udtSetting.HemWidth
+                    dpP1.X = CfHem.X + udtSetting.SeamAll : dpP1.Y = CfHem.Y - udtSetting.HemWidth
+                    DrawHemlineSeam(dpP0, dpP1)
+                    dpP0.X = CfHem.X + udtSetting.SeamAll : dpP0.Y = CfHem.Y
+                    dpP1.X = CfHem.X + udtSetting.SeamAll : dpP1.Y = CfHem.Y - udtSetting.HemWidth
+                    DrawHemlineSeam(dpP0, dpP1)
+                End If
+                AddSeams(108, colLFront, True)
+            End If
+
+            '''''''''''''''Back
+            gActiveCAD.SetLayer(-1, 109)
+            gActiveCAD.SetColor(-1, colLSFront)
+            ' This switches to the second body side before the right front is drawn.
+            giFBodySide = 1
+            AddLineBP(BSideWaist, P0)
+            bReturnVal = gActiveCAD.Last(glEHandle0)
+            If bReturnVal = True Then SetDoNotCopyXData(glEHandle0)
+            dBLength = LINELENGTH(P0, BSideWaist)
+            AddLineBP(P0, CfHem)
+            dpP1.X = BSideHip.X : dpP1.Y = BSideHip.Y + 0.25
+            AddArcBP(BSideWaist, dpP1, BSideHip)
+            FilledRectangleMarking(BSideHip)
+            If udtStyle.HemlineSweep = 3 Then
+                BSideHem.X = BSideHip.X - 1
+            Else
+                BSideHem.X = BSideHip.X
+            End If
+            BSideHem.Y = 0
+            AddLineBP(BSideHip, BSideHem)
+            DrawHemline(BSideHem, CfHem)
+            dpP0.X = 6 : dpP0.Y = CfHem.Y + 4
+            gsPieceName = "Right Front"
+            DrawText(dpP0, 109)
+
+            If udtSetting.SeamAll > 0 Then
+                If udtStyleText.HemlineTreatment = "None" Then
+                    dpP0.X = CfHem.X - udtSetting.SeamAll : dpP0.Y = BSideHem.Y - udtSetting.HemWidth
+                    dpP1.X = BSideHem.X + udtSetting.SeamAll : dpP1.Y = BSideHem.Y - udtSetting.HemWidth
+                    DrawHemlineSeam(dpP0, dpP1)
+                    dpP0.X = CfHem.X - udtSetting.SeamAll : dpP0.Y = BSideHem.Y
+                    dpP1.X = CfHem.X - udtSetting.SeamAll : dpP1.Y = BSideHem.Y - udtSetting.HemWidth
+                    DrawHemlineSeam(dpP0, dpP1)
+                    dpP0.X = BSideHem.X + udtSetting.SeamAll : dpP0.Y = BSideHem.Y
+                    dpP1.X = BSideHem.X + udtSetting.SeamAll : dpP1.Y = BSideHem.Y - udtSetting.HemWidth
+                    DrawHemlineSeam(dpP0, dpP1)
+                End If
+                AddSeams(109, colLSFront, True)
+            End If
+
+            dpP0.X = 3 : dpP0.Y = 0
+            ' This shifts the right front 3 across so it does not sit on top of the left front.
+            SeparatePieces(109, dpP0)
+
+            ' The facing needs the wrap depth and both waist lengths measured above.
+            AsymmetricalYokeWaistlineFacing(dHeight, dFLength, dBLength)
+
+            StraightDartedYokeSkirtBack()
+            TriangleGodet()
+
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+
+    End Sub
+    Friend Sub SkirtFrontFacing(ByVal CfWaistPt As Point2d, ByVal CfHem As Point2d, ByVal FSideHem As Point2d, ByVal FExtension As Double)
+        Dim dLength As Double
+
+        gActiveCAD.SetLayer(-1, 129)
+        gActiveCAD.SetColor(-1, colFacingFront)
+        ' FSideHip here is the module field. Outside the flared-hem case it is never refilled in
+        ' this routine, so it holds whatever the previous drawing routine left there.
+        CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+
+        Select Case udtStyle.HemlineSweep
+
+            Case 2
+                'Skirt With Flared Hem
+                GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip,
+                                   FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+                CalcOneFrontSkirtDartPoint(RDart1, LDart1, DartPt1)
+
+                dpP0.X = -udtMeas.BustPoint : dpP0.Y = CfWaistPt.Y
+                dpP1.X = dpP0.X : dpP1.Y = FSideHem.Y
+
+                ' The flare is given in inches and turned into an angle, and the hem point is then
+                ' swung out from the hip by that angle.
+                dAngle = INCHtoRAD(FSideHip, FSideHem, udtSetting.HemFlare)
+                LinePt(FSideHip, FSideHem, udtSetting.HipDepth, -dAngle, FSideHem)
+
+            ' The vented hem moves the side 1 inward and drops it back to the hem baseline.
+            Case 3
+                'Back Skirt Vented
+                FSideHem.X = FSideHem.X - 1
+                FSideHem.Y = 0
+        End Select
+
+        Select Case udtStyle.SkirtWrapShape
+            ' The facing's inner edge is drawn at X = -1, and the extension curves from the waist
+            ' back to centre front at the hem.
+            Case 4
+                'Petal 1
+                dpP0.X = -1 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = -1 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                AddLineBP(dpP0, dpP1)
+
+                Select Case udtStyle.HemlineSweep
+                    Case 2
+                        'Curve Hem
+                        Locate(FSideHem, FSideHip, udtSetting.FacingWidth, P0)
+                        AddLineBP(P0, FSideHem)
+                        dpP0.X = -1 : dpP0.Y = CfHem.Y + udtSetting.FacingWidth
+                        dpP1.X = -4 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                        AddArcBP(dpP0, dpP1, P0)
+                        dpP0.X = CfHem.X - 3 : dpP0.Y = CfHem.Y
+                        AddArcBP(CfHem, dpP0, FSideHem)
+                    Case 3
+                        'Vented
+                        dpP0.X = FSideHem.X - 0.5 : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                    Case Else
+                        'Straight
+                        dpP0.X = FSideHem.X : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                End Select
+
+
+                dpP0.X = -1 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y
+                AddLineBP(dpP0, dpP1)
+
+                dpP0.X = FExtension : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y - 0.25
+                dpP2.X = 0 : dpP2.Y = CfHem.Y
+                AddArcBP(dpP0, dpP1, dpP2)
+
+            Case 6
+                '2 Petals
+                GetHip(FHip, 0)
+                ' The hem corner is placed at full hip width on the baseline.
+                FSideHem.X = -FHip
+                FSideHem.Y = 0
+                ' The FExtension argument is replaced here by twice the dart position.
+                FExtension = udtSetting.FDartPosition * 2
+
+                dpP0.X = 0 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y
+                AddLineBP(dpP0, dpP1)
+                dpP0.X = FExtension : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y - 0.25
+                AddArcBP(dpP0, dpP1, FSideHem)
+                dpP0.X = FSideHem.X : dpP0.Y = FSideHem.Y + udtSetting.FacingWidth
+                AddLineBP(dpP0, FSideHem)
+                dpP0.X = FSideHem.X : dpP0.Y = FSideHem.Y + udtSetting.FacingWidth
+                dpP1.X = 0 : dpP1.Y = CfWaistPt.Y - 0.25
+                dpP2.X = 0 : dpP2.Y = CfWaistPt.Y
+                AddArcBP(dpP0, dpP1, dpP2)
+            Case 5
+                'Panels IntoSkirt Back
+                dpP1.X = 0 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                AddLineBP(CfWaistPt, dpP1)
+                Select Case udtStyle.HemlineSweep
+                    Case 2
+                        'Curve Hem
+                        Locate(FSideHem, FSideHip, udtSetting.FacingWidth, P0)
+                        AddLineBP(P0, FSideHem)
+                        dpP0.X = 0 : dpP0.Y = CfHem.Y + udtSetting.FacingWidth
+                        dpP1.X = -3 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                        AddArcBP(dpP0, dpP1, P0)
+                        dpP0.X = CfHem.X - 3 : dpP0.Y = CfHem.Y
+                        AddArcBP(CfHem, dpP0, FSideHem)
+                    Case 3
+                        'Vented
+                        dpP0.X = FSideHem.X - 0.5 : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                    Case Else
+                        'Straight
+                        dpP0.X = FSideHem.X : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                End Select
+
+                dpP0.X = 0 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y
+                AddLineBP(dpP0, dpP1)
+                ' LINELENGTH is the straight distance, so the scallops end exactly at CfHem.Y only
+                ' when CfWaistPt and CfHem share an X.
+                LegLength = LINELENGTH(CfWaistPt, CfHem)
+                ' The edge is split into ten equal scallops. For example, a length of 25 gives 2.5
+                ' per scallop.
+                dLength = LegLength / 10
+                dpP0.X = FExtension : dpP0.Y = CfWaistPt.Y
+                ' Each arc bulges 0.5 out from the extension line. dpP0 steps down after each arc
+                ' so the arcs chain end to end.
+                For i As Integer = 1 To 10
+                    dpP1.X = FExtension + 0.5 : dpP1.Y = dpP0.Y - (dLength / 2)  '0.5 radius
+                    dpP2.X = FExtension : dpP2.Y = dpP0.Y - dLength
+                    AddArcBP(dpP0, dpP1, dpP2)
+                    dpP0.Y = dpP0.Y - dLength
+                Next i
+                dpP0.X = FExtension : dpP0.Y = CfHem.Y
+                AddLineBP(CfHem, dpP0)
+            Case 2
+                dpP0.X = -1 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = -1 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                AddLineBP(dpP0, dpP1)
+                Select Case udtStyle.HemlineSweep
+                    Case 2
+                        'Curve Hem
+                        Locate(FSideHem, FSideHip, udtSetting.FacingWidth, P0)
+                        AddLineBP(P0, FSideHem)
+                        dpP0.X = -1 : dpP0.Y = CfHem.Y + udtSetting.FacingWidth
+                        dpP1.X = -4 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                        AddArcBP(dpP0, dpP1, P0)
+                        dpP0.X = CfHem.X - 3 : dpP0.Y = CfHem.Y
+                        AddArcBP(CfHem, dpP0, FSideHem)
+                    Case 3
+                        'Vented
+                        dpP0.X = FSideHem.X - 0.5 : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                    Case Else
+                        'Straight
+                        dpP0.X = FSideHem.X : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                End Select
+
+                dpP0.X = -1 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y
+                AddLineBP(dpP0, dpP1)
+                dpP0.X = FExtension : dpP0.Y = CfWaistPt.Y
+                dpP1.X = 0 : dpP1.Y = CfHem.Y
+                AddLineBP(dpP0, dpP1)
+
+            Case 3
+                'Round Back
+                dpP1.X = 0 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                AddLineBP(CfWaistPt, dpP1)
+                Select Case udtStyle.HemlineSweep
+                    Case 2
+                        'Curve Hem
+                        Locate(FSideHem, FSideHip, udtSetting.FacingWidth, P0)
+                        AddLineBP(P0, FSideHem)
+                        dpP0.X = 0 : dpP0.Y = CfHem.Y + udtSetting.FacingWidth
+                        dpP1.X = -3 : dpP1.Y = CfHem.Y + udtSetting.FacingWidth
+                        AddArcBP(dpP0, dpP1, P0)
+                        dpP0.X = CfHem.X - 3 : dpP0.Y = CfHem.Y
+                        AddArcBP(CfHem, dpP0, FSideHem)
+                    Case 3
+                        'Vented
+                        dpP0.X = FSideHem.X - 0.5 : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                    Case Else
+                        'Straight
+                        dpP0.X = FSideHem.X : dpP0.Y = dpP1.Y
+                        AddLineBP(dpP0, FSideHem)
+                        AddLineBP(dpP0, dpP1)
+                        AddLineBP(CfHem, FSideHem)
+                End Select
+
+                dpP0.X = 0 : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfWaistPt.Y
+                AddLineBP(dpP0, dpP1)
+                dpP0.X = FExtension : dpP0.Y = CfWaistPt.Y
+                dpP1.X = FExtension : dpP1.Y = CfHem.Y + 3
+                AddLineBP(dpP0, dpP1)
+
+                ' The rounded corner runs from 3 above the hem down to half the extension width at
+                ' the hem.
+                dpP0.X = FExtension : dpP0.Y = CfHem.Y + 3
+                dpP1.X = FExtension : dpP1.Y = CfHem.Y + 2.75
+                dpP2.X = FExtension / 2 : dpP2.Y = CfHem.Y
+                AddArcBP(dpP0, dpP1, dpP2)
+                AddLineBP(CfHem, dpP2)
+
+        End Select
+        dpP0.X = 1 : dpP0.Y = CfWaistPt.Y - 2
+        dpP1.X = 1 : dpP1.Y = CfHem.Y + 10
+        DrawGrainline(dpP0, dpP1)
+
+        dpP0.X = 1 : dpP0.Y = CfWaistPt.Y - 2
+        gsPieceName = "Wrap Facing Front"
+        DrawText(dpP0, 129)
+        If udtSetting.SeamAll > 0 Then AddSeams(129, colFacingFront, True)
+
+        ' Garment type 6 moves the facing 35 across. All other types move it 15.
+        Select Case giGarmentType
+            Case 6
+                dpP0.X = 35 : dpP0.Y = 0
+            Case Else
+                dpP0.X = 15 : dpP0.Y = 0
+        End Select
+        SeparatePieces(129, dpP0)
+    End Sub
+#End Region
+#Region "Dress Straight Darted Skirt"
+    Friend Sub DressStraightDartedSkirtFront()
+        Try
+
+            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetColor(-1, colLFront)
+            GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip,
+                                    FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+
+            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+
+            SkirtFrontSeams(CfWaistPt, CfHem)
+
+            ' Darts are drawn before the waist line, and only when the style has front darts.
+            If udtStyle.NumFWaistDarts > 0 Then DressFrontWaistDarts()
+            AddLineBP(CfWaistPt, FSideWaist)
+            dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
+            AddArcBP(FSideWaist, dpP1, FSideHip)
+            FilledRectangleMarking(FSideHip)
+            ' With a side box pleat, the side seam below the hip is drawn by the pleat routine
+            ' instead.
+            If udtStyle.SsBoxPleat Then
+                DrawSkirtFrontSsBoxPleat(FSideHip, FSideHem)
+            Else
+                AddLineBP(FSideHip, FSideHem)
+            End If
+
+            SkirtFrontHemShapes(CfHem, FSideHem)
+            ' A seated figure gets a crotch tuck from the centre-front waist to the side hip.
+            If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
+
+            ' Seam allowances are added once the outline is complete, and the kick pleat follows
+            ' after them.
+            If udtSetting.SeamAll > 0 Then AddSeams(108, colLFront, True)
+            If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
+            dpP0.X = FSideHip.X / 2 : dpP0.Y = CfWaistPt.Y - 4
+            gsPieceName = "Skirt Front"
+            DrawStyleText(dpP0, 108)
+
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+
+    End Sub
+    Friend Sub DressStraightDartedSkirtBack()
+        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetColor(-1, colLBack)
+        GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip,
+                                FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+
+        CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
+
+        SkirtBackSeams(CbWaistPt, CbHem)
+
+        If udtStyle.NumBWaistDarts > 0 Then DressBackWaistDarts()
+        AddLineBP(CbWaistPt, BSideWaist)
+        dpP1.X = BSideHip.X : dpP1.Y = BSideHip.Y + 0.25
+        AddArcBP(BSideWaist, dpP1, BSideHip)
+
+        If udtStyle.SsBoxPleat Then
+            DrawSkirtBackSsBoxPleat(BSideHip, BSideHem)
+        Else
+            AddLineBP(BSideHip, BSideHem)
+        End If
+        FilledRectangleMarking(BSideHip)
+        SkirtBackHemShapes(CbHem, BSideHem)
+
+        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtStyle.BKickPleat Then DrawBackKickPleat(0)
+        dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CbWaistPt.Y - 4
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+
+        ' For LStyle 2 the back is moved by 6 plus the pleat width. Otherwise it is moved by the
+        ' front side-hip X.
+        If udtStyle.LStyle = 2 Then
+            dpP0.X = -(6 + udtSetting.PleatWidth) : dpP0.Y = 0
+        Else
+            dpP0.X = FSideHip.X : dpP0.Y = 0
+        End If
+        SeparatePieces(112, dpP0)
+    End Sub
+
+    Friend Sub DressInsetPleatsSkirtSideFront()
+        Try
+
+            gActiveCAD.SetLayer(-1, 108)
+            gActiveCAD.SetColor(-1, colLFront)
+            GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip,
+                            FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+
+            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+
+            SkirtFrontSeams(CfWaistPt, CfHem)
+            ' Darts are drawn here even when NumFWaistDarts is zero, unlike the straight darted
+            ' front.
+            DressFrontWaistDarts()
+
+            dPanelHeight = udtSetting.KickPleatHeight
+            ' The panel height is capped at hip height so the inset never starts above the hip.
+            If dPanelHeight > FSideHip.Y Then dPanelHeight = FSideHip.Y
+            ' The panel edge lies at the centre-front width plus the dart. For example, FCwd 4 and
+            ' FDart 1 put it at X = -5.
+            DartPt1.X = -(FCwd + FDart)
+            AddLineBP(CfWaistPt, FSideWaist)
+            dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
+            AddArcBP(FSideWaist, dpP1, FSideHip)
+
+            dpP0.X = FSideHip.X : dpP0.Y = dPanelHeight
+            AddLineBP(FSideHip, dpP0)
+            dpP0.X = FSideHip.X : dpP0.Y = dPanelHeight
+            dpP1.X = DartPt1.X : dpP1.Y = dPanelHeight
+            AddLineBP(dpP0, dpP1)
+            ' The inset length is kept in a module field for routines drawn after this one.
+            FInsetLength = LINELENGTH(dpP0, dpP1)
+
+            dpP0.X = DartPt1.X : dpP0.Y = dPanelHeight
+            dpP1.X = DartPt1.X : dpP1.Y = 0
+            AddLineBP(dpP0, dpP1)
+
+            ' The hem ends at the panel edge, not at the side hip.
+            FSideHem.X = DartPt1.X : FSideHem.Y = 0
+
+            DrawHemline(FSideHem, CfHem)
+            ' The hem length is stored globally from the panel edge to centre front.
+            gdHemLength = LINELENGTH(FSideHem, CfHem)
+            If udtSetting.SeamAll > 0 Then
+                DrawStraightFrontHemline(FSideHem)
+                AddSeams(108, colLFront, True)
+            End If
+            If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
+            If udtStyle.FKickPleat Then DrawFrontKickPleat(0)
+            dpP0.X = -4 : dpP0.Y = CfWaistPt.Y - 4
+            gsPieceName = "Skirt Front"
+            DrawStyleText(dpP0, 108)
+
+        Catch ex As Exception
+            Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, ex)
+        End Try
+
+    End Sub
+#End Region
+End Module

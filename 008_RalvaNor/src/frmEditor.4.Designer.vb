@@ -1,0 +1,56 @@
+Partial Class frmEditor
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnPlaceSymbol As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSaveSymbol As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNotches As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuZooms As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomWindow As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomIn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomOut As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomPrevious As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnZoomSelected As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPan As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuObjects As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnObjectManager As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnObjectSettings As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnChange As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCHQuick As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMatch As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnObjectInfo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnResetObjects As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEraseInvalid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGroup As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUngroup As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNameGroup As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUngroupOverride As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuUtilities As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnConstPt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCalculator As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCalcScale As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDecimalChart As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSizes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSetGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnViewGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnResetDocker As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents chkTR As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents sbSpacer1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnCalcEdit As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents riCalcEdit As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents txtCopyLength As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents riCopyLength As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents btnCopyLength As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUnits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents sbSpacer As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents SideToolbar As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents sbDrawingName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents sbcboType As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ricboLineType As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+End Class

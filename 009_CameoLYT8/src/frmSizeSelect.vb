@@ -1,0 +1,137 @@
+Option Strict Off
+Option Explicit On
+
+Imports DevExpress.XtraEditors
+
+Public Class frmSizeSelect
+
+
+    ''' <summary>
+    ''' Set while the list is being filled so the Select handler ignores clicks until loading ends.
+    ''' </summary>
+    Private bIsLoading As Boolean = False
+    'ImageListBoxControl - To populate the sizes listbox.
+    Private Sub frmSizeSelect_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            bIsLoading = True
+            LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+            ' The active tool decides what the list holds; any value other than these three leaves
+            ' the list empty and the title unchanged.
+            Select Case glCurrUserTool
+                Case 1079
+                    Text = "Select by Size"
+                    LoadSizeManager()
+                Case 1080
+                    Text = "Select by Style"
+                    LoadStyleManager()
+                Case 1081
+                    Text = "Select by Client"
+                    LoadClientManager()
+            End Select
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub btnSizeSelect_Click(sender As System.Object, e As System.EventArgs) Handles btnSelect.ItemClick
+        Dim iIndex As Integer
+        Dim lHandle As Long = -1
+        Dim lColor As Long
+        Dim bResult As Boolean
+
+        Try
+            If Not bIsLoading Then
+                Select Case glCurrUserTool
+                    Case 1079
+
+                    Case 1080
+                        ' Style list items are added in order 0 to StyleCount - 1, so the list
+                        ' index equals the style index stored in XData slot 4. With nothing picked
+                        ' the index is -1.
+                        iIndex = lstSizes.SelectedIndex
+                        Dim bRestul As Boolean = gActiveCAD.First(lHandle)
+                        While bRestul
+                            lColor = gActiveCAD.GetXData(lHandle, 4)
+                            If lColor = iIndex Then
+                                bResult = gActiveCAD.SetSelected(lHandle, True)
+                            End If
+                            bRestul = gActiveCAD.Next(lHandle)
+                        End While
+                        ' Redrawn once after the whole walk rather than per selected entity.
+                        gActiveCAD.RedrawTool()
+                    Case 1081
+
+                End Select
+            End If
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub LoadClientManager()
+        Try
+            lstSizes.Items.Clear()
+            For iCntr As Integer = 0 To udtLayout.StyleCount - 1
+                ' The diagonal entry gives the inner loop's upper bound, which is inclusive: a
+                ' value of 3 adds four items.
+                Dim iClientQty As Integer = giClientCount(iCntr, iCntr)
+
+                For iCntr2 As Integer = 0 To iClientQty
+                    lstSizes.Items.Add(giClientCount(iCntr, iCntr2))
+                Next iCntr2
+            Next iCntr
+
+            lstSizes.SelectedIndex = -1
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub LoadStyleManager()
+        Try
+            lstSizes.Items.Clear()
+            For iCntr As Integer = 0 To udtLayout.StyleCount - 1
+                lstSizes.Items.Add(udtLayout.StylesList(iCntr))
+            Next iCntr
+            lstSizes.SelectedIndex = -1
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub LoadSizeManager()
+        Try
+            lstSizes.Items.Clear()
+
+            For iStlyeCtr As Integer = 0 To udtLayout.StyleCount - 1
+
+                For iSzCntr As Integer = 0 To udtSizeRange.SizeCount - 1
+
+                    ' Only sizes with a quantity above zero are listed, so list positions do not
+                    ' line up with size indexes.
+                    If giSizesQty(iStlyeCtr, iSzCntr) > 0 Then
+                        lstSizes.Items.Add(udtLayout.StylesList(iStlyeCtr) & " Size " & udtSizeRange.Sizes(iSzCntr))
+                    End If
+                Next iSzCntr
+            Next iStlyeCtr
+
+            lstSizes.SelectedIndex = -1
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub btnDone_Click(sender As System.Object, e As System.EventArgs) Handles btnDone.ItemClick
+        ''Setting Variables
+        glCurrUserTool = 0
+        Dispose()
+    End Sub
+
+    Private Sub btnHelp_Click(sender As System.Object, e As System.EventArgs) Handles btnHelp.ItemClick
+        frmHelp.Show()
+    End Sub
+
+
+End Class

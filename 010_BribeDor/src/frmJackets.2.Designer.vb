@@ -1,0 +1,735 @@
+Partial Class frmJackets
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponentPart2()
+
+
+        Dim SlideFadeTransition1 As DevExpress.Utils.Animation.SlideFadeTransition = New DevExpress.Utils.Animation.SlideFadeTransition()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmJackets))
+        Dim SlideFadeTransition2 As DevExpress.Utils.Animation.SlideFadeTransition = New DevExpress.Utils.Animation.SlideFadeTransition()
+        Me.tabDetails.SuspendLayout()
+        CType(Me.chkFKickPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHem3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkCfBoxPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHem1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl7, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl7.SuspendLayout()
+        Me.XtraScrollableControl33.SuspendLayout()
+        CType(Me.optYokeSeam5.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeSeam4.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkBYoke.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkFYoke.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeStyle4.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeStyle3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeSeam3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeSeam2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeStyle2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeSeam1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optYokeStyle1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHem5.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkSFPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl10, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl10.SuspendLayout()
+        Me.XtraScrollableControl10.SuspendLayout()
+        CType(Me.chkCasing.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl2.SuspendLayout()
+        Me.XtraScrollableControl11.SuspendLayout()
+        CType(Me.chkBeltBack.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkBeltFront.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optPeplum3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optPeplum2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optPeplum1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.grpPleats, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPleats.SuspendLayout()
+        Me.XtraScrollableControl13.SuspendLayout()
+        CType(Me.chkShoulderPlacket.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkCbBoxPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkBKickPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl41, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl41.SuspendLayout()
+        Me.XtraScrollableControl40.SuspendLayout()
+        CType(Me.optHemShape5.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemShape4.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemShape3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemShape2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHemShape1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl38, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl38.SuspendLayout()
+        Me.XtraScrollableControl37.SuspendLayout()
+        CType(Me.cmbBeltWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbRaiseWaist.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCasingWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbPleatWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbKickPleat.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFHemDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbRuffleWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBHemDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl39, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl39.SuspendLayout()
+        Me.XtraScrollableControl38.SuspendLayout()
+        CType(Me.optHem0.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHem4.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.optHem2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.tabSettings.SuspendLayout()
+        CType(Me.GroupControl25, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl25.SuspendLayout()
+        Me.XtraScrollableControl15.SuspendLayout()
+        CType(Me.seBNeckLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFNeckLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seBNeckUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFNeckUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl24, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl24.SuspendLayout()
+        Me.XtraScrollableControl21.SuspendLayout()
+        CType(Me.seBPantLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFPantLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seBPantUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFPantUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl11, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl11.SuspendLayout()
+        Me.XtraScrollableControl39.SuspendLayout()
+        CType(Me.seBArmLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFArmLeftRight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seBArmUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.seFArmUpDown.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl9, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl9.SuspendLayout()
+        Me.XtraScrollableControl34.SuspendLayout()
+        CType(Me.cmbStretch.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picBack, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picFront, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picStylePicFront, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picStylePicBack, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl47, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl47.SuspendLayout()
+        Me.XtraScrollableControl46.SuspendLayout()
+        CType(Me.cmbBYokeDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFYokeDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl44, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl44.SuspendLayout()
+        Me.XtraScrollableControl43.SuspendLayout()
+        CType(Me.cmbHipEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbWaistEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbChestEase.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl43, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl43.SuspendLayout()
+        Me.XtraScrollableControl42.SuspendLayout()
+        CType(Me.cmbHem.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFacings.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbSeams.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl45, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl45.SuspendLayout()
+        Me.XtraScrollableControl44.SuspendLayout()
+        CType(Me.cmbSideArmPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl46, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl46.SuspendLayout()
+        Me.XtraScrollableControl45.SuspendLayout()
+        CType(Me.cmbZipperType.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbTummyAdj.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbShoulderPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCfExtension.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbShoulderLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbShoulderHeight.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbButton.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbArmhole.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbCbExtension.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFlare.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbLength.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl42, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl42.SuspendLayout()
+        Me.XtraScrollableControl41.SuspendLayout()
+        CType(Me.cmbNeckSplit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbNeckPoint.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbNeckWidth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbBNeckDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbFNeckDepth.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraScrollableControl2.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'tabPatterns
+        '
+        Me.tabPatterns.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabPatterns.Appearance.Options.UseFont = True
+        Me.tabPatterns.AppearancePage.Header.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabPatterns.AppearancePage.Header.Options.UseFont = True
+        Me.tabPatterns.AppearancePage.HeaderActive.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Bold)
+        Me.tabPatterns.AppearancePage.HeaderActive.Options.UseFont = True
+        Me.tabPatterns.Location = New System.Drawing.Point(12, 20)
+        Me.tabPatterns.Name = "tabPatterns"
+        Me.tabPatterns.SelectedTabPage = Me.tabPatt
+        Me.tabPatterns.Size = New System.Drawing.Size(620, 750)
+        Me.tabPatterns.TabIndex = 19
+        Me.tabPatterns.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.tabPatt, Me.tabSummary, Me.tabDefaults, Me.tabDimensions})
+        Me.tabPatterns.Transition.AllowTransition = DevExpress.Utils.DefaultBoolean.[True]
+        Me.tabPatterns.Transition.TransitionType = SlideFadeTransition1
+        '
+        'tabPatt
+        '
+        Me.tabPatt.Controls.Add(Me.TableLayoutPanel2)
+        Me.tabPatt.ImageOptions.Image = CType(resources.GetObject("tabPatt.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabPatt.Name = "tabPatt"
+        Me.tabPatt.Size = New System.Drawing.Size(618, 706)
+        Me.tabPatt.Text = "Patterns"
+        '
+        'TableLayoutPanel2
+        '
+        Me.TableLayoutPanel2.ColumnCount = 2
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl1, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl2, 1, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.PanelControl3, 0, 1)
+        Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel2.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel2.RowCount = 2
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 60.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 40.0!))
+        Me.TableLayoutPanel2.Size = New System.Drawing.Size(618, 706)
+        Me.TableLayoutPanel2.TabIndex = 5
+        '
+        'PanelControl1
+        '
+        Me.TableLayoutPanel2.SetColumnSpan(Me.PanelControl1, 2)
+        Me.PanelControl1.Controls.Add(Me.CAD1)
+        Me.PanelControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl1.Location = New System.Drawing.Point(3, 3)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(612, 417)
+        Me.PanelControl1.TabIndex = 1
+        '
+        'CAD1
+        '
+        Me.CAD1.BackColor = System.Drawing.Color.White
+        Me.CAD1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD1.Location = New System.Drawing.Point(2, 2)
+        Me.CAD1.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD1.Name = "CAD1"
+        Me.CAD1.Size = New System.Drawing.Size(608, 413)
+        Me.CAD1.TabIndex = 0
+        '
+        'PanelControl2
+        '
+        Me.PanelControl2.Controls.Add(Me.CAD3)
+        Me.PanelControl2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl2.Location = New System.Drawing.Point(312, 426)
+        Me.PanelControl2.Name = "PanelControl2"
+        Me.PanelControl2.Size = New System.Drawing.Size(303, 277)
+        Me.PanelControl2.TabIndex = 2
+        '
+        'CAD3
+        '
+        Me.CAD3.BackColor = System.Drawing.Color.White
+        Me.CAD3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD3.Location = New System.Drawing.Point(2, 2)
+        Me.CAD3.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD3.Name = "CAD3"
+        Me.CAD3.Size = New System.Drawing.Size(299, 273)
+        Me.CAD3.TabIndex = 0
+        '
+        'PanelControl3
+        '
+        Me.PanelControl3.Controls.Add(Me.CAD2)
+        Me.PanelControl3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelControl3.Location = New System.Drawing.Point(3, 426)
+        Me.PanelControl3.Name = "PanelControl3"
+        Me.PanelControl3.Size = New System.Drawing.Size(303, 277)
+        Me.PanelControl3.TabIndex = 3
+        '
+        'CAD2
+        '
+        Me.CAD2.BackColor = System.Drawing.Color.White
+        Me.CAD2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD2.Location = New System.Drawing.Point(2, 2)
+        Me.CAD2.Margin = New System.Windows.Forms.Padding(4)
+        Me.CAD2.Name = "CAD2"
+        Me.CAD2.Size = New System.Drawing.Size(299, 273)
+        Me.CAD2.TabIndex = 0
+        '
+        'tabSummary
+        '
+        Me.tabSummary.Controls.Add(Me.rtfSummary)
+        Me.tabSummary.Controls.Add(Me.webPrint)
+        Me.tabSummary.ImageOptions.Image = CType(resources.GetObject("tabSummary.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabSummary.Name = "tabSummary"
+        Me.tabSummary.Size = New System.Drawing.Size(618, 706)
+        Me.tabSummary.Text = "Style Summary"
+        '
+        'rtfSummary
+        '
+        Me.rtfSummary.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.rtfSummary.Location = New System.Drawing.Point(0, 0)
+        Me.rtfSummary.MenuManager = Me.barTools
+        Me.rtfSummary.Name = "rtfSummary"
+        Me.rtfSummary.Options.HorizontalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfSummary.Options.HorizontalScrollbar.Visibility = DevExpress.XtraRichEdit.RichEditScrollbarVisibility.Hidden
+        Me.rtfSummary.Options.TableOptions.GridLines = DevExpress.XtraRichEdit.RichEditTableGridLinesVisibility.Hidden
+        Me.rtfSummary.Options.VerticalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfSummary.ReadOnly = True
+        Me.rtfSummary.Size = New System.Drawing.Size(618, 706)
+        Me.rtfSummary.TabIndex = 374
+        '
+        'barTools
+        '
+        Me.barTools.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.barTools.Categories.AddRange(New DevExpress.XtraBars.BarManagerCategory() {New DevExpress.XtraBars.BarManagerCategory("View", New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")), New DevExpress.XtraBars.BarManagerCategory("Tools", New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce"))})
+        Me.barTools.DockControls.Add(Me.barDockControlTop)
+        Me.barTools.DockControls.Add(Me.barDockControlBottom)
+        Me.barTools.DockControls.Add(Me.barDockControlLeft)
+        Me.barTools.DockControls.Add(Me.barDockControlRight)
+        Me.barTools.Form = Me
+        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tbZoomAll, Me.tbZoomWin, Me.tbFullScreen, Me.tbDecimal, Me.tbEase, Me.tbView, Me.tbHome, Me.tbCharts, Me.tbDefaults, Me.tbGuideSheet, Me.tbSloper, Me.tbSave, Me.tbPrint, Me.tbHelp, Me.tbCalc, Me.chkSort})
+        Me.barTools.MaxItemId = 29
+        Me.barTools.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemCalcEdit1})
+        '
+        'Bar1
+        '
+        Me.Bar1.BarName = "barTools"
+        Me.Bar1.DockCol = 0
+        Me.Bar1.DockRow = 0
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbHome, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbCharts, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbDefaults, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbGuideSheet, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbSloper, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbView, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbSave, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbPrint, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.chkSort, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbHelp, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbCalc, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
+        Me.Bar1.OptionsBar.AllowQuickCustomization = False
+        Me.Bar1.OptionsBar.DisableClose = True
+        Me.Bar1.OptionsBar.DisableCustomization = True
+        Me.Bar1.OptionsBar.DrawDragBorder = False
+        Me.Bar1.OptionsBar.UseWholeRow = True
+        Me.Bar1.Text = "Tools"
+        '
+        'tbHome
+        '
+        Me.tbHome.Caption = "Home"
+        Me.tbHome.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbHome.Id = 6
+        Me.tbHome.ImageOptions.Image = CType(resources.GetObject("tbHome.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbHome.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbHome.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbHome.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbHome.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbHome.Name = "tbHome"
+        Me.tbHome.Tag = "tbHome"
+        '
+        'tbCharts
+        '
+        Me.tbCharts.Caption = "Charts"
+        Me.tbCharts.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbCharts.Id = 7
+        Me.tbCharts.ImageOptions.Image = CType(resources.GetObject("tbCharts.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbCharts.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbCharts.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbCharts.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbCharts.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbCharts.Name = "tbCharts"
+        Me.tbCharts.Tag = "tbCharts"
+        '
+        'tbDefaults
+        '
+        Me.tbDefaults.Caption = "Defaults"
+        Me.tbDefaults.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbDefaults.Id = 8
+        Me.tbDefaults.ImageOptions.Image = CType(resources.GetObject("tbDefaults.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbDefaults.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbDefaults.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbDefaults.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbDefaults.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbDefaults.Name = "tbDefaults"
+        Me.tbDefaults.Tag = "tbDefaults"
+        '
+        'tbGuideSheet
+        '
+        Me.tbGuideSheet.Caption = "Guide Sheet"
+        Me.tbGuideSheet.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbGuideSheet.Id = 9
+        Me.tbGuideSheet.ImageOptions.Image = CType(resources.GetObject("tbGuideSheet.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbGuideSheet.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbGuideSheet.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbGuideSheet.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbGuideSheet.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbGuideSheet.Name = "tbGuideSheet"
+        Me.tbGuideSheet.Tag = "tbGuideSheet"
+        '
+        'tbSloper
+        '
+        Me.tbSloper.Caption = "Show Overlay"
+        Me.tbSloper.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbSloper.Id = 10
+        Me.tbSloper.ImageOptions.Image = CType(resources.GetObject("tbSloper.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbSloper.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbSloper.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbSloper.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbSloper.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbSloper.Name = "tbSloper"
+        Me.tbSloper.Tag = "tbSloper"
+        '
+        'tbView
+        '
+        Me.tbView.Caption = "View"
+        Me.tbView.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbView.Id = 5
+        Me.tbView.ImageOptions.Image = CType(resources.GetObject("tbView.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbView.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbView.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbView.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbView.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbView.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbZoomAll, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbZoomWin, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbFullScreen, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbDecimal, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.tbEase, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph)})
+        Me.tbView.Name = "tbView"
+        '
+        'tbZoomAll
+        '
+        Me.tbZoomAll.Caption = "Zoom All"
+        Me.tbZoomAll.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbZoomAll.Id = 0
+        Me.tbZoomAll.ImageOptions.Image = CType(resources.GetObject("tbZoomAll.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbZoomAll.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbZoomAll.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbZoomAll.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbZoomAll.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbZoomAll.Name = "tbZoomAll"
+        Me.tbZoomAll.Tag = "tbZoomAll"
+        '
+        'tbZoomWin
+        '
+        Me.tbZoomWin.Caption = "Zoom Window"
+        Me.tbZoomWin.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbZoomWin.Id = 1
+        Me.tbZoomWin.ImageOptions.Image = CType(resources.GetObject("tbZoomWin.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbZoomWin.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbZoomWin.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbZoomWin.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbZoomWin.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbZoomWin.Name = "tbZoomWin"
+        Me.tbZoomWin.Tag = "tbZoomWin"
+        '
+        'tbFullScreen
+        '
+        Me.tbFullScreen.Caption = "Full Screen"
+        Me.tbFullScreen.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbFullScreen.Id = 2
+        Me.tbFullScreen.ImageOptions.Image = CType(resources.GetObject("tbFullScreen.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbFullScreen.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbFullScreen.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbFullScreen.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbFullScreen.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbFullScreen.Name = "tbFullScreen"
+        Me.tbFullScreen.Tag = "tbFullScreen"
+        '
+        'tbDecimal
+        '
+        Me.tbDecimal.Caption = "Decimal Chart"
+        Me.tbDecimal.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbDecimal.Id = 3
+        Me.tbDecimal.ImageOptions.Image = CType(resources.GetObject("tbDecimal.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbDecimal.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbDecimal.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbDecimal.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbDecimal.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbDecimal.Name = "tbDecimal"
+        Me.tbDecimal.Tag = "tbDecimal"
+        '
+        'tbEase
+        '
+        Me.tbEase.Caption = "Ease Chart"
+        Me.tbEase.CategoryGuid = New System.Guid("77aa34c5-671e-4f3c-929e-c2359ca41349")
+        Me.tbEase.Id = 4
+        Me.tbEase.ImageOptions.Image = CType(resources.GetObject("tbEase.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbEase.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbEase.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbEase.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbEase.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbEase.Name = "tbEase"
+        Me.tbEase.Tag = "tbEase"
+        '
+        'tbSave
+        '
+        Me.tbSave.Caption = "Save"
+        Me.tbSave.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbSave.Id = 11
+        Me.tbSave.ImageOptions.Image = CType(resources.GetObject("tbSave.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbSave.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbSave.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbSave.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbSave.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbSave.Name = "tbSave"
+        Me.tbSave.Tag = "tbSave"
+        '
+        'tbPrint
+        '
+        Me.tbPrint.Caption = "Print"
+        Me.tbPrint.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbPrint.Id = 12
+        Me.tbPrint.ImageOptions.Image = CType(resources.GetObject("tbPrint.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbPrint.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbPrint.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbPrint.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbPrint.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbPrint.Name = "tbPrint"
+        Me.tbPrint.Tag = "tbPrint"
+        '
+        'chkSort
+        '
+        Me.chkSort.Caption = "Sort"
+        Me.chkSort.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.chkSort.CheckBoxVisibility = DevExpress.XtraBars.CheckBoxVisibility.AfterText
+        Me.chkSort.Id = 28
+        Me.chkSort.ImageOptions.Image = CType(resources.GetObject("chkSort.ImageOptions.Image"), System.Drawing.Image)
+        Me.chkSort.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.chkSort.ItemAppearance.Normal.Options.UseFont = True
+        Me.chkSort.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.chkSort.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.chkSort.Name = "chkSort"
+        '
+        'tbHelp
+        '
+        Me.tbHelp.Caption = "Help"
+        Me.tbHelp.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbHelp.Id = 13
+        Me.tbHelp.ImageOptions.Image = CType(resources.GetObject("tbHelp.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbHelp.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbHelp.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbHelp.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbHelp.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbHelp.Name = "tbHelp"
+        Me.tbHelp.Tag = "tbHelp"
+        '
+        'tbCalc
+        '
+        Me.tbCalc.Caption = "Calc:"
+        Me.tbCalc.CategoryGuid = New System.Guid("0eee9c3a-02ef-4663-b50d-97f991e954ce")
+        Me.tbCalc.Edit = Me.RepositoryItemCalcEdit1
+        Me.tbCalc.Id = 15
+        Me.tbCalc.ImageOptions.Image = CType(resources.GetObject("tbCalc.ImageOptions.Image"), System.Drawing.Image)
+        Me.tbCalc.ItemAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbCalc.ItemAppearance.Normal.Options.UseFont = True
+        Me.tbCalc.ItemInMenuAppearance.Normal.Font = New System.Drawing.Font("Verdana", 11.0!)
+        Me.tbCalc.ItemInMenuAppearance.Normal.Options.UseFont = True
+        Me.tbCalc.Name = "tbCalc"
+        '
+        'RepositoryItemCalcEdit1
+        '
+        Me.RepositoryItemCalcEdit1.AutoHeight = False
+        Me.RepositoryItemCalcEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemCalcEdit1.Name = "RepositoryItemCalcEdit1"
+        '
+        'barDockControlTop
+        '
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Location = New System.Drawing.Point(0, 0)
+        Me.barDockControlTop.Manager = Me.barTools
+        Me.barDockControlTop.Size = New System.Drawing.Size(1532, 49)
+        '
+        'barDockControlBottom
+        '
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Location = New System.Drawing.Point(0, 836)
+        Me.barDockControlBottom.Manager = Me.barTools
+        Me.barDockControlBottom.Size = New System.Drawing.Size(1532, 0)
+        '
+        'barDockControlLeft
+        '
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Location = New System.Drawing.Point(0, 49)
+        Me.barDockControlLeft.Manager = Me.barTools
+        Me.barDockControlLeft.Size = New System.Drawing.Size(0, 787)
+        '
+        'barDockControlRight
+        '
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Location = New System.Drawing.Point(1532, 49)
+        Me.barDockControlRight.Manager = Me.barTools
+        Me.barDockControlRight.Size = New System.Drawing.Size(0, 787)
+        '
+        'webPrint
+        '
+        Me.webPrint.Location = New System.Drawing.Point(1053, 61)
+        Me.webPrint.MinimumSize = New System.Drawing.Size(23, 20)
+        Me.webPrint.Name = "webPrint"
+        Me.webPrint.Size = New System.Drawing.Size(83, 48)
+        Me.webPrint.TabIndex = 116
+        Me.webPrint.Visible = False
+        '
+        'tabDefaults
+        '
+        Me.tabDefaults.Controls.Add(Me.rtfDefaults)
+        Me.tabDefaults.ImageOptions.Image = CType(resources.GetObject("tabDefaults.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabDefaults.Name = "tabDefaults"
+        Me.tabDefaults.Size = New System.Drawing.Size(618, 706)
+        Me.tabDefaults.Text = "Defaults"
+        '
+        'rtfDefaults
+        '
+        Me.rtfDefaults.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.rtfDefaults.Location = New System.Drawing.Point(0, 0)
+        Me.rtfDefaults.MenuManager = Me.barTools
+        Me.rtfDefaults.Name = "rtfDefaults"
+        Me.rtfDefaults.Options.HorizontalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfDefaults.Options.HorizontalScrollbar.Visibility = DevExpress.XtraRichEdit.RichEditScrollbarVisibility.Hidden
+        Me.rtfDefaults.Options.VerticalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfDefaults.ReadOnly = True
+        Me.rtfDefaults.Size = New System.Drawing.Size(618, 706)
+        Me.rtfDefaults.TabIndex = 374
+        '
+        'tabDimensions
+        '
+        Me.tabDimensions.Controls.Add(Me.rtfDimensions)
+        Me.tabDimensions.ImageOptions.Image = CType(resources.GetObject("tabDimensions.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabDimensions.Name = "tabDimensions"
+        Me.tabDimensions.Size = New System.Drawing.Size(618, 706)
+        Me.tabDimensions.Text = "Dimensions"
+        '
+        'rtfDimensions
+        '
+        Me.rtfDimensions.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.rtfDimensions.Location = New System.Drawing.Point(0, 0)
+        Me.rtfDimensions.MenuManager = Me.barTools
+        Me.rtfDimensions.Name = "rtfDimensions"
+        Me.rtfDimensions.Options.HorizontalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfDimensions.Options.HorizontalScrollbar.Visibility = DevExpress.XtraRichEdit.RichEditScrollbarVisibility.Hidden
+        Me.rtfDimensions.Options.VerticalRuler.Visibility = DevExpress.XtraRichEdit.RichEditRulerVisibility.Hidden
+        Me.rtfDimensions.ReadOnly = True
+        Me.rtfDimensions.Size = New System.Drawing.Size(618, 706)
+        Me.rtfDimensions.TabIndex = 373
+        '
+        'tabAll
+        '
+        Me.tabAll.AppearancePage.Header.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tabAll.AppearancePage.Header.Options.UseFont = True
+        Me.tabAll.AppearancePage.HeaderActive.Font = New System.Drawing.Font("Verdana", 11.0!, System.Drawing.FontStyle.Bold)
+        Me.tabAll.AppearancePage.HeaderActive.Options.UseFont = True
+        Me.tabAll.Location = New System.Drawing.Point(647, 20)
+        Me.tabAll.Name = "tabAll"
+        Me.tabAll.SelectedTabPage = Me.tabStyle
+        Me.tabAll.Size = New System.Drawing.Size(873, 750)
+        Me.tabAll.TabIndex = 20
+        Me.tabAll.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.tabStyle, Me.tabDarts, Me.tabSleeve, Me.tabCollar, Me.tabPocket, Me.tabDetails, Me.tabSettings})
+        Me.tabAll.Transition.AllowTransition = DevExpress.Utils.DefaultBoolean.[True]
+        Me.tabAll.Transition.TransitionType = SlideFadeTransition2
+        '
+        'tabStyle
+        '
+        Me.tabStyle.AutoScroll = True
+        Me.tabStyle.Controls.Add(Me.GroupControl12)
+        Me.tabStyle.Controls.Add(Me.GroupControl22)
+        Me.tabStyle.Controls.Add(Me.GroupControl8)
+        Me.tabStyle.Controls.Add(Me.grpBNeck)
+        Me.tabStyle.Controls.Add(Me.grpUClosure)
+        Me.tabStyle.Controls.Add(Me.GroupControl18)
+        Me.tabStyle.Controls.Add(Me.grpHemSweep)
+        Me.tabStyle.Controls.Add(Me.GroupControl3)
+        Me.tabStyle.ImageOptions.Image = CType(resources.GetObject("tabStyle.ImageOptions.Image"), System.Drawing.Image)
+        Me.tabStyle.Name = "tabStyle"
+        Me.tabStyle.Size = New System.Drawing.Size(827, 706)
+        Me.tabStyle.Text = "Style"
+        '
+        'GroupControl12
+        '
+        Me.GroupControl12.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.GroupControl12.Appearance.Options.UseFont = True
+        Me.GroupControl12.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl12.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl12.Controls.Add(Me.lstFNeckStyles)
+        Me.GroupControl12.Location = New System.Drawing.Point(191, 20)
+        Me.GroupControl12.Name = "GroupControl12"
+        Me.GroupControl12.Size = New System.Drawing.Size(139, 408)
+        Me.GroupControl12.TabIndex = 365
+        Me.GroupControl12.Text = "Front Neck"
+        '
+        'lstFNeckStyles
+        '
+        Me.lstFNeckStyles.Appearance.BackColor = System.Drawing.Color.White
+        Me.lstFNeckStyles.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstFNeckStyles.Appearance.Options.UseBackColor = True
+        Me.lstFNeckStyles.Appearance.Options.UseFont = True
+        Me.lstFNeckStyles.AppearanceHighlight.BackColor = System.Drawing.Color.Transparent
+        Me.lstFNeckStyles.AppearanceHighlight.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.lstFNeckStyles.AppearanceHighlight.Options.UseBackColor = True
+        Me.lstFNeckStyles.AppearanceHighlight.Options.UseFont = True
+        Me.lstFNeckStyles.AppearanceSelected.BackColor = System.Drawing.Color.Transparent
+        Me.lstFNeckStyles.AppearanceSelected.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.lstFNeckStyles.AppearanceSelected.Options.UseBackColor = True
+        Me.lstFNeckStyles.AppearanceSelected.Options.UseFont = True
+        Me.lstFNeckStyles.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lstFNeckStyles.ImageList = Me.imgStyles
+        Me.lstFNeckStyles.Location = New System.Drawing.Point(2, 23)
+        Me.lstFNeckStyles.Name = "lstFNeckStyles"
+        Me.lstFNeckStyles.Size = New System.Drawing.Size(135, 383)
+        Me.lstFNeckStyles.TabIndex = 361
+        '
+        'imgStyles
+        '
+        Me.imgStyles.ImageStream = CType(resources.GetObject("imgStyles.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imgStyles.TransparentColor = System.Drawing.Color.Transparent
+        Me.imgStyles.Images.SetKeyName(0, "b1.png")
+        Me.imgStyles.Images.SetKeyName(1, "b2.png")
+        Me.imgStyles.Images.SetKeyName(2, "b3.png")
+        Me.imgStyles.Images.SetKeyName(3, "b4.png")
+        Me.imgStyles.Images.SetKeyName(4, "b5.png")
+        Me.imgStyles.Images.SetKeyName(5, "b6.png")
+        Me.imgStyles.Images.SetKeyName(6, "b7.png")
+        Me.imgStyles.Images.SetKeyName(7, "b8.png")
+        Me.imgStyles.Images.SetKeyName(8, "b9.png")
+        Me.imgStyles.Images.SetKeyName(9, "b10.png")
+        '
+        'GroupControl22
+        '
+        Me.GroupControl22.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.GroupControl22.Appearance.Options.UseFont = True
+        Me.GroupControl22.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl22.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl22.Controls.Add(Me.lstMainStyles)
+        Me.GroupControl22.Location = New System.Drawing.Point(14, 20)
+        Me.GroupControl22.Name = "GroupControl22"
+        Me.GroupControl22.Size = New System.Drawing.Size(160, 408)
+        Me.GroupControl22.TabIndex = 364
+        Me.GroupControl22.Text = "Style"
+        '
+        'lstMainStyles
+        '
+        Me.lstMainStyles.Appearance.BackColor = System.Drawing.Color.White
+        Me.lstMainStyles.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lstMainStyles.Appearance.Options.UseBackColor = True
+        Me.lstMainStyles.Appearance.Options.UseFont = True
+        Me.lstMainStyles.AppearanceHighlight.BackColor = System.Drawing.Color.Transparent
+        Me.lstMainStyles.AppearanceHighlight.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.lstMainStyles.AppearanceHighlight.Options.UseBackColor = True
+        Me.lstMainStyles.AppearanceHighlight.Options.UseFont = True
+        Me.lstMainStyles.AppearanceSelected.BackColor = System.Drawing.Color.Transparent
+        Me.lstMainStyles.AppearanceSelected.Font = New System.Drawing.Font("Verdana", 10.0!)
+        Me.lstMainStyles.AppearanceSelected.Options.UseBackColor = True
+        Me.lstMainStyles.AppearanceSelected.Options.UseFont = True
+        Me.lstMainStyles.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lstMainStyles.ImageList = Me.imgStyles
+        Me.lstMainStyles.Location = New System.Drawing.Point(2, 23)
+        Me.lstMainStyles.Name = "lstMainStyles"
+        Me.lstMainStyles.Size = New System.Drawing.Size(156, 383)
+        Me.lstMainStyles.TabIndex = 361
+        '
+        'GroupControl8
+        '
+        Me.GroupControl8.Appearance.BackColor = System.Drawing.Color.White
+        Me.GroupControl8.Appearance.Options.UseBackColor = True
+        Me.GroupControl8.AppearanceCaption.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GroupControl8.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl8.Controls.Add(Me.XtraScrollableControl4)
+        Me.GroupControl8.Location = New System.Drawing.Point(502, 251)
+        Me.GroupControl8.Name = "GroupControl8"
+        Me.GroupControl8.Size = New System.Drawing.Size(172, 177)
+        Me.GroupControl8.TabIndex = 69
+        Me.GroupControl8.Text = "Back Closure"
+        '
+        'XtraScrollableControl4
+        '
+        Me.XtraScrollableControl4.Appearance.BackColor = System.Drawing.Color.White
+        Me.XtraScrollableControl4.Appearance.Options.UseBackColor = True
+        Me.XtraScrollableControl4.Controls.Add(Me.optBClosure4)
+        Me.XtraScrollableControl4.Controls.Add(Me.optBClosure0)
+        Me.XtraScrollableControl4.Controls.Add(Me.optBClosure2)
+        Me.XtraScrollableControl4.Controls.Add(Me.optBClosure3)
+    End Sub
+
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmDocker
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents fraSL As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkSLMitre As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents lblSLUnits As System.Windows.Forms.Label
+    Friend WithEvents txtSL As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraFT As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraFP As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents imgOMColorList As System.Windows.Forms.ImageList
+    Friend WithEvents imglstObjects As System.Windows.Forms.ImageList
+    Friend WithEvents imglstStyle As System.Windows.Forms.ImageList
+    Friend WithEvents chkFP0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTCut0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTCut1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTCut2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTCut3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFP12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFTPlot11 As DevExpress.XtraEditors.CheckEdit
+End Class

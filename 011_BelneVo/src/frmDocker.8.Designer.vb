@@ -1,0 +1,71 @@
+Imports DevExpress.XtraEditors
+
+Partial Class frmDocker
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents Label56 As Label
+    Friend WithEvents txtRN As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraFD As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdFDApply As SimpleButton
+    Friend WithEvents Label82 As Label
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label41 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents optFD2 As CheckButton
+    Friend WithEvents optFD1 As CheckButton
+    Friend WithEvents optFD3 As CheckButton
+    Friend WithEvents optFD0 As CheckButton
+    Friend WithEvents Label99 As Label
+    Friend WithEvents lblFDUnits As Label
+    Friend WithEvents txtFD As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraDT As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdDTApply As SimpleButton
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtDT As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents optDT1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optDT0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraOF As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdOFApply As SimpleButton
+    Friend WithEvents Label78 As Label
+    Friend WithEvents lblOF6 As Label
+    Friend WithEvents lblOF5 As Label
+    Friend WithEvents lblOF4 As Label
+    Friend WithEvents lblOF3 As Label
+    Friend WithEvents lblOF2 As Label
+    Friend WithEvents lblOF1 As Label
+    Friend WithEvents lblOF0 As Label
+    Friend WithEvents chkOF4 As CheckEdit
+    Friend WithEvents chkOF7 As CheckEdit
+    Friend WithEvents chkOF6 As CheckEdit
+    Friend WithEvents chkOF5 As CheckEdit
+    Friend WithEvents chkOF3 As CheckEdit
+    Friend WithEvents chkOF2 As CheckEdit
+    Friend WithEvents chkOF1 As CheckEdit
+    Friend WithEvents chkOF0 As CheckEdit
+    Friend WithEvents Label21 As Label
+    Friend WithEvents lblOFUnits As Label
+    Friend WithEvents txtOF As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSQ As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdSQApply As SimpleButton
+    Friend WithEvents lblSQUnits As Label
+    Friend WithEvents txtSQ As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSV As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdSVApply As SimpleButton
+    Friend WithEvents optSV1 As CheckEdit
+    Friend WithEvents optSV0 As CheckEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Public WithEvents Label24 As Label
+    Public WithEvents lblSVUnits As Label
+    Public WithEvents Label25 As Label
+    Friend WithEvents txtSV As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSS As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmdSSApply As SimpleButton
+    Friend WithEvents optSSDirection1 As CheckButton
+End Class

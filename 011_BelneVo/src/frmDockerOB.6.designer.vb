@@ -1,0 +1,53 @@
+Partial Class frmDockerOB
+        Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents fraCH As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl31 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents btnCHApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboCHStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboCHColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents Label52 As Label
+    Friend WithEvents chkCHType As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboCHType As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend WithEvents Label53 As Label
+    Friend WithEvents chkCHWidth As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCHStyle As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkCHColor As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chbtnCHWidth4 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnCHWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents Label54 As Label
+    Public WithEvents Label61 As Label
+    Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraSF As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdSFReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdSFApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboSFStyle As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboSFObject As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend WithEvents cboSFType As DevExpress.XtraEditors.ImageComboBoxEdit
+    Friend WithEvents chbtnSFWidth4 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth3 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth2 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth1 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents chbtnSFWidth0 As DevExpress.XtraEditors.CheckButton
+    Public WithEvents _Label3_3 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label63 As Label
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents fraPS As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl17 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl26 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboPSColorEdit As DevExpress.XtraEditors.ColorEdit
+    Friend WithEvents cmdYPApply As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents optYPScale2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYPScale1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmdYPScale As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPRotate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPFlip1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPFlip0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdYPAlign As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMeasure
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblCrotchLength As System.Windows.Forms.Label
+    Friend WithEvents txtCrotchLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBraSize As System.Windows.Forms.Label
+    Friend WithEvents lblHeight As System.Windows.Forms.Label
+    Friend WithEvents lblHip As System.Windows.Forms.Label
+    Friend WithEvents lblWaist As System.Windows.Forms.Label
+    Friend WithEvents lblNeck As System.Windows.Forms.Label
+    Friend WithEvents lblBWidth As System.Windows.Forms.Label
+    Friend WithEvents lblChest As System.Windows.Forms.Label
+    Friend WithEvents txtHeight As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtHip As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtWaist As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtNeck As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtBWidth As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtChest As FocusedTextBox.FocusedTextBox
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblBicep As System.Windows.Forms.Label
+    Friend WithEvents txtBicep As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblCb As System.Windows.Forms.Label
+    Friend WithEvents txtCb As FocusedTextBox.FocusedTextBox
+    Friend WithEvents tabMeas As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabMeasurements As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabPhotos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl51 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto1 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picPhoto2 As System.Windows.Forms.PictureBox
+    Friend WithEvents chkChartActive As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbBraSize As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lstCharts As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents webMeasuresHelp As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnInCM As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCmIn As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents btnUnits As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnDB As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClear0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen0 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClear2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnClear1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOpen1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+End Class

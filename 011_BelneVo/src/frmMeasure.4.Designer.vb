@@ -1,0 +1,53 @@
+Partial Class frmMeasure
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents chkBustRadius As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtBustRadius As FocusedTextBox.FocusedTextBox
+    Friend WithEvents chkBustCurve As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtBustPt As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtBustCurve As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBustPt As System.Windows.Forms.Label
+    Friend WithEvents lblBustRadius As System.Windows.Forms.Label
+    Friend WithEvents lblBustCurve As System.Windows.Forms.Label
+    Friend WithEvents chkBustMound As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtBustMound As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBustMound As System.Windows.Forms.Label
+    Friend WithEvents txtBustDepth As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBustDepth As System.Windows.Forms.Label
+    Friend WithEvents chkBraBustPt As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtBraBustPt As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBraBustPt As System.Windows.Forms.Label
+    Friend WithEvents chkBraBustCir As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtBraBustCir As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblBraBustCir As System.Windows.Forms.Label
+    Friend WithEvents btnSave3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSave2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSave1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents fraBustFit As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl1 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents fraBraFit As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents txtShWrist As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtChartName As FocusedTextBox.FocusedTextBox
+    Friend WithEvents lblChartName As System.Windows.Forms.Label
+    Friend WithEvents txtBSlope As FocusedTextBox.FocusedTextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents chkSeated As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents PrintingSystem1 As DevExpress.XtraPrinting.PrintingSystem
+    Friend WithEvents BarDockControl1 As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents lblScreen As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOpen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDelete As DevExpress.XtraBars.BarButtonItem
+End Class

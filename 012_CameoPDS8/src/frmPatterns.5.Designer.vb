@@ -1,0 +1,52 @@
+Partial Class frmPatterns
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnCalcScale As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDecimalChart As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSizes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSetGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnViewGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDeleteGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnResetDocker As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents sbSpacer1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnCalcEdit As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents riCalcEdit As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents txtCopyLength As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents riCopyLength As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents btnCopyLength As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUnits As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents sbSpacer As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents SideToolbar As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar4 As DevExpress.XtraBars.Bar
+    Friend WithEvents sbDrawingName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents barStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents sbcboType As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ricboLineType As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents sbSpacer3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents sbColorEdit As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ricboColor As DevExpress.XtraEditors.Repository.RepositoryItemColorEdit
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents sbcboStyle As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ricboStyle As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BarStaticItem5 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents sbcboWidth As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ricboWidth As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar3 As DevExpress.XtraBars.Bar
+    Friend WithEvents Bar5 As DevExpress.XtraBars.Bar
+    Friend WithEvents barNumbers As DevExpress.XtraBars.Bar
+    Friend WithEvents btn1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn9 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn0 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDec As DevExpress.XtraBars.BarButtonItem
+End Class

@@ -1,0 +1,57 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabStyle As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents optClosure6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl55 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBodLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabDarts As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents optFDarts15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts14 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabSleeve As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabCollar As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabPocket As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl33 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl32 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbLPocketHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktBag As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktOpen As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl21 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl64 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFlounce5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFlounce1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl54 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbHipDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl79 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl94 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSkirtGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl71 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbNumPleats As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl74 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl87 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl100 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlareDepth As DevExpress.XtraEditors.ComboBoxEdit
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents tabDimensions As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents tabExtras As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl61 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl35 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl117 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl118 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl119 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl120 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPocket4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl121 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPktWidth5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktHeight5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPktWidth6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl122 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbPocket5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optLPocket9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket10 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optLPocket6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbView As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents cmbSideDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbKickPleat As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optYokeSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grpCollarRoll As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl29 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optRollType4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optRollType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarShawlNotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl28 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optShawlNotchType3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optShawlNotchType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optShawlNotchType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpCollarNotch As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl58 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optNotchType2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optNotchType1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvCap As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl25 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmdCapReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapUp As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapDown As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCapEase As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCapHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpSlvSettings As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSleevePleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl10 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpSlvLength As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvHemShape As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveHemShape4 As DevExpress.XtraEditors.CheckEdit
+End Class

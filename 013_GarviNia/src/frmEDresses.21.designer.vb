@@ -1,0 +1,55 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optSleeveHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvUnderarm As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkSleeveGusset As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optUnderarmSeam6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl41 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl19 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl42 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl57 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl47 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl46 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl66 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbYokeGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl68 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl69 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl70 As DevExpress.XtraEditors.LabelControl
+End Class

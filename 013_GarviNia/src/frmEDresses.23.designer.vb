@@ -1,0 +1,53 @@
+Partial Class frmEDresses
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents optBodiceStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodiceStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPanel3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl25 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl3 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPanelStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanelStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanelStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents imgStyles As System.Windows.Forms.ImageList
+    Friend WithEvents GroupControl26 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSleeveStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl32 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstCollarStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl48 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstBNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl34 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstFNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl49 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstCuffStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents grpSkirts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSkirtStyle As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents grpYokes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl7 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optYokeStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbBodiceGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optBodiceStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBodiceStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl97 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSleeveTreatment As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents grpSlvPlacket As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl23 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optPlacket2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPlacket1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPlacket0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstBackDarts As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstFrontDarts As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl40 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl39 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optGodetStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optGodetStyle2 As DevExpress.XtraEditors.CheckEdit
+End Class

@@ -1,0 +1,54 @@
+Partial Class frmEthnic
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCalc As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents cmbSideDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbKickPleat As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optYokeSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optYokeSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLPocket11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl33 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpUClosure As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl5 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optClosure8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSideseam As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl6 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optWaistFit2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpBDartStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl8 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optBDartStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDartStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDartStyle0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpFDartStyle As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl9 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optFDartStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDartStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDartStyle0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl37 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl36 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBTorsoDartPos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderDartPos As DevExpress.XtraEditors.ComboBoxEdit
+End Class

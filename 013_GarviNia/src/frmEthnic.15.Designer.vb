@@ -1,0 +1,54 @@
+Partial Class frmEthnic
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmdCapReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapUp As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdCapDown As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCapEase As FocusedTextBox.FocusedTextBox
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCapHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl11 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl12 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grpSlvSettings As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl24 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSleevePleatWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHemWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents grpSlvLength As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl19 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSlvLength4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSlvLength1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvHemShape As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl18 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optSleeveHemShape4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveHemShape1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpSlvUnderarm As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl14 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents chkSleeveGusset As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LabelControl98 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents optUnderarmSeam6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optUnderarmSeam1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl14 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl41 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+End Class

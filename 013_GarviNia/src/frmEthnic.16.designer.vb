@@ -1,0 +1,61 @@
+Partial Class frmEthnic
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl44 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl123 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl124 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl19 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl42 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl56 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl57 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl58 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl59 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents GroupControl47 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl46 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbBYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl66 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbYokeGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl67 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFYokeDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl44 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl43 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl69 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl70 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl75 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbChestEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl43 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl44 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFacings As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl76 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl77 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl90 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl45 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl47 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl104 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl106 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl113 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSideArmPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl42 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl60 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbNeckSplit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl114 As DevExpress.XtraEditors.LabelControl
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmEthnic
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbNeckPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl115 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl116 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl125 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl126 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl38 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl37 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents cmbFHemDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRuffleGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl112 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl127 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbRuffleWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GroupControl39 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl75 As DevExpress.XtraEditors.XtraScrollableControl
+    Friend WithEvents optHem0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents grpPic As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents picStyle As PictureBox
+    Friend WithEvents GroupControl22 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents imgStyles As ImageList
+    Friend WithEvents GroupControl26 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSleeveStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl32 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstCollarStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl48 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstBNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl34 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstFNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents GroupControl49 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstCuffStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents grpSkirts As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSkirtStyle As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents optYokeStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbBodiceGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl96 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbSleeveCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl97 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lstSleeveTreatment As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents grpSlvPlacket As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents XtraScrollableControl23 As DevExpress.XtraEditors.XtraScrollableControl
+End Class
