@@ -122,23 +122,23 @@ namespace lorrira
       this.Add(2260, "UA");
       this.Add(2057, "DA");
       this.Add(2130, "MA", "ToolMeasureAngle");
-      this.Add(2136, "MS", "ToolMeasureDist");
+      this.Add(2136, "MS", "ToolMeasureDistance");
       this.Add(2138, "MX", "ToolMeasureXY");
-      this.Add(2191, "RD", "ToolRedraw");
+      this.Add(2191, "RD", "ToolZoomRedraw");
       this.Add(2270, "ZA", "ToolZoomAll");
       this.Add(2271, "ZI", "ToolZoomIn");
       this.Add(2272, "ZO", "ToolZoomOut");
       this.Add(2274, "ZP", "ToolZoomPrevious");
-      this.Add(2277, "ZS", "ToolZoomSelected");
+      this.Add(2277, "ZS", "ToolZoomZelected");
       this.Add(2273, "ZW", "ToolZoomWindow");
       this.Add(2275, "ZM", "ToolZoomMarker");
       this.Add(2180, "PA", "ToolPan");
       this.Add(2005, "AP", "ToolAutoPan");
       this.Add(2040, "CL", "ToolContinuousLine");
-      this.Add(2182, "PS", "ToolSymbolPlace");
+      this.Add(2182, "PS", "ToolSymbol");
       this.Add(2025, "BI", "ToolBitmap");
       this.Add(2033, "CI", "ToolCircle");
-      this.Add(2031, "CC", "ToolPolylineCurve");
+      this.Add(2031, "CC", "ToolCurve");
 
       this.Add(2245, "T1", "ToolTiltPlus");
       this.Add(2246, "T2", "ToolTiltMinus");
@@ -155,7 +155,7 @@ namespace lorrira
       this.Add(2036, "C2", "ToolCBCut");
       this.Add(2229, "SZ", "ToolScale");
       this.Add(2133, "MI", "ToolMirror");
-      this.Add(2123, "LX", "ToolLinearDimension");
+      this.Add(2123, "LX", "ToolLinDim");
       this.Add(2102, "G1", "ToolGuideLine");
       this.Add(2056, "G2", "ToolDeleteGuideLine");
       this.Add(2220, "SM", "ToolSnapMidPoint");
@@ -164,7 +164,7 @@ namespace lorrira
       this.Add(2222, "SP", "ToolSnapPerpendicular");
       this.Add(2194, "RO", "ToolRotate");
       this.Add(2195, "RN", "ToolFillet");
-      this.Add(2224, "ST", "ToolWindowStretch");
+      this.Add(2224, "ST", "ToolStretch");
       this.Add(2139, "MV", "ToolMove");
       this.Add(2135, "MP", "ToolMovePoint");
       this.Add(2070, "ER", "ToolErase");

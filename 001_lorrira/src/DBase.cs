@@ -14,6 +14,12 @@ namespace lorrira
         public const int OP_MODIFY = 2;
         public const int OP_ADD_DEFINITION = 3;
         public const int OP_ADD_DEFINITION_MODIFY_OBJECT = 4;
+
+        // undo operations for InitUndo
+        public static class UndoType
+        {
+            public const int UNDO_NEW = OP_ADD;
+        }
         public LinetypeDefArray m_Linetypes;
         public EntList m_EntList;
         public SymDefs m_SymDefs;

@@ -1672,6 +1672,16 @@ namespace lorrira
 		}
 
 		/// <summary>
+		/// The colour of an index colour; indexes outside the map give black.
+		/// </summary>
+		public Color AciToColor(int aci)
+		{
+			if (aci < 0 || aci >= AciColors.Length)
+				return AciColors[0];
+			return AciColors[aci];
+		}
+
+		/// <summary>
 		/// Euclidean distance in RGB space, ignoring alpha. For example, (10,20,30) against (0,0,0)
 		/// gives sqrt(100 + 400 + 900) = sqrt(1400), about 37.4. Squared differences of at most 255
 		/// each stay well inside int range, so the sum cannot overflow.

@@ -18,6 +18,15 @@ namespace lorrira
         public const int NormalClosedFilled = 1;
         public const int NormalOpen = 2;
 
+        public const int HORIZONTAL = Horizontal;
+        public const int VERTICAL = Vertical;
+        public const int ALIGNED = Aligned;
+
+        // m_textPosition: 1 - text above default
+        public const int CENTER = 0;
+        public const int ABOVE = 1;
+        public const int BELOW = 2;
+
         public const int Inch = 0;
         public const int Centimeter = 1;
 

@@ -34,6 +34,33 @@ namespace lorrira
         public const int KIND_BITMAP = 125;
         public const int KIND_KNIT = 126;
 
+        public const int LINE2 = KIND_LINE;
+        public const int ARC2 = KIND_ARC;
+
+        public enum Kind
+        {
+            LINE = KIND_LINE,
+            TEXT = KIND_TEXT,
+            INSERT = KIND_SYMBOL,
+            POLYLINE = KIND_POLYLINE,
+            LINDIM = KIND_LINDIM
+        }
+
+        // vertex indexes for GetPoint/SetPoint
+        public const int idPOINT0 = 0;
+        public const int idPOINT1 = 1;
+        public const int idPOINT2 = 2;
+        public const int idPOINT3 = 3;
+
+        // values of m_Erase for SetErase
+        public static class EraseType
+        {
+            public const int ERASED_OFF = 0;
+        }
+
+        // smallest length or size taken as non zero
+        public const double LORRIRA0001 = 0.0001;
+
         #endregion kind
 
 

@@ -107,7 +107,7 @@ namespace lorrira
                     {
                         Entity e = sortedSelected[i];
                         double d = e.GetLength();
-                        Point2DArray p = e.ReportPoints();
+                        string p = e.ReportPoints();
                         selectedObjs.Add(e);
                     }
                 }
@@ -1056,7 +1056,7 @@ namespace lorrira
                     {
                         Entity e = sortedSelected[ i + startPoint];
                         double d = e.GetLength();
-                        Point2DArray p = e.ReportPoints();
+                        string p = e.ReportPoints();
                         selectedObjs.Add(e);
                     }
                     

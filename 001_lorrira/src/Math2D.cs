@@ -16,6 +16,7 @@ namespace lorrira
         public const double EPSILON8 = 1E-08;
         public const double EPSILON_EQUAL = 1E-05;
         public const double HALFPI = 1.5707963267948966;
+        public const double PIover2 = HALFPI;
         public const double MAXREAL = 1E+36;
         public const double PI = 3.141592653589793;
         public const double PRECISION_LIMIT = 1E-15;

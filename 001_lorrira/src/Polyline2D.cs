@@ -3,7 +3,7 @@ using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.IO;
 
-using AcadLayoutPathEditor;
+//using AcadLayoutPathEditor;
 
 namespace lorrira
 {

@@ -140,6 +140,13 @@ namespace lorrira
 	[Serializable()]
 	public class UndoMgr
 	{
+		// operations of an undo record (DBase.OP_*)
+		public enum UndoId
+		{
+			Add = DBase.OP_ADD,
+			Erase = DBase.OP_ERASE,
+			Erase_Add = DBase.OP_MODIFY
+		}
 
 		public UndoMgr()
 		{

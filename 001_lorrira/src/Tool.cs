@@ -9,6 +9,14 @@ namespace lorrira
     {
         public int m_CursorType = 1; // Crosshair
 
+        // states of the point-entry tools, as IncState returns them
+        public const int OP_POINT0 = 0;
+        public const int OP_POINT1 = 1;
+        public const int OP_POINT2 = 2;
+        public const int OP_POINT3 = 3;
+        public const int OP_WINDOWPOINT0 = 0;
+        public const int OP_WINDOWPOINT1 = 1;
+
         public Tool()
         {
             m_State = 0;

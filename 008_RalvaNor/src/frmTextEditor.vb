@@ -84,7 +84,7 @@ Public Class frmTextEditor
         rtfEdit.ActiveViewType = RichEditViewType.Simple
         rtfEdit.Margin = New Padding(5)
         rtfEdit.Padding = New Padding(5)
-        rtfEdit.Appearance.Text.Font = New Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
+        rtfEdit.Appearance.Text.Font = New System.Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
         rtfEdit.Appearance.Text.Options.UseFont = True
         rtfEdit.Appearance.Text.ForeColor = udtText.TextColor
         ' Changing the font resets the view zoom, so the preview zoom is set again after every
@@ -155,7 +155,7 @@ Public Class frmTextEditor
 
         ' Option Strict Off narrows the Long values, and FromArgb throws if any channel is outside
         ' 0 to 255.
-        udtText.TextColor = Drawing.Color.FromArgb(lR, lG, lB)
+        udtText.TextColor = System.Drawing.Color.FromArgb(lR, lG, lB)
         sText = gActiveCAD.GetTextString(glEHandle0)
 
         Select Case udtText.Justify
@@ -231,7 +231,7 @@ Public Class frmTextEditor
             If Not bIsLoading Then
                 ' CDbl throws on non-numeric text, and GeneralError reports it.
                 udtText.TextHeight = CDbl(cboHeight.Text)
-                rtfEdit.Appearance.Text.Font = New Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
+                rtfEdit.Appearance.Text.Font = New System.Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
                 rtfEdit.ActiveView.ZoomFactor = 0.85
             End If
 
@@ -246,7 +246,7 @@ Public Class frmTextEditor
 
             If Not bIsLoading Then
                 udtText.FontName = Trim(cboFont.Text)
-                rtfEdit.Appearance.Text.Font = New Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
+                rtfEdit.Appearance.Text.Font = New System.Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
                 rtfEdit.ActiveView.ZoomFactor = 0.85
             End If
 

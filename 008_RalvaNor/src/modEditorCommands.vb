@@ -722,7 +722,7 @@ Module modEditorCommands
         gActiveCAD.GetColorRGB(lVertexHandle, lRData, lGData, lBData)
 
         ' Set current values to the selected object's values
-        Obj.Color = Drawing.Color.FromArgb(CInt(lRData), CInt(lGData), CInt(lBData))
+        Obj.Color = System.Drawing.Color.FromArgb(CInt(lRData), CInt(lGData), CInt(lBData))
         Obj.Width = CInt(lWidth)
         Obj.Style = CInt(lStyle)
         Obj.Layer = CInt(dLayer)
@@ -1273,7 +1273,7 @@ Module modEditorCommands
         TempObj.Layer = Obj.Layer
         TempObj.Type = Obj.Type
 
-        Obj.Color = Drawing.Color.Magenta
+        Obj.Color = System.Drawing.Color.Magenta
         Obj.Width = 3
         Obj.Style = 0
         ' Traced lines go on layer 90, apart from the image on layer 89.

@@ -6,6 +6,9 @@ Imports CADEngineCameo.NET
 Module modEditorDockerEvents
     'Module containing properties dialog routines
 
+    ''' <summary>Offset line colour the docker's mirror-line choice sets (as 011's modDockerEvents).</summary>
+    Friend colMirror As System.Drawing.Color
+
     Dim sMsg As String = ""
     ''' <summary>
     ''' sMsg and iResponse are shared by every routine in this module. Each message overwrites the
@@ -389,13 +392,13 @@ Module modEditorDockerEvents
 
             'Get Rotate Angle
             If iRotateDirection = EnumRotateDirection.Clockwise Then
-                dAngle = CalcRotationAngle(dRotDist)
+                dAngle = CalcRotationAngle(gdpP0, gdpP1, dRotDist)
                 ' Subtracting dAngle twice negates it, so clockwise is a negative angle. For
                 ' example, 0.3 radians becomes -0.3. Any direction other than these two leaves the
                 ' angle at 0.
                 dAngle = dAngle - dAngle - dAngle
             ElseIf iRotateDirection = EnumRotateDirection.CounterClockwise Then
-                dAngle = CalcRotationAngle(dRotDist)
+                dAngle = CalcRotationAngle(gdpP0, gdpP1, dRotDist)
             End If
 
             'Perform rotate
@@ -743,22 +746,22 @@ Module modEditorDockerEvents
 
                     'Change Font
                     If (bStyle) Then
-                        bOK = gActiveCAD.SetTextFont(lESearchHandle, udtText.FontName)
+                        gActiveCAD.SetTextFont(lESearchHandle, udtText.FontName)
                     End If
 
                     'Change TextHeight
                     If (bSize) Then
-                        bOK = gActiveCAD.SetTextHeight(lESearchHandle, udtText.TextHeight)
+                        gActiveCAD.SetTextHeight(lESearchHandle, udtText.TextHeight)
                     End If
 
                     'Change Rotation Angle
                     If (bAngle) Then
-                        bOK = gActiveCAD.SetTextAngle(lESearchHandle, udtText.TextAngle)
+                        gActiveCAD.SetTextAngle(lESearchHandle, udtText.TextAngle)
                     End If
 
                     'Change Text Color
                     If (iColor) Then
-                        bOK = gActiveCAD.SetColor(lESearchHandle, udtText.TextColor)
+                        gActiveCAD.SetColor(lESearchHandle, udtText.TextColor)
                     End If
 
                     'Change to Text Layer

@@ -126,4 +126,22 @@ Module modEditorSymbolTools
     End Sub
 
 
+    ''' <summary>
+    ''' Fills the first selected entity with FillColor when it is a symbol (the docker's fill
+    ''' button, as 011's modSymbolTools); anything else gets a message.
+    ''' </summary>
+    Friend Sub FillSymbol(ByVal FillColor As System.Drawing.Color)
+        Dim EHandle As Long = -1
+        Dim bResult As Boolean = gActiveCAD.FirstSelected(EHandle)
+        If gActiveCAD.GetKind(EHandle) = EntityType.egSYMBOL Then
+            gActiveCAD.SetFillDisplay(True)
+            gActiveCAD.SetEntityFillFlag(EHandle, True)
+            gActiveCAD.SetColor(EHandle, FillColor)
+            bResult = gActiveCAD.DeSelectAll()
+            gActiveCAD.RedrawTool()
+        Else
+            CustomBox("Please select a symbol to fill.", CustomBoxStyle.ButtonsOK)
+        End If
+    End Sub
+
 End Module

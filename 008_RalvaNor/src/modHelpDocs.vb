@@ -196,7 +196,7 @@ Module modHelpDocs
                         VELROVEXMeasuresArticle(sBodyText)
                 End Select
         Case Is = "Measurements  "
-            Measurements(sBodyText)
+            modArticlesGetFit.Measurements(sBodyText)
         Case Is = "Draft Fit Garments  "
             DraftFitGarments(sBodyText)
         Case Is = "Fit Guides "

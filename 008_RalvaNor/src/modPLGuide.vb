@@ -31,12 +31,12 @@ Friend Module modPLGuide
     ''' sections.
     ''' </summary>
     Friend Sub PLBookIntro(ByRef sBodyText As String)
-        modHelp.InsertHelpH1("Chapter 9: Pattern Libraries", sBodyText)
-        modHelp.InsertHelpH2("Introduction to the Pattern Libraries", sBodyText)
+        modHelpHTML.InsertHelpH1("Chapter 9: Pattern Libraries", sBodyText)
+        modHelpHTML.InsertHelpH2("Introduction to the Pattern Libraries", sBodyText)
 
-        modHelp.InsertHelpRow("In the Cameo Pattern Libraries, you can create hundreds of garment styles drafted to the measurements entered and the design and fit settings selected. All of the library functions can be accessed from the Home screen. Library home screens will vary among the libraries.", sBodyText)
+        modHelpHTML.InsertHelpRow("In the Cameo Pattern Libraries, you can create hundreds of garment styles drafted to the measurements entered and the design and fit settings selected. All of the library functions can be accessed from the Home screen. Library home screens will vary among the libraries.", sBodyText)
 
-        modHelp.InsertHelpRow("After you have taken body measurements and sewn and fit the fit garments, choose the desired garment type from the library Home screen to design your own custom fit styles.", sBodyText)
+        modHelpHTML.InsertHelpRow("After you have taken body measurements and sewn and fit the fit garments, choose the desired garment type from the library Home screen to design your own custom fit styles.", sBodyText)
 
         ' Appended to sImagePath, so this resolves to the system path followed by
         ' \Help\Images\homescreens\wlbhome.png.
@@ -54,9 +54,9 @@ Friend Module modPLGuide
     ''' divider between each pair.
     ''' </summary>
     Friend Sub PLDesignStyles(ByRef sBodyText As String)
-        modHelp.InsertHelpH2("Designing Styles", sBodyText)
-        modHelp.InsertHelpRow("Once on the selected garment style screen, you will see the patterns drafted on the left on the Patterns tab. The Style Summary, Fit Defaults Summary, Design Defaults Summary, and Finished Garment Dimensions will also be available on tabs on the left side of the screen. ", sBodyText)
-        modHelp.InsertHelpRow("The style options and settings will be displayed on tabs on the right side of the screen. Each garment style screen opens with patterns for the the classic style for that garment type. The classic style for each garment type most closely matches the fitting garments that were sewn and tested.", sBodyText)
+        modHelpHTML.InsertHelpH2("Designing Styles", sBodyText)
+        modHelpHTML.InsertHelpRow("Once on the selected garment style screen, you will see the patterns drafted on the left on the Patterns tab. The Style Summary, Fit Defaults Summary, Design Defaults Summary, and Finished Garment Dimensions will also be available on tabs on the left side of the screen. ", sBodyText)
+        modHelpHTML.InsertHelpRow("The style options and settings will be displayed on tabs on the right side of the screen. Each garment style screen opens with patterns for the the classic style for that garment type. The classic style for each garment type most closely matches the fitting garments that were sewn and tested.", sBodyText)
 
         'Bullet list
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -113,7 +113,7 @@ Friend Module modPLGuide
     ''' sBodyText.
     ''' </summary>
     Friend Sub PLDesignSettings(ByRef sBodyText As String)
-        modHelp.InsertHelpRow("Design and fit settings are those settings that allow you to customize the style options you have chosen to improve the fit or create a new style.", sBodyText)
+        modHelpHTML.InsertHelpRow("Design and fit settings are those settings that allow you to customize the style options you have chosen to improve the fit or create a new style.", sBodyText)
 
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "Design and fit settings are typically found on the Settings tab on the selected style screen.", sBodyText)
@@ -124,10 +124,10 @@ Friend Module modPLGuide
 
         ' Notes are written after EndBulletListRowHTML, so they render as separate rows rather
         ' than as bullets.
-        modHelp.InsertHelpNoteHTML("Fit and design settings will vary among the Cameo Pattern Libraries.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("Fit and design settings will vary among the Cameo Pattern Libraries.", sBodyText)
         ' Same factory-settings warning as in PLDefaultSettings, except that here the key sentence
         ' is wrapped in a label span. If the wording changes, both copies need editing.
-        modHelp.InsertHelpNoteHTML("The program requires initial settings to draft patterns.  When you launch the program for the first time, the patterns will be drafted to factory settings.  <span class=""textHelpLabel"">Factory settings ARE NOT our recommendations for your personal settings</span>.  They are simply a place for the program to start.  Your fitting garments and personal preferences will help you determine design and fit settings.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("The program requires initial settings to draft patterns.  When you launch the program for the first time, the patterns will be drafted to factory settings.  <span class=""textHelpLabel"">Factory settings ARE NOT our recommendations for your personal settings</span>.  They are simply a place for the program to start.  Your fitting garments and personal preferences will help you determine design and fit settings.", sBodyText)
 
         sImageName = sImagePath & "lib\TopsSettingsTab.png"
         sCaption = "Tops Fit and Design Settings"
@@ -141,13 +141,13 @@ Friend Module modPLGuide
     ''' one more note follows it.
     ''' </summary>
     Friend Sub PLDefaultSettings(ByRef sBodyText As String)
-        modHelp.InsertHelpH2("Fit and Design Defaults", sBodyText)
-        modHelp.InsertHelpRow("After you have completed your fitting garments and are satisfied with the fit, the program provides the ability for you to choose your own default settings for many of the settings used fitting such as armhole depth, ease, neckline depth, etc.", sBodyText)
-        modHelp.InsertHelpRow("Once saved, these Defaults will be recalled and used to make the initial settings for each of the garment types.  Defaults must be saved for each measurement chart while it is loaded and for each garment type.", sBodyText)
-        modHelp.InsertHelpRow("We highly recommend that you review the Design and Fit Settings Guide to better understand how each setting affects drafting the patterns.  The Defaults Summaries can be viewed on each garment style screen by clicking on the corresponding tab.", sBodyText)
-        modHelp.InsertHelpNoteHTML("The program requires initial settings to draft patterns.  When you launch the program for the first time, the patterns will be drafted to factory settings.  Factory settings ARE NOT our recommendations for your personal settings.  They are simply a place for the program to start.  Your fitting garments and personal preferences will determine your default fit settings.", sBodyText)
-        modHelp.InsertHelpNoteHTML(" If you make desired settings on any garment style screen and want to save these settings as defaults for future garments, choose Defaults on the garment screen top toolbar.  If ""Always set current settings as defaults on Defaults screen"" is checked on the System Settings screen, the program will fill in the default settings on the Defaults screen with the settings from the current style screen as a shortcut.", sBodyText)
-        modHelp.InsertHelpNoteHTML(" The Defaults screen can only be accessed from the Classic Interface.", sBodyText)
+        modHelpHTML.InsertHelpH2("Fit and Design Defaults", sBodyText)
+        modHelpHTML.InsertHelpRow("After you have completed your fitting garments and are satisfied with the fit, the program provides the ability for you to choose your own default settings for many of the settings used fitting such as armhole depth, ease, neckline depth, etc.", sBodyText)
+        modHelpHTML.InsertHelpRow("Once saved, these Defaults will be recalled and used to make the initial settings for each of the garment types.  Defaults must be saved for each measurement chart while it is loaded and for each garment type.", sBodyText)
+        modHelpHTML.InsertHelpRow("We highly recommend that you review the Design and Fit Settings Guide to better understand how each setting affects drafting the patterns.  The Defaults Summaries can be viewed on each garment style screen by clicking on the corresponding tab.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("The program requires initial settings to draft patterns.  When you launch the program for the first time, the patterns will be drafted to factory settings.  Factory settings ARE NOT our recommendations for your personal settings.  They are simply a place for the program to start.  Your fitting garments and personal preferences will determine your default fit settings.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML(" If you make desired settings on any garment style screen and want to save these settings as defaults for future garments, choose Defaults on the garment screen top toolbar.  If ""Always set current settings as defaults on Defaults screen"" is checked on the System Settings screen, the program will fill in the default settings on the Defaults screen with the settings from the current style screen as a shortcut.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML(" The Defaults screen can only be accessed from the Classic Interface.", sBodyText)
 
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "To set Defaults for a measurement chart, first load the measurement chart on the Measurements screen.", sBodyText)
@@ -163,7 +163,7 @@ Friend Module modPLGuide
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "The default settings will be recalled the next time the program is launched, the measurement chart is loaded, and the garment type is chosen.", sBodyText)
         modHTML.EndBulletListRowHTML(sBodyText)
         ' Placed after the list is closed so it shows as a note, not as the last step.
-        modHelp.InsertHelpNoteHTML(" Settings made on the Defaults screen Overlay tab will be used to display the Fit Garment Overlay.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML(" Settings made on the Defaults screen Overlay tab will be used to display the Fit Garment Overlay.", sBodyText)
 
         ' Four screenshots follow; every one except the last is followed by an unconditional
         ' divider.
@@ -198,11 +198,11 @@ Friend Module modPLGuide
     ''' depends on gbPrintDoc.
     ''' </summary>
     Friend Sub PLSavePrintStyles(ByRef sBodyText As String)
-        modHelp.InsertHelpH2("Save Style Screen", sBodyText)
-        modHelp.InsertHelpRow("To save a style including the style record, patterns, and summary first make all the desired style option selections and design and fit settings on the garment type screen.  A style record will be created in the database using the name you entered.  You can recall this style record and make changes to the style options or settings for the saved style OR you can draft the patterns for the style using a different measurement chart.", sBodyText)
+        modHelpHTML.InsertHelpH2("Save Style Screen", sBodyText)
+        modHelpHTML.InsertHelpRow("To save a style including the style record, patterns, and summary first make all the desired style option selections and design and fit settings on the garment type screen.  A style record will be created in the database using the name you entered.  You can recall this style record and make changes to the style options or settings for the saved style OR you can draft the patterns for the style using a different measurement chart.", sBodyText)
         ' The flip note is repeated almost word for word in the print section below, differing
         ' only in "saving" versus "printing".
-        modHelp.InsertHelpNoteHTML("Cameo patterns automatically draft for the left side of the body.  If you are using measurements for the right side of the body, you can choose to flip the patterns before saving.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("Cameo patterns automatically draft for the left side of the body.  If you are using measurements for the right side of the body, you can choose to flip the patterns before saving.", sBodyText)
 
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "Choose <span class=""textHelpLabel"">Save</span> on the top toolbar on the Design Style screen screen.", sBodyText)
@@ -217,7 +217,7 @@ Friend Module modPLGuide
         modHTML.EndBulletListRowHTML(sBodyText)
 
         ' Comes after the closed list, so it sits between the save steps and the save screenshots.
-        modHelp.InsertHelpNoteHTML("To create PDF patterns files, see the articles - Printing to PDF and Projecting Your Patterns on the Articles tab.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("To create PDF patterns files, see the articles - Printing to PDF and Projecting Your Patterns on the Articles tab.", sBodyText)
 
         sImageName = sImagePath & "lib\ToolbarSave.png"
         sCaption = "Save on the Design Screen Toolbar"
@@ -239,9 +239,9 @@ Friend Module modPLGuide
         ' follows.
         modHTML.InsertHelpImageDivider(sBodyText)
 
-        modHelp.InsertHelpH2("Print Style Screen", sBodyText)
-        modHelp.InsertHelpRow("To print a style including the patterns and summary first make all of the desired style option selections and design and fit settings on the garment type screen. ", sBodyText)
-        modHelp.InsertHelpNoteHTML("Cameo patterns automatically draft for the left side of the body.  If you are using measurements for the right side of the body, you can choose to flip the patterns before printing.", sBodyText)
+        modHelpHTML.InsertHelpH2("Print Style Screen", sBodyText)
+        modHelpHTML.InsertHelpRow("To print a style including the patterns and summary first make all of the desired style option selections and design and fit settings on the garment type screen. ", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("Cameo patterns automatically draft for the left side of the body.  If you are using measurements for the right side of the body, you can choose to flip the patterns before printing.", sBodyText)
 
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "Choose <span class=""textHelpLabel"">Print</span> on the top toolbar on the Design Style screen.", sBodyText)
@@ -273,10 +273,10 @@ Friend Module modPLGuide
         ' follows.
         modHTML.InsertHelpImageDivider(sBodyText)
 
-        modHelp.InsertHelpH2("Print Screen", sBodyText)
+        modHelpHTML.InsertHelpH2("Print Screen", sBodyText)
         ' Screen names here use txt-dkbluebold spans in capitals, while the other sections use
         ' textHelpLabel.
-        modHelp.InsertHelpRow("The <span class=""txt-dkbluebold"">PRINT</span> screen provides the options for printing your patterns.", sBodyText)
+        modHelpHTML.InsertHelpRow("The <span class=""txt-dkbluebold"">PRINT</span> screen provides the options for printing your patterns.", sBodyText)
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "Click on <span class=""txt-dkbluebold"">PRINT PATTERNS</span> on the <span class=""txt-dkbluebold"">PRINT STYLE</span>.", sBodyText)
         modHTML.AppendBulletItemHTMLArrow(GetArrowColor(), "The <span class=""txt-dkbluebold"">PRINT</span> screen displays your patterns on a grid created for the paper size you selected.", sBodyText)
@@ -294,8 +294,8 @@ Friend Module modPLGuide
     ''' followed by a divider.
     ''' </summary>
     Friend Sub PLStyleCatalog(ByRef sBodyText As String)
-        modHelp.InsertHelpH2("Style Catalog", sBodyText)
-        modHelp.InsertHelpRow("Style records created with <span class=""textHelpLabel"">Save</span> can be opened and edited by choosing Style Catalog on the Home screen bottom panel.  You can choose any measurement chart for Style Catalog.", sBodyText)
+        modHelpHTML.InsertHelpH2("Style Catalog", sBodyText)
+        modHelpHTML.InsertHelpRow("Style records created with <span class=""textHelpLabel"">Save</span> can be opened and edited by choosing Style Catalog on the Home screen bottom panel.  You can choose any measurement chart for Style Catalog.", sBodyText)
 
         'Bullet list
         modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -312,8 +312,8 @@ Friend Module modPLGuide
         modHTML.EndBulletListRowHTML(sBodyText)
 
         ' Both notes come after the list is closed, so they render as separate rows.
-        modHelp.InsertHelpNoteHTML("<span class=""textHelpLabel"">Update</span> only makes changes to the style record such as notes and photos.  It will not make or save any changes to the style options and design settings that you chose on the garment design screen when drafting the patterns.  <span class=""textHelpLabel"">Update</span> does not save changes made to the Yardage Details.  See Edit Patterns for details on making changes to the patterns.", sBodyText)
-        modHelp.InsertHelpNoteHTML("The Style Summary displayed on the Style Catalog page DOES NOT contain the finished garment dimensions.  The patterns must be drafted first using the desired measurement chart before the garment dimensions can be calculated.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("<span class=""textHelpLabel"">Update</span> only makes changes to the style record such as notes and photos.  It will not make or save any changes to the style options and design settings that you chose on the garment design screen when drafting the patterns.  <span class=""textHelpLabel"">Update</span> does not save changes made to the Yardage Details.  See Edit Patterns for details on making changes to the patterns.", sBodyText)
+        modHelpHTML.InsertHelpNoteHTML("The Style Summary displayed on the Style Catalog page DOES NOT contain the finished garment dimensions.  The patterns must be drafted first using the desired measurement chart before the garment dimensions can be calculated.", sBodyText)
 
         sImageName = sImagePath & "HomeScreens\StyleCatalogHome.png"
         sCaption = "Style Catalog on Library Home Screen"

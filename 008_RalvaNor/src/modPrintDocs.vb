@@ -299,4 +299,10 @@ Module modPrintDocs
 
 	End Sub
 
+	''' <summary>Units of measure of udtGlobal.iUnits: 0 inches, 1 centimetres.</summary>
+	Friend Enum enumUOM
+		Imperial = 0
+		Metric = 1
+	End Enum
+
 End Module

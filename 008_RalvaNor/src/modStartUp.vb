@@ -409,8 +409,4 @@ Module modStartUp
         gsFormFlag = "frmWelcome"
     End Sub
 
-    Friend Sub GenerateSettingsHTML(ByVal sDictItem As String)
-
-    End Sub
-
 End Module

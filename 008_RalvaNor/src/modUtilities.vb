@@ -757,4 +757,21 @@ Module modUtilities
 
     End Function
 
+    'used when building materials list for 3 decimals (as 009's modUtilities)
+    Friend Function SetUnitTextPositions(sTextIN As String, sTextCM As String) As String
+        Dim iUnit As Double = CDbl(sTextCM)
+        Dim sUnit As String = "cm"
+        If (iUnit < 1) Then
+            iUnit = CInt(iUnit * 10)
+            sUnit = "mm"
+        End If
+        sTextCM = iUnit.ToString()
+        Select Case udtGlobal.sUnits
+            Case "Metric"
+                Return sTextCM & " " & sUnit & " (" & sTextIN & " in)"
+            Case Else
+                Return sTextIN & " in (" & sTextCM & " " & sUnit & ")"
+        End Select
+    End Function
+
 End Module

@@ -2,6 +2,7 @@ Imports DevExpress.XtraEditors
 
 Partial Public Class frmDocker
     Inherits DevExpress.XtraEditors.XtraForm
+    Dim w, aa, ab, ac As Double
 
     Private Sub frmDocker_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' bIsLoading is set before the Try so that handlers fired by the control values set below
@@ -661,7 +662,7 @@ Partial Public Class frmDocker
     End Sub
 
     Private Sub cmdLPApply_Click(sender As Object, e As EventArgs) Handles cmdLPApply.Click
-
+        LocatePointsEvent(iLocatePointType)
     End Sub
 #End Region
 

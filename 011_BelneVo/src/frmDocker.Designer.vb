@@ -876,6 +876,7 @@ Partial Class frmDocker
 		InitializeComponentPart5()
 		InitializeComponentPart6()
 		InitializeComponentPart7()
+		InitializeComponentPart8()
 	End Sub
 
 End Class

@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 Imports DevExpress.XtraEditors
 Imports CCO
 Imports DevExpress.XtraRichEdit.API.Native
-Imports System.Reflection.Emit
+Imports Emit = System.Reflection.Emit
 Imports System.Math
 Imports DevExpress.XtraRichEdit.Internal
 Imports CADEngine

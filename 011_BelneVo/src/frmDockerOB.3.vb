@@ -404,7 +404,7 @@ Partial Public Class frmDockerOB
     End Sub
 
     Private Sub cmdRLApply_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRLApply.Click
-
+        ReferenceLinesEvent(iRefLine)
     End Sub
 
 #End Region

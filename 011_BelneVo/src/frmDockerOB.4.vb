@@ -6,6 +6,7 @@ Imports DevExpress.XtraBars
 
 Partial Public Class frmDockerOB
     Inherits XtraForm
+    Dim q, r, u, v As Double
 
 #Region "Object Forms"
     ''' <summary>
@@ -489,7 +490,7 @@ Partial Public Class frmDockerOB
     End Sub
 
     Private Sub cmdSYApply_Click(sender As Object, e As EventArgs) Handles cmdSYApply.Click
-
+        SaveSymbolEvent()
     End Sub
 
     ''' <summary>

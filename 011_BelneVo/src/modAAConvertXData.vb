@@ -96,7 +96,7 @@ Module modAAConvertXData
         Call gActiveCAD.SetLayer(-1, lLayerNum)
 
         ' The filter limits SelectAll to this layer. It must be active before SelectAll runs.
-        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
         Call gActiveCAD.SetSelectionFilterActive(True)
 
         Call gActiveCAD.SelectAll()
@@ -148,7 +148,7 @@ Module modAAConvertXData
 
         Call gActiveCAD.SetLayer(-1, lLayerNum)
 
-        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
         Call gActiveCAD.SetSelectionFilterActive(True)
 
         Call gActiveCAD.SelectAll()
@@ -191,7 +191,7 @@ Module modAAConvertXData
 
         Call gActiveCAD.SetLayer(-1, lLayerNum)
 
-        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
         Call gActiveCAD.SetSelectionFilterActive(True)
 
         Call gActiveCAD.SelectAll()
@@ -237,7 +237,7 @@ Module modAAConvertXData
 
         Call gActiveCAD.SetLayer(-1, lLayerNum)
 
-        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
         Call gActiveCAD.SetSelectionFilterActive(True)
 
         Call gActiveCAD.SelectAll()
@@ -281,7 +281,7 @@ Module modAAConvertXData
 
         Call gActiveCAD.SetLayer(-1, lLayerNum)
 
-        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+        Call gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
         Call gActiveCAD.SetSelectionFilterActive(True)
 
         Call gActiveCAD.SelectAll()

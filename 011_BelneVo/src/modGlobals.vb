@@ -55,7 +55,6 @@ Module modGlobals
     Friend giPointsDone(10, 10) As Integer
     Friend gsPatternLabels(10) As String
     Friend gbPrintImages As Boolean
-    Friend gsCurrCulture As String
     Friend gbResetDividerColor As Boolean
     Friend gbResetArrowColor As Boolean
     ''' <summary>

@@ -27,6 +27,11 @@ Module modStructures
         Dim ProgramLaunch As Boolean
         Dim LastUpdate As String
         Dim CameoModule As Integer
+        Dim ProgramFlag As Integer
+        Dim ShowSloper As Boolean
+        Dim OpenExpand As Boolean
+        Dim SaveExpand As Boolean
+        Dim sYdUnits As String
         Dim HelpModule As String
         Dim AdminPassword As String
         Dim AdminName As String
@@ -99,6 +104,9 @@ Module modStructures
 
     Friend Structure Measures
         Dim ChartName As String
+        Dim WomensChartName As String
+        Dim MensChartName As String
+        Dim ChildsChartName As String
         Dim ChestCir As Double                 ' Chest circumference
         Dim Cb As Double                       ' Cervical to Bust Point
         Dim BWidth As Double                   ' Bust Width

@@ -1,0 +1,51 @@
+using System;
+using Xunit;
+
+namespace Engine.Tests
+{
+    public class DrawingTests : CadTestBase
+    {
+        [Fact]
+        public void EntitiesDrawnAreQueriedBack()
+        {
+            CAD.AddLine(0, 0, 4, 0);
+            CAD.AddArc(1, 0, 0, 1, -1, 0);
+            CAD.AddCircle(10, 10, 13, 14);
+            CAD.AddText(2, 3, "FRONT");
+
+            var h = Handles(CAD);
+            Assert.Equal(4, h.Count);
+            Assert.Equal(new long[] { 1, 8, 3, 7 }, new[] { CAD.GetKind(h[0]), CAD.GetKind(h[1]), CAD.GetKind(h[2]), CAD.GetKind(h[3]) });
+            Assert.Equal(new[] { 4.0, 0.0 }, Point(CAD, h[0], 1));
+
+            double cx, cy, r, start, span;
+            Assert.True(CAD.GetArcData(h[1], out cx, out cy, out r, out start, out span));
+            Assert.Equal(0.0, cx, 6);
+            Assert.Equal(0.0, cy, 6);
+            Assert.Equal(1.0, r, 6);
+            Assert.Equal(Math.PI, Math.Abs(span), 6);
+
+            double[] c = Point(CAD, h[2], 0), on = Point(CAD, h[2], 1);
+            Assert.Equal(new[] { 10.0, 10.0 }, c);
+            Assert.Equal(5.0, Math.Sqrt((on[0] - c[0]) * (on[0] - c[0]) + (on[1] - c[1]) * (on[1] - c[1])), 6);
+
+            Assert.Equal("FRONT", CAD.GetTextString(h[3]));
+        }
+
+        [Fact]
+        public void SymbolCreatedFromSelectionIsPlacedByName()
+        {
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.AddLine(1, 0, 1, 1);
+            CAD.SelectAll();
+            Assert.True(CAD.SymbolCreate("NOTCH", 0, 0));
+            Assert.Equal(1, CAD.GetSymbolDefinitionCount());
+
+            CAD.AddSymbol("NOTCH", 5, 5);
+            Assert.Equal(2, CAD.GetSymbolPlacementCount("NOTCH"));
+            long last = Handles(CAD)[Handles(CAD).Count - 1];
+            Assert.Equal(14, CAD.GetKind(last));
+            Assert.Equal("NOTCH", CAD.GetSymbolName(last));
+        }
+    }
+}

@@ -1,0 +1,120 @@
+using System;
+using System.IO;
+using Xunit;
+
+namespace Engine.Tests
+{
+    public class FileTests : CadTestBase
+    {
+        private void DrawSample()
+        {
+            CAD.SetLayer(-1, 4);
+            CAD.AddLine(0, 0, 4, 0);
+            CAD.AddArc(1, 0, 0, 1, -1, 0);
+            CAD.AddCircle(10, 10, 13, 14);
+            CAD.AddText(2, 3, "BACK");
+        }
+
+        private static void AssertSameSample(Engine.Tests.CadTestBase t, global::CADEngine.NET.CADControl cad)
+        {
+            var h = Handles(cad);
+            Assert.Equal(4, h.Count);
+            Assert.Equal(new long[] { 1, 8, 3, 7 }, new[] { cad.GetKind(h[0]), cad.GetKind(h[1]), cad.GetKind(h[2]), cad.GetKind(h[3]) });
+            Assert.Equal(4, cad.GetLayer(h[0]));
+            Assert.Equal(new[] { 4.0, 0.0 }, Point(cad, h[0], 1));
+            double cx, cy, r, start, span;
+            Assert.True(cad.GetArcData(h[1], out cx, out cy, out r, out start, out span));
+            Assert.Equal(0.0, cx, 6);
+            Assert.Equal(0.0, cy, 6);
+            Assert.Equal(1.0, r, 6);
+            Assert.Equal(Math.PI, Math.Abs(span), 6);
+            double[] c = Point(cad, h[2], 0), on = Point(cad, h[2], 1);
+            Assert.Equal(10.0, c[0], 6);
+            Assert.Equal(10.0, c[1], 6);
+            Assert.Equal(5.0, Math.Sqrt((on[0] - c[0]) * (on[0] - c[0]) + (on[1] - c[1]) * (on[1] - c[1])), 6);
+            Assert.Equal("BACK", cad.GetTextString(h[3]));
+        }
+
+        [Fact]
+        public void LasFileIsSavedAndLoaded()
+        {
+            DrawSample();
+            string file = Path.Combine(Dir, "sample.las");
+            Assert.True(CAD.SaveLAS(file));
+
+            var loaded = NewControl();
+            Assert.True(loaded.IsLAS(file));
+            Assert.True(loaded.LoadLAS(file));
+            AssertSameSample(this, loaded);
+        }
+
+        [Fact]
+        public void DxfR11FileIsSavedAndLoadedBack()
+        {
+            DrawSample();
+            string file = Path.Combine(Dir, "sample.dxf");
+            Assert.True(CAD.SaveDXF(file));
+
+            var loaded = NewControl();
+            Assert.False(loaded.IsLAS(file));
+            Assert.True(loaded.LoadDXF(file));
+            AssertSameSample(this, loaded);
+        }
+
+        [Fact]
+        public void DxfR2000FileWithSymbolsIsLoadedBack()
+        {
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.AddLine(1, 0, 1, 1);
+            CAD.SelectAll();
+            CAD.SymbolCreate("BUTTON", 0, 0);
+            CAD.AddSymbol("BUTTON", 5, 6);
+            string file = Path.Combine(Dir, "symbols.dxf");
+            Assert.True(CAD.SaveDxfR2000(file));
+
+            var loaded = NewControl();
+            Assert.True(loaded.LoadDXF(file));
+            Assert.Equal(1, loaded.GetSymbolDefinitionCount());
+            Assert.Equal("BUTTON", loaded.GetSymbolDefName(0));
+            Assert.Equal(2, loaded.GetSymbolPlacementCount("BUTTON"));
+            var h = Handles(loaded);
+            Assert.Equal(14, loaded.GetKind(h[1]));
+            Assert.Equal(new[] { 5.0, 6.0 }, Point(loaded, h[1], 0));
+        }
+
+        [Fact]
+        public void SymbolDefinitionsAreLoadedAndMergedAtAPoint()
+        {
+            // a symbol library: the definition, placed at the origin by SymbolCreate, and a line
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.AddLine(1, 0, 1, 1);
+            CAD.SelectAll();
+            CAD.SymbolCreate("POCKET", 0, 0);
+            CAD.DeSelectAll();
+            CAD.AddLine(2, 2, 3, 3);
+            string file = Path.Combine(Dir, "library.las");
+            CAD.SaveLAS(file);
+
+            var target = NewControl();
+            Assert.True(target.LoadDXFDefs(file));
+            Assert.Equal(1, target.GetSymbolDefinitionCount());
+            Assert.Equal("POCKET", target.GetSymbolDefName(0));
+            Assert.Empty(Handles(target));
+
+            target.SymbolPlace("POCKET", 20, 20);
+            var placed = Handles(target);
+            Assert.Single(placed);
+            Assert.Equal("POCKET", target.GetSymbolName(placed[0]));
+            Assert.Equal(new[] { 20.0, 20.0 }, Point(target, placed[0], 0));
+
+            // merging puts the lower left of what the file holds on the point
+            target.MergeDXFWithPoint(file, 10, 10);
+            var merged = Handles(target);
+            Assert.Equal(3, merged.Count);
+            Assert.Equal(14, target.GetKind(merged[1]));
+            Assert.Equal(new[] { 10.0, 10.0 }, Point(target, merged[1], 0));
+            Assert.Equal(new[] { 12.0, 12.0 }, Point(target, merged[2], 0));
+            Assert.Equal(new[] { 13.0, 13.0 }, Point(target, merged[2], 1));
+        }
+    }
+}
