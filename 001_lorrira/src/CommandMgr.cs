@@ -134,7 +134,7 @@ namespace lorrira
       this.Add(2275, "ZM", "ToolZoomMarker");
       this.Add(2180, "PA", "ToolPan");
       this.Add(2005, "AP", "ToolAutoPan");
-      this.Add(2040, "CL", "ToolContinuousLine");
+      this.Add(2040, "CL", "ToolPolyline");
       this.Add(2182, "PS", "ToolSymbol");
       this.Add(2025, "BI", "ToolBitmap");
       this.Add(2033, "CI", "ToolCircle");

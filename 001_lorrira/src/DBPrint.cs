@@ -204,6 +204,13 @@ namespace lorrira
                     a = printDocument.DefaultPageSettings.PrintableArea;
                 }
             }
+            // A printer that reports no printable area (Mono's printing does not) prints on the
+            // whole paper.
+            if (a.Width == 0 && a.Height == 0)
+            {
+                PaperSize paper = printDocument.DefaultPageSettings.PaperSize;
+                a = new RectangleF(0, 0, paper.Width, paper.Height);
+            }
             if (landscape)
             {
                 float tmp = a.Width;

@@ -1275,9 +1275,6 @@ namespace lorrira
         {
             DBase pDB = this;
             m_UndoMgr.InitUndo(OP, ref pDB);
-
-            pDB = this;
-            m_UndoMgr.InitUndo(OP, ref pDB);
         }
 
         public void Undo()

@@ -6,7 +6,7 @@ Option Strict On
 Partial Public Class frmSwimwear
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmSwimwear_Load(sender As Object, e As EventArgs)
+    Private Sub frmSwimwear_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
             ' With gbHideForm set, all setup is skipped, but the reminder check, zoom and overlay
             ' caption below still run.
@@ -119,7 +119,7 @@ Partial Public Class frmSwimwear
 
     End Sub
 
-    Private Sub frmSwimwear_Resize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmSwimwear_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
         ' Each resize refits all three canvases to the new form size.
         CAD1.DelayZoomAllTool(50)
         CAD2.DelayZoomAllTool(50)

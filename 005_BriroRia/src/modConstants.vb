@@ -5,6 +5,8 @@
 ''' have to match the stylesheet that renders the summary.
 ''' </summary>
 Module modConstants
+    ' line type of pleat centre lines (DrawPleatCenter): 1, the dashed type the sloper overlay uses
+    Friend Const ltPleatCenter As Integer = 1
 
     ' --------- Currently Used Global Constants --------------------
     Friend gsBlueDivider As String = "<div class=""style-blue-dashed"">==================================================</div>"

@@ -120,11 +120,11 @@ Module modDesignDefaultComboBoxes
             ' Each option index picks a button from its collection. The Nothing check skips a
             ' missing entry, but if the lookup itself throws, the Catch ends the method and
             ' none of the combos below are filled.
-            If DSkirtLengthBtns.Item(udtDefault.SkirtLenOption) IsNot Nothing Then DSkirtLengthBtns.Item(udtDefault.SkirtLenOption).Checked = True
-            If DSheathLengthBtns.Item(udtDefault.SheathLenOption) IsNot Nothing Then DSheathLengthBtns.Item(udtDefault.SheathLenOption).Checked = True
-            If DPantLengthBtns.Item(udtDefault.PantLengthOption) IsNot Nothing Then DPantLengthBtns.Item(udtDefault.PantLengthOption).Checked = True
-            If DSleeveLengthBtns.Item(udtDefault.SleeveLengthOption) IsNot Nothing Then DSleeveLengthBtns.Item(udtDefault.SleeveLengthOption).Checked = True
-            If DCrotchCutBtns.Item(udtDefault.PantCrotchCut) IsNot Nothing Then DCrotchCutBtns.Item(udtDefault.PantCrotchCut).Checked = True
+            If DSkirtLengthBtns(udtDefault.SkirtLenOption) IsNot Nothing Then DSkirtLengthBtns(udtDefault.SkirtLenOption).Checked = True
+            If DSheathLengthBtns(udtDefault.SheathLenOption) IsNot Nothing Then DSheathLengthBtns(udtDefault.SheathLenOption).Checked = True
+            If DPantLengthBtns(udtDefault.PantLengthOption) IsNot Nothing Then DPantLengthBtns(udtDefault.PantLengthOption).Checked = True
+            If DSleeveLengthBtns(udtDefault.SleeveLengthOption) IsNot Nothing Then DSleeveLengthBtns(udtDefault.SleeveLengthOption).Checked = True
+            If DCrotchCutBtns(udtDefault.PantCrotchCut) IsNot Nothing Then DCrotchCutBtns(udtDefault.PantCrotchCut).Checked = True
 
             cmbCfExtension.Properties.Items.Clear()
             Select Case udtGlobal.iUnits

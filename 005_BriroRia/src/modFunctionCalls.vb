@@ -63,7 +63,7 @@ Module modFunctionCalls
     Friend Sub AddTextBP(ByVal dpP0 As Point2d, ByVal TextString As String)
         Dim lHand As Long
         Dim bReturn As Boolean
-        Dim Color As Long
+        Dim Color As Color
 
         bReturn = gActiveCAD.AddText(dpP0.X, dpP0.Y, TextString)
         If bReturn Then

@@ -693,7 +693,7 @@ Module modMarkings
     ''' is passed straight through. The seam colour and layer are set before the allowance is
     ''' created, so it lands on the piece's own layer in colSeams.
     ''' </summary>
-    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, ByVal Mitre As Boolean)
+    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, Optional ByVal Mitre As Boolean = True)
         Try
             Dim SeamLayer As Integer = lLayerNum
             Dim SeamColor As Color = modLayerConstants.colSeams
@@ -1059,7 +1059,7 @@ Module modMarkings
         If bReturnVal = True Then
             gActiveCAD.SetCurrentEntity(eHandle)
             gActiveCAD.SetColor(eHandle, modLayerConstants.colMarking)
-            Call DrawGrainlineArrows(dpP0, dpP1, modLayerConstants.colGrainline)
+            Call DrawGrainlineArrows(dpP0, dpP1, modStructures.colGrainline)
         End If
 
     End Sub
@@ -1087,7 +1087,7 @@ Module modMarkings
             ' The bias line is tagged with SetBiasLineXData instead of being given the marking
             ' colour. The arrowheads still use colGrainline.
             Call SetBiasLineXData(eHandle)
-            Call DrawGrainlineArrows(dpP0, dpP1, modLayerConstants.colGrainline)
+            Call DrawGrainlineArrows(dpP0, dpP1, modStructures.colGrainline)
         End If
 
 
@@ -1760,7 +1760,7 @@ Module modMarkings
         Dim TotalLength As Double
         Dim nCount As Long
 
-        EntCount = gActiveCAD.GetSelectionCount(ACTIVE)
+        EntCount = gActiveCAD.GetSelectionCount()
         bReturnVal = gActiveCAD.FirstSelected(eHandle)
         For nCount = 0 To EntCount - 1
             ' Each pass sets the length for the current entity's kind and zeroes the other two, so
@@ -1811,7 +1811,7 @@ Module modMarkings
         Dim nCount As Long
         Dim FSymbol As String = ""
 
-        EntCount = gsDrawFrontCAD.GetSelectionCount(ACTIVE)
+        EntCount = gsDrawFrontCAD.GetSelectionCount()
         bReturnVal = gsDrawFrontCAD.FirstSelected(eHandle)
         For nCount = 0 To EntCount - 1
             EntKind = gsDrawFrontCAD.GetKind(eHandle)
@@ -1837,7 +1837,7 @@ Module modMarkings
         Dim nCount As Long
         Dim sbSymbol As String = ""
 
-        EntCount = gsDrawBackCAD.GetSelectionCount(ACTIVE)
+        EntCount = gsDrawBackCAD.GetSelectionCount()
         bReturnVal = gsDrawBackCAD.FirstSelected(eHandle)
         For nCount = 0 To EntCount - 1
             EntKind = gsDrawBackCAD.GetKind(eHandle)

@@ -2,21 +2,10 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Module modPantLengths
-    Dim FSideWaist As modStructures.Point2d
-    Dim FCrotchPt As modStructures.Point2d
-    Dim dAngle As Double
-    Dim LegLength As Double
-    Dim FGrain As Double
-    Dim FHem As Double, FCrotchExt As Double
     ''' <summary>
     ''' These scratch points are shared by the whole module and keep their values between calls, so
     ''' set each one before reading it.
     ''' </summary>
-    Dim dpP0 As modStructures.Point2d
-    Dim dpP1 As modStructures.Point2d
-    Dim dpP2 As modStructures.Point2d
-    Dim P0 As modStructures.Point2d
-    Dim FSideHip As modStructures.Point2d
 
     ''' <summary>
     ''' The ByRef parameters FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain and FHem shadow the

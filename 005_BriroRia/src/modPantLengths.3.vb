@@ -7,14 +7,6 @@ Partial Module modPantLengths
 	''' These are shared scratch values. Every branch overwrites dpP0, dpP1, dpP2, P0 and P1, so
 	''' nothing should rely on them between calls.
 	''' </summary>
-	Dim BSideWaist As modStructures.Point2d
-	Dim BCrotchPt As modStructures.Point2d
-	Dim BHip As Double
-	Dim BGrain As Double
-	Dim BHem As Double
-	Dim BCrotchExt As Double
-	Dim P1 As modStructures.Point2d
-	Dim BSideHip As modStructures.Point2d
 	''' <summary>
 	''' Ss and Inseam are ByRef because the bootcut and fitted legs rotate them about the knee, so
 	''' the caller gets the moved hem ends. Inside this Sub the parameters hide the module fields of

@@ -9,15 +9,7 @@ Partial Module modPantLengths
     'Updated: 26-June-2017
     '**************************************************************************************
 
-    Private CfWaistPt As Point2d 'center front
-    Private CbWaistPt As Point2d 'center back
-    Private DartPt1 As Point2d 'dart
-    Private DartAngle As Double
 
-    Private P2 As Point2d
-    Private Int1 As Point2d
-    Private MidHem As Point2d
-    Private MidKnee As Point2d
 
     ''' <summary>
     ''' The parameters FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain and FHem share names with

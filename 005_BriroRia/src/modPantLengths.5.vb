@@ -4,7 +4,6 @@ Option Explicit On
 Imports DevExpress.XtraBars
 Imports System.Math
 Partial Module modPantLengths
-    Dim MidFlarePt As Point2d
     ''' <summary>
     ''' The first seven parameters shadow the module fields of the same names. Ss and Inseam are
     ''' ByRef and are the last LinePt argument in styles 3 and 5, so the caller may get back moved
@@ -39,14 +38,14 @@ Partial Module modPantLengths
         If udtSetting.PantsFinLength > udtSetting.KneeDepth - gdCrotchDepth Then
             Select Case udtStyle.PantLegStyle
                 Case 2
-                    gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                    gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                     dpP0.X = FSideHip.X
                     ' The side seam starts 1 + HipShape in Y from the side hip, e.g. HipShape 0.5
                     ' gives an offset of 1.5.
                     dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     AddLineBP(dpP0, Ss)
 
-                    gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                    gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                     ' The crotch curve bends through a point 0.5 in from FCrotchExt at half its
                     ' depth and ends 0.75 in at its full depth, e.g. FCrotchExt 2 gives (1.5, Y-1)
                     ' and (1.25, Y-2).
@@ -61,7 +60,7 @@ Partial Module modPantLengths
                     dpP0.Y = FCrotchPt.Y - FCrotchExt
                     AddLineBP(dpP0, Inseam)
                 Case 1
-                    gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                    gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                     dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     ' The knee point on the side seam sits half the hem plus KneeCir to one side
                     ' of the grain line, e.g. FGrain 10, FHem 8, KneeCir 1 gives X offset 10 - 4 -
@@ -73,7 +72,7 @@ Partial Module modPantLengths
                     dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                     AddLineBP(dpP0, Ss)
 
-                    gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                    gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                     dpP0.X = FCrotchExt : dpP0.Y = FCrotchPt.Y
                     ' The inseam knee point mirrors the side seam about the grain line. The arc's
                     ' middle point is 0.25 off the knee point in Y.
@@ -87,7 +86,7 @@ Partial Module modPantLengths
                     dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                     AddLineBP(dpP0, Inseam)
                 Case 3
-                    gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                    gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                     dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     dpP1.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
                     dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
@@ -103,7 +102,7 @@ Partial Module modPantLengths
                     LinePt(dpP0, Ss, LegLength, -dAngle, Ss)
                     AddLineBP(dpP0, Ss)
 
-                    gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                    gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                     dpP0.X = FCrotchExt : dpP0.Y = FCrotchPt.Y
                     dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                     dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop + 0.25
@@ -118,7 +117,7 @@ Partial Module modPantLengths
                     LinePt(dpP1, Inseam, LegLength, dAngle, Inseam)
                     AddLineBP(Inseam, dpP1)    'inseam
                 Case 4
-                    gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                    gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                     dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     ' For a side placket, DrawMarkings draws the side seam instead of a plain
                     ' line.
@@ -129,7 +128,7 @@ Partial Module modPantLengths
 
                     End If
 
-                    gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                    gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                     dpP0.X = FCrotchExt : dpP0.Y = FCrotchPt.Y
                     dpP1.X = FCrotchExt - 0.5
                     dpP1.Y = FCrotchPt.Y - FCrotchExt / 2
@@ -141,7 +140,7 @@ Partial Module modPantLengths
                     dpP0.Y = FCrotchPt.Y - FCrotchExt
                     AddLineBP(dpP0, Inseam)
                 Case 5
-                    gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                    gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                     dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
                     dpP1.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
                     dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
@@ -165,7 +164,7 @@ Partial Module modPantLengths
                         AddArcBP(dpP0, dpP1, Ss)
                     End If
 
-                    gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                    gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                     dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
                     dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop + 0.25
                     dpP2.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
@@ -199,10 +198,10 @@ Partial Module modPantLengths
         Else
             ' This is used when the leg ends above the knee, so there is no knee point and no
             ' flare.
-            gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+            gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
             dpP0.X = FSideHip.X : dpP0.Y = FSideHip.Y - (1 + udtSetting.HipShape)
             AddLineBP(dpP0, Ss)
-            gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+            gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
             dpP0.X = FCrotchExt : dpP0.Y = FCrotchPt.Y
             AddLineBP(dpP0, Inseam)
         End If
@@ -212,15 +211,15 @@ Partial Module modPantLengths
             ' Each hem half runs from its corner to the X of DartPt1 at that corner's height.
             Case 1, 2, 5
                 'Harem  '*************
-                gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                 dpP0.X = DartPt1.X : dpP0.Y = Ss.Y
                 DrawHemline(Ss, dpP0)   'hemlines
 
-                gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                 dpP0.X = DartPt1.X : dpP0.Y = Inseam.Y
                 DrawHemline(Inseam, dpP0)    'hemlines
             Case 4
-                gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
                 dpP0.X = DartPt1.X : dpP0.Y = Ss.Y
                 ' Hemline style 2 gets a plain line with no hem allowance box.
                 If udtStyle.PantsHemline = 2 Then
@@ -247,7 +246,7 @@ Partial Module modPantLengths
                     End If
                 End If
 
-                gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                 dpP0.X = DartPt1.X : dpP0.Y = Inseam.Y
                 If udtStyle.PantsHemline = 2 Then
                     AddLineBP(dpP0, Inseam)
@@ -272,14 +271,14 @@ Partial Module modPantLengths
                 gdFHemline = LINELENGTH(Ss, Inseam)
             Case 3
                 'Hem  '*************
-                gActiveCAD.SetLayer(, 109) : gActiveCAD.SetColor(, colLSFront)
+                gActiveCAD.SetLayer(ACTIVE, 109) : gActiveCAD.SetColor(ACTIVE, colLSFront)
 
                 ' The flared hem is two arcs that meet at DartPt1.X at the hem's original height.
                 ' Each arc passes 1 unit toward its own side.
                 dpP0.X = DartPt1.X : dpP0.Y = MidFlarePt.Y
                 dpP1.X = DartPt1.X - 1 : dpP1.Y = MidFlarePt.Y
                 AddArcBP(Ss, dpP1, dpP0)
-                gActiveCAD.SetLayer(, 108) : gActiveCAD.SetColor(, colLFront)
+                gActiveCAD.SetLayer(ACTIVE, 108) : gActiveCAD.SetColor(ACTIVE, colLFront)
                 dpP0.X = DartPt1.X : dpP0.Y = MidFlarePt.Y
                 dpP1.X = DartPt1.X + 1 : dpP1.Y = MidFlarePt.Y
                 AddArcBP(dpP0, dpP1, Inseam)

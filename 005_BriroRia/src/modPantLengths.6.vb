@@ -4,30 +4,6 @@ Partial Module modPantLengths
     ''' overwrites them, so no value survives between calls. HemAllowance is reset by each hemline
     ''' routine.
     ''' </summary>
-    Dim HemAllowance As Double,
-        CfWaistPt As modStructures.Point2d,
-        FSideWaist As modStructures.Point2d,
-        BSideWaist As modStructures.Point2d,
-        MidFlarePt As modStructures.Point2d,
-        FCrotchPt As modStructures.Point2d,
-        BCrotchPt As modStructures.Point2d,
-        DartPt1 As modStructures.Point2d,
-        BHip As Double,
-        DartAngle As Double,
-        dAngle As Double,
-        LegLength As Double,
-        BGrain As Double,
-        BHem As Double,
-        FCrotchExt As Double,
-        BCrotchExt As Double,
-        dpP0 As modStructures.Point2d,
-        dpP1 As modStructures.Point2d,
-        dpP2 As modStructures.Point2d,
-        P0 As modStructures.Point2d,
-        P1 As modStructures.Point2d,
-        P2 As modStructures.Point2d,
-        FSideHip As modStructures.Point2d,
-        BSideHip As modStructures.Point2d
 
     '======================================================================================
     Friend Sub DrawPrincessPantsBackSSInseam(ByVal DartPt1 As modStructures.Point2d, ByVal BSideHip As modStructures.Point2d, ByVal BSideWaist As modStructures.Point2d, ByVal BCrotchExt As Double, ByVal BCrotchPt As modStructures.Point2d, ByVal BGrain As Double, ByVal BHem As Double, ByRef Ss As modStructures.Point2d, ByRef Inseam As modStructures.Point2d, ByVal dKneeLine As Double)

@@ -1,7 +1,5 @@
 Partial Module modPantLengths
 
-    Private FHip As Double
-    Private Crotch As Double
 
     'Drawing back waist with faced darts
     Friend Sub DrawPantsBackFacedWaist(ByRef RDart1 As Point2d, ByRef LDart1 As Point2d, ByRef RDart2 As Point2d, _

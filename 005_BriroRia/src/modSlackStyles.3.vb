@@ -40,7 +40,7 @@ Partial Module modSlackStyles
         Else
             ' The heights are rounded to 3 places so that floating-point noise does not force an
             ' arc where the waist is level.
-            If Round(CbWaistPt.Y, 3) = Round(BSideWaist.Y, 3) Then
+            If Math.Round(CbWaistPt.Y, 3) = Math.Round(BSideWaist.Y, 3) Then
                 AddLineBP(CbWaistPt, BSideWaist)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
             Else

@@ -275,7 +275,7 @@ Partial Module modSlackStyles
             ' receives the same two points.
             Select Case udtStyle.LClosure
             
-                Case FLYFRONT
+                Case SlackConstants.FLYFRONT
                 
                     Call DrawMarkings(CfWaistPt, FMidHip)
                     
@@ -290,7 +290,7 @@ Partial Module modSlackStyles
             
             ' With a rolled cuff, leg styles other than BOYFRIEND, BELLBOTTOM and STRAIGHTLEG draw
             ' neither a cuff nor, because the Else is skipped, a hemline.
-            If udtStyle.PantsHemline = ROLLEDCUFF Then
+            If udtStyle.PantsHemline = SlackConstants.ROLLEDCUFF Then
                 
                 Select Case udtStyle.PantLegStyle
                     
@@ -330,7 +330,7 @@ Partial Module modSlackStyles
                 
             End If
             
-            If udtStyle.LClosure = FLYFRONT Then
+            If udtStyle.LClosure = SlackConstants.FLYFRONT Then
             
                 Call CutOnFlyFront(CfWaistPt, FMidHip)
                 
@@ -592,7 +592,7 @@ Partial Module modSlackStyles
         Call DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, _
                                    BGrain, BHem, Ss, Inseam)
         
-        If udtStyle.PantsHemline = ROLLEDCUFF Then
+        If udtStyle.PantsHemline = SlackConstants.ROLLEDCUFF Then
                 
             Select Case udtStyle.PantLegStyle
                 
@@ -744,7 +744,7 @@ Partial Module modSlackStyles
             
             Select Case udtStyle.LClosure
             
-                Case FLYFRONT
+                Case SlackConstants.FLYFRONT
                 
                     Call DrawMarkings(CfWaistPt, FMidHip)
                     
@@ -767,7 +767,7 @@ Partial Module modSlackStyles
                 
             End If
             
-            If udtStyle.LClosure = FLYFRONT Then
+            If udtStyle.LClosure = SlackConstants.FLYFRONT Then
             
                 Call CutOnFlyFront(CfWaistPt, FMidHip)
                 

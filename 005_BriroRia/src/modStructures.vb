@@ -353,6 +353,7 @@ Module modStructures
     ''' </summary>
     Structure NewTextSetting
         Dim TextHeight As Double
+        Dim Justify As Short
         Dim TextAngle As Double
         Dim FontName As String
         Dim TextColor As Color

@@ -205,16 +205,40 @@ Friend Class frmDesigner
     End Sub
 
     ''' <summary>
-    ''' The column a design step's choices are kept in: the step's caption without spaces and
-    ''' signs, e.g. "Front Neckline" gives FrontNeckline (table: the garment; images: column &amp;
-    ''' "Image").
+    ''' The column a design step's choices are kept in (table: the garment; images: column &amp;
+    ''' "Image"; value: column &amp; "Tag"): the names the loaders' GetInitialGalleryItem know, e.g.
+    ''' "Front Neckline" gives FNeck; any other step its caption without spaces and signs.
     ''' </summary>
     Friend Shared Function StepColumn(sNav As String) As String
+        Select Case sNav
+            Case "Front Neckline" : Return "FNeck"
+            Case "Back Neckline" : Return "BNeck"
+            Case "Front Closure" : Return "UClosure"
+            Case "Back Closure" : Return "BClosure"
+            Case "Hemline Sweep" : Return "HemSweep"
+            Case "Center Back Style" : Return "CbStyle"
+            Case "Number Front Torso Darts" : Return "NumFTorsoDarts"
+            Case "Number Back Torso Darts" : Return "NumBTorsoDarts"
+            Case "Number Front Waist Darts" : Return "NumFWaistDarts"
+            Case "Number Back Waist Darts" : Return "NumBWaistDarts"
+        End Select
         Dim sb As New System.Text.StringBuilder
         For Each c As Char In sNav
             If Char.IsLetterOrDigit(c) Then sb.Append(c)
         Next
         Return sb.ToString()
+    End Function
+
+    ''' <summary>The udtStyle field a step column's choice is kept in (as GetInitialGalleryItem reads it).</summary>
+    Friend Shared Function StyleField(sColumn As String) As String
+        Select Case sColumn
+            Case "FNeck" : Return "FNeckline"
+            Case "BNeck" : Return "BNeckline"
+            Case "HemSweep" : Return "HemlineSweep"
+            Case "CbStyle" : Return "CbBackStyle"
+            Case "Waistline" : Return "LWaist"
+            Case Else : Return sColumn
+        End Select
     End Function
 
     Friend Sub LoadStep(sNav As String)
@@ -228,11 +252,11 @@ Friend Class frmDesigner
     End Sub
 
     ''' <summary>
-    ''' Keeps a step's choice in the udtStyle/udtStyleText fields named like its column, when the
-    ''' style structures have one.
+    ''' Keeps a step's choice in the udtStyle field of its column (StyleField) and the udtStyleText
+    ''' field of that name, when the style structures have them.
     ''' </summary>
     Friend Sub ApplyOption(sNav As String, item As GalleryItem)
-        Dim sColumn As String = StepColumn(sNav)
+        Dim sColumn As String = StyleField(StepColumn(sNav))
         Dim oStyle As Object = udtStyle
         Dim fld As FieldInfo = GetType(NewStyle).GetField(sColumn)
         If fld IsNot Nothing AndAlso fld.FieldType Is GetType(Integer) Then fld.SetValue(oStyle, CInt(item.Tag))

@@ -375,7 +375,7 @@ Module modBLBDesignerDB
         iIndex = GetGalleryItemIndex(GalleryGrp, iItemTag)
 
         If File.Exists(sTemp & sImageName) Then
-            Dim vFile2 As Image = Image.FromFile(sTemp & sImageName)
+            Dim vFile2 As Image = Image.FromFile(Path.GetFullPath(sTemp & sImageName))
             If File.Exists(sTemp & sImageName) Then
                 GalleryGrp.Items(iIndex).ImageOptions.Image = vFile2
             End If
@@ -1303,7 +1303,7 @@ Module modBLBDesignerDB
         ' Image.FromFile keeps the file open as long as the image lives, so the picture cannot be
         ' replaced on disk while the gallery shows it.
         If File.Exists(sFilePath & sImageName & ".png") Then
-            vFile = Image.FromFile(sFilePath & sImageName & ".png")
+            vFile = Image.FromFile(Path.GetFullPath(sFilePath & sImageName & ".png"))
             ' Add a new gallery item to the group 
             GalleryItm = New GalleryItem(vFile, sImageTitle, sDesc)
             GalleryItm.Tag = iTag

@@ -164,7 +164,7 @@ Module modGalleryItems
         Dim sCaption As String = ""
         If File.Exists(sFilePath & sImageName & ".png") Then
             ' Image.FromFile keeps the file open for as long as the image exists.
-            imgfile = Image.FromFile(sFilePath & sImageName & ".png")
+            imgfile = Image.FromFile(Path.GetFullPath(sFilePath & sImageName & ".png"))
             galItem = New GalleryItem(imgfile, sImageTitle, sCaption) With {.Tag = iTag}
             GalleryGrp.Items.Add(New GalleryItem(galItem))
         End If

@@ -196,7 +196,7 @@ Module modHelpDocs
                         VELROVEXMeasuresArticle(sBodyText)
                 End Select
         Case Is = "Measurements  "
-            modArticlesGetFit.Measurements(sBodyText)
+            Measurements(sBodyText)
         Case Is = "Draft Fit Garments  "
             DraftFitGarments(sBodyText)
         Case Is = "Fit Guides "

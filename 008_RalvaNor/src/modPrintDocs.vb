@@ -234,7 +234,7 @@ Module modPrintDocs
 
 					'   If the watermark doesnt exist, just bypass it
 					If File.Exists(sWatermarkFile) Then
-						shpWatermark = sd.Shapes.InsertPicture(sd.CreatePosition(sd.Range.End.ToInt), Image.FromFile(sWatermarkFile))
+						shpWatermark = sd.Shapes.InsertPicture(sd.CreatePosition(sd.Range.End.ToInt), Image.FromFile(Path.GetFullPath(sWatermarkFile)))
 
 						' The offsets are given as separate values for metric and imperial units.
 						Select Case udtGlobal.iUnits

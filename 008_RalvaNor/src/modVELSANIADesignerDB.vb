@@ -721,7 +721,7 @@ Module modVELSANIADesignerDB
         If File.Exists(sImagePath & sImageName) Then
             ' Image.FromFile keeps the file open for as long as the image lives, so the file
             ' cannot be replaced while it is shown.
-            imgProcess = Image.FromFile(sImagePath & sImageName)
+            imgProcess = Image.FromFile(Path.GetFullPath(sImagePath & sImageName))
             If File.Exists(sImagePath & sImageName) Then
                 GalleryGrp.Items(iGalleryItemIndex).ImageOptions.Image = imgProcess
             End If
@@ -1462,7 +1462,7 @@ Module modVELSANIADesignerDB
 
         'Set Image
         If File.Exists(sFilePath & sImageName & ".png") Then
-            imgProcess = Image.FromFile(sFilePath & sImageName & ".png")
+            imgProcess = Image.FromFile(Path.GetFullPath(sFilePath & sImageName & ".png"))
             galItemMA = New DevExpress.XtraBars.Ribbon.GalleryItem(imgProcess, sImageTitle, Impression)
             ' The tag carries the option's stored value. GetGalleryItemIndex and the caption
             ' routines find items by it.

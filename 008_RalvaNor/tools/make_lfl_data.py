@@ -52,12 +52,15 @@ STEPS = {
     'Hemline Sweep': ['Straight', 'Flared'],
     'Pant Leg Style': ['Straight', 'Tapered', 'Wide'],
     'Pocket Style': ['None', 'Patch', 'Slash'],
+    'Back Closure': ['None', 'Buttons', 'Zipper'],
 }
 def q(v):
     if v is None: return 'NULL'
     if isinstance(v, int): return str(v)
     return "'" + str(v).replace("'", "''") + "'"
-def col(step): return ''.join(c for c in step if c.isalnum())
+SHORT = {'Front Neckline': 'FNeck', 'Back Neckline': 'BNeck', 'Front Closure': 'UClosure', 'Back Closure': 'BClosure',
+         'Hemline Sweep': 'HemSweep', 'Center Back Style': 'CbStyle'}
+def col(step): return SHORT.get(step) or ''.join(c for c in step if c.isalnum())  # as frmDesigner.StepColumn
 def styles_sql(garments):
     cols = []
     for g in garments: cols += ['[%s] TEXT' % g, '[%sImages] TEXT' % g, '[%sTags] INTEGER' % g]
@@ -71,7 +74,7 @@ def styles_sql(garments):
             if i < len(lst):
                 cap, fl = lst[i]
                 names += ['[%s]' % g, '[%sImages]' % g, '[%sTags]' % g]
-                vals += [cap, col(cap), i + 1]
+                vals += [cap, ''.join(c for c in cap if c.isalnum()), i + 1]
                 flags |= set(fl)
         names += ['[%s]' % f for f in FLAGS]
         vals += [1 if f in flags else 0 for f in FLAGS]

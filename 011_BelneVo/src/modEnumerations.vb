@@ -199,8 +199,9 @@ Module modCameoEnumerations
         Grade = 2
     End Enum
 
+    ' frmMeasure opens on the client chart (cmbChartType: Client 1, Base 2)
     Friend Enum enumChartType
-        MeasChart = 0
+        MeasChart = 1
     End Enum
 
     ' frmMeasure.cmbBodyType: Women, Men, Children
@@ -247,6 +248,12 @@ Module modCameoEnumerations
         Women = 0
         Men = 1
         Children = 2
+    End Enum
+
+    ' The report dialogs (009's GetReportCurrentFilePath)
+    Friend Enum DialogTypeNum
+        Open = 0
+        Save = 1
     End Enum
 
     Friend Enum PatternTypeNum

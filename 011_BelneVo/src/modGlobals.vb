@@ -54,6 +54,7 @@ Module modGlobals
     Friend gsClientNames(10) As String
     Friend giPointsDone(10, 10) As Integer
     Friend gsPatternLabels(10) As String
+    Friend gsCurrCulture As String
     Friend gbPrintImages As Boolean
     Friend gbResetDividerColor As Boolean
     Friend gbResetArrowColor As Boolean

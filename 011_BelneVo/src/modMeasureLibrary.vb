@@ -12,8 +12,6 @@ Module modMeasureLibrary
     Friend gbToddlerChart As Boolean = False
     Friend gbChildChart As Boolean = False
     Friend gsPhotosData As String = ""
-    ' True where the culture writes decimals with a comma (frmDocker's fields read it)
-    Friend gbCommaSep As Boolean = False
 
     ' The designer database and drawings of a library module (GetDataSources sets them for modules 4 to 8)
     Friend gsDesignerData As String = ""
@@ -89,6 +87,28 @@ Module modMeasureLibrary
             Next
         End With
         Return False
+    End Function
+
+    ''' <summary>
+    ''' Rounds a measurement for storing: centimetres to udtGlobal.RoundUnits decimals, inches to
+    ''' the eighth, quarter or half whose fraction the number shows (.125/.375/.625/.875 eighths,
+    ''' .25/.75 quarters, .5 halves), otherwise to the quarter inch.
+    ''' </summary>
+    Friend Function RoundNum(ByVal number As Double) As Double
+        If udtGlobal.iUnits = enumPatternUnitsType.METRIC Then Return Math.Round(number, udtGlobal.RoundUnits)
+        Dim sNumber As String = number.ToString(System.Globalization.CultureInfo.InvariantCulture)
+        Dim iCount As Integer = 4
+        For Each pair As KeyValuePair(Of String, Integer) In New KeyValuePair(Of String, Integer)() {
+                New KeyValuePair(Of String, Integer)(".125", 8), New KeyValuePair(Of String, Integer)(".25", 4),
+                New KeyValuePair(Of String, Integer)(".375", 8), New KeyValuePair(Of String, Integer)(".5", 2),
+                New KeyValuePair(Of String, Integer)(".625", 8), New KeyValuePair(Of String, Integer)(".75", 4),
+                New KeyValuePair(Of String, Integer)(".875", 8)}
+            If sNumber.Contains(pair.Key) Then
+                iCount = pair.Value
+                Exit For
+            End If
+        Next
+        Return Math.Round(number * iCount, MidpointRounding.ToEven) / iCount
     End Function
 
     ''' <summary>Made to Fit alters fit garments (as 006's GetGarmentType).</summary>

@@ -1,8 +1,6 @@
 // Stands in for the DevExpress WinForms controls (DevExpress.Utils.Animation: page transitions). The
 // animations are not played: a control shows its end state at once.
 using System;
-using System.Collections;
-using System.ComponentModel;
 using System.Windows.Forms;
 
 namespace DevExpress.Utils.Animation
@@ -27,14 +25,6 @@ namespace DevExpress.Utils.Animation
         public SlideFadeTransitionDirection EffectOptions { get; set; }
     }
     public class SlideFadeTransition : BaseTransition { }
-    public class FadeTransition : BaseTransition { }
-    public class PushTransition : BaseTransition { }
-    public class DissolveTransition : BaseTransition { }
-    public class ZoomTransition : BaseTransition { }
-    public class CoverTransition : BaseTransition { }
-    public class CombTransition : BaseTransition { }
-    public class ShapeTransition : BaseTransition { }
-    public class ClockTransition : BaseTransition { }
 
     /// <summary>A transition of one control (the control shows its end state at once).</summary>
     public class Transition
@@ -50,25 +40,5 @@ namespace DevExpress.Utils.Animation
     public class ControlTransition : Transition
     {
         public DefaultBoolean AllowTransition { get; set; }
-    }
-    public class TransitionCollection : CollectionBase
-    {
-        public Transition this[int index] => (Transition)List[index];
-        public int Add(Transition t) => List.Add(t);
-        public void AddRange(Transition[] items) { foreach (var t in items) Add(t); }
-    }
-
-    /// <summary>Plays transitions of controls; here StartTransition/EndTransition leave the change as it is.</summary>
-    public class TransitionManager : Component
-    {
-        public TransitionManager() { }
-        public TransitionManager(IContainer container) { container?.Add(this); }
-        public TransitionCollection Transitions { get; } = new TransitionCollection();
-        public bool IsTransition { get; private set; }
-        public bool ShowWaitingIndicator { get; set; }
-        public void StartTransition(Control control) => IsTransition = true;
-        public void EndTransition() => IsTransition = false;
-        public void StartWaitingIndicator(Control control, object properties) { }
-        public void StopWaitingIndicator() { }
     }
 }

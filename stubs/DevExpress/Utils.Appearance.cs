@@ -126,9 +126,6 @@ namespace DevExpress.Utils
         }
     }
 
-    /// <summary>AppearanceObject with the extra options some elements carry.</summary>
-    public class AppearanceObjectEx : AppearanceObject { }
-
     /// <summary>Format of a displayed or edited value.</summary>
     public class FormatInfo
     {

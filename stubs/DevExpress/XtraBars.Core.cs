@@ -77,7 +77,7 @@ namespace DevExpress.XtraBars
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, BarItemPaintStyle paintStyle)
         { UserDefine = userDefine; Item = item; PaintStyle = paintStyle; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width)
-        { UserDefine = userDefine; Item = item; UserCaption = caption; BeginGroup = beginGroup; MostRecentlyUsed = mostRecentlyUsed; Visible = visible; Width = width; }
+        { UserDefine = userDefine; Item = item; UserCaption = caption; BeginGroup = beginGroup; Visible = visible; Width = width; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width, Image glyph, BarItemPaintStyle paintStyle)
             : this(userDefine, item, caption, beginGroup, mostRecentlyUsed, visible, width) { Glyph = glyph; PaintStyle = paintStyle; }
         public LinkPersistInfo(BarLinkUserDefines userDefine, BarItem item, string caption, bool beginGroup, bool mostRecentlyUsed, bool visible, int width, Image glyph, BarItemPaintStyle paintStyle, string keyTip, string dropDownKeyTip)
@@ -87,7 +87,6 @@ namespace DevExpress.XtraBars
         public bool BeginGroup { get; set; }
         public BarLinkUserDefines UserDefine { get; set; }
         public string UserCaption { get; set; } = "";
-        public bool MostRecentlyUsed { get; set; } = true;
         public bool Visible { get; set; } = true;
         public int Width { get; set; }
         public Image Glyph { get; set; }
@@ -147,7 +146,6 @@ namespace DevExpress.XtraBars
         public string Hint { get => hint; set { hint = value ?? ""; Sync(); } }
         public BarItemImageOptions ImageOptions { get; }
         public Image Glyph { get => ImageOptions.Image; set => ImageOptions.Image = value; }
-        public Image LargeGlyph { get => ImageOptions.LargeImage; set => ImageOptions.LargeImage = value; }
         public int ImageIndex { get => ImageOptions.ImageIndex; set { ImageOptions.ImageIndex = value; Sync(); } }
         public BarItemAppearances ItemAppearance { get; } = new BarItemAppearances();
         public BarItemAppearances ItemInMenuAppearance { get; } = new BarItemAppearances();
@@ -155,18 +153,16 @@ namespace DevExpress.XtraBars
         public AppearanceObject AppearanceHovered => ItemAppearance.Hovered;
         public AppearanceObject AppearancePressed => ItemAppearance.Pressed;
         public AppearanceObject AppearanceDisabled => ItemAppearance.Disabled;
-        public string ShortcutKeyDisplayString { get; set; } = "";
+        string shortcutText = "";
+        public string ShortcutKeyDisplayString { get => shortcutText; set { shortcutText = value ?? ""; Sync(); } }
         public DefaultBoolean ShowItemShortcut { get; set; } = DefaultBoolean.Default;
-        public BarShortcut ItemShortcut { get; set; }
         public BarItemPaintStyle PaintStyle { get; set; } = BarItemPaintStyle.Standard;
         public BarItemLinkAlignment Alignment { get; set; } = BarItemLinkAlignment.Default;
-        public SuperToolTip SuperTip { get; set; }
+        SuperToolTip superTip;
+        public SuperToolTip SuperTip { get => superTip; set { superTip = value; Sync(); } }
         public int Width { get; set; }
-        public BarItemLinkCollection Links { get { var c = new BarItemLinkCollection(); c.AddRange(shownLinks); return c; } }
 
         public event ItemClickEventHandler ItemClick;
-        public event ItemClickEventHandler ItemPress;
-        public event ItemClickEventHandler ItemDoubleClick;
 
         public void PerformClick() => PerformClick(shownLinks.FirstOrDefault());
         internal virtual void PerformClick(BarItemLink link)
@@ -174,7 +170,6 @@ namespace DevExpress.XtraBars
             if (!Enabled) return;
             var e = new ItemClickEventArgs(this, link);
             object sender = (object)Manager ?? (object)Ribbon ?? this;
-            ItemPress?.Invoke(sender, e);
             OnClick(link);
             ItemClick?.Invoke(sender, e);
             Manager?.RaiseItemClick(e);
@@ -196,7 +191,7 @@ namespace DevExpress.XtraBars
                 ti.Available = vis;
                 if (l.CaptionLabel != null) { l.CaptionLabel.Available = vis; l.CaptionLabel.Text = l.Caption; }
                 ti.Enabled = Enabled;
-                ti.ToolTipText = Hint;
+                ti.ToolTipText = !string.IsNullOrEmpty(Hint) ? Hint : SuperTip?.ToString() ?? "";
                 SyncLook(l, ti);
             }
         }
@@ -204,10 +199,8 @@ namespace DevExpress.XtraBars
         internal Image CurrentImage()
         {
             if (ImageOptions.Image != null) return ImageOptions.Image;
-            if (ImageOptions.ImageIndex >= 0 && Manager?.Images is ImageCollection ic && ImageOptions.ImageIndex < ic.Images.Count)
-                return ic.Images[ImageOptions.ImageIndex];
-            if (ImageOptions.ImageIndex >= 0 && Manager?.Images is ImageList il && ImageOptions.ImageIndex < il.Images.Count)
-                return il.Images[ImageOptions.ImageIndex];
+            if (ImageOptions.ImageIndex >= 0)
+                return ImageCollection.GetImageListImage(Manager != null ? Manager.Images : Ribbon?.Images, ImageOptions.ImageIndex);
             return null;
         }
 
@@ -225,6 +218,11 @@ namespace DevExpress.XtraBars
                 return;
             }
             ti.Image = img;
+            if (ti is ToolStripMenuItem mi && ShowItemShortcut != DefaultBoolean.False)
+            {
+                mi.ShortcutKeyDisplayString = shortcutText;
+                mi.ShowShortcutKeys = shortcutText.Length > 0;
+            }
             if (inMenu || img == null) { ti.DisplayStyle = img == null ? ToolStripItemDisplayStyle.Text : ToolStripItemDisplayStyle.ImageAndText; return; }
             switch (style)
             {
@@ -253,9 +251,16 @@ namespace DevExpress.XtraBars
             if (Alignment == BarItemLinkAlignment.Right) ti.Alignment = ToolStripItemAlignment.Right;
             ApplyAppearance(ti, inMenu ? ItemInMenuAppearance.Normal : ItemAppearance.Normal);
             if (info != null && (info.UserDefine & BarLinkUserDefines.Width) != 0 && info.Width > 0)
-            { ti.AutoSize = false; ti.Width = info.Width; }
+            {
+                if (ti is ToolStripControlHost host) host.Control.Width = info.Width;
+                else { ti.AutoSize = false; ti.Width = info.Width; }
+            }
             shownLinks.Add(link);
-            if (link.CaptionLabel != null) into.Add(link.CaptionLabel);
+            if (link.CaptionLabel != null)
+            {
+                link.CaptionLabel.Alignment = ti.Alignment;
+                into.Add(link.CaptionLabel);
+            }
             into.Add(ti);
             return link;
         }
@@ -271,13 +276,6 @@ namespace DevExpress.XtraBars
         public override string ToString() => Caption;
     }
 
-    public class BarShortcut
-    {
-        public BarShortcut() { }
-        public BarShortcut(Keys key) { Key = key; }
-        public Keys Key { get; set; }
-    }
-
     public class BarButtonItem : BarItem
     {
         bool down;
@@ -285,9 +283,6 @@ namespace DevExpress.XtraBars
         public BarButtonItem(BarManager manager, string caption) { Caption = caption; manager?.Items.Add(this); }
         public BarButtonStyle ButtonStyle { get; set; } = BarButtonStyle.Default;
         public int GroupIndex { get; set; }
-        public bool AllowAllUp { get; set; }
-        public bool ActAsDropDown { get; set; }
-        public object DropDownControl { get; set; }
         public bool Down
         {
             get => down;
@@ -299,15 +294,13 @@ namespace DevExpress.XtraBars
                     foreach (var other in Manager.Items.OfType<BarButtonItem>())
                         if (other != this && other.GroupIndex == GroupIndex) other.Down = false;
                 Sync();
-                DownChanged?.Invoke(Manager ?? (object)this, new ItemClickEventArgs(this, null));
             }
         }
-        public event ItemClickEventHandler DownChanged;
         internal override void OnClick(BarItemLink link)
         {
             if (ButtonStyle == BarButtonStyle.Check || ButtonStyle == BarButtonStyle.CheckDropDown)
             {
-                if (GroupIndex != 0 && down && !AllowAllUp) return;
+                if (GroupIndex != 0 && down) return;
                 Down = !down;
             }
         }
@@ -319,13 +312,10 @@ namespace DevExpress.XtraBars
         }
     }
 
-    public class BarLargeButtonItem : BarButtonItem { }
-
     public class BarCheckItem : BarItem
     {
         bool isChecked;
         public BarCheckItem() { }
-        public BarCheckItem(BarManager manager, bool check) { isChecked = check; manager?.Items.Add(this); }
         public bool Checked
         {
             get => isChecked;
@@ -364,46 +354,38 @@ namespace DevExpress.XtraBars
     {
         public BarStaticItem() { }
         public DevExpress.XtraEditors.Controls.BorderStyles Border { get; set; }
-        public bool AllowHtmlText { get; set; }
-        public StringAlignment TextAlignment { get; set; }
-        public BarStaticItemSize AutoSize { get; set; } = BarStaticItemSize.Content;
         internal override ToolStripItem CreateToolItem(bool inMenu, BarItemLink link)
         {
             ToolStripItem ti = inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripLabel();
             ti.Click += (s, e) => PerformClick(link);
-            if (AutoSize == BarStaticItemSize.Spring && !inMenu) ti.Alignment = ToolStripItemAlignment.Left;
             return ti;
         }
     }
 
-    public enum BarStaticItemSize { None, Content, Spring }
-
-    /// <summary>An item that opens a submenu of its own links.</summary>
-    public class BarSubItem : BarItem
+    /// <summary>A container whose links show in place of it (a BarSubItem shows them in its dropdown instead).</summary>
+    public class BarLinkContainerItem : BarItem
     {
-        public BarSubItem() { LinksPersistInfo.Changed = () => Manager?.RebuildLater(); }
-        public BarSubItem(BarManager manager, string caption) : this() { Caption = caption; manager?.Items.Add(this); }
+        public BarLinkContainerItem() { LinksPersistInfo.Changed = () => Manager?.RebuildLater(); }
         public LinksInfo LinksPersistInfo { get; } = new LinksInfo();
         public BarItemLinkCollection ItemLinks { get { var c = new BarItemLinkCollection(); foreach (var i in LinksPersistInfo) c.Add(new BarItemLink(i.Item, i)); return c; } }
+        public SubMenuAppearances MenuAppearance { get; } = new SubMenuAppearances();
         public BarItemLink AddItem(BarItem item) { var i = new LinkPersistInfo(item); LinksPersistInfo.Add(i); return new BarItemLink(item, i); }
-        public void AddItems(BarItem[] items) { foreach (var i in items) AddItem(i); }
-        public event EventHandler Popup;
+        internal virtual bool ShowsInline => true;
+    }
+
+    /// <summary>An item that opens a submenu of its own links.</summary>
+    public class BarSubItem : BarLinkContainerItem
+    {
+        public BarSubItem() { }
+        public BarSubItem(BarManager manager, string caption) : this() { Caption = caption; manager?.Items.Add(this); }
+        internal override bool ShowsInline => false;
         internal override ToolStripItem CreateToolItem(bool inMenu, BarItemLink link)
         {
             ToolStripDropDownItem ti = inMenu ? new ToolStripMenuItem() : (ToolStripDropDownItem)new ToolStripDropDownButton();
             BarManager.FillItems(ti.DropDownItems, LinksPersistInfo, true);
-            ti.DropDownOpening += (s, e) => Popup?.Invoke(this, EventArgs.Empty);
+            if (MenuAppearance.AppearanceMenu.Normal.HasFont) ti.DropDown.Font = MenuAppearance.AppearanceMenu.Normal.Font;
             return ti;
         }
-    }
-
-    /// <summary>A container whose links show in place of it.</summary>
-    public class BarLinkContainerItem : BarItem
-    {
-        public BarLinkContainerItem() { }
-        public LinksInfo LinksPersistInfo { get; } = new LinksInfo();
-        public BarItemLinkCollection ItemLinks { get { var c = new BarItemLinkCollection(); foreach (var i in LinksPersistInfo) c.Add(new BarItemLink(i.Item, i)); return c; } }
-        internal virtual IEnumerable<LinkPersistInfo> InlineLinks => LinksPersistInfo;
     }
 
     /// <summary>A group of buttons shown side by side (ribbon).</summary>
@@ -432,10 +414,8 @@ namespace DevExpress.XtraBars
         bool relaying;
 
         public BarEditItem() { }
-        public BarEditItem(BarManager manager, RepositoryItem edit) { Edit = edit; manager?.Items.Add(this); }
         public RepositoryItem Edit { get => edit; set { edit = value; } }
         public int EditWidth { get; set; }
-        public int EditHeight { get; set; }
         public object EditValue
         {
             get => editValue;
@@ -450,8 +430,6 @@ namespace DevExpress.XtraBars
             }
         }
         public event EventHandler EditValueChanged;
-        public event EventHandler ShownEditor;
-        public event EventHandler HiddenEditor;
 
         internal override ToolStripItem CreateToolItem(bool inMenu, BarItemLink link)
         {
@@ -470,15 +448,14 @@ namespace DevExpress.XtraBars
                 finally { relaying = false; }
                 EditValueChanged?.Invoke(this, EventArgs.Empty);
             };
-            ed.Enter += (s, e) => ShownEditor?.Invoke(this, EventArgs.Empty);
-            ed.Leave += (s, e) => HiddenEditor?.Invoke(this, EventArgs.Empty);
             ed.Click += (s, e) => PerformClick(link);
             editors.Add(ed);
-            var host = new ToolStripControlHost(ed) { AutoSize = false, Width = ed.Width, Height = Math.Max(ed.Height, 22) };
+            var host = new ToolStripControlHost(ed);
             if (!string.IsNullOrEmpty(Caption))
             {
+                // the caption shows beside the editor only when the link's paint style asks for it
                 var style = link.Info != null && (link.Info.UserDefine & BarLinkUserDefines.PaintStyle) != 0 ? link.Info.PaintStyle : PaintStyle;
-                if (style != BarItemPaintStyle.Standard || CurrentImage() == null)
+                if (style == BarItemPaintStyle.Caption || style == BarItemPaintStyle.CaptionGlyph)
                 {
                     var cap = new ToolStripLabel(Caption);
                     ApplyAppearance(cap, ItemAppearance.Normal);
@@ -498,8 +475,6 @@ namespace DevExpress.XtraBars
         internal ToolStrip Strip;
 
         public Bar() { LinksPersistInfo.Changed = () => Manager?.RebuildLater(); }
-        public Bar(BarManager manager) : this() { manager?.Bars.Add(this); }
-        public Bar(BarManager manager, string name) : this(manager) { BarName = name; Text = name; }
 
         public BarManager Manager { get; internal set; }
         public string BarName { get; set; } = "";
@@ -515,15 +490,8 @@ namespace DevExpress.XtraBars
         public BarItemAppearances BarAppearance { get; } = new BarItemAppearances();
         public BarOptions OptionsBar { get; } = new BarOptions();
         public LinksInfo LinksPersistInfo { get; } = new LinksInfo();
-        public BarItemLinkCollection ItemLinks
-        {
-            get { var c = new BarItemLinkCollection(); foreach (var i in LinksPersistInfo) c.Add(i.Item.shownLinks.FirstOrDefault(l => l.Info == i) ?? new BarItemLink(i.Item, i)); return c; }
-        }
-        public bool IsMainMenu => Manager != null && Manager.MainMenu == this;
-        public bool IsStatusBar => Manager != null && Manager.StatusBar == this;
-
-        public BarItemLink AddItem(BarItem item) { var i = new LinkPersistInfo(item); LinksPersistInfo.Add(i); return new BarItemLink(item, i); }
-        public void AddItems(BarItem[] items) { foreach (var i in items) LinksPersistInfo.Add(new LinkPersistInfo(i)); }
+        internal bool IsMainMenu => Manager != null && Manager.MainMenu == this;
+        internal bool IsStatusBar => Manager != null && Manager.StatusBar == this;
         public override string ToString() => BarName;
     }
 
@@ -540,8 +508,6 @@ namespace DevExpress.XtraBars
         public bool MultiLine { get; set; }
         public bool RotateWhenVertical { get; set; } = true;
         public bool UseWholeRow { get; set; }
-        public bool AllowRename { get; set; }
-        public bool Hidden { get; set; }
     }
 
     public class Bars : List<Bar>
@@ -568,7 +534,7 @@ namespace DevExpress.XtraBars
         public new void AddRange(IEnumerable<BarItem> items) { foreach (var i in items) Add(i); }
         public BarItem this[string name] => this.FirstOrDefault(i => i.Name == name);
         public new BarItem this[int index] => base[index];
-        public BarItem FindById(int id) => this.FirstOrDefault(i => i.Id == id);
+        internal BarItem FindById(int id) => this.FirstOrDefault(i => i.Id == id);
     }
 
     /// <summary>A form edge that takes the bars docked on that side.</summary>
@@ -607,6 +573,20 @@ namespace DevExpress.XtraBars
             SuspendLayout();
             foreach (Control c in Controls.Cast<Control>().ToArray()) { Controls.Remove(c); }
             bool vertical = DockSide == BarDockStyle.Left || DockSide == BarDockStyle.Right;
+            if (vertical)
+            {
+                // one column per bar, the outermost (lowest row, then column) nearest the form edge
+                var cols = bars.OrderBy(b => b.DockRow).ThenBy(b => b.DockCol).ToList();
+                if (DockSide == BarDockStyle.Left) cols.Reverse();
+                foreach (var b in cols)
+                {
+                    b.Strip.Dock = DockSide == BarDockStyle.Left ? DockStyle.Left : DockStyle.Right;
+                    b.Strip.AutoSize = true;
+                    Controls.Add(b.Strip);
+                }
+                ResumeLayout(true);
+                return;
+            }
             var rows = bars.GroupBy(b => b.DockRow).OrderBy(g => g.Key).ToList();
             // Controls docked later sit nearer the form edge; add the outermost row last.
             if (DockSide == BarDockStyle.Top || DockSide == BarDockStyle.Left) rows.Reverse();
@@ -645,7 +625,7 @@ namespace DevExpress.XtraBars
 
     /// <summary>Keeps the bars, their items and the dock controls of one form.</summary>
     [ToolboxItem(false)]
-    public class BarManager : Component, ISupportInitialize
+    public class BarManager : DevExpress.XtraEditors.Container.ComponentEditorContainer, ISupportInitialize
     {
         Control form;
         int initCount;
@@ -660,22 +640,12 @@ namespace DevExpress.XtraBars
         public BarItems Items { get; }
         public BarManagerCategoryCollection Categories { get; } = new BarManagerCategoryCollection();
         public List<BarDockControl> DockControls { get; } = new List<BarDockControl>();
-        public DevExpress.XtraEditors.Repository.RepositoryItemCollection RepositoryItems { get; } = new DevExpress.XtraEditors.Repository.RepositoryItemCollection();
         public BarAndDockingController Controller { get; set; }
         public object Images { get; set; }
-        public object LargeImages { get; set; }
         public Bar MainMenu { get; set; }
         public Bar StatusBar { get; set; }
         public int MaxItemId { get; set; }
         public bool ShowScreenTipsInMenus { get; set; }
-        public bool ShowScreenTips { get; set; } = true;
-        public bool AllowCustomization { get; set; } = true;
-        public bool AllowQuickCustomization { get; set; } = true;
-        public bool AllowShowToolbarsPopup { get; set; } = true;
-        public bool ShowFullMenus { get; set; }
-        public bool ShowFullMenusAfterDelay { get; set; }
-        public bool TransparentEditors { get; set; }
-        public ToolTipController ToolTipController { get; set; }
         public Control Form
         {
             get => form;
@@ -688,14 +658,12 @@ namespace DevExpress.XtraBars
         }
 
         public event ItemClickEventHandler ItemClick;
-        public event ItemClickEventHandler ItemPress;
-        internal void RaiseItemClick(ItemClickEventArgs e) { ItemPress?.Invoke(this, e); ItemClick?.Invoke(this, e); }
+        internal void RaiseItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
 
         public void BeginInit() { initCount++; }
         public void EndInit() { if (initCount > 0) initCount--; if (initCount == 0) Build(); }
         public void BeginUpdate() { updateCount++; }
         public void EndUpdate() { if (updateCount > 0) updateCount--; if (updateCount == 0 && rebuildPending) Build(); }
-        public void ForceInitialize() => Build();
 
         internal void RebuildLater()
         {
@@ -774,15 +742,19 @@ namespace DevExpress.XtraBars
             {
                 if (info?.Item == null) continue;
                 if (info.BeginGroup && list.Count > 0) list.Add(new ToolStripSeparator());
-                if (info.Item is BarLinkContainerItem container)
+                if (info.Item is BarLinkContainerItem container && container.ShowsInline)
                 {
-                    foreach (var sub in container.InlineLinks)
+                    foreach (var sub in container.LinksPersistInfo)
                         if (sub?.Item != null) sub.Item.CreateLink(sub, inMenu, list);
                     continue;
                 }
                 info.Item.CreateLink(info, inMenu, list);
             }
-            target.AddRange(list.ToArray());
+            // A ToolStrip lays right-aligned items out from the right edge, so they go in reversed
+            // to show in their link order.
+            var left = list.Where(i => i.Alignment != ToolStripItemAlignment.Right).ToList();
+            var right = list.Where(i => i.Alignment == ToolStripItemAlignment.Right).Reverse().ToList();
+            target.AddRange(left.Concat(right).ToArray());
         }
 
         // ----- layout file -----
@@ -841,8 +813,6 @@ namespace DevExpress.XtraBars
             }
             if (form != null) Build();
         }
-
-        public BarItemLink GetLinkByItemName(string name) => Items[name]?.shownLinks.FirstOrDefault();
 
         protected override void Dispose(bool disposing)
         {
@@ -924,27 +894,6 @@ namespace DevExpress.XtraBars
     public class BarPropertiesDocking
     {
         public DevExpress.XtraBars.Docking2010.Views.DockingViewStyle ViewStyle { get; set; }
-    }
-
-    /// <summary>A context menu of bar item links.</summary>
-    [ToolboxItem(false)]
-    public class PopupMenu : Component
-    {
-        public PopupMenu() { }
-        public PopupMenu(IContainer container) { container?.Add(this); }
-        public PopupMenu(BarManager manager) { Manager = manager; }
-        public BarManager Manager { get; set; }
-        public LinksInfo LinksPersistInfo { get; } = new LinksInfo();
-        public BarItemLink AddItem(BarItem item) { var i = new LinkPersistInfo(item); LinksPersistInfo.Add(i); return new BarItemLink(item, i); }
-        public void AddItems(BarItem[] items) { foreach (var i in items) AddItem(i); }
-        public void ShowPopup(Point screenPoint)
-        {
-            var menu = new ContextMenuStrip();
-            BarManager.FillItems(menu.Items, LinksPersistInfo, true);
-            foreach (var i in LinksPersistInfo) i.Item?.Sync();
-            menu.Closed += (s, e) => menu.BeginInvoke(new Action(menu.Dispose));
-            menu.Show(screenPoint);
-        }
     }
 }
 

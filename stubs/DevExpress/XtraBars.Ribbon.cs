@@ -17,7 +17,6 @@ namespace DevExpress.XtraBars.Ribbon
     public enum RibbonQuickAccessToolbarLocation { Default, Above, Below, Hidden }
     public enum ReduceOperationBehavior { Single, UntilAvailable }
     public enum ReduceOperationType { LargeButtons, SmallButtonsWithText, ButtonGroups, Gallery, CollapseGroup, CollapseItem }
-    public enum RibbonControlStyle { Default, Office2007, Office2010, Office2013, MacOffice, Office2019, Office2016 }
 
     public class ReduceOperation
     {
@@ -65,11 +64,8 @@ namespace DevExpress.XtraBars.Ribbon
         public object Tag { get; set; }
         public RibbonLinks ItemLinks { get; } = new RibbonLinks();
         public DefaultBoolean CaptionButtonVisible { get; set; } = DefaultBoolean.Default;
-        public bool ShowCaptionButton { get; set; }
         public bool AllowTextClipping { get; set; } = true;
         public RibbonImageOptions ImageOptions { get; } = new RibbonImageOptions();
-        public event EventHandler CaptionButtonClick;
-        internal void RaiseCaptionButtonClick() => CaptionButtonClick?.Invoke(this, EventArgs.Empty);
     }
 
     public class RibbonPageGroupCollection : List<RibbonPageGroup>
@@ -159,7 +155,7 @@ namespace DevExpress.XtraBars.Ribbon
             PageCategories = new RibbonPageCategoryCollection(this);
             Items = new BarItems(this);
             Dock = DockStyle.Top;
-            Height = 133;
+            Height = 150;
             Controls.Add(tabs);
             ExpandCollapseItem = new BarButtonItem { Name = "ExpandCollapseItem", Caption = "Expand/Collapse" };
             ExpandCollapseItem.ItemClick += (s, e) => Minimized = !Minimized;
@@ -176,20 +172,13 @@ namespace DevExpress.XtraBars.Ribbon
         public int OptionsMenuMinWidth { get; set; }
         public bool ShowQatLocationSelector { get; set; } = true;
         public RibbonQuickAccessToolbarLocation ToolbarLocation { get; set; }
-        public RibbonControlStyle RibbonStyle { get; set; }
-        public bool ShowApplicationButton { get; set; }
-        public bool ShowPageHeadersMode { get; set; }
-        public object Images { get; set; }
-        public object LargeImages { get; set; }
-        public RibbonStatusBar StatusBar { get; set; }
-        public ToolTipController ToolTipController { get; set; }
-        public object ApplicationButtonDropDownControl { get; set; }
-        public bool Minimized
+        internal object Images => null;
+        internal bool Minimized
         {
             get => tabs.Height <= tabs.ItemSize.Height + 4;
-            set { Height = value ? tabs.ItemSize.Height + 8 : 133; }
+            set { Height = value ? tabs.ItemSize.Height + 8 : 150; }
         }
-        public RibbonPage SelectedPage
+        internal RibbonPage SelectedPage
         {
             get => tabs.SelectedTab?.Tag as RibbonPage;
             set { foreach (TabPage tp in tabs.TabPages) if (tp.Tag == value) tabs.SelectedTab = tp; }
@@ -200,7 +189,6 @@ namespace DevExpress.XtraBars.Ribbon
 
         public void BeginInit() { initCount++; }
         public void EndInit() { if (initCount > 0) initCount--; if (initCount == 0) Build(); }
-        public void ForceInitialize() => Build();
 
         internal void RebuildLater()
         {
@@ -232,15 +220,26 @@ namespace DevExpress.XtraBars.Ribbon
                 foreach (var group in page.Groups)
                 {
                     if (!group.Visible) continue;
-                    var box = new Panel { AutoSize = true, AutoSizeMode = AutoSizeMode.GrowAndShrink, Margin = new Padding(2, 2, 6, 2), BorderStyle = BorderStyle.FixedSingle };
-                    var strip = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.Top, LayoutStyle = ToolStripLayoutStyle.Flow, AutoSize = true, ShowItemToolTips = true };
-                    if (font != null) strip.Font = font;
+                    // a group: its links in up to three rows (one ToolStrip each), its caption under them
                     foreach (var info in group.ItemLinks) if (info.Item != null) { info.Item.Ribbon = this; if (info.Item is BarLinkContainerItem c) foreach (var s in c.LinksPersistInfo) if (s.Item != null) s.Item.Ribbon = this; }
-                    BarManager.FillItems(strip.Items, group.ItemLinks, false);
-                    strip.MaximumSize = new Size(420, 0);
-                    var caption = new Label { Text = group.Text, Dock = DockStyle.Bottom, TextAlign = ContentAlignment.MiddleCenter, AutoSize = false, Height = 18, ForeColor = SystemColors.GrayText };
+                    var all = new ToolStrip();
+                    BarManager.FillItems(all.Items, group.ItemLinks, false);
+                    var items = all.Items.Cast<ToolStripItem>().ToList();
+                    all.Items.Clear();
+                    all.Dispose();
+                    int perRow = Math.Max(1, (items.Count + 2) / 3);
+                    var box = new FlowLayoutPanel { FlowDirection = FlowDirection.TopDown, WrapContents = false, AutoSize = true, AutoSizeMode = AutoSizeMode.GrowAndShrink, Margin = new Padding(2, 2, 6, 2), BorderStyle = BorderStyle.FixedSingle };
+                    for (int r = 0; r * perRow < items.Count && r < 3; r++)
+                    {
+                        var row = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, ShowItemToolTips = true, CanOverflow = false, Margin = Padding.Empty, BackColor = Color.Transparent };
+                        if (font != null) row.Font = font;
+                        var part = items.Skip(r * perRow).Take(r == 2 ? items.Count : perRow).Where((it, i) => !(i == 0 && it is ToolStripSeparator)).ToArray();
+                        row.Items.AddRange(part);
+                        box.Controls.Add(row);
+                    }
+                    foreach (var info in group.ItemLinks) info.Item?.Sync();
+                    var caption = new Label { Text = group.Text, AutoSize = true, Margin = new Padding(4, 2, 4, 2), ForeColor = SystemColors.GrayText };
                     if (Controller?.AppearancesRibbon.PageGroupCaption.HasFont == true) caption.Font = Controller.AppearancesRibbon.PageGroupCaption.Font;
-                    box.Controls.Add(strip);
                     box.Controls.Add(caption);
                     flow.Controls.Add(box);
                 }
@@ -251,22 +250,6 @@ namespace DevExpress.XtraBars.Ribbon
             if (selected != null) SelectedPage = selected;
             foreach (var item in Items) item.Sync();
             foreach (var page in AllPages()) foreach (var g in page.Groups) foreach (var i in g.ItemLinks) i.Item?.Sync();
-        }
-    }
-
-    /// <summary>The status bar of a ribbon form: a ToolStrip of item links at the bottom.</summary>
-    public class RibbonStatusBar : Control
-    {
-        readonly ToolStrip strip = new ToolStrip { Dock = DockStyle.Fill, GripStyle = ToolStripGripStyle.Hidden };
-        public RibbonStatusBar() { Dock = DockStyle.Bottom; Height = 26; Controls.Add(strip); ItemLinks.Changed = Build; }
-        public RibbonControl Ribbon { get; set; }
-        public RibbonLinks ItemLinks { get; } = new RibbonLinks();
-        void Build()
-        {
-            strip.Items.Clear();
-            foreach (var i in ItemLinks) if (i.Item != null) i.Item.Ribbon = Ribbon;
-            BarManager.FillItems(strip.Items, ItemLinks, false);
-            foreach (var i in ItemLinks) i.Item?.Sync();
         }
     }
 
@@ -292,7 +275,6 @@ namespace DevExpress.XtraBars.Ribbon
         internal GalleryItem Owner;
         Image image;
         public Image Image { get => image; set { image = value; Owner?.Changed(); } }
-        public Image HoverImage { get; set; }
         public int ImageIndex { get; set; } = -1;
     }
 
@@ -302,25 +284,22 @@ namespace DevExpress.XtraBars.Ribbon
         bool isChecked, visible = true, enabled = true;
         public GalleryItem() { ImageOptions = new GalleryItemImageOptions { Owner = this }; }
         public GalleryItem(Image image, string caption, string description) : this() { ImageOptions.Image = image; this.caption = caption ?? ""; this.description = description ?? ""; }
-        public GalleryItem(Image image, Image hoverImage, string caption, string description) : this(image, caption, description) { ImageOptions.HoverImage = hoverImage; }
         /// <summary>A copy of another item.</summary>
         public GalleryItem(GalleryItem source) : this()
         {
             if (source == null) return;
-            ImageOptions.Image = source.ImageOptions.Image; ImageOptions.HoverImage = source.ImageOptions.HoverImage;
+            ImageOptions.Image = source.ImageOptions.Image;
             caption = source.caption; description = source.description; Tag = source.Tag; Hint = source.Hint;
-            isChecked = source.isChecked; visible = source.visible; enabled = source.enabled; Value = source.Value;
+            isChecked = source.isChecked; visible = source.visible; enabled = source.enabled;
         }
         internal GalleryItemGroup Group;
-        public GalleryItemGroup GalleryGroup => Group;
-        public BaseGallery Gallery => Group?.Gallery;
+        internal BaseGallery Gallery => Group?.Gallery;
         public GalleryItemImageOptions ImageOptions { get; }
         public Image Image { get => ImageOptions.Image; set => ImageOptions.Image = value; }
         public string Caption { get => caption; set { caption = value ?? ""; Changed(); } }
         public string Description { get => description; set { description = value ?? ""; Changed(); } }
         public string Hint { get; set; }
         public object Tag { get; set; }
-        public object Value { get; set; }
         public bool Visible { get => visible; set { visible = value; Group?.Gallery?.Refresh(); } }
         public bool Enabled { get => enabled; set { enabled = value; Changed(); } }
         public bool Checked
@@ -369,7 +348,6 @@ namespace DevExpress.XtraBars.Ribbon
         public bool Visible { get => visible; set { visible = value; Gallery?.Refresh(); } }
         public object Tag { get; set; }
         public GalleryItemCollection Items { get; }
-        public List<GalleryItem> GetCheckedItems() => Items.Where(i => i.Checked).ToList();
     }
 
     public class GalleryItemGroupCollection : IEnumerable<GalleryItemGroup>
@@ -401,18 +379,11 @@ namespace DevExpress.XtraBars.Ribbon
         public bool ShowItemText { get; set; }
         public int ColumnCount { get; set; }
         public int RowCount { get; set; }
-        public bool AllowHoverImages { get; set; }
         public BarItemAppearances ItemCaptionAppearance { get; } = new BarItemAppearances();
         public BarItemAppearances Appearance { get; } = new BarItemAppearances();
 
         public event GalleryItemClickEventHandler ItemClick;
-        public event GalleryItemClickEventHandler ItemDoubleClick;
         public event GalleryItemEventHandler ItemCheckedChanged;
-
-        public List<GalleryItem> GetCheckedItems() => Groups.SelectMany(g => g.Items).Where(i => i.Checked).ToList();
-        public GalleryItem GetCheckedItem() => GetCheckedItems().FirstOrDefault();
-        public List<GalleryItem> GetAllItems() => Groups.SelectMany(g => g.Items).ToList();
-        public void SetItemCheck(GalleryItem item, bool check) { item.Checked = check; }
 
         internal void Refresh() => RefreshView?.Invoke();
         internal void Invalidate(GalleryItem item) => InvalidateItem?.Invoke(item);
@@ -447,7 +418,6 @@ namespace DevExpress.XtraBars.Ribbon
             }
             ItemClick?.Invoke(EventSender ?? this, new GalleryItemClickEventArgs(item, this));
         }
-        internal void UserDoubleClick(GalleryItem item) => ItemDoubleClick?.Invoke(EventSender ?? this, new GalleryItemClickEventArgs(item, this));
     }
 
     public class GalleryControlGallery : BaseGallery { }
@@ -519,7 +489,6 @@ namespace DevExpress.XtraBars.Ribbon
             protected override void OnMouseEnter(EventArgs e) { base.OnMouseEnter(e); hot = true; Invalidate(); }
             protected override void OnMouseLeave(EventArgs e) { base.OnMouseLeave(e); hot = false; Invalidate(); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); if (e.Button == MouseButtons.Left) owner.Gallery.UserClick(item); }
-            protected override void OnMouseDoubleClick(MouseEventArgs e) { base.OnMouseDoubleClick(e); owner.Gallery.UserDoubleClick(item); }
             protected override void OnPaint(PaintEventArgs e)
             {
                 var g = e.Graphics;
@@ -563,13 +532,7 @@ namespace DevExpress.XtraBars
     public class RibbonGalleryBarItem : BarItem
     {
         public RibbonGalleryBarItem() { Gallery = new InRibbonGallery { EventSender = this }; }
-        public RibbonGalleryBarItem(BarManager manager) : this() { manager?.Items.Add(this); }
         public InRibbonGallery Gallery { get; }
-        public event GalleryItemClickEventHandler GalleryItemClick
-        {
-            add => Gallery.ItemClick += value;
-            remove => Gallery.ItemClick -= value;
-        }
         internal override ToolStripItem CreateToolItem(bool inMenu, BarItemLink link)
         {
             ToolStripDropDownItem ti = inMenu ? new ToolStripMenuItem() : (ToolStripDropDownItem)new ToolStripDropDownButton();
@@ -602,7 +565,6 @@ namespace DevExpress.XtraBars.Navigation
     {
         public NavigationPageBase() { Dock = DockStyle.Fill; }
         public string Caption { get; set; } = "";
-        public object PageText { get; set; }
         public DevExpress.XtraBars.Ribbon.RibbonImageOptions ImageOptions { get; } = new DevExpress.XtraBars.Ribbon.RibbonImageOptions();
     }
 
@@ -614,22 +576,17 @@ namespace DevExpress.XtraBars.Navigation
         NavigationPageBase selected;
         public NavigationFrame() { Pages = new NavigationPageCollection(this); }
         public NavigationPageCollection Pages { get; }
-        public bool AllowTransitionAnimation { get; set; }
         public NavigationPageBase SelectedPage
         {
             get => selected;
             set
             {
                 if (selected == value) return;
-                var old = selected;
                 selected = value;
                 foreach (var p in Pages) p.Visible = p == value;
                 value?.BringToFront();
-                SelectedPageChanged?.Invoke(this, new SelectedPageChangedEventArgs(old, value));
             }
         }
-        public int SelectedPageIndex { get => selected == null ? -1 : Pages.IndexOf(selected); set => SelectedPage = value >= 0 && value < Pages.Count ? Pages[value] : null; }
-        public event SelectedPageChangedEventHandler SelectedPageChanged;
         public void BeginInit() { }
         public void EndInit() { if (selected == null && Pages.Count > 0) SelectedPage = Pages[0]; }
     }
@@ -645,13 +602,5 @@ namespace DevExpress.XtraBars.Navigation
             p.Visible = frame.SelectedPage == p || (frame.SelectedPage == null && Count == 1);
         }
         public new void AddRange(IEnumerable<NavigationPageBase> pages) { foreach (var p in pages) Add(p); }
-    }
-
-    public delegate void SelectedPageChangedEventHandler(object sender, SelectedPageChangedEventArgs e);
-    public class SelectedPageChangedEventArgs : EventArgs
-    {
-        public SelectedPageChangedEventArgs(NavigationPageBase oldPage, NavigationPageBase page) { OldPage = oldPage; Page = page; }
-        public NavigationPageBase OldPage { get; }
-        public NavigationPageBase Page { get; }
     }
 }

@@ -61,8 +61,8 @@ namespace DevExpress.XtraEditors
         {
             properties = CreateRepositoryItem();
             properties.PropertiesChanged += OnRepositoryChanged;
-            SetStyle(ControlStyles.Selectable, true);
-            TabStop = true;
+            // the hosted control takes the focus and the tab stops; the editor itself is not selectable
+            SetStyle(ControlStyles.Selectable, false);
         }
 
         protected virtual RepositoryItem CreateRepositoryItem() => new RepositoryItem();
@@ -75,6 +75,7 @@ namespace DevExpress.XtraEditors
         protected internal void SetRepositoryItem(RepositoryItem item)
         {
             if (item == null || item == properties) return;
+            if (!properties.GetType().IsInstanceOfType(item)) { properties.Assign(item); return; }
             properties.PropertiesChanged -= OnRepositoryChanged;
             properties = item;
             properties.PropertiesChanged += OnRepositoryChanged;
@@ -129,6 +130,7 @@ namespace DevExpress.XtraEditors
             c.PreviewKeyDown += (s, e) => OnPreviewKeyDown(e);
             c.GotFocus += (s, e) => base.OnGotFocus(e);
             c.LostFocus += (s, e) => base.OnLostFocus(e);
+            c.TabStop = TabStop;
             Controls.Add(c);
             c.BringToFront();
             ApplyToolTip();
@@ -140,6 +142,15 @@ namespace DevExpress.XtraEditors
             var p = PointToClient(inner.PointToScreen(e.Location));
             return new MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta);
         }
+
+        protected override void OnTabStopChanged(EventArgs e)
+        {
+            base.OnTabStopChanged(e);
+            if (inner != null) inner.TabStop = TabStop;
+        }
+        /// <summary>Gives the focus to the hosted control.</summary>
+        public new bool Focus() => inner != null && inner.CanFocus ? inner.Focus() : base.Focus();
+        public new void Select() { if (inner != null) inner.Select(); else base.Select(); }
 
         protected override void OnGotFocus(EventArgs e)
         {
@@ -321,24 +332,6 @@ namespace DevExpress.XtraEditors
         public void Undo() => textBox?.Undo();
         public bool CanUndo => textBox?.CanUndo ?? false;
         public int MaxLength { get => Properties.MaxLength; set => Properties.MaxLength = value; }
-    }
-
-    /// <summary>A multi-line text editor.</summary>
-    public class MemoEdit : TextEdit
-    {
-        protected override Control CreateHostedControl() => new TextBox { Multiline = true, ScrollBars = ScrollBars.Vertical, AcceptsReturn = true, BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemMemoEdit();
-        public new RepositoryItemMemoEdit Properties => (RepositoryItemMemoEdit)base.Properties;
-        public string[] Lines { get => textBox.Lines; set => EditValue = string.Join(Environment.NewLine, value ?? new string[0]); }
-        protected override void OnPropertiesChanged()
-        {
-            if (Properties.IsLoading) return;
-            textBox.ScrollBars = Properties.ScrollBars;
-            textBox.WordWrap = Properties.WordWrap;
-            textBox.AcceptsReturn = Properties.AcceptsReturn;
-            textBox.AcceptsTab = Properties.AcceptsTab;
-            base.OnPropertiesChanged();
-        }
     }
 
     /// <summary>A text editor with buttons (EditorButtons) beside the text; a click raises ButtonClick.</summary>

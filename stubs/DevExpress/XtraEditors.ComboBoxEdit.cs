@@ -251,11 +251,4 @@ namespace DevExpress.XtraEditors
         protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemFontEdit();
         public new RepositoryItemFontEdit Properties => (RepositoryItemFontEdit)base.Properties;
     }
-
-    /// <summary>A combo box that remembers the texts entered.</summary>
-    public class MRUEdit : ComboBoxEdit
-    {
-        protected override RepositoryItem CreateRepositoryItem() => new RepositoryItemMRUEdit();
-        public new RepositoryItemMRUEdit Properties => (RepositoryItemMRUEdit)base.Properties;
-    }
 }

@@ -150,7 +150,8 @@ namespace DevExpress.XtraEditors
             base.OnPaint(e);
             if (!ShowCaption) return;
             var bar = new Rectangle(0, 0, ClientSize.Width, CaptionHeight);
-            using (var b = new SolidBrush(AppearanceCaption.HasBackColor ? AppearanceCaption.BackColor : ControlPaint.Dark(BackColor.A == 0 ? SystemColors.Control : BackColor, 0.05f)))
+            var baseColor = BackColor.A == 0 ? SystemColors.Control : BackColor;
+            using (var b = new SolidBrush(AppearanceCaption.HasBackColor ? AppearanceCaption.BackColor : Color.FromArgb(baseColor.R * 9 / 10, baseColor.G * 9 / 10, baseColor.B * 9 / 10)))
                 e.Graphics.FillRectangle(b, bar);
             int x = 4;
             if (CaptionImageOptions.Image != null)
@@ -197,7 +198,6 @@ namespace DevExpress.XtraEditors
         public LabelControlImageOptions ImageOptions { get; } = new LabelControlImageOptions();
         public DefaultBoolean AllowHtmlString { get; set; }
         public bool LineVisible { get; set; }
-        public LabelLineOrientation LineOrientation { get; set; }
         public new BorderStyles BorderStyle { get; set; }
         public string ToolTip { get; set; } = "";
         public ToolTipController ToolTipController { get; set; }
@@ -298,7 +298,23 @@ namespace DevExpress.XtraEditors
         public AppearanceObject AppearancePressed { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
         public SimpleButtonImageOptions ImageOptions { get; } = new SimpleButtonImageOptions();
-        public BorderStyles ButtonStyle { get; set; }
+        BorderStyles buttonStyle;
+        /// <summary>Flat styles draw a thin border (NoBorder none); Default and Style3D the raised button.</summary>
+        public BorderStyles ButtonStyle
+        {
+            get => buttonStyle;
+            set
+            {
+                buttonStyle = value;
+                bool flat = value != BorderStyles.Default && value != BorderStyles.Style3D;
+                FlatStyle = flat ? FlatStyle.Flat : FlatStyle.Standard;
+                if (flat)
+                {
+                    FlatAppearance.BorderColor = SystemColors.ControlDark;
+                    FlatAppearance.BorderSize = value == BorderStyles.NoBorder ? 0 : 1;
+                }
+            }
+        }
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
         public bool AllowHtmlDraw { get; set; }
         public DefaultBoolean AllowGlyphSkinning { get; set; }
@@ -429,13 +445,5 @@ namespace DevExpress.XtraEditors
         protected override FileDialog Dialog => dlg;
         public bool OverwritePrompt { get => dlg.OverwritePrompt; set => dlg.OverwritePrompt = value; }
         public bool CreatePrompt { get => dlg.CreatePrompt; set => dlg.CreatePrompt = value; }
-    }
-    public class XtraOpenFileDialog : XtraFileDialogBase
-    {
-        readonly OpenFileDialog dlg = new OpenFileDialog();
-        public XtraOpenFileDialog() { }
-        public XtraOpenFileDialog(IContainer container) { container?.Add(this); }
-        protected override FileDialog Dialog => dlg;
-        public bool Multiselect { get => dlg.Multiselect; set => dlg.Multiselect = value; }
     }
 }

@@ -8,8 +8,6 @@ namespace DevExpress.XtraEditors
 {
     public enum ImageLocation { Default = 0, TopLeft, TopCenter, TopRight, MiddleLeft, MiddleCenter, MiddleRight, BottomLeft, BottomCenter, BottomRight, AboveText, BelowText, LeftOfText, RightOfText }
     public enum LabelAutoSizeMode { Default = 0, None = 1, Horizontal = 2, Vertical = 3 }
-    public enum LabelLineOrientation { Default = 0, Horizontal, Vertical }
-    public enum HyperlinkTrackingMode { None = 0, Click, DoubleClick }
 
     internal static class ImageLocationHelper
     {

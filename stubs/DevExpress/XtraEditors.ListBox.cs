@@ -55,8 +55,10 @@ namespace DevExpress.XtraEditors
     }
 
     /// <summary>A list box drawn with Appearance (font, colours) and AppearanceSelected for the selection.</summary>
-    public class BaseListBoxControl : ListBox
+    public class BaseListBoxControl : ListBox, ISupportInitialize
     {
+        public void BeginInit() => BeginUpdate();
+        public void EndInit() => EndUpdate();
         DevExpress.Data.ColumnSortOrder sortOrder;
         public BaseListBoxControl()
         {
@@ -152,6 +154,7 @@ namespace DevExpress.XtraEditors
         }
         protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); UpdateItemHeight(); }
         protected virtual int ImageHeight => 0;
+        protected virtual int ImageWidth => 0;
         internal void UpdateItemHeight()
         {
             int h = Math.Max(Font.Height + 2, ImageHeight + 2);
@@ -177,6 +180,7 @@ namespace DevExpress.XtraEditors
                 e.Graphics.DrawImage(img, new Rectangle(x, e.Bounds.Y + (e.Bounds.Height - h) / 2, w, h));
                 x += w + 4;
             }
+            else if (ImageHeight > 0) x += ImageWidth + 4;
             TextRenderer.DrawText(e.Graphics, Convert.ToString(base.Items[e.Index]), font, new Rectangle(x, e.Bounds.Y, e.Bounds.Right - x, e.Bounds.Height), fore,
                 TextFormatFlags.VerticalCenter | TextFormatFlags.Left | TextFormatFlags.EndEllipsis | TextFormatFlags.NoPrefix);
             if ((e.State & DrawItemState.Focus) != 0) e.DrawFocusRectangle();
@@ -221,6 +225,7 @@ namespace DevExpress.XtraEditors
                 return s.Height;
             }
         }
+        protected override int ImageWidth => ImageCollection.GetImageListSize(imageList).Width;
         protected override Image GetItemImage(int index)
         {
             var item = InnerItems[index] as ImageListBoxItem;
@@ -228,5 +233,4 @@ namespace DevExpress.XtraEditors
             return item.Image ?? ImageCollection.GetImageListImage(imageList, item.ImageIndex);
         }
     }
-    public class CheckedListBoxControl : ListBoxControl { }
 }

@@ -8,7 +8,6 @@ using System.Text.RegularExpressions;
 namespace DevExpress.XtraEditors.Mask
 {
     public enum MaskType { None = 0, DateTime, DateTimeAdvancingCaret, Numeric, RegEx, Regular, Simple, Custom, TimeSpan, TimeSpanAdvancingCaret, DateOnly, TimeOnly }
-    public enum AutoCompleteType { Default = 0, None, Strong, Optimistic }
 
     /// <summary>The input mask of a text editor; IsAcceptable says whether a text may stand in the box.</summary>
     public class MaskProperties
@@ -21,7 +20,6 @@ namespace DevExpress.XtraEditors.Mask
         public bool ShowPlaceHolders { get; set; } = true;
         public char PlaceHolder { get; set; } = '_';
         public bool BeepOnError { get; set; }
-        public AutoCompleteType AutoComplete { get; set; }
         public CultureInfo Culture { get; set; }
 
         public void Assign(MaskProperties m)
@@ -79,5 +77,4 @@ namespace DevExpress.Data.Mask
     public abstract class MaskManager { }
     public class NumericMaskManager : MaskManager { }
     public class RegExpMaskManager : MaskManager { }
-    public class DateTimeMaskManager : MaskManager { }
 }

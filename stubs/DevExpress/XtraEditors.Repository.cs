@@ -93,7 +93,7 @@ namespace DevExpress.XtraEditors.Repository
             edit.SetRepositoryItem(this);
             return edit;
         }
-        protected virtual BaseEdit CreateEditorInstance() => new TextEdit();
+        protected virtual BaseEdit CreateEditorInstance() => new BaseEdit();
 
         public virtual void Assign(RepositoryItem item)
         {
@@ -263,8 +263,6 @@ namespace DevExpress.XtraEditors.Repository
         protected override BaseEdit CreateEditorInstance() => new FontEdit();
     }
 
-    public class RepositoryItemMRUEdit : RepositoryItemComboBox { }
-
     public class RepositoryItemBaseSpinEdit : RepositoryItemButtonEdit
     {
         SpinStyles spinStyle;
@@ -384,22 +382,6 @@ namespace DevExpress.XtraEditors.Repository
         protected override BaseEdit CreateEditorInstance() => new PictureEdit();
     }
 
-    public class RepositoryItemMemoEdit : RepositoryItemTextEdit
-    {
-        public ScrollBars ScrollBars { get; set; } = ScrollBars.Vertical;
-        public bool WordWrap { get; set; } = true;
-        public bool AcceptsReturn { get; set; } = true;
-        public bool AcceptsTab { get; set; }
-        public override string EditorTypeName => "MemoEdit";
-        protected override BaseEdit CreateEditorInstance() => new MemoEdit();
-    }
-
-    public class RepositoryItemHyperLinkEdit : RepositoryItemButtonEdit
-    {
-        public string Caption { get; set; } = "";
-        public override string EditorTypeName => "HyperLinkEdit";
-    }
-
     public class RepositoryItemProgressBar : RepositoryItem
     {
         int minimum, maximum = 100, step = 10;
@@ -410,16 +392,6 @@ namespace DevExpress.XtraEditors.Repository
         public bool ShowTitle { get; set; }
         public override string EditorTypeName => "ProgressBarControl";
         protected override BaseEdit CreateEditorInstance() => new ProgressBarControl();
-    }
-    public class RepositoryItemMarqueeProgressBar : RepositoryItemProgressBar { }
-
-    public class RepositoryItemTrackBar : RepositoryItem
-    {
-        public int Minimum { get; set; }
-        public int Maximum { get; set; } = 10;
-        public int SmallChange { get; set; } = 1;
-        public int LargeChange { get; set; } = 5;
-        public override string EditorTypeName => "TrackBarControl";
     }
 
     /// <summary>Settings of a search box (a text box with search and clear buttons).</summary>
@@ -445,12 +417,5 @@ namespace DevExpress.XtraEditors.Repository
         public void Remove(RepositoryItem item) { if (List.Contains(item)) List.Remove(item); }
         public bool Contains(RepositoryItem item) => List.Contains(item);
         public int IndexOf(RepositoryItem item) => List.IndexOf(item);
-    }
-
-    public class PersistentRepository : Component
-    {
-        public PersistentRepository() { }
-        public PersistentRepository(IContainer container) { container?.Add(this); }
-        public RepositoryItemCollection Items { get; } = new RepositoryItemCollection();
     }
 }

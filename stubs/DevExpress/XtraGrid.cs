@@ -90,7 +90,7 @@ namespace DevExpress.XtraGrid
         public void ExportToPdf(string filePath) { (mainView as ColumnView)?.ExportToPdf(filePath); }
         public void ExportToDocx(string filePath) { (mainView as ColumnView)?.ExportToDocx(filePath); }
         public void ExportToCsv(string filePath) { (mainView as ColumnView)?.ExportToCsv(filePath); }
-        public void ShowPrintPreview() { using (var pd = ((DevExpress.XtraPrinting.IPrintable)this).CreatePrintDocument()) using (var dlg = new PrintPreviewDialog { Document = pd }) dlg.ShowDialog(FindForm()); }
+        public void ShowPrintPreview() { using (var ps = new DevExpress.XtraPrinting.PrintingSystem()) new DevExpress.XtraPrinting.PrintableComponentLink(ps) { Component = this }.ShowPreviewDialog(FindForm()); }
         public void Print() { using (var pd = ((DevExpress.XtraPrinting.IPrintable)this).CreatePrintDocument()) pd.Print(); }
         System.Drawing.Printing.PrintDocument DevExpress.XtraPrinting.IPrintable.CreatePrintDocument()
         {
@@ -168,7 +168,7 @@ namespace DevExpress.XtraGrid.Views.Base
                     if (v.Length > 0 && !System.Text.RegularExpressions.Regex.IsMatch(v, "^(?:" + te.Mask.EditMask + ")$")) e.Cancel = true;
                 }
             };
-            G.CellValueChanged += (s, e) => { if (e.RowIndex >= 0) CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(e.RowIndex, ColumnOf(e.ColumnIndex), G.Rows[e.RowIndex].Cells[e.ColumnIndex].Value)); };
+            G.CellValueChanged += (s, e) => { if (e.RowIndex >= 0) CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(HandleOfGridRow(e.RowIndex), ColumnOf(e.ColumnIndex), G.Rows[e.RowIndex].Cells[e.ColumnIndex].Value)); };
             G.CurrentCellChanged += (s, e) => { int r = FocusedRowHandle; if (r != lastFocused) { int prev = lastFocused; lastFocused = r; FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, r)); } };
             G.CellFormatting += (s, e) => FormatCell(e);
             G.DataBindingComplete += (s, e) => Sync();
@@ -186,7 +186,7 @@ namespace DevExpress.XtraGrid.Views.Base
             if (G == null) return;
             foreach (DataGridViewColumn dc in G.Columns)
             {
-                var gc = columnList.FirstOrDefault(c => c.Col == dc) ?? columnList.FirstOrDefault(c => c.Col == null && string.Equals(c.FieldName, dc.DataPropertyName, StringComparison.OrdinalIgnoreCase));
+                var gc = columnList.FirstOrDefault(c => c.Col == dc) ?? columnList.FirstOrDefault(c => (c.Col == null || c.Col.DataGridView != G || !G.Columns.Contains(c.Col)) && string.Equals(c.FieldName, dc.DataPropertyName, StringComparison.OrdinalIgnoreCase));
                 if (gc == null) { gc = new GridColumn { FieldName = dc.DataPropertyName, Name = "col" + dc.DataPropertyName }; gc.View = this; columnList.Add(gc); }
                 gc.Bind(dc);
             }
@@ -211,17 +211,30 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var dv = DV; if (dv == null) return null;
             if (rowHandle == GridControl.NewItemRowHandle) return pendingNew;
-            if (G != null && rowHandle >= 0 && rowHandle < G.Rows.Count) return G.Rows[rowHandle].DataBoundItem as DataRowView;
             return rowHandle >= 0 && rowHandle < dv.Count ? dv[rowHandle] : null;
         }
         DataRowView pendingNew;
 
-        public int RowCount => G?.Rows.Count ?? DV?.Count ?? 0;
+        /// <summary>Row handles are the rows' indexes in the bound view (the order shown).</summary>
+        public int RowCount => DV?.Count ?? 0;
         public int DataRowCount => RowCount;
+        internal int HandleOfGridRow(int gridRow)
+        {
+            var dv = DV; if (dv == null || G == null || gridRow < 0 || gridRow >= G.Rows.Count) return GridControl.InvalidRowHandle;
+            var row = (G.Rows[gridRow].DataBoundItem as DataRowView)?.Row; if (row == null) return GridControl.InvalidRowHandle;
+            for (int i = 0; i < dv.Count; i++) if (dv[i].Row == row) return i;
+            return GridControl.InvalidRowHandle;
+        }
+        int GridRowOfHandle(int handle)
+        {
+            var r = RowView(handle)?.Row; if (r == null || G == null) return -1;
+            for (int i = 0; i < G.Rows.Count; i++) if ((G.Rows[i].DataBoundItem as DataRowView)?.Row == r) return i;
+            return -1;
+        }
         public int FocusedRowHandle
         {
-            get => G?.CurrentCell != null ? G.CurrentCell.RowIndex : (RowCount > 0 ? 0 : GridControl.InvalidRowHandle);
-            set { if (G == null || value < 0 || value >= G.Rows.Count) return; int c = G.CurrentCell?.ColumnIndex ?? FirstVisibleColumn(); if (c >= 0) G.CurrentCell = G.Rows[value].Cells[c]; }
+            get => G?.CurrentCell != null ? HandleOfGridRow(G.CurrentCell.RowIndex) : (RowCount > 0 ? 0 : GridControl.InvalidRowHandle);
+            set { int gr = GridRowOfHandle(value); if (gr < 0) return; int c = G.CurrentCell?.ColumnIndex ?? FirstVisibleColumn(); if (c < 0 || !G.Columns[c].Visible) c = FirstVisibleColumn(); if (c >= 0) G.CurrentCell = G.Rows[gr].Cells[c]; }
         }
         public GridColumn FocusedColumn { get => ColumnOf(G?.CurrentCell?.ColumnIndex ?? -1); set { if (value?.Col != null && G?.CurrentCell != null) G.CurrentCell = G.Rows[G.CurrentCell.RowIndex].Cells[value.Col.Index]; } }
         int FirstVisibleColumn() { if (G == null) return -1; foreach (DataGridViewColumn c in G.Columns) if (c.Visible) return c.Index; return -1; }
@@ -239,7 +252,7 @@ namespace DevExpress.XtraGrid.Views.Base
         {
             var r = RowView(rowHandle); if (r == null) return;
             r[fieldName] = value ?? DBNull.Value;
-            G?.InvalidateRow(Math.Max(0, rowHandle));
+            int gr = GridRowOfHandle(rowHandle); if (gr >= 0) G.InvalidateRow(gr);
         }
         public void SetRowCellValue(int rowHandle, GridColumn column, object value) { SetRowCellValue(rowHandle, column.FieldName, value); }
         public void SetFocusedRowCellValue(string fieldName, object value) { SetRowCellValue(FocusedRowHandle, fieldName, value); }
@@ -253,15 +266,17 @@ namespace DevExpress.XtraGrid.Views.Base
         /// <summary>Adds a row to the data, lets InitNewRow fill it, and focuses it.</summary>
         public void AddNewRow()
         {
-            var dv = DV; if (dv == null) return;
-            G?.EndEdit();
-            pendingNew = dv.AddNew();
-            int handle = dv.Count - 1;
-            InitNewRow?.Invoke(this, new InitNewRowEventArgs(handle));
-            try { pendingNew.EndEdit(); }
-            catch (Exception) { pendingNew.CancelEdit(); pendingNew = null; throw; }
-            var row = pendingNew.Row; pendingNew = null;
-            if (G != null) for (int i = 0; i < G.Rows.Count; i++) if ((G.Rows[i].DataBoundItem as DataRowView)?.Row == row) { FocusedRowHandle = i; break; }
+            var dv = DV; if (dv == null || G == null) return;
+            G.EndEdit();
+            if (G.BindingContext == null) G.BindingContext = new BindingContext();
+            var cm = G.BindingContext[G.DataSource] as CurrencyManager;
+            cm.AddNew();
+            pendingNew = cm.Current as DataRowView;
+            int handle = cm.Position;
+            try { InitNewRow?.Invoke(this, new InitNewRowEventArgs(handle)); cm.EndCurrentEdit(); cm.Refresh(); }
+            catch (Exception) { cm.CancelCurrentEdit(); pendingNew = null; throw; }
+            var row = pendingNew?.Row; pendingNew = null;
+            var dv2 = DV; for (int i = 0; i < dv2.Count; i++) if (dv2[i].Row == row) { FocusedRowHandle = i; break; }
         }
         public void DeleteRow(int rowHandle)
         {
@@ -393,7 +408,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             if (e.RowIndex < 0) return;
             var col = ColumnOf(e.ColumnIndex); if (col == null) return;
-            var ap = Style(e.RowIndex, col);
+            int h = HandleOfGridRow(e.RowIndex); if (h < 0) return;
+            var ap = Style(h, col);
             if (ap.HasForeColor) e.CellStyle.ForeColor = ap.ForeColor;
             if (ap.HasBackColor) e.CellStyle.BackColor = ap.BackColor;
             if (ap.HasFont) e.CellStyle.Font = ap.Font;
@@ -416,7 +432,7 @@ namespace DevExpress.XtraGrid.Columns
             OptionsColumn.Changed = Apply;
             AppearanceCell.Changed += (s, e) => Apply(); AppearanceHeader.Changed += (s, e) => Apply();
         }
-        internal void Bind(DataGridViewColumn c) { if (Col == c) { Apply(); return; } Col = c; if (string.IsNullOrEmpty(fieldName)) fieldName = c.DataPropertyName; Apply(); }
+        internal void Bind(DataGridViewColumn c) { if (Col == c) { Apply(); return; } Col = c; if (sort != DevExpress.Data.ColumnSortOrder.None) SortOrder = sort; if (string.IsNullOrEmpty(fieldName)) fieldName = c.DataPropertyName; Apply(); }
         void Apply()
         {
             if (Col == null) return;

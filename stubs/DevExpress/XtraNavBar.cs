@@ -30,12 +30,8 @@ namespace DevExpress.XtraNavBar
         public string Caption { get => caption; set { caption = value ?? ""; NavBar?.Relayout(); } }
         public bool Visible { get => visible; set { visible = value; NavBar?.Relayout(); } }
         public object Tag { get; set; }
-        public string Name { get; set; } = "";
-        public string Hint { get; set; }
         public int SmallImageIndex { get; set; } = -1;
         public int LargeImageIndex { get; set; } = -1;
-        public Image SmallImage { get; set; }
-        public Image LargeImage { get; set; }
         public override string ToString() => Caption;
     }
 
@@ -45,8 +41,6 @@ namespace DevExpress.XtraNavBar
         public NavBarItem() { }
         public NavBarItem(string caption) { Caption = caption; }
         public bool Enabled { get => enabled; set { enabled = value; NavBar?.Relayout(); } }
-        public event NavBarLinkEventHandler LinkClicked;
-        internal void RaiseLinkClicked(NavBarControl sender, NavBarLinkEventArgs e) => LinkClicked?.Invoke(sender, e);
     }
 
     public class NavBarItemLink
@@ -89,12 +83,7 @@ namespace DevExpress.XtraNavBar
         public NavBarGroup(string caption) : this() { Caption = caption; }
         public NavLinkCollection ItemLinks { get; }
         public bool Expanded { get => expanded; set { expanded = value; NavBar?.Relayout(); } }
-        public NavBarGroupStyle GroupStyle { get; set; }
-        public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
     }
-
-    public enum NavBarGroupStyle { Default, SmallIconsText, LargeIconsText, SmallIconsList, LargeIconsList, ControlContainer }
 
     public class NavGroupCollection : IEnumerable<NavBarGroup>
     {
@@ -140,9 +129,7 @@ namespace DevExpress.XtraNavBar
         public NavBarHitTest HitTest { get; internal set; }
         public NavBarGroup Group { get; internal set; }
         public NavBarItemLink Link { get; internal set; }
-        public Point HitPoint { get; internal set; }
-        public bool InGroupCaption => HitTest == NavBarHitTest.GroupCaption || HitTest == NavBarHitTest.GroupCaptionButton;
-        public bool InLink => HitTest == NavBarHitTest.Link || HitTest == NavBarHitTest.LinkCaption || HitTest == NavBarHitTest.LinkImage;
+        internal bool InGroupCaption => HitTest == NavBarHitTest.GroupCaption || HitTest == NavBarHitTest.GroupCaptionButton;
     }
 
     public class NavBarAppearances
@@ -151,18 +138,15 @@ namespace DevExpress.XtraNavBar
         public AppearanceObject GroupHeader { get; } = new AppearanceObject();
         public AppearanceObject GroupHeaderActive { get; } = new AppearanceObject();
         public AppearanceObject GroupHeaderHotTracked { get; } = new AppearanceObject();
-        public AppearanceObject GroupHeaderPressed { get; } = new AppearanceObject();
         public AppearanceObject Item { get; } = new AppearanceObject();
         public AppearanceObject ItemActive { get; } = new AppearanceObject();
         public AppearanceObject ItemHotTracked { get; } = new AppearanceObject();
         public AppearanceObject ItemPressed { get; } = new AppearanceObject();
-        public AppearanceObject ItemDisabled { get; } = new AppearanceObject();
     }
 
     public class NavPaneOptions
     {
         public int ExpandedWidth { get; set; }
-        public bool ShowExpandButton { get; set; } = true;
     }
 
     /// <summary>A side bar of collapsible groups, each listing item links; a click on a link raises LinkClicked.</summary>
@@ -188,15 +172,10 @@ namespace DevExpress.XtraNavBar
         public NavBarAppearances Appearance { get; } = new NavBarAppearances();
         public NavPaneOptions OptionsNavPane { get; } = new NavPaneOptions();
         public bool StoreDefaultPaintStyleName { get; set; }
-        public string PaintStyleName { get; set; }
-        public NavBarGroup ActiveGroup { get; set; }
-        public NavBarItemLink SelectedLink { get; set; }
+        NavBarItemLink selectedLink;
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel(null);
 
         public event NavBarLinkEventHandler LinkClicked;
-        public event NavBarLinkEventHandler LinkPressed;
-        public event NavBarGroupEventHandler GroupExpanded;
-        public event NavBarGroupEventHandler GroupCollapsed;
 
         public void BeginInit() { }
         public void EndInit() { Relayout(); }
@@ -257,7 +236,7 @@ namespace DevExpress.XtraNavBar
                     using (var b = new SolidBrush(SystemColors.ControlLight)) g.FillRectangle(b, rect);
                     g.DrawRectangle(SystemPens.ControlDark, rect.X, rect.Y, rect.Width - 1, rect.Height - 1);
                     int x = rect.X + 6;
-                    var img = group.LargeImage ?? ImageAt(LargeImages, group.LargeImageIndex) ?? group.SmallImage ?? ImageAt(SmallImages, group.SmallImageIndex);
+                    var img = ImageAt(LargeImages, group.LargeImageIndex) ?? ImageAt(SmallImages, group.SmallImageIndex);
                     if (img != null) { g.DrawImage(img, x, rect.Y + (rect.Height - Math.Min(img.Height, rect.Height)) / 2, Math.Min(img.Width, rect.Height), Math.Min(img.Height, rect.Height)); x += Math.Min(img.Width, rect.Height) + 4; }
                     var color = hot == group && Appearance.GroupHeaderHotTracked.HasForeColor ? Appearance.GroupHeaderHotTracked.ForeColor : Appearance.GroupHeader.HasForeColor ? Appearance.GroupHeader.ForeColor : SystemColors.ControlText;
                     TextRenderer.DrawText(g, group.Caption, hot == group && Appearance.GroupHeaderHotTracked.HasFont ? Appearance.GroupHeaderHotTracked.Font : HeaderFont,
@@ -267,10 +246,10 @@ namespace DevExpress.XtraNavBar
                 else
                 {
                     int x = rect.X + 14;
-                    var img = link.Item.SmallImage ?? ImageAt(SmallImages, link.Item.SmallImageIndex);
+                    var img = ImageAt(SmallImages, link.Item.SmallImageIndex);
                     if (img != null) { int s = Math.Min(img.Height, rect.Height - 2); g.DrawImage(img, x, rect.Y + (rect.Height - s) / 2, s, s); x += s + 4; }
                     bool isHot = hot == link;
-                    if (SelectedLink == link) using (var b = new SolidBrush(Color.FromArgb(40, SystemColors.Highlight))) g.FillRectangle(b, rect);
+                    if (selectedLink == link) using (var b = new SolidBrush(Color.FromArgb(40, SystemColors.Highlight))) g.FillRectangle(b, rect);
                     var a = isHot ? Appearance.ItemHotTracked : Appearance.Item;
                     var font = a.HasFont ? a.Font : ItemFont;
                     var color = !link.Item.Enabled ? SystemColors.GrayText : a.HasForeColor ? a.ForeColor : Appearance.Item.HasForeColor ? Appearance.Item.ForeColor : SystemColors.ControlText;
@@ -282,7 +261,7 @@ namespace DevExpress.XtraNavBar
         /// <summary>What lies under a point given in client coordinates.</summary>
         public NavBarHitInfo CalcHitInfo(Point pt)
         {
-            var info = new NavBarHitInfo { HitPoint = pt, HitTest = NavBarHitTest.None };
+            var info = new NavBarHitInfo { HitTest = NavBarHitTest.None };
             var p = new Point(pt.X - AutoScrollPosition.X, pt.Y - AutoScrollPosition.Y);
             foreach (var (rect, group, link) in layout)
             {
@@ -313,25 +292,13 @@ namespace DevExpress.XtraNavBar
             if (hi.InGroupCaption && hi.Group != null)
             {
                 hi.Group.Expanded = !hi.Group.Expanded;
-                ActiveGroup = hi.Group;
-                (hi.Group.Expanded ? GroupExpanded : GroupCollapsed)?.Invoke(this, new NavBarGroupEventArgs(hi.Group));
             }
             else if (hi.Link != null && hi.Link.Item.Enabled)
             {
-                SelectedLink = hi.Link;
+                selectedLink = hi.Link;
                 Invalidate();
-                var args = new NavBarLinkEventArgs(hi.Link);
-                LinkPressed?.Invoke(this, args);
-                hi.Link.Item.RaiseLinkClicked(this, args);
-                LinkClicked?.Invoke(this, args);
+                LinkClicked?.Invoke(this, new NavBarLinkEventArgs(hi.Link));
             }
         }
-    }
-
-    public delegate void NavBarGroupEventHandler(object sender, NavBarGroupEventArgs e);
-    public class NavBarGroupEventArgs : EventArgs
-    {
-        public NavBarGroupEventArgs(NavBarGroup group) { Group = group; }
-        public NavBarGroup Group { get; }
     }
 }

@@ -6,6 +6,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Printing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace DevExpress.Drawing.Printing
@@ -56,31 +57,60 @@ namespace DevExpress.XtraPrinting
         public void Remove(object link) { List.Remove(link); }
     }
 
-    /// <summary>The window showing a print preview of the document built by a link.</summary>
+    /// <summary>The window showing a print preview of the document built by a link: the pages, rendered through a
+    /// PreviewPrintController, one under the other, with zoom and print buttons.</summary>
     public class PrintPreviewFormEx : Form
     {
-        internal readonly PrintPreviewControl Preview = new PrintPreviewControl { Dock = DockStyle.Fill, AutoZoom = true };
+        readonly Panel pages = new Panel { Dock = DockStyle.Fill, AutoScroll = true, BackColor = Color.DimGray };
         readonly ToolStrip bar = new ToolStrip();
+        readonly ToolStripLabel pageLabel = new ToolStripLabel();
         internal PrintingSystemBase Owner;
+        List<Image> images = new List<Image>();
+        float zoom = 0.75f;
         public PrintPreviewFormEx()
         {
             Text = "Print Preview"; Size = new Size(900, 700); StartPosition = FormStartPosition.CenterScreen;
-            Controls.Add(Preview);
+            Controls.Add(pages);
             var print = new ToolStripButton("Print...") { Name = "Print" };
             print.Click += (s, e) => Owner?.PrintDlg();
             var pageSetup = new ToolStripButton("Page Setup...") { Name = "PageSetup" };
             pageSetup.Click += (s, e) => Owner?.PageSetup();
-            var zoomIn = new ToolStripButton("Zoom In"); zoomIn.Click += (s, e) => { Preview.AutoZoom = false; Preview.Zoom = Math.Min(5, Preview.Zoom * 1.25); };
-            var zoomOut = new ToolStripButton("Zoom Out"); zoomOut.Click += (s, e) => { Preview.AutoZoom = false; Preview.Zoom = Math.Max(0.1, Preview.Zoom / 1.25); };
-            var prev = new ToolStripButton("<"); prev.Click += (s, e) => { if (Preview.StartPage > 0) Preview.StartPage--; };
-            var next = new ToolStripButton(">"); next.Click += (s, e) => Preview.StartPage++;
+            var zoomIn = new ToolStripButton("Zoom In"); zoomIn.Click += (s, e) => { zoom = Math.Min(4f, zoom * 1.25f); Arrange(); };
+            var zoomOut = new ToolStripButton("Zoom Out"); zoomOut.Click += (s, e) => { zoom = Math.Max(0.1f, zoom / 1.25f); Arrange(); };
             var close = new ToolStripButton("Close"); close.Click += (s, e) => Close();
-            bar.Items.AddRange(new ToolStripItem[] { print, pageSetup, new ToolStripSeparator(), zoomIn, zoomOut, prev, next, new ToolStripSeparator(), close });
+            bar.Items.AddRange(new ToolStripItem[] { print, pageSetup, new ToolStripSeparator(), zoomIn, zoomOut, new ToolStripSeparator(), pageLabel, new ToolStripSeparator(), close });
             Controls.Add(bar);
         }
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel(null);
         public bool AllowFormSkin { get; set; }
         public PrintingSystemBase PrintingSystem => Owner;
+        public int PageCount => images.Count;
+
+        /// <summary>Renders the document's pages and shows them.</summary>
+        internal void ShowDocument(PrintDocument doc)
+        {
+            foreach (var i in images) i.Dispose();
+            images = PrintingSystemBase.RenderPages(doc);
+            pageLabel.Text = images.Count == 1 ? "1 page" : images.Count + " pages";
+            Arrange();
+        }
+
+        void Arrange()
+        {
+            pages.SuspendLayout();
+            foreach (Control c in pages.Controls.Cast<Control>().ToList()) { pages.Controls.Remove(c); c.Dispose(); }
+            int y = 10;
+            foreach (var img in images)
+            {
+                float w = img.Width / Math.Max(img.HorizontalResolution, 1f) * 96f * zoom, h = img.Height / Math.Max(img.VerticalResolution, 1f) * 96f * zoom;
+                var pb = new PictureBox { Image = img, SizeMode = PictureBoxSizeMode.Zoom, BackColor = Color.White, Size = new Size((int)w, (int)h), Location = new Point(10, y), BorderStyle = BorderStyle.FixedSingle };
+                pages.Controls.Add(pb);
+                y += (int)h + 10;
+            }
+            pages.ResumeLayout();
+        }
+
+        protected override void Dispose(bool disposing) { if (disposing) foreach (var i in images) i.Dispose(); base.Dispose(disposing); }
     }
 
     public class PrintingSystemBase : Component, ISupportInitialize
@@ -92,7 +122,19 @@ namespace DevExpress.XtraPrinting
         public PrintingSystemBase(IContainer container) : this() { container?.Add(this); }
         public LinkCollection Links { get; }
         public PrintPreviewFormEx PreviewFormEx { get { if (preview == null || preview.IsDisposed) preview = new PrintPreviewFormEx { Owner = this }; return preview; } }
-        public int PageCount { get { if (Doc == null) return 0; int n = 0; var c = new PreviewPrintController(); var old = Doc.PrintController; Doc.PrintController = c; try { Doc.Print(); n = c.GetPreviewPageInfo().Length; } finally { Doc.PrintController = old; } return n; } }
+        public int PageCount { get { if (Doc == null) return 0; var imgs = RenderPages(Doc); foreach (var i in imgs) i.Dispose(); return imgs.Count; } }
+
+        /// <summary>The document's pages as images, through a PreviewPrintController.</summary>
+        internal static List<Image> RenderPages(PrintDocument doc)
+        {
+            var list = new List<Image>();
+            if (doc == null) return list;
+            var c = new PreviewPrintController(); var old = doc.PrintController;
+            doc.PrintController = c;
+            try { doc.Print(); foreach (var p in c.GetPreviewPageInfo()) list.Add(p.Image); }
+            finally { doc.PrintController = old; }
+            return list;
+        }
         public bool Landscape { get => Doc?.DefaultPageSettings.Landscape ?? false; set { if (Doc != null) Doc.DefaultPageSettings.Landscape = value; } }
         public event EventHandler StartPrint, EndPrint;
         /// <summary>Runs a preview/print command on the built document.</summary>
@@ -119,13 +161,12 @@ namespace DevExpress.XtraPrinting
         {
             if (Doc == null) return;
             using (var dlg = new PageSetupDialog { Document = Doc, EnableMetric = true })
-                if (dlg.ShowDialog() == DialogResult.OK && preview != null && !preview.IsDisposed) preview.Preview.InvalidatePreview();
+                if (dlg.ShowDialog() == DialogResult.OK && preview != null && !preview.IsDisposed) preview.ShowDocument(Doc);
         }
         internal void ShowPreview(bool modal, IWin32Window owner)
         {
             var f = PreviewFormEx;
-            f.Preview.Document = Doc;
-            f.Preview.InvalidatePreview();
+            f.ShowDocument(Doc);
             if (modal) { f.MdiParent = null; f.ShowDialog(owner); f.Dispose(); }
             else f.Show();
         }

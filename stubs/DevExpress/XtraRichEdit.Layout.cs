@@ -44,8 +44,9 @@ namespace DevExpress.XtraRichEdit.Internal
             {
                 if (!fonts.TryGetValue(key, out var font))
                 {
-                    try { font = new Font(f.Font ?? "Arial", size, style, GraphicsUnit.Point); }
-                    catch (ArgumentException) { font = new Font(FontFamily.GenericSansSerif, size, style, GraphicsUnit.Point); }
+                    // em size in world units that stand for points (the painters scale points to pixels)
+                    try { font = new Font(f.Font ?? "Arial", size, style, GraphicsUnit.Pixel); }
+                    catch (ArgumentException) { font = new Font(FontFamily.GenericSansSerif, size, style, GraphicsUnit.Pixel); }
                     fonts[key] = font;
                 }
                 return font;
@@ -85,6 +86,16 @@ namespace DevExpress.XtraRichEdit.Internal
             }
         }
         public static float LineHeight(DocModel.RunFmt f) { var xf = XFont(f); return (float)xf.GetHeight(); }
+        static Graphics gdi; static StringFormat gsf;
+        /// <summary>Width in points of a string drawn with System.Drawing.</summary>
+        public static float GdiWidth(string s, Font font)
+        {
+            lock (gate)
+            {
+                if (gdi == null) { gdi = Graphics.FromImage(new Bitmap(1, 1)); gdi.PageUnit = GraphicsUnit.Pixel; gsf = (StringFormat)StringFormat.GenericTypographic.Clone(); gsf.FormatFlags |= StringFormatFlags.MeasureTrailingSpaces | StringFormatFlags.NoWrap; }
+                return gdi.MeasureString(s, font, PointF.Empty, gsf).Width;
+            }
+        }
         public static float Ascent(DocModel.RunFmt f)
         {
             var xf = XFont(f); var m = xf.Metrics;
@@ -158,6 +169,7 @@ namespace DevExpress.XtraRichEdit.Internal
             while (i < b.Paras.Count)
             {
                 var p = b.Paras[i];
+                if (paginate) { var ns = m.Sections.FirstOrDefault(x => x.Start == p); if (ns != null) { sec = ns; NewPage(); left = sec.MarginLeft * D2P; width = (sec.Width - sec.MarginLeft - sec.MarginRight) * D2P; } }
                 if (p.Cell != null)
                 {
                     var t = p.Cell.Row.Table;
@@ -192,7 +204,7 @@ namespace DevExpress.XtraRichEdit.Internal
                 if (ch.Img != null)
                 {
                     var im = ch.Img;
-                    if (im.Floating && im.Wrap != TextWrappingType.InLineWithText && im.Wrap != TextWrappingType.TopAndBottom)
+                    if (im.Floating && im.Wrap != TextWrappingType.InLineWithText && im.Wrap != TextWrappingType.TopAndBottom && (im.OffsetX != 0 || im.OffsetY != 0))
                         toks.Add(new Tok { Img = im, W = 0, H = 0, Pos = pos + k });
                     else toks.Add(new Tok { Img = im, W = im.Width * D2P, H = im.Height * D2P, Asc = im.Height * D2P, Pos = pos + k, Break = im.Wrap == TextWrappingType.TopAndBottom });
                     k++; continue;
@@ -240,6 +252,10 @@ namespace DevExpress.XtraRichEdit.Internal
             var pf = m.ResolvePara(p);
             float li = (pf.LeftIndent ?? 0) * D2P, ri = (pf.RightIndent ?? 0) * D2P, fi = (pf.FirstLineIndent ?? 0) * D2P;
             if (pf.FirstLineIndentType == ParagraphFirstLineIndent.Hanging) fi = -fi; else if (pf.FirstLineIndentType == ParagraphFirstLineIndent.None || pf.FirstLineIndentType == null) fi = 0;
+            // an indent that would leave less than an inch of line (one beyond the page) is not applied
+            if (Math.Abs(li) > width - 72f) li = 0;
+            if (Math.Abs(ri) > width - 72f - Math.Max(li, 0)) ri = 0;
+            if (Math.Abs(fi) > width - 72f - Math.Max(li, 0) - ri) fi = 0;
             if (pf.PageBreakBefore == true && paginate && y > top) NewPage();
             y += (pf.SpacingBefore ?? 0) * D2P;
             var toks = Tokens(b, p, pos);
@@ -303,7 +319,7 @@ namespace DevExpress.XtraRichEdit.Internal
                 float extra = 0; int gaps = 0;
                 var align = pf.Alignment ?? ParagraphAlignment.Left;
                 var imgTok = ln.T.Count == 1 && ln.T[0].Img != null ? ln.T[0] : null;
-                if (imgTok != null && imgTok.Break) align = ParagraphAlignment.Center;
+                if (imgTok != null && imgTok.Break) align = imgTok.Img.HAlign == ShapeHorizontalAlignment.Left ? ParagraphAlignment.Left : imgTok.Img.HAlign == ShapeHorizontalAlignment.Right ? ParagraphAlignment.Right : ParagraphAlignment.Center;
                 if (align == ParagraphAlignment.Center) x0 += Math.Max(0, (room - lw) / 2);
                 else if (align == ParagraphAlignment.Right) x0 += Math.Max(0, room - lw);
                 else if ((align == ParagraphAlignment.Justify || align == ParagraphAlignment.Distribute) && ln != lines.Last() && !ln.T.Any(t => t.Break))
@@ -354,7 +370,8 @@ namespace DevExpress.XtraRichEdit.Internal
             return w;
         }
 
-        void FlowTable(Body b, TableM t, Dictionary<Para, int> starts, float left, float width, bool paginate)
+        /// <summary>The widths (points) the table's columns get in a line of the given width.</summary>
+        internal float[] ColumnWidths(Body b, TableM t, float width)
         {
             int cols = Math.Max(1, t.ColumnCount);
             var colW = new float[cols]; var fixedCol = new bool[cols]; var nat = new float[cols];
@@ -407,6 +424,13 @@ namespace DevExpress.XtraRichEdit.Internal
                 float sum = colW.Sum();
                 if (sum > width) for (int i = 0; i < cols; i++) colW[i] *= width / sum;
             }
+            return colW;
+        }
+
+        void FlowTable(Body b, TableM t, Dictionary<Para, int> starts, float left, float width, bool paginate)
+        {
+            int cols = Math.Max(1, t.ColumnCount);
+            var colW = ColumnWidths(b, t, width);
             float totalW = colW.Sum();
             float x0 = left;
             if (t.Alignment == TableRowAlignment.Center) x0 = left + Math.Max(0, (width - totalW) / 2);
@@ -483,7 +507,8 @@ namespace DevExpress.XtraRichEdit.Internal
     /// <summary>Paints laid-out pages.</summary>
     internal static class Painter
     {
-        /// <summary>Paints one page on a Graphics whose unit is points, with the page's top left at the origin.</summary>
+        /// <summary>Paints one page on a Graphics whose world unit is the point (PageUnit Pixel with a scale of
+        /// dpi/72), with the page's top left at the origin.</summary>
         public static void Paint(LPage p, Graphics g)
         {
             g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias;
@@ -497,7 +522,22 @@ namespace DevExpress.XtraRichEdit.Internal
                     switch (it)
                     {
                         case LText t:
-                            using (var br = new SolidBrush(t.F.Fore)) g.DrawString(t.S, Measure.Font(t.F), br, t.X, t.Y, sf);
+                            using (var br = new SolidBrush(t.F.Fore))
+                            {
+                                // the layout measured with the PDF fonts: squeeze or stretch the GDI text to the same width
+                                var font = Measure.Font(t.F);
+                                string trimmed = t.S.TrimEnd(' ');
+                                float gw = trimmed.Length == 0 ? 0 : Measure.GdiWidth(trimmed, font);
+                                float lw = Measure.Width(trimmed, t.F);
+                                if (gw > 0 && lw > 0 && Math.Abs(gw - lw) > 0.5f)
+                                {
+                                    var st = g.Save();
+                                    g.TranslateTransform(t.X, t.Y); g.ScaleTransform(lw / gw, 1f);
+                                    g.DrawString(trimmed, font, br, 0, 0, sf);
+                                    g.Restore(st);
+                                }
+                                else g.DrawString(trimmed, font, br, t.X, t.Y, sf);
+                            }
                             break;
                         case LImage im:
                             try { using (var img = im.I.ToImage()) g.DrawImage(img, im.X, im.Y, im.W, im.H); } catch (Exception) { }
@@ -597,7 +637,15 @@ namespace DevExpress.XtraRichEdit.Internal
                 float hx = 0, hy = 0;
                 try { hx = e.PageSettings.HardMarginX * 72f / 100f; hy = e.PageSettings.HardMarginY * 72f / 100f; } catch (Exception) { }
                 e.Graphics.TranslateTransform(-hx, -hy);
-                Paint(layout.Pages[index], e.Graphics);
+                // the page is painted on a bitmap (where text measures as it draws) and the bitmap is printed
+                var pg = layout.Pages[index];
+                const float dpi = 200f;
+                using (var bmp = new Bitmap(Math.Max(1, (int)(pg.W * dpi / 72f)), Math.Max(1, (int)(pg.H * dpi / 72f))))
+                {
+                    bmp.SetResolution(dpi, dpi);
+                    using (var bg = Graphics.FromImage(bmp)) { bg.Clear(Color.White); bg.PageUnit = GraphicsUnit.Pixel; bg.ScaleTransform(dpi / 72f, dpi / 72f); Paint(pg, bg); }
+                    e.Graphics.DrawImage(bmp, 0, 0, pg.W, pg.H);
+                }
                 e.Graphics.Restore(state);
                 index++;
                 int last = pd.PrinterSettings.PrintRange == System.Drawing.Printing.PrintRange.SomePages ? Math.Min(layout.Pages.Count, pd.PrinterSettings.ToPage) : layout.Pages.Count;

@@ -31,7 +31,7 @@ namespace DevExpress.XtraRichEdit.API.Native
     {
         public byte[] Png; public float Width, Height; // document units (1/300 inch)
         public bool Floating; public float OffsetX, OffsetY; public string Name = "Picture";
-        public TextWrappingType Wrap = TextWrappingType.InLineWithText;
+        public TextWrappingType Wrap = TextWrappingType.InLineWithText; public ShapeHorizontalAlignment HAlign = ShapeHorizontalAlignment.None;
         public static ImgData FromImage(Image img)
         {
             var d = new ImgData();
@@ -174,41 +174,47 @@ namespace DevExpress.XtraRichEdit.API.Native
             Owner?.Changed();
         }
 
-        /// <summary>Deletes [start, start+len). Paragraph marks inside join paragraphs; table paragraphs go with their whole table rows when all their text is removed.</summary>
+        /// <summary>Deletes [start, start+len). A deleted paragraph mark joins its paragraph with the next one;
+        /// a table goes when the range covers it whole, otherwise only its cells' text goes. The last mark stays.</summary>
         public void Delete(int start, int len)
         {
             if (len <= 0) return;
             int total = Length;
-            if (start + len >= total && start == 0) { Clear(); return; }
             int end = Math.Min(start + len, total - 1);
-            Locate(start, out int pi, out int off);
-            int pos = start;
-            while (pos < end && pi < Paras.Count)
+            if (start <= 0 && end >= total - 1) { Clear(); return; }
+            if (end <= start) return;
+            // whole tables inside the range
+            var starts = new Dictionary<Para, int>(); int pos = 0;
+            foreach (var p in Paras) { starts[p] = pos; pos += p.Chars.Count + 1; }
+            foreach (var t in Tables())
             {
-                var p = Paras[pi];
-                int avail = p.Chars.Count - off;
-                int take = Math.Min(avail, end - pos);
-                p.Chars.RemoveRange(off, take);
-                pos += take;
-                if (pos < end)
-                {
-                    // delete paragraph mark: join with next paragraph when both are in the same container
-                    if (pi + 1 < Paras.Count)
-                    {
-                        var next = Paras[pi + 1];
-                        if (next.Cell == p.Cell)
-                        {
-                            p.Chars.AddRange(next.Chars); p.Mark = next.Mark;
-                            RemovePara(pi + 1);
-                        }
-                        else if (p.Chars.Count == 0 && off == 0 && (p.Cell == null || p.Cell.Paras.Count > 1)) { RemovePara(pi); }
-                        else if (p.Cell != null && off == 0) { pi++; off = 0; }
-                        else { pi++; off = 0; }
-                    }
-                    pos++;
-                }
+                var tp = Paras.Where(p => p.Cell != null && p.Cell.Row.Table == t).ToList();
+                int ts = starts[tp[0]], te = starts[tp.Last()] + tp.Last().Chars.Count + 1;
+                if (ts >= start && te <= end) { foreach (var p in tp) { Paras.Remove(p); } t.Rows.Clear(); end -= te - ts; }
             }
-            RemoveEmptyTables();
+            if (Paras.Count == 0) Paras.Add(new Para());
+            // text and marks, from the last paragraph back
+            pos = 0; var spans = new List<(Para p, int from, int to, bool mark)>();
+            foreach (var p in Paras)
+            {
+                int cs = pos, ce = pos + p.Chars.Count;
+                int a0 = Math.Max(start, cs), b0 = Math.Min(end, ce);
+                bool mark = ce >= start && ce < end;
+                if (b0 > a0 || mark) spans.Add((p, Math.Max(0, a0 - cs), Math.Max(0, b0 - cs), mark));
+                pos = ce + 1;
+            }
+            for (int k = spans.Count - 1; k >= 0; k--)
+            {
+                var (p, f, t2, mark) = spans[k];
+                if (t2 > f) p.Chars.RemoveRange(f, t2 - f);
+                if (!mark) continue;
+                int i = Paras.IndexOf(p);
+                if (i < 0 || i + 1 >= Paras.Count) continue;
+                var next = Paras[i + 1];
+                if (p.Cell != null) { if (next.Cell == p.Cell) { p.Chars.AddRange(next.Chars); p.Mark = next.Mark; RemovePara(i + 1); } continue; }
+                if (next.Cell == null) { p.Chars.AddRange(next.Chars); p.Mark = next.Mark; RemovePara(i + 1); }
+                else if (p.Chars.Count == 0) RemovePara(i);
+            }
             Owner?.Changed();
         }
 
@@ -219,19 +225,10 @@ namespace DevExpress.XtraRichEdit.API.Native
             Paras.RemoveAt(i);
         }
 
-        void RemoveEmptyTables()
-        {
-            foreach (var t in Tables())
-            {
-                bool empty = t.Rows.All(r => r.Cells.All(c => c.Paras.All(p => p.Chars.Count == 0)));
-                bool covered = false;
-                if (!empty || !covered) continue;
-            }
-        }
-
         public void Clear()
         {
             Paras.Clear(); Paras.Add(new Para());
+            if (Owner != null && Owner.Main == this && Owner.Sections.Count > 1) Owner.Sections.RemoveRange(1, Owner.Sections.Count - 1);
             Owner?.Changed();
         }
 
@@ -489,6 +486,8 @@ namespace DevExpress.XtraRichEdit.API.Native
         public float PageWidth = 8.5f * 300, PageHeight = 11f * 300; public bool Landscape; public DevExpress.Drawing.Printing.DXPaperKind PaperKind = DevExpress.Drawing.Printing.DXPaperKind.Letter;
         public float MarginLeft = 300, MarginRight = 300, MarginTop = 300, MarginBottom = 300, HeaderOffset = 150, FooterOffset = 150;
         public Body Header, Footer, FirstHeader, FirstFooter; public bool DifferentFirstPage; public bool FooterLinked, HeaderLinked;
+        public Para Start; // first paragraph of a section after the first (it begins on a new page)
+        public SectionM CopySetup() { return new SectionM { PageWidth = PageWidth, PageHeight = PageHeight, Landscape = Landscape, PaperKind = PaperKind, MarginLeft = MarginLeft, MarginRight = MarginRight, MarginTop = MarginTop, MarginBottom = MarginBottom, HeaderOffset = HeaderOffset, FooterOffset = FooterOffset }; }
         public float Width => Landscape ? Math.Max(PageWidth, PageHeight) : Math.Min(PageWidth, PageHeight);
         public float Height => Landscape ? Math.Min(PageWidth, PageHeight) : Math.Max(PageWidth, PageHeight);
     }

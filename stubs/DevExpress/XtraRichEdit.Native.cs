@@ -525,7 +525,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public PointF Offset { get => new PointF(OffsetX, OffsetY); set { OffsetX = value.X; OffsetY = value.Y; } }
         public bool LockAspectRatio { get; set; }
         public TextWrappingType TextWrapping { get => I.Wrap; set { I.Wrap = value; } }
-        public ShapeHorizontalAlignment HorizontalAlignment { get; set; }
+        public ShapeHorizontalAlignment HorizontalAlignment { get => I.HAlign; set { I.HAlign = value; D.Model.Changed(); } }
         public ShapeVerticalAlignment VerticalAlignment { get; set; }
         public ShapeRelativeHorizontalPosition RelativeHorizontalPosition { get; set; }
         public ShapeRelativeVerticalPosition RelativeVerticalPosition { get; set; }
@@ -546,7 +546,9 @@ namespace DevExpress.XtraRichEdit.API.Native
         public Shape InsertPicture(DocumentPosition pos, Image image) { return Insert(pos.Pos, image); }
         internal Shape Insert(int pos, Image img)
         {
+            // a shape floats in front of the text; where it has no offsets it stays where it was inserted
             var ch = new Ch('\uFFFC', null) { Img = ImgData.FromImage(img) };
+            ch.Img.Floating = true; ch.Img.Wrap = TextWrappingType.InFrontOfText;
             d.B.InsertSpecial(pos, ch);
             return new Shape(d, ch);
         }
@@ -895,8 +897,17 @@ namespace DevExpress.XtraRichEdit.API.Native
         public string RtfText { get => Serialization.ToRtf(Model); set { Model.Assign(Serialization.FromRtf(value)); } }
         public string HtmlText { get => Serialization.ToHtml(Model); set { Model.Assign(Serialization.FromPlain(value)); } }
         public byte[] OpenXmlBytes { get { var ms = new MemoryStream(); Serialization.Save(Model, ms, DocumentFormat.OpenXml); return ms.ToArray(); } set { Model.Assign(Serialization.Load(new MemoryStream(value), DocumentFormat.OpenXml)); } }
-        public Section AppendSection() { var s = new SectionM(); var last = Model.Sections.Last(); s.PageWidth = last.PageWidth; s.PageHeight = last.PageHeight; s.Landscape = last.Landscape; s.MarginLeft = last.MarginLeft; s.MarginRight = last.MarginRight; s.MarginTop = last.MarginTop; s.MarginBottom = last.MarginBottom; Model.Sections.Add(s); return new Section(this, s); }
-        public Section GetSection(DocumentPosition pos) { return Sections[0]; }
+        /// <summary>Starts a new section (on a new page) at the end of the document.</summary>
+        public Section AppendSection()
+        {
+            var last = Model.Sections.Last(); var s = last.CopySetup();
+            B.Insert(EndPos, "\r\n");
+            s.Start = B.Paras.Last(); s.Footer = last.Footer; s.Header = last.Header; s.FooterLinked = s.HeaderLinked = true;
+            Model.Sections.Add(s); Model.Changed();
+            return new Section(this, s);
+        }
+        public Section GetSectionAt(DocumentPosition pos) { B.Locate(pos.Pos, out int pi, out _); SectionM cur = Model.Sections[0]; for (int i = 0; i <= pi; i++) foreach (var s in Model.Sections) if (s.Start == B.Paras[i]) cur = s; return new Section(this, cur); }
+        public Section GetSection(DocumentPosition pos) { return GetSectionAt(pos); }
         public void SaveDocument(string fileName, DocumentFormat format) { if (SaveHook != null) SaveHook(fileName, format); else Serialization.Save(Model, fileName, format); }
         public void SaveDocument(Stream stream, DocumentFormat format) { Serialization.Save(Model, stream, format); }
         public bool LoadDocument(string fileName, DocumentFormat format) { Model.Assign(Serialization.Load(fileName, format)); return true; }

@@ -141,7 +141,20 @@ namespace DevExpress.XtraRichEdit.API.Native
         static string Tw(float doc) { return ((int)Math.Round(doc * 4.8f)).ToString(IC); }
         static string Hex(Color c) { return (c.ToArgb() & 0xFFFFFF).ToString("X6"); }
 
-        sealed class DocxCtx { public MainDocumentPart Main; public OpenXmlPart Part; public int PicId; public DocModel M; }
+        sealed class DocxCtx { public MainDocumentPart Main; public OpenXmlPart Part; public int PicId; public DocModel M; public Func<SectionM, XElement> SectPr; public Body Body; }
+
+        static XElement SectPr(SectionM sec, string footerId, string headerId)
+        {
+            var sectPr = new XElement(w + "sectPr");
+            if (headerId != null) sectPr.Add(new XElement(w + "headerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", headerId)));
+            if (footerId != null) sectPr.Add(new XElement(w + "footerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", footerId)));
+            var pgSz = new XElement(w + "pgSz", new XAttribute(w + "w", Tw(sec.Width)), new XAttribute(w + "h", Tw(sec.Height)));
+            if (sec.Landscape) pgSz.Add(new XAttribute(w + "orient", "landscape"));
+            sectPr.Add(pgSz);
+            sectPr.Add(new XElement(w + "pgMar", new XAttribute(w + "top", Tw(sec.MarginTop)), new XAttribute(w + "right", Tw(sec.MarginRight)), new XAttribute(w + "bottom", Tw(sec.MarginBottom)), new XAttribute(w + "left", Tw(sec.MarginLeft)), new XAttribute(w + "header", Tw(sec.HeaderOffset)), new XAttribute(w + "footer", Tw(sec.FooterOffset)), new XAttribute(w + "gutter", "0")));
+            if (sec.DifferentFirstPage) sectPr.Add(new XElement(w + "titlePg"));
+            return sectPr;
+        }
 
         static void WriteDocx(DocModel m, Stream s)
         {
@@ -154,9 +167,8 @@ namespace DevExpress.XtraRichEdit.API.Native
                 WriteXml(stylesPart, StylesXml(m));
                 if (m.Lists.Count > 0) { var np = main.AddNewPart<NumberingDefinitionsPart>(); WriteXml(np, NumberingXml(m)); }
                 var body = new XElement(w + "body");
-                WriteBody(ctx, m.Main, body);
                 var sec = m.Sections[0];
-                var sectPr = new XElement(w + "sectPr");
+                string headerId = null, footerId = null;
                 if (sec.Header != null && sec.Header.Paras.Any(p => p.Chars.Count > 0))
                 {
                     var hp = main.AddNewPart<HeaderPart>();
@@ -164,7 +176,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     var hdr = new XElement(w + "hdr", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
                     WriteBody(hctx, sec.Header, hdr);
                     WriteXml(hp, new XDocument(hdr));
-                    sectPr.Add(new XElement(w + "headerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", main.GetIdOfPart(hp))));
+                    headerId = main.GetIdOfPart(hp);
                 }
                 if (sec.Footer != null && sec.Footer.Paras.Any(p => p.Chars.Count > 0))
                 {
@@ -173,14 +185,11 @@ namespace DevExpress.XtraRichEdit.API.Native
                     var ftr = new XElement(w + "ftr", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
                     WriteBody(fctx, sec.Footer, ftr);
                     WriteXml(fp, new XDocument(ftr));
-                    sectPr.Add(new XElement(w + "footerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", main.GetIdOfPart(fp))));
+                    footerId = main.GetIdOfPart(fp);
                 }
-                var pgSz = new XElement(w + "pgSz", new XAttribute(w + "w", Tw(sec.Width)), new XAttribute(w + "h", Tw(sec.Height)));
-                if (sec.Landscape) pgSz.Add(new XAttribute(w + "orient", "landscape"));
-                sectPr.Add(pgSz);
-                sectPr.Add(new XElement(w + "pgMar", new XAttribute(w + "top", Tw(sec.MarginTop)), new XAttribute(w + "right", Tw(sec.MarginRight)), new XAttribute(w + "bottom", Tw(sec.MarginBottom)), new XAttribute(w + "left", Tw(sec.MarginLeft)), new XAttribute(w + "header", Tw(sec.HeaderOffset)), new XAttribute(w + "footer", Tw(sec.FooterOffset)), new XAttribute(w + "gutter", "0")));
-                if (sec.DifferentFirstPage) sectPr.Add(new XElement(w + "titlePg"));
-                body.Add(sectPr);
+                ctx.SectPr = s0 => SectPr(s0, s0 == sec || s0.Footer == sec.Footer ? footerId : null, s0 == sec || s0.Header == sec.Header ? headerId : null);
+                WriteBody(ctx, m.Main, body);
+                body.Add(ctx.SectPr(m.Sections.Last()));
                 var doc = new XDocument(new XElement(w + "document", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName), body));
                 WriteXml(main, doc);
             }
@@ -267,10 +276,12 @@ namespace DevExpress.XtraRichEdit.API.Native
             }
             if (sp.HasAttributes) e.Add(sp);
             var ind = new XElement(w + "ind");
-            if (p.LeftIndent.HasValue) ind.Add(new XAttribute(w + "left", Tw(p.LeftIndent.Value)));
-            if (p.RightIndent.HasValue) ind.Add(new XAttribute(w + "right", Tw(p.RightIndent.Value)));
-            if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Hanging) ind.Add(new XAttribute(w + "hanging", Tw(p.FirstLineIndent.Value)));
-            else if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Indented) ind.Add(new XAttribute(w + "firstLine", Tw(p.FirstLineIndent.Value)));
+            float maxIndent = m == null || m.Sections.Count == 0 ? 3000 : Math.Max(0, m.Sections[0].Width - m.Sections[0].MarginLeft - m.Sections[0].MarginRight - 300);
+            Func<float, float> clamp = v => Math.Abs(v) > maxIndent ? 0 : v;
+            if (p.LeftIndent.HasValue) ind.Add(new XAttribute(w + "left", Tw(clamp(p.LeftIndent.Value))));
+            if (p.RightIndent.HasValue) ind.Add(new XAttribute(w + "right", Tw(clamp(p.RightIndent.Value))));
+            if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Hanging) ind.Add(new XAttribute(w + "hanging", Tw(clamp(p.FirstLineIndent.Value))));
+            else if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Indented) ind.Add(new XAttribute(w + "firstLine", Tw(clamp(p.FirstLineIndent.Value))));
             if (ind.HasAttributes) e.Add(ind);
             if (p.Alignment.HasValue) e.Add(new XElement(w + "jc", new XAttribute(w + "val", p.Alignment == ParagraphAlignment.Center ? "center" : p.Alignment == ParagraphAlignment.Right ? "right" : p.Alignment == ParagraphAlignment.Justify ? "both" : p.Alignment == ParagraphAlignment.Distribute ? "distribute" : "left")));
             return e;
@@ -298,10 +309,16 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         static void WriteBody(DocxCtx ctx, Body b, XElement parent)
         {
+            ctx.Body = b;
             int i = 0;
             while (i < b.Paras.Count)
             {
                 var p = b.Paras[i];
+                if (ctx.SectPr != null && b == ctx.M.Main)
+                {
+                    int k = ctx.M.Sections.FindIndex(x => x.Start == p);
+                    if (k > 0) parent.Add(new XElement(w + "p", new XElement(w + "pPr", ctx.SectPr(ctx.M.Sections[k - 1]))));
+                }
                 if (p.Cell != null)
                 {
                     var t = p.Cell.Row.Table;
@@ -324,12 +341,21 @@ namespace DevExpress.XtraRichEdit.API.Native
             return new XElement(w + name, new XAttribute(w + "val", val), new XAttribute(w + "sz", ((int)Math.Max(2, Math.Round(bm.Width * 8))).ToString(IC)), new XAttribute(w + "space", "0"), new XAttribute(w + "color", bm.Color.IsEmpty ? "auto" : Hex(bm.Color)));
         }
 
+        /// <summary>Column widths in document units, as the layout gives them.</summary>
+        static float[] TableWidths(DocModel m, Body b, TableM t)
+        {
+            var sec = m.Sections[0];
+            float content = (sec.Width - sec.MarginLeft - sec.MarginRight) * 72f / 300f;
+            return new DevExpress.XtraRichEdit.Internal.Layout(m).ColumnWidths(b ?? m.Main, t, content).Select(x => x * 300f / 72f).ToArray();
+        }
+
         static XElement TableXml(DocxCtx ctx, TableM t)
         {
             var tbl = new XElement(w + "tbl");
             var tblPr = new XElement(w + "tblPr");
+            var widths = TableWidths(ctx.M, ctx.Body, t);
             string wtype = t.PreferredWidthType == WidthType.Fixed ? "dxa" : t.PreferredWidthType == WidthType.FiftiethsOfPercent ? "pct" : "auto";
-            tblPr.Add(new XElement(w + "tblW", new XAttribute(w + "w", t.PreferredWidthType == WidthType.Fixed ? Tw(t.PreferredWidth) : t.PreferredWidthType == WidthType.FiftiethsOfPercent ? ((int)t.PreferredWidth).ToString(IC) : "0"), new XAttribute(w + "type", wtype)));
+            tblPr.Add(new XElement(w + "tblW", new XAttribute(w + "w", t.PreferredWidthType == WidthType.Fixed ? Tw(Math.Max(t.PreferredWidth, widths.Sum())) : t.PreferredWidthType == WidthType.FiftiethsOfPercent ? ((int)t.PreferredWidth).ToString(IC) : "0"), new XAttribute(w + "type", wtype)));
             if (t.Alignment != TableRowAlignment.Left) tblPr.Add(new XElement(w + "jc", new XAttribute(w + "val", t.Alignment == TableRowAlignment.Center ? "center" : t.Alignment == TableRowAlignment.Right ? "right" : "left")));
             tblPr.Add(new XElement(w + "tblBorders", Border("top", t.Borders[1]), Border("left", t.Borders[0]), Border("bottom", t.Borders[3]), Border("right", t.Borders[2]), Border("insideH", t.Borders[4]), Border("insideV", t.Borders[5])));
             if (!t.BackColor.IsEmpty) tblPr.Add(new XElement(w + "shd", new XAttribute(w + "val", "clear"), new XAttribute(w + "color", "auto"), new XAttribute(w + "fill", Hex(t.BackColor))));
@@ -339,14 +365,7 @@ namespace DevExpress.XtraRichEdit.API.Native
             // grid: the widths the layout gives each column
             int cols = Math.Max(1, t.ColumnCount);
             var grid = new XElement(w + "tblGrid");
-            var sec = ctx.M.Sections[0];
-            float content = sec.Width - sec.MarginLeft - sec.MarginRight;
-            var widths = new float[cols];
-            foreach (var row in t.Rows) { int c = 0; foreach (var cell in row.Cells) { if (c < cols && cell.ColSpan == 1 && cell.PreferredWidthType == WidthType.Fixed && cell.PreferredWidth > 0) widths[c] = Math.Max(widths[c], cell.PreferredWidth); c += cell.ColSpan; } }
-            float total = t.PreferredWidthType == WidthType.Fixed && t.PreferredWidth > widths.Sum() ? t.PreferredWidth : t.PreferredWidthType == WidthType.FiftiethsOfPercent ? content * t.PreferredWidth / 5000f : content;
-            int free = widths.Count(x => x == 0);
-            float rest = Math.Max(total - widths.Sum(), free * 100);
-            for (int c = 0; c < cols; c++) { if (widths[c] == 0) widths[c] = free > 0 ? rest / free : 100; grid.Add(new XElement(w + "gridCol", new XAttribute(w + "w", Tw(widths[c])))); }
+            for (int c = 0; c < cols; c++) grid.Add(new XElement(w + "gridCol", new XAttribute(w + "w", Tw(widths[c]))));
             tbl.Add(grid);
             foreach (var row in t.Rows)
             {
@@ -474,13 +493,14 @@ namespace DevExpress.XtraRichEdit.API.Native
                     new XElement(pic + "nvPicPr", new XElement(pic + "cNvPr", new XAttribute("id", id), new XAttribute("name", "Picture " + id)), new XElement(pic + "cNvPicPr")),
                     new XElement(pic + "blipFill", new XElement(a + "blip", new XAttribute(r + "embed", rid)), new XElement(a + "stretch", new XElement(a + "fillRect"))),
                     new XElement(pic + "spPr", new XElement(a + "xfrm", new XElement(a + "off", new XAttribute("x", 0), new XAttribute("y", 0)), new XElement(a + "ext", new XAttribute("cx", cx), new XAttribute("cy", cy))), new XElement(a + "prstGeom", new XAttribute("prst", "rect"), new XElement(a + "avLst"))))));
-            if (img.Floating && img.Wrap != TextWrappingType.InLineWithText)
+            if (img.Floating && img.Wrap != TextWrappingType.InLineWithText && (img.Wrap == TextWrappingType.TopAndBottom || img.OffsetX != 0 || img.OffsetY != 0))
             {
                 long ox = (long)(img.OffsetX * 3048), oy = (long)(img.OffsetY * 3048);
                 var anchor = new XElement(wp + "anchor", new XAttribute("distT", 0), new XAttribute("distB", 0), new XAttribute("distL", 0), new XAttribute("distR", 0), new XAttribute("simplePos", 0), new XAttribute("relativeHeight", id), new XAttribute("behindDoc", img.Wrap == TextWrappingType.BehindText ? 1 : 0), new XAttribute("locked", 0), new XAttribute("layoutInCell", 1), new XAttribute("allowOverlap", 1),
                     new XElement(wp + "simplePos", new XAttribute("x", 0), new XAttribute("y", 0)),
-                    new XElement(wp + "positionH", new XAttribute("relativeFrom", "page"), new XElement(wp + "posOffset", ox)),
-                    new XElement(wp + "positionV", new XAttribute("relativeFrom", "page"), new XElement(wp + "posOffset", oy)),
+                    ox == 0 && oy == 0 ? new XElement(wp + "positionH", new XAttribute("relativeFrom", "column"), new XElement(wp + "align", img.HAlign == ShapeHorizontalAlignment.Left ? "left" : img.HAlign == ShapeHorizontalAlignment.Right ? "right" : "center"))
+                        : new XElement(wp + "positionH", new XAttribute("relativeFrom", "page"), new XElement(wp + "posOffset", ox)),
+                    new XElement(wp + "positionV", new XAttribute("relativeFrom", ox == 0 && oy == 0 ? "paragraph" : "page"), new XElement(wp + "posOffset", oy)),
                     new XElement(wp + "extent", new XAttribute("cx", cx), new XAttribute("cy", cy)),
                     img.Wrap == TextWrappingType.TopAndBottom ? new XElement(wp + "wrapTopAndBottom") : new XElement(wp + "wrapNone"),
                     new XElement(wp + "docPr", new XAttribute("id", id), new XAttribute("name", img.Name ?? "Picture")), graphic);
@@ -496,7 +516,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         static bool On(XElement e) { if (e == null) return false; var v = Val(e); return v == null || v == "1" || v == "true" || v == "on"; }
         static Color? Col(string hex) { if (string.IsNullOrEmpty(hex) || hex == "auto") return null; try { return Color.FromArgb(255, Color.FromArgb(int.Parse(hex, NumberStyles.HexNumber))); } catch (Exception) { return null; } }
 
-        sealed class ReadCtx { public OpenXmlPart Part; public DocModel M; public Dictionary<string, string> StyleNames = new Dictionary<string, string>(); public Dictionary<string, NumberingList> Nums = new Dictionary<string, NumberingList>(); }
+        sealed class ReadCtx { public List<(XElement sectPr, Para next)> Breaks = new List<(XElement, Para)>(); public XElement PendingBreak; public OpenXmlPart Part; public DocModel M; public Dictionary<string, string> StyleNames = new Dictionary<string, string>(); public Dictionary<string, NumberingList> Nums = new Dictionary<string, NumberingList>(); }
 
         static DocModel ReadDocx(Stream s)
         {
@@ -512,8 +532,25 @@ namespace DevExpress.XtraRichEdit.API.Native
                 m.Main = new Body(m); m.Main.Paras.Clear();
                 ReadBlocks(ctx, body, m.Main, null);
                 if (m.Main.Paras.Count == 0 || m.Main.Paras.Last().Cell != null) m.Main.Paras.Add(new Para());
-                var sectPr = body.Element(w + "sectPr") ?? body.Descendants(w + "sectPr").LastOrDefault();
-                var sec = m.Sections[0];
+                var finalPr = body.Element(w + "sectPr");
+                var prs = ctx.Breaks.Select(x => x.sectPr).ToList(); prs.Add(finalPr);
+                m.Sections.Clear();
+                for (int si = 0; si < prs.Count; si++)
+                {
+                    var sec = new SectionM();
+                    if (si > 0) sec.Start = ctx.Breaks[si - 1].next;
+                    ReadSection(ctx, main, prs[si], sec);
+                    if (si > 0 && sec.Footer == null) { sec.Footer = m.Sections[si - 1].Footer; sec.FooterLinked = true; }
+                    if (si > 0 && sec.Header == null) { sec.Header = m.Sections[si - 1].Header; sec.HeaderLinked = true; }
+                    m.Sections.Add(sec);
+                }
+            }
+            return m;
+        }
+
+        static void ReadSection(ReadCtx ctx, MainDocumentPart main, XElement sectPr, SectionM sec)
+        {
+            var m = ctx.M;
                 if (sectPr != null)
                 {
                     var pg = sectPr.Element(w + "pgSz");
@@ -538,9 +575,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                         if (Val(hr, "type") == "first") sec.FirstHeader = b; else if (Val(hr, "type") != "even") sec.Header = b;
                     }
                 }
-            }
-            return m;
-        }
+                    }
 
         static void ReadStyles(ReadCtx ctx, XDocument x)
         {
@@ -727,6 +762,19 @@ namespace DevExpress.XtraRichEdit.API.Native
         {
             var p = new Para { Cell = cell };
             var ppr = pe.Element(w + "pPr");
+            var brk = ppr?.Element(w + "sectPr");
+            if (brk != null && cell == null && b == ctx.M.Main)
+            {
+                bool empty = !pe.Elements().Any(x => x.Name != w + "pPr");
+                if (!empty) { FinishPara(ctx, pe, b, cell, p, ppr); }
+                ctx.PendingBreak = brk; return;
+            }
+            FinishPara(ctx, pe, b, cell, p, ppr);
+        }
+
+        static void FinishPara(ReadCtx ctx, XElement pe, Body b, CellM cell, Para p, XElement ppr)
+        {
+            if (ctx.PendingBreak != null && b == ctx.M.Main) { ctx.Breaks.Add((ctx.PendingBreak, p)); ctx.PendingBreak = null; }
             p.P = ReadPPr(ctx, ppr);
             if (ppr?.Element(w + "rPr") != null) p.Mark = ReadRPr(ctx, ppr.Element(w + "rPr"));
             b.Paras.Add(p); cell?.Paras.Add(p);
@@ -817,6 +865,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     d.Floating = true;
                     d.Wrap = anchor.Element(wp + "wrapTopAndBottom") != null ? TextWrappingType.TopAndBottom : anchor.Element(wp + "wrapSquare") != null ? TextWrappingType.Square : Val(anchor, "behindDoc") == "1" || anchor.Attribute("behindDoc")?.Value == "1" ? TextWrappingType.BehindText : TextWrappingType.InFrontOfText;
                     if (long.TryParse(anchor.Element(wp + "positionH")?.Element(wp + "posOffset")?.Value, out var ox)) d.OffsetX = ox / 3048f;
+                    var al = anchor.Element(wp + "positionH")?.Element(wp + "align")?.Value; d.HAlign = al == "left" ? ShapeHorizontalAlignment.Left : al == "right" ? ShapeHorizontalAlignment.Right : al == "center" ? ShapeHorizontalAlignment.Center : ShapeHorizontalAlignment.None;
                     if (long.TryParse(anchor.Element(wp + "positionV")?.Element(wp + "posOffset")?.Value, out var oy)) d.OffsetY = oy / 3048f;
                 }
                 return d;
@@ -865,6 +914,12 @@ namespace DevExpress.XtraRichEdit.API.Native
                 }
                 RtfPara(m, b, p, body, fi, ci, i == b.Paras.Count - 1, false, false, display);
                 i++;
+                var next = i < b.Paras.Count ? m.Sections.FirstOrDefault(x => x.Start == b.Paras[i]) : null;
+                if (next != null && !display && body.ToString().EndsWith("\\par\n"))
+                {
+                    body.Length -= "\\par\n".Length;
+                    body.Append("\\sect\\sectd\\pgwsxn").Append(Tw(next.Width)).Append("\\pghsxn").Append(Tw(next.Height)).Append("\\marglsxn").Append(Tw(next.MarginLeft)).Append("\\margrsxn").Append(Tw(next.MarginRight)).Append("\\margtsxn").Append(Tw(next.MarginTop)).Append("\\margbsxn").Append(Tw(next.MarginBottom)).Append(next.Landscape ? "\\lndscpsxn" : "").Append('\n');
+                }
             }
             var sb = new StringBuilder();
             sb.Append("{\\rtf1\\ansi\\ansicpg1252\\deff0{\\fonttbl");
@@ -896,7 +951,9 @@ namespace DevExpress.XtraRichEdit.API.Native
             if (inTable) sb.Append("\\intbl");
             switch (pf.Alignment) { case ParagraphAlignment.Center: sb.Append("\\qc"); break; case ParagraphAlignment.Right: sb.Append("\\qr"); break; case ParagraphAlignment.Justify: case ParagraphAlignment.Distribute: sb.Append("\\qj"); break; default: sb.Append("\\ql"); break; }
             float fl = (pf.FirstLineIndent ?? 0) * (pf.FirstLineIndentType == ParagraphFirstLineIndent.Hanging ? -1 : pf.FirstLineIndentType == ParagraphFirstLineIndent.Indented ? 1 : 0);
-            sb.Append("\\li").Append(Tw(pf.LeftIndent ?? 0)).Append("\\ri").Append(Tw(pf.RightIndent ?? 0)).Append("\\fi").Append(Tw(fl));
+            float maxI = Math.Max(0, m.Sections[0].Width - m.Sections[0].MarginLeft - m.Sections[0].MarginRight - 300);
+            Func<float, float> cl = v => Math.Abs(v) > maxI ? 0 : v;
+            sb.Append("\\li").Append(Tw(cl(pf.LeftIndent ?? 0))).Append("\\ri").Append(Tw(cl(pf.RightIndent ?? 0))).Append("\\fi").Append(Tw(cl(fl)));
             sb.Append("\\sb").Append(Tw(pf.SpacingBefore ?? 0)).Append("\\sa").Append(Tw(pf.SpacingAfter ?? 0));
             if (pf.LineSpacingType == ParagraphLineSpacing.Multiple || pf.LineSpacingType == ParagraphLineSpacing.Double || pf.LineSpacingType == ParagraphLineSpacing.Sesquialteral)
             {
@@ -953,14 +1010,8 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         static void RtfTable(DocModel m, Body b, TableM t, StringBuilder sb, Func<string, int> fi, Func<Color, int> ci)
         {
-            var sec = m.Sections[0];
-            float content = sec.Width - sec.MarginLeft - sec.MarginRight;
             int cols = Math.Max(1, t.ColumnCount);
-            var widths = new float[cols];
-            foreach (var row in t.Rows) { int c = 0; foreach (var cell in row.Cells) { if (c < cols && cell.ColSpan == 1 && cell.PreferredWidthType == WidthType.Fixed && cell.PreferredWidth > 0) widths[c] = Math.Max(widths[c], cell.PreferredWidth); c += cell.ColSpan; } }
-            float total = t.PreferredWidthType == WidthType.Fixed && t.PreferredWidth > widths.Sum() ? t.PreferredWidth : t.PreferredWidthType == WidthType.FiftiethsOfPercent ? content * t.PreferredWidth / 5000f : content;
-            int free = widths.Count(x => x == 0); float rest = Math.Max(total - widths.Sum(), free * 100);
-            for (int c = 0; c < cols; c++) if (widths[c] == 0) widths[c] = rest / Math.Max(free, 1);
+            var widths = TableWidths(m, b, t);
             foreach (var row in t.Rows)
             {
                 sb.Append("\\trowd\\trgaph").Append(Tw(t.LeftPadding));
@@ -996,7 +1047,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 }
                 sb.Append("\\row\n");
             }
-            sb.Append("\\pard ");
+            sb.Append("{\\*\\dxtableend}\\pard ");
         }
 
         /// <summary>Reads RTF (text, character and paragraph formatting, tables, pictures, fields, footers).</summary>
@@ -1145,6 +1196,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     case "fldinst": cur.Dest = "fldinst"; fldinst = new StringBuilder(); return;
                     case "fldrslt": cur.Dest = "fldrslt"; inFieldResult = false; return;
                     case "shppict": return;
+                    case "dxtableend": table = null; row = null; cur.Skip = true; return;
                     case "nonshppict": cur.Skip = true; return;
                     case "bin": cur.Skip = true; return;
                 }
@@ -1166,7 +1218,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     case "line": Text("\n"); break;
                     case "tab": Text("\t"); break;
                     case "page": pf.PageBreakBefore = true; break;
-                    case "pard": pf = new ParaFmt(); intbl = false; if (row == null && pendingRowEnd) tableBreak = true; if (para != null && para.Chars.Count == 0) para.P = pf.Clone(); break;
+                    case "pard": pf = new ParaFmt(); intbl = false; if (para != null && para.Chars.Count == 0) para.P = pf.Clone(); break;
                     case "plain": cur.F = new CharFmt(); break;
                     case "b": f.Bold = n != 0; break;
                     case "i": f.Italic = n != 0; break;
@@ -1193,6 +1245,19 @@ namespace DevExpress.XtraRichEdit.API.Native
                     case "sb": pf.SpacingBefore = n / 4.8f; if (para != null) para.P.SpacingBefore = pf.SpacingBefore; break;
                     case "sa": pf.SpacingAfter = n / 4.8f; if (para != null) para.P.SpacingAfter = pf.SpacingAfter; break;
                     case "sl": if (n > 0) { pf.LineSpacingType = ParagraphLineSpacing.Multiple; pf.LineSpacingMultiplier = n / 240f; if (para != null) para.P.LineSpacingType = pf.LineSpacingType; if (para != null) para.P.LineSpacingMultiplier = pf.LineSpacingMultiplier; } break;
+                    case "sect":
+                        {
+                            Break();
+                            var last = m.Sections.Last(); var ns = last.CopySetup(); ns.Start = para; ns.Footer = last.Footer; ns.Header = last.Header; ns.FooterLinked = ns.HeaderLinked = true;
+                            m.Sections.Add(ns); break;
+                        }
+                    case "pgwsxn": m.Sections.Last().PageWidth = n / 4.8f; break;
+                    case "pghsxn": m.Sections.Last().PageHeight = n / 4.8f; break;
+                    case "marglsxn": m.Sections.Last().MarginLeft = n / 4.8f; break;
+                    case "margrsxn": m.Sections.Last().MarginRight = n / 4.8f; break;
+                    case "margtsxn": m.Sections.Last().MarginTop = n / 4.8f; break;
+                    case "margbsxn": m.Sections.Last().MarginBottom = n / 4.8f; break;
+                    case "lndscpsxn": m.Sections.Last().Landscape = true; break;
                     case "paperw": m.Sections[0].PageWidth = n / 4.8f; break;
                     case "paperh": m.Sections[0].PageHeight = n / 4.8f; break;
                     case "margl": m.Sections[0].MarginLeft = n / 4.8f; break;
@@ -1200,20 +1265,34 @@ namespace DevExpress.XtraRichEdit.API.Native
                     case "margt": m.Sections[0].MarginTop = n / 4.8f; break;
                     case "margb": m.Sections[0].MarginBottom = n / 4.8f; break;
                     case "landscape": m.Sections[0].Landscape = true; break;
-                    case "trowd": if (tableBreak) table = null; tableBreak = false; pendingRowEnd = false; cellx.Clear(); vm.Clear(); cellBack.Clear(); pendingBack = Color.Empty; pendingVm = 0; if (table == null) table = new TableM(); row = null; rowHeight = 0; rowExact = false; rowAlign = TableRowAlignment.Left; break;
+                    case "trowd": if (tableBreak) table = null; tableBreak = false; pendingRowEnd = false; cellx.Clear(); vm.Clear(); cellBack.Clear(); cellBorders.Clear(); pendingBorders = NoBorders(); borderIdx = -1; pendingBack = Color.Empty; pendingVm = 0; if (table == null) table = new TableM(); row = null; rowHeight = 0; rowExact = false; rowAlign = TableRowAlignment.Left; break;
                     case "trrh": rowHeight = Math.Abs(n) / 4.8f; rowExact = n < 0; break;
                     case "trqc": rowAlign = TableRowAlignment.Center; break;
                     case "trqr": rowAlign = TableRowAlignment.Right; break;
                     case "clvmgf": pendingVm = 1; break;
                     case "clvmrg": pendingVm = 2; break;
                     case "clcbpat": pendingBack = n > 0 && n < colors.Count ? colors[n] : Color.Empty; break;
-                    case "cellx": cellx.Add(n / 4.8f); vm.Add(pendingVm); cellBack.Add(pendingBack); pendingVm = 0; pendingBack = Color.Empty; break;
+                    case "cellx": cellx.Add(n / 4.8f); vm.Add(pendingVm); cellBack.Add(pendingBack); cellBorders.Add(pendingBorders); pendingVm = 0; pendingBack = Color.Empty; pendingBorders = NoBorders(); borderIdx = -1; break;
+                    case "clbrdrl": borderIdx = 0; pendingBorders[0] = new BorderM(); break;
+                    case "clbrdrt": borderIdx = 1; pendingBorders[1] = new BorderM(); break;
+                    case "clbrdrr": borderIdx = 2; pendingBorders[2] = new BorderM(); break;
+                    case "clbrdrb": borderIdx = 3; pendingBorders[3] = new BorderM(); break;
+                    case "brdrnone": case "brdrnil": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.None; break;
+                    case "brdrs": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.Single; break;
+                    case "brdrth": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.Thick; break;
+                    case "brdrdb": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.Double; break;
+                    case "brdrdot": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.Dotted; break;
+                    case "brdrdash": if (borderIdx >= 0) pendingBorders[borderIdx].Style = BorderLineStyle.Dashed; break;
+                    case "brdrw": if (borderIdx >= 0) pendingBorders[borderIdx].Width = n / 20f; break;
+                    case "brdrcf": if (borderIdx >= 0 && n > 0 && n < colors.Count) pendingBorders[borderIdx].Color = colors[n]; break;
                     case "intbl": intbl = true; EnsureCell(); break;
                     case "cell": EnsureCell(); cellIndex++; para = null; break;
                     case "row": EndRow(); break;
                 }
             }
             float rowHeight; bool rowExact; TableRowAlignment rowAlign; int pendingVm; Color pendingBack;
+            readonly List<BorderM[]> cellBorders = new List<BorderM[]>(); BorderM[] pendingBorders = NoBorders(); int borderIdx = -1;
+            static BorderM[] NoBorders() { return new[] { new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None } }; }
 
             void SkipChars(int count)
             {
@@ -1242,7 +1321,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     int k = row.Cells.Count;
                     float wdt = k < cellx.Count ? cellx[k] - (k > 0 ? cellx[k - 1] : 0) : 0;
                     var cell = new CellM { Row = row, PreferredWidth = wdt, PreferredWidthType = wdt > 0 ? WidthType.Fixed : WidthType.Auto, VMerge = k < vm.Count ? vm[k] : 0, BackColor = k < cellBack.Count ? cellBack[k] : Color.Empty };
-                    cell.Borders = new[] { new BorderM(), new BorderM(), new BorderM(), new BorderM() };
+                    cell.Borders = k < cellBorders.Count ? cellBorders[k] : NoBorders();
                     row.Cells.Add(cell);
                 }
                 var c = row.Cells[cellIndex];

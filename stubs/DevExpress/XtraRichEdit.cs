@@ -282,9 +282,11 @@ namespace DevExpress.XtraRichEdit
         public void ShowPrintPreview()
         {
             Pull();
-            using (var pd = Painter.CreatePrintDocument(H.Model, Path.GetFileName(H.FileName)))
-            using (var dlg = new PrintPreviewDialog { Document = pd, Width = 900, Height = 700 })
-                dlg.ShowDialog(FindForm());
+            using (var ps = new DevExpress.XtraPrinting.PrintingSystem())
+            {
+                var link = new DevExpress.XtraPrinting.PrintableComponentLink(ps) { Component = this };
+                link.ShowPreviewDialog(FindForm());
+            }
         }
         public void ShowPageSetupForm()
         {

@@ -121,8 +121,8 @@ namespace DevExpress.XtraRichEdit.UI
     public class DeleteTableElementsItem : RichEditCommandBarSubItem { public DeleteTableElementsItem() { Caption = "Delete"; } }
     public class DeleteTableItem : RichEditCommandBarButtonItem { public DeleteTableItem() { Caption = "Delete Table"; Enabled = false; } }
     public class DeleteTableRowsItem : RichEditCommandBarButtonItem { public DeleteTableRowsItem() { Caption = "Delete Rows"; Enabled = false; } }
-    public class EditPageFooterItem : RichEditCommandBarButtonItem { public EditPageFooterItem() { Caption = "Footer"; Enabled = false; } }
-    public class EditPageHeaderItem : RichEditCommandBarButtonItem { public EditPageHeaderItem() { Caption = "Header"; Enabled = false; } }
+    public class EditPageFooterItem : RichEditCommandBarButtonItem { public EditPageFooterItem() { Caption = "Footer"; Command = c => Cmd.EditHeaderFooter(c, false); } }
+    public class EditPageHeaderItem : RichEditCommandBarButtonItem { public EditPageHeaderItem() { Caption = "Header"; Command = c => Cmd.EditHeaderFooter(c, true); } }
     public class EditingRibbonPageGroup : RibbonPageGroup { public EditingRibbonPageGroup() { Text = "Editing"; } }
     public class EncryptDocumentItem : RichEditCommandBarButtonItem { public EncryptDocumentItem() { Caption = "Encrypt with Password"; Enabled = false; } }
     public class FileNewItem : RichEditCommandBarButtonItem { public FileNewItem() { Caption = "New"; Command = c => c.CreateNewDocument(); } }
@@ -149,8 +149,8 @@ namespace DevExpress.XtraRichEdit.UI
     public class GalleryChangeStyleItem : RibbonGalleryBarItem, IRichEditCommandItem { public RichEditControl Control { get; set; } public GalleryChangeStyleItem() { Caption = "Quick Styles"; Enabled = false; } }
     public class GalleryChangeTableStyleItem : GalleryChangeTableStyleItemBase { public GalleryChangeTableStyleItem() { Caption = "Table Styles"; Enabled = false; } }
     public class GoToNextHeaderFooterItem : RichEditCommandBarButtonItem { public GoToNextHeaderFooterItem() { Caption = "Show Next"; Enabled = false; } }
-    public class GoToPageFooterItem : RichEditCommandBarButtonItem { public GoToPageFooterItem() { Caption = "Go to Footer"; Enabled = false; } }
-    public class GoToPageHeaderItem : RichEditCommandBarButtonItem { public GoToPageHeaderItem() { Caption = "Go to Header"; Enabled = false; } }
+    public class GoToPageFooterItem : RichEditCommandBarButtonItem { public GoToPageFooterItem() { Caption = "Go to Footer"; Command = c => Cmd.EditHeaderFooter(c, false); } }
+    public class GoToPageHeaderItem : RichEditCommandBarButtonItem { public GoToPageHeaderItem() { Caption = "Go to Header"; Command = c => Cmd.EditHeaderFooter(c, true); } }
     public class GoToPreviousHeaderFooterItem : RichEditCommandBarButtonItem { public GoToPreviousHeaderFooterItem() { Caption = "Show Previous"; Enabled = false; } }
     public class HeaderFooterRibbonPageGroup : RibbonPageGroup { public HeaderFooterRibbonPageGroup() { Text = "Header Footer"; } }
     public class HeaderFooterToolsDesignCloseRibbonPageGroup : RibbonPageGroup { public HeaderFooterToolsDesignCloseRibbonPageGroup() { Text = "Close"; } }
@@ -164,12 +164,12 @@ namespace DevExpress.XtraRichEdit.UI
     public class InsertBreakItem : RichEditCommandBarSubItem { public InsertBreakItem() { Caption = "Breaks"; } }
     public class InsertColumnBreakItem : RichEditCommandBarButtonItem { public InsertColumnBreakItem() { Caption = "Column"; Enabled = false; } }
     public class InsertFloatingPictureItem : RichEditCommandBarButtonItem { public InsertFloatingPictureItem() { Caption = "Picture"; Command = c => Cmd.InsertPicture(c); } }
-    public class InsertHyperlinkItem : RichEditCommandBarButtonItem { public InsertHyperlinkItem() { Caption = "Hyperlink"; Enabled = false; } }
+    public class InsertHyperlinkItem : RichEditCommandBarButtonItem { public InsertHyperlinkItem() { Caption = "Hyperlink"; Command = c => Cmd.InsertHyperlink(c); } }
     public class InsertObjectItem : RichEditCommandBarButtonItem { public InsertObjectItem() { Caption = "Object"; Enabled = false; } }
     public class InsertPageBreakItem : RichEditCommandBarButtonItem { public InsertPageBreakItem() { Caption = "Page"; Command = c => Cmd.InsertAtCaret(c, "\f"); } }
     public class InsertPageBreakItem2 : RichEditCommandBarButtonItem { public InsertPageBreakItem2() { Caption = "Page Break"; Command = c => Cmd.InsertAtCaret(c, "\f"); } }
-    public class InsertPageCountItem : RichEditCommandBarButtonItem { public InsertPageCountItem() { Caption = "Page Count"; Enabled = false; } }
-    public class InsertPageNumberItem : RichEditCommandBarButtonItem { public InsertPageNumberItem() { Caption = "Page Number"; Enabled = false; } }
+    public class InsertPageCountItem : RichEditCommandBarButtonItem { public InsertPageCountItem() { Caption = "Page Count"; Command = c => c.Document.Fields.Create(c.Document.CaretPosition, "NUMPAGES"); } }
+    public class InsertPageNumberItem : RichEditCommandBarButtonItem { public InsertPageNumberItem() { Caption = "Page Number"; Command = c => c.Document.Fields.Create(c.Document.CaretPosition, "PAGE"); } }
     public class InsertRibbonPage : RibbonPage { public InsertRibbonPage() { Text = "Insert"; } }
     public class InsertSectionBreakContinuousItem : RichEditCommandBarButtonItem { public InsertSectionBreakContinuousItem() { Caption = "Section (Continuous)"; Enabled = false; } }
     public class InsertSectionBreakEvenPageItem : RichEditCommandBarButtonItem { public InsertSectionBreakEvenPageItem() { Caption = "Section (Even Page)"; Enabled = false; } }
@@ -277,7 +277,7 @@ namespace DevExpress.XtraRichEdit.UI
     public class ToggleBandedColumnsItem : RichEditCommandBarCheckItem { public ToggleBandedColumnsItem() { Caption = "Banded Columns"; Enabled = false; } }
     public class ToggleBandedRowsItem : RichEditCommandBarCheckItem { public ToggleBandedRowsItem() { Caption = "Banded Rows"; Enabled = false; } }
     public class ToggleBulletedListItem : RichEditCommandBarCheckItem { public ToggleBulletedListItem() { Caption = "Bullets"; Enabled = false; } }
-    public class ToggleDifferentFirstPageItem : RichEditCommandBarCheckItem { public ToggleDifferentFirstPageItem() { Caption = "Different First Page"; Enabled = false; } }
+    public class ToggleDifferentFirstPageItem : RichEditCommandBarCheckItem { public ToggleDifferentFirstPageItem() { Caption = "Different First Page"; Command = c => { foreach (var s in c.Document.Sections) s.DifferentFirstPage = !s.DifferentFirstPage; }; State = c => c.Document.Sections.Count > 0 && c.Document.Sections[0].DifferentFirstPage; } }
     public class ToggleDifferentOddAndEvenPagesItem : RichEditCommandBarCheckItem { public ToggleDifferentOddAndEvenPagesItem() { Caption = "Different Odd & Even Pages"; Enabled = false; } }
     public class ToggleFirstColumnItem : RichEditCommandBarCheckItem { public ToggleFirstColumnItem() { Caption = "First Column"; Enabled = false; } }
     public class ToggleFirstRowItem : RichEditCommandBarCheckItem { public ToggleFirstRowItem() { Caption = "Header Row"; Enabled = false; } }
@@ -484,6 +484,34 @@ namespace DevExpress.XtraRichEdit.UI
             MessageBox.Show(n + " replacement(s) made.", "Replace");
         }
 
+        /// <summary>Turns the selection into a link to the address the user gives.</summary>
+        public static void InsertHyperlink(RichEditControl c)
+        {
+            var d = c.Document;
+            var r = d.Selection;
+            string url = Ask("Insert Hyperlink", "Address:", "http://");
+            if (string.IsNullOrEmpty(url)) return;
+            if (r.Length == 0) r = d.InsertText(d.CaretPosition, url);
+            d.Hyperlinks.Create(r).NavigateUri = url;
+        }
+
+        /// <summary>Lets the user write the first section's header (or footer) text.</summary>
+        public static void EditHeaderFooter(RichEditControl c, bool header)
+        {
+            var d = c.Document;
+            if (d.Sections.Count == 0) return;
+            var section = d.Sections[0];
+            var sub = header ? section.BeginUpdateHeader() : section.BeginUpdateFooter();
+            try
+            {
+                string text = Ask(header ? "Header" : "Footer", header ? "Header text:" : "Footer text:", sub.GetText(sub.Range));
+                if (text == null) return;
+                sub.Delete(sub.Range);
+                sub.AppendText(text);
+            }
+            finally { if (header) section.EndUpdateHeader(sub); else section.EndUpdateFooter(sub); }
+        }
+
         /// <summary>A small prompt; null when cancelled.</summary>
         static string Ask(string title, string prompt, string value)
         {
@@ -541,8 +569,5 @@ namespace DevExpress.XtraRichEdit.Forms.Design
     {
         public RichEditControl Control { get; set; }
     }
-    public class RepositoryItemFloatingObjectOutlineWeight : DevExpress.XtraEditors.Repository.RepositoryItemComboBox
-    {
-        public RichEditControl Control { get; set; }
-    }
+    public class RepositoryItemFloatingObjectOutlineWeight : RepositoryItemBorderLineWeight { }
 }

@@ -61,8 +61,10 @@ namespace DevExpress.XtraTab
     }
 
     /// <summary>A page of an XtraTabControl: Text is its header; PageVisible hides the header and page.</summary>
-    public class XtraTabPage : XtraPanel
+    public class XtraTabPage : XtraPanel, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         bool pageVisible = true, pageEnabled = true, showCloseButton;
         public XtraTabPage()
         {
@@ -375,20 +377,5 @@ namespace DevExpress.XtraTab
         }
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); Invalidate(); }
         protected override void OnLostFocus(EventArgs e) { base.OnLostFocus(e); Invalidate(); }
-
-        public void MakePageVisible(XtraTabPage page) { }
-        public XtraTabHitInfo CalcHitInfo(Point point)
-        {
-            foreach (var kv in headers) if (kv.Value.Contains(point)) return new XtraTabHitInfo(kv.Key, true);
-            return new XtraTabHitInfo(selected != null && DisplayRectangle.Contains(point) ? selected : null, false);
-        }
-    }
-
-    public class XtraTabHitInfo
-    {
-        internal XtraTabHitInfo(XtraTabPage page, bool header) { Page = page; InPageHeader = header; }
-        public XtraTabPage Page { get; }
-        public bool InPageHeader { get; }
-        public bool InPage => Page != null && !InPageHeader;
     }
 }

@@ -10,9 +10,9 @@ namespace com.softwarekey.Client.Compatibility.ProtectionPLUS4
         // The error code of a call that reached no licence server.
         public const int ServerUnreachable = 9105;
 
-        protected LicenseWebForm(string url) { Url = url; }
+        // The address of the licence server's web form; nothing is sent to it.
+        protected LicenseWebForm(string url) { }
 
-        public string Url { get; }
         public int LicenseID { get; set; }
         public string Password { get; set; } = "";
         public int AutomationClientErrorCode { get; private set; }

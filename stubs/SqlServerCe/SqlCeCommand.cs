@@ -1,14 +1,13 @@
 // Stand-in for System.Data.SqlServerCe.SqlCeCommand: runs its SQL (SQL CE syntax turned into SQLite's) with its
 // parameters on the SQLite connection; a failing statement raises SqlCeException.
 using System;
-using System.ComponentModel;
 using System.Data;
 using System.Data.Common;
 using Mono.Data.Sqlite;
 
 namespace System.Data.SqlServerCe
 {
-    public sealed class SqlCeCommand : DbCommand, ICloneable
+    public sealed class SqlCeCommand : DbCommand
     {
         private string _commandText = "";
         private SqlCeConnection _connection;
@@ -16,10 +15,7 @@ namespace System.Data.SqlServerCe
         private readonly SqlCeParameterCollection _parameters = new SqlCeParameterCollection();
 
         public SqlCeCommand() { }
-        public SqlCeCommand(string commandText) { _commandText = commandText ?? ""; }
-        public SqlCeCommand(string commandText, SqlCeConnection connection) : this(commandText) { _connection = connection; }
-        public SqlCeCommand(string commandText, SqlCeConnection connection, SqlCeTransaction transaction)
-            : this(commandText, connection) { _transaction = transaction; }
+        public SqlCeCommand(string commandText, SqlCeConnection connection) { _commandText = commandText ?? ""; _connection = connection; }
 
         public override string CommandText { get => _commandText; set => _commandText = value ?? ""; }
         public override int CommandTimeout { get; set; }
@@ -108,15 +104,5 @@ namespace System.Data.SqlServerCe
         }
 
         protected override DbDataReader ExecuteDbDataReader(CommandBehavior behavior) => ExecuteReader(behavior);
-
-        public object Clone()
-        {
-            var c = new SqlCeCommand(_commandText, _connection, _transaction)
-            {
-                CommandTimeout = CommandTimeout, CommandType = CommandType, UpdatedRowSource = UpdatedRowSource
-            };
-            foreach (SqlCeParameter p in _parameters) c.Parameters.Add((SqlCeParameter)p.Clone());
-            return c;
-        }
     }
 }

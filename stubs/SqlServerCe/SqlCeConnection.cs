@@ -4,17 +4,15 @@ using System;
 using System.Data;
 using System.Data.Common;
 using System.IO;
-using System.Text;
 using Mono.Data.Sqlite;
 
 namespace System.Data.SqlServerCe
 {
-    public sealed class SqlCeConnection : DbConnection, ICloneable
+    public sealed class SqlCeConnection : DbConnection
     {
         private string _connectionString = "";
         internal SqliteConnection Inner;
 
-        public SqlCeConnection() { }
         public SqlCeConnection(string connectionString) { _connectionString = connectionString ?? ""; }
 
         public override string ConnectionString
@@ -65,9 +63,6 @@ namespace System.Data.SqlServerCe
         public override void ChangeDatabase(string databaseName) =>
             throw new NotSupportedException("SQL Server Compact has one database per file.");
 
-        public new SqlCeTransaction BeginTransaction() => (SqlCeTransaction)BeginDbTransaction(IsolationLevel.Unspecified);
-        public new SqlCeTransaction BeginTransaction(IsolationLevel isolationLevel) => (SqlCeTransaction)BeginDbTransaction(isolationLevel);
-
         protected override DbTransaction BeginDbTransaction(IsolationLevel isolationLevel)
         {
             if (State != ConnectionState.Open) throw new InvalidOperationException("BeginTransaction requires an open connection.");
@@ -77,8 +72,6 @@ namespace System.Data.SqlServerCe
 
         public new SqlCeCommand CreateCommand() => new SqlCeCommand { Connection = this };
         protected override DbCommand CreateDbCommand() => CreateCommand();
-
-        public object Clone() => new SqlCeConnection(_connectionString);
 
         protected override void Dispose(bool disposing)
         {

@@ -6,12 +6,10 @@ using System.Data.Common;
 
 namespace System.Data.SqlServerCe
 {
-    public sealed class SqlCeDataAdapter : DbDataAdapter, IDbDataAdapter, ICloneable
+    public sealed class SqlCeDataAdapter : DbDataAdapter, IDbDataAdapter
     {
         private SqlCeCommand _select, _insert, _update, _delete;
 
-        public SqlCeDataAdapter() { }
-        public SqlCeDataAdapter(SqlCeCommand selectCommand) { _select = selectCommand; }
         public SqlCeDataAdapter(string selectCommandText, SqlCeConnection selectConnection)
         {
             _select = new SqlCeCommand(selectCommandText, selectConnection);
@@ -20,8 +18,6 @@ namespace System.Data.SqlServerCe
         {
             _select = new SqlCeCommand(selectCommandText, new SqlCeConnection(selectConnectionString));
         }
-
-        private SqlCeDataAdapter(SqlCeDataAdapter from) : base(from) { }
 
         public new SqlCeCommand SelectCommand { get => _select; set => _select = value; }
         public new SqlCeCommand InsertCommand { get => _insert; set => _insert = value; }
@@ -36,36 +32,16 @@ namespace System.Data.SqlServerCe
         public event EventHandler<RowUpdatingEventArgs> RowUpdating;
 
         protected override void OnRowUpdating(RowUpdatingEventArgs value) => RowUpdating?.Invoke(this, value);
-
-        object ICloneable.Clone()
-        {
-            var copy = new SqlCeDataAdapter(this);
-            copy._select = (SqlCeCommand)_select?.Clone();
-            copy._insert = (SqlCeCommand)_insert?.Clone();
-            copy._update = (SqlCeCommand)_update?.Clone();
-            copy._delete = (SqlCeCommand)_delete?.Clone();
-            return copy;
-        }
     }
 
     public sealed class SqlCeCommandBuilder : DbCommandBuilder
     {
-        public SqlCeCommandBuilder()
+        public SqlCeCommandBuilder(SqlCeDataAdapter adapter)
         {
             QuotePrefix = "[";
             QuoteSuffix = "]";
-        }
-
-        public SqlCeCommandBuilder(SqlCeDataAdapter adapter) : this()
-        {
             DataAdapter = adapter;
         }
-
-        public new SqlCeDataAdapter DataAdapter { get => (SqlCeDataAdapter)base.DataAdapter; set => base.DataAdapter = value; }
-
-        public new SqlCeCommand GetInsertCommand() => (SqlCeCommand)base.GetInsertCommand();
-        public new SqlCeCommand GetUpdateCommand() => (SqlCeCommand)base.GetUpdateCommand();
-        public new SqlCeCommand GetDeleteCommand() => (SqlCeCommand)base.GetDeleteCommand();
 
         protected override void ApplyParameterInfo(DbParameter parameter, DataRow row, StatementType statementType, bool whereClause)
         {

@@ -8,7 +8,7 @@ using System.Data.Common;
 
 namespace System.Data.SqlServerCe
 {
-    public sealed class SqlCeParameter : DbParameter, ICloneable
+    public sealed class SqlCeParameter : DbParameter
     {
         private DbType _dbType = DbType.String;
         internal bool DbTypeSet;
@@ -36,11 +36,6 @@ namespace System.Data.SqlServerCe
             return value;
         }
 
-        public object Clone()
-        {
-            var p = (SqlCeParameter)MemberwiseClone();
-            return p;
-        }
 
         public override string ToString() => ParameterName;
     }
@@ -56,7 +51,6 @@ namespace System.Data.SqlServerCe
             return p;
         }
 
-        public SqlCeParameter Add(SqlCeParameter value) { _items.Add(value); return value; }
         public override int Add(object value) { _items.Add((SqlCeParameter)value); return _items.Count - 1; }
         public override void AddRange(Array values) { foreach (object v in values) Add(v); }
         public override void Clear() => _items.Clear();

@@ -1,7 +1,6 @@
 // Part of the stand-in for System.Data.SqlServerCe: reads SQL Server Compact connection strings (file path with
 // backslashes, Password and other keywords SQLite does not need) and turns SQL CE syntax that SQLite lacks into SQLite's.
 using System;
-using System.Data.Common;
 using System.IO;
 using System.Linq;
 using System.Text.RegularExpressions;
@@ -66,7 +65,7 @@ namespace System.Data.SqlServerCe
         }
 
         internal static string SqliteConnectionString(string path) =>
-            "Data Source=" + path + ";Version=3;FailIfMissing=True;Journal Mode=WAL;Default Timeout=10";
+            "Data Source=" + path + ";Version=3;FailIfMissing=True;Default Timeout=10";
 
         private static readonly Regex WriteTarget = new Regex(@"^\s*(?:INSERT\s+INTO|UPDATE)\s+(?:\[([^\]]+)\]|(\w+))", RegexOptions.IgnoreCase);
 
@@ -104,11 +103,48 @@ namespace System.Data.SqlServerCe
             RegexOptions.IgnoreCase);
         private static readonly Regex TableDdl = new Regex(@"^\s*(CREATE|ALTER)\s+TABLE\b", RegexOptions.IgnoreCase);
 
+        // SQL Server Compact reads a number run straight into a keyword ("100WHERE") as two tokens; SQLite needs the space.
+        private static string SeparateNumbers(string sql)
+        {
+            var sb = new System.Text.StringBuilder(sql.Length + 8);
+            char quote = '\0';
+            int i = 0;
+            while (i < sql.Length)
+            {
+                char ch = sql[i];
+                if (quote != '\0')
+                {
+                    sb.Append(ch);
+                    if (ch == quote) quote = '\0';
+                    i++;
+                    continue;
+                }
+                if (ch == '\'' || ch == '"') { quote = ch; sb.Append(ch); i++; continue; }
+                if (ch == '[') { quote = ']'; sb.Append(ch); i++; continue; }
+                bool startsNumber = char.IsDigit(ch) && (i == 0 || !(char.IsLetterOrDigit(sql[i - 1]) || sql[i - 1] == '_' || sql[i - 1] == '@' ||
+                                                                       sql[i - 1] == '$' || sql[i - 1] == ':' || sql[i - 1] == '.'));
+                if (!startsNumber) { sb.Append(ch); i++; continue; }
+                int j = i;
+                while (j < sql.Length && char.IsDigit(sql[j])) j++;
+                if (j < sql.Length && sql[j] == '.') { j++; while (j < sql.Length && char.IsDigit(sql[j])) j++; }
+                if (j < sql.Length && (sql[j] == 'e' || sql[j] == 'E'))
+                {
+                    int k = j + 1;
+                    if (k < sql.Length && (sql[k] == '+' || sql[k] == '-')) k++;
+                    if (k < sql.Length && char.IsDigit(sql[k])) { j = k; while (j < sql.Length && char.IsDigit(sql[j])) j++; }
+                }
+                sb.Append(sql, i, j - i);
+                if (j < sql.Length && (char.IsLetter(sql[j]) || sql[j] == '_')) sb.Append(' ');
+                i = j;
+            }
+            return sb.ToString();
+        }
+
         // SQL Server Compact syntax that SQLite lacks, in SQLite's words; everything else passes as written.
         internal static string Translate(string sql)
         {
             if (string.IsNullOrEmpty(sql)) return sql;
-            string s = sql;
+            string s = SeparateNumbers(sql);
             Match top = Top.Match(s);
             if (top.Success)
             {

@@ -33,6 +33,28 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void DrawingIsRenderedToABitmap()
+        {
+            CAD.AddLine(0, 0, 4, 4);
+            CAD.AddCircle(2, 2, 3, 2);
+            CAD.ZoomAllTool();
+            string file = System.IO.Path.Combine(Dir, "view.png");
+            long w, h;
+            CAD.SaveBitmap(file, out w, out h);
+
+            int inked = 0;
+            using (var bmp = new System.Drawing.Bitmap(file))
+            {
+                Assert.Equal(400, bmp.Width);
+                for (int y = 0; y < bmp.Height; y += 2)
+                    for (int x = 0; x < bmp.Width; x += 2)
+                        if (bmp.GetPixel(x, y).ToArgb() != System.Drawing.Color.White.ToArgb())
+                            inked++;
+            }
+            Assert.InRange(inked, 50, 400 * 300 / 8);
+        }
+
+        [Fact]
         public void SymbolCreatedFromSelectionIsPlacedByName()
         {
             CAD.AddLine(0, 0, 1, 0);

@@ -75,6 +75,23 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void CopyToolCopiesBetweenTwoPickedPoints()
+        {
+            OneLineSelected();
+            CAD.CopyTool();
+            CAD.SetUseToolDialogs(false);
+            CAD.SetToolNumCopies(2);
+            CAD.SetXYPoint(0, 0);
+            CAD.SetXYPoint(0, 2);
+
+            // each copy lies one picked distance further on
+            var h = Handles(CAD);
+            Assert.Equal(3, h.Count);
+            AssertPoint(1, 3, Point(CAD, h[1], 0));
+            AssertPoint(1, 5, Point(CAD, h[2], 0));
+        }
+
+        [Fact]
         public void UndoTakesBackTheLastChange()
         {
             OneLineSelected();
@@ -88,6 +105,20 @@ namespace Engine.Tests
 
             CAD.RedoTool();
             AssertPoint(11, 1, Point(CAD, Handles(CAD)[0], 0));
+        }
+
+        [Fact]
+        public void EachUndoTakesBackOneOperation()
+        {
+            OneLineSelected();
+            CAD.CopySelected(0, 0, 0, 4, 2);
+            CAD.CopySelected(0, 0, 10, 0, 1);
+            Assert.Equal(4, Handles(CAD).Count);
+
+            CAD.UndoTool();
+            Assert.Equal(3, Handles(CAD).Count);
+            CAD.UndoTool();
+            Assert.Single(Handles(CAD));
         }
 
         [Fact]

@@ -83,6 +83,37 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void DxfBlockWithATakenNameIsRenamedWithItsInserts()
+        {
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.SelectAll();
+            CAD.SymbolCreate("BUTTON", 0, 0);
+            string file = Path.Combine(Dir, "button.dxf");
+            CAD.SaveDXF(file);
+
+            var loaded = NewControl();
+            Assert.True(loaded.LoadDXF(file));
+            Assert.True(loaded.LoadDXF(file));
+
+            Assert.Equal(2, loaded.GetSymbolDefinitionCount());
+            string second = loaded.GetSymbolDefName(1);
+            Assert.NotEqual("BUTTON", second);
+            var h = Handles(loaded);
+            Assert.Equal("BUTTON", loaded.GetSymbolName(h[0]));
+            Assert.Equal(second, loaded.GetSymbolName(h[1]));
+        }
+
+        [Fact]
+        public void FileThatIsNeitherLasNorDxfLoadsNothing()
+        {
+            string file = Path.Combine(Dir, "notes.dxf");
+            File.WriteAllText(file, "999\nnot a drawing\n");
+
+            Assert.False(CAD.LoadDXF(file));
+            Assert.Empty(Handles(CAD));
+        }
+
+        [Fact]
         public void SymbolDefinitionsAreLoadedAndMergedAtAPoint()
         {
             // a symbol library: the definition, placed at the origin by SymbolCreate, and a line

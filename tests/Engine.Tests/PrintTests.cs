@@ -1,8 +1,10 @@
 using System;
 using System.Drawing.Printing;
+using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Reflection;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 using CADEngine.NET;
 using Xunit;
@@ -33,7 +35,6 @@ namespace Engine.Tests
 
             private void OnTick(object sender, EventArgs e)
             {
-                Console.WriteLine("tick " + string.Join(",", Application.OpenForms.Cast<Form>().Select(x => x.GetType().Name + ":" + x.Modal + ":" + x.Visible)));
                 foreach (Form f in Application.OpenForms.Cast<Form>().ToList())
                 {
                     PrintDlg dlg = f as PrintDlg;
@@ -52,8 +53,6 @@ namespace Engine.Tests
                         // clicked after this tick, so the timer goes on answering the dialogs
                         dlg.BeginInvoke((MethodInvoker)delegate
                         {
-                            try { var bmp = new System.Drawing.Bitmap(800, 600); var g = System.Drawing.Graphics.FromImage(bmp); typeof(PrintDlg).GetMethod("PictureBox1_Paint", BindingFlags.Instance | BindingFlags.NonPublic).Invoke(dlg, new object[] { null, new PaintEventArgs(g, new System.Drawing.Rectangle(0,0,800,600)) }); } catch (Exception ex) { Console.WriteLine(ex); }
-                            Console.WriteLine("tiles " + dlg.m_DB.m_TileMgr.m_TileStore.Count + " ents " + dlg.m_DB.GetEntityCount() + " bounds " + dlg.m_DB.GetBounds().LL().x + "," + dlg.m_DB.GetBounds().UR().x);
                             print.PerformClick();
                             m_Timer.Stop();
                             Closed = true;
@@ -62,6 +61,11 @@ namespace Engine.Tests
                     }
                 }
             }
+        }
+
+        private static double Number(string s)
+        {
+            return double.Parse(s, CultureInfo.InvariantCulture);
         }
 
         [Fact]
@@ -81,10 +85,13 @@ namespace Engine.Tests
 
             Assert.True(user.Closed);
             Assert.True(File.Exists(ps));
-            File.Copy(ps, "/tmp/eng/last.ps", true);
             string text = File.ReadAllText(ps);
             Assert.StartsWith("%!PS", text);
             Assert.Contains("%%Pages: 1", text);
+            // the 4 inch line at full scale: a stroked path 288 points long
+            Match line = Regex.Match(text, @"([\d.]+) ([\d.]+) m ([\d.]+) \2 l S");
+            Assert.True(line.Success);
+            Assert.Equal(288.0, Number(line.Groups[3].Value) - Number(line.Groups[1].Value), 1);
         }
     }
 }

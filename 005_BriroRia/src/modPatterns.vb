@@ -1,0 +1,457 @@
+''' <summary>
+''' The pattern dispatchers UpdateStyle calls for the classic garment screens: each draws the
+''' pieces of the chosen style (udtStyleText.UStyle for the upper body, LStyle for skirts and pants)
+''' into gActiveCAD with the drafting routines of the garment modules, as DrawToddlers and
+''' DrawInfants do for the toddler and infant screens. A style no case names gets the garment's
+''' basic pieces. The component dispatchers (collar, sleeve, cuff, pocket, facing) use the same
+''' component routines as the toddler screen.
+''' </summary>
+Module modPatterns
+
+    Private Sub BeginPattern()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+    End Sub
+
+    Private Sub EndPattern()
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
+    End Sub
+
+    Friend Sub DrawSlopers()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Fitting Top"
+                Call BodiceSloperFront()
+                Call BodiceSloperBack()
+                Call SleeveSloper()
+            Case "Fitting Leotard"
+                Call LeotardFront()
+                Call LeotardBack()
+                Call SleeveSloper()
+            Case "Fitting Pants"
+                Call PantsSloperFront()
+                Call PantsSloperBack()
+            Case "Fitting Skirt"
+                Call SkirtSloperFront()
+                Call SkirtSloperBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawBlouse()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Shoulder Princess", "Princess"
+                Call BlouseShoulderPrincessFront()
+                Call BlouseShoulderPrincessBack()
+            Case "Armscye Princess"
+                Call BlouseArmscyePrincessFront()
+                Call BlouseArmscyePrincessBack()
+            Case "Casual Shirt"
+                Call CasualShirtFront()
+                Call CasualShirtBack()
+            Case "Dress Shirt"
+                Call DressShirtFront()
+                Call DressShirtBack()
+            Case "Oversized Shirt", "Sweatshirt"
+                Call OversizedShirtFront()
+                Call OversizedShirtBack()
+            Case "Caftan"
+                Call CaftanFront()
+                Call CaftanBack()
+            Case "Tie Top"
+                Call TieTopSheathFront()
+                Call TieTopSheathBack()
+            Case "Yoga Shirt"
+                Call YogaShirtFront()
+                Call YogaShirtBack()
+            Case "Inset Top"
+                Call InsetTopFront()
+                Call InsetTopBack()
+            Case "Raglan"
+                Call SheathRaglanFront()
+                Call SheathRaglanBack()
+            Case "Kimono"
+                Call SheathKimonoFront()
+                Call SheathKimonoBack()
+            Case "Dolman"
+                Call SheathDolmanFront()
+                Call SheathDolmanBack()
+            Case "Peasant"
+                Call SheathPeasantFront()
+                Call SheathPeasantBack()
+            Case "Halter"
+                Call HalterSheathFront()
+                Call HalterSheathBack()
+            Case "Classic Vest"
+                Call ClassicVestFront()
+                Call ClassicVestBack()
+            Case "Bolero Vest"
+                Call BoleroVestFront()
+                Call BoleroVestBack()
+            Case "Pinafore Vest", "Pinafore"
+                Call PinaforeFront()
+                Call PinaforeBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawDressBodice()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Shoulder Princess", "Princess"
+                Call DressShoulderPrincessFront()
+                Call DressShoulderPrincessBack()
+            Case "Armscye Princess"
+                Call DressArmscyePrincessFront()
+                Call DressArmscyePrincessBack()
+            Case "Raglan"
+                Call DressRaglanFront()
+                Call DressRaglanBack()
+            Case "Kimono"
+                Call DressKimonoFront()
+                Call DressKimonoBack()
+            Case "Dolman"
+                Call DressDolmanFront()
+                Call DressDolmanBack()
+            Case "Halter"
+                Call DressHalterFront()
+                Call DressHalterBack()
+            Case "Sundress"
+                Call DressSundressFront()
+                Call DressSundressBack()
+            Case "Ballerina"
+                Call DressBallerinaFront()
+                Call DressBallerinaBack()
+            Case "Cowl"
+                Call DressCowlFront()
+                Call DressBack()
+            Case "Bib Top", "Jumper"
+                Call DressBibTopFront()
+                Call DressBibTopBack()
+            Case "Tie Top"
+                Call DressTieTopFront()
+                Call DressTieTopBack()
+            Case "Deco"
+                Call DressDecoFront()
+                Call DressBack()
+            Case Else
+                Call DressFront()
+                Call DressBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    ''' <summary>The skirt of a waisted dress, by its lower style, added to the bodice pieces.</summary>
+    Friend Sub DrawDressSkirt()
+        gActiveCAD.Visible = False
+        Select Case udtStyleText.LStyle
+            Case "Flared", "A-Line", "Circle"
+                Call WaistLengthSkirtFlared()
+            Case "Gored"
+                Call WaistLengthSkirtTenGoredFront()
+                Call WaistLengthSkirtTenGoredBack()
+            Case "Flared Gored"
+                Call WaistLengthSkirtFlaredTenGoredFront()
+                Call WaistLengthSkirtFlaredTenGoredBack()
+            Case "Princess"
+                Call WaistLengthSkirtPrincessFront()
+                Call WaistLengthSkirtPrincessBack()
+            Case "Knife Pleats"
+                Call WaistLengthKnifePleatedSkirt()
+            Case Else
+                Call WaistLengthSkirtStraight()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJacket()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Jeans Jacket"
+                Call JeansJacketFront()
+                Call JeansJacketBack()
+            Case "Shrug"
+                Call ShrugFront()
+                Call ShrugBack()
+            Case "Bolero"
+                ' BoleroJacketFront draws the back too, from the front side seam length
+                Call BoleroJacketFront()
+            Case "Hooded Jacket", "Hoodie"
+                Call HoodedJacketFront()
+                Call HoodedJacketBack()
+            Case "Hooded Coverup"
+                Call HoodedCoverupFront()
+                Call HoodedCoverupBack()
+            Case "Poncho"
+                Call PonchoFront()
+            Case "Cape"
+                Call Cape()
+            Case "Capelet"
+                Call Capelet()
+            Case "Classic Vest", "Vest"
+                Call ClassicVestFront()
+                Call ClassicVestBack()
+            Case "Bolero Vest"
+                Call BoleroVestFront()
+                Call BoleroVestBack()
+            Case "Formal Vest"
+                Call FormalVest()
+                Call FormalVestBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJumpsuit()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Overalls"
+                Call OverallsFront()
+                Call OverallsBack()
+            Case "Coveralls"
+                Call OversizedCoverallFront()
+                Call OversizedCoverallBack()
+            Case "Bib Top"
+                Call SheathBibTopFront()
+                Call SheathBibTopBack()
+            Case "Leotard"
+                Call LeotardFront()
+                Call LeotardBack()
+            Case "Bodysuit"
+                Call BodysuitFront()
+                Call BodysuitBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+                Select Case udtStyleText.LStyle
+                    Case "Culottes"
+                        Call JumpsuitCulottesFront()
+                        Call JumpsuitCulottesBack()
+                    Case "Gathered"
+                        Call JumpsuitGatheredPantFront()
+                        Call JumpsuitGatheredPantBack()
+                    Case "Princess"
+                        Call JumpsuitPrincessSeamPantFront()
+                        Call JumpsuitPrincessSeamPantBack()
+                    Case Else
+                        Call JumpsuitSlacks()
+                        Call JumpsuitSlacksBack()
+                End Select
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawPants()
+        BeginPattern()
+        Select Case udtStyleText.LStyle
+            Case "Pull On", "Elastic"
+                Call PullOnPantsFront()
+                Call PullOnPantsBack()
+            Case "Dojo Pants" : Call DojoPants()
+            Case "Work Out" : Call WorkOutPants()
+            Case "Sweat Pants" : Call SweatPants()
+            Case "Panel Pants" : Call PanelPants()
+            Case "Boxers" : Call BoxerShorts()
+            Case "Split Leg"
+                Call SplitLegPantsFront()
+                Call SplitLegPantsBack()
+            Case "Briefs"
+                Call BriefsFront()
+                Call BriefsBack()
+            Case "Running Shorts"
+                Call RunningShortsFront()
+                Call RunningShortsBack()
+            Case "Wrap Shorts"
+                Call WrapShortsFront()
+                Call WrapShortsBack()
+            Case "Tap Shorts"
+                Call TapPantsFront()
+                Call TapPantsBack()
+            Case "Culottes"
+                Call DartedCulottes()
+                Call DartedCulottesBack()
+            Case "Box Pleat Culottes"
+                Call BoxPleatCulotteFront()
+                Call BoxPleatCulottesBack()
+            Case "Contoured"
+                Call ContourPantFront()
+                Call ContourPantBack()
+            Case "Pegged"
+                Call PegTopPantFront()
+                Call PegTopPantBack()
+            Case "Tiered"
+                Call TieredSlacksFront()
+                Call TieredSlacksBack()
+            Case "Puzzle"
+                Call PuzzleSlacksFront()
+                Call PuzzleSlacksBack()
+            Case "Side Placket"
+                Call SidePlacketSlacksFront()
+                Call SidePlacketSlacksBack()
+            Case "Box Pleats"
+                Call BoxPleatSlacks()
+                Call BoxPleatSlacksBack()
+            Case "Hip Huggers"
+                Call HipHuggers()
+                Call HipHuggersBack()
+            Case "No Sideseam"
+                Call NoSideseamDartedSlacksFront()
+                Call NoSideseamDartedSlacksBack()
+            Case "No Ss Boyfriend"
+                Call NoSideseamBoyfriendSlacks()
+                Call NoSideseamBoyfriendSlacksBack()
+            Case "Trouser Pleats"
+                Call PleatedSlacksFront()
+                Call DartedSlacksBack()
+            Case "Sailor"
+                Call SailorPantFront()
+                Call DartedSlacksBack()
+            Case "Bloomers"
+                Call Bloomers()
+            Case "Tights", "Leggings"
+                Call TightsFront()
+            Case Else
+                Call DartedSlacksFront()
+                Call DartedSlacksBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawSkirt()
+        BeginPattern()
+        Select Case udtStyleText.LStyle
+            Case "A-Line"
+                Call ALineSkirtFront()
+                Call ALineSkirtBack()
+            Case "Gathered"
+                Call StraightGatheredSkirtFront()
+                Call StraightGatheredSkirtBack()
+            Case "Flared", "Circle"
+                Call FlaredSkirtFront()
+                Call FlaredSkirtBack()
+            Case "Gored"
+                Call StraightDartedGoredSkirtFront()
+                Call StraightDartedGoredSkirtBack()
+            Case "Chevron"
+                Call ChevronSkirtFront()
+                Call ChevronSkirtBack()
+            Case "Sarong"
+                Call SarongSkirtFront()
+                Call SarongSkirtBack()
+            Case "Paper Bag"
+                Call PaperBagSkirtFront()
+                Call PaperBagSkirtBack()
+            Case "Slinky"
+                Call SlinkySkirtFront()
+                Call SlinkySkirtBack()
+            Case "Scarf Hem"
+                Call ScarfHemSkirtFront()
+                Call ScarfHemSkirtBack()
+            Case "Hip Hugger"
+                Call HipHuggerSkirtFront()
+                Call HipHuggerSkirtBack()
+            Case "Flounced"
+                Call FlouncedSkirtFront()
+                Call FlouncedSkirtBack()
+            Case "Side Panel"
+                Call SidePanelSkirtFront()
+                Call SidePanelSkirtBack()
+            Case "Inset Pleats"
+                Call InsetPleatsSkirtFront()
+                Call InsetPleatsSkirtBack()
+            Case "Pull On", "Elastic"
+                Call StraightElasticSkirtFront()
+                Call StraightElasticSkirtBack()
+            Case Else
+                Call StraightDartedSkirtFront()
+                Call StraightDartedSkirtBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawSwimwear()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Halter Maillot", "Halter"
+                Call MaillotHalterFront()
+                Call MaillotHalterBack()
+            Case "Empire Maillot", "Empire"
+                Call MaillotEmpireFront()
+                Call MaillotEmpireBack()
+            Case "Princess Maillot", "Princess"
+                Call MaillotPrincessTankFront()
+                Call MaillotPrincessTankBack()
+            Case "Bandeau Maillot", "Bandeau"
+                Call MaillotBandeauFront()
+            Case "Tank Tankini", "Tankini"
+                Call TankiniTankFront()
+                Call TankiniTankBack()
+            Case "Halter Tankini"
+                Call TankiniHalterFront()
+                Call TankiniHalterBack()
+            Case "Bandeau Tankini"
+                Call TankiniBandeauFront()
+                Call TankiniBandeauBack()
+            Case Else
+                Call MaillotTankFront()
+                Call MaillotTankBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawAccessories()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Sun Hat" : Call SunHat()
+            Case "Thumbed Mitts", "Mittens" : Call ThumbedMitts()
+            Case "Tied Bow Tie" : Call TiedBowTie()
+            Case "Bow Tie" : Call BowTie()
+            Case "Cummerbund" : Call Cummerbund()
+            Case "Garment Bag" : Call GarmentBag()
+            Case "Bottle Carrier" : Call BottleCarrier()
+            Case "Locker Caddy" : Call LockerCaddy()
+            Case "Ruffle Tie" : Call RuffleTie()
+            Case "Diaper Bag" : Call DiaperBag()
+            Case "Tote Bag" : Call ToteBag()
+            Case "Gym Bag" : Call GymBag()
+            Case "Disposal Cover" : Call DisposalCover()
+            Case "Drawstring Bag" : Call DrawstringBag()
+            Case "Tiered Scallops Purse" : Call TieredScallopsPurse()
+            Case "Lunch Bag" : Call LunchBag()
+            Case "Tie Top Bag" : Call TieTopBag()
+            Case "Muff Reticule" : Call MuffReticule()
+            Case "Camera Case" : Call CameraCase()
+            Case "Armband Case" : Call ArmbandCase()
+            Case "Diaper" : Call Diaper()
+            Case "Diaper Stacker" : Call DiaperStacker()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawCollar()
+        DrawToddlerCollar()
+    End Sub
+
+    Friend Sub DrawSleeve()
+        DrawToddlerSleeve()
+    End Sub
+
+    Friend Sub DrawSleeveCuff()
+        DrawToddlerSleeveCuffs()
+    End Sub
+
+    Friend Sub DrawPocket()
+        DrawToddlerPockets()
+    End Sub
+
+    Friend Sub DrawFacing()
+        DrawToddlerFacings()
+    End Sub
+
+End Module

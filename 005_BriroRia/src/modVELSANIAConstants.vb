@@ -1,0 +1,1513 @@
+' Enums and constants the 005 code uses and no part declares (values worked out from their use:
+' layer numbers from the AddSeams(<layer>, col<piece>) pairs, measurement slots from the txtMeasure
+' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; other members in order of use).
+
+Friend Enum DialogTypeNum
+    Open = 0
+End Enum
+Friend Enum eUnits
+    eCount = 1
+    eTime = 3
+End Enum
+Friend Enum BodyTypes
+    Standard = 1
+    Petite = 2
+    Children = 3
+    Child = 4
+    Men = 5
+End Enum
+Friend Enum sys_MODULE_TYPE
+    MENS = 1
+    CHILDRENS = 2
+    WOMENS_SPT = 3
+End Enum
+Friend Enum ProdModule
+    PMC = 1
+    PMM = 2
+    PMT = 3
+    LFL = 4
+    DGA = 5
+    PMF = 6
+End Enum
+Friend Enum UClosureType
+    NoClosure = 0
+    SingleButton = 2
+    DoubleButton = 3
+    Shawl = 4
+End Enum
+Friend Enum SleeveType
+    SeparateSleeve = 1
+End Enum
+Friend Enum DartType
+    UnfittedFlared = 1
+End Enum
+Friend Enum HemlineType
+    NoHemlineTreatment = 1
+End Enum
+Friend Enum PocketType
+    NoPocket = 0
+End Enum
+Friend Enum COLLAR_TYPE
+    CLASSIC_BACK = 1
+    CLASSIC_COWL = 2
+    CLASSIC_SAILOR = 3
+    CASUAL_LAPEL = 4
+    CLASSIC_LAPEL = 5
+End Enum
+Friend Enum SKIRT_LENGTH
+    SHORT_SHORT = 1
+End Enum
+Friend Enum PANEL_SHAPE
+    GATHERS = 1
+    PLEATS = 2
+End Enum
+Friend Enum SLEEVE_TYPE
+    OPEN_KIMONO_SLEEVE = 1
+    OVERSIZED_KIMONO_SLEEVE = 2
+    TRUMPET_FLARE_QUARTER_LENGTH_SLEEVE = 3
+    REGULAR_KIMONO_THREE_QUARTER_SLEEVE = 4
+    NO_SLEEVE = 5
+    MED_BELL_SLEEVE = 6
+    SHORT_DROP_SHOULDER_SLEEVE = 7
+End Enum
+Friend Enum NECKLINE_TYPE
+    COWL_NECK = 1
+    COWL_U_NECK = 2
+End Enum
+Friend Enum eSleeveSeam
+    DiskSeam = 1
+    Raglan = 2
+    PrincessSeam = 3
+    InSeam = 4
+    Armscye = 5
+End Enum
+Friend Enum eSleeveHemShape
+    Straight = 1
+End Enum
+Friend Enum eULengths
+    Waist = 1
+    BelowWaist = 2
+    Thigh = 3
+    Knee = 4
+End Enum
+Friend Enum eFitTypes
+    BodyFit = 1
+End Enum
+Friend Enum eArmholeTypes
+    Halter = 1
+    StrapsSingle = 2
+    Strapless = 3
+End Enum
+Friend Enum eUclosures
+    NoClosure = 0
+    Sewn = 2
+    Tiers = 3
+End Enum
+Friend Enum eMainGarmentMenus
+    SpecialEvent = 1
+    Menswear = 2
+    Swimwear = 3
+    Wedding = 4
+End Enum
+Friend Enum Darts
+    [Double] = 1
+    Hypar = 2
+End Enum
+Friend Enum eNeckline
+    HalterNeck = 1
+    PeterPan = 2
+End Enum
+Friend Enum eLineNames
+    PrincessLine = 1
+    IndicatorLine = 2
+End Enum
+Friend Enum CuffTypes
+    Cuff_Round_Convertible_Ply_2 = 1
+    Cuff_Round_Convertible_Pointed_Split = 2
+    Cuff_Round_Convertible_Square_Corner_Single_Button = 3
+    Cuff_Point_Square_Corner_single = 4
+    Cuff_Round_Convertible = 5
+    Cuff_Round_Convertible_Dec_3 = 6
+    Cuff_Round_Tennis = 7
+    Cuff_Square_Convertible = 8
+End Enum
+Friend Enum LayerNumbers
+    SleeveLayer = 1
+End Enum
+Friend Enum eSleeveStyles
+    None = 0
+    Palazzo = 2
+    CasualPoncho = 3
+    PeasantFullCap = 4
+    DeepArmhole = 5
+    Raglan = 6
+    Kimono = 7
+    CutOnCap = 8
+    SlitCap = 9
+    FitFlare = 10
+    Peasant = 11
+    FlaredGored = 12
+    Ruffle = 13
+    RuffledFlare = 14
+    Flare = 15
+    CaplessTunic = 16
+    Apron = 17
+    Bodysuit = 18
+    ButterflyTop = 19
+    Caplet = 20
+    HammockApron = 21
+    MeditationTunic = 22
+    SwingTop = 23
+    TankDress = 24
+    ShortFlare = 25
+End Enum
+Friend Enum GarmentTypes
+    Sleeve_Full = 1
+    Sleeve_Three_Quarter = 2
+    Dress = 3
+    Leotard = 4
+    Bodice = 5
+    Jacket = 6
+    Cloak = 7
+    Bra = 8
+    Bustier = 9
+    Petticoat = 10
+    BallGown = 11
+    gtPantNormal = 12
+    gtSource = 13
+    gtNoSource = 14
+    gtLining = 15
+    Trouser = 16
+    SkirtCWD = 17
+End Enum
+Friend Enum YokeStyles
+    Straight = 1
+    Sloped = 2
+    Curved = 3
+    AngledStraight = 4
+End Enum
+Friend Enum YokeTypes
+    Armscye = 1
+    Chest = 2
+    Waistline = 3
+    Princess = 4
+    Free = 5
+End Enum
+Friend Enum RightDartOptions
+    NoDarts = 0
+End Enum
+Friend Enum LeftClosures
+    Pullover = 1
+    RelaxedFit = 2
+    RightLap = 3
+    LeftLap = 4
+    RawEdge = 5
+    DoubleBreasted = 6
+End Enum
+Friend Enum BackNecklineStyles
+    WindsorNeckline = 1
+    NewportNeckline = 2
+End Enum
+Friend Enum DressLengths
+    CropTop = 1
+    [Short] = 2
+    Medium = 3
+    [Long] = 4
+    HipLength = 5
+    NoWaistline = 6
+End Enum
+Friend Enum LeftDressDartOptions
+    NoDarts = 0
+End Enum
+Friend Enum MidriffStyles
+    Straight = 1
+    Curved = 2
+    Front = 3
+    Back = 4
+End Enum
+Friend Enum LeotardLegCutStyles
+    HipCut = 1
+    ThighCut = 2
+    KneeCut = 3
+    ThreeQuarterCut = 4
+    CalfCut = 5
+    AnkleCut = 6
+End Enum
+Friend Enum FrontNecklineStyles
+    CrewNeckline = 1
+    VeeNeckline_Holster = 2
+    BoatNeckline = 3
+    CustomNeckline = 4
+    StraightSquaredNeckline = 5
+    CobaltNeckline = 6
+    ScoopedNeckline = 7
+    SquaredNeckline = 8
+    ChinookNeckline = 9
+    RounceauNeckline = 10
+    EurekaNeckline = 11
+    WindsorNeckline_Raised = 12
+    ChevronNeckline = 13
+    GranbyNeckline_Raised = 14
+    GranbyNeckline = 15
+    Henley = 16
+    WindsorNeckline = 17
+    ChevronNeckline_Raised = 18
+End Enum
+Friend Enum FinishedLengths
+    Waist = 1
+    KneeLength = 2
+End Enum
+Friend Enum Fullness
+    Straight = 1
+    Soft = 2
+    Full = 3
+End Enum
+Friend Enum CbBackStyles
+    Straight = 1
+    Shaped = 2
+End Enum
+Friend Enum PeplumStyles
+    HalfCircle = 1
+    Circular = 2
+    Basque = 3
+    BubblePeplum = 4
+    HighLow = 5
+    Bell = 6
+    BellHigh = 7
+    Flare = 8
+    FlareHigh = 9
+    PleatBack = 10
+End Enum
+Friend Enum ZipperTypes
+    SeparatingZipper = 1
+    RegularZipper = 2
+End Enum
+Friend Enum HemShapeStyles
+    LeftClip = 1
+    VeeFrontSlit = 2
+    VeeBackSlit = 3
+    SplitTear = 4
+    TShaped = 5
+    WaistlineStyle = 6
+    ElbowShape = 7
+End Enum
+Friend Enum HemLineTreatments
+    None = 0
+    Godet = 2
+    Ruffle = 3
+    RuffleSingle = 4
+    BiasSingle = 5
+    BiasDouble = 6
+    RuffleDart = 7
+    PinTuck = 8
+    RuffleDouble = 9
+End Enum
+Friend Enum GodetStyles
+    Half = 1
+    Whole = 2
+    Circular = 3
+End Enum
+Friend Enum WaistFits
+    Fitted = 1
+    Unfitted = 2
+    SemiFitted = 3
+End Enum
+Friend Enum SkirtYokeStyles
+    Straight = 1
+    Godets = 2
+    Sloped = 3
+    HighLow = 4
+    Circular = 5
+    Curved = 6
+    AngledStraight = 7
+End Enum
+Friend Enum WrapShapeStyles
+    Straight = 1
+    Shaped = 2
+    Shaped1 = 3
+    Shaped2 = 4
+    Shaped3 = 5
+    Shaped4 = 6
+End Enum
+Friend Enum WaishshapeStyles
+    Straight = 1
+    Angled = 2
+    Curved = 3
+End Enum
+Friend Enum PantyStyles
+    Briefs = 1
+    Bloomer = 2
+    Bikini = 3
+    Camisole = 4
+    Shorts = 5
+End Enum
+Friend Enum Commands
+    tbErase = 1
+    tbMA = 2
+    tbLI = 3
+    tbAR = 4
+    tbAL = 5
+    tbIN = 6
+    tbMP = 7
+    tbMS = 8
+    tbMR = 9
+    tbGP = 10
+    tbGX = 11
+    tbCP = 12
+    tbaDefault = 13
+End Enum
+Friend Enum DialogBoxType
+    YesNo = 1
+End Enum
+Friend Enum GarmentTypeEnum
+    Accessory = 9
+    None = 0
+    Jacket = 4
+End Enum
+Friend Enum enumGarmentType
+    MISCCOSTUME = 1
+    NOGARMENTTYPE = 2
+    DRESS = 3
+    classicskirts = 8
+    Blouses = 2
+    Dresses = 3
+    Jackets = 4
+    Jumpsuits = 5
+    Pants = 6
+    Swimwear = 12
+    Skirts = 8
+    Accessories = 9
+    Infants = 13
+    Toddlers = 14
+    Slopers = 1
+End Enum
+Friend Enum ebtBodyTypes
+    Vest = 1
+    Shirt = 2
+End Enum
+Friend Enum GarmentCodes
+    GarmentTypeDress = 1
+    GarmentTypeSkirt = 2
+End Enum
+Friend Enum eGarmentFit
+    BodyFit = 1
+    LooseFit = 2
+End Enum
+Friend Enum eWaistType
+    StraightSkirtWaist = 1
+    ElasticWaist = 2
+    DressCenterFrontDartHighWaist = 3
+    DressCenterBackDartFacedWaist = 4
+End Enum
+Friend Enum eUpperTorsoLength
+    ShortTorso = 1
+End Enum
+Friend Enum Layers
+    UCenter = 1
+    UUnder = 2
+    LightCollar = 3
+End Enum
+Friend Enum Closure
+    None = 0
+End Enum
+Friend Enum Notes
+    HAlign = 1
+End Enum
+Friend Enum enumBack
+    WideSinglePlacket = 1
+    WideContained = 2
+    MidButtons = 3
+    Slit = 4
+    Plain = 5
+End Enum
+Friend Enum enumCollars
+    B = 1
+End Enum
+Friend Enum CurrentModule
+    SysMgr = 1
+    MTF = 2
+    GRD = 3
+    MLYT = 4
+    LFL = 5
+    PDS = 6
+    APP = 7
+    OrderEntry = 8
+End Enum
+Friend Enum geKind
+    kSymbol = 14
+    kDiam = 1
+    kPolar = 2
+    kRadial = 3
+    kArc = 8
+    kLine = 1
+    kCircle = 3
+    kEllipse = 7
+    kEllipseArc = 8
+    kSpline = 9
+    kFitPoints = 10
+    kDefAttr = 11
+    kText = 7
+    kDoubleLine = 13
+    kPolyLine = 19
+End Enum
+Friend Enum eDrawingType
+    eText = 1
+End Enum
+Friend Enum Garment
+    Outerwear = 1
+    Blouse = 2
+    Vest = 3
+    Pants = 4
+    SingleBreasted = 5
+    DoubleBreasted = 6
+    Skirt = 7
+End Enum
+Friend Enum GarmentType
+    WesternWedding = 1
+    BustleUnderskirt = 2
+    Jacket = 3
+    Sheath = 4
+    Skirt = 5
+    Pant = 6
+    Shorts = 7
+    Toddler = 8
+    Dress = 9
+End Enum
+Friend Enum ePantsHemline
+    Facing = 1
+    Applique = 2
+    None = 0
+End Enum
+Friend Enum eArmholeType
+    Sleeveless = 1
+    Butterfly = 2
+    Open = 3
+    Peasant = 4
+    Dolman = 5
+    None = 0
+    Raglan = 7
+    Kimono = 8
+    Standard = 9
+    SetIn = 10
+    atShirt = 11
+End Enum
+Friend Enum eHemlineTreatment
+    None = 0
+    Drawstring = 2
+    Facing = 3
+End Enum
+Friend Enum eFNeckline
+    V = 1
+    SquaredUShaped = 2
+    Jewel = 3
+    Oval = 4
+    Boat = 5
+    Cowl = 6
+    Scoop = 7
+    Keyhole = 8
+    Square = 9
+    WideSquared = 10
+    WideScoop = 11
+    UShaped = 12
+    SquaredKeyhole = 13
+    Halter = 14
+    OvalUShaped = 15
+    ScoopedV = 16
+    WideScoopedV = 17
+    WideSquaredV = 18
+    MockTurtleneck = 19
+    Sweetheart = 20
+    Off = 21
+    OffSquared = 22
+    Strapless = 23
+    ShapedV = 24
+End Enum
+Friend Enum eHemShape
+    Straight = 1
+    StairHalf = 2
+    VCenter = 3
+    Pointed = 4
+    Flared = 5
+    EightPoint = 6
+    QuarterCircle = 7
+End Enum
+Friend Enum eClosure
+    CfFly = 1
+    Separating = 2
+    Elastic = 3
+    None = 0
+    CfButtons = 5
+    ExcludeNeckline = 6
+    Zipper = 7
+    CfDrawstrings = 8
+    CbDrawstring = 9
+End Enum
+Friend Enum eBNeckline
+    Jewel = 1
+    Keyhole = 2
+    Halter = 3
+    Oval7 = 4
+    HalterOval = 5
+    Square = 6
+    SquareKeyhole = 7
+End Enum
+Friend Enum eCollarStyle
+    Chinese = 1
+    OpenSplit = 2
+    Sailor = 3
+    C10 = 4
+    T33 = 5
+    T3 = 6
+    T9 = 7
+    T11 = 8
+    T20 = 9
+    T40 = 10
+    NO_COLLAR = 0
+End Enum
+Friend Enum eSweepType
+    Flared = 1
+    StairWalk = 2
+    Straight = 3
+End Enum
+Friend Enum eBodyStyle
+    PullOn = 1
+    Tight = 2
+    Sheath = 3
+    Cummerbund = 4
+    EmpireWaist = 5
+    DecoTube = 6
+    NoSideSeam = 7
+    BikerTube = 8
+    MermaidGore = 9
+    A_Line = 10
+    Circle = 11
+    DrapedTube = 12
+    GoreTube = 13
+    StairHalf = 14
+    Trumpet = 15
+End Enum
+Friend Enum eSleeveStyle
+    Peasant = 1
+    Dolman = 2
+    Raglan = 3
+    Kimono = 4
+    NO_SLEEVE = 5
+End Enum
+Friend Enum ePantsULength
+    NoWaistLength = 1
+    HipLength = 2
+    WaistLength = 3
+End Enum
+Friend Enum WaistFit
+    Straight = 1
+    ClosedDart = 2
+End Enum
+Friend Enum PieceType
+    FRONT = 1
+End Enum
+Friend Enum PantsLegStyle
+    SlimCut = 1
+End Enum
+Friend Enum PantsHemline
+    None = 0
+End Enum
+Friend Enum InterfaceStyles
+    Fraction = 1
+    Decimal1 = 2
+End Enum
+Friend Enum SleeveSeam
+    Bound = 1
+    SelfSeam = 2
+    FrenchSeam = 3
+    Taper = 4
+End Enum
+Friend Enum DartSweep
+    Flared = 1
+End Enum
+Friend Enum enuModule
+    CameoT = 6
+    CameoEPantsT = 8
+    CameoS = 5
+    CameoB = 4
+End Enum
+Friend Enum enuBodyType
+    Men = 3
+    Children = 2
+    Women = 1
+End Enum
+Friend Enum CameoModules
+    CameoFit = 11
+    BriroRia = 6
+    CAMEO = 1
+    VELSANIA = 6
+    CameoW = 4
+End Enum
+Friend Enum ePhotoNumber
+    Photo1 = 1
+    Photo2 = 2
+    Photo3 = 3
+End Enum
+Friend Enum eZClosure
+    ClosureNone = 0
+    Elastic = 2
+    Back_Lace = 3
+    Back_Split = 4
+End Enum
+Friend Enum eLayerNames
+    FacingFrontLayer = 1
+    FacingBackLayer = 2
+End Enum
+Friend Enum eHemlineSweep
+    SwapeBack = 1
+End Enum
+Friend Enum eWaistFit
+    NoFit = 1
+    Semi = 2
+End Enum
+Friend Enum SectionID
+    Blouses = 2
+    Dresses = 3
+    Jackets = 4
+    PMCJumpsuits = 5
+    Accessories = 9
+    Pants = 6
+    Skirts = 8
+    Infants = 13
+    Toddler = 14
+    Slopers = 1
+    PMCSwimwear = 12
+End Enum
+Friend Enum eBodiceLengths
+    EmpireWaist = 1
+End Enum
+Friend Enum eGarmentType
+    Jumpsuit = 5
+    INFANT_BBS = 2
+    INFANTS = 13
+    TODDLERS = 14
+End Enum
+Friend Enum eSkirtClosures
+    Wrap = 1
+End Enum
+Friend Enum eSkirtWaistlines
+    CurvedFrontW = 1
+    ShapedBackWInterlining = 2
+    YokedBackW = 3
+    YokedFrontW = 4
+    YokedFrontWEase = 5
+    YokedFrontBackW = 6
+    ShapedFrontBackW = 7
+    ElasticZZ = 8
+End Enum
+Friend Enum eCollarStyles
+    Applied = 1
+    MandarinStandup = 2
+    Cowl = 3
+    Band = 4
+    Shawl = 5
+End Enum
+Friend Enum eClosureLineBuilder
+    Button = 1
+    Zip = 2
+End Enum
+Friend Enum eGarmentLayerType
+    Jumpsuit = 1
+    VertJumpsuit = 2
+End Enum
+Friend Enum eUpperClosure
+    SINGLEBREASTED = 1
+    BUTTONPLACKET = 2
+    NO_CLOSURE = 3
+    FRONT_ZIPPER = 4
+    ROUND = 5
+    T7 = 6
+    T8 = 7
+    T2 = 8
+    T13 = 9
+    T12 = 10
+    T11 = 11
+    T14 = 12
+    T17 = 13
+    FRONT_OPEN = 14
+    WITH_LAPELS_ON_CLOSURE = 15
+End Enum
+Friend Enum eFrontNeckLine
+    JEWEL = 1
+    V = 2
+    PLUNGE = 3
+    T9 = 4
+    T10 = 5
+    T18 = 6
+    T19 = 7
+    T34 = 8
+    T3 = 9
+    T5 = 10
+    T7 = 11
+    T15 = 12
+    T16 = 13
+    T17 = 14
+    T26 = 15
+    T27 = 16
+    T28 = 17
+    T8 = 18
+    T20 = 19
+    T24 = 20
+    T25 = 21
+    T37 = 22
+    T63 = 23
+    T4 = 24
+    T6 = 25
+    T13 = 26
+    T14 = 27
+    T21 = 28
+    T22 = 29
+    T23 = 30
+    T29 = 31
+    T30 = 32
+    T31 = 33
+    T32 = 34
+    T33 = 35
+    T35 = 36
+    T36 = 37
+End Enum
+Friend Enum eBackNeckline
+    JEWEL = 1
+    SCOOP = 2
+    TALL_SQUARE = 3
+End Enum
+Friend Enum eLowerClosure
+    NO_CLOSURE = 1
+End Enum
+Friend Enum eBackClosure
+    NO_CLOSURE = 1
+    PLACKET_VERTICAL = 2
+    PLACKET_HORIZ = 3
+    BACK_ZIPPER = 4
+End Enum
+Friend Enum eFrontDart
+    BUST_CONE = 1
+    NO_DART = 2
+End Enum
+Friend Enum eBackDart
+    NO_DART = 1
+End Enum
+Friend Enum enumGarmentSex
+    enuMens = 3
+    enuChildrens = 2
+End Enum
+Friend Enum MyLayers
+    FrontPattern = 1
+    LowerSideFront = 2
+    UpperSideFront = 3
+    Tab = 4
+    BackPattern = 5
+    LowerSideBack = 6
+    FacingFront = 7
+End Enum
+Friend Enum HemsweepTypes
+    Front = 1
+End Enum
+Friend Enum WaistFitTypes
+    Fitted = 1
+End Enum
+Friend Enum ClosureEnum
+    lcXXXtra = 1
+    lcReinforcement0 = 2
+    lcEncasedZipper = 3
+    lcFauxPlacket = 4
+    ucStrapOptionA = 5
+    ucStrapOptionB = 6
+    lcSkirt = 7
+    lcStrap = 8
+    ucStrap = 9
+End Enum
+Friend Enum ShapeEnum
+    shpCurved = 1
+    shpSteps = 2
+    shpStraight = 3
+End Enum
+Friend Enum LineEnum
+    Curved = 1
+    Straight = 2
+    Rounded = 3
+    Scalloped = 4
+    Diagonal = 5
+    Petal = 6
+End Enum
+Friend Enum GarmentEnum
+    gtBodice = 1
+    gtCoatDress = 2
+    gtWrapSkirt = 3
+    gtSkirt = 4
+End Enum
+Friend Enum StyleEnum
+    lsSkirt = 1
+End Enum
+Friend Enum ModelTypes
+    Dress = 1
+    Skirt = 2
+End Enum
+Friend Enum enumSkirtVentClosure
+    zipCenterBack = 1
+    ventOnly = 2
+End Enum
+Friend Enum enumHemSweep
+    bcw_Up = 1
+End Enum
+Friend Enum ClosureType
+    SideButton = 1
+    Placket = 2
+End Enum
+Friend Enum PantsHem
+    Rolled = 1
+End Enum
+Friend Enum PantLegs
+    Tapered_Leg = 1
+    Straight_Leg = 2
+    Straight_Slim_Leg = 3
+End Enum
+Friend Enum PantsClosures
+    Zipper = 1
+    Button = 2
+End Enum
+Friend Enum StyleWaist
+    NoDart = 1
+    Dart = 2
+End Enum
+Friend Enum StyleHemline
+    ElasticCasing = 1
+End Enum
+Friend Enum StyleLeg
+    CuffBT = 1
+    BootLeg = 2
+    Straight = 3
+End Enum
+Friend Enum StyleClosure
+    CFClosure = 1
+    ButtonFly = 2
+End Enum
+Friend Enum eSleeveCuff
+    scNone = 1
+    scRolled = 2
+End Enum
+Friend Enum EnumRaglanStyle
+    Onepiece = 1
+End Enum
+Friend Enum EnumClosure
+    FrontButton = 1
+    NoClosure = 0
+    Zipper = 3
+    BackZipper = 4
+    BackButton = 5
+End Enum
+Friend Enum EnumFullSkirtStyle
+    Straight = 1
+End Enum
+Friend Enum EnumWaistFit
+    Unfitted = 1
+    Fitted = 2
+End Enum
+Friend Enum EnumWaistline
+    FullElastic = 1
+    Waistband = 2
+    Curved = 3
+    SideElastic = 4
+    BackElastic = 5
+    DrawString = 6
+End Enum
+Friend Enum EnumPantStyle
+    straight = 1
+End Enum
+Friend Enum EnumPocket
+    NoPocket = 0
+End Enum
+Friend Enum EnumCollarStyle
+    NoCollar = 0
+End Enum
+Friend Enum EnumSleeveStyle
+    NoSleeve = 0
+End Enum
+Friend Enum eID
+    nSLIMLWC = 1
+    nNORMAL = 2
+End Enum
+Friend Enum enumPatternUnitsType
+    METRIC = 1
+    ENGLISH = 2
+End Enum
+Friend Enum enumMsgBoxStyle
+    OneButton = 1
+    TwoButton = 2
+    ThreeButton = 3
+End Enum
+Friend Enum enumPatternBodyType
+    Men = 3
+    Children = 2
+End Enum
+Friend Enum enumZipperType
+    Centered = 1
+    Exposed = 2
+    Invisible = 3
+    Lapped = 4
+    Separating = 5
+End Enum
+Friend Enum LayerConstants
+    cUFront = 1
+    cUBack = 2
+    cFacingFront = 3
+    cFacingSideFront = 4
+    cFacingBack = 5
+    cFacingSideBack = 6
+    cUCBack = 7
+End Enum
+
+Module StyleConstants
+    Friend Enum NeckLineType
+        DeepVNeck = 0
+        Square = 1
+        DropShoulderBand = 2
+        Boatneck = 3
+        WrappedNeck = 4
+        VNeck = 5
+        BoxedSweetheart = 6
+        ScoopNeck = 7
+        CurvedVeeNeck = 8
+        SweetheartNeck = 9
+        SquareNeck = 10
+        LapelNeck = 11
+    End Enum
+    Friend Enum GarmentTypeConstants
+        Vest = 0
+    End Enum
+    Friend Enum YesNo
+        Yes = 0
+    End Enum
+    Friend Enum BodySideConstants
+        BSide = 0
+        FSide = 1
+    End Enum
+End Module
+Module SLCAD
+    Friend Enum eBPCommandID
+        CONSTRUCTION_POINTS = 0
+        ZOOM_ALL = 1
+        ZOOM_IN = 2
+        ZOOM_OUT = 3
+        ZOOM_WINDOW = 4
+        ALIGN = 5
+        OPEN = 6
+        SELECT_ALL = 7
+        ARC = 8
+        DELETE = 9
+        LINE = 10
+        TRIM = 11
+        FLIP_HORIZONTAL = 12
+        FLIP_VERTICAL = 13
+        MOVE_POINT = 14
+        MEASURE = 15
+        MEASURE_ANGLE = 16
+        TEXT = 17
+        MEASURE_DISTANCE = 18
+        SNAP_POINT = 19
+        SNAP_MIDPOINT = 20
+        REDRAW = 21
+        GROUP = 22
+        EXPLODE = 23
+    End Enum
+End Module
+Module Globals
+    Friend Const iBUST_MOUND As Integer = 16
+    Friend Const iBUST_CURVE As Integer = 17
+    Friend Const iBUST_RADIUS As Integer = 18
+    Friend Const iINNERDRESS As Integer = 5
+    Friend Const CHILD As Integer = 2
+    Friend Const iBABYBLANKETS As Integer = 6
+    Friend Const iPATTCHART As Integer = 7
+    Friend Const iNOSTRETCH As Integer = 8
+    Friend Const i5PCT As Integer = 9
+    Friend Const i8PCT As Integer = 10
+    Friend Const i12PCT As Integer = 11
+    Friend Const i15PCT As Integer = 12
+    Friend Const i30PCT As Integer = 13
+    Friend Const i50PCT As Integer = 14
+    Friend Const i4WAYSTRETCH As Integer = 15
+    Friend Const i3WAYSTRETCH As Integer = 16
+    Friend Const iCHEST_CIR As Integer = 1
+    Friend Const iCB As Integer = 2
+    Friend Const iBWIDTH As Integer = 3
+    Friend Const iBSLOPE As Integer = 4
+    Friend Const iNECK_CIR As Integer = 5
+    Friend Const iWAIST_CIR As Integer = 6
+    Friend Const iHIP_CIR As Integer = 7
+    Friend Const iCROTCH_LENGTH As Integer = 8
+    Friend Const iSH_WRIST As Integer = 9
+    Friend Const iBICEP As Integer = 10
+    Friend Const iHEIGHT As Integer = 11
+    Friend Const FEMALE As Integer = 1
+    Friend Const iBUST_DEPTH As Integer = 12
+    Friend Const iBUST_POINT As Integer = 13
+    Friend Const iBRA_BUST_CIR As Integer = 14
+    Friend Const iBRA_BUST_PT As Integer = 15
+    Friend Const iPHOTO_1 As Integer = 1
+    Friend Const iPHOTO_2 As Integer = 2
+    Friend Const iPHOTO_3 As Integer = 3
+    Friend Const IHP As Integer = 17
+    Friend Const ICO As Integer = 18
+    Friend Const VELSANIA As Integer = 19
+    Friend Const rVELSANIA As Integer = 20
+End Module
+Module modEnumeratedTypes
+    Friend Enum KneeShapes
+        TULIP = 0
+        Slim = 1
+        ListonG = 2
+        GoreCurved = 3
+        Narrow = 4
+        Flare = 5
+    End Enum
+    Friend Enum HemLine
+        Straight = 0
+    End Enum
+End Module
+Module Constants
+    Friend Const SLACK As Integer = 21
+    Friend Const WRAP_CLOSURE As Integer = 22
+    Friend Const NO_CLOSURE As Integer = 0
+    Friend Const BACK_ZIPPER As Integer = 23
+    Friend Const ONE_DART As Integer = 24
+    Friend Const STRAIGHT_LINE As Integer = 25
+    Friend Const WAISTBAND As Integer = 26
+    Friend Const SKORTS As Integer = 27
+    Friend Const ELASTIC_CLOSURE As Integer = 28
+    Friend Const ELASTIC_WAIST As Integer = 29
+    Friend Const LOW_ELASTIC_WAIST As Integer = 30
+    Friend Const NO_DART As Integer = 0
+    Friend Const TWO_DARTS As Integer = 31
+    Friend Const KICK_PLEAT As Integer = 32
+    Friend Const STRAIGHT As Integer = 33
+    Friend Const FRONT_ZIPPER As Integer = 34
+    Friend Const SIDE_ZIPPER As Integer = 35
+    Friend Const FULL_CIRCLE As Integer = 36
+    Friend Const CAPRIS_SKIRT As Integer = 37
+    Friend Const NO_POCKET As Integer = 0
+    Friend Const SHIRT As Integer = 2
+    Friend Const FITTED As Integer = 38
+    Friend Const SKIRT As Integer = 8
+    Friend Const YOKED_CONTROL As Integer = 39
+    Friend Const YOKED_NOTCH_LINE As Integer = 40
+    Friend Const YOKED_GATHERED As Integer = 41
+    Friend Const YOKED_BOX_PLEATS As Integer = 42
+    Friend Const YOKED_TROUSER_PLEATS As Integer = 43
+    Friend Const YOKED_RUCHED As Integer = 44
+    Friend Const YOKED_SLACK As Integer = 45
+    Friend Const ONE_GORE As Integer = 46
+    Friend Const TWO_GORES As Integer = 47
+    Friend Const STRAIGHT_WRAP_SHAPE As Integer = 48
+End Module
+Module modStringConstants
+    Friend Enum BodySidePatternPiece
+        SkirtFrontBack = 0
+    End Enum
+End Module
+Module modStylePattern
+    Friend Enum enumLayerNumber
+        BCLOSEDGELayer = 0
+        FDart1OdrLn = 1
+        FDart2OdrLn = 2
+        FCLOSEDGELayer = 3
+        BDart1OdrLn = 4
+        BDart2OdrLn = 5
+    End Enum
+End Module
+Module modPattern
+    Friend Enum enumSkirtLength
+        Mini_Length = 0
+        Knee_Length = 1
+        Maxi_Length = 2
+    End Enum
+    Friend Enum enumGarmentType
+        Pants = 0
+        Shorts = 1
+        Jumpsuit = 2
+    End Enum
+End Module
+
+Module modVELSANIAConstants
+    Friend Const CENTIMETERS As Integer = 1
+    Friend Const INCHES As Integer = 0
+    Friend Const TOP_FLAG As Integer = 49
+    Friend Const gciGT_Tops As Integer = 2
+    Friend Const gciGT_Infants As Integer = 10
+    Friend Const gciGT_Toddlers As Integer = 11
+    Friend Const gciGT_Master As Integer = 9
+    Friend Const gciGT_Slopers As Integer = 1
+    Friend Const gciIN As Integer = 0
+    Friend Const gciGT_Dresses As Integer = 3
+    Friend Const gciGT_Jackets As Integer = 4
+    Friend Const gciGT_Jumpsuits As Integer = 5
+    Friend Const gciGT_Pants As Integer = 6
+    Friend Const gciGT_Skirts As Integer = 7
+    Friend Const gciGT_Swimsuits As Integer = 8
+    Friend Const gciCM As Integer = 1
+    Friend Const QTR_INCH As Double = 0.25
+    Friend Const EIGHTH_INCH As Double = 0.125
+    Friend Const HALF_INCH As Double = 0.5
+    Friend Const glLayer100 As Integer = 100
+    Friend Const glLayer132 As Integer = 132
+    Friend Const glLayer104 As Integer = 104
+    Friend Const glLayer113 As Integer = 113
+    Friend Const glLayer109 As Integer = 109
+    Friend Const fPANTCUFF As Integer = 50
+    Friend Const fCROPPEDPANT As Integer = 51
+    Friend Const fSTRAIGHTLEG As Integer = 52
+    Friend Const fFLAREDPANT As Integer = 53
+    Friend Const fDROPPEDSEATPANT As Integer = 54
+    Friend Const uLFront As Integer = 108
+    Friend Const uLBack As Integer = 112
+    Friend Const fCBSEAM As Integer = 55
+    Friend Const fREGULARWAIST As Integer = 56
+    Friend Const uFront As Integer = 100
+    Friend Const fCFSEAM As Integer = 57
+    Friend Const fCFZIPPERED As Integer = 58
+    Friend Const fCFPLACKET As Integer = 59
+    Friend Const fCFSLIT As Integer = 60
+    Friend Const fCFPLACKET3 As Integer = 61
+    Friend Const fPANTCROTCH As Integer = 62
+    Friend Const fPANTWAIST As Integer = 63
+    Friend Const uLSFront As Integer = 109
+    Friend Const uLSBack As Integer = 113
+    Friend Const uBack As Integer = 104
+    Friend Const uSFront As Integer = 102
+    Friend Const uSBack As Integer = 105
+    Friend Const fELASTIC As Integer = 64
+    Friend Const lUFront As Integer = 100
+    Friend Const lUBack As Integer = 104
+    Friend Const NULL_ENTITY As Integer = 0
+    Friend Const ACTIVE As Integer = -1
+    Friend Const LAYER_UBACK As Integer = 104
+    Friend Const LAYER_LBACK As Integer = 112
+    Friend Const KIND_LINE As Integer = 1
+    Friend Const KIND_ARC As Integer = 8
+    Friend Const KIND_CIRCLE As Integer = 3
+    Friend Const METRIC As Integer = 1
+    Friend Const KIND_SYMBOL As Integer = 14
+    Friend Const ANY As Integer = -1
+    Friend Const PLEAT_CENTER_LINETYPE As Integer = 65
+    Friend Const DART_FIT As Integer = 66
+    Friend Const NONE As Integer = 0
+    Friend Const NONE_NUM As Integer = 0
+    Friend Const ZIPPER_ETAVE As Integer = 67
+    Friend Const LAYER_LFRONT As Integer = 108
+    Friend Const PATTERN_FRONT_PIECE As Integer = 68
+    Friend Const LAYER_UFRONT As Integer = 100
+    Friend Const COMPONENT_BRIDAL As Integer = 69
+    Friend Const LAYER_FACINGFRONT As Integer = 129
+    Friend Const COMPONENT_CLASSIC As Integer = 70
+    Friend Const COMPONENT_ALT_BRIDAL As Integer = 71
+    Friend Const COMPONENT_SRI_LANKA As Integer = 72
+    Friend Const PATTERN_BACK_PIECE As Integer = 73
+    Friend Const PATTERN_FRONT_SIDE As Integer = 74
+    Friend Const LAYER_USFRONT As Integer = 102
+    Friend Const LAYER_FACINGSIDEFRONT As Integer = 177
+    Friend Const LAYER_LSFRONT As Integer = 109
+    Friend Const PATTERN_BACK_SIDE As Integer = 75
+    Friend Const LAYER_USBACK As Integer = 105
+    Friend Const LAYER_LSBACK As Integer = 113
+    Friend Const PATTERN_FRONT_CENTER As Integer = 76
+    Friend Const LAYER_UCFRONT As Integer = 101
+    Friend Const LAYER_LCFRONT As Integer = 111
+    Friend Const PATTERN_BACK_CENTER As Integer = 77
+    Friend Const LAYER_UCBACK As Integer = 107
+    Friend Const LAYER_LCBACK As Integer = 115
+    Friend Const PATTERN_SIDE_SEAM_FRONT As Integer = 78
+    Friend Const LAYER_LSSFRONT As Integer = 110
+    Friend Const LAYER_USSFRONT As Integer = 103
+    Friend Const PATTERN_SIDE_SEAM_BACK As Integer = 79
+    Friend Const LAYER_LSSBACK As Integer = 114
+    Friend Const LAYER_USSBACK As Integer = 106
+    Friend Const PATTERN_YOKE_FRONT As Integer = 80
+    Friend Const LAYER_YOKE_FRONT As Integer = 309
+    Friend Const PATTERN_YOKE_BACK As Integer = 81
+    Friend Const LAYER_YOKE_BACK As Integer = 310
+    Friend Const PATTERN_YOKE_SIDE_FRONT As Integer = 82
+    Friend Const LAYER_YOKE_SIDE_FRONT As Integer = 311
+    Friend Const PATTERN_YOKE_SIDE_BACK As Integer = 83
+    Friend Const LAYER_YOKE_SIDE_BACK As Integer = 312
+    Friend Const PATTERN_FACING_FRONT As Integer = 84
+    Friend Const PATTERN_FACING_BACK As Integer = 85
+    Friend Const LAYER_FACINGBACK As Integer = 139
+    Friend Const PATTERN_FACING_SIDE_FRONT As Integer = 86
+    Friend Const PATTERN_FACING_SIDE_BACK As Integer = 87
+    Friend Const LAYER_FACINGSIDEBACK As Integer = 178
+    Friend Const STRAIGHT_DART As Integer = 88
+    Friend Const FRONT_PIECE As Integer = 89
+    Friend Const BACK_PIECE As Integer = 90
+    Friend Const CURVED_DART As Integer = 91
+    Friend Const TWO As Integer = 2
+    Friend Const ONE As Integer = 1
+    Friend Const Symbols As Integer = 92
+    Friend Const conSewLayer As Integer = 93
+    Friend Const UL_HIGH_WAISTLINE As Integer = 94
+    Friend Const UL_NATURAL_WAISTLINE As Integer = 95
+    Friend Const UL_SMOCKED_WAISTLINE As Integer = 96
+    Friend Const DART_ONE As Integer = 97
+    Friend Const YOKE_SEAM As Integer = 98
+    Friend Const ARMSCYE_YOKE_SEAM As Integer = 99
+    Friend Const BASIC_HEM As Integer = 100
+    Friend Const RUFFLE_HEM As Integer = 101
+    Friend Const CF_SKIRT_OPENING As Integer = 102
+    Friend Const NW_SEAM_SKIRT_STYLE As Integer = 103
+    Friend Const STRAIGHT_SKIRT_WRAP_SHAPE As Integer = 104
+    Friend Const BENT_SKIRT_WRAP As Integer = 105
+    Friend Const FITTED_WAIST As Integer = 106
+    Friend Const BASIC_SKIRT_STYLE As Integer = 107
+    Friend Const WAISTED_BIAS_SKIRT_STYLE As Integer = 108
+    Friend Const NARROW_HEM_SHAPE As Integer = 109
+    Friend Const NO_DARTS As Integer = 0
+    Friend Const HEMLINE_SWEEP_LEAST_FULL As Integer = 110
+    Friend Const STRAIGHT_HEM_SHAPE As Integer = 111
+    Friend Const BONED_SKIRT_STYLE As Integer = 112
+    Friend Const PANNIER_SKIRT_STYLE As Integer = 113
+    Friend Const CORSET_SKIRT_STYLE As Integer = 114
+    Friend Const SINGLE_BREASTED_CLOSURE As Integer = 115
+    Friend Const DOUBLE_BREASTED_CLOSURE As Integer = 116
+    Friend Const THREE_PIECE_CLOSURE As Integer = 117
+    Friend Const ZIPPER_CLOSURE As Integer = 118
+    Friend Const BUTTONS_CLOSURE As Integer = 119
+    Friend Const HEMLINE_SWEEP_SAME_AS_FRONT As Integer = 120
+    Friend Const PLAIN_WAIST As Integer = 121
+    Friend Const FACING_WAIST As Integer = 122
+    Friend Const NO_WAIST As Integer = 0
+    Friend Const STANDARD_ARMHOLE As Integer = 123
+    Friend Const DELTOID_ARMHOLE As Integer = 124
+    Friend Const NO_SLEEVE As Integer = 0
+    Friend Const OFF_THE_SHOULDER_ARMHOLE As Integer = 125
+    Friend Const BEADS_CLOSURE As Integer = 126
+    Friend Const FACING_MIDRIFF As Integer = 127
+    Friend Const no_collar As Integer = 0
+    Friend Const accessories As Integer = 9
+    Friend Const sloper As Integer = 1
+    Friend Const blouse As Integer = 2
+    Friend Const dress_body As Integer = 3
+    Friend Const jacket As Integer = 4
+    Friend Const jumpsuit As Integer = 5
+    Friend Const FACING_COMPONENT As Integer = 128
+    Friend Const pants As Integer = 6
+    Friend Const swimwear As Integer = 12
+    Friend Const vee_neck As Integer = 129
+    Friend Const scoop_neck As Integer = 130
+    Friend Const infants_ As Integer = 13
+    Friend Const selvage As Integer = 131
+    Friend Const toddlers As Integer = 14
+    Friend Const Collar As Integer = 132
+    Friend Const No_Seams As Integer = 133
+    Friend Const PRINT_PATTERN As Integer = 134
+    Friend Const SAI_ANSWER_YES As Integer = 135
+    Friend Const SCALE_1_TO_1 As Integer = 136
+    Friend Const bow_tie As Integer = 137
+    Friend Const selvage1 As Integer = 138
+    Friend Const TORSO_COMPONENT As Integer = 139
+    Friend Const set_in As Integer = 140
+    Friend Const kimono As Integer = 141
+    Friend Const drop_shoulder As Integer = 142
+    Friend Const cuffed_sleeve As Integer = 143
+    Friend Const bishop As Integer = 144
+    Friend Const LOWER_COMPONENT As Integer = 145
+    Friend Const LSFRONT As Integer = 109
+    Friend Const LBACK As Integer = 112
+    Friend Const USIDEBACK As Integer = 105
+    Friend Const LSIDEBACK As Integer = 113
+    Friend Const LFRONT As Integer = 108
+    Friend Const USSFRONT As Integer = 103
+    Friend Const LSSFRONT As Integer = 110
+    Friend Const USSBACK As Integer = 106
+    Friend Const LSSBACK As Integer = 114
+    Friend Const STR_GORED As String = "Gored"
+    Friend Const STR_BACK_ZIPPER As String = "Back Zipper"
+    Friend Const STR_STRAIGHT As String = "Straight"
+    Friend Const STR_CLASSIC As String = "Classic"
+    Friend Const STR_INSET_PANEL As String = "Inset Panel"
+    Friend Const STR_A_LINE As String = "A Line"
+    Friend Const STR_NO_CLOSURE As String = "No Closure"
+    Friend Const STR_CHEVRON As String = "Chevron"
+    Friend Const STR_PETTICOAT As String = "Petticoat"
+    Friend Const STR_CRINOLINE As String = "Crinoline"
+    Friend Const STR_HOOP_SKIRT As String = "Hoop Skirt"
+    Friend Const STR_DIRNDL As String = "Dirndl"
+    Friend Const STR_JEANS As String = "Jeans"
+    Friend Const STR_PULL_ON As String = "Pull On"
+    Friend Const STR_HIP_HUGGER As String = "Hip Hugger"
+    Friend Const STR_YOKED As String = "Yoked"
+    Friend Const gs_GORED As String = "Gored"
+    Friend Const STR_GATHERED As String = "Gathered"
+    Friend Const STR_TROUSER_PLEATS As String = "Trouser Pleats"
+    Friend Const STR_SCARF_HEM As String = "Scarf Hem"
+    Friend Const STR_ASYMMETRICAL As String = "Asymmetrical"
+    Friend Const STR_TIERED As String = "Tiered"
+    Friend Const gsSTRETCH_YOKE As String = "Stretch Yoke"
+    Friend Const STR_FULL_CIRCLE As String = "Full Circle"
+    Friend Const STR_NO_POCKET As String = "No Pocket"
+    Friend Const STR_INSET_HEM As String = "Inset Hem"
+    Friend Const STR_BOX_PLEATS As String = "Box Pleats"
+    Friend Const STR_CIRCLE As String = "Circle"
+    Friend Const STR_KNIFE_PLEATS As String = "Knife Pleats"
+    Friend Const STR_HANDKERCHIEF As String = "Handkerchief"
+    Friend Const STR_PUZZLE As String = "Puzzle"
+    Friend Const STR_SIDE_ZIPPER As String = "Side Zipper"
+    Friend Const STR_PAPER_BAG As String = "Paper Bag"
+    Friend Const STR_EIGHT_PANEL As String = "Eight Panel"
+    Friend Const STR_SARONG As String = "Sarong"
+    Friend Const STR_FLOUNCED As String = "Flounced"
+    Friend Const gs_DIRNDL As String = "Dirndl"
+    Friend Const STR_SLINKY As String = "Slinky"
+    Friend Const STR_FITTED As String = "Fitted"
+    Friend Const STR_FULL_ELASTIC As String = "Full Elastic"
+    Friend Const STR_WAISTBAND As String = "Waistband"
+    Friend Const gsSTRAIGHT_WRAP_ShAPE As String = "Straight Wrap Shape"
+    Friend Const STR_RUCHED As String = "Ruched"
+    Friend Const gSWIRL As String = "Swirl"
+    Friend Const STR_SIDE_BUTTON As String = "Side Button"
+    Friend Const mnuDress As Integer = 146
+    Friend Const mnuSkirt As Integer = 147
+    Friend Const LStyleBackMarkings As Integer = 148
+    Friend Const LStyleFrontMarkings As Integer = 149
+    Friend Const LStyleLeftFrontMarkings As Integer = 150
+    Friend Const LStyleLeftBackMarkings As Integer = 151
+    Friend Const taMarkings As Integer = 152
+    Friend Const taFullWithCircBand As Integer = 153
+    Friend Const taFullWithCircBand2 As Integer = 154
+    Friend Const taFullWithDiffBand As Integer = 155
+    Friend Const taFullWithinFitBand As Integer = 156
+    Friend Const taCasing As Integer = 157
+    Friend Const taCasingZip As Integer = 158
+    Friend Const taBias As Integer = 159
+    Friend Const taBiasZip As Integer = 160
+    Friend Const taZipper As Integer = 161
+    Friend Const ELASTICWAIST As Integer = 162
+    Friend Const DRAWSTRING As Integer = 163
+    Friend Const ELASTICDRAWSTRING As Integer = 164
+    Friend Const ZERODART As Integer = 165
+    Friend Const FACEDWAIST As Integer = 166
+    Friend Const ONEDART As Integer = 167
+    Friend Const TWODART As Integer = 168
+    Friend Const THREEDART As Integer = 169
+    Friend Const STRAIGHTSTYLE As Integer = 170
+    Friend Const ZIPPERCLOSURE As Integer = 171
+    Friend Const SHORTSGARMENT As Integer = 172
+    Friend Const BOYFRIEND As Integer = 173
+    Friend Const BELLBOTTOM As Integer = 174
+    Friend Const STRAIGHTLEG As Integer = 175
+    Friend Const JACKETGARMENT As Integer = 176
+    Friend Const LENGTHWAIST As Integer = 177
+    Friend Const LENGTHLEGREF As Integer = 178
+    Friend Const cHSweepStraight As Integer = 179
+    Friend Const cHSweepFlared As Integer = 180
+    Friend Const cHTRibbing As Integer = 181
+    Friend Const icOptionICAD As Integer = 182
+    Friend Const cCSpecial As Integer = 183
+    Friend Const cCShirt As Integer = 184
+    Friend Const cCCollarStand As Integer = 185
+    Friend Const cCKnitBand As Integer = 186
+    Friend Const cCGathered As Integer = 187
+    Friend Const cCTurtleNeck As Integer = 188
+    Friend Const cCRibbingCollar As Integer = 189
+    Friend Const cCRuffle As Integer = 190
+    Friend Const cCFlounce As Integer = 191
+    Friend Const cCFlat As Integer = 192
+    Friend Const cCPeterPan As Integer = 193
+    Friend Const cCSquare As Integer = 194
+    Friend Const cCHood As Integer = 195
+    Friend Const cCSailor As Integer = 196
+    Friend Const cCNotched As Integer = 197
+    Friend Const cCReverse As Integer = 198
+    Friend Const cCNone As Integer = 199
+    Friend Const cSBinding As Integer = 200
+    Friend Const cSFitted As Integer = 201
+    Friend Const cSPetal As Integer = 202
+    Friend Const cSCap As Integer = 203
+    Friend Const cSPuff As Integer = 204
+    Friend Const cSOffsetCircle As Integer = 205
+    Friend Const cSHalfCircle As Integer = 206
+    Friend Const cSFitFlare As Integer = 207
+    Friend Const cSOversized As Integer = 208
+    Friend Const cSSet As Integer = 209
+    Friend Const cSDolman As Integer = 210
+    Friend Const cSRuffle As Integer = 211
+    Friend Const cSPuffed As Integer = 212
+    Friend Const cSBell As Integer = 213
+    Friend Const cSRaglan As Integer = 214
+    Friend Const cLPZip As Integer = 215
+    Friend Const cLPWelt As Integer = 216
+    Friend Const cLPSlash As Integer = 217
+    Friend Const cLPInseam As Integer = 218
+    Friend Const cLPHip As Integer = 219
+    Friend Const cCuBinding As Integer = 220
+    Friend Const cCuHem As Integer = 221
+    Friend Const cCuFoldBack As Integer = 222
+    Friend Const cCuBarrel As Integer = 223
+    Friend Const cCuKnit As Integer = 224
+    Friend Const cCuFlounce As Integer = 225
+    Friend Const cCuHandkerchief As Integer = 226
+    Friend Const cCuRibbing As Integer = 227
+    Friend Const cCuMittens As Integer = 228
+    Friend Const cCuRuffle As Integer = 229
+    Friend Const cCuCuff As Integer = 230
+    Friend Const cCuFrench As Integer = 231
+    Friend Const nFLYFRONT As Integer = 232
+    Friend Const nLFRONT As Integer = 233
+    Friend Const nLBACK As Integer = 234
+    Friend Const nYOKE As Integer = 235
+    Friend Const nNOTCHED As Integer = 236
+    Friend Const nNOTCH_JEANS_WC As Integer = 237
+    Friend Const FBlock As Integer = 238
+    Friend Const BBlock As Integer = 239
+    Friend Const SetIn As Integer = 240
+    Friend Const Halter As Integer = 241
+    Friend Const Strapless As Integer = 242
+    Friend Const Raglan As Integer = 243
+    Friend Const DeepArmhole As Integer = 244
+    Friend Const NarrowArmhole As Integer = 245
+    Friend Const CutOnFlared As Integer = 246
+    Friend Const ON_ As Integer = 247
+    Friend Const THREE_QTR_LENGTH As Integer = 248
+    Friend Const KNEE_LENGTH As Integer = 249
+    Friend Const OFF_ As Integer = 250
+    Friend Const PRINCESS As Integer = 251
+    Friend Const ARMSCYE_PRINCESS As Integer = 252
+    Friend Const NECKLINE_PRINCESS As Integer = 253
+    Friend Const GORED As Integer = 254
+    Friend Const BUTTONS As Integer = 255
+    Friend Const BUTTON_SASH As Integer = 256
+    Friend Const SNAPS As Integer = 257
+    Friend Const DOUBLE_BREASTED As Integer = 258
+    Friend Const LARGE_BUST As Integer = 259
+    Friend Const HORIZONTAL_BUST As Integer = 260
+    Friend Const HIGH_NECK_PLACKET As Integer = 261
+    Friend Const HALTER_NECK_2 As Integer = 262
+    Friend Const GATHERED As Integer = 263
+    Friend Const FRENCH_DART As Integer = 264
+    Friend Const NARROW_WAISTLINE As Integer = 265
+    Friend Const PEGGED_AT_HEM As Integer = 266
+    Friend Const VERTICAL_BUST As Integer = 267
+    Friend Const ARMSCYE_DART As Integer = 268
+    Friend Const NECKLINE_DART As Integer = 269
+    Friend Const PLEATED_NECK As Integer = 270
+    Friend Const SHIRRED_NECK As Integer = 271
+    Friend Const CENTER_DART As Integer = 272
+    Friend Const cNoTrain As Integer = 273
+    Friend Const modPDSDesign As Integer = 274
+    Friend Const modMadetoFit As Integer = 275
+    Friend Const modGradingModifying As Integer = 276
+    Friend Const modMarkerLayout As Integer = 277
+    Friend Const modLinebyLine As Integer = 278
+    Friend Const modClassDesign As Integer = 279
+    ' Mitre argument of AddSeams for the skirt pieces of modSkirtStyles (seam corners mitred)
+    Friend Const bOpenPGons As Boolean = True
+End Module
+
+' udtStyle.LClosure / udtStyle.PantsHemline values modSlackStyles tests; a class, not a module, because
+' the names would otherwise clash with the routines FlyFront and RolledCuff.
+Friend NotInheritable Class SlackConstants
+    Friend Const FLYFRONT As Integer = 9
+    Friend Const ROLLEDCUFF As Integer = 2
+End Class

@@ -1,0 +1,149 @@
+Imports Xunit
+
+''' <summary>
+''' Made to Fit (011, BelneVo) through its own code, set up as its start does behind the licence
+''' check: data sources and settings from bin\Databases\CameoStyles.sdf, evaluation mode.
+''' </summary>
+<Collection("BelneVo")>
+Public Class MadeToFitTests
+
+    Public Sub New()
+        BelneVo.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        BelneVo.modSettings.GetDataSources()
+        BelneVo.modSettings.LoadSettings()
+        BelneVo.modGlobals.gbRetailMode = False
+        BelneVo.modStructures.udtGlobal.iUnits = 0
+        BelneVo.modStructures.udtGlobal.dUnits = 1
+        BelneVo.modStructures.udtGlobal.RoundUnits = 3
+        BelneVo.modStructures.udtGlobal.BodyType = 0
+    End Sub
+
+    Private Shared Function NewBoxes() As FocusedTextBox.FocusedTextBox()
+        Dim boxes(20) As FocusedTextBox.FocusedTextBox
+        For i As Integer = 0 To 20
+            boxes(i) = New FocusedTextBox.FocusedTextBox()
+        Next
+        Return boxes
+    End Function
+
+    Private Shared Function LastHandle(ByVal cad As CADEngine.NET.CADControl) As Long
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Return lHandle
+    End Function
+
+    Private Shared Function NewCAD() As CADEngine.NET.CADControl
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.CreateControl()
+        BelneVo.modGlobals.gActiveCAD = cad
+        Return cad
+    End Function
+
+    ' Job 1: a client's measurement chart is read from the Charts table
+    <Fact>
+    Public Sub ClientChartLoadsFromChartsTable()
+        BelneVo.modStructures.udtMeas = New BelneVo.modStructures.Measures
+        BelneVo.modStructures.udtMeas.ChartName = "Jane Doe"
+        BelneVo.modStructures.udtMeas.ChartType = BelneVo.modCameoEnumerations.MeasureChartType.Client
+        BelneVo.modMeasuresDB.LoadMeasurementChart()
+        Assert.Equal(38.0, BelneVo.modStructures.udtMeas.ChestCir)
+        Assert.Equal(30.0, BelneVo.modStructures.udtMeas.WaistCir)
+    End Sub
+
+    ' Job 1: an optional chart without values is not printed as a section
+    <Fact>
+    Public Sub EmptyOptionalChartHasNoData()
+        BelneVo.modStructures.udtOptionalChart = New BelneVo.modStructures.NewOptionalChart
+        Assert.False(BelneVo.modMeasureLibrary.CheckForOptionalData())
+        BelneVo.modStructures.udtOptionalChart.UnderBust = 31.5
+        Assert.True(BelneVo.modMeasureLibrary.CheckForOptionalData())
+    End Sub
+
+    ' Job 2: the measurement page shows a chart in the current units and reads it back in inches
+    <Fact>
+    Public Sub AlterMeasuresRoundTripInCentimeters()
+        BelneVo.modControlArrays.txtMeasure = NewBoxes()
+        BelneVo.modStructures.udtGlobal.iUnits = 1
+        BelneVo.modStructures.udtGlobal.dUnits = 2.54
+        BelneVo.modStructures.udtMeas = New BelneVo.modStructures.Measures
+        BelneVo.modStructures.udtMeas.ChestCir = 38
+        BelneVo.modAlterMeasures.SetAlterMeasures()
+        Assert.Equal("96.52", BelneVo.modControlArrays.txtMeasure(BelneVo.modConstants.mChest).Text)
+
+        BelneVo.modControlArrays.txtMeasure(BelneVo.modConstants.mChest).Text = "101.6"
+        BelneVo.modAlterMeasures.GetAlterMeasures()
+        Assert.Equal(40.0, BelneVo.modStructures.udtMeas.ChestCir, 3)
+    End Sub
+
+    ' Job 3: the rules offered for tagging are the MTFClients rules, after rule 0 (no change)
+    <Fact>
+    Public Sub TagTreeListsTheClientRules()
+        BelneVo.modControlArrays.tvTags = New TreeView()
+        BelneVo.modTagTools.LoadTags()
+        Dim rules = BelneVo.modControlArrays.tvTags.Nodes.Cast(Of TreeNode)().Select(Function(n) CInt(n.Tag)).ToList()
+        Assert.Equal(New Integer() {0, 1, 2, 3, 4}, rules.ToArray())
+    End Sub
+
+    ' Job 3: tagging a point keeps the rule in the entity's XData and writes it on layer 47
+    <Fact>
+    Public Sub AddNewTagStoresRuleOnThePoint()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 10, 0)
+        Dim lLine As Long = LastHandle(cad)
+        cad.SetSelected(lLine, True)
+        BelneVo.modControlArrays.lblCmd = New Label()
+        BelneVo.modStructures.udtPatterns.NumPieces = 1
+        BelneVo.modGlobals.giPieceCounter = 0
+        BelneVo.modTagTools.StartTags()
+
+        BelneVo.modGlobals.giRuleNum = 3
+        BelneVo.modTagTools.AddNewTag(True)
+        BelneVo.modGlobals.giRuleNum = 4
+        BelneVo.modTagTools.AddNewTag(True)
+
+        Assert.Equal(3L, cad.GetXData(lLine, 1))
+        Assert.Equal(4L, cad.GetXData(lLine, 2))
+        Dim lText As Long = LastHandle(cad)
+        Assert.Equal(47L, cad.GetLayer(lText))
+        Assert.Equal("4", cad.GetTextString(lText))
+    End Sub
+
+    ' Job 3: without a body side chosen nothing is tagged
+    <Fact>
+    Public Sub AddNewTagWaitsForABodySide()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 10, 0)
+        Dim lLine As Long = LastHandle(cad)
+        cad.SetSelected(lLine, True)
+        BelneVo.modControlArrays.lblCmd = New Label()
+        BelneVo.modTagTools.StartTags()
+        BelneVo.modGlobals.giRuleNum = 2
+        BelneVo.modTagTools.AddNewTag(False)
+        Assert.Equal(0L, cad.GetXData(lLine, 1))
+    End Sub
+
+    ' Job 7: CGR grading measures the entities that belong to a piece
+    <Fact>
+    Public Sub CGRCounterCountsPieceEntities()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 10, 0)
+        cad.SetXData(LastHandle(cad), 0, 1014)
+        cad.AddLine(0, 0, 0, 10)
+        cad.AddLine(10, 0, 10, 10)
+        cad.SetXData(LastHandle(cad), 0, 1114)
+        Assert.Equal(2, BelneVo.modTagTools.GetCGRCounter())
+        Assert.Equal(2, BelneVo.modGlobals.glTempHandle.Length)
+    End Sub
+
+    ' Rules the jobs rest on: CustomBox's answers and the docker options' tags
+    <Fact>
+    Public Sub DialogAndDockerValuesFollowTheirCallers()
+        Assert.Equal(2, CInt(BelneVo.modCameoEnumerations.CustomBoxResults.Yes))
+        Assert.Equal(1, CInt(BelneVo.modCameoEnumerations.CustomBoxResults.No))
+        Assert.Equal(1, CInt(BelneVo.modCameoEnumerations.eKind.LINE_CAMEO))
+        Assert.Equal(8, CInt(BelneVo.modCameoEnumerations.eKind.ARC_CAMEO))
+        Assert.Equal(0, CInt(BelneVo.modEnumerations.EXtendedData.XDataLayer))
+        Assert.Equal(11, CInt(BelneVo.modEnumerations.Measurements.Height))
+    End Sub
+
+End Class
