@@ -181,8 +181,8 @@ Public Class frmSewingSpecSheet
                 .SortOrder = ColumnSortOrder.Ascending
                 .AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
                 .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
-                .AppearanceCell.Font = New Drawing.Font("Verdana", 10)
+                .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
+                .AppearanceCell.Font = New System.Drawing.Font("Verdana", 10)
                 .Visible = False
             End With
             'Seq Num
@@ -192,8 +192,8 @@ Public Class frmSewingSpecSheet
                 .Width = 50
                 .AppearanceCell.TextOptions.HAlignment = HorzAlignment.Near
                 .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
-                .AppearanceCell.Font = New Drawing.Font("Verdana", 10)
+                .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
+                .AppearanceCell.Font = New System.Drawing.Font("Verdana", 10)
             End With
             'Description
             With GridView1.Columns(2)
@@ -202,9 +202,9 @@ Public Class frmSewingSpecSheet
                 .Width = 400
                 .AppearanceCell.TextOptions.HAlignment = HorzAlignment.Near
                 .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
+                .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
                 .ColumnEdit = oEditCode
-                .AppearanceCell.Font = New Drawing.Font("Verdana", 10)
+                .AppearanceCell.Font = New System.Drawing.Font("Verdana", 10)
             End With
             'populate column
             Dim oComboBoxCode As New RepositoryItemComboBox
@@ -214,7 +214,7 @@ Public Class frmSewingSpecSheet
                 oComboBoxCode.Items.Add(udtSpecTemplate.SpecDesc(i))
             Next
             oComboBoxCode.DropDownRows = 10
-            oComboBoxCode.AppearanceDropDown.Font = New Drawing.Font("Verdana", 10)
+            oComboBoxCode.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10)
             tblSpecs.RepositoryItems.Add(oComboBoxCode)
             GridView1.Columns(2).ColumnEdit = oComboBoxCode
 
@@ -224,8 +224,8 @@ Public Class frmSewingSpecSheet
                 .Width = 100
                 .AppearanceCell.TextOptions.HAlignment = HorzAlignment.Center
                 .AppearanceHeader.TextOptions.HAlignment = HorzAlignment.Center
-                .AppearanceHeader.Font = New Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
-                .AppearanceCell.Font = New Drawing.Font("Verdana", 10)
+                .AppearanceHeader.Font = New System.Drawing.Font(.AppearanceHeader.Font, FontStyle.Bold)
+                .AppearanceCell.Font = New System.Drawing.Font("Verdana", 10)
             End With
 
             tblSpecs.MainView = GridView1
@@ -238,7 +238,7 @@ Public Class frmSewingSpecSheet
                                                             "Class 502", "Class 503", "Class 504", "Class 505", "Class 512", "Class 514", "Class 515", _
                                                             "Class 516", "Class 519", "Class 521", "Class 602", "Class 605", "Class 607", "Class 700"})
             oComboBoxSampleNum.DropDownRows = 10
-            oComboBoxSampleNum.AppearanceDropDown.Font = New Drawing.Font("Verdana", 10)
+            oComboBoxSampleNum.AppearanceDropDown.Font = New System.Drawing.Font("Verdana", 10)
             tblSpecs.RepositoryItems.Add(oComboBoxSampleNum)
             GridView1.Columns(3).ColumnEdit = oComboBoxSampleNum
 

@@ -100,8 +100,25 @@ Module modGlobals
     ''' </summary>
     Friend gsChartsExt As String = ".sdf"
     Friend gsFooter As String
-    Friend gsPhotosData As String
+    ' gsPhotosData: declared once, in modMeasureLibrary (linked from 011 for 005's measurement modules)
     Friend gbChartLoadedFlag As Boolean
 
     Friend gsSendFlag As String
+
+    ' Pattern pieces and styles (as 011's modGlobals declares them)
+    Friend gActiveCAD As CADControl
+    Friend giPieceCounter As Integer
+    Friend giPieceIndexDeleted As Integer
+    Friend giPrevPieceNum As Integer
+    Friend gsOldStyleNum As String
+    Friend gsNewStyleNum As String
+    Friend giChangeTagsDone As Integer
+    Friend gbApply As Boolean
+    Friend gbChange As Boolean
+    Friend gbDelete As Boolean
+    Friend gbSave As Boolean
+    Friend giNumPiecesAdded As Integer
+
+    ' Body size values of the spec sheet's sizes, as the spec report reads them
+    Friend gdSpecSizeArray() As Double
 End Module

@@ -66,6 +66,7 @@ Module modStructures
 
         Dim LastUpdate As String
         Dim CameoModule As Integer
+        Dim ProgramFlag As Integer
         Dim HelpModule As String
         Dim AdminPassword As String
         Dim AdminName As String

@@ -662,7 +662,7 @@ Module modMeasuresForm
             ' Only the unit flag, the factor and the button caption change. The values already in
             ' the text boxes are not converted here.
             udtGlobal.iUnits = 1        'Switch from inches to cm.
-            udtGlobal.dUnits = 2.5
+            udtGlobal.dUnits = 2.54
             frmMeasure.btnUnits.Text = "CM"
         Else
             udtGlobal.iUnits = 0        'Switch from cm to inches.
@@ -706,9 +706,9 @@ Module modMeasuresForm
         ' Called by the inches to cm button. 
         'Main measurements.
         txtMeasure(1).Text = (RoundNum(CDbl(txtMeasure(1).Text) * 2.54)).ToString
-        txtMeasure(100).Text = (RoundNum(CDbl(txtMeasure(100).Text) * 2.54)).ToString
+        txtMeasure(4).Text = (RoundNum(CDbl(txtMeasure(4).Text) * 2.54)).ToString
         txtMeasure(2).Text = (RoundNum(CDbl(txtMeasure(2).Text) * 2.54)).ToString
-        txtMeasure(100).Text = (RoundNum(CDbl(txtMeasure(100).Text) * 2.54)).ToString
+        txtMeasure(9).Text = (RoundNum(CDbl(txtMeasure(9).Text) * 2.54)).ToString
         txtMeasure(3).Text = (RoundNum(CDbl(txtMeasure(3).Text) * 2.54)).ToString
         txtMeasure(5).Text = (RoundNum(CDbl(txtMeasure(5).Text) * 2.54)).ToString
         txtMeasure(6).Text = (RoundNum(CDbl(txtMeasure(6).Text) * 2.54)).ToString
@@ -717,7 +717,7 @@ Module modMeasuresForm
         txtMeasure(10).Text = (RoundNum(CDbl(txtMeasure(10).Text) * 2.54)).ToString
         txtMeasure(11).Text = (RoundNum(CDbl(txtMeasure(11).Text) * 2.54)).ToString
         'Weight.
-        txtMeasure(100).Text = (CInt(CDbl(txtMeasure(100).Text) * 0.4535)).ToString
+        If txtMeasure.GetUpperBound(0) >= 100 AndAlso txtMeasure(100) IsNot Nothing Then txtMeasure(100).Text = (CInt(CDbl(txtMeasure(100).Text) * 0.4535)).ToString
     End Sub
     Friend Sub MeasureCmInBtn()
         'Purpose: Converts the measurement chart from cm to inches.
@@ -727,8 +727,8 @@ Module modMeasuresForm
         'Main measurements.
         txtMeasure(1).Text = (RoundNum(CDbl(txtMeasure(1).Text) / 2.54)).ToString
         txtMeasure(2).Text = (RoundNum(CDbl(txtMeasure(2).Text) / 2.54)).ToString
-        txtMeasure(100).Text = (RoundNum(CDbl(txtMeasure(100).Text) / 2.54)).ToString
-        txtMeasure(100).Text = (RoundNum(CDbl(txtMeasure(100).Text) / 2.54)).ToString
+        txtMeasure(4).Text = (RoundNum(CDbl(txtMeasure(4).Text) / 2.54)).ToString
+        txtMeasure(9).Text = (RoundNum(CDbl(txtMeasure(9).Text) / 2.54)).ToString
         txtMeasure(3).Text = (RoundNum(CDbl(txtMeasure(3).Text) / 2.54)).ToString
         txtMeasure(5).Text = (RoundNum(CDbl(txtMeasure(5).Text) / 2.54)).ToString
         txtMeasure(6).Text = (RoundNum(CDbl(txtMeasure(6).Text) / 2.54)).ToString
@@ -737,6 +737,6 @@ Module modMeasuresForm
         txtMeasure(10).Text = (RoundNum(CDbl(txtMeasure(10).Text) / 2.54)).ToString
         txtMeasure(11).Text = (RoundNum(CDbl(txtMeasure(11).Text) / 2.54)).ToString
         'Weight.
-        txtMeasure(100).Text = (CInt(CInt(txtMeasure(100).Text) * 2.2)).ToString
+        If txtMeasure.GetUpperBound(0) >= 100 AndAlso txtMeasure(100) IsNot Nothing Then txtMeasure(100).Text = (CInt(CInt(txtMeasure(100).Text) * 2.2)).ToString
     End Sub
 End Module

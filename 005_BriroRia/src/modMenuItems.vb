@@ -223,6 +223,9 @@ Module modMenuItems
                 Case "tbEase" 'Ease
                     frmEase.ShowDialog()
 
+                Case "tbGuideSheet" 'Guide sheet: the style's pattern guide summary
+                    DisplaySummaries(1)
+
                 Case "tbHelp"
                     ' Modeless. BringToFront raises the window even if it was already open.
                     frmHelp.Show()

@@ -1,6 +1,8 @@
 ' Enums and constants the 005 code uses and no part declares (values worked out from their use:
 ' layer numbers from the AddSeams(<layer>, col<piece>) pairs, measurement slots from the txtMeasure
-' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; other members in order of use).
+' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; enum members
+' indexing option-button arrays take the slot of the button whose caption names them (enumvalues.py),
+' other members are numbered in order of first use from the first slot of the arrays they index).
 
 Friend Enum DialogTypeNum
     Open = 0
@@ -10,185 +12,185 @@ Friend Enum eUnits
     eTime = 3
 End Enum
 Friend Enum BodyTypes
-    Standard = 1
-    Petite = 2
-    Children = 3
-    Child = 4
-    Men = 5
+    Standard = 0
+    Petite = 1
+    Children = 2
+    Child = 3
+    Men = 4
 End Enum
 Friend Enum sys_MODULE_TYPE
-    MENS = 1
-    CHILDRENS = 2
-    WOMENS_SPT = 3
+    MENS = 0
+    CHILDRENS = 1
+    WOMENS_SPT = 2
 End Enum
 Friend Enum ProdModule
-    PMC = 1
-    PMM = 2
-    PMT = 3
-    LFL = 4
-    DGA = 5
-    PMF = 6
+    PMC = 0
+    PMM = 1
+    PMT = 2
+    LFL = 3
+    DGA = 4
+    PMF = 5
 End Enum
 Friend Enum UClosureType
     NoClosure = 0
-    SingleButton = 2
-    DoubleButton = 3
-    Shawl = 4
+    SingleButton = 1
+    DoubleButton = 2
+    Shawl = 3
 End Enum
 Friend Enum SleeveType
-    SeparateSleeve = 1
+    SeparateSleeve = 0
 End Enum
 Friend Enum DartType
-    UnfittedFlared = 1
+    UnfittedFlared = 0
 End Enum
 Friend Enum HemlineType
-    NoHemlineTreatment = 1
+    NoHemlineTreatment = 0
 End Enum
 Friend Enum PocketType
     NoPocket = 0
 End Enum
 Friend Enum COLLAR_TYPE
-    CLASSIC_BACK = 1
-    CLASSIC_COWL = 2
-    CLASSIC_SAILOR = 3
-    CASUAL_LAPEL = 4
-    CLASSIC_LAPEL = 5
+    CLASSIC_BACK = 0
+    CLASSIC_COWL = 1
+    CLASSIC_SAILOR = 2
+    CASUAL_LAPEL = 3
+    CLASSIC_LAPEL = 4
 End Enum
 Friend Enum SKIRT_LENGTH
-    SHORT_SHORT = 1
+    SHORT_SHORT = 0
 End Enum
 Friend Enum PANEL_SHAPE
-    GATHERS = 1
-    PLEATS = 2
+    GATHERS = 0
+    PLEATS = 1
 End Enum
 Friend Enum SLEEVE_TYPE
-    OPEN_KIMONO_SLEEVE = 1
-    OVERSIZED_KIMONO_SLEEVE = 2
-    TRUMPET_FLARE_QUARTER_LENGTH_SLEEVE = 3
-    REGULAR_KIMONO_THREE_QUARTER_SLEEVE = 4
-    NO_SLEEVE = 5
-    MED_BELL_SLEEVE = 6
-    SHORT_DROP_SHOULDER_SLEEVE = 7
+    OPEN_KIMONO_SLEEVE = 0
+    OVERSIZED_KIMONO_SLEEVE = 1
+    TRUMPET_FLARE_QUARTER_LENGTH_SLEEVE = 2
+    REGULAR_KIMONO_THREE_QUARTER_SLEEVE = 3
+    NO_SLEEVE = 4
+    MED_BELL_SLEEVE = 5
+    SHORT_DROP_SHOULDER_SLEEVE = 6
 End Enum
 Friend Enum NECKLINE_TYPE
-    COWL_NECK = 1
-    COWL_U_NECK = 2
+    COWL_NECK = 0
+    COWL_U_NECK = 1
 End Enum
 Friend Enum eSleeveSeam
-    DiskSeam = 1
-    Raglan = 2
-    PrincessSeam = 3
-    InSeam = 4
-    Armscye = 5
+    DiskSeam = 0
+    Raglan = 1
+    PrincessSeam = 2
+    InSeam = 3
+    Armscye = 4
 End Enum
 Friend Enum eSleeveHemShape
-    Straight = 1
+    Straight = 0
 End Enum
 Friend Enum eULengths
-    Waist = 1
-    BelowWaist = 2
-    Thigh = 3
-    Knee = 4
+    Waist = 0
+    BelowWaist = 1
+    Thigh = 2
+    Knee = 3
 End Enum
 Friend Enum eFitTypes
-    BodyFit = 1
+    BodyFit = 0
 End Enum
 Friend Enum eArmholeTypes
-    Halter = 1
-    StrapsSingle = 2
-    Strapless = 3
+    Halter = 0
+    StrapsSingle = 1
+    Strapless = 2
 End Enum
 Friend Enum eUclosures
     NoClosure = 0
-    Sewn = 2
-    Tiers = 3
+    Sewn = 1
+    Tiers = 2
 End Enum
 Friend Enum eMainGarmentMenus
-    SpecialEvent = 1
-    Menswear = 2
-    Swimwear = 3
-    Wedding = 4
+    SpecialEvent = 0
+    Menswear = 1
+    Swimwear = 2
+    Wedding = 3
 End Enum
 Friend Enum Darts
-    [Double] = 1
-    Hypar = 2
+    [Double] = 0
+    Hypar = 1
 End Enum
 Friend Enum eNeckline
-    HalterNeck = 1
-    PeterPan = 2
+    HalterNeck = 0
+    PeterPan = 1
 End Enum
 Friend Enum eLineNames
-    PrincessLine = 1
-    IndicatorLine = 2
+    PrincessLine = 0
+    IndicatorLine = 1
 End Enum
 Friend Enum CuffTypes
-    Cuff_Round_Convertible_Ply_2 = 1
-    Cuff_Round_Convertible_Pointed_Split = 2
-    Cuff_Round_Convertible_Square_Corner_Single_Button = 3
-    Cuff_Point_Square_Corner_single = 4
-    Cuff_Round_Convertible = 5
-    Cuff_Round_Convertible_Dec_3 = 6
-    Cuff_Round_Tennis = 7
-    Cuff_Square_Convertible = 8
+    Cuff_Round_Convertible_Ply_2 = 0
+    Cuff_Round_Convertible_Pointed_Split = 1
+    Cuff_Round_Convertible_Square_Corner_Single_Button = 2
+    Cuff_Point_Square_Corner_single = 3
+    Cuff_Round_Convertible = 4
+    Cuff_Round_Convertible_Dec_3 = 5
+    Cuff_Round_Tennis = 6
+    Cuff_Square_Convertible = 7
 End Enum
 Friend Enum LayerNumbers
-    SleeveLayer = 1
+    SleeveLayer = 0
 End Enum
 Friend Enum eSleeveStyles
     None = 0
-    Palazzo = 2
-    CasualPoncho = 3
-    PeasantFullCap = 4
-    DeepArmhole = 5
-    Raglan = 6
-    Kimono = 7
-    CutOnCap = 8
-    SlitCap = 9
-    FitFlare = 10
-    Peasant = 11
-    FlaredGored = 12
-    Ruffle = 13
-    RuffledFlare = 14
-    Flare = 15
-    CaplessTunic = 16
-    Apron = 17
-    Bodysuit = 18
-    ButterflyTop = 19
-    Caplet = 20
-    HammockApron = 21
-    MeditationTunic = 22
-    SwingTop = 23
-    TankDress = 24
-    ShortFlare = 25
+    Palazzo = 1
+    CasualPoncho = 2
+    PeasantFullCap = 3
+    DeepArmhole = 4
+    Raglan = 5
+    Kimono = 6
+    CutOnCap = 7
+    SlitCap = 8
+    FitFlare = 9
+    Peasant = 10
+    FlaredGored = 11
+    Ruffle = 12
+    RuffledFlare = 13
+    Flare = 14
+    CaplessTunic = 15
+    Apron = 16
+    Bodysuit = 17
+    ButterflyTop = 18
+    Caplet = 19
+    HammockApron = 20
+    MeditationTunic = 21
+    SwingTop = 22
+    TankDress = 23
+    ShortFlare = 24
 End Enum
 Friend Enum GarmentTypes
-    Sleeve_Full = 1
-    Sleeve_Three_Quarter = 2
-    Dress = 3
-    Leotard = 4
-    Bodice = 5
-    Jacket = 6
-    Cloak = 7
-    Bra = 8
-    Bustier = 9
-    Petticoat = 10
-    BallGown = 11
-    gtPantNormal = 12
-    gtSource = 13
-    gtNoSource = 14
-    gtLining = 15
-    Trouser = 16
-    SkirtCWD = 17
+    Sleeve_Full = 0
+    Sleeve_Three_Quarter = 1
+    Dress = 2
+    Leotard = 3
+    Bodice = 4
+    Jacket = 5
+    Cloak = 6
+    Bra = 7
+    Bustier = 8
+    Petticoat = 9
+    BallGown = 10
+    gtPantNormal = 11
+    gtSource = 12
+    gtNoSource = 13
+    gtLining = 14
+    Trouser = 15
+    SkirtCWD = 16
 End Enum
 Friend Enum YokeStyles
     Straight = 1
     Sloped = 2
-    Curved = 3
+    Curved = 2
     AngledStraight = 4
 End Enum
 Friend Enum YokeTypes
     Armscye = 1
-    Chest = 2
+    Chest = 3
     Waistline = 3
     Princess = 4
     Free = 5
@@ -197,24 +199,24 @@ Friend Enum RightDartOptions
     NoDarts = 0
 End Enum
 Friend Enum LeftClosures
-    Pullover = 1
-    RelaxedFit = 2
-    RightLap = 3
-    LeftLap = 4
-    RawEdge = 5
-    DoubleBreasted = 6
+    Pullover = 0
+    RelaxedFit = 1
+    RightLap = 2
+    LeftLap = 3
+    RawEdge = 4
+    DoubleBreasted = 5
 End Enum
 Friend Enum BackNecklineStyles
     WindsorNeckline = 1
     NewportNeckline = 2
 End Enum
 Friend Enum DressLengths
-    CropTop = 1
-    [Short] = 2
-    Medium = 3
-    [Long] = 4
-    HipLength = 5
-    NoWaistline = 6
+    CropTop = 0
+    [Short] = 1
+    Medium = 2
+    [Long] = 3
+    HipLength = 4
+    NoWaistline = 5
 End Enum
 Friend Enum LeftDressDartOptions
     NoDarts = 0
@@ -227,35 +229,35 @@ Friend Enum MidriffStyles
 End Enum
 Friend Enum LeotardLegCutStyles
     HipCut = 1
-    ThighCut = 2
+    ThighCut = 4
     KneeCut = 3
     ThreeQuarterCut = 4
     CalfCut = 5
     AnkleCut = 6
 End Enum
 Friend Enum FrontNecklineStyles
-    CrewNeckline = 1
-    VeeNeckline_Holster = 2
-    BoatNeckline = 3
-    CustomNeckline = 4
-    StraightSquaredNeckline = 5
-    CobaltNeckline = 6
-    ScoopedNeckline = 7
-    SquaredNeckline = 8
-    ChinookNeckline = 9
-    RounceauNeckline = 10
-    EurekaNeckline = 11
-    WindsorNeckline_Raised = 12
-    ChevronNeckline = 13
-    GranbyNeckline_Raised = 14
-    GranbyNeckline = 15
-    Henley = 16
-    WindsorNeckline = 17
-    ChevronNeckline_Raised = 18
+    CrewNeckline = 0
+    VeeNeckline_Holster = 1
+    BoatNeckline = 2
+    CustomNeckline = 3
+    StraightSquaredNeckline = 4
+    CobaltNeckline = 5
+    ScoopedNeckline = 6
+    SquaredNeckline = 7
+    ChinookNeckline = 8
+    RounceauNeckline = 9
+    EurekaNeckline = 10
+    WindsorNeckline_Raised = 11
+    ChevronNeckline = 12
+    GranbyNeckline_Raised = 13
+    GranbyNeckline = 14
+    Henley = 15
+    WindsorNeckline = 16
+    ChevronNeckline_Raised = 17
 End Enum
 Friend Enum FinishedLengths
-    Waist = 1
-    KneeLength = 2
+    Waist = 0
+    KneeLength = 1
 End Enum
 Friend Enum Fullness
     Straight = 1
@@ -279,8 +281,8 @@ Friend Enum PeplumStyles
     PleatBack = 10
 End Enum
 Friend Enum ZipperTypes
-    SeparatingZipper = 1
-    RegularZipper = 2
+    SeparatingZipper = 0
+    RegularZipper = 1
 End Enum
 Friend Enum HemShapeStyles
     LeftClip = 1
@@ -293,14 +295,14 @@ Friend Enum HemShapeStyles
 End Enum
 Friend Enum HemLineTreatments
     None = 0
-    Godet = 2
-    Ruffle = 3
-    RuffleSingle = 4
-    BiasSingle = 5
-    BiasDouble = 6
-    RuffleDart = 7
-    PinTuck = 8
-    RuffleDouble = 9
+    Godet = 1
+    Ruffle = 2
+    RuffleSingle = 3
+    BiasSingle = 4
+    BiasDouble = 5
+    RuffleDart = 6
+    PinTuck = 7
+    RuffleDouble = 8
 End Enum
 Friend Enum GodetStyles
     Half = 1
@@ -309,8 +311,8 @@ Friend Enum GodetStyles
 End Enum
 Friend Enum WaistFits
     Fitted = 1
-    Unfitted = 2
-    SemiFitted = 3
+    Unfitted = 3
+    SemiFitted = 2
 End Enum
 Friend Enum SkirtYokeStyles
     Straight = 1
@@ -342,22 +344,22 @@ Friend Enum PantyStyles
     Shorts = 5
 End Enum
 Friend Enum Commands
-    tbErase = 1
-    tbMA = 2
-    tbLI = 3
-    tbAR = 4
-    tbAL = 5
-    tbIN = 6
-    tbMP = 7
-    tbMS = 8
-    tbMR = 9
-    tbGP = 10
-    tbGX = 11
-    tbCP = 12
-    tbaDefault = 13
+    tbErase = 0
+    tbMA = 1
+    tbLI = 2
+    tbAR = 3
+    tbAL = 4
+    tbIN = 5
+    tbMP = 6
+    tbMS = 7
+    tbMR = 8
+    tbGP = 9
+    tbGX = 10
+    tbCP = 11
+    tbaDefault = 12
 End Enum
 Friend Enum DialogBoxType
-    YesNo = 1
+    YesNo = 0
 End Enum
 Friend Enum GarmentTypeEnum
     Accessory = 9
@@ -365,8 +367,8 @@ Friend Enum GarmentTypeEnum
     Jacket = 4
 End Enum
 Friend Enum enumGarmentType
-    MISCCOSTUME = 1
-    NOGARMENTTYPE = 2
+    MISCCOSTUME = 0
+    NOGARMENTTYPE = 1
     DRESS = 3
     classicskirts = 8
     Blouses = 2
@@ -382,56 +384,56 @@ Friend Enum enumGarmentType
     Slopers = 1
 End Enum
 Friend Enum ebtBodyTypes
-    Vest = 1
-    Shirt = 2
+    Vest = 0
+    Shirt = 1
 End Enum
 Friend Enum GarmentCodes
-    GarmentTypeDress = 1
-    GarmentTypeSkirt = 2
+    GarmentTypeDress = 0
+    GarmentTypeSkirt = 1
 End Enum
 Friend Enum eGarmentFit
-    BodyFit = 1
-    LooseFit = 2
+    BodyFit = 0
+    LooseFit = 1
 End Enum
 Friend Enum eWaistType
-    StraightSkirtWaist = 1
-    ElasticWaist = 2
-    DressCenterFrontDartHighWaist = 3
-    DressCenterBackDartFacedWaist = 4
+    StraightSkirtWaist = 0
+    ElasticWaist = 1
+    DressCenterFrontDartHighWaist = 2
+    DressCenterBackDartFacedWaist = 3
 End Enum
 Friend Enum eUpperTorsoLength
-    ShortTorso = 1
+    ShortTorso = 0
 End Enum
 Friend Enum Layers
-    UCenter = 1
-    UUnder = 2
-    LightCollar = 3
+    UCenter = 0
+    UUnder = 1
+    LightCollar = 2
 End Enum
 Friend Enum Closure
     None = 0
 End Enum
 Friend Enum Notes
-    HAlign = 1
+    HAlign = 0
 End Enum
 Friend Enum enumBack
-    WideSinglePlacket = 1
-    WideContained = 2
-    MidButtons = 3
-    Slit = 4
-    Plain = 5
+    WideSinglePlacket = 0
+    WideContained = 1
+    MidButtons = 2
+    Slit = 3
+    Plain = 4
 End Enum
 Friend Enum enumCollars
-    B = 1
+    B = 0
 End Enum
 Friend Enum CurrentModule
-    SysMgr = 1
-    MTF = 2
-    GRD = 3
-    MLYT = 4
-    LFL = 5
-    PDS = 6
-    APP = 7
-    OrderEntry = 8
+    SysMgr = 0
+    MTF = 1
+    GRD = 2
+    MLYT = 3
+    LFL = 4
+    PDS = 5
+    APP = 6
+    OrderEntry = 7
 End Enum
 Friend Enum geKind
     kSymbol = 14
@@ -451,159 +453,159 @@ Friend Enum geKind
     kPolyLine = 19
 End Enum
 Friend Enum eDrawingType
-    eText = 1
+    eText = 0
 End Enum
 Friend Enum Garment
-    Outerwear = 1
-    Blouse = 2
-    Vest = 3
-    Pants = 4
-    SingleBreasted = 5
-    DoubleBreasted = 6
-    Skirt = 7
+    Outerwear = 0
+    Blouse = 1
+    Vest = 2
+    Pants = 3
+    SingleBreasted = 4
+    DoubleBreasted = 5
+    Skirt = 6
 End Enum
 Friend Enum GarmentType
-    WesternWedding = 1
-    BustleUnderskirt = 2
-    Jacket = 3
-    Sheath = 4
-    Skirt = 5
-    Pant = 6
-    Shorts = 7
-    Toddler = 8
-    Dress = 9
+    WesternWedding = 0
+    BustleUnderskirt = 1
+    Jacket = 2
+    Sheath = 3
+    Skirt = 4
+    Pant = 5
+    Shorts = 6
+    Toddler = 7
+    Dress = 8
 End Enum
 Friend Enum ePantsHemline
-    Facing = 1
-    Applique = 2
+    Facing = 0
+    Applique = 1
     None = 0
 End Enum
 Friend Enum eArmholeType
-    Sleeveless = 1
-    Butterfly = 2
-    Open = 3
-    Peasant = 4
-    Dolman = 5
+    Sleeveless = 0
+    Butterfly = 1
+    Open = 2
+    Peasant = 3
+    Dolman = 4
     None = 0
-    Raglan = 7
-    Kimono = 8
-    Standard = 9
-    SetIn = 10
-    atShirt = 11
+    Raglan = 6
+    Kimono = 7
+    Standard = 8
+    SetIn = 9
+    atShirt = 10
 End Enum
 Friend Enum eHemlineTreatment
     None = 0
-    Drawstring = 2
-    Facing = 3
+    Drawstring = 1
+    Facing = 2
 End Enum
 Friend Enum eFNeckline
-    V = 1
-    SquaredUShaped = 2
-    Jewel = 3
-    Oval = 4
-    Boat = 5
-    Cowl = 6
-    Scoop = 7
-    Keyhole = 8
-    Square = 9
-    WideSquared = 10
-    WideScoop = 11
-    UShaped = 12
-    SquaredKeyhole = 13
-    Halter = 14
-    OvalUShaped = 15
-    ScoopedV = 16
-    WideScoopedV = 17
-    WideSquaredV = 18
-    MockTurtleneck = 19
-    Sweetheart = 20
-    Off = 21
-    OffSquared = 22
-    Strapless = 23
-    ShapedV = 24
+    V = 0
+    SquaredUShaped = 1
+    Jewel = 2
+    Oval = 3
+    Boat = 4
+    Cowl = 5
+    Scoop = 6
+    Keyhole = 7
+    Square = 8
+    WideSquared = 9
+    WideScoop = 10
+    UShaped = 11
+    SquaredKeyhole = 12
+    Halter = 13
+    OvalUShaped = 14
+    ScoopedV = 15
+    WideScoopedV = 16
+    WideSquaredV = 17
+    MockTurtleneck = 18
+    Sweetheart = 19
+    Off = 20
+    OffSquared = 21
+    Strapless = 22
+    ShapedV = 23
 End Enum
 Friend Enum eHemShape
     Straight = 1
     StairHalf = 2
-    VCenter = 3
+    VCenter = 4
     Pointed = 4
     Flared = 5
     EightPoint = 6
     QuarterCircle = 7
 End Enum
 Friend Enum eClosure
-    CfFly = 1
-    Separating = 2
-    Elastic = 3
+    CfFly = 0
+    Separating = 1
+    Elastic = 2
     None = 0
-    CfButtons = 5
-    ExcludeNeckline = 6
-    Zipper = 7
-    CfDrawstrings = 8
-    CbDrawstring = 9
+    CfButtons = 4
+    ExcludeNeckline = 5
+    Zipper = 6
+    CfDrawstrings = 7
+    CbDrawstring = 8
 End Enum
 Friend Enum eBNeckline
-    Jewel = 1
-    Keyhole = 2
-    Halter = 3
-    Oval7 = 4
-    HalterOval = 5
-    Square = 6
-    SquareKeyhole = 7
+    Jewel = 0
+    Keyhole = 1
+    Halter = 2
+    Oval7 = 3
+    HalterOval = 4
+    Square = 5
+    SquareKeyhole = 6
 End Enum
 Friend Enum eCollarStyle
-    Chinese = 1
-    OpenSplit = 2
-    Sailor = 3
-    C10 = 4
-    T33 = 5
-    T3 = 6
-    T9 = 7
-    T11 = 8
-    T20 = 9
-    T40 = 10
+    Chinese = 0
+    OpenSplit = 1
+    Sailor = 2
+    C10 = 3
+    T33 = 4
+    T3 = 5
+    T9 = 6
+    T11 = 7
+    T20 = 8
+    T40 = 9
     NO_COLLAR = 0
 End Enum
 Friend Enum eSweepType
-    Flared = 1
+    Flared = 2
     StairWalk = 2
     Straight = 3
 End Enum
 Friend Enum eBodyStyle
-    PullOn = 1
-    Tight = 2
-    Sheath = 3
-    Cummerbund = 4
-    EmpireWaist = 5
-    DecoTube = 6
-    NoSideSeam = 7
-    BikerTube = 8
-    MermaidGore = 9
-    A_Line = 10
-    Circle = 11
-    DrapedTube = 12
-    GoreTube = 13
-    StairHalf = 14
-    Trumpet = 15
+    PullOn = 0
+    Tight = 1
+    Sheath = 2
+    Cummerbund = 3
+    EmpireWaist = 4
+    DecoTube = 5
+    NoSideSeam = 6
+    BikerTube = 7
+    MermaidGore = 8
+    A_Line = 9
+    Circle = 10
+    DrapedTube = 11
+    GoreTube = 12
+    StairHalf = 13
+    Trumpet = 14
 End Enum
 Friend Enum eSleeveStyle
-    Peasant = 1
-    Dolman = 2
-    Raglan = 3
-    Kimono = 4
-    NO_SLEEVE = 5
+    Peasant = 0
+    Dolman = 1
+    Raglan = 2
+    Kimono = 3
+    NO_SLEEVE = 4
 End Enum
 Friend Enum ePantsULength
-    NoWaistLength = 1
-    HipLength = 2
-    WaistLength = 3
+    NoWaistLength = 0
+    HipLength = 1
+    WaistLength = 2
 End Enum
 Friend Enum WaistFit
-    Straight = 1
-    ClosedDart = 2
+    Straight = 0
+    ClosedDart = 1
 End Enum
 Friend Enum PieceType
-    FRONT = 1
+    FRONT = 0
 End Enum
 Friend Enum PantsLegStyle
     SlimCut = 1
@@ -612,8 +614,8 @@ Friend Enum PantsHemline
     None = 0
 End Enum
 Friend Enum InterfaceStyles
-    Fraction = 1
-    Decimal1 = 2
+    Fraction = 0
+    Decimal1 = 1
 End Enum
 Friend Enum SleeveSeam
     Bound = 1
@@ -622,7 +624,7 @@ Friend Enum SleeveSeam
     Taper = 4
 End Enum
 Friend Enum DartSweep
-    Flared = 1
+    Flared = 0
 End Enum
 Friend Enum enuModule
     CameoT = 6
@@ -643,26 +645,26 @@ Friend Enum CameoModules
     CameoW = 4
 End Enum
 Friend Enum ePhotoNumber
-    Photo1 = 1
-    Photo2 = 2
-    Photo3 = 3
+    Photo1 = 0
+    Photo2 = 1
+    Photo3 = 2
 End Enum
 Friend Enum eZClosure
     ClosureNone = 0
-    Elastic = 2
-    Back_Lace = 3
-    Back_Split = 4
+    Elastic = 1
+    Back_Lace = 2
+    Back_Split = 3
 End Enum
 Friend Enum eLayerNames
-    FacingFrontLayer = 1
-    FacingBackLayer = 2
+    FacingFrontLayer = 0
+    FacingBackLayer = 1
 End Enum
 Friend Enum eHemlineSweep
-    SwapeBack = 1
+    SwapeBack = 0
 End Enum
 Friend Enum eWaistFit
-    NoFit = 1
-    Semi = 2
+    NoFit = 0
+    Semi = 1
 End Enum
 Friend Enum SectionID
     Blouses = 2
@@ -678,245 +680,245 @@ Friend Enum SectionID
     PMCSwimwear = 12
 End Enum
 Friend Enum eBodiceLengths
-    EmpireWaist = 1
+    EmpireWaist = 0
 End Enum
 Friend Enum eGarmentType
     Jumpsuit = 5
-    INFANT_BBS = 2
+    INFANT_BBS = 1
     INFANTS = 13
     TODDLERS = 14
 End Enum
 Friend Enum eSkirtClosures
-    Wrap = 1
+    Wrap = 0
 End Enum
 Friend Enum eSkirtWaistlines
-    CurvedFrontW = 1
-    ShapedBackWInterlining = 2
-    YokedBackW = 3
-    YokedFrontW = 4
-    YokedFrontWEase = 5
-    YokedFrontBackW = 6
-    ShapedFrontBackW = 7
-    ElasticZZ = 8
+    CurvedFrontW = 0
+    ShapedBackWInterlining = 1
+    YokedBackW = 2
+    YokedFrontW = 3
+    YokedFrontWEase = 4
+    YokedFrontBackW = 5
+    ShapedFrontBackW = 6
+    ElasticZZ = 7
 End Enum
 Friend Enum eCollarStyles
-    Applied = 1
-    MandarinStandup = 2
-    Cowl = 3
-    Band = 4
-    Shawl = 5
+    Applied = 0
+    MandarinStandup = 1
+    Cowl = 2
+    Band = 3
+    Shawl = 4
 End Enum
 Friend Enum eClosureLineBuilder
-    Button = 1
-    Zip = 2
+    Button = 0
+    Zip = 1
 End Enum
 Friend Enum eGarmentLayerType
-    Jumpsuit = 1
-    VertJumpsuit = 2
+    Jumpsuit = 0
+    VertJumpsuit = 1
 End Enum
 Friend Enum eUpperClosure
-    SINGLEBREASTED = 1
-    BUTTONPLACKET = 2
-    NO_CLOSURE = 3
-    FRONT_ZIPPER = 4
-    ROUND = 5
-    T7 = 6
-    T8 = 7
-    T2 = 8
-    T13 = 9
-    T12 = 10
-    T11 = 11
-    T14 = 12
-    T17 = 13
-    FRONT_OPEN = 14
-    WITH_LAPELS_ON_CLOSURE = 15
+    SINGLEBREASTED = 0
+    BUTTONPLACKET = 1
+    NO_CLOSURE = 2
+    FRONT_ZIPPER = 3
+    ROUND = 4
+    T7 = 5
+    T8 = 6
+    T2 = 7
+    T13 = 8
+    T12 = 9
+    T11 = 10
+    T14 = 11
+    T17 = 12
+    FRONT_OPEN = 13
+    WITH_LAPELS_ON_CLOSURE = 14
 End Enum
 Friend Enum eFrontNeckLine
-    JEWEL = 1
-    V = 2
-    PLUNGE = 3
-    T9 = 4
-    T10 = 5
-    T18 = 6
-    T19 = 7
-    T34 = 8
-    T3 = 9
-    T5 = 10
-    T7 = 11
-    T15 = 12
-    T16 = 13
-    T17 = 14
-    T26 = 15
-    T27 = 16
-    T28 = 17
-    T8 = 18
-    T20 = 19
-    T24 = 20
-    T25 = 21
-    T37 = 22
-    T63 = 23
-    T4 = 24
-    T6 = 25
-    T13 = 26
-    T14 = 27
-    T21 = 28
-    T22 = 29
-    T23 = 30
-    T29 = 31
-    T30 = 32
-    T31 = 33
-    T32 = 34
-    T33 = 35
-    T35 = 36
-    T36 = 37
+    JEWEL = 0
+    V = 1
+    PLUNGE = 2
+    T9 = 3
+    T10 = 4
+    T18 = 5
+    T19 = 6
+    T34 = 7
+    T3 = 8
+    T5 = 9
+    T7 = 10
+    T15 = 11
+    T16 = 12
+    T17 = 13
+    T26 = 14
+    T27 = 15
+    T28 = 16
+    T8 = 17
+    T20 = 18
+    T24 = 19
+    T25 = 20
+    T37 = 21
+    T63 = 22
+    T4 = 23
+    T6 = 24
+    T13 = 25
+    T14 = 26
+    T21 = 27
+    T22 = 28
+    T23 = 29
+    T29 = 30
+    T30 = 31
+    T31 = 32
+    T32 = 33
+    T33 = 34
+    T35 = 35
+    T36 = 36
 End Enum
 Friend Enum eBackNeckline
-    JEWEL = 1
-    SCOOP = 2
-    TALL_SQUARE = 3
+    JEWEL = 0
+    SCOOP = 1
+    TALL_SQUARE = 2
 End Enum
 Friend Enum eLowerClosure
-    NO_CLOSURE = 1
+    NO_CLOSURE = 0
 End Enum
 Friend Enum eBackClosure
-    NO_CLOSURE = 1
-    PLACKET_VERTICAL = 2
-    PLACKET_HORIZ = 3
-    BACK_ZIPPER = 4
+    NO_CLOSURE = 0
+    PLACKET_VERTICAL = 1
+    PLACKET_HORIZ = 2
+    BACK_ZIPPER = 3
 End Enum
 Friend Enum eFrontDart
-    BUST_CONE = 1
-    NO_DART = 2
+    BUST_CONE = 0
+    NO_DART = 1
 End Enum
 Friend Enum eBackDart
-    NO_DART = 1
+    NO_DART = 0
 End Enum
 Friend Enum enumGarmentSex
     enuMens = 3
     enuChildrens = 2
 End Enum
 Friend Enum MyLayers
-    FrontPattern = 1
-    LowerSideFront = 2
-    UpperSideFront = 3
-    Tab = 4
-    BackPattern = 5
-    LowerSideBack = 6
-    FacingFront = 7
+    FrontPattern = 0
+    LowerSideFront = 1
+    UpperSideFront = 2
+    Tab = 3
+    BackPattern = 4
+    LowerSideBack = 5
+    FacingFront = 6
 End Enum
 Friend Enum HemsweepTypes
-    Front = 1
+    Front = 0
 End Enum
 Friend Enum WaistFitTypes
-    Fitted = 1
+    Fitted = 0
 End Enum
 Friend Enum ClosureEnum
-    lcXXXtra = 1
-    lcReinforcement0 = 2
-    lcEncasedZipper = 3
-    lcFauxPlacket = 4
-    ucStrapOptionA = 5
-    ucStrapOptionB = 6
-    lcSkirt = 7
-    lcStrap = 8
-    ucStrap = 9
+    lcXXXtra = 0
+    lcReinforcement0 = 1
+    lcEncasedZipper = 2
+    lcFauxPlacket = 3
+    ucStrapOptionA = 4
+    ucStrapOptionB = 5
+    lcSkirt = 6
+    lcStrap = 7
+    ucStrap = 8
 End Enum
 Friend Enum ShapeEnum
-    shpCurved = 1
-    shpSteps = 2
-    shpStraight = 3
+    shpCurved = 0
+    shpSteps = 1
+    shpStraight = 2
 End Enum
 Friend Enum LineEnum
-    Curved = 1
-    Straight = 2
-    Rounded = 3
-    Scalloped = 4
-    Diagonal = 5
-    Petal = 6
+    Curved = 0
+    Straight = 1
+    Rounded = 2
+    Scalloped = 3
+    Diagonal = 4
+    Petal = 5
 End Enum
 Friend Enum GarmentEnum
-    gtBodice = 1
-    gtCoatDress = 2
-    gtWrapSkirt = 3
-    gtSkirt = 4
+    gtBodice = 0
+    gtCoatDress = 1
+    gtWrapSkirt = 2
+    gtSkirt = 3
 End Enum
 Friend Enum StyleEnum
-    lsSkirt = 1
+    lsSkirt = 0
 End Enum
 Friend Enum ModelTypes
-    Dress = 1
-    Skirt = 2
+    Dress = 0
+    Skirt = 1
 End Enum
 Friend Enum enumSkirtVentClosure
-    zipCenterBack = 1
-    ventOnly = 2
+    zipCenterBack = 0
+    ventOnly = 1
 End Enum
 Friend Enum enumHemSweep
-    bcw_Up = 1
+    bcw_Up = 0
 End Enum
 Friend Enum ClosureType
-    SideButton = 1
-    Placket = 2
+    SideButton = 0
+    Placket = 1
 End Enum
 Friend Enum PantsHem
-    Rolled = 1
+    Rolled = 0
 End Enum
 Friend Enum PantLegs
-    Tapered_Leg = 1
-    Straight_Leg = 2
-    Straight_Slim_Leg = 3
+    Tapered_Leg = 0
+    Straight_Leg = 1
+    Straight_Slim_Leg = 2
 End Enum
 Friend Enum PantsClosures
-    Zipper = 1
-    Button = 2
+    Zipper = 0
+    Button = 1
 End Enum
 Friend Enum StyleWaist
-    NoDart = 1
-    Dart = 2
+    NoDart = 0
+    Dart = 1
 End Enum
 Friend Enum StyleHemline
-    ElasticCasing = 1
+    ElasticCasing = 0
 End Enum
 Friend Enum StyleLeg
-    CuffBT = 1
-    BootLeg = 2
-    Straight = 3
+    CuffBT = 0
+    BootLeg = 1
+    Straight = 2
 End Enum
 Friend Enum StyleClosure
-    CFClosure = 1
-    ButtonFly = 2
+    CFClosure = 0
+    ButtonFly = 1
 End Enum
 Friend Enum eSleeveCuff
-    scNone = 1
-    scRolled = 2
+    scNone = 0
+    scRolled = 1
 End Enum
 Friend Enum EnumRaglanStyle
-    Onepiece = 1
+    Onepiece = 0
 End Enum
 Friend Enum EnumClosure
-    FrontButton = 1
+    FrontButton = 0
     NoClosure = 0
-    Zipper = 3
-    BackZipper = 4
-    BackButton = 5
+    Zipper = 2
+    BackZipper = 3
+    BackButton = 4
 End Enum
 Friend Enum EnumFullSkirtStyle
-    Straight = 1
+    Straight = 0
 End Enum
 Friend Enum EnumWaistFit
-    Unfitted = 1
-    Fitted = 2
+    Unfitted = 0
+    Fitted = 1
 End Enum
 Friend Enum EnumWaistline
-    FullElastic = 1
-    Waistband = 2
+    FullElastic = 3
+    Waistband = 1
     Curved = 3
     SideElastic = 4
     BackElastic = 5
     DrawString = 6
 End Enum
 Friend Enum EnumPantStyle
-    straight = 1
+    straight = 0
 End Enum
 Friend Enum EnumPocket
     NoPocket = 0
@@ -928,12 +930,12 @@ Friend Enum EnumSleeveStyle
     NoSleeve = 0
 End Enum
 Friend Enum eID
-    nSLIMLWC = 1
-    nNORMAL = 2
+    nSLIMLWC = 0
+    nNORMAL = 1
 End Enum
 Friend Enum enumPatternUnitsType
-    METRIC = 1
-    ENGLISH = 2
+    METRIC = 0
+    ENGLISH = 1
 End Enum
 Friend Enum enumMsgBoxStyle
     OneButton = 1
@@ -945,20 +947,20 @@ Friend Enum enumPatternBodyType
     Children = 2
 End Enum
 Friend Enum enumZipperType
-    Centered = 1
-    Exposed = 2
-    Invisible = 3
-    Lapped = 4
-    Separating = 5
+    Centered = 0
+    Exposed = 1
+    Invisible = 2
+    Lapped = 3
+    Separating = 4
 End Enum
 Friend Enum LayerConstants
-    cUFront = 1
-    cUBack = 2
-    cFacingFront = 3
-    cFacingSideFront = 4
-    cFacingBack = 5
-    cFacingSideBack = 6
-    cUCBack = 7
+    cUFront = 0
+    cUBack = 1
+    cFacingFront = 2
+    cFacingSideFront = 3
+    cFacingBack = 4
+    cFacingSideBack = 5
+    cUCBack = 6
 End Enum
 
 Module StyleConstants
@@ -1403,104 +1405,104 @@ Module modVELSANIAConstants
     Friend Const cHSweepStraight As Integer = 179
     Friend Const cHSweepFlared As Integer = 180
     Friend Const cHTRibbing As Integer = 181
-    Friend Const icOptionICAD As Integer = 182
-    Friend Const cCSpecial As Integer = 183
-    Friend Const cCShirt As Integer = 184
-    Friend Const cCCollarStand As Integer = 185
-    Friend Const cCKnitBand As Integer = 186
-    Friend Const cCGathered As Integer = 187
-    Friend Const cCTurtleNeck As Integer = 188
-    Friend Const cCRibbingCollar As Integer = 189
-    Friend Const cCRuffle As Integer = 190
-    Friend Const cCFlounce As Integer = 191
-    Friend Const cCFlat As Integer = 192
-    Friend Const cCPeterPan As Integer = 193
-    Friend Const cCSquare As Integer = 194
-    Friend Const cCHood As Integer = 195
-    Friend Const cCSailor As Integer = 196
-    Friend Const cCNotched As Integer = 197
-    Friend Const cCReverse As Integer = 198
-    Friend Const cCNone As Integer = 199
-    Friend Const cSBinding As Integer = 200
-    Friend Const cSFitted As Integer = 201
-    Friend Const cSPetal As Integer = 202
-    Friend Const cSCap As Integer = 203
-    Friend Const cSPuff As Integer = 204
-    Friend Const cSOffsetCircle As Integer = 205
-    Friend Const cSHalfCircle As Integer = 206
-    Friend Const cSFitFlare As Integer = 207
-    Friend Const cSOversized As Integer = 208
-    Friend Const cSSet As Integer = 209
-    Friend Const cSDolman As Integer = 210
-    Friend Const cSRuffle As Integer = 211
-    Friend Const cSPuffed As Integer = 212
-    Friend Const cSBell As Integer = 213
-    Friend Const cSRaglan As Integer = 214
-    Friend Const cLPZip As Integer = 215
-    Friend Const cLPWelt As Integer = 216
-    Friend Const cLPSlash As Integer = 217
-    Friend Const cLPInseam As Integer = 218
-    Friend Const cLPHip As Integer = 219
-    Friend Const cCuBinding As Integer = 220
-    Friend Const cCuHem As Integer = 221
-    Friend Const cCuFoldBack As Integer = 222
-    Friend Const cCuBarrel As Integer = 223
-    Friend Const cCuKnit As Integer = 224
-    Friend Const cCuFlounce As Integer = 225
-    Friend Const cCuHandkerchief As Integer = 226
-    Friend Const cCuRibbing As Integer = 227
-    Friend Const cCuMittens As Integer = 228
-    Friend Const cCuRuffle As Integer = 229
-    Friend Const cCuCuff As Integer = 230
-    Friend Const cCuFrench As Integer = 231
-    Friend Const nFLYFRONT As Integer = 232
-    Friend Const nLFRONT As Integer = 233
-    Friend Const nLBACK As Integer = 234
-    Friend Const nYOKE As Integer = 235
-    Friend Const nNOTCHED As Integer = 236
-    Friend Const nNOTCH_JEANS_WC As Integer = 237
-    Friend Const FBlock As Integer = 238
-    Friend Const BBlock As Integer = 239
-    Friend Const SetIn As Integer = 240
-    Friend Const Halter As Integer = 241
-    Friend Const Strapless As Integer = 242
-    Friend Const Raglan As Integer = 243
-    Friend Const DeepArmhole As Integer = 244
-    Friend Const NarrowArmhole As Integer = 245
-    Friend Const CutOnFlared As Integer = 246
-    Friend Const ON_ As Integer = 247
-    Friend Const THREE_QTR_LENGTH As Integer = 248
-    Friend Const KNEE_LENGTH As Integer = 249
-    Friend Const OFF_ As Integer = 250
-    Friend Const PRINCESS As Integer = 251
-    Friend Const ARMSCYE_PRINCESS As Integer = 252
-    Friend Const NECKLINE_PRINCESS As Integer = 253
-    Friend Const GORED As Integer = 254
-    Friend Const BUTTONS As Integer = 255
-    Friend Const BUTTON_SASH As Integer = 256
-    Friend Const SNAPS As Integer = 257
-    Friend Const DOUBLE_BREASTED As Integer = 258
-    Friend Const LARGE_BUST As Integer = 259
-    Friend Const HORIZONTAL_BUST As Integer = 260
-    Friend Const HIGH_NECK_PLACKET As Integer = 261
-    Friend Const HALTER_NECK_2 As Integer = 262
-    Friend Const GATHERED As Integer = 263
-    Friend Const FRENCH_DART As Integer = 264
-    Friend Const NARROW_WAISTLINE As Integer = 265
-    Friend Const PEGGED_AT_HEM As Integer = 266
-    Friend Const VERTICAL_BUST As Integer = 267
-    Friend Const ARMSCYE_DART As Integer = 268
-    Friend Const NECKLINE_DART As Integer = 269
-    Friend Const PLEATED_NECK As Integer = 270
-    Friend Const SHIRRED_NECK As Integer = 271
-    Friend Const CENTER_DART As Integer = 272
-    Friend Const cNoTrain As Integer = 273
-    Friend Const modPDSDesign As Integer = 274
-    Friend Const modMadetoFit As Integer = 275
-    Friend Const modGradingModifying As Integer = 276
-    Friend Const modMarkerLayout As Integer = 277
-    Friend Const modLinebyLine As Integer = 278
-    Friend Const modClassDesign As Integer = 279
+    Friend Const icOptionICAD As Integer = 0
+    Friend Const cCSpecial As Integer = 182
+    Friend Const cCShirt As Integer = 183
+    Friend Const cCCollarStand As Integer = 184
+    Friend Const cCKnitBand As Integer = 185
+    Friend Const cCGathered As Integer = 186
+    Friend Const cCTurtleNeck As Integer = 187
+    Friend Const cCRibbingCollar As Integer = 188
+    Friend Const cCRuffle As Integer = 189
+    Friend Const cCFlounce As Integer = 190
+    Friend Const cCFlat As Integer = 191
+    Friend Const cCPeterPan As Integer = 192
+    Friend Const cCSquare As Integer = 193
+    Friend Const cCHood As Integer = 194
+    Friend Const cCSailor As Integer = 195
+    Friend Const cCNotched As Integer = 196
+    Friend Const cCReverse As Integer = 197
+    Friend Const cCNone As Integer = 198
+    Friend Const cSBinding As Integer = 199
+    Friend Const cSFitted As Integer = 200
+    Friend Const cSPetal As Integer = 201
+    Friend Const cSCap As Integer = 202
+    Friend Const cSPuff As Integer = 203
+    Friend Const cSOffsetCircle As Integer = 204
+    Friend Const cSHalfCircle As Integer = 205
+    Friend Const cSFitFlare As Integer = 206
+    Friend Const cSOversized As Integer = 207
+    Friend Const cSSet As Integer = 208
+    Friend Const cSDolman As Integer = 209
+    Friend Const cSRuffle As Integer = 210
+    Friend Const cSPuffed As Integer = 211
+    Friend Const cSBell As Integer = 212
+    Friend Const cSRaglan As Integer = 213
+    Friend Const cLPZip As Integer = 214
+    Friend Const cLPWelt As Integer = 215
+    Friend Const cLPSlash As Integer = 216
+    Friend Const cLPInseam As Integer = 217
+    Friend Const cLPHip As Integer = 218
+    Friend Const cCuBinding As Integer = 219
+    Friend Const cCuHem As Integer = 220
+    Friend Const cCuFoldBack As Integer = 221
+    Friend Const cCuBarrel As Integer = 222
+    Friend Const cCuKnit As Integer = 223
+    Friend Const cCuFlounce As Integer = 224
+    Friend Const cCuHandkerchief As Integer = 225
+    Friend Const cCuRibbing As Integer = 226
+    Friend Const cCuMittens As Integer = 227
+    Friend Const cCuRuffle As Integer = 228
+    Friend Const cCuCuff As Integer = 229
+    Friend Const cCuFrench As Integer = 230
+    Friend Const nFLYFRONT As Integer = 231
+    Friend Const nLFRONT As Integer = 232
+    Friend Const nLBACK As Integer = 233
+    Friend Const nYOKE As Integer = 234
+    Friend Const nNOTCHED As Integer = 235
+    Friend Const nNOTCH_JEANS_WC As Integer = 236
+    Friend Const FBlock As Integer = 237
+    Friend Const BBlock As Integer = 238
+    Friend Const SetIn As Integer = 239
+    Friend Const Halter As Integer = 240
+    Friend Const Strapless As Integer = 241
+    Friend Const Raglan As Integer = 242
+    Friend Const DeepArmhole As Integer = 243
+    Friend Const NarrowArmhole As Integer = 244
+    Friend Const CutOnFlared As Integer = 245
+    Friend Const ON_ As Integer = 246
+    Friend Const THREE_QTR_LENGTH As Integer = 247
+    Friend Const KNEE_LENGTH As Integer = 248
+    Friend Const OFF_ As Integer = 249
+    Friend Const PRINCESS As Integer = 250
+    Friend Const ARMSCYE_PRINCESS As Integer = 251
+    Friend Const NECKLINE_PRINCESS As Integer = 252
+    Friend Const GORED As Integer = 253
+    Friend Const BUTTONS As Integer = 254
+    Friend Const BUTTON_SASH As Integer = 255
+    Friend Const SNAPS As Integer = 256
+    Friend Const DOUBLE_BREASTED As Integer = 257
+    Friend Const LARGE_BUST As Integer = 258
+    Friend Const HORIZONTAL_BUST As Integer = 259
+    Friend Const HIGH_NECK_PLACKET As Integer = 260
+    Friend Const HALTER_NECK_2 As Integer = 261
+    Friend Const GATHERED As Integer = 262
+    Friend Const FRENCH_DART As Integer = 263
+    Friend Const NARROW_WAISTLINE As Integer = 264
+    Friend Const PEGGED_AT_HEM As Integer = 265
+    Friend Const VERTICAL_BUST As Integer = 266
+    Friend Const ARMSCYE_DART As Integer = 267
+    Friend Const NECKLINE_DART As Integer = 268
+    Friend Const PLEATED_NECK As Integer = 269
+    Friend Const SHIRRED_NECK As Integer = 270
+    Friend Const CENTER_DART As Integer = 271
+    Friend Const cNoTrain As Integer = 272
+    Friend Const modPDSDesign As Integer = 273
+    Friend Const modMadetoFit As Integer = 274
+    Friend Const modGradingModifying As Integer = 275
+    Friend Const modMarkerLayout As Integer = 276
+    Friend Const modLinebyLine As Integer = 277
+    Friend Const modClassDesign As Integer = 278
     ' Mitre argument of AddSeams for the skirt pieces of modSkirtStyles (seam corners mitred)
     Friend Const bOpenPGons As Boolean = True
 End Module

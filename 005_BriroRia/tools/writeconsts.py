@@ -27,7 +27,7 @@ def layer_of(name):
 KIND = {'kline': 1, 'kpoint': 2, 'kcircle': 3, 'ktext': 7, 'karc': 8, 'ksymbol': 14, 'kpolyline': 19}
 meas = ['iCHEST_CIR','iCB','iBWIDTH','iBSLOPE','iNECK_CIR','iWAIST_CIR','iHIP_CIR','iCROTCH_LENGTH','iSH_WRIST','iBICEP','iHEIGHT','iBUST_DEPTH','iBUST_POINT','iBRA_BUST_CIR','iBRA_BUST_PT','iBUST_MOUND','iBUST_CURVE','iBUST_RADIUS']
 fixed = {'INCHES': 0, 'CENTIMETERS': 1, 'METRIC': 1, 'gciIN': 0, 'gciCM': 1, 'ACTIVE': -1, 'ANY': -1, 'NULL_ENTITY': 0,
-         'KIND_LINE': 1, 'SKIRT': 8, 'SHIRT': 2, 'accessories': 9, 'sloper': 1, 'blouse': 2, 'dress_body': 3, 'jacket': 4, 'jumpsuit': 5, 'pants': 6, 'skirt': 8, 'swimwear': 12, 'infants_': 13, 'toddlers': 14, 'UCollar': 116, 'FLYFRONT': 9, 'ROLLEDCUFF': 2, 'LCollar': 117, 'KIND_ARC': 8, 'KIND_CIRCLE': 3, 'KIND_SYMBOL': 14, 'ONE': 1, 'TWO': 2, 'NONE': 0, 'NONE_NUM': 0,
+         'KIND_LINE': 1, 'icOptionICAD': 0, 'SKIRT': 8, 'SHIRT': 2, 'accessories': 9, 'sloper': 1, 'blouse': 2, 'dress_body': 3, 'jacket': 4, 'jumpsuit': 5, 'pants': 6, 'skirt': 8, 'swimwear': 12, 'infants_': 13, 'toddlers': 14, 'UCollar': 116, 'FLYFRONT': 9, 'ROLLEDCUFF': 2, 'LCollar': 117, 'KIND_ARC': 8, 'KIND_CIRCLE': 3, 'KIND_SYMBOL': 14, 'ONE': 1, 'TWO': 2, 'NONE': 0, 'NONE_NUM': 0,
          'iPHOTO_1': 1, 'iPHOTO_2': 2, 'iPHOTO_3': 3, 'CHILD': 2, 'FEMALE': 1,
          'gciGT_Slopers': 1, 'gciGT_Tops': 2, 'gciGT_Dresses': 3, 'gciGT_Jackets': 4, 'gciGT_Jumpsuits': 5, 'gciGT_Pants': 6,
          'gciGT_Skirts': 7, 'gciGT_Swimsuits': 8, 'gciGT_Master': 9, 'gciGT_Infants': 10, 'gciGT_Toddlers': 11}
@@ -54,7 +54,9 @@ def const_line(n, counter):
     return '    Friend Const %s As Integer = %d' % (n, counter[1])
 out = ['\' Enums and constants the 005 code uses and no part declares (values worked out from their use:',
        '\' layer numbers from the AddSeams(<layer>, col<piece>) pairs, measurement slots from the txtMeasure',
-       '\' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; other members in order of use).', '']
+       '\' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; enum members',
+       '\' indexing option-button arrays take the slot of the button whose caption names them (enumvalues.py),',
+       '\' other members are numbered in order of first use from the first slot of the arrays they index).', '']
 counter = [0, 0]
 lay_out = ['Partial Module modLayerConstants', '    \' layer numbers and colours the 005 code names that 006\'s modLayerConstants lacks']
 palette = ['DarkBlue', 'DarkGreen', 'DarkRed', 'DarkOrchid', 'DarkGoldenrod', 'CornflowerBlue']
@@ -74,13 +76,14 @@ GT = {'slopers': 1, 'sloper': 1, 'blouses': 2, 'blouse': 2, 'tops': 2, 'dresses'
       'accessories': 9, 'accessory': 9, 'swimwear': 12, 'pmcswimwear': 12, 'swimsuits': 12, 'infants': 13, 'toddlers': 14, 'toddler': 14}
 # module numbers as udtGlobal.CameoModule holds them (GetDataSources: 4 VELROVEX, 5 CYVERA, 6 VELSANIA,
 # 7 BLB, 8 FENTEVEX, 11 FG) and body types as udtGlobal.BodyType (1 women, 2 children, 3 men)
-ENUMFIX = {'eUnits': {'ecount': 1, 'etime': 3}, 'DialogTypeNum': {'open': 0, 'save': 1},
+ENUMFIX = {'eUnits': {'ecount': 1, 'etime': 3}, 'enumMsgBoxStyle': {'onebutton': 1, 'twobutton': 2, 'threebutton': 3}, 'DialogTypeNum': {'open': 0, 'save': 1},
            'enuModule': {'camoet': 6, 'cameot': 6, 'cameoepantst': 8, 'cameos': 5, 'cameob': 4},
            'CameoModules': {'cameofit': 11, 'brirori a': 6, 'briroria': 6, 'cameo': 1, 'velsania': 6, 'cameow': 4},
            'enuBodyType': {'women': 1, 'children': 2, 'men': 3},
            'enumPatternBodyType': {'women': 1, 'children': 2, 'men': 3},
            'enumGarmentSex': {'enuwomens': 1, 'enuchildrens': 2, 'enumens': 3}}
 GTENUMS = {'SectionID', 'enumGarmentType', 'GarmentTypeEnum', 'eGarmentType'}
+EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
 mods = []
 for root, mem in d['roots'].items():
     if root in skipnames: continue
@@ -104,8 +107,9 @@ for root, mem in d['roots'].items():
         if m.lower() in seenm: continue
         seenm.add(m.lower())
         if root in ENUMFIX and m.lower() in ENUMFIX[root]: v = ENUMFIX[root][m.lower()]; out.append('    %s = %d' % (esc(m), v)); continue
+        if m in EV['values'].get(root, {}): out.append('    %s = %d' % (esc(m), EV['values'][root][m])); continue
         if root in GTENUMS and m.lower() in GT: out.append('    %s = %d' % (esc(m), GT[m.lower()])); continue
-        v = KIND.get(m.lower(), i) if root == 'geKind' else (0 if m.lower() in ('none', 'no_collar', 'nocollar', 'nodarts', 'nopocket', 'noclosure', 'nosleeve', 'closurenone') else i + 1)
+        v = KIND.get(m.lower(), i) if root == 'geKind' else (0 if m.lower() in ('none', 'no_collar', 'nocollar', 'nodarts', 'nopocket', 'noclosure', 'nosleeve', 'closurenone') else (i + 1 if root in EV['onebased'] else i))
         out.append('    %s = %d' % (esc(m), v))
     out.append('End Enum')
 out.append('')

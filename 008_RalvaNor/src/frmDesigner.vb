@@ -11,8 +11,6 @@ Imports DevExpress.XtraBars.Ribbon
 Friend Class frmDesigner
 
     Private bIsLoading As Boolean
-    ''' <summary>Steps already answered, so Back can return to them in order.</summary>
-    Private ReadOnly StepTrail As New List(Of String)
 
     ''' <summary>0 women, 1 men, 2 children (the welcome screen's body buttons).</summary>
     Protected Overridable ReadOnly Property DesignerBodyType As Integer
@@ -109,9 +107,13 @@ Friend Class frmDesigner
         udtStyle = New NewStyle
         udtStyleText = New NewStyleText
         udtCount = New NewStyleCount
-        StepTrail.Clear()
+        ' The steps shown, in order, so Back can return to them: the navigation modules write the
+        ' step they choose into giNavigation(giNavFlag), and this form moves giNavFlag.
+        ReDim giNavigation(100)
+        giNavFlag = 0
         gsCurrentNav = "Style"
         gsPreviousNav = ""
+        giNavigation(0) = gsCurrentNav
         navNext.Enabled = True
         mnuGarment.Caption = GarmentCaption(giGarmentType)
         lblScreen.Caption = GarmentCaption(giGarmentType) & " Designer"
@@ -302,13 +304,14 @@ Friend Class frmDesigner
     Private Sub btnNext_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNext.ItemClick
         Try
             Dim sStep As String = gsCurrentNav
+            giNavFlag += 1
             NextNavigationItem()
             ' A step with no step after it ends the wizard: Next stays off.
             If gsCurrentNav = sStep Then
+                giNavFlag -= 1
                 navNext.Enabled = False
                 Exit Sub
             End If
-            StepTrail.Add(sStep)
             LoadStep(gsCurrentNav)
         Catch ex As Exception
             GeneralError(MethodBase.GetCurrentMethod().Name, ex)
@@ -316,9 +319,10 @@ Friend Class frmDesigner
     End Sub
 
     Private Sub btnBack_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBack.ItemClick
-        If StepTrail.Count = 0 Then Exit Sub
-        gsCurrentNav = StepTrail(StepTrail.Count - 1)
-        StepTrail.RemoveAt(StepTrail.Count - 1)
+        If giNavFlag = 0 Then Exit Sub
+        giNavFlag -= 1
+        gsCurrentNav = giNavigation(giNavFlag)
+        gsPreviousNav = gsCurrentNav
         navNext.Enabled = True
         If gsCurrentNav = "Style" Then
             navFrame.SelectedPage = navPage1

@@ -79,6 +79,10 @@ Public Class frmAlterSetup
         Me.ClientSize = New System.Drawing.Size(844, 504)
         Me.Controls.AddRange(New Control() {Me.cboShowBodyType, Me.cboShowGarment, Me.cboShowSeason, Me.tvStyles, Me.CAD1,
                                             Me.lblBaseSize, Me.cboBaseSize, Me.lblClients, Me.lstCharts, Me.btnAlter, Me.btnCancel})
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmAlterSetup"
         Me.Text = "Alter Patterns"
         Me.ResumeLayout(False)
@@ -95,7 +99,7 @@ Public Class frmAlterSetup
             cboShowGarment.SelectedIndex = 0
             cboShowSeason.Properties.Items.Add("All")
             cboShowSeason.SelectedIndex = 0
-            LoadStylesTree(tvStyles, cboShowBodyType, True)
+            LoadStylesTree(tvStyles, cboShowBodyType, False)
             cboBaseSize.Properties.Items.Clear()
             cboBaseSize.Properties.Items.AddRange(GetChartNames(MeasureChartType.Grade).ToArray())
             If cboBaseSize.Properties.Items.Count > 0 Then cboBaseSize.SelectedIndex = 0
@@ -112,7 +116,7 @@ Public Class frmAlterSetup
 
     Private Sub cboShowBodyType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboShowBodyType.SelectedIndexChanged
         If bIsLoading Then Exit Sub
-        LoadStylesTree(tvStyles, cboShowBodyType, True)
+        LoadStylesTree(tvStyles, cboShowBodyType, False)
     End Sub
 
     ''' <summary>Shows the chosen style's base pattern in the preview.</summary>

@@ -54,6 +54,10 @@ Public Class frmEdit
         Me.ClientSize = New System.Drawing.Size(900, 640)
         Me.Controls.Add(Me.CAD1)
         Me.Controls.Add(Me.lblCmd)
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmEdit"
         Me.Text = "Edit Pattern"
         Me.ResumeLayout(False)

@@ -56,6 +56,10 @@ Public Class frmEditSetup
         Me.btnCancel.Text = "Cancel"
         Me.ClientSize = New System.Drawing.Size(474, 484)
         Me.Controls.AddRange(New Control() {Me.cboShowBodyType, Me.cboShowGarment, Me.cboShowSeason, Me.tvStyles, Me.lstCharts, Me.btnEdit, Me.btnCancel})
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmEditSetup"
         Me.Text = "Edit Patterns"
         Me.ResumeLayout(False)

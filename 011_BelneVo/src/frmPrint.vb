@@ -61,6 +61,10 @@ Public Class frmPrint
         Me.ClientSize = New System.Drawing.Size(900, 640)
         Me.Controls.Add(Me.CAD1)
         Me.Controls.Add(Me.lblCmd)
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmPrint"
         Me.Text = "Print"
         Me.ResumeLayout(False)

@@ -51,6 +51,10 @@ Public Class frmTagsSetup
         Me.btnCancel.Text = "Cancel"
         Me.ClientSize = New System.Drawing.Size(492, 484)
         Me.Controls.AddRange(New Control() {Me.cboShowBodyType, Me.cboShowGarment, Me.cboShowSeason, Me.tvStyles, Me.btnNext, Me.btnCancel})
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmTagsSetup"
         Me.Text = "Grade Tags"
         Me.ResumeLayout(False)

@@ -65,6 +65,10 @@ Public Class frmWelcome
 
         Me.ClientSize = New System.Drawing.Size(800, 600)
         Me.Controls.Add(Me.panelMain)
+        Me.ControlBox = False
+        Me.MinimizeBox = False
+        Me.ShowInTaskbar = False
+
         Me.Name = "frmWelcome"
         Me.Text = "Made To Fit"
         Me.panelMain.ResumeLayout(False)
@@ -93,8 +97,8 @@ Public Class frmWelcome
     Private Sub OpenChild(ByVal frm As Form)
         frm.MdiParent = frmMain
         frm.WindowState = FormWindowState.Maximized
-        Me.Close()
         frm.Show()
+        Me.Close()
     End Sub
 
     Private Sub btnCharts_Click(sender As Object, e As EventArgs) Handles btnCharts.Click

@@ -47,6 +47,7 @@ Module modAlterStyles
                     ' fields, so udtMeas ends with the base values wherever the base row has
                     ' them. ClientValues and BaseValues keep the two sets apart.
                     GetBaseSizeMeasurementData()
+                    LoadAlterMovements()
 
                     'Alterations
                     For lew = 0 To udtPatterns.NumPieces - 1
@@ -108,6 +109,7 @@ Module modAlterStyles
                 'Base Chart Type
                 udtMeas.ChartType = 2
                 GetBaseSizeMeasurementData()
+                LoadAlterMovements()
 
                 'Alterations
                 For lew = 0 To udtPatterns.NumPieces - 1

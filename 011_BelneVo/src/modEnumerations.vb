@@ -220,6 +220,9 @@ Module modCameoEnumerations
         FEMALE = 0
         MALE = 1
         CHILD = 2
+        bWomen = 0
+        bMen = 1
+        bChildren = 2
     End Enum
 
     Friend Enum CADObjectKinds

@@ -54,8 +54,8 @@ Module modGlobals
     Friend gsClientNames(10) As String
     Friend giPointsDone(10, 10) As Integer
     Friend gsPatternLabels(10) As String
-    Friend gsCurrCulture As String
     Friend gbPrintImages As Boolean
+    Friend gsCurrCulture As String
     Friend gbResetDividerColor As Boolean
     Friend gbResetArrowColor As Boolean
     ''' <summary>

@@ -92,6 +92,11 @@ Module modPatternsDBRecords
                     udtPatterns.BodySide(I) = CInt(sStr2)
                 Next I
 
+                ' The Styles table keeps no darts per piece, so every piece starts with none.
+                ReDim udtPatterns.NumDarts(udtPatterns.NumPieces), udtPatterns.CenterDart(udtPatterns.NumPieces), udtPatterns.NeckDart(udtPatterns.NumPieces)
+                ReDim udtPatterns.ShoulderDart(udtPatterns.NumPieces), udtPatterns.ArmscyeDart(udtPatterns.NumPieces), udtPatterns.SideDart(udtPatterns.NumPieces)
+                ReDim udtPatterns.AboveWaistDart(udtPatterns.NumPieces), udtPatterns.BelowWaistDart(udtPatterns.NumPieces)
+
             Catch ex As Exception
                 Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
                 GeneralError(sProcName, ex)

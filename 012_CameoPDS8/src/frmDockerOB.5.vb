@@ -56,6 +56,7 @@ Partial Public Class frmDockerOB
         iScaleDirection = iResult
     End Sub
 
+    Private r, t, u, v As Double
     Private Sub cmdYPUP0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdYPUp0.Click
         ' The text is converted to a number before adding, so "4" becomes 5. Empty or non-numeric
         ' text throws here.

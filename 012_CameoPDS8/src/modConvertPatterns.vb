@@ -48,7 +48,7 @@ Module modConvertPatterns
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()
@@ -137,7 +137,7 @@ Module modConvertPatterns
                 bExists = gCAD.GetLayerHasData(n)
                 If bExists Then
                     gCAD.SetLayer(-1, n)
-                    bExists = gCAD.SetSelectionFilter(-1, n)
+                    bExists = gCAD.SetSelectionFilter(-1, n, -1, -1, -1)
                     gCAD.SetSelectionFilterActive(True)
                     bExists = gCAD.SelectAll()
 
@@ -188,7 +188,7 @@ Module modConvertPatterns
             bExists = gCAD.GetLayerHasData(lyLayer)
             If bExists Then
                     gCAD.SetLayer(-1, lyLayer)
-                    bExists = gCAD.SetSelectionFilter(-1, lyLayer)
+                    bExists = gCAD.SetSelectionFilter(-1, lyLayer, -1, -1, -1)
                     gCAD.SetSelectionFilterActive(True)
                     bExists = gCAD.SelectAll()
                     gActiveCAD.UnloadUnusedSymbolDefinitions()

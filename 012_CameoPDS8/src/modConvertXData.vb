@@ -76,7 +76,7 @@ Module modConvertXData
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()
@@ -133,7 +133,7 @@ Module modConvertXData
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()
@@ -186,7 +186,7 @@ Module modConvertXData
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()
@@ -238,7 +238,7 @@ Module modConvertXData
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()
@@ -286,7 +286,7 @@ Module modConvertXData
             gActiveCAD.SetPreviewMode(False)
             gActiveCAD.DeSelectAll()
             gActiveCAD.SetLayer(-1, lLayerNum)
-            gActiveCAD.SetSelectionFilter(-1, lLayerNum)
+            gActiveCAD.SetSelectionFilter(-1, lLayerNum, -1, -1, -1)
             gActiveCAD.SetSelectionFilterActive(True)
 
             bRetVal = gActiveCAD.SelectAll()

@@ -1790,7 +1790,7 @@ Module modFileTools
       bFlag = gActiveCAD.SaveDXF(sCutFilePath & sCutFileName & ".dxf")
 
       sMsg = "A DXF cut file has been saved to " & sCutFilePath & sCutFileName & ".dxf" & vbCrLf
-      TimedDialog(sMsg)
+      TimedDialog(sMsg, 3000)
 
       glCurrUserTool = gFunctionValue.KEY_NULL
       giUndoLevel = 0

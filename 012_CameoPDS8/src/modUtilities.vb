@@ -145,6 +145,12 @@ Module modUtilities
         End If
     End Sub
 
+    ' 005's frmOpen passes the folder
+    Friend Function GetSubNodes(ByVal sPath As String) As Integer
+        udtFilePaths.LastCADOpenPath = sPath
+        Return GetSubNodes()
+    End Function
+
     Friend Function GetSubNodes() As Integer
         Dim iLoopCount As Integer = 0
         Dim X As Integer = 0
@@ -419,9 +425,9 @@ Module modUtilities
         frmTimedDialog.ShowDialog()
     End Sub
 
-    Friend Function CustomBox(ByVal sInfo As String, ByVal bStyle As Integer) As Integer
+    Friend Function CustomBox(ByVal sInfo As String, ByVal aType As Integer) As Integer
         ' Any other style keeps the button visibility left by the previous call.
-        Select Case bStyle
+        Select Case aType
             Case 1 ' OK
                 frmDialog.btn0.Visible = True
                 frmDialog.btn1.Visible = False

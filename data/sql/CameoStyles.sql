@@ -409,6 +409,7 @@ CREATE TABLE [Styles] (
   [StyleName] nvarchar(255) COLLATE NOCASE,
   [StyleNum] nvarchar(255) COLLATE NOCASE,
   [StyleType] int,
+  [Tags] nvarchar(255) COLLATE NOCASE,
   [TagsDone] int,
   [TechDrawing] nvarchar(255) COLLATE NOCASE,
   [Upgraded] bit
@@ -582,7 +583,7 @@ INSERT INTO [ChartsOptional] ([ChartName]) VALUES ('Size 10');
 INSERT INTO [ChartsOptional] ([ChartName]) VALUES ('Jane Doe');
 
 CREATE TABLE [MTFClients] (
-  [Coordinate] nvarchar(255) COLLATE NOCASE,
+  [Coordinate] float,
   [Name] nvarchar(255) COLLATE NOCASE,
   [Rules] int,
   [XY] nvarchar(255) COLLATE NOCASE

@@ -152,7 +152,6 @@ namespace DevExpress.XtraBars
         public AppearanceObject Appearance => ItemAppearance.Normal;
         public AppearanceObject AppearanceHovered => ItemAppearance.Hovered;
         public AppearanceObject AppearancePressed => ItemAppearance.Pressed;
-        public AppearanceObject AppearanceDisabled => ItemAppearance.Disabled;
         string shortcutText = "";
         public string ShortcutKeyDisplayString { get => shortcutText; set { shortcutText = value ?? ""; Sync(); } }
         public DefaultBoolean ShowItemShortcut { get; set; } = DefaultBoolean.Default;
@@ -160,7 +159,6 @@ namespace DevExpress.XtraBars
         public BarItemLinkAlignment Alignment { get; set; } = BarItemLinkAlignment.Default;
         SuperToolTip superTip;
         public SuperToolTip SuperTip { get => superTip; set { superTip = value; Sync(); } }
-        public int Width { get; set; }
 
         public event ItemClickEventHandler ItemClick;
 
@@ -177,6 +175,9 @@ namespace DevExpress.XtraBars
         }
         internal virtual void OnClick(BarItemLink link) { }
 
+        /// <summary>True while the item's manager is being initialized: item events wait until then.</summary>
+        internal bool Loading => Manager != null && Manager.IsLoading;
+
         internal bool IsVisible => Visibility != BarItemVisibility.Never && Visibility != BarItemVisibility.OnlyInCustomizing;
 
         /// <summary>Brings every shown link up to the item's current state.</summary>
@@ -186,7 +187,6 @@ namespace DevExpress.XtraBars
             {
                 var ti = l.ToolItem;
                 if (ti == null) continue;
-                if (ti.Owner?.IsDisposed == true) { shownLinks.Remove(l); continue; }
                 bool vis = IsVisible && (l.Info?.Visible ?? true);
                 ti.Available = vis;
                 if (l.CaptionLabel != null) { l.CaptionLabel.Available = vis; l.CaptionLabel.Text = l.Caption; }
@@ -327,7 +327,7 @@ namespace DevExpress.XtraBars
                     foreach (var other in Manager.Items.OfType<BarCheckItem>())
                         if (other != this && other.GroupIndex == GroupIndex) other.Checked = false;
                 Sync();
-                CheckedChanged?.Invoke(Manager ?? (object)this, new ItemClickEventArgs(this, shownLinks.FirstOrDefault()));
+                if (!Loading) CheckedChanged?.Invoke(Manager ?? (object)this, new ItemClickEventArgs(this, shownLinks.FirstOrDefault()));
             }
         }
         public bool BindableChecked { get => Checked; set => Checked = value; }
@@ -426,7 +426,7 @@ namespace DevExpress.XtraBars
                 relaying = true;
                 try { foreach (var ed in editors) if (!Equals(ed.EditValue, value)) ed.EditValue = value; }
                 finally { relaying = false; }
-                EditValueChanged?.Invoke(this, EventArgs.Empty);
+                if (!Loading) EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
         public event EventHandler EditValueChanged;
@@ -582,6 +582,13 @@ namespace DevExpress.XtraBars
                 {
                     b.Strip.Dock = DockSide == BarDockStyle.Left ? DockStyle.Left : DockStyle.Right;
                     b.Strip.AutoSize = true;
+                    // set after docking (docking resets it): a top-down flow, as Mono's vertical
+                    // stack lays items over each other and moves the rest into the overflow
+                    b.Strip.LayoutStyle = ToolStripLayoutStyle.Flow;
+                    var flow = (FlowLayoutSettings)b.Strip.LayoutSettings;
+                    flow.FlowDirection = FlowDirection.TopDown;
+                    flow.WrapContents = false;
+                    b.Strip.CanOverflow = false;
                     Controls.Add(b.Strip);
                 }
                 ResumeLayout(true);
@@ -662,6 +669,7 @@ namespace DevExpress.XtraBars
 
         public void BeginInit() { initCount++; }
         public void EndInit() { if (initCount > 0) initCount--; if (initCount == 0) Build(); }
+        internal bool IsLoading => initCount > 0;
         public void BeginUpdate() { updateCount++; }
         public void EndUpdate() { if (updateCount > 0) updateCount--; if (updateCount == 0 && rebuildPending) Build(); }
 
@@ -685,9 +693,19 @@ namespace DevExpress.XtraBars
             if (form == null) return;
             built = true;
             foreach (var item in Items) item.shownLinks.Clear();
+            void Forget(IEnumerable<LinkPersistInfo> links)
+            {
+                foreach (var i in links)
+                {
+                    if (i?.Item == null) continue;
+                    i.Item.shownLinks.Clear();
+                    if (i.Item is BarLinkContainerItem c) Forget(c.LinksPersistInfo);
+                }
+            }
+            foreach (var bar in Bars) Forget(bar.LinksPersistInfo);
             foreach (var bar in Bars)
             {
-                if (bar.Strip != null) { bar.Strip.Parent?.Controls.Remove(bar.Strip); bar.Strip.Dispose(); }
+                if (bar.Strip != null) Retire(bar.Strip);
                 bar.Strip = CreateStrip(bar);
             }
             foreach (var side in new[] { BarDockStyle.Top, BarDockStyle.Bottom, BarDockStyle.Left, BarDockStyle.Right })
@@ -703,8 +721,27 @@ namespace DevExpress.XtraBars
                 }
                 dc.Arrange(bars);
             }
+            // the links go in once each strip has its place and layout, so none starts in an overflow
+            foreach (var bar in Bars) FillItems(bar.Strip.Items, bar.LinksPersistInfo, bar.IsMainMenu);
             foreach (var item in Items) item.Sync();
             foreach (var bar in Bars) foreach (var i in bar.LinksPersistInfo) i.Item?.Sync();
+            // the items changed their look after the strips were laid out
+            foreach (var bar in Bars) bar.Strip?.PerformLayout();
+        }
+
+        /// <summary>Takes an old strip off the form; its items let go of the items' images, which stay in use.</summary>
+        static void Retire(ToolStrip strip)
+        {
+            void Release(ToolStripItemCollection items)
+            {
+                foreach (ToolStripItem ti in items)
+                {
+                    ti.Image = null;
+                    if (ti is ToolStripDropDownItem dd) Release(dd.DropDownItems);
+                }
+            }
+            Release(strip.Items);
+            strip.Parent?.Controls.Remove(strip);
         }
 
         static BarDockStyle SideOf(Bar b) => b.DockStyle == BarDockStyle.None || b.DockStyle == BarDockStyle.Standalone ? BarDockStyle.Top : b.DockStyle;
@@ -718,9 +755,10 @@ namespace DevExpress.XtraBars
             strip.Visible = bar.Visible;
             strip.ShowItemToolTips = true;
             strip.ImageScalingSize = new Size(16, 16);
+            // never zero-sized: Mono cannot paint a zero-sized strip (X BadAlloc) when the form is tiny
+            strip.MinimumSize = new Size(8, 8);
             if (bar.OptionsBar.MultiLine) strip.LayoutStyle = ToolStripLayoutStyle.Flow;
             var side = SideOf(bar);
-            if (side == BarDockStyle.Left || side == BarDockStyle.Right) strip.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow;
             strip.Tag = bar;
             var c = Controller;
             if (c != null)
@@ -730,7 +768,6 @@ namespace DevExpress.XtraBars
                 else if (c.AppearancesBar.ItemsFont != null) strip.Font = c.AppearancesBar.ItemsFont;
             }
             if (bar.BarAppearance.Normal.HasFont) strip.Font = bar.BarAppearance.Normal.Font;
-            FillItems(strip.Items, bar.LinksPersistInfo, bar.IsMainMenu);
             return strip;
         }
 
@@ -775,15 +812,19 @@ namespace DevExpress.XtraBars
                         new System.Xml.Linq.XAttribute("Id", i.Item.Id),
                         new System.Xml.Linq.XAttribute("BeginGroup", i.BeginGroup),
                         new System.Xml.Linq.XAttribute("Visible", i.Visible)))))));
-            var dir = System.IO.Path.GetDirectoryName(xmlFile);
+            string path = LocalPath(xmlFile);
+            var dir = System.IO.Path.GetDirectoryName(path);
             if (!string.IsNullOrEmpty(dir) && !System.IO.Directory.Exists(dir)) System.IO.Directory.CreateDirectory(dir);
-            doc.Save(xmlFile);
+            doc.Save(path);
         }
+
+        // the programs write Windows paths (backslashes)
+        static string LocalPath(string p) => System.IO.Path.DirectorySeparatorChar == '/' ? p.Replace('\\', '/') : p;
 
         /// <summary>Reads a file written by SaveLayoutToXml and puts the bars and their links back as it says.</summary>
         public void RestoreLayoutFromXml(string xmlFile)
         {
-            var doc = System.Xml.Linq.XDocument.Load(xmlFile);
+            var doc = System.Xml.Linq.XDocument.Load(LocalPath(xmlFile));
             var root = doc.Root;
             if (root == null) return;
             foreach (var xb in root.Elements("Bar"))
@@ -814,11 +855,6 @@ namespace DevExpress.XtraBars
             if (form != null) Build();
         }
 
-        protected override void Dispose(bool disposing)
-        {
-            if (disposing) foreach (var b in Bars) b.Strip?.Dispose();
-            base.Dispose(disposing);
-        }
     }
 
     /// <summary>Shared look settings of bars, ribbon and docking (kept; bars take their fonts).</summary>

@@ -40,6 +40,7 @@ namespace DevExpress.XtraEditors
         public SuperToolTip SuperTip { get => superTip; set { superTip = value; ApplyToolTip(); } }
         protected virtual void ApplyToolTip()
         {
+            if (string.IsNullOrEmpty(toolTip) && superTip == null && toolTipController == null) return;
             ToolTipHelper.Apply(this, toolTipController, toolTip, superTip);
             foreach (Control c in Controls) ToolTipHelper.Apply(c, toolTipController, toolTip, superTip);
         }
@@ -192,7 +193,7 @@ namespace DevExpress.XtraEditors
             if (value is DBNull) value = null;
             if (Equals(editValue, value)) return false;
             var args = new ChangingEventArgs(editValue, value);
-            OnEditValueChanging(args);
+            if (!properties.IsInitializing) OnEditValueChanging(args);
             if (args.Cancel) { UpdateDisplay(); return false; }
             value = args.NewValue;
             editValue = value;
@@ -207,8 +208,12 @@ namespace DevExpress.XtraEditors
             EditValueChanging?.Invoke(this, e);
             if (!e.Cancel) properties.RaiseEditValueChanging(this, e);
         }
+        /// <summary>True while the designer sets the editor up (Properties between BeginInit and EndInit).</summary>
+        protected bool EventsLocked => properties.IsInitializing;
+
         protected virtual void OnEditValueChanged()
         {
+            if (EventsLocked) return;
             EditValueChanged?.Invoke(this, EventArgs.Empty);
             properties.RaiseEditValueChanged(this, EventArgs.Empty);
             base.OnTextChanged(EventArgs.Empty);
@@ -241,9 +246,7 @@ namespace DevExpress.XtraEditors
         }
 
         public virtual void SelectAll() { if (inner is TextBoxBase tb) tb.SelectAll(); }
-        public virtual bool DoValidate() { var e = new CancelEventArgs(); OnValidating(e); if (!e.Cancel) OnValidated(EventArgs.Empty); return !e.Cancel; }
         public void Reset() => EditValue = null;
-        public void SendKey(Keys key) { }
         public virtual void ClosePopup() { }
         public virtual void ShowPopup() { }
 

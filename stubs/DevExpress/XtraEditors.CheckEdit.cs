@@ -37,6 +37,9 @@ namespace DevExpress.XtraEditors
             get
             {
                 var s = Properties.CheckStyle;
+                // a radio-group member whose style is Default (or a value this stand-in does not name, as the
+                // designers' CType(-1, CheckStyles)) draws a radio glyph
+                if (Properties.RadioGroupIndex >= 0 && (s == CheckStyles.Default || !Enum.IsDefined(typeof(CheckStyles), s))) return true;
                 return s == CheckStyles.Radio || s == CheckStyles.UseRadioStyle || s == CheckStyles.Radio01 || (s >= CheckStyles.Radio1 && s <= CheckStyles.Radio12);
             }
         }
@@ -129,7 +132,7 @@ namespace DevExpress.XtraEditors
             if (now != lastChecked)
             {
                 lastChecked = now;
-                OnCheckedChanged(EventArgs.Empty);
+                if (!EventsLocked) OnCheckedChanged(EventArgs.Empty);
             }
         }
 

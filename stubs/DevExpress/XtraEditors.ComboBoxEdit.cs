@@ -161,7 +161,7 @@ namespace DevExpress.XtraEditors
             if (i != lastIndex)
             {
                 lastIndex = i;
-                OnSelectedIndexChanged(EventArgs.Empty);
+                if (!EventsLocked) OnSelectedIndexChanged(EventArgs.Empty);
             }
             base.OnEditValueChanged();
         }

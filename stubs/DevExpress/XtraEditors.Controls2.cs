@@ -51,7 +51,6 @@ namespace DevExpress.XtraEditors
         public Color InactiveGlowColor { get; set; }
         public Color ActiveGlowColor { get; set; }
         public object FormBorderEffect { get; set; }
-        public string HtmlText { get => Text; set => Text = value; }
         public DefaultBoolean CloseBox { get => ControlBox ? DefaultBoolean.True : DefaultBoolean.False; set => ControlBox = value != DefaultBoolean.False; }
     }
 
@@ -354,7 +353,6 @@ namespace DevExpress.XtraEditors
     {
         bool isChecked; int groupIndex = -1;
         public event EventHandler CheckedChanged;
-        public bool AllowAllUnchecked { get; set; }
         public int GroupIndex { get => groupIndex; set { groupIndex = value; if (isChecked) ReleaseGroup(); } }
         public bool Checked
         {
@@ -377,7 +375,7 @@ namespace DevExpress.XtraEditors
         }
         public void Toggle()
         {
-            if (groupIndex >= 0 && isChecked && !AllowAllUnchecked) return;
+            if (groupIndex >= 0 && isChecked) return;
             Checked = !isChecked;
         }
         protected override void OnClick(EventArgs e)

@@ -137,11 +137,8 @@ namespace DevExpress.XtraEditors
                 return new SelectedItemCollection(list);
             }
         }
-        public object SelectedValue2 => SelectedItem;
-        public object GetItemValue(int index) => index >= 0 && index < base.Items.Count ? ItemValue(base.Items[index]) : null;
         public string GetItemText(int index) => index >= 0 && index < base.Items.Count ? Convert.ToString(base.Items[index]) : "";
         public void SetSelected(int index) => SetSelected(index, true);
-        public void UnSelectAll() => ClearSelected();
         public void SelectAll() { for (int i = 0; i < base.Items.Count; i++) SetSelected(i, true); }
 
         void ApplyAppearance()

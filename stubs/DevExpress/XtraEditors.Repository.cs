@@ -67,8 +67,11 @@ namespace DevExpress.XtraEditors.Repository
         public virtual string EditorTypeName => "BaseEdit";
         public bool IsLoading => updating > 0;
 
-        public void BeginInit() => updating++;
-        public void EndInit() { if (updating > 0) updating--; OnPropertiesChanged(); }
+        int initializing;
+        /// <summary>True between BeginInit and EndInit (the designer's set-up): the editors raise no events then.</summary>
+        public bool IsInitializing => initializing > 0;
+        public void BeginInit() { updating++; initializing++; }
+        public void EndInit() { if (initializing > 0) initializing--; if (updating > 0) updating--; OnPropertiesChanged(); }
         public void BeginUpdate() => updating++;
         public void EndUpdate() { if (updating > 0) updating--; OnPropertiesChanged(); }
         public void CancelUpdate() { if (updating > 0) updating--; }

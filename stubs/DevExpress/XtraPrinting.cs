@@ -102,7 +102,8 @@ namespace DevExpress.XtraPrinting
             int y = 10;
             foreach (var img in images)
             {
-                float w = img.Width / Math.Max(img.HorizontalResolution, 1f) * 96f * zoom, h = img.Height / Math.Max(img.VerticalResolution, 1f) * 96f * zoom;
+                var phys = img.Tag is Size ps && ps.Width > 0 ? ps : new Size(img.Width, img.Height);
+                float w = phys.Width / 100f * 96f * zoom, h = phys.Height / 100f * 96f * zoom;
                 var pb = new PictureBox { Image = img, SizeMode = PictureBoxSizeMode.Zoom, BackColor = Color.White, Size = new Size((int)w, (int)h), Location = new Point(10, y), BorderStyle = BorderStyle.FixedSingle };
                 pages.Controls.Add(pb);
                 y += (int)h + 10;
@@ -131,7 +132,15 @@ namespace DevExpress.XtraPrinting
             if (doc == null) return list;
             var c = new PreviewPrintController(); var old = doc.PrintController;
             doc.PrintController = c;
-            try { doc.Print(); foreach (var p in c.GetPreviewPageInfo()) list.Add(p.Image); }
+            try
+            {
+                doc.Print();
+                foreach (var p in c.GetPreviewPageInfo())
+                {
+                    // keep the page's physical size (hundredths of an inch) with the image
+                    var img = p.Image; img.Tag = p.PhysicalSize; list.Add(img);
+                }
+            }
             finally { doc.PrintController = old; }
             return list;
         }

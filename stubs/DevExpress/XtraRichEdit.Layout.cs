@@ -335,7 +335,6 @@ namespace DevExpress.XtraRichEdit.Internal
                     {
                         if (t.W == 0 && t.Img.Floating)
                         {
-                            var s = page.Section;
                             page.Items.Add(new LImage { X = t.Img.OffsetX * D2P, Y = t.Img.OffsetY * D2P, W = t.Img.Width * D2P, H = t.Img.Height * D2P, I = t.Img });
                         }
                         else page.Items.Add(new LImage { X = x, Y = baseline - t.H, W = t.W, H = t.H, I = t.Img });
@@ -453,7 +452,6 @@ namespace DevExpress.XtraRichEdit.Internal
                         foreach (var p in c.Paras) FlowPara(b, p, starts.TryGetValue(p, out int ps) ? ps : 0, pl, Math.Max(cw - pl - pr, 4f), false, out _);
                     float h = y + pb + 1f;
                     cellItems.Add((c, scratch.Items, h, 0, cw));
-                    foreach (var k in new[] { scratch.Start }) { }
                     if (scratch.Start >= 0) { saveP.Mark(scratch.Start); saveP.Mark(Math.Max(scratch.Start, scratch.End - 1)); }
                     rowH = Math.Max(rowH, h);
                     col += c.ColSpan;
@@ -464,11 +462,9 @@ namespace DevExpress.XtraRichEdit.Internal
                 if (paginate && y + rowH > bottom && y > top)
                 {
                     NewPage();
-                    foreach (var ci in cellItems) { }
                     int pos0 = starts.TryGetValue(r.Cells[0].Paras[0], out int pp) ? pp : 0; page.Mark(pos0);
                 }
                 else if (paginate) { int pos0 = starts.TryGetValue(r.Cells[0].Paras[0], out int pp) ? pp : 0; page.Mark(pos0); var lc = r.Cells.Last().Paras.Last(); if (starts.TryGetValue(lc, out int pe)) page.Mark(pe + lc.Chars.Count); }
-                if (!paginate) { }
                 float x = x0; col = 0;
                 for (int k = 0; k < cellItems.Count; k++)
                 {
@@ -484,7 +480,7 @@ namespace DevExpress.XtraRichEdit.Internal
                         if (r.HeightType == HeightType.Exact && it.Y > y + rowH) continue;
                         page.Items.Add(it);
                     }
-                    bool firstRow = ri == 0, lastRow = ri == t.Rows.Count - 1 || (k < t.Rows[Math.Min(ri + 1, t.Rows.Count - 1)].Cells.Count && t.Rows[Math.Min(ri + 1, t.Rows.Count - 1)].Cells[Math.Min(k, t.Rows[Math.Min(ri + 1, t.Rows.Count - 1)].Cells.Count - 1)].VMerge == 2 && false);
+                    bool firstRow = ri == 0, lastRow = ri == t.Rows.Count - 1;
                     bool firstCol = k == 0, lastCol = k == cellItems.Count - 1;
                     Border(c.EffBorder(0, firstRow, lastRow, firstCol, lastCol), x, y, x, y + rowH);
                     Border(c.EffBorder(2, firstRow, lastRow, firstCol, lastCol), x + cw, y, x + cw, y + rowH);

@@ -293,7 +293,6 @@ namespace DevExpress.XtraRichEdit.API.Native
         public bool IsInList => P.P.List != null;
         public int ListIndex => P.P.List?.Index ?? -1;
         public int ListLevel { get => P.P.ListLevel; set => P.P.ListLevel = value; }
-        public bool BeginUpdateParagraphs() { return true; }
         public void Reset() { P.P = new ParaFmt(); D.Model.Changed(); }
     }
 
@@ -760,7 +759,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentRange InsertDocumentContent(DocumentPosition pos, DocumentRange sourceRange, InsertOptions options)
         {
             var src = sourceRange.Owner;
-            var tmp = Serialization.CopyRange(src, sourceRange.S, sourceRange.L, Model);
+            var tmp = Serialization.CopyRange(src, sourceRange.S, sourceRange.L);
             int before = B.Length; int p = Clamp(pos.Pos);
             B.InsertBody(p, tmp.Main);
             Model.MergeStyles(tmp);
@@ -787,8 +786,8 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentRange AppendDocumentContent(string fileName, DocumentFormat format) { return InsertDocumentContent(new DocumentPosition(this, B.Length - 1), fileName, format); }
         public DocumentRange AppendDocumentContent(Stream stream, DocumentFormat format) { return InsertDocumentContent(new DocumentPosition(this, B.Length - 1), stream, format); }
 
-        public string GetRtfText(DocumentRange range) { return Serialization.ToRtf(Serialization.CopyRange(this, range.S, range.L, Model)); }
-        public string GetHtmlText(DocumentRange range, object urlProvider) { return Serialization.ToHtml(Serialization.CopyRange(this, range.S, range.L, Model)); }
+        public string GetRtfText(DocumentRange range) { return Serialization.ToRtf(Serialization.CopyRange(this, range.S, range.L)); }
+        public string GetHtmlText(DocumentRange range, object urlProvider) { return Serialization.ToHtml(Serialization.CopyRange(this, range.S, range.L)); }
     }
 
     // ---------------------------------------------------------------- sections

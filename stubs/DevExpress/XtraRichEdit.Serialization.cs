@@ -89,7 +89,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         }
 
         /// <summary>A new model holding a copy of a range of a (sub)document, with its tables and the source's styles.</summary>
-        public static DocModel CopyRange(SubDocument src, int start, int len, DocModel stylesFrom)
+        public static DocModel CopyRange(SubDocument src, int start, int len)
         {
             var m = new DocModel();
             m.Styles = src.Model.Styles.ToList(); m.AbstractLists = src.Model.AbstractLists.ToList(); m.Lists = src.Model.Lists.ToList();
@@ -106,13 +106,10 @@ namespace DevExpress.XtraRichEdit.API.Native
                     var np = new Para { P = p.P, Mark = p.Mark, Cell = p.Cell };
                     for (int i = 0; i < p.Chars.Count; i++) if (pos + i >= start && pos + i < start + len) np.Chars.Add(p.Chars[i]);
                     tmp.Paras.Add(np);
-                    if (p.Cell != null) { }
                 }
                 pos += plen;
             }
-            // tables: keep cell membership only when whole tables are inside
-            var cells = new Dictionary<CellM, List<Para>>();
-            foreach (var p in tmp.Paras) if (p.Cell != null) { if (!cells.ContainsKey(p.Cell)) cells[p.Cell] = new List<Para>(); cells[p.Cell].Add(p); }
+            // copies of the tables the range touches
             var body = new Body(m); body.Paras.Clear();
             var tables = new Dictionary<TableM, TableM>(); var rows = new Dictionary<RowM, RowM>(); var cmap = new Dictionary<CellM, CellM>();
             foreach (var p in tmp.Paras)
@@ -1087,6 +1084,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 }
                 if (body.Paras.Count == 0 || body.Paras.Last().Cell != null) body.Paras.Add(new Para());
                 if (m.Main.Paras.Count == 0) m.Main.Paras.Add(new Para());
+                SetSpans();
                 return m;
             }
 
@@ -1291,6 +1289,27 @@ namespace DevExpress.XtraRichEdit.API.Native
                 }
             }
             float rowHeight; bool rowExact; TableRowAlignment rowAlign; int pendingVm; Color pendingBack;
+            readonly Dictionary<CellM, float> rightEdge = new Dictionary<CellM, float>();
+
+            /// <summary>A cell whose edges take in several column edges of its table spans those columns.</summary>
+            void SetSpans()
+            {
+                foreach (var t in m.Main.Tables())
+                {
+                    var edges = t.Rows.SelectMany(r => r.Cells).Where(c => rightEdge.ContainsKey(c)).Select(c => (float)Math.Round(rightEdge[c])).Distinct().OrderBy(x => x).ToList();
+                    foreach (var r in t.Rows)
+                    {
+                        float left = 0;
+                        foreach (var c in r.Cells)
+                        {
+                            if (!rightEdge.TryGetValue(c, out var right)) continue;
+                            right = (float)Math.Round(right);
+                            c.ColSpan = Math.Max(1, edges.Count(e => e > left + 0.5f && e <= right + 0.5f));
+                            left = right;
+                        }
+                    }
+                }
+            }
             readonly List<BorderM[]> cellBorders = new List<BorderM[]>(); BorderM[] pendingBorders = NoBorders(); int borderIdx = -1;
             static BorderM[] NoBorders() { return new[] { new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None }, new BorderM { Style = BorderLineStyle.None } }; }
 
@@ -1321,6 +1340,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     int k = row.Cells.Count;
                     float wdt = k < cellx.Count ? cellx[k] - (k > 0 ? cellx[k - 1] : 0) : 0;
                     var cell = new CellM { Row = row, PreferredWidth = wdt, PreferredWidthType = wdt > 0 ? WidthType.Fixed : WidthType.Auto, VMerge = k < vm.Count ? vm[k] : 0, BackColor = k < cellBack.Count ? cellBack[k] : Color.Empty };
+                    if (k < cellx.Count) rightEdge[cell] = cellx[k];
                     cell.Borders = k < cellBorders.Count ? cellBorders[k] : NoBorders();
                     row.Cells.Add(cell);
                 }
@@ -1349,9 +1369,6 @@ namespace DevExpress.XtraRichEdit.API.Native
                 para.Mark = cur.F;
                 para = NewPara();
             }
-
-            // colour table entries end with ';' and font names too
-            public void Semi() { }
         }
 
 

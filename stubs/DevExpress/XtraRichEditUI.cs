@@ -104,11 +104,11 @@ namespace DevExpress.XtraRichEdit.UI
     public class ChangeSectionPageMarginsItem : RichEditCommandBarSubItem { public ChangeSectionPageMarginsItem() { Caption = "Margins"; } }
     public class ChangeSectionPageOrientationItem : RichEditCommandBarSubItem { public ChangeSectionPageOrientationItem() { Caption = "Orientation"; } }
     public class ChangeSectionPaperKindItem : RichEditCommandBarSubItem { public ChangeSectionPaperKindItem() { Caption = "Size"; } }
-    public class ChangeTableBorderColorItem : RichEditCommandBarButtonItem { public ChangeTableBorderColorItem() { Caption = "Pen Color"; Enabled = false; } }
+    public class ChangeTableBorderColorItem : RichEditCommandBarButtonItem { public ChangeTableBorderColorItem() { Caption = "Pen Color"; Command = c => Cmd.PickColor(col => Cmd.ForSelectedCells(c, cell => { cell.Borders.Top.LineColor = col; cell.Borders.Bottom.LineColor = col; cell.Borders.Left.LineColor = col; cell.Borders.Right.LineColor = col; })); } }
     public class ChangeTableBorderLineStyleItem : RichEditCommandBarEditItem { public ChangeTableBorderLineStyleItem() { Caption = "Line Style"; Enabled = false; } }
     public class ChangeTableBorderLineWeightItem : RichEditCommandBarEditItem { public ChangeTableBorderLineWeightItem() { Caption = "Line Weight"; Enabled = false; } }
     public class ChangeTableBordersItem : RichEditCommandBarSubItem { public ChangeTableBordersItem() { Caption = "Borders"; } }
-    public class ChangeTableCellsShadingItem : RichEditCommandBarButtonItem { public ChangeTableCellsShadingItem() { Caption = "Shading"; Enabled = false; } }
+    public class ChangeTableCellsShadingItem : RichEditCommandBarButtonItem { public ChangeTableCellsShadingItem() { Caption = "Shading"; Command = c => Cmd.PickColor(col => Cmd.ForSelectedCells(c, cell => cell.BackgroundColor = col)); } }
     public class ChangeTextCaseItem : RichEditCommandBarSubItem { public ChangeTextCaseItem() { Caption = "Change Case"; } }
     public class ClearFormattingItem : RichEditCommandBarButtonItem { public ClearFormattingItem() { Caption = "Clear Formatting"; Command = c => Cmd.Chars(c, p => { p.Bold = false; p.Italic = false; p.Underline = UnderlineType.None; p.Strikeout = StrikeoutType.None; p.Superscript = false; p.Subscript = false; }); } }
     public class ClipboardRibbonPageGroup : RibbonPageGroup { public ClipboardRibbonPageGroup() { Text = "Clipboard"; } }
@@ -117,10 +117,10 @@ namespace DevExpress.XtraRichEdit.UI
     public class CopyItem : RichEditCommandBarButtonItem { public CopyItem() { Caption = "Copy"; Command = c => c.Copy(); } }
     public class CutItem : RichEditCommandBarButtonItem { public CutItem() { Caption = "Cut"; Command = c => c.Cut(); } }
     public class DecreaseIndentItem : RichEditCommandBarButtonItem { public DecreaseIndentItem() { Caption = "Decrease Indent"; Command = c => Cmd.Paras(c, p => p.LeftIndent = Math.Max(0f, (p.LeftIndent ?? 0f) - Cmd.HalfInch(c))); } }
-    public class DeleteTableColumnsItem : RichEditCommandBarButtonItem { public DeleteTableColumnsItem() { Caption = "Delete Columns"; Enabled = false; } }
+    public class DeleteTableColumnsItem : RichEditCommandBarButtonItem { public DeleteTableColumnsItem() { Caption = "Delete Columns"; Command = c => Cmd.InTable(c, (t, r, cell, d) => { int i = cell.Index; foreach (var row in t.Rows) if (i < row.Cells.Count) row.Cells[i].Delete(); }); } }
     public class DeleteTableElementsItem : RichEditCommandBarSubItem { public DeleteTableElementsItem() { Caption = "Delete"; } }
-    public class DeleteTableItem : RichEditCommandBarButtonItem { public DeleteTableItem() { Caption = "Delete Table"; Enabled = false; } }
-    public class DeleteTableRowsItem : RichEditCommandBarButtonItem { public DeleteTableRowsItem() { Caption = "Delete Rows"; Enabled = false; } }
+    public class DeleteTableItem : RichEditCommandBarButtonItem { public DeleteTableItem() { Caption = "Delete Table"; Command = c => Cmd.InTable(c, (t, r, cell, d) => d.Tables.Remove(t)); } }
+    public class DeleteTableRowsItem : RichEditCommandBarButtonItem { public DeleteTableRowsItem() { Caption = "Delete Rows"; Command = c => Cmd.InTable(c, (t, r, cell, d) => r.Delete()); } }
     public class EditPageFooterItem : RichEditCommandBarButtonItem { public EditPageFooterItem() { Caption = "Footer"; Command = c => Cmd.EditHeaderFooter(c, false); } }
     public class EditPageHeaderItem : RichEditCommandBarButtonItem { public EditPageHeaderItem() { Caption = "Header"; Command = c => Cmd.EditHeaderFooter(c, true); } }
     public class EditingRibbonPageGroup : RibbonPageGroup { public EditingRibbonPageGroup() { Text = "Editing"; } }
@@ -176,16 +176,16 @@ namespace DevExpress.XtraRichEdit.UI
     public class InsertSectionBreakNextPageItem : RichEditCommandBarButtonItem { public InsertSectionBreakNextPageItem() { Caption = "Section (Next Page)"; Enabled = false; } }
     public class InsertSectionBreakOddPageItem : RichEditCommandBarButtonItem { public InsertSectionBreakOddPageItem() { Caption = "Section (Odd Page)"; Enabled = false; } }
     public class InsertSymbolItem : RichEditCommandBarButtonItem { public InsertSymbolItem() { Caption = "Symbol"; Enabled = false; } }
-    public class InsertTableColumnToLeftItem : RichEditCommandBarButtonItem { public InsertTableColumnToLeftItem() { Caption = "Insert Left"; Enabled = false; } }
-    public class InsertTableColumnToRightItem : RichEditCommandBarButtonItem { public InsertTableColumnToRightItem() { Caption = "Insert Right"; Enabled = false; } }
+    public class InsertTableColumnToLeftItem : RichEditCommandBarButtonItem { public InsertTableColumnToLeftItem() { Caption = "Insert Left"; Command = c => Cmd.InTable(c, (t, r, cell, d) => { int i = cell.Index; foreach (var row in t.Rows) row.Cells.InsertBefore(Math.Min(i, row.Cells.Count - 1)); }); } }
+    public class InsertTableColumnToRightItem : RichEditCommandBarButtonItem { public InsertTableColumnToRightItem() { Caption = "Insert Right"; Command = c => Cmd.InTable(c, (t, r, cell, d) => { int i = cell.Index; foreach (var row in t.Rows) row.Cells.InsertAfter(Math.Min(i, row.Cells.Count - 1)); }); } }
     public class InsertTableItem : RichEditCommandBarButtonItem { public InsertTableItem() { Caption = "Table"; Command = c => Cmd.InsertTable(c); } }
-    public class InsertTableRowAboveItem : RichEditCommandBarButtonItem { public InsertTableRowAboveItem() { Caption = "Insert Above"; Enabled = false; } }
-    public class InsertTableRowBelowItem : RichEditCommandBarButtonItem { public InsertTableRowBelowItem() { Caption = "Insert Below"; Enabled = false; } }
+    public class InsertTableRowAboveItem : RichEditCommandBarButtonItem { public InsertTableRowAboveItem() { Caption = "Insert Above"; Command = c => Cmd.InTable(c, (t, r, cell, d) => t.Rows.InsertBefore(r.Index)); } }
+    public class InsertTableRowBelowItem : RichEditCommandBarButtonItem { public InsertTableRowBelowItem() { Caption = "Insert Below"; Command = c => Cmd.InTable(c, (t, r, cell, d) => t.Rows.InsertAfter(r.Index)); } }
     public class InsertTextBoxItem : RichEditCommandBarButtonItem { public InsertTextBoxItem() { Caption = "Text Box"; Enabled = false; } }
     public class LinksRibbonPageGroup : RibbonPageGroup { public LinksRibbonPageGroup() { Text = "Links"; } }
     public class MakeTextLowerCaseItem : RichEditCommandBarButtonItem { public MakeTextLowerCaseItem() { Caption = "lowercase"; Command = c => Cmd.ChangeText(c, s => s.ToLower()); } }
     public class MakeTextUpperCaseItem : RichEditCommandBarButtonItem { public MakeTextUpperCaseItem() { Caption = "UPPERCASE"; Command = c => Cmd.ChangeText(c, s => s.ToUpper()); } }
-    public class MergeTableCellsItem : RichEditCommandBarButtonItem { public MergeTableCellsItem() { Caption = "Merge Cells"; Enabled = false; } }
+    public class MergeTableCellsItem : RichEditCommandBarButtonItem { public MergeTableCellsItem() { Caption = "Merge Cells"; Command = c => Cmd.MergeSelectedCells(c); } }
     public class PageBackgroundRibbonPageGroup : RibbonPageGroup { public PageBackgroundRibbonPageGroup() { Text = "Page Background"; } }
     public class PageLayoutRibbonPage : RibbonPage { public PageLayoutRibbonPage() { Text = "Page Layout"; } }
     public class PageSetupRibbonPageGroup : RibbonPageGroup { public PageSetupRibbonPageGroup() { Text = "Page Setup"; } }
@@ -200,17 +200,17 @@ namespace DevExpress.XtraRichEdit.UI
     public class RemoveSpacingAfterParagraphItem : RichEditCommandBarButtonItem { public RemoveSpacingAfterParagraphItem() { Caption = "Remove Space After Paragraph"; Command = c => Cmd.Paras(c, p => p.SpacingAfter = 0f); } }
     public class RemoveSpacingBeforeParagraphItem : RichEditCommandBarButtonItem { public RemoveSpacingBeforeParagraphItem() { Caption = "Remove Space Before Paragraph"; Command = c => Cmd.Paras(c, p => p.SpacingBefore = 0f); } }
     public class ReplaceItem : RichEditCommandBarButtonItem { public ReplaceItem() { Caption = "Replace"; Command = c => Cmd.Replace(c); } }
-    public class ResetTableCellsAllBordersItem : RichEditCommandBarButtonItem { public ResetTableCellsAllBordersItem() { Caption = "No Border"; Enabled = false; } }
+    public class ResetTableCellsAllBordersItem : RichEditCommandBarButtonItem { public ResetTableCellsAllBordersItem() { Caption = "No Border"; Command = c => Cmd.ClearBorders(c); } }
     public class RtlDecreaseIndentItem : RichEditCommandBarButtonItem { public RtlDecreaseIndentItem() { Caption = "Decrease Indent (RTL)"; Enabled = false; } }
     public class RtlIncreaseIndentItem : RichEditCommandBarButtonItem { public RtlIncreaseIndentItem() { Caption = "Increase Indent (RTL)"; Enabled = false; } }
     public class RtlToggleBulletedListItem : RichEditCommandBarCheckItem { public RtlToggleBulletedListItem() { Caption = "RTL Bulleted List"; Enabled = false; } }
     public class RtlToggleMultiLevelListItem : RichEditCommandBarCheckItem { public RtlToggleMultiLevelListItem() { Caption = "RTL MultiLevel List"; Enabled = false; } }
     public class RtlToggleNumberingListItem : RichEditCommandBarCheckItem { public RtlToggleNumberingListItem() { Caption = "RTL Numbering List"; Enabled = false; } }
-    public class SelectTableCellItem : RichEditCommandBarButtonItem { public SelectTableCellItem() { Caption = "Select Cell"; Enabled = false; } }
+    public class SelectTableCellItem : RichEditCommandBarButtonItem { public SelectTableCellItem() { Caption = "Select Cell"; Command = c => Cmd.InTable(c, (t, r, cell, d) => d.Selection = cell.Range); } }
     public class SelectTableColumnItem : RichEditCommandBarButtonItem { public SelectTableColumnItem() { Caption = "Select Column"; Enabled = false; } }
     public class SelectTableElementsItem : RichEditCommandBarSubItem { public SelectTableElementsItem() { Caption = "Select"; } }
-    public class SelectTableItem : RichEditCommandBarButtonItem { public SelectTableItem() { Caption = "Select Table"; Enabled = false; } }
-    public class SelectTableRowItem : RichEditCommandBarButtonItem { public SelectTableRowItem() { Caption = "Select Row"; Enabled = false; } }
+    public class SelectTableItem : RichEditCommandBarButtonItem { public SelectTableItem() { Caption = "Select Table"; Command = c => Cmd.InTable(c, (t, r, cell, d) => d.Selection = t.Range); } }
+    public class SelectTableRowItem : RichEditCommandBarButtonItem { public SelectTableRowItem() { Caption = "Select Row"; Command = c => Cmd.InTable(c, (t, r, cell, d) => d.Selection = r.Range); } }
     public class SetDoubleParagraphSpacingItem : RichEditCommandBarCheckItem { public SetDoubleParagraphSpacingItem() { Caption = "2.0"; Command = c => Cmd.Paras(c, p => p.LineSpacingType = ParagraphLineSpacing.Double); State = c => Cmd.ParaState(c, p => p.LineSpacingType == ParagraphLineSpacing.Double); } }
     public class SetFloatingObjectBehindTextWrapTypeItem : RichEditCommandBarCheckItem { public SetFloatingObjectBehindTextWrapTypeItem() { Caption = "Behind Text Wrap Type"; Enabled = false; } }
     public class SetFloatingObjectBottomCenterAlignmentItem : RichEditCommandBarCheckItem { public SetFloatingObjectBottomCenterAlignmentItem() { Caption = "Bottom Center Alignment"; Enabled = false; } }
@@ -250,8 +250,8 @@ namespace DevExpress.XtraRichEdit.UI
     public class ShowDocumentPropertiesFormItem : RichEditCommandBarButtonItem { public ShowDocumentPropertiesFormItem() { Caption = "Document Properties"; Enabled = false; } }
     public class ShowHyphenationOptionsFormItem : RichEditCommandBarButtonItem { public ShowHyphenationOptionsFormItem() { Caption = "Hyphenation Options..."; Enabled = false; } }
     public class ShowLineNumberingFormItem : RichEditCommandBarButtonItem { public ShowLineNumberingFormItem() { Caption = "Line Numbering Options..."; Enabled = false; } }
-    public class ShowLineSpacingFormItem : RichEditCommandBarButtonItem { public ShowLineSpacingFormItem() { Caption = "Line Spacing Options..."; Enabled = false; } }
-    public class ShowPageMarginsSetupFormItem : RichEditCommandBarButtonItem { public ShowPageMarginsSetupFormItem() { Caption = "Custom Margins..."; Enabled = false; } }
+    public class ShowLineSpacingFormItem : RichEditCommandBarButtonItem { public ShowLineSpacingFormItem() { Caption = "Line Spacing Options..."; Command = c => Cmd.AskLineSpacing(c); } }
+    public class ShowPageMarginsSetupFormItem : RichEditCommandBarButtonItem { public ShowPageMarginsSetupFormItem() { Caption = "Custom Margins..."; Command = c => Cmd.AskMargins(c); } }
     public class ShowSplitTableCellsForm : RichEditCommandBarButtonItem { public ShowSplitTableCellsForm() { Caption = "Split Cells"; Enabled = false; } }
     public class ShowTableOptionsFormItem : RichEditCommandBarButtonItem { public ShowTableOptionsFormItem() { Caption = "Cell Margins"; Enabled = false; } }
     public class ShowTablePropertiesFormItem : RichEditCommandBarButtonItem { public ShowTablePropertiesFormItem() { Caption = "Properties"; Enabled = false; } }
@@ -312,28 +312,28 @@ namespace DevExpress.XtraRichEdit.UI
     public class ToggleShowTableGridLinesItem : RichEditCommandBarCheckItem { public ToggleShowTableGridLinesItem() { Caption = "View Gridlines"; Enabled = false; } }
     public class ToggleShowVerticalRulerItem : RichEditCommandBarCheckItem { public ToggleShowVerticalRulerItem() { Caption = "Vertical Ruler"; Enabled = false; } }
     public class ToggleShowWhitespaceItem : RichEditCommandBarCheckItem { public ToggleShowWhitespaceItem() { Caption = "Show/Hide ¶"; Enabled = false; } }
-    public class ToggleTableAutoFitContentsItem : RichEditCommandBarButtonItem { public ToggleTableAutoFitContentsItem() { Caption = "AutoFit Contents"; Enabled = false; } }
+    public class ToggleTableAutoFitContentsItem : RichEditCommandBarButtonItem { public ToggleTableAutoFitContentsItem() { Caption = "AutoFit Contents"; Command = c => Cmd.InTable(c, (t, r, cell, d) => t.TableLayout = TableLayoutType.Autofit); } }
     public class ToggleTableAutoFitItem : RichEditCommandBarSubItem { public ToggleTableAutoFitItem() { Caption = "AutoFit"; } }
-    public class ToggleTableAutoFitWindowItem : RichEditCommandBarButtonItem { public ToggleTableAutoFitWindowItem() { Caption = "AutoFit Window"; Enabled = false; } }
-    public class ToggleTableCellsAllBordersItem : RichEditCommandBarCheckItem { public ToggleTableCellsAllBordersItem() { Caption = "All Borders"; Enabled = false; } }
-    public class ToggleTableCellsBottomBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsBottomBorderItem() { Caption = "Bottom Border"; Enabled = false; } }
-    public class ToggleTableCellsBottomCenterAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsBottomCenterAlignmentItem() { Caption = "Align Bottom Center"; Enabled = false; } }
-    public class ToggleTableCellsBottomLeftAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsBottomLeftAlignmentItem() { Caption = "Align Bottom Left"; Enabled = false; } }
-    public class ToggleTableCellsBottomRightAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsBottomRightAlignmentItem() { Caption = "Align Bottom Right"; Enabled = false; } }
-    public class ToggleTableCellsInsideBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideBorderItem() { Caption = "Inside Borders"; Enabled = false; } }
-    public class ToggleTableCellsInsideHorizontalBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideHorizontalBorderItem() { Caption = "Inside Horizontal Border"; Enabled = false; } }
-    public class ToggleTableCellsInsideVerticalBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideVerticalBorderItem() { Caption = "Inside Vertical Border"; Enabled = false; } }
-    public class ToggleTableCellsLeftBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsLeftBorderItem() { Caption = "Left Border"; Enabled = false; } }
-    public class ToggleTableCellsMiddleCenterAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsMiddleCenterAlignmentItem() { Caption = "Align Middle Center"; Enabled = false; } }
-    public class ToggleTableCellsMiddleLeftAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsMiddleLeftAlignmentItem() { Caption = "Align Middle Left"; Enabled = false; } }
-    public class ToggleTableCellsMiddleRightAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsMiddleRightAlignmentItem() { Caption = "Align Middle Right"; Enabled = false; } }
-    public class ToggleTableCellsOutsideBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsOutsideBorderItem() { Caption = "Outside Borders"; Enabled = false; } }
-    public class ToggleTableCellsRightBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsRightBorderItem() { Caption = "Right Border"; Enabled = false; } }
-    public class ToggleTableCellsTopBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsTopBorderItem() { Caption = "Top Border"; Enabled = false; } }
-    public class ToggleTableCellsTopCenterAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsTopCenterAlignmentItem() { Caption = "Align Top Center"; Enabled = false; } }
-    public class ToggleTableCellsTopLeftAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsTopLeftAlignmentItem() { Caption = "Align Top Left"; Enabled = false; } }
-    public class ToggleTableCellsTopRightAlignmentItem : RichEditCommandBarCheckItem { public ToggleTableCellsTopRightAlignmentItem() { Caption = "Align Top Right"; Enabled = false; } }
-    public class ToggleTableFixedColumnWidthItem : RichEditCommandBarButtonItem { public ToggleTableFixedColumnWidthItem() { Caption = "Fixed Column Width"; Enabled = false; } }
+    public class ToggleTableAutoFitWindowItem : RichEditCommandBarButtonItem { public ToggleTableAutoFitWindowItem() { Caption = "AutoFit Window"; Command = c => Cmd.InTable(c, (t, r, cell, d) => { t.TableLayout = TableLayoutType.Autofit; t.SetPreferredWidth(5000, WidthType.FiftiethsOfPercent); }); } }
+    public class ToggleTableCellsAllBordersItem : RichEditCommandBarCheckItem { public ToggleTableCellsAllBordersItem() { Caption = "All Borders"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.All); } }
+    public class ToggleTableCellsBottomBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsBottomBorderItem() { Caption = "Bottom Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Bottom); } }
+    public class ToggleTableCellsBottomCenterAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsBottomCenterAlignmentItem() { Caption = "Align Bottom Center"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Bottom, ParagraphAlignment.Center); } }
+    public class ToggleTableCellsBottomLeftAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsBottomLeftAlignmentItem() { Caption = "Align Bottom Left"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Bottom, ParagraphAlignment.Left); } }
+    public class ToggleTableCellsBottomRightAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsBottomRightAlignmentItem() { Caption = "Align Bottom Right"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Bottom, ParagraphAlignment.Right); } }
+    public class ToggleTableCellsInsideBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideBorderItem() { Caption = "Inside Borders"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Inside); } }
+    public class ToggleTableCellsInsideHorizontalBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideHorizontalBorderItem() { Caption = "Inside Horizontal Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.InsideHorizontal); } }
+    public class ToggleTableCellsInsideVerticalBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsInsideVerticalBorderItem() { Caption = "Inside Vertical Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.InsideVertical); } }
+    public class ToggleTableCellsLeftBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsLeftBorderItem() { Caption = "Left Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Left); } }
+    public class ToggleTableCellsMiddleCenterAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsMiddleCenterAlignmentItem() { Caption = "Align Middle Center"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Center, ParagraphAlignment.Center); } }
+    public class ToggleTableCellsMiddleLeftAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsMiddleLeftAlignmentItem() { Caption = "Align Middle Left"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Center, ParagraphAlignment.Left); } }
+    public class ToggleTableCellsMiddleRightAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsMiddleRightAlignmentItem() { Caption = "Align Middle Right"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Center, ParagraphAlignment.Right); } }
+    public class ToggleTableCellsOutsideBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsOutsideBorderItem() { Caption = "Outside Borders"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Outside); } }
+    public class ToggleTableCellsRightBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsRightBorderItem() { Caption = "Right Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Right); } }
+    public class ToggleTableCellsTopBorderItem : RichEditCommandBarCheckItem { public ToggleTableCellsTopBorderItem() { Caption = "Top Border"; Command = c => Cmd.ToggleBorders(c, Cmd.Edge.Top); } }
+    public class ToggleTableCellsTopCenterAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsTopCenterAlignmentItem() { Caption = "Align Top Center"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Top, ParagraphAlignment.Center); } }
+    public class ToggleTableCellsTopLeftAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsTopLeftAlignmentItem() { Caption = "Align Top Left"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Top, ParagraphAlignment.Left); } }
+    public class ToggleTableCellsTopRightAlignmentItem : RichEditCommandBarButtonItem { public ToggleTableCellsTopRightAlignmentItem() { Caption = "Align Top Right"; Command = c => Cmd.AlignCells(c, TableCellVerticalAlignment.Top, ParagraphAlignment.Right); } }
+    public class ToggleTableFixedColumnWidthItem : RichEditCommandBarButtonItem { public ToggleTableFixedColumnWidthItem() { Caption = "Fixed Column Width"; Command = c => Cmd.InTable(c, (t, r, cell, d) => t.TableLayout = TableLayoutType.Fixed); } }
     public class ToggleTextCaseItem : RichEditCommandBarButtonItem { public ToggleTextCaseItem() { Caption = "tOGGLE cASE"; Command = c => Cmd.ChangeText(c, s => new string(s.Select(ch => char.IsUpper(ch) ? char.ToLower(ch) : char.ToUpper(ch)).ToArray())); } }
     public class UndoItem : RichEditCommandBarButtonItem { public UndoItem() { Caption = "Undo"; Command = c => c.Undo(); } }
     public class ZoomInItem : RichEditCommandBarButtonItem { public ZoomInItem() { Caption = "Zoom In"; Command = c => Cmd.Zoom(c, +0.1f); } }
@@ -495,6 +495,111 @@ namespace DevExpress.XtraRichEdit.UI
             d.Hyperlinks.Create(r).NavigateUri = url;
         }
 
+        /// <summary>The table cell that holds the given position, or null.</summary>
+        static TableCell CellAt(Document d, int pos)
+        {
+            foreach (var t in d.Tables)
+                foreach (var row in t.Rows)
+                    foreach (var cell in row.Cells)
+                    {
+                        var r = cell.Range;
+                        if (pos >= r.Start.ToInt() && pos < r.Start.ToInt() + r.Length) return cell;
+                    }
+            return null;
+        }
+
+        /// <summary>Runs a table command on the table, row and cell at the caret (nothing outside a table).</summary>
+        public static void InTable(RichEditControl c, Action<Table, TableRow, TableCell, Document> act)
+        {
+            var d = c.Document;
+            var cell = CellAt(d, d.Selection.Start.ToInt());
+            if (cell == null) return;
+            act(cell.Table, cell.Row, cell, d);
+        }
+
+        /// <summary>The cells the selection touches (the caret's cell when nothing is selected).</summary>
+        public static void ForSelectedCells(RichEditControl c, Action<TableCell> act)
+        {
+            var d = c.Document;
+            var sel = d.Selection;
+            int s0 = sel.Start.ToInt(), s1 = s0 + sel.Length;
+            var cells = new List<TableCell>();
+            foreach (var t in d.Tables)
+                foreach (var row in t.Rows)
+                    foreach (var cell in row.Cells)
+                    {
+                        var r = cell.Range; int a = r.Start.ToInt(), b = a + r.Length;
+                        if (sel.Length == 0 ? (s0 >= a && s0 < b) : (a < s1 && b > s0)) cells.Add(cell);
+                    }
+            foreach (var cell in cells) act(cell);
+        }
+
+        public static void AlignCells(RichEditControl c, TableCellVerticalAlignment v, ParagraphAlignment h)
+        {
+            ForSelectedCells(c, cell =>
+            {
+                cell.VerticalAlignment = v;
+                var d = c.Document;
+                var pp = d.BeginUpdateParagraphs(cell.ContentRange);
+                pp.Alignment = h;
+                d.EndUpdateParagraphs(pp);
+            });
+        }
+
+        [Flags] public enum Edge { None = 0, Top = 1, Bottom = 2, Left = 4, Right = 8, InsideHorizontal = 16, InsideVertical = 32, Inside = 48, Outside = 64, All = Inside | Outside }
+
+        /// <summary>The sides of each selected cell that the given edges stand for, judged by its selected neighbours.</summary>
+        static List<(TableCell cell, TableBorder border)> BordersFor(RichEditControl c, Edge edges)
+        {
+            var cells = new List<TableCell>();
+            ForSelectedCells(c, cells.Add);
+            bool Sel(TableCell x, int dr, int dc)
+            {
+                int r = x.Row.Index + dr, col = x.Index + dc;
+                return cells.Any(o => o.Table.Equals(x.Table) && o.Row.Index == r && o.Index == col);
+            }
+            var res = new List<(TableCell, TableBorder)>();
+            foreach (var x in cells)
+            {
+                // a side on the selection's rim is an outside border, one shared with a selected cell an inside border
+                void Side(bool neighbour, Edge single, Edge inside, TableBorder b)
+                {
+                    bool want = neighbour ? (edges & inside) != 0 : (edges & (single | Edge.Outside)) != 0;
+                    if (want) res.Add((x, b));
+                }
+                Side(Sel(x, -1, 0), Edge.Top, Edge.InsideHorizontal, x.Borders.Top);
+                Side(Sel(x, 1, 0), Edge.Bottom, Edge.InsideHorizontal, x.Borders.Bottom);
+                Side(Sel(x, 0, -1), Edge.Left, Edge.InsideVertical, x.Borders.Left);
+                Side(Sel(x, 0, 1), Edge.Right, Edge.InsideVertical, x.Borders.Right);
+            }
+            return res;
+        }
+
+        /// <summary>Draws the given borders of the selected cells, or clears them when all are drawn already.</summary>
+        public static void ToggleBorders(RichEditControl c, Edge edges)
+        {
+            var list = BordersFor(c, edges);
+            if (list.Count == 0) return;
+            bool allOn = list.All(x => x.border.LineStyle != TableBorderLineStyle.None && x.border.LineStyle != TableBorderLineStyle.Nil);
+            foreach (var (_, b) in list) b.LineStyle = allOn ? TableBorderLineStyle.None : TableBorderLineStyle.Single;
+        }
+
+        public static void ClearBorders(RichEditControl c)
+        {
+            foreach (var (_, b) in BordersFor(c, Edge.All)) b.LineStyle = TableBorderLineStyle.None;
+        }
+
+        /// <summary>Merges the cells from the selection's first to its last cell (same table).</summary>
+        public static void MergeSelectedCells(RichEditControl c)
+        {
+            var d = c.Document;
+            var sel = d.Selection;
+            var from = CellAt(d, sel.Start.ToInt());
+            var to = CellAt(d, Math.Max(sel.Start.ToInt(), sel.Start.ToInt() + sel.Length - 1));
+            if (from == null || to == null || from.Equals(to) || !from.Table.Equals(to.Table)) return;
+            from.Table.MergeCells(from, to);
+        }
+
         /// <summary>Lets the user write the first section's header (or footer) text.</summary>
         public static void EditHeaderFooter(RichEditControl c, bool header)
         {
@@ -510,6 +615,29 @@ namespace DevExpress.XtraRichEdit.UI
                 sub.AppendText(text);
             }
             finally { if (header) section.EndUpdateHeader(sub); else section.EndUpdateFooter(sub); }
+        }
+
+        /// <summary>Asks for a line spacing multiple (e.g. 1.15) and gives it to the selected paragraphs.</summary>
+        public static void AskLineSpacing(RichEditControl c)
+        {
+            string v = Ask("Line Spacing", "Line spacing (multiple):", "1.0");
+            if (v == null || !float.TryParse(v, System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out var m) || m <= 0) return;
+            Paras(c, p => { p.LineSpacingType = ParagraphLineSpacing.Multiple; p.LineSpacingMultiplier = m; });
+        }
+
+        /// <summary>Asks for the four page margins in inches (top, bottom, left, right).</summary>
+        public static void AskMargins(RichEditControl c)
+        {
+            var d = c.Document;
+            if (d.Sections.Count == 0) return;
+            float k = Inch(c);
+            var m = d.Sections[0].Margins;
+            string cur = string.Join("; ", new[] { m.Top, m.Bottom, m.Left, m.Right }.Select(x => (x / k).ToString("0.##", System.Globalization.CultureInfo.InvariantCulture)));
+            string v = Ask("Page Margins", "Top; Bottom; Left; Right (inches):", cur);
+            if (v == null) return;
+            var parts = v.Split(';').Select(x => float.TryParse(x.Trim(), System.Globalization.NumberStyles.Float, System.Globalization.CultureInfo.InvariantCulture, out var f) ? f : -1f).ToArray();
+            if (parts.Length != 4 || parts.Any(x => x < 0)) return;
+            Margins(c, parts[0], parts[1], parts[2], parts[3]);
         }
 
         /// <summary>A small prompt; null when cancelled.</summary>

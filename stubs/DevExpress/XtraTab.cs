@@ -188,7 +188,16 @@ namespace DevExpress.XtraTab
         public event EventHandler CloseButtonClick;
 
         public void BeginInit() { initializing = true; }
-        public void EndInit() { initializing = false; OnPagesChanged(); }
+        public void EndInit()
+        {
+            if (selected == null || !TabPages.Contains(selected) || !selected.PageVisible)
+            {
+                var vis = VisiblePages;
+                selected = vis.Count > 0 ? vis[0] : null;
+            }
+            initializing = false;
+            LayoutPages();
+        }
 
         List<XtraTabPage> VisiblePages => TabPages.List.FindAll(p => p.PageVisible);
 

@@ -10,6 +10,7 @@ namespace System.Data.SqlServerCe
     {
         private SqlCeCommand _select, _insert, _update, _delete;
 
+        public SqlCeDataAdapter(SqlCeCommand selectCommand) { _select = selectCommand; }
         public SqlCeDataAdapter(string selectCommandText, SqlCeConnection selectConnection)
         {
             _select = new SqlCeCommand(selectCommandText, selectConnection);

@@ -40,7 +40,7 @@ namespace Engine.Tests
             CAD.ZoomAllTool();
             string file = System.IO.Path.Combine(Dir, "view.png");
             long w, h;
-            CAD.SaveBitmap(file, out w, out h);
+            Assert.True(CAD.SaveBitmap(file, out w, out h));
 
             int inked = 0;
             using (var bmp = new System.Drawing.Bitmap(file))

@@ -131,7 +131,8 @@ namespace Engine.Tests
             Assert.Equal(5, CAD.GetLayer(h));
             Assert.Equal(3, CAD.GetColor(h));
 
-            CAD.SetLayer(h, 7);
+            Assert.True(CAD.SetLayer(h, 7));
+            Assert.False(CAD.SetLayer(h + 1, 7));
             CAD.SetColorRGB(h, 10, 20, 30);
             long r, g, b;
             CAD.GetColorRGB(h, out r, out g, out b);

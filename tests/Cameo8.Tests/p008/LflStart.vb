@@ -12,7 +12,8 @@ Namespace Global.RalvaNor.Tests
         Friend Sub Start()
             If bStarted Then Exit Sub
             bStarted = True
-            gsSystemPath = IO.Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
+            ' The test runner may shadow-copy the assembly: its CodeBase names the install folder.
+            gsSystemPath = IO.Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
             gsUndoPath = gsSystemPath & "\Contents\Undo\TempUndo"
             gsBackUpPath = gsSystemPath & "\TechDrawings\BackUp\"
             With udtGlobal

@@ -50,6 +50,20 @@ Public Class MadeToFitTests
         Assert.Equal(30.0, BelneVo.modStructures.udtMeas.WaistCir)
     End Sub
 
+    ' Job 1: the units button switches the chart between inches and centimetres and back
+    <Fact>
+    Public Sub UnitsButtonTogglesInchesAndCentimetres()
+        Dim frm = BelneVo.My.MyProject.Forms.frmMeasure
+        BelneVo.modSYSMeasuresForm.MeasureUnitsBtn()
+        Assert.Equal(1, BelneVo.modStructures.udtGlobal.iUnits)
+        Assert.Equal("CM", frm.btnUnits.Text)
+        Assert.Equal(1, BelneVo.modStructures.udtMeas.Units)
+        BelneVo.modSYSMeasuresForm.MeasureUnitsBtn()
+        Assert.Equal(0, BelneVo.modStructures.udtGlobal.iUnits)
+        Assert.Equal(1.0, BelneVo.modStructures.udtGlobal.dUnits)
+        Assert.Equal("IN", frm.btnUnits.Text)
+    End Sub
+
     ' Job 1: an optional chart without values is not printed as a section
     <Fact>
     Public Sub EmptyOptionalChartHasNoData()
@@ -73,6 +87,34 @@ Public Class MadeToFitTests
         BelneVo.modControlArrays.txtMeasure(BelneVo.modConstants.mChest).Text = "101.6"
         BelneVo.modAlterMeasures.GetAlterMeasures()
         Assert.Equal(40.0, BelneVo.modStructures.udtMeas.ChestCir, 3)
+    End Sub
+
+    ' Job 2: altering the tagged style for a client moves each point by the client's rule
+    <Fact>
+    Public Sub AlterationMovesPointsByTheClientsRules()
+        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
+        BelneVo.modPatternsDBRecords.LoadPatternRecord()
+        Dim cad = NewCAD()
+        Assert.True(cad.LoadLAS(BelneVo.modGlobals.gsSystemPath & "\Styles\Patterns\Tags\Women\MTF100.tag"))
+        BelneVo.modGlobals.gsClientNames(0) = "Jane Doe"
+        BelneVo.modGlobals.gsBaseSizeName = "Size 10"
+        BelneVo.modGlobals.giClientCount = 1
+        BelneVo.modGlobals.giClientCounter = 0
+        BelneVo.modGlobals.giBatchType = BelneVo.modCameoEnumerations.BatchType.SingleClient
+        BelneVo.modGlobals.giPieceCounter = 0
+        BelneVo.modAlterStyles.StartAlterations()
+
+        ' The front's first line, 0,0 to 8,0, has rules 1 (X +0.5) and 2 (Y +0.25)
+        Dim starts As New List(Of String)
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            Dim dX, dY As Double
+            If cad.GetLayer(lHandle) = 43 AndAlso cad.GetPoint(lHandle, 0, dX, dY) Then starts.Add(dX.ToString("0.##", Globalization.CultureInfo.InvariantCulture) & "," & dY.ToString("0.##", Globalization.CultureInfo.InvariantCulture))
+            bRet = cad.Next(lHandle)
+        Loop
+        Assert.Contains("0.5,0", starts)
+        Assert.Contains("0,12.25", starts)
     End Sub
 
     ' Job 3: the rules offered for tagging are the MTFClients rules, after rule 0 (no change)
@@ -133,6 +175,65 @@ Public Class MadeToFitTests
         cad.SetXData(LastHandle(cad), 0, 1114)
         Assert.Equal(2, BelneVo.modTagTools.GetCGRCounter())
         Assert.Equal(2, BelneVo.modGlobals.glTempHandle.Length)
+    End Sub
+
+    ' Job 4: changing a tag rewrites the tag text and the rule of the point it stands on
+    <Fact>
+    Public Sub ChangeTagRewritesTextAndRule()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 10, 0)
+        Dim lLine As Long = LastHandle(cad)
+        cad.SetXData(lLine, 2, 1)
+        cad.SetLayer(-1, 47)
+        cad.AddText(10, 0, "1")
+        Dim lText As Long = LastHandle(cad)
+        cad.SetSelected(lText, True)
+        BelneVo.modGlobals.giOptClickedFlag = 3
+        BelneVo.modTagTools.ChangeTag()
+        Assert.Equal("3", cad.GetTextString(lText))
+        Assert.Equal(3L, cad.GetXData(lLine, 2))
+    End Sub
+
+    ' Job 5: the Locate Point panel divides the selected line into the parts asked for
+    <Fact>
+    Public Sub LocatePointPanelDividesTheLine()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 12, 0)
+        cad.SetSelected(LastHandle(cad), True)
+        BelneVo.My.MyProject.Forms.frmDocker.txtLP1.Text = "4"
+        BelneVo.modLocateEvents.LocatePointsEvent(1)
+        Dim xs As New List(Of Double)
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            Dim dX, dY As Double
+            If cad.GetKind(lHandle) = 2 AndAlso cad.GetPoint(lHandle, 0, dX, dY) Then xs.Add(Math.Round(dX, 6))
+            bRet = cad.Next(lHandle)
+        Loop
+        Assert.Equal(New Double() {3, 6, 9}, xs.OrderBy(Function(x) x).ToArray())
+    End Sub
+
+    ' Job 7: CGR grading adds each tagged line again, moved by the chart's MTFClients rules
+    <Fact>
+    Public Sub CGRGradeMovesTaggedLines()
+        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
+        BelneVo.modPatternsDBRecords.LoadPatternRecord()
+        Dim cad = NewCAD()
+        Assert.True(cad.LoadLAS(BelneVo.modGlobals.gsSystemPath & "\Styles\Patterns\Tags\Women\MTF100.tag"))
+        BelneVo.modStructures.udtMeas.ChartName = "Jane Doe"
+        BelneVo.modGlobals.giPieceCounter = 0
+        BelneVo.modGradeCGRStyles.StartCGRGrade()
+
+        Dim starts As New List(Of String)
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            Dim dX, dY As Double
+            If cad.GetPoint(lHandle, 0, dX, dY) Then starts.Add(dX.ToString("0.##", Globalization.CultureInfo.InvariantCulture) & "," & dY.ToString("0.##", Globalization.CultureInfo.InvariantCulture))
+            bRet = cad.Next(lHandle)
+        Loop
+        ' The front's first line starts at 0,0 with rule 1 (X +0.5)
+        Assert.Contains("0.5,0", starts)
     End Sub
 
     ' Rules the jobs rest on: CustomBox's answers and the docker options' tags

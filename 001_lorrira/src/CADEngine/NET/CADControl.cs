@@ -831,10 +831,11 @@ namespace CADEngine.NET
         {
             m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolZoomMarker");
         }
-        public void RedrawTool()
+        public bool RedrawTool()
         {
             m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolZoomRedraw");
             ZoomRefresh();
+            return true;
         }
         /// <summary>
         /// The zoom tools repaint only through this method, so they respect the refresh lock.
@@ -1012,19 +1013,21 @@ namespace CADEngine.NET
         /// Handle -1 changes only the layer used for new entities and does not mark the drawing
         /// modified.
         /// </summary>
-        public void SetLayer(long Handle, long Index)
+        public bool SetLayer(long Handle, long Index)
         {
             Entity pE = null;
             if (Handle == -1)
             {
                 m_DB.m_Vars.m_Layer = (int)Index;
-                return;
+                return true;
             }
             if (m_DB.GetEntityByHandle(out pE, (int)Handle))
             {
                 pE.SetLayer((int)Index);
                 SetModified();
+                return true;
             }
+            return false;
         }
         public void SetLayerDisplay(long Index, bool bDisplay)
         {
@@ -1241,7 +1244,7 @@ namespace CADEngine.NET
         /// Handle -1 switches the defaults to RGB mode. An entity handle switches that entity to
         /// RGB.
         /// </summary>
-        public void SetColor(long Handle, Color Color)
+        public bool SetColor(long Handle, Color Color)
         {
             Entity pE = null;
             if (Handle == -1)
@@ -1250,33 +1253,37 @@ namespace CADEngine.NET
                 m_DB.m_Vars.m_Red = Color.R;
                 m_DB.m_Vars.m_Green = Color.G;
                 m_DB.m_Vars.m_Blue = Color.B;
-                return;
+                return true;
             }
             if (m_DB.GetEntityByHandle(out pE, (int)Handle))
             {
                 pE.SetUseRGB(true);
                 pE.SetRGB(Color.R, Color.G, Color.B);
                 SetModified();
+                return true;
             }
+            return false;
         }
         /// <summary>
         /// The index variant turns RGB mode off again, for the defaults or for the entity.
         /// </summary>
-        public void SetColor(long Handle, long Color)
+        public bool SetColor(long Handle, long Color)
         {
             Entity pE = null;
             if (Handle == -1)
             {
                 m_DB.m_Vars.m_UseRGB = false;
                 m_DB.m_Vars.m_Color = (int)Color;
-                return;
+                return true;
             }
             if (m_DB.GetEntityByHandle(out pE, (int)Handle))
             {
                 pE.SetUseRGB(false);
                 pE.SetColor((int)Color);
                 SetModified();
+                return true;
             }
+            return false;
         }
         /// <summary>
         /// Returns the palette index even when the entity or the defaults use RGB. Unknown handles
@@ -1497,13 +1504,15 @@ namespace CADEngine.NET
             bool bRet = m_DB.m_SelMgr.SetSelectionFilterByRGB((int)Kind, (int)Layer, (int)R, (int)G, (int)B, (int)LineType, (int)LineWidth);
             return bRet;
         }
-        public void ClearSelectionFilter()
+        public bool ClearSelectionFilter()
         {
             m_DB.m_SelMgr.ClearSelectionFilter();
+            return true;
         }
-        public void SetSelectionFilterActive(bool bActive)
+        public bool SetSelectionFilterActive(bool bActive)
         {
             m_DB.m_SelMgr.SetSelectionFilterActive(bActive);
+            return true;
         }
         /// <summary>
         /// The clone uses an identity matrix. The returned handle is the last index after the add.
@@ -1707,10 +1716,11 @@ namespace CADEngine.NET
         {
             m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolSymbolCreate");
         }
-        public void EraseTool()
+        public bool EraseTool()
         {
-            m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolErase");
+            bool bRet = m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolErase");
             Refresh();
+            return bRet;
         }
         public void ExplodeTool()
         {
@@ -2040,13 +2050,14 @@ namespace CADEngine.NET
         {
             ObjectInfo();
         }
-        public void GetCurrentZoom(out double xLL, out double yLL, out double xUR, out double yUR)
+        public bool GetCurrentZoom(out double xLL, out double yLL, out double xUR, out double yUR)
         {
             BRect2D doubleRect = m_DB.m_Pipeline.GetWorldWindow();
             xLL = doubleRect.m_min.x;
             yLL = doubleRect.m_min.y;
             xUR = doubleRect.m_max.x;
             yUR = doubleRect.m_max.y;
+            return true;
         }
         public void MatchEntity(long Handle)
         {
@@ -2385,12 +2396,13 @@ namespace CADEngine.NET
             Refresh();
             return true;
         }
-        public void PurgeErased()
+        public bool PurgeErased()
         {
             m_DB.PurgeErased();
             // The undo buffer is cleared after the purge, so the purge cannot be stepped back
             // over.
             ClearUndoBuffer();
+            return true;
         }
         public bool GetLayerDisplay(long Index)
         {
@@ -2814,7 +2826,7 @@ namespace CADEngine.NET
             }
             return bRet;
         }
-        public void SetDoNotExplodeDef(string DefName, bool Flag)
+        public bool SetDoNotExplodeDef(string DefName, bool Flag)
         {
             EntList pList = null;
             if (m_DB.m_SymDefs.Find(out pList, DefName))
@@ -2824,8 +2836,10 @@ namespace CADEngine.NET
                 {
                     pE = pList[0];
                     pE.SetDoNotExplode(Flag);
+                    return true;
                 }
             }
+            return false;
         }
 
         public bool FoundSymbolName(string SymbolName)
@@ -2847,7 +2861,7 @@ namespace CADEngine.NET
         /// extension: .tif, .bmp, .gif, .png or .jpg, and any other extension writes nothing. w and
         /// h are filled only for .jpg, which is saved at quality 100.
         /// </summary>
-        public void SaveBitmap(string Filename, out long w, out long h)
+        public bool SaveBitmap(string Filename, out long w, out long h)
         {
             w = h = 0;
             try
@@ -2856,7 +2870,7 @@ namespace CADEngine.NET
                 if (!Directory.Exists(path))
                 {
                     MessageBox.Show(string.Concat(path, " does not exist"), "");
-                    return;
+                    return false;
                 }
 
                 if (File.Exists(Filename))
@@ -2898,10 +2912,13 @@ namespace CADEngine.NET
                     myEncoderParameters.Param[0] = myEncoderParameter;
                     bitmap.Save(Filename, jpgEncoder, myEncoderParameters);
                 }
+                // only the formats above are written
+                return File.Exists(Filename);
             }
             catch
             {
                 MessageBox.Show(string.Format("Could not write: {0}.", Filename));
+                return false;
             }
         }
         public void UserTool(long clickCount)

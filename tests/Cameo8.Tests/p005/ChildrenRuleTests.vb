@@ -1,0 +1,56 @@
+Imports Xunit
+
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>Rules the jobs rest on: units, garment-type names, design defaults records.</summary>
+    <Collection("p005")>
+    Public Class ChildrenRuleTests
+
+        <Fact>
+        Public Sub UnitsButton_SwitchesToCentimetresWithTheFactor254AndBack()
+            ChildrenStart.Start()
+            Dim iUnits As Integer = udtGlobal.iUnits
+            udtGlobal.iUnits = 0
+            MeasureUnitsBtn()
+            Assert.Equal(1, udtGlobal.iUnits)
+            Assert.Equal(2.54, udtGlobal.dUnits)
+            MeasureUnitsBtn()
+            Assert.Equal(0, udtGlobal.iUnits)
+            Assert.Equal(1.0, udtGlobal.dUnits)
+            udtGlobal.iUnits = iUnits
+        End Sub
+
+        <Theory>
+        <InlineData(1, "FitGarments")>
+        <InlineData(2, "Tops")>
+        <InlineData(6, "Pants")>
+        <InlineData(13, "Infants")>
+        <InlineData(14, "Toddlers")>
+        Public Sub GarmentTypeName_NamesTheDesignerColumnOfEachScreen(iType As Integer, sName As String)
+            ChildrenStart.Start()
+            Assert.Equal(sName, GetGarmentTypeName(iType))
+        End Sub
+
+        <Fact>
+        Public Sub StyleTag_UnknownStyleKeepsTheCallersTag()
+            ChildrenStart.Start()
+            udtStyle.sGarmentType = "Tops"
+            Dim iTag As Integer = 77
+            GetMainStyleTag("No Such Style", iTag)
+            Assert.Equal(77, iTag)
+            GetMainStyleTag("Raglan", iTag)
+            Assert.Equal(7, iTag)
+        End Sub
+
+        <Fact>
+        Public Sub Print_RefusedInEvaluationMode()
+            ChildrenStart.Start()
+            Assert.False(gbRetailMode)
+            Dim iBefore As Integer = ChildrenStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll)
+            RePrintStyle(gsReprintsPath & "none.pat")
+            Assert.Equal(iBefore, ChildrenStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll))
+        End Sub
+
+    End Class
+
+End Namespace

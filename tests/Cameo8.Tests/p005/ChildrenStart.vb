@@ -1,0 +1,59 @@
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>
+    ''' Sets the Children's Library up as its start does (My.MyApplication's Startup) from the install
+    ''' folder that holds CameoVELSANIA8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation
+    ''' mode with the sample chart, frmMain and the welcome screen. All p005 tests run in one
+    ''' collection on one thread, because the program's forms and globals are shared.
+    ''' </summary>
+    Friend Module ChildrenStart
+        Private bStarted As Boolean
+
+        Friend Sub Start()
+            If bStarted Then Exit Sub
+            bStarted = True
+            gsSystemPath = IO.Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
+            With udtGlobal
+                .Program = "Cameo8"
+                .ProgramTitle = "Cameo v8 Children's Library"
+                .ProgramShortName = "Cameo v8"
+                .ProgramFlag = 2
+                .ProgramExt = "VELSANIA"
+                .CameoModule = 6
+                .BodyType = 2
+            End With
+            gbReleaseMode = True
+            GetDataSources()
+            GetCurrentCulture()
+            LoadSettings()
+            SetWordCharacterStyles()
+            StartProgram()
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>Opens a garment screen as the welcome screen's buttons do (gsFormFlag, ShowForm).</summary>
+        Friend Sub OpenGarmentForm(ByVal sForm As String)
+            Start()
+            gsFormFlag = sForm
+            ShowForm()
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>Number of entities in a drawing.</summary>
+        Friend Function EntityCount(cad As CADEngine.NET.CADControl) As Integer
+            Dim lHandle As Long
+            Dim iCount As Integer = 0
+            Dim bOK As Boolean = cad.First(lHandle)
+            While bOK
+                iCount += 1
+                bOK = cad.Next(lHandle)
+            End While
+            Return iCount
+        End Function
+    End Module
+
+    <Xunit.CollectionDefinition("p005", DisableParallelization:=True)>
+    Public Class ChildrenCollection
+    End Class
+
+End Namespace
