@@ -1,7 +1,7 @@
 Partial Public Class frmCosting
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub frmCosting_Load(sender As Object, e As EventArgs)
+    Private Sub frmCosting_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' This stays True until the Finally block, so the type, tree and expand handlers
             ' ignore what this method does to their controls, even if loading fails part way.

@@ -9,7 +9,7 @@ Partial Public Class frmMaterials
     Inherits DevExpress.XtraEditors.XtraForm
 
 #Region "Form Events"
-    Private Sub frmMaterials_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMaterials_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' While this is True, change handlers that test bIsLoading skip their updates. That
             ' keeps the values set below during setup from being written back into udtMaterial.

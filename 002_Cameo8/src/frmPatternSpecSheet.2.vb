@@ -8,7 +8,7 @@ Partial Public Class frmPatternSpecSheet
     ''' Builds the sheet: loads the record, drawing, lists and photos, then generates and previews
     ''' the report document.
     ''' </summary>
-    Private Sub frmPatternSpecSheet_Load(sender As Object, e As EventArgs)
+    Private Sub frmPatternSpecSheet_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' Selection handlers check this flag, so combo and tree changes made while loading do
             ' not load material records.

@@ -9,7 +9,7 @@ Partial Public Class frmSettings
     ''' CheckedChanged and SelectedIndexChanged handlers do not write values back while the controls
     ''' are being filled. Finally clears it even when loading fails.
     ''' </summary>
-    Private Sub frmSettings_Load(sender As Object, e As EventArgs)
+    Private Sub frmSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             bIsLoading = True
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)

@@ -115,7 +115,7 @@ Public Class frmWelcome
 
         ' Only one copy of each companion program may run. If it is already running, the user is
         ' told and this program stays open.
-        If CheckIfRunning("BelneLix.exe") = True Then
+        If CheckIfRunning("CameoFENTEVEX8.exe") = True Then
             sMsg = "The Cameo Women's Knits Library v8  is already running."
             CustomBox(sMsg, 1)
             Exit Sub
@@ -146,7 +146,7 @@ Public Class frmWelcome
 
     Private Sub btnVELROVEX_Click(sender As Object, e As EventArgs) Handles btnVELROVEX.Click
 
-        If CheckIfRunning("GarviNia.exe") = True Then
+        If CheckIfRunning("CameoVELROVEX8.exe") = True Then
             sMsg = "The Cameo Women's Daywear Library v8  is already running."
             CustomBox(sMsg, 1)
             Exit Sub
@@ -174,7 +174,7 @@ Public Class frmWelcome
 
     Private Sub btnCYVERA_Click(sender As Object, e As EventArgs) Handles btnCYVERA.Click
 
-        If CheckIfRunning("BribeDor.exe") = True Then
+        If CheckIfRunning("CameoCYVERA8.exe") = True Then
             sMsg = "The Cameo Men's Library v8  is already running."
             CustomBox(sMsg, 1)
             Exit Sub
@@ -223,7 +223,7 @@ Public Class frmWelcome
     End Sub
 
     Private Sub btnVELSANIA_Click(sender As Object, e As EventArgs) Handles btnVELSANIA.Click
-        If CheckIfRunning("BriroRia.exe") = True Then
+        If CheckIfRunning("CameoVELSANIA8.exe") = True Then
             sMsg = "The Cameo Children's Library v8  is already running."
             CustomBox(sMsg, 1)
             Exit Sub

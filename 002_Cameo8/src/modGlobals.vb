@@ -107,6 +107,7 @@ Module modGlobals
 
     ' Pattern pieces and styles (as 011's modGlobals declares them)
     Friend gActiveCAD As CADControl
+    Friend glEHandle0 As Long
     Friend giPieceCounter As Integer
     Friend giPieceIndexDeleted As Integer
     Friend giPrevPieceNum As Integer

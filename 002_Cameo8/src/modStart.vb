@@ -57,6 +57,27 @@ Module modStart
                 Case "frmSpecs"
                     frmSpecSetup.MdiParent = frmMain
                     frmSpecSetup.Show()
+                ' The sheets and vendors store their own name as the previous form (gsPrevFormLoadedFlag).
+                Case "frmSpecSheet"
+                    frmSpecSheet.MdiParent = frmMain
+                    frmSpecSheet.WindowState = FormWindowState.Maximized
+                    frmSpecSheet.Show()
+                Case "frmSewingSpecSheet"
+                    frmSewingSpecSheet.MdiParent = frmMain
+                    frmSewingSpecSheet.WindowState = FormWindowState.Maximized
+                    frmSewingSpecSheet.Show()
+                Case "frmCosting"
+                    frmCosting.MdiParent = frmMain
+                    frmCosting.WindowState = FormWindowState.Maximized
+                    frmCosting.Show()
+                Case "frmPatternSpecSheet"
+                    frmPatternSpecSheet.MdiParent = frmMain
+                    frmPatternSpecSheet.WindowState = FormWindowState.Maximized
+                    frmPatternSpecSheet.Show()
+                Case "frmVendors"
+                    frmVendors.MdiParent = frmMain
+                    frmVendors.WindowState = FormWindowState.Maximized
+                    frmVendors.Show()
 
 
             End Select

@@ -281,6 +281,7 @@ Module modStructures
         Dim FontName As String
         Dim TextHeight As Double
         Dim PrintText As Boolean
+        Dim TextColor As System.Drawing.Color
     End Structure
 
     Friend Structure NewPrintSettings

@@ -15,7 +15,7 @@ Partial Public Class frmPants
                 gsDrawBackCAD = CAD3
                 giGarmentType = 6
                 udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)
-                giComponentFlag = 1
+                giComponentFlag = 5
                 LoadMainStylesListBox(udtStyle.sGarmentType)
                 If gbLoadStyle = False Then
                     udtDefault.GarmentType = 6

@@ -15,7 +15,7 @@ Partial Public Class frmSkirts
                 gsDrawBackCAD = CAD3
                 giGarmentType = 8
                 udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)
-                giComponentFlag = 1
+                giComponentFlag = 5
                 LoadMainStylesListBox(udtStyle.sGarmentType)
                 If gbLoadStyle = False Then
                     udtDefault.GarmentType = 8

@@ -44,7 +44,7 @@ for form, (title, gt, loader) in FORMS.items():
            '                gsDrawBackCAD = CAD3',
            '                giGarmentType = %d' % gt,
            '                udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)',
-           '                giComponentFlag = 1',
+           '                giComponentFlag = %d' % (5 if gt in (6, 8) else 1),
            '                LoadMainStylesListBox(udtStyle.sGarmentType)',
            '                If gbLoadStyle = False Then',
            '                    udtDefault.GarmentType = %d' % gt,

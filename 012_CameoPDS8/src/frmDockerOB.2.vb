@@ -3,6 +3,7 @@ Partial Public Class frmDockerOB
 
     Public Sub New()
         InitializeComponent()
+        InitializeComponentFilters()
     End Sub
 
     'Form overrides dispose to clean up the component list.

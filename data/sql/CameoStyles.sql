@@ -409,7 +409,6 @@ CREATE TABLE [Styles] (
   [StyleName] nvarchar(255) COLLATE NOCASE,
   [StyleNum] nvarchar(255) COLLATE NOCASE,
   [StyleType] int,
-  [Tags] nvarchar(255) COLLATE NOCASE,
   [TagsDone] int,
   [TechDrawing] nvarchar(255) COLLATE NOCASE,
   [Upgraded] bit

@@ -32,8 +32,10 @@ Namespace Global.BriroRia.Tests
             Dim frm = My.MyProject.Forms.frmBlouses
             udtStyleText.UStyle = "Princess"
             GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
-            SetStyleOptions("Style")
             Assert.Equal(2, udtStyle.UStyle)
+            frm.CAD1.ClearDrawing()
+            SetStyleOptions("Style")
+            Assert.Equal("Princess", udtStyleText.UStyle)
             Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
         End Sub
 

@@ -12,7 +12,16 @@ Namespace Global.BriroRia.Tests
         Friend Sub Start()
             If bStarted Then Exit Sub
             bStarted = True
+            ' The install folder (the test runner may load a shadow copy of the program); the paths
+            ' modLIBGlobals builds from it when the module starts are set from it again.
             gsSystemPath = IO.Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
+            gsCollectionsStyles = gsSystemPath & "\Drawings\Collections\"
+            gsCollectionsHTML = gsSystemPath & "\Contents\HTML\collections.htm"
+            gsSummaryRTF = gsSystemPath & "\Contents\Summary\summary.docx"
+            gsDimensionsRTF = gsSystemPath & "\Contents\Summary\dimensions.docx"
+            gsDefaultsRTF = gsSystemPath & "\Contents\Summary\defaults.docx"
+            gsDesignerImagesPath = gsSystemPath & "\Drawings\Designer\"
+            gsMeasChartHTML = gsSystemPath & "\Contents\HTML\Chart.htm"
             With udtGlobal
                 .Program = "Cameo8"
                 .ProgramTitle = "Cameo v8 Children's Library"
@@ -31,9 +40,16 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
         End Sub
 
-        ''' <summary>Opens a garment screen as the welcome screen's buttons do (gsFormFlag, ShowForm).</summary>
+        ''' <summary>
+        ''' Opens a garment screen as the welcome screen's buttons do (gsFormFlag, ShowForm), after
+        ''' closing the garment screen an earlier test left open, so the screen loads afresh.
+        ''' </summary>
         Friend Sub OpenGarmentForm(ByVal sForm As String)
             Start()
+            For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                If f.Name <> "frmWelcome" Then f.Close()
+            Next
+            Application.DoEvents()
             gsFormFlag = sForm
             ShowForm()
             Application.DoEvents()

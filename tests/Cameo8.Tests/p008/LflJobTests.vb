@@ -6,57 +6,62 @@ Namespace Global.RalvaNor.Tests
     <Collection("p008")>
     Public Class LflJobTests
 
-        Public Sub New()
-            LflStart.Start()
-        End Sub
-
         ''' <summary>Job 1: the home screen's Women button opens the women's designer with its styles.</summary>
         <Fact>
         Public Sub HomeWomenButtonOpensWomensDesigner()
-            gsFormFlag = "frmWelcome"
-            ShowForm()
-            giGarmentType = gnBLOUSE
-            LflStart.Forms.frmWelcome.btnWomen.PerformClick()
-            Application.DoEvents()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmWelcome"
+                    ShowForm()
+                    giGarmentType = gnBLOUSE
+                    LflStart.Forms.frmWelcome.btnWomen.PerformClick()
+                    Application.DoEvents()
 
-            Assert.Equal("frmWDesigner", gsFormFlag)
-            Dim captions = LflStart.Forms.frmWDesigner.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().Select(Function(i) i.Caption).ToList()
-            Assert.Equal({"Basic", "Shirt", "Tunic"}, captions)
-            Assert.Equal("Basic", udtStyleText.UStyle)
+                    Assert.Equal("frmWDesigner", gsFormFlag)
+                    Dim captions = LflStart.Forms.frmWDesigner.galleryStyle.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().Select(Function(i) i.Caption).ToList()
+                    Assert.Equal({"Basic", "Shirt", "Tunic"}, captions)
+                    Assert.Equal("Basic", udtStyleText.UStyle)
+                End Sub)
         End Sub
 
         ''' <summary>Job 2: in evaluation mode the editor opens the demo skirt drawing.</summary>
         <Fact>
         Public Sub EditorOpensDemoSkirtInEvaluation()
-            gsFormFlag = "frmEditor"
-            ShowForm()
-            Application.DoEvents()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmEditor"
+                    ShowForm()
+                    Application.DoEvents()
 
-            Assert.False(gbRetailMode)
-            Assert.Equal("Demo_Skirt", gsDrawingName)
-            Assert.Equal(10, LflStart.EntityCount(LflStart.Forms.frmEditor.CAD1))
+                    Assert.False(gbRetailMode)
+                    Assert.Equal("Demo_Skirt", gsDrawingName)
+                    Assert.Equal(10, LflStart.EntityCount(LflStart.Forms.frmEditor.CAD1))
+                End Sub)
         End Sub
 
         ''' <summary>Job 3: erasing is undone from the undo file TrackUndo saved first.</summary>
         <Fact>
         Public Sub EraseIsUndone()
-            gsFormFlag = "frmEditor"
-            ShowForm()
-            Application.DoEvents()
-            giUndoLevel = 0
-            Dim iBefore As Integer = LflStart.EntityCount(gActiveCAD)
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmEditor"
+                    ShowForm()
+                    Application.DoEvents()
+                    giUndoLevel = 0
+                    Dim iBefore As Integer = LflStart.EntityCount(gActiveCAD)
 
-            gActiveCAD.SelectAll()
-            glCurrUserTool = 2070
-            TrackUndo()
-            gActiveCAD.PurgeErased()
-            Assert.Equal(1, giUndoLevel)
-            Assert.Equal(0, LflStart.EntityCount(gActiveCAD))
+                    gActiveCAD.SelectAll()
+                    glCurrUserTool = 2070
+                    TrackUndo()
+                    gActiveCAD.PurgeErased()
+                    Assert.Equal(1, giUndoLevel)
+                    Assert.Equal(0, LflStart.EntityCount(gActiveCAD))
 
-            glCurrUserTool = 2163
-            TrackUndo()
-            Assert.Equal(0, giUndoLevel)
-            Assert.Equal(iBefore, LflStart.EntityCount(gActiveCAD))
+                    glCurrUserTool = 2163
+                    TrackUndo()
+                    Assert.Equal(0, giUndoLevel)
+                    Assert.Equal(iBefore, LflStart.EntityCount(gActiveCAD))
+                End Sub)
         End Sub
 
         ''' <summary>
@@ -65,25 +70,28 @@ Namespace Global.RalvaNor.Tests
         ''' </summary>
         <Fact>
         Public Sub DockerRotateByUnitsTurnsSelection()
-            gsFormFlag = "frmEditor"
-            ShowForm()
-            Application.DoEvents()
-            gActiveCAD.ClearDrawing()
-            gActiveCAD.AddLine(0, 0, 10, 0)
-            gActiveCAD.SelectAll()
-            gdpP0.X = 0 : gdpP0.Y = 0
-            gdpP1.X = 10 : gdpP1.Y = 0
-            udtGlobal.dUnits = 1
-            LflStart.Forms.frmDocker.txtRU.Text = "1"
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmEditor"
+                    ShowForm()
+                    Application.DoEvents()
+                    gActiveCAD.ClearDrawing()
+                    gActiveCAD.AddLine(0, 0, 10, 0)
+                    gActiveCAD.SelectAll()
+                    gdpP0.X = 0 : gdpP0.Y = 0
+                    gdpP1.X = 10 : gdpP1.Y = 0
+                    udtGlobal.dUnits = 1
+                    LflStart.Forms.frmDocker.txtRU.Text = "1"
 
-            RotateByUnitsEvent(EnumRotateDirection.CounterClockwise)
+                    RotateByUnitsEvent(EnumRotateDirection.CounterClockwise)
 
-            Dim lHandle As Long
-            Dim dX, dY As Double
-            gActiveCAD.First(lHandle)
-            gActiveCAD.GetPoint(lHandle, 1, dX, dY)
-            Assert.Equal(10 * Math.Cos(0.1), dX, 6)
-            Assert.Equal(10 * Math.Sin(0.1), dY, 6)
+                    Dim lHandle As Long
+                    Dim dX, dY As Double
+                    gActiveCAD.First(lHandle)
+                    gActiveCAD.GetPoint(lHandle, 1, dX, dY)
+                    Assert.Equal(10 * Math.Cos(0.1), dX, 6)
+                    Assert.Equal(10 * Math.Sin(0.1), dY, 6)
+                End Sub)
         End Sub
 
         ''' <summary>
@@ -92,42 +100,51 @@ Namespace Global.RalvaNor.Tests
         ''' </summary>
         <Fact>
         Public Sub DesignerNextShowsFirstStepAndKeepsChoice()
-            giGarmentType = gnBLOUSE
-            gsFormFlag = "frmWDesigner"
-            ShowForm()
-            Application.DoEvents()
-            Dim frm As frmDesigner = LflStart.Forms.frmWDesigner
-            frm.ShowGarment()
+            LflStart.Ui(
+                Sub()
+                    giGarmentType = gnBLOUSE
+                    gsFormFlag = "frmWDesigner"
+                    ShowForm()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmWDesigner
+                    frm.ShowGarment()
 
-            frm.btnNext.PerformClick()
+                    frm.btnNext.PerformClick()
 
-            Assert.Equal("Front Neckline", gsCurrentNav)
-            Dim items = frm.galleryOptions1.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().ToList()
-            Assert.Equal({"Jewel", "Vee", "Scoop", "Square"}, items.Select(Function(i) i.Caption).ToList())
-            frm.ApplyOption(gsCurrentNav, items(1))
-            Assert.Equal(2, udtStyle.FNeckline)
+                    Assert.Equal("Front Neckline", gsCurrentNav)
+                    Dim items = frm.galleryOptions1.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().ToList()
+                    Assert.Equal({"Jewel", "Vee", "Scoop", "Square"}, items.Select(Function(i) i.Caption).ToList())
+                    frm.ApplyOption(gsCurrentNav, items(1))
+                    Assert.Equal(2, udtStyle.FNeckline)
+                End Sub)
         End Sub
 
         ''' <summary>Job 6: the text settings are saved to and read back from TDRSettings.</summary>
         <Fact>
         Public Sub TextSettingsSavedAndLoaded()
-            Dim dOld As Double = udtText.TextHeight
-            udtText.TextHeight = 0.25
-            UpdateTDRSettings()
-            udtText.TextHeight = 0
-            LoadTDRSettings()
-            Assert.Equal(0.25, udtText.TextHeight, 6)
-            udtText.TextHeight = dOld
-            UpdateTDRSettings()
+            LflStart.Ui(
+                Sub()
+                    Dim dOld As Double = udtText.TextHeight
+                    udtText.TextHeight = 0.25
+                    UpdateTDRSettings()
+                    udtText.TextHeight = 0
+                    LoadTDRSettings()
+                    Assert.Equal(0.25, udtText.TextHeight, 6)
+                    udtText.TextHeight = dOld
+                    UpdateTDRSettings()
+                End Sub)
         End Sub
 
         ''' <summary>Job 7: a style-settings help page is built as HTML.</summary>
         <Fact>
         Public Sub SettingsHelpPageIsBuilt()
-            gsSettingsHelpHTML = IO.Path.Combine(IO.Path.GetTempPath(), "p008_settings_help.html")
-            GenerateSettingsHTML("Back Vent Height")
-            Dim sPage As String = IO.File.ReadAllText(gsSettingsHelpHTML)
-            Assert.Contains("Back vent height specifies the height of the jacket back vent.", sPage)
+            LflStart.Ui(
+                Sub()
+                    gsSettingsHelpHTML = IO.Path.Combine(IO.Path.GetTempPath(), "p008_settings_help.html")
+                    GenerateSettingsHTML("Back Vent Height")
+                    Dim sPage As String = IO.File.ReadAllText(gsSettingsHelpHTML)
+                    Assert.Contains("Back vent height specifies the height of the jacket back vent.", sPage)
+                End Sub)
         End Sub
 
     End Class

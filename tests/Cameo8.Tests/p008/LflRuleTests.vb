@@ -46,21 +46,24 @@ Namespace Global.RalvaNor.Tests
         ''' <summary>frmOpenCAD's column sort: numbers as numbers, then the other way on a second click.</summary>
         <Fact>
         Public Sub FileListSortsNumbersThenInverts()
-            Dim lvw As New ListView
-            For Each s As String In {"10", "9", "100"}
-                lvw.Items.Add(New ListViewItem({"x", s}))
-            Next
-            Dim sorter As New ListViewItemSorterClass
-            sorter.Column = 1
-            sorter.ColumnType = sorter.DetectColumnType(lvw, 1)
-            Assert.Equal(ListViewItemSorterClass.SortColumnType.Number, sorter.ColumnType)
-            Dim items As ListViewItem() = lvw.Items.Cast(Of ListViewItem)().ToArray()
-            sorter.InvertSortOrder()
-            Array.Sort(items, sorter)
-            Assert.Equal({"9", "10", "100"}, items.Select(Function(i) i.SubItems(1).Text).ToArray())
-            sorter.InvertSortOrder()
-            Array.Sort(items, sorter)
-            Assert.Equal({"100", "10", "9"}, items.Select(Function(i) i.SubItems(1).Text).ToArray())
+            LflStart.Ui(
+                Sub()
+                    Dim lvw As New ListView
+                    For Each s As String In {"10", "9", "100"}
+                        lvw.Items.Add(New ListViewItem({"x", s}))
+                    Next
+                    Dim sorter As New ListViewItemSorterClass
+                    sorter.Column = 1
+                    sorter.ColumnType = sorter.DetectColumnType(lvw, 1)
+                    Assert.Equal(ListViewItemSorterClass.SortColumnType.Number, sorter.ColumnType)
+                    Dim items As ListViewItem() = lvw.Items.Cast(Of ListViewItem)().ToArray()
+                    sorter.InvertSortOrder()
+                    Array.Sort(items, sorter)
+                    Assert.Equal({"9", "10", "100"}, items.Select(Function(i) i.SubItems(1).Text).ToArray())
+                    sorter.InvertSortOrder()
+                    Array.Sort(items, sorter)
+                    Assert.Equal({"100", "10", "9"}, items.Select(Function(i) i.SubItems(1).Text).ToArray())
+                End Sub)
         End Sub
 
         ''' <summary>The docker frame each editor tool opens: the tool's engine command id.</summary>

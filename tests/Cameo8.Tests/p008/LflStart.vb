@@ -8,8 +8,42 @@ Namespace Global.RalvaNor.Tests
     ''' </summary>
     Friend Module LflStart
         Private bStarted As Boolean
+        Private uiControl As Control
 
-        Friend Sub Start()
+        ''' <summary>
+        ''' Runs work on the one thread that owns the program's forms (Windows Forms under Mono must
+        ''' not touch its windows from the test runner's changing threads), starting the program
+        ''' there first; an exception in work is thrown here.
+        ''' </summary>
+        Friend Sub Ui(work As Action)
+            If uiControl Is Nothing Then
+                Dim ready As New Threading.ManualResetEvent(False)
+                Dim t As New Threading.Thread(
+                    Sub()
+                        uiControl = New Control()
+                        Dim h As IntPtr = uiControl.Handle
+                        ready.Set()
+                        Application.Run()
+                    End Sub)
+                t.SetApartmentState(Threading.ApartmentState.STA)
+                t.IsBackground = True
+                t.Start()
+                ready.WaitOne()
+            End If
+            Dim err As Exception = Nothing
+            uiControl.Invoke(New MethodInvoker(
+                Sub()
+                    Try
+                        Start()
+                        work()
+                    Catch ex As Exception
+                        err = ex
+                    End Try
+                End Sub))
+            If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+        End Sub
+
+        Private Sub Start()
             If bStarted Then Exit Sub
             bStarted = True
             ' The test runner may shadow-copy the assembly: its CodeBase names the install folder.

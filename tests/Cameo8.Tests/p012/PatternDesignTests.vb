@@ -38,6 +38,54 @@ Public Class PatternDesignTests
         CameoPDS8.My.MyProject.Forms.frmWelcome.Close()
     End Sub
 
+    ' Runs a command whose reply box is modal: a timer reads the box's text and presses its first
+    ' visible button. Returns the text shown ("" when no box came up).
+    Private Shared Function RunAnsweringDialog(ByVal command As Action) As String
+        Dim sShown As String = String.Empty
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim dlg = System.Windows.Forms.Application.OpenForms.OfType(Of CameoPDS8.frmDialog)().FirstOrDefault(Function(f) f.Visible)
+                                 If dlg Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 sShown = dlg.lblInfo.Text
+                                 Dim btn = {dlg.btn0, dlg.btn1, dlg.btn2, dlg.btn3}.First(Function(b) b.Visible)
+                                 btn.PerformClick()
+                             End Sub
+        tmr.Start()
+        command()
+        tmr.Stop()
+        Return sShown
+    End Function
+
+    ' Start: in evaluation mode save, cut, print and reprint are refused with a message
+    <Theory>
+    <InlineData(2088)>
+    <InlineData(2091)>
+    <InlineData(2087)>
+    <InlineData(1068)>
+    Public Sub EvaluationRefusesFileCommands(ByVal lTool As Integer)
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 1, 1)
+        CameoPDS8.modGlobals.gbRetailMode = False
+        CameoPDS8.modControlArrays.lblCmd = New System.Windows.Forms.Label()
+        CameoPDS8.modGlobals.glCurrUserTool = lTool
+        Dim sShown As String = RunAnsweringDialog(Sub() CameoPDS8.modCommands.ProcessCommands())
+        Assert.Contains("evaluation mode", sShown)
+        Assert.False(CameoPDS8.My.MyProject.Forms.frmReprint.Visible)
+    End Sub
+
+    ' Job 4: a library program's OpenPDS request opens the drafting screen instead of the home screen
+    <Fact>
+    Public Sub OpenPDSStartsInDraftingScreen()
+        CameoPDS8.modStructures.udtGlobal.OpenPDS = True
+        CameoPDS8.modStructures.udtGlobal.OpenStyleName = "MTF100"
+        CameoPDS8.modLicense.StartProgram()
+        Assert.False(CameoPDS8.modGlobals.gbRetailMode)
+        Assert.Same(CameoPDS8.My.MyProject.Forms.frmMain, CameoPDS8.My.MyProject.Forms.frmPatterns.MdiParent)
+        CameoPDS8.modStructures.udtGlobal.OpenPDS = False
+        CameoPDS8.My.MyProject.Forms.frmPatterns.Hide()
+    End Sub
+
     ' Job 3: the evaluation sample shipped in Examples is a pattern the engine opens
     <Fact>
     Public Sub DemoPatternOpens()
@@ -63,6 +111,28 @@ Public Class PatternDesignTests
         ' a chord of 10 on a radius of 10 is a turn of 60 degrees
         Assert.Equal(10.0, Math.Sqrt((x - 10) ^ 2 + y ^ 2), 6)
         Assert.Equal(10.0, Math.Sqrt(x ^ 2 + y ^ 2), 6)
+    End Sub
+
+    ' Job 2 (filters): the type filter selects only the objects on the checked type's layer
+    <Fact>
+    Public Sub TypeFilterSelectsCheckedLayerOnly()
+        Dim cad = NewCAD()
+        cad.SetLayer(-1, 1) : cad.AddLine(0, 0, 5, 0)
+        cad.SetLayer(-1, 14) : cad.AddLine(0, 1, 5, 1)
+        ' the Type Filter tool opens the tool panel on its frame
+        CameoPDS8.modGlobals.glCurrUserTool = 4000
+        CameoPDS8.CADMouseEvents.ShowDocker()
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmDockerOB
+        Assert.True(frm.fraTF.Visible)
+        frm.btnTFReset.PerformClick()
+        frm.chkTF1.Checked = True
+        Assert.Equal(14, CInt(frm.chkTF1.Tag))
+        frm.btnTFApply.PerformClick()
+        Dim lHandle As Long
+        Assert.True(cad.FirstSelected(lHandle))
+        Assert.Equal(14L, cad.GetLayer(lHandle))
+        Assert.False(cad.NextSelected(lHandle))
+        frm.Hide()
     End Sub
 
     ' Job 2: the rotation angle for a slash amount, and no turn without a radius
@@ -121,6 +191,20 @@ Public Class PatternDesignTests
         CameoPDS8.modStructures.udtShow.ShowSeason = "All"
         CameoPDS8.modPDSRecords.LoadPatternViewerGradedListbox()
         Assert.Equal(0, CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles.Nodes.Count)
+    End Sub
+
+    ' Job 6: the calculator adds what its keys enter (12.5 + 3 = 15.5)
+    <Fact>
+    Public Sub CalculatorAddsKeyedNumbers()
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmCalc
+        frm.Show()
+        frm.btnClear.PerformClick()
+        frm.btn1.PerformClick() : frm.btn2.PerformClick() : frm.btnPeriod.PerformClick() : frm.btn5.PerformClick()
+        frm.btnPlus.PerformClick()
+        frm.btn3.PerformClick()
+        frm.btnEquals.PerformClick()
+        Assert.Equal(15.5, CDbl(frm.lblDisplay.Text))
+        frm.Hide()
     End Sub
 
     ' Job 3 (recent files, 005's frmOpen): a folder path splits into its nodes
