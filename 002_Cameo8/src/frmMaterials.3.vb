@@ -11,7 +11,7 @@ Imports DevExpress.XtraGrid
 Partial Public Class frmMaterials
     Inherits XtraForm
 
-    Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.ItemClick
+    Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.ItemClick, btnBack.Click
         sMsg = "This command CANNOT be undone.  Clear the materials sheet?"
         iResponse = CustomBox(sMsg, 2)
 

@@ -154,7 +154,7 @@ Public Class frmModules
         LockMoveProgram()
     End Sub
 
-    Private Sub btnUnlock(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnlockOnline.Click
+    Private Sub btnUnlock(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUnlockOnline.Click, btnUnlockPhone.Click
 
         ' Dispatch is by the button's Tag: "1" activates online and "2" by phone code. CInt
         ' requires any button routed here to carry a numeric Tag.

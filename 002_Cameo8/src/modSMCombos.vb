@@ -201,8 +201,8 @@ Module modSMCombos
             End If
 
             If udtClient.Photo <> "" Then
-                Dim sReportPath As String = "", sImagePath As String = ""
-                GetReportsFilePath("Client", sReportPath, sImagePath)
+                ' The client form keeps the photos in Charts\Photos
+                Dim sImagePath As String = gsSystemPath & "\Charts\Photos\"
                 If File.Exists(sImagePath & udtClient.Photo) Then
                     AppendLineFeedText(1)
                     PlaceImageWithCaptionBelowNoTable475(sImagePath & udtClient.Photo, udtClient.FirstName & " " & udtClient.LastName)

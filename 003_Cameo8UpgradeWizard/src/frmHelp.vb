@@ -12,7 +12,7 @@ Public Class frmHelp
 
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
 
-            GenerateIndexHelpHTML()
+            GenerateIndexHelpHTML("", "")
 
             ' Without the help file the browser shows a blank page instead.
             If IO.File.Exists(sHTMLName) Then

@@ -1036,6 +1036,9 @@ Module modStructures
         Dim Program As String           ' Cameo, Autoseam, Acuplot
         Dim SkinName As String          ' MacOS, Office2016Colorful, Office2016Dark
         Dim ProgramTitle As String
+        Dim ProgramShortName As String  ' short title in the dialogs' captions
+        Dim LastUpdate As String        ' shown in the error log header
+        Dim CameoModule As Integer      ' help module number (modLFLConstants)
         ''' <summary>
         ''' The four unit fields below are set independently, and nothing here keeps iUnits, dUnits,
         ''' sUnits and sUnitsAbr consistent with one another.

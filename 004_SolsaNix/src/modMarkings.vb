@@ -738,7 +738,7 @@ Module modMarkings
     ''' Adds seam allowances to the pieces on lLayerNum that are drawn in lLayerColor. Mitre is
     ''' passed through to the CAD call.
     ''' </summary>
-    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, ByVal Mitre As Boolean)
+    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, Optional ByVal Mitre As Boolean = True)
 
         Try
             ' The allowances go on the piece's own layer, in colSeams.

@@ -38,7 +38,6 @@ Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraNavBar
 Imports DevExpress.XtraPrinting
-Imports DevExpress.XtraRichEdit
 
 
 Imports System.Runtime

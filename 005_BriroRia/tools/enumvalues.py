@@ -30,5 +30,10 @@ for m in re.finditer(r'\b(\w+)\((\w+)\.(\w+)\)', alltext):
     if n is not None: vals.setdefault(en, {}).setdefault(mem, n)
     onebased.setdefault(en, True)
     if s['#min'] == 0: onebased[en] = False
-json.dump({'values': vals, 'onebased': [e for e, b in onebased.items() if b]}, open(os.path.join(here, 'enumvalues.json'), 'w'), indent=1)
+capslots = {}
+for arr, s2 in slots.items():
+    for k, v in s2.items():
+        if k != '#min': capslots.setdefault(k, set()).add(v)
+json.dump({'values': vals, 'onebased': [e for e, b in onebased.items() if b],
+           'captions': {k: sorted(v)[0] for k, v in capslots.items() if len(v) == 1}}, open(os.path.join(here, 'enumvalues.json'), 'w'), indent=1)
 print(len(vals), sum(len(v) for v in vals.values()), len([1 for b in onebased.values() if b]))

@@ -6,6 +6,7 @@ modLayerConstants.2.vb (the layer numbers and colours 006's modLayerConstants la
 units 0 = inches / 1 = cm, engine kinds); otherwise members numbered in order of first use."""
 import json, re, os, sys
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
+EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
 d = json.load(open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ''))
 RES = set('Long Short Integer String Double Single Date Object Boolean Byte Char Decimal End Next Set Get Let Loop Step Stop Error Erase Resume Return Select Case Else Each In Is Not Or And Xor Mod New Nothing Option Optional Property Module Class Enum Structure Sub Function Call Const Dim Do Exit For Friend Global GoTo Handles If Implements Imports Inherits Interface Lib Like Me Namespace Of On Operator Overloads Partial Private Protected Public ReadOnly ReDim REM Shadows Shared Static Then Throw To True False Try TypeOf Until Variant Wend When While With WithEvents Alias As ByRef ByVal Catch Declare Default Delegate Finally Using Event'.split())
 RESL = {r.lower() for r in RES}
@@ -50,6 +51,8 @@ def const_line(n, counter):
         if lv is None: counter[0] += 1; lv = 300 + counter[0]
     if lv is not None: return '    Friend Const %s As Integer = %d' % (n, lv)
     if n.startswith('NO_') or n.startswith('no_'): return '    Friend Const %s As Integer = 0' % n
+    c = EV['captions'].get(re.sub(r'[^a-z0-9]', '', n.lower()))
+    if c is not None: return '    Friend Const %s As Integer = %d' % (n, c)
     counter[1] += 1
     return '    Friend Const %s As Integer = %d' % (n, counter[1])
 out = ['\' Enums and constants the 005 code uses and no part declares (values worked out from their use:',
@@ -73,17 +76,16 @@ def add_lay(n):
 # 3 dresses, 4 jackets, 5 jumpsuits, 6 pants, 8 skirts, 9 accessories, 12 swimwear, 13 infants, 14 toddlers)
 GT = {'slopers': 1, 'sloper': 1, 'blouses': 2, 'blouse': 2, 'tops': 2, 'dresses': 3, 'dress': 3, 'jackets': 4, 'jacket': 4,
       'jumpsuits': 5, 'jumpsuit': 5, 'pmcjumpsuits': 5, 'pants': 6, 'pant': 6, 'skirts': 8, 'skirt': 8, 'classicskirts': 8,
-      'accessories': 9, 'accessory': 9, 'swimwear': 12, 'pmcswimwear': 12, 'swimsuits': 12, 'infants': 13, 'toddlers': 14, 'toddler': 14}
+      'accessories': 9, 'accessory': 9, 'sheaths': 7, 'swimwear': 12, 'pmcswimwear': 12, 'swimsuits': 12, 'infants': 13, 'toddlers': 14, 'toddler': 14}
 # module numbers as udtGlobal.CameoModule holds them (GetDataSources: 4 VELROVEX, 5 CYVERA, 6 VELSANIA,
 # 7 BLB, 8 FENTEVEX, 11 FG) and body types as udtGlobal.BodyType (1 women, 2 children, 3 men)
-ENUMFIX = {'eUnits': {'ecount': 1, 'etime': 3}, 'enumMsgBoxStyle': {'onebutton': 1, 'twobutton': 2, 'threebutton': 3}, 'DialogTypeNum': {'open': 0, 'save': 1},
+ENUMFIX = {'eUnits': {'ecount': 1, 'etime': 3}, 'enumGarmentType': {'nogarmenttype': 0}, 'eGarmentType': {'basicblock': 20, 'hipblock1': 21, 'hipblock2': 22, 'top': 23, 'trumpetskirt': 24}, 'enumMsgBoxStyle': {'onebutton': 1, 'twobutton': 2, 'threebutton': 3}, 'DialogTypeNum': {'open': 0, 'save': 1},
            'enuModule': {'camoet': 6, 'cameot': 6, 'cameoepantst': 8, 'cameos': 5, 'cameob': 4},
            'CameoModules': {'cameofit': 11, 'brirori a': 6, 'briroria': 6, 'cameo': 1, 'velsania': 6, 'cameow': 4},
            'enuBodyType': {'women': 1, 'children': 2, 'men': 3},
            'enumPatternBodyType': {'women': 1, 'children': 2, 'men': 3},
            'enumGarmentSex': {'enuwomens': 1, 'enuchildrens': 2, 'enumens': 3}}
 GTENUMS = {'SectionID', 'enumGarmentType', 'GarmentTypeEnum', 'eGarmentType'}
-EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
 mods = []
 for root, mem in d['roots'].items():
     if root in skipnames: continue
@@ -92,7 +94,10 @@ for root, mem in d['roots'].items():
         continue
     if root.startswith('#'):
         mods.append('Module %s' % root[1:])
-        for n in mem: mods.append(const_line(n, counter))
+        for n in mem:
+            c = EV['captions'].get(re.sub(r'[^a-z0-9]', '', n.lower()))
+            if c is not None and n not in fixed: mods.append('    Friend Const %s As Integer = %d' % (n, c))
+            else: mods.append(const_line(n, counter))
         mods.append('End Module'); continue
     if any(mem.values()):   # module holding enums
         mods.append('Module %s' % root)

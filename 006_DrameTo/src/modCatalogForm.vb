@@ -371,7 +371,7 @@ Module modCatalogForm
                 Case True
                     udtGlobal.OpenStyleName = udtStyle.StyleName
 
-                    If CheckIfRunning("Cameo8PDS") Then
+                    If CheckIfRunning("CameoPDS8") Then
                         sMsg = "The Cameo Pattern Design module is already open.  Close the Pattern Design before trying to open this file."
                         CustomBox(sMsg, 1)
                         Exit Sub
@@ -384,8 +384,8 @@ Module modCatalogForm
             UpdateConfigSettings()
 
             ' If the executable is missing, nothing is launched and no message is shown.
-            If IO.File.Exists(gsSystemPath & "\Cameo8PDS.exe") Then
-                Process.Start(gsSystemPath & "\Cameo8PDS.exe")
+            If IO.File.Exists(gsSystemPath & "\CameoPDS8.exe") Then
+                Process.Start(gsSystemPath & "\CameoPDS8.exe")
             End If
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -42,7 +42,7 @@ Module modDraw
 				gsDrawBackCAD = frmWSlopers.CAD3
 				' The women's window sets the flag "frmSlopers", not "frmWSlopers", so checks
 				' against this flag must use that name.
-				gsFormFlag = "frmSlopers"
+				gsFormFlag = "frmWSlopers"
 				giGarmentType = 1
                 frmWSlopers.MdiParent = frmMain
 				frmWSlopers.Show()

@@ -152,7 +152,7 @@ Module modFGSummaries
                         ' section follows.
                         modMeasuresOptionalDB.LoadOptionalMeasurementChart()
 
-                        If udtGlobal.OptionalDataFlag = True And modMeasuresOptional.CheckForOptionalData = True Then
+                        If udtGlobal.OptionalDataFlag = True And modOptionalData.CheckForOptionalData = True Then
                             'Optional Data
                             If udtGuideText.IncludeSectionDividers Then
                                 modWordProcessor.InsertSectionDivider(4, 25)

@@ -30,7 +30,7 @@ Module modFitDefaultSettings
         udtDefault.BCrotchWidth = 0
 
         Select Case giGarmentType
-            Case eGarmentType.eJacket
+            Case eFGGarmentType.eJacket
                 udtDefault.FNeckDepth = 1
                 udtDefault.BNeckDepth = 1
                 udtDefault.NeckWidth = 1
@@ -41,17 +41,17 @@ Module modFitDefaultSettings
         End Select
         ' Garment types not listed here keep whatever ease values udtDefault already holds.
         Select Case giGarmentType
-            Case eGarmentType.eTrouser, eGarmentType.eSkirt, eGarmentType.eShorts, eGarmentType.eJacket
+            Case eFGGarmentType.eTrouser, eFGGarmentType.eSkirt, eFGGarmentType.eShorts, eFGGarmentType.eJacket
                 udtDefault.ChestEase = 2.5
                 udtDefault.WaistEase = 2.5
                 udtDefault.HipEase = 2.5
                 udtDefault.CrotchEase = 0.5
-            Case eGarmentType.eCulotte, eGarmentType.eOvercoat, eGarmentType.eCoat
+            Case eFGGarmentType.eCulotte, eFGGarmentType.eOvercoat, eFGGarmentType.eCoat
                 udtDefault.ChestEase = 2.5
                 udtDefault.WaistEase = 0.75
                 udtDefault.HipEase = 2.5
                 udtDefault.CrotchEase = 0.5
-            Case eGarmentType.eOverallsCoverall, eGarmentType.eJumpsuit
+            Case eFGGarmentType.eOverallsCoverall, eFGGarmentType.eJumpsuit
                 udtDefault.ChestEase = 2.5
                 udtDefault.WaistEase = 0.75
                 udtDefault.HipEase = 2.5
@@ -104,7 +104,7 @@ Module modFitDefaultSettings
         ' This must follow the HipDepth assignment: a HipDepth of 8 gives 4 for overalls and 7
         ' otherwise.
         Select Case giGarmentType
-            Case eGarmentType.eOverallsCoverall
+            Case eFGGarmentType.eOverallsCoverall
                 udtSetting.LYokeDepth = udtDefault.HipDepth / 2
             Case Else
                 udtSetting.LYokeDepth = udtDefault.HipDepth - 1

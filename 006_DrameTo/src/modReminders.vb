@@ -24,19 +24,19 @@ Module modReminders
 
             Select Case udtReminders.Reminder
 
-                Case DrameTo.REMINDERS.SEAMALLOWANCE
+                Case eReminders.SEAMALLOWANCE
                     szMsg = "Seam allowances are set to zero.  Do you want to print this style?"
 
-                Case DrameTo.REMINDERS.PRINTMARKS
+                Case eReminders.PRINTMARKS
                     szMsg = "Printing registration marks and page numbering are turned off.  Would you like to turn them on before printing?"
 
-                Case DrameTo.REMINDERS.OPTIONAL
+                Case eReminders.OPTIONAL
                     szMsg = "Remember to take the optional measurements and data."
 
-                Case DrameTo.REMINDERS.UPDATE
+                Case eReminders.UPDATE
                     szMsg = "There is an update available for this program."
 
-                Case DrameTo.REMINDERS.PRINT_TO_PDF
+                Case eReminders.PRINT_TO_PDF
                     szMsg = "You asked to be reminded to select your PDF driver for printing."
             End Select
         End If

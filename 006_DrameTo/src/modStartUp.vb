@@ -53,7 +53,7 @@ Module modStartUp
             Case eBodyType.Child
                 GetFormNameForCreateStyle = "frmCSlopers"
             Case eBodyType.Men
-                GetFormNameForCreateStyle = "frmSMlopers"
+                GetFormNameForCreateStyle = "frmMSlopers"
             Case Else
                 GetFormNameForCreateStyle = "frmWSlopers"
         End Select
@@ -70,7 +70,7 @@ Module modStartUp
     Friend Function GetGarmentTypeName(ByVal iGarmentType As Integer) As String
 
         Select Case iGarmentType
-            Case eGarmentType.FitGarment
+            Case eFGGarmentType.FitGarment
                 GetGarmentTypeName = "FitGarments"
             Case Else
                 GetGarmentTypeName = "FitGarments"
@@ -84,9 +84,9 @@ Module modStartUp
 
         Select Case sGarmentType
             Case "Fit Garments"
-                GetGarmentTypeFromName = eGarmentType.FitGarment
+                GetGarmentTypeFromName = eFGGarmentType.FitGarment
             Case Else
-                GetGarmentTypeFromName = eGarmentType.Undefined
+                GetGarmentTypeFromName = eFGGarmentType.Undefined
         End Select
 
     End Function
@@ -95,7 +95,7 @@ Module modStartUp
 
         ' The last saved garment type is restored only when none is set and the app was opened
         ' with a style.
-        If giGarmentType = eGarmentType.Undefined And gbOpenWithStyle = True Then
+        If giGarmentType = eFGGarmentType.Undefined And gbOpenWithStyle = True Then
             giGarmentType = udtGlobal.LastSavedGarmentType
         End If
         ' The flag must be set before ShowForm, which picks the screen from it. A body type
@@ -194,7 +194,7 @@ Module modStartUp
                     gsFormFlag = "frmWSlopers"
                     ' Showing any sloper screen forces the garment type to FitGarment, replacing a
                     ' value restored in OpenPatterns.
-                    giGarmentType = eGarmentType.FitGarment
+                    giGarmentType = eFGGarmentType.FitGarment
 
                     frmWSlopers.MdiParent = frmMain
                     frmWSlopers.WindowState = FormWindowState.Maximized
@@ -206,7 +206,7 @@ Module modStartUp
                     gsDrawFrontCAD = frmMSlopers.CAD2
                     gsDrawBackCAD = frmMSlopers.CAD3
                     gsFormFlag = "frmMSlopers"
-                    giGarmentType = eGarmentType.FitGarment
+                    giGarmentType = eFGGarmentType.FitGarment
 
                     frmMSlopers.MdiParent = frmMain
                     frmMSlopers.WindowState = FormWindowState.Maximized
@@ -218,7 +218,7 @@ Module modStartUp
                     gsDrawFrontCAD = frmCSlopers.CAD2
                     gsDrawBackCAD = frmCSlopers.CAD3
                     gsFormFlag = "frmCSlopers"
-                    giGarmentType = eGarmentType.FitGarment
+                    giGarmentType = eFGGarmentType.FitGarment
 
                     frmCSlopers.MdiParent = frmMain
                     frmCSlopers.WindowState = FormWindowState.Maximized
@@ -386,7 +386,7 @@ Module modStartUp
         End Select
 
         Select Case iGarmentType
-            Case eGarmentType.FitGarment
+            Case eFGGarmentType.FitGarment
                 GetFilePathForSummaries = gsSystemPath & "\Styles\Summaries\" & sPrefix & "\FitGarments"
             Case Else
 

@@ -193,7 +193,7 @@ Module modKnitTops
 
         gActiveCAD.SetLayer(-1, 108)
         gActiveCAD.SetColor(-1, colLFront)
-        Call GetExtensions(FExtension)
+        Call GetExtensions(FExtension, 0)
         Call GetChest(FChest, BChest)
         Call GetHip(FHip, BHip)
         CfTopPt.X = 0

@@ -298,7 +298,7 @@ Module modNecklineNavigation
                     'Turtleneck-dress
                 Case 19
                     EnableBackDarts(False)
-                    EnableBackClosures(False)
+                    modClosureNavigation.EnableBackClosures(False)
                     'changes made to accomodate CowlNeck
                     ResetBackDartOption()
                     ' Back 19 does not keep front 20 or 33, so those fronts are reset.
@@ -316,11 +316,11 @@ Module modNecklineNavigation
                 Case 20, 21, 23, 24, 28, 30
                     ' For these back necklines the closures are disabled and always reset,
                     ' whatever the current choice.
-                    EnableBackClosures(False)
+                    modClosureNavigation.EnableBackClosures(False)
                     ResetBackClosureOption()
                     'Veronica Neck 
                 Case 7, 14, 22, 25, 26, 27, 29, 31, 32, 33, 35, 37, 41, 42, 44, 45
-                    EnableBackClosures(True)
+                    modClosureNavigation.EnableBackClosures(True)
                     BClosureBtns(4).Enabled = False
                     BClosureBtns(2).Enabled = False
                     Select Case udtStyle.BClosure

@@ -369,7 +369,7 @@ Module modSetComponentOptions
 
                     'set front lower closures
                     Call EnableFrontClosures(True)
-                    Call EnableBackClosures(True)
+                    Call modClosureNavigation.EnableBackClosures(True)
 
                     Select Case udtStyle.HemShape
                         Case HEM_SHAPE_STRAIGHT
@@ -466,7 +466,7 @@ Module modSetComponentOptions
                             Call EnableCbExtension(False)
 
                             'make sure no back closures enabled
-                            Call EnableBackClosures(False)
+                            Call modClosureNavigation.EnableBackClosures(False)
 
                             Call EnableLengthOptions(True)
 
@@ -890,7 +890,7 @@ Module modSetComponentOptions
             Case "Graduated", "Handkerchief"
                 'no back closure, center back to seam line
 
-                Call EnableBackClosures(False)
+                Call modClosureNavigation.EnableBackClosures(False)
 
                 Call EnableHemTreatment(False)
                 chkBeltBack.Enabled = True

@@ -155,7 +155,7 @@ Friend Class frmDesigner
             da.SelectCommand.Parameters.AddWithValue("@Tag", iTag)
             da.Fill(dt)
             If dt.Rows.Count = 0 Then Exit Sub
-            Dim oCount As Object = udtCount
+            Dim oCount As ValueType = udtCount
             For Each fld As FieldInfo In GetType(NewStyleCount).GetFields()
                 If fld.FieldType Is GetType(Boolean) AndAlso dt.Columns.Contains(fld.Name) Then
                     If Not IsDBNull(dt.Rows(0).Item(fld.Name)) Then fld.SetValue(oCount, CBool(dt.Rows(0).Item(fld.Name)))
@@ -259,12 +259,12 @@ Friend Class frmDesigner
     ''' </summary>
     Friend Sub ApplyOption(sNav As String, item As GalleryItem)
         Dim sColumn As String = StyleField(StepColumn(sNav))
-        Dim oStyle As Object = udtStyle
+        Dim oStyle As ValueType = udtStyle
         Dim fld As FieldInfo = GetType(NewStyle).GetField(sColumn)
         If fld IsNot Nothing AndAlso fld.FieldType Is GetType(Integer) Then fld.SetValue(oStyle, CInt(item.Tag))
         If fld IsNot Nothing AndAlso fld.FieldType Is GetType(Boolean) Then fld.SetValue(oStyle, CInt(item.Tag) <> 0)
         udtStyle = CType(oStyle, NewStyle)
-        Dim oText As Object = udtStyleText
+        Dim oText As ValueType = udtStyleText
         Dim fldText As FieldInfo = GetType(NewStyleText).GetField(sColumn)
         If fldText IsNot Nothing AndAlso fldText.FieldType Is GetType(String) Then fldText.SetValue(oText, item.Caption)
         udtStyleText = CType(oText, NewStyleText)
@@ -272,14 +272,7 @@ Friend Class frmDesigner
 
     ''' <summary>Front and back drawings of the current choices (modShowAllPatterns).</summary>
     Friend Sub DrawStyle()
-        Select Case DesignerBodyType
-            Case BodyTypes.Men
-                CYVERALoadDrawingSymbolFiles()
-            Case BodyTypes.Child
-                VELSANIALoadDrawingSymbolFiles()
-            Case Else
-                VELROVEXLoadDrawingSymbolFiles()
-        End Select
+        DrawDesignedStyle()
         CAD2.ZoomAllTool()
         CAD3.ZoomAllTool()
     End Sub

@@ -152,4 +152,40 @@ Module modLFLDrawings
         Return lst
     End Function
 
+    ''' <summary>Draws the designed style for the current body into CAD2/CAD3 (print and save screens).</summary>
+    Friend Sub DrawDesignedStyle()
+        Select Case udtGlobal.BodyType
+            Case BodyTypes.Men
+                CYVERALoadDrawingSymbolFiles()
+            Case BodyTypes.Child
+                VELSANIALoadDrawingSymbolFiles()
+            Case Else
+                VELROVEXLoadDrawingSymbolFiles()
+        End Select
+    End Sub
+
+    ''' <summary>The body's folder for designed styles (gs?ImagesSavePath, as frmSaveNext uses them).</summary>
+    Friend Function DesignedStyleFolder() As String
+        Select Case udtGlobal.BodyType
+            Case BodyTypes.Men
+                Return gsMImagesSavePath
+            Case BodyTypes.Child
+                Return gsCImagesSavePath
+            Case Else
+                Return gsWImagesSavePath
+        End Select
+    End Function
+
+    ''' <summary>The designer form flag for the current body (ShowForm).</summary>
+    Friend Function DesignerFormFlag() As String
+        Select Case udtGlobal.BodyType
+            Case BodyTypes.Men
+                Return "frmMDesigner"
+            Case BodyTypes.Child
+                Return "frmCDesigner"
+            Case Else
+                Return "frmWDesigner"
+        End Select
+    End Function
+
 End Module

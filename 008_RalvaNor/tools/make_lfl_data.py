@@ -109,8 +109,11 @@ def png():
     raw = b'\x00\xff\xff\xff'
     def chunk(t, d): return struct.pack('>I', len(d)) + t + d + struct.pack('>I', zlib.crc32(t + d) & 0xffffffff)
     return b'\x89PNG\r\n\x1a\n' + chunk(b'IHDR', struct.pack('>IIBBBBB', 1, 1, 8, 2, 0, 0, 0)) + chunk(b'IDAT', zlib.compress(raw)) + chunk(b'IEND', b'')
-for body, garments in (('Women', vg), ('Men', MEN), ('Children', CHILD)):
-    for d in [''] + list(garments):
+# the step galleries' folders (modBLBDesignerDB.BLBGetImageSubPath, modVELSANIADesignerDB.VELSANIAGetImageSubPath)
+BLB_SUB = 'Activewear Bodysuits Closures Collars Components Darts DartsJumpsuits DartsLeotards Foundation Hemlines Lengths Necklines Panties Pants Pockets Sleeves Swimwear'.split()
+VELSANIA_SUB = 'Closures Collars Components Darts DartsJumpsuits DartsLeotards Dresses Hemlines Jackets Jumpsuits Lengths Necklines Panties Pants Pockets Skirts Sleeves Swimwear Yokes'.split()
+for body, garments, sub in (('Women', vg, BLB_SUB), ('Men', MEN, []), ('Children', CHILD, VELSANIA_SUB)):
+    for d in [''] + list(garments) + sub:
         p = os.path.join(root, 'Drawings', 'Designer', body, d)
         os.makedirs(p, exist_ok=True)
         open(os.path.join(p, 'Blank.png'), 'wb').write(png())

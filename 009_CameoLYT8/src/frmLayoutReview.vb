@@ -117,7 +117,7 @@ Public Class frmLayoutReview
                 If gbPatternList(i, y) = False Then Continue For
                 For j = 0 To udtSizeRange.SizeCount - 1
                     If giSizesQty(i, j) > 0 Then
-                        For size = 0 To giSizesQty(i, j) - 1
+                        For size As Integer = 0 To giSizesQty(i, j) - 1
                             k = k + 1
                         Next
                     End If

@@ -637,7 +637,7 @@ Module modMarkings
     ''' Gives each entity on lLayerNum in lLayerColor a seam allowance of udtSetting.SeamAll, drawn
     ''' in colSeams on the same layer.
     ''' </summary>
-    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, ByVal Mitre As Boolean)
+    Friend Sub AddSeams(ByVal lLayerNum As Integer, ByVal lLayerColor As Color, Optional ByVal Mitre As Boolean = True)
         Dim lNewLayerNum As Integer, dpSAColor As Color
         Try
             lNewLayerNum = lLayerNum

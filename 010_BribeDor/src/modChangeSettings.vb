@@ -834,14 +834,14 @@ Module modChangeSettings
                 modGlobalControls.cmbWaistEase.Properties.Items.Clear()
                 Select Case modStructures.udtGlobal.iUnits
                     Case 0
-                        For Item = 1 / 4 To 1 Step 1 / 4
+                        For Item As Double = 1 / 4 To 1 Step 1 / 4
                             modGlobalControls.cmbWaistEase.Properties.Items.Add(Item)
                         Next
                         modGlobalControls.cmbWaistEase.Text = udtSetting.WaistEase.ToString
                     Case 1
                         ' Metric ease runs 0.5, 0.8 and so on up to 2.3, which is 7 items, because
                         ' 2.6 passes the 2.5 bound.
-                        For Item = 1 / 2 To 2.5 Step 0.3
+                        For Item As Double = 1 / 2 To 2.5 Step 0.3
                             modGlobalControls.cmbWaistEase.Properties.Items.Add(Item)
                         Next
                         modGlobalControls.cmbWaistEase.Text =
@@ -854,12 +854,12 @@ Module modChangeSettings
                 modGlobalControls.cmbWaistEase.Properties.Items.Clear()
                 Select Case modStructures.udtGlobal.iUnits
                     Case 0
-                        For Item = 0 To 1 Step 1 / 4
+                        For Item As Double = 0 To 1 Step 1 / 4
                             modGlobalControls.cmbWaistEase.Properties.Items.Add(Item)
                         Next
                         modGlobalControls.cmbWaistEase.Text = modStructures.udtSetting.WaistEase.ToString
                     Case 1
-                        For Item = 0 To 2.3 Step 0.3
+                        For Item As Double = 0 To 2.3 Step 0.3
                             modGlobalControls.cmbWaistEase.Properties.Items.Add(Item)
                         Next
                         modGlobalControls.cmbWaistEase.Text =

@@ -3,6 +3,7 @@ Module modDartCalculations
     Private dpP0 As Point2d     'For Bodice Function
     Private dpP1 As Point2d     'For Bodice Function
     Private MidShlth As Point2d
+    Private FWDart, BWDart As Double
     Private BShLth As Double
     Private LegLength As Double
     Private dAngle As Double
@@ -852,5 +853,187 @@ Module modDartCalculations
         BSideWaist.Y = 0
 
     End Sub
+
+    ' (taken from 005's modDartCalculations.vb, which 010's version lacks)
+    Friend Sub GetFrontDartPoint(ByRef FUDartPoint As Point2d, ByRef FLDartPoint As Point2d)
+        'GET DART POINTS
+        Select Case giFBodySide
+            Case 0
+                FUDartPoint.X = -udtSetting.FTorsoDartPosition
+                ' The upper dart point sits 44% of Cb above the waist, less the upper dart length.
+                ' Cb 40 and length 5 give 17.6 - 5 = 12.6. The lower point lies below the waist at
+                ' Y = 0.
+                FUDartPoint.Y = udtMeas.Cb * 0.44 - udtSetting.UFDartLength
+                FLDartPoint.X = FUDartPoint.X
+                FLDartPoint.Y = -udtSetting.LFDartLength
+
+            Case 1
+                FUDartPoint.X = udtSetting.FTorsoDartPosition
+                FUDartPoint.Y = udtMeas.Cb * 0.44 - udtSetting.UFDartLength
+                FLDartPoint.X = FUDartPoint.X
+                FLDartPoint.Y = -udtSetting.LFDartLength
+        End Select
+    End Sub
+
+    ' (taken from 005's modDartCalculations.vb, which 010's version lacks)
+    Friend Sub GetBackDartPoint(ByRef BUDartPoint As Point2d, ByRef BLDartPoint As Point2d)
+        Select Case giBBodySide
+            Case 0
+                ' Back dart X is measured from the back center. With gdBodyWidth 20 and position
+                ' 4, side 0 gives -16 and side 1 gives -24.
+                BUDartPoint.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
+                BUDartPoint.Y = udtMeas.Cb * 0.44 - udtSetting.UBDartLength
+                BLDartPoint.X = BUDartPoint.X
+                BLDartPoint.Y = -udtSetting.LBDartLength
+
+            Case 1
+                BUDartPoint.X = -(gdBodyWidth + udtSetting.BTorsoDartPosition)
+                BUDartPoint.Y = udtMeas.Cb * 0.44 - udtSetting.UBDartLength
+                BLDartPoint.X = BUDartPoint.X
+                BLDartPoint.Y = -udtSetting.LBDartLength
+        End Select
+    End Sub
+
+    ' (taken from 005's modSheathWaistDarts.vb, which 010's version lacks)
+    ''' <summary>
+    ''' Besides returning the width, this writes the module field FWDart, because FWaist and FHip
+    ''' are parameters here but FWDart is not. Callers that read FWDart after calling it, such as
+    ''' JumpsuitFrontWaistPleats, depend on that. The width is the hip–waist gap, less the side
+    ''' seam's share, split evenly over NumFTorsoDarts.
+    ''' </summary>
+    Friend Function GetFrontDartWidth(ByVal FWaist As Double, ByVal FHip As Double) As Double
+
+        'Use original measuremens with ease added rather than adjusted measurements
+        Select Case udtStyle.WaistFit
+            ' WaistFit 2 leaves 1 to the side seam instead of 3/4, so its darts are smaller.
+            ' Example: FHip 10, FWaist 7, two darts: WaistFit 2 gives (10 - 1 - 7) / 2 = 1; any
+            ' other fit gives (10 - 0.75 - 7) / 2 = 1.125.
+            Case 2
+
+                ' A NumFTorsoDarts outside 0 to 4 matches no case, so FWDart keeps whatever value
+                ' the last caller or call left in it.
+                Select Case udtStyle.NumFTorsoDarts
+
+                    Case 0
+                        FWDart = 0
+
+                    Case 1
+                        FWDart = FHip - 1 - FWaist
+
+
+                    Case 2
+                        FWDart = (FHip - 1 - FWaist) / 2
+
+
+                    Case 3
+                        FWDart = (FHip - 1 - FWaist) / 3
+
+
+                    Case 4
+                        FWDart = (FHip - 1 - FWaist) / 4
+
+                End Select
+
+            Case Else
+                Select Case udtStyle.NumFTorsoDarts
+
+                    Case 0
+                        FWDart = 0
+
+                    Case 1
+                        FWDart = FHip - 3 / 4 - FWaist
+
+
+                    Case 2
+                        FWDart = (FHip - 3 / 4 - FWaist) / 2
+
+
+                    Case 3
+                        FWDart = (FHip - 3 / 4 - FWaist) / 3
+
+
+                    Case 4
+                        FWDart = (FHip - 3 / 4 - FWaist) / 4
+
+                End Select
+
+        End Select
+
+        ' A hip smaller than the waist plus the side share gives a negative gap, and that becomes
+        ' a 1/4 dart. Example: FHip 7, FWaist 7, one dart: 7 - 0.75 - 7 = -0.75, returned as 0.25.
+        ' Zero darts gives exactly 0, which passes this test unchanged.
+        If FWDart < 0 Then FWDart = 1 / 4
+
+        Return FWDart
+
+    End Function
+
+    ' (taken from 005's modSheathWaistDarts.vb, which 010's version lacks)
+    ''' <summary>
+    ''' This mirrors GetFrontDartWidth for the back, with NumBTorsoDarts as the count. It also
+    ''' writes the module field BWDart as well as returning it. A count outside 0 to 4 leaves BWDart
+    ''' as it was.
+    ''' </summary>
+    Friend Function GetBackDartWidth(ByVal BWaist As Double, ByVal BHip As Double) As Double
+
+        'Use original measuremens with ease added rather than adjusted measurements
+        Select Case udtStyle.WaistFit
+
+            Case 2
+                Select Case udtStyle.NumBTorsoDarts
+
+                    Case 0
+                        BWDart = 0
+
+                    Case 1
+                        BWDart = BHip - 1 - BWaist
+
+
+                    Case 2
+                        BWDart = (BHip - 1 - BWaist) / 2
+
+
+                    Case 3
+                        BWDart = (BHip - 1 - BWaist) / 3
+
+
+                    Case 4
+                        BWDart = (BHip - 1 - BWaist) / 4
+
+                End Select
+
+
+            Case Else
+                Select Case udtStyle.NumBTorsoDarts
+
+                    Case 0
+                        BWDart = 0
+
+                    Case 1
+                        BWDart = BHip - 3 / 4 - BWaist
+
+
+                    Case 2
+                        BWDart = (BHip - 3 / 4 - BWaist) / 2
+
+
+                    Case 3
+                        BWDart = (BHip - 3 / 4 - BWaist) / 3
+
+
+                    Case 4
+                        BWDart = (BHip - 3 / 4 - BWaist) / 4
+
+                End Select
+
+        End Select
+
+        ' A negative back gap becomes 1/4. Example: BHip 9, BWaist 8.5, one dart, default fit: 9 -
+        ' 0.75 - 8.5 = -0.25, returned as 0.25.
+        If BWDart < 0 Then BWDart = 1 / 4
+
+        Return BWDart
+
+    End Function
 
 End Module

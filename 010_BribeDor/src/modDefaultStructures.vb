@@ -155,6 +155,8 @@ Module modDefaultStructures
         Dim WildCut As Boolean
         Dim HipShape As Double
         Dim PantLengthOption As Integer
+        Dim SkirtLenOption As Integer
+        Dim SheathLenOption As Integer
         Dim PantCrotchCut As Integer
         Dim CfExtension As Double
         Dim CbExtension As Double

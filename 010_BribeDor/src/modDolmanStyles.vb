@@ -1704,4 +1704,79 @@ Module modDolmanStyles
 
 #End Region
 
+    ' (taken from 005's modSheathDolmanStyles.vb, which 010's version lacks)
+    ''' <summary>
+    ''' This is the back counterpart of DolmanUnderarmSeamFront, with the same ByRef outputs and the
+    ''' same overwritten module fields. BYoke takes the place of FYoke, and gdpBSideWaist follows a
+    ''' gored waist.
+    ''' </summary>
+    Friend Sub DolmanUnderarmSeamBack(ByVal BArmDepth As Point2d, ByRef BSideWaist As Point2d, ByVal BottomWristPt As Point2d, ByRef MidSidePt As Point2d, ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
+
+        modLIBGlobals.gActiveCAD.SetLayer(-1, iLayerNum)
+        modLIBGlobals.gActiveCAD.SetColor(-1, LayerColor)
+
+        Select Case modStructures.udtStyle.KimonoStyle
+            Case 1
+                'Bust tucks use a goofy looking shape 
+                LegLength = modCalculations.LINELENGTH(BArmDepth, BSideWaist)
+                Call modCalculations.Locate(BArmDepth, BSideWaist, LegLength / 2, P0)
+                'SheathDolmanUnderarmSeamBack
+                Call modCalculations.Locate(BArmDepth, BottomWristPt, LegLength / 2, MidSidePt)
+                P2 = modCalculations.LocateMid1(P0, MidSidePt)
+                LegLength = modCalculations.LINELENGTH(BArmDepth, P2)
+                Call modCalculations.Locate(P2, BArmDepth, LegLength / 2, P2)
+                'SheathDolmanUnderarmSeamBack
+                Call modFunctionCalls.AddArcBP(P0, P2, MidSidePt)
+
+                ' A detachable sleeve or a back yoke leaves out the straight wrist-to-underarm
+                ' line.
+                If Not modStructures.udtStyle.SleeveDetachable And Not modStructures.udtStyle.BYoke Then
+                    Call modFunctionCalls.AddLineBP(BottomWristPt, MidSidePt)
+                End If
+
+                If modStructures.udtStyle.WaistFit = 3 Then 'Gored
+                    BSideWaist.X = P0.X
+                    modLIBGlobals.gdpBSideWaist.X = BSideWaist.X
+                End If
+
+                '2011-11 GORED 
+                Call modFunctionCalls.AddLineBP(BSideWaist, P0)
+
+                modMarkings.FilledCircleMarking(P0)
+                modMarkings.FilledCircleMarking(MidSidePt)
+
+            Case 2
+                'UnderSleeveParagon
+                If Not modStructures.udtStyle.SleeveDetachable Then
+                    Call modFunctionCalls.AddLineBP(BottomWristPt, BArmDepth)
+                End If
+
+                'SheathKimonoParaglanFront-BackMarkings
+                Call modCalculations.Locate(BArmDepth, BottomWristPt, modStructures.udtSetting.SeamAll, dpP0)
+                Call modMarkings.RectangleMarking(dpP0)
+
+                If modStructures.udtStyle.WaistFit = 3 Then
+                    'Gored
+                    BSideWaist.X = BArmDepth.X
+                End If
+
+                'SheathKimonoParaglanFront-BackMarkings
+                Call modFunctionCalls.AddLineBP(BSideWaist, BArmDepth)
+
+                Call modCalculations.Locate(BArmDepth, BSideWaist, modStructures.udtSetting.SeamAll, dpP0)
+
+                Call modMarkings.DrawDiamondMarking(dpP0)
+                Call modCalculations.Locate(BArmDepth, BSideWaist, 3, P0)
+                Call modCalculations.Locate(BArmDepth, BottomWristPt, 3, MidSidePt)
+
+                P2 = modCalculations.LocateMid1(P0, MidSidePt)
+
+                LegLength = modCalculations.LINELENGTH(BArmDepth, P2)
+                Call modCalculations.Locate(P2, BArmDepth, LegLength + 3, P0)
+                Call modMarkings.DrawMarkings(BArmDepth, P0)
+                Call modMarkings.CircleMarking(P0)
+        End Select
+
+    End Sub
+
 End Module

@@ -5,7 +5,7 @@ Module modFitDefaultSettings
     Friend Sub LoadFactoryFitDefaultSettings()
         Dim dTummy As Double
 
-        dTummy = GetTummyAdjustment()
+        GetTummyAdjustment() : dTummy = udtDefault.TummyAdj
 
         With udtDefault
 

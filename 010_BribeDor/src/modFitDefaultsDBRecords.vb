@@ -31,7 +31,7 @@ Module modFitDefaultsDBRecords
             LibSQLDataAdapter = New SqlCeDataAdapter(SQLQuery, LibSQLConnection)
             ' Appending "" turns a Nothing chart name into a String, so the parameter always
             ' receives a String value.
-            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             ' Fill opens the closed connection and closes it again itself. The Dispose in Finally
             ' releases it whether or not Fill succeeded.
             LibSQLDataAdapter.Fill(LibQueryData)
@@ -115,7 +115,7 @@ Module modFitDefaultsDBRecords
               & "GarmentType = " & iGarmentType _
               & " AND ProgramFlag = " & udtGlobal.ProgramFlag
             LibSQLDataAdapter = New SqlCeDataAdapter(SQLQuery, LibSQLConnection)
-            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             LibSQLDataAdapter.Fill(LibQueryData)
             ' With no row for this chart, the sub leaves with only the layered factory and temp
             ' values in udtDefault. The Finally block still disposes the table and connection. The
@@ -368,7 +368,7 @@ Module modFitDefaultsDBRecords
             SQLQuery = "SELECT * FROM FitDefaults WHERE ChartName = @ChartName AND " _
                 & "GarmentType = 1 AND ProgramFlag = " & udtGlobal.ProgramFlag
             LibSQLDataAdapter = New SqlCeDataAdapter(SQLQuery, LibSQLConnection)
-            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            LibSQLDataAdapter.SelectCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             LibSQLDataAdapter.Fill(LibQueryData)
             If LibQueryData.Rows.Count <> 0 Then
                 LibDataRow = LibQueryData.Rows(0)
@@ -604,7 +604,7 @@ Module modFitDefaultsDBRecords
             SQLQuery = "INSERT INTO FitDefaults(ChartName, GarmentType, ProgramFlag) " _
                 & "VALUES (@ChartName, " & udtDefault.GarmentType & ", " & udtGlobal.ProgramFlag & ")"
             SQLCommand.CommandText = SQLQuery
-            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             SQLCommand.ExecuteNonQuery()
         Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name()
@@ -763,7 +763,7 @@ Module modFitDefaultsDBRecords
             SQLCommand.CommandText = SQLQuery
             ' Appending "" gives a String even when FitNotes is Nothing.
             SQLCommand.Parameters.AddWithValue("@Notes", udtDefault.FitNotes & "")
-            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             SQLCommand.ExecuteNonQuery()
         Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name()
@@ -1179,7 +1179,7 @@ Module modFitDefaultsDBRecords
             SQLQuery = "DELETE FROM FitDefaults WHERE ChartName = @ChartName" _
               & " AND GarmentType = " & udtDefault.GarmentType & " AND ProgramFlag = " & udtGlobal.ProgramFlag
             SQLCommand.CommandText = SQLQuery
-            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName(0) & "")
+            SQLCommand.Parameters.AddWithValue("@ChartName", udtMeas.ChartName & "")
             SQLCommand.ExecuteNonQuery()
         Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name()

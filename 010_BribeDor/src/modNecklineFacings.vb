@@ -225,8 +225,8 @@ Module modNecklineFacings
         ' A combined facing takes its outer edge from the armhole facing routines, front and back,
         ' instead of from the neckline cases below.
         If gbComboFacing Then
-            Call ComboArmholeFacingFront(129, colFacingFront)
-            Call ComboArmholeFacingBack(139, colFacingBack)
+            Call ComboSheathArmholeFacingFront(129, colFacingFront)
+            Call ComboSheathArmholeFacingBack(139, colFacingBack)
         Else
             gActiveCAD.SetLayer(-1, 129)
             gActiveCAD.SetColor(-1, colFacingFront)
@@ -361,7 +361,7 @@ Module modNecklineFacings
         ' On the combined path this returns before the layer and colour are set back to the front
         ' facing. Callers are left with whatever ComboArmholeFacingBack set.
         If gbComboFacing Then
-            Call ComboArmholeFacingBack(139, colFacingBack)
+            Call ComboSheathArmholeFacingBack(139, colFacingBack)
             Exit Sub
 
         End If

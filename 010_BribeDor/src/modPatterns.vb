@@ -648,7 +648,7 @@ Module modPatterns
                 ' other code gives plain slacks.
                 Case 1 To 4
                     udtStyle.LStyle = 2
-                    Call JumpsuitGoredPantFront()
+                    Call JumpsuitPrincessSeamPantFront()
                 Case Else
                     udtStyle.LStyle = 1
                     Call JumpsuitSlacks()
@@ -657,7 +657,7 @@ Module modPatterns
             Select Case udtStyle.BDarts
                 Case 5, 6
                     udtStyle.LStyle = 2
-                    Call JumpsuitGoredPantBack()
+                    Call JumpsuitPrincessSeamPantBack()
                 Case Else
                     udtStyle.LStyle = 1
                     Call JumpsuitSlacksBack()
@@ -707,7 +707,7 @@ Module modPatterns
                                 Call SlacksFront()
                                 Call PullOnPantsBack()
                             Case "Trouser Pleats"
-                                Call PleatedSlacks()
+                                Call PleatedSlacksFront()
                                 Call PullOnPantsBack()
                         End Select
                     Case Else
@@ -718,7 +718,7 @@ Module modPatterns
                                 Call SlacksFront()
                                 Call SlacksBack()
                             Case "Trouser Pleats"
-                                Call PleatedSlacks()
+                                Call PleatedSlacksFront()
                                 Call SlacksBack()
                         End Select
                 End Select
@@ -759,7 +759,7 @@ Module modPatterns
                         Call NoSideseamDartedSlacksFront()
                 End Select
             Case "No Ss Boyfriend"
-                Call NoSideseamBoyfriendSlacksFront()
+                Call NoSideseamBoyfriendSlacks()
             Case "Sailor"
                 Call SailorPantFront()
                 Call SlacksBack()
@@ -1153,7 +1153,7 @@ Module modPatterns
                     End Select
                 Else
                     ' Without the combination facing, a separate armhole facing is drawn instead.
-                    ArmholeFacingFront()
+                    SheathArmholeFacingFront()
                 End If
             ' Cording, Piping, or any kind of armhole binding
             Case 15

@@ -9,7 +9,8 @@ Module modCollectionsCollars
     ''' inside the routine that last set them, so a routine must assign a field before it reads it.
     ''' </summary>
     Dim dpP0, dpP1, dpP2 As modStructures.Point2d
-    Dim BackNeck, CbStylePt, CbNeckPt, CfNeckPt, CfStylePt As modStructures.Point2d
+    Dim CbStylePt, CbNeckPt, CfNeckPt, CfStylePt As modStructures.Point2d
+    Dim BackNeck As Double
     Dim ShldNeckPt As modStructures.Point2d
     Dim Depth, Ff, Cb, Fb As Double
     Dim LegLength As Double

@@ -6,7 +6,8 @@ Option Explicit On
 ''' </summary>
 Module modCollectionsFacings
 	'dp functions
-	Private CfNeckPt, FExtension, CfHem, dpP0, dpP1, P0, ShoulderPt As Point2d
+	Private CfNeckPt, CfHem, dpP0, dpP1, P0, ShoulderPt As Point2d
+	Private FExtension As Double
 	Private iLayerNum As Integer
 	Private colLayerColor As System.Drawing.Color
 

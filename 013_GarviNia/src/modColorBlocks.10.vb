@@ -1,13 +1,10 @@
 Partial Module modColorBlocks
 
-    Dim FArmDepth, ArmscyeTop, ArmscyeBottom, ShoulderLeft, ShoulderRight, NeckPt, ShoulderPt,
-      LArmMid, UarmMid As modStructures.Point2d
+    Dim FArmDepth As modStructures.Point2d
 
-    Dim P0, P0LT, P1LT, P2LT, P4LT, P2LB,
-      P0RT, P1RT, P2RT, P4RT, P1RB, P2RB As modStructures.Point2d
+    Dim P0 As modStructures.Point2d
 
-    Dim RNeckPt, RShoulderPt, RArmscyeTop, RFSideWaist, RFArmDepth, RFUDartPoint, RUarmMid,
-    RLArmMid, RSideTop, RSideBottom, RFSideHip, RFMidHip, RFSideHem As modStructures.Point2d
+    Dim RNeckPt As modStructures.Point2d
 
 
     Friend Sub Mondrian1FlaredBack()

@@ -20,10 +20,7 @@ Partial Module modDecoSkirts
     ''' These points are module-level and are shared by the front and back routines. Each routine
     ''' refills them through GetSkirtDimensions and the hemline calculation before it draws.
     ''' </summary>
-    Dim FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, BSideHip, FSideHip, _
-    FSideHem, FMidHip, BMidHip, SideBackHem, FSidePivot, BSidePivot, _
-    CfHem, CbHem, BSideHem, _
-    LDart1, RDart1, DartPt1, LDart2, RDart2, DartPt2, LDart3, RDart3 As Point2d
+    Dim FSideWaist As Point2d
 
     ''------------------------------------------------------------------------------------
     ''

@@ -38,7 +38,7 @@ Module modFieldUpdate
                 ' A null GarmentType makes CInt throw, which ends this table's pass in the Catch
                 ' with later rows unread.
                 If CInt(dr.Item("GarmentType")) = Old Then
-                    sSQL = "UPDATE StyleOptions SET GarmentType = " & New1 & "WHERE GarmentType = " & Old
+                    sSQL = "UPDATE StyleOptions SET GarmentType = " & New1 & " WHERE GarmentType = " & Old
                     cmdTemp.CommandText = sSQL
                     cmdTemp.ExecuteNonQuery()
                 End If
@@ -86,7 +86,7 @@ Module modFieldUpdate
             For Each dr In dt.Rows
                 dr = dt.Rows(i)
                 If CInt(dr.Item("GarmentType")) = Old Then
-                    sSQL = "UPDATE StyleSettings SET GarmentType = " & New1 & "WHERE GarmentType = " & Old
+                    sSQL = "UPDATE StyleSettings SET GarmentType = " & New1 & " WHERE GarmentType = " & Old
                     cmdTemp.CommandText = sSQL
                     cmdTemp.ExecuteNonQuery()
                 End If
@@ -126,7 +126,7 @@ Module modFieldUpdate
             For Each dr In dt.Rows
                 dr = dt.Rows(i)
                 If CInt(dr.Item("GarmentType")) = Old Then
-                    sSQL = "UPDATE StyleSettings2 SET GarmentType = " & New1 & "WHERE GarmentType = " & Old
+                    sSQL = "UPDATE StyleSettings2 SET GarmentType = " & New1 & " WHERE GarmentType = " & Old
                     cmdTemp.CommandText = sSQL
                     cmdTemp.ExecuteNonQuery()
                 End If
@@ -166,7 +166,7 @@ Module modFieldUpdate
             For Each dr In dt.Rows
                 dr = dt.Rows(i)
                 If CInt(dr.Item("GarmentType")) = Old Then
-                    sSQL = "UPDATE StyleText SET GarmentType = " & New1 & "WHERE GarmentType = " & Old
+                    sSQL = "UPDATE StyleText SET GarmentType = " & New1 & " WHERE GarmentType = " & Old
                     cmdTemp.CommandText = sSQL
                     cmdTemp.ExecuteNonQuery()
                 End If

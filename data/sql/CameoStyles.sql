@@ -413,7 +413,8 @@ CREATE TABLE [Styles] (
   [TechDrawing] nvarchar(255) COLLATE NOCASE,
   [Upgraded] bit
 );
-INSERT INTO [Styles] ([StyleNum], [BodyType], [NumPieces], [TagsDone], [PieceNames], [PieceTypes], [BodySide], [MTFDone]) VALUES ('MTF100', 0, 2, 0, 'FRONT,BACK,', 'Bodice,Bodice,', '0,1,', 0);
+INSERT INTO [Styles] ([AboveWaistDart], [ArmscyeDart], [BelowWaistDart], [BodySide], [BodyType], [Buffer], [CenterDart], [CGRGradeMethod], [CGRGradingDone], [CGRTableName], [ColorPalette], [Colors], [CostSheet], [DateCreated], [Description], [GarmentType], [LayoutSaved], [MGRGradeMethod], [MGRGradingDone], [MGRTableName], [MTFDone], [NeckDart], [NumDarts], [NumPieces], [PatternSheet], [PatternSpecSheet], [PieceNames], [PieceTypes], [RulesDone], [Schedule], [Season], [SewingSpecSheet], [ShoulderDart], [SideDart], [SizeRange], [Sketch], [SpecSheet], [StyleActive], [StyleName], [StyleNum], [StyleType], [TagsDone], [TechDrawing], [Upgraded]) VALUES (0, 0, 0, '0,1,', 0, 0, 0, 0, 0, '', '', '', 0, '2025-03-05', '', 'Blouses', 0, 0, 0, '', 0, 0, 0, 2, 0, 0, 'FRONT,BACK,', 'Bodice,Bodice,', 0, 0, 'Spring', 0, 0, 0, '', '', 0, 1, 'Made to Fit Sample', 'MTF100', 0, 0, '', 0);
+INSERT INTO [Styles] ([AboveWaistDart], [ArmscyeDart], [BelowWaistDart], [BodySide], [BodyType], [Buffer], [CenterDart], [CGRGradeMethod], [CGRGradingDone], [CGRTableName], [ColorPalette], [Colors], [CostSheet], [DateCreated], [Description], [GarmentType], [LayoutSaved], [MGRGradeMethod], [MGRGradingDone], [MGRTableName], [MTFDone], [NeckDart], [NumDarts], [NumPieces], [PatternSheet], [PatternSpecSheet], [PieceNames], [PieceTypes], [RulesDone], [Schedule], [Season], [SewingSpecSheet], [ShoulderDart], [SideDart], [SizeRange], [Sketch], [SpecSheet], [StyleActive], [StyleName], [StyleNum], [StyleType], [TagsDone], [TechDrawing], [Upgraded]) VALUES (0, 0, 0, '', 0, 0, 0, 0, 0, '', '', '', 0, '2025-03-01', '', 'Skirts', 0, 0, 0, '', 0, 0, 0, 0, 0, 0, '', '', 0, 0, 'Summer', 0, 0, 0, '', '', 0, 1, 'Basic Skirt', 'ST100', 0, 0, '', 0);
 
 CREATE TABLE [StyleSchedules] (
   [StyleNum] nvarchar(255) COLLATE NOCASE,
@@ -591,3 +592,28 @@ INSERT INTO [MTFClients] ([Rules], [Name], [XY], [Coordinate]) VALUES (1, 'Jane 
 INSERT INTO [MTFClients] ([Rules], [Name], [XY], [Coordinate]) VALUES (2, 'Jane Doe', 'Y', 0.25);
 INSERT INTO [MTFClients] ([Rules], [Name], [XY], [Coordinate]) VALUES (3, 'Jane Doe', 'X', -0.5);
 INSERT INTO [MTFClients] ([Rules], [Name], [XY], [Coordinate]) VALUES (4, 'Jane Doe', 'Y', 0.0);
+
+CREATE TABLE [Layouts] (
+  [Name] nvarchar(255) COLLATE NOCASE PRIMARY KEY,
+  [LayoutType] int,
+  [LayoutActive] bit,
+  [BodyType] int,
+  [FWidth] float,
+  [FLength] float,
+  [TopSelvage] float,
+  [BottomSelvage] float,
+  [SpreadType] nvarchar(100) COLLATE NOCASE,
+  [MaterialName] nvarchar(255) COLLATE NOCASE,
+  [MaterialGroup] nvarchar(255) COLLATE NOCASE,
+  [StripePlaid] nvarchar(255) COLLATE NOCASE,
+  [Direction] nvarchar(100) COLLATE NOCASE,
+  [TotalPieceCount] int,
+  [TotalPlaced] int,
+  [StyleCount] int,
+  [StylesList] nvarchar(4000) COLLATE NOCASE,
+  [ModuleList] nvarchar(4000) COLLATE NOCASE,
+  [SizesList] nvarchar(4000) COLLATE NOCASE,
+  [DateSaved] nvarchar(100) COLLATE NOCASE,
+  [Notes] nvarchar(4000) COLLATE NOCASE,
+  [Efficiency] float
+);

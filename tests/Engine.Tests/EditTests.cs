@@ -122,6 +122,18 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void LastDrawnEntityIsColouredByItsHandle()
+        {
+            // as the stripe and locate routines do: draw, then colour or erase the last entity
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.AddLine(0, 1, 1, 1);
+            long last = CAD.GetLastHandle();
+            Assert.Equal(Handles(CAD)[1], last);
+            Assert.True(CAD.SetColor(last, 6));
+            Assert.Equal(6, CAD.GetColor(last));
+        }
+
+        [Fact]
         public void LayersAndColoursAreKeptPerEntity()
         {
             CAD.SetLayer(-1, 5);

@@ -28,13 +28,13 @@ Namespace My
                 SkinManager.EnableMdiFormSkins()
 
                 '== Get the database sources ==
-                Settings.GetDataSources()
+                Global.CameoLYT8.Settings.GetDataSources()
 
                 '===== SETUP REGIONAL SETTINGS ===
                 GetCurrentCulture()
 
                 '-- Load the last used settings --
-                Settings.LoadSettings()
+                Global.CameoLYT8.Settings.LoadSettings()
 
                 '-- Setup Global Variables for Character Styles - Extending Object Array Case Issue --
                 SetWordCharacterStyles()

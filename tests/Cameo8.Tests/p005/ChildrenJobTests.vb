@@ -59,6 +59,21 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         <Fact>
+        Public Sub Defaults_FitDefaultsSavedForTheChartLoadBack()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            udtDefault.GarmentType = giGarmentType
+            udtDefault.ChestEase = 3.5
+            If CheckforFitDefaultsRecord() Then UpdateFitDefaultsRecord() Else SaveFitDefaultsRecord()
+            udtDefault.ChestEase = 0
+            LoadFitDefaultsRecord(giGarmentType)
+            Assert.Equal(3.5, udtDefault.ChestEase)
+        End Sub
+
+        <Fact>
         Public Sub Measurements_InchesToCentimetresConvertsEveryLengthBox()
             ChildrenStart.Start()
             LoadMeasurementChartControlArrays()

@@ -1546,14 +1546,14 @@ namespace CADEngine.NET
             return -1;
         }
         /// <summary>
-        /// Returns one past the last index, or 0 for an empty drawing. For example, with entities 0
-        /// to 9 it returns 10.
+        /// Returns the handle of the last entity, or 0 for an empty drawing. For example, with
+        /// entities 0 to 9 it returns 9.
         /// </summary>
         public long GetLastHandle()
         {
             Entity pE = null;
             if (m_DB.Last(out pE))
-                return m_DB.GetCurrentIndex() + 1;
+                return m_DB.GetCurrentIndex();
             return 0;
         }
         public bool IsSelected(long Handle)

@@ -1,0 +1,412 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCSlopers
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.CAD1 = New CADEngine.NET.CADControl()
+        Me.CAD2 = New CADEngine.NET.CADControl()
+        Me.CAD3 = New CADEngine.NET.CADControl()
+        Me.btnBArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnBPantReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFPantReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.chkWildCut = New DevExpress.XtraEditors.CheckEdit()
+        Me.cmbArmhole = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBCrotchExt = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBDartPosition = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCbDrop = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCfDrop = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbChestEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCrotchEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCrotchWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFCrotchExt = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFDartPosition = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHipDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHipEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHipShape = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbInseamLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbLowWaist = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbNeckPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbNeckWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbPantHemMove = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSeams = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSideArmPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSsDrop = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSsMove = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbStretch = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbWaistEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.optBWaistDarts1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBWaistDarts2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBWaistDarts3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFWaistDarts1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFWaistDarts2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFWaistDarts3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optLeotardLeg1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optLeotardLeg2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optLeotardLeg3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optLeotardLeg4 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle4 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle5 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optStyle6 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optWaistFit1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optWaistFit3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.rtfSummary = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.seBArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBPantLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBPantUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFPantLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFPantUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.pnlOptions = New System.Windows.Forms.FlowLayoutPanel()
+        Me.tabDrawings = New System.Windows.Forms.TabControl()
+        Me.tpPattern = New System.Windows.Forms.TabPage()
+        Me.tpFront = New System.Windows.Forms.TabPage()
+        Me.tpBack = New System.Windows.Forms.TabPage()
+        Me.tpSummary = New System.Windows.Forms.TabPage()
+        Me.SuspendLayout()
+        Me.pnlOptions.Dock = System.Windows.Forms.DockStyle.Left
+        Me.pnlOptions.Width = 260
+        Me.pnlOptions.AutoScroll = True
+        Me.pnlOptions.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.pnlOptions.WrapContents = False
+        Me.tabDrawings.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tpPattern.Text = "Pattern"
+        Me.tpFront.Text = "Front"
+        Me.tpBack.Text = "Back"
+        Me.tpSummary.Text = "Summary"
+        Me.tabDrawings.TabPages.AddRange(New System.Windows.Forms.TabPage() {Me.tpPattern, Me.tpFront, Me.tpBack, Me.tpSummary})
+        Me.CAD1.Name = "CAD1"
+        Me.CAD1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tpPattern.Controls.Add(Me.CAD1)
+        Me.CAD2.Name = "CAD2"
+        Me.CAD2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tpFront.Controls.Add(Me.CAD2)
+        Me.CAD3.Name = "CAD3"
+        Me.CAD3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tpBack.Controls.Add(Me.CAD3)
+        Me.rtfSummary.Name = "rtfSummary"
+        Me.rtfSummary.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tpSummary.Controls.Add(Me.rtfSummary)
+        Me.btnBArmReset.Name = "btnBArmReset"
+        Me.btnBArmReset.Text = "BArmReset"
+        Me.btnBArmReset.Width = 230
+        Me.pnlOptions.Controls.Add(Me.btnBArmReset)
+        Me.btnBPantReset.Name = "btnBPantReset"
+        Me.btnBPantReset.Text = "BPantReset"
+        Me.btnBPantReset.Width = 230
+        Me.pnlOptions.Controls.Add(Me.btnBPantReset)
+        Me.btnFArmReset.Name = "btnFArmReset"
+        Me.btnFArmReset.Text = "FArmReset"
+        Me.btnFArmReset.Width = 230
+        Me.pnlOptions.Controls.Add(Me.btnFArmReset)
+        Me.btnFPantReset.Name = "btnFPantReset"
+        Me.btnFPantReset.Text = "FPantReset"
+        Me.btnFPantReset.Width = 230
+        Me.pnlOptions.Controls.Add(Me.btnFPantReset)
+        Me.chkWildCut.Name = "chkWildCut"
+        Me.chkWildCut.Text = "WildCut"
+        Me.chkWildCut.Width = 230
+        Me.pnlOptions.Controls.Add(Me.chkWildCut)
+        Me.cmbArmhole.Name = "cmbArmhole"
+        Me.cmbArmhole.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbArmhole)
+        Me.cmbBCrotchExt.Name = "cmbBCrotchExt"
+        Me.cmbBCrotchExt.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbBCrotchExt)
+        Me.cmbBDartPosition.Name = "cmbBDartPosition"
+        Me.cmbBDartPosition.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbBDartPosition)
+        Me.cmbBLDartLength.Name = "cmbBLDartLength"
+        Me.cmbBLDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbBLDartLength)
+        Me.cmbBNeckDepth.Name = "cmbBNeckDepth"
+        Me.cmbBNeckDepth.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbBNeckDepth)
+        Me.cmbCbDrop.Name = "cmbCbDrop"
+        Me.cmbCbDrop.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbCbDrop)
+        Me.cmbCfDrop.Name = "cmbCfDrop"
+        Me.cmbCfDrop.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbCfDrop)
+        Me.cmbChestEase.Name = "cmbChestEase"
+        Me.cmbChestEase.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbChestEase)
+        Me.cmbCrotchEase.Name = "cmbCrotchEase"
+        Me.cmbCrotchEase.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbCrotchEase)
+        Me.cmbCrotchWidth.Name = "cmbCrotchWidth"
+        Me.cmbCrotchWidth.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbCrotchWidth)
+        Me.cmbFCrotchExt.Name = "cmbFCrotchExt"
+        Me.cmbFCrotchExt.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbFCrotchExt)
+        Me.cmbFDartPosition.Name = "cmbFDartPosition"
+        Me.cmbFDartPosition.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbFDartPosition)
+        Me.cmbFLDartLength.Name = "cmbFLDartLength"
+        Me.cmbFLDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbFLDartLength)
+        Me.cmbFNeckDepth.Name = "cmbFNeckDepth"
+        Me.cmbFNeckDepth.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbFNeckDepth)
+        Me.cmbHipDepth.Name = "cmbHipDepth"
+        Me.cmbHipDepth.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbHipDepth)
+        Me.cmbHipEase.Name = "cmbHipEase"
+        Me.cmbHipEase.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbHipEase)
+        Me.cmbHipShape.Name = "cmbHipShape"
+        Me.cmbHipShape.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbHipShape)
+        Me.cmbInseamLength.Name = "cmbInseamLength"
+        Me.cmbInseamLength.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbInseamLength)
+        Me.cmbLength.Name = "cmbLength"
+        Me.cmbLength.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbLength)
+        Me.cmbLowWaist.Name = "cmbLowWaist"
+        Me.cmbLowWaist.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbLowWaist)
+        Me.cmbNeckPoint.Name = "cmbNeckPoint"
+        Me.cmbNeckPoint.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbNeckPoint)
+        Me.cmbNeckWidth.Name = "cmbNeckWidth"
+        Me.cmbNeckWidth.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbNeckWidth)
+        Me.cmbPantHemMove.Name = "cmbPantHemMove"
+        Me.cmbPantHemMove.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbPantHemMove)
+        Me.cmbSeams.Name = "cmbSeams"
+        Me.cmbSeams.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbSeams)
+        Me.cmbShoulderHeight.Name = "cmbShoulderHeight"
+        Me.cmbShoulderHeight.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbShoulderHeight)
+        Me.cmbShoulderLength.Name = "cmbShoulderLength"
+        Me.cmbShoulderLength.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbShoulderLength)
+        Me.cmbShoulderPoint.Name = "cmbShoulderPoint"
+        Me.cmbShoulderPoint.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbShoulderPoint)
+        Me.cmbSideArmPoint.Name = "cmbSideArmPoint"
+        Me.cmbSideArmPoint.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbSideArmPoint)
+        Me.cmbSsDrop.Name = "cmbSsDrop"
+        Me.cmbSsDrop.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbSsDrop)
+        Me.cmbSsMove.Name = "cmbSsMove"
+        Me.cmbSsMove.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbSsMove)
+        Me.cmbStretch.Name = "cmbStretch"
+        Me.cmbStretch.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbStretch)
+        Me.cmbWaistEase.Name = "cmbWaistEase"
+        Me.cmbWaistEase.Width = 230
+        Me.pnlOptions.Controls.Add(Me.cmbWaistEase)
+        Me.optBWaistDarts1.Name = "optBWaistDarts1"
+        Me.optBWaistDarts1.Text = "BWaistDarts1"
+        Me.optBWaistDarts1.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optBWaistDarts1)
+        Me.optBWaistDarts2.Name = "optBWaistDarts2"
+        Me.optBWaistDarts2.Text = "BWaistDarts2"
+        Me.optBWaistDarts2.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optBWaistDarts2)
+        Me.optBWaistDarts3.Name = "optBWaistDarts3"
+        Me.optBWaistDarts3.Text = "BWaistDarts3"
+        Me.optBWaistDarts3.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optBWaistDarts3)
+        Me.optFWaistDarts1.Name = "optFWaistDarts1"
+        Me.optFWaistDarts1.Text = "FWaistDarts1"
+        Me.optFWaistDarts1.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optFWaistDarts1)
+        Me.optFWaistDarts2.Name = "optFWaistDarts2"
+        Me.optFWaistDarts2.Text = "FWaistDarts2"
+        Me.optFWaistDarts2.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optFWaistDarts2)
+        Me.optFWaistDarts3.Name = "optFWaistDarts3"
+        Me.optFWaistDarts3.Text = "FWaistDarts3"
+        Me.optFWaistDarts3.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optFWaistDarts3)
+        Me.optLeotardLeg1.Name = "optLeotardLeg1"
+        Me.optLeotardLeg1.Text = "LeotardLeg1"
+        Me.optLeotardLeg1.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optLeotardLeg1)
+        Me.optLeotardLeg2.Name = "optLeotardLeg2"
+        Me.optLeotardLeg2.Text = "LeotardLeg2"
+        Me.optLeotardLeg2.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optLeotardLeg2)
+        Me.optLeotardLeg3.Name = "optLeotardLeg3"
+        Me.optLeotardLeg3.Text = "LeotardLeg3"
+        Me.optLeotardLeg3.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optLeotardLeg3)
+        Me.optLeotardLeg4.Name = "optLeotardLeg4"
+        Me.optLeotardLeg4.Text = "LeotardLeg4"
+        Me.optLeotardLeg4.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optLeotardLeg4)
+        Me.optStyle1.Name = "optStyle1"
+        Me.optStyle1.Text = "Style1"
+        Me.optStyle1.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle1)
+        Me.optStyle2.Name = "optStyle2"
+        Me.optStyle2.Text = "Style2"
+        Me.optStyle2.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle2)
+        Me.optStyle3.Name = "optStyle3"
+        Me.optStyle3.Text = "Style3"
+        Me.optStyle3.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle3)
+        Me.optStyle4.Name = "optStyle4"
+        Me.optStyle4.Text = "Style4"
+        Me.optStyle4.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle4)
+        Me.optStyle5.Name = "optStyle5"
+        Me.optStyle5.Text = "Style5"
+        Me.optStyle5.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle5)
+        Me.optStyle6.Name = "optStyle6"
+        Me.optStyle6.Text = "Style6"
+        Me.optStyle6.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optStyle6)
+        Me.optWaistFit1.Name = "optWaistFit1"
+        Me.optWaistFit1.Text = "WaistFit1"
+        Me.optWaistFit1.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optWaistFit1)
+        Me.optWaistFit3.Name = "optWaistFit3"
+        Me.optWaistFit3.Text = "WaistFit3"
+        Me.optWaistFit3.Width = 230
+        Me.pnlOptions.Controls.Add(Me.optWaistFit3)
+        Me.seBArmLeftRight.Name = "seBArmLeftRight"
+        Me.seBArmLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seBArmLeftRight)
+        Me.seBArmUpDown.Name = "seBArmUpDown"
+        Me.seBArmUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seBArmUpDown)
+        Me.seBPantLeftRight.Name = "seBPantLeftRight"
+        Me.seBPantLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seBPantLeftRight)
+        Me.seBPantUpDown.Name = "seBPantUpDown"
+        Me.seBPantUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seBPantUpDown)
+        Me.seFArmLeftRight.Name = "seFArmLeftRight"
+        Me.seFArmLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seFArmLeftRight)
+        Me.seFArmUpDown.Name = "seFArmUpDown"
+        Me.seFArmUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seFArmUpDown)
+        Me.seFPantLeftRight.Name = "seFPantLeftRight"
+        Me.seFPantLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seFPantLeftRight)
+        Me.seFPantUpDown.Name = "seFPantUpDown"
+        Me.seFPantUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(Me.seFPantUpDown)
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.tabDrawings)
+        Me.Controls.Add(Me.pnlOptions)
+        Me.Name = "frmCSlopers"
+        Me.Text = "Children's Fitting Slopers"
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents CAD3 As CADEngine.NET.CADControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnBPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFPantReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkWildCut As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbArmhole As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBCrotchExt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCbDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbChestEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCrotchEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCrotchWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFCrotchExt As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFDartPosition As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHipDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHipShape As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbInseamLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbLowWaist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbPantHemMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideArmPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSsDrop As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSsMove As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbStretch As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents optBWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFWaistDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optLeotardLeg4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optStyle6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optWaistFit3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents rtfSummary As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFPantUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents pnlOptions As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents tabDrawings As System.Windows.Forms.TabControl
+    Friend WithEvents tpPattern As System.Windows.Forms.TabPage
+    Friend WithEvents tpFront As System.Windows.Forms.TabPage
+    Friend WithEvents tpBack As System.Windows.Forms.TabPage
+    Friend WithEvents tpSummary As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,23 @@
+' GetHemAllowance, which 007's modules call as modDartCalculations.GetHemAllowance: the
+' modDartCalculations compiled into 007 (013's) lacks it; copied from 004_SolsaNix's version as it stands.
+Partial Module modDartCalculations
+
+  ''' <summary>
+  ''' Knit tops always use the seam allowance. Other styles use it only for lengths 1 and 2 and take
+  ''' HemWidth otherwise.
+  ''' </summary>
+  Friend Sub GetHemAllowance(ByRef HemAllowance As Double)
+    Select Case modStructures.udtStyleText.UStyle
+      Case "Bike Shirt", "Sweatshirt", "Sports Top"
+        HemAllowance = modStructures.udtSetting.SeamAll
+      Case Else
+        Select Case modStructures.udtStyle.ULength
+          Case 1, 2
+            HemAllowance = modStructures.udtSetting.SeamAll
+          Case Else
+            HemAllowance = modStructures.udtSetting.HemWidth
+        End Select
+    End Select
+  End Sub
+
+End Module

@@ -1,0 +1,192 @@
+''' <summary>
+''' Constants, enums and layer numbers the knit drafting and navigation modules use and no part
+''' declares. Garment types follow enumGarmentType (the value giGarmentType holds); layer numbers
+''' follow the SetLayer/SetColor pairs in the drafting code (100 upper front ... 108 lower front,
+''' 112 lower back, 131 yoke front); option values are the button indexes the option arrays use.
+''' </summary>
+Module modKnitConstants
+
+#Region " Garment types and modules "
+
+    Friend Const GARMENT_TYPE_SLOPER As Integer = 1
+    Friend Const GARMENT_TYPE_BLOUSE As Integer = 2
+    Friend Const GARMENT_TYPE_DRESS As Integer = 3
+    Friend Const GARMENT_TYPE_JACKET As Integer = 4
+    Friend Const GARMENT_TYPE_JUMPSUIT As Integer = 5
+    Friend Const GARMENT_TYPE_PANT As Integer = 6
+    Friend Const GARMENT_TYPE_SHEATH As Integer = 7
+    Friend Const GARMENT_TYPE_SKIRT As Integer = 8
+    Friend Const GARMENT_TYPE_ACCESSORIES As Integer = 9
+    Friend Const GARMENT_TYPE_FOUNDATION As Integer = 10
+    Friend Const GARMENT_TYPE_ACTIVEWEAR As Integer = 11
+    Friend Const GARMENT_TYPE_SWIMWEAR As Integer = 12
+    Friend Const GARMENT_TYPE_INFANT As Integer = 13
+    Friend Const GARMENT_TYPE_TODDLER As Integer = 14
+
+    ' Skirt kinds set into giGarmentType by the skirt and dress-skirt code
+    Friend Const GT_A_Skirt As Integer = 20
+    Friend Const GT_Wrap_Skirt As Integer = 21
+    Friend Const GT_Dress_Skirt As Integer = 22
+
+    ' udtGlobal.CameoModule (this program sets 8)
+    Friend Const CAMEO_KNITWEAR As Integer = 8
+    Friend Const CAMEO_SHIRTCOMPANY As Integer = 9
+    Friend Const CAMEO_TE_SHIRT As Integer = 10
+
+    ' udtGlobal.BodyType (0 women, as the path code's Case 0; 005 sets 2 for children)
+    Friend Const BODY_TYPE_MEN As Integer = 1
+    Friend Const BODY_TYPE_CHILDREN As Integer = 2
+
+#End Region
+
+#Region " Option indexes "
+
+    Friend Const NUM_DARTS_0 As Integer = 0
+    Friend Const NUM_DARTS_1 As Integer = 1
+    Friend Const NUM_DARTS_2 As Integer = 2
+
+    Friend Const SWEEP_STRAIGHT As Integer = 0
+    Friend Const SWEEP_FLARE As Integer = 1
+
+    Friend Const HEM_SHAPE_STRAIGHT As Integer = 0
+    Friend Const HEM_SHAPE_FVEE As Integer = 1
+    Friend Const HEM_SHAPE_CVEE As Integer = 2
+    Friend Const HEM_SHAPE_FSHAPED As Integer = 3
+    Friend Const HEM_SHAPE_BOX_PLEAT As Integer = 8
+
+    Friend Const HEM_TREATMENT_NONE As Integer = 0
+    Friend Const HEM_TREATMENT_GODET As Integer = 1
+
+    Friend Const PANEL_STYLE_NONE As Integer = 0
+    Friend Const PANEL_STYLE_SIDE_INSET As Integer = 1
+
+    Friend Const INSET_STYLE_RECOMMEND_ALL As Integer = 0
+    Friend Const INSET_STYLE_DISABLED As Integer = 1
+
+    Friend Const TRAIN_STYLE_EXTENDED As Integer = 1
+
+    Friend Const LENGTH_T_STo As Integer = 0
+    Friend Const LENGTH_T_Tabard As Integer = 1
+
+    ' giGarmentType of the yoked-skirt pieces
+    Friend Const A_LINE As Integer = 30
+    Friend Const CHEMISE As Integer = 31
+
+    ' Lower and back closures of the yoked skirts
+    Friend Const OPENEDGE As Integer = 1
+    Friend Const ADJUSTABLEDART As Integer = 1
+    Friend Const ZIPPER As Integer = 2
+    Friend Const FOLD_OVER As Integer = 3
+
+    ' giComponentFlag while a back yoke is drawn
+    Friend Const BGRN_YOKE As Integer = 10
+
+    ' Back dart styles
+    Friend Const sl_ENGDARTNONE As Integer = 0
+    Friend Const sl_ENGDARTBACKLOWARMSCYE As Integer = 1
+    Friend Const sl_ENGDARTMIDWAISTLINE As Integer = 2
+    Friend Const sl_ENGDARTBACKCURVEDARTS As Integer = 3
+    Friend Const sl_ENGDARTBACKTWINDARTS As Integer = 4
+    Friend Const sl_BACKSNOOKER As Integer = 5
+
+#End Region
+
+#Region " Layers "
+
+    Friend Const lSkirtFront As Integer = 108
+    Friend Const lSSSkirtFront As Integer = 109
+    Friend Const lFSFrontLeft As Integer = 109
+    Friend Const lFSSFrontLeft As Integer = 110
+    Friend Const lCFrontRight As Integer = 111
+    Friend Const lSkirtBack As Integer = 112
+    Friend Const lSSSkirtBack As Integer = 113
+
+    ' the skirt seam layers of the borrowed skirt seam routines (paired with colLFront/colLBack)
+    Friend Const SkirtFrontSeamAllLayer As Integer = 108
+    Friend Const SkirtBackSeamAllLayer As Integer = 112
+
+    Friend colBTrain As Color = System.Drawing.Color.DarkOrange
+
+#End Region
+
+End Module
+
+Friend Class CAMEO
+    Friend Enum tagLayerID
+        L_UFront = 100
+        L_USFront = 102
+        L_UBack = 104
+        L_USBack = 105
+        L_YFront = 131
+    End Enum
+End Class
+
+Friend Enum ePatternPiece
+    ShortSkirt
+    LongSkirt
+    ShortPettiSkirt
+    ExtraShortPettiSkirt
+End Enum
+
+Friend Enum eUSkirtLength
+    UMicro
+    UMini
+    [UShort]
+    UMidCalf
+End Enum
+
+Friend Enum eUClosure
+    LapBack
+    CenterBackZipperWaistbandButton
+End Enum
+
+Friend Enum EnumSheathLength
+    Short_Blouse
+End Enum
+
+''' <summary>Front dart sizes (udtStyle.FDarts), in the order of the dart-size list.</summary>
+Friend Enum eFDartSize
+    eJewel
+    eJewel1
+    eJewel2
+    eJewel4
+    eJewel6
+    eJewel8
+    eJewel9
+    eXLaypant4
+    eFDartPant1
+    eFDartsBreastIn
+    eFDartsBreastOut
+End Enum
+
+''' <summary>Sleeve, seam and hem options the sleeve and cuff lists are filled by.</summary>
+Friend Enum enmNaturals
+    Contour
+    Paneled
+    ShoulderSeam
+    Single_Needle_Set_In
+    SleeveCuff_No_Cuff
+    SleeveStyle_Covered_Placket
+    SleeveStyle_Covered_Placket_With_Vent
+    SleeveStyle_Cut_On_Sleeve
+    SleeveStyle_Dolman
+    SleeveStyle_Double_Wing
+    SleeveStyle_Front_Placket_With_Holes
+    SleeveStyle_Hidden_Placket
+    SleeveStyle_Hidden_Placket_With_Vent
+    SleeveStyle_Kimono
+    SleeveStyle_Kimono_Faced_Foldover
+    SleeveStyle_Princess
+    SleeveStyle_PrintCenter
+    SleeveStyle_Raglan
+    SleeveStyle_Raglan_Kimono
+    SleeveStyle_Rolled
+    SleeveStyle_Rolled_With_Openings
+    SleeveStyle_Self_Faced_Foldover
+    SleeveStyle_Single_Wing
+    SleeveStyle_Waterfall
+    SleeveStyle_WideBodyNarrowSleeve
+    SleeveStyle_Zip
+    StraightHem
+    Yoke
+End Enum

@@ -1,0 +1,348 @@
+''' <summary>
+''' The knit library's pattern dispatchers, which the shell's drawing code (modDraw) calls: each
+''' clears gActiveCAD and draws the pieces of the chosen style (udtStyleText.UStyle for tops,
+''' dresses and sheaths, LStyle for skirts) with the knit drafting routines. A style no case names
+''' gets the garment's basic pieces. Garment types the knit library has no patterns for (jackets,
+''' jumpsuits, pants, swimwear, toddlers, infants) and the separate components draw nothing.
+''' DisplaySummaries builds the pattern-guide summary from the knit summary and settings tables.
+''' </summary>
+Module modPatterns
+
+    Private Sub BeginPattern()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+    End Sub
+
+    Private Sub EndPattern()
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
+    End Sub
+
+    Friend Sub DrawSlopers()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Fitting Skirt"
+                Call SkirtFront()
+                Call SkirtBack()
+            Case Else
+                Call SheathFront()
+                Call SheathBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawBlouse()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Oversized", "Oversized Shirt", "Sweatshirt", "Hoodie"
+                Call OversizedShirtFront()
+                Call OversizedShirtBack()
+            Case "Caftan"
+                Call CaftanFront()
+                Call CaftanBack()
+            Case "Handkerchief"
+                Call HandkerchiefShirtFront()
+                Call HandkerchiefShirtBack()
+            Case "Pleated Tunic", "Tunic"
+                Call PleatedTunicFront()
+                Call PleatedTunicBack()
+            Case "Yoga Top", "Yoga Shirt"
+                Call YogaShirtFront()
+                Call YogaShirtBack()
+            Case "Twist"
+                Call TwistTopFront()
+                Call SheathBack()
+            Case "Inset Top", "Ribbing Inset"
+                Call InsetTopFront()
+                Call InsetTopBack()
+                Call InsetTopRibPanel()
+            Case Else
+                Call SheathFront()
+                Call SheathBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawDressBodice()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "One Shoulder"
+                Call DressOneShoulderFront()
+                Call DressOneShoulderBack()
+            Case "Cowl"
+                Call DressCowlFront()
+                Call DressBack()
+            Case "Criss Cross"
+                Call DressCrissCrossFront()
+                Call DressBack()
+            Case "Shoulder Cut Out"
+                Call DressShoulderCutOutFront()
+                Call DressShoulderCutOutBack()
+            Case "Bandeau", "Strapless"
+                Call DressBandeauFront()
+                Call DressBandeauBack()
+            Case "Off Shoulder"
+                Call DressOffShoulderFront()
+                Call DressOffShoulderBack()
+            Case "Asian"
+                Call DressAsianFront()
+                Call DressBack()
+            Case "Ballerina"
+                Call DressBallerinaFront()
+                Call DressBallerinaBack()
+            Case "Cross Panel"
+                Call DressCrossPanelFront()
+                Call DressBack()
+            Case "Raglan"
+                Call DressRaglanFront()
+                Call DressRaglanBack()
+            Case "Strapped"
+                Call StrappedDressFront()
+                Call StrappedDressBack()
+            Case "Sundress"
+                Call DressSundressFront()
+                Call DressSundressBack()
+            Case "Wrap Dress"
+                Call DressWrapSideDartFront()
+                Call DressBack()
+            Case "Peplum"
+                Call PeplumArmscyePrincessFront()
+                Call PeplumArmscyePrincessBack()
+            Case "Tank"
+                Call DressFront()
+                Call DressTankBack()
+            Case Else
+                Call DressFront()
+                Call DressBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    ''' <summary>
+    ''' The dress skirt is drawn onto the bodice already in gActiveCAD, so the drawing is not
+    ''' cleared here.
+    ''' </summary>
+    Friend Sub DrawDressSkirt()
+        Select Case udtStyleText.LStyle
+            Case "Yoked"
+                Call SkirtYokeFront()
+                Call SkirtYokeBack()
+            Case "Chevron Yoke"
+                Call ChevronSkirtYokeFront()
+                Call ChevronSkirtYokeBack()
+            Case "Stretch Yoke"
+                Call StretchYokeSkirtFront()
+                Call StretchYokeSkirtBack()
+            Case Else
+                Call SkirtFront()
+                Call SkirtBack()
+        End Select
+        If udtStyle.TrainStyle > 0 Then Call DrawTrain()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawSkirt()
+        BeginPattern()
+        Select Case udtStyleText.LStyle
+            Case "Stretch Yoke"
+                Call StretchYokeSkirtFront()
+                Call StretchYokeSkirtBack()
+            Case "Puzzle"
+                Call PuzzleSkirtFront()
+                Call SkirtBack()
+            Case "Side Panel"
+                ' SidePanelSkirtFront sets the panel's waist that SidePanelSkirtBack reads.
+                Call SidePanelSkirtFront()
+                Call SidePanelSkirtBack()
+            Case "Slash Waist"
+                Call SlashWaistSkirt()
+            Case "Shirred"
+                Call ShirredSkirt()
+            Case "Cabana"
+                Call CabanaSkirtFront()
+                Call SkirtBack()
+            Case "Contoured"
+                Call ContouredSkirtFront()
+                Call ContouredSkirtBack()
+            Case "Scarf Hem"
+                Call ScarfHemSkirtFront()
+                Call ScarfHemSkirtBack()
+            Case "Yoked"
+                Call SkirtYokeFront()
+                Call SkirtYokeBack()
+            Case "Chevron Yoke"
+                Call ChevronSkirtYokeFront()
+                Call ChevronSkirtYokeBack()
+            Case Else
+                Call SkirtFront()
+                Call SkirtBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawAccessories()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Tiered Scallops Purse" : Call TieredScallopsPurse()
+            Case "Scalloped Clutch" : Call ScallopedClutch()
+            Case "Clam Shell Purse" : Call ClamShellPurse()
+            Case "Gathered Clutch" : Call GatheredClutch()
+            Case "Barrel Purse" : Call BarrelPurse()
+            Case "Muff Reticule" : Call MuffReticule()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJacket()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJumpsuit()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawPants()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawSwimwear()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawToddlers()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawToddlerCollar()
+    End Sub
+
+    Friend Sub DrawInfants()
+        BeginPattern()
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawInfantCollar()
+    End Sub
+
+    Friend Sub DrawInfantSleeve()
+    End Sub
+
+    Friend Sub DrawToddlerSleeve()
+    End Sub
+
+    Friend Sub DrawCollar()
+    End Sub
+
+    Friend Sub DrawSleeve()
+    End Sub
+
+    Friend Sub DrawSleeveCuff()
+    End Sub
+
+    Friend Sub DrawPocket()
+    End Sub
+
+    Friend Sub DrawFacing()
+    End Sub
+
+    ''' <summary>
+    ''' Builds the style summary document (gsSummaryRTF) from the knit summary and settings
+    ''' tables, in the section order of the other libraries' summaries.
+    ''' </summary>
+    Friend Sub PMKCreateSummaries()
+        Try
+            Dim processor As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
+            doc = processor.Document
+            doc.Unit = DevExpress.Office.DocumentUnit.Inch
+            AddParagraphStyles()
+            AddCharacterStyles()
+
+            InsertHeader("SectionTitle", 1, 0, "Style Summary", "")
+            CreateSummaryHeaderTable()
+
+            Select Case giGarmentType
+                Case GARMENT_TYPE_ACCESSORIES
+                    PMKSection("Style") : AccessoriesStyleTable()
+                Case GARMENT_TYPE_SKIRT
+                    PMKSection("Style") : SkirtStylesTable()
+                    PMKSection("Details") : SkirtDetailsTable()
+                    PMKSection("Settings") : SkirtSettingsTable()
+                    PMKSection("Seams and Ease") : SeamsAndEaseTable()
+                Case GARMENT_TYPE_DRESS
+                    PMKSection("Style") : DressesStyleTable()
+                    PMKSection("Skirt") : DressSkirtsStyleTable()
+                    PMKSection("Darts") : DartsSummaryTable()
+                    DartsSettingsTable()
+                    PMKSection("Sleeve") : SleevesStyleTable()
+                    SleeveSettingsTable()
+                    PMKSection("Details") : DetailsDressesTable()
+                    PMKSection("Settings") : UpperSettingsTable()
+                    DressSkirtSettingsTable()
+                    PMKSection("Seams and Ease") : SeamsAndEaseTable()
+                Case GARMENT_TYPE_SHEATH
+                    PMKSection("Style") : SheathsStyleTable()
+                    PMKSection("Darts") : DartsSummaryTable()
+                    DartsSettingsTable()
+                    PMKSection("Sleeve") : SleevesStyleTable()
+                    SleeveSettingsTable()
+                    PMKSection("Settings") : UpperSettingsTable()
+                    PMKSection("Seams and Ease") : SeamsAndEaseTable()
+                Case Else
+                    PMKSection("Style") : BlousesStyleTable()
+                    PMKSection("Darts") : DartsSummaryTable()
+                    DartsSettingsTable()
+                    PMKSection("Sleeve") : SleevesStyleTable()
+                    SleeveSettingsTable()
+                    PMKSection("Details") : DetailsTable()
+                    PMKSection("Settings") : UpperSettingsTable()
+                    PMKSection("Seams and Ease") : SeamsAndEaseTable()
+            End Select
+
+            InsertCopyright()
+            processor.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+
+        Catch excError As System.Exception
+            Dim sProcName As String
+            sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(sProcName, excError)
+        End Try
+    End Sub
+
+    Private Sub PMKSection(ByVal sTitle As String)
+        If udtGuideText.IncludeSectionDividers = True Then InsertSectionDivider(4, 25)
+        InsertHeader("SectionTitle", 1, 0, "", sTitle)
+        AppendLineFeedText(1)
+    End Sub
+
+    Friend Sub DisplaySummaries(ByVal iSummaryType As Integer)
+        Select Case iSummaryType
+            Case 1
+                PMKCreateSummaries()
+                If IO.File.Exists(gsSummaryRTF) = True Then
+                    RTFLoadDocument(rtfSummary, gsSummaryRTF)
+                    SetRTFPageStyle(rtfSummary)
+                    Select Case gsFormFlag
+                        Case "frmPrint", "frmSave", "frmCatalog"
+                            RTFAddPaginationFooter(rtfSummary, udtStyleText.UStyle, True)
+                    End Select
+                End If
+            Case 2
+                DefaultsSummaries()
+                If IO.File.Exists(gsDefaultsRTF) = True Then
+                    RTFLoadDocument(rtfDefaults, gsDefaultsRTF)
+                    SetRTFPageStyle(rtfDefaults)
+                End If
+            Case 3
+                GarmentDimensions()
+                If IO.File.Exists(gsDimensionsRTF) = True Then
+                    RTFLoadDocument(rtfDimensions, gsDimensionsRTF)
+                    SetRTFPageStyle(rtfDimensions)
+                End If
+        End Select
+    End Sub
+
+End Module

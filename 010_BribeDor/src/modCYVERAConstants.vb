@@ -1,0 +1,855 @@
+' Enums and constants the 010 code uses and no part declares (values worked out from their use:
+' layer numbers from the AddSeams(<layer>, col<piece>) pairs, measurement slots from the txtMeasure
+' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; enum members
+' indexing option-button arrays take the slot of the button whose caption names them (enumvalues.py),
+' other members are numbered in order of first use from the first slot of the arrays they index).
+
+Friend Enum DialogBoxType
+    YesNo = 0
+End Enum
+Friend Enum GarmentCodes
+    GarmentTypeDress = 0
+    GarmentTypeSkirt = 1
+End Enum
+Friend Enum eWaistType
+    StraightSkirtWaist = 0
+    ElasticWaist = 1
+    DressCenterFrontDartHighWaist = 2
+    DressCenterBackDartFacedWaist = 3
+End Enum
+Friend Enum eGarmentFit
+    BodyFit = 0
+    LooseFit = 1
+End Enum
+Friend Enum eUpperTorsoLength
+    ShortTorso = 0
+End Enum
+Friend Enum ClosureEnum
+    lcXXXtra = 0
+    lcReinforcement0 = 1
+    lcEncasedZipper = 2
+    lcFauxPlacket = 3
+    ucStrapOptionA = 4
+    ucStrapOptionB = 5
+    lcSkirt = 6
+    lcStrap = 7
+    ucStrap = 8
+End Enum
+Friend Enum ShapeEnum
+    shpCurved = 0
+    shpSteps = 1
+    shpStraight = 2
+End Enum
+Friend Enum LineEnum
+    Curved = 0
+    Straight = 1
+    Rounded = 2
+    Scalloped = 3
+    Diagonal = 4
+    Petal = 5
+End Enum
+Friend Enum GarmentEnum
+    gtBodice = 0
+    gtCoatDress = 1
+    gtWrapSkirt = 2
+    gtSkirt = 3
+End Enum
+Friend Enum StyleEnum
+    lsSkirt = 0
+End Enum
+Friend Enum ebtBodyTypes
+    Vest = 0
+    Shirt = 1
+End Enum
+Friend Enum CurrentModule
+    SysMgr = 0
+    MTF = 1
+    GRD = 2
+    MLYT = 3
+    LFL = 4
+    PDS = 5
+    APP = 6
+    OrderEntry = 7
+End Enum
+Friend Enum BodyTypes
+    Standard = 0
+    Petite = 1
+    Children = 2
+    Child = 3
+    Men = 4
+End Enum
+Friend Enum CameoModules
+    CameoFit = 11
+    BriroRia = 6
+    CAMEO = 1
+    VELSANIA = 6
+    CameoW = 4
+End Enum
+Friend Enum ePhotoNumber
+    Photo1 = 0
+    Photo2 = 1
+    Photo3 = 2
+End Enum
+Friend Enum Commands
+    tbErase = 0
+    tbMA = 1
+    tbLI = 2
+    tbAR = 3
+    tbAL = 4
+    tbIN = 5
+    tbMP = 6
+    tbMS = 7
+    tbMR = 8
+    tbGP = 9
+    tbGX = 10
+    tbCP = 11
+    tbaDefault = 12
+End Enum
+Friend Enum GarmentTypeEnum
+    Accessory = 9
+    None = 0
+    Jacket = 4
+End Enum
+Friend Enum enumGarmentType
+    MISCCOSTUME = 0
+    NOGARMENTTYPE = 0
+    DRESS = 3
+    Jackets = 4
+    Shirts = 2
+    Jumpsuits = 5
+    Pants = 6
+    Accessories = 9
+    Slopers = 1
+End Enum
+Friend Enum GarmentTypes
+    gtPantNormal = 0
+    gtSource = 1
+    gtNoSource = 2
+    gtLining = 3
+    Sleeve_Full = 4
+    Sleeve_Three_Quarter = 5
+    Leotard = 6
+    Pants = 7
+End Enum
+Friend Enum Layers
+    UCenter = 0
+    UUnder = 1
+    LightCollar = 2
+    Front = 3
+    Back = 4
+    BackSidePleat = 5
+    SideBack = 6
+    BackCenterPleat = 7
+    Y_Back = 8
+End Enum
+Friend Enum Closure
+    None = 0
+End Enum
+Friend Enum Notes
+    HAlign = 0
+End Enum
+Friend Enum enumBack
+    WideSinglePlacket = 0
+    WideContained = 1
+    MidButtons = 2
+    Slit = 3
+    Plain = 4
+End Enum
+Friend Enum enumCollars
+    B = 0
+    Jewel = 1
+    NoCollar = 0
+End Enum
+Friend Enum geKind
+    kSymbol = 14
+    kDiam = 1
+    kPolar = 2
+    kRadial = 3
+    kArc = 8
+    kLine = 1
+    kCircle = 3
+    kEllipse = 7
+    kEllipseArc = 8
+    kSpline = 9
+    kFitPoints = 10
+    kDefAttr = 11
+    kText = 7
+    kDoubleLine = 13
+    kPolyLine = 19
+End Enum
+Friend Enum eClosureLineBuilder
+    Button = 0
+    Zip = 1
+End Enum
+Friend Enum eGarmentLayerType
+    Jumpsuit = 0
+    VertJumpsuit = 1
+End Enum
+Friend Enum enumGarmentSex
+    enuMens = 3
+    enuChildrens = 2
+End Enum
+Friend Enum PantsHem
+    Rolled = 0
+End Enum
+Friend Enum PantLegs
+    Tapered_Leg = 0
+    Straight_Leg = 1
+    Straight_Slim_Leg = 2
+End Enum
+Friend Enum PantsClosures
+    Zipper = 0
+    Button = 1
+End Enum
+Friend Enum StyleWaist
+    NoDart = 0
+    Dart = 1
+End Enum
+Friend Enum StyleHemline
+    ElasticCasing = 0
+End Enum
+Friend Enum StyleLeg
+    CuffBT = 0
+    BootLeg = 1
+    Straight = 2
+End Enum
+Friend Enum StyleClosure
+    CFClosure = 0
+    ButtonFly = 1
+End Enum
+Friend Enum eSleeveCuff
+    scNone = 0
+    scRolled = 1
+End Enum
+Friend Enum eArmholeType
+    atShirt = 0
+End Enum
+Friend Enum CuffTypes
+    Cuff_Round_Convertible_Ply_2 = 0
+    Cuff_Round_Convertible_Pointed_Split = 1
+    Cuff_Round_Convertible_Square_Corner_Single_Button = 2
+    Cuff_Point_Square_Corner_single = 3
+    Cuff_Round_Convertible = 4
+    Cuff_Round_Convertible_Dec_3 = 5
+    Cuff_Round_Tennis = 6
+    Cuff_Square_Convertible = 7
+End Enum
+Friend Enum LayerNumbers
+    SleeveLayer = 0
+End Enum
+Friend Enum enumPatternUnitsType
+    METRIC = 0
+    ENGLISH = 1
+End Enum
+Friend Enum enumMsgBoxStyle
+    OneButton = 1
+    TwoButton = 2
+    ThreeButton = 3
+End Enum
+Friend Enum enumPatternBodyType
+    Men = 3
+    Children = 2
+End Enum
+Friend Enum enumZipperType
+    Centered = 0
+    Exposed = 1
+    Invisible = 2
+    Lapped = 3
+    Separating = 4
+End Enum
+Friend Enum sys_MODULE_TYPE
+    MENS = 0
+    CHILDRENS = 1
+    WOMENS_SPT = 2
+End Enum
+Friend Enum ProdModule
+    PMC = 0
+    PMM = 1
+    PMT = 2
+    LFL = 3
+    DGA = 4
+    PMF = 5
+End Enum
+Friend Enum DialogTypeNum
+    Open = 0
+End Enum
+Friend Enum gxGarment
+    Pants = 0
+    Coat = 1
+    CropTop = 2
+    Shorts = 3
+    Accessories = 4
+    Sloper = 5
+End Enum
+Friend Enum gxDartStyles
+    Princess = 0
+    Shoulder = 1
+    ConvertedPleat = 2
+    Waistline = 3
+    Neck = 4
+    French = 5
+End Enum
+Friend Enum gxNecklines
+    Rounded = 0
+    VShaped = 1
+End Enum
+Friend Enum udtClosures
+    VeeneckSnap = 0
+    FCSnap = 1
+    BackButton = 2
+    NoButton = 3
+    Button = 4
+    SnapButton = 5
+    ButtonHooks = 6
+    InvisibleButtons = 7
+    Zipper = 8
+    InvisibleZipper = 9
+    BackZipper = 10
+    BackSnap = 11
+    PearlButton = 12
+    VeeneckButton = 13
+    VeeneckButtons = 14
+End Enum
+Friend Enum udtFrontNecklines
+    CowlNeck = 0
+    DeepVeeneck = 1
+    WideVeeneck = 2
+    MockTurtleneck = 3
+    Turtleneck = 4
+    LowUShape = 5
+    VaseRelief = 6
+    Stand = 7
+    SwimsuitBraNeck = 8
+    HighSquareNeck = 9
+    BoatNeck = 10
+    Mandarin = 11
+End Enum
+Friend Enum udtBackNecklines
+    Keyhole = 0
+End Enum
+Friend Enum udtHemShapes
+    PullIn = 0
+    Straight = 1
+End Enum
+Friend Enum udtDarts
+    FDBottle = 0
+    FDDartLine = 1
+    FDCrossover = 2
+End Enum
+Friend Enum udtCollarStyle
+    NoCollar = 0
+End Enum
+Friend Enum udtGarmentTypes
+    Western = 0
+End Enum
+Friend Enum eGarmentType
+    Top = 23
+    Outer = 1
+    Jumpsuit = 5
+    Pants = 6
+    Design = 4
+    Sloper = 1
+End Enum
+Friend Enum eUnits
+    Centimeters = 0
+    Inches = 1
+    Centimeter = 2
+    MetricUnits = 3
+End Enum
+Friend Enum LenOpt
+    Elbow = 0
+    [Short] = 1
+End Enum
+Friend Enum ENUM_GarmentType
+    Dress = 0
+    Skirt = 1
+End Enum
+Friend Enum eWaistFit
+    ePullon = 0
+    eFitted = 1
+End Enum
+Friend Enum ENUM_Blousing
+    None = 0
+End Enum
+Friend Enum GarmentWomen
+    Coats = 0
+End Enum
+Friend Enum CrotchCutType
+    Cargo = 0
+End Enum
+Friend Enum PantLengthType
+    ShortLong = 0
+    ShortShort = 1
+    [Short] = 2
+    Bermuda = 3
+End Enum
+Friend Enum Hem
+    Pleated = 0
+End Enum
+Friend Enum enumGarmentTypes
+    Leotard = 0
+    CustomTop = 1
+    Accessories = 2
+    Dress = 3
+    Coat = 4
+    Sportswear = 5
+End Enum
+Friend Enum enumFitted
+    Fitted = 0
+    UnFitted = 1
+End Enum
+Friend Enum enumFDarts
+    NoDarts = 0
+    DartsToWaist = 1
+End Enum
+Friend Enum enumBDarts
+    Shoulder = 0
+    NoDarts = 0
+End Enum
+Friend Enum enumSleeves
+    SetIn = 0
+    NoSleeve = 0
+End Enum
+Friend Enum enumArmhole
+    Classic = 0
+    SleeveLess = 1
+End Enum
+Friend Enum enumClosures
+    FrontZipper = 0
+    NoClosure = 0
+    BackZipper = 2
+    SingleBreasted = 3
+End Enum
+Friend Enum enumUStyles
+    Classic = 0
+End Enum
+Friend Enum enumPantsLenOptions
+    Pant = 0
+End Enum
+Friend Enum enumPantsLegs
+    SlimCut = 0
+End Enum
+Friend Enum enumWaistStyles
+    Straight = 0
+End Enum
+Friend Enum enumSeams
+    Tapered = 0
+End Enum
+Friend Enum enumHemShape
+    Straight = 0
+End Enum
+Friend Enum enumLStyles
+    Classic = 0
+End Enum
+Friend Enum enumPkts
+    NoPocket = 0
+    NoFlap = 1
+    CBFlap = 2
+    SSFlap = 3
+    FlapPocket4In = 4
+End Enum
+Friend Enum enumHemOptions
+    Ribbing = 0
+    None = 0
+End Enum
+Friend Enum enumPieceType
+    SinglePiece = 0
+End Enum
+Friend Enum enumULength
+    WaistLength = 0
+End Enum
+Friend Enum enumNumDarts
+    NoDarts = 0
+    WDart1 = 1
+End Enum
+Friend Enum enumLeotardLeg
+    Regular = 0
+End Enum
+Friend Enum enumUYokes
+    NoYoke = 0
+End Enum
+Friend Enum enumLYokes
+    Straight = 0
+End Enum
+Friend Enum enumYokeSeams
+    Armhole = 0
+End Enum
+Friend Enum enumBustShape
+    Straight = 0
+End Enum
+Friend Enum enumCollarLine
+    Straight = 0
+End Enum
+Friend Enum enumRollType
+    Roll = 0
+End Enum
+Friend Enum enumShawlTypes
+    Standard = 0
+End Enum
+Friend Enum enumLapels
+    Straight = 0
+End Enum
+Friend Enum enumRevers
+    Traditional = 0
+End Enum
+Friend Enum enumFacings
+    CollarFacing = 0
+End Enum
+Friend Enum enumCuffs
+    NoCuff = 0
+End Enum
+Friend Enum enumPlackets
+    NoPlacket = 0
+End Enum
+Friend Enum enumGodets
+    Triangle = 0
+End Enum
+Friend Enum enumSleeveBoxPleat
+    Vertical = 0
+End Enum
+Friend Enum enumRaglans
+    OnePiece = 0
+End Enum
+Friend Enum enumPeplumStyles
+    Straight = 0
+End Enum
+Friend Enum enumKimono
+    Rounded = 0
+End Enum
+Friend Enum enumStylelines
+    Princess = 0
+End Enum
+Friend Enum enumStrapTypes
+    Regular = 0
+End Enum
+Friend Enum enumCrotchCut
+    Slack = 0
+End Enum
+Friend Enum enumStretch
+    None = 0
+End Enum
+Friend Enum enGarmentType
+    Slopers = 0
+    Tops = 1
+    Jackets = 2
+    Jumpsuits = 3
+    Pants = 4
+    FitDefaults = 5
+End Enum
+Friend Enum udtHemShape
+    hmStraight = 0
+End Enum
+Friend Enum enumCameoModule
+    cmShortSleeveTops = 0
+    cmLongSleeveTops = 1
+    cmShirts = 2
+    cmBlouses = 3
+End Enum
+Friend Enum LayerList
+    FacingSideLayerFront = 0
+    FacingFrontLayer = 1
+    FacingSideLayerBack = 2
+    FacingBackLayer = 3
+End Enum
+Friend Enum enumComponentSide
+    NonClosureSide = 0
+End Enum
+Friend Enum enumHemlineTreatment
+    NoTreatment = 0
+End Enum
+Friend Enum SleeveStyle
+    None = 0
+End Enum
+Friend Enum ArmholeType
+    Standard = 0
+    Roped = 1
+    Raglan = 2
+End Enum
+Friend Enum GarmentType
+    Cape = 0
+    Pants = 1
+End Enum
+Friend Enum PantsHemline
+    None = 0
+End Enum
+Friend Enum eGarment
+    Jacket = 0
+    Fit = 1
+    Shirt = 2
+    Coat = 3
+    Jumpsuit = 4
+    Pants = 5
+End Enum
+Friend Enum eHemStyle
+    Raised = 0
+    CustomShape = 1
+End Enum
+Friend Enum eRuffleType
+    Ruffle = 0
+    Flounce = 1
+    Strata = 2
+End Enum
+Friend Enum eSleeve
+    NoSleeve = 0
+    OnePart = 1
+    TwoPartAngled = 2
+    TwoPartVert = 3
+    Bishop = 4
+    Raglan = 5
+    Sleeveless = 6
+    Halter = 7
+    Cutout = 8
+    HalfSleeve = 9
+End Enum
+Friend Enum CYVERAStyleConstants
+    Sleeveless = 0
+End Enum
+Friend Enum Fit
+    StraightFit = 0
+End Enum
+Friend Enum CameoShapeConstants
+    Peaked = 0
+End Enum
+Friend Enum CameoHemlineSweepConstants
+    Straight = 0
+    Flared = 1
+End Enum
+Friend Enum eBodice
+    SingleBreasted = 0
+    NoClosure = 0
+End Enum
+Friend Enum eCollar
+    NoCollar = 0
+End Enum
+Friend Enum PatternLayers
+    Sloper2 = 0
+    Sloper = 1
+    Sloper3 = 2
+    Sloper4 = 3
+End Enum
+Friend Enum EntDataNDX
+    Text = 0
+End Enum
+Friend Enum modVELSANIAControlArrays
+    LoadJacketControlArrays = 0
+    LoadShirtControlArrays = 1
+End Enum
+
+Module modPattern
+    Friend Enum enumGarmentType
+        Jumpsuit = 0
+    End Enum
+    Friend Enum enumSkirtLength
+        Mini_Length = 0
+        Knee_Length = 1
+        Maxi_Length = 2
+    End Enum
+End Module
+Module Garment
+    Friend Enum Bodice
+        Collar = 0
+        hMandarin = 1
+        sMandarin = 2
+        ColoredMandarin = 3
+        NehruEuro = 4
+        SLTC = 5
+        RLTC = 6
+        TRLIC = 7
+        TRC = 8
+        BandLgTab = 9
+        BandSmTab = 10
+        BandRibbing = 11
+        MockTurtleNeck = 12
+        BandWingTip = 13
+        Henley = 14
+    End Enum
+End Module
+Module SLCAD
+    Friend Enum eBPCommandID
+        CONSTRUCTION_POINTS = 0
+        ZOOM_ALL = 1
+        ZOOM_IN = 2
+        ZOOM_OUT = 3
+        ZOOM_WINDOW = 4
+        ALIGN = 5
+        OPEN = 6
+        SELECT_ALL = 7
+        ARC = 8
+        DELETE = 9
+        LINE = 10
+        TRIM = 11
+        FLIP_HORIZONTAL = 12
+        FLIP_VERTICAL = 13
+        MOVE_POINT = 14
+        MEASURE = 15
+        MEASURE_ANGLE = 16
+        TEXT = 17
+        MEASURE_DISTANCE = 18
+        SNAP_POINT = 19
+        SNAP_MIDPOINT = 20
+        REDRAW = 21
+        GROUP = 22
+        EXPLODE = 23
+    End Enum
+End Module
+Module Globals
+    Friend Const iBUST_MOUND As Integer = 16
+    Friend Const iBUST_CURVE As Integer = 17
+    Friend Const iBUST_RADIUS As Integer = 18
+    Friend Const iINNERDRESS As Integer = 5
+    Friend Const CHILD As Integer = 2
+    Friend Const iBABYBLANKETS As Integer = 6
+    Friend Const iPATTCHART As Integer = 7
+    Friend Const iNOSTRETCH As Integer = 8
+    Friend Const i5PCT As Integer = 9
+    Friend Const i8PCT As Integer = 10
+    Friend Const i12PCT As Integer = 11
+    Friend Const i15PCT As Integer = 12
+    Friend Const i30PCT As Integer = 13
+    Friend Const i50PCT As Integer = 14
+    Friend Const i4WAYSTRETCH As Integer = 15
+    Friend Const i3WAYSTRETCH As Integer = 16
+    Friend Const iCHEST_CIR As Integer = 1
+    Friend Const iCB As Integer = 2
+    Friend Const iBWIDTH As Integer = 3
+    Friend Const iBSLOPE As Integer = 4
+    Friend Const iNECK_CIR As Integer = 5
+    Friend Const iWAIST_CIR As Integer = 6
+    Friend Const iHIP_CIR As Integer = 7
+    Friend Const iCROTCH_LENGTH As Integer = 8
+    Friend Const iSH_WRIST As Integer = 9
+    Friend Const iBICEP As Integer = 10
+    Friend Const iHEIGHT As Integer = 11
+    Friend Const FEMALE As Integer = 1
+    Friend Const iBUST_DEPTH As Integer = 12
+    Friend Const iBUST_POINT As Integer = 13
+    Friend Const iBRA_BUST_CIR As Integer = 14
+    Friend Const iBRA_BUST_PT As Integer = 15
+    Friend Const iPHOTO_1 As Integer = 1
+    Friend Const iPHOTO_2 As Integer = 2
+    Friend Const iPHOTO_3 As Integer = 3
+    Friend Const IHP As Integer = 17
+    Friend Const ICO As Integer = 18
+    Friend Const VELSANIA As Integer = 19
+    Friend Const rVELSANIA As Integer = 20
+End Module
+Module ParentGarment
+    Friend Enum PantLeg
+        TaperedLeg = 0
+        DbleTapered = 1
+    End Enum
+End Module
+Module modEnumerations
+    Friend Enum ELineLengths
+        ShortSS = 0
+        LongSS = 1
+    End Enum
+End Module
+
+Module modCYVERAConstants
+    Friend Const Symbols As Integer = 21
+    Friend Const conSewLayer As Integer = 22
+    Friend Const LFRONT As Integer = 108
+    Friend Const ELASTICWAIST As Integer = 23
+    Friend Const DRAWSTRING As Integer = 10
+    Friend Const ELASTICDRAWSTRING As Integer = 24
+    Friend Const ZERODART As Integer = 25
+    Friend Const FACEDWAIST As Integer = 26
+    Friend Const ONEDART As Integer = 27
+    Friend Const TWODART As Integer = 28
+    Friend Const THREEDART As Integer = 29
+    Friend Const STRAIGHTSTYLE As Integer = 30
+    Friend Const ZIPPERCLOSURE As Integer = 31
+    Friend Const SHORTSGARMENT As Integer = 32
+    Friend Const BOYFRIEND As Integer = 33
+    Friend Const BELLBOTTOM As Integer = 34
+    Friend Const STRAIGHTLEG As Integer = 35
+    Friend Const JACKETGARMENT As Integer = 36
+    Friend Const LENGTHWAIST As Integer = 37
+    Friend Const LENGTHLEGREF As Integer = 38
+    Friend Const LBACK As Integer = 112
+    Friend Const modPDSDesign As Integer = 39
+    Friend Const modMadetoFit As Integer = 40
+    Friend Const modGradingModifying As Integer = 41
+    Friend Const modMarkerLayout As Integer = 42
+    Friend Const modLinebyLine As Integer = 43
+    Friend Const modClassDesign As Integer = 44
+    Friend Const notUsed As Integer = 45
+    Friend Const gNoTool As Integer = 46
+    Friend Const sp3 As Integer = 47
+    Friend Const Vps3 As Integer = 48
+    Friend Const bsp3 As Integer = 49
+    Friend Const ePText As Integer = 50
+    Friend Const MEAS_US As Integer = 51
+    Friend Const MEAS_METRIC As Integer = 52
+    Friend Const gtPantsNoRise As Integer = 53
+    Friend Const FrontFacing As Integer = 54
+    Friend Const Uback As Integer = 55
+    Friend Const Collar As Integer = 56
+    Friend Const DOBBY As Integer = 57
+    Friend Const PANT_LEN_SHORTS As Integer = 58
+    Friend Const PANT_LEN_SHORT_BERMUDA As Integer = 59
+    Friend Const PANT_LEN_KNEE As Integer = 60
+    Friend Const LIB_PANTS As Integer = 61
+    Friend Const LIB_SHORTS As Integer = 62
+    Friend Const PANT_LEG_CLASSIC_JEANS As Integer = 63
+    Friend Const PANT_LEG_HIPHUGGERS As Integer = 64
+    Friend Const PANT_HEM_BAND As Integer = 65
+    Friend Const PANT_HEMLINE_NONE As Integer = 66
+    Friend Const PANT_LEN_CAPRI As Integer = 67
+    Friend Const PANT_LEN_FULL As Integer = 68
+    Friend Const SLEEVE_LEN_SHORT As Integer = 69
+    Friend Const SLEEVE_LEN_ELBOW As Integer = 70
+    Friend Const SLEEVE_LEN_THREE_QTR As Integer = 71
+    Friend Const SLEEVE_SEAM_CORD As Integer = 72
+    Friend Const SLEEVE_LEN_WRIST As Integer = 73
+    Friend Const DRESS_LEN_SHORTEST As Integer = 74
+    Friend Const DRESS_LEN_SHORT As Integer = 75
+    Friend Const DRESS_LEN_KNEE As Integer = 76
+    Friend Const DRESS_LEN_MIDI As Integer = 77
+    Friend Const DRESS_LEN_MAXI As Integer = 78
+    Friend Const DRESS_LEN_FLOOR As Integer = 79
+    Friend Const LIB_DRESS As Integer = 80
+    Friend Const LIB_SKIRT As Integer = 81
+    Friend Const FRONT_1_DARTS As Integer = 82
+    Friend Const FRONT_2_DARTS As Integer = 83
+    Friend Const FRONT_NO_DARTS As Integer = 84
+    Friend Const CENTIMETERS As Integer = 1
+    Friend Const INCHES As Integer = 0
+    Friend Const TOP_FLAG As Integer = 85
+    Friend Const fPANTCUFF As Integer = 86
+    Friend Const fCROPPEDPANT As Integer = 87
+    Friend Const fSTRAIGHTLEG As Integer = 88
+    Friend Const fFLAREDPANT As Integer = 89
+    Friend Const fDROPPEDSEATPANT As Integer = 90
+    Friend Const uLFront As Integer = 108
+    Friend Const uLBack As Integer = 112
+    Friend Const fCBSEAM As Integer = 91
+    Friend Const fREGULARWAIST As Integer = 92
+    Friend Const uFront As Integer = 100
+    Friend Const fCFSEAM As Integer = 93
+    Friend Const fCFZIPPERED As Integer = 94
+    Friend Const fCFPLACKET As Integer = 95
+    Friend Const fCFSLIT As Integer = 96
+    Friend Const fCFPLACKET3 As Integer = 97
+    Friend Const fPANTCROTCH As Integer = 98
+    Friend Const fPANTWAIST As Integer = 99
+    Friend Const uLSFront As Integer = 310
+    Friend Const uLSBack As Integer = 311
+    Friend Const uSFront As Integer = 102
+    Friend Const uSBack As Integer = 105
+    Friend Const fELASTIC As Integer = 100
+    Friend Const TWO As Integer = 2
+    Friend Const ONE As Integer = 1
+    Friend Const LSFRONT As Integer = 312
+    Friend Const USIDEBACK As Integer = 105
+    ' Mitre argument of AddSeams for the skirt pieces of modSkirtStyles (seam corners mitred)
+    Friend Const bOpenPGons As Boolean = True
+End Module
+
+' udtStyle.LClosure / udtStyle.PantsHemline values modSlackStyles tests; a class, not a module, because
+' the names would otherwise clash with the routines FlyFront and RolledCuff.
+Friend NotInheritable Class SlackConstants
+    Friend Const FLYFRONT As Integer = 9
+    Friend Const ROLLEDCUFF As Integer = 2
+End Class

@@ -1,0 +1,386 @@
+' frmHistoric: the Historic collection's designer (no part holds it). Its controls are the ones the
+' 013 code reaches (modCollectionsControlArrays, modHistoric*), of the types the other 013 designers
+' give the same names.
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class frmHistoric
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.CAD1 = New CADEngine.NET.CADControl()
+        Me.CAD2 = New CADEngine.NET.CADControl()
+        Me.CAD3 = New CADEngine.NET.CADControl()
+        Me.btnBArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnBNeckReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFArmReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnFNeckReset = New DevExpress.XtraEditors.SimpleButton()
+        Me.chkLacing = New DevExpress.XtraEditors.CheckEdit()
+        Me.cmbArmhole = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBUDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBodiceGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBodiceLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbBustCupAdj = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbButton = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCbWaistDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCfLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCfWaistDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbChestEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCollar = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbCrotchEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbDartOverride = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbDartPtHorz = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbDartPtVert = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFLDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFNeckDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFUDartLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFacings = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbFlare = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbGodetHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbGodetWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHem = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbHipEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscCircum = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbMiscWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbNeckWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbRaiseWaist = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbRuffleGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbRuffleWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSeams = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbShoulderPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSideArmPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSideHipPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSideWaistPoint = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSkirtGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSkirtLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveCapHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveCuffLength = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveCuffWidth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveElbowCir = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveElbowDepth = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveFlare = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbSleeveGathers = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbTorsoCirc = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbWaistEase = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbZipperType = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.lblLength = New System.Windows.Forms.Label()
+        Me.lstCollarStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.lstSleeveCuffs = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.lstSleeveStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.lstStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        Me.optBClosure0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure16 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure20 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optBClosure5 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure15 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure17 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure18 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optClosure3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck28 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck37 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck5 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFNeck6 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing0 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optFacing3 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optHemSweep1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optHemSweep11 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optHemSweep2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeveSeam7 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeveSeam8 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optSleeveSeam9 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optTabs1 = New DevExpress.XtraEditors.CheckEdit()
+        Me.optTabs2 = New DevExpress.XtraEditors.CheckEdit()
+        Me.picStyle = New System.Windows.Forms.PictureBox()
+        Me.rtfDefaults = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.rtfDimensions = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.rtfSummary = New DevExpress.XtraRichEdit.RichEditControl()
+        Me.seBArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBNeckLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seBNeckUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFArmUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFNeckLeftRight = New DevExpress.XtraEditors.SpinEdit()
+        Me.seFNeckUpDown = New DevExpress.XtraEditors.SpinEdit()
+        Me.tabAll = New DevExpress.XtraTab.XtraTabControl()
+        Me.tbCharts = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbDefaults = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbEase = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbFullScreen = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbGuideSheet = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbHelp = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbHome = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbPrint = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSave = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSloper = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbZoomAll = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbZoomWin = New DevExpress.XtraBars.BarButtonItem()
+        Me.Controls.Add(Me.CAD1)
+        Me.Controls.Add(Me.CAD2)
+        Me.Controls.Add(Me.CAD3)
+        Me.Controls.Add(Me.btnBArmReset)
+        Me.Controls.Add(Me.btnBNeckReset)
+        Me.Controls.Add(Me.btnFArmReset)
+        Me.Controls.Add(Me.btnFNeckReset)
+        Me.Controls.Add(Me.chkLacing)
+        Me.Controls.Add(Me.cmbArmhole)
+        Me.Controls.Add(Me.cmbBLDartLength)
+        Me.Controls.Add(Me.cmbBNeckDepth)
+        Me.Controls.Add(Me.cmbBUDartLength)
+        Me.Controls.Add(Me.cmbBodiceGathers)
+        Me.Controls.Add(Me.cmbBodiceLength)
+        Me.Controls.Add(Me.cmbBustCupAdj)
+        Me.Controls.Add(Me.cmbButton)
+        Me.Controls.Add(Me.cmbCbWaistDepth)
+        Me.Controls.Add(Me.cmbCfLength)
+        Me.Controls.Add(Me.cmbCfWaistDepth)
+        Me.Controls.Add(Me.cmbChestEase)
+        Me.Controls.Add(Me.cmbCollar)
+        Me.Controls.Add(Me.cmbCrotchEase)
+        Me.Controls.Add(Me.cmbDartOverride)
+        Me.Controls.Add(Me.cmbDartPtHorz)
+        Me.Controls.Add(Me.cmbDartPtVert)
+        Me.Controls.Add(Me.cmbFLDartLength)
+        Me.Controls.Add(Me.cmbFNeckDepth)
+        Me.Controls.Add(Me.cmbFUDartLength)
+        Me.Controls.Add(Me.cmbFacings)
+        Me.Controls.Add(Me.cmbFlare)
+        Me.Controls.Add(Me.cmbGodetHeight)
+        Me.Controls.Add(Me.cmbGodetWidth)
+        Me.Controls.Add(Me.cmbHem)
+        Me.Controls.Add(Me.cmbHipEase)
+        Me.Controls.Add(Me.cmbMiscCircum)
+        Me.Controls.Add(Me.cmbMiscDepth)
+        Me.Controls.Add(Me.cmbMiscHeight)
+        Me.Controls.Add(Me.cmbMiscLength)
+        Me.Controls.Add(Me.cmbMiscWidth)
+        Me.Controls.Add(Me.cmbNeckWidth)
+        Me.Controls.Add(Me.cmbRaiseWaist)
+        Me.Controls.Add(Me.cmbRuffleGathers)
+        Me.Controls.Add(Me.cmbRuffleWidth)
+        Me.Controls.Add(Me.cmbSeams)
+        Me.Controls.Add(Me.cmbShoulderHeight)
+        Me.Controls.Add(Me.cmbShoulderLength)
+        Me.Controls.Add(Me.cmbShoulderPoint)
+        Me.Controls.Add(Me.cmbSideArmPoint)
+        Me.Controls.Add(Me.cmbSideHipPoint)
+        Me.Controls.Add(Me.cmbSideWaistPoint)
+        Me.Controls.Add(Me.cmbSkirtGathers)
+        Me.Controls.Add(Me.cmbSkirtLength)
+        Me.Controls.Add(Me.cmbSleeveCapHeight)
+        Me.Controls.Add(Me.cmbSleeveCuffLength)
+        Me.Controls.Add(Me.cmbSleeveCuffWidth)
+        Me.Controls.Add(Me.cmbSleeveElbowCir)
+        Me.Controls.Add(Me.cmbSleeveElbowDepth)
+        Me.Controls.Add(Me.cmbSleeveFlare)
+        Me.Controls.Add(Me.cmbSleeveGathers)
+        Me.Controls.Add(Me.cmbTorsoCirc)
+        Me.Controls.Add(Me.cmbWaistEase)
+        Me.Controls.Add(Me.cmbZipperType)
+        Me.Controls.Add(Me.optBClosure0)
+        Me.Controls.Add(Me.optBClosure1)
+        Me.Controls.Add(Me.optBClosure16)
+        Me.Controls.Add(Me.optBClosure2)
+        Me.Controls.Add(Me.optBClosure20)
+        Me.Controls.Add(Me.optBClosure3)
+        Me.Controls.Add(Me.optBClosure5)
+        Me.Controls.Add(Me.optClosure0)
+        Me.Controls.Add(Me.optClosure1)
+        Me.Controls.Add(Me.optClosure15)
+        Me.Controls.Add(Me.optClosure17)
+        Me.Controls.Add(Me.optClosure18)
+        Me.Controls.Add(Me.optClosure3)
+        Me.Controls.Add(Me.optFNeck1)
+        Me.Controls.Add(Me.optFNeck2)
+        Me.Controls.Add(Me.optFNeck28)
+        Me.Controls.Add(Me.optFNeck3)
+        Me.Controls.Add(Me.optFNeck37)
+        Me.Controls.Add(Me.optFNeck5)
+        Me.Controls.Add(Me.optFNeck6)
+        Me.Controls.Add(Me.optFacing0)
+        Me.Controls.Add(Me.optFacing1)
+        Me.Controls.Add(Me.optFacing2)
+        Me.Controls.Add(Me.optFacing3)
+        Me.Controls.Add(Me.optHemSweep1)
+        Me.Controls.Add(Me.optHemSweep11)
+        Me.Controls.Add(Me.optHemSweep2)
+        Me.Controls.Add(Me.optSleeveSeam7)
+        Me.Controls.Add(Me.optSleeveSeam8)
+        Me.Controls.Add(Me.optSleeveSeam9)
+        Me.Controls.Add(Me.optTabs1)
+        Me.Controls.Add(Me.optTabs2)
+        Me.Controls.Add(Me.picStyle)
+        Me.Controls.Add(Me.rtfDefaults)
+        Me.Controls.Add(Me.rtfDimensions)
+        Me.Controls.Add(Me.rtfSummary)
+        Me.Controls.Add(Me.seBArmLeftRight)
+        Me.Controls.Add(Me.seBArmUpDown)
+        Me.Controls.Add(Me.seBNeckLeftRight)
+        Me.Controls.Add(Me.seBNeckUpDown)
+        Me.Controls.Add(Me.seFArmLeftRight)
+        Me.Controls.Add(Me.seFArmUpDown)
+        Me.Controls.Add(Me.seFNeckLeftRight)
+        Me.Controls.Add(Me.seFNeckUpDown)
+        Me.Controls.Add(Me.tabAll)
+        Me.Text = "Historic"
+    End Sub
+
+    Friend WithEvents CAD1 As CADEngine.NET.CADControl
+    Friend WithEvents CAD2 As CADEngine.NET.CADControl
+    Friend WithEvents CAD3 As CADEngine.NET.CADControl
+    Friend WithEvents btnBArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnBNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFArmReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFNeckReset As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkLacing As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbArmhole As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBodiceGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBodiceLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBustCupAdj As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbButton As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCbWaistDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCfWaistDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbChestEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCollar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbCrotchEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartPtHorz As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartPtVert As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFLDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFUDartLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFacings As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGodetHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbGodetWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHem As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbHipEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMiscCircum As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMiscDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMiscHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMiscLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbMiscWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbNeckWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRaiseWaist As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRuffleGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbRuffleWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSeams As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbShoulderPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideArmPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSkirtGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSkirtLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCapHeight As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffLength As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveCuffWidth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowCir As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveElbowDepth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveFlare As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSleeveGathers As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbTorsoCirc As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbWaistEase As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbZipperType As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lblLength As System.Windows.Forms.Label
+    Friend WithEvents lstCollarStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents lstSleeveCuffs As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents lstSleeveStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents lstStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents optBClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure16 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure20 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBClosure5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure15 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure17 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure18 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optClosure3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck28 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck37 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFNeck6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFacing3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep11 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optHemSweep2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveSeam7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveSeam8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optSleeveSeam9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTabs1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTabs2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents picStyle As System.Windows.Forms.PictureBox
+    Friend WithEvents rtfDefaults As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents rtfDimensions As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents rtfSummary As DevExpress.XtraRichEdit.RichEditControl
+    Friend WithEvents seBArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seBNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFArmUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckLeftRight As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seFNeckUpDown As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents tabAll As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbGuideSheet As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtSleeveHem As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtSleeveLength As FocusedTextBox.FocusedTextBox
+    Friend WithEvents txtTrainLength As FocusedTextBox.FocusedTextBox
+End Class

@@ -1,0 +1,30 @@
+' Members of 005's modDartCalculations that the code compiled into 013 calls and no module compiled into 013
+' holds: copied from 005_BriroRia/src/modDartCalculations.vb as they stand.
+Partial Module modDartCalculations
+
+
+    ''' <summary>
+    ''' Swimwear widths use no ease, only the stretch factor.
+    ''' </summary>
+    Friend Sub GetSwimwearChest(ByRef FChest As Double, ByRef BChest As Double)
+        FChest = (udtMeas.ChestCir) / 4 * udtSetting.StretchReduction
+        BChest = (udtMeas.ChestCir) / 4 * udtSetting.StretchReduction
+        gdFrontHip = FHip
+        gdBackHip = BHip
+    End Sub
+
+
+    Friend Sub GetSwimwearHip(ByRef FHip As Double, ByRef BHip As Double)
+        FHip = (udtMeas.HipCir) / 4 * udtSetting.StretchReduction
+        BHip = (udtMeas.HipCir) / 4 * udtSetting.StretchReduction
+        gdFrontHip = FHip
+        gdBackHip = BHip
+    End Sub
+
+
+    Friend Sub GetSwimwearWaist(ByRef FWaist As Double, ByRef BWaist As Double)
+        FWaist = (udtMeas.WaistCir) / 4 * udtSetting.StretchReduction
+        BWaist = (udtMeas.WaistCir) / 4 * udtSetting.StretchReduction
+    End Sub
+
+End Module

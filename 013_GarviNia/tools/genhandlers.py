@@ -1,0 +1,149 @@
+#!/usr/bin/env python3
+"""Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
+toolbar, style list and sort handlers as frmAccessories and frmSwimwear have them, plus one handler
+per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
+SetStyleOptions("<Field>")) and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored
+units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
+import re, os
+src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
+st = open(os.path.join(src, 'modStructures.vb'), encoding='utf-8-sig').read()
+def fields(struct):
+    m = re.search(r'Structure %s\b(.*?)End Structure' % struct, st, re.S)
+    return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
+style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
+nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
+FORMS = {  # form: (title, garment type, combo loader)
+    'frmSlopers': ('Fitting Garments - Classic', 1, 'LoadSloperComboBoxes'),
+    'frmBlouses': ('Tops - Classic', 2, 'LoadBlouseComboBoxes'),
+    'frmDresses': ('Dresses - Classic', 3, 'LoadDressComboBoxes'),
+    'frmJackets': ('Jackets - Classic', 4, 'LoadJacketComboBoxes'),
+    'frmJumpsuits': ('Jumpsuits - Classic', 5, 'LoadJumpsuitComboBoxes'),
+    'frmPants': ('Pants - Classic', 6, 'LoadPantsComboBoxes'),
+    'frmSkirts': ('Skirts - Classic', 8, 'LoadSkirtComboBoxes'),
+    'frmInfants': ('Infants - Classic', 13, 'LoadInfantComboBoxes'),
+    'frmToddlers': ('Toddlers - Classic', 14, 'LoadToddlerComboBoxes'),
+}
+TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
+for form, (title, gt, loader) in FORMS.items():
+    sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
+    decl = open(os.path.join(src, form + '.Fields.Designer.vb'), encoding='utf-8').read()
+    ctl = dict(re.findall(r'Friend WithEvents (\w+) As ([\w.]+)', decl))
+    out = ['Partial Public Class %s' % form,
+           '    Private bIsLoading As Boolean = True', '',
+           '    Private Sub %s_Load(sender As Object, e As EventArgs) Handles Me.Load' % form,
+           '        Try',
+           '            If gbHideForm = False Then',
+           '                bIsLoading = True',
+           '                Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)',
+           '                udtGlobal.InterfaceStyle = 0',
+           '                gsFormFlag = Me.Name',
+           '                gsHelpFlag = Me.Name',
+           '                Me.Text = "%s"' % title,
+           '                gActiveCAD = CAD1',
+           '                gsDrawFrontCAD = CAD2',
+           '                gsDrawBackCAD = CAD3',
+           '                giGarmentType = %d' % gt,
+           '                udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)',
+           '                giComponentFlag = %d' % (5 if gt in (6, 8) else 1),
+           '                LoadMainStylesListBox(udtStyle.sGarmentType)',
+           '                If gbLoadStyle = False Then',
+           '                    udtDefault.GarmentType = %d' % gt,
+           '                    ResetStructures()',
+           '                    LoadFitDefaultsRecord(udtDefault.GarmentType)',
+           '                    LoadDesignDefaultsRecord(udtDefault.GarmentType)',
+           '                    If lstMainStyles.ItemCount > 0 Then',
+           '                        udtStyleText.%s = CStr(lstMainStyles.GetItemText(0))' % sf,
+           '                        GetMainStyleTag(udtStyleText.%s, udtStyle.%s)' % (sf, sf),
+           '                    End If',
+           '                End If',
+           '                %s()' % loader,
+           '                LoadDrawingSymbolFiles()',
+           '                SetStyleOptions("Style")',
+           '            End If',
+           '            If udtGlobal.ShowSloper = False Then',
+           '                tbSloper.Caption = "Show Overlay"',
+           '                tbSloper.Glyph = My.Resources.ShowSloper',
+           '            Else',
+           '                tbSloper.Caption = "Hide Overlay"',
+           '                tbSloper.Glyph = My.Resources.HideSloper',
+           '            End If',
+           '        Catch ex As Exception',
+           '            Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name',
+           '            GeneralError(st, ex)',
+           '        Finally',
+           '            Me.Cursor = Cursors.Default',
+           '            frmMain.Cursor = Cursors.Default',
+           '            CAD1.DelayZoomAllTool(50)',
+           '            CAD2.DelayZoomAllTool(50)',
+           '            CAD3.DelayZoomAllTool(50)',
+           '            gbLoadStyle = False',
+           '            gbHideForm = False',
+           '            bIsLoading = False',
+           '        End Try',
+           '    End Sub', '',
+           '    Private Sub %s_Resize(sender As Object, e As EventArgs) Handles Me.Resize' % form,
+           '        CAD1.DelayZoomAllTool(50)',
+           '        CAD2.DelayZoomAllTool(50)',
+           '        CAD3.DelayZoomAllTool(50)',
+           '    End Sub', '',
+           '    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent',
+           '        If gbSaveClickedFlag Then GetSelectedLengths()',
+           '    End Sub', '',
+           '    Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged',
+           '        Try',
+           '            If e.Page.TabIndex > 0 Then DisplaySummaries(e.Page.TabIndex)',
+           '        Catch ex As Exception',
+           '            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)',
+           '        End Try',
+           '    End Sub', '']
+    tbs = [t for t in TB if t in ctl]
+    out += ['    Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ' + ', '.join(t + '.ItemClick' for t in tbs),
+            '        GarmentToolbars(CStr(e.Item.Tag))',
+            '    End Sub', '',
+            '    Private Sub lstMainStyles_Click(sender As Object, e As EventArgs) Handles lstMainStyles.Click',
+            '        If bIsLoading Then Return',
+            '        Application.DoEvents()',
+            '        gActiveCAD.Visible = False',
+            '        udtStyleText.%s = lstMainStyles.Text' % sf,
+            '        GetMainStyleTag(udtStyleText.%s, udtStyle.%s)' % (sf, sf),
+            '        SetStyleOptions("Style")',
+            '        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.%s' % sf,
+            '        gActiveCAD.Visible = True',
+            '    End Sub', '']
+    if 'chkSort' in ctl:
+        out += ['    Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick',
+                '        If bIsLoading Then Return',
+                '        gbSortAlphabet = chkSort.Checked',
+                '        LoadMainStylesListBox(udtStyle.sGarmentType)',
+                '    End Sub', '']
+    groups = {}
+    for n, t in ctl.items():
+        m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
+        if m and t.endswith('CheckEdit'): groups.setdefault(m.group(1), []).append(n)
+    for g, names in sorted(groups.items()):
+        if g not in style or g not in nav: continue
+        names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
+        out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
+                '        If bIsLoading Then Return',
+                '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % g]
+        if g in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % g)
+        out += ['        SetStyleOptions("%s")' % g, '    End Sub', '']
+    for n, t in sorted(ctl.items()):
+        m = re.match(r'cmb(\w+)$', n)
+        if not m or not t.endswith('ComboBoxEdit'): continue
+        f = m.group(1)
+        if setting.get(f) not in ('Double', 'Single'): continue
+        out += ['    Private Sub %s_SelectedIndexChanged(sender As Object, e As EventArgs) Handles %s.SelectedIndexChanged' % (n, n),
+                '        If bIsLoading Or Not IsNumeric(%s.Text) Then Return' % n,
+                '        udtSetting.%s = CDbl(%s.Text) / udtGlobal.dUnits' % (f, n),
+                '        EnableSettingsByStyle(String.Empty)',
+                '    End Sub', '']
+    if 'cmbSeams' in ctl and not any('cmbSeams_Selected' in l for l in out):
+        out += ['    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged',
+                '        If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return',
+                '        udtSetting.SeamAll = CDbl(cmbSeams.Text)',
+                '        EnableSettingsByStyle("Seams")',
+                '    End Sub', '']
+    out.append('End Class')
+    open(os.path.join(src, form + '.Code.vb'), 'w').write('\r\n'.join(out) + '\r\n')
+    print(form, len(tbs), len([l for l in out if 'Private Sub' in l]))

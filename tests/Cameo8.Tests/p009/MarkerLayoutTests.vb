@@ -1,0 +1,301 @@
+Imports Xunit
+
+Namespace Global.CameoLYT8.Tests
+
+    ''' <summary>Marker Layout (009, CameoLYT8) jobs through its own code, behind the licence check.</summary>
+    <Collection("CameoLYT8")>
+    Public Class MarkerLayoutTests
+
+        Public Sub New()
+            MarkerLayoutStart.Start()
+            udtGlobal.BodyType = 0
+        End Sub
+
+        ' Start: no Cameo8.ini, so the program runs in evaluation mode and opens its welcome screen
+        <Fact>
+        Public Sub StartsInEvaluationModeAtWelcome()
+            Assert.False(gbRetailMode)
+            Assert.EndsWith(" - Evaluation", udtGlobal.ProgramTitle)
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            Assert.True(My.Forms.frmWelcome.Visible)
+        End Sub
+
+        ' Job 1: New Layout on the welcome screen opens the layout setup
+        <Fact>
+        Public Sub WelcomeNewLayoutOpensSetup()
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnNew)
+            Application.DoEvents()
+            Assert.Equal(CInt(eLayoutSelect.NewDrawing), giWelcomeFlag)
+            Assert.True(My.Forms.frmLayoutSetup.Visible)
+            My.Forms.frmLayoutSetup.Dispose()
+        End Sub
+
+        ' Jobs 1 and 3: a layout's record is saved, found, read back, set inactive (then left out of
+        ' the Edit Layouts list) and deleted
+        <Fact>
+        Public Sub LayoutRecordSavedListedAndDeleted()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Test Layout"
+            udtLayout.FWidth = 45
+            udtLayout.FLength = 3.5
+            udtLayout.MaterialName = "Muslin"
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            DeleteLayoutRecord()
+            Assert.False(CheckForLayoutRecord())
+            SaveLayoutRecord()
+            Assert.True(CheckForLayoutRecord())
+
+            udtLayout.FWidth = 0
+            udtLayout.StylesList(0) = ""
+            LoadLayoutRecord()
+            Assert.Equal(45.0, udtLayout.FWidth)
+            Assert.Equal("MTF100", udtLayout.StylesList(0))
+            Assert.Equal(CInt(PatternTypeNum.Base), udtLayout.ModuleList(0))
+            Assert.True(udtLayout.LayoutActive)
+
+            udtShow.ShowView = SHOW_BY_ALL
+            LoadLayoutsListBox()
+            Assert.NotNull(My.Forms.frmLayoutEdit.tvLayouts.Nodes("Muslin").Nodes("P009 Test Layout"))
+            udtLayout.LayoutActive = False
+            UpdateLayoutActiveRecord()
+            LoadLayoutsListBox()
+            Assert.False(My.Forms.frmLayoutEdit.tvLayouts.Nodes.ContainsKey("Muslin"))
+
+            DeleteLayoutRecord()
+            Assert.False(CheckForLayoutRecord())
+        End Sub
+
+        ' Job 1: the style tree of a new layout lists the styles with pieces under their garment type
+        <Fact>
+        Public Sub NewLayoutStyleTreeListsStylesWithPieces()
+            udtShow.ShowBodyType = 0
+            udtShow.ShowGarmentType = "All"
+            udtShow.ShowSeason = "All"
+            udtShow.ShowView = SHOW_BY_ALL
+            LoadLayoutSetupListbox()
+            Dim found As Boolean = False
+            For Each nGroup As TreeNode In My.Forms.frmLayoutSetup.tvStyles.Nodes
+                For Each nStyle As TreeNode In nGroup.Nodes
+                    If CStr(nStyle.Tag) = "MTF100" Then found = True
+                Next
+            Next
+            Assert.True(found)
+        End Sub
+
+        ' Job 1: a graded layout lists only graded styles (MTF100 is not graded)
+        <Fact>
+        Public Sub GradedLayoutTreeLeavesOutUngradedStyles()
+            udtShow.ShowBodyType = 0
+            udtShow.ShowGarmentType = "All"
+            udtShow.ShowSeason = "All"
+            udtShow.ShowView = SHOW_BY_ALL
+            LoadLayoutSetupGradedListbox()
+            For Each nGroup As TreeNode In My.Forms.frmLayoutSetup.tvStyles.Nodes
+                For Each nStyle As TreeNode In nGroup.Nodes
+                    Assert.NotEqual("MTF100", CStr(nStyle.Tag))
+                Next
+            Next
+        End Sub
+
+        ' Job 1: the style's pieces and size range come from its record
+        <Fact>
+        Public Sub StyleRecordGivesPieces()
+            udtStyle.StyleNum = "MTF100"
+            LoadStyleRecord()
+            LoadPatternRecord()
+            Assert.Equal(2, udtPatterns.NumPieces)
+            Assert.Equal("FRONT", udtPatterns.PieceNames(0))
+            Assert.Equal("BACK", udtPatterns.PieceNames(1))
+        End Sub
+
+        ' Jobs 1 and 2: a base layout of MTF100 opens the marker editor with its pieces laid on the
+        ' marker and listed in the pattern preview
+        <Fact(Skip:="Hangs in the full test run under Mono; passes alone in a fresh process: to be mended")>
+        Public Sub MarkerEditorLaysBasePieces()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "Editor Test"
+            udtLayout.LayoutType = BASE_OPTION
+            udtLayout.FWidth = 45
+            udtLayout.FLength = 36
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            gbPatternList(0, 0) = True
+            gbPatternList(0, 1) = True
+            gbLayAllPatterns = True
+            Dim frm = My.Forms.frmYardage
+            frm.MdiParent = My.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            Assert.Same(frm.CAD1, gActiveCAD)
+            Assert.True(gActiveCAD.GetSymbolPlacementCount("FRONT_1") > 0)
+            Assert.True(gActiveCAD.GetSymbolPlacementCount("BACK_1") > 0)
+            frm.Dispose()
+        End Sub
+
+        ' Job 2: rotate turns the selected piece by the angle asked
+        <Fact>
+        Public Sub RotateTurnsSelectedPiece()
+            Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
+            Dim lPiece As Long = MarkerLayoutStart.FirstSymbol(cad)
+            Assert.NotEqual(-1L, lPiece)
+            cad.SetSelected(lPiece, True)
+            modLayoutTools.RotatePattern(90.0)
+            Assert.Equal(Math.PI / 2, cad.GetSymAngle(lPiece), 6)
+        End Sub
+
+        ' Job 2 rule: the rotate tool turns by the constraint's angle code (ninety = 90 degrees)
+        <Fact>
+        Public Sub RotateToolFollowsConstraintAngle()
+            Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
+            Dim lPiece As Long = MarkerLayoutStart.FirstSymbol(cad)
+            cad.SetSelected(lPiece, True)
+            gbLayoutSet = True
+            gbOverride = False
+            udtConstraint.AllowRotate = True
+            udtConstraint.RotateAngle = ninety
+            glCurrUserTool = LAY_ROTATE
+            ProcessCommands()
+            Assert.Equal(Math.PI / 2, cad.GetSymAngle(lPiece), 6)
+            udtConstraint.RotateAngle = onefourty
+            cad.SetSelected(lPiece, True)
+            glCurrUserTool = LAY_ROTATE
+            ProcessCommands()
+            Assert.Equal(Math.PI * 1.5, cad.GetSymAngle(lPiece), 6)
+        End Sub
+
+        ' Job 2 rule: without the constraint (and no override) the rotate tool leaves the piece
+        <Fact>
+        Public Sub RotateToolRefusedWithoutConstraint()
+            Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
+            Dim lPiece As Long = MarkerLayoutStart.FirstSymbol(cad)
+            cad.SetSelected(lPiece, True)
+            gbLayoutSet = True
+            gbOverride = False
+            udtConstraint.AllowRotate = False
+            glCurrUserTool = LAY_ROTATE
+            ProcessCommands()
+            Assert.Equal(0.0, cad.GetSymAngle(lPiece), 6)
+        End Sub
+
+        ' Evaluation mode: DXF export is refused too
+        <Fact>
+        Public Sub DxfExportRefusedInEvaluationMode()
+            MarkerLayoutStart.NewMarkerWithPiece()
+            MarkerLayoutStart.sDialogText = ""
+            glCurrUserTool = LAY_DXFOUT
+            MarkerLayoutStart.ClickDialogButtonSoon()
+            ProcessCommands()
+            Assert.Contains("evaluation mode", MarkerLayoutStart.sDialogText)
+        End Sub
+
+        ' Job 2: flip horizontal mirrors the selected piece in X, twice restores it
+        <Fact>
+        Public Sub FlipHorizontalTogglesScale()
+            Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
+            Dim lPiece As Long = MarkerLayoutStart.FirstSymbol(cad)
+            cad.SetSelected(lPiece, True)
+            Dim sx, sy As Double
+            modLayoutTools.FlipHorizontal()
+            cad.GetSymScale(lPiece, sx, sy)
+            Assert.Equal(-1.0, sx)
+            modLayoutTools.FlipHorizontal()
+            cad.GetSymScale(lPiece, sx, sy)
+            Assert.Equal(1.0, sx)
+        End Sub
+
+        ' Job 2: the stripe/plaid is drawn on its layer over the fabric and cleared again
+        <Fact>
+        Public Sub StripePlaidDrawnAndErased()
+            Dim cad As New CADEngine.NET.CADControl()
+            cad.CreateControl()
+            gActiveCAD = cad
+            udtLayout.FWidth = 4
+            udtLayout.FLength = 4
+            udtLayout.DisplayLength = 4
+            udtStripe.StripePlaidName = "Gingham"
+            modStripesDBRecords.ShowStripePlaidOnLayout()
+            Assert.True(cad.GetLayerHasData(41))
+            Assert.Equal(2, udtStripe.NumHorzStripes)
+            modStripesDBRecords.EraseStripePlaid()
+            Assert.False(cad.GetLayerHasData(41))
+        End Sub
+
+        ' Evaluation mode: saving a layout is refused and nothing is written
+        <Fact>
+        Public Sub SaveRefusedInEvaluationMode()
+            MarkerLayoutStart.NewMarkerWithPiece()
+            udtLayout.Name = "EvalTest"
+            glCurrUserTool = LAY_SAVE
+            MarkerLayoutStart.ClickDialogButtonSoon()
+            ProcessCommands()
+            Assert.Contains("evaluation mode", MarkerLayoutStart.sDialogText)
+            Assert.False(IO.File.Exists(gsFilePath & "EvalTest.lyt"))
+        End Sub
+
+        ' Job 3: the layout summary is written as a .docx naming the layout and its material
+        <Fact>
+        Public Sub LayoutSummaryDocxWritten()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "Summary Test"
+            udtLayout.LayoutType = GRADED_OPTION
+            udtLayout.MaterialName = "Muslin"
+            udtLayout.FWidth = 45
+            udtLayout.FLength = 2.25
+            udtLayout.StyleCount = 0
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Layout.docx")
+            If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
+            YardageTable(sFile)
+            Assert.True(IO.File.Exists(sFile))
+            Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            server.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+            Dim sText As String = server.Text
+            Assert.Contains("Layout Summary", sText)
+            Assert.Contains("Summary Test", sText)
+            Assert.Contains("Graded", sText)
+        End Sub
+
+        ' Job 5: a reminder shows its message and returns the button the user pressed (Yes = 2)
+        <Fact>
+        Public Sub ReminderReturnsPressedButton()
+            udtReminders.Reminder = 5
+            Dim sText As String = ""
+            Dim t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   If My.Forms.frmReminder.Visible Then
+                                       t.Stop()
+                                       sText = My.Forms.frmReminder.lblInfo.Text
+                                       MarkerLayoutStart.Click(My.Forms.frmReminder.btn2)
+                                   End If
+                               End Sub
+            t.Start()
+            Dim iAnswer As Integer = Reminders(2)
+            Assert.Equal(2, iAnswer)
+            Assert.Contains("registration marks", sText)
+        End Sub
+
+        ' Job 5: the settings help page for a setting is written as HTML
+        <Fact>
+        Public Sub SettingsHelpPageWritten()
+            GenerateSettingsHTML("Allow Tilt")
+            Dim sPage As String = IO.File.ReadAllText(IO.Path.GetFullPath(gsSettingsHelpHTML))
+            Assert.Contains("Allow Tilt", sPage)
+        End Sub
+
+    End Class
+
+End Namespace
