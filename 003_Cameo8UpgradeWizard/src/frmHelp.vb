@@ -4,7 +4,7 @@ Public Class frmHelp
     ''' <summary>
     ''' Built when the form is created, so gsSystemPath must already be set by then.
     ''' </summary>
-    Private sHTMLName As String = gsSystemPath & "\Contents\HTML\Help.htm"
+    Private sHTMLName As String = gsSystemPath & "\Contents\HTML\Help.html"
 
     Private Sub frmStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try

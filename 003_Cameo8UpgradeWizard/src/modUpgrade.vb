@@ -59,6 +59,7 @@ Module modUpgrade
             frmUpgrade.ProgressBar1.Update()
 
             Call UpgradeStyles()
+            Call UpgradeStyleSchedules()
             frmUpgrade.ProgressBar1.PerformStep()
             frmUpgrade.ProgressBar1.Update()
             ' A v7 upgrade skips this block, so it performs one PerformStep fewer than a v6
