@@ -127,7 +127,7 @@ Namespace Global.RalvaNor.Tests
         ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
         ''' </summary>
-        <Fact(Skip:="Hangs in the full test run under Mono (a modal dialog opens on the print screen); to be mended")>
+        <Fact>
         Public Sub DesignerPrintInEvaluationPrintsNothing()
             LflStart.Ui(
                 Sub()

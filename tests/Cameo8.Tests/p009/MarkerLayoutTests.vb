@@ -118,7 +118,7 @@ Namespace Global.CameoLYT8.Tests
 
         ' Jobs 1 and 2: a base layout of MTF100 opens the marker editor with its pieces laid on the
         ' marker and listed in the pattern preview
-        <Fact(Skip:="Hangs in the full test run under Mono; passes alone in a fresh process: to be mended")>
+        <Fact>
         Public Sub MarkerEditorLaysBasePieces()
             udtLayout = New modStructures.NewLayout
             udtLayout.Name = "Editor Test"
