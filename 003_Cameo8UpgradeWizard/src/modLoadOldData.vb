@@ -239,9 +239,11 @@ Module modLoadOldData
     End Sub
 
     ''' <summary>
-    ''' Marks the v8 styles whose layout the old installation had saved.
+    ''' Carries the old installation's marker layouts and marks the v8 styles whose layout it had saved.
     ''' </summary>
     Friend Sub LoadLayouts(ByVal sSource As String)
+
+        Call CopyOldRows(sSource, "Layouts", gsStylesData, {"Name"})
 
         Dim dtOld As DataTable = ReadOldTable(sSource, "Styles")
         Dim cn As New SqlCeConnection(gsStylesData)

@@ -5,7 +5,8 @@
 ' other members are numbered in order of first use from the first slot of the arrays they index).
 
 Friend Enum ModuleName
-    Library = 0
+    ' 7 = the Women's Bodywear Library: GetDataSources' BLB branch (Drawings\BLB8\, CameoBLBDesigner.sdf)
+    Library = 7
 End Enum
 Friend Enum StrapChoices
     scLOOP = 0

@@ -6,7 +6,8 @@
 ''' window was loaded before, so common code should only touch the names the current window's
 ''' routine sets.
 ''' </summary>
-Module modBLBControlArrays
+' 004's version of 005's modVELSANIAControlArrays, joined under that name: the shell (005 modStartUp) calls it so.
+Partial Module modVELSANIAControlArrays
 
 	''' <summary>
 	''' Defaults window. Call this after frmDefaults' controls exist and before common code reads
@@ -1438,6 +1439,7 @@ Module modBLBControlArrays
 		cmbACircum = frmAccessories.cmbCircum 'D1101
 		cmbOpenHeight = frmAccessories.cmbOpenHeight
 		cmbOpenWidth = frmAccessories.cmbOpenWidth
+		cmbADiameter = frmAccessories.cmbDiameter ' 005's LoadAccessoriesComboBoxes, which 004 uses, fills it
 		cmbSeams = frmAccessories.cmbSeams 'D6
 		' Only pocket slots 1 and 5 are set here. The other cmbPocket, cmbPocketWidth and
 		' cmbPocketHeight slots keep earlier references.

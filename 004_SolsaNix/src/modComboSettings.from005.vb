@@ -359,29 +359,7 @@ Partial Module modComboSettings
     End Sub
 
 
-    Friend Sub EnableCfExtension(ByVal bEnabled As Boolean)
-        cmbCfExtension.Enabled = bEnabled
-        ' Outside a style load, disabling zeroes the extension. Enabling, or any call during a
-        ' load, restores the default.
-        If bEnabled = False And gbLoadStyle = False Then
-            cmbCfExtension.Text = "0"
-            udtSetting.CfExtension = 0
-        Else
-            cmbCfExtension.Text = RoundNum(udtDefault.CfExtension * udtGlobal.dUnits).ToString
-            udtSetting.CfExtension = udtDefault.CfExtension
-        End If
-    End Sub
 
 
-    Friend Sub EnableCbExtension(ByVal bEnabled As Boolean)
-        cmbCbExtension.Enabled = bEnabled
-        If bEnabled = False And gbLoadStyle = False Then
-            cmbCbExtension.Text = "0"
-            udtSetting.CbExtension = 0
-        Else
-            cmbCbExtension.Text = RoundNum(udtDefault.CbExtension * udtGlobal.dUnits).ToString
-            udtSetting.CbExtension = udtDefault.CbExtension
-        End If
-    End Sub
 
 End Module

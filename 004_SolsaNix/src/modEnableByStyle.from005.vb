@@ -19,11 +19,11 @@ Partial Module modEnableByStyle
                     Case "Box Pleats", "Knife Pleats", "Circle", "Slinky", "Handkerchief", "Inset Hem", "Tiered", "Paper Bag",
                      "Flounced", "Asymmetrical", "Eight Panel", "Sarong", "Chevron", "Dirndl", "Crinoline", "Petticoat", "Hoop Skirt",
                      "Scarf Hem", "Draped", "Puzzle"
-                        modComboSettings.EnableCfExtension(False)
-                        modComboSettings.EnableCbExtension(False)
+                        EnableCfExtension(False)
+                        EnableCbExtension(False)
                     Case Else
-                        modComboSettings.EnableCfExtension(True)
-                        modComboSettings.EnableCbExtension(True)
+                        EnableCfExtension(True)
+                        EnableCbExtension(True)
                 End Select
             Case 2, 4 'tops, outerwear
                 Select Case udtStyleText.UStyle
@@ -31,11 +31,11 @@ Partial Module modEnableByStyle
                      "Pinafore Vest", "Bolero Vest", "Peasant", "Box", "Cape", "Oversized", "Crop Top", "Jeans", "Bolero",
                       "Shrug", "Hoodie", "Hooded Wrap", "Motorcycle", "Capelet", "Poncho", "Layered Cape", "Pleated Shrug",
                        "Petal Capelet", "Cloak", "Formal Vest", "Tail Coat", "Warm Up"
-                        modComboSettings.EnableCfExtension(False)
-                        modComboSettings.EnableCbExtension(False)
+                        EnableCfExtension(False)
+                        EnableCbExtension(False)
                     Case Else
-                        modComboSettings.EnableCfExtension(True)
-                        modComboSettings.EnableCbExtension(True)
+                        EnableCfExtension(True)
+                        EnableCbExtension(True)
                 End Select
         End Select
 

@@ -968,4 +968,116 @@ Partial Module modNecklineShapesFront
       Call modFunctionCalls.AddArcBP(CfNeckPt, dpP1, P0)
    End Sub
 
+
+   Friend Sub DrawTriangleNeckButtonExtension(CfNeckPt As modStructures.Point2d)
+      Dim ButtonFlapOffset As Double
+      Dim GridPos As Double
+
+      ' ButtonFlapOffset is 0.25 below a 0.75 button width and 0.5 from 0.75 up. GridPos =
+      ' ButtonWidth / 2 + offset, so ButtonWidth 0.5 gives 0.5 and ButtonWidth 1 gives 1.0.
+      If modStructures.udtSetting.ButtonWidth < 0.75F Then
+         ButtonFlapOffset = 0.25F
+      End If
+      If modStructures.udtSetting.ButtonWidth >= 0.75F Then
+         ButtonFlapOffset = 0.5F
+      End If
+      If modStructures.udtStyle.UClosure = 1 Then
+         'Triangle Closure
+         GridPos = (modStructures.udtSetting.ButtonWidth / 2) + ButtonFlapOffset
+      End If
+
+      ' Only closures 1 and 3 get a button extension; other closures draw nothing here.
+      Select Case modStructures.udtStyle.UClosure
+         Case 1, 3
+            dpP1.X = GridPos
+            dpP1.Y = CfNeckPt.Y
+            Call modFunctionCalls.AddLineBP(CfNeckPt, dpP1)
+
+            If modStructures.udtStyle.UClosure = 3 Then
+               'Keyhole Closure
+               GridPos = modStructures.udtSetting.ButtonWidth / 2 + ButtonFlapOffset
+            End If
+
+            dpP0.X = GridPos
+            dpP0.Y = modStructures.udtMeas.Cf - 0.5F
+            dpP1.X = GridPos
+            dpP1.Y = modStructures.udtMeas.Cf - (modStructures.udtSetting.ButtonWidth + 1)
+            Call modFunctionCalls.AddLineBP(dpP0, dpP1)
+
+            dpP0.X = 0
+            dpP0.Y = modStructures.udtMeas.Cf - 0.5F
+            dpP1.X = GridPos
+            dpP1.Y = modStructures.udtMeas.Cf - 0.5F
+            Call modFunctionCalls.AddLineBP(dpP0, dpP1)
+
+            dpP0.X = 0
+            dpP0.Y = modStructures.udtMeas.Cf - (modStructures.udtSetting.ButtonWidth + 1)
+            dpP1.X = GridPos
+            dpP1.Y = modStructures.udtMeas.Cf - (modStructures.udtSetting.ButtonWidth + 1)
+            Call modFunctionCalls.AddLineBP(dpP0, dpP1)
+
+            'notches for buttons or snaps
+            dpP0.X = 0.125
+            ' The notch is centred between the opening's top (Cf - 0.5) and bottom (Cf -
+            ' ButtonWidth - 1); their mean is Cf - (ButtonWidth + 1.5) / 2. Example: ButtonWidth
+            ' 0.5 gives Cf - 1.
+            dpP0.Y = modStructures.udtMeas.Cf - ((modStructures.udtSetting.ButtonWidth + 1.5F) / 2)
+            ' The horizontal mark runs from x 0.125 to x -ButtonWidth.
+            dpP1.X = dpP0.X - (modStructures.udtSetting.ButtonWidth + 0.125)
+            dpP1.Y = dpP0.Y
+            Call modMarkings.DrawMarkings(dpP0, dpP1)
+            ' A cross mark 0.25 long at x 0.125, centred on the horizontal mark's height.
+            dpP0.Y = dpP0.Y + 0.125
+            dpP1.X = dpP0.X
+            dpP1.Y = dpP0.Y - 0.25
+            Call modMarkings.DrawMarkings(dpP0, dpP1)
+            Exit Select
+      End Select
+   End Sub
+
+
+   Friend Sub DrawFrontTunicNeckline(FNeckPt As modStructures.Point2d)
+      Const ConstYPivotAdj As Double = (0.5)
+
+      Dim dpFrontLinePt As modStructures.Point2d                  'Point for selvage cut.
+      Dim dpShoulderEdge As modStructures.Point2d                 'Distance from side seam extension.
+
+      Call modNecklineCalculations.GetCfNeckPoint(CfNeckPt)
+
+      ' Corner 0.5 left of CF and 0.5 below Cf, moved by FNeckWidth and FNeckHeight.
+      ' dpShoulderEdge is straight below it, 0.5 above the CF neck point.
+      dpFrontLinePt.X = CfNeckPt.X - ConstYPivotAdj + udtSetting.FNeckWidth
+      dpFrontLinePt.Y = udtMeas.Cf - 0.5F + udtSetting.FNeckHeight
+
+      dpShoulderEdge.X = dpFrontLinePt.X
+      dpShoulderEdge.Y = CfNeckPt.Y + ConstYPivotAdj
+
+      Select Case udtStyleText.UStyle
+         Case "Raglan"
+            dpP1.X = (dpFrontLinePt.X) - 0.25F
+            dpP1.Y = (dpFrontLinePt.Y)
+
+         Case Else
+            dpP1.X = FNeckPt.X
+            dpP1.Y = FNeckPt.Y - 0.25F
+            dpP1.X = (dpFrontLinePt.X) - 0.25F
+            dpP1.Y = (dpFrontLinePt.Y)
+      End Select
+
+      Call modFunctionCalls.AddArcBP(dpFrontLinePt, dpP1, FNeckPt)
+      modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpFrontLinePt, dpP1, FNeckPt)
+      Call modMarkings.DrawMarkings(dpFrontLinePt, dpShoulderEdge)
+      Call modMarkings.DrawMarkings(dpShoulderEdge, CfNeckPt)
+      dpP0.x = CfNeckPt.x
+      dpP0.y = dpFrontLinePt.Y
+      Call modFunctionCalls.AddLineBP(dpFrontLinePt, dpP0)
+      Call modMarkings.DrawMarkings(CfNeckPt, dpP0)
+      If (modStructures.udtSetting.SeamAll > 0) Then
+         'Draw in the Shoulder Seam Allowance for the Front.
+         dpP1.x = CfNeckPt.X
+         dpP1.y = dpFrontLinePt.Y + udtSetting.SeamAll
+         Call modMarkings.DrawMarkings(dpP0, dpP1)
+      End If
+   End Sub
+
 End Module

@@ -162,7 +162,7 @@ Module modNecklineShapesFront
                 Call DrawFrontTeardropNeckline(FNeckPt, iLayerNum, LayerColor)
 
             Case 46     ' Tunic
-                Call DrawFrontTunicNeckline(FNeckPt, iLayerNum, LayerColor)
+                Call modNecklineFrontStyles.DrawFrontTunicNeckline(FNeckPt, iLayerNum, LayerColor)
 
             Case 16     ' Funnel Neck
                 Call DrawFunnelNeck(BustAdj, FNeckPt)
@@ -324,10 +324,10 @@ Module modNecklineShapesFront
                 Call DrawBoatNeckline(FUDartPoint, CfNeckPt, SideDartAngle)
 
             Case 17     ' Shelley
-                Call ShelleyNeckline(BustAdj, iLayerNum)
+                Call ShelleyNeckline(BustAdj, iLayerNum, LayerColor)
 
             Case 24     ' Sally
-                Call SallyNeckline(BustAdj, iLayerNum)
+                Call SallyNeckline(BustAdj, iLayerNum, LayerColor)
 
         End Select
 

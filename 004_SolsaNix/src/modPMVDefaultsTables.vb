@@ -1080,8 +1080,8 @@ Module modPMVDefaultsTables
         ' DefaultsSummaries, which then skips the remaining sections and the save.
         sGarmentType = GetGarmentType(udtDefault.GarmentType)
 
-        sPantLenName = GetDefaultPantLength()
-        sSleeveLenName = GetDefaultSleeveLength()
+        Call GetDefaultPantLength()
+        Call GetDefaultSleeveLength()
         ' This has to run before the table is built. It fills SleeveLengthName, SkirtLengthName,
         ' SheathLengthName and PantLengthName in udtDefault, and the name rows below print those
         ' fields.

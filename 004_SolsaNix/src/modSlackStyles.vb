@@ -220,7 +220,7 @@ Module modSlackStyles
                 Select Case udtStyle.PantLegStyle
                     Case 1, 2, 5  'This condition currently handles Jeans as the cuff style causes problems
                         If giGarmentType <> 1 Then 'No hemline and no seam
-                            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+                            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
                         End If
                 End Select
             End If
@@ -863,7 +863,7 @@ Module modSlackStyles
             'Don't forget about the pant hemline!
             Select Case udtStyle.PantLegStyle
                 Case 1, 2, 5
-                    DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+                    DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
                 Case Else 'Cuffs, No hemline
                     'No action
             End Select
@@ -1167,7 +1167,7 @@ Module modSlackStyles
                 Select Case udtStyle.PantLegStyle
                     Case 1, 2, 5
                         If giGarmentType <> 1 Then
-                            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+                            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
                         End If
                     Case Else 'Cuffs, No hemline
                         'No action
@@ -1550,7 +1550,7 @@ Module modSlackStyles
                 'Don't forget about the pant hemline!
                 Select Case udtStyle.PantLegStyle
                     Case 1, 2, 5
-                        DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+                        DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
                     Case Else 'Cuffs, No hemline
                         'No action
                 End Select
@@ -1888,7 +1888,7 @@ Module modSlackStyles
             DrawGrainline(dpP0, dpP1)
 
             'add the ss and inseam Drawing 2 piece Princess Seams
-            DrawPrincessPantsFrontSSInseam(FCenterHem, FCenterHem, FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
+            DrawPrincessPantsFrontSSInseam(FCenterHem, FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
 
             'Setup the style for the bottom hemline Front
             Select Case udtStyle.PantLegStyle
@@ -2139,7 +2139,7 @@ Module modSlackStyles
         DrawGrainline(dpP0, dpP1)
 
         'add the ss and inseam
-        DrawPrincessPantsBackSSInseam(BCenterHem, BCenterHem, BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
+        DrawPrincessPantsBackSSInseam(BCenterHem, BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
 
         'Setup the style for the bottom hemline Back
         Select Case udtStyle.PantLegStyle
@@ -2634,7 +2634,7 @@ Module modSlackStyles
                 StraightLegRolledCuff(dpP0, Ss, Inseam)
             Else
                 'Don't forget about the pant hemline!
-                DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+                DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
             End If
 
             If udtMeas.SeatedFigure Then
@@ -2780,7 +2780,7 @@ Module modSlackStyles
             DrawBoyfriendPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FHem, Ss, Inseam)
             'Don't forget about the pant hemline!
 
-            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam, FCrotchExt, FCrotchPt)
+            DrawPantsFrontHemline(Ss, FSideHip, FSideWaist, Inseam)
 
             'If add seams then add them
             If udtSetting.SeamAll > 0 Then

@@ -4,6 +4,7 @@ Partial Module modSleeves
     Dim XOffset As Double
 
     Dim TopCap As Point2d
+    Dim P6 As Point2d
 
     Friend Sub ShapedTwoPieceSleeve()
         Try
@@ -433,6 +434,258 @@ Partial Module modSleeves
             GeneralError(sProcName, ex)
         End Try
 #End Region
+
+    End Sub
+
+
+    Friend Sub DrawFlaredSleeveSeam()
+        Dim dExtent As Double
+
+        dExtent = 10
+
+        ' Elbow heights are reset from SleeveElbowDepth, overwriting the module elbow points for
+        ' any later routine.
+        BElbowPt.Y = BUArmPt.Y - udtSetting.SleeveElbowDepth
+        FElbowPt.Y = FUarmPt.Y - udtSetting.SleeveElbowDepth
+
+        ' The 0.25 gap between P0 and P1 lets the arc to P2 round the turn from the straight upper
+        ' seam into the flared lower seam.
+        Call Locate(FElbowPt, FUarmPt, 4, P0)
+        Call Locate(FElbowPt, FUarmPt, 3.75, P1)
+
+        Call AddLineBP(FUarmPt, P0)
+
+        Call Locate(BElbowPt, BUArmPt, 4, P4)
+        Call Locate(BElbowPt, BUArmPt, 3.75, P5)
+        Call AddLineBP(BUArmPt, P4)
+
+        dpP0.X = 0
+        dpP0.Y = 2
+        dpP1.X = 0
+        ' SlvLength here is the module field, not the parameter of DrawSleeveUnderarmSeam, whose
+        ' parameter of the same name hides the field there; the flare angle depends on whatever
+        ' the field holds.
+        dpP1.Y = SlvLength
+
+        dAngle = INCHtoRAD(dpP0, dpP1, udtSetting.SleeveFlare)
+        dpP1.X = FElbowPt.X
+        dpP1.Y = 0
+        LegLength = LINELENGTH(FElbowPt, dpP1)
+        ' dpP1 lies straight below the elbow at Y = 0, so the wrist ends at the elbow's height
+        ' above Y = 0, turned out by dAngle; the back uses -dAngle so both sides flare alike.
+        Call LinePt(FElbowPt, dpP1, LegLength, dAngle, FWristPt)
+
+        'add pivot line for flare
+        Call Locate(FElbowPt, FWristPt, 4, P2)
+        Call AddArcBP(P0, P1, P2)
+        Call AddLineBP(P2, FWristPt)
+
+        dpP1.X = BElbowPt.X
+        dpP1.Y = 0
+        LegLength = LINELENGTH(BElbowPt, dpP1)
+        Call LinePt(BElbowPt, dpP1, LegLength, -dAngle, BWristPt)
+
+        'add pivot line for flare
+        Call Locate(BElbowPt, BWristPt, 4, P6)
+        Call AddArcBP(P4, P5, P6)
+        Call AddLineBP(P6, BWristPt)
+
+
+        Select Case udtStyleText.SleeveTreatment
+            ' This branch does not set gdFinWrist, so it keeps any earlier value.
+            Case "Angel"
+                'add circular inlay
+
+                'PARAMETERS:
+                '1. a 2 inch hole cut into the hem width, it is centered on the side seam
+                '2. the notched edges of the inlay piece are cut and then a 30% notched
+                '       measurement is added to the created length of the arc used to create the inlay.
+                '3. anchor points for the arcs are staged in a side by side box format.
+
+                'let's do the math once
+                Call Locate(BWristPt, P6, -dExtent, P0)
+                Call Locate(FWristPt, P2, -dExtent, P1)
+
+                'locate arc points
+                LegLength = LINELENGTH(BWristPt, FWristPt)
+                ' P2 and P3 split the wrist line into thirds; the inlay arc between them is raised
+                ' 1 at the centre.
+                Call Locate(BWristPt, FWristPt, LegLength / 3, P2)
+                Call Locate(FWristPt, BWristPt, LegLength / 3, P3)
+
+                'USE PTS FOR ARC IF THEY HAVE AN ARC, LIKE ANGEL
+                Call AddLineBP(BWristPt, P0)
+                Call AddLineBP(P0, P2)
+
+                Call AddLineBP(FWristPt, P1)
+                Call AddLineBP(P3, P1)
+
+                Call LocateMid(BWristPt, FWristPt, dpP0)
+                dpP0.Y = dpP0.Y + 1
+
+                Call AddArcBP(P2, dpP0, P3)
+
+
+            Case Else
+
+                dpP1.X = 0
+                ' The hem arc passes through the fixed point (0, -0.25), so it relies on the
+                ' sleeve centre being at X = 0; gdFinWrist is the arc length.
+                dpP1.Y = -0.25
+                Call AddArcBP(FWristPt, dpP1, BWristPt)
+                gdFinWrist = LENGTHOFARC(FWristPt, dpP1, BWristPt)
+
+
+        End Select
+
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Reads the module fields BUArmPt, FUarmPt, BBicep and Bicep, which must already hold this
+    ''' sleeve's values, and overwrites the module CenterBicep and LegLength. The ByRef parameters
+    ''' shadow module fields of the same names, so only the caller's variables change.
+    ''' </summary>
+    Friend Sub GetWristPts(ByVal XOffset As Double, ByRef BWristPt As modStructures.Point2d, ByRef FWristPt As modStructures.Point2d,
+                           ByRef dHalfWrist As Double)
+        ' Seam 2 keeps each wrist straight below its underarm point and leaves dHalfWrist alone.
+        ' Seams 4 and 5 set only dHalfWrist, and any other seam value leaves all outputs as passed
+        ' in.
+        Select Case udtStyle.SleeveSeam
+            Case 2
+                BWristPt.X = BUArmPt.X
+                BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                FWristPt.X = FUarmPt.X
+                FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+
+            Case 4, 5
+                dHalfWrist = udtSetting.SleeveHemCir / 4
+            Case 6
+                CenterBicep = -(BBicep - (Bicep / 2))
+                If Bicep > udtSetting.SleeveHemCir Then
+                    dHalfWrist = udtSetting.SleeveHemCir / 2
+                Else
+                    dHalfWrist = Bicep / 2
+                End If
+                BWristPt.X = CenterBicep - dHalfWrist
+                BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+            Case 1, 3
+                CenterBicep = -(BBicep - (Bicep / 2))
+                ' The cuff or hem size applies only when the bicep is wider than the hem;
+                ' otherwise the wrist is half the bicep, so the sleeve never widens toward the
+                ' hem.
+                If Bicep > udtSetting.SleeveHemCir Then
+                    If udtStyle.SleeveCuff > 0 Then
+                        Select Case udtStyle.SleeveCuff
+                            Case 2
+                                dHalfWrist = udtSetting.SleeveCuffLength / 2
+                            Case 1, 4, 12, 13, 14, 19
+                                Select Case udtStyleText.SleevePlacket
+                                    Case "Tailored", "Bias Bound"
+                                        dHalfWrist = udtSetting.SleeveCuffLength / 2
+                                    Case Else
+                                        dHalfWrist = udtSetting.SleeveCuffLength / 2
+                                End Select
+                            Case 17
+                                dHalfWrist = udtSetting.SleeveCuffLength / 2
+                            Case Else
+                                dHalfWrist = udtSetting.SleeveHemCir / 2
+                        End Select
+                    Else
+                        dHalfWrist = udtSetting.SleeveHemCir / 2
+                    End If
+                Else
+                    dHalfWrist = Bicep / 2
+                End If
+        End Select
+
+        ' For seams 1 and 3 the wrist points are set only here, and a hem shape not listed leaves
+        ' them as passed in.
+        Select Case udtStyle.SleeveSeam
+            Case 1, 3
+                Select Case udtStyle.SleeveHemShape
+                    Case 1, 7
+                        If udtStyle.SleeveStyle = 11 Then
+                            If udtStyle.SleevePleat = 2 Then
+                                BWristPt.X = CenterBicep - dHalfWrist
+                                BWristPt.Y = BUArmPt.Y - (udtSetting.SleeveLength + udtSetting.SleevePleatWidth)
+                                FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                                FWristPt.Y = BUArmPt.Y - (udtSetting.SleeveLength + udtSetting.SleevePleatWidth)
+                            Else
+                                BWristPt.X = CenterBicep - dHalfWrist
+                                BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                                FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                                FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                            End If
+                        Else
+                            BWristPt.X = CenterBicep - dHalfWrist
+                            BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                            FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                            FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        End If
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        Call Locate(FUarmPt, FWristPt, udtSetting.SleeveLength, FWristPt)
+                        ' Levels the hem after each leg has been located on its own line.
+                        FWristPt.Y = BWristPt.Y
+                    Case 2
+                        BWristPt.X = -(dHalfWrist + 0.25)
+                        BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        FWristPt.X = dHalfWrist + 0.25 + XOffset
+                        FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        LegLength = LINELENGTH(BUArmPt, BWristPt)
+                        ' The front wrist is placed at the back leg's length so both underarm
+                        ' seams match.
+                        Call Locate(FUarmPt, FWristPt, LegLength, FWristPt)
+                    Case 3
+                        ' Flares each leg 2 out beyond its underarm point.
+                        BWristPt.X = BUArmPt.X - 2
+                        FWristPt.X = FUarmPt.X + 2
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        Call Locate(FUarmPt, FWristPt, udtSetting.SleeveLength, FWristPt)
+                        FWristPt.Y = BWristPt.Y
+                    Case 4
+                        BWristPt.X = -(dHalfWrist + udtSetting.SleevePleatWidth + 0.25)
+                        BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        FWristPt.X = dHalfWrist + udtSetting.SleevePleatWidth + 0.25 + XOffset
+                        FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        LegLength = LINELENGTH(BUArmPt, BWristPt)
+                        Call Locate(FUarmPt, FWristPt, LegLength, FWristPt)
+                    Case 5
+                        BWristPt.X = CenterBicep - dHalfWrist
+                        BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                        FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        Call Locate(FUarmPt, FWristPt, udtSetting.SleeveLength, FWristPt)
+                        FWristPt.Y = BWristPt.Y
+                    Case 6
+                        BWristPt.X = CenterBicep - dHalfWrist
+                        BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                        FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
+                        Call Locate(FUarmPt, FWristPt, udtSetting.SleeveLength, FWristPt)
+                        FWristPt.Y = BWristPt.Y
+
+                    Case 8
+                        CenterBicep = -(BBicep - (Bicep / 2))
+                        If Bicep > udtSetting.SleeveHemCir Then
+                            dHalfWrist = udtSetting.SleeveHemCir / 2
+                        Else
+                            dHalfWrist = Bicep / 2
+                        End If
+                        BWristPt.X = CenterBicep - dHalfWrist
+                        BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                        FWristPt.X = CenterBicep + dHalfWrist + XOffset
+                        FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                End Select
+
+        End Select
 
     End Sub
 

@@ -1,30 +1,45 @@
 #!/usr/bin/env python3
-"""Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
+"""(004: after 005_BriroRia/tools/genhandlers.py) Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
 toolbar, style list and sort handlers as frmAccessories and frmSwimwear have them, plus one handler
 per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
 SetStyleOptions("<Field>")) and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored
 units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
-st = open(os.path.join(src, 'modStructures.vb'), encoding='utf-8-sig').read()
+st = open(os.path.join(src, '..', '..', '005_BriroRia', 'src', 'modStructures.vb'), encoding='utf-8-sig').read()  # 005's, linked into 004
 def fields(struct):
     m = re.search(r'Structure %s\b(.*?)End Structure' % struct, st, re.S)
     return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
 nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
-FORMS = {  # form: (title, garment type, combo loader)
-    'frmSlopers': ('Fitting Garments - Classic', 1, 'LoadSloperComboBoxes'),
-    'frmBlouses': ('Tops - Classic', 2, 'LoadBlouseComboBoxes'),
-    'frmDresses': ('Dresses - Classic', 3, 'LoadDressComboBoxes'),
-    'frmJackets': ('Jackets - Classic', 4, 'LoadJacketComboBoxes'),
-    'frmJumpsuits': ('Jumpsuits - Classic', 5, 'LoadJumpsuitComboBoxes'),
-    'frmPants': ('Pants - Classic', 6, 'LoadPantsComboBoxes'),
-    'frmSkirts': ('Skirts - Classic', 8, 'LoadSkirtComboBoxes'),
-    'frmInfants': ('Infants - Classic', 13, 'LoadInfantComboBoxes'),
-    'frmToddlers': ('Toddlers - Classic', 14, 'LoadToddlerComboBoxes'),
+FORMS = {  # form: (title, garment type, combo loader) - 004's two designer-only garment forms
+    'frmFoundation': ('Foundation - Classic', 10, 'LoadFoundationComboBoxes'),
+    'frmActivewear': ('Activewear - Classic', 11, 'LoadActivewearComboBoxes'),
 }
+# 004: option groups whose udtStyle field or SetStyleOptions key is named otherwise than the group
+# (the fields the drafting code reads through the control arrays of modBLBControlArrays)
+OPT = {'UpperCup': ('BraUpperCupStyle', 'UpperCup'), 'NumCupSeams': ('BraNumCupSeams', 'NumCupSeams'),
+       'BraSeam': ('BraCupSeam', 'BraSeam'), 'BraBack': ('BraBackStyle', 'BraBack'),
+       'LowerBraBand': ('BraLowerBand', 'LowerBraBand'), 'BraShape': ('BraCupShape', 'BraCupShape'),
+       'BraStyleline': ('Styleline', 'BraStyleline'), 'StrapStyle': ('StrapStyle', 'StrapStyle'),
+       'BNeck': ('BNeckline', 'BNeck'), 'BodLength': ('ULength', 'ULength'), 'CbBack': ('CbBackStyle', 'CbBack'),
+       'Circle': ('CircleType', 'CircleType'), 'CollarLine': ('CollarStyleLine', 'CollarStyle'),
+       'GodetStyle': ('GodetStyle', 'GodetStyle'), 'Hem': ('HemlineTreatment', 'HemTreatment'),
+       'HemSweep': ('HemlineSweep', 'HemSweep'), 'LDarts': ('LDarts', 'LDarts'), 'LegCut': ('PantLegStyle', 'PantLegStyle'),
+       'LeotardLegCut': ('LeotardLegStyle', 'LeotardLegStyle'), 'PantLength': ('PantLenOption', 'PantLength'),
+       'SheathLength': ('SheathLenOption', 'SheathLength'), 'SkirtLength': ('SkirtLenOption', 'SkirtLength'),
+       'SleeveGodet': ('SleeveGodetStyle', 'SleeveGodet'), 'SlvLength': ('SleeveLenOption', 'SleeveLength'),
+       'UnderarmSeam': ('SleeveSeam', 'SleeveSeam')}
+# Closure is the bra closure on frmFoundation, the front closure on frmActivewear
+CLOSURE = {'frmFoundation': ('BraClosure', 'BraClosure'), 'frmActivewear': ('UClosure', 'UClosure')}
+# check boxes: control -> (udtStyle field, key, SetStyleOptions or EnableSettingsByStyle)
+CHK = {'chkNursing': ('NursingStyle', 'Nursing', 'EnableSettingsByStyle'), 'chkMastectomy': ('Mastectomy', 'Mastectomy', 'EnableSettingsByStyle'),
+       'chkCrotchPanel': ('CrotchPanel', 'CrotchPanel', 'SetStyleOptions'), 'chkCasing': ('Casing', 'Casing', 'SetStyleOptions'),
+       'chkCollarBand': ('CollarBand', 'CollarStyle', 'SetStyleOptions'), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible', 'SetStyleOptions'),
+       'chkPantGusset': ('PantGusset', 'PantGusset', 'SetStyleOptions'), 'chkSleeveGusset': ('SleeveGusset', 'SleeveGusset', 'SetStyleOptions')}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader) in FORMS.items():
+    OPT['Closure'] = CLOSURE[form]
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
     decl = open(os.path.join(src, form + '.Fields.Designer.vb'), encoding='utf-8').read()
     ctl = dict(re.findall(r'Friend WithEvents (\w+) As ([\w.]+)', decl))
@@ -120,14 +135,28 @@ for form, (title, gt, loader) in FORMS.items():
     for n, t in ctl.items():
         m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
         if m and t.endswith('CheckEdit'): groups.setdefault(m.group(1), []).append(n)
+    out += ['    \'\'\' <summary>The option value of a clicked button: its Tag where the designer sets one, else the',
+            '    \'\'\' number its name ends in (the slot of its control array, modBLBControlArrays).</summary>',
+            '    Private Function OptionValue(sender As Object) As Integer',
+            '        Dim c As DevExpress.XtraEditors.CheckEdit = CType(sender, DevExpress.XtraEditors.CheckEdit)',
+            '        If c.Tag IsNot Nothing AndAlso IsNumeric(c.Tag) Then Return CInt(c.Tag)',
+            '        Return CInt(Val(System.Text.RegularExpressions.Regex.Match(c.Name, "\\d+$").Value))',
+            '    End Function', '']
     for g, names in sorted(groups.items()):
-        if g not in style or g not in nav: continue
+        f, key = OPT.get(g, (g, g))
+        if f not in style or (g not in OPT and g not in nav): continue
         names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
         out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
                 '        If bIsLoading Then Return',
-                '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % g]
-        if g in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % g)
-        out += ['        SetStyleOptions("%s")' % g, '    End Sub', '']
+                '        udtStyle.%s = OptionValue(sender)' % f]
+        if f in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % f)
+        out += ['        SetStyleOptions("%s")' % key, '    End Sub', '']
+    for n, (f, key, how) in sorted(CHK.items()):
+        if n not in ctl: continue
+        out += ['    Private Sub %s_CheckedChanged(sender As Object, e As EventArgs) Handles %s.CheckedChanged' % (n, n),
+                '        If bIsLoading Then Return',
+                '        udtStyle.%s = %s.Checked' % (f, n),
+                '        %s("%s")' % (how, key), '    End Sub', '']
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)
         if not m or not t.endswith('ComboBoxEdit'): continue

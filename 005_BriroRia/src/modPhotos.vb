@@ -116,7 +116,7 @@ Module modPhotos
             If System.IO.Directory.Exists(destFolder) Then
 
                 ' This is plain concatenation, so destFolder must end with a path separator.
-                fName = destFolder + destFileName
+                fName = System.IO.Path.GetFullPath(destFolder + destFileName)
                 iSourceImage = System.Drawing.Image.FromFile(sourceFileName)
 
                 ' The extension tests are case-sensitive, so ".Jpg" or ".PNG" saves nothing.

@@ -17,6 +17,7 @@ Friend Enum BodyTypes
     Children = 2
     Child = 3
     Men = 4
+    MultiSize = 5
 End Enum
 Friend Enum sys_MODULE_TYPE
     MENS = 0
@@ -384,6 +385,10 @@ Friend Enum enumGarmentType
     Slopers = 1
     Blouse = 2
     Sheaths = 7
+    MinimumSloper = 1
+    Foundation = 10
+    Activewear = 11
+    Leotard = 11
 End Enum
 Friend Enum ebtBodyTypes
     Vest = 0
@@ -478,6 +483,8 @@ Friend Enum GarmentType
     Dress = 8
     SEPARATES = 9
     OUTERWEAR = 10
+    Leotard = 11
+    Lingerie = 6
 End Enum
 Friend Enum ePantsHemline
     Facing = 0
@@ -527,6 +534,8 @@ Friend Enum eFNeckline
     OffSquared = 21
     Strapless = 22
     ShapedV = 23
+    eScoop = 6
+    eJewel = 2
 End Enum
 Friend Enum eHemShape
     Straight = 1
@@ -699,6 +708,7 @@ Friend Enum eGarmentType
     Top = 23
     Skirt = 8
     TrumpetSkirt = 24
+    Jackets = 4
 End Enum
 Friend Enum eSkirtClosures
     Wrap = 0
@@ -973,6 +983,12 @@ Friend Enum LayerConstants
     cFacingBack = 4
     cFacingSideBack = 5
     cUCBack = 6
+    gconFrontPattern = 100
+    gconFrontSeam = 102
+    gconSideFrontSeam = 103
+    gconBackPattern = 104
+    gconBackSeam = 105
+    gconSideBackSeam = 106
 End Enum
 
 Module StyleConstants

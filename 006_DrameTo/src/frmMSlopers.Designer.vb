@@ -95,6 +95,27 @@ Partial Class frmMSlopers
         Me.tpFront = New System.Windows.Forms.TabPage()
         Me.tpBack = New System.Windows.Forms.TabPage()
         Me.tpSummary = New System.Windows.Forms.TabPage()
+        Me.components = New System.ComponentModel.Container()
+        Me.barTools = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.tbHome = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbCharts = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbDefaults = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSave = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbPrint = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbSloper = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbZoomAll = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbZoomWin = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbFullScreen = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbDecimal = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbEase = New DevExpress.XtraBars.BarButtonItem()
+        Me.tbHelp = New DevExpress.XtraBars.BarButtonItem()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.lstMainStyles = New DevExpress.XtraEditors.ImageListBoxControl()
+        CType(Me.barTools, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.pnlOptions.Dock = System.Windows.Forms.DockStyle.Left
         Me.pnlOptions.Width = 260
@@ -350,11 +371,94 @@ Partial Class frmMSlopers
         Me.seFPantUpDown.Name = "seFPantUpDown"
         Me.seFPantUpDown.Width = 230
         Me.pnlOptions.Controls.Add(Me.seFPantUpDown)
+        Me.lstMainStyles.Name = "lstMainStyles"
+        Me.lstMainStyles.Width = 230
+        Me.lstMainStyles.Height = 240
+        Me.pnlOptions.Controls.Add(Me.lstMainStyles)
+        Me.pnlOptions.Controls.SetChildIndex(Me.lstMainStyles, 0)
+        Me.barTools.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.barTools.DockControls.Add(Me.barDockControlTop)
+        Me.barTools.DockControls.Add(Me.barDockControlBottom)
+        Me.barTools.DockControls.Add(Me.barDockControlLeft)
+        Me.barTools.DockControls.Add(Me.barDockControlRight)
+        Me.barTools.Form = Me
+        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tbHome, Me.tbCharts, Me.tbDefaults, Me.tbSave, Me.tbPrint, Me.tbSloper, Me.tbZoomAll, Me.tbZoomWin, Me.tbFullScreen, Me.tbDecimal, Me.tbEase, Me.tbHelp})
+        Me.barTools.MaxItemId = 12
+        Me.Bar1.BarName = "barTools"
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.OptionsBar.UseWholeRow = True
+        Me.Bar1.Text = "Tools"
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tbHome), New DevExpress.XtraBars.LinkPersistInfo(Me.tbCharts), New DevExpress.XtraBars.LinkPersistInfo(Me.tbDefaults), New DevExpress.XtraBars.LinkPersistInfo(Me.tbSave), New DevExpress.XtraBars.LinkPersistInfo(Me.tbPrint), New DevExpress.XtraBars.LinkPersistInfo(Me.tbSloper), New DevExpress.XtraBars.LinkPersistInfo(Me.tbZoomAll), New DevExpress.XtraBars.LinkPersistInfo(Me.tbZoomWin), New DevExpress.XtraBars.LinkPersistInfo(Me.tbFullScreen), New DevExpress.XtraBars.LinkPersistInfo(Me.tbDecimal), New DevExpress.XtraBars.LinkPersistInfo(Me.tbEase), New DevExpress.XtraBars.LinkPersistInfo(Me.tbHelp)})
+        Me.tbHome.Caption = "Home"
+        Me.tbHome.Id = 0
+        Me.tbHome.Name = "tbHome"
+        Me.tbHome.Tag = "tbHome"
+        Me.tbCharts.Caption = "Charts"
+        Me.tbCharts.Id = 1
+        Me.tbCharts.Name = "tbCharts"
+        Me.tbCharts.Tag = "tbCharts"
+        Me.tbDefaults.Caption = "Defaults"
+        Me.tbDefaults.Id = 2
+        Me.tbDefaults.Name = "tbDefaults"
+        Me.tbDefaults.Tag = "tbDefaults"
+        Me.tbSave.Caption = "Save"
+        Me.tbSave.Id = 3
+        Me.tbSave.Name = "tbSave"
+        Me.tbSave.Tag = "tbSave"
+        Me.tbPrint.Caption = "Print"
+        Me.tbPrint.Id = 4
+        Me.tbPrint.Name = "tbPrint"
+        Me.tbPrint.Tag = "tbPrint"
+        Me.tbSloper.Caption = "Hide Overlay"
+        Me.tbSloper.Id = 5
+        Me.tbSloper.Name = "tbSloper"
+        Me.tbSloper.Tag = "tbSloper"
+        Me.tbZoomAll.Caption = "Zoom All"
+        Me.tbZoomAll.Id = 6
+        Me.tbZoomAll.Name = "tbZoomAll"
+        Me.tbZoomAll.Tag = "tbZoomAll"
+        Me.tbZoomWin.Caption = "Zoom Window"
+        Me.tbZoomWin.Id = 7
+        Me.tbZoomWin.Name = "tbZoomWin"
+        Me.tbZoomWin.Tag = "tbZoomWin"
+        Me.tbFullScreen.Caption = "Full Screen"
+        Me.tbFullScreen.Id = 8
+        Me.tbFullScreen.Name = "tbFullScreen"
+        Me.tbFullScreen.Tag = "tbFullScreen"
+        Me.tbDecimal.Caption = "Decimal"
+        Me.tbDecimal.Id = 9
+        Me.tbDecimal.Name = "tbDecimal"
+        Me.tbDecimal.Tag = "tbDecimal"
+        Me.tbEase.Caption = "Ease"
+        Me.tbEase.Id = 10
+        Me.tbEase.Name = "tbEase"
+        Me.tbEase.Tag = "tbEase"
+        Me.tbHelp.Caption = "Help"
+        Me.tbHelp.Id = 11
+        Me.tbHelp.Name = "tbHelp"
+        Me.tbHelp.Tag = "tbHelp"
+        Me.barDockControlTop.CausesValidation = False
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Manager = Me.barTools
+        Me.barDockControlBottom.CausesValidation = False
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Manager = Me.barTools
+        Me.barDockControlLeft.CausesValidation = False
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Manager = Me.barTools
+        Me.barDockControlRight.CausesValidation = False
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Manager = Me.barTools
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 700)
         Me.Controls.Add(Me.tabDrawings)
         Me.Controls.Add(Me.pnlOptions)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        CType(Me.barTools, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Name = "frmMSlopers"
         Me.Text = "Men's Fitting Slopers"
         Me.ResumeLayout(False)
@@ -440,4 +544,23 @@ Partial Class frmMSlopers
     Friend WithEvents tpFront As System.Windows.Forms.TabPage
     Friend WithEvents tpBack As System.Windows.Forms.TabPage
     Friend WithEvents tpSummary As System.Windows.Forms.TabPage
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents tbHome As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbCharts As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDefaults As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbPrint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbSloper As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomAll As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbZoomWin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbFullScreen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbDecimal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbEase As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents lstMainStyles As DevExpress.XtraEditors.ImageListBoxControl
 End Class

@@ -550,7 +550,7 @@ Module modSkirtStyles
             FMidHip.X = FSideHip.X : FMidHip.Y = FSideHip.Y + 0.25
 
             'Draw waistline seam
-            DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+            DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
 
             'Add seams
             SkirtFrontSeams(CfWaistPt, CfHem)
@@ -610,7 +610,7 @@ Module modSkirtStyles
         BMidHip.X = BSideHip.X : BMidHip.Y = BSideHip.Y + 0.25
 
         'Draw waistline seam
-        DrawSkirtBackCasing(CbWaistPt, BSideWaist)
+        DrawSkirtBackCasing(CbWaistPt, BSideWaist, BSideHip)
 
         'Add seams
         SkirtBackSeams(CbWaistPt, CbHem)

@@ -344,7 +344,7 @@ Module modSlackStyles
             ' Draw waistband casing line
             '
             If udtStyleText.UStyle <> "Bodysuit" Then
-                DrawPantsFrontCasing(CfWaistPt, FSideWaist)
+                DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
             End If
 
             ' WaistFit 3 gives a straight side seam. Every other value gets the 0.25 curve from
@@ -464,7 +464,7 @@ Module modSlackStyles
         '
         ' Draw elastic Casing
         If udtStyleText.UStyle <> "Bodysuit" Then
-            DrawPantsBackCasing(CbWaistPt, BSideWaist)
+            DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
         End If
 
         '

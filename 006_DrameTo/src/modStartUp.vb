@@ -180,6 +180,10 @@ Module modStartUp
                     frmFullScreen.WindowState = FormWindowState.Maximized
                     frmFullScreen.Show()
 
+                Case "frmStyleName"
+                    frmStyleName.MdiParent = frmMain
+                    frmStyleName.Show()
+
                 Case "frmReprint"
 
                     frmReprint.MdiParent = frmMain

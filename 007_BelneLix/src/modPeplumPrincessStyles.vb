@@ -267,7 +267,7 @@ Module modPeplumPrincessStyles
             DrawGrainline(dpP0, dpP1)
 
             ' ****Draw Front Waist Darts****
-            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, FWaist, FHip, WaistRightDart, WaistLeftDart)
+            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, WaistRightDart, WaistLeftDart)
 
             If udtStyle.BeltedFront = True Then
                 BeltFront()
@@ -290,7 +290,7 @@ Module modPeplumPrincessStyles
                 Case "Split"
                     StraightPeplumFront(FSideWaist, FHip)
                 Case "Petal"
-                    Call PetalPeplumFront()
+                    Call PetalPeplumFront(FSideWaist, FHip)
                 Case "Handkerchief"
                     HandkerchiefSkirt()
                 Case "Waistband"
@@ -498,7 +498,7 @@ Module modPeplumPrincessStyles
 
         '*** Draw Back Waist Dart ***
         If udtStyle.NumBTorsoDarts > 0 Then
-            PeplumBackWaistDarts(BWaist, BHip, WaistRightDart, WaistLeftDart)
+            PeplumBackWaistDarts(WaistRightDart, WaistLeftDart)
         End If
 
         If (udtStyle.BeltedBack) Then
@@ -761,7 +761,7 @@ Module modPeplumPrincessStyles
             DrawGrainline(dpP0, dpP1)
 
             ' ****Draw Front Waist Darts****
-            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, FWaist, FHip, WaistRightDart, WaistLeftDart)
+            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, WaistRightDart, WaistLeftDart)
 
             If udtStyle.BeltedFront = True Then
                 BeltFront()
@@ -781,7 +781,7 @@ Module modPeplumPrincessStyles
                 Case "Split"
                     StraightPeplumFront(FSideWaist, FHip)
                 Case "Petal"
-                    Call PetalPeplumFront()
+                    Call PetalPeplumFront(FSideWaist, FHip)
                 Case "Handkerchief"
                     HandkerchiefSkirt()
                 Case "Waistband"
@@ -982,7 +982,7 @@ Module modPeplumPrincessStyles
         'Waist measurement for back.
         gdBWaistLength = BWaist
 
-        If udtStyle.NumBTorsoDarts > 0 Then PeplumBackWaistDarts(BWaist, BHip, WaistRightDart, WaistLeftDart)
+        If udtStyle.NumBTorsoDarts > 0 Then PeplumBackWaistDarts(WaistRightDart, WaistLeftDart)
 
 
         If (udtStyle.BeltedBack) Then
@@ -1216,7 +1216,7 @@ Module modPeplumPrincessStyles
             DrawGrainline(dpP0, dpP1)
 
             ' ****Draw Front Waist Darts****
-            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, FWaist, FHip, WaistRightDart, WaistLeftDart)
+            If udtStyle.NumFTorsoDarts > 0 Then PeplumFrontWaistDarts(FUDartPoint, WaistRightDart, WaistLeftDart)
 
 
             If udtStyle.BeltedFront Then
@@ -1236,7 +1236,7 @@ Module modPeplumPrincessStyles
                 Case "Split"
                     StraightPeplumFront(FSideWaist, FHip)
                 Case "Petal"
-                    Call PetalPeplumFront()
+                    Call PetalPeplumFront(FSideWaist, FHip)
                 Case "Handkerchief"
                     HandkerchiefSkirt()
             End Select
@@ -1415,7 +1415,7 @@ Module modPeplumPrincessStyles
         'Waist measurement for back.
         gdBWaistLength = BWaist
 
-        If udtStyle.NumBTorsoDarts > 0 Then PeplumBackWaistDarts(BWaist, BHip, WaistRightDart, WaistLeftDart)
+        If udtStyle.NumBTorsoDarts > 0 Then PeplumBackWaistDarts(WaistRightDart, WaistLeftDart)
 
         If udtStyle.BeltedBack Then
             BeltBack()
@@ -1775,7 +1775,7 @@ Module modPeplumPrincessStyles
                 Case "Split"
                     StraightPeplumFront(FSideWaist, FHip)
                 Case "Petal"
-                    Call PetalPeplumFront()
+                    Call PetalPeplumFront(FSideWaist, FHip)
                 Case "Handkerchief"
                     HandkerchiefSkirt()
                 Case "Waistband"

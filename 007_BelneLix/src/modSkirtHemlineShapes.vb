@@ -601,10 +601,10 @@ Module modSkirtHemlineShapes
 								Select Case giGarmentType
 									Case eGarmentType.HipBlock2
 										If giComponentFlag = ePatternPiece.LongSkirt Then
-											If udtStyleText.SkirtWrapShape = "Straight" Then DrawStraightBackHemline(CbHem, BSideHem)
+											If udtStyleText.SkirtWrapShape = "Straight" Then DrawStraightBackHemline(BSideHem)
 										End If
 									Case Else
-										If udtStyleText.UStyle <> "Sweatshirt" Then DrawStraightBackHemline(CbHem, BSideHem)
+										If udtStyleText.UStyle <> "Sweatshirt" Then DrawStraightBackHemline(BSideHem)
 								End Select
 							End If
 						End If

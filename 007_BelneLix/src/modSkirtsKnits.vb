@@ -185,7 +185,7 @@ Module modSkirtsKnits
             ' line and record its length. Any other value draws no waist edge.
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
@@ -232,7 +232,7 @@ Module modSkirtsKnits
                     ' The casing for the mirrored half is drawn with giFBodySide 1. It is reset to
                     ' 0 so later casing calls draw the first half.
                     giFBodySide = 1
-                    Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist, RFSideHip)
                     giFBodySide = 0
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, RFSideWaist)
@@ -453,7 +453,7 @@ Module modSkirtsKnits
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
@@ -472,7 +472,7 @@ Module modSkirtsKnits
                         AddLineBP(CfWaistPt, RFSideWaist)
                     Else
                         giFBodySide = 1
-                        Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist)
+                        Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist, RFSideHip)
                         giFBodySide = 0
                     End If
                 Case 2, 4, 6
@@ -670,7 +670,7 @@ Module modSkirtsKnits
 
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
@@ -1084,7 +1084,7 @@ Module modSkirtsKnits
                                 AddLineBP(CfWaistPt, FSideWaist)
                         End Select
                     Else
-                        Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                        Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                     End If
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
@@ -1105,7 +1105,7 @@ Module modSkirtsKnits
                         End If
                     Else
                         giFBodySide = 1
-                        Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist)
+                        Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist, RFSideHip)
                         giFBodySide = 0
                     End If
 
@@ -1165,7 +1165,7 @@ Module modSkirtsKnits
             'Draw the front casing Hem piece
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
@@ -1228,7 +1228,7 @@ Module modSkirtsKnits
                     If udtStyle.ULength <> 3 Then
                         Select Case udtStyle.LWaist
                             Case 1, 3, 5, 7
-                                Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist)
+                                Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist, RFSideHip)
                             Case 2, 4, 6
                                 AddLineBP(CfWaistPt, RFSideWaist)
                                 gdFWaistLength = LINELENGTH(CfWaistPt, RFSideWaist)
@@ -1239,7 +1239,7 @@ Module modSkirtsKnits
                     Select Case udtStyle.LWaist
                         Case 1, 3, 5, 7
                             giFBodySide = 1
-                            Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist)
+                            Call DrawSkirtFrontCasing(CfWaistPt, RFSideWaist, RFSideHip)
                             giFBodySide = 0
                         Case 2, 4, 6
                             AddLineBP(CfWaistPt, RFSideWaist)
@@ -1354,7 +1354,7 @@ Module modSkirtsKnits
             'Draw the front casing and waist to waist yoke line
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
@@ -1601,7 +1601,7 @@ Module modSkirtsKnits
             'Draw the front casing and waist to waist yoke line
             Select Case udtStyle.LWaist
                 Case 1, 3, 5, 7
-                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 2, 6
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)

@@ -45,7 +45,7 @@ Module modSkirtsYoked
             Select Case udtStyle.LWaist
 
                 Case 1, 3, 5, 7
-                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                    DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
 
                 Case 2, 4, 6
                     AddLineBP(CfWaistPt, FSideWaist)
@@ -250,7 +250,7 @@ Module modSkirtsYoked
                                 AddLineBP(CfWaistPt, FSideWaist)
                         End Select
                     Else
-                        DrawSkirtFrontCasing(CfWaistPt, FSideWaist)
+                        DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                     End If
 
                 Case 2, 4, 6

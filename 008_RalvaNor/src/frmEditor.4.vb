@@ -901,6 +901,17 @@ Partial Friend Class frmEditor
         TrackUndo()
     End Sub
 
+    ''' <summary>
+    ''' Toolbar items whose tool ids the editor's dispatch already names (TrackUndo, ProcessCommands,
+    ''' ToolComplete, EscapeKey, SelectionEvent, CADToolComplete): the ids of modResourceConstants
+    ''' </summary>
+    Private Sub ToolIdMenu_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNameGroup.ItemClick, btnDecimalChart.ItemClick, btnMeasure.ItemClick, btnMeasureAngle.ItemClick, btnTapeMeasure.ItemClick, btnPlaceSymbol.ItemClick, btnRN.ItemClick, btnDartTransfer.ItemClick, btnMoveDart.ItemClick, btnSlashSpread.ItemClick, btnSlashPivot.ItemClick
+        Dim items() As DevExpress.XtraBars.BarItem = {btnNameGroup, btnDecimalChart, btnMeasure, btnMeasureAngle, btnTapeMeasure, btnPlaceSymbol, btnRN, btnDartTransfer, btnMoveDart, btnSlashSpread, btnSlashPivot}
+        Dim tools() As Integer = {NGTool, DCTool, MSTool, MATool, TMTool, PSTool, RNTool, DTTool, MDTool, SSTool, SVTool}
+        glCurrUserTool = tools(Array.IndexOf(items, e.Item))
+        TrackUndo()
+    End Sub
+
 #End Region
 
 #Region "Settings Menu Actions"

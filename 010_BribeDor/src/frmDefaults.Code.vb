@@ -15,7 +15,9 @@ Partial Public Class frmDefaults
             Me.Text = "Defaults - " & GetGarmentTypeName(giGarmentType)
             LoadDefaultsControlArrays()
             OpenDesignDefaultsWithSettings()
+            LoadDesignDefaultEaseComboBoxes()
             LoadDesignDefaultComboBoxes()
+            LoadDefaultSleevePantSettings()
             LoadFitGarmentDefaultComboBoxes()
             DisplaySummaries(2)
         Catch ex As Exception

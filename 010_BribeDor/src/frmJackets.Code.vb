@@ -106,11 +106,32 @@ Partial Public Class frmJackets
         SetStyleOptions("BDarts")
     End Sub
 
+    Private Sub optBNeck_Click(sender As Object, e As EventArgs) Handles optBNeck1.Click, optBNeck2.Click, optBNeck3.Click, optBNeck4.Click, optBNeck5.Click
+        If bIsLoading Then Return
+        udtStyle.BNeckline = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.BNeckline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BNeck")
+    End Sub
+
+    Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure14.Click
+        If bIsLoading Then Return
+        udtStyle.UClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.UClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("UClosure")
+    End Sub
+
     Private Sub optFDarts_Click(sender As Object, e As EventArgs) Handles optFDarts0.Click, optFDarts1.Click, optFDarts2.Click, optFDarts3.Click, optFDarts4.Click
         If bIsLoading Then Return
         udtStyle.FDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.FDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("FDarts")
+    End Sub
+
+    Private Sub optHem_Click(sender As Object, e As EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click
+        If bIsLoading Then Return
+        udtStyle.HemlineTreatment = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.HemlineTreatment = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("HemTreatment")
     End Sub
 
     Private Sub optHemShape_Click(sender As Object, e As EventArgs) Handles optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click
@@ -132,6 +153,13 @@ Partial Public Class frmJackets
         udtStyle.SleeveHemShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.SleeveHemShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("SleeveHemShape")
+    End Sub
+
+    Private Sub optSlvLength_Click(sender As Object, e As EventArgs) Handles optSlvLength1.Click, optSlvLength2.Click, optSlvLength3.Click, optSlvLength4.Click
+        If bIsLoading Then Return
+        udtStyle.SleeveLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleeveLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("SleeveLength")
     End Sub
 
     Private Sub optWaistFit_Click(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click

@@ -92,6 +92,20 @@ Partial Public Class frmPants
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
+    Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, optClosure10.Click, optClosure11.Click, optClosure13.Click, optClosure15.Click, optClosure16.Click
+        If bIsLoading Then Return
+        udtStyle.LClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LClosure")
+    End Sub
+
+    Private Sub optHem_Click(sender As Object, e As EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click, optHem14.Click
+        If bIsLoading Then Return
+        udtStyle.PantsHemline = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.PantsHemline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("PantHem")
+    End Sub
+
     Private Sub optLDarts_Click(sender As Object, e As EventArgs) Handles optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click
         If bIsLoading Then Return
         udtStyle.LDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
@@ -104,6 +118,20 @@ Partial Public Class frmPants
         udtStyle.LPocket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.LPocket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("LPocket")
+    End Sub
+
+    Private Sub optLegCut_Click(sender As Object, e As EventArgs) Handles optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click
+        If bIsLoading Then Return
+        udtStyle.PantLegStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.PantLegStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("PantLegStyle")
+    End Sub
+
+    Private Sub optPantLength_Click(sender As Object, e As EventArgs) Handles optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click
+        If bIsLoading Then Return
+        udtStyle.PantLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.PantLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("Length")
     End Sub
 
     Private Sub optWaistFit_Click(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click

@@ -3,6 +3,9 @@
 ' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; enum members
 ' indexing option-button arrays take the slot of the button whose caption names them (enumvalues.py),
 ' other members are numbered in order of first use from the first slot of the arrays they index).
+' The length constants (SLEEVE_LEN_*, PANT_LEN_*, PANT_HEM_*) and LenOpt take their button's slot too,
+' DRESS_LEN_* the codes of GetSheathLengthOptionText, LIB_* the numbers of GetGarmentTypeFromName;
+' SLEEVE_SEAM_CORD (no men's Cord seam) the Curved underarm seam, the one shaped to a full sleeve.
 
 Friend Enum DialogBoxType
     YesNo = 0
@@ -273,13 +276,15 @@ End Enum
 Friend Enum DialogTypeNum
     Open = 0
 End Enum
+' gxGarment, eGarment, GarmentType and enumGarmentTypes are giGarmentType: the men's types point
+' at enumGarmentType.
 Friend Enum gxGarment
-    Pants = 0
+    Pants = enumGarmentType.Pants
     Coat = 1
     CropTop = 2
     Shorts = 3
-    Accessories = 4
-    Sloper = 5
+    Accessories = enumGarmentType.Accessories
+    Sloper = enumGarmentType.Slopers
 End Enum
 Friend Enum gxDartStyles
     Princess = 0
@@ -293,22 +298,26 @@ Friend Enum gxNecklines
     Rounded = 0
     VShaped = 1
 End Enum
+' udtClosures: the men's front closure buttons (optClosure0-5, 14: No Closure, Single Breasted, Double
+' Breasted, Front Zipper, Button Placket, Hidden Placket, Front Opening) and back ones (optBClosure0-4: No
+' Closure, Back Zipper, Back Gusset, Back Placket, Back Overlap) by what each closure does in
+' modClosureNavigation; the veeneck closures and InvisibleZipper have no men's button.
 Friend Enum udtClosures
-    VeeneckSnap = 0
-    FCSnap = 1
-    BackButton = 2
-    NoButton = 3
-    Button = 4
-    SnapButton = 5
-    ButtonHooks = 6
-    InvisibleButtons = 7
-    Zipper = 8
+    VeeneckSnap = 6
+    FCSnap = 2
+    BackButton = 3
+    NoButton = 0
+    Button = 1
+    SnapButton = 2
+    ButtonHooks = 4
+    InvisibleButtons = 5
+    Zipper = 3
     InvisibleZipper = 9
-    BackZipper = 10
-    BackSnap = 11
-    PearlButton = 12
-    VeeneckButton = 13
-    VeeneckButtons = 14
+    BackZipper = 1
+    BackSnap = 4
+    PearlButton = 14
+    VeeneckButton = 7
+    VeeneckButtons = 8
 End Enum
 Friend Enum udtFrontNecklines
     CowlNeck = 0
@@ -327,8 +336,10 @@ End Enum
 Friend Enum udtBackNecklines
     Keyhole = 0
 End Enum
+' No men's form has a Pull In hem button: PullIn takes slot 3 (Weskit, V-Front), the hem shaped at
+' the front opening, which modClosureNavigation takes away from closures without one.
 Friend Enum udtHemShapes
-    PullIn = 0
+    PullIn = 3
     Straight = 1
 End Enum
 Friend Enum udtDarts
@@ -342,13 +353,15 @@ End Enum
 Friend Enum udtGarmentTypes
     Western = 0
 End Enum
+' eGarmentType and enGarmentType are the garment types of the Defaults records (udtDefault.GarmentType, as the
+' garment forms set it and 005's gciGT_* name it: 9 the design master record, 0 the fit master record).
 Friend Enum eGarmentType
-    Top = 23
-    Outer = 1
-    Jumpsuit = 5
-    Pants = 6
-    Design = 4
-    Sloper = 1
+    Top = enumGarmentType.Shirts
+    Outer = enumGarmentType.Jackets
+    Jumpsuit = enumGarmentType.Jumpsuits
+    Pants = enumGarmentType.Pants
+    Design = 9
+    Sloper = enumGarmentType.Slopers
 End Enum
 Friend Enum eUnits
     Centimeters = 0
@@ -357,7 +370,7 @@ Friend Enum eUnits
     MetricUnits = 3
 End Enum
 Friend Enum LenOpt
-    Elbow = 0
+    Elbow = 2
     [Short] = 1
 End Enum
 Friend Enum ENUM_GarmentType
@@ -389,7 +402,7 @@ End Enum
 Friend Enum enumGarmentTypes
     Leotard = 0
     CustomTop = 1
-    Accessories = 2
+    Accessories = enumGarmentType.Accessories
     Dress = 3
     Coat = 4
     Sportswear = 5
@@ -529,21 +542,22 @@ Friend Enum enumStretch
     None = 0
 End Enum
 Friend Enum enGarmentType
-    Slopers = 0
-    Tops = 1
-    Jackets = 2
-    Jumpsuits = 3
-    Pants = 4
-    FitDefaults = 5
+    Slopers = enumGarmentType.Slopers
+    Tops = enumGarmentType.Shirts
+    Jackets = enumGarmentType.Jackets
+    Jumpsuits = enumGarmentType.Jumpsuits
+    Pants = enumGarmentType.Pants
+    FitDefaults = 0
 End Enum
 Friend Enum udtHemShape
     hmStraight = 0
 End Enum
+' enumCameoModule is udtGlobal.CameoModule, numbered as 005's enuModule (CameoT 6, CameoEPantsT 8, CameoS 5, CameoB 4).
 Friend Enum enumCameoModule
-    cmShortSleeveTops = 0
-    cmLongSleeveTops = 1
-    cmShirts = 2
-    cmBlouses = 3
+    cmShortSleeveTops = 6
+    cmLongSleeveTops = 8
+    cmShirts = 5
+    cmBlouses = 4
 End Enum
 Friend Enum LayerList
     FacingSideLayerFront = 0
@@ -567,18 +581,18 @@ Friend Enum ArmholeType
 End Enum
 Friend Enum GarmentType
     Cape = 0
-    Pants = 1
+    Pants = enumGarmentType.Pants
 End Enum
 Friend Enum PantsHemline
     None = 0
 End Enum
 Friend Enum eGarment
-    Jacket = 0
-    Fit = 1
-    Shirt = 2
+    Jacket = enumGarmentType.Jackets
+    Fit = enumGarmentType.Slopers
+    Shirt = enumGarmentType.Shirts
     Coat = 3
-    Jumpsuit = 4
-    Pants = 5
+    Jumpsuit = enumGarmentType.Jumpsuits
+    Pants = enumGarmentType.Pants
 End Enum
 Friend Enum eHemStyle
     Raised = 0
@@ -787,30 +801,30 @@ Module modCYVERAConstants
     Friend Const Uback As Integer = 55
     Friend Const Collar As Integer = 56
     Friend Const DOBBY As Integer = 57
-    Friend Const PANT_LEN_SHORTS As Integer = 58
-    Friend Const PANT_LEN_SHORT_BERMUDA As Integer = 59
-    Friend Const PANT_LEN_KNEE As Integer = 60
-    Friend Const LIB_PANTS As Integer = 61
+    Friend Const PANT_LEN_SHORTS As Integer = 1
+    Friend Const PANT_LEN_SHORT_BERMUDA As Integer = 2
+    Friend Const PANT_LEN_KNEE As Integer = 3
+    Friend Const LIB_PANTS As Integer = 6
     Friend Const LIB_SHORTS As Integer = 62
     Friend Const PANT_LEG_CLASSIC_JEANS As Integer = 63
     Friend Const PANT_LEG_HIPHUGGERS As Integer = 64
-    Friend Const PANT_HEM_BAND As Integer = 65
-    Friend Const PANT_HEMLINE_NONE As Integer = 66
-    Friend Const PANT_LEN_CAPRI As Integer = 67
-    Friend Const PANT_LEN_FULL As Integer = 68
-    Friend Const SLEEVE_LEN_SHORT As Integer = 69
-    Friend Const SLEEVE_LEN_ELBOW As Integer = 70
-    Friend Const SLEEVE_LEN_THREE_QTR As Integer = 71
-    Friend Const SLEEVE_SEAM_CORD As Integer = 72
-    Friend Const SLEEVE_LEN_WRIST As Integer = 73
-    Friend Const DRESS_LEN_SHORTEST As Integer = 74
-    Friend Const DRESS_LEN_SHORT As Integer = 75
-    Friend Const DRESS_LEN_KNEE As Integer = 76
-    Friend Const DRESS_LEN_MIDI As Integer = 77
-    Friend Const DRESS_LEN_MAXI As Integer = 78
-    Friend Const DRESS_LEN_FLOOR As Integer = 79
-    Friend Const LIB_DRESS As Integer = 80
-    Friend Const LIB_SKIRT As Integer = 81
+    Friend Const PANT_HEM_BAND As Integer = 2
+    Friend Const PANT_HEMLINE_NONE As Integer = 0
+    Friend Const PANT_LEN_CAPRI As Integer = 4
+    Friend Const PANT_LEN_FULL As Integer = 5
+    Friend Const SLEEVE_LEN_SHORT As Integer = 1
+    Friend Const SLEEVE_LEN_ELBOW As Integer = 2
+    Friend Const SLEEVE_LEN_THREE_QTR As Integer = 3
+    Friend Const SLEEVE_SEAM_CORD As Integer = 3
+    Friend Const SLEEVE_LEN_WRIST As Integer = 4
+    Friend Const DRESS_LEN_SHORTEST As Integer = 1
+    Friend Const DRESS_LEN_SHORT As Integer = 2
+    Friend Const DRESS_LEN_KNEE As Integer = 3
+    Friend Const DRESS_LEN_MIDI As Integer = 4
+    Friend Const DRESS_LEN_MAXI As Integer = 5
+    Friend Const DRESS_LEN_FLOOR As Integer = 6
+    Friend Const LIB_DRESS As Integer = 3
+    Friend Const LIB_SKIRT As Integer = 8
     Friend Const FRONT_1_DARTS As Integer = 82
     Friend Const FRONT_2_DARTS As Integer = 83
     Friend Const FRONT_NO_DARTS As Integer = 84

@@ -19,6 +19,12 @@ FORMS = {  # form: (title, garment type, combo loader, style list column)
     'frmJumpsuits': ('Jumpsuits - Men', 5, 'LoadJumpsuitComboBoxes', None),
     'frmPants': ('Pants - Men', 6, 'LoadPantsComboBoxes', None),
 }
+# option groups whose buttons are named otherwise than their udtStyle field: (field, SetStyleOptions group),
+# as the control arrays (modCYVERAControlArrays) and the navigation (modClassicNavigation) pair them
+ALIAS = {'SlvLength': ('SleeveLenOption', 'SleeveLength'), 'Closure': ('UClosure', 'UClosure'),
+         'BNeck': ('BNeckline', 'BNeck'), 'PantLength': ('PantLenOption', 'Length'),
+         'LegCut': ('PantLegStyle', 'PantLegStyle'), 'Hem': ('HemlineTreatment', 'HemTreatment'),
+         ('frmPants', 'Closure'): ('LClosure', 'LClosure'), ('frmPants', 'Hem'): ('PantsHemline', 'PantHem'), ('frmJumpsuits', 'Hem'): ('PantsHemline', 'PantHem')}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader, col) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -117,13 +123,14 @@ for form, (title, gt, loader, col) in FORMS.items():
         m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
         if m and t.endswith('CheckEdit'): groups.setdefault(m.group(1), []).append(n)
     for g, names in sorted(groups.items()):
-        if g not in style or g not in nav: continue
+        fld, grp = ALIAS.get((form, g), ALIAS.get(g, (g, g)))   # buttons named otherwise than their field
+        if fld not in style or grp not in nav: continue
         names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
         out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
                 '        If bIsLoading Then Return',
-                '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % g]
-        if g in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % g)
-        out += ['        SetStyleOptions("%s")' % g, '    End Sub', '']
+                '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % fld]
+        if fld in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % fld)
+        out += ['        SetStyleOptions("%s")' % grp, '    End Sub', '']
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)
         if not m or not t.endswith('ComboBoxEdit'): continue

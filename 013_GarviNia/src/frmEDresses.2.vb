@@ -9,7 +9,7 @@ Partial Public Class frmEDresses
 #Region " Variables for Style Images in Style Tab"
 #End Region
 
-    Private Sub frmEDresses_Load(sender As Object, e As EventArgs)
+    Private Sub frmEDresses_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
 
             ' When gbHideForm is True, all setup and the style image are skipped. The fit
@@ -176,7 +176,7 @@ Partial Public Class frmEDresses
             bIsLoading = False
         End Try
     End Sub
-    Private Sub frmEDresses_Resize(sender As Object, e As EventArgs)
+    Private Sub frmEDresses_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         CAD1.DelayZoomAllTool(50)
         CAD2.DelayZoomAllTool(50)
         CAD3.DelayZoomAllTool(50)

@@ -22,7 +22,7 @@ Partial Public Class frmEthnic
 
 #Region "frmEthnic Load Routines"
 
-    Private Sub frmEthnic_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmEthnic_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         Try
 
@@ -151,7 +151,7 @@ Partial Public Class frmEthnic
 
 #Region "Resize Routine"
 
-    Private Sub frmEthnic_Resize(sender As Object, e As System.EventArgs)
+    Private Sub frmEthnic_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
 
         ' All three views are refit after a resize so the patterns stay in view.
         CAD1.DelayZoomAllTool(50)

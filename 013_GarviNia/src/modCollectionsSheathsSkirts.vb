@@ -1658,4 +1658,78 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
             GeneralError(sMethodName, ex)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The deco drop skirts under a sheath or dress bodice (PMB05 lower styles other than Classic,
+    ''' as LoadPMB05SkirtStylesListBox lists them), drafted by modDecoDressSkirts and, for the zig zag
+    ''' yoke, modDecoSheathSkirts.
+    ''' </summary>
+    Friend Sub DrawPMB05DropSkirtFront()
+        Select Case udtStyleText.LStyle
+            Case "Chevron"
+                DressChevronSkirtYokeFront()
+                DressChevronSkirtFront()
+            Case "Eight Panel"
+                DressEightPanelSkirtFront()
+            Case "Flared Hip Yoke"
+                DressFlaredHipYokeFront()
+            Case "Front Inset Panel"
+                DressInsetPanelSkirtFront()
+            Case "Gathered Side"
+                DressGatheredSideSkirtFront()
+            Case "Godet Insert"
+                DressGodetInsertStraightSkirtFront()
+            Case "Side Drape"
+                DressDropWrapAroundSkirtFront()
+            Case "Side Inset Panel"
+                DressSideInsertSkirtFront()
+            Case "Side Pleats"
+                DressSidePleatsSkirtFront()
+            Case "Side Train"
+                DressSideTrainSkirtFront()
+            Case "Stepped Yoke"
+                DressSteppedSkirtYokeFront()
+            Case "Trimmed"
+                DressFringedSkirtFront()
+            Case "W Overlay"
+                DressWYokeSkirtFront()
+            Case "Zig Zag Yoke"
+                SheathDecoDoubleYokeSkirtFront()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The backs of the drop skirts above; the side drape is cut in one piece with CF on the fold
+    ''' (DressDropWrapAroundSkirtFront) and has no back of its own.
+    ''' </summary>
+    Friend Sub DrawPMB05DropSkirtBack()
+        Select Case udtStyleText.LStyle
+            Case "Chevron"
+                DressChevronSkirtYokeBack()
+                DressChevronSkirtBack()
+            Case "Eight Panel"
+                DressEightPanelSkirtBack()
+            Case "Flared Hip Yoke"
+                DressFlaredHipYokeBack()
+            Case "Gathered Side"
+                DressGatheredSideSkirtBack()
+            Case "Godet Insert"
+                DressGodetInsertStraightSkirtBack()
+            Case "Side Inset Panel"
+                DressSideInsertSkirtBack()
+            Case "Side Pleats"
+                DressSidePleatsSkirtBack()
+            Case "Side Train"
+                DressSideTrainSkirtBack()
+            Case "Stepped Yoke"
+                DressSteppedSkirtYokeBack()
+            Case "Trimmed"
+                DressFringedSkirtBack()
+            Case "W Overlay"
+                DressWYokeSkirtBack()
+            Case "Zig Zag Yoke"
+                SheathDecoDoubleYokeSkirtBack()
+        End Select
+    End Sub
+
 End Module

@@ -663,4 +663,30 @@ UpdateBackDarts:
         EnableCollectionsHemlineSweep(bEnable)
     End Sub
 
+    ''' <summary>
+    ''' The pant controls of the ethnic designer (crotch ease, knee depth, pant length, hem
+    ''' circumference) are open for the ethnic pant styles only, as the skirt controls are for the
+    ''' skirt styles in EnablePMB08SkirtStyleSettings.
+    ''' </summary>
+    Friend Sub EnablePMB08PantStyleSettings()
+        Dim bEnable As Boolean
+        Select Case udtStyleText.UStyle
+            Case "Afghan Pants", "Churidaar Pants", "Dhoti Pants", "Harem Pants", "Leggings", "Patiala Pants", "Pegged Harem Pants", "Salwaar Pants", "Slim Harem Pants", "Tulip Pants", "Wrap Over Pants", "Yoked Harem Pants"
+                bEnable = True
+        End Select
+        cmbCrotchEase.Enabled = bEnable
+        cmbKneeDepth.Enabled = bEnable
+        cmbPantLength.Enabled = bEnable
+        cmbHemCir.Enabled = bEnable
+    End Sub
+
+    ''' <summary>
+    ''' The ethnic skirt list (LoadPMB08SkirtStylesListBox) takes the drop skirt numbers for the
+    ''' names it shares with them; Panel, which no other table names, takes 21.
+    ''' </summary>
+    Friend Sub GetEthnicSkirtTag()
+        GetDropSkirtTag()
+        If udtStyleText.LStyle = "Panel" Then udtStyle.LStyle = 21
+    End Sub
+
 End Module

@@ -11,4 +11,21 @@ Partial Module modSheathHemlineShapes
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
     End Sub
 
+    ' The deco sheaths (modDecoSheaths, modDecoDolmanStyles) ask for their lengths by style, as
+    ' SheathDecoPieWedgeFront does in its own lines: a dress length takes the waist seam's length,
+    ' every other length the finished skirt length.
+    Friend Sub GetFinLengthByStyle(ByRef FrontFinLength As Double, ByRef BackFinLength As Double)
+        Select Case udtStyle.ULength
+            Case DRESSLENGTH
+                GetDressWaistLength(FrontFinLength, BackFinLength)
+            Case Else
+                GetSkirtFinLength(FrontFinLength, BackFinLength)
+        End Select
+    End Sub
+
+    ' The fishtail hem shapes (modDrawHemShapes) turn their fin down to the finished length.
+    Friend Sub GetFishTailFinLength(ByRef FrontFinLength As Double, ByRef BackFinLength As Double)
+        GetSkirtFinLength(FrontFinLength, BackFinLength)
+    End Sub
+
 End Module

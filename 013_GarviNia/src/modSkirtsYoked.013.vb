@@ -152,4 +152,78 @@ Partial Module modSkirtsYoked
 
   End Sub
 
+  ' 013's deco skirts and waistline facings pass the side hip point in (005's routines read their
+  ' own module's FSideHip/BSideHip): the same yoke hemline from the given point.
+  Friend Sub GetSkirtYokeFrontHemline(ByRef CfWaistPt As Point2d, ByVal FSideHip As Point2d, ByRef CfHem As Point2d, ByRef FSideHem As Point2d)
+    CfHem.X = 0
+    CfHem.Y = CfWaistPt.Y - (udtSetting.LYokeDepth - udtSetting.CfDrop)
+    If CfHem.Y > CfWaistPt.Y Then CfHem.Y = CfWaistPt.Y - 1 / 2
+    FSideHem.X = FSideHip.X
+    FSideHem.Y = CfWaistPt.Y - (udtSetting.LYokeDepth - udtSetting.CfDrop)
+  End Sub
+
+  Friend Sub GetSkirtYokeBackHemline(ByRef CbWaistPt As Point2d, ByVal BSideHip As Point2d, ByRef CbHem As Point2d, ByRef BSideHem As Point2d)
+    CbHem.X = -gdBodyWidth
+    CbHem.Y = CbWaistPt.Y - (udtSetting.LYokeDepth - udtSetting.CbDrop)
+    If CbHem.Y > CbWaistPt.Y Then CbHem.Y = CbWaistPt.Y - 1 / 2
+    BSideHem.X = BSideHip.X
+    BSideHem.Y = CbWaistPt.Y - (udtSetting.LYokeDepth - udtSetting.CbDrop)
+  End Sub
+
+  ' The yoke's side seam from the side waist down to the yoke line, as DartedSkirtYokeFront and
+  ' DartedSkirtYokeBack draw it: above the dart point or at/above the hip line the seam ends at the
+  ' yoke line (curved for waist fits 1 and 2), a yoke below the hip curves to the hip and drops
+  ' straight. SsYokePt comes back on the yoke line.
+  Friend Sub DrawYokeSideseamFront(ByVal CfWaistPt As Point2d, ByVal CfYokePt As Point2d, ByVal FSideWaist As Point2d, ByVal FSideHip As Point2d, ByRef SsYokePt As Point2d, ByVal DartPt1 As Point2d)
+    Dim dpP1 As Point2d
+    If SsYokePt.Y >= CfWaistPt.Y - udtSetting.HipDepth Or SsYokePt.Y > DartPt1.Y Then
+      SsYokePt.Y = CfYokePt.Y
+      If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) And FSideWaist.X > SsYokePt.X And Math.Abs(SsYokePt.X - FSideWaist.X) >= 0.1 Then
+        dpP1.X = SsYokePt.X
+        dpP1.Y = SsYokePt.Y + 0.25
+        AddArcBP(FSideWaist, dpP1, SsYokePt)
+      Else
+        AddLineBP(FSideWaist, SsYokePt)
+      End If
+      FilledRectangleMarking(SsYokePt)
+    Else
+      SsYokePt.Y = CfYokePt.Y
+      dpP1.X = FSideHip.X
+      dpP1.Y = FSideHip.Y + 0.25
+      If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) And FSideWaist.X > SsYokePt.X And Math.Abs(SsYokePt.X - FSideWaist.X) >= 0.1 Then
+        AddArcBP(FSideWaist, dpP1, FSideHip)
+      Else
+        AddLineBP(FSideWaist, FSideHip)
+      End If
+      AddLineBP(FSideHip, SsYokePt)
+      FilledRectangleMarking(FSideHip)
+    End If
+  End Sub
+
+  Friend Sub DrawYokeSideseamBack(ByVal CbWaistPt As Point2d, ByVal CbYokePt As Point2d, ByVal BSideWaist As Point2d, ByVal BSideHip As Point2d, ByRef SsYokePt As Point2d, ByVal DartPt1 As Point2d)
+    Dim dpP1 As Point2d
+    If SsYokePt.Y >= CbWaistPt.Y - udtSetting.HipDepth Or SsYokePt.Y > DartPt1.Y Then
+      SsYokePt.Y = CbYokePt.Y
+      If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) And BSideWaist.X < SsYokePt.X And Math.Abs(SsYokePt.X - BSideWaist.X) >= 0.1 Then
+        dpP1.X = SsYokePt.X
+        dpP1.Y = SsYokePt.Y + 0.25
+        AddArcBP(BSideWaist, dpP1, SsYokePt)
+      Else
+        AddLineBP(BSideWaist, SsYokePt)
+      End If
+      FilledRectangleMarking(SsYokePt)
+    Else
+      SsYokePt.Y = CbYokePt.Y
+      dpP1.X = BSideHip.X
+      dpP1.Y = BSideHip.Y + 0.25
+      If (udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2) And BSideWaist.X < dpP1.X Then
+        AddArcBP(BSideWaist, dpP1, BSideHip)
+      Else
+        AddLineBP(BSideWaist, BSideHip)
+      End If
+      AddLineBP(BSideHip, SsYokePt)
+      FilledRectangleMarking(BSideHip)
+    End If
+  End Sub
+
 End Module

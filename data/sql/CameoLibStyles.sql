@@ -562,3 +562,9 @@ CREATE TABLE [FitDefaults] (
   [WildCut] bit,
   [ZeroEase] bit
 );
+-- The knit catalogue (007, ProgramFlag 5): one style a garment group.
+INSERT INTO [StyleOptions] ([StyleName], [GarmentType], [ProgramFlag], [BodyType], [Active]) VALUES ('Knit Fitting Top', 1, 5, 0, 1);
+INSERT INTO [StyleOptions] ([StyleName], [GarmentType], [ProgramFlag], [BodyType], [Active]) VALUES ('Knit Classic Top', 2, 5, 0, 1);
+INSERT INTO [StyleOptions] ([StyleName], [GarmentType], [ProgramFlag], [BodyType], [Active]) VALUES ('Knit Cowl Dress', 3, 5, 0, 1);
+INSERT INTO [StyleOptions] ([StyleName], [GarmentType], [ProgramFlag], [BodyType], [Active]) VALUES ('Knit Puzzle Skirt', 8, 5, 0, 1);
+INSERT INTO [StyleOptions] ([StyleName], [GarmentType], [ProgramFlag], [BodyType], [Active]) VALUES ('Knit Scalloped Clutch', 9, 5, 0, 1);

@@ -204,11 +204,32 @@ namespace DevExpress.XtraBars
             return null;
         }
 
+        static readonly System.Runtime.CompilerServices.ConditionalWeakTable<Image, object> placeholders = new System.Runtime.CompilerServices.ConditionalWeakTable<Image, object>();
+        /// <summary>True for a blank placeholder image (the install's stand-in for missing art): a tiny image or one of a single colour.</summary>
+        internal static bool IsPlaceholder(Image img)
+        {
+            if (img == null) return false;
+            if (placeholders.TryGetValue(img, out var known)) return (bool)known;
+            bool blank = img.Width <= 2 || img.Height <= 2;
+            if (!blank && img is Bitmap bmp && img.Width * img.Height <= 128 * 128)
+            {
+                try
+                {
+                    var first = bmp.GetPixel(0, 0); blank = true;
+                    for (int y = 0; y < bmp.Height && blank; y++) for (int x = 0; x < bmp.Width; x++) if (bmp.GetPixel(x, y).ToArgb() != first.ToArgb()) { blank = false; break; }
+                }
+                catch (Exception) { blank = false; }
+            }
+            placeholders.Add(img, blank);
+            return blank;
+        }
+
         internal virtual void SyncLook(BarItemLink l, ToolStripItem ti)
         {
             if (!(ti is ToolStripControlHost))
                 ti.Text = l.Caption;
             var img = l.Info?.Glyph ?? CurrentImage();
+            if (IsPlaceholder(img)) img = null; // blank placeholder art: the caption shows instead
             var style = l.Info != null && (l.Info.UserDefine & BarLinkUserDefines.PaintStyle) != 0 ? l.Info.PaintStyle : PaintStyle;
             bool inMenu = ti.IsOnDropDown || ti.Owner is MenuStrip;
             if (ti is ToolStripLabel || ti is ToolStripControlHost)

@@ -532,12 +532,15 @@ namespace DevExpress.XtraBars
     public class RibbonGalleryBarItem : BarItem
     {
         public RibbonGalleryBarItem() { Gallery = new InRibbonGallery { EventSender = this }; }
+        /// <summary>Run before the gallery's drop-down lists its items (a gallery that fills itself on demand).</summary>
+        internal Action BeforePopup;
         public InRibbonGallery Gallery { get; }
         internal override ToolStripItem CreateToolItem(bool inMenu, BarItemLink link)
         {
             ToolStripDropDownItem ti = inMenu ? new ToolStripMenuItem() : (ToolStripDropDownItem)new ToolStripDropDownButton();
             ti.DropDownOpening += (s, e) =>
             {
+                BeforePopup?.Invoke();
                 ti.DropDownItems.Clear();
                 foreach (var g in Gallery.Groups)
                 {

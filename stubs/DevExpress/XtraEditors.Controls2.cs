@@ -52,6 +52,19 @@ namespace DevExpress.XtraEditors
         public Color ActiveGlowColor { get; set; }
         public object FormBorderEffect { get; set; }
         public DefaultBoolean CloseBox { get => ControlBox ? DefaultBoolean.True : DefaultBoolean.False; set => ControlBox = value != DefaultBoolean.False; }
+
+        // A modal form that ends by Hide() or Dispose() with no DialogResult ends with Cancel, as on Windows:
+        // under Mono only then are the forms ShowDialog disabled enabled again.
+        protected override void SetVisibleCore(bool value)
+        {
+            if (!value && Modal && DialogResult == DialogResult.None) DialogResult = DialogResult.Cancel;
+            base.SetVisibleCore(value);
+        }
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing && Modal && DialogResult == DialogResult.None) DialogResult = DialogResult.Cancel;
+            base.Dispose(disposing);
+        }
     }
 
     /// <summary>A panel with an Appearance (back colour, font) and a look.</summary>

@@ -169,7 +169,7 @@ namespace DevExpress.XtraRichEdit.Internal
             while (i < b.Paras.Count)
             {
                 var p = b.Paras[i];
-                if (paginate) { var ns = m.Sections.FirstOrDefault(x => x.Start == p); if (ns != null) { sec = ns; NewPage(); left = sec.MarginLeft * D2P; width = (sec.Width - sec.MarginLeft - sec.MarginRight) * D2P; } }
+                if (paginate) { var ns = m.Sections.FirstOrDefault(x => x.Start == p); if (ns != null) { sec = ns; if (ns.StartType != SectionStartType.Continuous) { NewPage(); if ((ns.StartType == SectionStartType.OddPage && Pages.Count % 2 == 0) || (ns.StartType == SectionStartType.EvenPage && Pages.Count % 2 == 1)) NewPage(); } left = sec.MarginLeft * D2P; width = (sec.Width - sec.MarginLeft - sec.MarginRight) * D2P; } }
                 if (p.Cell != null)
                 {
                     var t = p.Cell.Row.Table;
@@ -216,7 +216,7 @@ namespace DevExpress.XtraRichEdit.Internal
                     toks.Add(new Tok { S = s, F = f, W = Measure.Width(s, f), H = Measure.LineHeight(f), Asc = Measure.Ascent(f), Pos = pos + k, Field = ch.Field });
                     k++; continue;
                 }
-                if (ch.C == '\n') { toks.Add(new Tok { Break = true, F = f, H = Measure.LineHeight(f), Asc = Measure.Ascent(f), Pos = pos + k }); k++; continue; }
+                if (ch.C == '\n' || ch.C == '\u000E') { toks.Add(new Tok { Break = true, F = f, H = Measure.LineHeight(f), Asc = Measure.Ascent(f), Pos = pos + k }); k++; continue; }
                 if (ch.C == '\t') { toks.Add(new Tok { Tab = true, S = "", F = f, W = 0, H = Measure.LineHeight(f), Asc = Measure.Ascent(f), Pos = pos + k, Space = true }); k++; continue; }
                 // a word (with its trailing spaces) of one format
                 int st = k; bool sp = ch.C == ' ';
@@ -224,7 +224,7 @@ namespace DevExpress.XtraRichEdit.Internal
                 while (k < p.Chars.Count)
                 {
                     var c = p.Chars[k];
-                    if (c.Img != null || c.Field != null || c.C == '\n' || c.C == '\t' || c.F != ch.F) break;
+                    if (c.Img != null || c.Field != null || c.C == '\n' || c.C == '\u000E' || c.C == '\t' || c.F != ch.F) break;
                     if (c.C == ' ') { sb.Append(' '); k++; while (k < p.Chars.Count && p.Chars[k].C == ' ' && p.Chars[k].F == ch.F) { sb.Append(' '); k++; } break; }
                     sb.Append(c.C); k++;
                 }

@@ -23,6 +23,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public ParagraphAlignment? Alignment; public float? LeftIndent, RightIndent, FirstLineIndent, SpacingBefore, SpacingAfter;
         public ParagraphFirstLineIndent? FirstLineIndentType; public ParagraphLineSpacing? LineSpacingType; public float? LineSpacing, LineSpacingMultiplier;
         public string Style; public NumberingList List; public int ListLevel; public Color? BackColor; public bool? PageBreakBefore, KeepLinesTogether;
+        public bool? SuppressLineNumbers, RightToLeft;
         public ParaFmt Clone() { return (ParaFmt)MemberwiseClone(); }
     }
 
@@ -32,6 +33,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public byte[] Png; public float Width, Height; // document units (1/300 inch)
         public bool Floating; public float OffsetX, OffsetY; public string Name = "Picture";
         public TextWrappingType Wrap = TextWrappingType.InLineWithText; public ShapeHorizontalAlignment HAlign = ShapeHorizontalAlignment.None;
+        public ShapeVerticalAlignment VAlign = ShapeVerticalAlignment.None; public Color? Fill, Line; public float LineWidth; public int Z; // LineWidth in points; Z: stacking order
         public static ImgData FromImage(Image img)
         {
             var d = new ImgData();
@@ -72,6 +74,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public float LeftPadding = 0.08f * 300, RightPadding = 0.08f * 300, TopPadding, BottomPadding;
         public BorderM[] Borders = { new BorderM(), new BorderM(), new BorderM(), new BorderM(), new BorderM(), new BorderM() }; // L T R B InsideH InsideV
         public string Style;
+        public bool LookFirstRow = true, LookLastRow, LookFirstColumn = true, LookLastColumn, LookBandedRows = true, LookBandedColumns; // table style options
         public int ColumnCount { get { int n = 0; foreach (var r in Rows) n = Math.Max(n, r.Cells.Sum(c => c.ColSpan)); return n; } }
     }
 
@@ -382,6 +385,19 @@ namespace DevExpress.XtraRichEdit.API.Native
             Owner?.Changed();
         }
 
+        /// <summary>Splits a table before the given row: the rows from there on become a table of their own,
+        /// with an empty paragraph between the two.</summary>
+        public void SplitTable(TableM t, int rowIndex)
+        {
+            if (rowIndex <= 0 || rowIndex >= t.Rows.Count) return;
+            var nt = new TableM { PreferredWidth = t.PreferredWidth, PreferredWidthType = t.PreferredWidthType, Alignment = t.Alignment, BackColor = t.BackColor, AutoFit = t.AutoFit, Borders = t.Borders.Select(x => x.Clone()).ToArray(), LeftPadding = t.LeftPadding, RightPadding = t.RightPadding, TopPadding = t.TopPadding, BottomPadding = t.BottomPadding, Style = t.Style,
+                LookFirstRow = t.LookFirstRow, LookLastRow = t.LookLastRow, LookFirstColumn = t.LookFirstColumn, LookLastColumn = t.LookLastColumn, LookBandedRows = t.LookBandedRows, LookBandedColumns = t.LookBandedColumns };
+            foreach (var r in t.Rows.Skip(rowIndex).ToList()) { t.Rows.Remove(r); r.Table = nt; nt.Rows.Add(r); }
+            var first = nt.Rows[0].Cells[0].Paras[0];
+            Paras.Insert(Paras.IndexOf(first), new Para { Mark = first.Mark });
+            Owner?.Changed();
+        }
+
         /// <summary>Merges cells from (r1,c1) to (r2,c2): text moves to the first cell, spans are set.</summary>
         public void Merge(CellM a, CellM b)
         {
@@ -481,13 +497,27 @@ namespace DevExpress.XtraRichEdit.API.Native
         public bool Builtin;
     }
 
+    /// <summary>Document-wide settings: page colour, hyphenation, odd/even headers, properties, bookmarks.</summary>
+    internal sealed class DocSettings
+    {
+        public Color PageColor = Color.Empty; public bool AutoHyphenation, EvenAndOddHeaders;
+        public string Title = "", Subject = "", Author = "", Keywords = "", Description = "";
+        public List<BookmarkM> Bookmarks = new List<BookmarkM>();
+    }
+
+    /// <summary>A named range: from the character Start (or the mark of StartPara when null) up to, not
+    /// including, the character End (or the mark of EndPara when null).</summary>
+    internal sealed class BookmarkM { public string Name; public Ch Start, End; public Para StartPara, EndPara; }
+
     internal sealed class SectionM
     {
         public float PageWidth = 8.5f * 300, PageHeight = 11f * 300; public bool Landscape; public DevExpress.Drawing.Printing.DXPaperKind PaperKind = DevExpress.Drawing.Printing.DXPaperKind.Letter;
         public float MarginLeft = 300, MarginRight = 300, MarginTop = 300, MarginBottom = 300, HeaderOffset = 150, FooterOffset = 150;
         public Body Header, Footer, FirstHeader, FirstFooter; public bool DifferentFirstPage; public bool FooterLinked, HeaderLinked;
         public Para Start; // first paragraph of a section after the first (it begins on a new page)
-        public SectionM CopySetup() { return new SectionM { PageWidth = PageWidth, PageHeight = PageHeight, Landscape = Landscape, PaperKind = PaperKind, MarginLeft = MarginLeft, MarginRight = MarginRight, MarginTop = MarginTop, MarginBottom = MarginBottom, HeaderOffset = HeaderOffset, FooterOffset = FooterOffset }; }
+        public SectionStartType StartType = SectionStartType.NextPage; public int Columns = 1;
+        public int LineNumbering, LineNumberingStep = 1; // 0 none, 1 continuous, 2 restart each page, 3 restart each section
+        public SectionM CopySetup() { return new SectionM { PageWidth = PageWidth, PageHeight = PageHeight, Landscape = Landscape, PaperKind = PaperKind, MarginLeft = MarginLeft, MarginRight = MarginRight, MarginTop = MarginTop, MarginBottom = MarginBottom, HeaderOffset = HeaderOffset, FooterOffset = FooterOffset, Columns = Columns, LineNumbering = LineNumbering, LineNumberingStep = LineNumberingStep }; }
         public float Width => Landscape ? Math.Max(PageWidth, PageHeight) : Math.Min(PageWidth, PageHeight);
         public float Height => Landscape ? Math.Min(PageWidth, PageHeight) : Math.Max(PageWidth, PageHeight);
     }
@@ -500,6 +530,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public List<StyleM> Styles = new List<StyleM>();
         public List<AbstractNumberingList> AbstractLists = new List<AbstractNumberingList>();
         public List<NumberingList> Lists = new List<NumberingList>();
+        public DocSettings Settings = new DocSettings();
         public string DefaultFont = "Calibri"; public float DefaultSize = 11f;
         public int Version;
         public DevExpress.Office.DocumentUnit Unit = DevExpress.Office.DocumentUnit.Document;
@@ -537,14 +568,14 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         public void Reset()
         {
-            Main = new Body(this); Sections.Clear(); Sections.Add(new SectionM()); Styles.Clear(); AddBuiltinStyles();
+            Main = new Body(this); Sections.Clear(); Sections.Add(new SectionM()); Styles.Clear(); AddBuiltinStyles(); Settings = new DocSettings();
             AbstractLists.Clear(); Lists.Clear(); Changed();
         }
 
         /// <summary>Takes over everything of another model (used after loading a file).</summary>
         public void Assign(DocModel m)
         {
-            Main = m.Main; Main.Owner = this; Sections = m.Sections; Styles = m.Styles; AbstractLists = m.AbstractLists; Lists = m.Lists;
+            Main = m.Main; Main.Owner = this; Sections = m.Sections; Styles = m.Styles; AbstractLists = m.AbstractLists; Lists = m.Lists; Settings = m.Settings;
             foreach (var s in Sections) { if (s.Footer != null) s.Footer.Owner = this; if (s.Header != null) s.Header.Owner = this; }
             Changed();
         }

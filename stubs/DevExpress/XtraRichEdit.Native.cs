@@ -382,7 +382,8 @@ namespace DevExpress.XtraRichEdit.API.Native
         public TableCell this[int index] => new TableCell(d, r.Cells[index]);
         public TableCell First => this[0];
         public TableCell Last => this[Count - 1];
-        public TableCell Append() { return new TableCell(d, d.B.AppendCell(r)); }
+        /// <summary>Adds a column to the right of the table's last one (a cell at the end of every row); gives this row's new cell.</summary>
+        public TableCell Append() { CellM mine = null; foreach (var row in r.Table.Rows.ToList()) { var c = d.B.AppendCell(row); if (row == r) mine = c; } return new TableCell(d, mine); }
         public TableCell InsertAfter(int index) { d.B.InsertCell(r, index, true); return this[index + 1]; }
         public TableCell InsertBefore(int index) { d.B.InsertCell(r, index, false); return this[index]; }
         public IEnumerator<TableCell> GetEnumerator() { return r.Cells.Select(c => new TableCell(d, c)).ToList().GetEnumerator(); }
@@ -828,7 +829,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         public SectionMargins Margins => new SectionMargins(S, D);
         public SectionPage Page => new SectionPage(S, D);
         public bool DifferentFirstPage { get => S.DifferentFirstPage; set => S.DifferentFirstPage = value; }
-        public SectionStartType StartType { get; set; } = SectionStartType.NextPage;
+        public SectionStartType StartType { get => S.StartType; set { S.StartType = value; D.Model.Changed(); } }
         public int Index => D.Model.Sections.IndexOf(S);
         public SubDocument BeginUpdateFooter() { return BeginUpdateFooter(HeaderFooterType.Primary); }
         public SubDocument BeginUpdateFooter(HeaderFooterType type)

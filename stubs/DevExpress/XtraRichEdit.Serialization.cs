@@ -149,9 +149,14 @@ namespace DevExpress.XtraRichEdit.API.Native
             if (sec.Landscape) pgSz.Add(new XAttribute(w + "orient", "landscape"));
             sectPr.Add(pgSz);
             sectPr.Add(new XElement(w + "pgMar", new XAttribute(w + "top", Tw(sec.MarginTop)), new XAttribute(w + "right", Tw(sec.MarginRight)), new XAttribute(w + "bottom", Tw(sec.MarginBottom)), new XAttribute(w + "left", Tw(sec.MarginLeft)), new XAttribute(w + "header", Tw(sec.HeaderOffset)), new XAttribute(w + "footer", Tw(sec.FooterOffset)), new XAttribute(w + "gutter", "0")));
+            if (sec.StartType != SectionStartType.NextPage) sectPr.Add(new XElement(w + "type", new XAttribute(w + "val", SectTypes[(int)sec.StartType])));
+            if (sec.LineNumbering > 0) sectPr.Add(new XElement(w + "lnNumType", new XAttribute(w + "countBy", Math.Max(1, sec.LineNumberingStep)), new XAttribute(w + "restart", sec.LineNumbering == 1 ? "continuous" : sec.LineNumbering == 2 ? "newPage" : "newSection")));
+            if (sec.Columns > 1) sectPr.Add(new XElement(w + "cols", new XAttribute(w + "num", sec.Columns), new XAttribute(w + "space", "720")));
             if (sec.DifferentFirstPage) sectPr.Add(new XElement(w + "titlePg"));
             return sectPr;
         }
+
+        static readonly string[] SectTypes = { "continuous", "nextColumn", "nextPage", "oddPage", "evenPage" };
 
         static void WriteDocx(DocModel m, Stream s)
         {
@@ -184,11 +189,26 @@ namespace DevExpress.XtraRichEdit.API.Native
                     WriteXml(fp, new XDocument(ftr));
                     footerId = main.GetIdOfPart(fp);
                 }
+                var liveChars = new HashSet<Ch>(m.Main.Paras.SelectMany(p => p.Chars));
+                m.Settings.Bookmarks.RemoveAll(bm => !(bm.Start != null ? liveChars.Contains(bm.Start) : m.Main.Paras.Contains(bm.StartPara)) || !(bm.End != null ? liveChars.Contains(bm.End) : m.Main.Paras.Contains(bm.EndPara)));
                 ctx.SectPr = s0 => SectPr(s0, s0 == sec || s0.Footer == sec.Footer ? footerId : null, s0 == sec || s0.Header == sec.Header ? headerId : null);
                 WriteBody(ctx, m.Main, body);
                 body.Add(ctx.SectPr(m.Sections.Last()));
-                var doc = new XDocument(new XElement(w + "document", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName), body));
-                WriteXml(main, doc);
+                var root = new XElement(w + "document", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
+                var st = m.Settings;
+                if (!st.PageColor.IsEmpty) root.Add(new XElement(w + "background", new XAttribute(w + "color", Hex(st.PageColor))));
+                root.Add(body);
+                WriteXml(main, new XDocument(root));
+                var set = new XElement(w + "settings", new XAttribute(XNamespace.Xmlns + "w", W));
+                if (!st.PageColor.IsEmpty) set.Add(new XElement(w + "displayBackgroundShape"));
+                if (st.AutoHyphenation) set.Add(new XElement(w + "autoHyphenation"));
+                if (st.EvenAndOddHeaders) set.Add(new XElement(w + "evenAndOddHeaders"));
+                WriteXml(main.AddNewPart<DocumentSettingsPart>(), new XDocument(set));
+                if (st.Title != "" || st.Subject != "" || st.Author != "" || st.Keywords != "" || st.Description != "")
+                {
+                    pkg.PackageProperties.Title = st.Title; pkg.PackageProperties.Subject = st.Subject; pkg.PackageProperties.Creator = st.Author;
+                    pkg.PackageProperties.Keywords = st.Keywords; pkg.PackageProperties.Description = st.Description;
+                }
             }
             ms.Position = 0; ms.CopyTo(s);
         }
@@ -254,6 +274,7 @@ namespace DevExpress.XtraRichEdit.API.Native
             var e = new XElement(w + "pPr");
             if (withStyle && p.Style != null && m.FindStyle(p.Style, true) != null) e.Add(new XElement(w + "pStyle", new XAttribute(w + "val", StyleId(p.Style))));
             if (p.PageBreakBefore == true) e.Add(new XElement(w + "pageBreakBefore"));
+            if (p.SuppressLineNumbers == true) e.Add(new XElement(w + "suppressLineNumbers"));
             if (withStyle && p.List != null) e.Add(new XElement(w + "numPr", new XElement(w + "ilvl", new XAttribute(w + "val", p.ListLevel)), new XElement(w + "numId", new XAttribute(w + "val", p.List.Index + 1))));
             if (p.BackColor.HasValue && !p.BackColor.Value.IsEmpty) e.Add(new XElement(w + "shd", new XAttribute(w + "val", "clear"), new XAttribute(w + "color", "auto"), new XAttribute(w + "fill", Hex(p.BackColor.Value))));
             var sp = new XElement(w + "spacing");
@@ -280,6 +301,7 @@ namespace DevExpress.XtraRichEdit.API.Native
             if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Hanging) ind.Add(new XAttribute(w + "hanging", Tw(clamp(p.FirstLineIndent.Value))));
             else if (p.FirstLineIndent.HasValue && p.FirstLineIndentType == ParagraphFirstLineIndent.Indented) ind.Add(new XAttribute(w + "firstLine", Tw(clamp(p.FirstLineIndent.Value))));
             if (ind.HasAttributes) e.Add(ind);
+            if (p.RightToLeft == true) e.Add(new XElement(w + "bidi"));
             if (p.Alignment.HasValue) e.Add(new XElement(w + "jc", new XAttribute(w + "val", p.Alignment == ParagraphAlignment.Center ? "center" : p.Alignment == ParagraphAlignment.Right ? "right" : p.Alignment == ParagraphAlignment.Justify ? "both" : p.Alignment == ParagraphAlignment.Distribute ? "distribute" : "left")));
             return e;
         }
@@ -358,6 +380,7 @@ namespace DevExpress.XtraRichEdit.API.Native
             if (!t.BackColor.IsEmpty) tblPr.Add(new XElement(w + "shd", new XAttribute(w + "val", "clear"), new XAttribute(w + "color", "auto"), new XAttribute(w + "fill", Hex(t.BackColor))));
             tblPr.Add(new XElement(w + "tblLayout", new XAttribute(w + "type", t.AutoFit == AutoFitBehaviorType.FixedColumnWidth ? "fixed" : "autofit")));
             tblPr.Add(new XElement(w + "tblCellMar", new XElement(w + "top", new XAttribute(w + "w", Tw(t.TopPadding)), new XAttribute(w + "type", "dxa")), new XElement(w + "left", new XAttribute(w + "w", Tw(t.LeftPadding)), new XAttribute(w + "type", "dxa")), new XElement(w + "bottom", new XAttribute(w + "w", Tw(t.BottomPadding)), new XAttribute(w + "type", "dxa")), new XElement(w + "right", new XAttribute(w + "w", Tw(t.RightPadding)), new XAttribute(w + "type", "dxa"))));
+            tblPr.Add(new XElement(w + "tblLook", new XAttribute(w + "firstRow", t.LookFirstRow ? 1 : 0), new XAttribute(w + "lastRow", t.LookLastRow ? 1 : 0), new XAttribute(w + "firstColumn", t.LookFirstColumn ? 1 : 0), new XAttribute(w + "lastColumn", t.LookLastColumn ? 1 : 0), new XAttribute(w + "noHBand", t.LookBandedRows ? 0 : 1), new XAttribute(w + "noVBand", t.LookBandedColumns ? 0 : 1)));
             tbl.Add(tblPr);
             // grid: the widths the layout gives each column
             int cols = Math.Max(1, t.ColumnCount);
@@ -411,9 +434,28 @@ namespace DevExpress.XtraRichEdit.API.Native
             var ppr = PPr(ctx.M, p.P, true);
             var mark = RPr(p.Mark, true); if (mark.HasElements) ppr.Add(mark);
             if (ppr.HasElements) pe.Add(ppr);
-            int i = 0;
+            // bookmarks that start or end in this paragraph split its runs where they do
+            var marks = new List<(int at, bool start, int id, string name)>();
+            var bms = ctx.Body == ctx.M.Main ? ctx.M.Settings.Bookmarks : new List<BookmarkM>();
+            for (int bi = 0; bi < bms.Count; bi++)
+            {
+                var bm = bms[bi];
+                int sa = bm.Start != null ? p.Chars.IndexOf(bm.Start) : bm.StartPara == p ? p.Chars.Count : -1;
+                int ea = bm.End != null ? p.Chars.IndexOf(bm.End) : bm.EndPara == p ? p.Chars.Count : -1;
+                if (sa >= 0) marks.Add((sa, true, bi, bm.Name));
+                if (ea >= 0) marks.Add((ea, false, bi, bm.Name));
+            }
+            marks.Sort((x, y) => x.at != y.at ? x.at.CompareTo(y.at) : y.start.CompareTo(x.start));
+            int i = 0, mi = 0;
+            Action<int> emit = at =>
+            {
+                for (; mi < marks.Count && marks[mi].at <= at; mi++)
+                    pe.Add(marks[mi].start ? new XElement(w + "bookmarkStart", new XAttribute(w + "id", marks[mi].id), new XAttribute(w + "name", marks[mi].name)) : new XElement(w + "bookmarkEnd", new XAttribute(w + "id", marks[mi].id)));
+            };
             while (i < p.Chars.Count)
             {
+                emit(i);
+                int lim = mi < marks.Count ? Math.Min(p.Chars.Count, marks[mi].at) : p.Chars.Count;
                 var ch = p.Chars[i];
                 XElement target = pe;
                 if (ch.Link != null)
@@ -427,16 +469,17 @@ namespace DevExpress.XtraRichEdit.API.Native
                     if (!string.IsNullOrEmpty(link.Anchor)) hl.Add(new XAttribute(w + "anchor", link.Anchor));
                     if (!string.IsNullOrEmpty(link.ToolTip)) hl.Add(new XAttribute(w + "tooltip", link.ToolTip));
                     int j = i;
-                    while (j < p.Chars.Count && p.Chars[j].Link == link) j++;
+                    while (j < lim && p.Chars[j].Link == link) j++;
                     Runs(ctx, p, i, j, hl);
                     pe.Add(hl);
                     i = j; continue;
                 }
                 int k = i;
-                while (k < p.Chars.Count && p.Chars[k].Link == null) k++;
+                while (k < lim && p.Chars[k].Link == null) k++;
                 Runs(ctx, p, i, k, pe);
                 i = k;
             }
+            emit(p.Chars.Count);
             return pe;
         }
 
@@ -467,6 +510,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                     char c = p.Chars[i].C;
                     if (c == '\t') { flush(); r0.Add(new XElement(w + "tab")); }
                     else if (c == '\n') { flush(); r0.Add(new XElement(w + "br")); }
+                    else if (c == '\u000E') { flush(); r0.Add(new XElement(w + "br", new XAttribute(w + "type", "column"))); }
                     else if (c >= 0x20 || c == 0x9) sb.Append(c);
                     i++;
                 }
@@ -490,16 +534,25 @@ namespace DevExpress.XtraRichEdit.API.Native
                     new XElement(pic + "nvPicPr", new XElement(pic + "cNvPr", new XAttribute("id", id), new XAttribute("name", "Picture " + id)), new XElement(pic + "cNvPicPr")),
                     new XElement(pic + "blipFill", new XElement(a + "blip", new XAttribute(r + "embed", rid)), new XElement(a + "stretch", new XElement(a + "fillRect"))),
                     new XElement(pic + "spPr", new XElement(a + "xfrm", new XElement(a + "off", new XAttribute("x", 0), new XAttribute("y", 0)), new XElement(a + "ext", new XAttribute("cx", cx), new XAttribute("cy", cy))), new XElement(a + "prstGeom", new XAttribute("prst", "rect"), new XElement(a + "avLst"))))));
-            if (img.Floating && img.Wrap != TextWrappingType.InLineWithText && (img.Wrap == TextWrappingType.TopAndBottom || img.OffsetX != 0 || img.OffsetY != 0))
+            var spPr = graphic.Descendants(pic + "spPr").First();
+            if (img.Fill.HasValue) spPr.Add(new XElement(a + "solidFill", new XElement(a + "srgbClr", new XAttribute("val", Hex(img.Fill.Value)))));
+            if (img.Line.HasValue || img.LineWidth > 0) spPr.Add(new XElement(a + "ln", new XAttribute("w", (long)((img.LineWidth > 0 ? img.LineWidth : 0.75f) * 12700)), new XElement(a + "solidFill", new XElement(a + "srgbClr", new XAttribute("val", Hex(img.Line ?? Color.Black))))));
+            if (img.Floating && img.Wrap != TextWrappingType.InLineWithText)
             {
                 long ox = (long)(img.OffsetX * 3048), oy = (long)(img.OffsetY * 3048);
-                var anchor = new XElement(wp + "anchor", new XAttribute("distT", 0), new XAttribute("distB", 0), new XAttribute("distL", 0), new XAttribute("distR", 0), new XAttribute("simplePos", 0), new XAttribute("relativeHeight", id), new XAttribute("behindDoc", img.Wrap == TextWrappingType.BehindText ? 1 : 0), new XAttribute("locked", 0), new XAttribute("layoutInCell", 1), new XAttribute("allowOverlap", 1),
+                bool aligned = img.HAlign != ShapeHorizontalAlignment.None || img.VAlign != ShapeVerticalAlignment.None || (ox == 0 && oy == 0);
+                string wrap = img.Wrap == TextWrappingType.TopAndBottom ? "wrapTopAndBottom" : img.Wrap == TextWrappingType.Square ? "wrapSquare" : img.Wrap == TextWrappingType.Tight ? "wrapTight" : img.Wrap == TextWrappingType.Through ? "wrapThrough" : "wrapNone";
+                var wrapE = new XElement(wp + wrap);
+                if (wrap == "wrapSquare") wrapE.Add(new XAttribute("wrapText", "bothSides"));
+                if (wrap == "wrapTight" || wrap == "wrapThrough") wrapE.Add(new XAttribute("wrapText", "bothSides"), new XElement(wp + "wrapPolygon", new XAttribute("edited", 0), new XElement(wp + "start", new XAttribute("x", 0), new XAttribute("y", 0)), new XElement(wp + "lineTo", new XAttribute("x", 0), new XAttribute("y", 21600)), new XElement(wp + "lineTo", new XAttribute("x", 21600), new XAttribute("y", 21600)), new XElement(wp + "lineTo", new XAttribute("x", 21600), new XAttribute("y", 0)), new XElement(wp + "lineTo", new XAttribute("x", 0), new XAttribute("y", 0))));
+                var anchor = new XElement(wp + "anchor", new XAttribute("distT", 0), new XAttribute("distB", 0), new XAttribute("distL", 0), new XAttribute("distR", 0), new XAttribute("simplePos", 0), new XAttribute("relativeHeight", 251658240 + img.Z * 1024 + id), new XAttribute("behindDoc", img.Wrap == TextWrappingType.BehindText ? 1 : 0), new XAttribute("locked", 0), new XAttribute("layoutInCell", 1), new XAttribute("allowOverlap", 1),
                     new XElement(wp + "simplePos", new XAttribute("x", 0), new XAttribute("y", 0)),
-                    ox == 0 && oy == 0 ? new XElement(wp + "positionH", new XAttribute("relativeFrom", "column"), new XElement(wp + "align", img.HAlign == ShapeHorizontalAlignment.Left ? "left" : img.HAlign == ShapeHorizontalAlignment.Right ? "right" : "center"))
+                    aligned ? new XElement(wp + "positionH", new XAttribute("relativeFrom", "margin"), new XElement(wp + "align", img.HAlign == ShapeHorizontalAlignment.Left ? "left" : img.HAlign == ShapeHorizontalAlignment.Right ? "right" : "center"))
                         : new XElement(wp + "positionH", new XAttribute("relativeFrom", "page"), new XElement(wp + "posOffset", ox)),
-                    new XElement(wp + "positionV", new XAttribute("relativeFrom", ox == 0 && oy == 0 ? "paragraph" : "page"), new XElement(wp + "posOffset", oy)),
+                    aligned && img.VAlign != ShapeVerticalAlignment.None ? new XElement(wp + "positionV", new XAttribute("relativeFrom", "margin"), new XElement(wp + "align", img.VAlign == ShapeVerticalAlignment.Top ? "top" : img.VAlign == ShapeVerticalAlignment.Bottom ? "bottom" : "center"))
+                        : new XElement(wp + "positionV", new XAttribute("relativeFrom", aligned ? "paragraph" : "page"), new XElement(wp + "posOffset", aligned ? 0 : oy)),
                     new XElement(wp + "extent", new XAttribute("cx", cx), new XAttribute("cy", cy)),
-                    img.Wrap == TextWrappingType.TopAndBottom ? new XElement(wp + "wrapTopAndBottom") : new XElement(wp + "wrapNone"),
+                    wrapE,
                     new XElement(wp + "docPr", new XAttribute("id", id), new XAttribute("name", img.Name ?? "Picture")), graphic);
                 return new XElement(w + "drawing", anchor);
             }
@@ -513,7 +566,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         static bool On(XElement e) { if (e == null) return false; var v = Val(e); return v == null || v == "1" || v == "true" || v == "on"; }
         static Color? Col(string hex) { if (string.IsNullOrEmpty(hex) || hex == "auto") return null; try { return Color.FromArgb(255, Color.FromArgb(int.Parse(hex, NumberStyles.HexNumber))); } catch (Exception) { return null; } }
 
-        sealed class ReadCtx { public List<(XElement sectPr, Para next)> Breaks = new List<(XElement, Para)>(); public XElement PendingBreak; public OpenXmlPart Part; public DocModel M; public Dictionary<string, string> StyleNames = new Dictionary<string, string>(); public Dictionary<string, NumberingList> Nums = new Dictionary<string, NumberingList>(); }
+        sealed class ReadCtx { public Dictionary<string, BookmarkM> Marks = new Dictionary<string, BookmarkM>(); public List<(BookmarkM bm, bool start, Para p, int at)> PendingMarks = new List<(BookmarkM, bool, Para, int)>(); public List<(XElement sectPr, Para next)> Breaks = new List<(XElement, Para)>(); public XElement PendingBreak; public OpenXmlPart Part; public DocModel M; public Dictionary<string, string> StyleNames = new Dictionary<string, string>(); public Dictionary<string, NumberingList> Nums = new Dictionary<string, NumberingList>(); }
 
         static DocModel ReadDocx(Stream s)
         {
@@ -526,6 +579,14 @@ namespace DevExpress.XtraRichEdit.API.Native
                 if (main.NumberingDefinitionsPart != null) ReadNumbering(ctx, XDocument.Load(main.NumberingDefinitionsPart.GetStream()));
                 var doc = XDocument.Load(main.GetStream());
                 var body = doc.Root.Element(w + "body");
+                var bg = Col(Val(doc.Root.Element(w + "background"), "color")); if (bg.HasValue) m.Settings.PageColor = bg.Value;
+                if (main.DocumentSettingsPart != null)
+                {
+                    var set = XDocument.Load(main.DocumentSettingsPart.GetStream()).Root;
+                    m.Settings.AutoHyphenation = On(set.Element(w + "autoHyphenation")); m.Settings.EvenAndOddHeaders = On(set.Element(w + "evenAndOddHeaders"));
+                }
+                var pp = pkg.PackageProperties;
+                m.Settings.Title = pp.Title ?? ""; m.Settings.Subject = pp.Subject ?? ""; m.Settings.Author = pp.Creator ?? ""; m.Settings.Keywords = pp.Keywords ?? ""; m.Settings.Description = pp.Description ?? "";
                 m.Main = new Body(m); m.Main.Paras.Clear();
                 ReadBlocks(ctx, body, m.Main, null);
                 if (m.Main.Paras.Count == 0 || m.Main.Paras.Last().Cell != null) m.Main.Paras.Add(new Para());
@@ -555,6 +616,10 @@ namespace DevExpress.XtraRichEdit.API.Native
                     var mar = sectPr.Element(w + "pgMar");
                     if (mar != null) { sec.MarginTop = Math.Abs(FromTw(Val(mar, "top"))); sec.MarginBottom = Math.Abs(FromTw(Val(mar, "bottom"))); sec.MarginLeft = FromTw(Val(mar, "left")); sec.MarginRight = FromTw(Val(mar, "right")); if (Val(mar, "header") != null) sec.HeaderOffset = FromTw(Val(mar, "header")); if (Val(mar, "footer") != null) sec.FooterOffset = FromTw(Val(mar, "footer")); }
                     sec.DifferentFirstPage = sectPr.Element(w + "titlePg") != null && On(sectPr.Element(w + "titlePg"));
+                    int ti = Array.IndexOf(SectTypes, Val(sectPr.Element(w + "type")) ?? ""); if (ti >= 0) sec.StartType = (SectionStartType)ti;
+                    if (int.TryParse(Val(sectPr.Element(w + "cols"), "num"), out var cols) && cols > 0) sec.Columns = cols;
+                    var ln = sectPr.Element(w + "lnNumType");
+                    if (ln != null) { var rs = Val(ln, "restart"); sec.LineNumbering = rs == "newPage" || rs == null ? 2 : rs == "newSection" ? 3 : 1; if (int.TryParse(Val(ln, "countBy"), out var cb) && cb > 0) sec.LineNumberingStep = cb; }
                     foreach (var fr in sectPr.Elements(w + "footerReference"))
                     {
                         var part = main.GetPartById(fr.Attribute(r + "id").Value);
@@ -677,6 +742,8 @@ namespace DevExpress.XtraRichEdit.API.Native
             }
             var shd = Col(Val(e.Element(w + "shd"), "fill")); if (shd.HasValue) p.BackColor = shd;
             if (e.Element(w + "pageBreakBefore") != null) p.PageBreakBefore = On(e.Element(w + "pageBreakBefore"));
+            if (e.Element(w + "suppressLineNumbers") != null) p.SuppressLineNumbers = On(e.Element(w + "suppressLineNumbers"));
+            if (e.Element(w + "bidi") != null) p.RightToLeft = On(e.Element(w + "bidi"));
             var numPr = e.Element(w + "numPr");
             if (numPr != null && ctx.Nums.TryGetValue(Val(numPr.Element(w + "numId")) ?? "", out var nl)) { p.List = nl; p.ListLevel = int.TryParse(Val(numPr.Element(w + "ilvl")), out var il) ? il : 0; }
             return p;
@@ -717,6 +784,12 @@ namespace DevExpress.XtraRichEdit.API.Native
                 else if (pr.Element(w + "tblStyle") == null) foreach (var x in t.Borders) x.Style = BorderLineStyle.None;
                 var shd = Col(Val(pr.Element(w + "shd"), "fill")); if (shd.HasValue) t.BackColor = shd.Value;
                 if (Val(pr.Element(w + "tblLayout"), "type") == "fixed") t.AutoFit = AutoFitBehaviorType.FixedColumnWidth;
+                var look = pr.Element(w + "tblLook");
+                if (look != null)
+                {
+                    Func<string, bool> lk = n => Val(look, n) == "1" || Val(look, n) == "true";
+                    t.LookFirstRow = lk("firstRow"); t.LookLastRow = lk("lastRow"); t.LookFirstColumn = lk("firstColumn"); t.LookLastColumn = lk("lastColumn"); t.LookBandedRows = !lk("noHBand"); t.LookBandedColumns = !lk("noVBand");
+                }
                 var mar = pr.Element(w + "tblCellMar");
                 if (mar != null) { if (mar.Element(w + "left") != null) t.LeftPadding = FromTw(Val(mar.Element(w + "left"), "w")); if (mar.Element(w + "right") != null) t.RightPadding = FromTw(Val(mar.Element(w + "right"), "w")); if (mar.Element(w + "top") != null) t.TopPadding = FromTw(Val(mar.Element(w + "top"), "w")); if (mar.Element(w + "bottom") != null) t.BottomPadding = FromTw(Val(mar.Element(w + "bottom"), "w")); }
             }
@@ -777,7 +850,15 @@ namespace DevExpress.XtraRichEdit.API.Native
             b.Paras.Add(p); cell?.Paras.Add(p);
             var state = new FieldState();
             ReadInline(ctx, pe, p, null, state);
+            foreach (var (bm, start, mp, at) in ctx.PendingMarks)
+            {
+                if (start) { if (at < mp.Chars.Count) bm.Start = mp.Chars[at]; else bm.StartPara = mp; }
+                else { if (at < mp.Chars.Count) bm.End = mp.Chars[at]; else bm.EndPara = mp; }
+            }
+            ctx.PendingMarks.Clear();
         }
+
+        static bool IsMainPart(ReadCtx ctx) { return ctx.Part is MainDocumentPart; }
 
         sealed class FieldState { public int Depth; public bool InCode; public StringBuilder Code = new StringBuilder(); public bool Skip; }
 
@@ -786,6 +867,12 @@ namespace DevExpress.XtraRichEdit.API.Native
             foreach (var e in parent.Elements())
             {
                 if (e.Name == w + "r") ReadRun(ctx, e, p, link, fs);
+                else if (e.Name == w + "bookmarkStart" && IsMainPart(ctx) && !(Val(e, "name") ?? "_").StartsWith("_"))
+                {
+                    var bm = new BookmarkM { Name = Val(e, "name") };
+                    ctx.Marks[Val(e, "id") ?? ""] = bm; ctx.M.Settings.Bookmarks.Add(bm); ctx.PendingMarks.Add((bm, true, p, p.Chars.Count));
+                }
+                else if (e.Name == w + "bookmarkEnd" && ctx.Marks.TryGetValue(Val(e, "id") ?? "", out var em)) { ctx.PendingMarks.Add((em, false, p, p.Chars.Count)); ctx.Marks.Remove(Val(e, "id")); }
                 else if (e.Name == w + "hyperlink")
                 {
                     var h = new HyperlinkData { Anchor = e.Attribute(w + "anchor")?.Value ?? "", ToolTip = e.Attribute(w + "tooltip")?.Value ?? "" };
@@ -830,6 +917,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 if (fs.InCode || fs.Skip) continue;
                 if (e.Name == w + "t") foreach (var c in e.Value) p.Chars.Add(new Ch(c, f) { Link = link });
                 else if (e.Name == w + "tab") p.Chars.Add(new Ch('\t', f) { Link = link });
+                else if (e.Name == w + "br" && Val(e, "type") == "column") p.Chars.Add(new Ch('\u000E', f) { Link = link });
                 else if (e.Name == w + "br" || e.Name == w + "cr") p.Chars.Add(new Ch('\n', f) { Link = link });
                 else if (e.Name == w + "noBreakHyphen") p.Chars.Add(new Ch('-', f));
                 else if (e.Name == w + "sym") { var cs = e.Attribute(w + "char")?.Value; if (cs != null && int.TryParse(cs, NumberStyles.HexNumber, IC, out var code)) p.Chars.Add(new Ch((char)(code >= 0xF000 ? code - 0xF000 : code), f)); }
@@ -856,11 +944,20 @@ namespace DevExpress.XtraRichEdit.API.Native
                 using (var img = Image.FromStream(ms)) d = ImgData.FromImage(img);
                 var ext = e.Descendants(wp + "extent").FirstOrDefault();
                 if (ext != null && long.TryParse(ext.Attribute("cx")?.Value, out var cx) && long.TryParse(ext.Attribute("cy")?.Value, out var cy)) { d.Width = cx / 3048f; d.Height = cy / 3048f; }
+                var sp = e.Descendants(pic + "spPr").FirstOrDefault();
+                if (sp != null)
+                {
+                    d.Fill = Col(sp.Element(a + "solidFill")?.Element(a + "srgbClr")?.Attribute("val")?.Value);
+                    var ln = sp.Element(a + "ln");
+                    if (ln != null) { d.Line = Col(ln.Element(a + "solidFill")?.Element(a + "srgbClr")?.Attribute("val")?.Value) ?? Color.Black; if (long.TryParse(ln.Attribute("w")?.Value, out var lw)) d.LineWidth = lw / 12700f; }
+                }
                 var anchor = e.Descendants(wp + "anchor").FirstOrDefault();
                 if (anchor != null)
                 {
                     d.Floating = true;
-                    d.Wrap = anchor.Element(wp + "wrapTopAndBottom") != null ? TextWrappingType.TopAndBottom : anchor.Element(wp + "wrapSquare") != null ? TextWrappingType.Square : Val(anchor, "behindDoc") == "1" || anchor.Attribute("behindDoc")?.Value == "1" ? TextWrappingType.BehindText : TextWrappingType.InFrontOfText;
+                    d.Wrap = anchor.Element(wp + "wrapTopAndBottom") != null ? TextWrappingType.TopAndBottom : anchor.Element(wp + "wrapSquare") != null ? TextWrappingType.Square : anchor.Element(wp + "wrapTight") != null ? TextWrappingType.Tight : anchor.Element(wp + "wrapThrough") != null ? TextWrappingType.Through : Val(anchor, "behindDoc") == "1" || anchor.Attribute("behindDoc")?.Value == "1" ? TextWrappingType.BehindText : TextWrappingType.InFrontOfText;
+                    var va = anchor.Element(wp + "positionV")?.Element(wp + "align")?.Value; d.VAlign = va == "top" ? ShapeVerticalAlignment.Top : va == "bottom" ? ShapeVerticalAlignment.Bottom : va == "center" ? ShapeVerticalAlignment.Center : ShapeVerticalAlignment.None;
+                    if (long.TryParse(anchor.Attribute("relativeHeight")?.Value, out var rh) && rh > 0) d.Z = (int)Math.Floor((rh - 251658240) / 1024.0);
                     if (long.TryParse(anchor.Element(wp + "positionH")?.Element(wp + "posOffset")?.Value, out var ox)) d.OffsetX = ox / 3048f;
                     var al = anchor.Element(wp + "positionH")?.Element(wp + "align")?.Value; d.HAlign = al == "left" ? ShapeHorizontalAlignment.Left : al == "right" ? ShapeHorizontalAlignment.Right : al == "center" ? ShapeHorizontalAlignment.Center : ShapeHorizontalAlignment.None;
                     if (long.TryParse(anchor.Element(wp + "positionV")?.Element(wp + "posOffset")?.Value, out var oy)) d.OffsetY = oy / 3048f;
@@ -874,6 +971,14 @@ namespace DevExpress.XtraRichEdit.API.Native
         public static string ToRtf(DocModel m) { return ToRtf(m, false); }
 
         /// <summary>RTF of the document; display = for a RichTextBox without table support: cells end with a tab, rows with a paragraph, no pictures or footers.</summary>
+        [ThreadStatic] static bool marks;
+        /// <summary>RTF for display with a pilcrow at each paragraph's end.</summary>
+        public static string ToRtf(DocModel m, bool display, bool showMarks)
+        {
+            marks = display && showMarks;
+            try { return ToRtf(m, display); } finally { marks = false; }
+        }
+
         public static string ToRtf(DocModel m, bool display)
         {
             var fonts = new List<string> { m.DefaultFont };
@@ -935,6 +1040,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 if (c == '\\' || c == '{' || c == '}') sb.Append('\\').Append(c);
                 else if (c == '\t') sb.Append("\\tab ");
                 else if (c == '\n') sb.Append("\\line ");
+                else if (c == '\u000E') sb.Append("\\column ");
                 else if (c > 127) { sb.Append("\\u").Append((int)(short)c).Append('?'); }
                 else sb.Append(c);
             }
@@ -979,6 +1085,7 @@ namespace DevExpress.XtraRichEdit.API.Native
                 sb.Append('{').Append(RtfFmt(f, fi, ci)).Append(' ').Append(Esc(run.ToString())).Append('}');
             }
             if (p.Chars.Count == 0) { var mf = m.Resolve(p.Mark, p); sb.Append(RtfFmt(mf, fi, ci)).Append(' '); }
+            if (marks && display && !last) sb.Append("\\u182?");
             if (cellEnd) sb.Append("\\cell\n");
             else if (!last) sb.Append("\\par\n");
         }

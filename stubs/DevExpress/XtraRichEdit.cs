@@ -145,7 +145,7 @@ namespace DevExpress.XtraRichEdit
             var sb = new System.Text.StringBuilder();
             foreach (var p in H.Model.Main.Paras)
             {
-                foreach (var c in p.Chars) sb.Append(c.Img != null ? '\uFFFC' : c.Field != null ? '\u0001' : c.C);
+                foreach (var c in p.Chars) sb.Append(c.Img != null ? '\uFFFC' : c.Field != null || c.C == '\u000E' ? '\u0001' : c.C);
                 bool cellEnd = p.Cell != null && p.Cell.Paras.Last() == p && p.Cell.Row.Cells.Last() != p.Cell;
                 sb.Append(cellEnd ? '\t' : '\n');
             }
@@ -212,9 +212,13 @@ namespace DevExpress.XtraRichEdit
             syncing = true;
             try
             {
-                string rtf = Serialization.ToRtf(H.Model, true);
+                // the selection, in document positions, stays where it was (a formatting command keeps it)
+                int selStart = -1, selEnd = -1;
+                if (box.TextLength > 0 && box.Text == shownText) { var m0 = Map(); selStart = ToModel(m0, box.SelectionStart); selEnd = ToModel(m0, box.SelectionStart + box.SelectionLength); }
+                string rtf = Serialization.ToRtf(H.Model, true, ShowMarks);
                 try { box.Rtf = rtf; } catch (Exception) { box.Text = H.Doc.Text; }
                 shownText = box.Text;
+                if (selStart >= 0) { var m1 = Map(); int a = ToBox(m1, selStart), b = ToBox(m1, selEnd); box.Select(a, Math.Max(0, b - a)); }
             }
             finally { syncing = false; }
         }
@@ -223,6 +227,9 @@ namespace DevExpress.XtraRichEdit
         protected override void OnVisibleChanged(EventArgs e) { base.OnVisibleChanged(e); if (Visible && refreshPending) RefreshView(); }
 
         public Document Document { get { Pull(); return H.Doc; } }
+        /// <summary>Shows paragraph marks (the Show/Hide command).</summary>
+        internal bool ShowMarks { get => showMarks; set { showMarks = value; RefreshView(); } }
+        bool showMarks;
         public RichEditControlOptions Options { get; } = new RichEditControlOptions();
         public RichEditView ActiveView { get; } = new RichEditView();
         public RichEditViewType ActiveViewType { get => ActiveView.Type; set => ActiveView.Type = value; }

@@ -57,7 +57,7 @@ if own004:
         s+=f'    <Compile Include="{inc}" Link="{link}" />\n'
     s+='  </ItemGroup>\n'
 s+='''  <ItemGroup>
-    <EmbeddedResource Include="..\\..\\005_BriroRia\\src\\My\\Resources.resx" Link="from005\\My\\Resources.resx" ManifestResourceName="SolsaNix.Resources" />
+    <EmbeddedResource Include="..\\..\\005_BriroRia\\src\\My\\Resources.resx" Link="from005\\My\\Resources.resx" ManifestResourceName="BriroRia.Resources" />
 '''
 for inc,link,man in resx: s+=f'    <EmbeddedResource Include="{inc}" Link="{link}" ManifestResourceName="{man}" />\n'
 s+='  </ItemGroup>\n</Project>\n'

@@ -80,7 +80,9 @@ Public Class UpgradeWizardTests
              "CREATE TABLE StyleSchedules (StyleNum nvarchar(255), BodyType int, Milestone0 nvarchar(255), Target0 nvarchar(255))",
              "INSERT INTO StyleSchedules VALUES ('OLD-100', 0, 'First sample', '03/01/1999')",
              "CREATE TABLE StylePhotos (StyleName nvarchar(255), GarmentType int, Program nvarchar(255), ProgramFlag int)",
-             "INSERT INTO StylePhotos VALUES ('Old Blouse', 2, 'Cameo', 0)")
+             "INSERT INTO StylePhotos VALUES ('Old Blouse', 2, 'Cameo', 0)",
+             "CREATE TABLE Layouts (Name nvarchar(255), LayoutType int, FWidth float, StylesList nvarchar(4000))",
+             "INSERT INTO Layouts VALUES ('Old Marker 1', 1, 58, 'OLD-100')")
         Exec(Path.Combine(sDB, "CameoLibStyles.sdf"),
              "CREATE TABLE StyleOptions (StyleName nvarchar(255), BodyType int, GarmentType int)",
              "INSERT INTO StyleOptions VALUES ('Old Lib Shirt', 0, 2)")
@@ -154,6 +156,7 @@ Public Class UpgradeWizardTests
         Assert.Equal(2, CInt(dt.Rows(0)("TagsDone")))
         Assert.Equal(2, CInt(dt.Rows(0)("NumDarts")))
         Assert.True(CBool(dt.Rows(0)("LayoutSaved")))
+        Assert.Equal(58.0, CDbl(Query(sStyles, "SELECT FWidth FROM Layouts WHERE Name = 'Old Marker 1'").Rows(0)(0)))
         ' library styles
         Assert.Equal(1, Query(Path.Combine(sNew, "Databases", "CameoLibStyles.sdf"), "SELECT * FROM StyleOptions WHERE StyleName = 'Old Lib Shirt'").Rows.Count)
         ' files, and the upgrade is recorded

@@ -1447,7 +1447,7 @@ namespace CADEngine.NET
         public bool FirstSelected(out long Handle)
         {
             Entity pE = null;
-            Handle = 0;
+            Handle = -1;
             bool bRet = m_DB.FirstSelected(out pE);
             if (bRet)
             {
@@ -1458,7 +1458,7 @@ namespace CADEngine.NET
         public bool NextSelected(out long Handle)
         {
             Entity pE = null;
-            Handle = 0;
+            Handle = -1;
             bool bRet = m_DB.NextSelected(out pE);
             if (bRet)
             {
@@ -2866,6 +2866,7 @@ namespace CADEngine.NET
             w = h = 0;
             try
             {
+                Filename = Path.GetFullPath(Filename);
                 string path = Path.GetDirectoryName(Filename);
                 if (!Directory.Exists(path))
                 {

@@ -1,75 +1,7 @@
-' The routines of 005's modSkirtStyles that the 005 modules 010 links call.
-Module modSkirtStyles
-    Private bReturnVal As Boolean
-    Private dFSideseamLength As Double
-    Private dBSideseamLength As Double
-    Private HemAllowance As Double
-    Private dDartWidth As Double
-    Private CfHem As Point2d
-    Private CbHem As Point2d
-    Private dpP0 As Point2d
-    Private dpP1 As Point2d
-    Private dpP2 As Point2d
-    Private BSideWaist As Point2d
-    Private FSideHip As Point2d
-    Private BSideHip As Point2d
-    Private FInsetLength As Double
-    Private BInsetLength As Double
-    Private BDartPt1 As Point2d
-    Private dPanelHeight As Double
-    Private FCwd As Double
-    Private BCwd As Double
-    Private FHip As Double
-    Private BHip As Double
-    Private FWaist As Double
-    Private BWaist As Double
-    Private CfWaistPt As Point2d
-    Private CbWaistPt As Point2d
-    Private dAngle As Double
-    Private DartPoint As Point2d
-    Private FMidHip As Point2d
-    Private BMidHip As Point2d
-    Private FSideHem As Point2d
-    Private BSideHem As Point2d
-    Private BDart As Double
-    Private FDart As Double
-    Private FSideWaist As Point2d
-    Private LDart1 As Point2d
-    Private DartPt1 As Point2d
-    Private RDart1 As Point2d
-    Private RDart2 As Point2d
-    Private LDart2 As Point2d
-    Private DartPt2 As Point2d
-    Private LegLength As Double
-    Private P0 As Point2d
-    Private P1 As Point2d
-    Private P2 As Point2d
-    Private P3 As Point2d
-    Private P4 As Point2d
-    Private FExtension As Double
-    Private BExtension As Double
-    Private Casing As Double
-    ' (taken from 005, which 010's version lacks) modSkirtStyles.14.vb
-    '--------------------------------------------------------------------------------------------------------
-    Friend Sub DrawSkirtCrotchTuck(ByVal CfWaistPt As modStructures.Point2d, ByVal FSideHip As modStructures.Point2d)
-        'The crotch length reference line
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y
-        DrawDartCenter(dpP0, FSideHip)
-        'Seated figure crotch tuck
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y + 0.5
-        dpP1.X = CfWaistPt.X - 0.25
-        dpP1.Y = FSideHip.Y + 0.5
-        DrawArcMarkings(dpP0, dpP1, FSideHip)
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y - 0.5
-        dpP1.X = CfWaistPt.X - 0.25
-        dpP1.Y = FSideHip.Y - 0.5
-        DrawArcMarkings(dpP0, dpP1, FSideHip)
-    End Sub
+' Routines of 005's modSkirtStyles that the code compiled into 006 calls and no module compiled into 006
+' holds: copied from 005_BriroRia/src/modSkirtStyles.4.vb as they stand.
+Partial Module modSkirtStyles
 
-    ' (taken from 005, which 010's version lacks) modSkirtStyles.4.vb
     ''' <summary>
     ''' Draws the CF on the given layer and colour. Both points are ByVal. The module's dpP0 and
     ''' dpP1 are overwritten as scratch points.

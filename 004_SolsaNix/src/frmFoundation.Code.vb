@@ -1,0 +1,282 @@
+Partial Public Class frmFoundation
+    Private bIsLoading As Boolean = True
+
+    Private Sub frmFoundation_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            If gbHideForm = False Then
+                bIsLoading = True
+                Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                udtGlobal.InterfaceStyle = 0
+                gsFormFlag = Me.Name
+                gsHelpFlag = Me.Name
+                Me.Text = "Foundation - Classic"
+                gActiveCAD = CAD1
+                gsDrawFrontCAD = CAD2
+                gsDrawBackCAD = CAD3
+                giGarmentType = 10
+                udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)
+                giComponentFlag = 1
+                LoadMainStylesListBox(udtStyle.sGarmentType)
+                If gbLoadStyle = False Then
+                    udtDefault.GarmentType = 10
+                    ResetStructures()
+                    LoadFitDefaultsRecord(udtDefault.GarmentType)
+                    LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                    If lstMainStyles.ItemCount > 0 Then
+                        udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                        GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+                    End If
+                End If
+                LoadFoundationComboBoxes()
+                LoadDrawingSymbolFiles()
+                SetStyleOptions("Style")
+            End If
+            If udtGlobal.ShowSloper = False Then
+                tbSloper.Caption = "Show Overlay"
+                tbSloper.Glyph = My.Resources.ShowSloper
+            Else
+                tbSloper.Caption = "Hide Overlay"
+                tbSloper.Glyph = My.Resources.HideSloper
+            End If
+        Catch ex As Exception
+            Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(st, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmFoundation_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
+        If gbSaveClickedFlag Then GetSelectedLengths()
+    End Sub
+
+    Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
+        Try
+            If e.Page.TabIndex > 0 Then DisplaySummaries(e.Page.TabIndex)
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbGuideSheet.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CStr(e.Item.Tag))
+    End Sub
+
+    Private Sub lstMainStyles_Click(sender As Object, e As EventArgs) Handles lstMainStyles.Click
+        If bIsLoading Then Return
+        Application.DoEvents()
+        gActiveCAD.Visible = False
+        udtStyleText.UStyle = lstMainStyles.Text
+        GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+        SetStyleOptions("Style")
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+        gActiveCAD.Visible = True
+    End Sub
+
+    Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
+        If bIsLoading Then Return
+        gbSortAlphabet = chkSort.Checked
+        LoadMainStylesListBox(udtStyle.sGarmentType)
+    End Sub
+
+    ''' <summary>The option value of a clicked button: its Tag where the designer sets one, else the
+    ''' number its name ends in (the slot of its control array, modBLBControlArrays).</summary>
+    Private Function OptionValue(sender As Object) As Integer
+        Dim c As DevExpress.XtraEditors.CheckEdit = CType(sender, DevExpress.XtraEditors.CheckEdit)
+        If c.Tag IsNot Nothing AndAlso IsNumeric(c.Tag) Then Return CInt(c.Tag)
+        Return CInt(Val(System.Text.RegularExpressions.Regex.Match(c.Name, "\d+$").Value))
+    End Function
+
+    Private Sub optBNeck_Click(sender As Object, e As EventArgs) Handles optBNeck8.Click, optBNeck9.Click
+        If bIsLoading Then Return
+        udtStyle.BNeckline = OptionValue(sender)
+        udtStyleText.BNeckline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BNeck")
+    End Sub
+
+    Private Sub optBraBack_Click(sender As Object, e As EventArgs) Handles optBraBack1.Click, optBraBack2.Click, optBraBack20.Click
+        If bIsLoading Then Return
+        udtStyle.BraBackStyle = OptionValue(sender)
+        udtStyleText.BraBackStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraBack")
+    End Sub
+
+    Private Sub optBraSeam_Click(sender As Object, e As EventArgs) Handles optBraSeam1.Click, optBraSeam2.Click
+        If bIsLoading Then Return
+        udtStyle.BraCupSeam = OptionValue(sender)
+        udtStyleText.BraCupSeam = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraSeam")
+    End Sub
+
+    Private Sub optBraShape_Click(sender As Object, e As EventArgs) Handles optBraShape0.Click, optBraShape1.Click, optBraShape2.Click, optBraShape3.Click, optBraShape4.Click
+        If bIsLoading Then Return
+        udtStyle.BraCupShape = OptionValue(sender)
+        udtStyleText.BraCupShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraCupShape")
+    End Sub
+
+    Private Sub optBraStyleline_Click(sender As Object, e As EventArgs) Handles optBraStyleline1.Click, optBraStyleline2.Click, optBraStyleline3.Click
+        If bIsLoading Then Return
+        udtStyle.Styleline = OptionValue(sender)
+        udtStyleText.Styleline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraStyleline")
+    End Sub
+
+    Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click
+        If bIsLoading Then Return
+        udtStyle.BraClosure = OptionValue(sender)
+        udtStyleText.BraClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraClosure")
+    End Sub
+
+    Private Sub optLeotardLegStyle_Click(sender As Object, e As EventArgs) Handles optLeotardLegStyle1.Click, optLeotardLegStyle2.Click, optLeotardLegStyle3.Click, optLeotardLegStyle4.Click, optLeotardLegStyle5.Click, optLeotardLegStyle6.Click
+        If bIsLoading Then Return
+        udtStyle.LeotardLegStyle = OptionValue(sender)
+        udtStyleText.LeotardLegStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LeotardLegStyle")
+    End Sub
+
+    Private Sub optLowerBraBand_Click(sender As Object, e As EventArgs) Handles optLowerBraBand1.Click, optLowerBraBand2.Click
+        If bIsLoading Then Return
+        udtStyle.BraLowerBand = OptionValue(sender)
+        udtStyleText.BraLowerBand = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LowerBraBand")
+    End Sub
+
+    Private Sub optNumCupSeams_Click(sender As Object, e As EventArgs) Handles optNumCupSeams1.Click, optNumCupSeams2.Click
+        If bIsLoading Then Return
+        udtStyle.BraNumCupSeams = OptionValue(sender)
+        udtStyleText.BraNumCupSeams = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("NumCupSeams")
+    End Sub
+
+    Private Sub optStrapStyle_Click(sender As Object, e As EventArgs) Handles optStrapStyle0.Click, optStrapStyle1.Click, optStrapStyle2.Click
+        If bIsLoading Then Return
+        udtStyle.StrapStyle = OptionValue(sender)
+        udtStyleText.StrapStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("StrapStyle")
+    End Sub
+
+    Private Sub optUpperCup_Click(sender As Object, e As EventArgs) Handles optUpperCup1.Click, optUpperCup2.Click, optUpperCup3.Click
+        If bIsLoading Then Return
+        udtStyle.BraUpperCupStyle = OptionValue(sender)
+        udtStyleText.BraUpperCupStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("UpperCup")
+    End Sub
+
+    Private Sub chkCrotchPanel_CheckedChanged(sender As Object, e As EventArgs) Handles chkCrotchPanel.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.CrotchPanel = chkCrotchPanel.Checked
+        SetStyleOptions("CrotchPanel")
+    End Sub
+
+    Private Sub chkMastectomy_CheckedChanged(sender As Object, e As EventArgs) Handles chkMastectomy.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.Mastectomy = chkMastectomy.Checked
+        EnableSettingsByStyle("Mastectomy")
+    End Sub
+
+    Private Sub chkNursing_CheckedChanged(sender As Object, e As EventArgs) Handles chkNursing.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.NursingStyle = chkNursing.Checked
+        EnableSettingsByStyle("Nursing")
+    End Sub
+
+    Private Sub cmbBStrapOffset_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBStrapOffset.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBStrapOffset.Text) Then Return
+        udtSetting.BStrapOffset = CDbl(cmbBStrapOffset.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBraBand_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBraBand.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBraBand.Text) Then Return
+        udtSetting.BraBand = CDbl(cmbBraBand.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBraHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBraHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBraHeight.Text) Then Return
+        udtSetting.BraHeight = CDbl(cmbBraHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCbWaistDepth.Text) Then Return
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCfLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfLength.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCfLength.Text) Then Return
+        udtSetting.CfLength = CDbl(cmbCfLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCfWaistDepth.Text) Then Return
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbChestEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChestEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbChestEase.Text) Then Return
+        udtSetting.ChestEase = CDbl(cmbChestEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCrotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCrotchWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCrotchWidth.Text) Then Return
+        udtSetting.CrotchWidth = CDbl(cmbCrotchWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbDartOverride_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDartOverride.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbDartOverride.Text) Then Return
+        udtSetting.DartOverride = CDbl(cmbDartOverride.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbFStrapOffset_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFStrapOffset.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbFStrapOffset.Text) Then Return
+        udtSetting.FStrapOffset = CDbl(cmbFStrapOffset.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbHipEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbHipEase.Text) Then Return
+        udtSetting.HipEase = CDbl(cmbHipEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbStrapWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbStrapWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbStrapWidth.Text) Then Return
+        udtSetting.StrapWidth = CDbl(cmbStrapWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbWaistEase.Text) Then Return
+        udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return
+        udtSetting.SeamAll = CDbl(cmbSeams.Text)
+        EnableSettingsByStyle("Seams")
+    End Sub
+
+End Class

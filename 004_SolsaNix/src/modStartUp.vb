@@ -1,0 +1,614 @@
+' 004's copy of 005's modStartUp: the form cases of the Women's Bodywear library (foundation and
+' activewear in place of 005's children's garment forms; slopers, pants, skirts, swimwear, accessories as 005).
+Option Explicit On
+Imports System.ComponentModel
+Imports DevExpress.XtraBars
+
+Module modStartUp
+
+#Region "Private Member Variables"
+
+#End Region
+
+#Region "Public Member Variables"
+
+#End Region
+
+#Region "Global Member Procedures"
+
+  ''' <summary>
+  '''    Method Level     :   Public
+  '''    Method Name      :   ShowForm()
+  ''' ************************************************************
+  ''' <para>Comments      :   Shows the form selected from the toolbar</para>
+  '''  
+  ''' </summary>
+  ''' <remarks>
+  ''' </remarks>
+  Friend Sub ShowForm()
+    Try
+
+      ' Cleared on every show. HideForm sets it back to True only for the garment screens, so it
+      ' reads True only between hiding a garment screen and the next ShowForm.
+      gbHideForm = False
+      Select Case gsFormFlag
+        Case "frmWelcome"
+          frmWelcome.MdiParent = frmMain
+          frmWelcome.WindowState = FormWindowState.Maximized
+          CType(frmWelcome, Control).Show()
+
+        Case "frmMeasure"
+          frmMeasure.MdiParent = frmMain
+          frmMeasure.WindowState = FormWindowState.Maximized
+          CType(frmMeasure, Control).Show()
+
+        Case "frmReport"
+          frmReport.MdiParent = frmMain
+          frmReport.WindowState = FormWindowState.Maximized
+          CType(frmReport, Control).Show()
+
+        Case "frmDefaults"
+          frmDefaults.MdiParent = frmMain
+          frmDefaults.WindowState = FormWindowState.Maximized
+          CType(frmDefaults, Control).Show()
+
+        Case "frmSave"
+          frmSave.MdiParent = frmMain
+          CType(frmSave, Control).Show()
+
+        Case "frmStyleName"
+          frmStyleName.MdiParent = frmMain
+          CType(frmStyleName, Control).Show()
+
+        Case "frmFullScreen"
+          frmFullScreen.MdiParent = frmMain
+          frmFullScreen.WindowState = FormWindowState.Maximized
+          CType(frmFullScreen, Control).Show()
+
+        Case "frmReprint"
+          frmReprint.MdiParent = frmMain
+          CType(frmReprint, Control).Show()
+
+        Case "frmCatalog"
+          ' The catalog draws on its own CAD2 and CAD3, so the front and back drawing targets are
+          ' repointed before it is shown.
+          gsDrawFrontCAD = frmCatalog.CAD2
+          gsDrawBackCAD = frmCatalog.CAD3
+          frmCatalog.MdiParent = frmMain
+          frmCatalog.WindowState = FormWindowState.Maximized
+          CType(frmCatalog, Control).Show()
+
+        Case "frmPrint"
+          ' Print points the active drawing target at CADAll and the module-level CAD2 and CAD3 at
+          ' the print form's controls. Opening a garment screen afterwards resets gActiveCAD to
+          ' CAD1 through LoadFormControlArrays.
+          gActiveCAD = frmPrint.CADAll
+          gsDrawFrontCAD = frmPrint.CAD2
+          gsDrawBackCAD = frmPrint.CAD3
+          CAD2 = frmPrint.CAD2
+          CAD3 = frmPrint.CAD3
+          frmPrint.MdiParent = frmMain
+          frmPrint.WindowState = FormWindowState.Maximized
+          CType(frmPrint, Control).Show()
+
+        Case "frmSlopers"
+          gsFormFlag = "frmSlopers"
+          ' giGarmentType must be set before LoadFormControlArrays, which picks the control arrays
+          ' by this value rather than by the form flag. The same holds for each garment case
+          ' below.
+          giGarmentType = enumGarmentType.Slopers         'Set garment type to slopers 
+          LoadFormControlArrays()
+          frmSlopers.MdiParent = frmMain
+          frmSlopers.WindowState = FormWindowState.Maximized
+          CType(frmSlopers, Control).Show()
+
+        Case "frmFoundation"
+          gsFormFlag = "frmFoundation"
+          giGarmentType = enumGarmentType.Foundation         'Set garment type to foundation
+          LoadFormControlArrays()
+          frmFoundation.MdiParent = frmMain
+          frmFoundation.WindowState = FormWindowState.Maximized
+          CType(frmFoundation, Control).Show()
+
+        Case "frmActivewear"
+          gsFormFlag = "frmActivewear"
+          giGarmentType = enumGarmentType.Activewear         'Set garment type to activewear
+          LoadFormControlArrays()
+          frmActivewear.MdiParent = frmMain
+          frmActivewear.WindowState = FormWindowState.Maximized
+          CType(frmActivewear, Control).Show()
+
+        Case "frmPants"
+          gsFormFlag = "frmPants"
+          giGarmentType = enumGarmentType.Pants           'Set garment type to pants
+          LoadFormControlArrays()
+          frmPants.MdiParent = frmMain
+          frmPants.WindowState = FormWindowState.Maximized
+          CType(frmPants, Control).Show()
+
+
+        Case "frmSwimwear"
+          gsFormFlag = "frmSwimwear"
+          giGarmentType = enumGarmentType.Swimwear        'Set garment type to swimwear
+          LoadFormControlArrays()
+          frmSwimwear.MdiParent = frmMain
+          frmSwimwear.WindowState = FormWindowState.Maximized
+          CType(frmSwimwear, Control).Show()
+
+
+        Case "frmSkirts"
+          gsFormFlag = "frmSkirts"
+          giGarmentType = enumGarmentType.Skirts          'Set garment type to skirts
+          LoadFormControlArrays()
+          frmSkirts.MdiParent = frmMain
+          frmSkirts.WindowState = FormWindowState.Maximized
+          CType(frmSkirts, Control).Show()
+
+
+        Case "frmAccessories"
+          gsFormFlag = "frmAccessories"
+          giGarmentType = enumGarmentType.Accessories     'Set garment type to accessories
+          LoadFormControlArrays()
+          frmAccessories.MdiParent = frmMain
+          frmAccessories.WindowState = FormWindowState.Maximized
+          CType(frmAccessories, Control).Show()
+
+
+        Case Else
+          ' An unrecognised flag opens the welcome screen but leaves gsFormFlag unchanged, so
+          ' RefreshForms and HideForm still act on the old value.
+          frmWelcome.MdiParent = frmMain
+          frmWelcome.WindowState = FormWindowState.Maximized
+          CType(frmWelcome, Control).Show()
+
+      End Select
+
+      ' Tooltips and refresh run after every case, including the fallback. An exception in any
+      ' case skips them and goes to GeneralError.
+      SetToolTips()
+      RefreshForms()
+
+    Catch ex As Exception
+      Const ThisRoutine As String = NameOf(ShowForm)
+      GeneralError(ThisRoutine, ex)
+    End Try
+  End Sub
+
+
+  ''' <summary>
+  '''    Method Level     :   Friend
+  '''    Method Name      :   RefreshForms()
+  ''' ************************************************************
+  ''' <para>Comments      :   Refreshes the currently loaded form</para>
+  '''  
+  ''' </summary>
+  ''' <remarks>
+  ''' </remarks>
+  Friend Sub RefreshForms()
+    ' Only the flags listed here are refreshed. frmDefaults, frmStyleName, frmFullScreen,
+    ' frmReprint and any unknown flag do nothing.
+    Select Case gsFormFlag
+      Case "frmWelcome"
+        CType(frmWelcome, Control).Refresh()
+      Case "frmReport"
+        CType(frmReport, Control).Refresh()
+      Case "frmMeasure"
+        CType(frmMeasure, Control).Refresh()
+      Case "frmPrint"
+        CType(frmPrint, Control).Refresh()
+      Case "frmSave"
+        CType(frmSave, Control).Refresh()
+      Case "frmCatalog"
+        CType(frmCatalog, Control).Refresh()
+      Case "frmSlopers"
+        CType(frmSlopers, Control).Refresh()
+      Case "frmFoundation"
+        CType(frmFoundation, Control).Refresh()
+      Case "frmActivewear"
+        CType(frmActivewear, Control).Refresh()
+      Case "frmPants"
+        CType(frmPants, Control).Refresh()
+      Case "frmSkirts"
+        CType(frmSkirts, Control).Refresh()
+      Case "frmSwimwear"
+        CType(frmSwimwear, Control).Refresh()
+      Case "frmAccessories"
+        CType(frmAccessories, Control).Refresh()
+    End Select
+  End Sub
+
+  ''' <summary>
+  ''' Loads the control arrays depending on the garment type selected in the catalog.
+  ''' </summary>
+  ''' <remarks></remarks>
+  Friend Sub LoadFormControlArrays()
+    Try
+
+      ' A type matching no case loads no arrays, but the guide sheet button is still hidden and
+      ' the drawing targets below are still reassigned.
+      Select Case giGarmentType
+        Case enumGarmentType.Slopers
+          modVELSANIAControlArrays.LoadSloperControlArrays()
+
+        Case enumGarmentType.Foundation
+          modVELSANIAControlArrays.LoadFoundationControlArrays()
+
+        Case enumGarmentType.Activewear
+          modVELSANIAControlArrays.LoadActivewearControlArrays()
+
+        Case enumGarmentType.Pants
+          modVELSANIAControlArrays.LoadPantsControlArrays()
+
+        Case enumGarmentType.Swimwear
+          modVELSANIAControlArrays.LoadSwimwearControlArrays()
+
+        Case enumGarmentType.Skirts
+          modVELSANIAControlArrays.LoadSkirtControlArrays()
+
+        Case enumGarmentType.Accessories
+          modVELSANIAControlArrays.LoadAccessoriesControlArrays()
+
+      End Select
+
+      ' The guide sheet button may not exist yet, so it is only hidden when present.
+      If Not IsNothing(tbGuideSheet) Then
+        tbGuideSheet.Visibility = BarItemVisibility.Never
+      End If
+
+      ' These run after the load, so the globals pick up whatever CAD1 to CAD3 hold once the
+      ' type's arrays are in place.
+      gActiveCAD = CAD1
+      gsDrawFrontCAD = CAD2
+      gsDrawBackCAD = CAD3
+
+    Catch ex As Exception
+      Const ThisRoutine As String = NameOf(LoadFormControlArrays)
+      GeneralError(ThisRoutine, ex)
+    End Try
+  End Sub
+
+  ''' <summary>
+  '''    Method Level     :   Public
+  '''    Method Name      :   HideForm()
+  ''' ************************************************************
+  ''' <para>Comments      :   Hide the currently loaded form</para>
+  '''  
+  ''' </summary>
+  ''' <remarks>
+  ''' </remarks>
+  Friend Sub HideForm()
+    ' Hiding keeps the form instance and disposes nothing. Only the garment screens set
+    ' gbHideForm.
+    Select Case gsFormFlag
+      Case "frmWelcome"
+        CType(frmWelcome, Control).Hide()
+      Case "frmReport"
+        CType(frmReport, Control).Hide()
+      Case "frmMeasure"
+        CType(frmMeasure, Control).Hide()
+      Case "frmPrint"
+        CType(frmPrint, Control).Hide()
+      Case "frmSave"
+        CType(frmSave, Control).Hide()
+      Case "frmCatalog"
+        CType(frmCatalog, Control).Hide()
+      Case "frmSlopers"
+        CType(frmSlopers, Control).Hide()
+        gbHideForm = True
+      Case "frmFoundation"
+        CType(frmFoundation, Control).Hide()
+        gbHideForm = True
+      Case "frmActivewear"
+        CType(frmActivewear, Control).Hide()
+        gbHideForm = True
+      Case "frmPants"
+        CType(frmPants, Control).Hide()
+        gbHideForm = True
+      Case "frmSkirts"
+        CType(frmSkirts, Control).Hide()
+        gbHideForm = True
+      Case "frmSwimwear"
+        CType(frmSwimwear, Control).Hide()
+        gbHideForm = True
+      Case "frmAccessories"
+        CType(frmAccessories, Control).Hide()
+        gbHideForm = True
+    End Select
+  End Sub
+
+  ''' <summary>
+  '''    Method Level     :   Public
+  '''    Method Name      :   UnloadPrevFormLoaded()
+  ''' ************************************************************
+  ''' <para>Comments      :   Unload the previously loaded form, after creating a new style</para>
+  '''  
+  ''' </summary>
+  ''' <remarks>
+  ''' </remarks>
+  Friend Sub UnloadPrevFormLoaded()
+    ' Works on gsPrevFormLoadedFlag, not the current flag, so the current screen stays open.
+    ' frmReport has no case and is not disposed here.
+    Select Case gsPrevFormLoadedFlag
+      Case "frmWelcome"
+        CType(frmWelcome, Component).Dispose()
+      Case "frmMeasure"
+        CType(frmMeasure, Component).Dispose()
+      Case "frmPrint"
+        CType(frmPrint, Component).Dispose()
+      Case "frmSave"
+        CType(frmSave, Component).Dispose()
+      Case "frmCatalog"
+        CType(frmCatalog, Component).Dispose()
+      Case "frmSlopers"
+        CType(frmSlopers, Component).Dispose()
+      Case "frmFoundation"
+        CType(frmFoundation, Component).Dispose()
+      Case "frmActivewear"
+        CType(frmActivewear, Component).Dispose()
+      Case "frmPants"
+        CType(frmPants, Component).Dispose()
+      Case "frmSkirts"
+        CType(frmSkirts, Component).Dispose()
+      Case "frmSwimwear"
+        CType(frmSwimwear, Component).Dispose()
+      Case "frmAccessories"
+        CType(frmAccessories, Component).Dispose()
+    End Select
+  End Sub
+
+  ''' <summary>
+  '''    Method Level     :   Friend
+  '''    Method Name      :   UnloadForms()
+  ''' ************************************************************
+  ''' <para>Comments      :   Unloads the currently loaded form</para>
+  '''  
+  ''' </summary>
+  ''' <remarks>
+  ''' </remarks>
+  Friend Sub UnloadForms()
+    ' Measurements are reset before any form is disposed, and only when the previous screen was
+    ' the measurement form.
+    If gsPrevFormLoadedFlag = "frmMeasure" Then
+      Call SetInitialMeasurements()
+    End If
+    ' After disposing the form named here, the flag is forced to frmWelcome whatever it held,
+    ' including an unknown value.
+    Select Case gsFormFlag
+      Case "frmWelcome"
+        CType(frmWelcome, Component).Dispose()
+      Case "frmMeasure"
+        CType(frmMeasure, Component).Dispose()
+      Case "frmPrint"
+        CType(frmPrint, Component).Dispose()
+      Case "frmSave"
+        CType(frmSave, Component).Dispose()
+      Case "frmCatalog"
+        CType(frmCatalog, Component).Dispose()
+      Case "frmSlopers"
+        CType(frmSlopers, Component).Dispose()
+      Case "frmFoundation"
+        CType(frmFoundation, Component).Dispose()
+      Case "frmActivewear"
+        CType(frmActivewear, Component).Dispose()
+      Case "frmPants"
+        CType(frmPants, Component).Dispose()
+      Case "frmSkirts"
+        CType(frmSkirts, Component).Dispose()
+      Case "frmSwimwear"
+        CType(frmSwimwear, Component).Dispose()
+      Case "frmAccessories"
+        CType(frmAccessories, Component).Dispose()
+    End Select
+
+    'next line is required
+    'so when close the reprint and report forms can open the catalog form
+    gsFormFlag = "frmWelcome"
+  End Sub
+
+  ''' <summary>
+  ''' This routine will open the pattern files from the roadmap
+  '''     file populated.
+  ''' <para>
+  ''' If a style is then opened from catalog then this
+  ''' will only work if a pattern file has been saved from the lib
+  ''' programme.
+  ''' </para>
+  ''' </summary>
+  ''' <remarks></remarks>
+  Friend Sub OpenPatterns()
+
+    Try
+      frmMain.Cursor = Cursors.WaitCursor
+
+      'if open with style is enabled and the giGarmentType is 0
+      'then must be loading a style directly from the workbench
+      If giGarmentType = 0 And
+          gbOpenWithStyle = True Then
+        ' A garment type of 0 with open-with-style set falls back to the last saved garment type,
+        ' so the Select below has a type to match.
+        giGarmentType = udtGlobal.LastSavedGarmentType
+      End If
+
+      ' ShowForm picks the screen by gsFormFlag, so the flag must be derived from the garment type
+      ' here, before any ShowForm call below. Setting only giGarmentType would open the previous
+      ' screen or the welcome screen.
+      gsFormFlag = GetFormNameForCreateStyle()
+
+      Select Case giGarmentType
+        Case enumGarmentType.Slopers
+          ' ShowForm runs LoadFormControlArrays for this type before showing the form. The type's
+          ' own Load...Controls call has to come after it. A type that matches no case opens
+          ' nothing and leaves the flag set above.
+          ShowForm()
+          'This routine at startup only
+          LoadSloperControls()
+
+
+        Case enumGarmentType.Foundation
+          ShowForm()
+          'This routine at startup only
+          LoadFoundationControls()
+
+        Case enumGarmentType.Activewear
+          ShowForm()
+          'This routine at startup only
+          LoadActivewearControls()
+
+        Case enumGarmentType.Pants
+          ShowForm()
+          'This routine at startup only
+          LoadPantControls()
+
+        Case enumGarmentType.Skirts
+          ShowForm()
+          'This routine at startup only
+          LoadSkirtControls()
+
+        Case enumGarmentType.Swimwear
+          ShowForm()
+          'This routine at startup only
+          LoadSwimwearControls()
+
+        Case enumGarmentType.Accessories
+          ShowForm()
+          'This routine at startup only
+          LoadAccessoriesControls()
+
+      End Select
+    Catch ex As Exception
+      Const ThisRoutine As String = NameOf(OpenPatterns)
+      GeneralError(ThisRoutine, ex)
+    Finally
+      ' Restores the cursor even after an error. Errors raised inside ShowForm are handled there
+      ' and do not reach this Catch.
+      frmMain.Cursor = Cursors.Default
+    End Try
+  End Sub
+
+  ''' <summary>
+  ''' This procedure will kill the temporary files located in the Contents directory
+  ''' <para>
+  '''    Modified        :   20/01/10
+  '''  
+  ''' </para>
+  ''' </summary>
+  ''' <remarks>
+  ''' This will delete the following files
+  ''' <para>
+  ''' <list type="bullets">
+  '''  <item>system path + '\Contents\torso.pat'</item>
+  '''  <item>system path + '\Contents\collar.pat'</item>
+  '''  <item>system path + '\Contents\sleeve.pat'</item>
+  '''  <item>system path + '\Contents\lower.pat'</item>
+  '''  <item>system path + '\Contents\pocket.pat'</item>
+  '''  <item>system path + '\Contents\facing.pat'</item>
+  '''  <item>system path + '\Contents\patterns.pat'</item>
+  '''  <item>system path + '\Contents\temp.pat'</item>
+  '''  <item>system path + '\Contents\Images\Temp_Front.png'</item>
+  '''  <item>system path + '\Contents\Images\Temp_Back.png'</item>
+  '''  <item>system path + '\Contents\HTML\Summary.htm'</item>
+  '''  <item>system path + '\Contents\HTML\GuideSheet.htm'</item>
+  '''  <item>system path + '\Contents\HTML\Glossary.htm'</item>
+  '''  </list>
+  ''' </para>
+  ''' </remarks>
+  Friend Sub KillTempFiles()
+    Dim sFileName As String
+    Dim sPath As String
+
+
+    Try
+      'Kill the following files
+      sPath = gsSystemPath & "\Contents\"
+
+      ' gsSystemPath is expected without a trailing backslash, e.g. gsSystemPath & "\Contents\" &
+      ' "torso.pat". Each file is deleted only if it exists and is not in use. A file in use is
+      ' skipped silently and left in place.
+      sFileName = sPath & "torso.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "collar.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "sleeve.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "lower.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "pocket.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "facing.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "patterns.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "temp.pat"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "HTML\Summary.htm"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "HTML\GuideSheet.htm"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      sFileName = sPath & "HTML\Glossary.htm"
+      If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+        Kill(sFileName)
+      End If
+      ' The preview images are kept while the print or guide sheet screen is current. Any other
+      ' flag deletes them.
+      If gsFormFlag <> "frmPrint" And gsFormFlag <> "frmGuideSheet" Then
+        sFileName = gsSystemPath & "\Contents\Images\Temp_Front.png"
+        If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+          Kill(sFileName)
+        End If
+        sFileName = gsSystemPath & "\Contents\Images\Temp_Back.png"
+        If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+          Kill(sFileName)
+        End If
+      End If
+
+      ' Undo files are removed only in release mode. The loop covers 26 slots, TempUndo0.pat to
+      ' TempUndo25.pat under Contents\Undo. A higher-numbered file is never touched.
+      If gbReleaseMode Then
+        'Kill the undo files now.
+        For iCounter = 0 To 25
+          sFileName = sPath & "Undo\TempUndo" & iCounter & ".pat"
+          If System.IO.File.Exists(sFileName) And Not FileInUse(sFileName) Then
+            Kill(sFileName)
+          End If
+        Next
+      End If
+    Catch ex As Exception
+      ' A failed delete jumps here, so files later in the list are left in place.
+      Const ThisRoutine As String = NameOf(KillTempFiles)
+      GeneralError(ThisRoutine, ex)
+    End Try
+  End Sub
+
+#End Region
+
+#Region "Private Member procedures"
+
+
+#End Region
+
+#Region "Webservice"
+
+
+#End Region
+
+End Module

@@ -1,0 +1,44 @@
+Partial Public Class frmMSlopers
+    Private bIsLoading As Boolean = True
+
+    Private Sub frmMSlopers_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            If gbHideForm = False Then
+                bIsLoading = True
+                LoadSloperScreen(Me, lstMainStyles, tbSloper, CAD1, CAD2, CAD3)
+            End If
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmMSlopers_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub lstMainStyles_Click(sender As Object, e As EventArgs) Handles lstMainStyles.Click
+        If bIsLoading Then Return
+        SloperStyleClick(lstMainStyles)
+    End Sub
+
+    Private Sub tabDrawings_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabDrawings.SelectedIndexChanged
+        Try
+            If tabDrawings.SelectedTab Is tpSummary Then DisplaySummaries(1)
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CStr(e.Item.Tag))
+    End Sub
+
+End Class

@@ -1,0 +1,81 @@
+''' <summary>
+''' What the three sloper screens (frmWSlopers, frmMSlopers, frmCSlopers) share: the slopers each
+''' body type drafts (the style names modPatterns.DrawWomenSlopers, DrawMenSlopers and
+''' DrawChildrenSlopers know, in their order) and the screen start, done as 005's garment screens do
+''' it: screen flags and drawing controls, defaults of a new style, the style list, the draft.
+''' </summary>
+Module modSloperScreens
+
+    Friend Function GetSloperStyles(ByVal iBodyType As Integer) As String()
+        Select Case iBodyType
+            Case eBodyType.Men
+                Return {"Shirt", "Slacks", "Knit Shirt", "Knit Pants", "Leotard", "Jumpsuit"}
+            Case eBodyType.Child
+                Return {"Top", "Dress", "Skirt", "Slacks", "Knit Shirt", "Knit Pants", "Knit Skirt", "Leotard", "Bodysuit"}
+            Case Else
+                Return {"Sheath", "Dress", "Princess Sheath", "Strapless Sheath", "Slacks", "Skirt", "Knit Sheath",
+                        "Knit Pants", "Knit Skirt", "Leotard", "Bodysuit", "Bra", "Corset"}
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Load of a sloper screen: unless a style is being loaded, a new style starts from the
+    ''' defaults with the body type's first sloper; then the screen's controls are loaded, the
+    ''' list shows the slopers and the style is drafted.
+    ''' </summary>
+    Friend Sub LoadSloperScreen(ByVal frm As Form, ByVal lst As ImageListBoxControl, ByVal btnSloper As BarButtonItem,
+                                ByVal cadPattern As CADControl, ByVal cadFront As CADControl, ByVal cadBack As CADControl)
+        gsFormFlag = frm.Name
+        gsHelpFlag = frm.Name
+        gActiveCAD = cadPattern
+        gsDrawFrontCAD = cadFront
+        gsDrawBackCAD = cadBack
+        lstMainStyles = lst
+        tbSloper = btnSloper
+        giGarmentType = eFGGarmentType.FitGarment
+        udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)
+
+        Dim sStyles() As String = GetSloperStyles(udtGlobal.BodyType)
+        lst.Items.Clear()
+        For Each sStyle As String In sStyles
+            lst.Items.Add(sStyle, 1)
+        Next
+
+        If gbLoadStyle = False Then
+            udtDefault.GarmentType = giGarmentType
+            ResetStructures()
+            LoadFitDefaultsRecord(udtDefault.GarmentType)
+            LoadDesignDefaultsRecord(udtDefault.GarmentType)
+            udtStyleText.UStyle = sStyles(0)
+        End If
+        ' the screen's controls and lists, as OpenPatterns loads them (CAD1-3, rtfSummary ...)
+        Select Case frm.Name
+            Case "frmMSlopers"
+                LoadMSloperControls()
+            Case "frmCSlopers"
+                LoadCSloperControls()
+            Case Else
+                LoadWSloperControls()
+        End Select
+        lst.SelectedIndex = Array.IndexOf(sStyles, udtStyleText.UStyle)
+
+        If udtGlobal.ShowSloper = False Then
+            btnSloper.Caption = "Show Overlay"
+        Else
+            btnSloper.Caption = "Hide Overlay"
+        End If
+
+        UpdateStyle()
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+    End Sub
+
+    ''' <summary>A click in the style list drafts the sloper picked.</summary>
+    Friend Sub SloperStyleClick(ByVal lst As ImageListBoxControl)
+        If lst.SelectedIndex < 0 Then Exit Sub
+        Application.DoEvents()
+        udtStyleText.UStyle = lst.Text
+        UpdateStyle()
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+    End Sub
+
+End Module

@@ -1,0 +1,139 @@
+' Verbatim from 005's modPeplumStyles (005_BriroRia/src/modPeplumStyles.vb): routines 010 calls
+' that its own modPeplumStyles lacks; the lead makes this file a link to the shared piece.
+Partial Module modPeplumStyles
+    Private FCwd, BCwd, FDart, BDart As Double
+
+	Friend Sub EmpireBack(ByVal MovePt As modStructures.Point2d)
+
+        Select Case giGarmentType
+            Case 5
+                gActiveCAD.SetLayer(-1, 112)
+                gActiveCAD.SetColor(-1, colLBack)
+            Case Else
+
+                Select Case udtStyleText.LStyle
+                    Case "Yoked", "Tiered", "Chevron"
+                        gActiveCAD.SetLayer(-1, 132)
+                        gActiveCAD.SetColor(-1, colYBack)
+                    Case Else
+                        gActiveCAD.SetLayer(-1, 112)
+                        gActiveCAD.SetColor(-1, colLBack)
+                End Select
+        End Select
+
+        GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        ' Back hip measured from centre back. gdBodyWidth 20 and BSideHip.X -10.5 give 9.5.
+        BHip = gdBodyWidth - Math.Abs(BSideHip.X)
+        GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
+		Dim dWaistRaised, rLast, rLastFull As Double
+
+        dWaistRaised = udtSetting.RaiseWaist
+        rLast = gdpBSideWaist.X
+        rLastFull = BSideWaist.X
+
+        Select Case udtStyle.BClosure
+            Case 1
+                dpP0.X = -gdBodyWidth
+                dpP0.Y = 0
+                dpP1.X = -gdBodyWidth
+                dpP1.Y = dWaistRaised
+                AddLineBP(dpP0, dpP1)
+            Case Else
+
+                If giGarmentType = 5 Then
+                    dpP0.X = -gdBodyWidth
+                    dpP0.Y = 0
+                    dpP1.X = -gdBodyWidth
+                    dpP1.Y = dWaistRaised
+                    AddLineBP(dpP0, dpP1)
+                Else
+                    dpP0.X = -gdBodyWidth
+                    dpP0.Y = -udtSetting.SeamAll
+                    dpP1.X = -gdBodyWidth
+                    dpP1.Y = dWaistRaised + udtSetting.SeamAll
+                    DrawCB(dpP0, dpP1)
+                    bReturnVal = gActiveCAD.Last(glEHandle0)
+                    If bReturnVal Then SetMirrorLineXData(glEHandle0)
+                End If
+
+        End Select
+
+
+        dpP0.X = -gdBodyWidth
+        dpP0.Y = dWaistRaised
+        dpP1.X = rLast
+        dpP1.Y = dWaistRaised
+		AddLineBP(dpP0, dpP1)
+		
+		dpP0.X = rLast
+		dpP0.Y = dWaistRaised
+        dpP1.X = rLastFull
+		dpP1.Y = 0
+		AddLineBP(dpP0, dpP1)
+
+        dpP0.X = 0
+        dpP0.Y = MovePt.Y
+
+        Select Case giGarmentType
+            Case 5
+                SeparatePieces(112, dpP0)
+            Case Else
+                Select Case udtStyleText.LStyle
+                    Case "Yoked", "Tiered", "Chevron"
+                        SeparatePieces(132, dpP0)
+                    Case Else
+                        SeparatePieces(112, dpP0)
+                End Select
+
+        End Select
+
+	End Sub
+	Friend Sub EmpireSidePanelBack(ByVal MovePt As modStructures.Point2d, ByVal LDartPt As modStructures.Point2d)
+
+        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetColor(-1, colLBack)
+        Dim dWaistRaised As Double
+        dWaistRaised = udtSetting.RaiseWaist
+        dpP0.X = -gdBodyWidth
+        dpP0.Y = -udtSetting.SeamAll
+        dpP1.X = -gdBodyWidth
+        dpP1.Y = dWaistRaised + udtSetting.SeamAll
+        Select Case udtStyle.BClosure
+            Case 1
+                AddLineBP(dpP0, dpP1)
+            Case Else
+
+                If giGarmentType = 5 Then
+                    dpP0.X = -gdBodyWidth
+                    dpP0.Y = 0
+                    dpP1.X = -gdBodyWidth
+                    dpP1.Y = dWaistRaised
+                    AddLineBP(dpP0, dpP1)
+                Else
+                    DrawCB(dpP0, dpP1)
+                    bReturnVal = gActiveCAD.Last(glEHandle0)
+                    If bReturnVal Then SetMirrorLineXData(glEHandle0)
+                End If
+
+        End Select
+
+
+        dpP0.X = -gdBodyWidth
+        dpP0.Y = dWaistRaised
+        dpP1.X = LDartPt.X
+        dpP1.Y = dWaistRaised
+        AddLineBP(dpP0, dpP1)
+
+        dpP0.X = LDartPt.X
+        dpP0.Y = 0
+        dpP1.X = LDartPt.X
+        dpP1.Y = dWaistRaised
+        AddLineBP(dpP0, dpP1)
+
+        dpP0.X = 0
+        dpP0.Y = MovePt.Y
+
+        SeparatePieces(112, dpP0)
+		
+	End Sub
+End Module

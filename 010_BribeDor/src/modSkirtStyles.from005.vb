@@ -1,0 +1,158 @@
+' Verbatim from 005's modSkirtStyles (005_BriroRia/src/modSkirtStyles.14.vb, modSkirtStyles.4.vb): routines 010 calls
+' that 005's module cannot be linked for (its other members clash with 010's); to become a link to the shared piece.
+Partial Module modSkirtStyles
+    Private bReturnVal As Boolean
+    Private dFSideseamLength As Double
+    Private dBSideseamLength As Double
+    Private HemAllowance As Double
+    Private dDartWidth As Double
+    Private CfHem As Point2d
+    Private CbHem As Point2d
+    Private dpP0 As Point2d
+    Private dpP1 As Point2d
+    Private dpP2 As Point2d
+    Private BSideWaist As Point2d
+    Private FSideHip As Point2d
+    Private BSideHip As Point2d
+    Private FInsetLength As Double
+    Private BInsetLength As Double
+    Private BDartPt1 As Point2d
+    Private dPanelHeight As Double
+    Private FCwd As Double
+    Private BCwd As Double
+    Private FHip As Double
+    Private BHip As Double
+    Private FWaist As Double
+    Private BWaist As Double
+    Private CfWaistPt As Point2d
+    Private CbWaistPt As Point2d
+    Private dAngle As Double
+    Private DartPoint As Point2d
+    Private FMidHip As Point2d
+    Private BMidHip As Point2d
+    Private FSideHem As Point2d
+    Private BSideHem As Point2d
+    Private BDart As Double
+    Private FDart As Double
+    Private FSideWaist As Point2d
+    Private LDart1 As Point2d
+    Private DartPt1 As Point2d
+    Private RDart1 As Point2d
+    Private RDart2 As Point2d
+    Private LDart2 As Point2d
+    Private DartPt2 As Point2d
+    Private LegLength As Double
+    Private P0 As Point2d
+    Private P1 As Point2d
+    Private P2 As Point2d
+    Private P3 As Point2d
+    Private P4 As Point2d
+    Private FExtension As Double
+    Private BExtension As Double
+    Private Casing As Double
+
+    '--------------------------------------------------------------------------------------------------------
+    Friend Sub DrawSkirtCrotchTuck(ByVal CfWaistPt As modStructures.Point2d, ByVal FSideHip As modStructures.Point2d)
+        'The crotch length reference line
+        dpP0.X = CfWaistPt.X
+        dpP0.Y = FSideHip.Y
+        DrawDartCenter(dpP0, FSideHip)
+        'Seated figure crotch tuck
+        dpP0.X = CfWaistPt.X
+        dpP0.Y = FSideHip.Y + 0.5
+        dpP1.X = CfWaistPt.X - 0.25
+        dpP1.Y = FSideHip.Y + 0.5
+        DrawArcMarkings(dpP0, dpP1, FSideHip)
+        dpP0.X = CfWaistPt.X
+        dpP0.Y = FSideHip.Y - 0.5
+        dpP1.X = CfWaistPt.X - 0.25
+        dpP1.Y = FSideHip.Y - 0.5
+        DrawArcMarkings(dpP0, dpP1, FSideHip)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the CF on the given layer and colour. Both points are ByVal. The module's dpP0 and
+    ''' dpP1 are overwritten as scratch points.
+    ''' </summary>
+    Friend Sub DrawAlternateSkirtCenterFront(ByVal CfWaistPt As Point2d, ByVal CfHem As Point2d, ByVal LayerNum As Long, ByVal LayerColor As Drawing.Color)
+        Dim dFExtension As Double
+        Dim dBExtension As Double
+        Dim ButtonLoc As Double
+
+        ' A button width below 0.75 uses 0.25, otherwise 0.5. The button line sits at
+        ' ButtonWidth/2 + ButtonLoc, so 0.5 gives 0.5 and 1.0 gives 1.0.
+        If udtSetting.ButtonWidth < 0.75 Then
+            ButtonLoc = 0.25
+        End If
+        If udtSetting.ButtonWidth >= 0.75 Then
+            ButtonLoc = 0.5
+        End If
+
+        Call GetExtensions(dFExtension, dBExtension)
+
+        gActiveCAD.SetLayer(-1, LayerNum)
+        gActiveCAD.SetColor(-1, LayerColor)
+
+        Select Case udtStyle.LClosure
+            ' The CF is a fold here, and short CF marks run SeamAll past both the waist and the
+            ' hem.
+            Case 0, 4, 5
+                DrawCF(CfWaistPt, CfHem)
+                If udtSetting.SeamAll > 0.0# Then
+                    dpP1.X = CfWaistPt.X
+                    dpP1.Y = CfWaistPt.Y + udtSetting.SeamAll
+                    DrawCF(CfWaistPt, dpP1)
+
+                    dpP1.X = CfHem.X
+                    dpP1.Y = CfHem.Y - udtSetting.SeamAll
+                    DrawCF(CfHem, dpP1)
+                End If
+            Case 9
+                ' Closure 9 ignores GetExtensions and always uses 1.5. The outer edge is at
+                ' absolute X = dFExtension, so the extension equals that width only when the CF
+                ' lies at X 0.
+                dFExtension = 1.5
+                DrawCF(CfWaistPt, CfHem)
+
+                dpP1.X = dFExtension
+                dpP1.Y = CfWaistPt.Y
+                AddLineBP(CfWaistPt, dpP1)
+
+                dpP1.X = dFExtension
+                dpP1.Y = CfHem.Y
+                AddLineBP(CfHem, dpP1)
+
+                dpP0.X = dFExtension
+                dpP0.Y = CfWaistPt.Y
+                dpP1.X = dFExtension
+                dpP1.Y = CfHem.Y
+                AddLineBP(dpP0, dpP1)
+            Case 1
+                DrawCF(CfWaistPt, CfHem)
+
+                dpP1.X = dFExtension
+                dpP1.Y = CfWaistPt.Y
+                AddLineBP(CfWaistPt, dpP1)
+                dpP1.X = dFExtension
+                dpP1.Y = CfHem.Y
+                AddLineBP(CfHem, dpP1)
+
+                dpP0.X = dFExtension
+                dpP0.Y = CfWaistPt.Y
+                dpP1.X = dFExtension
+                dpP1.Y = CfHem.Y
+                AddLineBP(dpP0, dpP1)
+
+                ' The button placement line is drawn in CF style, parallel to the CF.
+                dpP0.X = udtSetting.ButtonWidth / 2.0# + ButtonLoc
+                dpP0.Y = CfHem.Y
+                dpP1.X = udtSetting.ButtonWidth / 2.0# + ButtonLoc
+                dpP1.Y = CfWaistPt.Y
+                DrawCF(dpP0, dpP1)
+
+            Case Else
+                AddLineBP(CfWaistPt, CfHem)
+        End Select
+
+    End Sub
+End Module

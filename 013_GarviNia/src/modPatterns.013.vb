@@ -1,0 +1,195 @@
+' UpdateStyle (modDraw) and CreatePatternFiles (modShowAllPatterns) call DrawSheath for garment type
+' 7; no part held it. Written as 005's modPatterns dispatchers are: the sheath's upper style
+' (udtStyleText.UStyle, the styles GetSheathDrawing draws) picks the drafting module, and the front
+' and back dart options of frmSheaths (udtStyle.FDarts 0 No Darts, 1 Side, 2 French, 3 Waist,
+' 4-7 Shoulder/Armscye/Neckline/Center Front, 8 Shoulder Princess, 9 Armscye Princess, 10 Panel
+' Styleline, 12 Neckline Princess, 13 Princess Panel, 14 Asymmetric, 15 Intersecting, 16 Side/Waist,
+' 17 X Dart, 18 Intersecting Gathered; udtStyle.BDarts 5 Shoulder Princess, 6 Armscye Princess,
+' 7 Neckline Princess, 8 Princess Panel; FDartShape/BDartShape 2 Gathers) pick the variant. The
+' darts SheathFront draws itself (1, 2, 4-7) and styles no case names get SheathFront/SheathBack.
+Partial Module modPatterns
+
+    Friend Sub DrawSheath()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Halter"
+                Select Case udtStyle.FDarts
+                    Case 0 : Call HalterSheathFront()
+                    Case 3 : Call HalterSheathWaistFront()
+                    Case 8, 9 : Call HalterSheathArmscyePrincessFront()
+                    Case Else
+                        If udtStyle.FDartShape = 2 Then Call HalterSheathGathersFront() Else Call HalterSheathFrontDarts()
+                End Select
+                Select Case udtStyle.BDarts
+                    Case 5, 6 : Call HalterSheathShoulderPrincessBack()
+                    Case Else
+                        If udtStyle.BDartShape = 2 Then Call HalterSheathGathersBack() Else Call HalterSheathBack()
+                End Select
+                Call HalterTie()
+            Case "Strapped"
+                Select Case udtStyle.FDarts
+                    Case 0 : Call StrappedSheathFront()
+                    Case 3 : Call StrappedSheathWaistFront()
+                    Case 8, 9 : Call StrappedSheathArmscyePrincessFront()
+                    Case Else
+                        If udtStyle.FDartShape = 2 Then Call StrappedSheathGathersFront() Else Call StrappedSheathFrontDarts()
+                End Select
+                Select Case udtStyle.BDarts
+                    Case 5, 6 : Call StrappedSheathArmscyePrincessBack()
+                    Case Else
+                        If udtStyle.BDartShape = 2 Then Call StrappedSheathGathersBack() Else Call StrappedSheathBack()
+                End Select
+            Case "Sundress"
+                Select Case udtStyle.FDarts
+                    Case 3 : Call SundressSheathWaistFront()
+                    Case 8, 9, 12, 13 : Call SundressSheathPrincessFront()
+                    Case Else
+                        If udtStyle.FDartShape = 2 Then Call SheathSundressGathersFront() Else Call modSheathSundress.SundressSheathFront()
+                End Select
+                Select Case udtStyle.BDarts
+                    Case 5, 6, 7, 8 : Call SundressSheathPrincessBack()
+                    Case Else
+                        If udtStyle.BDartShape = 2 Then Call SheathSundressGathersBack() Else Call modSheathSundress.SundressSheathBack()
+                End Select
+            Case "Strapless"
+                ' StraplessSheathFront drafts its back from the front side seam itself.
+                Call StraplessSheathFront()
+            Case "Dolman"
+                If udtStyle.FDarts = 8 Then Call SheathDolmanShoulderPrincessFront() Else Call SheathDolmanFront()
+                If udtStyle.BDarts = 5 Then Call SheathDolmanShoulderPrincessBack() Else Call SheathDolmanBack()
+            Case "Kimono"
+                If udtStyle.FDarts = 8 Then Call SheathKimonoShoulderPrincessFront() Else Call SheathKimonoFront()
+                If udtStyle.BDarts = 5 Then Call SheathKimonoShoulderPrincessBack() Else Call SheathKimonoBack()
+            Case "Kimono Robe"
+                Call KimonoRobeFront()
+                Call KimonoRobeBack()
+            Case "Peasant"
+                Call SheathPeasantFront()
+                Call SheathPeasantBack()
+            Case "Caftan"
+                Call CaftanFront()
+                Call CaftanBack()
+            Case "Tie Top"
+                Call TieTopSheathFront()
+                Call TieTopSheathBack()
+            Case "Jumper"
+                Call JumperSheathFront()
+                Call JumperSheathBack()
+            Case "Raglan"
+                Select Case udtStyle.FDarts
+                    Case 0
+                        Call SheathRaglanNoDartFront()
+                        Call SheathRaglanNoDartBack()
+                    Case 3
+                        Call SheathRaglanWaistDartFront()
+                        Call SheathRaglanBack()
+                    Case 11
+                        Call SheathRaglanBlousonFront()
+                        Call SheathRaglanBlousonBack()
+                    Case Else
+                        Call SheathRaglanFront()
+                        Call SheathRaglanBack()
+                End Select
+            Case "Off Shoulder"
+                Select Case udtStyle.FDarts
+                    Case 8 : Call SheathOffShoulderPrincessFront()
+                    Case 9 : Call SheathOffShoulderArmscyePrincessFront()
+                    Case Else : Call SheathOffShoulderFront()
+                End Select
+                Select Case udtStyle.BDarts
+                    Case 5 : Call SheathOffShoulderPrincessBack()
+                    Case 6 : Call SheathOffShoulderArmscyePrincessBack()
+                    Case Else : Call SheathOffShoulderBack()
+                End Select
+            Case "One Shoulder"
+                If udtStyle.FDarts = 0 Then Call SheathOneShoulderNoDarts() Else Call SheathOneShoulderFront()
+                Call SheathOneShoulderBack()
+            Case "Criss Cross"
+                If udtStyle.FDarts = 0 Then Call SheathCrissCrossNoDarts() Else Call SheathCrissCrossFront()
+                Call SheathBack()
+            Case "Asian"
+                Call AsianSheathFront()
+                Call SheathBack()
+            Case "Wrap Dress"
+                Select Case udtStyle.FDarts
+                    Case 0 : Call SheathWrapNoDartsFront()
+                    Case 8, 9 : Call SheathWrapArmscyePrincessFront()
+                    Case Else : Call SheathWrapSideDartFront()
+                End Select
+                Call SheathBack()
+            Case "Pleated"
+                Call SheathStitchedPleatsFront()
+                Call SheathBack()
+            Case "Inset Yoke"
+                Call InsetYokeSheathFront()
+                Call SheathBack()
+            Case "Belted"
+                Call SheathBeltedFront()
+                Call SheathBack()
+            Case "Slant Seam"
+                Call SheathSlantedSideseamFront()
+                Call SheathBack()
+            Case "Cowl"
+                Call SheathCowlFront()
+                Call SheathCowlBack()
+            Case "Yoked"
+                Select Case udtStyle.FDarts
+                    Case 0
+                        ' A dartless yoke sits at the shoulder, armscye, chest or neck (YokeStyle 1-4).
+                        Select Case udtStyle.YokeStyle
+                            Case 2
+                                Call SheathNoDartArmscyeYokeFront()
+                                Call SheathNoDartArmscyeYokeBack()
+                            Case 3
+                                Call SheathNoDartChestYokeFront()
+                                Call SheathNoDartChestYokeBack()
+                            Case 4
+                                Call SheathNoDartNeckYokeFront()
+                                Call SheathNoDartNeckYokeBack()
+                            Case Else
+                                Call SheathNoDartShoulderYokeFront()
+                                Call SheathNoDartShoulderYokeBack()
+                        End Select
+                    Case 8
+                        Call SheathShoulderPrincessYokedFront()
+                        Call SheathShoulderPrincessYokedBack()
+                    Case Else
+                        Call SheathGathersYokedFront()
+                        Call SheathYokedBack()
+                End Select
+            Case Else
+                Select Case udtStyle.FDarts
+                    Case 0 : Call SheathNoDartsFront()
+                    Case 3 : Call SheathWaistFront()
+                    Case 8 : Call SheathShoulderPrincessFront()
+                    Case 9 : Call SheathArmscyePrincessFront()
+                    Case 10 : Call SheathPanelStyleFront()
+                    Case 12 : Call SheathNecklinePrincessFront()
+                    Case 13 : Call SheathPrincessPanelFront()
+                    Case 14 : Call BodiceAsymmetricDartsFront()
+                    Case 15 : Call BodiceIntersectingDartsFront()
+                    Case 16 : Call SheathSideWaistFront()
+                    Case 17 : Call SheathXDartFront()
+                    Case 18 : Call BodiceIntersectingGatheredFront()
+                    Case Else
+                        If udtStyle.FDartShape = 2 Then Call SheathGathersFront() Else Call SheathFront()
+                End Select
+                Select Case udtStyle.BDarts
+                    Case 5 : Call SheathShoulderPrincessBack()
+                    Case 6 : Call SheathArmscyePrincessBack()
+                    Case 7 : Call SheathNecklinePrincessBack()
+                    Case 8 : Call SheathPrincessPanelBack()
+                    Case Else
+                        If udtStyle.FDarts = 10 Then
+                            Call SheathPanelStyleBack()
+                        ElseIf udtStyle.BDartShape = 2 Then
+                            Call SheathGathersBack()
+                        Else
+                            Call SheathBack()
+                        End If
+                End Select
+        End Select
+        EndPattern()
+    End Sub
+
+End Module
