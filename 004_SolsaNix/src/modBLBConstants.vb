@@ -45,10 +45,11 @@ Friend Enum HemShape
     SQUARE = 0
     PRINCESS = 1
 End Enum
+' entity kinds as the engine's GetKind returns them (Entity.KIND_LINE, KIND_PARABOLA of AddParabolaBP, KIND_ARC)
 Friend Enum ObjectType
-    Line = 0
-    Eplus_Spline = 1
-    Arc = 2
+    Line = 1
+    Eplus_Spline = 102
+    Arc = 8
 End Enum
 Friend Enum FBodySide
     NOSIDEVENT = 0
@@ -134,13 +135,16 @@ Module modBLBConstants
     Friend Const gcSwimSuit As Integer = 20
     Friend Const ccUCBack As Integer = 21
     Friend Const sMsgCaption As String = "Cameo v8 Women's Bodywear Library"
-    Friend Const FOUNDATIONS As Integer = 22
-    Friend Const ACTIVEWEAR As Integer = 23
-    Friend Const SKIRTS As Integer = 24
-    Friend Const COSTUMES As Integer = 25
-    Friend Const SUMMARY_FLAG As Integer = 26
-    Friend Const DEFAULTS_FLAG As Integer = 27
-    Friend Const DIMENSIONS_FLAG As Integer = 28
+    ' garment types as giGarmentType holds them (006's gt* numbers; pants 6, accessories 9, swimwear 12
+    ' and sloper 1 are 005's constants of the same names)
+    Friend Const FOUNDATIONS As Integer = 10
+    Friend Const ACTIVEWEAR As Integer = 11
+    Friend Const SKIRTS As Integer = 8
+    Friend Const COSTUMES As Integer = 14
+    ' DisplaySummaries' document: the tab index of Style Summary, Defaults, Dimensions (UpdateStyle passes 1 and 3)
+    Friend Const SUMMARY_FLAG As Integer = 1
+    Friend Const DEFAULTS_FLAG As Integer = 2
+    Friend Const DIMENSIONS_FLAG As Integer = 3
     Friend Const gciJEWEL As Integer = 29
     Friend Const gciClassic As Integer = 30
     Friend Const gciDesigner As Integer = 31

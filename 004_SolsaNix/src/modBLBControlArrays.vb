@@ -232,6 +232,35 @@ Partial Module modVELSANIAControlArrays
 		BraCupShapeBtns(3) = frmDefaults.optBraShape3
 		BraCupShapeBtns(4) = frmDefaults.optBraShape4
 
+		' The darts, facings, flare and waistband controls 005's defaults routines (LoadFitGarmentDefaultComboBoxes,
+		' the design-default combos and globals), which this screen uses, read.
+		DBTorsoDartBtns(0) = frmDefaults.optBTorsoDarts0
+		DBTorsoDartBtns(1) = frmDefaults.optBTorsoDarts1
+		DBWaistDartBtns(1) = frmDefaults.optBWaistDarts1
+		DBWaistDartBtns(2) = frmDefaults.optBWaistDarts2
+		DBWaistDartBtns(3) = frmDefaults.optBWaistDarts3
+		DCrotchCutBtns(1) = frmDefaults.optPantCut1
+		DCrotchCutBtns(2) = frmDefaults.optPantCut2
+		DCrotchCutBtns(3) = frmDefaults.optPantCut3
+		DCrotchCutBtns(4) = frmDefaults.optPantCut4
+		DFTorsoDartBtns(0) = frmDefaults.optFTorsoDarts0
+		DFTorsoDartBtns(1) = frmDefaults.optFTorsoDarts1
+		DFWaistDartBtns(0) = frmDefaults.optFWaistDarts0
+		DFWaistDartBtns(1) = frmDefaults.optFWaistDarts1
+		DFWaistDartBtns(2) = frmDefaults.optFWaistDarts2
+		DFWaistDartBtns(3) = frmDefaults.optFWaistDarts3
+		cmbBDartPosition = frmDefaults.cmbBDartPosition
+		cmbBLDartLength = frmDefaults.cmbBLDartLength
+		cmbBTorsoDartPosition = frmDefaults.cmbBTorsoDartPos
+		cmbBUDartLength = frmDefaults.cmbBUDartLength
+		cmbFDartPosition = frmDefaults.cmbFDartPosition
+		cmbFLDartLength = frmDefaults.cmbFLDartLength
+		cmbFTorsoDartPosition = frmDefaults.cmbFTorsoDartPos
+		cmbFUDartLength = frmDefaults.cmbFUDartLength
+		cmbFacings = frmDefaults.cmbFacings
+		cmbFlare = frmDefaults.cmbFlare
+		cmbWaistband = frmDefaults.cmbWaistband
+
 	End Sub
 
 	'*****************************************************************************************************************

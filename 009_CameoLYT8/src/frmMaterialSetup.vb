@@ -21,7 +21,7 @@ Public Class frmMaterialSetup
     Public Sub New()
         cboMaterial = New ComboBoxEdit : txtWidth = New TextEdit : txtTopSelvage = New TextEdit
         txtBottomSelvage = New TextEdit : cboSpreadType = New ComboBoxEdit : txtStripePlaid = New TextEdit
-        cboSpreadType.Properties.Items.AddRange(New Object() {"Single", "Face to Face", "Tubular"})
+        cboSpreadType.Properties.Items.AddRange(New Object() {"Flat", "Folded", "Tube", "Faced", "Center Selvage"})
         Dim rows() As Control = {cboMaterial, txtWidth, txtTopSelvage, txtBottomSelvage, cboSpreadType, txtStripePlaid}
         Dim labels() As String = {"Material", "Width", "Top Selvage", "Bottom Selvage", "Spread Type", "Stripe/Plaid"}
         For i As Integer = 0 To rows.Length - 1
@@ -34,6 +34,7 @@ Public Class frmMaterialSetup
         btnNext = New SimpleButton With {.Text = "Next", .Location = New Point(260, 240)}
         Controls.AddRange(New Control() {btnBack, btnNext})
         Text = "Material Setup"
+        ClientSize = New Size(380, 290)
         Name = "frmMaterialSetup"
     End Sub
 
@@ -53,7 +54,7 @@ Public Class frmMaterialSetup
             txtWidth.Text = CStr(udtLayout.FWidth)
             txtTopSelvage.Text = CStr(udtLayout.TopSelvage)
             txtBottomSelvage.Text = CStr(udtLayout.BottomSelvage)
-            cboSpreadType.Text = If(udtLayout.SpreadType = "", "Single", udtLayout.SpreadType)
+            cboSpreadType.Text = If(udtLayout.SpreadType = "", "Flat", udtLayout.SpreadType)
             txtStripePlaid.Text = udtLayout.StripePlaid
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
@@ -91,6 +92,7 @@ Public Class frmMaterialSetup
         End If
         udtLayout.MaterialName = cboMaterial.Text
         udtLayout.FWidth = Val(txtWidth.Text)
+        udtLayout.DisplayWidth = Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
         udtLayout.TopSelvage = Val(txtTopSelvage.Text)
         udtLayout.BottomSelvage = Val(txtBottomSelvage.Text)
         udtLayout.SpreadType = cboSpreadType.Text

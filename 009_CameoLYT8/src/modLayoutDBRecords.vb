@@ -23,6 +23,7 @@ Module modLayoutDBRecords
                 udtLayout.LayoutActive = Not DBNull.Value.Equals(dr("LayoutActive")) AndAlso CBool(dr("LayoutActive"))
                 udtLayout.BodyType = CInt(NzNum(dr("BodyType")))
                 udtLayout.FWidth = NzNum(dr("FWidth"))
+                udtLayout.DisplayWidth = Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
                 udtLayout.FLength = NzNum(dr("FLength"))
                 udtLayout.TopSelvage = NzNum(dr("TopSelvage"))
                 udtLayout.BottomSelvage = NzNum(dr("BottomSelvage"))

@@ -3,9 +3,11 @@
 ' array, units 0 = inches and 1 = centimetres as udtGlobal.iUnits; enum members
 ' indexing option-button arrays take the slot of the button whose caption names them (enumvalues.py),
 ' other members are numbered in order of first use from the first slot of the arrays they index).
-' The length constants (SLEEVE_LEN_*, PANT_LEN_*, PANT_HEM_*) and LenOpt take their button's slot too,
+' The length constants (SLEEVE_LEN_*, PANT_LEN_*, PANT_HEM_*), FRONT_*_DARTS and LenOpt take their button's slot too,
 ' DRESS_LEN_* the codes of GetSheathLengthOptionText, LIB_* the numbers of GetGarmentTypeFromName;
 ' SLEEVE_SEAM_CORD (no men's Cord seam) the Curved underarm seam, the one shaped to a full sleeve.
+' PANT_LEG_CLASSIC_JEANS and PANT_LEG_HIPHUGGERS (no men's buttons of those names; always tested together) the
+' Flared and Boot Cut legs, the leg cuts modsetGarmentLengths keeps from the short lengths.
 
 Friend Enum DialogBoxType
     YesNo = 0
@@ -788,7 +790,9 @@ Module modCYVERAConstants
     Friend Const modMarkerLayout As Integer = 42
     Friend Const modLinebyLine As Integer = 43
     Friend Const modClassDesign As Integer = 44
-    Friend Const notUsed As Integer = 45
+    ' notUsed fills the engine arguments a call leaves open (SetLayer's handle, SetSelectionFilter's kind,
+    ' colour, line type and width): -1, as 002 passes them.
+    Friend Const notUsed As Integer = -1
     Friend Const gNoTool As Integer = 46
     Friend Const sp3 As Integer = 47
     Friend Const Vps3 As Integer = 48
@@ -806,8 +810,8 @@ Module modCYVERAConstants
     Friend Const PANT_LEN_KNEE As Integer = 3
     Friend Const LIB_PANTS As Integer = 6
     Friend Const LIB_SHORTS As Integer = 62
-    Friend Const PANT_LEG_CLASSIC_JEANS As Integer = 63
-    Friend Const PANT_LEG_HIPHUGGERS As Integer = 64
+    Friend Const PANT_LEG_CLASSIC_JEANS As Integer = 3
+    Friend Const PANT_LEG_HIPHUGGERS As Integer = 5
     Friend Const PANT_HEM_BAND As Integer = 2
     Friend Const PANT_HEMLINE_NONE As Integer = 0
     Friend Const PANT_LEN_CAPRI As Integer = 4
@@ -825,9 +829,9 @@ Module modCYVERAConstants
     Friend Const DRESS_LEN_FLOOR As Integer = 6
     Friend Const LIB_DRESS As Integer = 3
     Friend Const LIB_SKIRT As Integer = 8
-    Friend Const FRONT_1_DARTS As Integer = 82
-    Friend Const FRONT_2_DARTS As Integer = 83
-    Friend Const FRONT_NO_DARTS As Integer = 84
+    Friend Const FRONT_1_DARTS As Integer = 1
+    Friend Const FRONT_2_DARTS As Integer = 2
+    Friend Const FRONT_NO_DARTS As Integer = 0
     Friend Const CENTIMETERS As Integer = 1
     Friend Const INCHES As Integer = 0
     Friend Const TOP_FLAG As Integer = 85

@@ -1,4 +1,5 @@
-' Slack pieces 010's DrawPants calls that 005's modSlackStyles (linked) lacks, taken from 013's modSlackStyles.
+' Slack pieces 010's DrawPants calls that 005's modSlackStyles (linked) lacks, taken from 013's and 004's modSlackStyles
+' with their calls fitted to the argument lists of the 005/010 pant routines (so not verbatim copies).
 Partial Module modSlackStyles
     Private FExtension As Double
     Private BExtension As Double

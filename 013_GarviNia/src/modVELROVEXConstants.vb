@@ -472,15 +472,19 @@ Friend Enum eComponent
     Torso = 1
     Lower = 2
 End Enum
+' Compared with giGarmentType (CreateCollectionsPatternFiles, the drawing-symbol loads): the garment
+' types GetCollectionDescription and frmCollections.GetStyleName give each collection (historic
+' PMB01-04 = 14, PMB05 = 16, PMB06 = 18, PMB07 = 19, PMB08 = 20), the sloper sketches 1, accessories 9;
+' the PMB04 family, which is not the "PMB04" collection, takes a type 013 does not use.
 Friend Enum eFamilyType
-    PMB06 = 0
-    PMB07 = 1
-    PMB08 = 2
-    Collections = 3
-    SketchStyle = 4
-    PMB05 = 5
-    PMB04 = 6
-    Accessory = 7
+    PMB06 = 18
+    PMB07 = 19
+    PMB08 = 20
+    Collections = 14
+    SketchStyle = 1
+    PMB05 = 16
+    PMB04 = 17
+    Accessory = 9
 End Enum
 Friend Enum eSleeve
     None = 0
@@ -629,13 +633,15 @@ End Enum
 Friend Enum eLPocket
     eNoPocket = 0
 End Enum
+' Compared with giGarmentType (modResetCollections) for designers 013 has no screen for: kept clear of
+' 013's own garment types (1-9, 14, 16, 18-20), which would otherwise take their branches.
 Friend Enum eGarment
-    eDolmanSleeve = 0
-    eKaftan = 1
-    eSleeve = 2
-    ePants = 3
-    eRaglanSleeve = 4
-    eKimonoSleeve = 5
+    eDolmanSleeve = 100
+    eKaftan = 101
+    eSleeve = 102
+    ePants = 103
+    eRaglanSleeve = 104
+    eKimonoSleeve = 105
 End Enum
 Friend Enum eLWaist
     eWaistband = 0

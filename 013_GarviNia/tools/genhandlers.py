@@ -1,27 +1,25 @@
 #!/usr/bin/env python3
-"""Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
+"""(005's, for 013's five designer-only garment forms.) Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
 toolbar, style list and sort handlers as frmAccessories and frmSwimwear have them, plus one handler
 per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
 SetStyleOptions("<Field>")) and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored
 units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
-st = open(os.path.join(src, 'modStructures.vb'), encoding='utf-8-sig').read()
+# 013 takes modStructures and modClassicNavigation (SetStyleOptions) from 005
+src005 = os.path.join(src, '..', '..', '005_BriroRia', 'src')
+st = open(os.path.join(src005, 'modStructures.vb'), encoding='utf-8-sig').read()
 def fields(struct):
     m = re.search(r'Structure %s\b(.*?)End Structure' % struct, st, re.S)
     return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
-nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
-FORMS = {  # form: (title, garment type, combo loader)
-    'frmSlopers': ('Fitting Garments - Classic', 1, 'LoadSloperComboBoxes'),
+nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src005, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
+FORMS = {  # form: (title, garment type, combo loader): 013's designer-only garment forms
     'frmBlouses': ('Tops - Classic', 2, 'LoadBlouseComboBoxes'),
     'frmDresses': ('Dresses - Classic', 3, 'LoadDressComboBoxes'),
     'frmJackets': ('Jackets - Classic', 4, 'LoadJacketComboBoxes'),
     'frmJumpsuits': ('Jumpsuits - Classic', 5, 'LoadJumpsuitComboBoxes'),
-    'frmPants': ('Pants - Classic', 6, 'LoadPantsComboBoxes'),
-    'frmSkirts': ('Skirts - Classic', 8, 'LoadSkirtComboBoxes'),
-    'frmInfants': ('Infants - Classic', 13, 'LoadInfantComboBoxes'),
-    'frmToddlers': ('Toddlers - Classic', 14, 'LoadToddlerComboBoxes'),
+    'frmSheaths': ('Sheaths - Classic', 7, 'LoadSheathComboBoxes'),
 }
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader) in FORMS.items():

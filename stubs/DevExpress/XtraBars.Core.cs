@@ -645,9 +645,33 @@ namespace DevExpress.XtraBars
                     b.Strip.Margin = new Padding(0, 0, 2, 0);
                     rowPanel.Controls.Add(b.Strip);
                 }
+                if (!vertical) rowPanel.Layout += (s, e) => FitRow((FlowLayoutPanel)s);
                 Controls.Add(rowPanel);
             }
             ResumeLayout(true);
+        }
+
+        bool fitting;
+        /// <summary>A bar that runs past the right end of its row keeps the items that fit and shows the rest
+        /// behind its overflow button, as DevExpress does; it grows back when the row widens.</summary>
+        void FitRow(FlowLayoutPanel row)
+        {
+            int w = row.ClientSize.Width;
+            if (fitting || w <= 0) return;
+            fitting = true;
+            try
+            {
+                int x = 0;
+                foreach (var ts in row.Controls.OfType<ToolStrip>().Where(t => t.Visible))
+                {
+                    var pref = ts.GetPreferredSize(Size.Empty);
+                    int room = w - x - ts.Margin.Horizontal;
+                    if (pref.Width > room) { ts.AutoSize = false; ts.CanOverflow = true; ts.Size = new Size(Math.Max(24, room), pref.Height); }
+                    else if (!ts.AutoSize) ts.AutoSize = true;
+                    x += ts.Width + ts.Margin.Horizontal;
+                }
+            }
+            finally { fitting = false; }
         }
     }
 

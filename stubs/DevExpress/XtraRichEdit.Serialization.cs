@@ -140,11 +140,13 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         sealed class DocxCtx { public MainDocumentPart Main; public OpenXmlPart Part; public int PicId; public DocModel M; public Func<SectionM, XElement> SectPr; public Body Body; }
 
-        static XElement SectPr(SectionM sec, string footerId, string headerId)
+        static XElement SectPr(SectionM sec, string footerId, string headerId, string firstFooterId = null, string firstHeaderId = null)
         {
             var sectPr = new XElement(w + "sectPr");
             if (headerId != null) sectPr.Add(new XElement(w + "headerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", headerId)));
+            if (firstHeaderId != null) sectPr.Add(new XElement(w + "headerReference", new XAttribute(w + "type", "first"), new XAttribute(r + "id", firstHeaderId)));
             if (footerId != null) sectPr.Add(new XElement(w + "footerReference", new XAttribute(w + "type", "default"), new XAttribute(r + "id", footerId)));
+            if (firstFooterId != null) sectPr.Add(new XElement(w + "footerReference", new XAttribute(w + "type", "first"), new XAttribute(r + "id", firstFooterId)));
             var pgSz = new XElement(w + "pgSz", new XAttribute(w + "w", Tw(sec.Width)), new XAttribute(w + "h", Tw(sec.Height)));
             if (sec.Landscape) pgSz.Add(new XAttribute(w + "orient", "landscape"));
             sectPr.Add(pgSz);
@@ -169,29 +171,22 @@ namespace DevExpress.XtraRichEdit.API.Native
                 WriteXml(stylesPart, StylesXml(m));
                 if (m.Lists.Count > 0) { var np = main.AddNewPart<NumberingDefinitionsPart>(); WriteXml(np, NumberingXml(m)); }
                 var body = new XElement(w + "body");
-                var sec = m.Sections[0];
-                string headerId = null, footerId = null;
-                if (sec.Header != null && sec.Header.Paras.Any(p => p.Chars.Count > 0))
+                // one header/footer part for each text a section shows (linked sections share theirs)
+                var partIds = new Dictionary<Body, string>(); int picBase = 0;
+                Func<Body, bool, string> part = (b, header) =>
                 {
-                    var hp = main.AddNewPart<HeaderPart>();
-                    var hctx = new DocxCtx { Main = main, Part = hp, M = m, PicId = 1000 };
-                    var hdr = new XElement(w + "hdr", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
-                    WriteBody(hctx, sec.Header, hdr);
-                    WriteXml(hp, new XDocument(hdr));
-                    headerId = main.GetIdOfPart(hp);
-                }
-                if (sec.Footer != null && sec.Footer.Paras.Any(p => p.Chars.Count > 0))
-                {
-                    var fp = main.AddNewPart<FooterPart>();
-                    var fctx = new DocxCtx { Main = main, Part = fp, M = m, PicId = 2000 };
-                    var ftr = new XElement(w + "ftr", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
-                    WriteBody(fctx, sec.Footer, ftr);
-                    WriteXml(fp, new XDocument(ftr));
-                    footerId = main.GetIdOfPart(fp);
-                }
+                    if (b == null || !b.Paras.Any(p => p.Chars.Count > 0)) return null;
+                    if (partIds.TryGetValue(b, out var known)) return known;
+                    OpenXmlPart op = header ? (OpenXmlPart)main.AddNewPart<HeaderPart>() : main.AddNewPart<FooterPart>();
+                    var pctx = new DocxCtx { Main = main, Part = op, M = m, PicId = picBase += 1000 };
+                    var px = new XElement(w + (header ? "hdr" : "ftr"), new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));
+                    WriteBody(pctx, b, px);
+                    WriteXml(op, new XDocument(px));
+                    return partIds[b] = main.GetIdOfPart(op);
+                };
                 var liveChars = new HashSet<Ch>(m.Main.Paras.SelectMany(p => p.Chars));
                 m.Settings.Bookmarks.RemoveAll(bm => !(bm.Start != null ? liveChars.Contains(bm.Start) : m.Main.Paras.Contains(bm.StartPara)) || !(bm.End != null ? liveChars.Contains(bm.End) : m.Main.Paras.Contains(bm.EndPara)));
-                ctx.SectPr = s0 => SectPr(s0, s0 == sec || s0.Footer == sec.Footer ? footerId : null, s0 == sec || s0.Header == sec.Header ? headerId : null);
+                ctx.SectPr = s0 => SectPr(s0, part(s0.Footer, false), part(s0.Header, true), s0.DifferentFirstPage ? part(s0.FirstFooter, false) : null, s0.DifferentFirstPage ? part(s0.FirstHeader, true) : null);
                 WriteBody(ctx, m.Main, body);
                 body.Add(ctx.SectPr(m.Sections.Last()));
                 var root = new XElement(w + "document", new XAttribute(XNamespace.Xmlns + "w", W), new XAttribute(XNamespace.Xmlns + "r", R), new XAttribute(XNamespace.Xmlns + "wp", wp.NamespaceName), new XAttribute(XNamespace.Xmlns + "a", a.NamespaceName), new XAttribute(XNamespace.Xmlns + "pic", pic.NamespaceName));

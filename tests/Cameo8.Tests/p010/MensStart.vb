@@ -1,3 +1,5 @@
+Imports Xunit
+
 Namespace Global.BribeDor.Tests
 
     ''' <summary>
@@ -41,17 +43,31 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>
-        ''' Opens a garment screen as the welcome screen's buttons do (gsFormFlag, ShowForm), after
-        ''' closing the garment screen an earlier test left open, so the screen loads afresh.
+        ''' Opens a garment screen as the user does: Home on the current screen's toolbar (back to the
+        ''' welcome screen), then the welcome screen's garment button (Tops opens the Men's shirts).
         ''' </summary>
         Friend Sub OpenGarmentForm(ByVal sForm As String)
             Start()
-            For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
-                If f.Name <> "frmWelcome" Then f.Close()
-            Next
+            If gsFormFlag <> "frmWelcome" Then GarmentToolbars("tbHome")
             Application.DoEvents()
-            gsFormFlag = sForm
-            ShowForm()
+            Dim w = My.MyProject.Forms.frmWelcome
+            Dim btn As Control = w.btnBlouses
+            Select Case sForm
+                Case "frmSlopers" : btn = w.btnFitGarments
+                Case "frmJackets" : btn = w.btnJackets
+                Case "frmJumpsuits" : btn = w.btnJumpsuits
+                Case "frmPants" : btn = w.btnPants
+                Case "frmAccessories" : btn = w.btnAccessories
+            End Select
+            ClickOption(btn)
+            Application.DoEvents()
+            Assert.Equal(sForm, gsFormFlag)
+        End Sub
+
+        ''' <summary>Clicks an option button as the user does (its Click handler runs).</summary>
+        Friend Sub ClickOption(ByVal btn As Control)
+            btn.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                                    New Type() {GetType(EventArgs)}, Nothing).Invoke(btn, New Object() {EventArgs.Empty})
             Application.DoEvents()
         End Sub
 

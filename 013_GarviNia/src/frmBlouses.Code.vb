@@ -1,0 +1,619 @@
+Partial Public Class frmBlouses
+    Private bIsLoading As Boolean = True
+
+    Private Sub frmBlouses_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            If gbHideForm = False Then
+                bIsLoading = True
+                Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
+                udtGlobal.InterfaceStyle = 0
+                gsFormFlag = Me.Name
+                gsHelpFlag = Me.Name
+                Me.Text = "Tops - Classic"
+                gActiveCAD = CAD1
+                gsDrawFrontCAD = CAD2
+                gsDrawBackCAD = CAD3
+                giGarmentType = 2
+                udtStyle.sGarmentType = GetGarmentTypeName(giGarmentType)
+                giComponentFlag = 1
+                LoadMainStylesListBox(udtStyle.sGarmentType)
+                If gbLoadStyle = False Then
+                    udtDefault.GarmentType = 2
+                    ResetStructures()
+                    LoadFitDefaultsRecord(udtDefault.GarmentType)
+                    LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                    If lstMainStyles.ItemCount > 0 Then
+                        udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                        GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+                    End If
+                End If
+                LoadBlouseComboBoxes()
+                LoadDrawingSymbolFiles()
+                SetStyleOptions("Style")
+            End If
+            If udtGlobal.ShowSloper = False Then
+                tbSloper.Caption = "Show Overlay"
+                tbSloper.Glyph = My.Resources.ShowSloper
+            Else
+                tbSloper.Caption = "Hide Overlay"
+                tbSloper.Glyph = My.Resources.HideSloper
+            End If
+        Catch ex As Exception
+            Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(st, ex)
+        Finally
+            Me.Cursor = Cursors.Default
+            frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
+            gbLoadStyle = False
+            gbHideForm = False
+            bIsLoading = False
+        End Try
+    End Sub
+
+    Private Sub frmBlouses_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        CAD1.DelayZoomAllTool(50)
+        CAD2.DelayZoomAllTool(50)
+        CAD3.DelayZoomAllTool(50)
+    End Sub
+
+    Private Sub CAD1_SelectObjectEvent() Handles CAD1.SelectObjectEvent
+        If gbSaveClickedFlag Then GetSelectedLengths()
+    End Sub
+
+    Private Sub tabPatterns_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabPatterns.SelectedPageChanged
+        Try
+            If e.Page.TabIndex > 0 Then DisplaySummaries(e.Page.TabIndex)
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
+        End Try
+    End Sub
+
+    Private Sub ToolbarButtons(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles tbHome.ItemClick, tbCharts.ItemClick, tbDefaults.ItemClick, tbGuideSheet.ItemClick, tbSloper.ItemClick, tbZoomAll.ItemClick, tbZoomWin.ItemClick, tbFullScreen.ItemClick, tbDecimal.ItemClick, tbEase.ItemClick, tbSave.ItemClick, tbPrint.ItemClick, tbHelp.ItemClick
+        GarmentToolbars(CStr(e.Item.Tag))
+    End Sub
+
+    Private Sub lstMainStyles_Click(sender As Object, e As EventArgs) Handles lstMainStyles.Click
+        If bIsLoading Then Return
+        Application.DoEvents()
+        gActiveCAD.Visible = False
+        udtStyleText.UStyle = lstMainStyles.Text
+        GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+        SetStyleOptions("Style")
+        frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+        gActiveCAD.Visible = True
+    End Sub
+
+    Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
+        If bIsLoading Then Return
+        gbSortAlphabet = chkSort.Checked
+        LoadMainStylesListBox(udtStyle.sGarmentType)
+    End Sub
+
+    Private Sub optBClosure_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure4.Click
+        If bIsLoading Then Return
+        udtStyle.BClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.BClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BClosure")
+    End Sub
+
+    Private Sub optBDarts_Click(sender As Object, e As EventArgs) Handles optBDarts0.Click, optBDarts1.Click, optBDarts2.Click, optBDarts3.Click, optBDarts4.Click, optBDarts5.Click, optBDarts6.Click, optBDarts7.Click, optBDarts8.Click, optBDarts9.Click
+        If bIsLoading Then Return
+        udtStyle.BDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.BDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BDarts")
+    End Sub
+
+    Private Sub optFDarts_Click(sender As Object, e As EventArgs) Handles optFDarts0.Click, optFDarts1.Click, optFDarts2.Click, optFDarts3.Click, optFDarts4.Click, optFDarts5.Click, optFDarts6.Click, optFDarts7.Click, optFDarts8.Click, optFDarts9.Click, optFDarts10.Click, optFDarts11.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click, optFDarts15.Click, optFDarts16.Click, optFDarts17.Click, optFDarts18.Click
+        If bIsLoading Then Return
+        udtStyle.FDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.FDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("FDarts")
+    End Sub
+
+    Private Sub optHemShape_Click(sender As Object, e As EventArgs) Handles optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click, optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optHemShape10.Click
+        If bIsLoading Then Return
+        udtStyle.HemShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.HemShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("HemShape")
+    End Sub
+
+    Private Sub optLPocket_Click(sender As Object, e As EventArgs) Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optLPocket11.Click
+        If bIsLoading Then Return
+        udtStyle.LPocket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LPocket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LPocket")
+    End Sub
+
+    Private Sub optMidriffStyle_Click(sender As Object, e As EventArgs) Handles optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click
+        If bIsLoading Then Return
+        udtStyle.MidriffStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.MidriffStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("MidriffStyle")
+    End Sub
+
+    Private Sub optSleeveHemShape_Click(sender As Object, e As EventArgs) Handles optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click
+        If bIsLoading Then Return
+        udtStyle.SleeveHemShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleeveHemShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("SleeveHemShape")
+    End Sub
+
+    Private Sub optWaistFit_Click(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+        If bIsLoading Then Return
+        udtStyle.WaistFit = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.WaistFit = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("WaistFit")
+    End Sub
+
+    Private Sub cmbBDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBDartPosition.Text) Then Return
+        udtSetting.BDartPosition = CDbl(cmbBDartPosition.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBNeckDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBNeckDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBNeckDepth.Text) Then Return
+        udtSetting.BNeckDepth = CDbl(cmbBNeckDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBYokeDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBYokeDepth.Text) Then Return
+        udtSetting.BYokeDepth = CDbl(cmbBYokeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBeltWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBeltWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBeltWidth.Text) Then Return
+        udtSetting.BeltWidth = CDbl(cmbBeltWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbBustCupAdj_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBustCupAdj.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbBustCupAdj.Text) Then Return
+        udtSetting.BustCupAdj = CDbl(cmbBustCupAdj.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCbExtension_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbExtension.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCbExtension.Text) Then Return
+        udtSetting.CbExtension = CDbl(cmbCbExtension.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbWaistDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCbWaistDepth.Text) Then Return
+        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCfExtension_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfExtension.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCfExtension.Text) Then Return
+        udtSetting.CfExtension = CDbl(cmbCfExtension.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfWaistDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCfWaistDepth.Text) Then Return
+        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbChestEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChestEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbChestEase.Text) Then Return
+        udtSetting.ChestEase = CDbl(cmbChestEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCollarBandHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCollarBandHeight.Text) Then Return
+        udtSetting.CollarBandHeight = CDbl(cmbCollarBandHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCollarBandWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCollarBandWidth.Text) Then Return
+        udtSetting.CollarBandWidth = CDbl(cmbCollarBandWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbCollarSpread_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarSpread.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCollarSpread.Text) Then Return
+        udtSetting.CollarSpread = CDbl(cmbCollarSpread.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbDartOverride_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDartOverride.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbDartOverride.Text) Then Return
+        udtSetting.DartOverride = CDbl(cmbDartOverride.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbDartPtHorz_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDartPtHorz.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbDartPtHorz.Text) Then Return
+        udtSetting.DartPtHorz = CDbl(cmbDartPtHorz.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbDartPtVert_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDartPtVert.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbDartPtVert.Text) Then Return
+        udtSetting.DartPtVert = CDbl(cmbDartPtVert.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbFDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFDartPosition.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbFDartPosition.Text) Then Return
+        udtSetting.FDartPosition = CDbl(cmbFDartPosition.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbFNeckDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFNeckDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbFNeckDepth.Text) Then Return
+        udtSetting.FNeckDepth = CDbl(cmbFNeckDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbFYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFYokeDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbFYokeDepth.Text) Then Return
+        udtSetting.FYokeDepth = CDbl(cmbFYokeDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbGodetHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbGodetHeight.Text) Then Return
+        udtSetting.GodetHeight = CDbl(cmbGodetHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbGodetWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbGodetWidth.Text) Then Return
+        udtSetting.GodetWidth = CDbl(cmbGodetWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbHipDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbHipDepth.Text) Then Return
+        udtSetting.HipDepth = CDbl(cmbHipDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbHipEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbHipEase.Text) Then Return
+        udtSetting.HipEase = CDbl(cmbHipEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbLPocketHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLPocketHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbLPocketHeight.Text) Then Return
+        udtSetting.LPocketHeight = CDbl(cmbLPocketHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbLapelAngle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLapelAngle.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbLapelAngle.Text) Then Return
+        udtSetting.LapelAngle = CDbl(cmbLapelAngle.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbLapelWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLapelWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbLapelWidth.Text) Then Return
+        udtSetting.LapelWidth = CDbl(cmbLapelWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNeckPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNeckPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNeckPoint.Text) Then Return
+        udtSetting.NeckPoint = CDbl(cmbNeckPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNeckSplit_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNeckSplit.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNeckSplit.Text) Then Return
+        udtSetting.NeckSplit = CDbl(cmbNeckSplit.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNeckWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNeckWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNeckWidth.Text) Then Return
+        udtSetting.NeckWidth = CDbl(cmbNeckWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNotchAngle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNotchAngle.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNotchAngle.Text) Then Return
+        udtSetting.NotchAngle = CDbl(cmbNotchAngle.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNotchDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNotchDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNotchDepth.Text) Then Return
+        udtSetting.NotchDepth = CDbl(cmbNotchDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNotchPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNotchPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNotchPoint.Text) Then Return
+        udtSetting.NotchPoint = CDbl(cmbNotchPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbNotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbNotchWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbNotchWidth.Text) Then Return
+        udtSetting.NotchWidth = CDbl(cmbNotchWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPeakDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPeakDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPeakDepth.Text) Then Return
+        udtSetting.PeakDepth = CDbl(cmbPeakDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktDepth.Text) Then Return
+        udtSetting.PktDepth = CDbl(cmbPktDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight1.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight1.Text) Then Return
+        udtSetting.PktHeight1 = CDbl(cmbPktHeight1.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight2.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight2.Text) Then Return
+        udtSetting.PktHeight2 = CDbl(cmbPktHeight2.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight3.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight3.Text) Then Return
+        udtSetting.PktHeight3 = CDbl(cmbPktHeight3.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight4.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight4.Text) Then Return
+        udtSetting.PktHeight4 = CDbl(cmbPktHeight4.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight5.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight5.Text) Then Return
+        udtSetting.PktHeight5 = CDbl(cmbPktHeight5.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight6.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight6.Text) Then Return
+        udtSetting.PktHeight6 = CDbl(cmbPktHeight6.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight7.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight7.Text) Then Return
+        udtSetting.PktHeight7 = CDbl(cmbPktHeight7.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktHeight8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight8.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktHeight8.Text) Then Return
+        udtSetting.PktHeight8 = CDbl(cmbPktHeight8.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktOpen.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktOpen.Text) Then Return
+        udtSetting.PktOpen = CDbl(cmbPktOpen.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth1.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth1.Text) Then Return
+        udtSetting.PktWidth1 = CDbl(cmbPktWidth1.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth2.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth2.Text) Then Return
+        udtSetting.PktWidth2 = CDbl(cmbPktWidth2.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth3.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth3.Text) Then Return
+        udtSetting.PktWidth3 = CDbl(cmbPktWidth3.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth4.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth4.Text) Then Return
+        udtSetting.PktWidth4 = CDbl(cmbPktWidth4.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth5.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth5.Text) Then Return
+        udtSetting.PktWidth5 = CDbl(cmbPktWidth5.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth6.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth6.Text) Then Return
+        udtSetting.PktWidth6 = CDbl(cmbPktWidth6.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth7.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth7.Text) Then Return
+        udtSetting.PktWidth7 = CDbl(cmbPktWidth7.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPktWidth8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth8.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPktWidth8.Text) Then Return
+        udtSetting.PktWidth8 = CDbl(cmbPktWidth8.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPleatWidth.Text) Then Return
+        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbRaiseWaist_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRaiseWaist.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbRaiseWaist.Text) Then Return
+        udtSetting.RaiseWaist = CDbl(cmbRaiseWaist.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbRuffleGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleGathers.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbRuffleGathers.Text) Then Return
+        udtSetting.RuffleGathers = CDbl(cmbRuffleGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbRuffleWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbRuffleWidth.Text) Then Return
+        udtSetting.RuffleWidth = CDbl(cmbRuffleWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbShoulderDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbShoulderDartPos.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbShoulderDartPos.Text) Then Return
+        udtSetting.ShoulderDartPos = CDbl(cmbShoulderDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbShoulderHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbShoulderHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbShoulderHeight.Text) Then Return
+        udtSetting.ShoulderHeight = CDbl(cmbShoulderHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbShoulderLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbShoulderLength.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbShoulderLength.Text) Then Return
+        udtSetting.ShoulderLength = CDbl(cmbShoulderLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbShoulderPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbShoulderPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbShoulderPoint.Text) Then Return
+        udtSetting.ShoulderPoint = CDbl(cmbShoulderPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideArmPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSideArmPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideArmPoint.Text) Then Return
+        udtSetting.SideArmPoint = CDbl(cmbSideArmPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideDartPos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSideDartPos.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideDartPos.Text) Then Return
+        udtSetting.SideDartPos = CDbl(cmbSideDartPos.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideHipPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSideHipPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideHipPoint.Text) Then Return
+        udtSetting.SideHipPoint = CDbl(cmbSideHipPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideWaistPoint_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSideWaistPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideWaistPoint.Text) Then Return
+        udtSetting.SideWaistPoint = CDbl(cmbSideWaistPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveCapHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveCapHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveCapHeight.Text) Then Return
+        udtSetting.SleeveCapHeight = CDbl(cmbSleeveCapHeight.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveCuffLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveCuffLength.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveCuffLength.Text) Then Return
+        udtSetting.SleeveCuffLength = CDbl(cmbSleeveCuffLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveCuffWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveCuffWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveCuffWidth.Text) Then Return
+        udtSetting.SleeveCuffWidth = CDbl(cmbSleeveCuffWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveElbowCir_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveElbowCir.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveElbowCir.Text) Then Return
+        udtSetting.SleeveElbowCir = CDbl(cmbSleeveElbowCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveElbowDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveElbowDepth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveElbowDepth.Text) Then Return
+        udtSetting.SleeveElbowDepth = CDbl(cmbSleeveElbowDepth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveGathers.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveGathers.Text) Then Return
+        udtSetting.SleeveGathers = CDbl(cmbSleeveGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveHemCir_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveHemCir.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveHemCir.Text) Then Return
+        udtSetting.SleeveHemCir = CDbl(cmbSleeveHemCir.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveHemWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveHemWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveHemWidth.Text) Then Return
+        udtSetting.SleeveHemWidth = CDbl(cmbSleeveHemWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleeveLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveLength.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleeveLength.Text) Then Return
+        udtSetting.SleeveLength = CDbl(cmbSleeveLength.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSleevePleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleevePleatWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSleevePleatWidth.Text) Then Return
+        udtSetting.SleevePleatWidth = CDbl(cmbSleevePleatWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbTummyAdj_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbTummyAdj.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbTummyAdj.Text) Then Return
+        udtSetting.TummyAdj = CDbl(cmbTummyAdj.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbWaistEase.Text) Then Return
+        udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbYokeGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbYokeGathers.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbYokeGathers.Text) Then Return
+        udtSetting.YokeGathers = CDbl(cmbYokeGathers.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return
+        udtSetting.SeamAll = CDbl(cmbSeams.Text)
+        EnableSettingsByStyle("Seams")
+    End Sub
+
+End Class
