@@ -94,7 +94,7 @@ Public Class frmClients
             ' the box as ClearClientInfo left it.
             If udtClient.Photo <> "" Then
                 If File.Exists(sPath & udtClient.Photo) Then
-                    picPhoto.Load(sPath & udtClient.Photo)
+                    picPhoto.Load(System.IO.Path.GetFullPath(sPath & udtClient.Photo))
                 End If
                 picPhoto.SizeMode = PictureBoxSizeMode.Zoom
             End If

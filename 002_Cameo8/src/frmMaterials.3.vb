@@ -103,7 +103,7 @@ Partial Public Class frmMaterials
 
                 ' A missing swatch file leaves the picture empty without raising an error.
                 If File.Exists(sImagePath & udtMaterial.ImageName) = True Then
-                    picPhoto1.Load(sImagePath & udtMaterial.ImageName)
+                    picPhoto1.Load(System.IO.Path.GetFullPath(sImagePath & udtMaterial.ImageName))
                     picPhoto1.SizeMode = PictureBoxSizeMode.Zoom
                 End If
             End If

@@ -92,21 +92,21 @@ Partial Public Class frmPatternSpecSheet
                 If udtPatternSpecSheet.Image1 <> "" Then
                     ' A photo whose file is missing is skipped and its picture box stays empty.
                     If File.Exists(sImagePath & udtPatternSpecSheet.Image1) Then
-                        picPhoto1.Load(sImagePath & udtPatternSpecSheet.Image1)
+                        picPhoto1.Load(System.IO.Path.GetFullPath(sImagePath & udtPatternSpecSheet.Image1))
                         picPhoto1.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If
 
                 If udtPatternSpecSheet.Image2 <> "" Then
                     If File.Exists(sImagePath & udtPatternSpecSheet.Image2) Then
-                        picPhoto2.Load(sImagePath & udtPatternSpecSheet.Image2)
+                        picPhoto2.Load(System.IO.Path.GetFullPath(sImagePath & udtPatternSpecSheet.Image2))
                         picPhoto2.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If
 
                 If udtPatternSpecSheet.Image3 <> "" Then
                     If File.Exists(sImagePath & udtPatternSpecSheet.Image3) Then
-                        picPhoto3.Load(sImagePath & udtPatternSpecSheet.Image3)
+                        picPhoto3.Load(System.IO.Path.GetFullPath(sImagePath & udtPatternSpecSheet.Image3))
                         picPhoto3.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If

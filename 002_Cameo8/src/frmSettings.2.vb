@@ -112,7 +112,7 @@ Partial Public Class frmSettings
                 sLogoFile = gsSystemPath & "\Styles\Reports\" & udtCompany.Logo
             End If
             If System.IO.File.Exists(sLogoFile) Then
-                picLogo.Load(sLogoFile)
+                picLogo.Load(System.IO.Path.GetFullPath(sLogoFile))
             End If
             picLogo.SizeMode = PictureBoxSizeMode.Zoom
 
@@ -120,7 +120,7 @@ Partial Public Class frmSettings
                 sWatermarkFile = gsSystemPath & "\Styles\Reports\" & udtCompany.Watermark
             End If
             If System.IO.File.Exists(sWatermarkFile) Then
-                picWatermark.Load(sWatermarkFile)
+                picWatermark.Load(System.IO.Path.GetFullPath(sWatermarkFile))
             End If
             picWatermark.SizeMode = PictureBoxSizeMode.Zoom
 

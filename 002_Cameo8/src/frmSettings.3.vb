@@ -15,7 +15,7 @@ Partial Public Class frmSettings
         If gbRetailMode Then
             If File.Exists(gsSystemPath & "\Cameo8UpgradeWizard.exe") Then
                 Try
-                    Process.Start(gsSystemPath & "\Cameo8UpgradeWizard.exe")
+                    Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\Cameo8UpgradeWizard.exe"))
                     If gbShowHelp = True Then
                         frmHelp.Close()
                     End If

@@ -78,19 +78,19 @@ Public Class frmSewingSpecSheet
                     ' the box stays blank without a message.
                     If Not udtSpecSheet.Image1 = "" Then
                         If File.Exists(sImagePath & udtSpecSheet.Image1) = True Then
-                            picPhoto1.Load(sImagePath & udtSpecSheet.Image1)
+                            picPhoto1.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image1))
                             picPhoto1.SizeMode = PictureBoxSizeMode.Zoom
                         End If
                     End If
                     If Not udtSpecSheet.Image2 = "" Then
                         If File.Exists(sImagePath & udtSpecSheet.Image2) = True Then
-                            picPhoto2.Load(sImagePath & udtSpecSheet.Image2)
+                            picPhoto2.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image2))
                             picPhoto2.SizeMode = PictureBoxSizeMode.Zoom
                         End If
                     End If
                     If Not udtSpecSheet.Image3 = "" Then
                         If File.Exists(sImagePath & udtSpecSheet.Image3) = True Then
-                            picPhoto3.Load(sImagePath & udtSpecSheet.Image3)
+                            picPhoto3.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image3))
                             picPhoto3.SizeMode = PictureBoxSizeMode.Zoom
                         End If
                     End If

@@ -104,21 +104,21 @@ Public Class frmSpecSheet
                     ' Image names are relative to sImagePath. A stored name whose file is missing
                     ' leaves the picture empty without a message.
                     If IO.File.Exists(sImagePath & udtSpecSheet.Image1) Then
-                        picPhoto1.Load(sImagePath & udtSpecSheet.Image1)
+                        picPhoto1.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image1))
                         picPhoto1.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If
 
                 If udtSpecSheet.Image2 <> "" Then
                     If IO.File.Exists(sImagePath & udtSpecSheet.Image2) Then
-                        picPhoto2.Load(sImagePath & udtSpecSheet.Image2)
+                        picPhoto2.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image2))
                         picPhoto2.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If
 
                 If udtSpecSheet.Image3 <> "" Then
                     If IO.File.Exists(sImagePath & udtSpecSheet.Image3) Then
-                        picPhoto3.Load(sImagePath & udtSpecSheet.Image3)
+                        picPhoto3.Load(System.IO.Path.GetFullPath(sImagePath & udtSpecSheet.Image3))
                         picPhoto3.SizeMode = PictureBoxSizeMode.Zoom
                     End If
                 End If

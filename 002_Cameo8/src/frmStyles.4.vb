@@ -134,14 +134,14 @@ Partial Public Class frmStyles
                 GetReportsFilePath("Style", udtFilePaths.ReportCurrPath, sImagePath)
                 ' A missing image file is skipped without a message.
                 If System.IO.File.Exists(sImagePath & udtStyle.Sketch) Then
-                    picPhoto1.Load(sImagePath & udtStyle.Sketch)
+                    picPhoto1.Load(System.IO.Path.GetFullPath(sImagePath & udtStyle.Sketch))
                 End If
             End If
             '** show tech drawing
             If udtStyle.TechDrawing <> "" Then
                 GetReportsFilePath("Tech Drawing", udtFilePaths.ReportCurrPath, sImagePath)
                 If System.IO.File.Exists(sImagePath & udtStyle.TechDrawing) Then
-                    picPhoto2.Load(sImagePath & udtStyle.TechDrawing)
+                    picPhoto2.Load(System.IO.Path.GetFullPath(sImagePath & udtStyle.TechDrawing))
                 End If
             End If
             chkStyleActive.Checked = udtStyle.StyleActive

@@ -129,7 +129,7 @@ Public Class frmWelcome
         ' Process.Start, closing help or UpdateSettings throws. Settings are saved before that,
         ' because no later code runs.
         Try
-            Process.Start(gsSystemPath & "\CameoFENTEVEX8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoFENTEVEX8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -157,7 +157,7 @@ Public Class frmWelcome
         ' Same launch-and-end sequence as the Women's Knits button. End in Finally stops this
         ' process whatever happens.
         Try
-            Process.Start(gsSystemPath & "\CameoVELROVEX8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoVELROVEX8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -183,7 +183,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\CameoCYVERA8.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\CameoCYVERA8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoCYVERA8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -207,7 +207,7 @@ Public Class frmWelcome
 
         If System.IO.File.Exists(gsSystemPath & "\SolsaNix.exe") = False Then Exit Sub
         Try
-            Process.Start(gsSystemPath & "\SolsaNix.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\SolsaNix.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -231,7 +231,7 @@ Public Class frmWelcome
 
         If System.IO.File.Exists(gsSystemPath & "\CameoVELSANIA8.exe") = False Then Exit Sub
         Try
-            Process.Start(gsSystemPath & "\CameoVELSANIA8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoVELSANIA8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -316,7 +316,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\RalvaNor.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\RalvaNor.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\RalvaNor.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -342,7 +342,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\CameoFG8.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\CameoFG8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoFG8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -367,7 +367,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\CameoLYT8.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\CameoLYT8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoLYT8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -393,7 +393,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\BelneVo.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\BelneVo.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\BelneVo.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -418,7 +418,7 @@ Public Class frmWelcome
         If System.IO.File.Exists(gsSystemPath & "\CameoGRD8.exe") = False Then Exit Sub
 
         Try
-            Process.Start(gsSystemPath & "\CameoGRD8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoGRD8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()
@@ -445,7 +445,7 @@ Public Class frmWelcome
         ' Same launch-and-end sequence as the library buttons. End in Finally stops this process
         ' whatever happens.
         Try
-            Process.Start(gsSystemPath & "\CameoPDS8.exe")
+            Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoPDS8.exe"))
 
             If gbShowHelp = True Then
                 frmHelp.Close()

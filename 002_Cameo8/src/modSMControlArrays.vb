@@ -57,6 +57,14 @@ Module modSMControlArrays
             dtActual = { .dtDone0, .dtDone1, .dtDone2, .dtDone3, .dtDone4, .dtDone5,
                          .dtDone6, .dtDone7, .dtDone8, .dtDone9, .dtDone10, .dtDone11}
             chkUse = { .chkUse0, .chkUse1, .chkUse2, .chkUse3, .chkUse4, .chkUse5, .chkUse6, .chkUse7, .chkUse8, .chkUse9, .chkUse10, .chkUse11}
+            ' The style sheet's swatches, colour text, images, document and print link (OpenStyle, ClearStyleSheet, Print)
+            modSpecControlArrays.picColors = { .picColor0, .picColor1, .picColor2, .picColor3, .picColor4, .picColor5, .picColor6, .picColor7, .picColor8, .picColor9}
+            modSpecControlArrays.txtColors = .txtColors
+            modControlArrays.picPhoto(1) = .picPhoto1
+            modControlArrays.picPhoto(2) = .picPhoto2
+            modControlArrays.rtfEdit = .rtfEdit
+            ctrlPrintLink = .PrintableComponentLink1
+            ctrlPrintSys = .PrintingSystem1
         End With
     End Sub
 
@@ -71,6 +79,8 @@ Module modSMControlArrays
         cboShowGarment = frmPatternSetup.cboShowGarment
         cboShowSeason = frmPatternSetup.cboShowSeason
         cboShowBodyType = frmPatternSetup.cboShowBodyType
+        ' OpenStyle previews the pattern through gActiveCAD
+        gActiveCAD = frmPatternSetup.CAD1
     End Sub
 
     Friend Sub LoadPatternInfoArrays()

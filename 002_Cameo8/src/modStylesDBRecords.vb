@@ -600,6 +600,9 @@ Module modStylesDBRecords
             ' skipped and the error goes to GeneralErrorNoDialog.
             DeleteStyleRecord()
             DeleteStyleSchedule()
+            ' The sheets are named after this style as frmSpecSetup names them, not after the last sheet opened
+            udtSpecSheet.Name = If(CheckForInvalidTableName(udtStyle.StyleNum) OrElse CheckFirstLetterInTableName(udtStyle.StyleNum), "A_", "") & udtStyle.StyleNum
+            udtCosting.Name = udtSpecSheet.Name : udtPatternSpecSheet.Name = udtSpecSheet.Name
             ' DeleteSpecTable takes no argument, so udtSpecSheet.Type is set before each call.
             ' Type is left at 1 afterwards.
             udtSpecSheet.Type = 0

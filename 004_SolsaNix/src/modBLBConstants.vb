@@ -113,13 +113,14 @@ End Enum
 
 
 Module modBLBConstants
-    Friend Const DZERO As Integer = 1
-    Friend Const DTRUE As Integer = 2
-    Friend Const DONE As Integer = 3
-    Friend Const DTWO As Integer = 4
-    Friend Const DHALF As Integer = 5
-    Friend Const DQUARTER As Integer = 6
-    Friend Const DFALSE As Integer = 7
+    ' the default values modFitDefaultSettings and the drafting code name (D = default): numbers and flags
+    Friend Const DZERO As Double = 0
+    Friend Const DTRUE As Boolean = True
+    Friend Const DONE As Double = 1
+    Friend Const DTWO As Double = 2
+    Friend Const DHALF As Double = 0.5
+    Friend Const DQUARTER As Double = 0.25
+    Friend Const DFALSE As Boolean = False
     Friend Const ccYoke As Integer = 8
     Friend Const ccYFront As Integer = 9
     Friend Const ccUFront As Integer = 10

@@ -12,6 +12,9 @@ Partial Public Class frmCSlopers
         Finally
             Me.Cursor = Cursors.Default
             frmMain.Cursor = Cursors.Default
+            CAD1.DelayZoomAllTool(50)
+            CAD2.DelayZoomAllTool(50)
+            CAD3.DelayZoomAllTool(50)
             gbLoadStyle = False
             gbHideForm = False
             bIsLoading = False

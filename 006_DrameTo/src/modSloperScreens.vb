@@ -75,6 +75,7 @@ Module modSloperScreens
         Application.DoEvents()
         udtStyleText.UStyle = lst.Text
         UpdateStyle()
+        gActiveCAD.DelayZoomAllTool(50)
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
     End Sub
 

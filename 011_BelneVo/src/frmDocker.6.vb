@@ -429,6 +429,7 @@ Partial Public Class frmDocker
 
     Private Sub cmdSZDown0_Click(sender As Object, e As EventArgs) Handles cmdSZDown0.Click
 
+        aa = CDbl(txtSZ0.Text)
         If aa = 0 Then
         Else
             aa = CDbl(txtSZ0.Text) - 1
@@ -439,6 +440,7 @@ Partial Public Class frmDocker
 
     Private Sub cmdSZDown1_Click(sender As Object, e As EventArgs) Handles cmdSZDown1.Click
 
+        ab = CDbl(txtSZ1.Text)
         If ab = 0 Then
         Else
             ab = CDbl(txtSZ1.Text) - 1

@@ -271,7 +271,7 @@ Module modCameoCommands
 
                 Case 2242
                     glCurrUserTool = 2242
-                    Call ShowDocker()
+                    frmTapeMeas.Show()
 
             End Select
 

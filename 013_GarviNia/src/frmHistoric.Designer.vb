@@ -75,6 +75,9 @@ Partial Public Class frmHistoric
         Me.cmbSkirtGathers = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.cmbSkirtLength = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.cmbSleeveCapHeight = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtSleeveHem = New FocusedTextBox.FocusedTextBox()
+        Me.txtSleeveLength = New FocusedTextBox.FocusedTextBox()
+        Me.txtTrainLength = New FocusedTextBox.FocusedTextBox()
         Me.cmbSleeveCuffLength = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.cmbSleeveCuffWidth = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.cmbSleeveElbowCir = New DevExpress.XtraEditors.ComboBoxEdit()
@@ -149,6 +152,9 @@ Partial Public Class frmHistoric
         Me.Controls.Add(Me.CAD1)
         Me.Controls.Add(Me.CAD2)
         Me.Controls.Add(Me.CAD3)
+        Me.Controls.Add(Me.txtSleeveHem)
+        Me.Controls.Add(Me.txtSleeveLength)
+        Me.Controls.Add(Me.txtTrainLength)
         Me.Controls.Add(Me.btnBArmReset)
         Me.Controls.Add(Me.btnBNeckReset)
         Me.Controls.Add(Me.btnFArmReset)
@@ -253,6 +259,7 @@ Partial Public Class frmHistoric
         Me.Controls.Add(Me.seFNeckLeftRight)
         Me.Controls.Add(Me.seFNeckUpDown)
         Me.Controls.Add(Me.tabAll)
+        Me.Name = "frmHistoric"
         Me.Text = "Historic"
     End Sub
 

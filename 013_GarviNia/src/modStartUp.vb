@@ -537,6 +537,7 @@ Module modStartUp
                     LoadESkirtControlArrays()
 
             End Select
+            LoadWomenControlArrays()
 
 
             ' Every call ends with the main drawing on CAD1 and front and back on CAD2 and CAD3.

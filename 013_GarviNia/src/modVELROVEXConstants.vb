@@ -590,9 +590,11 @@ End Enum
 Friend Enum eBottomment
     RolledCuff = 0
 End Enum
+' eBackZipper and eWaistband/eFullElastic index LClosureBtns and WaistBtns (frmESkirts: optClosure4
+' "Back Zipper"; optWaist1 "Waistband", optWaist3 "Full Elastic").
 Friend Enum eLClosure
     ButtonOutLayer = 0
-    eBackZipper = 1
+    eBackZipper = 4
 End Enum
 Friend Enum CurvedStyles
     C_Straight = 0
@@ -627,8 +629,10 @@ End Enum
 Friend Enum eGodetShape
     eTriangle = 0
 End Enum
+' Option-button indexes (the designers' opt<Name><n> captions): optTrim1 "Fringe", optPanelStyle1 "Pointed",
+' optInsetPanel1 "Flared", optBodiceStyle1 "Classic", optYokeStyle1 "Straight" / 2 "Curved".
 Friend Enum eTrimType
-    eFringe = 0
+    eFringe = 1
 End Enum
 Friend Enum eLPocket
     eNoPocket = 0
@@ -644,11 +648,11 @@ Friend Enum eGarment
     eKimonoSleeve = 105
 End Enum
 Friend Enum eLWaist
-    eWaistband = 0
-    eFullElastic = 1
+    eWaistband = 1
+    eFullElastic = 3
 End Enum
 Friend Enum ePanelStyle
-    ePointed = 0
+    ePointed = 1
 End Enum
 Friend Enum eDartShape
     eStraight = 0
@@ -657,7 +661,7 @@ Friend Enum eSkirtStyle
     eClassic = 0
 End Enum
 Friend Enum eInsetPleats
-    eFlared = 0
+    eFlared = 1
 End Enum
 Friend Enum ePromod
     eNoCollar = 0
@@ -665,9 +669,10 @@ End Enum
 Friend Enum eSleeveTreatment
     eNoTreatment = 0
 End Enum
+' Index SheathLengthBtns (optSheathLength3 "Knee") and SleeveLengthBtns (optSlvLength4 "Wrist").
 Friend Enum eLenOption
-    eKnee = 0
-    eWrist = 1
+    eKnee = 3
+    eWrist = 4
 End Enum
 Friend Enum ePantLenOption
     eAnkle = 0
@@ -675,8 +680,9 @@ End Enum
 Friend Enum eZipperType
     eCenter = 0
 End Enum
+' Indexes FWaistDartBtns/BWaistDartBtns (frmESkirts optFWaistDarts1 "1 Dart").
 Friend Enum eDartNum
-    eOne = 0
+    eOne = 1
 End Enum
 Friend Enum ePantPieceType
     eUpperLeg = 0
@@ -1614,8 +1620,9 @@ Friend Enum eWaistFit
     Contoured = 4
     RelaxedBody = 5
     ContouredBody = 6
-    eFitted = 7
-    eUnfitted = 8
+    ' eFitted/eUnfitted index WaistFitBtns: the designers' optWaistFit1 "Shaped" (Tag 1), optWaistFit2 "Unfitted" (Tag 2).
+    eFitted = 1
+    eUnfitted = 2
     NoFit = 9
     Semi = 10
     cnstWaistFitted = 11
@@ -1807,18 +1814,18 @@ Friend NotInheritable Class modMuslinConstants
         eNoFlap = 0
     End Enum
     Friend Enum eSilhouette
-        eClassic = 0
+        eClassic = 1
     End Enum
     Friend Enum eInsetPleats
-        eFlared = 0
+        eFlared = 1
         eSidePanel = 1
     End Enum
     Friend Enum eYokeStyle
-        eCurved = 0
+        eCurved = 2
         eStraight = 1
     End Enum
     Friend Enum ePanelStyle
-        ePointed = 0
+        ePointed = 1
     End Enum
     Friend Enum eNeckline
         eJewel = 0
@@ -1835,7 +1842,7 @@ Friend NotInheritable Class modMuslinConstants
         eNoClosure = 0
     End Enum
     Friend Enum eBodiceClosure
-        eBackZipper = 0
+        eBackZipper = 1
     End Enum
     Friend Enum eArmPieceType
         eArm = 0
@@ -2442,10 +2449,11 @@ Module modVELROVEXConstants
     Friend Const miSSInsert As Integer = 283
     Friend Const miUSFront As Integer = 284
     Friend Const miUppSideFront As Integer = 285
-    Friend Const ePMB05 As Integer = 286
-    Friend Const ePMB07 As Integer = 287
-    Friend Const ePMB08 As Integer = 288
-    Friend Const ePMB06 As Integer = 289
+    ' ePMB05-08 are compared with giGarmentType (SetCollectionStyleOptions): the collections' garment types.
+    Friend Const ePMB05 As Integer = 16
+    Friend Const ePMB07 As Integer = 19
+    Friend Const ePMB08 As Integer = 20
+    Friend Const ePMB06 As Integer = 18
     Friend Const miFNArmscyeInt As Integer = 290
     Friend Const miFWrap As Integer = 291
     Friend Const miScoop As Integer = 292

@@ -80,6 +80,58 @@ Namespace Global.Cameo8.P002Tests
         End Sub
 
         <Fact>
+        Public Sub Styles_SavedStyleAndScheduleOpenAgainAndWriteTheSummary()
+            ' a fresh style sheet, as Done and the welcome screen's button give
+            Application.OpenForms.OfType(Of frmStyles).ToList().ForEach(Sub(f) f.Dispose())
+            Cameo8Start.OpenForm("frmStyles")
+            Dim frm = My.MyProject.Forms.frmStyles
+            ' evaluation mode: the sheet's Save is refused
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
+            ' what Save does behind the check: the sheet into the schedule and style records
+            udtGlobal.BodyType = eBodyType.Women
+            frm.txtStyleNum.Text = "P002ST" : udtStyle.StyleNum = "P002ST"
+            frm.txtStyleName.Text = "Wrap Dress" : frm.txtDescription.Text = "Test style"
+            udtStyle.sGarmentType = "Dresses" : udtStyle.Season = "Fall"
+            udtStyle.ColorPaletteName = "" : udtStyle.Schedule = True
+            frm.chkUse3.Checked = True : frm.txtBy3.Text = "Ann"
+            SaveStyleSchedule()
+            AddStyleSheet()
+            ' opened again from the tree (as a double click does)
+            Cameo8Start.Answering(2, Sub() frm.btnNew.PerformClick())
+            udtStyle.StyleNum = "P002ST"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.Equal("Wrap Dress", frm.txtStyleName.Text)
+            Assert.Equal("Dresses", frm.cboGarmentType.Text)
+            Assert.True(frm.chkUse3.Checked)
+            Assert.Equal("Ann", frm.txtBy3.Text)
+            ' the style summary document
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_Style.docx")
+            PrintStyleRecordRTF(sFile)
+            Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Assert.True(srv.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
+            Assert.Contains("P002ST", srv.Text)
+            Assert.Contains("Wrap Dress", srv.Text)
+            ' Print (once saved; evaluation mode refuses the Save): the style document in the print preview
+            GetType(frmStyles).GetField("bStyleSaved", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, True)
+            Dim iPages As Integer = 0
+            Dim tmr As New Timer With {.Interval = 200}
+            AddHandler tmr.Tick, Sub()
+                                     Dim pv = Application.OpenForms.OfType(Of DevExpress.XtraPrinting.PrintPreviewFormEx).FirstOrDefault(Function(f) f.Visible)
+                                     If pv Is Nothing Then Exit Sub
+                                     iPages = pv.PageCount
+                                     pv.Close()
+                                 End Sub
+            tmr.Start()
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnPrint.PerformClick()))
+            tmr.Stop()
+            Assert.True(iPages >= 1)
+            DeleteStyleSheet()
+            Assert.False(CheckForStyleRecord())
+            Assert.False(CheckForStyleScheduleRecord())
+            frm.Close()
+        End Sub
+
+        <Fact>
         Public Sub Colors_PaletteIsSavedLoadedAndDeleted()
             Cameo8Start.Start()
             udtColor.Name = "P002 Test Palette"
@@ -104,7 +156,9 @@ Namespace Global.Cameo8.P002Tests
 
         <Fact>
         Public Sub Clients_SummaryIsWrittenAsDocx()
-            Cameo8Start.Start()
+            ' the summary is written from the client sheet (whose document places the company logo)
+            Application.OpenForms.OfType(Of frmClients).ToList().ForEach(Sub(f) f.Dispose())
+            Cameo8Start.OpenForm("frmClients")
             udtClient = New NewClient With {.FirstName = "Jane", .LastName = "Doe", .City = "Dallas", .Notes = "Prefers knits", .Photo = ""}
             Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_Client.docx")
             If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
@@ -114,6 +168,7 @@ Namespace Global.Cameo8.P002Tests
             Assert.True(srv.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
             Assert.Contains("Jane Doe", srv.Text)
             Assert.Contains("Prefers knits", srv.Text)
+            My.MyProject.Forms.frmClients.Dispose()
         End Sub
 
         <Fact>
@@ -130,6 +185,219 @@ Namespace Global.Cameo8.P002Tests
             Assert.False(frmPatternSelect.CopyPatternToStyle("NoSuchPattern", "P002STYLE"))
             IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "P002Base" & gsFileExt))
             IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "P002STYLE" & gsFileExt))
+        End Sub
+
+        <Fact>
+        Public Sub PatternInfo_PieceIsNamedAsSymbolAndSavedWithTheStyle()
+            Cameo8Start.Start()
+            udtGlobal.BodyType = eBodyType.Women
+            udtStyle = New NewStyle With {.StyleNum = "P002PT", .StyleName = "Pattern Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
+            If Not CheckForStyleRecord() Then SaveStyleRecord()
+            udtGlobal.PatternType = 1
+            GetPatternFilePath()
+            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "P002PT" & gsFileExt)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sLas))
+            ' the style's drawing as the base pattern copy leaves it: a notch symbol and the outline
+            Dim cad As New CADControl With {.Size = New Size(400, 300)}
+            cad.AddLine(5, 0, 5, 0.5) : cad.SelectAll() : cad.SymbolCreate("NOTCH", 5, 0) : cad.DeSelectAll()
+            cad.AddLine(0, 0, 10, 0) : cad.AddLine(10, 0, 10, 20) : cad.AddLine(10, 20, 0, 20) : cad.AddLine(0, 20, 0, 0)
+            Assert.True(cad.SaveLAS(sLas))
+            Dim frm = My.MyProject.Forms.frmPatternInfo
+            frm.MdiParent = My.MyProject.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            Assert.True(frm.btnApply.Enabled)
+            frm.txtNumPieces.Text = "1"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSetQty.PerformClick()))
+            frm.txtPieceName.Text = "front"
+            frm.cboPiecetype.SelectedIndex = 0
+            Cameo8Start.Click(frm.optBodySide2)
+            frm.CAD1.SelectAll()
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnApply.PerformClick()))
+            Assert.True(frm.CAD1.FoundSymbolName("FRONT"))
+            Assert.True(frm.btnSave.Enabled)
+            ' evaluation mode refuses Save; what it does behind the check:
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternInfo).GetMethod("SavePatternSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
+            udtPatterns = New NewPattern
+            LoadStyleRecord()
+            LoadPatternRecord()
+            Assert.True(udtStyle.PatternSheet)
+            Assert.Equal(1, udtPatterns.NumPieces)
+            Assert.Equal("FRONT", udtPatterns.PieceNames(0))
+            Assert.Equal("2", CStr(udtPatterns.BodySide(0)))
+            Dim saved As New CADControl With {.Size = New Size(400, 300)}
+            Assert.True(saved.LoadLAS(sLas))
+            Assert.True(saved.FoundSymbolName("FRONT"))
+            Dim sImagePath As String = ""
+            GetReportsFilePath("Patterns", udtFilePaths.ReportCurrPath, sImagePath)
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(sImagePath & "P002PT_Pattern.png")))
+            frm.Dispose()
+            ' the pattern sheet set-up previews the saved pattern and its pieces
+            Cameo8Start.OpenForm("frmPatterns")
+            Dim setup = My.MyProject.Forms.frmPatternSetup
+            setup.chkShowSheets0.Checked = True
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "P002PT")
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})))
+            Assert.True(setup.CAD1.FoundSymbolName("FRONT"))
+            Assert.Equal("FRONT", setup.tvPatterns.Nodes(0).Text)
+            setup.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub Settings_CompanyLogoAndWatermarkAreCopiedSavedAndShownAgain()
+            Cameo8Start.OpenForm("frmSettings")
+            Dim frm = My.MyProject.Forms.frmSettings
+            Dim sPicked As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_logo.png")
+            Using bm As New Bitmap(480, 120)
+                bm.Save(sPicked, Imaging.ImageFormat.Png)
+            End Using
+            Dim sReports As String = gsSystemPath & "\Styles\Reports\"
+            IO.File.Delete(IO.Path.GetFullPath(sReports & "company_logo.png"))
+            IO.File.Delete(IO.Path.GetFullPath(sReports & "company_watermark.png"))
+            ' what the Logo and Watermark buttons do with the picked file
+            udtCompany.Logo = "company_logo.png"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() OpenPhoto(1, sReports, udtCompany.Logo, sPicked)))
+            udtCompany.Watermark = "company_watermark.png"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() OpenImages(2, sReports, udtCompany.Watermark, sPicked, 50)))
+            Using logo As Image = Image.FromFile(IO.Path.GetFullPath(sReports & "company_logo.png"))
+                Assert.Equal(240, logo.Width)
+            End Using
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(sReports & "company_watermark.png")))
+            ' Save on the company tab, then the screen opened again shows both
+            frm.tabAll.SelectedTabPage = frm.tabCompany
+            Assert.Same(frm.tabCompany, frm.tabAll.SelectedTabPage)
+            frm.txtCompany.Text = "P002 Apparel"
+            ' evaluation mode leaves Save disabled on this tab; behind it, Save stores the company record
+            Assert.False(frm.btnSave.Enabled)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmSettings).GetMethod("btnSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnSave, EventArgs.Empty})))
+            frm.Dispose()
+            udtCompany = New NewCompanyInfo
+            Cameo8Start.OpenForm("frmSettings")
+            frm = My.MyProject.Forms.frmSettings
+            Assert.Equal("P002 Apparel", frm.txtCompany.Text)
+            Assert.NotNull(frm.picLogo.Image)
+            Assert.NotNull(frm.picWatermark.Image)
+            frm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub SpecSheet_GridWithTheStyleSizesIsExportedAsCsvDocxAndPdf()
+            Cameo8Start.OpenForm("frmSpecs")
+            Dim setup = My.MyProject.Forms.frmSpecSetup
+            udtGlobal.BodyType = eBodyType.Women
+            Cameo8Start.Click(setup.optSpecSheet0)
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
+            GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+            Assert.NotEmpty(setup.cboSizeRange.Properties.Items)
+            setup.cboSizeRange.SelectedIndex = 0
+            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Dim frm = My.MyProject.Forms.frmSpecSheet
+            Assert.True(frm.Visible)
+            Assert.True(udtSpecSheet.SizeCount > 1)
+            ' each export writes its file, then hands it to the desktop to open, which Xvfb has not
+            For Each btn In {frm.btnExportCSV, frm.btnExportDOCX, frm.btnExportPDF}
+                Try
+                    btn.PerformClick()
+                Catch ex As System.ComponentModel.Win32Exception
+                End Try
+            Next
+            Dim sBase As String = IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & udtSpecSheet.Name)
+            Dim sCsv As String = IO.File.ReadAllText(sBase & ".csv")
+            Assert.Contains(udtSpecSheet.Sizes(1), sCsv)
+            Assert.StartsWith("PK", IO.File.ReadAllText(sBase & ".docx"))
+            Assert.StartsWith("%PDF", IO.File.ReadAllText(sBase & ".pdf"))
+            frm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub Materials_VendorAndStripedMaterialOpenWithPreviewAndSummary()
+            Cameo8Start.Start()
+            ' the vendor and the material as the sheets' Save stores them (evaluation mode refuses Save itself)
+            udtVendor = New NewVendor With {.VendorName = "P002 Mills", .City = "Dallas", .Telephone = "555-0101", .VendorActive = True, .DateEntered = "03/01/2025"}
+            If CheckForVendorRecord() Then UpdateVendorRecord() Else SaveVendorRecord()
+            udtMaterial = New NewMaterial With {.Active = True, .Type = "Material", .Code = "M9", .Name = "P002 Gingham", .Group = "Cottons",
+                                                .Width = 45, .VendorName = "P002 Mills", .StripePlaidName = "Gingham", .Price = 6.5, .Units = "Yards"}
+            If CheckForMaterialsRecord() Then UpdateMaterialsRecord() Else SaveMaterialsRecord()
+            ' vendor sheet: Open shows the record
+            Cameo8Start.OpenForm("frmVendors")
+            Dim fv = My.MyProject.Forms.frmVendors
+            fv.lstVendors.SelectedItem = "P002 Mills"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() fv.btnOpen.PerformClick()))
+            Assert.Equal("Dallas", fv.txtCity.Text)
+            fv.Dispose()
+            ' material sheet: a double click in the tree opens the material with its stripe preview and summary
+            Cameo8Start.OpenForm("frmMaterials")
+            Dim fm = My.MyProject.Forms.frmMaterials
+            Dim node As TreeNode = fm.tvMaterials.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "P002 GINGHAM")
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmMaterials).GetMethod("tvMaterials_NodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fm, {fm.tvMaterials, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})))
+            Assert.Equal("M9", fm.txtCode.Text)
+            Assert.Equal("P002 Mills", fm.cboVendors.Text)
+            Dim iLines As Integer = 0
+            Dim h As Long
+            Dim bMore As Boolean = fm.CADStripes.First(h)
+            While bMore
+                iLines += 1
+                bMore = fm.CADStripes.Next(h)
+            End While
+            Assert.Equal(8, iLines)     ' the repeat's outline and two stripes each way
+            Dim sFile As String = ""
+            GetDOCXPath("Material", sFile)
+            Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Assert.True(srv.LoadDocument(IO.Path.GetFullPath(sFile), DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
+            Assert.Contains("P002 Gingham", srv.Text)
+            fm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub Clients_RecordIsSavedListedAndOpenedWithPhotoAndPdf()
+            Cameo8Start.OpenForm("frmClients")
+            Dim frm = My.MyProject.Forms.frmClients
+            frm.txtFirstName.Text = "Ann" : frm.txtLastName.Text = "Pzwei" : frm.txtCity.Text = "Austin"
+            Dim sPdf As String = IO.Path.GetFullPath(gsSystemPath & "\Charts\Ann_Pzwei_Client.pdf")
+            If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            Assert.StartsWith("%PDF", IO.File.ReadAllText(sPdf))
+            ' a photo, as Open Picture leaves it in Charts\Photos
+            Using bm As New Bitmap(60, 80)
+                bm.Save(IO.Path.GetFullPath(gsSystemPath & "\Charts\Photos\Ann_Pzwei.png"), Imaging.ImageFormat.Png)
+            End Using
+            udtClient.Photo = "Ann_Pzwei.png"
+            UpdateClientRecord()
+            frm.txtCity.Text = ""
+            LoadClientsListBox()
+            frm.lstClients.SelectedIndex = frm.lstClients.FindString("Pzwei Ann")
+            Assert.True(frm.lstClients.SelectedIndex >= 0)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.Equal("Austin", frm.txtCity.Text)
+            Assert.NotNull(frm.picPhoto.Image)
+            frm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub Costing_SheetOpensFromSpecSetupAndIsSavedWithItsSummary()
+            Cameo8Start.OpenForm("frmSpecs")
+            Dim setup = My.MyProject.Forms.frmSpecSetup
+            udtGlobal.BodyType = eBodyType.Women
+            Cameo8Start.Click(setup.optSpecSheet2)
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
+            GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Dim frm = My.MyProject.Forms.frmCosting
+            Assert.True(frm.Visible)
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
+            ' what Save does behind the check
+            frm.txtIDLabor.Text = "10" : frm.txtIDCosts.Text = "20" : frm.txtMargin.Text = "35"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmCosting).GetMethod("SaveCostSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
+            Assert.True(CheckForCostSheetName())
+            Dim sFile As String = ""
+            GetDOCXPath("Costing", sFile)
+            Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Assert.True(srv.LoadDocument(IO.Path.GetFullPath(sFile), DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
+            Assert.Contains("ST100", srv.Text)
+            frm.Dispose()
+            DeleteCostSheet()
+            Assert.False(CheckForCostSheetName())
         End Sub
 
         <Fact>
@@ -165,6 +433,24 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmModules")
             Assert.False(My.MyProject.Forms.frmModules.btnUnlockOnline.Enabled)
             Assert.False(My.MyProject.Forms.frmModules.btnUnlockPhone.Enabled)
+        End Sub
+
+        <Fact>
+        Public Sub Activation_EmailRequestFallsBackToActivationTxt()
+            Cameo8Start.OpenForm("frmModules")
+            Dim frm = My.MyProject.Forms.frmModules
+            Dim sFile As String = IO.Path.GetFullPath(gsSystemPath & "\activation.txt")
+            If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
+            udtGlobal.Name = "Jane Doe" : udtGlobal.Email = "jane@example.com" : udtGlobal.Telephone = "555-0100"
+            ' evaluation mode leaves the button disabled; behind it no mail server is reachable, so
+            ' the request is written to activation.txt instead
+            Assert.False(frm.btnEmail.Enabled)
+            Dim said = Cameo8Start.Answering(0, Sub() GetType(frmModules).GetMethod("btnEmail_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnEmail, EventArgs.Empty}))
+            Assert.Contains("Activation via email may take up to 24 hours", said(0))
+            Dim sText As String = IO.File.ReadAllText(sFile)
+            Assert.Contains("Name:  Jane Doe", sText)
+            Assert.Contains("Email:  jane@example.com", sText)
+            Assert.Contains("Computer ID:  " & frm.lblComputerID.Text, sText)
         End Sub
 
     End Class

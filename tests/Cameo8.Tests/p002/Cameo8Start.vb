@@ -36,6 +36,39 @@ Namespace Global.Cameo8.P002Tests
             ShowForm()
             Application.DoEvents()
         End Sub
+
+        ''' <summary>Clicks a control that has no PerformClick (an editor such as CheckEdit), as the mouse does.</summary>
+        Friend Sub Click(ByVal ctl As Control)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+        End Sub
+
+        ''' <summary>
+        ''' Runs an action that may show the program's message box (CustomBox/frmDialog, modal): each box
+        ''' that comes up is answered with the button whose Tag is iButton (the value CustomBox returns) and its text returned.
+        ''' </summary>
+        Friend Function Answering(ByVal iButton As Integer, ByVal action As Action) As List(Of String)
+            Dim said As New List(Of String)
+            Dim tmr As New Timer With {.Interval = 100}
+            AddHandler tmr.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         Dim dlg = TryCast(f, frmDialog)
+                                         If dlg IsNot Nothing AndAlso dlg.Visible AndAlso dlg.Modal Then
+                                             said.Add(dlg.lblInfo.Text)
+                                             Dim btns() As Button = {dlg.btn0, dlg.btn1, dlg.btn2, dlg.btn3}
+                                             btns.First(Function(b) b.Visible AndAlso CInt(b.Tag) = iButton).PerformClick()
+                                         End If
+                                     Next
+                                 End Sub
+            tmr.Start()
+            Try
+                action()
+                Application.DoEvents()
+            Finally
+                tmr.Stop()
+                tmr.Dispose()
+            End Try
+            Return said
+        End Function
     End Module
 
     <Xunit.CollectionDefinition("p002", DisableParallelization:=True)>

@@ -117,9 +117,8 @@ Public Class UpgradeWizardTests
     ' The upgrade page inside the main window, as the intro page's Next opens it
     Private Shared Function ShowUpgradePage() As W.frmUpgrade
         W.My.MyProject.Forms.frmMain.Show()
-        ' Under Mono a ShowDialog that frmDialog ends with Hide leaves frmMain disabled (an earlier
-        ' test's message box); the running program would be stuck the same way (reported to p008).
-        W.My.MyProject.Forms.frmMain.Enabled = True
+        ' an earlier test's message box has left the main window enabled again
+        Assert.True(W.My.MyProject.Forms.frmMain.Enabled)
         ' a new page for each test (the default instance of an earlier test is let go)
         W.My.MyProject.Forms.frmUpgrade = Nothing
         Dim frm = W.My.MyProject.Forms.frmUpgrade

@@ -236,6 +236,33 @@ Public Class MadeToFitTests
         Assert.Contains("0.5,0", starts)
     End Sub
 
+    ' Job 6: the tape measure reads the selected lines' lengths and adds and subtracts them
+    <Fact>
+    Public Sub TapeMeasureAddsAndSubtractsLengths()
+        Dim cad = NewCAD()
+        cad.AddLine(0, 0, 10, 0)
+        Dim lFirst As Long = LastHandle(cad)
+        cad.AddLine(0, 0, 0, 4)
+        Dim lSecond As Long = LastHandle(cad)
+        Dim frm As New BelneVo.frmTapeMeas()
+        frm.Show()
+        Try
+            cad.SetSelected(lFirst, True)
+            frm.btnTM0.PerformClick()
+            cad.DeSelectAll()
+            cad.SetSelected(lSecond, True)
+            frm.btnTM1.PerformClick()
+            Assert.Equal("10", frm.txtTM0.Text)
+            Assert.Equal("4", frm.txtTM1.Text)
+            frm.TMSign0.PerformClick()
+            Assert.Equal("14", frm.lblTM0.Text)
+            frm.TMSign1.PerformClick()
+            Assert.Equal("6", frm.lblTM0.Text)
+        Finally
+            frm.Dispose()
+        End Try
+    End Sub
+
     ' Rules the jobs rest on: CustomBox's answers and the docker options' tags
     <Fact>
     Public Sub DialogAndDockerValuesFollowTheirCallers()

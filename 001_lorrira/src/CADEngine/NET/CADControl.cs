@@ -830,6 +830,7 @@ namespace CADEngine.NET
         public void ZoomMarkerTool()
         {
             m_DB.m_ToolMgr.InvokeTool(ref m_DB, "ToolZoomMarker");
+            ZoomRefresh();
         }
         public bool RedrawTool()
         {
