@@ -204,6 +204,8 @@ namespace lorrira
         /// </summary>
         public static BRect2D operator +(BRect2D b1, BRect2D b2)
         {
+            if (!b2.IsValid())
+                return b1;
             BRect2D b = b1;
             Point2D min = b2.Min();
             Point2D max = b2.Max();

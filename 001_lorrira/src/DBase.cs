@@ -311,8 +311,9 @@ namespace lorrira
                 }
             }
             // The sum is built in a double so that many int hashes cannot overflow while adding
-            // up. The cast back to int only narrows the final value.
-            return (int)hashVal;
+            // up; the final value wraps into the int range (a plain cast of a larger double gives
+            // one value for every drawing).
+            return unchecked((int)(long)hashVal);
         }
 
         public int GetPixelSearchTolerance()

@@ -36,6 +36,7 @@ Public Class frmChangeSetup
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         If Val(txtWidth.Text) <= 0 Then Exit Sub
         udtLayout.FWidth = Val(txtWidth.Text)
+        udtLayout.DisplayWidth = Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
         udtLayout.TopSelvage = Val(txtTopSelvage.Text)
         udtLayout.BottomSelvage = Val(txtBottomSelvage.Text)
         gbLayoutSaved = False
@@ -235,6 +236,7 @@ Public Class frmSelectStripe
         modStripesDBRecords.EraseStripePlaid()
         modStripesDBRecords.ShowStripePlaidOnLayout()
         frmYardage.btnShowStripes.Enabled = True
+        frmYardage.btnShowStripes.Glyph = My.Resources.LightOn
         frmYardage.btnClearStripe.Enabled = True
     End Sub
 

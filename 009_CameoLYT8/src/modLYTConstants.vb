@@ -85,7 +85,7 @@ Module modLYTConstants
 
     Friend Enum EnumPatternType
         Base = 1
-        Layout = 7
+        Layout = 6
     End Enum
 
     ''' <summary>udtGlobal.PatternType of a layout that mixes base, graded and client pieces.</summary>
@@ -163,14 +163,15 @@ Module modLYTSharedEnums
         Children = 2
     End Enum
 
-    ' udtGlobal.PatternType: the pattern folder a piece file is read from
+    ' udtGlobal.PatternType: the pattern folder a piece file is read from (6, the layout file, as the
+    ' marker editor, modFileTools and PatternType.Hybrid set it)
     Friend Enum PatternTypeNum
         Base = 1
         Tags = 2
         Rules = 3
         Nests = 4
         MTf = 5
-        Layout = 7
+        Layout = 6
     End Enum
 
     Friend Enum ButtonTypeNum

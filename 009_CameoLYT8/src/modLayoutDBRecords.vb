@@ -129,9 +129,9 @@ Module modLayoutDBRecords
         End Try
     End Sub
 
-    ''' <summary>Stores udtLayout.LayoutActive for udtLayout.Name.</summary>
+    ''' <summary>Stores udtLayout.LayoutActive and Notes for udtLayout.Name.</summary>
     Friend Sub UpdateLayoutActiveRecord()
-        ExecuteLayoutCommand("UPDATE Layouts SET LayoutActive = @LayoutActive WHERE Name = @Name", udtLayout.LayoutActive)
+        ExecuteLayoutCommand("UPDATE Layouts SET LayoutActive = @LayoutActive, Notes = @Notes WHERE Name = @Name", udtLayout.LayoutActive)
     End Sub
 
     ''' <summary>Removes the record of udtLayout.Name.</summary>
@@ -145,6 +145,7 @@ Module modLayoutDBRecords
                 cnx.Open()
                 Dim cmd As New SqlCeCommand(sSQL, cnx)
                 If oActive IsNot Nothing Then cmd.Parameters.AddWithValue("@LayoutActive", CBool(oActive))
+                If sSQL.Contains("@Notes") Then cmd.Parameters.AddWithValue("@Notes", If(udtLayout.Notes, String.Empty))
                 cmd.Parameters.AddWithValue("@Name", If(udtLayout.Name, String.Empty))
                 cmd.ExecuteNonQuery()
             End Using

@@ -26,9 +26,9 @@ Public Class frmChangeTags
             LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             BarAndDockingController1.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
             LoadChangeTagsControlArrays()
+            gActiveCAD = CAD1
             FillHeightCombo()
             FillToolsHeightCombo()
-            gActiveCAD = CAD1
             udtGlobal.PatternType = 2
             GetPatternFilePath()
             sFileName = gsFilePath & udtStyle.StyleNum & gsFileExt

@@ -13,7 +13,10 @@ class M {
       cad.SetXData(h, 0, (piece + 10) * 100 + 1);   // piece + 10, then the layer
       cad.SetXData(h, 5, piece);
       if (tags) { cad.SetXData(h, 1, 1 + (rule++ % 4)); cad.SetXData(h, 2, 1 + (rule % 4)); }
+      else cad.SetSelected(h, true);
     }
+    // The base pattern keeps each piece as a symbol named after it, as 002's pattern entry saves it
+    if (!tags) { cad.SymbolCreateAutoRefPoint(piece == 0 ? "FRONT" : "BACK"); cad.DeSelectAll(); }
   }
   [STAThread] static void Main(string[] a) {
     var cad = new CADEngine.NET.CADControl(); cad.CreateControl();

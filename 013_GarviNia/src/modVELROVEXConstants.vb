@@ -2591,14 +2591,15 @@ Module modVELROVEXConstants
     Friend Const TWFT_STRAIGHT As Integer = 412
     Friend Const ULT_SHORT_EMPIRE As Integer = 413
     Friend Const FDT_0 As Integer = 414
-    Friend Const cTHREE As Integer = 415
-    Friend Const cZERO As Integer = 416
-    Friend Const cFOUR As Integer = 417
-    Friend Const cTWO_POINT_FIVE As Integer = 418
-    Friend Const cHALF As Integer = 419
-    Friend Const cEIGHTH_INCH As Integer = 420
-    Friend Const cTHREE_QUARTERS As Integer = 421
-    Friend Const cQUARTER_INCH As Integer = 422
+    ' The number-named constants take the number their name says.
+    Friend Const cTHREE As Integer = 3
+    Friend Const cZERO As Integer = 0
+    Friend Const cFOUR As Integer = 4
+    Friend Const cTWO_POINT_FIVE As Double = 2.5
+    Friend Const cHALF As Double = 0.5
+    Friend Const cEIGHTH_INCH As Double = 0.125
+    Friend Const cTHREE_QUARTERS As Double = 0.75
+    Friend Const cQUARTER_INCH As Double = 0.25
     Friend Const gcRightSide As Integer = 423
     Friend Const gcLeftSide As Integer = 424
     Friend Const gcFPleats As Integer = 425
@@ -2671,7 +2672,7 @@ Module modVELROVEXConstants
     Friend Const glNullHandle As Integer = 492
     Friend Const FULLTIGHT As Integer = 493
     Friend Const INVISIBLE As Integer = 494
-    Friend Const ZERO As Integer = 495
+    Friend Const ZERO As Integer = 0
     Friend Const SHADINGLINE As Integer = 496
     Friend Const RULERLINE As Integer = 497
     Friend Const CUTTINGLINE As Integer = 498

@@ -27,7 +27,7 @@ def layer_of(name):
     return layer.get(alias.get(n, n))
 KIND = {'kline': 1, 'kpoint': 2, 'kcircle': 3, 'ktext': 7, 'karc': 8, 'ksymbol': 14, 'kpolyline': 19}
 meas = ['iCHEST_CIR','iCB','iBWIDTH','iBSLOPE','iNECK_CIR','iWAIST_CIR','iHIP_CIR','iCROTCH_LENGTH','iSH_WRIST','iBICEP','iHEIGHT','iBUST_DEPTH','iBUST_POINT','iBRA_BUST_CIR','iBRA_BUST_PT','iBUST_MOUND','iBUST_CURVE','iBUST_RADIUS']
-fixed = {'HEMLINE': -1, 'BODY_RIGHT': 0, 'BODY_LEFT': 1, 'INCHES': 0, 'CENTIMETERS': 1, 'METRIC': 1, 'gciIN': 0, 'gciCM': 1, 'ACTIVE': -1, 'ANY': -1, 'NULL_ENTITY': 0,
+fixed = {'cTHREE': 3, 'cZERO': 0, 'cFOUR': 4, 'cTWO_POINT_FIVE': 2.5, 'cHALF': 0.5, 'cEIGHTH_INCH': 0.125, 'cTHREE_QUARTERS': 0.75, 'cQUARTER_INCH': 0.25, 'ZERO': 0, 'HEMLINE': -1, 'BODY_RIGHT': 0, 'BODY_LEFT': 1, 'INCHES': 0, 'CENTIMETERS': 1, 'METRIC': 1, 'gciIN': 0, 'gciCM': 1, 'ACTIVE': -1, 'ANY': -1, 'NULL_ENTITY': 0,
          'KIND_LINE': 1, 'icOptionICAD': 0, 'SKIRT': 8, 'SHIRT': 2, 'accessories': 9, 'sloper': 1, 'blouse': 2, 'dress_body': 3, 'jacket': 4, 'jumpsuit': 5, 'pants': 6, 'skirt': 8, 'swimwear': 12, 'infants_': 13, 'toddlers': 14, 'UCollar': 116, 'FLYFRONT': 9, 'ROLLEDCUFF': 2, 'LCollar': 117, 'KIND_ARC': 8, 'KIND_CIRCLE': 3, 'KIND_SYMBOL': 14, 'ONE': 1, 'TWO': 2, 'NONE': 0, 'NONE_NUM': 0,
          'iPHOTO_1': 1, 'iPHOTO_2': 2, 'iPHOTO_3': 3, 'CHILD': 2, 'FEMALE': 1,
          'gciGT_Slopers': 1, 'gciGT_Tops': 2, 'gciGT_Dresses': 3, 'gciGT_Jackets': 4, 'gciGT_Jumpsuits': 5, 'gciGT_Pants': 6,

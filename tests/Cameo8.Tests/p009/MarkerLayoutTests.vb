@@ -142,6 +142,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(gActiveCAD.GetSymbolPlacementCount("FRONT_1") > 0)
             Assert.True(gActiveCAD.GetSymbolPlacementCount("BACK_1") > 0)
             frm.Dispose()
+            DeleteLayoutRecord()
         End Sub
 
         ' Job 2: rotate turns the selected piece by the angle asked
@@ -267,6 +268,139 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("Layout Summary", sText)
             Assert.Contains("Summary Test", sText)
             Assert.Contains("Graded", sText)
+        End Sub
+
+        ' Job 1: the material step carries the fabric into the review and on into the marker
+        ' editor, which lays the chosen pieces on a marker of that width
+        <Fact>
+        Public Sub NewLayoutMaterialReviewThenEditor()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Chain"
+            udtLayout.LayoutType = BASE_OPTION
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            gbPatternList(0, 0) = True
+            gbPatternList(0, 1) = True
+            Dim frmM = My.Forms.frmMaterialSetup
+            frmM.MdiParent = My.Forms.frmMain
+            frmM.Show()
+            Application.DoEvents()
+            frmM.cboMaterial.Text = "Muslin"
+            frmM.txtWidth.Text = "45"
+            frmM.cboSpreadType.Text = "Folded"
+            MarkerLayoutStart.Click(frmM.btnNext)
+            Application.DoEvents()
+            Assert.Equal(45.0, udtLayout.FWidth)
+            Dim frmR = My.Forms.frmLayoutReview
+            Assert.True(frmR.Visible)
+            frmR.chkLayAll.Checked = True
+            frmR.btnNext.PerformClick()
+            Application.DoEvents()
+            Dim frmY = My.Forms.frmYardage
+            Dim bShown As Boolean = frmY.Visible
+            Dim sWidth As String = frmY.lblCurrWidth.Caption
+            Dim sSpread As String = frmY.lblSpreadType.Caption
+            Dim bPlaced As Boolean = gActiveCAD.GetSymbolPlacementCount("FRONT_1") > 0
+            ' the piece's drawing came with it from the style's base pattern
+            Dim bDrawn As Boolean = gActiveCAD.FoundSymbolName("FRONT_1")
+            frmY.Dispose()
+            DeleteLayoutRecord()
+            Assert.True(bShown)
+            Assert.Equal("Width: 45 " & udtGlobal.sUnits, sWidth)
+            Assert.Equal("Spread Type: Folded", sSpread)
+            Assert.True(bPlaced)
+            Assert.True(bDrawn)
+        End Sub
+
+        ' Job 2: calculate takes the marker length from the pieces on the fabric, with its yardage
+        <Fact>
+        Public Sub CalculateGivesLengthAndYardage()
+            MarkerLayoutStart.NewMarkerWithPiece()
+            udtLayout.FWidth = 45
+            udtLayout.SpreadType = "Flat"
+            CurrentLength()
+            Assert.Equal(9.0, udtLayout.FLength)
+            Assert.Contains("/ 0.25 ", My.Forms.frmYardage.lblCurrLengthIns.Caption)
+        End Sub
+
+        ' Job 3: Edit Layouts opens a layout picked in its tree and Update keeps the notes typed
+        <Fact>
+        Public Sub EditLayoutsUpdateKeepsNotes()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Notes"
+            udtLayout.MaterialName = "Muslin"
+            udtLayout.FWidth = 45
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            DeleteLayoutRecord()
+            SaveLayoutRecord()
+            udtShow.ShowView = SHOW_BY_ALL
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnEdit)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmLayoutEdit
+            Assert.True(frm.Visible)
+            Dim node As TreeNode = frm.tvLayouts.Nodes("Muslin").Nodes("P009 Notes")
+            GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.tvLayouts, New Object() {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+            Assert.Equal("P009 Notes", udtLayout.Name)
+            frm.txtNotes.Text = "cut on the bias"
+            frm.btnUpdate.PerformClick()
+            udtLayout.Notes = ""
+            LoadLayoutRecord()
+            Assert.Equal("cut on the bias", udtLayout.Notes)
+            frm.Dispose()
+            DeleteLayoutRecord()
+        End Sub
+
+        ' Job 3 rule: Edit Layouts previews the layout file where the marker editor keeps it
+        <Fact>
+        Public Sub LayoutFileKeptInLayoutsFolder()
+            udtGlobal.PatternType = EnumPatternType.Layout
+            GetPatternFilePath()
+            Dim sPreview As String = gsFilePath & gsFileExt
+            udtGlobal.PatternType = 6
+            GetPatternFilePath()
+            Assert.Equal(sPreview, gsFilePath & gsFileExt)
+            Assert.EndsWith("\Styles\Layouts\Women\.lyt", sPreview)
+        End Sub
+
+        ' Job 4: Reports opens a report in the editor; saving it is refused in evaluation mode
+        <Fact>
+        Public Sub ReportOpensAndSaveRefusedInEvaluationMode()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "Report Test"
+            udtLayout.StyleCount = 0
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Report.docx")
+            Dim sSaved As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Report_Saved.docx")
+            If IO.File.Exists(sSaved) Then IO.File.Delete(sSaved)
+            YardageTable(sFile)
+            gsReportDocLoad = sFile
+            gsReportDocSave = sSaved
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnReports)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmReport
+            Assert.True(frm.Visible)
+            Assert.Contains("Report Test", frm.rtfEdit.Text)
+            MarkerLayoutStart.sDialogText = ""
+            MarkerLayoutStart.ClickDialogButtonSoon()
+            frm.btnSave.PerformClick()
+            Assert.Contains("evaluation mode", MarkerLayoutStart.sDialogText)
+            Assert.False(IO.File.Exists(sSaved))
+            frm.Dispose()
         End Sub
 
         ' Job 5: a reminder shows its message and returns the button the user pressed (Yes = 2)

@@ -236,6 +236,21 @@ Public Class MadeToFitTests
         Assert.Contains("0.5,0", starts)
     End Sub
 
+    ' Job 5: the Scale panel's down buttons lower the percentage by one
+    <Fact>
+    Public Sub ScalePanelDownButtonLowersThePercentage()
+        Dim frm = BelneVo.My.MyProject.Forms.frmDocker
+        BelneVo.modGlobals.glCurrUserTool = 2229
+        BelneVo.modSYSCADMouseEvents.ShowDocker()
+        frm.txtSZ0.Text = "100"
+        frm.cmdSZDown0.PerformClick()
+        Assert.Equal("99", frm.txtSZ0.Text)
+        frm.txtSZ1.Text = "0"
+        frm.cmdSZDown1.PerformClick()
+        Assert.Equal("0", frm.txtSZ1.Text)
+        frm.Hide()
+    End Sub
+
     ' Job 6: the tape measure reads the selected lines' lengths and adds and subtracts them
     <Fact>
     Public Sub TapeMeasureAddsAndSubtractsLengths()

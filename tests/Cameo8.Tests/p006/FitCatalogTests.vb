@@ -1,0 +1,139 @@
+Imports Xunit
+Imports System.Data.SqlServerCe
+
+Namespace Global.DrameTo.Tests
+
+    ''' <summary>
+    ''' The style catalog (job 5). Evaluation mode saves no style, so the test puts a women's
+    ''' "Knit Skirt" fit garment into the style library as a licensed copy's save leaves it
+    ''' (StyleOptions and StyleText rows of ProgramFlag 2, BodyType 0, GarmentType 1).
+    ''' </summary>
+    <Collection("p006")>
+    Public Class FitCatalogTests
+        Implements IDisposable
+
+        Private Const StyleName As String = "p006 Test Knit Skirt"
+
+        ''' <summary>The test style leaves the library after each test.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Using cn As New SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                RemoveTestStyle(cn)
+            End Using
+        End Sub
+
+        Private Shared Sub RemoveTestStyle(cn As SqlCeConnection)
+            For Each sTable In {"StyleOptions", "StyleText"}
+                Using cmd As New SqlCeCommand("DELETE FROM " & sTable & " WHERE StyleName = @StyleName", cn)
+                    cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Sub
+
+        Private Shared Sub AddTestStyle()
+            Using cn As New SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                RemoveTestStyle(cn)
+                Using cmd As New SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType, ProgramFlag, BodyType, Active) VALUES (@StyleName, 1, 2, 0, 1)", cn)
+                    cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                    cmd.ExecuteNonQuery()
+                End Using
+                Using cmd As New SqlCeCommand("INSERT INTO StyleText (StyleName, GarmentType, ProgramFlag, BodyType, UStyle) VALUES (@StyleName, 1, 2, 0, @UStyle)", cn)
+                    cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                    cmd.Parameters.AddWithValue("@UStyle", "Knit Skirt")
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Sub
+
+        Private Shared Function OpenCatalog() As frmCatalog
+            FitStart.Home(0)
+            AddTestStyle()
+            My.MyProject.Forms.frmWelcome.btnStyleCatalog.PerformClick()
+            FitStart.Pump()
+            Return My.MyProject.Forms.frmCatalog
+        End Function
+
+        <Fact>
+        Public Sub Catalog_ListsTheSavedStylesOfTheBodyType()
+            Dim frm = OpenCatalog()
+            Assert.True(frm.Visible)
+            Assert.Equal("frmCatalog", gsFormFlag)
+            Dim names As New List(Of String)
+            For Each g As DevExpress.XtraNavBar.NavBarGroup In frm.navbarGarments.Groups
+                For Each l As DevExpress.XtraNavBar.NavBarItemLink In g.ItemLinks
+                    names.Add(l.Item.Caption)
+                Next
+            Next
+            Assert.Contains(StyleName, names)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_OpensAStyleOnItsSloperScreen()
+            Dim frm = OpenCatalog()
+            ' a click on the style in the catalog page
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            Assert.Equal("Knit Skirt", udtStyleText.UStyle)
+            Assert.True(frm.btnPatterns.Enabled)
+            frm.btnPatterns.PerformClick()
+            FitStart.Pump()
+            Assert.Equal("frmWSlopers", gsFormFlag)
+            Assert.Equal("Knit Skirt", udtStyleText.UStyle)
+            Assert.True(FitStart.EntityCount(gActiveCAD) > 20)
+            Assert.Equal("Style Name: " & StyleName, My.MyProject.Forms.frmMain.sbStyleName.Caption)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_DeletesAStyleAfterConfirmation()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            FitStart.Answer = 2
+            frm.btnDelete.PerformClick()
+            FitStart.Pump()
+            Assert.Contains("Delete style: " & StyleName, FitStart.Boxes(0))
+            Using cn As New SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                Using cmd As New SqlCeCommand("SELECT COUNT(*) FROM StyleOptions WHERE StyleName = @StyleName", cn)
+                    cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                    Assert.Equal(0, CInt(cmd.ExecuteScalar()))
+                End Using
+            End Using
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_PrintAndReprintAreRefusedInEvaluationMode()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            ' the summary page is shown; its Print stays disabled without a licence
+            Assert.Same(frm.tabAll.TabPages(1), frm.tabAll.SelectedTabPage)
+            Assert.True(frm.btnReport.Enabled)
+            Assert.False(frm.btnPrint.Enabled)
+            frm.btnReprint.PerformClick()
+            FitStart.Pump()
+            Assert.Single(FitStart.Boxes)
+            Assert.Contains("evaluation mode", FitStart.Boxes(0))
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_ReportEditsTheStyleSummary()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            frm.btnReport.PerformClick()
+            FitStart.Pump()
+            Assert.Equal("frmReport", gsFormFlag)
+            Assert.True(My.MyProject.Forms.frmReport.Visible)
+            Assert.Equal(gsSummaryRTF, gsReportName)
+            Assert.Empty(FitStart.Boxes)
+            My.MyProject.Forms.frmReport.Close()
+        End Sub
+
+    End Class
+
+End Namespace

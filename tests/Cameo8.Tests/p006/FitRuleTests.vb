@@ -1,0 +1,66 @@
+Imports Xunit
+
+Namespace Global.DrameTo.Tests
+
+    ''' <summary>Rules the jobs rest on: which screen a body type opens, the women's measurements, finished lengths.</summary>
+    <Collection("p006")>
+    Public Class FitRuleTests
+
+        <Theory>
+        <InlineData(0, "frmWSlopers")>
+        <InlineData(1, "frmMSlopers")>
+        <InlineData(2, "frmCSlopers")>
+        <InlineData(3, "frmWSlopers")>
+        Public Sub BodyType_PicksTheSloperScreen(iBodyType As Integer, sForm As String)
+            Dim iSaved As Integer = udtGlobal.BodyType
+            Try
+                udtGlobal.BodyType = iBodyType
+                Assert.Equal(sForm, GetFormNameForCreateStyle())
+                gsFormFlag = sForm
+                Assert.True(GetStyleScreenFlag())
+            Finally
+                udtGlobal.BodyType = iSaved
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Women_FrontLengthAndCrotchDepthComeFromTheChart()
+            FitStart.Home(0)
+            Dim m = udtMeas
+            Try
+                udtMeas.Cb = 16 : udtMeas.CrotchLength = 28 : udtMeas.HipCir = 40 : udtMeas.Height = 64
+                gsFormFlag = "frmWSlopers"
+                DrawWomen()
+                Assert.Equal(14.5, udtMeas.Cf)
+                Assert.Equal(17.5, udtMeas.FSlope)
+                ' (28 - 40 / 8) / 1.95 = 11.79
+                Assert.Equal(11.79, gdCrotchDepth)
+                Assert.Equal(64 - 16 - 8, gdSideseam)
+            Finally
+                udtMeas = m
+            End Try
+        End Sub
+
+        <Theory>
+        <InlineData("Dress", 0)>
+        <InlineData("Leotard", 0)>
+        <InlineData("Bodysuit", 0)>
+        <InlineData("Skirt", -24)>
+        <InlineData("Knit Sheath", -24)>
+        Public Sub FinishedLength_IsBelowTheWaistButForTopsAndBodywear(sStyle As String, dExpected As Double)
+            Dim s = udtStyleText.UStyle, d = udtSetting.FinLength
+            Try
+                udtStyleText.UStyle = sStyle
+                udtSetting.FinLength = 24
+                Dim dFront, dBack As Double
+                GetSkirtFinLength(dFront, dBack)
+                Assert.Equal(dExpected, dFront)
+                Assert.Equal(dExpected, dBack)
+            Finally
+                udtStyleText.UStyle = s : udtSetting.FinLength = d
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,78 @@
+Imports Xunit
+
+Namespace Global.DrameTo.Tests
+
+    ''' <summary>
+    ''' Job 6: the reminders dialog and the selection tools of the full screen (select -> length of
+    ''' the selection in its command line, flip), each through the program's code.
+    ''' </summary>
+    <Collection("p006")>
+    Public Class FitToolTests
+
+        Private Shared Function OpenFullScreen() As frmFullScreen
+            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            FitStart.PickStyle("Skirt")
+            frm.tbFullScreen.PerformClick()
+            FitStart.Pump()
+            Return My.MyProject.Forms.frmFullScreen
+        End Function
+
+        <Fact>
+        Public Sub FullScreen_SelectionShowsItsLength()
+            Dim frm = OpenFullScreen()
+            Assert.True(frm.Visible)
+            Assert.True(FitStart.EntityCount(frm.CADAll) > 20)
+            frm.lblCmd.Text = ""
+            frm.CADAll.SelectAll()
+            Application.DoEvents()
+            Assert.StartsWith("Length of selected objects: ", frm.lblCmd.Text)
+            Dim sLength As String = frm.lblCmd.Text.Substring("Length of selected objects: ".Length)
+            Assert.EndsWith(" " & udtGlobal.sUnitsAbr, sLength)
+            Assert.True(CDbl(sLength.Split(" "c)(0)) > 10)
+            frm.CADAll.DeSelectAll()
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        <Fact>
+        Public Sub FullScreen_FlipTurnsTheSelectionOver()
+            Dim frm = OpenFullScreen()
+            Dim iCount As Integer = FitStart.EntityCount(frm.CADAll)
+            Dim k As Integer = iCount \ 2
+            Dim xa, ya, xb, yb As Double
+            frm.CADAll.GetPoint(0, 0, xa, ya)
+            frm.CADAll.GetPoint(k, 0, xb, yb)
+            frm.CADAll.SelectAll()
+            frm.tbFH.PerformClick()
+            Application.DoEvents()
+            ' the turned pieces follow the originals, which are kept erased for undo
+            Assert.Equal(2 * iCount, FitStart.EntityCount(frm.CADAll))
+            Dim xa1, ya1, xb1, yb1 As Double
+            frm.CADAll.GetPoint(iCount, 0, xa1, ya1)
+            frm.CADAll.GetPoint(iCount + k, 0, xb1, yb1)
+            ' mirrored about one horizontal line: X kept, y + y' the same for every point
+            Assert.Equal(xa, xa1, 6)
+            Assert.Equal(xb, xb1, 6)
+            Assert.NotEqual(ya, ya1)
+            Assert.Equal(ya + ya1, yb + yb1, 6)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        <Fact>
+        Public Sub Reminders_PrintingWithoutSeamAllowancesAsksFirst()
+            FitStart.OpenSloperScreen(0)
+            Dim dSeams As Double = udtSetting.SeamAll
+            Try
+                udtSetting.SeamAll = 0
+                udtReminders.PrintNoSeams = True
+                PrintStyle()
+                FitStart.Pump()
+                Assert.Equal({"form:frmReminder"}, FitStart.Boxes.ToArray())
+                Assert.Equal("Seam allowances are set to zero.  Do you want to print this style?", My.MyProject.Forms.frmReminder.lblInfo.Text)
+            Finally
+                udtSetting.SeamAll = dSeams
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace

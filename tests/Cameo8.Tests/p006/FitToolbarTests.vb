@@ -1,0 +1,71 @@
+Imports Xunit
+
+Namespace Global.DrameTo.Tests
+
+    ''' <summary>The sloper screen's tool bar (job 4): each button through its ItemClick, as a click does.</summary>
+    <Collection("p006")>
+    Public Class FitToolbarTests
+
+        Private Function Click(ByVal sButton As String) As frmWSlopers
+            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            FitStart.PickStyle("Sheath")
+            FitStart.Boxes.Clear()
+            CType(frm.barTools.Items(sButton), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            FitStart.Pump()
+            Return frm
+        End Function
+
+        <Theory>
+        <InlineData("tbHome", "frmWelcome")>
+        <InlineData("tbCharts", "frmMeasure")>
+        <InlineData("tbDefaults", "frmDefaults")>
+        <InlineData("tbPrint", "frmStyleName")>
+        <InlineData("tbFullScreen", "frmFullScreen")>
+        <InlineData("tbHelp", "frmHelp")>
+        Public Sub Toolbar_OpensItsScreen(sButton As String, sForm As String)
+            Click(sButton)
+            Dim frm As Form = Nothing
+            For Each f As Form In Application.OpenForms
+                If f.GetType().Name = sForm Then frm = f
+            Next
+            Assert.NotNull(frm)
+            Assert.True(frm.Visible)
+            If sForm <> "frmHelp" Then Assert.Equal(sForm, gsFormFlag)
+            If sForm = "frmFullScreen" Then Assert.Same(My.MyProject.Forms.frmFullScreen.CADAll, gActiveCAD)
+            Assert.Empty(FitStart.Boxes)
+            If sForm = "frmHelp" Then frm.Close()
+        End Sub
+
+        <Theory>
+        <InlineData("tbDecimal", "form:frmDecimal")>
+        <InlineData("tbEase", "form:frmEase")>
+        Public Sub Toolbar_OpensItsDialog(sButton As String, sDialog As String)
+            Click(sButton)
+            Assert.Equal({sDialog}, FitStart.Boxes.ToArray())
+        End Sub
+
+        <Fact>
+        Public Sub Toolbar_SaveIsRefusedInEvaluationMode()
+            Click("tbSave")
+            Assert.Single(FitStart.Boxes)
+            Assert.Contains("evaluation mode", FitStart.Boxes(0))
+            Assert.Equal("frmWSlopers", gsFormFlag)
+        End Sub
+
+        <Fact>
+        Public Sub Toolbar_SloperOverlayTogglesAndZoomsKeepTheDrawing()
+            Dim bShown As Boolean = udtGlobal.ShowSloper
+            Dim frm = Click("tbSloper")
+            Assert.Equal(Not bShown, udtGlobal.ShowSloper)
+            Assert.Equal(If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay"), frm.tbSloper.Caption)
+            Dim iCount As Integer = FitStart.EntityCount(frm.CAD1)
+            frm.tbZoomAll.PerformClick()
+            frm.tbSloper.PerformClick()
+            Assert.Equal(bShown, udtGlobal.ShowSloper)
+            Assert.Equal(iCount, FitStart.EntityCount(frm.CAD1))
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+    End Class
+
+End Namespace

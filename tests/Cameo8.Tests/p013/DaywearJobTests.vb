@@ -1,0 +1,232 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>One test per job of the Women's Daywear Library, through the program's own code.</summary>
+    <Collection("p013")>
+    Public Class DaywearJobTests
+
+        <Fact>
+        Public Sub Start_RunsInEvaluationModeWithTheSampleWomenChart()
+            DaywearStart.Start()
+            DaywearStart.Messages.Clear()
+            Assert.False(gbRetailMode)
+            Assert.EndsWith("Evaluation", udtGlobal.ProgramTitle)
+            Assert.Equal("Cameo_Sample_Client_Women", udtMeas.ChartName)
+            Assert.True(My.MyProject.Forms.frmWelcome.Visible)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Collections_PickingDecoTopsOpensItsDesignerWithItsStyles()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            Assert.Equal("frmEDresses", gsFormFlag)
+            Assert.Equal("PMB05", udtStyle.CollectionName)
+            Assert.True(frm.Visible)
+            Assert.True(frm.lstStyles.ItemCount > 0)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Collections_PickingEthnicOpensTheEthnicDesigner()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            Assert.Equal("frmEthnic", gsFormFlag)
+            Assert.True(My.MyProject.Forms.frmEthnic.Visible)
+            Assert.Contains("Sari Blouse Classic", lstMainStyles.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub CollectionDesign_PickingADecoStyleDraftsItsPiecesIntoCad1()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            frm.CAD1.ClearDrawing()
+            udtStyleText.UStyle = "Chevron"
+            SetCollectionStyleOptions("Style")
+            Assert.Equal("Chevron", udtStyleText.UStyle)
+            Assert.True(DaywearStart.EntityCount(frm.CAD1) > 0)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub CollectionDesign_EthnicPantsAreDrafted()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEthnic
+            frm.CAD1.ClearDrawing()
+            udtStyleText.UStyle = "Harem Pants"
+            SetCollectionStyleOptions("Style")
+            Assert.True(DaywearStart.EntityCount(frm.CAD1) > 0)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Welcome_SheathsAndCollectionsButtonsOpenTheirScreens()
+            DaywearStart.OpenForm("frmWelcome")
+            Dim welcome = My.MyProject.Forms.frmWelcome
+            Assert.Equal("Sheaths", welcome.btnToddlers.Text)
+            welcome.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmSheaths", gsFormFlag)
+            Assert.Equal(7, giGarmentType)
+            Assert.True(DaywearStart.EntityCount(My.MyProject.Forms.frmSheaths.CAD1) > 0)
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            My.MyProject.Forms.frmWelcome.btnInfants.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmCollections", gsFormFlag)
+            Assert.True(My.MyProject.Forms.frmCollections.Visible)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub CollectionDesign_DecoSkirtsWearableArtAndHistoricDesignersDraftTheirFirstStyle()
+            For Each pair In {Tuple.Create("PMB06", 18, "frmESkirts"), Tuple.Create("PMB07", 19, "frmEDresses"), Tuple.Create("PMB01", 14, "frmHistoric"), Tuple.Create("PMB03", 14, "frmHistoric")}
+                DaywearStart.OpenForm("frmCollections")
+                My.MyProject.Forms.frmCollections.GetStyleName(pair.Item1, pair.Item2)
+                Application.DoEvents()
+                Assert.Equal(pair.Item3, gsFormFlag)
+                Assert.True(lstMainStyles.ItemCount > 0, pair.Item1)
+                Assert.True(DaywearStart.EntityCount(CAD1) > 0, pair.Item1 & " " & udtStyleText.UStyle)
+                Assert.True(DaywearStart.Messages.Count = 0, pair.Item1 & ": " & String.Join(" || ", DaywearStart.Messages))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub ClassicDesign_DressesScreenDraftsEachPickedStyle()
+            DaywearStart.OpenForm("frmDresses")
+            Dim frm = My.MyProject.Forms.frmDresses
+            Assert.Equal(3, giGarmentType)
+            Assert.True(frm.lstMainStyles.ItemCount > 0)
+            For Each sStyle In {"Princess", "Sundress", "Jumper"}
+                frm.CAD1.ClearDrawing()
+                udtStyleText.UStyle = sStyle
+                GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+                SetStyleOptions("Style")
+                Assert.True(DaywearStart.EntityCount(frm.CAD1) > 0, sStyle)
+            Next
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub ClassicDesign_SheathStylesAreDraftedByUpdateStyle()
+            DaywearStart.OpenForm("frmSheaths")
+            Assert.Equal(7, giGarmentType)
+            For Each sStyle In {"Classic", "Halter", "Wrap Dress"}
+                CAD1.ClearDrawing()
+                udtStyleText.UStyle = sStyle
+                giComponentFlag = 1
+                UpdateStyle()
+                Assert.True(DaywearStart.EntityCount(CAD1) > 0, sStyle)
+            Next
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub StartUp_FixStylesGarmentTypeMovesType16To14()
+            DaywearStart.Start()
+            DaywearStart.Messages.Clear()
+            Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                Using cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType) VALUES (@n, @t)", cn)
+                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    cmd.Parameters.AddWithValue("@t", 16)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            FixStylesGarmentType()
+            Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                Using cmd As New SqlServerCe.SqlCeCommand("SELECT GarmentType FROM StyleOptions WHERE StyleName = @n", cn)
+                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    Assert.Equal(14, CInt(cmd.ExecuteScalar()))
+                End Using
+                Using cmd As New SqlServerCe.SqlCeCommand("DELETE FROM StyleOptions WHERE StyleName = @n", cn)
+                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        Private Shared Sub OpenDecoTops()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+        End Sub
+
+        <Fact>
+        Public Sub Toolbar_SaveIsRefusedInEvaluationAndHomeReturnsToTheWelcomeScreen()
+            OpenDecoTops()
+            GarmentToolbars("tbSave")
+            Assert.Equal("frmEDresses", gsFormFlag)
+            Assert.Contains(DaywearStart.Messages, Function(m) m.Contains("evaluation mode"))
+            DaywearStart.Messages.Clear()
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            Assert.Equal("frmWelcome", gsFormFlag)
+            Assert.True(My.MyProject.Forms.frmWelcome.Visible)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Summaries_DraftingAStyleWritesItsSummaryAndDimensions()
+            OpenDecoTops()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            frm.rtfSummary.Text = String.Empty
+            udtStyleText.UStyle = "Curved Yokes"
+            SetCollectionStyleOptions("Style")
+            Assert.True(IO.File.Exists(gsSummaryRTF))
+            Assert.False(String.IsNullOrWhiteSpace(frm.rtfSummary.Text))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Print_PatternPiecesReachThePrintScreenAndPrintingIsRefusedUnlicensed()
+            OpenDecoTops()
+            udtStyleText.UStyle = "Chevron"
+            SetCollectionStyleOptions("Style")
+            GarmentToolbars("tbPrint")
+            Application.DoEvents()
+            Assert.Equal("frmStyleName", gsFormFlag)
+            ' As frmStyleName's OK does with the picked name.
+            udtStyle.StyleName = "p013 print test"
+            My.MyProject.Forms.frmStyleName.Close()
+            gsFormFlag = "frmPrint"
+            ShowForm()
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmPrint
+            Assert.True(gbTorsoFile, String.Join(" || ", DaywearStart.Messages))
+            Assert.True(DaywearStart.EntityCount(frm.CADAll) > 0)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            frm.btnPrintPatterns.PerformClick()
+            Assert.Contains(DaywearStart.Messages, Function(m) m.Contains("Printing has been disabled"))
+            Assert.False(IO.File.Exists(gsSystemPath & "\Contents\p013 print test.pat"))
+        End Sub
+
+        <Fact>
+        Public Sub Defaults_FitDefaultsOfACollectionAreSavedAndLoadBack()
+            OpenDecoTops()
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            udtDefault.GarmentType = 16
+            udtDefault.ChestEase = 3.5
+            If CheckforFitDefaultsRecord() Then UpdateFitDefaultsRecord() Else SaveFitDefaultsRecord()
+            udtDefault.ChestEase = 0
+            LoadFitDefaultsRecord(16)
+            Assert.Equal(3.5, udtDefault.ChestEase)
+        End Sub
+
+    End Class
+
+End Namespace
