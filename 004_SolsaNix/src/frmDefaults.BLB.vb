@@ -25,4 +25,21 @@ Partial Public Class frmDefaults
     Friend WithEvents optWaistFit1 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWaistFit2 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWaistFit3 As New DevExpress.XtraEditors.CheckEdit
+
+    ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
+    Private Sub frmDefaults_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
+        Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
+        AddBodywearGroup(page, "Waist Fit", {optWaistFit1, optWaistFit2, optWaistFit3}, {"Fitted", "Semi-Fitted", "Unfitted"}, "optWaistFit1,optWaistFit2,optWaistFit3")
+        AddBodywearGroup(page, "Bra Cup Shape", {optBraShape4, optBraShape3, optBraShape2, optBraShape1, optBraShape0}, {"Roundest", "Round", "Oval", "Flat", "Minimizer"}, "optBraShape4,optBraShape3,optBraShape2,optBraShape1,optBraShape0")
+        AddBodywearGroup(page, "Sideseam Placement", {cmbSideWaistPoint, cmbSideHipPoint}, {"Side/Waist Point:", "Side/Hip Point:"}, "cmbSideWaistPoint,cmbSideHipPoint")
+        AddBodywearGroup(page, "Foundation Settings", {cmbBraHeight, cmbUnderarmHeight, cmbCfHeight, cmbCfWidth, cmbCbHeight, cmbBraBand, cmbStrapWidth, cmbFStrapOffset, cmbBStrapOffset, cmbCrotchWidth, cmbDartOverride}, {"Bra Upper Cup Height:", "Bra Underarm Height:", "Bra Center Piece Height:", "Bra Center Piece Width:", "Bra Center Back Height:", "Bra Lower Band Width:", "Bra Strap Width:", "Front Strap Offset:", "Back Strap Offset:", "Crotch Width:", "Dart Override:"}, "cmbBraHeight,cmbUnderarmHeight,cmbCfHeight,cmbCfWidth,cmbCbHeight,cmbBraBand,cmbStrapWidth,cmbFStrapOffset,cmbBStrapOffset,cmbCrotchWidth,cmbDartOverride")
+        ' The sleeve length combos 004's defaults code reads (DcmbSleeve*Len) take the places of 005's
+        ' cmbSleeveShort/Three/Wrist in the Sleeve Length/Hem group, which 004's code never reads.
+        For Each pair As Control() In New Control()() {New Control() {cmbSleeveShort, cmbSleeveShortLen}, New Control() {cmbSleeveThree, cmbSleeveThreeQtrLen}, New Control() {cmbSleeveWrist, cmbSleeveWristLen}}
+            pair(1).Bounds = pair(0).Bounds
+            pair(0).Parent.Controls.Add(pair(1))
+            pair(0).Visible = False
+        Next
+    End Sub
 End Class

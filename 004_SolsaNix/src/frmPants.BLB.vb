@@ -11,4 +11,46 @@ Partial Public Class frmPants
     Friend WithEvents optPantyLeg2 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optPantyLeg3 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optPantyLeg4 As New DevExpress.XtraEditors.CheckEdit
+
+    ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
+    Private Sub frmPants_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
+        Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
+        AddBodywearGroup(page, "Dart Style", {optLDarts0}, {"None"}, "optLDarts0")
+        AddBodywearGroup(page, "Panty Leg Style", {optPantyLeg1, optPantyLeg2, optPantyLeg3, optPantyLeg4}, {"Hip Cut", "High Hip Cut", "High Cut", "Thigh Cut"}, "optPantyLeg1,optPantyLeg2,optPantyLeg3,optPantyLeg4")
+        AddBodywearGroup(page, "Panels", {chkCrotchPanel, chkSkortPanel}, {"Crotch Panel", "Skort Panel"}, "chkCrotchPanel,chkSkortPanel")
+        AddBodywearGroup(page, "Settings", {cmbPantLength, cmbCrotchWidth, cmbPantHemMove}, {"Pant Length:", "Crotch Width:", "Pant Hem Move:"}, "cmbPantLength,cmbCrotchWidth,cmbPantHemMove")
+    End Sub
+
+    Private Sub optLDarts_BLBClick(sender As Object, e As EventArgs) Handles optLDarts0.Click
+        If bIsLoading Then Return
+        udtStyle.LDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LDarts")
+    End Sub
+
+    Private Sub optPantyLeg_BLBClick(sender As Object, e As EventArgs) Handles optPantyLeg1.Click, optPantyLeg2.Click, optPantyLeg3.Click, optPantyLeg4.Click
+        If bIsLoading Then Return
+        udtStyle.LeotardLegStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LeotardLegStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LeotardLegStyle")
+    End Sub
+
+    Private Sub chkCrotchPanel_BLBChanged(sender As Object, e As EventArgs) Handles chkCrotchPanel.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.CrotchPanel = chkCrotchPanel.Checked
+        SetStyleOptions("CrotchPanel")
+    End Sub
+
+    Private Sub cmbCrotchWidth_BLBChanged(sender As Object, e As EventArgs) Handles cmbCrotchWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbCrotchWidth.Text) Then Return
+        udtSetting.CrotchWidth = CDbl(cmbCrotchWidth.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPantHemMove_BLBChanged(sender As Object, e As EventArgs) Handles cmbPantHemMove.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPantHemMove.Text) Then Return
+        udtSetting.PantHemMove = CDbl(cmbPantHemMove.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
 End Class

@@ -3,4 +3,11 @@
 Partial Public Class frmSkirts
     Friend WithEvents cmbLength As New DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cmbPanelWidth As New DevExpress.XtraEditors.ComboBoxEdit
+
+    ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
+    Private Sub frmSkirts_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
+        Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
+        AddBodywearGroup(page, "Settings", {cmbLength, cmbPanelWidth}, {"Skirt Length:", "Panel Width:"}, "cmbLength,cmbPanelWidth")
+    End Sub
 End Class

@@ -15,4 +15,65 @@ Partial Public Class frmSlopers
     Friend WithEvents optWaistFit1 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWaistFit2 As New DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optWaistFit3 As New DevExpress.XtraEditors.CheckEdit
+
+    ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
+    Private Sub frmSlopers_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
+        Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
+        AddBodywearGroup(page, "Bra Cup Shape", {optBraShape4, optBraShape3, optBraShape2, optBraShape1, optBraShape0}, {"Roundest", "Round", "Oval", "Flat", "Minimizer"}, "optBraShape4,optBraShape3,optBraShape2,optBraShape1,optBraShape0")
+        AddBodywearGroup(page, "Waist Fit", {optWaistFit1, optWaistFit2, optWaistFit3}, {"Fitted", "Semi-Fitted", "Unfitted"}, "optWaistFit1,optWaistFit2,optWaistFit3")
+        AddBodywearGroup(page, "Stretch Type", {cmbStretch}, {""}, "cmbStretch")
+        AddBodywearGroup(page, "Settings", {chkMastectomy, cmbDartOverride, cmbPantHemMove, cmbSideWaistPoint, cmbSideHipPoint}, {"Mastectomy", "Dart Override:", "Pant Hem Move:", "Side/Waist Point:", "Side/Hip Point:"}, "chkMastectomy,cmbDartOverride,cmbPantHemMove,cmbSideWaistPoint,cmbSideHipPoint")
+    End Sub
+
+    Private Sub optBraShape_BLBClick(sender As Object, e As EventArgs) Handles optBraShape0.Click, optBraShape1.Click, optBraShape2.Click, optBraShape3.Click, optBraShape4.Click
+        If bIsLoading Then Return
+        udtStyle.BraCupShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.BraCupShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("BraCupShape")
+    End Sub
+
+    Private Sub optWaistFit_BLBClick(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+        If bIsLoading Then Return
+        udtStyle.WaistFit = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.WaistFit = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("WaistFit")
+    End Sub
+
+    Private Sub chkMastectomy_BLBChanged(sender As Object, e As EventArgs) Handles chkMastectomy.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.Mastectomy = chkMastectomy.Checked
+        SetStyleOptions("Mastectomy")
+    End Sub
+
+    Private Sub cmbStretch_BLBChanged(sender As Object, e As EventArgs) Handles cmbStretch.SelectedIndexChanged
+        If bIsLoading Then Return
+        udtSetting.StretchType = cmbStretch.SelectedIndex
+        udtStyleText.StretchFactor = cmbStretch.Text
+        EnableSettingsByStyle("StretchType")
+    End Sub
+
+    Private Sub cmbDartOverride_BLBChanged(sender As Object, e As EventArgs) Handles cmbDartOverride.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbDartOverride.Text) Then Return
+        udtSetting.DartOverride = CDbl(cmbDartOverride.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbPantHemMove_BLBChanged(sender As Object, e As EventArgs) Handles cmbPantHemMove.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbPantHemMove.Text) Then Return
+        udtSetting.PantHemMove = CDbl(cmbPantHemMove.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideWaistPoint_BLBChanged(sender As Object, e As EventArgs) Handles cmbSideWaistPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideWaistPoint.Text) Then Return
+        udtSetting.SideWaistPoint = CDbl(cmbSideWaistPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    Private Sub cmbSideHipPoint_BLBChanged(sender As Object, e As EventArgs) Handles cmbSideHipPoint.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(cmbSideHipPoint.Text) Then Return
+        udtSetting.SideHipPoint = CDbl(cmbSideHipPoint.Text) / udtGlobal.dUnits
+        EnableSettingsByStyle(String.Empty)
+    End Sub
 End Class

@@ -12,10 +12,11 @@ Friend Enum StrapChoices
     scLOOP = 0
     scSTRAP = 1
 End Enum
+' layers of the SetLayer/SetColor pairs (100 colUFront, 131 colYFront, 104 colUBack)
 Friend Enum eCameoLayer
-    UFRONT = 0
-    YFRONT = 1
-    UBACK = 2
+    UFRONT = 100
+    YFRONT = 131
+    UBACK = 104
 End Enum
 Friend Enum BraClosureStyles
     bcsSNP = 0
@@ -159,13 +160,15 @@ Module modBLBConstants
     Friend Const giNO_SLEEVE As Integer = 39
     Friend Const gciSCOOP As Integer = 40
     Friend Const nlRoundedHalter As Integer = 41
-    Friend Const LayerBackStyle As Integer = 42
-    Friend Const LayerFrontStyle As Integer = 43
-    Friend Const LayerFrontSideStyle As Integer = 44
-    Friend Const LayerBackSideStyle As Integer = 45
-    Friend Const LayerBackSideSideStyle As Integer = 46
-    Friend Const SkirtFrontSeamAllLayer As Integer = 47
-    Friend Const SkirtSideFrontSeamAllLayer As Integer = 48
-    Friend Const SkirtSideBackSeamAllLayer As Integer = 49
-    Friend Const SkirtBackSeamAllLayer As Integer = 50
+    ' layers as the SetLayer/SetColor pairs of the drafting code number them (100 colUFront, 102 colUSFront,
+    ' 104 colUBack, 105 colUSBack, 106 colUSSBack; 108 colLFront, 109 colLSFront, 112 colLBack, 113 colLSBack)
+    Friend Const LayerBackStyle As Integer = 104
+    Friend Const LayerFrontStyle As Integer = 100
+    Friend Const LayerFrontSideStyle As Integer = 102
+    Friend Const LayerBackSideStyle As Integer = 105
+    Friend Const LayerBackSideSideStyle As Integer = 106
+    Friend Const SkirtFrontSeamAllLayer As Integer = 108
+    Friend Const SkirtSideFrontSeamAllLayer As Integer = 109
+    Friend Const SkirtSideBackSeamAllLayer As Integer = 113
+    Friend Const SkirtBackSeamAllLayer As Integer = 112
 End Module

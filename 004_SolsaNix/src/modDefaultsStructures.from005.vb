@@ -1,5 +1,4 @@
-' Members of the Defaults/Shell structures that the 005 code linked into 004 reads and writes and
-' 004's modDefaultsStructures lacks (types as 013's modDefaultsStructures and 005's modDefaultsStructures.2).
+' modDefaultsStructures fields that the 005 routines linked into 004 use and its own modDefaultsStructures does not declare.
 Partial Module modDefaultsStructures
     Partial Structure Defaults
         Dim FlareDepth As Integer
@@ -33,4 +32,5 @@ Partial Module modDefaultsStructures
         Dim NumBWaistDarts As Integer
         Dim FTorsoDartPosition As Double
     End Structure
+
 End Module

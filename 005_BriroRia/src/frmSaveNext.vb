@@ -119,7 +119,7 @@ Public Class frmSaveNext
             ' If the executable is missing nothing else happens: OpenPDS stays True and this form
             ' stays open.
             If IO.File.Exists(gsSystemPath & "\CameoPDS8.exe") Then
-                Process.Start(gsSystemPath & "\CameoPDS8.exe")
+                Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoPDS8.exe"))
                 ' The Finally exits this program whenever the executable was started, even if
                 ' cleanup throws; cleanup errors are logged without a dialog.
                 Try

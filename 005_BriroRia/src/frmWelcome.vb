@@ -117,7 +117,7 @@ Public Class frmWelcome
             ' settings fails. Cameo8.exe starts only if requested, not already running and
             ' present.
             If gbExitToSysMgr And Not CheckIfRunning("Cameo8.exe") And File.Exists(gsSystemPath + "\Cameo8.exe") Then
-                Process.Start(gsSystemPath + "\Cameo8.exe")
+                Process.Start(System.IO.Path.GetFullPath(gsSystemPath + "\Cameo8.exe"))
             End If
 
             Application.Exit()

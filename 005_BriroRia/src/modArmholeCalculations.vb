@@ -12,126 +12,6 @@ Module modArmholeCalculations
     Dim ShoulderPt As Point2d, UarmMid As Point2d, LArmMid As Point2d
     Dim ShoulderRight As Point2d, ShoulderLeft As Point2d
 
-    Friend Sub DrawFrontArmhole(ByVal NeckPt As Point2d, ByVal ShoulderPt As Point2d, ByVal dFChest As Double, ByRef FArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d, ByRef ArmscyeBottom As Point2d)
-
-        Select Case udtStyle.ArmholeType
-            Case Is = 3
-                ' The single arc bends through a point 1/4 below the shoulder, and its length is
-                ' the whole front armhole length.
-                ArmscyeTop.X = ShoulderPt.X : ArmscyeTop.Y = ShoulderPt.Y - 0.25
-                AddArcBP(ShoulderPt, ArmscyeTop, FArmDepth)
-                gdFArmLength = LENGTHOFARC(ShoulderPt, ArmscyeTop, FArmDepth)
-
-            Case Is = 2
-                Select Case udtStyle.FDarts
-                    Case Is = 0
-                        ' ArmscyeTop must already be set by CalcFrontArmhole. The lower arc starts
-                        ' where the upper arc ends.
-                        ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                        LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
-                    Case Else
-                        ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                        LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
-                End Select
-
-                DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
-
-            Case Is = 1
-                ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
-
-                ' The flared cut-on path never reaches DrawLowerFrontArmhole, so gdFArmLength
-                ' keeps the value it held before.
-                Select Case udtStyle.SleeveStyle
-                    Case Is = 20 'Flared Cut On
-                        DrawFrontFlaredCutOnSleeve(ShoulderPt, FArmDepth)
-                    Case Else
-                        DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                        DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
-                End Select
-
-            Case Is = 5
-                ' ShoulderPt is ByVal, so this square shoulder stays local to this call.
-                ShoulderPt.X = -dFChest : ShoulderPt.Y = NeckPt.Y
-                DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
-                AddLineBP(ShoulderPt, FArmDepth)
-
-            Case Is = 4
-                ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
-
-                DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
-
-        End Select
-
-        ' Stored after every armhole type, including types that draw nothing.
-        gdpFArmDepth.X = FArmDepth.X : gdpFArmDepth.Y = FArmDepth.Y
-
-    End Sub
-
-    Friend Sub DrawBackArmhole(ByVal BNeckPt As Point2d, ByVal ShoulderPt As Point2d, ByRef BArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d)
-
-        Select Case udtStyle.ArmholeType
-            Case Is = 3
-                ArmscyeTop.X = ShoulderPt.X : ArmscyeTop.Y = ShoulderPt.Y - 0.25
-                AddArcBP(ShoulderPt, ArmscyeTop, BArmDepth)
-                gdBArmLength = LENGTHOFARC(ShoulderPt, ArmscyeTop, BArmDepth)
-
-            Case Is = 1, 2
-                Select Case udtStyle.SleeveStyle
-                    Case Is = 20 'Flared Cut On
-                        DrawBackFlaredCutOnSleeve(ShoulderPt, BArmDepth)
-                    Case Else
-                        GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
-                        DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
-                        DrawLowerBackArmhole(ArmscyeTop, LArmMid, BArmDepth)
-                End Select
-
-            Case Is = 5
-                ' Relies on gdFShLth from the front shoulder calculation. ShoulderPt is passed
-                ' ByVal, so this change never reaches the caller.
-                ShoulderPt.X = BNeckPt.X + gdFShLth : ShoulderPt.Y = BNeckPt.Y
-                DrawBackShoulderLine(BNeckPt, ShoulderPt)
-                AddLineBP(ShoulderPt, BArmDepth)
-
-            Case Is = 4
-                GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
-                DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerBackArmhole(ArmscyeTop, LArmMid, BArmDepth)
-
-        End Select
-
-        ' Stored after every armhole type, including types that draw nothing.
-        gdpBArmDepth.X = BArmDepth.X : gdpBArmDepth.Y = BArmDepth.Y
-
-    End Sub
-
-    Friend Sub DrawLiningFrontArmhole(ByVal NeckPt As Point2d, ByVal ShoulderPt As Point2d, ByRef FArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d, ByRef ArmscyeBottom As Point2d)
-
-        Select Case udtStyle.ArmholeType
-            Case Is = 2
-                ' Measured from ShoulderPt, not from UarmMid, which lies 1/8 further out. Only
-                ' types 1 and 2 draw a lining armhole.
-                ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
-                ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
-
-                DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
-
-            Case Is = 1
-                ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
-                LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
-
-                DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
-
-        End Select
-
-    End Sub
-
     Friend Sub DrawUpperFrontArmhole(ByVal NeckPt As Point2d, ByVal ShoulderPt As Point2d, ByVal UarmMid As Point2d, ByVal ArmscyeTop As Point2d)
 
         If udtStyle.SleeveStyle = 16 Then
@@ -184,20 +64,6 @@ Module modArmholeCalculations
 
     End Sub
 
-    Friend Sub DrawLowerFrontArmhole(ByRef ArmscyeBottom As Point2d, ByRef LArmMid As Point2d, ByRef FArmDepth As Point2d)
-
-        AddArcBP(ArmscyeBottom, LArmMid, FArmDepth)
-        gdFArmBot = LENGTHOFARC(ArmscyeBottom, LArmMid, FArmDepth)
-
-        ' The front join gets a square marking and the back join gets a circle.
-        FilledRectangleMarking(ArmscyeBottom)
-
-        ' Needs gdFArmTop set beforehand, by DrawUpperFrontArmhole or CalcFrontArmhole, so the
-        ' upper part must be handled first.
-        gdFArmLength = gdFArmTop + gdFArmBot
-
-    End Sub
-
     Friend Sub DrawUpperBackArmhole(ByVal ShoulderPt As Point2d, ByVal UarmMid As Point2d, ByVal ArmscyeTop As Point2d)
 
         Select Case udtStyle.BNeckline
@@ -236,18 +102,6 @@ Module modArmholeCalculations
                     End Select
                 End If
         End Select
-
-    End Sub
-
-    Friend Sub DrawLowerBackArmhole(ByVal ArmscyeTop As Point2d, ByVal LArmMid As Point2d, ByVal BArmDepth As Point2d)
-
-        AddArcBP(ArmscyeTop, LArmMid, BArmDepth)
-        gdBArmBot = LENGTHOFARC(ArmscyeTop, LArmMid, BArmDepth)
-
-        FilledCircleMarking(ArmscyeTop)
-
-        ' Needs gdBArmTop set beforehand, by DrawUpperBackArmhole or CalcBackArmhole.
-        gdBArmLength = gdBArmTop + gdBArmBot
 
     End Sub
 
@@ -337,28 +191,6 @@ Module modArmholeCalculations
 
     End Sub
 
-    Friend Sub DrawFrontFlaredCutOnSleeve(ByVal ShoulderPt As Point2d, ByVal FArmDepth As Point2d)
-
-        ' The front extends toward negative X and the back toward positive X. The arc's middle
-        ' point sits 1/4 below the end of the 8-unit line.
-        dpP0.X = ShoulderPt.X - 8 : dpP0.Y = ShoulderPt.Y
-        AddLineBP(ShoulderPt, dpP0)
-
-        dpP1.X = dpP0.X : dpP1.Y = dpP0.Y - 1 / 4
-        AddArcBP(dpP0, dpP1, FArmDepth)
-
-    End Sub
-
-    Friend Sub DrawBackFlaredCutOnSleeve(ByVal ShoulderPt As Point2d, ByVal BArmDepth As Point2d)
-
-        dpP0.X = ShoulderPt.X + 8 : dpP0.Y = ShoulderPt.Y
-        AddLineBP(ShoulderPt, dpP0)
-
-        dpP1.X = dpP0.X : dpP1.Y = dpP0.Y - 1 / 4
-        AddArcBP(dpP0, dpP1, BArmDepth)
-
-    End Sub
-
     Friend Sub GetFrontLowerArmholePoint(ByVal ArmscyeTop As Point2d, ByVal FArmDepth As Point2d, ByRef LArmMid As Point2d)
 
         ' Above 30 the lower arc bends through a point 1/4 in from the arm depth at the same
@@ -386,36 +218,6 @@ Module modArmholeCalculations
 
     End Sub
 
-    ''' <summary>
-    ''' Overwrites the shared NeckPt, ShoulderPt, UarmMid and LArmMid, and sets gdFShLth.
-    ''' CalcBackArmhole then overwrites ShoulderPt, UarmMid and LArmMid again.
-    ''' </summary>
-    Friend Sub CalcFrontArmhole(ByVal FArmDepth As Point2d, ByRef ArmscyeTop As Point2d)
-
-        NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
-        ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
-        ' Any positive shoulder length also raises the shoulder point by 1/4 before it is
-        ' extended.
-        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpFShldPt.Y + 1 / 4
-        Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt)
-        gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
-
-        UarmMid.X = ShoulderPt.X + 1 / 8
-        UarmMid.Y = ShoulderPt.Y - 3 / 4
-        ArmscyeTop.X = UarmMid.X + 1 / 4 - udtSetting.FChestWidth
-
-        ' Puts the armhole top halfway between the shoulder and the arm depth, shifted by
-        ' FChestLevel. Example: shoulder Y 10 and depth Y 2 give 6 + FChestLevel.
-        ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - FArmDepth.Y) / 2 + udtSetting.FChestLevel
-
-        LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 1 / 4
-
-        gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-        gdFArmBot = LENGTHOFARC(ArmscyeTop, LArmMid, FArmDepth)
-        gdFArmLength = gdFArmTop + gdFArmBot
-
-    End Sub
-
     Friend Sub CalcBackArmhole(ByVal BArmDepth As Point2d, ByRef BArmscyeTop As Point2d)
 
         BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
@@ -435,16 +237,6 @@ Module modArmholeCalculations
         gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, BArmscyeTop)
         gdBArmBot = LENGTHOFARC(BArmscyeTop, LArmMid, BArmDepth)
         gdBArmLength = gdBArmTop + gdBArmBot
-
-    End Sub
-
-    Friend Sub CalcFrontShoulderPt(ByRef NeckPt As Point2d, ByRef ShoulderPt As Point2d)
-
-        NeckPt.X = gdpFNeckPt.X : NeckPt.Y = gdpFNeckPt.Y
-        ShoulderPt.X = gdpFShldPt.X : ShoulderPt.Y = gdpFShldPt.Y
-        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpFShldPt.Y + 1 / 4
-        Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt)
-        gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
 
     End Sub
 

@@ -510,7 +510,7 @@ Module modCatalogForm
 
             ' If the executable is missing, nothing starts and no message is shown, although the
             ' settings were already saved.
-            If File.Exists(gsSystemPath & "\CameoPDS8.exe") Then Process.Start(gsSystemPath & "\CameoPDS8.exe")
+            If File.Exists(gsSystemPath & "\CameoPDS8.exe") Then Process.Start(System.IO.Path.GetFullPath(gsSystemPath & "\CameoPDS8.exe"))
 
         Catch ex As Exception
             ' Log error

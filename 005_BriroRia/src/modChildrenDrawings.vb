@@ -46,15 +46,6 @@ Module modChildrenDrawings
         gsDrawBackCAD.ZoomAllTool()
     End Sub
 
-    ''' <summary>The bodice darts of the dress sketch: when the style has darts (udtStyle.FDarts / BDarts).</summary>
-    Friend Sub GetDressFrontDartsDrawing()
-        If udtStyle.FDarts Then PlaceDrawingSymbolBP("FrontDarts", dpP0)
-    End Sub
-
-    Friend Sub GetDressBackDartsDrawing()
-        If udtStyle.BDarts Then PlaceBackDrawingSymbolBP("BackDarts", dpP0)
-    End Sub
-
     ''' <summary>The straight top edge of a strapless bodice in the front sketch.</summary>
     Friend Sub GetStraplessNecklineDrawing()
         PlaceDrawingSymbolBP("StraplessNeckline", dpP0)

@@ -2,66 +2,6 @@ Module modNecklines
     Private FExtension, BExtension As Double
 
     ''' <summary>
-    ''' Draw the garment's front neckline/opening shapes and center front lines (FCctr & Lap Lines)
-    ''' </summary>
-    Friend Sub DrawNecklineFront(ByVal FrontFinLength As Double, ByVal HemAllowance As Double,
-                                    ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
-
-        GetExtensions(FExtension, BExtension)
-        CalcNeckline()
-        CalcNeckShoulderPoints()
-
-        'Draw the appropriate neckline or opening shape
-        If udtStyle.FNeckline <> 29 Then '29 = neckline is None
-            ' Cropped lengths 3 and 4 draw the front neckline at the full finished length. Every
-            ' other length subtracts the CF extension.
-            If udtStyle.ULength = 3 Or udtStyle.ULength = 4 Then
-                DrawFrontNeckline(FrontFinLength, iLayerNum, LayerColor)
-            Else
-                DrawFrontNeckline(FrontFinLength - udtSetting.CfExtension, iLayerNum, LayerColor)
-            End If
-        End If
-        'Draw the Center Front Lines (FCctr & Lap Lines)
-        'The puzzle closures have no CF lines, so skip drawing the FC Center lines here
-        If udtStyleText.UStyle = "Puzzle" Then Exit Sub
-        If giGarmentType = 3 Or giGarmentType = 5 Then '(TUTU, Dress) The CF is Full length and should be drawn with full length Hem
-            DrawCenterFront(FrontFinLength, FExtension, HemAllowance, iLayerNum, LayerColor)
-        Else
-            DrawCenterFront(FrontFinLength - udtSetting.CfExtension, FExtension, HemAllowance, iLayerNum, LayerColor)
-        End If
-    End Sub
-
-    ''' <summary>
-    ''' Draw Backneck Curve and center back lines (BCctr & Cbuttons)
-    ''' The Button tabs are originally drawn full hight
-    ''' Back extensions and neck facings are cleaned up in Complete Garment module
-    ''' </summary>
-    Friend Sub DrawNecklineBack(ByVal BackFinLength As Double, ByVal HemAllowance As Double,
-                                    ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
-
-        GetExtensions(FExtension, BExtension)
-        CalcNeckline()
-        CalcNeckShoulderPoints()
-
-        'Draw the backneck curve
-        If giGarmentType = 3 Then
-            DrawBackNeckline(BackFinLength, iLayerNum, LayerColor) 'If a Dress, draw backneck curve full length
-        Else
-            DrawBackNeckline(BackFinLength - udtSetting.CbExtension, iLayerNum, LayerColor) 'Draw backneck curve less Back extensions
-        End If
-
-        'Draw the back center lines (BCctr & Cbuttons).
-        If giGarmentType = 3 Then '(Dress) The CB is Full length and should be drawn with full length Hem
-            DrawCenterBack(BackFinLength, HemAllowance, BExtension, iLayerNum, LayerColor)
-        Else
-            ' This only replaces the local copy of the hem allowance, and only in the non-dress
-            ' branch. The dress branch keeps the value passed in.
-            If udtStyleText.UStyle = "Tie Front" Then HemAllowance = udtSetting.HemWidth '(this style has no back extension)
-            DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, iLayerNum, LayerColor)
-        End If
-    End Sub
-
-    ''' <summary>
     ''' Draw raglan front neckline, back neckline, CF and CB lines
     ''' </summary>
     Friend Sub RaglanNecklines(ByVal FinLength As Double, ByVal BackFinLength As Double,
@@ -87,33 +27,6 @@ Module modNecklines
 
     End Sub
 
-
-    'The oversized shirts are similar to the Raglan styles and their necklines are drawn accordingly
-    Friend Sub OversizedShirtNecklines(ByVal FrontFinLength As Double,
-                                       ByVal BackFinLength As Double,
-                                       ByVal HemAllowance As Double)
-        'Get Neck, Shoulder and Extension values
-        CalcNeckline()
-        CalcNeckShoulderPoints()
-        GetExtensions(FExtension, BExtension)
-
-        'Now adjust the Back Neckpoint Y to be the same as the Front Neckpoint Y
-        gdpBNeckPt.Y = gdpFNeckPt.Y
-
-        'Draw the Front Neck and FCuttons
-        If udtStyle.FNeckline <> 29 Then '29 = neckline is None
-            ' The oversized front neckline and CF use the full length. Only the back subtracts its
-            ' extension.
-            DrawFrontNeckline(FrontFinLength, 100, colUFront) 'draw front neckline 
-        End If
-        ' The front is on layer 100 and the back on layer 104.
-        DrawCenterFront(FrontFinLength, FExtension, HemAllowance, 100, colUFront) 'draw Fcutton 
-
-        'Draw the Back Neck and BCuttons
-        DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack) 'draw back neckline
-        DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack) 'draw Bcutton
-
-    End Sub
 
 
 End Module

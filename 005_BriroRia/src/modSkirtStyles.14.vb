@@ -465,24 +465,6 @@ Partial Module modSkirtStyles
         SeparatePieces(112, dpP0)
     End Sub
     '--------------------------------------------------------------------------------------------------------
-    Friend Sub DrawSkirtCrotchTuck(ByVal CfWaistPt As modStructures.Point2d, ByVal FSideHip As modStructures.Point2d)
-        'The crotch length reference line
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y
-        DrawDartCenter(dpP0, FSideHip)
-        'Seated figure crotch tuck
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y + 0.5
-        dpP1.X = CfWaistPt.X - 0.25
-        dpP1.Y = FSideHip.Y + 0.5
-        DrawArcMarkings(dpP0, dpP1, FSideHip)
-        dpP0.X = CfWaistPt.X
-        dpP0.Y = FSideHip.Y - 0.5
-        dpP1.X = CfWaistPt.X - 0.25
-        dpP1.Y = FSideHip.Y - 0.5
-        DrawArcMarkings(dpP0, dpP1, FSideHip)
-    End Sub
-    '--------------------------------------------------------------------------------------------------------
     Friend Sub StraightXDartSkirtFront()
         Try
 

@@ -170,7 +170,8 @@ Friend Enum GarmentTypes
     Dress = 2
     Leotard = 3
     Bodice = 4
-    Jacket = 5
+    ' Compared with giGarmentType: the jackets screen's type, not 5 (the jumpsuits screen's).
+    Jacket = 4
     Cloak = 6
     Bra = 7
     Bustier = 8
@@ -345,19 +346,19 @@ Friend Enum PantyStyles
     Shorts = 5
 End Enum
 Friend Enum Commands
-    tbErase = 0
-    tbMA = 1
-    tbLI = 2
-    tbAR = 3
-    tbAL = 4
-    tbIN = 5
-    tbMP = 6
-    tbMS = 7
-    tbMR = 8
-    tbGP = 9
-    tbGX = 10
-    tbCP = 11
-    tbaDefault = 12
+    tbErase = 2070
+    tbMA = 2130
+    tbLI = 2120
+    tbAR = 2004
+    tbAL = 2001
+    tbIN = 2110
+    tbMP = 2135
+    tbMS = 2136
+    tbMR = 2133
+    tbGP = 2100
+    tbGX = 2101
+    tbCP = 2034
+    tbaDefault = 0
 End Enum
 Friend Enum DialogBoxType
     YesNo = 0
@@ -1019,30 +1020,30 @@ Module StyleConstants
 End Module
 Module SLCAD
     Friend Enum eBPCommandID
-        CONSTRUCTION_POINTS = 0
-        ZOOM_ALL = 1
-        ZOOM_IN = 2
-        ZOOM_OUT = 3
-        ZOOM_WINDOW = 4
-        ALIGN = 5
-        OPEN = 6
-        SELECT_ALL = 7
-        ARC = 8
-        DELETE = 9
-        LINE = 10
-        TRIM = 11
-        FLIP_HORIZONTAL = 12
-        FLIP_VERTICAL = 13
-        MOVE_POINT = 14
+        CONSTRUCTION_POINTS = 2034
+        ZOOM_ALL = 2270
+        ZOOM_IN = 2271
+        ZOOM_OUT = 2272
+        ZOOM_WINDOW = 2273
+        ALIGN = 2001
+        OPEN = 2086
+        SELECT_ALL = 2210
+        ARC = 2004
+        DELETE = 2070
+        LINE = 2120
+        TRIM = 2110
+        FLIP_HORIZONTAL = 2083
+        FLIP_VERTICAL = 2089
+        MOVE_POINT = 2135
         MEASURE = 15
-        MEASURE_ANGLE = 16
-        TEXT = 17
-        MEASURE_DISTANCE = 18
-        SNAP_POINT = 19
-        SNAP_MIDPOINT = 20
-        REDRAW = 21
-        GROUP = 22
-        EXPLODE = 23
+        MEASURE_ANGLE = 2130
+        TEXT = 2241
+        MEASURE_DISTANCE = 2136
+        SNAP_POINT = 2221
+        SNAP_MIDPOINT = 2220
+        REDRAW = 2191
+        GROUP = 2100
+        EXPLODE = 2101
     End Enum
 End Module
 Module Globals

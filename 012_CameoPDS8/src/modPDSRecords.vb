@@ -222,6 +222,8 @@ Module modPDSRecords
                     nGarment = tv.Nodes(sGarment)
                 Else
                     nGarment = tv.Nodes.Add(sGarment, sGarment)
+                    ' a garment group opens no style (the viewer reads every clicked node's Tag)
+                    nGarment.Tag = String.Empty
                 End If
                 Dim sStyleNum As String = CStr(dr("StyleNum"))
                 Dim sText As String = sStyleNum

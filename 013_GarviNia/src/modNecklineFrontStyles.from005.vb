@@ -45,5 +45,4 @@ Partial Module modNecklineFrontStyles
          Call modMarkings.DrawMarkings(dpP0, dpP1)
       End If
    End Sub
-
 End Module

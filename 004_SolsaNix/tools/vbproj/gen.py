@@ -44,14 +44,14 @@ s='''<Project Sdk="Microsoft.NET.Sdk">
 for i in imports: s+=f'    <Import Include="{i}" />\n'
 s+='''  </ItemGroup>
   <!-- 005's shell, forms and modules (with the parts 005 links from 008/009/011/006), less the
-       modules 013 holds its own versions of (same name, other version: 013 keeps its own) -->
+       modules 004 holds its own versions of (same name, other version: 004 keeps its own) -->
   <ItemGroup>
     <Compile Include="..\\..\\005_BriroRia\\src\\My\\Resources.Designer.vb" Link="from005\\My\\Resources.Designer.vb" />
 '''
 for inc,link in out: s+=f'    <Compile Include="{inc}" Link="{link}" />\n'
 s+='  </ItemGroup>\n'
 if own004:
-    s+='  <!-- modules other parts hold that 013 uses and 005 does not link -->\n  <ItemGroup>\n'
+    s+='  <!-- modules other parts hold that 004 uses and 005 does not link -->\n  <ItemGroup>\n'
     for l in own004:
         inc=l; link='from'+l.split('\\')[2][:3]+'\\'+os.path.basename(l.replace('\\','/'))
         s+=f'    <Compile Include="{inc}" Link="{link}" />\n'

@@ -8,6 +8,9 @@ Namespace Global.BriroRia.Tests
     ''' </summary>
     Friend Module ChildrenStart
         Private bStarted As Boolean
+        Private WithEvents tmrBoxes As Timer
+        ''' <summary>The text of each message box (CustomBox, frmDialog) the program showed.</summary>
+        Friend Boxes As New List(Of String)
 
         Friend Sub Start()
             If bStarted Then Exit Sub
@@ -32,12 +35,34 @@ Namespace Global.BriroRia.Tests
                 .BodyType = 2
             End With
             gbReleaseMode = True
+            tmrBoxes = New Timer With {.Interval = 200}
+            tmrBoxes.Start()
             GetDataSources()
             GetCurrentCulture()
             LoadSettings()
             SetWordCharacterStyles()
             StartProgram()
             Application.DoEvents()
+        End Sub
+
+        ''' <summary>Answers a modal message box with Yes where it asks, else with OK.</summary>
+        Private Sub tmrBoxes_Tick(sender As Object, e As EventArgs) Handles tmrBoxes.Tick
+            Dim dlg = My.MyProject.Forms.frmDialog
+            If dlg.Visible AndAlso dlg.Modal Then
+                Boxes.Add(dlg.lblInfo.Text)
+                If dlg.btn2.Visible Then dlg.btn2.PerformClick() Else dlg.btn0.PerformClick()
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Writes a style's records as frmSave's Save does behind the licence check (SaveStyleRecord
+        ''' for the garment screen open), so the catalogue and the print list have a style to show.
+        ''' </summary>
+        Friend Sub SaveTestStyle(ByVal sName As String)
+            udtStyle.StyleName = sName
+            udtStyle.DateEntered = Today.ToShortDateString
+            udtStyle.StyleActive = True
+            If CheckForStyleRecord() Then UpdateStyleRecord() Else SaveStyleRecord()
         End Sub
 
         ''' <summary>

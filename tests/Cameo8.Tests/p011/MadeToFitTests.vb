@@ -236,6 +236,24 @@ Public Class MadeToFitTests
         Assert.Contains("0.5,0", starts)
     End Sub
 
+    ' Job 4: the change tags screen opens the style's tagged pattern, its pieces listed
+    <Fact>
+    Public Sub ChangeTagsScreenOpensTheTaggedPattern()
+        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
+        BelneVo.modPatternsDBRecords.LoadPatternRecord()
+        BelneVo.modGlobals.gActiveCAD = Nothing
+        Dim frm = BelneVo.My.MyProject.Forms.frmChangeTags
+        frm.Show()
+        Try
+            Assert.Same(frm.CAD1, BelneVo.modGlobals.gActiveCAD)
+            Assert.Equal(2, frm.tvPatterns.Nodes.Count)
+            Dim lHandle As Long
+            Assert.True(frm.CAD1.First(lHandle))
+        Finally
+            frm.Dispose()
+        End Try
+    End Sub
+
     ' Job 5: the Scale panel's down buttons lower the percentage by one
     <Fact>
     Public Sub ScalePanelDownButtonLowersThePercentage()
@@ -276,6 +294,23 @@ Public Class MadeToFitTests
         Finally
             frm.Dispose()
         End Try
+    End Sub
+
+    ' Job 7: the measurement summary is written as a .docx table of the chart's values
+    <Fact>
+    Public Sub MeasurementSummaryTableIsWrittenAsDocx()
+        BelneVo.modStructures.udtMeas = New BelneVo.modStructures.Measures
+        BelneVo.modStructures.udtMeas.ChartName = "Jane Doe"
+        BelneVo.modStructures.udtMeas.ChartType = BelneVo.modCameoEnumerations.MeasureChartType.Client
+        BelneVo.modMeasuresDB.LoadMeasurementChart()
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p011_summary.docx")
+        If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
+        BelneVo.modPrintMeasures.PrintMeasurementsRTF(sFile, False, False)
+        Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+        Assert.True(server.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
+        Assert.Contains("Body Measurements", server.Text)
+        Assert.Contains("Jane Doe", server.Text)
+        Assert.Contains("38", server.Text)
     End Sub
 
     ' Rules the jobs rest on: CustomBox's answers and the docker options' tags

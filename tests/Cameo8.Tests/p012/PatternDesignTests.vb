@@ -172,6 +172,8 @@ Public Class PatternDesignTests
         Dim tv = CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles
         Dim tags = tv.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).Select(Function(n) CStr(n.Tag)).ToList()
         Assert.Contains("MTF100", tags)
+        ' a garment group node opens no style when clicked
+        Assert.All(tv.Nodes.Cast(Of TreeNode), Sub(n) Assert.Equal(String.Empty, n.Tag))
         CameoPDS8.modStructures.udtStyle.StyleNum = "MTF100"
         CameoPDS8.modPDSRecords.LoadStyleRecord()
         CameoPDS8.modPDSRecords.LoadPatternRecord()

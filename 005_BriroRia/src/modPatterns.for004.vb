@@ -1,0 +1,223 @@
+' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
+
+Partial Module modPatterns
+
+    Private Sub BeginPattern()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+    End Sub
+
+    Private Sub EndPattern()
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
+    End Sub
+
+    Friend Sub DrawBlouse()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Shoulder Princess", "Princess"
+                Call BlouseShoulderPrincessFront()
+                Call BlouseShoulderPrincessBack()
+            Case "Armscye Princess"
+                Call BlouseArmscyePrincessFront()
+                Call BlouseArmscyePrincessBack()
+            Case "Casual Shirt"
+                Call CasualShirtFront()
+                Call CasualShirtBack()
+            Case "Dress Shirt"
+                Call DressShirtFront()
+                Call DressShirtBack()
+            Case "Oversized Shirt", "Sweatshirt"
+                Call OversizedShirtFront()
+                Call OversizedShirtBack()
+            Case "Caftan"
+                Call CaftanFront()
+                Call CaftanBack()
+            Case "Tie Top"
+                Call TieTopSheathFront()
+                Call TieTopSheathBack()
+            Case "Yoga Shirt"
+                Call YogaShirtFront()
+                Call YogaShirtBack()
+            Case "Inset Top"
+                Call InsetTopFront()
+                Call InsetTopBack()
+            Case "Raglan"
+                Call SheathRaglanFront()
+                Call SheathRaglanBack()
+            Case "Kimono"
+                Call SheathKimonoFront()
+                Call SheathKimonoBack()
+            Case "Dolman"
+                Call SheathDolmanFront()
+                Call SheathDolmanBack()
+            Case "Peasant"
+                Call SheathPeasantFront()
+                Call SheathPeasantBack()
+            Case "Halter"
+                Call HalterSheathFront()
+                Call HalterSheathBack()
+            Case "Classic Vest"
+                Call ClassicVestFront()
+                Call ClassicVestBack()
+            Case "Bolero Vest"
+                Call BoleroVestFront()
+                Call BoleroVestBack()
+            Case "Pinafore Vest", "Pinafore"
+                Call PinaforeFront()
+                Call PinaforeBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawDressBodice()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Shoulder Princess", "Princess"
+                Call DressShoulderPrincessFront()
+                Call DressShoulderPrincessBack()
+            Case "Armscye Princess"
+                Call DressArmscyePrincessFront()
+                Call DressArmscyePrincessBack()
+            Case "Raglan"
+                Call DressRaglanFront()
+                Call DressRaglanBack()
+            Case "Kimono"
+                Call DressKimonoFront()
+                Call DressKimonoBack()
+            Case "Dolman"
+                Call DressDolmanFront()
+                Call DressDolmanBack()
+            Case "Halter"
+                Call DressHalterFront()
+                Call DressHalterBack()
+            Case "Sundress"
+                Call DressSundressFront()
+                Call DressSundressBack()
+            Case "Ballerina"
+                Call DressBallerinaFront()
+                Call DressBallerinaBack()
+            Case "Cowl"
+                Call DressCowlFront()
+                Call DressBack()
+            Case "Bib Top", "Jumper"
+                Call DressBibTopFront()
+                Call DressBibTopBack()
+            Case "Tie Top"
+                Call DressTieTopFront()
+                Call DressTieTopBack()
+            Case "Deco"
+                Call DressDecoFront()
+                Call DressBack()
+            Case Else
+                Call DressFront()
+                Call DressBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    ''' <summary>The skirt of a waisted dress, by its lower style, added to the bodice pieces.</summary>
+    Friend Sub DrawDressSkirt()
+        gActiveCAD.Visible = False
+        Select Case udtStyleText.LStyle
+            Case "Flared", "A-Line", "Circle"
+                Call WaistLengthSkirtFlared()
+            Case "Gored"
+                Call WaistLengthSkirtTenGoredFront()
+                Call WaistLengthSkirtTenGoredBack()
+            Case "Flared Gored"
+                Call WaistLengthSkirtFlaredTenGoredFront()
+                Call WaistLengthSkirtFlaredTenGoredBack()
+            Case "Princess"
+                Call WaistLengthSkirtPrincessFront()
+                Call WaistLengthSkirtPrincessBack()
+            Case "Knife Pleats"
+                Call WaistLengthKnifePleatedSkirt()
+            Case Else
+                Call WaistLengthSkirtStraight()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJacket()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Jeans Jacket"
+                Call JeansJacketFront()
+                Call JeansJacketBack()
+            Case "Shrug"
+                Call ShrugFront()
+                Call ShrugBack()
+            Case "Bolero"
+                ' BoleroJacketFront draws the back too, from the front side seam length
+                Call BoleroJacketFront()
+            Case "Hooded Jacket", "Hoodie"
+                Call HoodedJacketFront()
+                Call HoodedJacketBack()
+            Case "Hooded Coverup"
+                Call HoodedCoverupFront()
+                Call HoodedCoverupBack()
+            Case "Poncho"
+                Call PonchoFront()
+            Case "Cape"
+                Call Cape()
+            Case "Capelet"
+                Call Capelet()
+            Case "Classic Vest", "Vest"
+                Call ClassicVestFront()
+                Call ClassicVestBack()
+            Case "Bolero Vest"
+                Call BoleroVestFront()
+                Call BoleroVestBack()
+            Case "Formal Vest"
+                Call FormalVest()
+                Call FormalVestBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+        End Select
+        EndPattern()
+    End Sub
+
+    Friend Sub DrawJumpsuit()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Overalls"
+                Call OverallsFront()
+                Call OverallsBack()
+            Case "Coveralls"
+                Call OversizedCoverallFront()
+                Call OversizedCoverallBack()
+            Case "Bib Top"
+                Call SheathBibTopFront()
+                Call SheathBibTopBack()
+            Case "Leotard"
+                Call LeotardFront()
+                Call LeotardBack()
+            Case "Bodysuit"
+                Call BodysuitFront()
+                Call BodysuitBack()
+            Case Else
+                Call BlouseFront()
+                Call BlouseBack()
+                Select Case udtStyleText.LStyle
+                    Case "Culottes"
+                        Call JumpsuitCulottesFront()
+                        Call JumpsuitCulottesBack()
+                    Case "Gathered"
+                        Call JumpsuitGatheredPantFront()
+                        Call JumpsuitGatheredPantBack()
+                    Case "Princess"
+                        Call JumpsuitPrincessSeamPantFront()
+                        Call JumpsuitPrincessSeamPantBack()
+                    Case Else
+                        Call JumpsuitSlacks()
+                        Call JumpsuitSlacksBack()
+                End Select
+        End Select
+        EndPattern()
+    End Sub
+
+End Module

@@ -1,0 +1,125 @@
+Imports Xunit
+
+Namespace Global.SolsaNix.Tests
+
+    ''' <summary>
+    ''' The bodywear controls 004's code adds to the borrowed screens (frm*.BLB.vb): each sits in its group
+    ''' on the screen's Bodywear page, and a click or a combo pick sets the style or setting as the
+    ''' screen's other controls do.
+    ''' </summary>
+    <Collection("p004")>
+    Public Class BodywearControlsTests
+
+        Private Shared Sub Click(ByVal ctl As Control)
+            Assert.True(ctl.Enabled, ctl.Name & " is disabled")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>Picks the combo's second entry; returns the setting the handler should store.</summary>
+        Private Shared Function Pick(ByVal cmb As DevExpress.XtraEditors.ComboBoxEdit) As Double
+            Assert.True(cmb.Enabled, cmb.Name & " is disabled")
+            Assert.True(cmb.Properties.Items.Count > 1, cmb.Name & " has no entries")
+            cmb.SelectedIndex = If(cmb.SelectedIndex = 1, 2, 1)
+            Application.DoEvents()
+            Return CDbl(cmb.Text) / udtGlobal.dUnits
+        End Function
+
+        ''' <summary>The group caption a control sits in, checking the group is on the Bodywear page of tabAll.</summary>
+        Private Shared Function GroupOf(ByVal ctl As Control) As String
+            Assert.IsType(Of DevExpress.XtraEditors.GroupControl)(ctl.Parent)
+            Assert.StartsWith("tabBodywear", ctl.Parent.Parent.Name)
+            ' shown once its page is picked, as a click on the page's tab does
+            CType(ctl.Parent.Parent.Parent, DevExpress.XtraTab.XtraTabControl).SelectedTabPage = CType(ctl.Parent.Parent, DevExpress.XtraTab.XtraTabPage)
+            Application.DoEvents()
+            Assert.True(ctl.Visible, ctl.Name & " hidden")
+            Return ctl.Parent.Text
+        End Function
+
+        <Fact>
+        Public Sub Slopers_BraCupWaistFitAndSideseamControlsAreUsable()
+            BodywearStart.OpenGarmentType(1)
+            Dim frm As frmSlopers = My.MyProject.Forms.frmSlopers
+            Assert.Equal("Bra Cup Shape", GroupOf(frm.optBraShape2))
+            Assert.Equal("Waist Fit", GroupOf(frm.optWaistFit2))
+            Assert.Equal("Settings", GroupOf(frm.cmbSideHipPoint))
+            BodywearStart.PickStyle("Fitting Bra")
+            Click(frm.optBraShape1)
+            Assert.Equal(1, udtStyle.BraCupShape)
+            Assert.True(frm.optBraShape1.Checked)
+            Assert.False(frm.optBraShape0.Checked)
+            BodywearStart.PickStyle("Fitting Leotard")
+            Dim d As Double = Pick(frm.cmbSideHipPoint)
+            Assert.Equal(d, udtSetting.SideHipPoint, 6)
+            frm.cmbStretch.SelectedIndex = 1
+            Application.DoEvents()
+            Assert.Equal(1, udtSetting.StretchType)
+        End Sub
+
+        <Fact>
+        Public Sub Pants_PantyLegAndCrotchWidthAreUsable()
+            BodywearStart.OpenGarmentType(6)
+            Dim frm As frmPants = My.MyProject.Forms.frmPants
+            Assert.Equal("Panty Leg Style", GroupOf(frm.optPantyLeg3))
+            Assert.Equal("Settings", GroupOf(frm.cmbCrotchWidth))
+            BodywearStart.PickStyle("Briefs")
+            Click(frm.optPantyLeg3)
+            Assert.Equal(3, udtStyle.LeotardLegStyle)
+            Dim d As Double = Pick(frm.cmbCrotchWidth)
+            Assert.Equal(d, udtSetting.CrotchWidth, 6)
+        End Sub
+
+        <Fact>
+        Public Sub Skirts_LengthAndPanelWidthArePlaced()
+            BodywearStart.OpenGarmentType(8)
+            Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
+            Assert.Equal("Settings", GroupOf(frm.cmbLength))
+            Assert.Equal("Settings", GroupOf(frm.cmbPanelWidth))
+        End Sub
+
+        <Fact>
+        Public Sub Swimwear_LegStyleAndNecklineSettingsAreUsable()
+            BodywearStart.OpenGarmentType(12)
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            Assert.Equal("Leg Style", GroupOf(frm.optLeotardLegStyle2))
+            Assert.Equal("Front Neck", GroupOf(frm.lstFNeckStyles))
+            Click(frm.optLeotardLegStyle2)
+            Assert.Equal(2, udtStyle.LeotardLegStyle)
+            Dim d As Double = Pick(frm.cmbNeckWidth)
+            Assert.Equal(d, udtSetting.NeckWidth, 6)
+            ' the sixth panty style joins the first four in their group, below Shorty
+            Assert.Same(frm.optPanties4.Parent, frm.optPanties6.Parent)
+            Assert.True(frm.optPanties6.Top >= frm.optPanties4.Bottom)
+            Assert.True(frm.optPanties6.Bottom <= frm.optPanties6.Parent.ClientSize.Height)
+        End Sub
+
+        <Fact>
+        Public Sub Defaults_BraSettingsAndSleeveLengthsAreOnTheScreenAndReadBySave()
+            BodywearStart.OpenGarmentType(10)
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            Dim frm As frmDefaults = My.MyProject.Forms.frmDefaults
+            Assert.Equal("Foundation Settings", GroupOf(frm.cmbBraHeight))
+            Assert.Equal("Bra Cup Shape", GroupOf(frm.optBraShape0))
+            ' the sleeve length combos 004's code reads stand where 005's stood
+            Assert.Same(frm.cmbSleeveShort.Parent, frm.cmbSleeveShortLen.Parent)
+            Assert.Equal(frm.cmbSleeveShort.Location, frm.cmbSleeveShortLen.Location)
+            frm.tabAll.SelectedTabPage = frm.tabHemline
+            Application.DoEvents()
+            Assert.False(frm.cmbSleeveShort.Visible)
+            Assert.True(frm.cmbSleeveShortLen.Visible, "sleeve length combo hidden")
+            ' Reset shows the factory bra height; a typed value is what Save takes
+            frm.btnReset.PerformClick()
+            Application.DoEvents()
+            Assert.True(IsNumeric(frm.cmbBraHeight.Text), "bra height shows '" & frm.cmbBraHeight.Text & "'")
+            frm.cmbBraHeight.Text = "2.5"
+            SaveDesignDefaultGlobals()
+            Assert.Equal(Math.Round(2.5 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.BraHeight, 6)
+            frm.Close()
+            Application.DoEvents()
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,204 @@
+Imports Xunit
+
+Namespace Global.SolsaNix.Tests
+
+    ''' <summary>One test per job of the Women's Bodywear Library, through the program's own code.</summary>
+    <Collection("p004")>
+    Public Class BodywearJobTests
+
+        <Fact>
+        Public Sub Start_RunsInEvaluationModeToTheHomeScreen()
+            BodywearStart.Start()
+            Assert.False(gbRetailMode)
+            Assert.Equal("Cameo v8 Women's Bodywear Library - Evaluation", udtGlobal.ProgramTitle)
+            Assert.Equal("Cameo_Sample_Client_Women", udtMeas.ChartName)
+            Assert.True(My.MyProject.Forms.frmWelcome.Visible)
+            Assert.Equal("Foundation", My.MyProject.Forms.frmWelcome.btnBlouses.Text)
+        End Sub
+
+        <Theory>
+        <InlineData(1, "frmSlopers", "FitGarments")>
+        <InlineData(6, "frmPants", "Pants")>
+        <InlineData(8, "frmSkirts", "Skirts")>
+        <InlineData(9, "frmAccessories", "Accessories")>
+        <InlineData(10, "frmFoundation", "Foundation")>
+        <InlineData(11, "frmActivewear", "Activewear")>
+        <InlineData(12, "frmSwimwear", "Swimwear")>
+        Public Sub Welcome_OpensEachFamilyScreenWithItsStyles(iType As Integer, sForm As String, sColumn As String)
+            BodywearStart.OpenGarmentType(iType)
+            Assert.Equal(sForm, gsFormFlag)
+            Assert.Equal(sColumn, udtStyle.sGarmentType)
+            Dim frm As Form = My.MyProject.Forms.frmMain.ActiveMdiChild
+            Assert.Equal(sForm, frm.Name)
+            Assert.True(frm.Visible)
+        End Sub
+
+        <Fact>
+        Public Sub Components_BraTopCorsetIsStraplessWithAStraightStylelineAndBackClosures()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Bra Top Corset")
+            Assert.False(StrapBtns(1).Enabled)
+            Assert.False(StrapBtns(2).Enabled)
+            Assert.Equal(1, udtStyle.Styleline)
+            Assert.Equal("Straight", udtStyleText.Styleline)
+            ' closures start over at Back Hooks; only Back Hooks and Back Lacing stay open
+            Assert.Equal(1, udtStyle.BraClosure)
+            Assert.True(BraClosureBtns(1).Enabled)
+            Assert.True(BraClosureBtns(5).Enabled)
+            Assert.False(BraClosureBtns(2).Enabled)
+        End Sub
+
+        <Theory>
+        <InlineData(1, "Fitting Top")>
+        <InlineData(6, "Classic")>
+        <InlineData(8, "Classic")>
+        <InlineData(9, "Sun Hat")>
+        <InlineData(10, "Underwire Bra")>
+        <InlineData(11, "Leotard")>
+        <InlineData(11, "Tank")>
+        <InlineData(12, "Maillot")>
+        Public Sub Draft_EachFamilyDraftsItsStyleIntoCAD1(iType As Integer, sStyle As String)
+            BodywearStart.OpenGarmentType(iType)
+            gActiveCAD.ClearDrawing()
+            BodywearStart.PickStyle(sStyle)
+            Assert.True(BodywearStart.EntityCount(gActiveCAD) > 0)
+        End Sub
+
+        <Fact>
+        Public Sub Combo_ChangingTheSeamAllowanceRedraftsThePattern()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm = My.MyProject.Forms.frmFoundation
+            frm.cmbSeams.SelectedIndex = 0
+            Dim iFirst As Integer = BodywearStart.EntityCount(gActiveCAD)
+            Dim dFirst As Double = udtSetting.SeamAll
+            frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.Count - 1
+            Application.DoEvents()
+            Assert.NotEqual(dFirst, udtSetting.SeamAll)
+            Assert.Equal(CDbl(frm.cmbSeams.Text), udtSetting.SeamAll)
+            Assert.NotEqual(iFirst, BodywearStart.EntityCount(gActiveCAD))
+        End Sub
+
+        <Fact>
+        Public Sub Summaries_StyleSummaryAndDimensionsAreWrittenAsDocxAndShown()
+            BodywearStart.OpenGarmentType(6)
+            IO.File.Delete(gsSummaryRTF)
+            IO.File.Delete(gsDimensionsRTF)
+            BodywearStart.PickStyle("Classic")
+            Assert.True(IO.File.Exists(gsSummaryRTF))
+            Assert.True(IO.File.Exists(gsDimensionsRTF))
+            Assert.Contains("Classic", rtfSummary.Text)
+            IO.File.Delete(gsDefaultsRTF)
+            DisplaySummaries(2)
+            Assert.True(IO.File.Exists(gsDefaultsRTF))
+        End Sub
+
+        <Fact>
+        Public Sub Print_OpensThePatternOnThePrintScreenAndPrintsNothingInEvaluation()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Classic")
+            gsPrevFormLoadedFlag = gsFormFlag
+            HideForm()
+            gbPrintStyle = True
+            gsFormFlag = "frmPrint"
+            ShowForm()
+            Application.DoEvents()
+            Assert.True(BodywearStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll) > 0)
+            udtReminders.PrintNoSeams = False
+            Dim sPat As String = gsSystemPath & "\Contents\" & udtStyle.StyleName & ".pat"
+            Assert.False(gbRetailMode)
+            Dim bShown As Boolean = BodywearStart.WatchPrintDialog(AddressOf PrintStyle)
+            Assert.False(bShown)
+            Assert.False(IO.File.Exists(sPat))
+        End Sub
+
+        <Fact>
+        Public Sub Print_BehindTheLicenceCheckGoesToThePrintDialog()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Classic")
+            gsPrevFormLoadedFlag = gsFormFlag
+            HideForm()
+            gbPrintStyle = True
+            gsFormFlag = "frmPrint"
+            ShowForm()
+            Application.DoEvents()
+            udtReminders.PrintNoSeams = False
+            gbRetailMode = True
+            Try
+                Assert.True(BodywearStart.WatchPrintDialog(AddressOf PrintStyle))
+            Finally
+                gbRetailMode = False
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Defaults_DesignDefaultsSavedForAGarmentTypeLoadBack()
+            BodywearStart.OpenGarmentType(10)
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            udtDefault.GarmentType = giGarmentType
+            udtDefault.HemWidth = 1.25
+            If CheckforDesignDefaultsRecord() Then UpdateDesignDefaultsRecord() Else SaveDesignDefaultsRecord()
+            udtDefault.HemWidth = 0
+            LoadDesignDefaultsRecord(10)
+            Assert.Equal(1.25, udtDefault.HemWidth)
+            LoadFactoryFitDefaultSettings()
+            Assert.True(udtDefault.ChestEase >= 0)
+        End Sub
+
+        <Fact>
+        Public Sub Measure_SelectedEntitiesShowTheirLengthInTheStatusBar()
+            BodywearStart.OpenGarmentType(9)
+            gActiveCAD.ClearDrawing()
+            Dim P0, P1 As Point2d
+            P0.X = 0 : P0.Y = 0 : P1.X = 4 : P1.Y = 0
+            AddLineBP(P0, P1)
+            P0.X = 4 : P0.Y = 3
+            AddLineBP(P1, P0)
+            gActiveCAD.SelectAll()
+            GetSelectedLengths()
+            Assert.Equal(RoundNum(7 * udtGlobal.dUnits).ToString & " " & udtGlobal.sUnitsAbr, My.MyProject.Forms.frmMain.sbShowMeas.Caption)
+        End Sub
+
+        <Theory>
+        <InlineData(10, "Underwire Bra")>
+        <InlineData(11, "Leotard")>
+        <InlineData(12, "Bikini")>
+        Public Sub Draft_TheFrontAndBackSketchesGoIntoCAD2AndCAD3(iType As Integer, sStyle As String)
+            BodywearStart.OpenGarmentType(iType)
+            BodywearStart.PickStyle(sStyle)
+            Assert.True(BodywearStart.EntityCount(gsDrawFrontCAD) > 0)
+            Assert.True(BodywearStart.EntityCount(gsDrawBackCAD) > 0)
+        End Sub
+
+
+        <Fact>
+        Public Sub Components_DemiCupRulesOutNursingAndMastectomy()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm = My.MyProject.Forms.frmFoundation
+            frm.chkMastectomy.Checked = True
+            frm.optUpperCup3.Checked = True
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optUpperCup3, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal(3, udtStyle.BraUpperCupStyle)
+            Assert.False(chkMastectomy.Enabled)
+            Assert.False(chkNursing.Enabled)
+            Assert.False(udtStyle.Mastectomy)
+            Assert.False(udtStyle.NursingStyle)
+        End Sub
+
+        <Fact>
+        Public Sub Reprint_DrawsNothingInEvaluationMode()
+            BodywearStart.Start()
+            Assert.False(gbRetailMode)
+            Dim iBefore As Integer = BodywearStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll)
+            Assert.False(BodywearStart.WatchPrintDialog(Sub() RePrintStyle(gsReprintsPath & "none.pat")))
+            Assert.Equal(iBefore, BodywearStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll))
+        End Sub
+
+    End Class
+
+End Namespace

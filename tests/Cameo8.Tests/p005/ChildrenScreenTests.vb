@@ -1,0 +1,67 @@
+Imports Xunit
+
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>
+    ''' Each garment screen the welcome screen opens drafts its first style into CAD1, and the
+    ''' measurement screen's toolbar (save refused in evaluation, chart report) as a user clicks it.
+    ''' </summary>
+    <Collection("p005")>
+    Public Class ChildrenScreenTests
+
+        <Theory>
+        <InlineData("frmSlopers")>
+        <InlineData("frmBlouses")>
+        <InlineData("frmDresses")>
+        <InlineData("frmJackets")>
+        <InlineData("frmJumpsuits")>
+        <InlineData("frmPants")>
+        <InlineData("frmSkirts")>
+        <InlineData("frmSwimwear")>
+        <InlineData("frmAccessories")>
+        Public Sub GarmentScreen_OpensWithoutAnErrorAndDraftsItsFirstStyle(sForm As String)
+            ChildrenStart.Boxes.Clear()
+            ChildrenStart.OpenGarmentForm(sForm)
+            Dim frm As Form = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = sForm)
+            Assert.True(frm.Visible)
+            Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+            Assert.Empty(ChildrenStart.Boxes)
+            Assert.True(ChildrenStart.EntityCount(cad) > 0)
+        End Sub
+
+        <Fact>
+        Public Sub Welcome_ToddlerAndInfantScreensNeedTheirOwnChart()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmWelcome
+            Assert.True(frm.Visible)
+            ChildrenStart.Boxes.Clear()
+            frm.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("select a toddler measurement chart"))
+            Assert.Equal(0, giGarmentType)
+            Assert.Equal("frmWelcome", gsFormFlag)
+        End Sub
+
+        <Fact>
+        Public Sub Measurements_SaveRefusedInEvaluationAndTheChartReportIsWritten()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            GarmentToolbars("tbCharts")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmMeasure
+            Assert.Equal("Cameo_Sample_Client_Child", frm.txtChartName.Text)
+            ChildrenStart.Boxes.Clear()
+            frm.btnSave.PerformClick()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Saving measurement charts has been disabled"))
+            Dim sReport As String = gsSystemPath & "\Charts\Cameo_Sample_Client_Child_Chart.docx"
+            If IO.File.Exists(sReport) Then IO.File.Delete(sReport)
+            frm.btnEditor.PerformClick()
+            Application.DoEvents()
+            Assert.True(IO.File.Exists(sReport))
+            Assert.Equal("frmReport", gsFormFlag)
+        End Sub
+
+    End Class
+
+End Namespace

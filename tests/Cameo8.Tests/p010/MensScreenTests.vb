@@ -1,0 +1,154 @@
+Imports Xunit
+
+Namespace Global.BribeDor.Tests
+
+    ''' <summary>The home screen, print and piece-tool jobs of the Men's Library, through its own screens.</summary>
+    <Collection("p010")>
+    Public Class MensScreenTests
+
+        ''' <summary>Runs a step, answering each modal message box with OK; returns the boxes' texts.</summary>
+        Private Shared Function AnswerBoxes(ByVal stepToRun As Action) As List(Of String)
+            Dim boxes As New List(Of String)
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       Dim dlg = My.MyProject.Forms.frmDialog
+                                       If dlg.Visible AndAlso dlg.Modal Then
+                                           boxes.Add(dlg.lblInfo.Text)
+                                           dlg.btn0.PerformClick()
+                                       End If
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If TypeOf f Is CADEngine.NET.PrintDlg AndAlso f.Visible Then
+                                               boxes.Add("PrintDlg")
+                                               f.Close()
+                                           ElseIf f.Modal AndAlso f.Visible AndAlso f IsNot dlg Then
+                                               boxes.Add(f.Name)
+                                               f.DialogResult = DialogResult.Cancel
+                                           End If
+                                       Next
+                                   End Sub
+                t.Start()
+                stepToRun()
+                ' the engine's printer setup may still come up after its print dialog closed: answered here
+                Dim tEnd As Date = Now.AddSeconds(2)
+                While Now < tEnd
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
+            End Using
+            Return boxes
+        End Function
+
+        <Fact>
+        Public Sub Welcome_EachButtonShownOpensAMensScreen()
+            MensStart.Start()
+            If gsFormFlag <> "frmWelcome" Then GarmentToolbars("tbHome")
+            Application.DoEvents()
+            Dim w = My.MyProject.Forms.frmWelcome
+            Assert.False(w.btnDresses.Visible)
+            Assert.False(w.btnSkirts.Visible)
+            Assert.False(w.btnSwimwear.Visible)
+            Assert.False(w.btnInfants.Visible)
+            Assert.False(w.btnToddlers.Visible)
+            Assert.Equal("Shirts", w.btnBlouses.Text)
+            Dim shown As New Dictionary(Of Control, String) From {
+                {w.btnFitGarments, "frmSlopers"}, {w.btnBlouses, "frmShirts"}, {w.btnJackets, "frmJackets"},
+                {w.btnJumpsuits, "frmJumpsuits"}, {w.btnPants, "frmPants"}, {w.btnAccessories, "frmAccessories"}}
+            For Each kv In shown
+                GarmentToolbars("tbHome")
+                Application.DoEvents()
+                Assert.True(kv.Key.Visible)
+                MensStart.ClickOption(kv.Key)
+                Assert.Equal(kv.Value, gsFormFlag)
+                Assert.True(My.MyProject.Forms.frmMain.ActiveMdiChild IsNot Nothing AndAlso My.MyProject.Forms.frmMain.ActiveMdiChild.Name = kv.Value)
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub Print_ASavedShirtGoesFromTheStyleListToThePrintScreen()
+            MensStart.OpenGarmentForm("frmShirts")
+            ' a style with its sleeve (Classic asks for a sleeve first)
+            Dim shirts = My.MyProject.Forms.frmShirts
+            shirts.lstMainStyles.SelectedIndex = shirts.lstMainStyles.FindStringExact("Tee Shirt")
+            MensStart.ClickOption(shirts.lstMainStyles)
+            Assert.True(CheckForSleeve())
+            ' a style saved as frmSave's Save does behind the licence check (the toolbar's Save is refused in evaluation)
+            udtStyle.StyleName = "p010_Print_Shirt"
+            udtStyle.DateEntered = Today.ToShortDateString
+            udtStyle.StyleActive = True
+            ' (kept for the next run: DeleteStyleRecord reloads the catalogue's navigation bar, which needs the catalogue open)
+            If CheckForStyleRecord() Then UpdateStyleRecord() Else SaveStyleRecord()
+            Assert.Equal(New List(Of String), AnswerBoxes(Sub() GarmentToolbars("tbPrint")))
+            Dim lst = My.MyProject.Forms.frmStyleName
+            Assert.True(lst.Visible)
+            Dim i As Integer = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("p010_Print_Shirt")
+            Assert.True(i >= 0)
+            lst.lstStyles.SelectedIndex = i
+            lst.btnOK.PerformClick()
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmPrint
+            Assert.Equal("frmPrint", gsFormFlag)
+            Assert.True(MensStart.EntityCount(frm.CADAll) > 0)
+            ' evaluation: printing refused
+            Dim boxes = AnswerBoxes(Sub() frm.btnPrintPatterns.PerformClick())
+            Assert.Contains(boxes, Function(s) s.Contains("evaluation mode"))
+            ' behind the licence check the men's sample chart is still refused
+            gbRetailMode = True
+            Try
+                boxes = AnswerBoxes(Sub() frm.btnPrintPatterns.PerformClick())
+            Finally
+                gbRetailMode = False
+            End Try
+            Assert.Contains(boxes, Function(s) s.Contains("sample measurement chart"))
+            ' and with a client's chart the pattern goes to the print dialog (closed unprinted)
+            udtReminders.PrintNoSeams = False
+            gbRetailMode = True
+            Try
+                boxes = AnswerBoxes(AddressOf PrintStyle)
+            Finally
+                gbRetailMode = False
+            End Try
+            Assert.Contains("PrintDlg", boxes)
+            frm.btnBack.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmShirts", gsFormFlag)
+        End Sub
+
+        <Fact>
+        Public Sub PieceTools_FullScreenButtonsRunTheirTools()
+            MensStart.OpenGarmentForm("frmShirts")
+            GarmentToolbars("tbFullScreen")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmFullScreen
+            Dim iCount As Integer = MensStart.EntityCount(frm.CADAll)
+            Assert.True(iCount > 0)
+            Dim lHandle As Long
+            frm.CADAll.First(lHandle)
+            While frm.CADAll.GetKind(lHandle) <> 1 AndAlso frm.CADAll.Next(lHandle)
+            End While
+            frm.CADAll.SetSelected(lHandle, True)
+            ' Align waits for the first point on the selection
+            frm.tbAL.PerformClick()
+            Application.DoEvents()
+            Assert.StartsWith("Align (AL)", frm.lblCmd.Text)
+            Assert.True(frm.CADAll.IsAnythingSelected)
+            frm.CADAll.AbortTool()
+            ' Erase removes the selected piece line
+            frm.CADAll.SetSelected(lHandle, True)
+            Assert.True(frm.CADAll.IsAnythingSelected)
+            frm.tbErase.PerformClick()
+            Application.DoEvents()
+            Assert.False(frm.CADAll.IsValid(lHandle))
+            ' Measure Distance starts the engine's own measuring tool (MS)
+            frm.tbMS.PerformClick()
+            Application.DoEvents()
+            Assert.StartsWith("Measure Distance (MS)", frm.lblCmd.Text)
+            Assert.Equal(CInt(Commands.tbMS), frm.CADAll.GetCurrentToolId())
+            frm.CADAll.AbortTool()
+            frm.tbDone.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmShirts", gsFormFlag)
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,267 @@
+Imports Xunit
+
+''' <summary>
+''' Pattern Design (012) jobs from the home screen and the drafting screen's tool ids (what its
+''' buttons store before TrackUndo), set up as the program's start does behind the licence check
+''' (no Cameo8.ini: evaluation mode).
+''' </summary>
+<Collection("CameoPDS8")>
+Public Class PatternDesignJobTests
+
+    Public Sub New()
+        CameoPDS8.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        ' the module's own start values, from the install folder
+        CameoPDS8.modGlobals.gsUndoPath = CameoPDS8.modGlobals.gsSystemPath & "\Contents\Undo\TempUndo"
+        CameoPDS8.modGlobals.gsBackUpPath = CameoPDS8.modGlobals.gsSystemPath & "\Patterns\BackUp\"
+        CameoPDS8.Settings.GetDataSources()
+        CameoPDS8.Settings.LoadSettings()
+        CameoPDS8.modStructures.udtGlobal.BodyType = 0
+        CameoPDS8.modStructures.udtGlobal.dUnits = 1
+    End Sub
+
+    ' The drafting screen as the home screen's Design and Edit opens it, with the sample loaded
+    Private Shared Function Drafting() As CameoPDS8.frmPatterns
+        CameoPDS8.modStructures.udtGlobal.OpenPDS = False
+        ' a fresh drafting screen each time, as after the program's start
+        CameoPDS8.My.MyProject.Forms.frmPatterns.Dispose()
+        CameoPDS8.My.MyProject.Forms.frmMain.Show()
+        CameoPDS8.modLicense.StartProgram()
+        CameoPDS8.My.MyProject.Forms.frmWelcome.btnCreate.PerformClick()
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmPatterns
+        frm.Show()
+        CameoPDS8.modControlArrays.LoadPatternsControlArrays()
+        Application.DoEvents()
+        Return frm
+    End Function
+
+    ' What a toolbar button does: store its tool id and run it
+    Private Shared Sub Tool(ByVal lTool As Integer)
+        CameoPDS8.modGlobals.glCurrUserTool = lTool
+        CameoPDS8.modCommands.TrackUndo()
+    End Sub
+
+    ' Objects in the drawing (erased ones, kept for undo, are not selectable)
+    Private Shared Function Count(ByVal cad As CADEngine.NET.CADControl) As Integer
+        Dim n As Integer = 0
+        Dim lHandle As Long
+        cad.SelectAll()
+        If cad.FirstSelected(lHandle) Then
+            Do
+                n += 1
+            Loop While cad.NextSelected(lHandle)
+        End If
+        cad.DeSelectAll()
+        Return n
+    End Function
+
+    ' Answers the first modal box a command brings up (frmDialog: its first button; any other
+    ' form: closed) and returns the box's text or the form's name
+    Private Shared Function Answering(ByVal command As Action) As String
+        Dim sShown As String = String.Empty
+        Dim open = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim dlg = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                                 If dlg Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 Dim box = TryCast(dlg, CameoPDS8.frmDialog)
+                                 If box IsNot Nothing Then
+                                     sShown = box.lblInfo.Text
+                                     Dim btn = {box.btn0, box.btn1, box.btn2, box.btn3}.First(Function(b) b.Visible)
+                                     btn.PerformClick()
+                                 Else
+                                     sShown = dlg.Name
+                                     dlg.Close()
+                                 End If
+                             End Sub
+        tmr.Start()
+        command()
+        tmr.Stop()
+        Return sShown
+    End Function
+
+    ' Job 1: the home screen's Recent Files, Settings, and Design and Edit, which opens the
+    ' drafting screen in the main window with the sample pattern
+    <Fact>
+    Public Sub HomeCreateOpensDraftingWithSample()
+        CameoPDS8.My.MyProject.Forms.frmMain.Show()
+        CameoPDS8.modLicense.StartProgram()
+        ' Recent Files opens the file browser over the home screen
+        Assert.Equal("frmOpen", Answering(Sub() CameoPDS8.My.MyProject.Forms.frmWelcome.btnRecent.PerformClick()))
+        ' Settings opens in the main window in place of the home screen
+        CameoPDS8.My.MyProject.Forms.frmWelcome.btnSettings.PerformClick()
+        Assert.Same(CameoPDS8.My.MyProject.Forms.frmMain, CameoPDS8.My.MyProject.Forms.frmSettings.MdiParent)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmSettings.Visible)
+        CameoPDS8.My.MyProject.Forms.frmSettings.Hide()
+        Dim frm = Drafting()
+        Assert.Same(CameoPDS8.My.MyProject.Forms.frmMain, frm.MdiParent)
+        Assert.Same(frm.CAD1, CameoPDS8.modGlobals.gActiveCAD)
+        Assert.False(frm.CAD1.IsDrawingEmpty())
+        Assert.Equal("Cameo_Demo_Bodice", CameoPDS8.modGlobals.gsDrawingName)
+    End Sub
+
+    ' Job 2 (draw): Line and Rectangle take their points and add objects; Undo takes the last back
+    <Fact>
+    Public Sub DrawToolsAddObjectsAndUndo()
+        Dim frm = Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        Dim n As Integer = Count(cad)
+        Tool(2120)
+        Assert.Equal("Select the start point of the line.", frm.lblCmd.Text)
+        cad.SetXYPoint(1, 1) : cad.SetXYPoint(4, 5)
+        Assert.Equal(n + 1, Count(cad))
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Dim x, y As Double
+        cad.GetPoint(lHandle, 1, x, y)
+        ' a typed point is taken from the one before (relative entry)
+        Assert.Equal(5.0, x, 6) : Assert.Equal(6.0, y, 6)
+        Tool(2192)
+        cad.SetXYPoint(10, 10) : cad.SetXYPoint(12, 13)
+        Assert.True(Count(cad) > n + 1)
+        Dim nRect As Integer = Count(cad)
+        Tool(2163)
+        Assert.True(Count(cad) < nRect)
+    End Sub
+
+    ' Job 2 (modify): Select All then Flip Horizontal mirrors the selection
+    <Fact>
+    Public Sub ModifyToolsFlipSelection()
+        Dim frm = Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        Tool(2054)
+        cad.AddLine(0, 0, 0, 4)
+        Tool(2210)
+        Tool(2083)
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Dim x0, y0, x1, y1 As Double
+        cad.GetPoint(lHandle, 0, x0, y0) : cad.GetPoint(lHandle, 1, x1, y1)
+        Assert.Equal(4.0, Math.Abs(y1 - y0), 6)
+        Assert.True(y1 < y0)
+    End Sub
+
+    ' Job 2 (groups): Group makes one symbol of the selection on the layout layer; Ungroup explodes it
+    <Fact>
+    Public Sub GroupAndUngroupSelection()
+        Dim frm = Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
+        Tool(2054)
+        cad.AddLine(0, 0, 4, 0) : cad.AddLine(4, 0, 4, 3)
+        Tool(2210)
+        Tool(2100)
+        Assert.Equal(1, Count(cad))
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Assert.Equal(CLng(CameoPDS8.modPDSDefinitions.Header.layout), cad.GetLayer(lHandle))
+        Tool(2210)
+        Tool(2101)
+        Assert.Equal(2, Count(cad))
+    End Sub
+
+    ' Job 2 (zoom): Zoom In narrows the view, Zoom All brings the whole pattern back
+    <Fact>
+    Public Sub ZoomInAndAll()
+        Dim frm = Drafting()
+        Dim a0, a1, b0, b1, c0, c1 As CameoPDS8.modStructures.Point2d
+        frm.btnZoomAll.PerformClick()
+        CameoPDS8.modFunctionCalls.GetCurrentZoomBP(a0, a1)
+        frm.btnZoomIn.PerformClick()
+        CameoPDS8.modFunctionCalls.GetCurrentZoomBP(b0, b1)
+        Assert.True(b1.X - b0.X < a1.X - a0.X)
+        frm.btnZoomAll.PerformClick()
+        CameoPDS8.modFunctionCalls.GetCurrentZoomBP(c0, c1)
+        Assert.True(c1.X - c0.X > b1.X - b0.X)
+    End Sub
+
+    ' Job 2 (measurement, its option panel): Measure Distance opens frmDockerMS and shows the
+    ' length between the points taken
+    <Fact>
+    Public Sub MeasureDistanceShowsLength()
+        Dim frm = Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        CameoPDS8.modStructures.udtGlobal.RoundUnits = 3
+        ' a tool panel still open is closed first (clicking a tool then only closes it)
+        If CameoPDS8.modGlobals.gbShowDocker Then CameoPDS8.CADMouseEvents.CloseDocker()
+        Tool(2136)
+        Dim ms = CameoPDS8.My.MyProject.Forms.frmDockerMS
+        ms.lblMSDist1.Text = "00.00"
+        cad.SetXYPoint(0, 0) : cad.SetXYPoint(3, 4)
+        Assert.StartsWith("5 ", ms.lblMSDist0.Text)
+        CameoPDS8.CADMouseEvents.CloseDocker()
+    End Sub
+
+    ' Job 2 (tool option panels): Rounding opens frmDocker on its own frame only
+    <Fact>
+    Public Sub RoundingOpensItsToolPanel()
+        Dim frm = Drafting()
+        If CameoPDS8.modGlobals.gbShowDocker Then CameoPDS8.CADMouseEvents.CloseDocker()
+        frm.btnRN.PerformClick()
+        Dim dock = CameoPDS8.My.MyProject.Forms.frmDocker
+        Assert.True(dock.Visible)
+        Assert.True(dock.fraRN.Visible)
+        Assert.False(dock.fraOF.Visible)
+        Assert.Equal(dock.fraRN.Width + 25, dock.Width)
+        CameoPDS8.CADMouseEvents.CloseDocker()
+    End Sub
+
+    ' Job 2 (pattern tools): Dart Transfer breaks the seam at the first point and draws the slash
+    ' line to the second
+    <Fact>
+    Public Sub DartTransferBreaksSeamAndDrawsSlash()
+        Dim frm = Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
+        Tool(2054)
+        cad.AddLine(0, 0, 10, 0)
+        ' points taken as clicked (absolute), not typed
+        cad.SetRelativeMode(False)
+        Tool(2053)
+        cad.SetXYPoint(5, 0)
+        Assert.Equal(2, Count(cad))
+        cad.SetXYPoint(5, 5)
+        Assert.Equal(3, Count(cad))
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Dim x0, y0, x1, y1 As Double
+        cad.GetPoint(lHandle, 0, x0, y0) : cad.GetPoint(lHandle, 1, x1, y1)
+        Assert.Equal(5.0, Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2), 6)
+        cad.SetRelativeMode(True)
+    End Sub
+
+    ' Job 3 (file): New clears the drawing; in evaluation mode open, merge, save as, DXF and PNG
+    ' are refused and no backup is written
+    <Fact>
+    Public Sub FileNewClearsAndOpenIsRefused()
+        Dim frm = Drafting()
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
+        Tool(2054)
+        Assert.True(frm.CAD1.IsDrawingEmpty())
+        Assert.Equal("Drawing 1", CameoPDS8.modGlobals.gsDrawingName)
+        Assert.Contains("evaluation mode", Answering(Sub() frm.btnOpen.PerformClick()))
+        Assert.Contains("evaluation mode", Answering(Sub() frm.btnMerge.PerformClick()))
+        Assert.Contains("evaluation mode", Answering(Sub() frm.btnSaveAs.PerformClick()))
+        Assert.Contains("evaluation mode", Answering(Sub() frm.btnDXF.PerformClick()))
+        Assert.Contains("evaluation mode", Answering(Sub() frm.btnPNG.PerformClick()))
+        Assert.True(frm.CAD1.IsDrawingEmpty())
+        ' no auto-backup in evaluation mode
+        frm.CAD1.AddLine(0, 0, 1, 1)
+        CameoPDS8.modGlobals.gsDrawingName = "p012backup"
+        CameoPDS8.Settings.AutoSavePDS()
+        Assert.False(System.IO.File.Exists(CameoPDS8.modGlobals.gsBackUpPath & "p012backup.pat"))
+    End Sub
+
+    ' Job 6 (utilities): Object Info opens on the selected object; the scale calculator opens
+    <Fact>
+    Public Sub ObjectInfoOpensOnSelection()
+        Dim frm = Drafting()
+        Tool(2210)
+        Assert.Equal("frmObjectInfo", Answering(Sub() Tool(2161)))
+        ' the scale calculator opens beside the drawing
+        Tool(1072)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmCalcScale.Visible)
+        CameoPDS8.My.MyProject.Forms.frmCalcScale.Hide()
+    End Sub
+
+End Class
