@@ -70,6 +70,8 @@ Module modFitDefaultSettings
 
         udtDefault.DartPtVert = udtMeas.BustDepth
         udtDefault.DartPtHorz = udtMeas.BustPoint / 2
+        udtSetting.DartPtVert = udtDefault.DartPtVert
+        udtSetting.DartPtHorz = udtDefault.DartPtHorz
         udtDefault.LFDartLength = 3
         udtDefault.LBDartLength = 6
         udtDefault.UFDartLength = 1

@@ -52,6 +52,17 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        <Theory>
+        <InlineData("Sheath")> <InlineData("Dress")>
+        Public Sub WomenSheath_BackArmholeMatchesTheFrontAndTheCapDifferenceIsANumber(sStyle As String)
+            FitStart.OpenSloperScreen(0)
+            FitStart.PickStyle(sStyle)
+            ' the bust point comes from the chart's bust depth, not 0 (above the shoulder)
+            Assert.Equal(udtMeas.BustDepth, udtSetting.DartPtVert)
+            Assert.InRange(gdBArmLength, gdFArmLength - 3, gdFArmLength + 3)
+            Assert.False(Double.IsNaN(gdCapDiff))
+        End Sub
+
         <Fact>
         Public Sub Summary_TheStyleSummaryDocumentShowsTheSloper()
             FitStart.OpenSloperScreen(0)

@@ -131,6 +131,22 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub ClassicDesign_StraplessSheathIsDraftedWithNoErrorBox()
+            ' Through the home screen's Sheaths button, as the program opens it: ChangeGarmentType's
+            ' SetInitialMeasurements sets the under-bust that the strapless contour reads.
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmSheaths", gsFormFlag)
+            CAD1.ClearDrawing()
+            udtStyleText.UStyle = "Strapless"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetStyleOptions("Style")
+            Assert.True(DaywearStart.EntityCount(CAD1) > 0)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub StartUp_FixStylesGarmentTypeMovesType16To14()
             DaywearStart.Start()
             DaywearStart.Messages.Clear()
