@@ -660,9 +660,9 @@ Friend Enum CameoModules
     CameoW = 4
 End Enum
 Friend Enum ePhotoNumber
-    Photo1 = 0
-    Photo2 = 1
-    Photo3 = 2
+    Photo1 = 1
+    Photo2 = 2
+    Photo3 = 3
 End Enum
 Friend Enum eZClosure
     ClosureNone = 0

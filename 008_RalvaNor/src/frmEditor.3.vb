@@ -41,6 +41,8 @@ Partial Friend Class frmEditor
             ricboStyle.Items.Add(gActiveCAD.GetLineTypeDescription(47))
             ricboStyle.Items.Add(gActiveCAD.GetLineTypeDescription(37))
             ricboStyle.Items.Add(gActiveCAD.GetLineTypeDescription(26))
+            ' The engine line type of each combo entry, by index (the style combo handler and the docker read it).
+            LineStyleArray = New Integer() {0, 18, 38, 41, 44, 47, 37, 26, 0}
 
             sbColorEdit.EditValue = Obj.Color
             sbcboWidth.EditValue = Obj.Width

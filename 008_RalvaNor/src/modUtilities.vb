@@ -316,28 +316,9 @@ Module modUtilities
         'This function is add here because I need 
         'the line style in xml to match the Cameo object style property
 
-        Dim iOutput As Integer = 0
-        ' Styles not listed return 0, the same as vbLineDot.
-        Select Case Obj.Style
-            Case VBRUN.vbLineDot
-                iOutput = 0
-            Case VBRUN.vbLineDashDot
-                iOutput = 1
-            Case VBRUN.vbLineStyleDashDotDot
-                iOutput = 2
-            Case VBRUN.vbLineStyleMediumDash
-                iOutput = 3
-            Case VBRUN.vbLineStyleMediumDashDot
-                iOutput = 4
-            Case VBRUN.vbLineSolid
-                iOutput = 5
-            Case VBRUN.vbLineDarkSolid
-                iOutput = 6
-            Case VBRUN.vbLineLightSolid
-                iOutput = 7
-        End Select
-
-        Return (iOutput)
+        ' Obj.Style holds the engine line type; the combo index is its place in LineStyleArray
+        ' (frmEditor's load fills it in the combo's order). Styles not listed return 0, solid.
+        Return Math.Max(0, Array.IndexOf(LineStyleArray, Obj.Style))
 
     End Function
 

@@ -1,0 +1,96 @@
+Imports Xunit
+
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>
+    ''' The catalogue's photo, print summary, reprint and report buttons, in evaluation mode (the
+    ''' refusals the code gives), and the work behind each check called as the button calls it.
+    ''' </summary>
+    <Collection("p005")>
+    Public Class ChildrenCatalogButtonTests
+
+        Private Shared Function OpenCatalog() As frmCatalog
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            gsPrevFormLoadedFlag = gsFormFlag
+            UnloadPrevFormLoaded()
+            gsFormFlag = "frmCatalog"
+            ShowForm()
+            Application.DoEvents()
+            Return My.MyProject.Forms.frmCatalog
+        End Function
+
+        <Fact>
+        Public Sub Catalog_PhotoIsOpenedResizedAndCleared()
+            Dim frm = OpenCatalog()
+            udtStyle.StyleName = "p005_Photo_Top"
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_photos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
+            IO.Directory.CreateDirectory(sDir)
+            Dim sSource As String = sDir & "source.png"
+            Using bm As New Drawing.Bitmap(480, 360)
+                bm.Save(sSource, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            ' What btnOpen0 does once the file dialog returns a picture.
+            ChildrenStart.Boxes.Clear()
+            OpenPhoto(1, sDir, "p005_Photo_Top_FrontView.png", sSource)
+            Assert.True(frm.picFront.Image IsNot Nothing, String.Join(" | ", ChildrenStart.Boxes))
+            Assert.True(IO.File.Exists(sDir & "p005_Photo_Top_FrontView.png"))
+            Using bm As New Drawing.Bitmap(sDir & "p005_Photo_Top_FrontView.png")
+                Assert.Equal(240, bm.Width)
+                Assert.Equal(180, bm.Height)
+            End Using
+            udtStyle.FrontView = "p005_Photo_Top_FrontView.png"
+            ChildrenStart.Boxes.Clear()
+            CatalogClearPhotoBtn(frm.btnClear0)
+            Application.DoEvents()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Clear photo?"))
+            Assert.Null(frm.picFront.Image)
+            Assert.Equal(String.Empty, udtStyle.FrontView)
+            IO.Directory.Delete(sDir, True)
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_PrintSummaryAndReprintAreRefusedInEvaluation()
+            OpenCatalog()
+            ChildrenStart.Boxes.Clear()
+            CatalogPrintSummaryBtn()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Printing has been disabled."))
+            CatalogRePrintBtn()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("This feature is not available."))
+            Assert.Equal("frmCatalog", gsFormFlag)
+            ' Past the licence check, reprint with no saved layout says so and stays.
+            Dim sSaved As String = gsReprintsPath
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_reprints_" & Guid.NewGuid.ToString("N"))
+            IO.Directory.CreateDirectory(sDir)
+            gsReprintsPath = sDir
+            gbRetailMode = True
+            Try
+                CatalogRePrintBtn()
+            Finally
+                gbRetailMode = False
+                gsReprintsPath = sSaved
+                IO.Directory.Delete(sDir, True)
+            End Try
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("There are no saved print layouts to reprint."))
+            Assert.Equal("frmCatalog", gsFormFlag)
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_ReportOpensTheStylesSummaryInTheEditor()
+            OpenCatalog()
+            udtStyle.StyleName = String.Empty
+            ChildrenStart.Boxes.Clear()
+            CatalogReportBtn()
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Please select a style summary to edit."))
+            giGarmentType = 2
+            udtStyle.StyleName = "p005_Report_Top"
+            CatalogReportBtn()
+            Application.DoEvents()
+            Assert.Equal("frmReport", gsFormFlag)
+            Assert.Equal("p005_Report_Top", gsReportName)
+            Assert.EndsWith("\p005_Report_Top.DOCX", gsReportDocLoad)
+            Assert.Equal(gsReportDocLoad, gsReportDocSave)
+        End Sub
+
+    End Class
+
+End Namespace
