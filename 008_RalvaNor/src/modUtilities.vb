@@ -180,9 +180,8 @@ Module modUtilities
 
         Dim aProcesses() As Process
 
-        ' The name is given without ".exe", and the calling process is counted too, so asking for
-        ' this program's own name always returns True.
-        aProcesses = Process.GetProcessesByName(sProcess)
+        ' The calling process is counted too, so asking for this program's own name always returns True.
+        aProcesses = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(sProcess))
         If aProcesses.Length > 0 Then
             Return (True)
         Else

@@ -430,12 +430,21 @@ CREATE TABLE [StyleText] (
 );
 
 CREATE TABLE [Defaults] (
+  [BraBand] float,
+  [BraCbHeight] float,
+  [BraCfHeight] float,
+  [BraCfWidth] float,
+  [BraHeight] float,
+  [BraUnderarmHeight] float,
+  [BStrapOffset] float,
   [CbExtension] float,
   [CfExtension] float,
   [ChartName] nvarchar(255) COLLATE NOCASE,
   [CollarWidth] float,
+  [CrotchWidth] float,
   [Facing] float,
   [FlareDepth] int,
+  [FStrapOffset] float,
   [GarmentType] int,
   [Hem] float,
   [HemFlare] int,
@@ -491,6 +500,7 @@ CREATE TABLE [Defaults] (
   [SleeveThreeQtrLen] float,
   [SleeveWristHem] float,
   [SleeveWristLen] float,
+  [StrapWidth] float,
   [WaistbandWidth] float,
   [WaistFit] int
 );
