@@ -42,4 +42,16 @@ Partial Public Class frmDefaults
             pair(0).Visible = False
         Next
     End Sub
+
+    ''' <summary>
+    ''' After the screen's Load (which points the shared control names at this screen and fills the
+    ''' design and fit combos) the bra and strap combos get their lists, and the design defaults'
+    ''' controls show the defaults (ResetDesignDefaultsFormControls, as Reset does after the factory
+    ''' defaults), so Save reads a value from each.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        MyBase.OnLoad(e)
+        LoadBraComboBoxes()
+        ResetDesignDefaultsFormControls()
+    End Sub
 End Class

@@ -22,6 +22,7 @@ Partial Public Class frmFoundation
                     ResetStructures()
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
+                    LoadBodywearDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then
                         udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
                         GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)

@@ -14,9 +14,18 @@ Partial Public Class frmPants
 
     ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
     Private Sub frmPants_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        ' A new style takes the chart's bodywear defaults for the screen's garment type; this handler
+        ' runs before the screen's own Load, whose LoadDesignDefaultsRecord copies them into the settings.
+        If gbHideForm = False And gbLoadStyle = False Then LoadBodywearDefaultsRecord(6)
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
         Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
-        AddBodywearGroup(page, "Dart Style", {optLDarts0}, {"None"}, "optLDarts0")
+        ' optLDarts0 is the Dart Style choice None (LDartBtns(0), ResetPantStyles' default): it joins its
+        ' siblings in 005's Dart Style group, and the groups under that one move down by the row it adds.
+        Dim iBottom As Integer = GroupControl8.Bottom
+        AddToOptionGroup(optLDarts0, "optLDarts0", "None", optLDarts4)
+        For Each c As Control In XtraTabPage1.Controls
+            If c IsNot GroupControl8 AndAlso c.Left = GroupControl8.Left AndAlso c.Top >= iBottom Then c.Top += GroupControl8.Bottom - iBottom
+        Next
         AddBodywearGroup(page, "Panty Leg Style", {optPantyLeg1, optPantyLeg2, optPantyLeg3, optPantyLeg4}, {"Hip Cut", "High Hip Cut", "High Cut", "Thigh Cut"}, "optPantyLeg1,optPantyLeg2,optPantyLeg3,optPantyLeg4")
         AddBodywearGroup(page, "Panels", {chkCrotchPanel, chkSkortPanel}, {"Crotch Panel", "Skort Panel"}, "chkCrotchPanel,chkSkortPanel")
         AddBodywearGroup(page, "Settings", {cmbPantLength, cmbCrotchWidth, cmbPantHemMove}, {"Pant Length:", "Crotch Width:", "Pant Hem Move:"}, "cmbPantLength,cmbCrotchWidth,cmbPantHemMove")

@@ -18,6 +18,9 @@ Partial Public Class frmSlopers
 
     ''' <summary>Places the bodywear controls above on a Bodywear page of tabAll (modBLBFormLayout).</summary>
     Private Sub frmSlopers_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        ' A new style takes the chart's bodywear defaults for the screen's garment type; this handler
+        ' runs before the screen's own Load, whose LoadDesignDefaultsRecord copies them into the settings.
+        If gbHideForm = False And gbLoadStyle = False Then LoadBodywearDefaultsRecord(1)
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
         Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
         AddBodywearGroup(page, "Bra Cup Shape", {optBraShape4, optBraShape3, optBraShape2, optBraShape1, optBraShape0}, {"Roundest", "Round", "Oval", "Flat", "Minimizer"}, "optBraShape4,optBraShape3,optBraShape2,optBraShape1,optBraShape0")

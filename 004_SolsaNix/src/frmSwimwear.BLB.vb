@@ -43,6 +43,9 @@ Partial Public Class frmSwimwear
     ''' <summary>Places the bodywear controls above on the Bodywear pages of tabAll, optPanties6 with its
     ''' siblings in Panty Style (modBLBFormLayout).</summary>
     Private Sub frmSwimwear_BLBLoad(sender As Object, e As EventArgs) Handles Me.Load
+        ' A new style takes the chart's bodywear defaults for the screen's garment type; this handler
+        ' runs before the screen's own Load, whose LoadDesignDefaultsRecord copies them into the settings.
+        If gbHideForm = False And gbLoadStyle = False Then LoadBodywearDefaultsRecord(12)
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
         AddToOptionGroup(optPanties6, "optPanties6", "Chevron", optPanties4)
         Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)

@@ -90,16 +90,19 @@ Friend Enum HemlineSweep
     SIDETO = 1
     NONE = 0
 End Enum
+' udtStyle.ULength as the bodice length buttons' Tags give it (No Waistline 0, Waist 1, Empire 2)
 Friend Enum UpperLengthConstants
-    gconWaistLength = 0
-    gconMidriff = 1
+    gconWaistLength = 1
+    gconMidriff = 2
 End Enum
+' udtStyle.WaistFit as the waist fit buttons' Tags give it (Fitted 1, Semi-Fitted 2, Unfitted 3)
 Friend Enum FitAllowanceConstants
-    gconRelaxed = 0
+    gconRelaxed = 3
 End Enum
+' garment types (giGarmentType): the bodysuit branch is swimwear's (Maillot, Bikini, Tankini), pants 6
 Friend Enum ProductConstants
-    gconBodysuit = 0
-    gconPants = 1
+    gconBodysuit = 12
+    gconPants = 6
 End Enum
 Friend Enum UpperComponentConstants
     gconFrontPanel = 0
@@ -122,20 +125,28 @@ Module modBLBConstants
     Friend Const DHALF As Double = 0.5
     Friend Const DQUARTER As Double = 0.25
     Friend Const DFALSE As Boolean = False
-    Friend Const ccYoke As Integer = 8
-    Friend Const ccYFront As Integer = 9
-    Friend Const ccUFront As Integer = 10
-    Friend Const ccYSBack As Integer = 11
-    Friend Const ccUSBack As Integer = 12
-    Friend Const ccYBack As Integer = 13
-    Friend Const ccUBack As Integer = 14
-    Friend Const gc1PieceBodysuit As Integer = 15
-    Friend Const gcMaillot As Integer = 16
-    Friend Const gc2PieceBodysuit As Integer = 17
-    Friend Const ccYSFront As Integer = 18
-    Friend Const ccUSFront As Integer = 19
+    ' giComponentFlag of the piece being drawn: 5 for the lower pieces (the panties, drawn on the yoke
+    ' layers 131 to 134), as modPatterns sets it
+    Friend Const ccYoke As Integer = 5
+    ' layers of the pieces, as the drafting code pairs them with their colours (SetLayer(-1, 131) with
+    ' colYFront ...): upper front 100, side front 102, back 104, side back 105, crotch (centre back) 107,
+    ' yoke front 131, back 132, side front 133, side back 134
+    Friend Const ccYFront As Integer = 131
+    Friend Const ccUFront As Integer = 100
+    Friend Const ccYSBack As Integer = 134
+    Friend Const ccUSBack As Integer = 105
+    Friend Const ccYBack As Integer = 132
+    Friend Const ccUBack As Integer = 104
+    ' garment types (giGarmentType) of the leg cuts: the one-piece bodysuits and leotards are activewear,
+    ' the two-piece ones (Maillot, Bikini, Tankini with their bodice styles) swimwear, and the branch that
+    ' names the Body Shaper foundation
+    Friend Const gc1PieceBodysuit As Integer = 11
+    Friend Const gcMaillot As Integer = 10
+    Friend Const gc2PieceBodysuit As Integer = 12
+    Friend Const ccYSFront As Integer = 133
+    Friend Const ccUSFront As Integer = 102
     Friend Const gcSwimSuit As Integer = 20
-    Friend Const ccUCBack As Integer = 21
+    Friend Const ccUCBack As Integer = 107
     Friend Const sMsgCaption As String = "Cameo v8 Women's Bodywear Library"
     ' garment types as giGarmentType holds them (006's gt* numbers; pants 6, accessories 9, swimwear 12
     ' and sloper 1 are 005's constants of the same names)
@@ -147,18 +158,22 @@ Module modBLBConstants
     Friend Const SUMMARY_FLAG As Integer = 1
     Friend Const DEFAULTS_FLAG As Integer = 2
     Friend Const DIMENSIONS_FLAG As Integer = 3
-    Friend Const gciJEWEL As Integer = 29
-    Friend Const gciClassic As Integer = 30
-    Friend Const gciDesigner As Integer = 31
-    Friend Const gciFRONT_OPENING As Integer = 32
-    Friend Const gciZIP_BUTTON As Integer = 33
-    Friend Const gciNO_UCL As Integer = 34
-    Friend Const gciSINGLE_BREASTED As Integer = 35
-    Friend Const gciZIP_CENTER_BACK As Integer = 36
-    Friend Const gciNO_CENTER_BACK As Integer = 37
-    Friend Const gciNO_COLLAR As Integer = 38
-    Friend Const giNO_SLEEVE As Integer = 39
-    Friend Const gciSCOOP As Integer = 40
+    ' the codes the style tables give (modContantsTables: front neckline Jewel 1, Scoop 3; collar and
+    ' sleeve None 0) and the closure buttons' Tags (front: No Closure 0, Single Breasted 1, Front Zipper 2,
+    ' Front Opening 7; back: No Closure 0, Back Zipper 1); the interface style (udtGlobal.InterfaceStyle) the
+    ' screens set: 0 classic, 1 designer
+    Friend Const gciJEWEL As Integer = 1
+    Friend Const gciClassic As Integer = 0
+    Friend Const gciDesigner As Integer = 1
+    Friend Const gciFRONT_OPENING As Integer = 7
+    Friend Const gciZIP_BUTTON As Integer = 2
+    Friend Const gciNO_UCL As Integer = 0
+    Friend Const gciSINGLE_BREASTED As Integer = 1
+    Friend Const gciZIP_CENTER_BACK As Integer = 1
+    Friend Const gciNO_CENTER_BACK As Integer = 0
+    Friend Const gciNO_COLLAR As Integer = 0
+    Friend Const giNO_SLEEVE As Integer = 0
+    Friend Const gciSCOOP As Integer = 3
     Friend Const nlRoundedHalter As Integer = 41
     ' layers as the SetLayer/SetColor pairs of the drafting code number them (100 colUFront, 102 colUSFront,
     ' 104 colUBack, 105 colUSBack, 106 colUSSBack; 108 colLFront, 109 colLSFront, 112 colLBack, 113 colLSBack)

@@ -1383,9 +1383,17 @@ Partial Module modVELSANIAControlArrays
 		PantyBtns(5) = frmSwimwear.optPanties5
 		PantyBtns(6) = frmSwimwear.optPanties6
 
-		' Only slots 0 and 1 are set here. Slots 2 to 4 keep any activewear references.
+		' Slots 2 and 3 are the screen's Styleline buttons Princess and Empire (Tag 2 and 3), which
+		' EnableSwimwearStyles enables by udtStyle.Styleline; its bodice buttons are BodiceStyleBtns.
 		UFDartBtns(0) = frmSwimwear.optFDarts0
 		UFDartBtns(1) = frmSwimwear.optFDarts1
+		UFDartBtns(2) = frmSwimwear.optStyleline2
+		UFDartBtns(3) = frmSwimwear.optStyleline3
+
+		BodiceStyleBtns(1) = frmSwimwear.optBodiceStyle1
+		BodiceStyleBtns(2) = frmSwimwear.optBodiceStyle2
+		BodiceStyleBtns(3) = frmSwimwear.optBodiceStyle3
+		BodiceStyleBtns(4) = frmSwimwear.optBodiceStyle4
 
 		LeotardLegCutBtns(1) = frmSwimwear.optLeotardLegStyle1
 		LeotardLegCutBtns(2) = frmSwimwear.optLeotardLegStyle2

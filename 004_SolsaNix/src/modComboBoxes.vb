@@ -110,6 +110,18 @@ Module modComboBoxes
             'Bodice Foundation
             chkMastectomy.Checked = udtStyle.Mastectomy
 
+            Call LoadBraComboBoxes()
+        Catch er As Exception
+            Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, er)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the bra, strap and dart override combos (the foundation screen's and the Defaults
+    ''' screen's, whichever the shared names point at) with their lists and the current settings.
+    ''' </summary>
+    Friend Sub LoadBraComboBoxes()
+        Try
             If cmbUnderarmHeight IsNot Nothing Then
                 cmbUnderarmHeight.Properties.Items.Clear()
                 Select Case udtGlobal.iUnits

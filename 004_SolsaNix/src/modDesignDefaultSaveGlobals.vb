@@ -176,6 +176,10 @@ Module modDesignDefaultSaveGlobals
 				End If
 			End If
 
+			' The bodywear defaults go into the chart's record of the garment type (the Defaults
+			' columns 005's record routines leave out).
+			Call UpdateBodywearDefaultsRecord()
+
 		Catch ex As Exception
 			Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
 			Call GeneralError(strProcName, ex)

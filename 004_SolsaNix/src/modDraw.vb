@@ -190,7 +190,7 @@ Friend Module modDraw
                             If gbCrotchToolFlag = False Then
                                 gActiveCAD.ZoomAllTool()
                             End If
-                        Case "Fitting Skirt"
+                        Case "Fitting Skirt", "Fitting Bra"
                             DrawSlopers()
                             gActiveCAD.ZoomAllTool()
                     End Select

@@ -60,10 +60,21 @@ namespace DevExpress.XtraEditors
             if (!value && Modal && DialogResult == DialogResult.None) DialogResult = DialogResult.Cancel;
             base.SetVisibleCore(value);
         }
+        // A modal form disposed from one of its own handlers (Me.Dispose() inside ShowDialog) is hidden at once and
+        // disposed when ShowDialog ends: under Mono, destroying the handle inside the dialog's own loop posts a quit
+        // that ends the next modal box at once (a question the handler asks returns unanswered), and ShowDialog then
+        // fails on the disposed form.
+        bool disposeWhenClosed;
         protected override void Dispose(bool disposing)
         {
+            if (disposing && Modal && IsHandleCreated) { disposeWhenClosed = true; Visible = false; return; }
             if (disposing && Modal && DialogResult == DialogResult.None) DialogResult = DialogResult.Cancel;
             base.Dispose(disposing);
+        }
+        protected override void DestroyHandle()
+        {
+            base.DestroyHandle();
+            if (disposeWhenClosed) { disposeWhenClosed = false; Dispose(); }
         }
     }
 

@@ -70,6 +70,19 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Pants_TheDartStyleNoneJoinsItsSiblingsAndIsTheStylesStart()
+            BodywearStart.OpenGarmentType(6)
+            Dim frm As frmPants = My.MyProject.Forms.frmPants
+            Assert.Same(frm.optLDarts1.Parent, frm.optLDarts0.Parent)
+            Assert.Equal("Dart Style", frm.GroupControl8.Text)
+            Assert.True(frm.optLDarts0.Top >= frm.optLDarts4.Bottom)
+            Assert.True(frm.GroupControl8.Bottom <= frm.GroupControl7.Top)
+            BodywearStart.PickStyle("Classic")
+            Assert.Equal(0, udtStyle.LDarts)
+            Assert.True(frm.optLDarts0.Checked)
+        End Sub
+
+        <Fact>
         Public Sub Skirts_LengthAndPanelWidthArePlaced()
             BodywearStart.OpenGarmentType(8)
             Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
@@ -115,7 +128,7 @@ Namespace Global.SolsaNix.Tests
             Application.DoEvents()
             Assert.True(IsNumeric(frm.cmbBraHeight.Text), "bra height shows '" & frm.cmbBraHeight.Text & "'")
             frm.cmbBraHeight.Text = "2.5"
-            SaveDesignDefaultGlobals()
+            BodywearStart.WatchPrintDialog(AddressOf SaveDesignDefaultGlobals)
             Assert.Equal(Math.Round(2.5 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.BraHeight, 6)
             frm.Close()
             Application.DoEvents()

@@ -149,6 +149,73 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Defaults_BodywearDesignDefaultsSavedAndLoadedBack()
+            BodywearStart.OpenGarmentType(10)
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            Dim frm As frmDefaults = My.MyProject.Forms.frmDefaults
+            frm.cmbBraHeight.Text = "3.5"
+            frm.cmbStrapWidth.Text = "0.75"
+            ' the Save button (a database error would come up as a box: answered)
+            BodywearStart.WatchPrintDialog(AddressOf frm.btnSave.PerformClick)
+            frm.Close()
+            Application.DoEvents()
+            udtDefault.BraHeight = 0 : udtSetting.BraHeight = 0
+            udtDefault.StrapWidth = 0 : udtSetting.StrapWidth = 0
+            ' the foundation screen loads the chart's defaults for its garment type
+            BodywearStart.WatchPrintDialog(Sub() BodywearStart.OpenGarmentType(10))
+            Assert.Equal(Math.Round(3.5 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.BraHeight, 6)
+            Assert.Equal(udtDefault.BraHeight, udtSetting.BraHeight, 6)
+            Assert.Equal(Math.Round(0.75 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.StrapWidth, 6)
+        End Sub
+
+        <Theory>
+        <InlineData(1)>
+        <InlineData(6)>
+        <InlineData(8)>
+        <InlineData(12)>
+        Public Sub Defaults_BodywearDefaultsLoadBackOnTheBorrowedScreens(iType As Integer)
+            BodywearStart.OpenGarmentType(iType)
+            udtDefault.GarmentType = iType
+            udtDefault.BraHeight = 2.25 + iType / 8
+            udtDefault.CrotchWidth = 1.5 + iType / 8
+            BodywearStart.WatchPrintDialog(AddressOf UpdateBodywearDefaultsRecord)
+            udtDefault.BraHeight = 0 : udtSetting.BraHeight = 0
+            udtDefault.CrotchWidth = 0 : udtSetting.CrotchWidth = 0
+            ' the screen (005's) starts a new style from the chart's bodywear defaults for its type
+            BodywearStart.WatchPrintDialog(Sub() BodywearStart.OpenGarmentType(iType))
+            Assert.Equal(2.25 + iType / 8, udtDefault.BraHeight, 6)
+            Assert.Equal(2.25 + iType / 8, udtSetting.BraHeight, 6)
+            Assert.Equal(1.5 + iType / 8, udtSetting.CrotchWidth, 6)
+        End Sub
+
+        <Fact>
+        Public Sub Defaults_TheBraCombosAreFilledWhenTheScreenOpens()
+            BodywearStart.OpenGarmentType(10)
+            udtSetting.BraHeight = 2.5
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            Dim frm As frmDefaults = My.MyProject.Forms.frmDefaults
+            Assert.True(frm.cmbBraHeight.Properties.Items.Count > 0)
+            Assert.True(frm.cmbStrapWidth.Properties.Items.Count > 0)
+            Assert.Equal(Math.Round(2.5 * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString, frm.cmbBraHeight.Text)
+            frm.Close()
+            Application.DoEvents()
+        End Sub
+
+        <Fact>
+        Public Sub Slopers_TheFittingBraDraftsIntoCAD1()
+            BodywearStart.OpenGarmentType(1)
+            gActiveCAD.ClearDrawing()
+            BodywearStart.PickStyle("Fitting Bra")
+            Assert.True(BodywearStart.EntityCount(gActiveCAD) > 0)
+        End Sub
+
+        <Fact>
         Public Sub Measure_SelectedEntitiesShowTheirLengthInTheStatusBar()
             BodywearStart.OpenGarmentType(9)
             gActiveCAD.ClearDrawing()
@@ -188,6 +255,29 @@ Namespace Global.SolsaNix.Tests
             Assert.False(chkNursing.Enabled)
             Assert.False(udtStyle.Mastectomy)
             Assert.False(udtStyle.NursingStyle)
+        End Sub
+
+        <Fact>
+        Public Sub Components_SwimwearStylesEnableTheirStylelineAndBodiceButtonsWithNoError()
+            BodywearStart.OpenGarmentType(12)
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            Dim sLog As String = gsSystemPath & "\messages.txt"
+            If IO.File.Exists(sLog) Then IO.File.Delete(sLog)
+            ' the style list's click on Tankini, then on Maillot (SetSwimwearStyleOptions("Style"))
+            udtStyleText.UStyle = "Tankini"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetSwimwearStyleOptions("Style")
+            Assert.False(frm.optStyleline3.Enabled)
+            Assert.False(frm.optBodiceStyle4.Enabled)
+            Assert.True(frm.optBodiceStyle1.Checked)
+            udtStyleText.UStyle = "Maillot"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetSwimwearStyleOptions("Style")
+            Assert.True(frm.optStyleline2.Enabled)
+            Assert.True(frm.optStyleline3.Enabled)
+            Assert.True(frm.optBodiceStyle4.Enabled)
+            ' EnableSwimwearStyles logs its errors silently into messages.txt
+            Assert.False(IO.File.Exists(sLog), If(IO.File.Exists(sLog), IO.File.ReadAllText(sLog), ""))
         End Sub
 
         <Fact>

@@ -52,6 +52,52 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(CInt(udtSetting.PantsFinLength * udtGlobal.dUnits).ToString, cmbPantLength.Text)
         End Sub
 
+        <Fact>
+        Public Sub Closures_TheResetCodesAreTheButtonsOfTheirNames()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Bodysuit")
+            ResetFrontClosureOption()
+            Assert.Equal(udtStyleText.UClosure, UClosureBtns(udtStyle.UClosure).Text)
+            Assert.True(UClosureBtns(udtStyle.UClosure).Checked)
+            ResetBackClosureOption()
+            Assert.Equal(udtStyleText.BClosure, BClosureBtns(udtStyle.BClosure).Text)
+            Assert.True(BClosureBtns(udtStyle.BClosure).Checked)
+        End Sub
+
+        <Fact>
+        Public Sub DressWaistLength_FollowsTheBodiceLengthButtonsAndTheGarmentType()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Leotard")
+            udtSetting.RaiseWaist = 1.5
+            udtSetting.SeamAll = 0.5
+            udtSetting.HemWidth = 1
+            Dim dFront, dBack, dHem As Double
+            udtStyle.ULength = 1 ' Waist
+            GetDressWaistLength(dFront, dBack, dHem)
+            Assert.Equal(1.5, dFront)
+            Assert.Equal(0.5, dHem)
+            udtStyle.ULength = 0 ' No Waistline: the leotard runs to the leg
+            GetDressWaistLength(dFront, dBack, dHem)
+            Assert.Equal(0.0, dFront)
+            Assert.Equal(0.0, dHem)
+            ' the sloper's Fitting Leotard has its own case, not the pants'
+            giGarmentType = 1
+            udtStyleText.UStyle = "Fitting Leotard"
+            GetDressWaistLength(dFront, dBack, dHem)
+            Assert.Equal(0.0, dHem)
+            giGarmentType = 11
+        End Sub
+
+        <Fact>
+        Public Sub CrotchPanel_IsDrawnOnTheCrotchPanelLayer()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Body Shaper")
+            udtStyle.CrotchPanel = True
+            UpdateStyle()
+            Assert.True(gActiveCAD.GetLayerHasData(107))
+            Assert.False(gActiveCAD.GetLayerHasData(21))
+        End Sub
+
     End Class
 
 End Namespace

@@ -1,0 +1,93 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Data.SqlServerCe
+
+''' <summary>
+''' The bodywear columns of the Defaults table that 004's frmDefaults saves (SaveDesignDefaultGlobals:
+''' the bra, strap and crotch widths) and that 005's modDesignDefaultsDBRecords, which 004 links, does
+''' not name. They are read and written on the chart's row for the garment type and program flag, the
+''' row that module keys.
+''' </summary>
+Partial Module modDesignDefaultsDBRecords
+
+    ''' <summary>Writes the bodywear defaults into the chart's row for udtDefault.GarmentType, creating the row first if there is none.</summary>
+    Friend Sub UpdateBodywearDefaultsRecord()
+
+        Dim DBCnn As New SqlCeConnection(gsLibStylesData)
+        Dim DBCmd As New SqlCeCommand
+
+        Try
+            If CheckforDesignDefaultsRecord() = False Then SaveDesignDefaultsRecord()
+
+            DBCmd.Connection = DBCnn
+            DBCnn.Open()
+            DBCmd.CommandText = "UPDATE Defaults SET BraHeight = @BraHeight, BraCbHeight = @BraCbHeight, BraCfHeight = @BraCfHeight, BraCfWidth = @BraCfWidth, BraUnderarmHeight = @BraUnderarmHeight, BraBand = @BraBand, StrapWidth = @StrapWidth, FStrapOffset = @FStrapOffset, BStrapOffset = @BStrapOffset, CrotchWidth = @CrotchWidth WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag"
+            With DBCmd.Parameters
+                .AddWithValue("@BraHeight", udtDefault.BraHeight)
+                .AddWithValue("@BraCbHeight", udtDefault.BraCbHeight)
+                .AddWithValue("@BraCfHeight", udtDefault.BraCfHeight)
+                .AddWithValue("@BraCfWidth", udtDefault.BraCfWidth)
+                .AddWithValue("@BraUnderarmHeight", udtDefault.BraUnderarmHeight)
+                .AddWithValue("@BraBand", udtDefault.BraBand)
+                .AddWithValue("@StrapWidth", udtDefault.StrapWidth)
+                .AddWithValue("@FStrapOffset", udtDefault.FStrapOffset)
+                .AddWithValue("@BStrapOffset", udtDefault.BStrapOffset)
+                .AddWithValue("@CrotchWidth", udtDefault.CrotchWidth)
+                .AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
+                .AddWithValue("@GarmentType", udtDefault.GarmentType)
+                .AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            End With
+            DBCmd.ExecuteNonQuery()
+
+        Catch ex As Exception
+            Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
+            GeneralError(st, ex)
+        Finally
+            DBCnn.Close()
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' Reads the bodywear defaults of the chart's row for the garment type into udtDefault (a null
+    ''' column keeps the value there) and, unless a style is being loaded, into the settings as
+    ''' LoadDesignDefaultsRecord does.
+    ''' </summary>
+    Friend Sub LoadBodywearDefaultsRecord(iGarmentType As Integer)
+
+        Dim DBCnn As New SqlCeConnection(gsLibStylesData)
+        Dim DBds As New DataTable
+
+        Try
+            Dim DBda As New SqlCeDataAdapter("SELECT BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
+            DBda.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
+            DBda.SelectCommand.Parameters.AddWithValue("@GarmentType", iGarmentType)
+            DBda.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            DBda.Fill(DBds)
+
+            If DBds.Rows.Count <> 0 Then
+                Dim DBRow As DataRow = DBds.Rows(0)
+                If (DBNull.Value.Equals(DBRow.Item("BraHeight")) = False) Then udtDefault.BraHeight = DBRow.Item("BraHeight")
+                If (DBNull.Value.Equals(DBRow.Item("BraCbHeight")) = False) Then udtDefault.BraCbHeight = DBRow.Item("BraCbHeight")
+                If (DBNull.Value.Equals(DBRow.Item("BraCfHeight")) = False) Then udtDefault.BraCfHeight = DBRow.Item("BraCfHeight")
+                If (DBNull.Value.Equals(DBRow.Item("BraCfWidth")) = False) Then udtDefault.BraCfWidth = DBRow.Item("BraCfWidth")
+                If (DBNull.Value.Equals(DBRow.Item("BraUnderarmHeight")) = False) Then udtDefault.BraUnderarmHeight = DBRow.Item("BraUnderarmHeight")
+                If (DBNull.Value.Equals(DBRow.Item("BraBand")) = False) Then udtDefault.BraBand = DBRow.Item("BraBand")
+                If (DBNull.Value.Equals(DBRow.Item("StrapWidth")) = False) Then udtDefault.StrapWidth = DBRow.Item("StrapWidth")
+                If (DBNull.Value.Equals(DBRow.Item("FStrapOffset")) = False) Then udtDefault.FStrapOffset = DBRow.Item("FStrapOffset")
+                If (DBNull.Value.Equals(DBRow.Item("BStrapOffset")) = False) Then udtDefault.BStrapOffset = DBRow.Item("BStrapOffset")
+                If (DBNull.Value.Equals(DBRow.Item("CrotchWidth")) = False) Then udtDefault.CrotchWidth = DBRow.Item("CrotchWidth")
+                If gbLoadStyle = False Then SetNewGlobals()
+            End If
+
+        Catch ex As Exception
+            Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
+            GeneralError(st, ex)
+        Finally
+            DBds.Dispose()
+        End Try
+
+    End Sub
+
+End Module
