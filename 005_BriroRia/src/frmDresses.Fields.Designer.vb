@@ -4,6 +4,7 @@ Partial Public Class frmDresses
 
     Public Sub New()
         InitializeComponent()
+        AddKnitControls()
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -626,4 +627,93 @@ Partial Public Class frmDresses
     Friend WithEvents cmbFNeckDepth As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
     Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    ''' <summary>
+    ''' The option buttons, lists and boxes that 007's knit code (linked) drives on this screen and that
+    ''' its layout lacks, each placed below the group of its sibling control.
+    ''' </summary>
+    Private Sub AddKnitControls()
+        Dim iGroup As Integer = 100
+        optFDarts4 = NewKnitOption(optFDarts0, "optFDarts4", 4, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts5 = NewKnitOption(optFDarts0, "optFDarts5", 5, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts6 = NewKnitOption(optFDarts0, "optFDarts6", 6, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts7 = NewKnitOption(optFDarts0, "optFDarts7", 7, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts8 = NewKnitOption(optFDarts0, "optFDarts8", 8, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts9 = NewKnitOption(optFDarts0, "optFDarts9", 9, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts12 = NewKnitOption(optFDarts0, "optFDarts12", 12, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts13 = NewKnitOption(optFDarts0, "optFDarts13", 13, "", optFDarts0.Properties.RadioGroupIndex)
+        optBDarts3 = NewKnitOption(optBDarts0, "optBDarts3", 3, "", optBDarts0.Properties.RadioGroupIndex)
+        optBDarts4 = NewKnitOption(optBDarts0, "optBDarts4", 4, "", optBDarts0.Properties.RadioGroupIndex)
+        optFTorsoDarts2 = NewKnitOption(optFTorsoDarts0, "optFTorsoDarts2", 2, "", optFTorsoDarts0.Properties.RadioGroupIndex)
+        optFTorsoDarts3 = NewKnitOption(optFTorsoDarts0, "optFTorsoDarts3", 3, "", optFTorsoDarts0.Properties.RadioGroupIndex)
+        optFTorsoDarts4 = NewKnitOption(optFTorsoDarts0, "optFTorsoDarts4", 4, "", optFTorsoDarts0.Properties.RadioGroupIndex)
+        optBTorsoDarts2 = NewKnitOption(optBTorsoDarts0, "optBTorsoDarts2", 2, "", optBTorsoDarts0.Properties.RadioGroupIndex)
+        optBTorsoDarts3 = NewKnitOption(optBTorsoDarts0, "optBTorsoDarts3", 3, "", optBTorsoDarts0.Properties.RadioGroupIndex)
+        optBTorsoDarts4 = NewKnitOption(optBTorsoDarts0, "optBTorsoDarts4", 4, "", optBTorsoDarts0.Properties.RadioGroupIndex)
+        iGroup += 1
+        optPanelStyle0 = NewKnitOption(optHemSweep1, "optPanelStyle0", 0, "None", iGroup)
+        optPanelStyle1 = NewKnitOption(optHemSweep1, "optPanelStyle1", 1, "Side Inset", iGroup)
+        optPanelStyle2 = NewKnitOption(optHemSweep1, "optPanelStyle2", 2, "Inset", iGroup)
+        iGroup += 1
+        optInsetPanel1 = NewKnitOption(optHemSweep1, "optInsetPanel1", 1, "Front", iGroup)
+        optInsetPanel2 = NewKnitOption(optHemSweep1, "optInsetPanel2", 2, "Back", iGroup)
+        chkRuching = NewKnitOption(optHemSweep1, "chkRuching", 0, "Ruching", -1)
+        lstBNeckStyles = NewKnitControl(New DevExpress.XtraEditors.ImageListBoxControl, scrollBNeck, "lstBNeckStyles")
+        cmbSideWaistPoint = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbSideArmPoint, "cmbSideWaistPoint")
+        cmbSideHipPoint = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbSideArmPoint, "cmbSideHipPoint")
+        cmbDartOverride = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbShoulderDartPos, "cmbDartOverride")
+        cmbDartPtVert = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbShoulderDartPos, "cmbDartPtVert")
+        cmbDartPtHorz = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbShoulderDartPos, "cmbDartPtHorz")
+        cmbBustCupAdj = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbShoulderDartPos, "cmbBustCupAdj")
+    End Sub
+
+    Private Function NewKnitOption(ByVal sibling As Control, ByVal sName As String, ByVal iTag As Integer, ByVal sCaption As String, ByVal iRadioGroup As Integer) As DevExpress.XtraEditors.CheckEdit
+        Dim opt As DevExpress.XtraEditors.CheckEdit = NewKnitControl(New DevExpress.XtraEditors.CheckEdit, sibling, sName)
+        opt.Tag = CStr(iTag)
+        opt.Properties.Caption = sCaption
+        If iRadioGroup >= 0 Then
+            opt.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+            opt.Properties.RadioGroupIndex = iRadioGroup
+        End If
+        Return opt
+    End Function
+
+    Private Function NewKnitControl(Of T As Control)(ByVal ctl As T, ByVal sibling As Control, ByVal sName As String) As T
+        ctl.Name = sName
+        ctl.Size = New Size(Math.Max(sibling.Width, 120), If(TypeOf ctl Is DevExpress.XtraEditors.ImageListBoxControl, 120, sibling.Height))
+        If sibling.Parent IsNot Nothing Then
+            ctl.Location = New Point(sibling.Left, sibling.Parent.Controls.Cast(Of Control).Max(Function(c) c.Bottom) + 3)
+            sibling.Parent.Controls.Add(ctl)
+        End If
+        Return ctl
+    End Function
+
+    Friend WithEvents optFDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts7 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts8 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts12 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts13 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optBTorsoDarts4 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanelStyle0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanelStyle1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optPanelStyle2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPanel1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPanel2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkRuching As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lstBNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
+    Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartOverride As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartPtVert As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbDartPtHorz As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbBustCupAdj As DevExpress.XtraEditors.ComboBoxEdit
 End Class

@@ -4,6 +4,7 @@ Partial Public Class frmSkirts
 
     Public Sub New()
         InitializeComponent()
+        AddKnitControls()
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -360,4 +361,61 @@ Partial Public Class frmSkirts
     Friend WithEvents LabelControl42 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents ToolTipController1 As DevExpress.Utils.ToolTipController
     Friend WithEvents XtraScrollableControl2 As DevExpress.XtraEditors.XtraScrollableControl
+    ''' <summary>
+    ''' The option buttons, lists and boxes that 007's knit code (linked) drives on this screen and that
+    ''' its layout lacks, each placed below the group of its sibling control.
+    ''' </summary>
+    Private Sub AddKnitControls()
+        Dim iGroup As Integer = 100
+        iGroup += 1
+        optTrain0 = NewKnitOption(optHemSweep1, "optTrain0", 0, "No Train", iGroup)
+        optTrain1 = NewKnitOption(optHemSweep1, "optTrain1", 1, "Cut On", iGroup)
+        optTrain2 = NewKnitOption(optHemSweep1, "optTrain2", 2, "Fishtail", iGroup)
+        iGroup += 1
+        optTrainHem1 = NewKnitOption(optHemSweep1, "optTrainHem1", 1, "", iGroup)
+        optTrainHem2 = NewKnitOption(optHemSweep1, "optTrainHem2", 2, "", iGroup)
+        optTrainHem3 = NewKnitOption(optHemSweep1, "optTrainHem3", 3, "", iGroup)
+        iGroup += 1
+        optTrainWaist1 = NewKnitOption(optHemSweep1, "optTrainWaist1", 1, "Fitted", iGroup)
+        optTrainWaist2 = NewKnitOption(optHemSweep1, "optTrainWaist2", 2, "", iGroup)
+        optTrainWaist3 = NewKnitOption(optHemSweep1, "optTrainWaist3", 3, "", iGroup)
+        iGroup += 1
+        optInsetPleats1 = NewKnitOption(optHemSweep1, "optInsetPleats1", 1, "Side Panel", iGroup)
+        optInsetPleats2 = NewKnitOption(optHemSweep1, "optInsetPleats2", 2, "Back Panel", iGroup)
+        cmbTrainLength = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, optHemSweep1, "cmbTrainLength")
+    End Sub
+
+    Private Function NewKnitOption(ByVal sibling As Control, ByVal sName As String, ByVal iTag As Integer, ByVal sCaption As String, ByVal iRadioGroup As Integer) As DevExpress.XtraEditors.CheckEdit
+        Dim opt As DevExpress.XtraEditors.CheckEdit = NewKnitControl(New DevExpress.XtraEditors.CheckEdit, sibling, sName)
+        opt.Tag = CStr(iTag)
+        opt.Properties.Caption = sCaption
+        If iRadioGroup >= 0 Then
+            opt.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
+            opt.Properties.RadioGroupIndex = iRadioGroup
+        End If
+        Return opt
+    End Function
+
+    Private Function NewKnitControl(Of T As Control)(ByVal ctl As T, ByVal sibling As Control, ByVal sName As String) As T
+        ctl.Name = sName
+        ctl.Size = New Size(Math.Max(sibling.Width, 120), If(TypeOf ctl Is DevExpress.XtraEditors.ImageListBoxControl, 120, sibling.Height))
+        If sibling.Parent IsNot Nothing Then
+            ctl.Location = New Point(sibling.Left, sibling.Parent.Controls.Cast(Of Control).Max(Function(c) c.Bottom) + 3)
+            sibling.Parent.Controls.Add(ctl)
+        End If
+        Return ctl
+    End Function
+
+    Friend WithEvents optTrain0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPleats1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optInsetPleats2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbTrainLength As DevExpress.XtraEditors.ComboBoxEdit
 End Class

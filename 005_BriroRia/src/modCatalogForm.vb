@@ -729,7 +729,7 @@ Module modCatalogForm
 
         ' Clear photos.
 
-        Dim sImagePath As String = GetGarmentTypeName(giGarmentType) & "\Images\"
+        Dim sImagePath As String = GetGarmentTypeName(giGarmentType) & "\Photos\"
 
         Try
 
@@ -746,7 +746,7 @@ Module modCatalogForm
             Select Case iPhotoBtnNumber
                 Case 1
                     frmCatalog.picFront.Image = Nothing
-                    ' With no photo set, the path is just the Images folder. File.Exists is False
+                    ' With no photo set, the path is just the Photos folder. File.Exists is False
                     ' for a folder, so nothing is deleted and the field is simply cleared.
                     If File.Exists(sImagePath & udtStyle.FrontView) Then File.Delete(sImagePath & udtStyle.FrontView)
 

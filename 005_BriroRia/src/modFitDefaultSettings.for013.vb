@@ -1,4 +1,4 @@
-' modFitDefaultSettings routines of modFitDefaultSettings.vb that 013 also compile (linked): moved here as they stand.
+' modFitDefaultSettings routines of modFitDefaultSettings.vb, moved here as they stand (013 linked them once; no part links them now).
 
 Partial Module modFitDefaultSettings
 

@@ -987,7 +987,12 @@ Module modPMCSummaries
                 ' For accessories, EnableAccessoriesForSummary runs before the summary is built.
                 ' For other types it is not called.
                 If giGarmentType = SectionID.Accessories Then EnableAccessoriesForSummary()
+#If VELROVEX Then
+                ' 013's collections (Historic 14, Deco 16, 18 and 19, Ethnic 20) have their own summary.
+                If giGarmentType >= 14 Then CollectionsCreateSummaries() Else PMCCreateSummaries()
+#Else
                 PMCCreateSummaries()
+#End If
 
                 'if the summary RTF exist then load it into the RichText and format it
                 If IO.File.Exists(gsSummaryRTF) = True Then

@@ -302,9 +302,8 @@ Module modUtilties
 
         Dim pProcess() As Process
 
-        ' GetProcessesByName expects the name without the .exe extension. Returns True if at least
-        ' one instance is running.
-        pProcess = Process.GetProcessesByName(sProcess)
+        ' Returns True if at least one instance is running.
+        pProcess = Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(sProcess))
 
         If pProcess.Length > 0 Then
             CheckIfRunning = True

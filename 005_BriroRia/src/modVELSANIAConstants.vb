@@ -167,10 +167,11 @@ End Enum
 Friend Enum GarmentTypes
     Sleeve_Full = 0
     Sleeve_Three_Quarter = 1
-    Dress = 2
+    ' Dress, Bodice and Jacket are compared with giGarmentType: the dresses (3), tops (2) and
+    ' jackets (4) screens' types.
+    Dress = 3
     Leotard = 3
-    Bodice = 4
-    ' Compared with giGarmentType: the jackets screen's type, not 5 (the jumpsuits screen's).
+    Bodice = 2
     Jacket = 4
     Cloak = 6
     Bra = 7

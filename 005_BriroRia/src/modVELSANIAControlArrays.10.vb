@@ -242,6 +242,19 @@ Partial Module modVELSANIAControlArrays
             cmbPocketWidth(8) = frmSkirts.cmbPktWidth8
             cmbPocketHeight(8) = frmSkirts.cmbPktHeight8
 
+            ' The controls 007's knit code drives (added in AddKnitControls).
+            TrainStyleBtns(0) = frmSkirts.optTrain0
+            TrainStyleBtns(1) = frmSkirts.optTrain1
+            TrainStyleBtns(2) = frmSkirts.optTrain2
+            TrainHemBtns(1) = frmSkirts.optTrainHem1
+            TrainHemBtns(2) = frmSkirts.optTrainHem2
+            TrainHemBtns(3) = frmSkirts.optTrainHem3
+            TrainWaistBtns(1) = frmSkirts.optTrainWaist1
+            TrainWaistBtns(2) = frmSkirts.optTrainWaist2
+            TrainWaistBtns(3) = frmSkirts.optTrainWaist3
+            InsetBtns(1) = frmSkirts.optInsetPleats1
+            InsetBtns(2) = frmSkirts.optInsetPleats2
+            cmbTrainLength = frmSkirts.cmbTrainLength
         Catch ex As Exception
 
             ' Takes the method name at run time so the error handler reports which loader failed.

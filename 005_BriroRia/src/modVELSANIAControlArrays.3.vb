@@ -401,6 +401,40 @@ Partial Module modVELSANIAControlArrays
             btnFArmReset = frmBlouses.btnFArmReset
             btnBArmReset = frmBlouses.btnBArmReset
 
+#If Not VELROVEX Then
+            ' The controls 007's knit code drives (added in AddKnitControls; 013 links this file with forms of its own).
+            UFDartBtns(4) = frmBlouses.optFDarts4
+            UFDartBtns(5) = frmBlouses.optFDarts5
+            UFDartBtns(6) = frmBlouses.optFDarts6
+            UFDartBtns(7) = frmBlouses.optFDarts7
+            UFDartBtns(8) = frmBlouses.optFDarts8
+            UFDartBtns(9) = frmBlouses.optFDarts9
+            UFDartBtns(12) = frmBlouses.optFDarts12
+            UFDartBtns(13) = frmBlouses.optFDarts13
+            UBDartBtns(3) = frmBlouses.optBDarts3
+            UBDartBtns(4) = frmBlouses.optBDarts4
+            FTorsoDartBtns(2) = frmBlouses.optFTorsoDarts2
+            FTorsoDartBtns(3) = frmBlouses.optFTorsoDarts3
+            FTorsoDartBtns(4) = frmBlouses.optFTorsoDarts4
+            BTorsoDartBtns(2) = frmBlouses.optBTorsoDarts2
+            BTorsoDartBtns(3) = frmBlouses.optBTorsoDarts3
+            BTorsoDartBtns(4) = frmBlouses.optBTorsoDarts4
+            PanelStyleBtns(0) = frmBlouses.optPanelStyle0
+            PanelStyleBtns(1) = frmBlouses.optPanelStyle1
+            PanelStyleBtns(2) = frmBlouses.optPanelStyle2
+            InsetPanelBtns(1) = frmBlouses.optInsetPanel1
+            InsetPanelBtns(2) = frmBlouses.optInsetPanel2
+            chkRuching = frmBlouses.chkRuching
+            lstBNeckStyles = frmBlouses.lstBNeckStyles
+            cmbSideWaistPoint = frmBlouses.cmbSideWaistPoint
+            cmbSideHipPoint = frmBlouses.cmbSideHipPoint
+            cmbDartOverride = frmBlouses.cmbDartOverride
+            cmbDartPtVert = frmBlouses.cmbDartPtVert
+            cmbDartPtHorz = frmBlouses.cmbDartPtHorz
+            cmbBustCupAdj = frmBlouses.cmbBustCupAdj
+            CbStyleBtns(1) = frmBlouses.optCbBack1
+            CbStyleBtns(2) = frmBlouses.optCbBack2
+#End If
         Catch ex As Exception
             ' An exception on any line above skips every assignment after it, and those names keep
             ' their earlier targets. GeneralError is the only handling, and the routine then

@@ -419,6 +419,38 @@ Partial Module modVELSANIAControlArrays
             btnBArmReset = frmDresses.btnBArmReset
 
 
+#If Not VELROVEX Then
+            ' The controls 007's knit code drives (added in AddKnitControls; 013 links this file with forms of its own).
+            UFDartBtns(4) = frmDresses.optFDarts4
+            UFDartBtns(5) = frmDresses.optFDarts5
+            UFDartBtns(6) = frmDresses.optFDarts6
+            UFDartBtns(7) = frmDresses.optFDarts7
+            UFDartBtns(8) = frmDresses.optFDarts8
+            UFDartBtns(9) = frmDresses.optFDarts9
+            UFDartBtns(12) = frmDresses.optFDarts12
+            UFDartBtns(13) = frmDresses.optFDarts13
+            UBDartBtns(3) = frmDresses.optBDarts3
+            UBDartBtns(4) = frmDresses.optBDarts4
+            FTorsoDartBtns(2) = frmDresses.optFTorsoDarts2
+            FTorsoDartBtns(3) = frmDresses.optFTorsoDarts3
+            FTorsoDartBtns(4) = frmDresses.optFTorsoDarts4
+            BTorsoDartBtns(2) = frmDresses.optBTorsoDarts2
+            BTorsoDartBtns(3) = frmDresses.optBTorsoDarts3
+            BTorsoDartBtns(4) = frmDresses.optBTorsoDarts4
+            PanelStyleBtns(0) = frmDresses.optPanelStyle0
+            PanelStyleBtns(1) = frmDresses.optPanelStyle1
+            PanelStyleBtns(2) = frmDresses.optPanelStyle2
+            InsetPanelBtns(1) = frmDresses.optInsetPanel1
+            InsetPanelBtns(2) = frmDresses.optInsetPanel2
+            chkRuching = frmDresses.chkRuching
+            lstBNeckStyles = frmDresses.lstBNeckStyles
+            cmbSideWaistPoint = frmDresses.cmbSideWaistPoint
+            cmbSideHipPoint = frmDresses.cmbSideHipPoint
+            cmbDartOverride = frmDresses.cmbDartOverride
+            cmbDartPtVert = frmDresses.cmbDartPtVert
+            cmbDartPtHorz = frmDresses.cmbDartPtHorz
+            cmbBustCupAdj = frmDresses.cmbBustCupAdj
+#End If
         Catch ex As Exception
 
             ' The method name is read at run time, so the error report names this method even if

@@ -364,12 +364,11 @@ Partial Public Class frmHelp
 
             If bIsLoading = False Then
 
-                ' Settings pages also write to gsHelpHTML, so they share the file used by the
-                ' contents and index pages.
+                ' Settings pages are written to their own file, gsSettingsHelpHTML.
                 sDictItem = Trim(tvSettings.SelectedNode.Text)
                 GenerateSettingsHTML(sDictItem)
-                If File.Exists(gsHelpHTML) = True Then
-                    webSettings.Navigate(gsHelpHTML)
+                If File.Exists(gsSettingsHelpHTML) = True Then
+                    webSettings.Navigate(gsSettingsHelpHTML)
                 End If
             End If
 

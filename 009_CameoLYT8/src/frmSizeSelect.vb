@@ -74,12 +74,11 @@ Public Class frmSizeSelect
         Try
             lstSizes.Items.Clear()
             For iCntr As Integer = 0 To udtLayout.StyleCount - 1
-                ' The diagonal entry gives the inner loop's upper bound, which is inclusive: a
-                ' value of 3 adds four items.
+                ' The diagonal entry holds the style's client count.
                 Dim iClientQty As Integer = giClientCount(iCntr, iCntr)
 
-                For iCntr2 As Integer = 0 To iClientQty
-                    lstSizes.Items.Add(giClientCount(iCntr, iCntr2))
+                For iCntr2 As Integer = 0 To iClientQty - 1
+                    lstSizes.Items.Add(gsClientList(iCntr, iCntr2))
                 Next iCntr2
             Next iCntr
 

@@ -165,7 +165,9 @@ Module modCommands
                     glCurrUserTool = 0
 
 
-                Case LAY_SELPATTERN
+                ' Select by size (LAY_SELPATTERN), by style and by client share the one dialog,
+                ' which lists what the tool asks for.
+                Case LAY_SELPATTERN, 1080, 1081
                     frmSizeSelect.ShowDialog()
 
                 Case LAY_REVERSESELECTION

@@ -21,7 +21,7 @@ Module modLYTConstants
     Friend Const LAY_MOVEPATTERNBYPOINTS As Integer = 2150
     Friend Const LAY_RESET As Integer = 2163
     Friend Const LAY_ROTATE As Integer = 2194
-    Friend Const LAY_SELPATTERN As Integer = 2200
+    Friend Const LAY_SELPATTERN As Integer = 1079
     Friend Const LAY_SELECTALL As Integer = 2210
     Friend Const LAY_SCALESYMBOL As Integer = 2229
     Friend Const LAY_TILT As Integer = 2240

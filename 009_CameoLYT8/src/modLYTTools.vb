@@ -9,7 +9,7 @@ Module modLYTTools
 
     ''' <summary>
     ''' Enables or disables the piece tools of the marker editor (move, copy, flip, rotate, scale,
-    ''' tilt, mirror); frmYardage turns them on once a layout is set and with Override.
+    ''' tilt, mirror, marry); frmYardage turns them on once a layout is set and with Override.
     ''' </summary>
     Friend Sub EnableToolbox(ByVal bEnable As Boolean)
         With frmYardage
@@ -26,6 +26,8 @@ Module modLYTTools
             .btnRight.Enabled = bEnable
             .btnUp.Enabled = bEnable
             .btnDown.Enabled = bEnable
+            .btnMarry.Enabled = bEnable
+            .btnUnmarry.Enabled = bEnable
         End With
     End Sub
 

@@ -12,7 +12,7 @@ Module modFitDefaultSettings
 	' data record structures/variables used globally throughout
 	' the system. This loads those non-styled based fit default settings
 	'
-	Friend Sub LoadFactoryFitDefaultsSettings()
+	Friend Sub LoadFactoryFitDefaultSettings()
 
 		' When a style is being loaded, the bust cup adjustment already in udtSetting is left
 		' untouched.

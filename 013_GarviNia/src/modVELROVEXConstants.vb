@@ -1222,9 +1222,9 @@ Friend Enum eClosure
     CbDrawstring = 8
 End Enum
 Friend Enum eSweepType
-    Flared = 0
-    StairWalk = 1
-    Straight = 2
+    Flared = 2
+    StairWalk = 3
+    Straight = 1
 End Enum
 Friend Enum eBodyStyle
     PullOn = 0

@@ -1,4 +1,5 @@
-' 013's classic garment forms (frmBlouses, frmDresses, frmJackets, frmJumpsuits) carry the women's
+' 013's classic garment forms (frmBlouses, frmDresses, frmJackets, frmJumpsuits; frmPants and frmSkirts
+' through their *.VELROVEX.vb parts) carry the women's
 ' controls 005's Load<Garment>ControlArrays (written for the children's forms) leave unset: the dart
 ' point, bust cup, side seam, neck split and waist depth boxes, the back neckline list and the further
 ' option buttons of the arrays. LoadFormControlArrays aims the shared names at them after 005's routine.
@@ -296,6 +297,14 @@ Partial Module modVELSANIAControlArrays
                 UFDartBtns(4) = frmJumpsuits.optStyleline4
                 HemShapeBtns(9) = frmJumpsuits.optHemShape9
                 HemBtns(12) = frmJumpsuits.optHem12
+            Case 6
+                LClosureBtns(21) = frmPants.optClosure21
+                LClosureBtns(22) = frmPants.optClosure22
+                cmbPantHemMove = frmPants.cmbPantHemMove
+            Case 8
+                LClosureBtns(21) = frmSkirts.optClosure21
+                LClosureBtns(22) = frmSkirts.optClosure22
+                cmbSkirtPleatWidth = frmSkirts.cmbSkirtPleatWidth
             End Select
         Catch ex As Exception
             Dim strProc As String = System.Reflection.MethodBase.GetCurrentMethod().Name

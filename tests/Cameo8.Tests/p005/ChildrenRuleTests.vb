@@ -43,6 +43,37 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         <Fact>
+        Public Sub DressRules_TheWaistLengthFallbackIsTheDressesScreensAlone()
+            ChildrenStart.OpenGarmentForm("frmDresses")
+            gbLoadStyle = False
+            udtStyle.ULength = DressLengths.HipLength
+            EnableDressWaistLengths(False)
+            Assert.Equal(DressLengths.Medium, udtStyle.ULength)
+            Assert.Equal("Waist Length", udtStyleText.ULength)
+            EnableDressWaistLengths(True)
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            udtStyle.ULength = DressLengths.HipLength
+            EnableDressWaistLengths(False)
+            Assert.Equal(DressLengths.HipLength, udtStyle.ULength)
+            EnableDressWaistLengths(True)
+        End Sub
+
+        <Fact>
+        Public Sub BodiceRules_TopsLoseTheBeltsAndDressesKeepThem()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            ChildrenStart.Boxes.Clear()
+            udtStyle.BeltedFront = True
+            EnableInitialStyleSettings()
+            Assert.False(udtStyle.BeltedFront)
+            ChildrenStart.OpenGarmentForm("frmDresses")
+            udtStyle.BeltedFront = True
+            EnableInitialStyleSettings()
+            Assert.True(udtStyle.BeltedFront)
+            udtStyle.BeltedFront = False
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        <Fact>
         Public Sub Print_RefusedInEvaluationMode()
             ChildrenStart.Start()
             Assert.False(gbRetailMode)

@@ -30,6 +30,24 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         <Fact>
+        Public Sub GarmentDesign_ADesignMeasurementAndAnOptionButtonArePicked()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            Dim frm = My.MyProject.Forms.frmBlouses
+            ' A design measurement picked from its list as the user picks it.
+            Assert.True(frm.cmbHipEase.Properties.Items.Count > 1)
+            frm.cmbHipEase.SelectedIndex = If(frm.cmbHipEase.SelectedIndex = 1, 0, 1)
+            Application.DoEvents()
+            Assert.Equal(CDbl(frm.cmbHipEase.Text) / udtGlobal.dUnits, udtSetting.HipEase)
+            ' An option button of a group clicked: the style takes its Tag and caption and redrafts.
+            frm.CAD1.ClearDrawing()
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optBDarts1, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal(CInt(frm.optBDarts1.Tag), udtStyle.BDarts)
+            Assert.Equal(frm.optBDarts1.Text, udtStyleText.BDarts)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
+        End Sub
+
+        <Fact>
         Public Sub Welcome_ToddlerAndInfantScreensNeedTheirOwnChart()
             ChildrenStart.OpenGarmentForm("frmBlouses")
             GarmentToolbars("tbHome")

@@ -46,6 +46,30 @@ Namespace Global.BelneLix.Tests
             Assert.Equal(iClassic, KnitsStart.EntityCount(gActiveCAD))
         End Sub
 
+        <Fact>
+        Public Sub StyleOptions_YogaTopLocksTheStraightBackAndClassicOffersEveryPanel()
+            KnitsStart.OpenGarment(2)
+            KnitsStart.Boxes.Clear()
+            udtStyle.CbBackStyle = 2
+            udtStyleText.CbBackStyle = "Shaped"
+            udtStyleText.UStyle = "Yoga Top"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetStyleOptions("Style")
+            Assert.False(CbStyleBtns(1).Enabled)
+            Assert.False(CbStyleBtns(2).Enabled)
+            Assert.Equal("Straight", udtStyleText.CbBackStyle)
+            Assert.True(CbStyleBtns(1).Checked)
+            Assert.False(PanelStyleBtns(1).Enabled)
+            udtStyleText.UStyle = "Classic"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetStyleOptions("Style")
+            Assert.True(CbStyleBtns(2).Enabled)
+            Assert.True(PanelStyleBtns(0).Enabled And PanelStyleBtns(1).Enabled And PanelStyleBtns(2).Enabled)
+            Assert.Equal("None", udtStyleText.PanelStyle)
+            Assert.True(PanelStyleBtns(0).Checked)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace

@@ -13,6 +13,7 @@ Namespace Global.CameoLYT8.Tests
             bStarted = True
             gsSystemPath = IO.Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath)
             gsSettingsHelpHTML = gsSystemPath & "\Contents\HTML\SettingsHelp.html"
+            gsHelpHTML = gsSystemPath & "\Contents\HTML\Help.html"
             udtGlobal.Program = "Cameo8"
             udtGlobal.ProgramTitle = "Cameo v8 Marker Layout"
             udtGlobal.ProgramShortName = "Cameo v8"
@@ -62,6 +63,32 @@ Namespace Global.CameoLYT8.Tests
 
         ''' <summary>The message of the last dialog ClickDialogButtonSoon answered.</summary>
         Friend sDialogText As String = ""
+
+        ''' <summary>Clicks a tree node as the user does (the tree's NodeMouseClick).</summary>
+        Friend Sub ClickNode(ByVal tv As TreeView, ByVal node As TreeNode)
+            GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tv, New Object() {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        End Sub
+
+        ''' <summary>Once the modal form frm() gives is shown, does what the user does there (answer), once.</summary>
+        Friend Sub AnswerModalSoon(ByVal frm As Func(Of Form), ByVal answer As Action(Of Form))
+            Dim t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   Dim f As Form = frm()
+                                   If f.Visible Then
+                                       t.Stop()
+                                       answer(f)
+                                   End If
+                               End Sub
+            t.Start()
+        End Sub
+
+        ''' <summary>Empties the per-style lists a layout setup fills (pieces, sizes, clients).</summary>
+        Friend Sub ClearSetupLists()
+            ReDim gbPatternList(100, 100)
+            ReDim giSizesQty(100, 100)
+            ReDim giClientCount(100, 100)
+            ReDim gsClientList(100, 100)
+        End Sub
 
         Friend Function FirstSymbol(ByVal cad As CADEngine.NET.CADControl) As Long
             Dim lHandle As Long = -1

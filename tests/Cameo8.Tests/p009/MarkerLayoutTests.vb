@@ -430,6 +430,27 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("Allow Tilt", sPage)
         End Sub
 
+        ' Job 5: Help on the welcome screen opens the help, whose style settings tree writes the
+        ' page of the setting picked
+        <Fact>
+        Public Sub HelpSettingsTreeWritesSettingPage()
+            Dim sPage As String = IO.Path.GetFullPath(gsSettingsHelpHTML)
+            If IO.File.Exists(sPage) Then IO.File.Delete(sPage)
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnHelp)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmHelp
+            Dim bShown As Boolean = frm.Visible
+            Dim node As TreeNode = frm.tvSettings.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).First(Function(n) n.Text = "Armhole Depth")
+            frm.tvSettings.SelectedNode = node
+            frm.Dispose()
+            Assert.True(bShown)
+            Dim sText As String = IO.File.ReadAllText(sPage)
+            Assert.Contains("Armhole Depth", sText)
+            Assert.Contains("Armhole depth sets the amount", sText)
+        End Sub
+
     End Class
 
 End Namespace

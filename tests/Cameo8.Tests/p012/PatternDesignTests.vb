@@ -190,7 +190,12 @@ Public Class PatternDesignTests
         CameoPDS8.modStructures.udtShow.ShowSeason = "No such season"
         CameoPDS8.modPDSRecords.LoadPatternViewerListbox()
         Assert.Equal(0, CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles.Nodes.Count)
+        ' the graded list holds the graded style only, and its season filter leaves it out too
         CameoPDS8.modStructures.udtShow.ShowSeason = "All"
+        CameoPDS8.modPDSRecords.LoadPatternViewerGradedListbox()
+        Dim tags = CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles.Nodes.Cast(Of TreeNode).SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)).Select(Function(n) CStr(n.Tag)).ToList()
+        Assert.Equal({"LYT100"}, tags)
+        CameoPDS8.modStructures.udtShow.ShowSeason = "Summer"
         CameoPDS8.modPDSRecords.LoadPatternViewerGradedListbox()
         Assert.Equal(0, CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles.Nodes.Count)
     End Sub

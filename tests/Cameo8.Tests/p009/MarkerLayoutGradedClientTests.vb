@@ -1,0 +1,324 @@
+Imports Xunit
+
+Namespace Global.CameoLYT8.Tests
+
+    ''' <summary>
+    ''' Marker Layout's Client and Graded layouts, through its own code, on the sample style LYT100
+    ''' (graded in Misses 6-16, altered for the client Jane Doe: Styles\Patterns\Nests\Women\LYT100.grd,
+    ''' Styles\Patterns\Clients\Women\LYT100_Jane Doe.mtf).
+    ''' </summary>
+    <Collection("CameoLYT8")>
+    Public Class MarkerLayoutGradedClientTests
+
+        Public Sub New()
+            MarkerLayoutStart.Start()
+            udtGlobal.BodyType = 0
+            MarkerLayoutStart.ClearSetupLists()
+        End Sub
+
+        Private Function OpenSetup(ByVal iLayoutType As Integer) As frmLayoutSetup
+            Dim frm = My.Forms.frmLayoutSetup
+            frm.MdiParent = My.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            frm.cboLayoutType.SelectedIndex = iLayoutType
+            Return frm
+        End Function
+
+        ''' <summary>A one-style layout of LYT100 with both pieces, in the module given (4 graded, 5 client).</summary>
+        Private Sub NewLayoutOfSample(ByVal sName As String, ByVal iLayoutType As Integer, ByVal iModule As Integer)
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = sName
+            udtLayout.LayoutType = iLayoutType
+            udtLayout.FWidth = 45
+            udtLayout.FLength = 36
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "LYT100"
+            udtLayout.ModuleList(0) = iModule
+            If iModule = PatternTypeNum.Nests Then udtLayout.SizesList(0) = "Misses 6-16"
+            gbPatternList(0, 0) = True
+            gbPatternList(0, 1) = True
+            gbLayAllPatterns = True
+        End Sub
+
+        Private Function OpenEditor() As frmYardage
+            Dim frm = My.Forms.frmYardage
+            frm.MdiParent = My.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            Return frm
+        End Function
+
+        ' Job 1: a graded layout lists the graded style with its size range; frmSizeQty sets the
+        ' quantities and Add keeps them with the style
+        <Fact>
+        Public Sub GradedLayoutQuantitiesSetInSizeQty()
+            Dim frm = OpenSetup(GRADED_OPTION)
+            MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes("LYT100"))
+            Assert.Equal(6, frm.lvwSizes.Items.Count)
+            Assert.True(frm.btnSetQty.Enabled)
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeQty,
+                                              Sub(f)
+                                                  Dim q = DirectCast(f, frmSizeQty)
+                                                  q.txtQty1.Text = "2"
+                                                  q.txtQty2.Text = "1"
+                                                  q.btnSave.PerformClick()
+                                                  q.btnDone.PerformClick()
+                                              End Sub)
+            frm.btnSetQty.PerformClick()
+            Assert.Equal("2", frm.lvwSizes.Items(1).SubItems(1).Text)
+            frm.lstPatterns.SetSelected(0, True)
+            frm.btnAdd.PerformClick()
+            Dim iCount As Integer = udtLayout.StyleCount
+            frm.Dispose()
+            Assert.Equal(1, iCount)
+            Assert.Equal(CInt(PatternTypeNum.Nests), udtLayout.ModuleList(0))
+            Assert.Equal("Misses 6-16", udtLayout.SizesList(0))
+            Assert.Equal(2, giSizesQty(0, 1))
+            Assert.Equal(1, giSizesQty(0, 2))
+            Assert.True(gbPatternList(0, 0))
+            Assert.False(gbPatternList(0, 1))
+        End Sub
+
+        ' Job 1 rule: a graded style with no size quantity is not added
+        <Fact>
+        Public Sub GradedStyleWithoutQuantitiesRefused()
+            Dim frm = OpenSetup(GRADED_OPTION)
+            MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes("LYT100"))
+            frm.lstPatterns.SetSelected(0, True)
+            MarkerLayoutStart.sDialogText = ""
+            MarkerLayoutStart.ClickDialogButtonSoon()
+            frm.btnAdd.PerformClick()
+            Dim iListed As Integer = frm.lstSelectedStyles.Items.Count
+            frm.Dispose()
+            Assert.Contains("at least one size", MarkerLayoutStart.sDialogText)
+            Assert.Equal(0, iListed)
+        End Sub
+
+        ' Job 1: a client layout lists the made-to-fit style and its client files; Add keeps the
+        ' client chosen
+        <Fact>
+        Public Sub ClientLayoutListsClientFiles()
+            Dim frm = OpenSetup(CLIENT_OPTION)
+            Dim styles As New List(Of String)
+            For Each n As TreeNode In frm.tvStyles.Nodes
+                For Each c As TreeNode In n.Nodes
+                    styles.Add(CStr(c.Tag))
+                Next
+            Next
+            MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes("LYT100"))
+            Dim sClient As String = frm.lstClients.Items(0).ToString
+            frm.lstClients.SetSelected(0, True)
+            frm.lstPatterns.SetSelected(0, True)
+            frm.lstPatterns.SetSelected(1, True)
+            frm.btnAdd.PerformClick()
+            frm.Dispose()
+            Assert.Contains("LYT100", styles)
+            Assert.DoesNotContain("MTF100", styles)
+            Assert.Equal("LYT100_Jane Doe", sClient)
+            Assert.Equal(CInt(PatternTypeNum.MTf), udtLayout.ModuleList(0))
+            Assert.Equal("LYT100_Jane Doe", gsClientList(0, 0))
+            Assert.Equal(1, giClientCount(0, 0))
+        End Sub
+
+        ' Job 2: a graded layout lays each chosen size of each piece as often as its quantity,
+        ' and lists them in the pattern tree
+        <Fact>
+        Public Sub GradedEditorLaysSizesByQuantity()
+            NewLayoutOfSample("P009 Graded", GRADED_OPTION, PatternTypeNum.Nests)
+            giSizesQty(0, 1) = 2
+            giSizesQty(0, 2) = 1
+            Dim frm = OpenEditor()
+            Dim iFront8 As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_8_1")
+            Dim iBack10 As Integer = gActiveCAD.GetSymbolPlacementCount("BACK_10_1")
+            Dim iFront6 As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_6_1")
+            Dim bNode As Boolean = frm.tvPatterns.Nodes(0).Nodes.Cast(Of TreeNode).Any(Function(n) n.Text = "FRONT_8_1")
+            Dim bSizeSelect As Boolean = frm.btnSizeSelect.Enabled
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal(2, iFront8)
+            Assert.Equal(1, iBack10)
+            Assert.Equal(0, iFront6)
+            Assert.True(bNode)
+            Assert.True(bSizeSelect)
+        End Sub
+
+        ' Job 1: the review counts a graded style's pieces once for each size laid, and a client
+        ' style's once for each client
+        <Fact>
+        Public Sub ReviewCountsGradedAndClientPieces()
+            NewLayoutOfSample("P009 Review", GRADED_OPTION, PatternTypeNum.Nests)
+            udtLayout.StyleCount = 2
+            udtLayout.StylesList(1) = "LYT100"
+            udtLayout.ModuleList(1) = PatternTypeNum.MTf
+            gbPatternList(1, 0) = True
+            gbPatternList(1, 1) = True
+            gsClientList(1, 0) = "LYT100_Jane Doe"
+            giClientCount(1, 1) = 1
+            giSizesQty(0, 1) = 2
+            giSizesQty(0, 2) = 1
+            Dim frm = My.Forms.frmLayoutReview
+            frm.MdiParent = My.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            Dim iTotal As Integer = udtLayout.TotalPieceCount
+            frm.Dispose()
+            Assert.Equal(2 * 3 + 2 * 1, iTotal)
+        End Sub
+
+        ' Job 2: select by size lists the sizes laid of each graded style
+        <Fact>
+        Public Sub SelectBySizeListsLaidSizes()
+            NewLayoutOfSample("P009 Sizes", GRADED_OPTION, PatternTypeNum.Nests)
+            giSizesQty(0, 1) = 2
+            giSizesQty(0, 2) = 1
+            Dim frm = OpenEditor()
+            Dim sTitle As String = ""
+            Dim items As New List(Of String)
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
+                                              Sub(f)
+                                                  Dim s = DirectCast(f, frmSizeSelect)
+                                                  sTitle = s.Text
+                                                  For Each o As Object In s.lstSizes.Items
+                                                      items.Add(o.ToString)
+                                                  Next
+                                                  s.btnDone.PerformClick()
+                                              End Sub)
+            frm.btnSizeSelect.PerformClick()
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal("Select by Size", sTitle)
+            Assert.Equal({"LYT100 Size 8", "LYT100 Size 10"}, items.ToArray)
+        End Sub
+
+        ' Job 2: select by style selects the pieces of the style picked
+        <Fact>
+        Public Sub SelectByStyleSelectsItsPieces()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Styles"
+            udtLayout.LayoutType = BASE_OPTION
+            udtLayout.FWidth = 45
+            udtLayout.FLength = 36
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            gbPatternList(0, 0) = True
+            gbPatternList(0, 1) = True
+            gbLayAllPatterns = True
+            Dim frm = OpenEditor()
+            gActiveCAD.DeSelectAll()
+            Dim items As New List(Of String)
+            Dim bFrontSelected As Boolean = False
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
+                                              Sub(f)
+                                                  Dim s = DirectCast(f, frmSizeSelect)
+                                                  For Each o As Object In s.lstSizes.Items
+                                                      items.Add(o.ToString)
+                                                  Next
+                                                  s.lstSizes.SelectedIndex = 0
+                                                  s.btnSelect.PerformClick()
+                                                  bFrontSelected = SymbolSelected("FRONT_1")
+                                                  s.btnDone.PerformClick()
+                                              End Sub)
+            frm.btnStyleSelect.PerformClick()
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal({"MTF100"}, items.ToArray)
+            Assert.True(bFrontSelected)
+        End Sub
+
+        ' Job 2: a client layout lays the client's altered pieces; select by client lists the client
+        <Fact>
+        Public Sub ClientEditorLaysClientPieces()
+            NewLayoutOfSample("P009 Client", CLIENT_OPTION, PatternTypeNum.MTf)
+            gsClientList(0, 0) = "LYT100_Jane Doe"
+            giClientCount(0, 0) = 1
+            Dim frm = OpenEditor()
+            Dim iFront As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_LYT100_Jane Doe1")
+            Dim iBack As Integer = gActiveCAD.GetSymbolPlacementCount("BACK_LYT100_Jane Doe1")
+            Dim bNode As Boolean = frm.tvPatterns.Nodes(0).Nodes.Cast(Of TreeNode).Any(Function(n) n.Text = "FRONT_LYT100_Jane Doe")
+            Dim items As New List(Of String)
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
+                                              Sub(f)
+                                                  Dim s = DirectCast(f, frmSizeSelect)
+                                                  For Each o As Object In s.lstSizes.Items
+                                                      items.Add(o.ToString)
+                                                  Next
+                                                  s.btnDone.PerformClick()
+                                              End Sub)
+            frm.btnClientSelect.PerformClick()
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal(1, iFront)
+            Assert.Equal(1, iBack)
+            Assert.True(bNode)
+            Assert.Equal({"LYT100_Jane Doe"}, items.ToArray)
+        End Sub
+
+        ' Job 2: marry joins the selected pieces into one piece; unmarry parts them again
+        <Fact>
+        Public Sub MarryThenUnmarryPieces()
+            NewLayoutOfSample("P009 Marry", CLIENT_OPTION, PatternTypeNum.MTf)
+            gsClientList(0, 0) = "LYT100_Jane Doe"
+            giClientCount(0, 0) = 1
+            Dim frm = OpenEditor()
+            gActiveCAD.DeSelectAll()
+            SelectSymbol("FRONT_LYT100_Jane Doe1")
+            SelectSymbol("BACK_LYT100_Jane Doe1")
+            frm.btnMarry.PerformClick()
+            Dim sMarried As String = PlacedSymbolEndingWith("_Married")
+            Dim iMarried As Integer = gActiveCAD.GetSymbolPlacementCount(sMarried)
+            Dim iFrontMarried As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_LYT100_Jane Doe1")
+            SelectSymbol(sMarried)
+            frm.btnUnmarry.PerformClick()
+            Dim iMarriedLeft As Integer = gActiveCAD.GetSymbolPlacementCount(sMarried)
+            Dim iFront As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_LYT100_Jane Doe1")
+            Dim iBack As Integer = gActiveCAD.GetSymbolPlacementCount("BACK_LYT100_Jane Doe1")
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.EndsWith("_Married", sMarried)
+            Assert.Equal(1, iMarried)
+            Assert.Equal(0, iFrontMarried)
+            Assert.Equal(0, iMarriedLeft)
+            Assert.Equal(1, iFront)
+            Assert.Equal(1, iBack)
+        End Sub
+
+        Private Function PlacedSymbolEndingWith(ByVal sEnd As String) As String
+            Dim lHandle As Long = -1
+            Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
+            Do While bFound
+                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetSymbolName(lHandle).EndsWith(sEnd) Then Return gActiveCAD.GetSymbolName(lHandle)
+                bFound = gActiveCAD.NextValid(lHandle)
+            Loop
+            Return ""
+        End Function
+
+        Private Sub SelectSymbol(ByVal sName As String)
+            Dim lHandle As Long = -1
+            Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
+            Do While bFound
+                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetSymbolName(lHandle) = sName Then gActiveCAD.SetSelected(lHandle, True)
+                bFound = gActiveCAD.NextValid(lHandle)
+            Loop
+        End Sub
+
+        Private Function SymbolSelected(ByVal sName As String) As Boolean
+            Dim lHandle As Long = -1
+            Dim bFound As Boolean = gActiveCAD.FirstSelected(lHandle)
+            Do While bFound
+                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetSymbolName(lHandle) = sName Then Return True
+                bFound = gActiveCAD.NextSelected(lHandle)
+            Loop
+            Return False
+        End Function
+
+    End Class
+
+End Namespace
