@@ -245,8 +245,7 @@ namespace lorrira
 
 
             ComputeTextCorners(dInternalLeading, dAscent, ref font, ref PL, ref G, ref p0, ref p1, ref p2, ref p3);
-            // This font is created only for measuring, so it is disposed here. Draw does not
-            // dispose the font it creates.
+            // This font is created only for measuring, so it is disposed here, as Draw disposes its own.
             font.Dispose();
         }
 
@@ -312,6 +311,8 @@ namespace lorrira
             G.DrawString(m_Str, font, brush, pt, format);
 
             G.Restore(saveState);
+            font.Dispose();
+            brush.Dispose();
         }
 
         System.Drawing.SizeF MeasureDisplayString(ref System.Drawing.Graphics G, String text, ref System.Drawing.Font font)

@@ -30,6 +30,12 @@ namespace lorrira
 			return true;
 		}
 		//-----------------------------------------------------------------------
+		// A redraw is no tool the user completes: it ends without ToolComplete, so a program's
+		// own tool under way (its UserTool clicks) is not taken as finished.
+		public override void Terminate(ref DBase DB)
+		{
+		}
+
 		public override bool IsNested()
 		{
 			return true;

@@ -118,7 +118,7 @@ Module modCatalogForm
     End Sub
 
     Friend Sub CatalogOpenStyleRecord(ByRef bSummaryLoaded As Boolean)
-        Dim sPath As String = GetGarmentTypeName(giGarmentType) & "\Images\"
+        Dim sPath As String = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\Photos\"
 
         Try
             ' Lets pending paint messages run before the wait cursor and the long load start.
@@ -250,9 +250,9 @@ Module modCatalogForm
             CAD2.ClearDrawing()
             CAD3.ClearDrawing()
 
-            sFolder = GetGarmentTypeName(giGarmentType) & "\"
+            sFolder = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\"
 
-            sPath = GetGarmentTypeName(giGarmentType) & "\"
+            sPath = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\"
 
             sFile = sFolder & udtStyle.StyleName & ".las"
             ' A Kill that throws jumps to the handler, so the files after it and the style record
@@ -360,7 +360,7 @@ Module modCatalogForm
 
             udtGlobal.OpenPDS = True
 
-            udtFilePaths.LastCADSavePath = GetGarmentTypeName(giGarmentType) & "\"
+            udtFilePaths.LastCADSavePath = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\"
 
             ' Evaluation mode always opens the demo style and skips the check for an already
             ' running module.
@@ -492,7 +492,7 @@ Module modCatalogForm
     Friend Sub CatalogOpenPhotoBtn(ByVal sender As Object)
         Dim sPhoto As String
         Dim sPicName As String = ""
-        Dim sPath As String = GetGarmentTypeName(giGarmentType) & "\Photos\"
+        Dim sPath As String = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\Photos\"
 
         Try
             Dim sExtension As String
@@ -546,7 +546,7 @@ Module modCatalogForm
 
     Friend Sub CatalogClearPhotoBtn(ByVal sender As Object)
         Dim iSelectedIndex As Integer
-        Dim sPath As String = GetGarmentTypeName(giGarmentType) & "\Images\"
+        Dim sPath As String = gsSystemPath & "\" & GetGarmentTypeName(giGarmentType) & "\Photos\"
 
         Try
             sMsg = "This command cannot be undone. Clear photo?"

@@ -59,7 +59,7 @@ Module modStartUp
         End Select
 
     End Function
-    Friend Function GetGarmentType() As String
+    Friend Function GetGarmentType(ByVal iGarmentType As Integer) As String
 
         GetGarmentType = "Fit Garment"
 

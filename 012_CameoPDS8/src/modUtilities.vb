@@ -105,8 +105,7 @@ Module modUtilities
     End Sub
 
     Public Function CheckIfRunning(ByVal sProcess As String) As Boolean
-        ' GetProcessesByName expects the process name without its ".exe" extension.
-        Dim ps() As Process = System.Diagnostics.Process.GetProcessesByName(sProcess)
+        Dim ps() As Process = System.Diagnostics.Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(sProcess))
         If ps.Length > 0 Then
             Return True
         Else

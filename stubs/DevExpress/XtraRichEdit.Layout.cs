@@ -86,13 +86,13 @@ namespace DevExpress.XtraRichEdit.Internal
             }
         }
         public static float LineHeight(DocModel.RunFmt f) { var xf = XFont(f); return (float)xf.GetHeight(); }
-        static Graphics gdi; static StringFormat gsf;
+        static Bitmap gdiBitmap; static Graphics gdi; static StringFormat gsf;
         /// <summary>Width in points of a string drawn with System.Drawing.</summary>
         public static float GdiWidth(string s, Font font)
         {
             lock (gate)
             {
-                if (gdi == null) { gdi = Graphics.FromImage(new Bitmap(1, 1)); gdi.PageUnit = GraphicsUnit.Pixel; gsf = (StringFormat)StringFormat.GenericTypographic.Clone(); gsf.FormatFlags |= StringFormatFlags.MeasureTrailingSpaces | StringFormatFlags.NoWrap; }
+                if (gdi == null) { gdiBitmap = new Bitmap(1, 1); gdi = Graphics.FromImage(gdiBitmap); gdi.PageUnit = GraphicsUnit.Pixel; gsf = (StringFormat)StringFormat.GenericTypographic.Clone(); gsf.FormatFlags |= StringFormatFlags.MeasureTrailingSpaces | StringFormatFlags.NoWrap; }
                 return gdi.MeasureString(s, font, PointF.Empty, gsf).Width;
             }
         }

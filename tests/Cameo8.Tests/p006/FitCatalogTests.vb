@@ -134,6 +134,103 @@ Namespace Global.DrameTo.Tests
             My.MyProject.Forms.frmReport.Close()
         End Sub
 
+        <Fact>
+        Public Sub Catalog_UpdateKeepsTheNotesAndDescription()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            frm.txtNotes.Text = "Fitted with 1/2 in. ease"
+            frm.txtStyleDescription.Text = "Knit skirt sloper"
+            FitStart.Answer = 2
+            frm.btnUpdate.PerformClick()
+            FitStart.Pump()
+            Assert.Equal({"Update " & StyleName & "?", "This style has been updated."}, FitStart.Boxes.ToArray())
+            Using cn As New SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                Using cmd As New SqlCeCommand("SELECT Notes, Description FROM StyleOptions WHERE StyleName = @StyleName", cn)
+                    cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                    Using rd = cmd.ExecuteReader()
+                        Assert.True(rd.Read())
+                        Assert.Equal("Fitted with 1/2 in. ease", CStr(rd("Notes")))
+                        Assert.Equal("Knit skirt sloper", CStr(rd("Description")))
+                    End Using
+                End Using
+            End Using
+            Assert.Equal(StyleName, udtStyle.StyleName)
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_PhotoIsOpenedIntoThePhotosFolderAndCleared()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            ' the catalog keeps photos in FitGarments\Photos\ of the install folder
+            Dim sDir As String = gsSystemPath & "/FitGarments/Photos/"
+            IO.Directory.CreateDirectory(sDir)
+            Dim sSource As String = IO.Path.Combine(IO.Path.GetTempPath(), "p006_front_" & Guid.NewGuid.ToString("N") & ".png")
+            Using bm As New Drawing.Bitmap(480, 360)
+                bm.Save(sSource, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Dim sPhoto As String = StyleName & "_FrontView.png"
+            Try
+                ' Photos page: Open under the front view, the file dialog picks the picture
+                frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(2)
+                FitStart.FileDialog = frm.CD1
+                FitStart.FileAnswer = sSource
+                frm.btnOpen0.PerformClick()
+                FitStart.Pump()
+                Assert.Equal(sPhoto, udtStyle.FrontView)
+                Assert.NotNull(frm.picFront.Image)
+                Using bm As New Drawing.Bitmap(sDir & sPhoto)
+                    Assert.Equal(240, bm.Width)
+                End Using
+                ' Clear, confirmed, takes it off the style and deletes the copy
+                FitStart.Answer = 2
+                frm.btnClear0.PerformClick()
+                FitStart.Pump()
+                Assert.Null(frm.picFront.Image)
+                Assert.Equal(String.Empty, udtStyle.FrontView)
+                Assert.False(IO.File.Exists(sDir & sPhoto))
+                Assert.Equal({"file:" & sSource, "This command cannot be undone. Clear photo?"}, FitStart.Boxes.ToArray())
+            Finally
+                FitStart.FileDialog = Nothing
+                IO.File.Delete(sSource)
+                IO.File.Delete(sDir & sPhoto)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Catalog_PatternDesignStartsWithTheDemoStyleInEvaluationMode()
+            Dim frm = OpenCatalog()
+            frm.GetOpenStyleName(StyleName, 1)
+            Application.DoEvents()
+            Dim before = Diagnostics.Process.GetProcesses().Select(Function(p) p.Id).ToList()
+            frm.btnPE.PerformClick()
+            ' the Pattern Design program was started (under Mono: mono ... CameoPDS8.exe); it is ended here
+            Dim started As New List(Of Integer)
+            Dim t = Environment.TickCount
+            While started.Count = 0 AndAlso Environment.TickCount - t < 10000
+                FitStart.Pump(250)
+                For Each p In Diagnostics.Process.GetProcesses()
+                    If before.Contains(p.Id) Then Continue For
+                    Dim sCmd As String = ""
+                    Try
+                        sCmd = IO.File.ReadAllText("/proc/" & p.Id & "/cmdline")
+                    Catch ex As Exception
+                    End Try
+                    If sCmd.Contains(gsSystemPath) AndAlso sCmd.Contains("CameoPDS8.exe") Then started.Add(p.Id)
+                Next
+            End While
+            For Each iId In started
+                Diagnostics.Process.GetProcessById(iId).Kill()
+            Next
+            Assert.Single(started)
+            Assert.True(udtGlobal.OpenPDS)
+            Assert.Equal("PEDemo_Blouse", udtGlobal.OpenStyleName)
+            Assert.Empty(FitStart.Boxes)
+            udtGlobal.OpenPDS = False
+        End Sub
+
     End Class
 
 End Namespace

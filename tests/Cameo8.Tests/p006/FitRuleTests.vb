@@ -61,6 +61,16 @@ Namespace Global.DrameTo.Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub ErrorBox_NamesTheGarmentType()
+            FitStart.Start()
+            FitStart.Boxes.Clear()
+            GeneralError("p006Test", New InvalidOperationException("test error"))
+            Application.DoEvents()
+            Assert.Single(FitStart.Boxes)
+            Assert.Contains("Garment Type: Fit Garment", FitStart.Boxes(0))
+        End Sub
+
     End Class
 
 End Namespace

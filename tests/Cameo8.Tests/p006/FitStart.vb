@@ -13,6 +13,9 @@ Namespace Global.DrameTo.Tests
         Friend Boxes As New List(Of String)
         ''' <summary>The answer (button Tag) given to a message box with more than one button; 0 closes it.</summary>
         Friend Answer As Integer
+        ''' <summary>A file dialog whose window is answered with FileAnswer and Open, as a user picks a file.</summary>
+        Friend FileDialog As FileDialog
+        Friend FileAnswer As String
 
         Friend Sub Start()
             If bStarted Then Exit Sub
@@ -57,12 +60,22 @@ Namespace Global.DrameTo.Tests
                     Else
                         f.DialogResult = DialogResult.OK
                     End If
+                ElseIf FileDialog IsNot Nothing AndAlso f Is FileDialogField("form") Then
+                    Boxes.Add("file:" & FileAnswer)
+                    CType(FileDialogField("fileNameComboBox"), ComboBox).Text = FileAnswer
+                    CType(FileDialogField("openSaveButton"), Button).PerformClick()
+                    FileDialog = Nothing
                 Else
                     Boxes.Add("form:" & f.GetType().Name)
                     f.Close()
                 End If
             Next
         End Sub
+
+        ''' <summary>A control of Mono's file dialog window (System.Windows.Forms.FileDialog's own fields).</summary>
+        Private Function FileDialogField(ByVal sName As String) As Object
+            Return GetType(FileDialog).GetField(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(FileDialog)
+        End Function
 
         ''' <summary>Lets queued messages and the box timer run for about ms milliseconds.</summary>
         Friend Sub Pump(Optional ByVal ms As Integer = 600)

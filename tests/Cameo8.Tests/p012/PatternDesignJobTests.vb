@@ -20,7 +20,7 @@ Public Class PatternDesignJobTests
     End Sub
 
     ' The drafting screen as the home screen's Design and Edit opens it, with the sample loaded
-    Private Shared Function Drafting() As CameoPDS8.frmPatterns
+    Friend Shared Function Drafting() As CameoPDS8.frmPatterns
         CameoPDS8.modStructures.udtGlobal.OpenPDS = False
         ' a fresh drafting screen each time, as after the program's start
         CameoPDS8.My.MyProject.Forms.frmPatterns.Dispose()
@@ -35,13 +35,13 @@ Public Class PatternDesignJobTests
     End Function
 
     ' What a toolbar button does: store its tool id and run it
-    Private Shared Sub Tool(ByVal lTool As Integer)
+    Friend Shared Sub Tool(ByVal lTool As Integer)
         CameoPDS8.modGlobals.glCurrUserTool = lTool
         CameoPDS8.modCommands.TrackUndo()
     End Sub
 
     ' Objects in the drawing (erased ones, kept for undo, are not selectable)
-    Private Shared Function Count(ByVal cad As CADEngine.NET.CADControl) As Integer
+    Friend Shared Function Count(ByVal cad As CADEngine.NET.CADControl) As Integer
         Dim n As Integer = 0
         Dim lHandle As Long
         cad.SelectAll()
@@ -56,7 +56,7 @@ Public Class PatternDesignJobTests
 
     ' Answers the first modal box a command brings up (frmDialog: its first button; any other
     ' form: closed) and returns the box's text or the form's name
-    Private Shared Function Answering(ByVal command As Action) As String
+    Friend Shared Function Answering(ByVal command As Action) As String
         Dim sShown As String = String.Empty
         Dim open = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible).ToList()
         Dim tmr As New System.Windows.Forms.Timer With {.Interval = 200}
@@ -78,6 +78,38 @@ Public Class PatternDesignJobTests
         command()
         tmr.Stop()
         Return sShown
+    End Function
+
+    ' Runs a command that brings up modal boxes one after another (a box's own button may bring up
+    ' the next): each box, as it comes up, is handed once to answer, which closes it. The answer
+    ' runs after the timer's tick, since Mono fires no tick of a timer while its last one runs.
+    Friend Shared Sub Scripted(ByVal command As Action, ByVal answer As Action(Of Form))
+        Dim handled As New List(Of Form)
+        Dim tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim dlg = System.Windows.Forms.Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso Not handled.Contains(f))
+                                 If dlg Is Nothing Then Exit Sub
+                                 handled.Add(dlg)
+                                 dlg.BeginInvoke(Sub()
+                                                     answer(dlg)
+                                                     ' a box shown again later is answered again
+                                                     handled.Remove(dlg)
+                                                 End Sub)
+                             End Sub
+        tmr.Start()
+        command()
+        tmr.Stop()
+    End Sub
+
+    ' Runs clicks and commands; a box any of them brings up is closed and its text (a frmDialog's)
+    ' or its kind returned (none expected)
+    Friend Shared Function Boxes(ByVal command As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Scripted(command, Sub(f As Form)
+                              shown.Add(If(TypeOf f Is CameoPDS8.frmDialog, DirectCast(f, CameoPDS8.frmDialog).lblInfo.Text, f.GetType().Name))
+                              f.Close()
+                          End Sub)
+        Return shown
     End Function
 
     ' Job 1: the home screen's Recent Files, Settings, and Design and Edit, which opens the

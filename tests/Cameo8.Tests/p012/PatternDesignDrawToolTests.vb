@@ -1,0 +1,110 @@
+Imports Xunit
+
+''' <summary>
+''' Pattern Design (012) job 2, drawing tools: each toolbar button's tool id run as the button does,
+''' its points taken as clicked on the drafting screen (absolute entry).
+''' </summary>
+<Collection("CameoPDS8")>
+Public Class PatternDesignDrawToolTests
+    Implements IDisposable
+
+    Private ReadOnly cad As CADEngine.NET.CADControl
+
+    Public Sub New()
+        CameoPDS8.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        CameoPDS8.modGlobals.gsUndoPath = CameoPDS8.modGlobals.gsSystemPath & "\Contents\Undo\TempUndo"
+        CameoPDS8.modGlobals.gsBackUpPath = CameoPDS8.modGlobals.gsSystemPath & "\Patterns\BackUp\"
+        CameoPDS8.Settings.GetDataSources()
+        CameoPDS8.Settings.LoadSettings()
+        CameoPDS8.modStructures.udtGlobal.BodyType = 0
+        CameoPDS8.modStructures.udtGlobal.dUnits = 1
+        PatternDesignJobTests.Drafting()
+        cad = CameoPDS8.modGlobals.gActiveCAD
+        ' a fresh drawing (New asks nothing for an unchanged one)
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
+        Tool(2054)
+        cad.SetRelativeMode(False)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        cad.AbortTool()
+        cad.SetRelativeMode(True)
+    End Sub
+
+    Private Shared Sub Tool(ByVal lTool As Integer)
+        PatternDesignJobTests.Tool(lTool)
+    End Sub
+
+    ' the last object drawn and its kind
+    Private Function LastKind(ByRef lHandle As Long) As Long
+        cad.Last(lHandle)
+        Return cad.GetKind(lHandle)
+    End Function
+
+    ' Arc: start and end points, then a point it passes through
+    <Fact>
+    Public Sub ArcThroughThreePoints()
+        Tool(2004)
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub()
+                                                      cad.SetXYPoint(0, 0)
+                                                      cad.SetXYPoint(4, 0)
+                                                      cad.SetXYPoint(2, 2)
+                                                  End Sub))
+        Dim lHandle As Long
+        Assert.Equal(CLng(CameoPDS8.Constants.objArcs), LastKind(lHandle))
+        Dim x, y As Double
+        cad.GetPoint(lHandle, 2, x, y)
+        Assert.Equal(4.0, x, 6) : Assert.Equal(0.0, y, 6)
+    End Sub
+
+    ' Circle: centre, then a point on it
+    <Fact>
+    Public Sub CircleFromCentreAndPoint()
+        Tool(2033)
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub()
+                                                      cad.SetXYPoint(5, 5)
+                                                      cad.SetXYPoint(8, 9)
+                                                  End Sub))
+        Dim lHandle As Long
+        Assert.Equal(CLng(CameoPDS8.Constants.objCircles), LastKind(lHandle))
+        Dim x, y As Double
+        cad.GetPoint(lHandle, 0, x, y)
+        Assert.Equal(5.0, x, 6) : Assert.Equal(5.0, y, 6)
+    End Sub
+
+    ' Curve: a point each click; Escape ends it with the points clicked
+    <Fact>
+    Public Sub CurveThroughClickedPoints()
+        Tool(2031)
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub()
+                                                      cad.SetXYPoint(0, 0)
+                                                      cad.SetXYPoint(3, 2)
+                                                      cad.SetXYPoint(6, 0)
+                                                  End Sub))
+        cad.AbortTool()
+        Dim lHandle As Long
+        cad.Last(lHandle)
+        Assert.Equal(1, PatternDesignJobTests.Count(cad))
+        Dim x, y As Double
+        cad.GetPoint(lHandle, 2, x, y)
+        Assert.Equal(6.0, x, 6) : Assert.Equal(0.0, y, 6)
+    End Sub
+
+    ' Text: a click places the text editor; its Apply puts the text typed at the point clicked
+    <Fact>
+    Public Sub TextPlacedAtClick()
+        Tool(2241)
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub()
+                                                      cad.SetXYPoint(2, 3)
+                                                  End Sub))
+        Dim ed = CameoPDS8.My.MyProject.Forms.frmTextEditor
+        Assert.True(ed.Visible)
+        ed.rtfEdit.Text = "CENTER FRONT"
+        ed.btnApply.PerformClick()
+        Dim lHandle As Long
+        Assert.Equal(CLng(CameoPDS8.Constants.objText), LastKind(lHandle))
+        Assert.Equal("CENTER FRONT", cad.GetTextString(lHandle))
+        Assert.False(ed.Visible)
+    End Sub
+
+End Class
