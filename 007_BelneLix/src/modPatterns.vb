@@ -2,8 +2,10 @@
 ''' The knit library's pattern dispatchers, which the shell's drawing code (modDraw) calls: each
 ''' clears gActiveCAD and draws the pieces of the chosen style (udtStyleText.UStyle for tops,
 ''' dresses and sheaths, LStyle for skirts) with the knit drafting routines. A style no case names
-''' gets the garment's basic pieces. Garment types the knit library has no patterns for (jackets,
-''' jumpsuits, pants, swimwear, toddlers, infants) and the separate components draw nothing.
+''' gets the garment's basic pieces. A front routine that draws its own back (and rib panel, skirt)
+''' is called alone, so those pieces are drawn once. Garment types the knit library has no
+''' patterns for (jackets, jumpsuits, pants, swimwear, toddlers, infants) and the separate
+''' components draw nothing.
 ''' DisplaySummaries builds the pattern-guide summary from the knit summary and settings tables.
 ''' </summary>
 Module modPatterns
@@ -35,26 +37,19 @@ Module modPatterns
         Select Case udtStyleText.UStyle
             Case "Oversized", "Oversized Shirt", "Sweatshirt", "Hoodie"
                 Call OversizedShirtFront()
-                Call OversizedShirtBack()
             Case "Caftan"
                 Call CaftanFront()
-                Call CaftanBack()
             Case "Handkerchief"
                 Call HandkerchiefShirtFront()
-                Call HandkerchiefShirtBack()
             Case "Pleated Tunic", "Tunic"
                 Call PleatedTunicFront()
-                Call PleatedTunicBack()
             Case "Yoga Top", "Yoga Shirt"
                 Call YogaShirtFront()
-                Call YogaShirtBack()
             Case "Twist"
                 Call TwistTopFront()
                 Call SheathBack()
             Case "Inset Top", "Ribbing Inset"
                 Call InsetTopFront()
-                Call InsetTopBack()
-                Call InsetTopRibPanel()
             Case Else
                 Call SheathFront()
                 Call SheathBack()
@@ -88,19 +83,16 @@ Module modPatterns
                 Call DressBack()
             Case "Ballerina"
                 Call DressBallerinaFront()
-                Call DressBallerinaBack()
             Case "Cross Panel"
                 Call DressCrossPanelFront()
                 Call DressBack()
             Case "Raglan"
                 Call DressRaglanFront()
-                Call DressRaglanBack()
             Case "Strapped"
                 Call StrappedDressFront()
                 Call StrappedDressBack()
             Case "Sundress"
                 Call DressSundressFront()
-                Call DressSundressBack()
             Case "Wrap Dress"
                 Call DressWrapSideDartFront()
                 Call DressBack()
@@ -125,10 +117,8 @@ Module modPatterns
         Select Case udtStyleText.LStyle
             Case "Yoked"
                 Call SkirtYokeFront()
-                Call SkirtYokeBack()
             Case "Chevron Yoke"
                 Call ChevronSkirtYokeFront()
-                Call ChevronSkirtYokeBack()
             Case "Stretch Yoke"
                 Call StretchYokeSkirtFront()
                 Call StretchYokeSkirtBack()
@@ -168,10 +158,8 @@ Module modPatterns
                 Call ScarfHemSkirtBack()
             Case "Yoked"
                 Call SkirtYokeFront()
-                Call SkirtYokeBack()
             Case "Chevron Yoke"
                 Call ChevronSkirtYokeFront()
-                Call ChevronSkirtYokeBack()
             Case Else
                 Call SkirtFront()
                 Call SkirtBack()

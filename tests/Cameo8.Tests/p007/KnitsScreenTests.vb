@@ -31,6 +31,29 @@ Namespace Global.BelneLix.Tests
         End Sub
 
         <Fact>
+        Public Sub Welcome_ShowsOnlyTheKnitFamiliesAndEachOpensWithNoErrorBox()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            Dim w = My.MyProject.Forms.frmWelcome
+            Dim garments As Control() = {w.btnFitGarments, w.btnBlouses, w.btnDresses, w.btnJackets, w.btnJumpsuits, w.btnPants,
+                w.btnSkirts, w.btnAccessories, w.btnSwimwear, w.btnInfants, w.btnToddlers}
+            Dim shown = garments.Where(Function(b) b.Visible).ToList()
+            Assert.Equal({"Fit Garments", "Tops", "Dresses", "Skirts", "Accessories"}, shown.Select(Function(b) b.Text))
+            For Each btn In shown
+                GarmentToolbars("tbHome")
+                Application.DoEvents()
+                ' A click on the button, as its Click handler (mnuGarments_Click) takes it.
+                btn.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                    New Type() {GetType(EventArgs)}, Nothing).Invoke(btn, New Object() {EventArgs.Empty})
+                Application.DoEvents()
+                Assert.Equal(GetFormNameForCreateStyle(), gsFormFlag)
+                Assert.Empty(KnitsStart.Boxes)
+            Next
+        End Sub
+
+        <Fact>
         Public Sub StyleOptions_FrontNecklineListFillsOnTheTopsScreen()
             KnitsStart.OpenGarment(2)
             Assert.Same(My.MyProject.Forms.frmBlouses.lstFNeckStyles, lstFNeckStyles)
@@ -61,15 +84,18 @@ Namespace Global.BelneLix.Tests
             DrawBlouse()
             Dim lHandle As Long
             Dim sTexts As New List(Of String)
-            Dim bOK As Boolean = gActiveCAD.First(lHandle)
+            ' The drawing's live entities (a piece moved aside by SeparatePieces leaves its erased
+            ' originals in the list).
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
             While bOK
                 If gActiveCAD.GetKind(lHandle) = 7 Then sTexts.Add(gActiveCAD.GetTextString(lHandle))
-                bOK = gActiveCAD.Next(lHandle)
+                bOK = gActiveCAD.NextValid(lHandle)
             End While
             Assert.True(KnitsStart.EntityCount(gActiveCAD) > sTexts.Count)
-            Assert.Contains("Pattern: Front", sTexts)
-            Assert.Contains("Pattern: Back", sTexts)
-            Assert.Contains("Place On Fold", sTexts)
+            ' CaftanFront draws the back itself: one back, so one label and one fold text.
+            Assert.Equal(1, sTexts.Where(Function(t) t = "Pattern: Front").Count())
+            Assert.Equal(1, sTexts.Where(Function(t) t = "Pattern: Back").Count())
+            Assert.Equal(1, sTexts.Where(Function(t) t = "Place On Fold").Count())
         End Sub
 
     End Class
