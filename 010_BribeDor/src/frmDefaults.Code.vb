@@ -18,6 +18,7 @@ Partial Public Class frmDefaults
             LoadDesignDefaultEaseComboBoxes()
             LoadDesignDefaultComboBoxes()
             LoadDefaultSleevePantSettings()
+            LoadDefaultShirtLengths()
             LoadFitGarmentDefaultComboBoxes()
             DisplaySummaries(2)
         Catch ex As Exception

@@ -4,6 +4,7 @@ Partial Public Class frmDefaults
 
     Public Sub New()
         InitializeComponent()
+        InitializeShirtLengths()
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -92,6 +92,93 @@ Partial Public Class frmJackets
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        If bIsLoading Then Return
+        If e.Page Is tabStyle Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        ElseIf e.Page Is tabDarts Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        ElseIf e.Page Is tabSleeve Then
+            giComponentFlag = 3
+            SetStyleOptions("SleeveTab")
+        ElseIf e.Page Is tabCollar Then
+            giComponentFlag = 2
+            SetStyleOptions("CollarTab")
+        ElseIf e.Page Is tabPocket Then
+            giComponentFlag = 4
+            SetStyleOptions("PocketTab")
+        ElseIf e.Page Is tabDetails Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        ElseIf e.Page Is tabSettings Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        End If
+    End Sub
+
+    Private Sub lstFNeckStyles_Click(sender As Object, e As EventArgs) Handles lstFNeckStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.FNeckline = lstFNeckStyles.Text
+        GetFrontNeckTag()
+        SetStyleOptions("FNeck")
+    End Sub
+
+    Private Sub lstSleeveStyles_Click(sender As Object, e As EventArgs) Handles lstSleeveStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.SleeveStyle = lstSleeveStyles.Text
+        GetSleeveTag()
+        SetStyleOptions("SleeveStyle")
+    End Sub
+
+    Private Sub lstSleeveCuffs_Click(sender As Object, e As EventArgs) Handles lstSleeveCuffs.Click
+        If bIsLoading Then Return
+        udtStyleText.SleeveCuff = lstSleeveCuffs.Text
+        GetSleeveCuffTag()
+        SetStyleOptions("SleeveCuffs")
+    End Sub
+
+    Private Sub lstCollarStyles_Click(sender As Object, e As EventArgs) Handles lstCollarStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.CollarStyle = lstCollarStyles.Text
+        GetCollarTag()
+        SetStyleOptions("CollarStyle")
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Return
+        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)
+        Dim dHeight As Double = 0
+        Dim dWidth As Double = 0
+        udtStyle.Pocket1 = cmbPocket1.SelectedIndex
+        udtStyleText.Pocket1 = cmbPocket1.Text
+        udtStyle.Pocket2 = cmbPocket2.SelectedIndex
+        udtStyleText.Pocket2 = cmbPocket2.Text
+        udtStyle.Pocket3 = cmbPocket3.SelectedIndex
+        udtStyleText.Pocket3 = cmbPocket3.Text
+        udtStyle.Pocket4 = cmbPocket4.SelectedIndex
+        udtStyleText.Pocket4 = cmbPocket4.Text
+        udtStyle.Pocket5 = cmbPocket5.SelectedIndex
+        udtStyleText.Pocket5 = cmbPocket5.Text
+        udtStyle.Pocket6 = cmbPocket6.SelectedIndex
+        udtStyleText.Pocket6 = cmbPocket6.Text
+        udtStyle.Pocket7 = cmbPocket7.SelectedIndex
+        udtStyleText.Pocket7 = cmbPocket7.Text
+        udtStyle.Pocket8 = cmbPocket8.SelectedIndex
+        udtStyleText.Pocket8 = cmbPocket8.Text
+        giComponentFlag = 4
+        EnablePocketSettings()
+        If iPocket > 4 Then
+            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        Else
+            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        End If
+        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+    End Sub
+
     Private Sub optBClosure_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure4.Click
         If bIsLoading Then Return
         udtStyle.BClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
@@ -113,6 +200,12 @@ Partial Public Class frmJackets
         SetStyleOptions("BNeck")
     End Sub
 
+    Private Sub optBTorsoDarts_Click(sender As Object, e As EventArgs) Handles optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click
+        If bIsLoading Then Return
+        udtStyle.NumBTorsoDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        SetStyleOptions("NumBTorsoDarts")
+    End Sub
+
     Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure14.Click
         If bIsLoading Then Return
         udtStyle.UClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
@@ -120,11 +213,24 @@ Partial Public Class frmJackets
         SetStyleOptions("UClosure")
     End Sub
 
+    Private Sub optCollarLine_Click(sender As Object, e As EventArgs) Handles optCollarLine1.Click, optCollarLine2.Click
+        If bIsLoading Then Return
+        udtStyle.CollarStyleLine = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CollarStyleLine = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("CollarStyle")
+    End Sub
+
     Private Sub optFDarts_Click(sender As Object, e As EventArgs) Handles optFDarts0.Click, optFDarts1.Click, optFDarts2.Click, optFDarts3.Click, optFDarts4.Click
         If bIsLoading Then Return
         udtStyle.FDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.FDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("FDarts")
+    End Sub
+
+    Private Sub optFTorsoDarts_Click(sender As Object, e As EventArgs) Handles optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click
+        If bIsLoading Then Return
+        udtStyle.NumFTorsoDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        SetStyleOptions("NumFTorsoDarts")
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click
@@ -141,11 +247,39 @@ Partial Public Class frmJackets
         SetStyleOptions("HemShape")
     End Sub
 
+    Private Sub optHemSweep_Click(sender As Object, e As EventArgs) Handles optHemSweep1.Click, optHemSweep2.Click
+        If bIsLoading Then Return
+        udtStyle.HemlineSweep = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.HemlineSweep = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("HemSweep")
+    End Sub
+
     Private Sub optLPocket_Click(sender As Object, e As EventArgs) Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click
         If bIsLoading Then Return
         udtStyle.LPocket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.LPocket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("LPocket")
+    End Sub
+
+    Private Sub optLapel_Click(sender As Object, e As EventArgs) Handles optLapel1.Click, optLapel2.Click, optLapel3.Click
+        If bIsLoading Then Return
+        udtStyle.LapelStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LapelStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("LapelStyle")
+    End Sub
+
+    Private Sub optPeplum_Click(sender As Object, e As EventArgs) Handles optPeplum1.Click, optPeplum2.Click, optPeplum3.Click
+        If bIsLoading Then Return
+        udtStyle.PeplumStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.PeplumStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("PeplumStyle")
+    End Sub
+
+    Private Sub optShawlNotchType_Click(sender As Object, e As EventArgs) Handles optShawlNotchType1.Click, optShawlNotchType2.Click, optShawlNotchType3.Click
+        If bIsLoading Then Return
+        udtStyle.NotchShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.NotchShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("ShawlNotchShape")
     End Sub
 
     Private Sub optSleeveHemShape_Click(sender As Object, e As EventArgs) Handles optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click
@@ -162,11 +296,98 @@ Partial Public Class frmJackets
         SetStyleOptions("SleeveLength")
     End Sub
 
+    Private Sub optUnderarmSeam_Click(sender As Object, e As EventArgs) Handles optUnderarmSeam1.Click, optUnderarmSeam2.Click, optUnderarmSeam3.Click, optUnderarmSeam4.Click
+        If bIsLoading Then Return
+        udtStyle.SleeveSeam = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleeveSeam = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("SleeveSeam")
+    End Sub
+
     Private Sub optWaistFit_Click(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
         udtStyle.WaistFit = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.WaistFit = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("WaistFit")
+    End Sub
+
+    Private Sub optYokeSeam_Click(sender As Object, e As EventArgs) Handles optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click
+        If bIsLoading Then Return
+        udtStyle.YokeSeam = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.YokeSeam = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("YokeSeams")
+    End Sub
+
+    Private Sub optYokeStyle_Click(sender As Object, e As EventArgs) Handles optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
+        If bIsLoading Then Return
+        udtStyle.YokeStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.YokeStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("YokeSeamStyles")
+    End Sub
+
+    Private Sub chkBKickPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkBKickPleat.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.BKickPleat = chkBKickPleat.Checked
+        SetStyleOptions("BKickPleat")
+    End Sub
+
+    Private Sub chkBYoke_CheckedChanged(sender As Object, e As EventArgs) Handles chkBYoke.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.BYoke = chkBYoke.Checked
+        SetStyleOptions("BYokes")
+    End Sub
+
+    Private Sub chkBeltBack_CheckedChanged(sender As Object, e As EventArgs) Handles chkBeltBack.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.BeltedBack = chkBeltBack.Checked
+        SetStyleOptions("BeltBack")
+    End Sub
+
+    Private Sub chkBeltFront_CheckedChanged(sender As Object, e As EventArgs) Handles chkBeltFront.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.BeltedFront = chkBeltFront.Checked
+        SetStyleOptions("BeltFront")
+    End Sub
+
+    Private Sub chkCbBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCbBoxPleat.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.CbBoxPleat = chkCbBoxPleat.Checked
+        SetStyleOptions("CbPleat")
+    End Sub
+
+    Private Sub chkCfBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCfBoxPleat.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.CFBoxPleat = chkCfBoxPleat.Checked
+        SetStyleOptions("CfPleat")
+    End Sub
+
+    Private Sub chkCollarBand_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollarBand.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.CollarBand = chkCollarBand.Checked
+        SetStyleOptions("CollarStyle")
+    End Sub
+
+    Private Sub chkDetachable_CheckedChanged(sender As Object, e As EventArgs) Handles chkDetachable.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.SleeveDetachable = chkDetachable.Checked
+        SetStyleOptions("SleeveConvertible")
+    End Sub
+
+    Private Sub chkFKickPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkFKickPleat.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.FKickPleat = chkFKickPleat.Checked
+        SetStyleOptions("FKickPleat")
+    End Sub
+
+    Private Sub chkFYoke_CheckedChanged(sender As Object, e As EventArgs) Handles chkFYoke.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.FYoke = chkFYoke.Checked
+        SetStyleOptions("FYokes")
+    End Sub
+
+    Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.SleeveGusset = chkSleeveGusset.Checked
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub cmbBNeckDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBNeckDepth.SelectedIndexChanged

@@ -92,11 +92,70 @@ Partial Public Class frmPants
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        If bIsLoading Then Return
+        If e.Page Is XtraTabPage1 Then
+            giComponentFlag = 5
+            SetStyleOptions(String.Empty)
+        ElseIf e.Page Is XtraTabPage4 Then
+            giComponentFlag = 4
+            SetStyleOptions("PocketTab")
+        ElseIf e.Page Is XtraTabPage7 Then
+            giComponentFlag = 5
+            SetStyleOptions(String.Empty)
+        End If
+    End Sub
+
+    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        If bIsLoading Then Return
+        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)
+        Dim dHeight As Double = 0
+        Dim dWidth As Double = 0
+        udtStyle.Pocket1 = cmbPocket1.SelectedIndex
+        udtStyleText.Pocket1 = cmbPocket1.Text
+        udtStyle.Pocket2 = cmbPocket2.SelectedIndex
+        udtStyleText.Pocket2 = cmbPocket2.Text
+        udtStyle.Pocket3 = cmbPocket3.SelectedIndex
+        udtStyleText.Pocket3 = cmbPocket3.Text
+        udtStyle.Pocket4 = cmbPocket4.SelectedIndex
+        udtStyleText.Pocket4 = cmbPocket4.Text
+        udtStyle.Pocket5 = cmbPocket5.SelectedIndex
+        udtStyleText.Pocket5 = cmbPocket5.Text
+        udtStyle.Pocket6 = cmbPocket6.SelectedIndex
+        udtStyleText.Pocket6 = cmbPocket6.Text
+        udtStyle.Pocket7 = cmbPocket7.SelectedIndex
+        udtStyleText.Pocket7 = cmbPocket7.Text
+        udtStyle.Pocket8 = cmbPocket8.SelectedIndex
+        udtStyleText.Pocket8 = cmbPocket8.Text
+        giComponentFlag = 4
+        EnablePocketSettings()
+        If iPocket > 4 Then
+            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        Else
+            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        End If
+        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+    End Sub
+
+    Private Sub optBWaistDarts_Click(sender As Object, e As EventArgs) Handles optBWaistDarts0.Click, optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click
+        If bIsLoading Then Return
+        udtStyle.NumBWaistDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        SetStyleOptions("NumBWaistDarts")
+    End Sub
+
     Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, optClosure10.Click, optClosure11.Click, optClosure13.Click, optClosure15.Click, optClosure16.Click
         If bIsLoading Then Return
         udtStyle.LClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.LClosure = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("LClosure")
+    End Sub
+
+    Private Sub optFWaistDarts_Click(sender As Object, e As EventArgs) Handles optFWaistDarts0.Click, optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click
+        If bIsLoading Then Return
+        udtStyle.NumFWaistDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        SetStyleOptions("NumFWaistDarts")
     End Sub
 
     Private Sub optHem_Click(sender As Object, e As EventArgs) Handles optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click, optHem14.Click

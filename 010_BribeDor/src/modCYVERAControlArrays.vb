@@ -89,6 +89,14 @@ Module modCYVERAControlArrays
         DcmbPantCapriHem = frmDefaults.cmbPantCapriHem
         DcmbPantAnkleHem = frmDefaults.cmbPantAnkleHem
 
+        ' The shirt length combos are 010's own (frmDefaults.CYVERA.vb).
+        DcmbShirtShortLen = frmDefaults.cmbShirtShort
+        DcmbShirtThighLen = frmDefaults.cmbShirtThigh
+        DcmbShirtKneeLen = frmDefaults.cmbShirtKnee
+        DcmbShirtCalfLen = frmDefaults.cmbShirtCalf
+        DcmbShirtAnkleLen = frmDefaults.cmbShirtAnkle
+        DcmbShirtFloorLen = frmDefaults.cmbShirtFloor
+
         cmbChestEase = frmDefaults.cmbChestEase
         cmbWaistEase = frmDefaults.cmbWaistEase
         cmbHipEase = frmDefaults.cmbHipEase

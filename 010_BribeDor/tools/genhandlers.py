@@ -3,8 +3,10 @@
 Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
 toolbar, style list and sort handlers as frmAccessories and frmSwimwear have them, plus one handler
 per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
-SetStyleOptions("<Field>")) and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored
-units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
+SetStyleOptions("<Field>")), for the style tabs (component flag, SetStyleOptions' tab keys), the
+neckline, sleeve, cuff and collar lists (text, Get<List>Tag, SetStyleOptions) and the pocket combos
+(slot, default size), per check box of CHK (Checked -> udtStyle.<Field>, then its SetStyleOptions key), and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored units,
+then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 st = open(os.path.join(src, '..', '..', '005_BriroRia', 'src', 'modStructures.vb'), encoding='utf-8-sig').read()
@@ -12,7 +14,8 @@ def fields(struct):
     m = re.search(r'Structure %s\b(.*?)End Structure' % struct, st, re.S)
     return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
-nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
+nav = set(k for case in re.findall(r'Case (".*)', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read())
+          for k in re.findall(r'"([^"]+)"', case))
 FORMS = {  # form: (title, garment type, combo loader, style list column)
     'frmShirts': ('Shirts - Men', 2, 'LoadBlouseComboBoxes', 'Shirts'),
     'frmJackets': ('Jackets - Men', 4, 'LoadJacketComboBoxes', None),
@@ -23,8 +26,19 @@ FORMS = {  # form: (title, garment type, combo loader, style list column)
 # as the control arrays (modCYVERAControlArrays) and the navigation (modClassicNavigation) pair them
 ALIAS = {'SlvLength': ('SleeveLenOption', 'SleeveLength'), 'Closure': ('UClosure', 'UClosure'),
          'BNeck': ('BNeckline', 'BNeck'), 'PantLength': ('PantLenOption', 'Length'),
-         'LegCut': ('PantLegStyle', 'PantLegStyle'), 'Hem': ('HemlineTreatment', 'HemTreatment'),
-         ('frmPants', 'Closure'): ('LClosure', 'LClosure'), ('frmPants', 'Hem'): ('PantsHemline', 'PantHem'), ('frmJumpsuits', 'Hem'): ('PantsHemline', 'PantHem')}
+         'LegCut': ('PantLegStyle', 'PantLegStyle'), 'Hem': ('HemlineTreatment', 'HemTreatment'), 'UnderarmSeam': ('SleeveSeam', 'SleeveSeam'),
+         ('frmPants', 'Closure'): ('LClosure', 'LClosure'), ('frmPants', 'Hem'): ('PantsHemline', 'PantHem'), ('frmJumpsuits', 'Hem'): ('PantsHemline', 'PantHem'),
+         'FTorsoDarts': ('NumFTorsoDarts', 'NumFTorsoDarts'), 'BTorsoDarts': ('NumBTorsoDarts', 'NumBTorsoDarts'),
+         'FWaistDarts': ('NumFWaistDarts', 'NumFWaistDarts'), 'BWaistDarts': ('NumBWaistDarts', 'NumBWaistDarts'),
+         'HemSweep': ('HemlineSweep', 'HemSweep'), 'YokeSeam': ('YokeSeam', 'YokeSeams'), 'YokeStyle': ('YokeStyle', 'YokeSeamStyles'),
+         'Lapel': ('LapelStyle', 'LapelStyle'), 'Peplum': ('PeplumStyle', 'PeplumStyle'),
+         'ShawlNotchType': ('NotchShape', 'ShawlNotchShape'), 'CollarLine': ('CollarStyleLine', 'CollarStyle')}
+# check boxes: control -> (udtStyle field, SetStyleOptions key; None: no key of its own, so only the redraw)
+CHK = {'chkCollarBand': ('CollarBand', 'CollarStyle'), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
+       'chkFYoke': ('FYoke', 'FYokes'), 'chkBYoke': ('BYoke', 'BYokes'), 'chkSleeveGusset': ('SleeveGusset', None),
+       'chkBKickPleat': ('BKickPleat', 'BKickPleat'), 'chkFKickPleat': ('FKickPleat', 'FKickPleat'),
+       'chkCbBoxPleat': ('CbBoxPleat', 'CbPleat'), 'chkCfBoxPleat': ('CFBoxPleat', 'CfPleat'),
+       'chkBeltBack': ('BeltedBack', 'BeltBack'), 'chkBeltFront': ('BeltedFront', 'BeltFront')}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader, col) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -118,6 +132,58 @@ for form, (title, gt, loader, col) in FORMS.items():
                 '        gbSortAlphabet = chkSort.Checked',
                 '        LoadMainStylesListBox(udtStyle.sGarmentType)',
                 '    End Sub', '']
+    # the style tabs set the component UpdateStyle drafts (1 body, 2 collar, 3 sleeve, 4 pockets,
+    # 5 pants) and open their lists through SetStyleOptions' tab keys
+    if 'tabAll' in ctl:
+        pages = re.search(r'tabAll\.TabPages\.AddRange\(.*?\{(.*?)\}', ''.join(
+            open(os.path.join(src, f), encoding='utf-8-sig').read() for f in sorted(os.listdir(src)) if f.startswith(form + '.') and 'esigner' in f)).group(1)
+        pages = [p.strip().replace('Me.', '') for p in pages.split(',')]
+        body = 5 if gt == 6 else 1
+        out += ['    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged',
+                '        If bIsLoading Then Return']
+        first = True
+        for p in pages:
+            flag, key = {'tabSleeve': (3, 'SleeveTab'), 'tabCollar': (2, 'CollarTab'), 'tabPocket': (4, 'PocketTab'),
+                         'XtraTabPage4': (4, 'PocketTab'), 'tabPants': (5, '')}.get(p, (body, ''))
+            out += ['        %s e.Page Is %s Then' % ('If' if first else 'ElseIf', p),
+                    '            giComponentFlag = %d' % flag,
+                    '            SetStyleOptions(%s)' % ('"%s"' % key if key else 'String.Empty')]
+            first = False
+        out += ['        End If', '    End Sub', '']
+    # the style lists: the chosen text, its tag (modContantsTables), then SetStyleOptions
+    for lst, fld, tag, key in (('lstFNeckStyles', 'FNeckline', 'GetFrontNeckTag', 'FNeck'),
+                               ('lstSleeveStyles', 'SleeveStyle', 'GetSleeveTag', 'SleeveStyle'),
+                               ('lstSleeveCuffs', 'SleeveCuff', 'GetSleeveCuffTag', 'SleeveCuffs'),
+                               ('lstCollarStyles', 'CollarStyle', 'GetCollarTag', 'CollarStyle')):
+        if lst not in ctl: continue
+        out += ['    Private Sub %s_Click(sender As Object, e As EventArgs) Handles %s.Click' % (lst, lst),
+                '        If bIsLoading Then Return',
+                '        udtStyleText.%s = %s.Text' % (fld, lst),
+                '        %s()' % tag,
+                '        SetStyleOptions("%s")' % key,
+                '    End Sub', '']
+    # the pocket lists: 1-4 pockets, 5-8 flaps (Tag = slot); the slot takes its default size
+    pk = ['cmbPocket%d' % i for i in range(1, 9) if 'cmbPocket%d' % i in ctl]
+    if pk:
+        out += ['    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ' + ', '.join(c + '.SelectedIndexChanged' for c in pk),
+                '        If bIsLoading Then Return',
+                '        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)',
+                '        Dim dHeight As Double = 0',
+                '        Dim dWidth As Double = 0']
+        for c in pk:
+            out += ['        udtStyle.Pocket%s = %s.SelectedIndex' % (c[-1], c),
+                    '        udtStyleText.Pocket%s = %s.Text' % (c[-1], c)]
+        out += ['        giComponentFlag = 4',
+                '        EnablePocketSettings()',
+                '        If iPocket > 4 Then',
+                '            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)',
+                '        Else',
+                '            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)',
+                '        End If',
+                '        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString',
+                '        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString',
+                '        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))',
+                '    End Sub', '']
     groups = {}
     for n, t in ctl.items():
         m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
@@ -131,6 +197,12 @@ for form, (title, gt, loader, col) in FORMS.items():
                 '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % fld]
         if fld in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % fld)
         out += ['        SetStyleOptions("%s")' % grp, '    End Sub', '']
+    for n, (f, key) in sorted(CHK.items()):
+        if n not in ctl or f not in style or (key and key not in nav): continue
+        out += ['    Private Sub %s_CheckedChanged(sender As Object, e As EventArgs) Handles %s.CheckedChanged' % (n, n),
+                '        If bIsLoading Then Return',
+                '        udtStyle.%s = %s.Checked' % (f, n),
+                '        SetStyleOptions(%s)' % ('"%s"' % key if key else 'String.Empty'), '    End Sub', '']
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)
         if not m or not t.endswith('ComboBoxEdit'): continue

@@ -126,6 +126,196 @@ Namespace Global.BribeDor.Tests
             Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
         End Sub
 
+        <Fact>
+        Public Sub Draft_AClassicShirtTakesASetInSleeveAndAShirtCollar()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Classic", udtStyleText.UStyle)
+            Try
+                ' the sleeve tab lists the sleeves and drafts the sleeve picked
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                Assert.Equal(3, giComponentFlag)
+                Assert.True(frm.lstSleeveStyles.ItemCount > 0)
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                Assert.Equal(2, udtStyle.SleeveStyle)
+                Assert.True(CheckForSleeve())
+                Assert.True(frm.CAD1.GetLayerHasData(119))
+                ' the collar tab drafts the collar picked
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                Assert.Equal(2, giComponentFlag)
+                frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.FindStringExact("Shirt")
+                MensStart.ClickOption(frm.lstCollarStyles)
+                Assert.Equal(2, udtStyle.CollarStyle)
+                Assert.Equal("Shirt", udtStyleText.CollarStyle)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.Equal(1, giComponentFlag)
+        End Sub
+
+        <Fact>
+        Public Sub Draft_ABarrelCuffIsDraftedWithTheSleeve()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                frm.lstSleeveCuffs.SelectedIndex = frm.lstSleeveCuffs.FindStringExact("No Cuff")
+                MensStart.ClickOption(frm.lstSleeveCuffs)
+                Dim iSleeveOnly As Integer = MensStart.EntityCount(frm.CAD1)
+                frm.lstSleeveCuffs.SelectedIndex = frm.lstSleeveCuffs.FindStringExact("Barrel")
+                MensStart.ClickOption(frm.lstSleeveCuffs)
+                Assert.Equal(1, udtStyle.SleeveCuff)
+                Assert.Equal("Barrel", udtStyleText.SleeveCuff)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iSleeveOnly)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Draft_APatchPocketTakesItsDefaultSizeAndIsDrafted()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabPocket
+                Application.DoEvents()
+                Assert.Equal(4, giComponentFlag)
+                frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Patch")
+                Application.DoEvents()
+                Assert.Equal("Patch", udtStyleText.Pocket1)
+                Assert.True(udtStyle.Pocket1 > 0)
+                Assert.True(frm.cmbPktHeight1.Enabled)
+                Assert.Equal(4.0, udtSetting.PktHeight1)
+                Assert.Equal(3.0, udtSetting.PktWidth1)
+                Assert.True(frm.CAD1.GetLayerHasData(150))
+            Finally
+                frm.cmbPocket1.SelectedIndex = 0
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.Equal("No Pocket", udtStyleText.Pocket1)
+        End Sub
+
+        <Fact>
+        Public Sub Draft_AShirtWithoutACollarGetsItsNecklineFacing()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            MensStart.ClickOption(frm.optClosure1)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.FindStringExact("No Collar")
+                MensStart.ClickOption(frm.lstCollarStyles)
+                Assert.Equal(0, udtStyle.CollarStyle)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Summaries_DefaultsAndDimensionsTabsShowTheirSummaries()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                IO.File.Delete(gsDefaultsRTF)
+                frm.tabPatterns.SelectedTabPage = frm.tabDefaults
+                Application.DoEvents()
+                Assert.True(IO.File.Exists(gsDefaultsRTF))
+                Assert.Contains("Defaults Summary", frm.rtfDefaults.Text)
+                IO.File.Delete(gsDimensionsRTF)
+                frm.tabPatterns.SelectedTabPage = frm.tabDimensions
+                Application.DoEvents()
+                Assert.True(IO.File.Exists(gsDimensionsRTF))
+                Assert.Contains("Garment Dimensions", frm.rtfDimensions.Text)
+            Finally
+                frm.tabPatterns.SelectedTabPage = frm.tabPatt
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Defaults_ResetGivesTheFactorySettings()
+            MensStart.OpenGarmentForm("frmShirts")
+            GarmentToolbars("tbDefaults")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmDefaults
+            Try
+                frm.cmbSeams.Text = "1"
+                frm.cmbShirtThigh.Text = "1"
+                frm.btnReset.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(0.625, udtDefault.SeamAll)
+                Assert.Equal(0.625, CDbl(frm.cmbSeams.Text))
+                ' The shirt lengths show Cb plus the factory offsets (thigh: half the knee depth).
+                Assert.Equal(CInt(udtSetting.KneeDepth / 2), udtDefault.ShirtThighLen)
+                Assert.Equal(CInt((udtMeas.Cb + udtDefault.ShirtThighLen) * udtGlobal.dUnits).ToString, frm.cmbShirtThigh.Text)
+                Assert.Same(frm.cmbShirtFloor, DcmbShirtFloorLen)
+            Finally
+                frm.btnDone.PerformClick()
+                Application.DoEvents()
+            End Try
+            Assert.Equal("frmShirts", gsFormFlag)
+        End Sub
+
+        <Fact>
+        Public Sub Draft_AClassicJacketTakesItsSleeveFromTheSleeveTab()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Classic", udtStyleText.UStyle)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                Assert.Equal(3, giComponentFlag)
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Two Piece")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                Assert.Equal(9, udtStyle.SleeveStyle)
+                Assert.True(CheckForSleeve())
+                Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Draft_ThePantsPocketTabDraftsThePocketPicked()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            Try
+                frm.tabAll.SelectedTabPage = frm.XtraTabPage4
+                Application.DoEvents()
+                Assert.Equal(4, giComponentFlag)
+                frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Jeans")
+                Application.DoEvents()
+                Assert.Equal("Jeans", udtStyleText.Pocket1)
+                Assert.True(frm.CAD1.GetLayerHasData(150))
+            Finally
+                frm.cmbPocket1.SelectedIndex = 0
+                frm.tabAll.SelectedTabPage = frm.XtraTabPage1
+                Application.DoEvents()
+            End Try
+            Assert.Equal(5, giComponentFlag)
+        End Sub
+
     End Class
 
 End Namespace

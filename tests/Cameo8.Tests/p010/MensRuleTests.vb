@@ -95,6 +95,287 @@ Namespace Global.BribeDor.Tests
             Assert.Equal("Straight", udtStyleText.HemShape)
         End Sub
 
+        <Fact>
+        Public Sub TempDefaults_AreSavedLoadedAndDeleted()
+            MensStart.Start()
+            Try
+                udtDefault.SeamAll = 0.375
+                SaveTempDesignDefaults()
+                Assert.True(CheckforTempDesignDefaultsRecord())
+                udtDefault.SeamAll = 0.625
+                LoadTempDefaultsRecord()
+                Assert.Equal(0.375, udtDefault.SeamAll)
+            Finally
+                DeleteTempDefaultsRecord()
+            End Try
+            Assert.False(CheckforTempDesignDefaultsRecord())
+        End Sub
+
+        <Fact>
+        Public Sub DesignDefaults_ADeletedRowIsGone()
+            MensStart.Start()
+            Dim iType As Integer = udtDefault.GarmentType
+            Try
+                udtDefault.GarmentType = 77
+                SaveDesignDefaultsRecord()
+                Assert.True(CheckforDesignDefaultsRecord())
+                DeleteDefaultsRecord()
+                Assert.False(CheckforDesignDefaultsRecord())
+            Finally
+                udtDefault.GarmentType = iType
+            End Try
+        End Sub
+
+        ''' <summary>Lower-left and upper-right corners of the lines a layer holds.</summary>
+        Private Shared Function LayerExtents(cad As CADEngine.NET.CADControl, lLayer As Long) As Double()
+            Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetLayer(lHandle) = lLayer AndAlso cad.GetKind(lHandle) = 1 AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                    r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0)
+                    r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return r
+        End Function
+
+        <Fact>
+        Public Sub PieceTools_SeparateRotateScaleFlipAndMeasureADraftedPiece()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim cad = My.MyProject.Forms.frmShirts.CAD1
+            gActiveCAD = cad
+            Dim lLine As Long
+            cad.FirstValid(lLine)
+            While cad.GetKind(lLine) <> 1 AndAlso cad.NextValid(lLine)
+            End While
+            Dim iLayer As Integer = CInt(cad.GetLayer(lLine))
+            Dim e0 = LayerExtents(cad, iLayer)
+            ' separate: the piece moves by the offset
+            SeparatePieces(iLayer, New Point2d With {.X = 10, .Y = 5})
+            Dim e1 = LayerExtents(cad, iLayer)
+            Assert.Equal(e0(0) + 10, e1(0), 6)
+            Assert.Equal(e0(3) + 5, e1(3), 6)
+            ' rotate: a half turn about the origin
+            RotatePieces(iLayer, New Point2d, 180)
+            Dim e2 = LayerExtents(cad, iLayer)
+            Assert.Equal(-e1(2), e2(0), 6)
+            Assert.Equal(-e1(1), e2(3), 6)
+            ' scale: twice the size from the origin
+            ScaleSelectedPieces(iLayer, New Point2d, New Point2d With {.X = 2, .Y = 2})
+            Dim e3 = LayerExtents(cad, iLayer)
+            Assert.Equal(2 * e2(0), e3(0), 6)
+            Assert.Equal(2 * e2(3), e3(3), 6)
+            ' flip: mirrored left to right in its own place (about the middle of the whole piece)
+            FlipSelected(iLayer)
+            Dim e4 = LayerExtents(cad, iLayer)
+            Assert.Equal(e3(2) - e3(0), e4(2) - e4(0), 6)
+            Assert.Equal(e3(1), e4(1), 6)
+            Assert.Equal(e3(3), e4(3), 6)
+            Assert.InRange(e4(0), e3(0) - 1, e3(0) + 1)
+            Assert.True(cad.FirstValid(lLine))
+            While cad.GetKind(lLine) <> 1 AndAlso cad.NextValid(lLine)
+            End While
+            ' measure: the selection's length on the status bar
+            Dim dLength As Double
+            cad.EntityLength(lLine, dLength)
+            cad.DeSelectAll()
+            cad.SetSelected(lLine, True)
+            GetSelectedLengths()
+            Assert.Equal(RoundNum(dLength * udtGlobal.dUnits).ToString & " " & udtGlobal.sUnitsAbr, My.MyProject.Forms.frmMain.sbShowMeas.Caption)
+            cad.DeSelectAll()
+            UpdateStyle()
+        End Sub
+
+        <Fact>
+        Public Sub SleeveSeam_ShortSleevesLoseTheCurvedSeamAndWristSleevesGetItBack()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                MensStart.ClickOption(frm.optSlvLength4)
+                MensStart.ClickOption(frm.optUnderarmSeam3)
+                Assert.Equal(SLEEVE_SEAM_CORD, udtStyle.SleeveSeam)
+                MensStart.ClickOption(frm.optSlvLength1)
+                Assert.False(frm.optUnderarmSeam3.Enabled)
+                Assert.Equal(1, udtStyle.SleeveSeam)
+                Assert.Equal("Tapered", udtStyleText.SleeveSeam)
+                MensStart.ClickOption(frm.optSlvLength4)
+                Assert.True(frm.optUnderarmSeam3.Enabled)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub PantLegCut_ShortsTakeAwayTheTaperedFlaredAndBootCutLegs()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            Try
+                MensStart.ClickOption(frm.optPantLength5)
+                MensStart.ClickOption(frm.optLegCut3)
+                Assert.Equal(PANT_LEG_CLASSIC_JEANS, udtStyle.PantLegStyle)
+                MensStart.ClickOption(frm.optPantLength1)
+                Assert.True(frm.optLegCut1.Enabled)
+                Assert.True(frm.optLegCut4.Enabled)
+                Assert.False(frm.optLegCut2.Enabled)
+                Assert.False(frm.optLegCut3.Enabled)
+                Assert.False(frm.optLegCut5.Enabled)
+                ' the flared leg is dropped (the short draft then tapers the slim leg, as modPantLengths does)
+                Assert.NotEqual(PANT_LEG_CLASSIC_JEANS, udtStyle.PantLegStyle)
+                Assert.NotEqual(PANT_LEG_HIPHUGGERS, udtStyle.PantLegStyle)
+            Finally
+                MensStart.ClickOption(frm.optPantLength5)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub WaistFit_AnUnfittedWaistTakesAwayTheWaistAndHipEase()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                MensStart.ClickOption(frm.optWaistFit3)
+                Assert.Equal(3, udtStyle.WaistFit)
+                Assert.False(frm.cmbWaistEase.Enabled)
+                Assert.False(frm.cmbHipEase.Enabled)
+            Finally
+                MensStart.ClickOption(frm.optWaistFit1)
+            End Try
+            Assert.Equal(1, udtStyle.WaistFit)
+            Assert.True(frm.cmbWaistEase.Enabled)
+            Assert.True(frm.cmbHipEase.Enabled)
+        End Sub
+
+        <Fact>
+        Public Sub TorsoDarts_NoFrontDartsTakeAwayTheDartPositionAndLengths()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Dim iDarts As Integer = udtStyle.NumFTorsoDarts
+            Try
+                MensStart.ClickOption(frm.optFTorsoDarts0)
+                Assert.Equal(0, udtStyle.NumFTorsoDarts)
+                Assert.False(frm.cmbFTorsoDartPosition.Enabled)
+                Assert.False(frm.cmbFUDartLength.Enabled)
+                MensStart.ClickOption(frm.optFTorsoDarts2)
+                Assert.Equal(2, udtStyle.NumFTorsoDarts)
+                Assert.True(frm.cmbFTorsoDartPosition.Enabled)
+            Finally
+                MensStart.ClickOption(If(iDarts = 1, frm.optFTorsoDarts1, If(iDarts = 2, frm.optFTorsoDarts2, frm.optFTorsoDarts0)))
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub HemSweep_AFlaredHemOpensTheFlareWithThreeInchesWhenNoneIsSet()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            Try
+                udtSetting.HemFlare = 0
+                MensStart.ClickOption(frm.optHemSweep2)
+                Assert.Equal(2, udtStyle.HemlineSweep)
+                Assert.True(frm.cmbFlare.Enabled)
+                Assert.Equal(3.0, udtSetting.HemFlare)
+            Finally
+                MensStart.ClickOption(frm.optHemSweep1)
+            End Try
+            Assert.Equal(1, udtStyle.HemlineSweep)
+            Assert.False(frm.cmbFlare.Enabled)
+        End Sub
+
+        <Fact>
+        Public Sub Yokes_AFrontYokeOpensTheYokeStylesAndWithoutItTheSeamGoesBackToTheArmscye()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.chkFYoke.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.FYoke)
+                Assert.True(frm.optYokeStyle1.Enabled)
+                Assert.True(frm.optYokeSeam5.Enabled)
+                MensStart.ClickOption(frm.optYokeSeam1)
+                Assert.Equal(1, udtStyle.YokeSeam)
+            Finally
+                frm.chkFYoke.Checked = False
+                Application.DoEvents()
+            End Try
+            Assert.False(udtStyle.FYoke)
+            Assert.Equal(3, udtStyle.YokeSeam)
+            Assert.Equal("Armscye", udtStyleText.YokeSeam)
+        End Sub
+
+        <Fact>
+        Public Sub Pleats_ACentreBackBoxPleatOpensThePleatWidthAndShutsTheKickPleat()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.chkCbBoxPleat.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.CbBoxPleat)
+                Assert.True(frm.cmbPleatWidth.Enabled)
+                Assert.False(frm.chkBKickPleat.Enabled)
+            Finally
+                frm.chkCbBoxPleat.Checked = False
+                Application.DoEvents()
+            End Try
+            Assert.False(udtStyle.CbBoxPleat)
+        End Sub
+
+        <Fact>
+        Public Sub Sleeve_ADetachableSleeveIsKeptInTheStyle()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                frm.chkDetachable.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.SleeveDetachable)
+                frm.chkCollarBand.Checked = True
+                Application.DoEvents()
+                Assert.Equal(frm.chkCollarBand.Checked, udtStyle.CollarBand)
+            Finally
+                frm.chkDetachable.Checked = False
+                frm.chkCollarBand.Checked = False
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.False(udtStyle.SleeveDetachable)
+        End Sub
+
+        <Fact>
+        Public Sub Collar_TheCollarLineAndTheShawlNotchAreKeptInTheStyle()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                MensStart.ClickOption(frm.optCollarLine2)
+                Assert.Equal(2, udtStyle.CollarStyleLine)
+                Assert.Equal("Curved", udtStyleText.CollarStyleLine)
+                MensStart.ClickOption(frm.optShawlNotchType3)
+                Assert.Equal(3, udtStyle.NotchShape)
+                Assert.Equal("Round", udtStyleText.NotchShape)
+                ' every shawl notch shape opens the notch sizes
+                Assert.True(frm.cmbNotchWidth.Enabled)
+                Assert.True(frm.cmbNotchDepth.Enabled)
+            Finally
+                MensStart.ClickOption(frm.optShawlNotchType1)
+                MensStart.ClickOption(frm.optCollarLine1)
+            End Try
+            Assert.Equal(1, udtStyle.CollarStyleLine)
+        End Sub
+
     End Class
 
 End Namespace

@@ -149,6 +149,41 @@ Namespace Global.BribeDor.Tests
             Assert.Equal("frmShirts", gsFormFlag)
         End Sub
 
+        <Fact>
+        Public Sub Reprint_ASavedLayoutGoesFromTheCatalogToThePrintDialogBehindTheCheck()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim sFile As String = gsReprintsPath & "p010_Reprint.pat"
+            IO.Directory.CreateDirectory(gsReprintsPath)
+            My.MyProject.Forms.frmShirts.CAD1.SaveLAS(sFile)
+            Assert.True(IO.File.Exists(sFile))
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            MensStart.ClickOption(My.MyProject.Forms.frmWelcome.btnStyleCatalog)
+            Assert.Equal("frmCatalog", gsFormFlag)
+            Dim cat = My.MyProject.Forms.frmCatalog
+            ' evaluation: the reprint screen is refused
+            Dim boxes = AnswerBoxes(Sub() cat.btnReprint.PerformClick())
+            Assert.Contains(boxes, Function(s) s.Contains("evaluation mode"))
+            Assert.Equal("frmCatalog", gsFormFlag)
+            ' behind the licence check the saved layout goes to the print dialog (closed unprinted)
+            gbRetailMode = True
+            Try
+                cat.btnReprint.PerformClick()
+                Application.DoEvents()
+                Assert.Equal("frmReprint", gsFormFlag)
+                Dim frm = My.MyProject.Forms.frmReprint
+                frm.lstReprints.SelectedItem = "p010_Reprint.pat"
+                boxes = AnswerBoxes(Sub() frm.btnPrint.PerformClick())
+                Assert.Contains("PrintDlg", boxes)
+                frm.btnDone.PerformClick()
+                Application.DoEvents()
+            Finally
+                gbRetailMode = False
+                IO.File.Delete(sFile)
+            End Try
+            Assert.Equal("frmCatalog", gsFormFlag)
+        End Sub
+
     End Class
 
 End Namespace
