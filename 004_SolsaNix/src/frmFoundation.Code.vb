@@ -196,81 +196,11 @@ Partial Public Class frmFoundation
         EnableSettingsByStyle("Nursing")
     End Sub
 
-    Private Sub cmbBStrapOffset_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBStrapOffset.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbBStrapOffset.Text) Then Return
-        udtSetting.BStrapOffset = CDbl(cmbBStrapOffset.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbBraBand_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBraBand.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbBraBand.Text) Then Return
-        udtSetting.BraBand = CDbl(cmbBraBand.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbBraHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBraHeight.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbBraHeight.Text) Then Return
-        udtSetting.BraHeight = CDbl(cmbBraHeight.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCbWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbWaistDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCbWaistDepth.Text) Then Return
-        udtSetting.CbWaistDepth = CDbl(cmbCbWaistDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCfLength_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfLength.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCfLength.Text) Then Return
-        udtSetting.CfLength = CDbl(cmbCfLength.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCfWaistDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfWaistDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCfWaistDepth.Text) Then Return
-        udtSetting.CfWaistDepth = CDbl(cmbCfWaistDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbChestEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChestEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbChestEase.Text) Then Return
-        udtSetting.ChestEase = CDbl(cmbChestEase.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCrotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCrotchWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCrotchWidth.Text) Then Return
-        udtSetting.CrotchWidth = CDbl(cmbCrotchWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbDartOverride_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbDartOverride.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbDartOverride.Text) Then Return
-        udtSetting.DartOverride = CDbl(cmbDartOverride.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbFStrapOffset_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFStrapOffset.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbFStrapOffset.Text) Then Return
-        udtSetting.FStrapOffset = CDbl(cmbFStrapOffset.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbHipEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbHipEase.Text) Then Return
-        udtSetting.HipEase = CDbl(cmbHipEase.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbStrapWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbStrapWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbStrapWidth.Text) Then Return
-        udtSetting.StrapWidth = CDbl(cmbStrapWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbWaistEase.Text) Then Return
-        udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+    Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBStrapOffset.SelectedIndexChanged, cmbBraBand.SelectedIndexChanged, cmbBraHeight.SelectedIndexChanged, cmbCbWaistDepth.SelectedIndexChanged, cmbCfLength.SelectedIndexChanged, cmbCfWaistDepth.SelectedIndexChanged,
+            cmbChestEase.SelectedIndexChanged, cmbCrotchWidth.SelectedIndexChanged, cmbDartOverride.SelectedIndexChanged, cmbFStrapOffset.SelectedIndexChanged, cmbHipEase.SelectedIndexChanged, cmbStrapWidth.SelectedIndexChanged,
+            cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
+        SetSettingFromCombo(CType(sender, Control))
         EnableSettingsByStyle(String.Empty)
     End Sub
 

@@ -2,8 +2,10 @@
 """(004: after 005_BriroRia/tools/genhandlers.py) Writes <form>.Code.vb for the designer-only garment forms: the Load/Resize, selection, tab,
 toolbar, style list and sort handlers as frmAccessories and frmSwimwear have them, plus one handler
 per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
-SetStyleOptions("<Field>")) and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored
-units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
+SetStyleOptions("<Field>")) and one for all the measurement combos (cmb<Field> -> udtSetting.<Field> in stored
+units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know.
+The option groups named after their field share one handler (StyleOptions_Click) and the measurement
+combos another (MeasureCombos_SelectedIndexChanged); modStyleControls sets the field a control is named after."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 st = open(os.path.join(src, '..', '..', '005_BriroRia', 'src', 'modStructures.vb'), encoding='utf-8-sig').read()  # 005's, linked into 004
@@ -12,6 +14,9 @@ def fields(struct):
     return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
 nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
+def handles(name, events):  # one handler for many controls, six to a line
+    rows = [', '.join(events[i:i + 6]) for i in range(0, len(events), 6)]
+    return '    Private Sub %s(sender As Object, e As EventArgs) Handles %s' % (name, (',\r\n' + ' ' * 12).join(rows))
 FORMS = {  # form: (title, garment type, combo loader) - 004's two designer-only garment forms
     'frmFoundation': ('Foundation - Classic', 10, 'LoadFoundationComboBoxes'),
     'frmActivewear': ('Activewear - Classic', 11, 'LoadActivewearComboBoxes'),
@@ -66,6 +71,7 @@ for form, (title, gt, loader) in FORMS.items():
            '                    ResetStructures()',
            '                    LoadFitDefaultsRecord(udtDefault.GarmentType)',
            '                    LoadDesignDefaultsRecord(udtDefault.GarmentType)',
+           '                    LoadBodywearDefaultsRecord(udtDefault.GarmentType)',
            '                    If lstMainStyles.ItemCount > 0 Then',
            '                        udtStyleText.%s = CStr(lstMainStyles.GetItemText(0))' % sf,
            '                        GetMainStyleTag(udtStyleText.%s, udtStyle.%s)' % (sf, sf),
@@ -157,17 +163,20 @@ for form, (title, gt, loader) in FORMS.items():
                 '        If bIsLoading Then Return',
                 '        udtStyle.%s = %s.Checked' % (f, n),
                 '        %s("%s")' % (how, key), '    End Sub', '']
+    cmbs = []
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)
         if not m or not t.endswith('ComboBoxEdit'): continue
         f = m.group(1)
         if setting.get(f) not in ('Double', 'Single'): continue
-        out += ['    Private Sub %s_SelectedIndexChanged(sender As Object, e As EventArgs) Handles %s.SelectedIndexChanged' % (n, n),
-                '        If bIsLoading Or Not IsNumeric(%s.Text) Then Return' % n,
-                '        udtSetting.%s = CDbl(%s.Text) / udtGlobal.dUnits' % (f, n),
+        cmbs.append(n + '.SelectedIndexChanged')
+    if cmbs:  # measurement combos: modStyleControls sets the udtSetting field each is named after
+        out += [handles('MeasureCombos_SelectedIndexChanged', cmbs),
+                '        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return',
+                '        SetSettingFromCombo(CType(sender, Control))',
                 '        EnableSettingsByStyle(String.Empty)',
                 '    End Sub', '']
-    if 'cmbSeams' in ctl and not any('cmbSeams_Selected' in l for l in out):
+    if 'cmbSeams' in ctl and not any('cmbSeams.SelectedIndexChanged' in l for l in out):
         out += ['    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged',
                 '        If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return',
                 '        udtSetting.SeamAll = CDbl(cmbSeams.Text)',

@@ -165,20 +165,6 @@ Partial Public Class frmPants
         SetStyleOptions("PantHem")
     End Sub
 
-    Private Sub optLDarts_Click(sender As Object, e As EventArgs) Handles optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click
-        If bIsLoading Then Return
-        udtStyle.LDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.LDarts = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("LDarts")
-    End Sub
-
-    Private Sub optLPocket_Click(sender As Object, e As EventArgs) Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click
-        If bIsLoading Then Return
-        udtStyle.LPocket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.LPocket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("LPocket")
-    End Sub
-
     Private Sub optLegCut_Click(sender As Object, e As EventArgs) Handles optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click
         If bIsLoading Then Return
         udtStyle.PantLegStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
@@ -193,256 +179,22 @@ Partial Public Class frmPants
         SetStyleOptions("Length")
     End Sub
 
-    Private Sub optWaistFit_Click(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click, optLPocket0.Click, optLPocket1.Click,
+            optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click,
+            optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
-        udtStyle.WaistFit = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.WaistFit = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("WaistFit")
+        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub
 
-    Private Sub cmbBCrotchExt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbBCrotchExt.Text) Then Return
-        udtSetting.BCrotchExt = CDbl(cmbBCrotchExt.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbBDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbBDartPosition.Text) Then Return
-        udtSetting.BDartPosition = CDbl(cmbBDartPosition.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCbDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbDrop.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCbDrop.Text) Then Return
-        udtSetting.CbDrop = CDbl(cmbCbDrop.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCfDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCfDrop.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCfDrop.Text) Then Return
-        udtSetting.CfDrop = CDbl(cmbCfDrop.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCrotchEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCrotchEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCrotchEase.Text) Then Return
-        udtSetting.CrotchEase = CDbl(cmbCrotchEase.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbCrotchWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCrotchWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCrotchWidth.Text) Then Return
-        udtSetting.CrotchWidth = CDbl(cmbCrotchWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbFCrotchExt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFCrotchExt.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbFCrotchExt.Text) Then Return
-        udtSetting.FCrotchExt = CDbl(cmbFCrotchExt.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbFDartPosition_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbFDartPosition.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbFDartPosition.Text) Then Return
-        udtSetting.FDartPosition = CDbl(cmbFDartPosition.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbGodetHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetHeight.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbGodetHeight.Text) Then Return
-        udtSetting.GodetHeight = CDbl(cmbGodetHeight.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbGodetWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbGodetWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbGodetWidth.Text) Then Return
-        udtSetting.GodetWidth = CDbl(cmbGodetWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbHipDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbHipDepth.Text) Then Return
-        udtSetting.HipDepth = CDbl(cmbHipDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbHipEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbHipEase.Text) Then Return
-        udtSetting.HipEase = CDbl(cmbHipEase.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbHipShape_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbHipShape.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbHipShape.Text) Then Return
-        udtSetting.HipShape = CDbl(cmbHipShape.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbKneeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbKneeDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbKneeDepth.Text) Then Return
-        udtSetting.KneeDepth = CDbl(cmbKneeDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbLPocketHeight_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLPocketHeight.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbLPocketHeight.Text) Then Return
-        udtSetting.LPocketHeight = CDbl(cmbLPocketHeight.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbLYokeDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLYokeDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbLYokeDepth.Text) Then Return
-        udtSetting.LYokeDepth = CDbl(cmbLYokeDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbLowWaist_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLowWaist.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbLowWaist.Text) Then Return
-        udtSetting.LowWaist = CDbl(cmbLowWaist.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPantHemMove_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPantHemMove.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPantHemMove.Text) Then Return
-        udtSetting.PantHemMove = CDbl(cmbPantHemMove.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktDepth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktDepth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktDepth.Text) Then Return
-        udtSetting.PktDepth = CDbl(cmbPktDepth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight1.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight1.Text) Then Return
-        udtSetting.PktHeight1 = CDbl(cmbPktHeight1.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight2.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight2.Text) Then Return
-        udtSetting.PktHeight2 = CDbl(cmbPktHeight2.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight3.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight3.Text) Then Return
-        udtSetting.PktHeight3 = CDbl(cmbPktHeight3.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight4.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight4.Text) Then Return
-        udtSetting.PktHeight4 = CDbl(cmbPktHeight4.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight5.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight5.Text) Then Return
-        udtSetting.PktHeight5 = CDbl(cmbPktHeight5.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight6.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight6.Text) Then Return
-        udtSetting.PktHeight6 = CDbl(cmbPktHeight6.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight7.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight7.Text) Then Return
-        udtSetting.PktHeight7 = CDbl(cmbPktHeight7.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktHeight8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktHeight8.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktHeight8.Text) Then Return
-        udtSetting.PktHeight8 = CDbl(cmbPktHeight8.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktOpen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktOpen.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktOpen.Text) Then Return
-        udtSetting.PktOpen = CDbl(cmbPktOpen.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth1.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth1.Text) Then Return
-        udtSetting.PktWidth1 = CDbl(cmbPktWidth1.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth2.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth2.Text) Then Return
-        udtSetting.PktWidth2 = CDbl(cmbPktWidth2.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth3.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth3.Text) Then Return
-        udtSetting.PktWidth3 = CDbl(cmbPktWidth3.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth4_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth4.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth4.Text) Then Return
-        udtSetting.PktWidth4 = CDbl(cmbPktWidth4.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth5_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth5.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth5.Text) Then Return
-        udtSetting.PktWidth5 = CDbl(cmbPktWidth5.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth6.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth6.Text) Then Return
-        udtSetting.PktWidth6 = CDbl(cmbPktWidth6.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth7.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth7.Text) Then Return
-        udtSetting.PktWidth7 = CDbl(cmbPktWidth7.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPktWidth8_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktWidth8.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktWidth8.Text) Then Return
-        udtSetting.PktWidth8 = CDbl(cmbPktWidth8.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbPleatWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPleatWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPleatWidth.Text) Then Return
-        udtSetting.PleatWidth = CDbl(cmbPleatWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbRuffleGathers_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleGathers.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbRuffleGathers.Text) Then Return
-        udtSetting.RuffleGathers = CDbl(cmbRuffleGathers.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbRuffleWidth_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbRuffleWidth.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbRuffleWidth.Text) Then Return
-        udtSetting.RuffleWidth = CDbl(cmbRuffleWidth.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbSsDrop_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSsDrop.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbSsDrop.Text) Then Return
-        udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
-    End Sub
-
-    Private Sub cmbWaistEase_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbWaistEase.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbWaistEase.Text) Then Return
-        udtSetting.WaistEase = CDbl(cmbWaistEase.Text) / udtGlobal.dUnits
+    Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged, cmbBDartPosition.SelectedIndexChanged, cmbCbDrop.SelectedIndexChanged, cmbCfDrop.SelectedIndexChanged, cmbCrotchEase.SelectedIndexChanged, cmbCrotchWidth.SelectedIndexChanged,
+            cmbFCrotchExt.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged, cmbHipDepth.SelectedIndexChanged, cmbHipEase.SelectedIndexChanged,
+            cmbHipShape.SelectedIndexChanged, cmbKneeDepth.SelectedIndexChanged, cmbLPocketHeight.SelectedIndexChanged, cmbLYokeDepth.SelectedIndexChanged, cmbLowWaist.SelectedIndexChanged, cmbPantHemMove.SelectedIndexChanged,
+            cmbPktDepth.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged, cmbPktHeight5.SelectedIndexChanged,
+            cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight8.SelectedIndexChanged, cmbPktOpen.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged,
+            cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged,
+            cmbPleatWidth.SelectedIndexChanged, cmbRuffleGathers.SelectedIndexChanged, cmbRuffleWidth.SelectedIndexChanged, cmbSsDrop.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
+        SetSettingFromCombo(CType(sender, Control))
         EnableSettingsByStyle(String.Empty)
     End Sub
 

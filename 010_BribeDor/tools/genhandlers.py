@@ -5,8 +5,10 @@ toolbar, style list and sort handlers as frmAccessories and frmSwimwear have the
 per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<Field>, then
 SetStyleOptions("<Field>")), for the style tabs (component flag, SetStyleOptions' tab keys), the
 neckline, sleeve, cuff and collar lists (text, Get<List>Tag, SetStyleOptions) and the pocket combos
-(slot, default size), per check box of CHK (Checked -> udtStyle.<Field>, then its SetStyleOptions key), and per measurement combo (cmb<Field> -> udtSetting.<Field> in stored units,
-then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know."""
+(slot, default size), per check box of CHK (Checked -> udtStyle.<Field>, then its SetStyleOptions key), and one for all the measurement combos (cmb<Field> -> udtSetting.<Field> in stored units,
+then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know.
+The option groups named after their field share one handler (StyleOptions_Click) and the measurement
+combos another (MeasureCombos_SelectedIndexChanged); modStyleControls sets the field a control is named after."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 st = open(os.path.join(src, '..', '..', '005_BriroRia', 'src', 'modStructures.vb'), encoding='utf-8-sig').read()
@@ -16,6 +18,9 @@ def fields(struct):
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
 nav = set(k for case in re.findall(r'Case (".*)', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read())
           for k in re.findall(r'"([^"]+)"', case))
+def handles(name, events):  # one handler for many controls, six to a line
+    rows = [', '.join(events[i:i + 6]) for i in range(0, len(events), 6)]
+    return '    Private Sub %s(sender As Object, e As EventArgs) Handles %s' % (name, (',\r\n' + ' ' * 12).join(rows))
 FORMS = {  # form: (title, garment type, combo loader, style list column)
     'frmShirts': ('Shirts - Men', 2, 'LoadBlouseComboBoxes', 'Shirts'),
     'frmJackets': ('Jackets - Men', 4, 'LoadJacketComboBoxes', None),
@@ -188,10 +193,14 @@ for form, (title, gt, loader, col) in FORMS.items():
     for n, t in ctl.items():
         m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
         if m and t.endswith('CheckEdit'): groups.setdefault(m.group(1), []).append(n)
+    opts = []
     for g, names in sorted(groups.items()):
         fld, grp = ALIAS.get((form, g), ALIAS.get(g, (g, g)))   # buttons named otherwise than their field
         if fld not in style or grp not in nav: continue
         names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
+        if fld == g and grp == g:
+            opts += [x + '.Click' for x in names]
+            continue
         out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
                 '        If bIsLoading Then Return',
                 '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % fld]
@@ -203,17 +212,25 @@ for form, (title, gt, loader, col) in FORMS.items():
                 '        If bIsLoading Then Return',
                 '        udtStyle.%s = %s.Checked' % (f, n),
                 '        SetStyleOptions(%s)' % ('"%s"' % key if key else 'String.Empty'), '    End Sub', '']
+    if opts:  # option groups named after their field: modStyleControls sets it from the button
+        out += [handles('StyleOptions_Click', opts),
+                '        If bIsLoading Then Return',
+                '        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))',
+                '    End Sub', '']
+    cmbs = []
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)
         if not m or not t.endswith('ComboBoxEdit'): continue
         f = m.group(1)
         if setting.get(f) not in ('Double', 'Single'): continue
-        out += ['    Private Sub %s_SelectedIndexChanged(sender As Object, e As EventArgs) Handles %s.SelectedIndexChanged' % (n, n),
-                '        If bIsLoading Or Not IsNumeric(%s.Text) Then Return' % n,
-                '        udtSetting.%s = CDbl(%s.Text) / udtGlobal.dUnits' % (f, n),
+        cmbs.append(n + '.SelectedIndexChanged')
+    if cmbs:  # measurement combos: modStyleControls sets the udtSetting field each is named after
+        out += [handles('MeasureCombos_SelectedIndexChanged', cmbs),
+                '        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return',
+                '        SetSettingFromCombo(CType(sender, Control))',
                 '        EnableSettingsByStyle(String.Empty)',
                 '    End Sub', '']
-    if 'cmbSeams' in ctl and not any('cmbSeams_Selected' in l for l in out):
+    if 'cmbSeams' in ctl and not any('cmbSeams.SelectedIndexChanged' in l for l in out):
         out += ['    Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged',
                 '        If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return',
                 '        udtSetting.SeamAll = CDbl(cmbSeams.Text)',

@@ -3,6 +3,8 @@
 ' controls 005's Load<Garment>ControlArrays (written for the children's forms) leave unset: the dart
 ' point, bust cup, side seam, neck split and waist depth boxes, the back neckline list and the further
 ' option buttons of the arrays. LoadFormControlArrays aims the shared names at them after 005's routine.
+' The Deco Tops and Wearable Art designer (frmEDresses, types 16 and 19) gets the dart, hem shape, waist
+' pleat and shoulder placket controls those routines drive when its collection code calls them.
 Partial Module modVELSANIAControlArrays
 
     Friend Sub LoadWomenControlArrays()
@@ -305,6 +307,49 @@ Partial Module modVELSANIAControlArrays
                 LClosureBtns(21) = frmSkirts.optClosure21
                 LClosureBtns(22) = frmSkirts.optClosure22
                 cmbSkirtPleatWidth = frmSkirts.cmbSkirtPleatWidth
+            Case 16, 19
+                UFDartBtns(0) = frmEDresses.optFDarts0
+                UFDartBtns(1) = frmEDresses.optFDarts1
+                UFDartBtns(2) = frmEDresses.optFDarts2
+                UFDartBtns(3) = frmEDresses.optFDarts3
+                UFDartBtns(4) = frmEDresses.optFDarts4
+                UFDartBtns(5) = frmEDresses.optFDarts5
+                UFDartBtns(6) = frmEDresses.optFDarts6
+                UFDartBtns(7) = frmEDresses.optFDarts7
+                UFDartBtns(8) = frmEDresses.optFDarts8
+                UFDartBtns(9) = frmEDresses.optFDarts9
+                UFDartBtns(10) = frmEDresses.optFDarts10
+                UFDartBtns(11) = frmEDresses.optFDarts11
+                UFDartBtns(12) = frmEDresses.optFDarts12
+                UFDartBtns(13) = frmEDresses.optFDarts13
+                UFDartBtns(14) = frmEDresses.optFDarts14
+                UFDartBtns(15) = frmEDresses.optFDarts15
+                UFDartBtns(16) = frmEDresses.optFDarts16
+                UFDartBtns(17) = frmEDresses.optFDarts17
+                UFDartBtns(18) = frmEDresses.optFDarts18
+                UBDartBtns(0) = frmEDresses.optBDarts0
+                UBDartBtns(1) = frmEDresses.optBDarts1
+                UBDartBtns(2) = frmEDresses.optBDarts2
+                UBDartBtns(3) = frmEDresses.optBDarts3
+                UBDartBtns(4) = frmEDresses.optBDarts4
+                UBDartBtns(5) = frmEDresses.optBDarts5
+                UBDartBtns(6) = frmEDresses.optBDarts6
+                UBDartBtns(7) = frmEDresses.optBDarts7
+                UBDartBtns(8) = frmEDresses.optBDarts8
+                UBDartBtns(9) = frmEDresses.optBDarts9
+                HemShapeBtns(1) = frmEDresses.optHemShape1
+                HemShapeBtns(2) = frmEDresses.optHemShape2
+                HemShapeBtns(3) = frmEDresses.optHemShape3
+                HemShapeBtns(4) = frmEDresses.optHemShape4
+                HemShapeBtns(5) = frmEDresses.optHemShape5
+                HemShapeBtns(6) = frmEDresses.optHemShape6
+                HemShapeBtns(7) = frmEDresses.optHemShape7
+                HemShapeBtns(8) = frmEDresses.optHemShape8
+                HemShapeBtns(9) = frmEDresses.optHemShape9
+                HemShapeBtns(10) = frmEDresses.optHemShape10
+                chkFWaistPleats = frmEDresses.chkFWaistPleats
+                chkBWaistPleats = frmEDresses.chkBWaistPleats
+                chkShoulderPlacket = frmEDresses.chkShoulderPlacket
             End Select
         Catch ex As Exception
             Dim strProc As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -27,6 +27,12 @@ Namespace Global.GarviNia.Tests
             Assert.Equal("PMB05", udtStyle.CollectionName)
             Assert.True(frm.Visible)
             Assert.True(frm.lstStyles.ItemCount > 0)
+            ' The garment forms' dart, hem shape, pleat and placket routines its collection code calls
+            ' drive the designer's own controls, not those of a classic screen opened before (a fresh
+            ' start had none and showed their error boxes).
+            For Each c As Control In {UFDartBtns(5), UFDartBtns(10), UBDartBtns(1), HemShapeBtns(1), chkFWaistPleats, chkBWaistPleats, chkShoulderPlacket}
+                Assert.Same(frm, c.FindForm())
+            Next
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
