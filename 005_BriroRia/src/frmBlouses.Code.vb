@@ -95,13 +95,13 @@ Partial Public Class frmBlouses
     Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure4.Click, optBDarts0.Click,
             optBDarts1.Click, optBDarts2.Click, optBDarts3.Click, optBDarts4.Click, optFDarts0.Click, optFDarts1.Click,
             optFDarts2.Click, optFDarts4.Click, optFDarts5.Click, optFDarts6.Click, optFDarts7.Click, optFDarts8.Click,
-            optFDarts9.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click, optFDarts15.Click, optHemShape1.Click,
-            optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click, optHemShape7.Click,
-            optHemShape8.Click, optHemShape9.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click,
-            optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click,
-            optLPocket10.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click, optSleeveHemShape1.Click,
-            optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click, optSleeveHemShape7.Click,
-            optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+            optFDarts9.Click, optFDarts10.Click, optFDarts11.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click,
+            optFDarts15.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click,
+            optHemShape6.Click, optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optLPocket0.Click, optLPocket1.Click,
+            optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click,
+            optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click,
+            optMidriffStyle4.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click,
+            optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
         SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub

@@ -556,6 +556,8 @@ Partial Public Class frmBlouses
         optFDarts7 = NewKnitOption(optFDarts0, "optFDarts7", 7, "", optFDarts0.Properties.RadioGroupIndex)
         optFDarts8 = NewKnitOption(optFDarts0, "optFDarts8", 8, "", optFDarts0.Properties.RadioGroupIndex)
         optFDarts9 = NewKnitOption(optFDarts0, "optFDarts9", 9, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts10 = NewKnitOption(optFDarts0, "optFDarts10", 10, "", optFDarts0.Properties.RadioGroupIndex)
+        optFDarts11 = NewKnitOption(optFDarts0, "optFDarts11", 11, "", optFDarts0.Properties.RadioGroupIndex)
         optFDarts12 = NewKnitOption(optFDarts0, "optFDarts12", 12, "", optFDarts0.Properties.RadioGroupIndex)
         optFDarts13 = NewKnitOption(optFDarts0, "optFDarts13", 13, "", optFDarts0.Properties.RadioGroupIndex)
         optBDarts3 = NewKnitOption(optBDarts0, "optBDarts3", 3, "", optBDarts0.Properties.RadioGroupIndex)
@@ -613,6 +615,8 @@ Partial Public Class frmBlouses
     Friend WithEvents optFDarts7 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts8 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts9 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts10 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optFDarts11 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts12 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts13 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optBDarts3 As DevExpress.XtraEditors.CheckEdit

@@ -409,6 +409,8 @@ Partial Module modVELSANIAControlArrays
             UFDartBtns(7) = frmBlouses.optFDarts7
             UFDartBtns(8) = frmBlouses.optFDarts8
             UFDartBtns(9) = frmBlouses.optFDarts9
+            UFDartBtns(10) = frmBlouses.optFDarts10
+            UFDartBtns(11) = frmBlouses.optFDarts11
             UFDartBtns(12) = frmBlouses.optFDarts12
             UFDartBtns(13) = frmBlouses.optFDarts13
             UBDartBtns(3) = frmBlouses.optBDarts3

@@ -427,6 +427,8 @@ Partial Module modVELSANIAControlArrays
             UFDartBtns(7) = frmDresses.optFDarts7
             UFDartBtns(8) = frmDresses.optFDarts8
             UFDartBtns(9) = frmDresses.optFDarts9
+            UFDartBtns(10) = frmDresses.optFDarts10
+            UFDartBtns(11) = frmDresses.optFDarts11
             UFDartBtns(12) = frmDresses.optFDarts12
             UFDartBtns(13) = frmDresses.optFDarts13
             UBDartBtns(3) = frmDresses.optBDarts3

@@ -9,6 +9,7 @@ Namespace Global.BelneLix.Tests
         <Theory>
         <InlineData(2, "Hoodie")>
         <InlineData(3, "Peplum")>
+        <InlineData(3, "Raglan")>
         <InlineData(8, "Cabana")>
         Public Sub StyleOptions_TopsDressesAndSkirtsOpenAndDraftWithNoErrorBox(iType As Integer, sStyle As String)
             KnitsStart.Start()

@@ -115,13 +115,16 @@ Namespace Global.GarviNia.Tests
         <Fact>
         Public Sub FullScreen_ShowsThePatternsAndDoneReturns()
             DaywearStart.OpenForm("frmSheaths")
-            Dim iPattern As Integer = DaywearStart.EntityCount(CAD1)
+            Dim lstLayers = DaywearStart.Entities(CAD1).Where(Function(e) e.Kind = KIND_LINE).Select(Function(e) e.Layer).Distinct().ToList()
             GarmentToolbars("tbFullScreen")
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmFullScreen
             Assert.True(gbFullScreenFlag)
             Assert.Same(frm.CADAll, gActiveCAD)
-            Assert.True(DaywearStart.EntityCount(frm.CADAll) >= iPattern)
+            ' Every piece drafted on the designer (its layer) is on the full screen.
+            Dim lstAll = DaywearStart.Entities(frm.CADAll)
+            Assert.NotEmpty(lstLayers)
+            Assert.All(lstLayers, Sub(l) Assert.Contains(lstAll, Function(e) e.Layer = l AndAlso e.Kind = KIND_LINE))
             frm.tbDone.PerformClick()
             Application.DoEvents()
             Assert.False(gbFullScreenFlag)

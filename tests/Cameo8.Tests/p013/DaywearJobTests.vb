@@ -47,17 +47,33 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
-        <Fact>
-        Public Sub CollectionDesign_PickingADecoStyleDraftsItsPiecesIntoCad1()
+        <Theory>
+        <InlineData("Classic")>
+        <InlineData("Chevron")>
+        Public Sub CollectionDesign_PickingADecoStyleDraftsItsPiecesIntoCad1(sStyle As String)
             DaywearStart.OpenForm("frmCollections")
             My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmEDresses
             frm.CAD1.ClearDrawing()
-            udtStyleText.UStyle = "Chevron"
+            udtStyleText.UStyle = sStyle
             SetCollectionStyleOptions("Style")
-            Assert.Equal("Chevron", udtStyleText.UStyle)
-            Assert.True(DaywearStart.EntityCount(frm.CAD1) > 0)
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+            ' The front and back outlines stand on their pieces' layers (GetLayer), none on no layer,
+            ' and the half front and back span a body's width and length.
+            Dim lstPieces = DaywearStart.Entities(frm.CAD1)
+            Assert.DoesNotContain(lstPieces, Function(e) e.Layer < 0)
+            Assert.True(lstPieces.Where(Function(e) e.Layer = LAYER_UFRONT AndAlso e.Kind = KIND_LINE).Count() >= 3)
+            Assert.Contains(lstPieces, Function(e) e.Layer = LAYER_UFRONT AndAlso e.Kind = KIND_ARC)
+            Assert.True(lstPieces.Where(Function(e) e.Layer = LAYER_UBACK AndAlso (e.Kind = KIND_LINE Or e.Kind = KIND_ARC)).Count() >= 3)
+            Dim lstOutlines = lstPieces.Where(Function(e) e.Kind = KIND_LINE Or e.Kind = KIND_ARC).ToList()
+            Dim dWidth As Double = lstOutlines.Max(Function(e) e.XUR) - lstOutlines.Min(Function(e) e.XLL)
+            Dim dHeight As Double = lstOutlines.Max(Function(e) e.YUR) - lstOutlines.Min(Function(e) e.YLL)
+            Assert.InRange(dWidth, 10.0, 80.0)
+            Assert.InRange(dHeight, 15.0, 100.0)
+            ' The drawings of the style are placed on CAD2 (front) and CAD3 (back).
+            Assert.True(DaywearStart.EntityCount(frm.CAD2) > 0)
+            Assert.True(DaywearStart.EntityCount(frm.CAD3) > 0)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 

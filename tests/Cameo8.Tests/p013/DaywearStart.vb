@@ -93,6 +93,20 @@ Namespace Global.GarviNia.Tests
             End While
             Return iCount
         End Function
+
+        ''' <summary>The entities of a drawing: kind, layer and extents of each.</summary>
+        Friend Function Entities(cad As CADEngine.NET.CADControl) As List(Of (Kind As Long, Layer As Long, XLL As Double, YLL As Double, XUR As Double, YUR As Double))
+            Dim lst As New List(Of (Kind As Long, Layer As Long, XLL As Double, YLL As Double, XUR As Double, YUR As Double))
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.First(lHandle)
+            While bOK
+                Dim xLL, yLL, xUR, yUR As Double
+                cad.GetEntityExtents(lHandle, xLL, yLL, xUR, yUR)
+                lst.Add((cad.GetKind(lHandle), cad.GetLayer(lHandle), xLL, yLL, xUR, yUR))
+                bOK = cad.Next(lHandle)
+            End While
+            Return lst
+        End Function
     End Module
 
     <Xunit.CollectionDefinition("p013", DisableParallelization:=True)>
