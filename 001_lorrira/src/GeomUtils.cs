@@ -646,12 +646,10 @@ namespace lorrira
                 do
                 {
                     //
-                    // -- Point objects can have symbols applied
-                    //        thus if they are 'Points' then move them
-                    //        but maintain the x value
-                    if (pE.GetKind() == Constant.kM_POINT)
+                    // -- Symbols (inserts of blocks) are the objects moved
+                    if (pE.GetKind() == Entity.KIND_SYMBOL)
                     {
-                        // Every point entity is moved to the drawing's minimum corner before
+                        // Every symbol is moved to the drawing's minimum corner before
                         // spacing, so the spacing starts from one shared origin.
                         pE.SetPoint(0, topLeft);
                         thePoints.Add(ref pE);

@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using Xunit;
 
 namespace Engine.Tests
@@ -68,6 +69,30 @@ namespace Engine.Tests
             long last = Handles(CAD)[Handles(CAD).Count - 1];
             Assert.Equal(14, CAD.GetKind(last));
             Assert.Equal("NOTCH", CAD.GetSymbolName(last));
+        }
+
+        [Fact]
+        public void OverlappingSymbolsAreSpreadApart()
+        {
+            CAD.AddLine(0, 0, 1, 0);
+            CAD.AddLine(1, 0, 1, 1);
+            CAD.SelectAll();
+            Assert.True(CAD.SymbolCreate("PIECE", 0, 0));
+            CAD.DeSelectAll();
+            CAD.AddSymbol("PIECE", 0.2, 0);
+            CAD.AddSymbol("PIECE", 0.4, 0.1);
+            CAD.NonOverlapSymbols(0.5);
+            var xs = new List<double>();
+            foreach (long h in Handles(CAD))
+            {
+                Assert.Equal(14, CAD.GetKind(h));
+                Assert.True(CAD.GetPoint(h, 0, out double x, out double y));
+                Assert.Equal(0.0, y, 6);
+                xs.Add(x);
+            }
+            xs.Sort();
+            Assert.Equal(3, xs.Count);
+            Assert.True(xs[1] - xs[0] >= 1 && xs[2] - xs[1] >= 1, "the pieces stand at " + string.Join(", ", xs));
         }
     }
 }

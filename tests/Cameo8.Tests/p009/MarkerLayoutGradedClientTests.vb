@@ -290,6 +290,37 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, iBack)
         End Sub
 
+        ' Job 2: explode a graded nest sets the nested sizes out in a row
+        <Fact>
+        Public Sub ExplodeSetsTheNestedSizesApart()
+            NewLayoutOfSample("P009 Explode", GRADED_OPTION, PatternTypeNum.Nests)
+            giSizesQty(0, 1) = 2
+            giSizesQty(0, 2) = 1
+            Dim frm = OpenEditor()
+            Dim dBefore As Double = PiecesSpan()
+            frm.btnExplode.PerformClick()
+            Dim dAfter As Double = PiecesSpan()
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.True(dAfter > 2 * dBefore, "the pieces spanned " & dBefore & " and then " & dAfter)
+        End Sub
+
+        ''' <summary>The width the laid pieces take, from the leftmost to the rightmost edge.</summary>
+        Private Function PiecesSpan() As Double
+            Dim dMin As Double = Double.MaxValue, dMax As Double = Double.MinValue
+            Dim lHandle As Long = -1
+            Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
+            Do While bFound
+                Dim x0, y0, x1, y1 As Double
+                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                    dMin = Math.Min(dMin, x0)
+                    dMax = Math.Max(dMax, x1)
+                End If
+                bFound = gActiveCAD.NextValid(lHandle)
+            Loop
+            Return dMax - dMin
+        End Function
+
         Private Function PlacedSymbolEndingWith(ByVal sEnd As String) As String
             Dim lHandle As Long = -1
             Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
