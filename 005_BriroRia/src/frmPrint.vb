@@ -81,19 +81,19 @@ Public Class frmPrint
 
             With udtStyle
                 If .FrontView <> String.Empty And File.Exists(sImagePath & .FrontView) Then
-                    picFront.Load(sImagePath & .FrontView)
+                    picFront.Load(System.IO.Path.GetFullPath(sImagePath & .FrontView))
                 End If
                 If .SideView <> String.Empty And File.Exists(sImagePath & .SideView) Then
-                    picSide.Load(sImagePath & .SideView)
+                    picSide.Load(System.IO.Path.GetFullPath(sImagePath & .SideView))
                 End If
                 If .BackView <> String.Empty And File.Exists(sImagePath & .BackView) Then
-                    picBack.Load(sImagePath & .BackView)
+                    picBack.Load(System.IO.Path.GetFullPath(sImagePath & .BackView))
                 End If
             End With
 
             With udtLayout
                 If .Swatch <> String.Empty And File.Exists(sImagePath & .Swatch) Then
-                    picSwatch.Load(sImagePath & .Swatch)
+                    picSwatch.Load(System.IO.Path.GetFullPath(sImagePath & .Swatch))
                 End If
             End With
 

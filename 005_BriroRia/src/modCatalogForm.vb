@@ -204,7 +204,7 @@ Module modCatalogForm
 
             If udtStyle.FrontView <> String.Empty Then
                 If File.Exists(sImagePath & udtStyle.FrontView) Then
-                    frmCatalog.picFront.Load(sImagePath & udtStyle.FrontView)
+                    frmCatalog.picFront.Load(System.IO.Path.GetFullPath(sImagePath & udtStyle.FrontView))
                 End If
             End If
 
@@ -212,7 +212,7 @@ Module modCatalogForm
 
             If udtStyle.BackView <> String.Empty Then
                 If File.Exists(sImagePath & udtStyle.BackView) Then
-                    frmCatalog.picBack.Load(sImagePath & udtStyle.BackView)
+                    frmCatalog.picBack.Load(System.IO.Path.GetFullPath(sImagePath & udtStyle.BackView))
                 End If
             End If
 
@@ -220,7 +220,7 @@ Module modCatalogForm
 
             If udtStyle.SideView <> String.Empty Then
                 If File.Exists(sImagePath & udtStyle.SideView) Then
-                    frmCatalog.picSide.Load(sImagePath & udtStyle.SideView)
+                    frmCatalog.picSide.Load(System.IO.Path.GetFullPath(sImagePath & udtStyle.SideView))
                 End If
             End If
 

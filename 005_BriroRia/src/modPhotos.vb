@@ -19,13 +19,13 @@ Module modPhotos
         Try
 
             ' Load photo
-            picPhoto(senderTag).Load(sFileName)
+            picPhoto(senderTag).Load(System.IO.Path.GetFullPath(sFileName))
 
             ' Picturebox size mode
             picPhoto(senderTag).SizeMode = PictureBoxSizeMode.Zoom
 
             ' Bitmap
-            Dim bm As Bitmap = New Bitmap(sFileName)
+            Dim bm As Bitmap = New Bitmap(System.IO.Path.GetFullPath(sFileName))
 
             Dim width, height As Integer
 
@@ -65,13 +65,13 @@ Module modPhotos
         Try
 
             ' Load photo
-            picMeasPhoto(senderTag).Load(sFileName)
+            picMeasPhoto(senderTag).Load(System.IO.Path.GetFullPath(sFileName))
 
             ' Picturebox size mode
             picMeasPhoto(senderTag).SizeMode = PictureBoxSizeMode.Zoom
 
             ' Bitmap
-            Dim bm As Bitmap = New Bitmap(sFileName)
+            Dim bm As Bitmap = New Bitmap(System.IO.Path.GetFullPath(sFileName))
 
             Dim width, height As Integer
 
@@ -117,7 +117,7 @@ Module modPhotos
 
                 ' This is plain concatenation, so destFolder must end with a path separator.
                 fName = System.IO.Path.GetFullPath(destFolder + destFileName)
-                iSourceImage = System.Drawing.Image.FromFile(sourceFileName)
+                iSourceImage = System.Drawing.Image.FromFile(System.IO.Path.GetFullPath(sourceFileName))
 
                 ' The extension tests are case-sensitive, so ".Jpg" or ".PNG" saves nothing.
                 If fName.EndsWith(".jpg") Or fName.EndsWith(".jpeg") Or fName.EndsWith(".JPG") Or fName.EndsWith(".JPEG") Then
@@ -255,7 +255,7 @@ Module modPhotos
         Try
 
             ' Load photo
-            picPhoto(iImage).Load(sFile)
+            picPhoto(iImage).Load(System.IO.Path.GetFullPath(sFile))
 
             ' Picturebox size mode
             picPhoto(iImage).SizeMode = PictureBoxSizeMode.Zoom
@@ -285,7 +285,7 @@ Module modPhotos
             GetReportsFilePath("Summary", REPORTS_PATH, sFileName)
             strLibPath = REPORTS_PATH & GetGarmentTypeName(giGarmentType) & "\Photos\"
 
-            Dim fCompleteName As String = strLibPath + sImage.ToUpper
+            Dim fCompleteName As String = strLibPath + sImage
 
             If File.Exists(fCompleteName) Then
 

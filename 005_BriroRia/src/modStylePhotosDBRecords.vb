@@ -126,7 +126,7 @@ Module modStylePhotosDBRecords
                     ' Check first if anything has been selected
                     If udtStyle.FrontView <> "" And FileInUse(sStylePhotoFolder & udtStyle.FrontView) = False Then
                         ' Photo not in use and an image is selected, save photo to file and db
-                        picPhoto(1).Image.Save(sStylePhotoFolder & udtStyle.FrontView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(1).Image.Save(System.IO.Path.GetFullPath(sStylePhotoFolder & udtStyle.FrontView), System.Drawing.Imaging.ImageFormat.Png)
                         ' The image is always written as PNG, whatever extension the view name
                         ' has. The file is saved first, so an exception from Save stops the
                         ' database copy.
@@ -145,7 +145,7 @@ Module modStylePhotosDBRecords
                     ' Check first if anything has been selected
                     If udtStyle.BackView <> "" And FileInUse(sStylePhotoFolder & udtStyle.BackView) = False Then
                         ' Photo not in use and an image is selected, save photo to file and db
-                        picPhoto(2).Image.Save(sStylePhotoFolder & udtStyle.BackView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(2).Image.Save(System.IO.Path.GetFullPath(sStylePhotoFolder & udtStyle.BackView), System.Drawing.Imaging.ImageFormat.Png)
                         SaveStyleImageToDB("Image2Data", udtStyle.BackView)
                     End If
                 Else
@@ -161,7 +161,7 @@ Module modStylePhotosDBRecords
                     ' Check first if anything has been selected
                     If udtStyle.SideView <> "" And FileInUse(sStylePhotoFolder & udtStyle.SideView) = False Then
                         ' Photo not in use and an image is selected, save photo to file and db
-                        picPhoto(3).Image.Save(sStylePhotoFolder & udtStyle.SideView, System.Drawing.Imaging.ImageFormat.Png)
+                        picPhoto(3).Image.Save(System.IO.Path.GetFullPath(sStylePhotoFolder & udtStyle.SideView), System.Drawing.Imaging.ImageFormat.Png)
                         SaveStyleImageToDB("Image3Data", udtStyle.SideView)
                     End If
                 Else

@@ -160,19 +160,19 @@ Module modCatalogForm
             ' A blank name or a missing file leaves the box empty without raising an error.
             If udtStyle.FrontView <> String.Empty Then
                 If IO.File.Exists(sPath & udtStyle.FrontView) Then
-                    frmCatalog.picFront.Load(sPath & udtStyle.FrontView)
+                    frmCatalog.picFront.Load(IO.Path.GetFullPath(sPath & udtStyle.FrontView))
                 End If
             End If
 
             If udtStyle.BackView <> String.Empty Then
                 If IO.File.Exists(sPath & udtStyle.BackView) Then
-                    frmCatalog.picBack.Load(sPath & udtStyle.BackView)
+                    frmCatalog.picBack.Load(IO.Path.GetFullPath(sPath & udtStyle.BackView))
                 End If
             End If
 
             If udtStyle.SideView <> String.Empty Then
                 If IO.File.Exists(sPath & udtStyle.SideView) Then
-                    frmCatalog.picSide.Load(sPath & udtStyle.SideView)
+                    frmCatalog.picSide.Load(IO.Path.GetFullPath(sPath & udtStyle.SideView))
                 End If
             End If
 

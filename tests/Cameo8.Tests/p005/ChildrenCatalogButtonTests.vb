@@ -21,8 +21,11 @@ Namespace Global.BriroRia.Tests
 
         <Fact>
         Public Sub Catalog_PhotoIsOpenedResizedAndCleared()
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            ChildrenStart.SaveTestStyle("p005_Photo_Top")
             Dim frm = OpenCatalog()
-            udtStyle.StyleName = "p005_Photo_Top"
+            frm.GetOpenStyleName("p005_Photo_Top", 2)
+            Application.DoEvents()
             Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_photos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
             IO.Directory.CreateDirectory(sDir)
             Dim sSource As String = sDir & "source.png"
@@ -39,6 +42,41 @@ Namespace Global.BriroRia.Tests
                 Assert.Equal(180, bm.Height)
             End Using
             udtStyle.FrontView = "p005_Photo_Top_FrontView.png"
+            gbUpdateStylePhoto(1) = True
+            ' Update keeps the photo (file in the summaries' Photos folder and StylePhotos); the
+            ' style reopened shows it again.
+            Dim sReports As String = "", sImages As String = ""
+            GetReportsFilePath("Summary", sReports, sImages)
+            Dim sUpdated As String = IO.Path.GetFullPath(sReports & GetGarmentTypeName(2) & "\Photos\")
+            ' the folder Update writes to (Summary folder, garment type, Photos); the data holds none
+            IO.Directory.CreateDirectory(sUpdated)
+            Try
+                ChildrenStart.Boxes.Clear()
+                CatalogUpdateBtn(False)
+                Application.DoEvents()
+                Assert.True(IO.File.Exists(sUpdated & "p005_Photo_Top_FrontView.png"), String.Join(" | ", ChildrenStart.Boxes))
+                frm.GetOpenStyleName("p005_Photo_Top", 2)
+                Application.DoEvents()
+                Assert.Equal("p005_Photo_Top_FrontView.png", udtStyle.FrontView)
+                Assert.True(frm.picFront.Image IsNot Nothing, String.Join(" | ", ChildrenStart.Boxes))
+                Assert.Equal({"Update p005_Photo_Top?", "This style has been updated."}, ChildrenStart.Boxes.ToArray())
+                Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsPhotosData)
+                    cn.Open()
+                    Using cmd As New System.Data.SqlServerCe.SqlCeCommand("SELECT Image1Data FROM StylePhotos WHERE StyleName = @StyleName", cn)
+                        cmd.Parameters.AddWithValue("@StyleName", "p005_Photo_Top")
+                        Assert.IsType(Of Byte())(cmd.ExecuteScalar())
+                    End Using
+                End Using
+            Finally
+                IO.File.Delete(sUpdated & "p005_Photo_Top_FrontView.png")
+                Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsPhotosData)
+                    cn.Open()
+                    Using cmd As New System.Data.SqlServerCe.SqlCeCommand("DELETE FROM StylePhotos WHERE StyleName = @StyleName", cn)
+                        cmd.Parameters.AddWithValue("@StyleName", "p005_Photo_Top")
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Using
+            End Try
             ChildrenStart.Boxes.Clear()
             CatalogClearPhotoBtn(frm.btnClear0)
             Application.DoEvents()
@@ -46,6 +84,8 @@ Namespace Global.BriroRia.Tests
             Assert.Null(frm.picFront.Image)
             Assert.Equal(String.Empty, udtStyle.FrontView)
             IO.Directory.Delete(sDir, True)
+            udtStyle.StyleName = "p005_Photo_Top"
+            DeleteStyleRecord()
         End Sub
 
         <Fact>

@@ -172,6 +172,7 @@ Namespace Global.DrameTo.Tests
                 bm.Save(sSource, Drawing.Imaging.ImageFormat.Png)
             End Using
             Dim sPhoto As String = StyleName & "_FrontView.png"
+            Dim sUpdated As String = ""
             Try
                 ' Photos page: Open under the front view, the file dialog picks the picture
                 frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(2)
@@ -184,18 +185,51 @@ Namespace Global.DrameTo.Tests
                 Using bm As New Drawing.Bitmap(sDir & sPhoto)
                     Assert.Equal(240, bm.Width)
                 End Using
+                ' Update keeps the photo (file in the summaries' Photos folder and StylePhotos);
+                ' the style reopened shows it again
+                Dim sReports As String = "", sTemplate As String = ""
+                GetReportsFilePath("Summary", sReports, sTemplate)
+                sUpdated = IO.Path.GetFullPath(sReports & GetGarmentTypeName(giGarmentType) & "\Photos\")
+                ' the folder Update writes to (Summary folder, garment type, Photos); the data holds none
+                IO.Directory.CreateDirectory(sUpdated)
+                FitStart.Answer = 2
+                frm.btnUpdate.PerformClick()
+                FitStart.Pump()
+                Assert.True(IO.File.Exists(sUpdated & sPhoto))
+                frm.GetOpenStyleName(StyleName, 1)
+                Application.DoEvents()
+                Assert.Equal(sPhoto, udtStyle.FrontView)
+                Assert.NotNull(frm.picFront.Image)
+                Using cn As New SqlCeConnection(gsPhotosData)
+                    cn.Open()
+                    Using cmd As New SqlCeCommand("SELECT Image1Data FROM StylePhotos WHERE StyleName = @StyleName", cn)
+                        cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                        Assert.IsType(Of Byte())(cmd.ExecuteScalar())
+                    End Using
+                End Using
+                Assert.Equal({"file:" & sSource, "Update " & StyleName & "?", "This style has been updated."}, FitStart.Boxes.ToArray())
+                FitStart.Boxes.Clear()
                 ' Clear, confirmed, takes it off the style and deletes the copy
+                frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(2)
                 FitStart.Answer = 2
                 frm.btnClear0.PerformClick()
                 FitStart.Pump()
                 Assert.Null(frm.picFront.Image)
                 Assert.Equal(String.Empty, udtStyle.FrontView)
                 Assert.False(IO.File.Exists(sDir & sPhoto))
-                Assert.Equal({"file:" & sSource, "This command cannot be undone. Clear photo?"}, FitStart.Boxes.ToArray())
+                Assert.Equal({"This command cannot be undone. Clear photo?"}, FitStart.Boxes.ToArray())
             Finally
                 FitStart.FileDialog = Nothing
                 IO.File.Delete(sSource)
                 IO.File.Delete(sDir & sPhoto)
+                If sUpdated <> "" Then IO.File.Delete(sUpdated & sPhoto)
+                Using cn As New SqlCeConnection(gsPhotosData)
+                    cn.Open()
+                    Using cmd As New SqlCeCommand("DELETE FROM StylePhotos WHERE StyleName = @StyleName", cn)
+                        cmd.Parameters.AddWithValue("@StyleName", StyleName)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Using
             End Try
         End Sub
 
