@@ -668,27 +668,6 @@ Partial Public Class frmDresses
         cmbBustCupAdj = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbShoulderDartPos, "cmbBustCupAdj")
     End Sub
 
-    Private Function NewKnitOption(ByVal sibling As Control, ByVal sName As String, ByVal iTag As Integer, ByVal sCaption As String, ByVal iRadioGroup As Integer) As DevExpress.XtraEditors.CheckEdit
-        Dim opt As DevExpress.XtraEditors.CheckEdit = NewKnitControl(New DevExpress.XtraEditors.CheckEdit, sibling, sName)
-        opt.Tag = CStr(iTag)
-        opt.Properties.Caption = sCaption
-        If iRadioGroup >= 0 Then
-            opt.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-            opt.Properties.RadioGroupIndex = iRadioGroup
-        End If
-        Return opt
-    End Function
-
-    Private Function NewKnitControl(Of T As Control)(ByVal ctl As T, ByVal sibling As Control, ByVal sName As String) As T
-        ctl.Name = sName
-        ctl.Size = New Size(Math.Max(sibling.Width, 120), If(TypeOf ctl Is DevExpress.XtraEditors.ImageListBoxControl, 120, sibling.Height))
-        If sibling.Parent IsNot Nothing Then
-            ctl.Location = New Point(sibling.Left, sibling.Parent.Controls.Cast(Of Control).Max(Function(c) c.Bottom) + 3)
-            sibling.Parent.Controls.Add(ctl)
-        End If
-        Return ctl
-    End Function
-
     Friend WithEvents optFDarts4 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts5 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optFDarts6 As DevExpress.XtraEditors.CheckEdit
