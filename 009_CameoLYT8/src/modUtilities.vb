@@ -70,8 +70,7 @@ Module modUtilities
     End Function
     'to determine if a process is currently running
     Public Function CheckIfRunning(ByVal sProcess As String) As Boolean
-        ' GetProcessesByName expects the process name without the .exe extension.
-        Dim proc() = System.Diagnostics.Process.GetProcessesByName(sProcess)
+        Dim proc() = System.Diagnostics.Process.GetProcessesByName(IO.Path.GetFileNameWithoutExtension(sProcess))
         If proc.Length > 0 Then
             Return True
         Else
