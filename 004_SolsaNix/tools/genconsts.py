@@ -60,6 +60,5 @@ for k, v in old['roots'].items():
     for m, subs in v.items():
         cur[m] = list(dict.fromkeys(subs + cur.get(m, [])))
 json_out['bare'] = list(dict.fromkeys(old['bare'] + json_out['bare']))
-json_out['mended'] = old.get('mended', {})   # writeconsts.py's mended declarations stay
 json.dump(json_out, open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + '', 'w'), indent=1)
 print(len(roots), len(bare))

@@ -1,9 +1,11 @@
 #!/usr/bin/env python3
 """Writes modBLBConstants.vb (enums, constants, modules Globals/Constants) and
 modLayerConstants.4.vb (the layer numbers and colours 006's modLayerConstants lacks) from
-' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ' (genconsts.py). Values: worked out from use where the code shows them
+consts.json (genconsts.py). Values: worked out from use where the code shows them
 (layer numbers from AddSeams(<n>, col<Piece>) pairs, measurement slots from LoadMeasure arrays,
-units 0 = inches / 1 = cm, engine kinds); otherwise members numbered in order of first use."""
+units 0 = inches / 1 = cm, engine kinds); otherwise members numbered in order of first use.
+Written once to start the part's build: the constants files have been mended by hand since (values
+worked out from their use), so rerunning this would undo those mends."""
 import json, re, os, sys
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
@@ -130,25 +132,6 @@ for n in d['bare']:
     out.append(const_line(n, counter))
 out.append('End Module')
 lay_out.append('End Module')
-# the declarations as the files were mended after the first run (values worked out from their use, with
-# their notes): consts.json 'mended' maps a constant, an enum ('Enum <name>') or an enum member
-# ('<enum>.<member>') to the line that replaces its own and the lines that go before and after it
-MEND = d.get('mended', {})
-def mend(lines):
-    res, enum = [], None
-    for L in lines:
-        m = re.match(r'\s*Friend Enum (\S+)', L)
-        k = 'Enum ' + m.group(1).strip('[]') if m else None
-        m = None if k else re.match(r'\s*Friend (?:Const )?(\[?\w+\]?) As ', L)
-        if m: k = m.group(1).strip('[]')
-        m = None if k or not enum else re.match(r'\s*(\[?\w+\]?) = ', L)
-        if m: k = enum + '.' + m.group(1).strip('[]')
-        e = MEND.get(k, {})
-        res += e.get('before', []) + [e.get('line', L)] + e.get('after', [])
-        m = re.match(r'Friend Enum (\S+)', L)
-        if m: enum = m.group(1).strip('[]')
-        if L.startswith('End Enum'): enum = None
-    return res
-open(os.path.join(src, 'modBLBConstants.vb'), 'w').write('\n'.join(mend(out)) + '\n')
-open(os.path.join(src, 'modLayerConstants.4.vb'), 'w').write('\n'.join(mend(lay_out)) + '\n')
+open(os.path.join(src, 'modBLBConstants.vb'), 'w').write('\r\n'.join(out) + '\r\n')
+open(os.path.join(src, 'modLayerConstants.4.vb'), 'w').write('\r\n'.join(lay_out) + '\r\n')
 print('ok')

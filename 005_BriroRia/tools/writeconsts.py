@@ -1,9 +1,11 @@
 #!/usr/bin/env python3
 """Writes modVELSANIAConstants.vb (enums, constants, modules Globals/Constants) and
 modLayerConstants.2.vb (the layer numbers and colours 006's modLayerConstants lacks) from
-' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ' (genconsts.py). Values: worked out from use where the code shows them
+consts.json (genconsts.py). Values: worked out from use where the code shows them
 (layer numbers from AddSeams(<n>, col<Piece>) pairs, measurement slots from LoadMeasure arrays,
-units 0 = inches / 1 = cm, engine kinds); otherwise members numbered in order of first use."""
+units 0 = inches / 1 = cm, engine kinds); otherwise members numbered in order of first use.
+Written once to start the part's build: the constants files have been mended by hand since (values
+worked out from their use), so rerunning this would undo those mends."""
 import json, re, os, sys
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
