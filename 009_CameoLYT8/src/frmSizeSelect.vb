@@ -45,7 +45,16 @@ Public Class frmSizeSelect
             If Not bIsLoading Then
                 Select Case glCurrUserTool
                     Case 1079
-
+                        ' The list holds each style's laid sizes in turn (LoadSizeManager), and
+                        ' graded pieces are placed as piece_size_style# (LoadNewGradedPatternsMarker).
+                        For iStyle As Integer = 0 To udtLayout.StyleCount - 1
+                            For iSize As Integer = 0 To udtSizeRange.SizeCount - 1
+                                If giSizesQty(iStyle, iSize) > 0 Then
+                                    If iIndex = lstSizes.SelectedIndex Then SelectPieces("_" & udtSizeRange.Sizes(iSize) & "_" & CStr(iStyle + 1))
+                                    iIndex += 1
+                                End If
+                            Next iSize
+                        Next iStyle
                     Case 1080
                         ' Style list items are added in order 0 to StyleCount - 1, so the list
                         ' index equals the style index stored in XData slot 4. With nothing picked
@@ -62,12 +71,30 @@ Public Class frmSizeSelect
                         ' Redrawn once after the whole walk rather than per selected entity.
                         gActiveCAD.RedrawTool()
                     Case 1081
-
+                        ' The list holds each style's clients in turn (LoadClientManager), and client
+                        ' pieces are placed as piece_client + style# (LoadNewClientPatternsMarker).
+                        For iStyle As Integer = 0 To udtLayout.StyleCount - 1
+                            For iClient As Integer = 0 To giClientCount(iStyle, iStyle) - 1
+                                If iIndex = lstSizes.SelectedIndex Then SelectPieces("_" & gsClientList(iStyle, iClient) & CStr(iStyle + 1))
+                                iIndex += 1
+                            Next iClient
+                        Next iStyle
                 End Select
             End If
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
+    End Sub
+
+    ''' <summary>Selects the placed pieces whose symbol name ends with sEnd, then redraws.</summary>
+    Private Sub SelectPieces(ByVal sEnd As String)
+        Dim lHandle As Long = -1
+        Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
+        While bFound
+            If gActiveCAD.GetSymbolName(lHandle).EndsWith(sEnd) Then gActiveCAD.SetSelected(lHandle, True)
+            bFound = gActiveCAD.NextValid(lHandle)
+        End While
+        gActiveCAD.RedrawTool()
     End Sub
 
     Private Sub LoadClientManager()

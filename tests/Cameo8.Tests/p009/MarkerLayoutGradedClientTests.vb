@@ -233,6 +233,63 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(bFrontSelected)
         End Sub
 
+        ' Job 2: select by size selects the pieces of the style and size picked, and no others
+        <Fact>
+        Public Sub SelectBySizeSelectsThatSizesPieces()
+            NewLayoutOfSample("P009 Size Pick", GRADED_OPTION, PatternTypeNum.Nests)
+            giSizesQty(0, 1) = 2
+            giSizesQty(0, 2) = 1
+            Dim frm = OpenEditor()
+            gActiveCAD.DeSelectAll()
+            Dim selected As String() = PickInSizeSelect(frm.btnSizeSelect, 1)
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal({"BACK_10_1", "FRONT_10_1"}, selected)
+        End Sub
+
+        ' Job 2: select by client selects the pieces of the client picked, and no others
+        <Fact>
+        Public Sub SelectByClientSelectsThatClientsPieces()
+            NewLayoutOfSample("P009 Client Pick", CLIENT_OPTION, PatternTypeNum.MTf)
+            udtLayout.StyleCount = 2
+            udtLayout.StylesList(1) = "LYT100"
+            udtLayout.ModuleList(1) = PatternTypeNum.MTf
+            gbPatternList(1, 0) = True
+            gbPatternList(1, 1) = True
+            gsClientList(0, 0) = "LYT100_Jane Doe"
+            giClientCount(0, 0) = 1
+            gsClientList(1, 0) = "LYT100_Jane Doe"
+            giClientCount(1, 1) = 1
+            Dim frm = OpenEditor()
+            gActiveCAD.DeSelectAll()
+            Dim selected As String() = PickInSizeSelect(frm.btnClientSelect, 1)
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal({"BACK_LYT100_Jane Doe2", "FRONT_LYT100_Jane Doe2"}, selected)
+        End Sub
+
+        ''' <summary>Opens frmSizeSelect with the editor's button, picks list item iItem, presses Select
+        ''' and returns the names of the selected pieces, sorted.</summary>
+        Private Function PickInSizeSelect(ByVal btn As DevExpress.XtraBars.BarButtonItem, ByVal iItem As Integer) As String()
+            Dim selected As New List(Of String)
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
+                                              Sub(f)
+                                                  Dim s = DirectCast(f, frmSizeSelect)
+                                                  s.lstSizes.SelectedIndex = iItem
+                                                  s.btnSelect.PerformClick()
+                                                  Dim lHandle As Long = -1
+                                                  Dim bFound As Boolean = gActiveCAD.FirstSelected(lHandle)
+                                                  Do While bFound
+                                                      selected.Add(gActiveCAD.GetSymbolName(lHandle))
+                                                      bFound = gActiveCAD.NextSelected(lHandle)
+                                                  Loop
+                                                  s.btnDone.PerformClick()
+                                              End Sub)
+            btn.PerformClick()
+            selected.Sort(StringComparer.Ordinal)
+            Return selected.ToArray
+        End Function
+
         ' Job 2: a client layout lays the client's altered pieces; select by client lists the client
         <Fact>
         Public Sub ClientEditorLaysClientPieces()
