@@ -192,6 +192,13 @@ Partial Public Class frmJackets
         SetStyleOptions("NumBTorsoDarts")
     End Sub
 
+    Private Sub optCbBack_Click(sender As Object, e As EventArgs) Handles optCbBack1.Click, optCbBack2.Click
+        If bIsLoading Then Return
+        udtStyle.CbBackStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CbBackStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub optClosure_Click(sender As Object, e As EventArgs) Handles optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure14.Click
         If bIsLoading Then Return
         udtStyle.UClosure = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
@@ -238,6 +245,20 @@ Partial Public Class frmJackets
         udtStyle.PeplumStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.PeplumStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("PeplumStyle")
+    End Sub
+
+    Private Sub optPlacket_Click(sender As Object, e As EventArgs) Handles optPlacket0.Click, optPlacket1.Click, optPlacket2.Click, optPlacket3.Click
+        If bIsLoading Then Return
+        udtStyle.SleevePlacket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleevePlacket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub optRollType_Click(sender As Object, e As EventArgs) Handles optRollType1.Click, optRollType2.Click, optRollType3.Click, optRollType4.Click
+        If bIsLoading Then Return
+        udtStyle.CollarRollType = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CollarRollType = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub optShawlNotchType_Click(sender As Object, e As EventArgs) Handles optShawlNotchType1.Click, optShawlNotchType2.Click, optShawlNotchType3.Click
@@ -299,6 +320,12 @@ Partial Public Class frmJackets
         SetStyleOptions("BeltFront")
     End Sub
 
+    Private Sub chkCasing_CheckedChanged(sender As Object, e As EventArgs) Handles chkCasing.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.Casing = chkCasing.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub chkCbBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCbBoxPleat.CheckedChanged
         If bIsLoading Then Return
         udtStyle.CbBoxPleat = chkCbBoxPleat.Checked
@@ -335,6 +362,18 @@ Partial Public Class frmJackets
         SetStyleOptions("FYokes")
     End Sub
 
+    Private Sub chkSFPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkSFPleat.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.SsBoxPleat = chkSFPleat.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub chkShoulderPlacket_CheckedChanged(sender As Object, e As EventArgs) Handles chkShoulderPlacket.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged
         If bIsLoading Then Return
         udtStyle.SleeveGusset = chkSleeveGusset.Checked
@@ -347,8 +386,8 @@ Partial Public Class frmJackets
             optFDarts3.Click, optFDarts4.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click,
             optHemShape5.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click,
             optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click,
-            optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optWaistFit1.Click, optWaistFit2.Click,
-            optWaistFit3.Click
+            optLapelShape1.Click, optLapelShape2.Click, optLining1.Click, optLining2.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click,
+            optSleeveHemShape3.Click, optSleeveHemShape4.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
         SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub

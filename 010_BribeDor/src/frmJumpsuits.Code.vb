@@ -245,11 +245,39 @@ Partial Public Class frmJumpsuits
         SetStyleOptions("PantLegStyle")
     End Sub
 
+    Private Sub optLeotardLegCut_Click(sender As Object, e As EventArgs) Handles optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click
+        If bIsLoading Then Return
+        udtStyle.LeotardLegStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.LeotardLegStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub optPantCut_Click(sender As Object, e As EventArgs) Handles optPantCut1.Click, optPantCut2.Click, optPantCut3.Click
+        If bIsLoading Then Return
+        udtStyle.CrotchCut = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CrotchCut = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub optPantLength_Click(sender As Object, e As EventArgs) Handles optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click
         If bIsLoading Then Return
         udtStyle.PantLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.PantLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("Length")
+    End Sub
+
+    Private Sub optPlacket_Click(sender As Object, e As EventArgs) Handles optPlacket0.Click, optPlacket1.Click, optPlacket2.Click, optPlacket3.Click
+        If bIsLoading Then Return
+        udtStyle.SleevePlacket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleevePlacket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub optRollType_Click(sender As Object, e As EventArgs) Handles optRollType1.Click, optRollType2.Click, optRollType3.Click, optRollType4.Click
+        If bIsLoading Then Return
+        udtStyle.CollarRollType = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CollarRollType = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub optShawlNotchType_Click(sender As Object, e As EventArgs) Handles optShawlNotchType1.Click, optShawlNotchType2.Click, optShawlNotchType3.Click
@@ -335,6 +363,18 @@ Partial Public Class frmJumpsuits
         SetStyleOptions("FYokes")
     End Sub
 
+    Private Sub chkPantGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkPantGusset.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.PantGusset = chkPantGusset.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub chkShoulderPlacket_CheckedChanged(sender As Object, e As EventArgs) Handles chkShoulderPlacket.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged
         If bIsLoading Then Return
         udtStyle.SleeveGusset = chkSleeveGusset.Checked
@@ -347,8 +387,8 @@ Partial Public Class frmJumpsuits
             optFDarts3.Click, optFDarts4.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click,
             optHemShape5.Click, optHemShape6.Click, optHemShape7.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click,
             optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click,
-            optLPocket9.Click, optLPocket10.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click,
-            optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+            optLPocket9.Click, optLPocket10.Click, optLapelShape1.Click, optLapelShape2.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click,
+            optSleeveHemShape3.Click, optSleeveHemShape4.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
         SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub

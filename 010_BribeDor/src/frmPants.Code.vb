@@ -172,11 +172,24 @@ Partial Public Class frmPants
         SetStyleOptions("PantLegStyle")
     End Sub
 
+    Private Sub optPantCut_Click(sender As Object, e As EventArgs) Handles optPantCut1.Click, optPantCut2.Click, optPantCut3.Click
+        If bIsLoading Then Return
+        udtStyle.CrotchCut = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CrotchCut = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub optPantLength_Click(sender As Object, e As EventArgs) Handles optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click
         If bIsLoading Then Return
         udtStyle.PantLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.PantLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("Length")
+    End Sub
+
+    Private Sub chkPantGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkPantGusset.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.PantGusset = chkPantGusset.Checked
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click, optLPocket0.Click, optLPocket1.Click,

@@ -230,11 +230,33 @@ Partial Public Class frmShirts
         SetStyleOptions("LapelStyle")
     End Sub
 
+    Private Sub optPlacket_Click(sender As Object, e As EventArgs) Handles optPlacket0.Click, optPlacket1.Click, optPlacket2.Click, optPlacket3.Click
+        If bIsLoading Then Return
+        udtStyle.SleevePlacket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SleevePlacket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    Private Sub optRollType_Click(sender As Object, e As EventArgs) Handles optRollType1.Click, optRollType2.Click, optRollType3.Click, optRollType4.Click
+        If bIsLoading Then Return
+        udtStyle.CollarRollType = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.CollarRollType = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub optShawlNotchType_Click(sender As Object, e As EventArgs) Handles optShawlNotchType1.Click, optShawlNotchType2.Click, optShawlNotchType3.Click
         If bIsLoading Then Return
         udtStyle.NotchShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.NotchShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
         SetStyleOptions("ShawlNotchShape")
+    End Sub
+
+    Private Sub optSheathLength_Click(sender As Object, e As EventArgs) Handles optSheathLength1.Click, optSheathLength2.Click, optSheathLength3.Click, optSheathLength4.Click, optSheathLength5.Click, optSheathLength6.Click
+        If bIsLoading Then Return
+        udtStyle.SheathLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
+        udtStyleText.SheathLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        GetSheathLength()
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub optSlvLength_Click(sender As Object, e As EventArgs) Handles optSlvLength1.Click, optSlvLength2.Click, optSlvLength3.Click, optSlvLength4.Click
@@ -277,6 +299,12 @@ Partial Public Class frmShirts
         SetStyleOptions("BYokes")
     End Sub
 
+    Private Sub chkCasing_CheckedChanged(sender As Object, e As EventArgs) Handles chkCasing.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.Casing = chkCasing.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub chkCbBoxPleat_CheckedChanged(sender As Object, e As EventArgs) Handles chkCbBoxPleat.CheckedChanged
         If bIsLoading Then Return
         udtStyle.CbBoxPleat = chkCbBoxPleat.Checked
@@ -307,6 +335,12 @@ Partial Public Class frmShirts
         SetStyleOptions("FYokes")
     End Sub
 
+    Private Sub chkShoulderPlacket_CheckedChanged(sender As Object, e As EventArgs) Handles chkShoulderPlacket.CheckedChanged
+        If bIsLoading Then Return
+        udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetStyleOptions(String.Empty)
+    End Sub
+
     Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged
         If bIsLoading Then Return
         udtStyle.SleeveGusset = chkSleeveGusset.Checked
@@ -319,8 +353,8 @@ Partial Public Class frmShirts
             optFDarts3.Click, optFDarts4.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click,
             optHemShape5.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click,
             optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click,
-            optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optWaistFit1.Click, optWaistFit2.Click,
-            optWaistFit3.Click
+            optLapelShape1.Click, optLapelShape2.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click,
+            optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
         If bIsLoading Then Return
         SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub

@@ -6,7 +6,8 @@ per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<
 SetStyleOptions("<Field>")), for the style tabs (component flag, SetStyleOptions' tab keys), the
 neckline, sleeve, cuff and collar lists (text, Get<List>Tag, SetStyleOptions) and the pocket combos
 (slot, default size), per check box of CHK (Checked -> udtStyle.<Field>, then its SetStyleOptions key), and one for all the measurement combos (cmb<Field> -> udtSetting.<Field> in stored units,
-then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know.
+then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know (a group the
+drafting reads that SetStyleOptions has no Case for only redraws).
 The option groups named after their field share one handler (StyleOptions_Click) and the measurement
 combos another (MeasureCombos_SelectedIndexChanged); modStyleControls sets the field a control is named after."""
 import re, os
@@ -37,13 +38,21 @@ ALIAS = {'SlvLength': ('SleeveLenOption', 'SleeveLength'), 'Closure': ('UClosure
          'FWaistDarts': ('NumFWaistDarts', 'NumFWaistDarts'), 'BWaistDarts': ('NumBWaistDarts', 'NumBWaistDarts'),
          'HemSweep': ('HemlineSweep', 'HemSweep'), 'YokeSeam': ('YokeSeam', 'YokeSeams'), 'YokeStyle': ('YokeStyle', 'YokeSeamStyles'),
          'Lapel': ('LapelStyle', 'LapelStyle'), 'Peplum': ('PeplumStyle', 'PeplumStyle'),
-         'ShawlNotchType': ('NotchShape', 'ShawlNotchShape'), 'CollarLine': ('CollarStyleLine', 'CollarStyle')}
+         'ShawlNotchType': ('NotchShape', 'ShawlNotchShape'), 'CollarLine': ('CollarStyleLine', 'CollarStyle'),
+         # groups the drafting reads that SetStyleOptions has no Case for (None: no key, so only the redraw)
+         'Placket': ('SleevePlacket', None), 'RollType': ('CollarRollType', None), 'LapelShape': ('LapelShape', None),
+         'Lining': ('Lining', None), 'CbBack': ('CbBackStyle', None), 'LeotardLegCut': ('LeotardLegStyle', None),
+         'PantCut': ('CrotchCut', None), 'SheathLength': ('SheathLenOption', None)}
+# option fields the drafting reads only through a garment-length routine, which runs before the redraw
+LENGTHS = {'SheathLenOption': 'GetSheathLength'}
 # check boxes: control -> (udtStyle field, SetStyleOptions key; None: no key of its own, so only the redraw)
 CHK = {'chkCollarBand': ('CollarBand', 'CollarStyle'), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
        'chkFYoke': ('FYoke', 'FYokes'), 'chkBYoke': ('BYoke', 'BYokes'), 'chkSleeveGusset': ('SleeveGusset', None),
        'chkBKickPleat': ('BKickPleat', 'BKickPleat'), 'chkFKickPleat': ('FKickPleat', 'FKickPleat'),
        'chkCbBoxPleat': ('CbBoxPleat', 'CbPleat'), 'chkCfBoxPleat': ('CFBoxPleat', 'CfPleat'),
-       'chkBeltBack': ('BeltedBack', 'BeltBack'), 'chkBeltFront': ('BeltedFront', 'BeltFront')}
+       'chkBeltBack': ('BeltedBack', 'BeltBack'), 'chkBeltFront': ('BeltedFront', 'BeltFront'),
+       'chkShoulderPlacket': ('ShoulderPlacket', None), 'chkCasing': ('Casing', None),
+       'chkPantGusset': ('PantGusset', None), 'chkSFPleat': ('SsBoxPleat', None)}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader, col) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -196,16 +205,17 @@ for form, (title, gt, loader, col) in FORMS.items():
     opts = []
     for g, names in sorted(groups.items()):
         fld, grp = ALIAS.get((form, g), ALIAS.get(g, (g, g)))   # buttons named otherwise than their field
-        if fld not in style or grp not in nav: continue
+        if fld not in style or (grp is not None and grp not in nav): continue
         names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
-        if fld == g and grp == g:
+        if fld == g and grp in (g, None):
             opts += [x + '.Click' for x in names]
             continue
         out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
                 '        If bIsLoading Then Return',
                 '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % fld]
         if fld in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % fld)
-        out += ['        SetStyleOptions("%s")' % grp, '    End Sub', '']
+        if fld in LENGTHS: out.append('        %s()' % LENGTHS[fld])
+        out += ['        SetStyleOptions(%s)' % ('"%s"' % grp if grp else 'String.Empty'), '    End Sub', '']
     for n, (f, key) in sorted(CHK.items()):
         if n not in ctl or f not in style or (key and key not in nav): continue
         out += ['    Private Sub %s_CheckedChanged(sender As Object, e As EventArgs) Handles %s.CheckedChanged' % (n, n),

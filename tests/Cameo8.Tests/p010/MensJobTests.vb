@@ -316,6 +316,185 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(5, giComponentFlag)
         End Sub
 
+        <Fact>
+        Public Sub StyleOptions_ShirtLengthShoulderPlacketLapelShapeAndSleevePlacketRedraft()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                ' the shirt length takes its default length: a knee length front reaches lower
+                MensStart.ClickOption(frm.optSheathLength1)
+                Dim dShortHem As Double = MensRuleTests.LayerExtents(frm.CAD1, 100)(1)
+                MensStart.ClickOption(frm.optSheathLength3)
+                Assert.Equal(3, udtStyle.SheathLenOption)
+                Assert.Equal(CDbl(udtDefault.ShirtKneeLen), udtSetting.FinLength)
+                Assert.True(MensRuleTests.LayerExtents(frm.CAD1, 100)(1) < dShortHem)
+                Dim iCount As Integer = MensStart.EntityCount(frm.CAD1)
+                frm.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.ShoulderPlacket)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                ' the lapel shape of a lapel neckline
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Lapel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                MensStart.ClickOption(frm.optLapelShape1)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optLapelShape2)
+                Assert.Equal(2, udtStyle.LapelShape)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                ' the placket of a cuffed sleeve
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                frm.lstSleeveCuffs.SelectedIndex = frm.lstSleeveCuffs.FindStringExact("Barrel")
+                MensStart.ClickOption(frm.lstSleeveCuffs)
+                MensStart.ClickOption(frm.optPlacket0)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optPlacket1)
+                Assert.Equal(1, udtStyle.SleevePlacket)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iCount)
+            Finally
+                frm.chkShoulderPlacket.Checked = False
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+            Assert.False(udtStyle.ShoulderPlacket)
+        End Sub
+
+        <Fact>
+        Public Sub StyleOptions_JacketBackShapeLapelCollarLiningAndPlacketsRedraft()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                ' a shaped centre back widens the back piece
+                MensStart.ClickOption(frm.optCbBack1)
+                Dim dStraight As Double = MensRuleTests.LayerExtents(frm.CAD1, 104)(0)
+                MensStart.ClickOption(frm.optCbBack2)
+                Assert.Equal(2, udtStyle.CbBackStyle)
+                Assert.NotEqual(dStraight, MensRuleTests.LayerExtents(frm.CAD1, 104)(0))
+                Dim iCount As Integer = MensStart.EntityCount(frm.CAD1)
+                frm.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.ShoulderPlacket)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                frm.chkShoulderPlacket.Checked = False
+                Application.DoEvents()
+                ' a lapel neckline's notched collar: its roll, lapel shape and lining
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Lapel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.FindStringExact("Notched")
+                MensStart.ClickOption(frm.lstCollarStyles)
+                Assert.Equal(18, udtStyle.CollarStyle)
+                MensStart.ClickOption(frm.optRollType3)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optRollType1)
+                Assert.Equal(1, udtStyle.CollarRollType)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                MensStart.ClickOption(frm.optLapelShape1)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optLapelShape2)
+                Assert.Equal(2, udtStyle.LapelShape)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                MensStart.ClickOption(frm.optLining1)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optLining2)
+                Assert.Equal(2, udtStyle.Lining)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iCount)
+                ' the placket of a cuffed sleeve
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                MensStart.ClickOption(frm.lstSleeveStyles)
+                frm.lstSleeveCuffs.SelectedIndex = frm.lstSleeveCuffs.FindStringExact("Barrel")
+                MensStart.ClickOption(frm.lstSleeveCuffs)
+                MensStart.ClickOption(frm.optPlacket0)
+                iCount = MensStart.EntityCount(frm.CAD1)
+                MensStart.ClickOption(frm.optPlacket2)
+                Assert.Equal(2, udtStyle.SleevePlacket)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iCount)
+            Finally
+                frm.chkShoulderPlacket.Checked = False
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+            Assert.Equal(1, giComponentFlag)
+        End Sub
+
+        <Fact>
+        Public Sub StyleOptions_JumpsuitCrotchCutGussetShoulderPlacketAndLeotardLegRedraft()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                ' the crotch cut shapes the pant front's crotch
+                MensStart.ClickOption(frm.optPantCut1)
+                Dim dSlack As Double = MensRuleTests.LayerExtents(frm.CAD1, 100)(2)
+                MensStart.ClickOption(frm.optPantCut3)
+                Assert.Equal(3, udtStyle.CrotchCut)
+                Assert.NotEqual(dSlack, MensRuleTests.LayerExtents(frm.CAD1, 100)(2))
+                Dim iCount As Integer = MensStart.EntityCount(frm.CAD1)
+                frm.chkPantGusset.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.PantGusset)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iCount)
+                frm.chkPantGusset.Checked = False
+                Application.DoEvents()
+                iCount = MensStart.EntityCount(frm.CAD1)
+                frm.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.ShoulderPlacket)
+                Assert.NotEqual(iCount, MensStart.EntityCount(frm.CAD1))
+                frm.chkShoulderPlacket.Checked = False
+                Application.DoEvents()
+                ' the leotard's leg cut
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Leotard")
+                MensStart.ClickOption(frm.lstMainStyles)
+                MensStart.ClickOption(frm.optLeotardLegCut1)
+                Dim dHipCut As Double() = MensRuleTests.LayerExtents(frm.CAD1, 100)
+                MensStart.ClickOption(frm.optLeotardLegCut4)
+                Assert.Equal(4, udtStyle.LeotardLegStyle)
+                Assert.NotEqual(dHipCut, MensRuleTests.LayerExtents(frm.CAD1, 100))
+            Finally
+                frm.chkPantGusset.Checked = False
+                frm.chkShoulderPlacket.Checked = False
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+            Assert.False(udtStyle.PantGusset)
+        End Sub
+
+        <Fact>
+        Public Sub StyleOptions_PantsCrotchCutAndGussetRedraft()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                MensStart.ClickOption(frm.optPantCut1)
+                Dim dSlack As Double = MensRuleTests.LayerExtents(frm.CAD1, 112)(0)
+                MensStart.ClickOption(frm.optPantCut3)
+                Assert.Equal(3, udtStyle.CrotchCut)
+                Assert.NotEqual(dSlack, MensRuleTests.LayerExtents(frm.CAD1, 112)(0))
+                Dim iCount As Integer = MensStart.EntityCount(frm.CAD1)
+                frm.chkPantGusset.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.PantGusset)
+                Assert.True(MensStart.EntityCount(frm.CAD1) > iCount)
+            Finally
+                frm.chkPantGusset.Checked = False
+                MensStart.ClickOption(frm.optPantCut1)
+            End Try
+            Assert.False(udtStyle.PantGusset)
+            Assert.Equal(1, udtStyle.CrotchCut)
+        End Sub
+
     End Class
 
 End Namespace

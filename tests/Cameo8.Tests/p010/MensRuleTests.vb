@@ -127,7 +127,7 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>Lower-left and upper-right corners of the lines a layer holds.</summary>
-        Private Shared Function LayerExtents(cad As CADEngine.NET.CADControl, lLayer As Long) As Double()
+        Friend Shared Function LayerExtents(cad As CADEngine.NET.CADControl, lLayer As Long) As Double()
             Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
