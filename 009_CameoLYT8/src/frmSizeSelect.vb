@@ -56,20 +56,18 @@ Public Class frmSizeSelect
                             Next iSize
                         Next iStyle
                     Case 1080
-                        ' Style list items are added in order 0 to StyleCount - 1, so the list
-                        ' index equals the style index stored in XData slot 4. With nothing picked
+                        ' Style list items are added in order 0 to StyleCount - 1, and pieces are placed as
+                        ' piece_style# or piece_size_style#, client pieces as piece_client + style#
+                        ' (modLoadMarkers; XData slot 4 holds a graded piece's size). With nothing picked
                         ' the index is -1.
                         iIndex = lstSizes.SelectedIndex
-                        Dim bRestul As Boolean = gActiveCAD.First(lHandle)
-                        While bRestul
-                            lColor = gActiveCAD.GetXData(lHandle, 4)
-                            If lColor = iIndex Then
-                                bResult = gActiveCAD.SetSelected(lHandle, True)
-                            End If
-                            bRestul = gActiveCAD.Next(lHandle)
-                        End While
-                        ' Redrawn once after the whole walk rather than per selected entity.
-                        gActiveCAD.RedrawTool()
+                        If iIndex >= 0 And udtLayout.LayoutType = CLIENT_OPTION Then
+                            For iClient As Integer = 0 To giClientCount(iIndex, iIndex) - 1
+                                SelectPieces("_" & gsClientList(iIndex, iClient) & CStr(iIndex + 1))
+                            Next iClient
+                        ElseIf iIndex >= 0 Then
+                            SelectPieces("_" & CStr(iIndex + 1))
+                        End If
                     Case 1081
                         ' The list holds each style's clients in turn (LoadClientManager), and client
                         ' pieces are placed as piece_client + style# (LoadNewClientPatternsMarker).

@@ -167,6 +167,7 @@ namespace DevExpress.XtraEditors
             Color back = selected ? (AppearanceSelected.HasBackColor ? AppearanceSelected.BackColor : SystemColors.Highlight) : BackColor;
             Color fore = selected ? (AppearanceSelected.HasForeColor ? AppearanceSelected.ForeColor : SystemColors.HighlightText) : (Enabled ? ForeColor : SystemColors.GrayText);
             Font font = selected && AppearanceSelected.HasFont ? AppearanceSelected.Font : Font;
+            if (selected && back.A == 0) back = SystemColors.Highlight;  // a transparent selection shows the skin's highlight under its text
             using (var b = new SolidBrush(back)) e.Graphics.FillRectangle(b, e.Bounds);
             int x = e.Bounds.X + 2;
             var img = GetItemImage(e.Index);

@@ -194,7 +194,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal({"LYT100 Size 8", "LYT100 Size 10"}, items.ToArray)
         End Sub
 
-        ' Job 2: select by style selects the pieces of the style picked
+        ' Job 2: select by style selects the pieces of the style picked, and only those
         <Fact>
         Public Sub SelectByStyleSelectsItsPieces()
             udtLayout = New modStructures.NewLayout
@@ -202,35 +202,40 @@ Namespace Global.CameoLYT8.Tests
             udtLayout.LayoutType = BASE_OPTION
             udtLayout.FWidth = 45
             udtLayout.FLength = 36
-            udtLayout.StyleCount = 1
+            udtLayout.StyleCount = 2
             ReDim udtLayout.StylesList(100)
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.SizesList(100)
-            udtLayout.StylesList(0) = "MTF100"
-            udtLayout.ModuleList(0) = PatternTypeNum.Base
-            gbPatternList(0, 0) = True
-            gbPatternList(0, 1) = True
+            For i As Integer = 0 To 1
+                udtLayout.StylesList(i) = "MTF100"
+                udtLayout.ModuleList(i) = PatternTypeNum.Base
+                gbPatternList(i, 0) = True
+                gbPatternList(i, 1) = True
+            Next i
             gbLayAllPatterns = True
             Dim frm = OpenEditor()
             gActiveCAD.DeSelectAll()
             Dim items As New List(Of String)
             Dim bFrontSelected As Boolean = False
+            Dim bFirstSelected As Boolean = True
             MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
                                               Sub(f)
                                                   Dim s = DirectCast(f, frmSizeSelect)
                                                   For Each o As Object In s.lstSizes.Items
                                                       items.Add(o.ToString)
                                                   Next
-                                                  s.lstSizes.SelectedIndex = 0
+                                                  s.lstSizes.SelectedIndex = 1
                                                   s.btnSelect.PerformClick()
-                                                  bFrontSelected = SymbolSelected("FRONT_1")
+                                                  bFrontSelected = SymbolSelected("FRONT_2")
+                                                  bFirstSelected = SymbolSelected("FRONT_1")
                                                   s.btnDone.PerformClick()
                                               End Sub)
             frm.btnStyleSelect.PerformClick()
             frm.Dispose()
             DeleteLayoutRecord()
-            Assert.Equal({"MTF100"}, items.ToArray)
+            Assert.Equal({"MTF100", "MTF100"}, items.ToArray)
             Assert.True(bFrontSelected)
+            Assert.False(bFirstSelected)
         End Sub
 
         ' Job 2: select by size selects the pieces of the style and size picked, and no others
