@@ -510,7 +510,7 @@ Friend Enum enumRevers
     Traditional = 0
 End Enum
 Friend Enum enumFacings
-    CollarFacing = 0
+    CollarFacing = 1
 End Enum
 Friend Enum enumCuffs
     NoCuff = 0

@@ -471,6 +471,62 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
+        Public Sub Draft_AShirtsNotchedCollarIsDraftedWithItsFacings()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            ' a shirt has no lining buttons: its reset leaves the facings only
+            Assert.Equal(1, udtStyle.Lining)
+            Assert.Equal("Facings Only", udtStyleText.Lining)
+            Try
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Lapel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.FindStringExact("Notched")
+                MensStart.ClickOption(frm.lstCollarStyles)
+                Assert.Equal(18, udtStyle.CollarStyle)
+                ' the front neckline facing, the upper collar and the back neckline facing
+                Assert.True(frm.CAD1.GetLayerHasData(129))
+                Assert.True(frm.CAD1.GetLayerHasData(116))
+                Assert.True(frm.CAD1.GetLayerHasData(139))
+                frm.lstCollarStyles.SelectedIndex = frm.lstCollarStyles.FindStringExact("Revere")
+                MensStart.ClickOption(frm.lstCollarStyles)
+                Assert.Equal(19, udtStyle.CollarStyle)
+                Assert.True(frm.CAD1.GetLayerHasData(129))
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Jewel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub Draft_AClassicJumpsuitHasEveryEntityWithinTheDraft()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Classic", udtStyleText.UStyle)
+            Dim lHandle As Long
+            Dim iCount As Integer = 0
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                Assert.True(frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1))
+                For Each d In {x0, y0, x1, y1}
+                    Assert.InRange(d, -200.0, 200.0)
+                Next
+                Assert.True(x0 <= x1 AndAlso y0 <= y1)
+                iCount += 1
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.True(iCount > 0)
+        End Sub
+
+        <Fact>
         Public Sub StyleOptions_PantsCrotchCutAndGussetRedraft()
             MensStart.OpenGarmentForm("frmPants")
             Dim frm = My.MyProject.Forms.frmPants
