@@ -495,19 +495,19 @@ Friend Enum enumBustShape
     Straight = 0
 End Enum
 Friend Enum enumCollarLine
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumRollType
-    Roll = 0
+    Roll = 3
 End Enum
 Friend Enum enumShawlTypes
-    Standard = 0
+    Standard = 1
 End Enum
 Friend Enum enumLapels
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumRevers
-    Traditional = 0
+    Traditional = 1
 End Enum
 Friend Enum enumFacings
     CollarFacing = 1

@@ -1080,6 +1080,8 @@ Module modCYVERAControlArrays
         cmbSeams = frmJumpsuits.cmbSeams
         cmbFacings = frmJumpsuits.cmbFacings
         cmbHemWidth = frmJumpsuits.cmbHem
+        cmbCfExtension = frmJumpsuits.cmbCfExtension
+        cmbCbExtension = frmJumpsuits.cmbCbExtension
 
         ' BikiniStyleBtns takes the leotard leg-cut buttons here, in slots 1 to 4. The pants
         ' loader fills only 1 to 3, so slot 4 keeps this form's control after the pants form is
@@ -1232,6 +1234,8 @@ Module modCYVERAControlArrays
         HemShapeBtns(3) = frmJumpsuits.optHemShape3
         HemShapeBtns(4) = frmJumpsuits.optHemShape4
         HemShapeBtns(5) = frmJumpsuits.optHemShape5
+        HemShapeBtns(6) = frmJumpsuits.optHemShape6
+        HemShapeBtns(7) = frmJumpsuits.optHemShape7
         ' The optHem buttons go into PantHemBtns here, not HemBtns. HemBtns keeps its references
         ' from the last shirt or jacket form.
         PantHemBtns(0) = frmJumpsuits.optHem0

@@ -117,15 +117,17 @@ Module modDartsNavigation
                 ' the front of a jean style can have 0, 1, or 2 darts
                 ' 0 dart style has also been called Slim Leg
                 Case 9
-                    ' This dart style clears yoke, casing and shoulder placket in both the control
+                    ' This dart style clears yoke, casing (none on the jumpsuit screen, type 5) and shoulder placket in both the control
                     ' and udtStyle, so the two cannot disagree.
                     cmbBShoulderDartLen.Enabled = False
                     chkBYoke.Enabled = False
                     chkBYoke.Checked = False
                     udtStyle.BYoke = False
-                    chkCasing.Enabled = False
-                    chkCasing.Checked = False
-                    udtStyle.Casing = False
+                    If giGarmentType <> 5 Then
+                        chkCasing.Enabled = False
+                        chkCasing.Checked = False
+                        udtStyle.Casing = False
+                    End If
                     BClosureBtns(4).Enabled = False
                     chkShoulderPlacket.Enabled = False
                     chkShoulderPlacket.Checked = False
@@ -143,9 +145,11 @@ Module modDartsNavigation
                     chkBYoke.Enabled = False
                     chkBYoke.Checked = False
                     udtStyle.BYoke = False
-                    chkCasing.Enabled = False
-                    chkCasing.Checked = False
-                    udtStyle.Casing = False
+                    If giGarmentType <> 5 Then
+                        chkCasing.Enabled = False
+                        chkCasing.Checked = False
+                        udtStyle.Casing = False
+                    End If
                     ' All back closures are disabled, but the stored BClosure is left unchanged
                     ' here.
                     Call EnableBackClosures(False)

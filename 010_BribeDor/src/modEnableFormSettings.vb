@@ -399,7 +399,7 @@ Module modEnableFormSettings
             If bEnabled = False And gbLoadStyle = False Then
                 udtStyle.HemlineTreatment = 0
                 udtStyleText.HemlineTreatment = "None"
-                HemBtns(udtStyle.HemlineTreatment).Checked = True
+                If HemBtns(udtStyle.HemlineTreatment) IsNot Nothing Then HemBtns(udtStyle.HemlineTreatment).Checked = True
             End If
             ' Ruffle width is turned off first, so only treatments 2 and 4 leave it enabled.
             cmbRuffleWidth.Enabled = False

@@ -526,6 +526,52 @@ Namespace Global.BribeDor.Tests
             Assert.True(iCount > 0)
         End Sub
 
+        ''' <summary>Every entity's extents in drawing order: two drafts are alike when these are.</summary>
+        Private Shared Function DraftExtents(cad As CADEngine.NET.CADControl) As List(Of String)
+            Dim r As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                cad.GetEntityExtents(lHandle, x0, y0, x1, y1)
+                r.Add(String.Join(" ", {x0, y0, x1, y1}.Select(Function(d) Math.Round(d, 4).ToString(Globalization.CultureInfo.InvariantCulture))))
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return r
+        End Function
+
+        <Fact>
+        Public Sub StyleOptions_AJacketsResetShawlAndLapelDraftAsTheRollAndTraditionalButtons()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            Try
+                ' a style picked resets the collar options: the shawl neckline takes the standard shawl, rolled as the Roll button rolls it
+                MensStart.ClickOption(frm.lstMainStyles)
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Shawl")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                Dim reset As List(Of String) = DraftExtents(frm.CAD1)
+                MensStart.ClickOption(frm.optRollType1)
+                Assert.NotEqual(reset, DraftExtents(frm.CAD1))
+                MensStart.ClickOption(frm.optRollType3)
+                Assert.Equal(reset, DraftExtents(frm.CAD1))
+                ' the lapel neckline takes the Traditional lapel of the Straight shape
+                MensStart.ClickOption(frm.lstMainStyles)
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Lapel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                reset = DraftExtents(frm.CAD1)
+                MensStart.ClickOption(frm.optLapel2)
+                MensStart.ClickOption(frm.optLapelShape2)
+                Assert.NotEqual(reset, DraftExtents(frm.CAD1))
+                MensStart.ClickOption(frm.optLapel1)
+                MensStart.ClickOption(frm.optLapelShape1)
+                Assert.Equal(reset, DraftExtents(frm.CAD1))
+            Finally
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Jewel")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+            End Try
+        End Sub
+
         <Fact>
         Public Sub StyleOptions_PantsCrotchCutAndGussetRedraft()
             MensStart.OpenGarmentForm("frmPants")

@@ -64,6 +64,30 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
+        Public Sub StyleOptions_JumpsuitBackDartClosureLegHemAndWaistFitShowNoErrorBox()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            ' the back vent and action pleat (no casing on this screen), the back gusset that takes the hem treatments
+            ' away (this screen's hem buttons are the legs'), the cased leg hem and the unfitted waist
+            Dim opts As Control() = {frm.optBDarts7, frm.optBDarts8, frm.optBDarts9, frm.optBDarts0, frm.optBClosure2,
+                                     frm.optBClosure0, frm.optHem5, frm.optHem0, frm.optWaistFit3, frm.optWaistFit1}
+            Try
+                Assert.Equal(New List(Of String), AnswerBoxes(Sub()
+                                                                  For Each opt In opts
+                                                                      MensStart.ClickOption(opt)
+                                                                  Next
+                                                              End Sub))
+                Assert.Equal(0, udtStyle.BDarts)
+                Assert.Equal(0, udtStyle.BClosure)
+                Assert.Equal(1, udtStyle.WaistFit)
+            Finally
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub Print_ASavedShirtGoesFromTheStyleListToThePrintScreen()
             MensStart.OpenGarmentForm("frmShirts")
             ' a style with its sleeve (Classic asks for a sleeve first)
