@@ -86,6 +86,40 @@ Partial Public Class frmDresses
         gActiveCAD.Visible = True
     End Sub
 
+    ' The skirt tab loads the skirt list and drafts the skirt (giComponentFlag 5); the other tabs draft
+    ' the style.
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        If bIsLoading Then Return
+        If e.Page Is tabSkirt Then
+            giComponentFlag = 5
+            SetStyleOptions("DressSkirtTab")
+        ElseIf giComponentFlag <> 1 Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        End If
+    End Sub
+
+    Private Sub lstFNeckStyles_Click(sender As Object, e As EventArgs) Handles lstFNeckStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.FNeckline = lstFNeckStyles.Text
+        GetFrontNeckTag()
+        SetStyleOptions("FNeck")
+    End Sub
+
+    Private Sub lstBNeckStyles_Click(sender As Object, e As EventArgs) Handles lstBNeckStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.BNeckline = lstBNeckStyles.Text
+        GetBackNeckTag()
+        SetStyleOptions("BNeck")
+    End Sub
+
+    Private Sub lstSkirtStyles_Click(sender As Object, e As EventArgs) Handles lstSkirtStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.LStyle = lstSkirtStyles.Text
+        GetDressSkirtTag()
+        SetStyleOptions("DressSkirt")
+    End Sub
+
     Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
         If bIsLoading Then Return
         gbSortAlphabet = chkSort.Checked

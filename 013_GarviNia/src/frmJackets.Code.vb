@@ -86,6 +86,20 @@ Partial Public Class frmJackets
         gActiveCAD.Visible = True
     End Sub
 
+    Private Sub lstFNeckStyles_Click(sender As Object, e As EventArgs) Handles lstFNeckStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.FNeckline = lstFNeckStyles.Text
+        GetFrontNeckTag()
+        SetStyleOptions("FNeck")
+    End Sub
+
+    Private Sub lstBNeckStyles_Click(sender As Object, e As EventArgs) Handles lstBNeckStyles.Click
+        If bIsLoading Then Return
+        udtStyleText.BNeckline = lstBNeckStyles.Text
+        GetBackNeckTag()
+        SetStyleOptions("BNeck")
+    End Sub
+
     Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
         If bIsLoading Then Return
         gbSortAlphabet = chkSort.Checked

@@ -221,8 +221,8 @@ Module modHistoricPatterns
                 Call SleevelessChemiseFront()
                 Call SleevelessChemiseBack()
             Case "Drawers"
+                ' DrawersFront drafts the back itself.
                 Call DrawersFront()
-                Call DrawersBack()
             Case "Petticoat"
                 Call HistoricDartedPetticoatFront()
                 Call HistoricDartedPetticoatBack()

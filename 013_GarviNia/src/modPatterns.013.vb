@@ -7,6 +7,9 @@
 ' 17 X Dart, 18 Intersecting Gathered; udtStyle.BDarts 5 Shoulder Princess, 6 Armscye Princess,
 ' 7 Neckline Princess, 8 Princess Panel; FDartShape/BDartShape 2 Gathers) pick the variant. The
 ' darts SheathFront draws itself (1, 2, 4-7) and styles no case names get SheathFront/SheathBack.
+' A front routine that drafts its own back (halter, sundress, raglan, off/one shoulder, kimono robe,
+' peasant, caftan, tie top, jumper, belted, slant seam, panel styleline) is called alone, so each
+' back piece is drafted once.
 Partial Module modPatterns
 
     Friend Sub DrawSheath()
@@ -19,11 +22,6 @@ Partial Module modPatterns
                     Case 8, 9 : Call HalterSheathArmscyePrincessFront()
                     Case Else
                         If udtStyle.FDartShape = 2 Then Call HalterSheathGathersFront() Else Call HalterSheathFrontDarts()
-                End Select
-                Select Case udtStyle.BDarts
-                    Case 5, 6 : Call HalterSheathShoulderPrincessBack()
-                    Case Else
-                        If udtStyle.BDartShape = 2 Then Call HalterSheathGathersBack() Else Call HalterSheathBack()
                 End Select
                 Call HalterTie()
             Case "Strapped"
@@ -46,11 +44,6 @@ Partial Module modPatterns
                     Case Else
                         If udtStyle.FDartShape = 2 Then Call SheathSundressGathersFront() Else Call modSheathSundress.SundressSheathFront()
                 End Select
-                Select Case udtStyle.BDarts
-                    Case 5, 6, 7, 8 : Call SundressSheathPrincessBack()
-                    Case Else
-                        If udtStyle.BDartShape = 2 Then Call SheathSundressGathersBack() Else Call modSheathSundress.SundressSheathBack()
-                End Select
             Case "Strapless"
                 ' StraplessSheathFront drafts its back from the front side seam itself.
                 Call StraplessSheathFront()
@@ -62,33 +55,24 @@ Partial Module modPatterns
                 If udtStyle.BDarts = 5 Then Call SheathKimonoShoulderPrincessBack() Else Call SheathKimonoBack()
             Case "Kimono Robe"
                 Call KimonoRobeFront()
-                Call KimonoRobeBack()
             Case "Peasant"
                 Call SheathPeasantFront()
-                Call SheathPeasantBack()
             Case "Caftan"
                 Call CaftanFront()
-                Call CaftanBack()
             Case "Tie Top"
                 Call TieTopSheathFront()
-                Call TieTopSheathBack()
             Case "Jumper"
                 Call JumperSheathFront()
-                Call JumperSheathBack()
             Case "Raglan"
                 Select Case udtStyle.FDarts
                     Case 0
                         Call SheathRaglanNoDartFront()
-                        Call SheathRaglanNoDartBack()
                     Case 3
                         Call SheathRaglanWaistDartFront()
-                        Call SheathRaglanBack()
                     Case 11
                         Call SheathRaglanBlousonFront()
-                        Call SheathRaglanBlousonBack()
                     Case Else
                         Call SheathRaglanFront()
-                        Call SheathRaglanBack()
                 End Select
             Case "Off Shoulder"
                 Select Case udtStyle.FDarts
@@ -96,14 +80,8 @@ Partial Module modPatterns
                     Case 9 : Call SheathOffShoulderArmscyePrincessFront()
                     Case Else : Call SheathOffShoulderFront()
                 End Select
-                Select Case udtStyle.BDarts
-                    Case 5 : Call SheathOffShoulderPrincessBack()
-                    Case 6 : Call SheathOffShoulderArmscyePrincessBack()
-                    Case Else : Call SheathOffShoulderBack()
-                End Select
             Case "One Shoulder"
                 If udtStyle.FDarts = 0 Then Call SheathOneShoulderNoDarts() Else Call SheathOneShoulderFront()
-                Call SheathOneShoulderBack()
             Case "Criss Cross"
                 If udtStyle.FDarts = 0 Then Call SheathCrissCrossNoDarts() Else Call SheathCrissCrossFront()
                 Call SheathBack()
@@ -125,10 +103,8 @@ Partial Module modPatterns
                 Call SheathBack()
             Case "Belted"
                 Call SheathBeltedFront()
-                Call SheathBack()
             Case "Slant Seam"
                 Call SheathSlantedSideseamFront()
-                Call SheathBack()
             Case "Cowl"
                 Call SheathCowlFront()
                 Call SheathCowlBack()
@@ -174,20 +150,17 @@ Partial Module modPatterns
                     Case Else
                         If udtStyle.FDartShape = 2 Then Call SheathGathersFront() Else Call SheathFront()
                 End Select
-                Select Case udtStyle.BDarts
-                    Case 5 : Call SheathShoulderPrincessBack()
-                    Case 6 : Call SheathArmscyePrincessBack()
-                    Case 7 : Call SheathNecklinePrincessBack()
-                    Case 8 : Call SheathPrincessPanelBack()
-                    Case Else
-                        If udtStyle.FDarts = 10 Then
-                            Call SheathPanelStyleBack()
-                        ElseIf udtStyle.BDartShape = 2 Then
-                            Call SheathGathersBack()
-                        Else
-                            Call SheathBack()
-                        End If
-                End Select
+                ' SheathPanelStyleFront (10) drafts its back and side panel itself.
+                If udtStyle.FDarts <> 10 Then
+                    Select Case udtStyle.BDarts
+                        Case 5 : Call SheathShoulderPrincessBack()
+                        Case 6 : Call SheathArmscyePrincessBack()
+                        Case 7 : Call SheathNecklinePrincessBack()
+                        Case 8 : Call SheathPrincessPanelBack()
+                        Case Else
+                            If udtStyle.BDartShape = 2 Then Call SheathGathersBack() Else Call SheathBack()
+                    End Select
+                End If
         End Select
         EndPattern()
     End Sub

@@ -3,6 +3,11 @@
 ''' so each call overwrites them and later routines read whatever the last call left behind.
 ''' </summary>
 Module modWaistCasings
+
+    ' The casings' lower front layer (with colLFront, beside LSFrontLayer and BackLayer); the
+    ' shared FrontLayer is the upper front's.
+    Private Const FrontLayer As Integer = 108
+
     ''' <summary>
     ''' Scratch points that nearly every routine reuses; none holds a value a caller can rely on
     ''' after another draw call.

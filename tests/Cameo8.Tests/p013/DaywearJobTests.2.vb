@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.GarviNia.Tests
 
-    ''' <summary>The classic skirts and pants screens, the collections' summary, the strapless sheath's
+    ''' <summary>The classic skirts, pants and accessories screens, the collections' summary, the strapless sheath's
     ''' dart point and the toolbar and catalogue walks, through the program's own code.</summary>
     <Collection("p013")>
     Public Class DaywearJobTests2
@@ -44,6 +44,24 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
             For Each sStyle In Styles()
                 DraftLowerStyle(sStyle)
+                Assert.True(DaywearStart.EntityCount(CAD1) > 0, sStyle)
+                Assert.True(DaywearStart.Messages.Count = 0, sStyle & ": " & String.Join(" || ", DaywearStart.Messages))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub ClassicDesign_AccessoriesScreenListsTheAccessoriesAndDraftsEachStyle()
+            DaywearStart.OpenForm("frmAccessories")
+            Assert.Equal("frmAccessories", gsFormFlag)
+            ' frmAccessories_Load takes its garment type from e_Garment.Bag: the accessories (9).
+            Assert.Equal(9, giGarmentType)
+            Assert.Contains("Tote Bag", Styles())
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            For Each sStyle In Styles()
+                CAD1.ClearDrawing()
+                udtStyleText.UStyle = sStyle
+                GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+                SetStyleOptions("Style")
                 Assert.True(DaywearStart.EntityCount(CAD1) > 0, sStyle)
                 Assert.True(DaywearStart.Messages.Count = 0, sStyle & ": " & String.Join(" || ", DaywearStart.Messages))
             Next
@@ -157,6 +175,24 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(2, seen.Count)
             Assert.StartsWith("1/2     0.5000", seen(0))
             Assert.Equal("frmSheaths", gsFormFlag)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Toolbar_ChartsOpensTheSampleChartAndHelpOpens()
+            DaywearStart.OpenForm("frmSheaths")
+            GarmentToolbars("tbCharts")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmMeasure
+            Assert.Equal("frmMeasure", gsFormFlag)
+            Assert.True(frm.Visible)
+            Assert.Equal("Cameo_Sample_Client_Women", udtMeas.ChartName)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            GarmentToolbars("tbHelp")
+            Application.DoEvents()
+            Assert.True(My.MyProject.Forms.frmHelp.Visible)
+            My.MyProject.Forms.frmHelp.Close()
+            Application.DoEvents()
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 

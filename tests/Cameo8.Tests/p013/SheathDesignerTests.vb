@@ -1,0 +1,113 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>The sheath designer (frmSheaths) drafting through its own lists and option clicks; the dress designer's skirt tab.</summary>
+    <Collection("p013")>
+    Public Class SheathDesignerTests
+
+        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
+        Private Shared Sub ClickOn(c As Control)
+            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The piece labels (DrawStyleText's "Pattern: name", text entities of kind 7) in CAD1, each with its layer.</summary>
+        Private Shared Function PieceLabels() As List(Of String)
+            Dim lst As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                If CAD1.GetKind(lHandle) = 7 AndAlso CAD1.GetTextString(lHandle).StartsWith("Pattern: ") Then
+                    lst.Add(CAD1.GetTextString(lHandle) & " on layer " & CAD1.GetLayer(lHandle))
+                End If
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        <Fact>
+        Public Sub SheathStyles_EachPieceIsDraftedOnce()
+            DaywearStart.OpenForm("frmSheaths")
+            Dim frm = My.MyProject.Forms.frmSheaths
+            ' Styles whose front routine drafts its own back as well.
+            For Each sStyle In {"Halter", "Sundress", "Raglan", "Off Shoulder", "One Shoulder", "Kimono Robe", "Peasant", "Caftan",
+                                "Tie Top", "Jumper", "Belted", "Slant Seam", "Classic"}
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
+                ClickOn(frm.lstMainStyles)
+                Assert.Equal(sStyle, udtStyleText.UStyle)
+                Dim lst = PieceLabels()
+                Assert.Contains(lst, Function(s) s.StartsWith("Pattern: Front "))
+                Assert.Contains(lst, Function(s) s.Contains("Back "))
+                Assert.True(lst.Distinct().Count() = lst.Count, sStyle & ": " & String.Join(", ", lst))
+            Next
+            ' The Panel Styleline front (with its side panel and back) on the Classic sheath.
+            ClickOn(frm.optFDarts10)
+            Assert.Equal(10, udtStyle.FDarts)
+            Dim lstPanel = PieceLabels()
+            Assert.Contains(lstPanel, Function(s) s.StartsWith("Pattern: Side Panel "))
+            Assert.True(lstPanel.Distinct().Count() = lstPanel.Count, String.Join(", ", lstPanel))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+
+        <Fact>
+        Public Sub SheathNecklines_APickedNecklineIsDrafted()
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmSheaths
+            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Scoop")
+            ClickOn(frm.lstFNeckStyles)
+            Assert.Equal("Scoop", udtStyleText.FNeckline)
+            Assert.Contains("Pattern: Front on layer 100", PieceLabels())
+            frm.lstBNeckStyles.SelectedIndex = frm.lstBNeckStyles.FindStringExact("Square")
+            ClickOn(frm.lstBNeckStyles)
+            Assert.Equal("Square", udtStyleText.BNeckline)
+            Assert.Contains("Pattern: Back on layer 104", PieceLabels())
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub DressSkirtTab_ListsTheSkirtsAndDraftsThePickedOne()
+            DaywearStart.OpenForm("frmDresses")
+            Dim frm = My.MyProject.Forms.frmDresses
+            Assert.Equal(0, frm.lstSkirtStyles.Items.Count)
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            Assert.Equal(5, giComponentFlag)
+            Assert.Contains("Gathered", frm.lstSkirtStyles.Items.Cast(Of Object)().Select(Function(i) i.ToString()))
+            frm.lstSkirtStyles.SelectedIndex = frm.lstSkirtStyles.FindStringExact("Gathered")
+            ClickOn(frm.lstSkirtStyles)
+            Assert.Equal("Gathered", udtStyleText.LStyle)
+            Assert.Equal(4, udtStyle.LStyle)
+            Assert.True(DaywearStart.EntityCount(CAD1) > 0)
+            ' Back on the style tab the bodice is drafted again.
+            frm.tabAll.SelectedTabPage = frm.tabStyle
+            Application.DoEvents()
+            Assert.Equal(1, giComponentFlag)
+            Assert.Contains("Pattern: Front on layer 100", PieceLabels())
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub HistoricDrawers_EachPieceIsDraftedOnce()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB03", 14)
+            Application.DoEvents()
+            Assert.Equal("frmHistoric", gsFormFlag)
+            Dim lst = CType(lstMainStyles, ListBox)
+            lst.SelectedIndex = lst.FindStringExact("Drawers")
+            ClickOn(lst)
+            Assert.Equal("Drawers", udtStyleText.UStyle)
+            ' DrawersFront drafts the back as well.
+            Dim lstLabels = PieceLabels()
+            Assert.Contains(lstLabels, Function(s) s.Contains("Back"))
+            Assert.True(lstLabels.Distinct().Count() = lstLabels.Count, String.Join(", ", lstLabels))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+    End Class
+
+End Namespace
