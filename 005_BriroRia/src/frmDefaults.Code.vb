@@ -15,6 +15,9 @@ Partial Public Class frmDefaults
             LoadDefaultsControlArrays()
             OpenDesignDefaultsWithSettings()
             LoadDesignDefaultComboBoxes()
+            LoadDefaultEaseComboBoxes()
+            LoadDefaultSleevePantSettings()
+            LoadDefaultSheathSkirtSettings()
             LoadFitGarmentDefaultComboBoxes()
             DisplaySummaries(2)
         Catch ex As Exception

@@ -1,4 +1,5 @@
 ' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
+' A front routine that drafts its own back (in each part that compiles this file) is called alone.
 
 Partial Module modPatterns
 
@@ -22,7 +23,6 @@ Partial Module modPatterns
                 Call BlouseArmscyePrincessBack()
             Case "Casual Shirt"
                 Call CasualShirtFront()
-                Call CasualShirtBack()
             Case "Dress Shirt"
                 Call DressShirtFront()
                 Call DressShirtBack()
@@ -31,10 +31,8 @@ Partial Module modPatterns
                 Call OversizedShirtBack()
             Case "Caftan"
                 Call CaftanFront()
-                Call CaftanBack()
             Case "Tie Top"
                 Call TieTopSheathFront()
-                Call TieTopSheathBack()
             Case "Yoga Shirt"
                 Call YogaShirtFront()
                 Call YogaShirtBack()
@@ -43,7 +41,6 @@ Partial Module modPatterns
                 Call InsetTopBack()
             Case "Raglan"
                 Call SheathRaglanFront()
-                Call SheathRaglanBack()
             Case "Kimono"
                 Call SheathKimonoFront()
                 Call SheathKimonoBack()
@@ -52,13 +49,11 @@ Partial Module modPatterns
                 Call SheathDolmanBack()
             Case "Peasant"
                 Call SheathPeasantFront()
-                Call SheathPeasantBack()
             Case "Halter"
                 Call HalterSheathFront()
                 Call HalterSheathBack()
             Case "Classic Vest"
                 Call ClassicVestFront()
-                Call ClassicVestBack()
             Case "Bolero Vest"
                 Call BoleroVestFront()
                 Call BoleroVestBack()
@@ -83,7 +78,6 @@ Partial Module modPatterns
                 Call DressArmscyePrincessBack()
             Case "Raglan"
                 Call DressRaglanFront()
-                Call DressRaglanBack()
             Case "Kimono"
                 Call DressKimonoFront()
                 Call DressKimonoBack()
@@ -95,7 +89,6 @@ Partial Module modPatterns
                 Call DressHalterBack()
             Case "Sundress"
                 Call DressSundressFront()
-                Call DressSundressBack()
             Case "Ballerina"
                 Call DressBallerinaFront()
                 Call DressBallerinaBack()
@@ -104,10 +97,8 @@ Partial Module modPatterns
                 Call DressBack()
             Case "Bib Top", "Jumper"
                 Call DressBibTopFront()
-                Call DressBibTopBack()
             Case "Tie Top"
                 Call DressTieTopFront()
-                Call DressTieTopBack()
             Case "Deco"
                 Call DressDecoFront()
                 Call DressBack()
@@ -149,7 +140,6 @@ Partial Module modPatterns
                 Call JeansJacketBack()
             Case "Shrug"
                 Call ShrugFront()
-                Call ShrugBack()
             Case "Bolero"
                 ' BoleroJacketFront draws the back too, from the front side seam length
                 Call BoleroJacketFront()
@@ -165,7 +155,10 @@ Partial Module modPatterns
                 Call Cape()
             Case "Capelet"
                 Call Capelet()
-            Case "Classic Vest", "Vest"
+            Case "Classic Vest"
+                Call ClassicVestFront()
+            Case "Vest"
+                ' 013's ClassicVestFront drafts the back for "Classic Vest" only.
                 Call ClassicVestFront()
                 Call ClassicVestBack()
             Case "Bolero Vest"
@@ -186,13 +179,10 @@ Partial Module modPatterns
         Select Case udtStyleText.UStyle
             Case "Overalls"
                 Call OverallsFront()
-                Call OverallsBack()
             Case "Coveralls"
                 Call OversizedCoverallFront()
-                Call OversizedCoverallBack()
             Case "Bib Top"
                 Call SheathBibTopFront()
-                Call SheathBibTopBack()
             Case "Leotard"
                 Call LeotardFront()
                 Call LeotardBack()

@@ -3,8 +3,9 @@
 ''' pieces of the chosen style (udtStyleText.UStyle for the upper body, LStyle for skirts and pants)
 ''' into gActiveCAD with the drafting routines of the garment modules, as DrawToddlers and
 ''' DrawInfants do for the toddler and infant screens. A style no case names gets the garment's
-''' basic pieces. The component dispatchers (collar, sleeve, cuff, pocket, facing) use the same
-''' component routines as the toddler screen.
+''' basic pieces; a front routine that drafts its own back is called alone. The facing dispatcher
+''' uses the toddler screen's neckline facing; the collar, sleeve, cuff and pocket dispatchers are in
+''' modPatterns.components.vb (005's own).
 ''' </summary>
 Module modPatterns
 
@@ -84,7 +85,6 @@ Module modPatterns
                 Call HipHuggersBack()
             Case "No Sideseam"
                 Call NoSideseamDartedSlacksFront()
-                Call NoSideseamDartedSlacksBack()
             Case "No Ss Boyfriend"
                 Call NoSideseamBoyfriendSlacks()
                 Call NoSideseamBoyfriendSlacksBack()
@@ -122,13 +122,10 @@ Module modPatterns
                 Call StraightDartedGoredSkirtBack()
             Case "Chevron"
                 Call ChevronSkirtFront()
-                Call ChevronSkirtBack()
             Case "Sarong"
                 Call SarongSkirtFront()
-                Call SarongSkirtBack()
             Case "Paper Bag"
                 Call PaperBagSkirtFront()
-                Call PaperBagSkirtBack()
             Case "Slinky"
                 Call SlinkySkirtFront()
                 Call SlinkySkirtBack()
@@ -140,7 +137,6 @@ Module modPatterns
                 Call HipHuggerSkirtBack()
             Case "Flounced"
                 Call FlouncedSkirtFront()
-                Call FlouncedSkirtBack()
             Case "Side Panel"
                 Call SidePanelSkirtFront()
                 Call SidePanelSkirtBack()
@@ -214,22 +210,6 @@ Module modPatterns
             Case "Diaper Stacker" : Call DiaperStacker()
         End Select
         EndPattern()
-    End Sub
-
-    Friend Sub DrawCollar()
-        DrawToddlerCollar()
-    End Sub
-
-    Friend Sub DrawSleeve()
-        DrawToddlerSleeve()
-    End Sub
-
-    Friend Sub DrawSleeveCuff()
-        DrawToddlerSleeveCuffs()
-    End Sub
-
-    Friend Sub DrawPocket()
-        DrawToddlerPockets()
     End Sub
 
     Friend Sub DrawFacing()

@@ -109,7 +109,7 @@ Module modDesignDefaultSaveGlobals
 
             ' Dress lengths are stored as the length beyond udtMeas.Cb, and the form adds Cb back
             ' on reload. With dUnits 1 and Cb 16, an entry of 40 stores 24 and reloads as 40.
-            udtDefault.SheathShortLen = CInt(CDbl(frmDefaults.cmbSheathShort.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+            udtDefault.SheathShortLen = CInt(CDbl(frmDefaults.cmbSheathBlouse.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
             udtDefault.SheathMiniLen = CInt(CDbl(frmDefaults.cmbSheathMini.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
             udtDefault.SheathKneeLen = CInt(CDbl(frmDefaults.cmbSheathKnee.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
             udtDefault.SheathMidiLen = CInt(CDbl(frmDefaults.cmbSheathMidi.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)

@@ -165,4 +165,27 @@ Partial Module modPatterns
         EndPattern()
     End Sub
 
+    ' 004's DrawSleeve (linked: 004_SolsaNix/src/modPatterns.components.vb) redraws the whole
+    ' garment through DrawActivewear for the sleeves cut on with the bodice, and calls RaglanSleeve
+    ' for a raglan sleeve. 013 has no activewear screen: the garment's own dispatcher (giGarmentType
+    ' as UpdateStyle reads it) redraws it, and the raglan sleeve is the one-piece, two-piece or
+    ' no-dart raglan sleeve of the style's raglan choice (udtStyle.RaglanStyle 1-3).
+    Friend Sub DrawActivewear()
+        Select Case giGarmentType
+            Case 2 : Call DrawBlouse()
+            Case 3 : Call DrawDressBodice()
+            Case 4 : Call DrawJacket()
+            Case 5 : Call DrawJumpsuit()
+            Case 7 : Call DrawSheath()
+        End Select
+    End Sub
+
+    Friend Sub RaglanSleeve()
+        Select Case udtStyle.RaglanStyle
+            Case 2 : Call RaglanTwoPieceSleeve()
+            Case 3 : Call RaglanNoDartSleeve()
+            Case Else : Call RaglanOnePieceSleeve()
+        End Select
+    End Sub
+
 End Module

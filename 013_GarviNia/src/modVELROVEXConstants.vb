@@ -1786,26 +1786,28 @@ Module modEnumerations
     End Enum
 End Module
 Friend NotInheritable Class modMuslinConstants
+    ' The collections' reset (modResetCollections) sets these with the texts the classic reset (modEnableGarmentTypes_1)
+    ' pairs with the same numbers: "Jewel", "Straight", "Facings Only" ... are button 1.
     Friend Enum eTrainStyle
         eNoTrain = 0
     End Enum
     Friend Enum eTrainHemline
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eTrainWaist
-        eFitted = 0
+        eFitted = 1
     End Enum
     Friend Enum ePantLegStyle
-        eSlimCut = 0
+        eSlimCut = 1
     End Enum
     Friend Enum ePantHemline
         eNone = 0
     End Enum
     Friend Enum eCrotchCut
-        eSlackCut = 0
+        eSlackCut = 1
     End Enum
     Friend Enum ePantDarts
-        eDarts = 0
+        eDarts = 1
     End Enum
     Friend Enum eLPocket
         eNoPocket = 0
@@ -1828,7 +1830,7 @@ Friend NotInheritable Class modMuslinConstants
         ePointed = 1
     End Enum
     Friend Enum eNeckline
-        eJewel = 0
+        eJewel = 1
     End Enum
     Friend Enum eDarts
         eNoDart = 0
@@ -1851,10 +1853,10 @@ Friend NotInheritable Class modMuslinConstants
         eNeck = 0
     End Enum
     Friend Enum eLegDarts
-        eDarts = 0
+        eDarts = 1
     End Enum
     Friend Enum eWaistStyle
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eUYoke
         eNoYoke = 0
@@ -1863,43 +1865,43 @@ Friend NotInheritable Class modMuslinConstants
         eStraight = 0
     End Enum
     Friend Enum eYokeSeam
-        eArmhole = 0
+        eArmhole = 1
     End Enum
     Friend Enum eShawlType
-        eStandard = 0
+        eStandard = 1
     End Enum
     Friend Enum eNotchType
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eLapelStyle
-        eTraditional = 0
+        eTraditional = 1
     End Enum
     Friend Enum eLapelShape
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eLining
-        eFacings = 0
+        eFacings = 1
     End Enum
     Friend Enum eSleevePleat
-        eVertical = 0
+        eVertical = 1
     End Enum
     Friend Enum eSleeveSeam
-        eTapered = 0
+        eTapered = 1
     End Enum
     Friend Enum eRaglanStyle
-        eOnePiece = 0
+        eOnePiece = 1
     End Enum
     Friend Enum eArmholeType
         eNoArmhole = 0
     End Enum
     Friend Enum eSkirtNumGores
-        e6 = 0
+        e6 = 1
     End Enum
     Friend Enum eSkirtTiers
-        e3 = 0
+        e3 = 1
     End Enum
     Friend Enum eStrapStyle
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eCasingStyle
         eCasing = 0
@@ -1908,10 +1910,10 @@ Friend NotInheritable Class modMuslinConstants
         eUnfitted = 0
     End Enum
     Friend Enum eHemSweep
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eHemShape
-        eStraight = 0
+        eStraight = 1
     End Enum
     Friend Enum eHemlineTreatment
         eNoTreatment = 0

@@ -1,0 +1,89 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>The classic screens' dispatchers 013 links (005's DrawBlouse ... DrawSkirt, 004's DrawSleeve and DrawCollar), drafted through 013's screens.</summary>
+    <Collection("p013")>
+    Public Class DispatcherTests
+
+        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
+        Private Shared Sub ClickOn(c As Control)
+            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The piece labels (DrawStyleText's "Pattern: name", text entities of kind 7) in CAD1, each with its layer.</summary>
+        Private Shared Function PieceLabels() As List(Of String)
+            Dim lst As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                If CAD1.GetKind(lHandle) = 7 AndAlso CAD1.GetTextString(lHandle).StartsWith("Pattern: ") Then
+                    lst.Add(CAD1.GetTextString(lHandle) & " on layer " & CAD1.GetLayer(lHandle))
+                End If
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ''' <summary>Picks a style in the screen's style list (its Click handler drafts it).</summary>
+        Private Shared Sub PickStyle(frm As Form, sStyle As String)
+            Dim lst As Object = frm.Controls.Find("lstMainStyles", True)(0)
+            Dim i As Integer = lst.FindStringExact(sStyle)
+            Assert.True(i >= 0, frm.Name & " lists no " & sStyle)
+            lst.SelectedIndex = i
+            ClickOn(CType(lst, Control))
+        End Sub
+
+        <Fact>
+        Public Sub FrontsThatDraftTheirBack_EachPieceIsDraftedOnce()
+            Dim styles As New Dictionary(Of String, String()) From {
+                {"frmBlouses", {"Casual Shirt", "Caftan", "Tie Top", "Raglan", "Peasant"}},
+                {"frmDresses", {"Raglan", "Sundress", "Jumper", "Tie Top"}},
+                {"frmJackets", {"Shrug", "Classic Vest"}},
+                {"frmJumpsuits", {"Overalls", "Coveralls", "Bib Top"}},
+                {"frmSkirts", {"Chevron", "Sarong", "Paper Bag", "Flounced"}},
+                {"frmPants", {"No Sideseam"}}}
+            For Each kv In styles
+                DaywearStart.OpenForm(kv.Key)
+                Dim frm = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = kv.Key)
+                For Each sStyle In kv.Value
+                    PickStyle(frm, sStyle)
+                    Dim lst = PieceLabels()
+                    Assert.Contains(lst, Function(s) s.Contains("Back"))
+                    Assert.True(lst.Distinct().Count() = lst.Count, kv.Key & " " & sStyle & ": " & String.Join(", ", lst))
+                Next
+                Assert.True(DaywearStart.Messages.Count = 0, kv.Key & ": " & String.Join(" || ", DaywearStart.Messages))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub SheathSleeveAndCollar_AreDrafted()
+            DaywearStart.OpenForm("frmSheaths")
+            Dim frm = My.MyProject.Forms.frmSheaths
+            PickStyle(frm, "Classic")
+            ' The sleeve tab (component 3): the sheath, then 004's DrawSleeve for the picked sleeve.
+            giComponentFlag = 3
+            udtStyleText.SleeveStyle = "Set In"
+            GetSleeveTag()
+            Assert.Equal(2, udtStyle.SleeveStyle)
+            UpdateStyle()
+            Application.DoEvents()
+            Dim lstSleeve = PieceLabels()
+            Assert.Contains(lstSleeve, Function(s) s.Contains("Sleeve"))
+            ' The collar tab (component 2): 004's DrawCollar for the picked collar.
+            giComponentFlag = 2
+            udtStyleText.CollarStyle = "Peter Pan"
+            GetCollarTag()
+            UpdateStyle()
+            Application.DoEvents()
+            Dim lstCollar = PieceLabels()
+            Assert.Contains(lstCollar, Function(s) s.Contains("Collar"))
+            giComponentFlag = 1
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+    End Class
+
+End Namespace
