@@ -6,7 +6,8 @@
 ''' named as the collection's style lists load them (modLoadPMB05/06/07/08ListBoxes), picks the
 ''' drafting routines of the collection's modules; the front dart choice (udtStyleText.FDarts) picks
 ''' the variant where a module drafts several. Components the collections share with the classic
-''' screens fall back to 005's DrawSleeve, DrawCollar, DrawPocket and DrawFacing.
+''' screens fall back to 004's DrawSleeve, DrawCollar and DrawPocket (004's modPatterns.components.vb)
+''' and 005's DrawFacing.
 ''' </summary>
 Module modCollectionsPatterns
 
