@@ -145,35 +145,7 @@ Partial Public Class frmShirts
 
     Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
         If bIsLoading Then Return
-        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)
-        Dim dHeight As Double = 0
-        Dim dWidth As Double = 0
-        udtStyle.Pocket1 = cmbPocket1.SelectedIndex
-        udtStyleText.Pocket1 = cmbPocket1.Text
-        udtStyle.Pocket2 = cmbPocket2.SelectedIndex
-        udtStyleText.Pocket2 = cmbPocket2.Text
-        udtStyle.Pocket3 = cmbPocket3.SelectedIndex
-        udtStyleText.Pocket3 = cmbPocket3.Text
-        udtStyle.Pocket4 = cmbPocket4.SelectedIndex
-        udtStyleText.Pocket4 = cmbPocket4.Text
-        udtStyle.Pocket5 = cmbPocket5.SelectedIndex
-        udtStyleText.Pocket5 = cmbPocket5.Text
-        udtStyle.Pocket6 = cmbPocket6.SelectedIndex
-        udtStyleText.Pocket6 = cmbPocket6.Text
-        udtStyle.Pocket7 = cmbPocket7.SelectedIndex
-        udtStyleText.Pocket7 = cmbPocket7.Text
-        udtStyle.Pocket8 = cmbPocket8.SelectedIndex
-        udtStyleText.Pocket8 = cmbPocket8.Text
-        giComponentFlag = 4
-        EnablePocketSettings()
-        If iPocket > 4 Then
-            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
-        Else
-            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
-        End If
-        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
-        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
-        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+        SetPocketsFromCombos(CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag))
     End Sub
 
     Private Sub optBNeck_Click(sender As Object, e As EventArgs) Handles optBNeck1.Click, optBNeck2.Click, optBNeck3.Click, optBNeck4.Click, optBNeck5.Click

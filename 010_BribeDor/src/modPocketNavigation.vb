@@ -806,4 +806,39 @@ Module modPocketNavigation
         End Select
     End Sub
 
+    ''' <summary>
+    ''' A pocket list of a garment screen changed: the eight lists (1-4 pockets, 5-8 flaps) set udtStyle,
+    ''' and the changed slot (iPocket, the list's Tag) takes its default size.
+    ''' </summary>
+    Friend Sub SetPocketsFromCombos(ByVal iPocket As Integer)
+        Dim dHeight As Double = 0
+        Dim dWidth As Double = 0
+        udtStyle.Pocket1 = cmbPocket(1).SelectedIndex
+        udtStyleText.Pocket1 = cmbPocket(1).Text
+        udtStyle.Pocket2 = cmbPocket(2).SelectedIndex
+        udtStyleText.Pocket2 = cmbPocket(2).Text
+        udtStyle.Pocket3 = cmbPocket(3).SelectedIndex
+        udtStyleText.Pocket3 = cmbPocket(3).Text
+        udtStyle.Pocket4 = cmbPocket(4).SelectedIndex
+        udtStyleText.Pocket4 = cmbPocket(4).Text
+        udtStyle.Pocket5 = cmbPocket(5).SelectedIndex
+        udtStyleText.Pocket5 = cmbPocket(5).Text
+        udtStyle.Pocket6 = cmbPocket(6).SelectedIndex
+        udtStyleText.Pocket6 = cmbPocket(6).Text
+        udtStyle.Pocket7 = cmbPocket(7).SelectedIndex
+        udtStyleText.Pocket7 = cmbPocket(7).Text
+        udtStyle.Pocket8 = cmbPocket(8).SelectedIndex
+        udtStyleText.Pocket8 = cmbPocket(8).Text
+        giComponentFlag = 4
+        EnablePocketSettings()
+        If iPocket > 4 Then
+            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        Else
+            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        End If
+        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+    End Sub
+
 End Module

@@ -176,27 +176,12 @@ for form, (title, gt, loader, col) in FORMS.items():
                 '        %s()' % tag,
                 '        SetStyleOptions("%s")' % key,
                 '    End Sub', '']
-    # the pocket lists: 1-4 pockets, 5-8 flaps (Tag = slot); the slot takes its default size
+    # the pocket lists: 1-4 pockets, 5-8 flaps (Tag = slot); modPocketNavigation.SetPocketsFromCombos sets them
     pk = ['cmbPocket%d' % i for i in range(1, 9) if 'cmbPocket%d' % i in ctl]
     if pk:
         out += ['    Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ' + ', '.join(c + '.SelectedIndexChanged' for c in pk),
                 '        If bIsLoading Then Return',
-                '        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)',
-                '        Dim dHeight As Double = 0',
-                '        Dim dWidth As Double = 0']
-        for c in pk:
-            out += ['        udtStyle.Pocket%s = %s.SelectedIndex' % (c[-1], c),
-                    '        udtStyleText.Pocket%s = %s.Text' % (c[-1], c)]
-        out += ['        giComponentFlag = 4',
-                '        EnablePocketSettings()',
-                '        If iPocket > 4 Then',
-                '            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)',
-                '        Else',
-                '            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)',
-                '        End If',
-                '        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString',
-                '        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString',
-                '        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))',
+                '        SetPocketsFromCombos(CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag))',
                 '    End Sub', '']
     groups = {}
     for n, t in ctl.items():
