@@ -48,7 +48,7 @@ Module modLoadMarkers
         Try
             Dim iClient As Integer
             Dim iPiece As Integer
-            For iClient = 0 To giClientCount(iStyleNum, iStyleNum)
+            For iClient = 0 To giClientCount(iStyleNum, iStyleNum) - 1
                 sPatternFile = gsFilePath & gsClientList(iStyleNum, iClient) & gsFileExt
                 gPatternsCAD.LoadDXFDefs(sPatternFile)
                 gActiveCAD.LoadDXFDefs(sPatternFile)
@@ -164,7 +164,7 @@ Module modLoadMarkers
         Dim iClient As Integer
         Dim iPiece As Integer
         Try
-            For iClient = 0 To giClientCount(iStyleNum, iStyleNum)
+            For iClient = 0 To giClientCount(iStyleNum, iStyleNum) - 1
                 If udtLayout.Upgraded = bReturnVal Then
                     'handle as new upgraded hybrid
                     Dim iTotalCount As Long

@@ -305,6 +305,7 @@ Namespace Global.CameoLYT8.Tests
             Dim iFront As Integer = gActiveCAD.GetSymbolPlacementCount("FRONT_LYT100_Jane Doe1")
             Dim iBack As Integer = gActiveCAD.GetSymbolPlacementCount("BACK_LYT100_Jane Doe1")
             Dim bNode As Boolean = frm.tvPatterns.Nodes(0).Nodes.Cast(Of TreeNode).Any(Function(n) n.Text = "FRONT_LYT100_Jane Doe")
+            Dim sPiece As String = gsPieceArray(0, Array.IndexOf(udtPatterns.PieceNames, "FRONT"))
             Dim items As New List(Of String)
             MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeSelect,
                                               Sub(f)
@@ -320,6 +321,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, iFront)
             Assert.Equal(1, iBack)
             Assert.True(bNode)
+            Assert.Equal("FRONT_LYT100_Jane Doe1", sPiece)
             Assert.Equal({"LYT100_Jane Doe"}, items.ToArray)
         End Sub
 
