@@ -1,4 +1,4 @@
-' Pieces DrawPants, DrawActivewear, DrawSleeve and DrawAccessories (modPatterns) call that no part
+' Pieces DrawPants, DrawActivewear and DrawSleeve (modPatterns) call that no part
 ' holds, drafted from the routines beside them.
 Module modBLBPatterns
 
@@ -30,40 +30,6 @@ Module modBLBPatterns
             Case 3 : RaglanNoDartSleeve()
             Case Else : RaglanOnePieceSleeve()
         End Select
-    End Sub
-
-    ''' <summary>
-    ''' Yoga mat bag: a tube udtAccess.Circum around and udtAccess.Height long with a drawstring casing
-    ''' 1 to 1.5 below the top (as DrawstringBag), and a round base of the same circumference.
-    ''' </summary>
-    Friend Sub YogaBag()
-        Dim P0, P1 As Point2d
-        Dim dW As Double = udtAccess.Circum
-        Dim dH As Double = udtAccess.Height
-        Dim dR As Double = udtAccess.Circum / (2 * Math.PI)
-
-        gActiveCAD.SetLayer(-1, 100)
-        gActiveCAD.SetColor(-1, colUFront)
-        P0.X = 0 : P0.Y = dH : P1.X = dW : P1.Y = dH
-        AddLineBP(P0, P1)
-        P0.X = 0 : P0.Y = 0 : P1.X = 0 : P1.Y = dH
-        AddLineBP(P0, P1)
-        P0.X = dW : P0.Y = dH : P1.X = dW : P1.Y = 0
-        AddLineBP(P0, P1)
-        P0.X = dW : P0.Y = 0 : P1.X = 0 : P1.Y = 0
-        AddLineBP(P0, P1)
-        P0.X = 0 : P0.Y = dH - 1 : P1.X = dW : P1.Y = dH - 1
-        DrawMarkings(P0, P1)
-        P0.X = 0 : P0.Y = dH - 1.5 : P1.X = dW : P1.Y = dH - 1.5
-        DrawMarkings(P0, P1)
-        P0.X = dW / 2 : P0.Y = dH / 2 : gsPieceName = "Yoga Mat Bag" : DrawText(P0, 100)
-
-        gActiveCAD.SetLayer(-1, 104)
-        gActiveCAD.SetColor(-1, colUBack)
-        P0.X = dW / 2 : P0.Y = -(dR + 2)
-        P1.X = P0.X + dR : P1.Y = P0.Y
-        AddCircleBP(P0, P1)
-        gsPieceName = "Yoga Mat Bag Base" : DrawText(P0, 104)
     End Sub
 End Module
 

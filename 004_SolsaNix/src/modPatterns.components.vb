@@ -1,5 +1,6 @@
-' modPatterns component dispatchers (collar, sleeve, cuff, pocket) of modPatterns.vb: moved here
-' as they stand, so 013 (women's daywear) links them for its own screens.
+' modPatterns component dispatchers (collar, sleeve, cuff, pocket) and the accessories dispatcher of
+' modPatterns.vb (with YogaBag, which it calls, from modPatterns.BLB.vb): moved here as they stand, so 013
+' (women's daywear) links them for its own screens.
 
 Partial Module modPatterns
     ''' <summary>
@@ -384,5 +385,75 @@ Partial Module modPatterns
         If udtGlobal.InterfaceStyle = 0 Or gbReleaseMode = False Then
             gActiveCAD.Visible = True
         End If
+    End Sub
+    ''' <summary>
+    ''' Draws the accessory named by udtStyleText.UStyle, either drafted by a routine or loaded from
+    ''' a stored drawing. This routine does not zoom to fit.
+    ''' </summary>
+    Friend Sub DrawAccessories()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+        Dim sDraw As String
+        ' An unlisted UStyle leaves the canvas cleared and empty.
+        Select Case udtStyleText.UStyle
+            Case "Bath Wrap" : Call SpaWrap()
+            ' Neck Roll, Eye Mask, Bath Mitt and Turban load a stored .las drawing from
+            ' Drawings\Accessories under gsSystemPath instead of drafting from measurements. sDraw
+            ' is assigned only in these cases.
+            Case "Neck Roll" : sDraw = gsSystemPath & "\Drawings\Accessories\NeckRoll.las" : gActiveCAD.LoadLAS(sDraw)
+            Case "Neck Pillow" : Call NeckPillow()
+            Case "Eye Mask" : sDraw = gsSystemPath & "\Drawings\Accessories\EyeMask.las" : gActiveCAD.LoadLAS(sDraw)
+            Case "Bath Mitt" : sDraw = gsSystemPath & "\Drawings\Accessories\BathMitt.las" : gActiveCAD.LoadLAS(sDraw)
+            Case "Turban" : sDraw = gsSystemPath & "\Drawings\Accessories\Turban.las" : gActiveCAD.LoadLAS(sDraw)
+            Case "Thumbed Mitts" : Call ThumbedMitts()
+            Case "Sun Hat" : Call SunHat()
+            Case "Rain Hat" : Call RainHat()
+            Case "Winter Hat" : Call WinterHat()
+            Case "Armband Case" : Call ArmbandCase()
+            Case "Garment Bag" : Call GarmentBag()
+            Case "Bottle Carrier" : Call BottleCarrier()
+            Case "Locker Caddy" : Call LockerCaddy()
+            Case "Yoga Mat Bag" : Call YogaBag()
+            Case "Laundry Bag" : Call DrawstringBag()
+            Case "Hand Warmer" : Call MuffReticule()
+        End Select
+        If udtGlobal.InterfaceStyle = 0 Or gbReleaseMode = False Then
+            gActiveCAD.Visible = True
+        End If
+
+
+    End Sub
+    ''' <summary>
+    ''' Yoga mat bag: a tube udtAccess.Circum around and udtAccess.Height long with a drawstring casing
+    ''' 1 to 1.5 below the top (as DrawstringBag), and a round base of the same circumference.
+    ''' </summary>
+    Friend Sub YogaBag()
+        Dim P0, P1 As Point2d
+        Dim dW As Double = udtAccess.Circum
+        Dim dH As Double = udtAccess.Height
+        Dim dR As Double = udtAccess.Circum / (2 * Math.PI)
+
+        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetColor(-1, colUFront)
+        P0.X = 0 : P0.Y = dH : P1.X = dW : P1.Y = dH
+        AddLineBP(P0, P1)
+        P0.X = 0 : P0.Y = 0 : P1.X = 0 : P1.Y = dH
+        AddLineBP(P0, P1)
+        P0.X = dW : P0.Y = dH : P1.X = dW : P1.Y = 0
+        AddLineBP(P0, P1)
+        P0.X = dW : P0.Y = 0 : P1.X = 0 : P1.Y = 0
+        AddLineBP(P0, P1)
+        P0.X = 0 : P0.Y = dH - 1 : P1.X = dW : P1.Y = dH - 1
+        DrawMarkings(P0, P1)
+        P0.X = 0 : P0.Y = dH - 1.5 : P1.X = dW : P1.Y = dH - 1.5
+        DrawMarkings(P0, P1)
+        P0.X = dW / 2 : P0.Y = dH / 2 : gsPieceName = "Yoga Mat Bag" : DrawText(P0, 100)
+
+        gActiveCAD.SetLayer(-1, 104)
+        gActiveCAD.SetColor(-1, colUBack)
+        P0.X = dW / 2 : P0.Y = -(dR + 2)
+        P1.X = P0.X + dR : P1.Y = P0.Y
+        AddCircleBP(P0, P1)
+        gsPieceName = "Yoga Mat Bag Base" : DrawText(P0, 104)
     End Sub
 End Module

@@ -5,6 +5,8 @@
 ''' before the piece calls, and they keep their values after a routine ends.
 ''' </summary>
 Friend Module modPatterns
+    ' 004's HalterSheathFront and DressHalterFront draft no back: DrawBlouse and DrawDressBodice add it.
+    Private Const HALTER_FRONT_DRAFTS_BACK As Boolean = False
     ''' <summary>
     ''' Draws the fitting shells for the upper style chosen in udtStyleText.UStyle. An unlisted
     ''' style leaves the canvas empty.
@@ -1587,43 +1589,6 @@ Friend Module modPatterns
         If udtGlobal.InterfaceStyle = 0 Or gbReleaseMode = False Then
             gActiveCAD.Visible = True
         End If
-    End Sub
-    ''' <summary>
-    ''' Draws the accessory named by udtStyleText.UStyle, either drafted by a routine or loaded from
-    ''' a stored drawing. This routine does not zoom to fit.
-    ''' </summary>
-    Friend Sub DrawAccessories()
-        gActiveCAD.Visible = False
-        gActiveCAD.ClearDrawing()
-        Dim sDraw As String
-        ' An unlisted UStyle leaves the canvas cleared and empty.
-        Select Case udtStyleText.UStyle
-            Case "Bath Wrap" : Call SpaWrap()
-            ' Neck Roll, Eye Mask, Bath Mitt and Turban load a stored .las drawing from
-            ' Drawings\Accessories under gsSystemPath instead of drafting from measurements. sDraw
-            ' is assigned only in these cases.
-            Case "Neck Roll" : sDraw = gsSystemPath & "\Drawings\Accessories\NeckRoll.las" : gActiveCAD.LoadLAS(sDraw)
-            Case "Neck Pillow" : Call NeckPillow()
-            Case "Eye Mask" : sDraw = gsSystemPath & "\Drawings\Accessories\EyeMask.las" : gActiveCAD.LoadLAS(sDraw)
-            Case "Bath Mitt" : sDraw = gsSystemPath & "\Drawings\Accessories\BathMitt.las" : gActiveCAD.LoadLAS(sDraw)
-            Case "Turban" : sDraw = gsSystemPath & "\Drawings\Accessories\Turban.las" : gActiveCAD.LoadLAS(sDraw)
-            Case "Thumbed Mitts" : Call ThumbedMitts()
-            Case "Sun Hat" : Call SunHat()
-            Case "Rain Hat" : Call RainHat()
-            Case "Winter Hat" : Call WinterHat()
-            Case "Armband Case" : Call ArmbandCase()
-            Case "Garment Bag" : Call GarmentBag()
-            Case "Bottle Carrier" : Call BottleCarrier()
-            Case "Locker Caddy" : Call LockerCaddy()
-            Case "Yoga Mat Bag" : Call YogaBag()
-            Case "Laundry Bag" : Call DrawstringBag()
-            Case "Hand Warmer" : Call MuffReticule()
-        End Select
-        If udtGlobal.InterfaceStyle = 0 Or gbReleaseMode = False Then
-            gActiveCAD.Visible = True
-        End If
-
-
     End Sub
 
 

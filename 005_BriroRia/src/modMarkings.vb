@@ -2977,7 +2977,7 @@ Module modMarkings
                                 iLayerNum = LAYER_UFRONT
                                 LayerColor = colUFront
                         End Select
-                    Case 2, 4, 5, 7, 100
+                    Case 2, 4, 5, 7, 14, 100
                         Select Case giComponentFlag
                             ' Bridal fronts go to the facing layers, except strapless styles.
                             Case COMPONENT_BRIDAL
@@ -3041,7 +3041,7 @@ Module modMarkings
                                 iLayerNum = LAYER_UBACK
                                 LayerColor = colUBack
                         End Select
-                    Case 2, 4, 5, 7, 100
+                    Case 2, 4, 5, 7, 14, 100
                         iLayerNum = LAYER_UBACK
                         LayerColor = colUBack
                     Case 20
@@ -3080,7 +3080,7 @@ Module modMarkings
                 End Select
             Case PATTERN_FRONT_SIDE  '7
                 Select Case giGarmentType
-                    Case 1, 2, 4, 5, 7, 100
+                    Case 1, 2, 4, 5, 7, 14, 100
                         Select Case giComponentFlag
                             Case COMPONENT_BRIDAL
                                 Select Case udtStyleText.UStyle
@@ -3128,7 +3128,7 @@ Module modMarkings
                 End Select
             Case PATTERN_BACK_SIDE   '8
                 Select Case giGarmentType
-                    Case 1, 2, 4, 5, 7, 100
+                    Case 1, 2, 4, 5, 7, 14, 100
                         iLayerNum = LAYER_USBACK
                         LayerColor = colUSBack
                     Case 20

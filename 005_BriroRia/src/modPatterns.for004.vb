@@ -51,7 +51,7 @@ Partial Module modPatterns
                 Call SheathPeasantFront()
             Case "Halter"
                 Call HalterSheathFront()
-                Call HalterSheathBack()
+                If Not HALTER_FRONT_DRAFTS_BACK Then Call HalterSheathBack()
             Case "Classic Vest"
                 Call ClassicVestFront()
             Case "Bolero Vest"
@@ -86,7 +86,7 @@ Partial Module modPatterns
                 Call DressDolmanBack()
             Case "Halter"
                 Call DressHalterFront()
-                Call DressHalterBack()
+                If Not HALTER_FRONT_DRAFTS_BACK Then Call DressHalterBack()
             Case "Sundress"
                 Call DressSundressFront()
             Case "Ballerina"

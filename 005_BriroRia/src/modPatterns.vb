@@ -4,31 +4,13 @@
 ''' into gActiveCAD with the drafting routines of the garment modules, as DrawToddlers and
 ''' DrawInfants do for the toddler and infant screens. A style no case names gets the garment's
 ''' basic pieces; a front routine that drafts its own back is called alone. The facing dispatcher
-''' uses the toddler screen's neckline facing; the collar, sleeve, cuff and pocket dispatchers are in
-''' modPatterns.components.vb (005's own).
+''' uses the toddler screen's neckline facing; the sloper, accessory, collar, sleeve, cuff and pocket
+''' dispatchers are in modPatterns.components.vb (005's own).
 ''' </summary>
 Module modPatterns
 
-    Friend Sub DrawSlopers()
-        BeginPattern()
-        Select Case udtStyleText.UStyle
-            Case "Fitting Top"
-                Call BodiceSloperFront()
-                Call BodiceSloperBack()
-                Call SleeveSloper()
-            Case "Fitting Leotard"
-                Call LeotardFront()
-                Call LeotardBack()
-                Call SleeveSloper()
-            Case "Fitting Pants"
-                Call PantsSloperFront()
-                Call PantsSloperBack()
-            Case "Fitting Skirt"
-                Call SkirtSloperFront()
-                Call SkirtSloperBack()
-        End Select
-        EndPattern()
-    End Sub
+    ' The halter fronts of 005 and 013 (HalterSheathFront, DressHalterFront) draft their back themselves.
+    Private Const HALTER_FRONT_DRAFTS_BACK As Boolean = True
 
     Friend Sub DrawPants()
         BeginPattern()
@@ -179,35 +161,6 @@ Module modPatterns
             Case Else
                 Call MaillotTankFront()
                 Call MaillotTankBack()
-        End Select
-        EndPattern()
-    End Sub
-
-    Friend Sub DrawAccessories()
-        BeginPattern()
-        Select Case udtStyleText.UStyle
-            Case "Sun Hat" : Call SunHat()
-            Case "Thumbed Mitts", "Mittens" : Call ThumbedMitts()
-            Case "Tied Bow Tie" : Call TiedBowTie()
-            Case "Bow Tie" : Call BowTie()
-            Case "Cummerbund" : Call Cummerbund()
-            Case "Garment Bag" : Call GarmentBag()
-            Case "Bottle Carrier" : Call BottleCarrier()
-            Case "Locker Caddy" : Call LockerCaddy()
-            Case "Ruffle Tie" : Call RuffleTie()
-            Case "Diaper Bag" : Call DiaperBag()
-            Case "Tote Bag" : Call ToteBag()
-            Case "Gym Bag" : Call GymBag()
-            Case "Disposal Cover" : Call DisposalCover()
-            Case "Drawstring Bag" : Call DrawstringBag()
-            Case "Tiered Scallops Purse" : Call TieredScallopsPurse()
-            Case "Lunch Bag" : Call LunchBag()
-            Case "Tie Top Bag" : Call TieTopBag()
-            Case "Muff Reticule" : Call MuffReticule()
-            Case "Camera Case" : Call CameraCase()
-            Case "Armband Case" : Call ArmbandCase()
-            Case "Diaper" : Call Diaper()
-            Case "Diaper Stacker" : Call DiaperStacker()
         End Select
         EndPattern()
     End Sub

@@ -259,10 +259,234 @@ Partial Public Class frmHistoric
         Me.Controls.Add(Me.seFNeckLeftRight)
         Me.Controls.Add(Me.seFNeckUpDown)
         Me.Controls.Add(Me.tabAll)
+        '
+        ' Layout: the toolbar on top; the style list with the style's picture on the left; the front and
+        ' back drawings (CAD2, CAD3) on the right; the options and the summary, defaults and dimensions
+        ' documents in tabs below the pattern pieces (CAD1), which take the rest.
+        '
+        Me.barTools = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
+        Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlBottom = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlLeft = New DevExpress.XtraBars.BarDockControl()
+        Me.barDockControlRight = New DevExpress.XtraBars.BarDockControl()
+        Me.pnlStyles = New System.Windows.Forms.Panel()
+        Me.pnlDrawings = New System.Windows.Forms.Panel()
+        Me.tabOptions = New DevExpress.XtraTab.XtraTabPage()
+        Me.tabSummary = New DevExpress.XtraTab.XtraTabPage()
+        Me.tabDefaults = New DevExpress.XtraTab.XtraTabPage()
+        Me.tabDimensions = New DevExpress.XtraTab.XtraTabPage()
+        Me.tlpOptions = New System.Windows.Forms.TableLayoutPanel()
+        Me.tbHome.Caption = "Home" : Me.tbHome.Tag = "tbHome"
+        Me.tbCharts.Caption = "Charts" : Me.tbCharts.Tag = "tbCharts"
+        Me.tbDefaults.Caption = "Defaults" : Me.tbDefaults.Tag = "tbDefaults"
+        Me.tbGuideSheet.Caption = "Guide Sheet" : Me.tbGuideSheet.Tag = "tbGuideSheet"
+        Me.tbSloper.Caption = "Show Overlay" : Me.tbSloper.Tag = "tbSloper"
+        Me.tbSloper.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
+        Me.tbSave.Caption = "Save" : Me.tbSave.Tag = "tbSave"
+        Me.tbPrint.Caption = "Print" : Me.tbPrint.Tag = "tbPrint"
+        Me.tbZoomAll.Caption = "Zoom All" : Me.tbZoomAll.Tag = "tbZoomAll"
+        Me.tbZoomWin.Caption = "Zoom Window" : Me.tbZoomWin.Tag = "tbZoomWin"
+        Me.tbFullScreen.Caption = "Full Screen" : Me.tbFullScreen.Tag = "tbFullScreen"
+        Me.tbEase.Caption = "Ease Chart" : Me.tbEase.Tag = "tbEase"
+        Me.tbHelp.Caption = "Help" : Me.tbHelp.Tag = "tbHelp"
+        Me.barTools.Bars.AddRange(New DevExpress.XtraBars.Bar() {Me.Bar1})
+        Me.barTools.DockControls.Add(Me.barDockControlTop)
+        Me.barTools.DockControls.Add(Me.barDockControlBottom)
+        Me.barTools.DockControls.Add(Me.barDockControlLeft)
+        Me.barTools.DockControls.Add(Me.barDockControlRight)
+        Me.barDockControlTop.Dock = System.Windows.Forms.DockStyle.Top
+        Me.barDockControlTop.Manager = Me.barTools
+        Me.barDockControlBottom.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.barDockControlBottom.Manager = Me.barTools
+        Me.barDockControlLeft.Dock = System.Windows.Forms.DockStyle.Left
+        Me.barDockControlLeft.Manager = Me.barTools
+        Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
+        Me.barDockControlRight.Manager = Me.barTools
+        Me.barTools.Form = Me
+        Me.barTools.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.tbHome, Me.tbCharts, Me.tbDefaults, Me.tbGuideSheet, Me.tbSloper, Me.tbSave, Me.tbPrint, Me.tbZoomAll, Me.tbZoomWin, Me.tbFullScreen, Me.tbEase, Me.tbHelp})
+        Me.Bar1.BarName = "barTools"
+        Me.Bar1.DockStyle = DevExpress.XtraBars.BarDockStyle.Top
+        Me.Bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.tbHome), New DevExpress.XtraBars.LinkPersistInfo(Me.tbCharts), New DevExpress.XtraBars.LinkPersistInfo(Me.tbDefaults), New DevExpress.XtraBars.LinkPersistInfo(Me.tbGuideSheet), New DevExpress.XtraBars.LinkPersistInfo(Me.tbSloper), New DevExpress.XtraBars.LinkPersistInfo(Me.tbSave, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tbPrint), New DevExpress.XtraBars.LinkPersistInfo(Me.tbZoomAll, True), New DevExpress.XtraBars.LinkPersistInfo(Me.tbZoomWin), New DevExpress.XtraBars.LinkPersistInfo(Me.tbFullScreen), New DevExpress.XtraBars.LinkPersistInfo(Me.tbEase), New DevExpress.XtraBars.LinkPersistInfo(Me.tbHelp, True)})
+        Me.Bar1.OptionsBar.UseWholeRow = True
+        Me.Bar1.Text = "Tools"
+        Me.lstStyles.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.picStyle.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.picStyle.Height = 220
+        Me.picStyle.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.pnlStyles.Controls.Add(Me.lstStyles)
+        Me.pnlStyles.Controls.Add(Me.picStyle)
+        Me.pnlStyles.Dock = System.Windows.Forms.DockStyle.Left
+        Me.pnlStyles.Width = 240
+        Me.CAD2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.CAD2.Height = 300
+        Me.CAD3.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlDrawings.Controls.Add(Me.CAD3)
+        Me.pnlDrawings.Controls.Add(Me.CAD2)
+        Me.pnlDrawings.Dock = System.Windows.Forms.DockStyle.Right
+        Me.pnlDrawings.Width = 300
+        Me.CAD1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CAD1.Name = "CAD1"
+        Me.CAD2.Name = "CAD2"
+        Me.CAD3.Name = "CAD3"
+        Me.txtSleeveHem.Name = "txtSleeveHem"
+        Me.txtSleeveLength.Name = "txtSleeveLength"
+        Me.txtTrainLength.Name = "txtTrainLength"
+        Me.btnBArmReset.Name = "btnBArmReset"
+        Me.btnBNeckReset.Name = "btnBNeckReset"
+        Me.btnFArmReset.Name = "btnFArmReset"
+        Me.btnFNeckReset.Name = "btnFNeckReset"
+        Me.chkLacing.Name = "chkLacing"
+        Me.cmbArmhole.Name = "cmbArmhole"
+        Me.cmbBLDartLength.Name = "cmbBLDartLength"
+        Me.cmbBNeckDepth.Name = "cmbBNeckDepth"
+        Me.cmbBUDartLength.Name = "cmbBUDartLength"
+        Me.cmbBodiceGathers.Name = "cmbBodiceGathers"
+        Me.cmbBodiceLength.Name = "cmbBodiceLength"
+        Me.cmbBustCupAdj.Name = "cmbBustCupAdj"
+        Me.cmbButton.Name = "cmbButton"
+        Me.cmbCbWaistDepth.Name = "cmbCbWaistDepth"
+        Me.cmbCfLength.Name = "cmbCfLength"
+        Me.cmbCfWaistDepth.Name = "cmbCfWaistDepth"
+        Me.cmbChestEase.Name = "cmbChestEase"
+        Me.cmbCollar.Name = "cmbCollar"
+        Me.cmbCrotchEase.Name = "cmbCrotchEase"
+        Me.cmbDartOverride.Name = "cmbDartOverride"
+        Me.cmbDartPtHorz.Name = "cmbDartPtHorz"
+        Me.cmbDartPtVert.Name = "cmbDartPtVert"
+        Me.cmbFLDartLength.Name = "cmbFLDartLength"
+        Me.cmbFNeckDepth.Name = "cmbFNeckDepth"
+        Me.cmbFUDartLength.Name = "cmbFUDartLength"
+        Me.cmbFacings.Name = "cmbFacings"
+        Me.cmbFlare.Name = "cmbFlare"
+        Me.cmbGodetHeight.Name = "cmbGodetHeight"
+        Me.cmbGodetWidth.Name = "cmbGodetWidth"
+        Me.cmbHem.Name = "cmbHem"
+        Me.cmbHipEase.Name = "cmbHipEase"
+        Me.cmbMiscCircum.Name = "cmbMiscCircum"
+        Me.cmbMiscDepth.Name = "cmbMiscDepth"
+        Me.cmbMiscHeight.Name = "cmbMiscHeight"
+        Me.cmbMiscLength.Name = "cmbMiscLength"
+        Me.cmbMiscWidth.Name = "cmbMiscWidth"
+        Me.cmbNeckWidth.Name = "cmbNeckWidth"
+        Me.cmbRaiseWaist.Name = "cmbRaiseWaist"
+        Me.cmbRuffleGathers.Name = "cmbRuffleGathers"
+        Me.cmbRuffleWidth.Name = "cmbRuffleWidth"
+        Me.cmbSeams.Name = "cmbSeams"
+        Me.cmbShoulderHeight.Name = "cmbShoulderHeight"
+        Me.cmbShoulderLength.Name = "cmbShoulderLength"
+        Me.cmbShoulderPoint.Name = "cmbShoulderPoint"
+        Me.cmbSideArmPoint.Name = "cmbSideArmPoint"
+        Me.cmbSideHipPoint.Name = "cmbSideHipPoint"
+        Me.cmbSideWaistPoint.Name = "cmbSideWaistPoint"
+        Me.cmbSkirtGathers.Name = "cmbSkirtGathers"
+        Me.cmbSkirtLength.Name = "cmbSkirtLength"
+        Me.cmbSleeveCapHeight.Name = "cmbSleeveCapHeight"
+        Me.cmbSleeveCuffLength.Name = "cmbSleeveCuffLength"
+        Me.cmbSleeveCuffWidth.Name = "cmbSleeveCuffWidth"
+        Me.cmbSleeveElbowCir.Name = "cmbSleeveElbowCir"
+        Me.cmbSleeveElbowDepth.Name = "cmbSleeveElbowDepth"
+        Me.cmbSleeveFlare.Name = "cmbSleeveFlare"
+        Me.cmbSleeveGathers.Name = "cmbSleeveGathers"
+        Me.cmbTorsoCirc.Name = "cmbTorsoCirc"
+        Me.cmbWaistEase.Name = "cmbWaistEase"
+        Me.cmbZipperType.Name = "cmbZipperType"
+        Me.optBClosure0.Name = "optBClosure0"
+        Me.optBClosure1.Name = "optBClosure1"
+        Me.optBClosure16.Name = "optBClosure16"
+        Me.optBClosure2.Name = "optBClosure2"
+        Me.optBClosure20.Name = "optBClosure20"
+        Me.optBClosure3.Name = "optBClosure3"
+        Me.optBClosure5.Name = "optBClosure5"
+        Me.optClosure0.Name = "optClosure0"
+        Me.optClosure1.Name = "optClosure1"
+        Me.optClosure15.Name = "optClosure15"
+        Me.optClosure17.Name = "optClosure17"
+        Me.optClosure18.Name = "optClosure18"
+        Me.optClosure3.Name = "optClosure3"
+        Me.optFNeck1.Name = "optFNeck1"
+        Me.optFNeck2.Name = "optFNeck2"
+        Me.optFNeck28.Name = "optFNeck28"
+        Me.optFNeck3.Name = "optFNeck3"
+        Me.optFNeck37.Name = "optFNeck37"
+        Me.optFNeck5.Name = "optFNeck5"
+        Me.optFNeck6.Name = "optFNeck6"
+        Me.optFacing0.Name = "optFacing0"
+        Me.optFacing1.Name = "optFacing1"
+        Me.optFacing2.Name = "optFacing2"
+        Me.optFacing3.Name = "optFacing3"
+        Me.optHemSweep1.Name = "optHemSweep1"
+        Me.optHemSweep11.Name = "optHemSweep11"
+        Me.optHemSweep2.Name = "optHemSweep2"
+        Me.optSleeveSeam7.Name = "optSleeveSeam7"
+        Me.optSleeveSeam8.Name = "optSleeveSeam8"
+        Me.optSleeveSeam9.Name = "optSleeveSeam9"
+        Me.optTabs1.Name = "optTabs1"
+        Me.optTabs2.Name = "optTabs2"
+        Me.picStyle.Name = "picStyle"
+        Me.rtfDefaults.Name = "rtfDefaults"
+        Me.rtfDimensions.Name = "rtfDimensions"
+        Me.rtfSummary.Name = "rtfSummary"
+        Me.seBArmLeftRight.Name = "seBArmLeftRight"
+        Me.seBArmUpDown.Name = "seBArmUpDown"
+        Me.seBNeckLeftRight.Name = "seBNeckLeftRight"
+        Me.seBNeckUpDown.Name = "seBNeckUpDown"
+        Me.seFArmLeftRight.Name = "seFArmLeftRight"
+        Me.seFArmUpDown.Name = "seFArmUpDown"
+        Me.seFNeckLeftRight.Name = "seFNeckLeftRight"
+        Me.seFNeckUpDown.Name = "seFNeckUpDown"
+        Me.tabAll.Name = "tabAll"
+        ' Every other control of the form (the options the historic styles enable) goes, in the order it
+        ' was added, into the Options tab, each after a label naming it, three to a row.
+        Me.tlpOptions.AutoScroll = True
+        Me.tlpOptions.ColumnCount = 6
+        Me.tlpOptions.Dock = System.Windows.Forms.DockStyle.Fill
+        For Each ctl As System.Windows.Forms.Control In Me.Controls.Cast(Of System.Windows.Forms.Control)().ToArray()
+            If ctl Is Me.CAD1 OrElse ctl Is Me.tabAll OrElse ctl Is Me.rtfSummary OrElse ctl Is Me.rtfDefaults OrElse ctl Is Me.rtfDimensions Then Continue For
+            Me.tlpOptions.Controls.Add(New System.Windows.Forms.Label() With {.AutoSize = True, .Margin = New System.Windows.Forms.Padding(8, 6, 0, 0),
+                .Text = System.Text.RegularExpressions.Regex.Replace(System.Text.RegularExpressions.Regex.Replace(ctl.Name, "^(cmb|txt|chk|opt|btn|se)", ""), "(?<=[a-z0-9])(?=[A-Z])", " ")})
+            Me.tlpOptions.Controls.Add(ctl)
+        Next
+        Me.tabOptions.Text = "Options"
+        Me.tabOptions.Controls.Add(Me.tlpOptions)
+        Me.tabSummary.Text = "Summary"
+        Me.rtfSummary.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabSummary.Controls.Add(Me.rtfSummary)
+        Me.tabDefaults.Text = "Defaults"
+        Me.rtfDefaults.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabDefaults.Controls.Add(Me.rtfDefaults)
+        Me.tabDimensions.Text = "Dimensions"
+        Me.rtfDimensions.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tabDimensions.Controls.Add(Me.rtfDimensions)
+        Me.tabAll.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.tabOptions, Me.tabSummary, Me.tabDefaults, Me.tabDimensions})
+        Me.tabAll.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.tabAll.Height = 260
+        ' Docked in reverse order of the collection: the bars first, then the side panels and the tabs,
+        ' CAD1 (first) fills what is left.
+        Me.Controls.Add(Me.pnlStyles)
+        Me.Controls.Add(Me.pnlDrawings)
+        Me.Controls.Add(Me.barDockControlLeft)
+        Me.Controls.Add(Me.barDockControlRight)
+        Me.Controls.Add(Me.barDockControlBottom)
+        Me.Controls.Add(Me.barDockControlTop)
+        Me.ClientSize = New System.Drawing.Size(1280, 900)
         Me.Name = "frmHistoric"
         Me.Text = "Historic"
     End Sub
 
+    Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents pnlStyles As System.Windows.Forms.Panel
+    Friend WithEvents pnlDrawings As System.Windows.Forms.Panel
+    Friend WithEvents tlpOptions As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tabOptions As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDefaults As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabDimensions As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents CAD1 As CADEngine.NET.CADControl
     Friend WithEvents CAD2 As CADEngine.NET.CADControl
     Friend WithEvents CAD3 As CADEngine.NET.CADControl

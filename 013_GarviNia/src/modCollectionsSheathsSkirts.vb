@@ -1,4 +1,5 @@
 Module modCollectionsSheathsSkirts
+    Private Const STRAIGHT As Integer = 1 ' here the Straight hem sweep (button 1); elsewhere STRAIGHT is the Unfitted waist fit
     Private FExtension As Double, BExtension As Double
     Private FDartPt As Point2d, BDartPt As Point2d
     Private FCenterHem As Point2d, BCenterHem As Point2d

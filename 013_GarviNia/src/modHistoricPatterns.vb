@@ -58,9 +58,6 @@ Module modHistoricPatterns
             Case "12th Bliaut Corsage"
                 Call CorsageFront()
                 Call CorsageBack()
-            Case "Bliaut Corset"
-                Call BliautCorsetFront()
-                Call BliautCorsetBack()
             Case "12th Late Gown"
                 Call TwelveLateGownFront()
                 Call TwelveLateGownBack()
@@ -76,14 +73,6 @@ Module modHistoricPatterns
             Case "Surcote 2"
                 Call Surcote2Front()
                 Call Surcote2Back()
-            Case "Surcote 3"
-                Call Surcote3Front()
-                Call Surcote3Back()
-                Call Surcote3LiningFront()
-            Case "Surcote 4"
-                Call Surcote4Front()
-                Call Surcote4Back()
-                Call Surcote4LiningFront()
             Case "Pellison 1"
                 Call Pellison1Front()
                 Call Pellison1Back()
@@ -166,6 +155,15 @@ Module modHistoricPatterns
             Case "19th Late Gown"
                 Call NineteenLateGownBodiceFront()
                 Call NineteenLateGownBodiceBack()
+            Case "Cloak" : Call modJacketsVintage.GatheredCloak()
+            Case "Surcote 3"
+                Call Surcote3Front()
+                Call Surcote3Back()
+                Call Surcote3LiningFront()
+            Case "Surcote 4"
+                Call Surcote4Front()
+                Call Surcote4Back()
+                Call Surcote4LiningFront()
         End Select
         EndPattern()
     End Sub
@@ -174,6 +172,9 @@ Module modHistoricPatterns
     Friend Sub DrawPMB03()
         BeginPattern()
         Select Case udtStyleText.UStyle
+            Case "Bliaut Corset"
+                Call BliautCorsetFront()
+                Call BliautCorsetBack()
             Case "16th Early Corset 1"
                 Call Corset1Front()
                 Call Corset1Back()
@@ -271,7 +272,6 @@ Module modHistoricPatterns
             Case "Templers" : Call Templers()
             Case "Bucket Templers" : Call BucketTemplers()
             Case "Wimple", "Gorget" : Call Wimple()
-            Case "Cloak" : Call modJacketsVintage.GatheredCloak()
         End Select
         EndPattern()
     End Sub

@@ -188,4 +188,27 @@ Partial Module modPatterns
         End Select
     End Sub
 
+    ' UpdateStyle and UpdateDesignerPatterns call DrawSlopers for the fitting garments (type 1) by the
+    ' names 013's sloper code gives (ResetSloperStyles, GetSloperDrawing); 005's DrawSlopers knows only
+    ' the children's. Each is drafted as the classic screens draft it: the sheath with its set-in sleeve,
+    ' the strapless sheath (its front drafts the back), the straight darted skirt and the slacks.
+    Friend Sub DrawSlopers()
+        BeginPattern()
+        Select Case udtStyleText.UStyle
+            Case "Fitting Dress"
+                Call SheathFront()
+                Call SheathBack()
+                Call FittedSleeve()
+            Case "Strapless Fitting Dress"
+                Call StraplessSheathFront()
+            Case "Fitting Skirt"
+                Call StraightDartedSkirtFront()
+                Call StraightDartedSkirtBack()
+            Case "Fitting Pants"
+                Call SlacksFront()
+                Call SlacksBack()
+        End Select
+        EndPattern()
+    End Sub
+
 End Module

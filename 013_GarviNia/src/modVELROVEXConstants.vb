@@ -224,9 +224,9 @@ Friend Enum eSleeveCuff
     scRolled = 2
 End Enum
 Friend Enum EnumWaistFit
-    Semifitted = 0
-    Unfitted = 1
-    Fitted = 2
+    Semifitted = 3
+    Unfitted = 2
+    Fitted = 1
 End Enum
 Friend Enum PantLegs
     RollCuff = 0
@@ -297,9 +297,9 @@ Friend Enum CollarStyles
     csWrappedTie = 49
 End Enum
 Friend Enum CollarStyle
-    csClosed = 0
-    csOpen = 1
-    csOnBand = 2
+    csClosed = 1
+    csOpen = 2
+    csOnBand = 3
 End Enum
 Friend Enum FrontClosures
     ufZip = 0
@@ -313,8 +313,8 @@ Friend Enum FrontClosures
     ufOffCenter = 8
 End Enum
 Friend Enum LiningStyles
-    lsFacings = 0
-    lsBlouse = 1
+    lsFacings = 1
+    lsBlouse = 2
 End Enum
 Friend Enum BackNecklines
     bnInsetCowl = 0
@@ -355,10 +355,10 @@ Friend Enum FrontNecklines
     frOpen = 2
 End Enum
 Friend Enum CollarRolls
-    crPointRoll = 0
-    crSpreadRoll = 1
-    crHighRoll = 2
-    crStandardRoll = 3
+    crPointRoll = 1
+    crSpreadRoll = 2
+    crHighRoll = 3
+    crStandardRoll = 4
 End Enum
 Friend Enum Shawls
     shCurved = 0
@@ -397,23 +397,25 @@ End Enum
 Friend Enum RemindersFlagType
     eltContinueMsg = 0
 End Enum
+' giComponentFlag as UpdateCollectionsStyle reads it and frmEDresses' tab handler sets it: 1 style, 3 sleeve, 2 collar, 4 pocket.
 Friend Enum CADComponent
-    cadcStyle = 0
-    cadcSleeve = 1
+    cadcStyle = 1
+    cadcSleeve = 3
     cadcDetail = 2
-    cadcPocket = 3
+    cadcPocket = 4
 End Enum
 Friend Enum GarmentID
     eldfStyleImage = 0
     eldtEthnic = 1
 End Enum
+' The historic designer's own literals: "Back Lacing" is BClosure 16, "Cut on Fold" UClosure 0.
 Friend Enum eBClosure
     ZipperBK = 0
     ZipperLK = 1
     None = 0
     Tie = 3
     Placket = 4
-    BackLacing = 5
+    BackLacing = 16
     CenterBackSeam = 6
     CenterBackButtoned = 7
     NoOpening = 8
@@ -432,7 +434,7 @@ Friend Enum eUClosure
     OffSet = 9
     ElasticYoke = 10
     Keyhole = 11
-    CutOnFold = 12
+    CutOnFold = 0
     SpecialCF = 13
     ZipperYoke = 15
     CenterSeam = 16
@@ -612,11 +614,12 @@ End Enum
 Friend Enum eWaistStyle
     Scooped = 0
 End Enum
+' udtStyle.BClosure as DrawYokeBackNeckline groups it (005's same routine: Case 1, 2 / Case 3, 4 / Case 0).
 Friend Enum closureSide
-    Left = 0
-    Right = 1
-    Far = 2
-    Near = 3
+    Left = 1
+    Right = 2
+    Far = 3
+    Near = 4
     None = 0
 End Enum
 Friend Enum BackClosure
@@ -709,12 +712,14 @@ Friend Enum enumDartShape
     TripleBoxPleatInBack = 0
     PleatInBack = 1
 End Enum
+' Body sides: 0 drafts the piece at -x ("front left skirt block", as 005's BodySideLeft), 1 mirrors it to +x,
+' 2 drafts at -x as the crossover's right front ("Case Is = 0, 2").
 Friend Enum enumSide
-    RIGHT_SIDE = 0
-    LEFT_SIDE = 1
+    RIGHT_SIDE = 1
+    LEFT_SIDE = 0
 End Enum
 Friend Enum enumCPVSide
-    FRONT_CPV_LEFT = 0
+    FRONT_CPV_LEFT = 2
 End Enum
 Friend Enum Leotard
     Tunic = 0
@@ -1618,7 +1623,7 @@ Friend Enum eWaistFit
     PerfectFitWaist = 2
     WithEaseWaist = 3
     Contoured = 4
-    RelaxedBody = 5
+    RelaxedBody = 2
     ContouredBody = 6
     ' eFitted/eUnfitted index WaistFitBtns: the designers' optWaistFit1 "Shaped" (Tag 1), optWaistFit2 "Unfitted" (Tag 2).
     eFitted = 1
@@ -2023,7 +2028,8 @@ Module Constants
     Friend Const NO_DART As Integer = 0
     Friend Const TWO_DARTS As Integer = 33
     Friend Const KICK_PLEAT As Integer = 34
-    Friend Const STRAIGHT As Integer = 35
+    ' Waist fit 2 (Unfitted): the side waist drops from the arm depth, as "If udtStyle.WaistFit = 2 Then FSideWaist.X = FArmDepth.X".
+    Friend Const STRAIGHT As Integer = 2
     Friend Const FRONT_ZIPPER As Integer = 3
     Friend Const SIDE_ZIPPER As Integer = 5
     Friend Const FULL_CIRCLE As Integer = 36
@@ -2212,11 +2218,13 @@ Module modVELROVEXConstants
     Friend Const BONED_SKIRT_STYLE As Integer = 111
     Friend Const PANNIER_SKIRT_STYLE As Integer = 112
     Friend Const CORSET_SKIRT_STYLE As Integer = 113
+    ' Closure button slots: 013's own SetHemShapeOptions leaves front closures 1-3 for hem shape 6 (Rounded)
+    ' and back closures 0-2 for hem shape 7 (V-Back), where 005's copy names THREE_PIECE and BUTTONS.
     Friend Const SINGLE_BREASTED_CLOSURE As Integer = 1
     Friend Const DOUBLE_BREASTED_CLOSURE As Integer = 2
-    Friend Const THREE_PIECE_CLOSURE As Integer = 116
+    Friend Const THREE_PIECE_CLOSURE As Integer = 3
     Friend Const ZIPPER_CLOSURE As Integer = 1
-    Friend Const BUTTONS_CLOSURE As Integer = 118
+    Friend Const BUTTONS_CLOSURE As Integer = 0
     Friend Const HEMLINE_SWEEP_SAME_AS_FRONT As Integer = 1
     Friend Const PLAIN_WAIST As Integer = 120
     Friend Const FACING_WAIST As Integer = 121
@@ -2479,7 +2487,8 @@ Module modVELROVEXConstants
     Friend Const DRESS As Integer = 300
     Friend Const DROP As Integer = 301
     Friend Const PEPLUM As Integer = 302
-    Friend Const SHEATH As Integer = 303
+    ' Waist fit 3, as 005's "If udtStyle.WaistFit = 3 Then   '//Sheath".
+    Friend Const SHEATH As Integer = 3
     Friend Const BACK As Integer = 104
     Friend Const FISHTAILHEM As Integer = 8
     Friend Const LAYER2 As Integer = 2
@@ -2489,9 +2498,10 @@ Module modVELROVEXConstants
     Friend Const CORSET As Integer = 310
     Friend Const LAYER7 As Integer = 7
     Friend Const LAYER1 As Integer = 1
-    Friend Const FRONTLEFT As Integer = 313
-    Friend Const BACKRIGHT As Integer = 314
-    Friend Const FRONTRIGHT As Integer = 315
+    ' Body sides (enumSide): the collections' sheath skirts pair FRONTLEFT with BACKRIGHT as the classic ones pair 0 with 2.
+    Friend Const FRONTLEFT As Integer = 0
+    Friend Const BACKRIGHT As Integer = 2
+    Friend Const FRONTRIGHT As Integer = 1
     Friend Const FLARE As Integer = 2
     Friend Const BOAT As Integer = 317
     Friend Const SkirtFoldover As Integer = 318
@@ -2507,7 +2517,7 @@ Module modVELROVEXConstants
     Friend Const MEDIUM As Integer = 327
     Friend Const NOTCHED As Integer = 5
     Friend Const MATCHED As Integer = 328
-    Friend Const RIGHTSIDE As Integer = 329
+    Friend Const RIGHTSIDE As Integer = 2
     Friend Const NOHEMALLOWANCE As Integer = 1
     Friend Const FOURPLEATS As Integer = 331
     Friend Const GATHEREDINSET As Integer = 332
@@ -2525,10 +2535,10 @@ Module modVELROVEXConstants
     Friend Const ID_LCBGRAINLINE As Integer = 115
     Friend Const SWEEP_FLARED As Integer = 2
     Friend Const FIT_WAIST_EXACT As Integer = 346
-    Friend Const LEFT_SIDE As Integer = 347
+    Friend Const LEFT_SIDE As Integer = 0
     Friend Const SLEEVE_MIDHAND As Integer = 348
     Friend Const SLEEVE_WRIST As Integer = 349
-    Friend Const RIGHT_SIDE As Integer = 350
+    Friend Const RIGHT_SIDE As Integer = 1
     ' Handle argument of SetLayer/SetColor: -1 sets the layer and colour new entities take.
     Friend Const CmOBJ_CurrentDrawing As Integer = -1
     Friend Const UNDERGARMENT As Integer = 352
@@ -2546,8 +2556,8 @@ Module modVELROVEXConstants
     Friend Const SHORTENED_DART_POINT As Integer = 357
     Friend Const LAYER_USSBSKIRT As Integer = 106
     Friend Const WAIST_FIT_FITTED As Integer = 358
-    Friend Const BODY_LEFT As Integer = 1
-    Friend Const BODY_RIGHT As Integer = 0
+    Friend Const BODY_LEFT As Integer = 0
+    Friend Const BODY_RIGHT As Integer = 1
     Friend Const SHORTENED_DART_HEIGHT As Integer = 359
     Friend Const ANGLED_DART As Integer = 360
     Friend Const LAYER_LSFSKIRT As Integer = 109
@@ -2568,8 +2578,8 @@ Module modVELROVEXConstants
     Friend Const USFrontLayer As Integer = 102
     Friend Const LSBackLayer As Integer = 113
     Friend Const USBackLayer As Integer = 105
-    Friend Const FRONT_SIDE As Integer = 378
-    Friend Const BACK_SIDE As Integer = 379
+    Friend Const FRONT_SIDE As Integer = 0
+    Friend Const BACK_SIDE As Integer = 0
     Friend Const LAYLSSBACK As Integer = 114
     Friend Const UFRONT_LAYER As Integer = 100
     Friend Const USFRONT_LAYER As Integer = 102
@@ -2578,7 +2588,7 @@ Module modVELROVEXConstants
     Friend Const CAMEO_COLSET_OBJECT As Integer = -1
     Friend Const USBACK_LAYER As Integer = 105
     Friend Const WAIST_SLIP As Integer = 387
-    Friend Const FIT_FITTED_SHAPED As Integer = 388
+    Friend Const FIT_FITTED_SHAPED As Integer = 2
     Friend Const SBODICE_FRONT_LAYER As Integer = 103
     Friend Const SBODICE_BACK_LAYER As Integer = 106
     Friend Const lU104 As Integer = 104
@@ -2602,7 +2612,7 @@ Module modVELROVEXConstants
     Friend Const GT_3_SHEATH As Integer = 409
     Friend Const GT_BLOUSE As Integer = 410
     Friend Const FRONT As Integer = 100
-    Friend Const TWFT_STRAIGHT As Integer = 412
+    Friend Const TWFT_STRAIGHT As Integer = 2
     Friend Const ULT_SHORT_EMPIRE As Integer = 413
     Friend Const FDT_0 As Integer = 414
     ' The number-named constants take the number their name says.
@@ -2614,8 +2624,9 @@ Module modVELROVEXConstants
     Friend Const cEIGHTH_INCH As Double = 0.125
     Friend Const cTHREE_QUARTERS As Double = 0.75
     Friend Const cQUARTER_INCH As Double = 0.25
-    Friend Const gcRightSide As Integer = 423
-    Friend Const gcLeftSide As Integer = 424
+    ' giFBodySide as modSheathWaistDarts reads it: the right side at -x (side 0), the left at +x.
+    Friend Const gcRightSide As Integer = 0
+    Friend Const gcLeftSide As Integer = 1
     Friend Const gcFPleats As Integer = 425
     Friend Const gcPants As Integer = 426
     Friend Const gcFoot As Integer = 427
@@ -2658,13 +2669,14 @@ Module modVELROVEXConstants
     Friend Const idRule100 As Integer = 100
     Friend Const idRule104 As Integer = 104
     Friend Const FrontSeamLayer As Integer = 1
-    Friend Const SIDE_RIGHT As Integer = 465
-    Friend Const SIDE_LEFT As Integer = 466
+    Friend Const SIDE_RIGHT As Integer = 1
+    Friend Const SIDE_LEFT As Integer = 0
     Friend Const BackSeamLayer As Integer = 2
-    Friend Const gbFitClose As Integer = 468
+    Friend Const gbFitClose As Integer = 2
     Friend Const STYLE_KIMONO_BURRITO As Integer = 469
     Friend Const BACK_PLACKET_SLEEVE As Integer = 470
-    Friend Const gbSweepGreater As Integer = 471
+    ' Hem sweep 2 (Flared): the hem stands HemFlare out from the side hip.
+    Friend Const gbSweepGreater As Integer = 2
     Friend Const SideSkirtLayer As Integer = 7
     Friend Const SKIRT_FRONT As Integer = 102
     Friend Const BackSkirtLayer As Integer = 8

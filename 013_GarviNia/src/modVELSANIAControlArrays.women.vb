@@ -3,6 +3,8 @@
 ' controls 005's Load<Garment>ControlArrays (written for the children's forms) leave unset: the dart
 ' point, bust cup, side seam, neck split and waist depth boxes, the back neckline list and the further
 ' option buttons of the arrays. LoadFormControlArrays aims the shared names at them after 005's routine.
+' The sleeve hem and elbow circumference boxes are cmbSleeveHem and cmbSleeveElbowCir in 013's layout (005's
+' routine names cmbSleeveHemCir and cmbSleeveElbow, which 013's forms do not create), as for frmSheaths.
 ' The Deco Tops and Wearable Art designer (frmEDresses, types 16 and 19) gets the dart, hem shape, waist
 ' pleat and shoulder placket controls those routines drive when its collection code calls them.
 Partial Module modVELSANIAControlArrays
@@ -10,8 +12,27 @@ Partial Module modVELSANIAControlArrays
     Friend Sub LoadWomenControlArrays()
         Try
             Select Case giGarmentType
+            Case 1
+                cmbNeckSplit = frmSlopers.cmbNeckSplit
+                cmbFUDartLength = frmSlopers.cmbFUDartLength
+                cmbBUDartLength = frmSlopers.cmbBUDartLength
+                cmbDartPtVert = frmSlopers.cmbDartPtVert
+                cmbDartPtHorz = frmSlopers.cmbDartPtHorz
+                cmbDartOverride = frmSlopers.cmbDartOverride
+                cmbBShoulderDartLen = frmSlopers.cmbBShoulderDartLen
+                cmbBTorsoDartPosition = frmSlopers.cmbBTorsoDartPosition
+                cmbSideWaistPoint = frmSlopers.cmbSideWaistPoint
+                cmbSideHipPoint = frmSlopers.cmbSideHipPoint
+                cmbPantHemMove = frmSlopers.cmbPantHemMove
+                UBDartBtns(0) = frmSlopers.optBDarts0
+                UBDartBtns(1) = frmSlopers.optBDarts1
+                UBDartBtns(2) = frmSlopers.optBDarts2
+                UBDartBtns(3) = frmSlopers.optBDarts3
+                UBDartBtns(4) = frmSlopers.optBDarts4
             Case 2
                 tbCalc = frmBlouses.tbCalc
+                cmbSleeveHemCir = frmBlouses.cmbSleeveHem
+                cmbSleeveElbowCir = frmBlouses.cmbSleeveElbowCir
                 tabAll = frmBlouses.tabAll
                 lstBNeckStyles = frmBlouses.lstBNeckStyles
                 cmbBShoulderDartLen = frmBlouses.cmbBShoulderDartLen
@@ -76,6 +97,8 @@ Partial Module modVELSANIAControlArrays
                 UFDartBtns(14) = frmBlouses.optFDarts14
             Case 3
                 tabAll = frmDresses.tabAll
+                cmbSleeveHemCir = frmDresses.cmbSleeveHem
+                cmbSleeveElbowCir = frmDresses.cmbSleeveElbowCir
                 lstBNeckStyles = frmDresses.lstBNeckStyles
                 cmbDartPtVert = frmDresses.cmbDartPtVert
                 cmbDartPtHorz = frmDresses.cmbDartPtHorz
@@ -151,6 +174,8 @@ Partial Module modVELSANIAControlArrays
                 UClosureBtns(15) = frmDresses.optClosure15
             Case 4
                 tabAll = frmJackets.tabAll
+                cmbSleeveHemCir = frmJackets.cmbSleeveHem
+                cmbSleeveElbowCir = frmJackets.cmbSleeveElbowCir
                 lstBNeckStyles = frmJackets.lstBNeckStyles
                 cmbDartPtHorz = frmJackets.cmbDartPtHorz
                 cmbDartPtVert = frmJackets.cmbDartPtVert
@@ -210,6 +235,8 @@ Partial Module modVELSANIAControlArrays
                 HemBtns(10) = frmJackets.optHem10
             Case 5
                 tabAll = frmJumpsuits.tabAll
+                cmbSleeveHemCir = frmJumpsuits.cmbSleeveHem
+                cmbSleeveElbowCir = frmJumpsuits.cmbSleeveElbowCir
                 lstBNeckStyles = frmJumpsuits.lstBNeckStyles
                 cmbDartPtHorz = frmJumpsuits.cmbDartPtHorz
                 cmbDartPtVert = frmJumpsuits.cmbDartPtVert

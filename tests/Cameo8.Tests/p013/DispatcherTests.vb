@@ -7,14 +7,14 @@ Namespace Global.GarviNia.Tests
     Public Class DispatcherTests
 
         ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
-        Private Shared Sub ClickOn(c As Control)
+        Friend Shared Sub ClickOn(c As Control)
             c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
                 New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
             Application.DoEvents()
         End Sub
 
         ''' <summary>The piece labels (DrawStyleText's "Pattern: name", text entities of kind 7) in CAD1, each with its layer.</summary>
-        Private Shared Function PieceLabels() As List(Of String)
+        Friend Shared Function PieceLabels() As List(Of String)
             Dim lst As New List(Of String)
             Dim lHandle As Long
             Dim bOK As Boolean = CAD1.FirstValid(lHandle)
@@ -28,7 +28,7 @@ Namespace Global.GarviNia.Tests
         End Function
 
         ''' <summary>Picks a style in the screen's style list (its Click handler drafts it).</summary>
-        Private Shared Sub PickStyle(frm As Form, sStyle As String)
+        Friend Shared Sub PickStyle(frm As Form, sStyle As String)
             Dim lst As Object = frm.Controls.Find("lstMainStyles", True)(0)
             Dim i As Integer = lst.FindStringExact(sStyle)
             Assert.True(i >= 0, frm.Name & " lists no " & sStyle)
@@ -55,6 +55,20 @@ Namespace Global.GarviNia.Tests
                     Assert.True(lst.Distinct().Count() = lst.Count, kv.Key & " " & sStyle & ": " & String.Join(", ", lst))
                 Next
                 Assert.True(DaywearStart.Messages.Count = 0, kv.Key & ": " & String.Join(" || ", DaywearStart.Messages))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub HalterBlouseAndDress_DraftTheirBackOnce()
+            ' 013's HalterSheathFront and DressHalterFront draft the back themselves (004's do not).
+            For Each sForm In {"frmBlouses", "frmDresses"}
+                DaywearStart.OpenForm(sForm)
+                Dim frm = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = sForm)
+                PickStyle(frm, "Halter")
+                Dim lst = PieceLabels()
+                Assert.True(lst.Where(Function(s) s.StartsWith("Pattern: Back on")).Count() = 1, sForm & ": " & String.Join(", ", lst))
+                Assert.True(lst.Distinct().Count() = lst.Count, sForm & ": " & String.Join(", ", lst))
+                Assert.True(DaywearStart.Messages.Count = 0, sForm & ": " & String.Join(" || ", DaywearStart.Messages))
             Next
         End Sub
 

@@ -1,0 +1,102 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>
+    ''' The historic designer (frmHistoric) as a user reaches it from the collections screen: each style of
+    ''' its lists drafts its pieces, and none stops on the engine's own message box.
+    ''' </summary>
+    <Collection("p013")>
+    Public Class CatalogTests
+
+        ''' <summary>
+        ''' The texts of the engine's message boxes (MessageBox.Show, which DaywearStart's watch does not
+        ''' answer) put up since the watch began; a timer on the UI thread closes each, so none stops a test.
+        ''' </summary>
+        Private Shared ReadOnly Boxes As New List(Of String)
+        Private Shared WithEvents tmrBox As Timer
+
+        Private Shared Sub WatchBoxes()
+            Boxes.Clear()
+            If tmrBox Is Nothing Then
+                tmrBox = New Timer With {.Interval = 200}
+                tmrBox.Start()
+            End If
+        End Sub
+
+        Private Shared Sub tmrBox_Tick(sender As Object, e As EventArgs) Handles tmrBox.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If f.Visible AndAlso f.GetType().Name = "MessageBoxForm" Then
+                    ' Mono's MessageBoxForm keeps its text in the field msgbox_text.
+                    Dim fiText = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                    Boxes.Add(If(fiText Is Nothing, f.Text, CStr(fiText.GetValue(f))))
+                    f.Close()
+                End If
+            Next
+        End Sub
+
+        ''' <summary>Opens a historic collection as its picture on the collections page does, and picks a style in its list.</summary>
+        Private Shared Sub PickHistoricStyle(sCollection As String, sStyle As String)
+            If gsFormFlag <> "frmHistoric" OrElse udtStyle.CollectionName <> sCollection Then
+                DaywearStart.OpenForm("frmCollections")
+                My.MyProject.Forms.frmCollections.GetStyleName(sCollection, 14)
+                Application.DoEvents()
+            End If
+            Assert.Equal("frmHistoric", gsFormFlag)
+            Dim lst = CType(lstMainStyles, ListBox)
+            lst.SelectedIndex = lst.FindStringExact(sStyle)
+            Assert.True(lst.SelectedIndex >= 0, sStyle)
+            DaywearStart.Messages.Clear()
+            WatchBoxes()
+            lst.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(lst, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+        End Sub
+
+        <Fact>
+        Public Sub HistoricDesigner_ItsStyleListIsOnScreenAndHomeOnItsToolbarReturns()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB02", 14)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmHistoric
+            Dim lst = CType(lstMainStyles, Control)
+            Assert.Same(frm, lst.FindForm())
+            Assert.True(lst.Visible AndAlso lst.Width > 0 AndAlso lst.Height > 0, lst.Bounds.ToString())
+            frm.tbHome.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmWelcome", gsFormFlag)
+            Assert.True(My.MyProject.Forms.frmWelcome.Visible)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Theory>
+        <InlineData("PMB02", "Cloak")>
+        <InlineData("PMB02", "Surcote 3")>
+        <InlineData("PMB02", "Surcote 4")>
+        <InlineData("PMB03", "Bliaut Corset")>
+        Public Sub HistoricStyles_EachStyleOfItsListIsDrafted(sCollection As String, sStyle As String)
+            PickHistoricStyle(sCollection, sStyle)
+            Assert.True(DaywearStart.EntityCount(CAD1) > 0, sStyle)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        ''' <summary>
+        ''' The 16th century gowns draft their side piece on its own layer and align it onto the back
+        ''' (GetLayer for the historic garment type), so no empty layer is aligned.
+        ''' </summary>
+        <Theory>
+        <InlineData("16th Mid Gown")>
+        <InlineData("16th Late Gown")>
+        Public Sub HistoricGowns_TheSidePieceIsAlignedWithNoBox(sStyle As String)
+            PickHistoricStyle("PMB02", sStyle)
+            Assert.True(Boxes.Count = 0, String.Join(" || ", Boxes))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            Dim lstLayers = DaywearStart.Entities(CAD1).Select(Function(x) x.Layer).Distinct().ToList()
+            Assert.Contains(CLng(104), lstLayers)
+            Assert.DoesNotContain(CLng(0), lstLayers)
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,71 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>The classic screens that open on a style of their own: the fitting garments (frmSlopers) and the accessories.</summary>
+    <Collection("p013")>
+    Public Class SloperTests
+
+        ''' <summary>Opens a screen through its home-screen button, as the program does (ChangeGarmentType).</summary>
+        Private Shared Function OpenFromHome(btn As DevExpress.XtraEditors.SimpleButton, sForm As String) As Form
+            DaywearStart.OpenForm("frmWelcome")
+            btn.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(sForm, gsFormFlag)
+            Return My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = sForm)
+        End Function
+
+        <Fact>
+        Public Sub Slopers_EachFittingGarmentDraftsItsPiecesIntoCAD1()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnFitGarments, "frmSlopers")
+            ' The screen opens on the first listed style, the fitting dress, drafted.
+            Assert.Equal("Fitting Dress", udtStyleText.UStyle)
+            Dim lst = DispatcherTests.PieceLabels()
+            Assert.Contains(lst, Function(s) s.Contains("Front"))
+            Assert.Contains(lst, Function(s) s.Contains("Back"))
+            Assert.Contains(lst, Function(s) s.Contains("Sleeve"))
+            Assert.True(lst.Distinct().Count() = lst.Count, String.Join(", ", lst))
+            For Each sStyle In {"Strapless Fitting Dress", "Fitting Skirt", "Fitting Pants"}
+                DispatcherTests.PickStyle(frm, sStyle)
+                lst = DispatcherTests.PieceLabels()
+                Assert.True(lst.Any(Function(s) s.Contains("Front")) AndAlso lst.Any(Function(s) s.Contains("Back")), sStyle & ": " & String.Join(", ", lst))
+                Assert.True(lst.Distinct().Count() = lst.Count, sStyle & ": " & String.Join(", ", lst))
+            Next
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Accessories_OpenOnAListedStyleThatDrafts()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnAccessories, "frmAccessories")
+            Dim lstStyles As Object = frm.Controls.Find("lstMainStyles", True)(0)
+            Assert.True(lstStyles.FindStringExact(udtStyleText.UStyle) >= 0, udtStyleText.UStyle & " is not listed")
+            Assert.True(DaywearStart.EntityCount(CAD1) > 0, udtStyleText.UStyle & " drafts nothing")
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub Accessories_NeckPillowAndRainHatDraftTheirPieces()
+            ' 004's DrawAccessories drafts both with 004's routines (linked from modAccessories.for013.vb).
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnAccessories, "frmAccessories")
+            DispatcherTests.PickStyle(frm, "Neck Pillow")
+            Dim lst = DispatcherTests.PieceLabels()
+            Assert.True(lst.Any(Function(s) s.Contains("Neck Pillow")), String.Join(", ", lst))
+            DispatcherTests.PickStyle(frm, "Rain Hat")
+            lst = DispatcherTests.PieceLabels()
+            Assert.True(lst.Any(Function(s) s.Contains("Rain Hat")), String.Join(", ", lst))
+            Assert.False(lst.Any(Function(s) s.Contains("Neck Pillow")), String.Join(", ", lst))
+            ' The band template is the general facing (layer 129), named in plain text.
+            Dim bBand As Boolean = False
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                If CAD1.GetKind(lHandle) = 7 AndAlso CAD1.GetLayer(lHandle) = 129 AndAlso CAD1.GetTextString(lHandle) = "Band Template" Then bBand = True
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Assert.True(bBand, "no Band Template")
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+    End Class
+
+End Namespace
