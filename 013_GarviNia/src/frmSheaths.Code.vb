@@ -102,179 +102,112 @@ Partial Public Class frmSheaths
 
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
         If bIsLoading Then Return
-        If e.Page Is tabSleeves Then
-            giComponentFlag = 3
-            SetStyleOptions("SleeveTab")
-        ElseIf e.Page Is tabCollars Then
-            giComponentFlag = 2
-            SetStyleOptions("CollarTab")
-        ElseIf e.Page Is tabPocket Then
-            giComponentFlag = 4
-            SetStyleOptions("PocketTab")
-        ElseIf giComponentFlag <> 1 Then
-            giComponentFlag = 1
-            SetStyleOptions(String.Empty)
-        End If
+        SetComponentTab(e.Page, tabSleeves, tabCollars, tabPocket)
     End Sub
 
     Private Sub lstSleeveStyles_Click(sender As Object, e As EventArgs) Handles lstSleeveStyles.Click
         If bIsLoading Then Return
-        udtStyleText.SleeveStyle = lstSleeveStyles.Text
-        GetSleeveTag()
-        SetStyleOptions("SleeveStyle")
+        SetSleeveFromList(lstSleeveStyles)
     End Sub
 
     Private Sub lstSleeveCuffs_Click(sender As Object, e As EventArgs) Handles lstSleeveCuffs.Click
         If bIsLoading Then Return
-        udtStyleText.SleeveCuff = lstSleeveCuffs.Text
-        GetSleeveCuffTag()
-        SetStyleOptions("SleeveCuffs")
+        SetCuffFromList(lstSleeveCuffs)
     End Sub
 
     Private Sub lstCollarStyles_Click(sender As Object, e As EventArgs) Handles lstCollarStyles.Click
         If bIsLoading Then Return
-        udtStyleText.CollarStyle = lstCollarStyles.Text
-        GetCollarTag()
-        SetStyleOptions("CollarStyle")
+        SetCollarFromList(lstCollarStyles)
     End Sub
 
-    ' The pocket lists: 1-4 pockets, 5-8 flaps (Tag = slot); the changed slot takes its default size.
     Private Sub cmbPocket_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
         If bIsLoading Then Return
-        Dim iPocket As Integer = CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag)
-        Dim dHeight, dWidth As Double
-        udtStyle.Pocket1 = cmbPocket1.SelectedIndex : udtStyleText.Pocket1 = cmbPocket1.Text
-        udtStyle.Pocket2 = cmbPocket2.SelectedIndex : udtStyleText.Pocket2 = cmbPocket2.Text
-        udtStyle.Pocket3 = cmbPocket3.SelectedIndex : udtStyleText.Pocket3 = cmbPocket3.Text
-        udtStyle.Pocket4 = cmbPocket4.SelectedIndex : udtStyleText.Pocket4 = cmbPocket4.Text
-        udtStyle.Pocket5 = cmbPocket5.SelectedIndex : udtStyleText.Pocket5 = cmbPocket5.Text
-        udtStyle.Pocket6 = cmbPocket6.SelectedIndex : udtStyleText.Pocket6 = cmbPocket6.Text
-        udtStyle.Pocket7 = cmbPocket7.SelectedIndex : udtStyleText.Pocket7 = cmbPocket7.Text
-        udtStyle.Pocket8 = cmbPocket8.SelectedIndex : udtStyleText.Pocket8 = cmbPocket8.Text
-        giComponentFlag = 4
-        EnablePocketSettings()
-        If iPocket > 4 Then
-            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
-        Else
-            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
-        End If
-        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
-        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
-        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+        SetPocketFromCombos(CInt(CType(sender, DevExpress.XtraEditors.ComboBoxEdit).Tag))
     End Sub
 
     Private Sub optCollarLine_Click(sender As Object, e As EventArgs) Handles optCollarLine1.Click, optCollarLine2.Click, optCollarLine3.Click
         If bIsLoading Then Return
-        udtStyle.CollarStyleLine = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.CollarStyleLine = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("CollarStyle")
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "CollarStyleLine", "CollarStyle")
     End Sub
 
     Private Sub optLapel_Click(sender As Object, e As EventArgs) Handles optLapel1.Click, optLapel2.Click, optLapel3.Click
         If bIsLoading Then Return
-        udtStyle.LapelStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.LapelStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("LapelStyle")
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "LapelStyle", "LapelStyle")
     End Sub
 
     Private Sub optNotchType_Click(sender As Object, e As EventArgs) Handles optNotchType1.Click, optNotchType2.Click
         If bIsLoading Then Return
-        udtStyle.NotchShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.NotchShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions(String.Empty)
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "NotchShape", String.Empty)
     End Sub
 
     Private Sub optShawlNotchType_Click(sender As Object, e As EventArgs) Handles optShawlNotchType1.Click, optShawlNotchType2.Click, optShawlNotchType3.Click
         If bIsLoading Then Return
-        udtStyle.NotchShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.NotchShape = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("ShawlNotchShape")
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "NotchShape", "ShawlNotchShape")
     End Sub
 
     Private Sub optRollType_Click(sender As Object, e As EventArgs) Handles optRollType1.Click, optRollType2.Click, optRollType3.Click, optRollType4.Click
         If bIsLoading Then Return
-        udtStyle.CollarRollType = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.CollarRollType = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions(String.Empty)
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "CollarRollType", String.Empty)
     End Sub
 
     Private Sub optPlacket_Click(sender As Object, e As EventArgs) Handles optPlacket0.Click, optPlacket1.Click, optPlacket2.Click, optPlacket3.Click
         If bIsLoading Then Return
-        udtStyle.SleevePlacket = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.SleevePlacket = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions(String.Empty)
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "SleevePlacket", String.Empty)
     End Sub
 
     Private Sub optSleeveGodet_Click(sender As Object, e As EventArgs) Handles optSleeveGodet1.Click, optSleeveGodet2.Click, optSleeveGodet3.Click
         If bIsLoading Then Return
-        udtStyle.SleeveGodetStyle = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.SleeveGodetStyle = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions(String.Empty)
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "SleeveGodetStyle", String.Empty)
     End Sub
 
     Private Sub optSlvLength_Click(sender As Object, e As EventArgs) Handles optSlvLength1.Click, optSlvLength2.Click, optSlvLength3.Click, optSlvLength4.Click
         If bIsLoading Then Return
-        udtStyle.SleeveLenOption = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.SleeveLenOption = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("SleeveLength")
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "SleeveLenOption", "SleeveLength")
     End Sub
 
     Private Sub optUnderarmSeam_Click(sender As Object, e As EventArgs) Handles optUnderarmSeam1.Click, optUnderarmSeam2.Click, optUnderarmSeam3.Click, optUnderarmSeam4.Click, optUnderarmSeam5.Click, optUnderarmSeam6.Click
         If bIsLoading Then Return
-        udtStyle.SleeveSeam = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
-        udtStyleText.SleeveSeam = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("SleeveSeam")
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "SleeveSeam", "SleeveSeam")
     End Sub
 
     Private Sub chkCollarBand_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollarBand.CheckedChanged
         If bIsLoading Then Return
-        udtStyle.CollarBand = chkCollarBand.Checked
-        ' The band sizes are usable only with a band; the collar routine (key "CollarStyle") would clear the band again.
-        cmbCollarBandWidth.Enabled = udtStyle.CollarBand
-        cmbCollarBandHeight.Enabled = udtStyle.CollarBand
-        SetStyleOptions(String.Empty)
+        SetCollarBandFromCheck(chkCollarBand)
     End Sub
 
     Private Sub chkDetachable_CheckedChanged(sender As Object, e As EventArgs) Handles chkDetachable.CheckedChanged
         If bIsLoading Then Return
-        udtStyle.SleeveDetachable = chkDetachable.Checked
-        SetStyleOptions("SleeveConvertible")
+        SetStyleFieldFromCheck(chkDetachable, "SleeveDetachable", "SleeveConvertible")
     End Sub
 
     Private Sub chkSleeveGusset_CheckedChanged(sender As Object, e As EventArgs) Handles chkSleeveGusset.CheckedChanged
         If bIsLoading Then Return
-        udtStyle.SleeveGusset = chkSleeveGusset.Checked
-        SetStyleOptions(String.Empty)
+        SetStyleFieldFromCheck(chkSleeveGusset, "SleeveGusset", String.Empty)
     End Sub
 
     Private Sub cmbSleeveHem_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveHem.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbSleeveHem.Text) Then Return
-        udtSetting.SleeveHemCir = CDbl(cmbSleeveHem.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
+        If bIsLoading Then Return
+        SetSettingFromBox(cmbSleeveHem, "SleeveHemCir")
     End Sub
 
     Private Sub cmbSleeveFlare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveFlare.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbSleeveFlare.Text) Then Return
-        udtSetting.SleeveFlare = CDbl(cmbSleeveFlare.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
+        If bIsLoading Then Return
+        SetSettingFromBox(cmbSleeveFlare, "SleeveFlare")
     End Sub
 
     Private Sub cmbCollar_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollar.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCollar.Text) Then Return
-        udtSetting.CollarWidth = CDbl(cmbCollar.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
+        If bIsLoading Then Return
+        SetSettingFromBox(cmbCollar, "CollarWidth")
     End Sub
 
     Private Sub cmbCollarPoints_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCollarPoints.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbCollarPoints.Text) Then Return
-        udtSetting.CollarPoint = CDbl(cmbCollarPoints.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
+        If bIsLoading Then Return
+        SetSettingFromBox(cmbCollarPoints, "CollarPoint")
     End Sub
 
     Private Sub cmbPktBag_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPktBag.SelectedIndexChanged
-        If bIsLoading Or Not IsNumeric(cmbPktBag.Text) Then Return
-        udtSetting.BagDepth = CDbl(cmbPktBag.Text) / udtGlobal.dUnits
-        EnableSettingsByStyle(String.Empty)
+        If bIsLoading Then Return
+        SetSettingFromBox(cmbPktBag, "BagDepth")
     End Sub
 
     Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick

@@ -316,43 +316,46 @@ Friend Enum LiningStyles
     lsFacings = 1
     lsBlouse = 2
 End Enum
+' udtStyle.BNeckline as GetBackNeckTag and 013's literals store it: the 14 open backs of LoadCollarsListBox are the "Open Back
+' Necklines" of EnableCollectionsCollarsTab (2, 3, 5 ... 43), the 17 others its closed ones (1, 7, 14 ... 46); Scoop 2.
 Friend Enum BackNecklines
-    bnInsetCowl = 0
-    bnSweetHeart = 1
-    bnOpenBack = 2
+    bnInsetCowl = 18
+    bnSweetHeart = 28
+    bnOpenBack = 31
     bnVee = 3
-    bnButterfly = 4
-    bnTrapezius = 5
-    bnTwistOpen = 6
-    bnButtonBack = 7
-    bnPeterPan = 8
-    bnBandedVee = 9
-    bnBandedCowl = 10
-    bnPointed = 11
-    bnScoop = 12
-    bnBowl = 13
-    bnTieTop = 14
-    bnTwistCollar = 15
-    bnStrapless = 16
-    bnYoke = 17
-    bnOff = 18
-    bnSharktooth = 19
-    bnWrapped = 20
-    bnOffShoulder = 21
-    bnDirndl = 22
-    bnSqaureYoke = 23
-    bnOneShoulder = 24
-    bnLowBack = 25
-    bnLeafYoke = 26
-    bnBackRuffle = 27
-    bnShark = 28
-    bnSurplice = 29
-    bnHalter = 30
+    bnButterfly = 33
+    bnTrapezius = 34
+    bnTwistOpen = 37
+    bnButtonBack = 38
+    bnPeterPan = 5
+    bnBandedVee = 41
+    bnBandedCowl = 42
+    bnPointed = 43
+    bnScoop = 2
+    bnBowl = 6
+    bnTieTop = 22
+    bnTwistCollar = 23
+    bnStrapless = 24
+    bnYoke = 25
+    bnOff = 26
+    bnSharktooth = 27
+    bnWrapped = 29
+    bnOffShoulder = 30
+    bnDirndl = 32
+    bnSqaureYoke = 35
+    bnOneShoulder = 36
+    bnLowBack = 1
+    bnLeafYoke = 40
+    bnBackRuffle = 45
+    bnShark = 46
+    bnSurplice = 7
+    bnHalter = 14
 End Enum
+' udtStyle.FNeckline: Lapel 11 and Shawl 12 (SetCollarStyles' captions), Jewel 1 the front open backs take collars with.
 Friend Enum FrontNecklines
-    frLapel = 0
-    frShawl = 1
-    frOpen = 2
+    frLapel = 11
+    frShawl = 12
+    frOpen = 1
 End Enum
 Friend Enum CollarRolls
     crPointRoll = 1
@@ -1685,58 +1688,59 @@ Module StyleConstants
     End Enum
 End Module
 Module CommonEnumerations
+    ' The same numbers: the 23 collarless fronts are EnableCollectionsCollarsTab's 5, 7, 8 ... 54; the rest as 005's collar list reads them.
     Friend Enum FrontNecklines
-        frLapel = 0
-        frShawl = 1
-        frStarNeck = 2
+        frLapel = 11
+        frShawl = 12
+        frStarNeck = 18
         frWingNeck = 3
-        frHip = 4
+        frHip = 9
         frCircleV = 5
         frCircleVR = 6
-        frEyelet = 7
-        frEyelet2 = 8
-        frCorner = 9
-        frCorner2 = 10
-        frWave = 11
-        frWave2 = 12
+        frEyelet = 24
+        frEyelet2 = 25
+        frCorner = 29
+        frCorner2 = 41
+        frWave = 9
+        frWave2 = 10
         frHeart = 13
-        frNotched = 14
+        frNotched = 10
         frRounded = 15
-        frSwoopNeck = 16
-        frButtonShop = 17
+        frSwoopNeck = 48
+        frButtonShop = 49
         frVYoke = 18
         frDeepVYoke = 19
         frOK = 20
         frScalloped = 21
-        frAsymmetric = 22
-        frYoke = 23
-        frCrosses = 24
-        frBoatNeck = 25
-        frCenterFront = 26
-        frOpenBack = 27
-        frOff = 28
-        frFacing = 29
-        frModestyPleats = 30
-        frSquareNeck = 31
-        frSquareYoke = 32
-        frVoile = 33
-        frPanel = 34
-        frWrapped = 35
-        frRidge = 36
-        frStencil = 37
-        frLargeV = 38
-        frStraps = 39
-        frKeyhole = 40
-        frOpen = 41
-        frCenterBack = 42
+        frAsymmetric = 54
+        frYoke = 8
+        frCrosses = 13
+        frBoatNeck = 14
+        frCenterFront = 15
+        frOpenBack = 17
+        frOff = 5
+        frFacing = 26
+        frModestyPleats = 27
+        frSquareNeck = 34
+        frSquareYoke = 35
+        frVoile = 38
+        frPanel = 40
+        frWrapped = 7
+        frRidge = 44
+        frStencil = 45
+        frLargeV = 50
+        frStraps = 51
+        frKeyhole = 53
+        frOpen = 1
+        frCenterBack = 28
         frLeafYoke = 43
-        frVSquare = 44
-        frPennyround = 45
-        frBateau = 46
-        frBoat = 47
-        frSquare = 48
-        frV = 49
-        frSweep = 50
+        frVSquare = 3
+        frPennyround = 16
+        frBateau = 2
+        frBoat = 4
+        frSquare = 6
+        frV = 21
+        frSweep = 30
     End Enum
     Friend Enum CollarStyles
         csNoCollar = 0
@@ -1745,29 +1749,29 @@ Module CommonEnumerations
         csShawlCollar = 3
     End Enum
     Friend Enum BackNecklines
-        bnBowl = 0
-        bnInsetCowl = 1
-        bnSweetHeart = 2
-        bnOpenBack = 3
-        bnPeterPan = 4
-        bnVee = 5
-        bnButterfly = 6
-        bnTrapezius = 7
-        bnTwistOpen = 8
-        bnButtonBack = 9
-        bnBandedVee = 10
-        bnBandedCowl = 11
-        bnPointed = 12
-        bnScoop = 13
-        bnTieTop = 14
-        bnTwistCollar = 15
-        bnStrapless = 16
-        bnYoke = 17
-        bnSurplice = 18
-        bnSharktooth = 19
-        bnOffShoulder = 20
-        bnOneShoulder = 21
-        bnHalter = 22
+        bnBowl = 6
+        bnInsetCowl = 18
+        bnSweetHeart = 28
+        bnOpenBack = 31
+        bnPeterPan = 5
+        bnVee = 3
+        bnButterfly = 33
+        bnTrapezius = 34
+        bnTwistOpen = 37
+        bnButtonBack = 38
+        bnBandedVee = 41
+        bnBandedCowl = 42
+        bnPointed = 43
+        bnScoop = 2
+        bnTieTop = 22
+        bnTwistCollar = 23
+        bnStrapless = 24
+        bnYoke = 25
+        bnSurplice = 7
+        bnSharktooth = 27
+        bnOffShoulder = 30
+        bnOneShoulder = 36
+        bnHalter = 14
     End Enum
     Friend Enum FrontClosures
         ufNone = 0

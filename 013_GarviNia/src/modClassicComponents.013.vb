@@ -1,0 +1,112 @@
+''' <summary>
+''' The sleeve, cuff, collar and pocket controls of 013's five classic screens (frmBlouses, frmDresses,
+''' frmJackets, frmJumpsuits, frmSheaths): each screen's handler passes its control and calls the one
+''' routine here. The pocket lists are read through the shared cmbPocket(), cmbPocketHeight() and
+''' cmbPocketWidth() arrays and the band sizes through cmbCollarBandWidth/Height, which the screens'
+''' Load...ControlArrays aim at the screen's own controls.
+''' </summary>
+Module modClassicComponents
+    Private Const FIELD_FLAGS As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase
+
+    ''' <summary>The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4); the other tabs draft the style.</summary>
+    Friend Sub SetComponentTab(page As DevExpress.XtraTab.XtraTabPage, tabSleeve As DevExpress.XtraTab.XtraTabPage, tabCollar As DevExpress.XtraTab.XtraTabPage, tabPocket As DevExpress.XtraTab.XtraTabPage)
+        If page Is tabSleeve Then
+            giComponentFlag = 3
+            SetStyleOptions("SleeveTab")
+        ElseIf page Is tabCollar Then
+            giComponentFlag = 2
+            SetStyleOptions("CollarTab")
+        ElseIf page Is tabPocket Then
+            giComponentFlag = 4
+            SetStyleOptions("PocketTab")
+        ElseIf giComponentFlag <> 1 Then
+            giComponentFlag = 1
+            SetStyleOptions(String.Empty)
+        End If
+    End Sub
+
+    Friend Sub SetSleeveFromList(lst As Control)
+        udtStyleText.SleeveStyle = lst.Text
+        GetSleeveTag()
+        SetStyleOptions("SleeveStyle")
+    End Sub
+
+    Friend Sub SetCuffFromList(lst As Control)
+        udtStyleText.SleeveCuff = lst.Text
+        GetSleeveCuffTag()
+        SetStyleOptions("SleeveCuffs")
+    End Sub
+
+    Friend Sub SetCollarFromList(lst As Control)
+        udtStyleText.CollarStyle = lst.Text
+        GetCollarTag()
+        SetStyleOptions("CollarStyle")
+    End Sub
+
+    ''' <summary>
+    ''' A pocket list changed: the eight lists (1-4 pockets, 5-8 flaps) set udtStyle, and the changed slot
+    ''' (iPocket, the list's Tag) takes its default size.
+    ''' </summary>
+    Friend Sub SetPocketFromCombos(ByVal iPocket As Integer)
+        Dim dHeight, dWidth As Double
+        udtStyle.Pocket1 = cmbPocket(1).SelectedIndex : udtStyleText.Pocket1 = cmbPocket(1).Text
+        udtStyle.Pocket2 = cmbPocket(2).SelectedIndex : udtStyleText.Pocket2 = cmbPocket(2).Text
+        udtStyle.Pocket3 = cmbPocket(3).SelectedIndex : udtStyleText.Pocket3 = cmbPocket(3).Text
+        udtStyle.Pocket4 = cmbPocket(4).SelectedIndex : udtStyleText.Pocket4 = cmbPocket(4).Text
+        udtStyle.Pocket5 = cmbPocket(5).SelectedIndex : udtStyleText.Pocket5 = cmbPocket(5).Text
+        udtStyle.Pocket6 = cmbPocket(6).SelectedIndex : udtStyleText.Pocket6 = cmbPocket(6).Text
+        udtStyle.Pocket7 = cmbPocket(7).SelectedIndex : udtStyleText.Pocket7 = cmbPocket(7).Text
+        udtStyle.Pocket8 = cmbPocket(8).SelectedIndex : udtStyleText.Pocket8 = cmbPocket(8).Text
+        giComponentFlag = 4
+        EnablePocketSettings()
+        If iPocket > 4 Then
+            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        Else
+            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        End If
+        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+    End Sub
+
+    ''' <summary>
+    ''' An option button whose name is not its field's (optSlvLength sets SleeveLenOption...): udtStyle's
+    ''' sField takes the button's Tag and udtStyleText's its caption; then SetStyleOptions(sGroup).
+    ''' </summary>
+    Friend Sub SetStyleFieldFromOption(opt As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
+        Dim o As ValueType = udtStyle
+        GetType(NewStyle).GetField(sField, FIELD_FLAGS).SetValue(o, CInt(opt.Tag))
+        udtStyle = CType(o, NewStyle)
+        o = udtStyleText
+        GetType(NewStyleText).GetField(sField, FIELD_FLAGS).SetValue(o, opt.Text)
+        udtStyleText = CType(o, NewStyleText)
+        SetStyleOptions(sGroup)
+    End Sub
+
+    ''' <summary>A check box: udtStyle's sField (Boolean) takes its state; then SetStyleOptions(sGroup).</summary>
+    Friend Sub SetStyleFieldFromCheck(chk As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
+        Dim o As ValueType = udtStyle
+        GetType(NewStyle).GetField(sField, FIELD_FLAGS).SetValue(o, chk.Checked)
+        udtStyle = CType(o, NewStyle)
+        SetStyleOptions(sGroup)
+    End Sub
+
+    Friend Sub SetCollarBandFromCheck(chk As DevExpress.XtraEditors.CheckEdit)
+        udtStyle.CollarBand = chk.Checked
+        ' The band sizes are usable only with a band; the collar routine (key "CollarStyle") would clear the band again.
+        cmbCollarBandWidth.Enabled = udtStyle.CollarBand
+        cmbCollarBandHeight.Enabled = udtStyle.CollarBand
+        SetStyleOptions(String.Empty)
+    End Sub
+
+    ''' <summary>A measurement box: a number sets udtSetting's sField (in stored units) and redrafts.</summary>
+    Friend Sub SetSettingFromBox(cmb As Control, sField As String)
+        If Not IsNumeric(cmb.Text) Then Return
+        Dim o As ValueType = udtSetting
+        Dim fi As Reflection.FieldInfo = GetType(NewStyleSetting).GetField(sField, FIELD_FLAGS)
+        fi.SetValue(o, Convert.ChangeType(CDbl(cmb.Text) / udtGlobal.dUnits, fi.FieldType))
+        udtSetting = CType(o, NewStyleSetting)
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
+End Module
