@@ -6,8 +6,6 @@
 ''' Load...ControlArrays aim at the screen's own controls.
 ''' </summary>
 Module modClassicComponents
-    Private Const FIELD_FLAGS As Reflection.BindingFlags = Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase
-
     ''' <summary>The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4); the other tabs draft the style.</summary>
     Friend Sub SetComponentTab(page As DevExpress.XtraTab.XtraTabPage, tabSleeve As DevExpress.XtraTab.XtraTabPage, tabCollar As DevExpress.XtraTab.XtraTabPage, tabPocket As DevExpress.XtraTab.XtraTabPage)
         If page Is tabSleeve Then
@@ -74,19 +72,14 @@ Module modClassicComponents
     ''' sField takes the button's Tag and udtStyleText's its caption; then SetStyleOptions(sGroup).
     ''' </summary>
     Friend Sub SetStyleFieldFromOption(opt As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
-        Dim o As ValueType = udtStyle
-        GetType(NewStyle).GetField(sField, FIELD_FLAGS).SetValue(o, CInt(opt.Tag))
-        udtStyle = CType(o, NewStyle)
-        o = udtStyleText
-        GetType(NewStyleText).GetField(sField, FIELD_FLAGS).SetValue(o, opt.Text)
-        udtStyleText = CType(o, NewStyleText)
+        SetStyleFromOption(opt, sField)
         SetStyleOptions(sGroup)
     End Sub
 
     ''' <summary>A check box: udtStyle's sField (Boolean) takes its state; then SetStyleOptions(sGroup).</summary>
     Friend Sub SetStyleFieldFromCheck(chk As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
         Dim o As ValueType = udtStyle
-        GetType(NewStyle).GetField(sField, FIELD_FLAGS).SetValue(o, chk.Checked)
+        GetType(NewStyle).GetField(sField).SetValue(o, chk.Checked)
         udtStyle = CType(o, NewStyle)
         SetStyleOptions(sGroup)
     End Sub
@@ -102,10 +95,7 @@ Module modClassicComponents
     ''' <summary>A measurement box: a number sets udtSetting's sField (in stored units) and redrafts.</summary>
     Friend Sub SetSettingFromBox(cmb As Control, sField As String)
         If Not IsNumeric(cmb.Text) Then Return
-        Dim o As ValueType = udtSetting
-        Dim fi As Reflection.FieldInfo = GetType(NewStyleSetting).GetField(sField, FIELD_FLAGS)
-        fi.SetValue(o, Convert.ChangeType(CDbl(cmb.Text) / udtGlobal.dUnits, fi.FieldType))
-        udtSetting = CType(o, NewStyleSetting)
+        SetSettingFromCombo(cmb, sField)
         EnableSettingsByStyle(String.Empty)
     End Sub
 
