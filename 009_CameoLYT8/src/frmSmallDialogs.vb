@@ -37,6 +37,7 @@ Public Class frmChangeSetup
         If Val(txtWidth.Text) <= 0 Then Exit Sub
         udtLayout.FWidth = Val(txtWidth.Text)
         udtLayout.DisplayWidth = Math.Round(udtLayout.FWidth * udtGlobal.dUnits, 2)
+        frmYardage.lblCurrWidth.Caption = "Width: " & udtLayout.DisplayWidth & " " & udtGlobal.sUnits
         udtLayout.TopSelvage = Val(txtTopSelvage.Text)
         udtLayout.BottomSelvage = Val(txtBottomSelvage.Text)
         gbLayoutSaved = False

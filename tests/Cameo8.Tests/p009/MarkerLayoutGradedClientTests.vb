@@ -354,7 +354,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, iBack)
         End Sub
 
-        ' Job 2: explode a graded nest sets the nested sizes out in a row
+        ' Job 2: explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out in a row
         <Fact>
         Public Sub ExplodeSetsTheNestedSizesApart()
             NewLayoutOfSample("P009 Explode", GRADED_OPTION, PatternTypeNum.Nests)
@@ -362,12 +362,46 @@ Namespace Global.CameoLYT8.Tests
             giSizesQty(0, 2) = 1
             Dim frm = OpenEditor()
             Dim dBefore As Double = PiecesSpan()
-            frm.btnExplode.PerformClick()
+            MenuItem(frm, "BarSubItem1", "btnExplode").PerformClick()
             Dim dAfter As Double = PiecesSpan()
             frm.Dispose()
             DeleteLayoutRecord()
             Assert.True(dAfter > 2 * dBefore, "the pieces spanned " & dBefore & " and then " & dAfter)
         End Sub
+
+        ' Job 3: Change Setup (Setup menu) takes a new fabric width, and the status bar shows it
+        <Fact>
+        Public Sub ChangeSetupWidthShownOnStatusBar()
+            NewLayoutOfSample("P009 Change", GRADED_OPTION, PatternTypeNum.Nests)
+            udtLayout.DisplayWidth = 45
+            giSizesQty(0, 1) = 1
+            Dim frm = OpenEditor()
+            Dim sBefore As String = frm.lblCurrWidth.Caption
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmChangeSetup,
+                                              Sub(f)
+                                                  Dim c = DirectCast(f, frmChangeSetup)
+                                                  c.txtWidth.Text = "30"
+                                                  c.btnOK.PerformClick()
+                                              End Sub)
+            MenuItem(frm, "mnuSetup", "btnChange").PerformClick()
+            Dim sAfter As String = frm.lblCurrWidth.Caption
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.Equal("Width: 45 " & udtGlobal.sUnits, sBefore)
+            Assert.Equal(30.0, udtLayout.FWidth)
+            Assert.Equal("Width: 30 " & udtGlobal.sUnits, sAfter)
+        End Sub
+
+        ''' <summary>The item sItem in the main menu's sMenu dropdown as the editor shows it.</summary>
+        Private Function MenuItem(ByVal ctl As Control, ByVal sMenu As String, ByVal sItem As String) As ToolStripItem
+            For Each c As Control In ctl.Controls
+                Dim m = TryCast(c, MenuStrip)
+                If m IsNot Nothing AndAlso m.Items.ContainsKey(sMenu) Then Return DirectCast(m.Items(sMenu), ToolStripMenuItem).DropDownItems(sItem)
+                Dim f = MenuItem(c, sMenu, sItem)
+                If f IsNot Nothing Then Return f
+            Next
+            Return Nothing
+        End Function
 
         ''' <summary>The width the laid pieces take, from the leftmost to the rightmost edge.</summary>
         Private Function PiecesSpan() As Double
