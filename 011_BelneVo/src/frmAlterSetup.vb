@@ -124,6 +124,7 @@ Public Class frmAlterSetup
         Try
             If e.Node Is Nothing Then Exit Sub
             udtStyle.StyleNum = CStr(e.Node.Tag)
+            udtGlobal.PatternType = PatternTypeNum.Base
             GetPatternFilePath()
             Dim sFileName As String = gsFilePath & udtStyle.StyleNum & gsFileExt
             gActiveCAD = CAD1

@@ -121,13 +121,14 @@ Module modCameoEnumerations
     End Enum
 
     ' XData slots of pattern entities: 0 the piece and layer (piece + 10 followed by the layer),
-    ' 1 to 3 the rules of the entity's points (as modGradeCGRStyles reads them), 5 the piece number
+    ' 1 to 3 the rules of the entity's points (as modGradeCGRStyles reads them), 5 the pattern's own
+    ' data (a notch, symbol or reference line's kind), which AlterPattern carries to the altered copy
     Friend Enum EXtendedData
         XDataLayer = 0
         PointNumber1 = 1
         PointNumber2 = 2
         PointNumber3 = 3
-        XDataBlockStart = 6
+        XDataBlockStart = 5
     End Enum
 
     Friend Enum CCADXDataID
@@ -183,8 +184,10 @@ Module modCameoEnumerations
         SingleClient = 0
     End Enum
 
+    ' udtGlobal.PatternType in frmAlter: the tagged pattern it alters (PatternTypeNum.Tags) and the
+    ' altered one it saves, among the clients' patterns as StartAlterations saves them (MTf)
     Friend Enum enumPatternTypes
-        ptShow = 1
+        ptShow = 5
         ptChange = 2
     End Enum
 
@@ -321,7 +324,7 @@ Friend NotInheritable Class modEnumerations
         PointNumber1 = 1
         PointNumber2 = 2
         PointNumber3 = 3
-        XDataBlockStart = 6
+        XDataBlockStart = 5
     End Enum
 
 End Class

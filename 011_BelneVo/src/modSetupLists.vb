@@ -10,7 +10,8 @@ Module modSetupLists
 
     ''' <summary>
     ''' Fills tv with the styles whose body type matches cboShowBodyType (index 0 all, otherwise the
-    ''' BodyTypes value + 1). With bTagged only styles whose tags are done (TagsDone not 0) are listed.
+    ''' BodyTypes value + 1). With bTagged only styles whose tags are saved (TagsDone above 0; a new
+    ''' style has -1, an untagged one 0) are listed.
     ''' Each node's Tag is the style number and its Name the style's body type.
     ''' </summary>
     Friend Sub LoadStylesTree(ByVal tv As TreeView, ByVal cboBody As DevExpress.XtraEditors.ComboBoxEdit, ByVal bTagged As Boolean)
@@ -26,7 +27,7 @@ Module modSetupLists
             For Each row As DataRow In dt.Rows
                 If IsDBNull(row("StyleNum")) Then Continue For
                 If iBody >= 0 AndAlso Not IsDBNull(row("BodyType")) AndAlso CInt(row("BodyType")) <> iBody Then Continue For
-                If bTagged AndAlso (IsDBNull(row("TagsDone")) OrElse CInt(row("TagsDone")) = 0) Then Continue For
+                If bTagged AndAlso (IsDBNull(row("TagsDone")) OrElse CInt(row("TagsDone")) <= 0) Then Continue For
                 Dim Node As TreeNode = tv.Nodes.Add(If(IsDBNull(row("BodyType")), "0", CStr(row("BodyType"))), CStr(row("StyleNum")))
                 Node.Tag = CStr(row("StyleNum"))
             Next

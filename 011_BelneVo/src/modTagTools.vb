@@ -2,8 +2,9 @@ Imports System.Data.SqlServerCe
 
 ''' <summary>
 ''' Grade tags: every point of a pattern piece gets a rule number. The rule is kept in the
-''' entity's XData (slot 1, 2 or 3 for its first, second or third point, slot 5 the piece) and shown
-''' as text on layer 47. The rules themselves are the MTFClients rows (Rules, Name, XY, Coordinate).
+''' entity's XData (slot 1, 2 or 3 for its first, second or third point) and shown as text on layer
+''' 47; the piece is in XData 0 and slot 5 keeps the pattern's own data, which AlterPattern carries
+''' over. The rules are modAlterMovements' tags.
 ''' </summary>
 Module modTagTools
 
@@ -14,28 +15,20 @@ Module modTagTools
     Private iTagPoints As New List(Of Integer)
     Private iTagIndex As Integer = 0
 
-    ''' <summary>Fills tvTags with the rule numbers of MTFClients; each node's Tag is its rule.</summary>
+    ''' <summary>
+    ''' Fills tvTags with rule 0 (no change) and the tags of the body side giSideFlag (modAlterMovements:
+    ''' odd rules for the right side, even for the left); each node's Tag is its rule.
+    ''' </summary>
     Friend Sub LoadTags()
-        Dim dbConnection As New SqlCeConnection(gsStylesData)
-        Dim dt As New DataTable
         Try
             tvTags.Nodes.Clear()
-            Dim Adapter As New SqlCeDataAdapter("SELECT DISTINCT Rules FROM MTFClients ORDER BY Rules", dbConnection)
-            Adapter.Fill(dt)
-            Dim Node As TreeNode = tvTags.Nodes.Add("0", "0 - No change")
-            Node.Tag = 0
-            For Each row As DataRow In dt.Rows
-                If IsDBNull(row("Rules")) Then Continue For
-                Dim iRule As Integer = CInt(row("Rules"))
-                If iRule = 0 Then Continue For
-                Node = tvTags.Nodes.Add(CStr(iRule), "Rule " & iRule)
-                Node.Tag = iRule
+            tvTags.Nodes.Add("0", "0 - No Change").Tag = 0
+            For k As Integer = 0 To Tags.Length - 1
+                Dim iRule As Integer = TagRule(k, giSideFlag)
+                tvTags.Nodes.Add(CStr(iRule), iRule & " - " & Tags(k)).Tag = iRule
             Next
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
-        Finally
-            dt.Dispose()
-            dbConnection.Dispose()
         End Try
     End Sub
 
@@ -96,7 +89,6 @@ Module modTagTools
             Dim iPoint As Integer = iTagPoints(iTagIndex)
 
             gActiveCAD.SetXData(lHandle, iPoint + 1, giRuleNum)
-            gActiveCAD.SetXData(lHandle, 5, giPieceCounter)
 
             If gActiveCAD.GetPoint(lHandle, iPoint, dX, dY) Then
                 gActiveCAD.SetLayer(-1, TAG_LAYER)
@@ -149,8 +141,8 @@ Module modTagTools
     End Sub
 
     ''' <summary>
-    ''' frmChangeTags: the selected tag text (layer 47) gets the rule giOptClickedFlag, and so do the
-    ''' XData of the entity point it stands on.
+    ''' frmChangeTags: the selected tag text (layer 47) gets the rule giRuleNum (the tag clicked in
+    ''' tvTags), and so do the XData of the entity point it stands on.
     ''' </summary>
     Friend Sub ChangeTag()
         Dim lText, lHandle As Long
@@ -159,14 +151,14 @@ Module modTagTools
             Dim bRet As Boolean = gActiveCAD.FirstSelected(lText)
             Do While bRet
                 If gActiveCAD.GetKind(lText) = EntityTypes.DTText AndAlso gActiveCAD.GetLayer(lText) = TAG_LAYER Then
-                    gActiveCAD.SetTextString(lText, CStr(giOptClickedFlag))
+                    gActiveCAD.SetTextString(lText, CStr(giRuleNum))
                     If gActiveCAD.GetPoint(lText, 0, dX, dY) Then
                         Dim bE As Boolean = gActiveCAD.First(lHandle)
                         Do While bE
                             If lHandle <> lText AndAlso gActiveCAD.GetLayer(lHandle) <> TAG_LAYER Then
                                 For i As Integer = 0 To 2
                                     If gActiveCAD.GetPoint(lHandle, i, dPX, dPY) AndAlso Math.Abs(dPX - dX) < Epsilon AndAlso Math.Abs(dPY - dY) < Epsilon Then
-                                        gActiveCAD.SetXData(lHandle, i + 1, giOptClickedFlag)
+                                        gActiveCAD.SetXData(lHandle, i + 1, giRuleNum)
                                     End If
                                 Next
                             End If
