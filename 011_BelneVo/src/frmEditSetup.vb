@@ -103,6 +103,7 @@ Public Class frmEditSetup
             udtStyle.StyleNum = CStr(tvStyles.SelectedNode.Tag)
             udtGlobal.BodyType = CInt(tvStyles.SelectedNode.Name)
             LoadPatternRecord()
+            If lstCharts.SelectedItems.Count = 1 Then udtGlobal.PatternType = modEnumerations.PatternTypes.Altered Else udtGlobal.PatternType = modEnumerations.PatternTypes.Base
             GetPatternFilePath()
             Dim sFile As String = gsFilePath & udtStyle.StyleNum
             If lstCharts.SelectedItems.Count = 1 Then sFile &= "_" & lstCharts.SelectedItems(0).ToString
