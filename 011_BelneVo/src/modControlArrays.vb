@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Shared references to controls on individual forms. Each Load sub repoints these globals at one
 ''' form's controls, so the most recent call decides which form they address. For example, tvStyles
-''' is set by three Load subs and lblCmd by two.
+''' is set by three Load subs and lblCmd by three.
 ''' </summary>
 Friend Module modControlArrays
 	''' <summary>
@@ -153,7 +153,7 @@ Friend Module modControlArrays
     End Sub
 
 	Friend Sub LoadEditControlArrays()
-        ' Also set by LoadPrintControlArrays. The later call wins.
+        ' Also set by LoadPrintControlArrays and LoadTagsControlArrays. The later call wins.
         lblCmd = frmEdit.lblCmd
 		txtCopyLength = frmEdit.txtCopyLength
 
@@ -195,6 +195,7 @@ Friend Module modControlArrays
 	End Sub
 	Friend Sub LoadTagsControlArrays()
 		tvTags = frmTags.tvTags
+		lblCmd = frmTags.lblCmd
 		BodySideBtns(0) = frmTags.optBodySide0
 		BodySideBtns(1) = frmTags.optBodySide1
 
