@@ -39,6 +39,94 @@ Public Class MadeToFitTests
         Return cad
     End Function
 
+    ''' <summary>Runs a command, pressing the first button of each message box it shows; returns their texts.</summary>
+    Private Shared Function Answering(ByVal command As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 Dim dlg = Application.OpenForms.OfType(Of BelneVo.frmDialog)().FirstOrDefault(Function(f) f.Visible)
+                                 If dlg Is Nothing Then Exit Sub
+                                 shown.Add(dlg.lblInfo.Text)
+                                 dlg.btn0.PerformClick()
+                             End Sub
+        tmr.Start()
+        command()
+        tmr.Stop()
+        Return shown
+    End Function
+
+    ''' <summary>The welcome screen's button pressed; returns the tag setup screen it opens.</summary>
+    Private Shared Function FromWelcome(ByVal button As Func(Of BelneVo.frmWelcome, Button)) As BelneVo.frmTagsSetup
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim welcome = BelneVo.My.MyProject.Forms.frmWelcome
+        welcome.Show()
+        button(welcome).PerformClick()
+        Return BelneVo.My.MyProject.Forms.frmTagsSetup
+    End Function
+
+    Private Shared Sub PickStyle(ByVal tv As TreeView, ByVal sStyle As String)
+        tv.SelectedNode = tv.Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = sStyle)
+    End Sub
+
+    ''' <summary>Alter Patterns: MTF100 from base Size 10 for the clients picked, and Alter pressed.</summary>
+    Private Shared Function AlterMTF100(ByVal ParamArray sClients() As String) As BelneVo.frmAlter
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+        setup.Show()
+        PickStyle(setup.tvStyles, "MTF100")
+        setup.cboBaseSize.SelectedItem = "Size 10"
+        For Each sClient As String In sClients
+            setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf(sClient), True)
+        Next
+        setup.btnAlter.PerformClick()
+        Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+        frm.btnGrade.PerformClick()
+        Return frm
+    End Function
+
+    ''' <summary>frmAlter's measurement page: the client's chest, waist, hip and height typed in and Save Client Chart pressed.</summary>
+    Private Shared Sub SaveClientChart(ByVal frm As BelneVo.frmAlter, ByVal ParamArray sValues() As String)
+        frm.tabAll.SelectedTabPageIndex = 1
+        frm.txtChest.Text = sValues(0)
+        frm.txtWaist.Text = sValues(1)
+        frm.txtHip.Text = sValues(2)
+        frm.txtHeight.Text = sValues(3)
+        frm.btnSaveChart.PerformClick()
+        frm.tabAll.SelectedTabPageIndex = 0
+    End Sub
+
+    ''' <summary>Width and length of the lines whose XData 0 is lTag: a piece's (front 1001, back 1101) or its altered copy's (1043, 1143).</summary>
+    Private Shared Function PieceSize(ByVal cad As CADEngine.NET.CADControl, ByVal lTag As Long) As Double()
+        Dim xs As New List(Of Double), ys As New List(Of Double)
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            If cad.GetKind(lHandle) = 1 AndAlso cad.GetXData(lHandle, 0) = lTag Then
+                For i As Integer = 0 To 1
+                    Dim dX, dY As Double
+                    cad.GetPoint(lHandle, i, dX, dY)
+                    xs.Add(dX)
+                    ys.Add(dY)
+                Next
+            End If
+            bRet = cad.Next(lHandle)
+        Loop
+        Return {Math.Round(xs.Max() - xs.Min(), 2), Math.Round(ys.Max() - ys.Min(), 2)}
+    End Function
+
+    ''' <summary>Puts back what the alterations change in the data: Jane Doe's sample chart, MTFDone, the saved patterns.</summary>
+    Private Shared Sub RestoreSampleData()
+        Using cn As New System.Data.SqlServerCe.SqlCeConnection(BelneVo.modGlobals.gsStylesData)
+            cn.Open()
+            Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Charts SET Chest = 38, Waist = 30, Hip = 40, Height = 64 WHERE ChartName = 'Jane Doe'; UPDATE Styles SET MTFDone = 0 WHERE StyleNum = 'MTF100'", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        For Each sFile As String In IO.Directory.GetFiles(BelneVo.modGlobals.gsSystemPath & "/Styles/Patterns/Clients/Women", "MTF100_*")
+            IO.File.Delete(sFile)
+        Next
+    End Sub
+
     ' Job 1: a client's measurement chart is read from the Charts table
     <Fact>
     Public Sub ClientChartLoadsFromChartsTable()
@@ -89,49 +177,103 @@ Public Class MadeToFitTests
         Assert.Equal(40.0, BelneVo.modStructures.udtMeas.ChestCir, 3)
     End Sub
 
-    ' Job 2: altering the tagged style for a client moves each point by the client's rule
+    ' Job 2: altering MTF100 from Size 10 follows the client's chart: each piece widens by a quarter
+    ' of the chest, waist and hip the client has over the base, a taller client's piece is longer
+    ' below the waist, and a chart equal to the base gives the base
     <Fact>
-    Public Sub AlterationMovesPointsByTheClientsRules()
-        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
-        BelneVo.modPatternsDBRecords.LoadPatternRecord()
-        Dim cad = NewCAD()
-        Assert.True(cad.LoadLAS(BelneVo.modGlobals.gsSystemPath & "\Styles\Patterns\Tags\Women\MTF100.tag"))
-        BelneVo.modGlobals.gsClientNames(0) = "Jane Doe"
-        BelneVo.modGlobals.gsBaseSizeName = "Size 10"
-        BelneVo.modGlobals.giClientCount = 1
-        BelneVo.modGlobals.giClientCounter = 0
-        BelneVo.modGlobals.giBatchType = BelneVo.modCameoEnumerations.BatchType.SingleClient
-        BelneVo.modGlobals.giPieceCounter = 0
-        BelneVo.modAlterStyles.StartAlterations()
-
-        ' The front's first line, 0,0 to 8,0, has rules 1 (X +0.5) and 2 (Y +0.25)
-        Dim starts As New List(Of String)
-        Dim lHandle As Long
-        Dim bRet As Boolean = cad.First(lHandle)
-        Do While bRet
-            Dim dX, dY As Double
-            If cad.GetLayer(lHandle) = 43 AndAlso cad.GetPoint(lHandle, 0, dX, dY) Then starts.Add(dX.ToString("0.##", Globalization.CultureInfo.InvariantCulture) & "," & dY.ToString("0.##", Globalization.CultureInfo.InvariantCulture))
-            bRet = cad.Next(lHandle)
-        Loop
-        Assert.Contains("0.5,0", starts)
-        Assert.Contains("0,12.25", starts)
+    Public Sub AlterationFollowsTheClientsChart()
+        Try
+            Dim frm = AlterMTF100("Jane Doe")
+            Dim base = {PieceSize(frm.CAD1, 1001), PieceSize(frm.CAD1, 1101)}
+            Dim jane = {PieceSize(frm.CAD1, 1043), PieceSize(frm.CAD1, 1143)}
+            ' chest 50, waist 44, hip 52, height 70 for Jane's 38, 30, 40 and 64
+            SaveClientChart(frm, "50", "44", "52", "70")
+            frm.btnBack.PerformClick()
+            frm = AlterMTF100("Jane Doe")
+            Dim bigger = {PieceSize(frm.CAD1, 1043), PieceSize(frm.CAD1, 1143)}
+            SaveClientChart(frm, "36", "28", "38", "64")
+            frm.btnBack.PerformClick()
+            frm = AlterMTF100("Jane Doe")
+            Dim same = {PieceSize(frm.CAD1, 1043), PieceSize(frm.CAD1, 1143)}
+            frm.Dispose()
+            For p As Integer = 0 To 1
+                ' Jane's hip and chest are 2 over the base: the piece is 0.5 wider, no longer
+                Assert.Equal({base(p)(0) + 0.5, base(p)(1)}, jane(p))
+                ' 12 more chest: 3 wider; 6 taller: the hip line (0.6 / 3.8 of height - Cb + 8) 0.95 lower
+                Assert.Equal({jane(p)(0) + 3, jane(p)(1) + 0.95}, bigger(p))
+                Assert.Equal(base(p), same(p))
+            Next
+        Finally
+            RestoreSampleData()
+        End Try
     End Sub
 
-    ' Job 3: the rules offered for tagging are the MTFClients rules, after rule 0 (no change)
+    ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
+    ' base pattern without one
     <Fact>
-    Public Sub TagTreeListsTheClientRules()
+    Public Sub EditOpensTheAlteredAndTheBasePattern()
+        Try
+            Dim shown = Answering(Sub() AlterMTF100("Cameo_Sample_Client_Women", "Jane Doe"))
+            Assert.Equal({"Alterations complete for 2 clients.  View altered patterns in the Pattern Viewer."}, shown)
+            BelneVo.My.MyProject.Forms.frmAlter.Dispose()
+            Dim sFiles As New List(Of String)
+            For Each sClient As String In {"Jane Doe", ""}
+                Dim setup = BelneVo.My.MyProject.Forms.frmEditSetup
+                setup.Show()
+                PickStyle(setup.tvStyles, "MTF100")
+                If sClient <> "" Then setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf(sClient), True)
+                Assert.Empty(Answering(Sub() setup.btnEdit.PerformClick()))
+                Dim edit = BelneVo.My.MyProject.Forms.frmEdit
+                sFiles.Add(IO.Path.GetFileName(edit.sEditFile))
+                Dim lHandle As Long
+                Assert.True(edit.CAD1.First(lHandle))
+                edit.Dispose()
+            Next
+            Assert.Equal({"MTF100_Jane Doe.mtf", "MTF100.tag"}, sFiles)
+        Finally
+            RestoreSampleData()
+        End Try
+    End Sub
+
+    ' Job 3: the tags offered are rule 0 (no change) and the body's places, odd rules for the right
+    ' side, even for the left
+    <Fact>
+    Public Sub TagTreeListsTheSidesTags()
         BelneVo.modControlArrays.tvTags = New TreeView()
-        BelneVo.modTagTools.LoadTags()
-        Dim rules = BelneVo.modControlArrays.tvTags.Nodes.Cast(Of TreeNode)().Select(Function(n) CInt(n.Tag)).ToList()
-        Assert.Equal(New Integer() {0, 1, 2, 3, 4}, rules.ToArray())
+        For Each iSide As Integer In {0, 1}
+            BelneVo.modGlobals.giSideFlag = iSide
+            BelneVo.modTagTools.LoadTags()
+            Dim nodes = BelneVo.modControlArrays.tvTags.Nodes.Cast(Of TreeNode)().ToList()
+            Assert.Equal({0, 1 + iSide, 3 + iSide}, nodes.Take(3).Select(Function(n) CInt(n.Tag)).ToArray())
+            Assert.Equal((3 + iSide) & " - Side Waist", nodes(2).Text)
+        Next
     End Sub
 
-    ' Job 3: tagging a point keeps the rule in the entity's XData and writes it on layer 47
+    ' Job 3: the tag screen prompts for each point of the piece in turn
+    <Fact>
+    Public Sub TagScreenPromptsEachPoint()
+        Dim setup = FromWelcome(Function(w) w.btnTags)
+        PickStyle(setup.tvStyles, "LYT100")
+        setup.btnNext.PerformClick()
+        Dim frm = BelneVo.My.MyProject.Forms.frmTags
+        Try
+            Assert.Equal("TAG POINT 1 OF 12: CHOOSE A RULE", frm.lblCmd.Text)
+            Dim node = frm.tvTags.Nodes(3)
+            GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.tvTags, New Object() {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})
+            Assert.Equal("TAG POINT 2 OF 12: CHOOSE A RULE", frm.lblCmd.Text)
+        Finally
+            frm.Dispose()
+        End Try
+    End Sub
+
+    ' Job 3: tagging a point keeps the rule in the entity's XData and writes it on layer 47; XData 5
+    ' keeps the pattern's own data (here a grainline's), which AlterPattern carries over
     <Fact>
     Public Sub AddNewTagStoresRuleOnThePoint()
         Dim cad = NewCAD()
         cad.AddLine(0, 0, 10, 0)
         Dim lLine As Long = LastHandle(cad)
+        cad.SetXData(lLine, 5, 203)
         cad.SetSelected(lLine, True)
         BelneVo.modControlArrays.lblCmd = New Label()
         BelneVo.modStructures.udtPatterns.NumPieces = 1
@@ -145,6 +287,7 @@ Public Class MadeToFitTests
 
         Assert.Equal(3L, cad.GetXData(lLine, 1))
         Assert.Equal(4L, cad.GetXData(lLine, 2))
+        Assert.Equal(203L, cad.GetXData(lLine, 5))
         Dim lText As Long = LastHandle(cad)
         Assert.Equal(47L, cad.GetLayer(lText))
         Assert.Equal("4", cad.GetTextString(lText))
@@ -188,7 +331,7 @@ Public Class MadeToFitTests
         cad.AddText(10, 0, "1")
         Dim lText As Long = LastHandle(cad)
         cad.SetSelected(lText, True)
-        BelneVo.modGlobals.giOptClickedFlag = 3
+        BelneVo.modGlobals.giRuleNum = 3
         BelneVo.modTagTools.ChangeTag()
         Assert.Equal("3", cad.GetTextString(lText))
         Assert.Equal(3L, cad.GetXData(lLine, 2))
@@ -213,11 +356,12 @@ Public Class MadeToFitTests
         Assert.Equal(New Double() {3, 6, 9}, xs.OrderBy(Function(x) x).ToArray())
     End Sub
 
-    ' Job 7: CGR grading adds each tagged line again, moved by the chart's MTFClients rules
+    ' Job 7: the moves an alteration works out for a client are MTFClients rows that CGR grading
+    ' (GetRule1) reads: graded for Jane Doe, the front's side hip moves out by a quarter of her 2 in
+    ' of hip over Size 10
     <Fact>
-    Public Sub CGRGradeMovesTaggedLines()
-        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
-        BelneVo.modPatternsDBRecords.LoadPatternRecord()
+    Public Sub CGRGradeReadsTheAlterationsRules()
+        AlterMTF100("Jane Doe").Dispose()
         Dim cad = NewCAD()
         Assert.True(cad.LoadLAS(BelneVo.modGlobals.gsSystemPath & "\Styles\Patterns\Tags\Women\MTF100.tag"))
         BelneVo.modStructures.udtMeas.ChartName = "Jane Doe"
@@ -229,26 +373,34 @@ Public Class MadeToFitTests
         Dim bRet As Boolean = cad.First(lHandle)
         Do While bRet
             Dim dX, dY As Double
-            If cad.GetPoint(lHandle, 0, dX, dY) Then starts.Add(dX.ToString("0.##", Globalization.CultureInfo.InvariantCulture) & "," & dY.ToString("0.##", Globalization.CultureInfo.InvariantCulture))
+            If cad.GetKind(lHandle) = 1 AndAlso cad.GetPoint(lHandle, 0, dX, dY) Then starts.Add(dX.ToString("0.##", Globalization.CultureInfo.InvariantCulture) & "," & dY.ToString("0.##", Globalization.CultureInfo.InvariantCulture))
             bRet = cad.Next(lHandle)
         Loop
-        ' The front's first line starts at 0,0 with rule 1 (X +0.5)
-        Assert.Contains("0.5,0", starts)
+        Assert.Contains("11.5,-9", starts)
+        Assert.Contains("12,-9", starts)
     End Sub
 
-    ' Job 4: the change tags screen opens the style's tagged pattern, its pieces listed
+    ' Job 4: Change Tags lists the tagged sample style and opens its tagged pattern, its pieces
+    ' listed and its tags on layer 47
     <Fact>
     Public Sub ChangeTagsScreenOpensTheTaggedPattern()
-        BelneVo.modStructures.udtStyle.StyleNum = "MTF100"
-        BelneVo.modPatternsDBRecords.LoadPatternRecord()
-        BelneVo.modGlobals.gActiveCAD = Nothing
+        Dim setup = FromWelcome(Function(w) w.btnChangeTags)
+        Assert.Equal({"MTF100"}, setup.tvStyles.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        PickStyle(setup.tvStyles, "MTF100")
+        setup.btnNext.PerformClick()
         Dim frm = BelneVo.My.MyProject.Forms.frmChangeTags
-        frm.Show()
         Try
             Assert.Same(frm.CAD1, BelneVo.modGlobals.gActiveCAD)
             Assert.Equal(2, frm.tvPatterns.Nodes.Count)
+            Dim iTags As Integer
             Dim lHandle As Long
-            Assert.True(frm.CAD1.First(lHandle))
+            Dim bRet As Boolean = frm.CAD1.First(lHandle)
+            Do While bRet
+                If frm.CAD1.GetLayer(lHandle) = 47 Then iTags += 1
+                bRet = frm.CAD1.Next(lHandle)
+            Loop
+            ' two pieces of seven lines, a tag at each end of each line
+            Assert.Equal(28, iTags)
         Finally
             frm.Dispose()
         End Try
