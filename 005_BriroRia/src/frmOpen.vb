@@ -350,6 +350,13 @@ Public Class frmOpen
         gbShowAllFiles = True
     End Sub
 
+    ''' <summary>
+    ''' A part's open from its home screen (012: frmOpen.PDS.vb) takes the chosen file and sets
+    ''' bOpened, and the file is not merged. Where no part writes it, the call drops out.
+    ''' </summary>
+    Partial Private Sub OpenFromWelcome(ByVal sFullName As String, ByRef bOpened As Boolean)
+    End Sub
+
     Private Sub OpenFile()
         Dim pPtA, pPtB, pPtC As Point2d
         Dim OpenPath As String = tvOpenFiles.SelectedNode.Tag
@@ -362,6 +369,9 @@ Public Class frmOpen
             sFullName = OpenPath & "\" & lvwFiles.SelectedItems(0).Text
             sExt = GetFileExtension(sFullName).ToLower
             udtFilePaths.LastCADOpenPath = sPathName
+            Dim bOpened As Boolean
+            OpenFromWelcome(sFullName, bOpened)
+            If bOpened Then Exit Sub
             ' Zooming to everything makes the zoom box the drawing's extents. For example, with a
             ' right edge at X=120, the DXF is merged at X=121.
             gActiveCAD.SelectAll()

@@ -430,7 +430,7 @@ Module CADMouseEvents
                         glEHandle1 = FindEntityBP(gdpP1)
                         glClickCount = 2
 
-                        lblCmd.Text = My.Resources.str452 ' First point of "true" on vertical.")
+                        lblCmd.Text = My.Resources.str452
 
                     ElseIf (glClickCount = 2) Then
                         '   Display Span dialog box
@@ -862,7 +862,7 @@ Module CADMouseEvents
                         Loop
                         bRetCode = gActiveCAD.DeSelectAll()
 
-                        lblCmd.Text = My.Resources.str1242 ' "Complete")
+                        lblCmd.Text = My.Resources.str1242
 
                         frmDocker.Height = frmDocker.fraSE.Height + heightAdd
                         frmDocker.Width = frmDocker.fraSE.Width + widthAdd
@@ -1485,8 +1485,8 @@ Module CADMouseEvents
             Select Case glCurrUserTool
 
                 Case 2004
-                    '	Set the on-screen prompt for Snap To Target
-                    '     alert to be in "Select new anchor point" state
+                    '	Set the on-screen prompt for Arc
+                    '     alert to be in "end point" and "point along the arc" states
 
                     If (lCurrToolState = TOOL_STATE_1) Then
                         lblCmd.Text = My.Resources.str121
@@ -1507,8 +1507,8 @@ Module CADMouseEvents
                     End If
 
                 Case 2033
-                    '	Set the on-screen prompt Snap ToMidpt
-                    '     alert to be in "move after snap state"
+                    '	Set the on-screen prompt for Circle
+                    '     alert to be in "point on the circle" state
 
                     If lCurrToolState = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str311
@@ -1516,20 +1516,20 @@ Module CADMouseEvents
                     End If
 
                 Case 2040
-                    '   Set the on-screen prompt for Snap ToCutter Width
-                    '     alert to be in "Select Cutter reference Point" state
+                    '   Set the on-screen prompt for Continuous Line
+                    '     alert to be in "start point" and "next point" states
 
                     If lCurrToolState = TOOL_STATE_0 Then
-                        lblCmd.Text = My.Resources.str315 '"Select Point on header of Piece."
+                        lblCmd.Text = My.Resources.str315
 
                     ElseIf lCurrToolState = TOOL_STATE_1 Then
 
-                        lblCmd.Text = My.Resources.str316 '"Select Cutter Right Side Reference Point."
+                        lblCmd.Text = My.Resources.str316
                     End If
 
                 Case 2035
-                    '	Set the on-screen prompt Snap ToMidpt
-                    '     alert to be in "move after snap state"
+                    '	Set the on-screen prompt for Copy
+                    '     alert to be in "point to copy to" state
 
                     If lCurrToolState = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str321
@@ -1537,20 +1537,19 @@ Module CADMouseEvents
                     End If
 
                 Case 2031
-                    '   Set the on-screen prompt for Dart Cutter
-                    '     alert to be in "Select Cutter reference Point" state
+                    '   Set the on-screen prompt for Continuous Curve
+                    '     alert to be in "start point" and "next point" states
 
                     If lCurrToolState = TOOL_STATE_0 Then
-                        lblCmd.Text = My.Resources.str3151 '"Select Point on header of Piece."
+                        lblCmd.Text = My.Resources.str3151
 
                     ElseIf lCurrToolState = TOOL_STATE_1 Then
-                        lblCmd.Text = My.Resources.str3161 '"Select Cutter Side Reference Point."
+                        lblCmd.Text = My.Resources.str3161
                     End If
 
                 Case 2039
-                    '	Set the on-screen prompt  Odd Point
-                    '     alert to be go back to getting the second reference point
-                    '	output from Style Manager Odd Point stage four inputs
+                    '	Set the on-screen prompt for Curve
+                    '     alert to be in "end point" and "control point" states
                     If lCurrToolState = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str332
                     ElseIf lCurrToolState = TOOL_STATE_2 Then
@@ -1558,8 +1557,8 @@ Module CADMouseEvents
                     End If
 
                 Case 2110
-                    '	Set the on-screen prompt for Horizontal Struck Pin
-                    '     alert to be in "select first point" state
+                    '	Set the on-screen prompt for Intersect
+                    '     alert to be in "object to meet" state
 
                     If lCurrToolState = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str501
@@ -1596,8 +1595,8 @@ Module CADMouseEvents
                     End If
 
                 Case 2137
-                    '	Set the on-screen prompt Snap or Enter for
-                    '     Rotate to upright alert to be in "vector state" state
+                    '	Set the on-screen prompt for Mitre
+                    '     alert to be in "second line" state
 
                     If lCurrToolState = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str832
@@ -1630,17 +1629,17 @@ Module CADMouseEvents
 
                     If lCurrToolState = TOOL_STATE_1 Then
 
-                        lblCmd.Text = My.Resources.str1122 '"Enter text in location or move."
+                        lblCmd.Text = My.Resources.str1122
                     ElseIf lCurrToolState = TOOL_STATE_2 Then
 
-                        lblCmd.Text = My.Resources.str1123 '"Enter final text"
+                        lblCmd.Text = My.Resources.str1123
 
                     End If
 
                 Case 2194
 
                     If lCurrToolState = TOOL_STATE_1 Then
-                        lblCmd.Text = My.Resources.str1117 '"Modify next."
+                        lblCmd.Text = My.Resources.str1117
                     End If
 
                 Case 2212

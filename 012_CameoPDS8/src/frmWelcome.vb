@@ -86,6 +86,11 @@ Public Class frmWelcome
     End Sub
 
     Private Sub btnRecent_Click(sender As Object, e As EventArgs) Handles btnRecent.Click
+        ' Behind the evaluation check that Open has on the drafting screen.
+        If gbRetailMode = False Then
+            CustomBox("This program is running in evaluation mode.  A sample file has been provided.", MsgBoxStyle.OkCancel)
+            Exit Sub
+        End If
         udtGlobal.OpenPDSFromWelcome = True
         frmOpen.ShowDialog()
     End Sub

@@ -57,14 +57,19 @@ Public Class PatternDesignDrawToolTests
         Assert.Equal(4.0, x, 6) : Assert.Equal(0.0, y, 6)
     End Sub
 
-    ' Circle: centre, then a point on it
+    ' Circle: centre, then a point on it, which the prompt asks for
     <Fact>
     Public Sub CircleFromCentreAndPoint()
         Tool(2033)
+        Dim sPrompt As String = String.Empty
         Assert.Empty(PatternDesignJobTests.Boxes(Sub()
                                                       cad.SetXYPoint(5, 5)
+                                                      ' the message event a mouse move raises
+                                                      cad.FireOnNewMessage()
+                                                      sPrompt = CameoPDS8.modControlArrays.lblCmd.Text
                                                       cad.SetXYPoint(8, 9)
                                                   End Sub))
+        Assert.Equal("Select a point on the circle.", sPrompt)
         Dim lHandle As Long
         Assert.Equal(CLng(CameoPDS8.Constants.objCircles), LastKind(lHandle))
         Dim x, y As Double

@@ -118,8 +118,8 @@ Public Class PatternDesignJobTests
     Public Sub HomeCreateOpensDraftingWithSample()
         CameoPDS8.My.MyProject.Forms.frmMain.Show()
         CameoPDS8.modLicense.StartProgram()
-        ' Recent Files opens the file browser over the home screen
-        Assert.Equal("frmOpen", Answering(Sub() CameoPDS8.My.MyProject.Forms.frmWelcome.btnRecent.PerformClick()))
+        ' Recent Files is refused in evaluation mode, as Open is on the drafting screen
+        Assert.Contains("evaluation mode", Answering(Sub() CameoPDS8.My.MyProject.Forms.frmWelcome.btnRecent.PerformClick()))
         ' Settings opens in the main window in place of the home screen
         CameoPDS8.My.MyProject.Forms.frmWelcome.btnSettings.PerformClick()
         Assert.Same(CameoPDS8.My.MyProject.Forms.frmMain, CameoPDS8.My.MyProject.Forms.frmSettings.MdiParent)
@@ -130,6 +130,52 @@ Public Class PatternDesignJobTests
         Assert.Same(frm.CAD1, CameoPDS8.modGlobals.gActiveCAD)
         Assert.False(frm.CAD1.IsDrawingEmpty())
         Assert.Equal("Cameo_Demo_Bodice", CameoPDS8.modGlobals.gsDrawingName)
+    End Sub
+
+    ' Job 1, behind the evaluation check: Recent Files opens the drawing picked in frmOpen on the
+    ' drafting screen (the user opens Computer, the root and each folder down to the file's, picks
+    ' the file and presses Open)
+    <Fact>
+    Public Sub HomeRecentFilesOpensDrawingInDrafting()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p012_open_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(sDir)
+        Dim cad As New CADEngine.NET.CADControl()
+        cad.AddLine(0, 0, 4, 0) : cad.AddLine(4, 0, 4, 3) : cad.AddLine(4, 3, 0, 0)
+        Assert.True(cad.SaveDXF(IO.Path.Combine(sDir, "p012_lines.dxf")))
+        CameoPDS8.modStructures.udtGlobal.OpenPDS = False
+        CameoPDS8.My.MyProject.Forms.frmPatterns.Dispose()
+        CameoPDS8.My.MyProject.Forms.frmMain.Show()
+        CameoPDS8.modLicense.StartProgram()
+        CameoPDS8.modGlobals.gbRetailMode = True
+        Try
+            Scripted(Sub() CameoPDS8.My.MyProject.Forms.frmWelcome.btnRecent.PerformClick(),
+                     Sub(f As Form)
+                         ' any other box (an error) is closed
+                         Dim dlg = TryCast(f, CameoPDS8.frmOpen)
+                         If dlg Is Nothing Then f.Close() : Exit Sub
+                         Try
+                             Dim node = dlg.tvOpenFiles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Computer")
+                             For Each sName As String In {"/"}.Concat(sDir.Trim("/"c).Split("/"c))
+                                 dlg.tvOpenFiles.SelectedNode = node.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = sName)
+                                 node = dlg.tvOpenFiles.SelectedNode
+                             Next
+                             dlg.lvwFiles.Items(0).Selected = True
+                             dlg.btnOpen.PerformClick()
+                         Finally
+                             If Not dlg.IsDisposed AndAlso dlg.Visible Then dlg.btnCancel.PerformClick()
+                         End Try
+                     End Sub)
+            Application.DoEvents()
+        Finally
+            CameoPDS8.modGlobals.gbRetailMode = False
+        End Try
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmPatterns
+        Assert.Same(CameoPDS8.My.MyProject.Forms.frmMain, frm.MdiParent)
+        Assert.Same(frm.CAD1, CameoPDS8.modGlobals.gActiveCAD)
+        Assert.Equal(3, Count(frm.CAD1))
+        Assert.Equal("p012_lines.dxf", CameoPDS8.modGlobals.gsDrawingName)
+        Assert.False(CameoPDS8.modStructures.udtGlobal.OpenPDSFromWelcome)
+        IO.Directory.Delete(sDir, True)
     End Sub
 
     ' Job 2 (draw): Line and Rectangle take their points and add objects; Undo takes the last back

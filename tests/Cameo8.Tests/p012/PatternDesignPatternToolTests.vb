@@ -123,7 +123,7 @@ Public Class PatternDesignPatternToolTests
         Assert.False(cad.GetLayerDisplay(18))
     End Sub
 
-    ' Symbols: the symbol panel's symbol placed where clicked
+    ' Symbols: the symbol panel's symbol placed where clicked, as the prompt asks
     <Fact>
     Public Sub SymbolPlacedAtClick()
         Tool(2182)
@@ -137,6 +137,7 @@ Public Class PatternDesignPatternToolTests
         ob.txtYPCopies.Text = "1"
         ob.txtYPDiam.Text = "0.5"
         Assert.Empty(PatternDesignJobTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
+        Assert.Equal("Select where to place the symbol.", CameoPDS8.modControlArrays.lblCmd.Text)
         Clicks(3, 3)
         Assert.True(PatternDesignJobTests.Count(cad) > 0)
     End Sub
