@@ -77,9 +77,10 @@ Module modNecklines
             Call AllFormSettings.EnableNeckShape()
         End If
 
-        ' Only Yoked Swing draws a back neckline here; every other style draws none in this sub.
+        ' Yoked Swing gets no back neckline here, as it gets no centre back below.
         Select Case udtStyleText.UStyle
             Case Is = "Yoked Swing"
+            Case Else
                 If giGarmentType = GarmentType.SEPARATES Then
                     Call DrawBackNeckline(BackFinLength, iLayerNum, LayerColor)
 
@@ -88,7 +89,6 @@ Module modNecklines
 
                 End If
 
-            Case Else
         End Select
 
         ' These styles get no centre back line.
