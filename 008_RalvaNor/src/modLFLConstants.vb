@@ -174,6 +174,7 @@ Module modLFLConstants
         cmStretch = 2224
         cmSymmetrical = 2229
         cmSquareCorner = 2230
+        cmMicroSelect = 2241
         cmTrim = 2247
         cmZoomRectangle = 2273
         cmZoomWindow = 2273
@@ -188,7 +189,6 @@ Module modLFLConstants
         cmEndPoint = 5007
         cmFreehand = 5008
         cmLineForLine = 5009
-        cmMicroSelect = 5010
         cmReduceEntity = 5011
         cmSymmetricalSelect = 5012
     End Enum

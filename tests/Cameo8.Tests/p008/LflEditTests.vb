@@ -6,6 +6,16 @@ Namespace Global.RalvaNor.Tests
     <Collection("p008")>
     Public Class LflEditTests
 
+        ''' <summary>Points clicked on the drawing, taken as absolute entry takes them.</summary>
+        Private Shared Sub Clicks(ParamArray pts As Double()())
+            Dim bRelative As Boolean = gActiveCAD.GetRelativeMode()
+            gActiveCAD.SetRelativeMode(False)
+            For Each pt In pts
+                gActiveCAD.SetXYPoint(pt(0), pt(1))
+            Next
+            gActiveCAD.SetRelativeMode(bRelative)
+        End Sub
+
         Private Shared Sub OpenEditor()
             gsFormFlag = "frmEditor"
             ShowForm()
@@ -37,6 +47,115 @@ Namespace Global.RalvaNor.Tests
                     Assert.Equal(7L, CLng(gActiveCAD.GetKind(lHandle)))
                     Assert.Equal("New", gActiveCAD.GetTextString(lHandle))
                     Assert.Equal(0, glCurrUserTool)
+                End Sub)
+        End Sub
+
+        ''' <summary>
+        ''' Text button with nothing selected: a click on the drawing opens frmTextEditor there, and
+        ''' Apply places the new text at the click.
+        ''' </summary>
+        <Fact>
+        Public Sub TextToolPlacesNewTextAtClick()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    LflStart.Forms.frmEditor.btnText.PerformClick()
+                    Clicks({5, 6})
+                    Application.DoEvents()
+
+                    Dim f = LflStart.Forms.frmTextEditor
+                    Assert.True(f.Visible)
+                    f.rtfEdit.Text = "New"
+                    f.btnApply.PerformClick()
+
+                    Dim lHandle As Long
+                    Dim dX, dY As Double
+                    Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
+                    gActiveCAD.First(lHandle)
+                    Assert.Equal("New", gActiveCAD.GetTextString(lHandle))
+                    gActiveCAD.GetPoint(lHandle, 0, dX, dY)
+                    Assert.Equal(5.0, dX, 6)
+                    Assert.Equal(6.0, dY, 6)
+                End Sub)
+        End Sub
+
+        ''' <summary>Offset: the panel's distance, Apply, then the circle picked and the side clicked.</summary>
+        <Fact>
+        Public Sub OffsetDrawsCircleAtPanelDistance()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    udtGlobal.dUnits = 1
+                    gActiveCAD.AddCircle(0, 0, 2, 0)
+                    LflStart.Forms.frmEditor.btnOffset.PerformClick()
+                    Dim dock = LflStart.Forms.frmDocker
+                    Assert.True(dock.fraOF.Visible)
+                    dock.txtOF.Text = "0.5"
+                    dock.cmdOFApply.PerformClick()
+                    Clicks({2, 0}, {3, 0})
+                    CADMouseEvents.CloseDocker()
+
+                    ' a circle's points: its centre, then one on it
+                    Dim lHandle As Long
+                    Dim dX0, dY0, dX1, dY1 As Double
+                    Assert.Equal(2, LflStart.EntityCount(gActiveCAD))
+                    gActiveCAD.Last(lHandle)
+                    gActiveCAD.GetPoint(lHandle, 0, dX0, dY0)
+                    gActiveCAD.GetPoint(lHandle, 1, dX1, dY1)
+                    Assert.Equal(2.5, Math.Sqrt((dX1 - dX0) ^ 2 + (dY1 - dY0) ^ 2), 6)
+                End Sub)
+        End Sub
+
+        ''' <summary>Radial Copy: the panel's span and number of copies about the centre clicked.</summary>
+        <Fact>
+        Public Sub RadialCopyTurnsCopiesAboutClickedCentre()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    gActiveCAD.AddLine(2, 0, 4, 0)
+                    gActiveCAD.SelectAll()
+                    LflStart.Forms.frmEditor.btnCopyRadial.PerformClick()
+                    Dim dock = LflStart.Forms.frmDocker
+                    Assert.True(dock.fraRC.Visible)
+                    dock.txtRCDeg.Text = "90"
+                    dock.txtRCCopies.Text = "3"
+                    dock.cmdRCApply.PerformClick()
+                    Clicks({0, 0})
+                    CADMouseEvents.CloseDocker()
+
+                    Dim lHandle As Long
+                    Dim dX, dY As Double
+                    Assert.Equal(4, LflStart.EntityCount(gActiveCAD))
+                    gActiveCAD.Last(lHandle)
+                    gActiveCAD.GetPoint(lHandle, 1, dX, dY)
+                    Assert.Equal(0.0, dX, 6)
+                    Assert.Equal(4.0, dY, 6)
+                End Sub)
+        End Sub
+
+        ''' <summary>Radial Copy and Offset with a field left empty show its message and draw nothing.</summary>
+        <Fact>
+        Public Sub EmptyPanelFieldsShowTheirMessages()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    gActiveCAD.AddLine(2, 0, 4, 0)
+                    gActiveCAD.SelectAll()
+                    LflStart.Forms.frmEditor.btnCopyRadial.PerformClick()
+                    Dim dock = LflStart.Forms.frmDocker
+                    dock.txtRCDeg.Text = ""
+                    dock.txtRCCopies.Text = ""
+                    Assert.Equal({"Please enter the angle between copies."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRCApply.PerformClick()))
+                    dock.txtRCDeg.Text = "90"
+                    Assert.Equal({"Please enter the number of copies."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRCApply.PerformClick()))
+                    CADMouseEvents.CloseDocker()
+
+                    LflStart.Forms.frmEditor.btnOffset.PerformClick()
+                    dock = LflStart.Forms.frmDocker
+                    dock.txtOF.Text = ""
+                    Assert.Equal({"Please enter the offset distance."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdOFApply.PerformClick()))
+                    CADMouseEvents.CloseDocker()
+                    Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
                 End Sub)
         End Sub
 

@@ -14,7 +14,7 @@ Namespace Global.RalvaNor.Tests
         ''' Runs a command whose message boxes (frmDialog) are modal: a timer presses each box's
         ''' visible button captioned sAnswer, else its first visible one. Returns the texts shown.
         ''' </summary>
-        Private Shared Function RunAnsweringDialogs(command As Action, Optional sAnswer As String = "") As List(Of String)
+        Friend Shared Function RunAnsweringDialogs(command As Action, Optional sAnswer As String = "") As List(Of String)
             Dim lShown As New List(Of String)
             Dim tmr As New Timer With {.Interval = 200}
             AddHandler tmr.Tick, Sub()
