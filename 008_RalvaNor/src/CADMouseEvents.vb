@@ -327,6 +327,11 @@ Friend Module CADMouseEvents
                 frmDocker.Width = frmDocker.fraTEChange.Width + iWidth
                 frmDocker.fraTEChange.Location = ptDocker
                 frmDocker.fraTEChange.Visible = True
+            Case GRTool 'Grid Settings
+                frmDocker.Height = frmDocker.fraGR.Height + iHeight
+                frmDocker.Width = frmDocker.fraGR.Width + iWidth
+                frmDocker.fraGR.Location = ptDocker
+                frmDocker.fraGR.Visible = True
         End Select
 
         frmDocker.Show()

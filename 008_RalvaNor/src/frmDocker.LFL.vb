@@ -1,7 +1,8 @@
 ''' <summary>
 ''' The Apply buttons of frmDocker's panels that the Line for Line editor's tools open and 011's
 ''' frmDocker leaves unjoined: offset, radial copy, rotate by units, segment, square line and
-''' specification send their panel's values to the events of modEditorDockerEvents.
+''' specification send their panel's values to the events of modEditorDockerEvents, grid settings
+''' to 012's modGridTools.
 ''' </summary>
 Partial Public Class frmDocker
 
@@ -35,6 +36,10 @@ Partial Public Class frmDocker
 
     Private Sub cmdSKApply_Click(sender As Object, e As EventArgs) Handles cmdSKApply.Click
         Call SpecEvent()
+    End Sub
+
+    Private Sub cmdGRApply_Click(sender As Object, e As EventArgs) Handles cmdGRApply.Click
+        Call GridEvent(CDbl(txtGRHeight.Text) / udtGlobal.dUnits, CDbl(txtGRWidth.Text) / udtGlobal.dUnits, CInt(txtGRRows.Text), CInt(txtGRSts.Text))
     End Sub
 
 End Class

@@ -905,11 +905,27 @@ Partial Friend Class frmEditor
     ''' Toolbar items whose tool ids the editor's dispatch already names (TrackUndo, ProcessCommands,
     ''' ToolComplete, EscapeKey, SelectionEvent, CADToolComplete): the ids of modResourceConstants
     ''' </summary>
-    Private Sub ToolIdMenu_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNameGroup.ItemClick, btnDecimalChart.ItemClick, btnMeasure.ItemClick, btnMeasureAngle.ItemClick, btnTapeMeasure.ItemClick, btnPlaceSymbol.ItemClick, btnRN.ItemClick, btnDartTransfer.ItemClick, btnMoveDart.ItemClick, btnSlashSpread.ItemClick, btnSlashPivot.ItemClick
-        Dim items() As DevExpress.XtraBars.BarItem = {btnNameGroup, btnDecimalChart, btnMeasure, btnMeasureAngle, btnTapeMeasure, btnPlaceSymbol, btnRN, btnDartTransfer, btnMoveDart, btnSlashSpread, btnSlashPivot}
-        Dim tools() As Integer = {NGTool, DCTool, MSTool, MATool, TMTool, PSTool, RNTool, DTTool, MDTool, SSTool, SVTool}
+    Private Sub ToolIdMenu_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNameGroup.ItemClick, btnDecimalChart.ItemClick, btnMeasure.ItemClick, btnMeasureAngle.ItemClick, btnTapeMeasure.ItemClick, btnPlaceSymbol.ItemClick, btnRN.ItemClick, btnDartTransfer.ItemClick, btnMoveDart.ItemClick, btnSlashSpread.ItemClick, btnSlashPivot.ItemClick, btnSetGrid.ItemClick, btnViewGrid.ItemClick, btnDeleteGrid.ItemClick, btnCalcScale.ItemClick
+        Dim items() As DevExpress.XtraBars.BarItem = {btnNameGroup, btnDecimalChart, btnMeasure, btnMeasureAngle, btnTapeMeasure, btnPlaceSymbol, btnRN, btnDartTransfer, btnMoveDart, btnSlashSpread, btnSlashPivot, btnSetGrid, btnViewGrid, btnDeleteGrid, btnCalcScale}
+        Dim tools() As Integer = {NGTool, DCTool, MSTool, MATool, TMTool, PSTool, RNTool, DTTool, MDTool, SSTool, SVTool, GRTool, GVTool, GDTool, CalcScaleTool}
         glCurrUserTool = tools(Array.IndexOf(items, e.Item))
         TrackUndo()
+    End Sub
+
+    ''' <summary>The touch bar's Enter Key, Space Bar and Escape Key: the keyboard keys' own routines.</summary>
+    Private Sub TouchKey_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnter.ItemClick, btnSpace.ItemClick, btnEscape.ItemClick
+        If e.Item Is btnEnter Then
+            CAD1_EnterKey()
+        ElseIf e.Item Is btnSpace Then
+            CAD1_SpaceBar()
+        Else
+            CAD1_EscapeKey()
+        End If
+    End Sub
+
+    ''' <summary>Select Multiple Objects: a click adds to the selection while it is checked.</summary>
+    Private Sub btnSelectMulti_CheckedChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSelectMulti.CheckedChanged
+        gActiveCAD.SetAddToSelection(btnSelectMulti.Checked)
     End Sub
 
 #End Region

@@ -335,6 +335,20 @@ Module modEditorCommands
                 Case 2214
                     CADMouseEvents.ShowDocker()
 
+                Case 1063
+                    CADMouseEvents.ShowDocker()
+
+                Case 1076
+                    DrawGrid()
+
+                Case 1077
+                    sMsg = "This command cannot be undone.  Remove grid from drawing?"
+                    iResponse = CustomBox(sMsg, 2)
+                    If iResponse = 2 Then DeleteGrid()
+
+                Case 1072
+                    frmCalcScale.Show()
+
                 Case 2120
                     gActiveCAD.LineTool()
                     glToolID = gActiveCAD.GetCurrentToolId()

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.RalvaNor.Tests
 
-    ''' <summary>Job 3's text, object information, match and quick change, through the editor's tool ids.</summary>
+    ''' <summary>Job 3's text, docker panels, grid, scale, object information, match and quick change, through the editor's tool ids.</summary>
     <Collection("p008")>
     Public Class LflEditTests
 
@@ -156,6 +156,67 @@ Namespace Global.RalvaNor.Tests
                     Assert.Equal({"Please enter the offset distance."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdOFApply.PerformClick()))
                     CADMouseEvents.CloseDocker()
                     Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
+                End Sub)
+        End Sub
+
+        ''' <summary>
+        ''' Grid Settings: the panel's columns, rows and cell size draw the grid on layer 18; Grid
+        ''' View hides and shows it, Grid Delete (answered Yes) removes it.
+        ''' </summary>
+        <Fact>
+        Public Sub GridSettingsDrawGridThatViewHidesAndDeleteRemoves()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    udtGlobal.dUnits = 1
+                    Dim frm = LflStart.Forms.frmEditor
+                    frm.btnSetGrid.PerformClick()
+                    Dim dock = LflStart.Forms.frmDocker
+                    Assert.True(dock.fraGR.Visible)
+                    dock.txtGRSts.Text = "2"
+                    dock.txtGRRows.Text = "1"
+                    dock.txtGRWidth.Text = "1"
+                    dock.txtGRHeight.Text = "1"
+                    dock.cmdGRApply.PerformClick()
+                    ' two cells: four lines and a snap point each
+                    Assert.Equal(10, LflStart.EntityCount(gActiveCAD))
+                    Assert.True(gActiveCAD.GetLayerHasData(18))
+
+                    frm.btnViewGrid.PerformClick()
+                    Assert.False(gActiveCAD.GetLayerDisplay(18))
+                    frm.btnViewGrid.PerformClick()
+                    Assert.True(gActiveCAD.GetLayerDisplay(18))
+                    LflHelpTests.RunAnsweringDialogs(Sub() frm.btnDeleteGrid.PerformClick(), "Yes")
+                    Assert.False(gActiveCAD.GetLayerHasData(18))
+                End Sub)
+        End Sub
+
+        ''' <summary>Calculate and Scale: the selection's length taken as From, scaled to the length typed.</summary>
+        <Fact>
+        Public Sub CalculateAndScaleScalesSelectionToLength()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    udtGlobal.dUnits = 1
+                    udtGlobal.iUnits = 0
+                    gActiveCAD.AddLine(0, 0, 10, 0)
+                    gActiveCAD.SelectAll()
+                    LflStart.Forms.frmEditor.btnCalcScale.PerformClick()
+                    Dim f = LflStart.Forms.frmCalcScale
+                    Assert.True(f.Visible)
+                    f.TMSign0.PerformClick()
+                    Assert.Equal("10", f.txtScaleFrom.Text)
+                    f.txtScaleTo.Text = "5"
+                    f.cmdCalcScaleApply.PerformClick()
+                    f.Close()
+
+                    Dim lHandle As Long
+                    Dim dX0, dY0, dX1, dY1 As Double
+                    gActiveCAD.PurgeErased()
+                    gActiveCAD.Last(lHandle)
+                    gActiveCAD.GetPoint(lHandle, 0, dX0, dY0)
+                    gActiveCAD.GetPoint(lHandle, 1, dX1, dY1)
+                    Assert.Equal(5.0, dX1 - dX0, 6)
                 End Sub)
         End Sub
 
