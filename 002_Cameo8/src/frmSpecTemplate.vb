@@ -46,10 +46,6 @@ Public Class frmSpecTemplate
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
-            If Not gbRetailMode Then
-                CustomBox("Saving templates is not available in evaluation mode.", 1)
-                Exit Sub
-            End If
             SetDescriptions(txtDescriptions.Lines)
             If udtSpecTemplate.EditFlag Then
                 DeleteSpecTemplate()

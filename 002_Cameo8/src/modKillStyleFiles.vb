@@ -103,8 +103,8 @@ Module modKillStyleFiles
     End Sub
 
     ''' <summary>
-    ''' Each Select below assigns sFolder again, and the single existence check at the end acts on
-    ''' whatever path sFolder holds when it is reached.
+    ''' Each Select below sets sFolder to one of the style's pattern files (sheet, tags, rules,
+    ''' nest), which is deleted after its block.
     ''' </summary>
     Friend Sub KillStyleFiles()
 
@@ -122,6 +122,7 @@ Module modKillStyleFiles
             Case 2
                 sFolder = gsSystemPath & "\Styles\Patterns\Base\Children\" & udtStyle.StyleNum & ".gst"
         End Select
+        If System.IO.File.Exists(sFolder) = True Then Kill(sFolder)
 
         Select Case udtGlobal.BodyType
             Case 0
@@ -131,6 +132,7 @@ Module modKillStyleFiles
             Case 2
                 sFolder = gsSystemPath & "\Styles\Patterns\Tags\Children\" & udtStyle.StyleNum & ".tag"
         End Select
+        If System.IO.File.Exists(sFolder) = True Then Kill(sFolder)
 
         Select Case udtGlobal.BodyType
             Case 0
@@ -140,6 +142,7 @@ Module modKillStyleFiles
             Case 2
                 sFolder = gsSystemPath & "\Styles\Patterns\Rules\Children\" & udtStyle.StyleNum & ".rul"
         End Select
+        If System.IO.File.Exists(sFolder) = True Then Kill(sFolder)
 
         Select Case udtGlobal.BodyType
             Case 0

@@ -180,18 +180,18 @@ Module modSMCombos
             AppendLineFeedText(1)
 
             With udtClient
-                InsertTextWithLabel("Company:", .CompanyName, 0)
-                InsertTextWithLabel("Title:", .Title, 0)
-                InsertTextWithLabel("Address:", Trim(.Address1 & " " & .Address2), 0)
-                InsertTextWithLabel("City:", .City, 0)
-                InsertTextWithLabel("State:", .State, 0)
-                InsertTextWithLabel("Zip:", .Zip, 0)
-                InsertTextWithLabel("Country:", .Country, 0)
-                InsertTextWithLabel("Telephone:", .Telephone, 0)
-                InsertTextWithLabel("Fax:", .Fax, 0)
-                InsertTextWithLabel("Email:", .Email, 0)
-                InsertTextWithLabel("Website:", .URL, 0)
-                InsertTextWithLabel("Date Entered:", .DateEntered, 0)
+                InsertTextWithLabel("Company:", .CompanyName, 1)
+                InsertTextWithLabel("Title:", .Title, 1)
+                InsertTextWithLabel("Address:", Trim(.Address1 & " " & .Address2), 1)
+                InsertTextWithLabel("City:", .City, 1)
+                InsertTextWithLabel("State:", .State, 1)
+                InsertTextWithLabel("Zip:", .Zip, 1)
+                InsertTextWithLabel("Country:", .Country, 1)
+                InsertTextWithLabel("Telephone:", .Telephone, 1)
+                InsertTextWithLabel("Fax:", .Fax, 1)
+                InsertTextWithLabel("Email:", .Email, 1)
+                InsertTextWithLabel("Website:", .URL, 1)
+                InsertTextWithLabel("Date Entered:", .DateEntered, 1)
             End With
 
             If udtClient.Notes <> "" Then

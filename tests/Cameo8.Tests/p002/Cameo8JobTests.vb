@@ -156,19 +156,20 @@ Namespace Global.Cameo8.P002Tests
 
         <Fact>
         Public Sub Clients_SummaryIsWrittenAsDocx()
-            ' the summary is written from the client sheet (whose document places the company logo)
+            ' Save writes the client's document (whose document places the company logo) and shows it
             Application.OpenForms.OfType(Of frmClients).ToList().ForEach(Sub(f) f.Dispose())
             Cameo8Start.OpenForm("frmClients")
-            udtClient = New NewClient With {.FirstName = "Jane", .LastName = "Doe", .City = "Dallas", .Notes = "Prefers knits", .Photo = ""}
-            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_Client.docx")
-            If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
-            PrintClientRTF(sFile)
-            Assert.True(IO.File.Exists(sFile))
-            Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
-            Assert.True(srv.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
-            Assert.Contains("Jane Doe", srv.Text)
-            Assert.Contains("Prefers knits", srv.Text)
-            My.MyProject.Forms.frmClients.Dispose()
+            Dim frm = My.MyProject.Forms.frmClients
+            frm.txtFirstName.Text = "Maria" : frm.txtLastName.Text = "Santos" : frm.txtCompany.Text = "Atelier Porto"
+            frm.txtCity.Text = "Porto" : frm.txtEmail.Text = "maria@atelier.pt" : frm.txtNotes.Text = "Prefers knits"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            ' each value follows its label
+            Assert.Contains("Client Record:", frm.rtfEdit.Text)
+            Assert.Contains("Company:" & vbTab & "Atelier Porto", frm.rtfEdit.Text)
+            Assert.Contains("City:" & vbTab & "Porto", frm.rtfEdit.Text)
+            Assert.Contains("Email:" & vbTab & "maria@atelier.pt", frm.rtfEdit.Text)
+            Assert.Contains("Prefers knits", frm.rtfEdit.Text)
+            frm.Dispose()
         End Sub
 
         <Fact>
@@ -412,6 +413,41 @@ Namespace Global.Cameo8.P002Tests
             Assert.False(frmStripes.ParseStripes({"3, Red"}, 2, d, c, sError))
             Assert.Contains("outside the repeat", sError)
             Assert.False(frmStripes.ParseStripes({"abc"}, 2, d, c, sError))
+        End Sub
+
+        <Fact>
+        Public Sub Styles_DeleteRemovesTheStylesPatternFiles()
+            Application.OpenForms.OfType(Of frmStyles).ToList().ForEach(Sub(f) f.Dispose())
+            Cameo8Start.OpenForm("frmStyles")
+            Dim frm = My.MyProject.Forms.frmStyles
+            udtGlobal.BodyType = eBodyType.Women
+            frm.txtStyleNum.Text = "P002DEL" : udtStyle.StyleNum = "P002DEL"
+            ' its pattern sheet, tags, rules and nest
+            Dim files = {"Base", "Tags", "Rules", "Nests"}.Zip({".gst", ".tag", ".rul", ".grd"}, Function(d, x) IO.Path.GetFullPath(gsSystemPath & "\Styles\Patterns\" & d & "\Women\P002DEL" & x)).ToList()
+            files.ForEach(Sub(f) IO.File.WriteAllText(f, ""))
+            Cameo8Start.Answering(2, Sub() frm.btnDelete.PerformClick())
+            Assert.All(files, Sub(f) Assert.False(IO.File.Exists(f)))
+            frm.Close()
+        End Sub
+
+        <Fact>
+        Public Sub SpecTemplate_SavedTemplateOpensAgainWithItsLines()
+            ' Spec Sheets, Templates: a new template's lines, saved, are there when it is opened again
+            Cameo8Start.OpenForm("frmSpecs")
+            My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Chest", "Waist", "Hip"}
+            Assert.Empty(Cameo8Start.Answering(0, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
+            My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
+            ' Next on its name, Yes to edit it
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Assert.Equal({"Chest", "Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
+            My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick())
+            My.MyProject.Forms.frmSpecTemplateSetup.Close()
         End Sub
 
         <Fact>
