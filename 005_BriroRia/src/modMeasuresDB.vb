@@ -246,7 +246,7 @@ Module modMeasuresDB
                     gbInfantChart = True
                     gbToddlerChart = False
                     gbChildChart = False
-                Case "2T", "3T", "4T"
+                Case "2T", "3T", "4T", "2 T", "3 T", "4 T"
                     gbInfantChart = False
                     gbToddlerChart = True
                     gbChildChart = False

@@ -116,9 +116,11 @@ Friend Enum Darts
     [Double] = 0
     Hypar = 1
 End Enum
+' A Peter Pan front neckline has no number in 005's neckline table (GetFrontNeckTag; Peter Pan is collar 14):
+' a number no neckline takes, not Jewel's 1.
 Friend Enum eNeckline
     HalterNeck = 0
-    PeterPan = 1
+    PeterPan = -1
 End Enum
 Friend Enum eLineNames
     PrincessLine = 0
@@ -137,14 +139,16 @@ End Enum
 Friend Enum LayerNumbers
     SleeveLayer = 0
 End Enum
+' udtStyle.SleeveStyle: the sleeves the armhole types force take their numbers in GetSleeveTag (Oversized 41,
+' Peasant 33, Dolman 31, Raglan 30, Kimono 32).
 Friend Enum eSleeveStyles
     None = 0
     Palazzo = 1
-    CasualPoncho = 2
-    PeasantFullCap = 3
-    DeepArmhole = 4
-    Raglan = 5
-    Kimono = 6
+    CasualPoncho = 41
+    PeasantFullCap = 33
+    DeepArmhole = 31
+    Raglan = 30
+    Kimono = 32
     CutOnCap = 7
     SlitCap = 8
     FitFlare = 9
@@ -170,7 +174,8 @@ Friend Enum GarmentTypes
     ' Dress, Bodice and Jacket are compared with giGarmentType: the dresses (3), tops (2) and
     ' jackets (4) screens' types.
     Dress = 3
-    Leotard = 3
+    ' The leotard garment type (enumGarmentType.Leotard); no Children's screen sets it.
+    Leotard = 11
     Bodice = 2
     Jacket = 4
     Cloak = 6
@@ -476,13 +481,16 @@ End Enum
 Friend Enum GarmentType
     WesternWedding = 0
     BustleUnderskirt = 1
-    Jacket = 2
-    Sheath = 3
-    Skirt = 4
-    Pant = 5
-    Shorts = 6
-    Toddler = 7
-    Dress = 8
+    ' Compared with giGarmentType: the numbers the screens set (jackets 4, sheaths 7, skirts 8, pants 6,
+    ' toddlers 14, dresses 3). Shorts goes with Pant and Toddler, as the screens whose pant length
+    ' buttons are bound: the jumpsuits (5).
+    Jacket = 4
+    Sheath = 7
+    Skirt = 8
+    Pant = 6
+    Shorts = 5
+    Toddler = 14
+    Dress = 3
     SEPARATES = 9
     OUTERWEAR = 10
     Leotard = 11
@@ -493,18 +501,22 @@ Friend Enum ePantsHemline
     Applique = 1
     None = 0
 End Enum
+' udtStyle.ArmholeType as the drafts read it (DrawFrontArmhole, CalcArmhole, the sleeve caps, the shoulder
+' length rule SetComboShoulderLength and the sleeve lists): 1 standard, 2 dropped (set-in) shoulder,
+' 3 shirt, 4 sleeveless (cut in), 5 open (oversized), 6 raglan, 7 dolman, 8 kimono; the peasant's is
+' a number of its own (the sleeve list's CutOnFlared).
 Friend Enum eArmholeType
-    Sleeveless = 0
-    Butterfly = 1
-    Open = 2
-    Peasant = 3
-    Dolman = 4
+    Sleeveless = 4
+    Butterfly = 3
+    Open = 5
+    Peasant = 9
+    Dolman = 7
     None = 0
     Raglan = 6
-    Kimono = 7
-    Standard = 8
-    SetIn = 9
-    atShirt = 10
+    Kimono = 8
+    Standard = 1
+    SetIn = 2
+    atShirt = 3
 End Enum
 Friend Enum eHemlineTreatment
     None = 0
@@ -757,49 +769,52 @@ Friend Enum eUpperClosure
     FRONT_OPEN = 13
     WITH_LAPELS_ON_CLOSURE = 14
 End Enum
+' udtStyle.FNeckline: the front neckline tags (GetFrontNeckTag): Jewel 1, Tn n; V and PLUNGE the lapel (11)
+' and shawl (12) necklines, which take a front closure (modCollarsNavigation sets them).
 Friend Enum eFrontNeckLine
-    JEWEL = 0
-    V = 1
-    PLUNGE = 2
-    T9 = 3
-    T10 = 4
-    T18 = 5
-    T19 = 6
-    T34 = 7
-    T3 = 8
-    T5 = 9
-    T7 = 10
-    T15 = 11
-    T16 = 12
-    T17 = 13
-    T26 = 14
-    T27 = 15
-    T28 = 16
-    T8 = 17
-    T20 = 18
-    T24 = 19
-    T25 = 20
-    T37 = 21
-    T63 = 22
-    T4 = 23
-    T6 = 24
-    T13 = 25
-    T14 = 26
-    T21 = 27
-    T22 = 28
-    T23 = 29
-    T29 = 30
-    T30 = 31
-    T31 = 32
-    T32 = 33
-    T33 = 34
+    JEWEL = 1
+    V = 11
+    PLUNGE = 12
+    T9 = 9
+    T10 = 10
+    T18 = 18
+    T19 = 19
+    T34 = 34
+    T3 = 3
+    T5 = 5
+    T7 = 7
+    T15 = 15
+    T16 = 16
+    T17 = 17
+    T26 = 26
+    T27 = 27
+    T28 = 28
+    T8 = 8
+    T20 = 20
+    T24 = 24
+    T25 = 25
+    T37 = 37
+    T63 = 63
+    T4 = 4
+    T6 = 6
+    T13 = 13
+    T14 = 14
+    T21 = 21
+    T22 = 22
+    T23 = 23
+    T29 = 29
+    T30 = 30
+    T31 = 31
+    T32 = 32
+    T33 = 33
     T35 = 35
     T36 = 36
 End Enum
+' udtStyle.BNeckline: the back neckline tags (GetBackNeckTag, the back neck buttons' Tags): Jewel 1, Scoop 2, Square 6.
 Friend Enum eBackNeckline
-    JEWEL = 0
-    SCOOP = 1
-    TALL_SQUARE = 2
+    JEWEL = 1
+    SCOOP = 2
+    TALL_SQUARE = 6
 End Enum
 Friend Enum eLowerClosure
     NO_CLOSURE = 0
@@ -994,19 +1009,22 @@ Friend Enum LayerConstants
 End Enum
 
 Module StyleConstants
+    ' Compared with udtStyle.FNeckline/BNeckline by the shoulder lines: necklines 005's tables (GetFrontNeckTag,
+    ' GetBackNeckTag) do not have, and the draped neck point the wrapped and band branches read no 005 code
+    ' sets, so they take numbers no neckline takes (Jewel is 1) and every neckline's shoulder seam is drawn.
     Friend Enum NeckLineType
-        DeepVNeck = 0
-        Square = 1
-        DropShoulderBand = 2
-        Boatneck = 3
-        WrappedNeck = 4
-        VNeck = 5
-        BoxedSweetheart = 6
-        ScoopNeck = 7
-        CurvedVeeNeck = 8
-        SweetheartNeck = 9
-        SquareNeck = 10
-        LapelNeck = 11
+        DeepVNeck = -1
+        Square = -2
+        DropShoulderBand = -3
+        Boatneck = -4
+        WrappedNeck = -5
+        VNeck = -6
+        BoxedSweetheart = -7
+        ScoopNeck = -8
+        CurvedVeeNeck = -9
+        SweetheartNeck = -10
+        SquareNeck = -11
+        LapelNeck = -12
     End Enum
     Friend Enum GarmentTypeConstants
         Vest = 0
@@ -1310,10 +1328,10 @@ Module modVELSANIAConstants
     Friend Const PLAIN_WAIST As Integer = 117
     Friend Const FACING_WAIST As Integer = 118
     Friend Const NO_WAIST As Integer = 0
-    Friend Const STANDARD_ARMHOLE As Integer = 119
-    Friend Const DELTOID_ARMHOLE As Integer = 120
+    Friend Const STANDARD_ARMHOLE As Integer = eArmholeType.Standard
+    Friend Const DELTOID_ARMHOLE As Integer = eArmholeType.SetIn
     Friend Const NO_SLEEVE As Integer = 0
-    Friend Const OFF_THE_SHOULDER_ARMHOLE As Integer = 121
+    Friend Const OFF_THE_SHOULDER_ARMHOLE As Integer = eArmholeType.Sleeveless
     Friend Const BEADS_CLOSURE As Integer = 122
     Friend Const FACING_MIDRIFF As Integer = 123
     Friend Const no_collar As Integer = 0
@@ -1436,55 +1454,58 @@ Module modVELSANIAConstants
     Friend Const cHSweepFlared As Integer = 175
     Friend Const cHTRibbing As Integer = 176
     Friend Const icOptionICAD As Integer = 0
-    Friend Const cCSpecial As Integer = 177
-    Friend Const cCShirt As Integer = 178
+    ' The toddler component dispatchers' numbers (DrawToddlerCollar, DrawToddlerSleeve, DrawToddlerSleeveCuffs,
+    ' DrawToddlerPockets): the tags GetCollarTag, GetSleeveTag and GetSleeveCuffTag give the names the lists
+    ' offer, and the lower pocket buttons' Tags.
+    Friend Const cCSpecial As Integer = 38
+    Friend Const cCShirt As Integer = 2
     Friend Const cCCollarStand As Integer = 179
-    Friend Const cCKnitBand As Integer = 180
-    Friend Const cCGathered As Integer = 181
-    Friend Const cCTurtleNeck As Integer = 182
-    Friend Const cCRibbingCollar As Integer = 183
-    Friend Const cCRuffle As Integer = 184
-    Friend Const cCFlounce As Integer = 185
-    Friend Const cCFlat As Integer = 186
-    Friend Const cCPeterPan As Integer = 187
-    Friend Const cCSquare As Integer = 188
-    Friend Const cCHood As Integer = 189
-    Friend Const cCSailor As Integer = 190
-    Friend Const cCNotched As Integer = 191
-    Friend Const cCReverse As Integer = 192
-    Friend Const cCNone As Integer = 193
-    Friend Const cSBinding As Integer = 194
-    Friend Const cSFitted As Integer = 195
-    Friend Const cSPetal As Integer = 196
-    Friend Const cSCap As Integer = 197
-    Friend Const cSPuff As Integer = 198
-    Friend Const cSOffsetCircle As Integer = 199
-    Friend Const cSHalfCircle As Integer = 200
-    Friend Const cSFitFlare As Integer = 201
-    Friend Const cSOversized As Integer = 202
+    Friend Const cCKnitBand As Integer = 8
+    Friend Const cCGathered As Integer = 35
+    Friend Const cCTurtleNeck As Integer = 9
+    Friend Const cCRibbingCollar As Integer = 29
+    Friend Const cCRuffle As Integer = 12
+    Friend Const cCFlounce As Integer = 22
+    Friend Const cCFlat As Integer = 13
+    Friend Const cCPeterPan As Integer = 14
+    Friend Const cCSquare As Integer = 15
+    Friend Const cCHood As Integer = 16
+    Friend Const cCSailor As Integer = 19
+    Friend Const cCNotched As Integer = 26
+    Friend Const cCReverse As Integer = 28
+    Friend Const cCNone As Integer = 0
+    Friend Const cSBinding As Integer = 15
+    Friend Const cSFitted As Integer = 2
+    Friend Const cSPetal As Integer = 4
+    Friend Const cSCap As Integer = 7
+    Friend Const cSPuff As Integer = 8
+    Friend Const cSOffsetCircle As Integer = 13
+    Friend Const cSHalfCircle As Integer = 28
+    Friend Const cSFitFlare As Integer = 24
+    Friend Const cSOversized As Integer = 41
     Friend Const cSSet As Integer = 203
-    Friend Const cSDolman As Integer = 204
-    Friend Const cSRuffle As Integer = 205
-    Friend Const cSPuffed As Integer = 206
-    Friend Const cSBell As Integer = 207
-    Friend Const cSRaglan As Integer = 208
-    Friend Const cLPZip As Integer = 209
-    Friend Const cLPWelt As Integer = 210
-    Friend Const cLPSlash As Integer = 211
-    Friend Const cLPInseam As Integer = 212
-    Friend Const cLPHip As Integer = 213
-    Friend Const cCuBinding As Integer = 214
-    Friend Const cCuHem As Integer = 215
-    Friend Const cCuFoldBack As Integer = 216
-    Friend Const cCuBarrel As Integer = 217
+    Friend Const cSDolman As Integer = 31
+    Friend Const cSRuffle As Integer = 25
+    Friend Const cSPuffed As Integer = 34
+    Friend Const cSBell As Integer = 5
+    Friend Const cSRaglan As Integer = 30
+    Friend Const cLPZip As Integer = 1
+    Friend Const cLPWelt As Integer = 2
+    Friend Const cLPSlash As Integer = 8
+    Friend Const cLPInseam As Integer = 3
+    Friend Const cLPHip As Integer = 10
+    Friend Const cCuBinding As Integer = 22
+    Friend Const cCuHem As Integer = 21
+    Friend Const cCuFoldBack As Integer = 23
+    Friend Const cCuBarrel As Integer = 1
     Friend Const cCuKnit As Integer = 218
-    Friend Const cCuFlounce As Integer = 219
-    Friend Const cCuHandkerchief As Integer = 220
-    Friend Const cCuRibbing As Integer = 221
-    Friend Const cCuMittens As Integer = 222
-    Friend Const cCuRuffle As Integer = 223
-    Friend Const cCuCuff As Integer = 224
-    Friend Const cCuFrench As Integer = 225
+    Friend Const cCuFlounce As Integer = 5
+    Friend Const cCuHandkerchief As Integer = 10
+    Friend Const cCuRibbing As Integer = 8
+    Friend Const cCuMittens As Integer = 20
+    Friend Const cCuRuffle As Integer = 16
+    Friend Const cCuCuff As Integer = 19
+    Friend Const cCuFrench As Integer = 14
     Friend Const nFLYFRONT As Integer = 226
     Friend Const nLFRONT As Integer = 227
     Friend Const nLBACK As Integer = 228
@@ -1493,13 +1514,14 @@ Module modVELSANIAConstants
     Friend Const nNOTCH_JEANS_WC As Integer = 231
     Friend Const FBlock As Integer = 232
     Friend Const BBlock As Integer = 233
-    Friend Const SetIn As Integer = 234
-    Friend Const Halter As Integer = 3
-    Friend Const Strapless As Integer = 235
-    Friend Const Raglan As Integer = 236
-    Friend Const DeepArmhole As Integer = 237
-    Friend Const NarrowArmhole As Integer = 238
-    Friend Const CutOnFlared As Integer = 239
+    ' The armhole types LoadSleevesListBox lists sleeves for (eArmholeType).
+    Friend Const SetIn As Integer = eArmholeType.SetIn
+    Friend Const Halter As Integer = eArmholeType.Sleeveless
+    Friend Const Strapless As Integer = eArmholeType.Open
+    Friend Const Raglan As Integer = eArmholeType.Raglan
+    Friend Const DeepArmhole As Integer = eArmholeType.Dolman
+    Friend Const NarrowArmhole As Integer = eArmholeType.Kimono
+    Friend Const CutOnFlared As Integer = eArmholeType.Peasant
     Friend Const ON_ As Integer = 240
     Friend Const THREE_QTR_LENGTH As Integer = 241
     Friend Const KNEE_LENGTH As Integer = 242

@@ -1,14 +1,21 @@
 ''' <summary>
-''' The sleeve, cuff, collar and pocket controls of 013's five classic screens (frmBlouses, frmDresses,
-''' frmJackets, frmJumpsuits, frmSheaths): each screen's handler passes its control and calls the one
+''' The neckline, sleeve, cuff, collar and pocket controls of the classic screens, 013's five (frmBlouses,
+''' frmDresses, frmJackets, frmJumpsuits, frmSheaths) and 005's six (frmBlouses, frmDresses, frmJackets,
+''' frmJumpsuits, frmInfants, frmToddlers): each screen's handler passes its control and calls the one
 ''' routine here. The pocket lists are read through the shared cmbPocket(), cmbPocketHeight() and
 ''' cmbPocketWidth() arrays and the band sizes through cmbCollarBandWidth/Height, which the screens'
 ''' Load...ControlArrays aim at the screen's own controls.
 ''' </summary>
 Module modClassicComponents
-    ''' <summary>The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4); the other tabs draft the style.</summary>
-    Friend Sub SetComponentTab(page As DevExpress.XtraTab.XtraTabPage, tabSleeve As DevExpress.XtraTab.XtraTabPage, tabCollar As DevExpress.XtraTab.XtraTabPage, tabPocket As DevExpress.XtraTab.XtraTabPage)
-        If page Is tabSleeve Then
+    ''' <summary>
+    ''' The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4), a dress's skirt
+    ''' tab or a jumpsuit's pants tab (tabLower) its lower part (5); the other tabs draft the style.
+    ''' </summary>
+    Friend Sub SetComponentTab(page As DevExpress.XtraTab.XtraTabPage, tabSleeve As DevExpress.XtraTab.XtraTabPage, tabCollar As DevExpress.XtraTab.XtraTabPage, tabPocket As DevExpress.XtraTab.XtraTabPage, Optional tabLower As DevExpress.XtraTab.XtraTabPage = Nothing)
+        If page Is tabLower Then
+            giComponentFlag = 5
+            SetStyleOptions(If(giGarmentType = 3, "DressSkirtTab", "PantsTab"))
+        ElseIf page Is tabSleeve Then
             giComponentFlag = 3
             SetStyleOptions("SleeveTab")
         ElseIf page Is tabCollar Then
@@ -21,6 +28,50 @@ Module modClassicComponents
             giComponentFlag = 1
             SetStyleOptions(String.Empty)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' A control of 005's screens, by its name: the neckline, skirt, sleeve, cuff, collar and pocket lists,
+    ''' the back neckline buttons and the sleeve and collar tabs' option groups, boxes and measurement boxes
+    ''' (named otherwise than their fields).
+    ''' </summary>
+    Friend Sub SetComponentFromControl(ctl As Control)
+        Dim chk As DevExpress.XtraEditors.CheckEdit = TryCast(ctl, DevExpress.XtraEditors.CheckEdit)
+        Select Case ctl.Name.TrimEnd("0123456789".ToCharArray())
+            Case "lstFNeckStyles"
+                udtStyleText.FNeckline = ctl.Text
+                GetFrontNeckTag()
+                SetStyleOptions("FNeck")
+            Case "lstBNeckStyles"
+                udtStyleText.BNeckline = ctl.Text
+                GetBackNeckTag()
+                SetStyleOptions("BNeck")
+            Case "lstSkirtStyles"
+                udtStyleText.LStyle = ctl.Text
+                GetDressSkirtTag()
+                SetStyleOptions("DressSkirt")
+            Case "lstSleeveStyles" : SetSleeveFromList(ctl)
+            Case "lstSleeveCuffs" : SetCuffFromList(ctl)
+            Case "lstCollarStyles" : SetCollarFromList(ctl)
+            Case "cmbPocket" : SetPocketFromCombos(CInt(ctl.Tag))
+            Case "optBNeck" : SetStyleFieldFromOption(chk, "BNeckline", "BNeck")
+            Case "optCollarLine" : SetStyleFieldFromOption(chk, "CollarStyleLine", "CollarStyle")
+            Case "optLapel" : SetStyleFieldFromOption(chk, "LapelStyle", "LapelStyle")
+            Case "optNotchType" : SetStyleFieldFromOption(chk, "NotchShape", String.Empty)
+            Case "optShawlNotchType" : SetStyleFieldFromOption(chk, "NotchShape", "ShawlNotchShape")
+            Case "optRollType" : SetStyleFieldFromOption(chk, "CollarRollType", String.Empty)
+            Case "optPlacket" : SetStyleFieldFromOption(chk, "SleevePlacket", String.Empty)
+            Case "optSleeveGodet" : SetStyleFieldFromOption(chk, "SleeveGodetStyle", String.Empty)
+            Case "optSlvLength" : SetStyleFieldFromOption(chk, "SleeveLenOption", "SleeveLength")
+            Case "optUnderarmSeam" : SetStyleFieldFromOption(chk, "SleeveSeam", "SleeveSeam")
+            Case "chkCollarBand" : SetCollarBandFromCheck(chk)
+            Case "chkDetachable" : SetStyleFieldFromCheck(chk, "SleeveDetachable", "SleeveConvertible")
+            Case "chkSleeveGusset" : SetStyleFieldFromCheck(chk, "SleeveGusset", String.Empty)
+            Case "cmbSleeveFlare" : SetSettingFromBox(ctl, "SleeveFlare")
+            Case "cmbCollar" : SetSettingFromBox(ctl, "CollarWidth")
+            Case "cmbCollarPoints" : SetSettingFromBox(ctl, "CollarPoint")
+            Case "cmbPktBag" : SetSettingFromBox(ctl, "BagDepth")
+        End Select
     End Sub
 
     Friend Sub SetSleeveFromList(lst As Control)
