@@ -17,7 +17,7 @@ Partial Module modArmholeCalculations
                     Case Else
                         GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
                         DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
-                        DrawLowerBackArmhole(ArmscyeTop, LArmMid, BArmDepth)
+                        DrawLowerBackArmhole(ArmscyeTop:=ArmscyeTop, LArmMid:=LArmMid, BArmDepth:=BArmDepth)
                 End Select
 
             Case Is = 5
@@ -30,7 +30,7 @@ Partial Module modArmholeCalculations
             Case Is = 4
                 GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
                 DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerBackArmhole(ArmscyeTop, LArmMid, BArmDepth)
+                DrawLowerBackArmhole(ArmscyeTop:=ArmscyeTop, LArmMid:=LArmMid, BArmDepth:=BArmDepth)
 
         End Select
 

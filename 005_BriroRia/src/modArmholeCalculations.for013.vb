@@ -25,7 +25,7 @@ Partial Module modArmholeCalculations
                 End Select
 
                 DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
+                DrawLowerFrontArmhole(ArmscyeBottom:=ArmscyeBottom, LArmMid:=LArmMid, FArmDepth:=FArmDepth)
 
             Case Is = 1
                 ArmscyeBottom.X = ArmscyeTop.X : ArmscyeBottom.Y = ArmscyeTop.Y
@@ -38,7 +38,7 @@ Partial Module modArmholeCalculations
                         DrawFrontFlaredCutOnSleeve(ShoulderPt, FArmDepth)
                     Case Else
                         DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                        DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
+                        DrawLowerFrontArmhole(ArmscyeBottom:=ArmscyeBottom, LArmMid:=LArmMid, FArmDepth:=FArmDepth)
                 End Select
 
             Case Is = 5
@@ -52,7 +52,7 @@ Partial Module modArmholeCalculations
                 GetFrontLowerArmholePoint(ArmscyeTop, FArmDepth, LArmMid)
 
                 DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
-                DrawLowerFrontArmhole(ArmscyeBottom, LArmMid, FArmDepth)
+                DrawLowerFrontArmhole(ArmscyeBottom:=ArmscyeBottom, LArmMid:=LArmMid, FArmDepth:=FArmDepth)
 
         End Select
 

@@ -1,9 +1,9 @@
 Partial Module modLayerConstants
     ' layer numbers and colours the 005 code names that 006's modLayerConstants lacks
-    Friend Const lyrFShape As Integer = 301
-    Friend Const lyrFSideShape As Integer = 302
-    Friend Const lyrBShape As Integer = 303
-    Friend Const lyrBSideShape As Integer = 304
+    Friend Const lyrFShape As Integer = 100
+    Friend Const lyrFSideShape As Integer = 102
+    Friend Const lyrBShape As Integer = 104
+    Friend Const lyrBSideShape As Integer = 105
     Friend colLtCollar As Color = System.Drawing.Color.DarkBlue
     Friend Const UCollar As Integer = 116
     Friend Const LCollar As Integer = 117

@@ -23,6 +23,8 @@ Partial Module modNecklineClosuresBack
         ' measured further out from it, toward more negative X.
         CbHem.X = -gdBodyWidth
         CbHem.Y = BackFinLength
+        gdpCbHem.X = CbHem.X
+        gdpCbHem.Y = CbHem.Y
 
         ' Measured from the neck point to the hem point before any allowance is added.
         gdCBLength = LINELENGTH(CbNeckPt, CbHem)

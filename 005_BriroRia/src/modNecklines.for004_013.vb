@@ -26,9 +26,17 @@ Partial Module modNecklines
         'The puzzle closures have no CF lines, so skip drawing the FC Center lines here
         If udtStyleText.UStyle = "Puzzle" Then Exit Sub
         If giGarmentType = 3 Or giGarmentType = 5 Then '(TUTU, Dress) The CF is Full length and should be drawn with full length Hem
+#If VELROVEX Then
+            DrawCenterFront(0, FrontFinLength, FExtension, iLayerNum, LayerColor)
+#Else
             DrawCenterFront(FrontFinLength, FExtension, HemAllowance, iLayerNum, LayerColor)
+#End If
         Else
+#If VELROVEX Then
+            DrawCenterFront(0, FrontFinLength - udtSetting.CfExtension, FExtension, iLayerNum, LayerColor)
+#Else
             DrawCenterFront(FrontFinLength - udtSetting.CfExtension, FExtension, HemAllowance, iLayerNum, LayerColor)
+#End If
         End If
     End Sub
 

@@ -265,7 +265,7 @@ Partial Module modSheathHemlineShapes
 
                 End Select
 
-            Case 8
+            Case 8, 18
                 Select Case udtStyle.HemShape
                     Case 8
                         FrontFinLength = -udtSetting.FrontHemDepth

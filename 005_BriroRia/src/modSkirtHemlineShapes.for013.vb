@@ -54,7 +54,7 @@ Partial Module modSkirtHemlineShapes
                         FSideHem.X = FSideHip.X
                         FSideHem.Y = SideFrontFinLength
                 End Select
-            Case 3 'Skirt
+            Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline
                 Select Case udtStyle.ULength
                     Case 3
@@ -157,7 +157,7 @@ Partial Module modSkirtHemlineShapes
                             FSideHem.Y = 0
                         End If
                 End Select
-            Case 2, 4, 14 'Pants/Overalls/Culottes/
+            Case 2, 4, 7, 14 'Pants/Overalls/Culottes/
                 CfHem.X = 0
                 CfHem.Y = FrontFinLength - udtSetting.CfExtension
 
@@ -174,7 +174,7 @@ Partial Module modSkirtHemlineShapes
                     FSideHem.X = FSideHip.X
                     FSideHem.Y = SideFrontFinLength
                 End If
-            Case 8 'Shorts
+            Case 8, 18 'Shorts
                 CfHem.X = 0
                 CfHem.Y = FrontFinLength - udtSetting.CfExtension
 
@@ -191,10 +191,9 @@ Partial Module modSkirtHemlineShapes
                     FSideHem.X = FSideHip.X
                     FSideHem.Y = 0
                 End If
-            ' Petticoat, shirt and blouse pass through with both points unchanged.
+            ' Petticoat and shirt pass through with both points unchanged.
             Case 5 'Petticoat
             Case 6 'Shirt
-            Case 7 'Blouse
         End Select
     End Sub
 
@@ -240,7 +239,7 @@ Partial Module modSkirtHemlineShapes
                         BSideHem.X = BSideHip.X
                         BSideHem.Y = SideBackFinLength
                 End Select
-            Case 3 'Skirt
+            Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline
                 Select Case udtStyle.ULength
                     Case 3
@@ -333,7 +332,7 @@ Partial Module modSkirtHemlineShapes
                             BSideHem.Y = 0
                         End If
                 End Select
-            Case 2, 4, 14 'Pants/Overalls/Culottes
+            Case 2, 4, 7, 14 'Pants/Overalls/Culottes
                 CbHem.X = -gdBodyWidth
                 CbHem.Y = BackFinLength - udtSetting.CbExtension
 
@@ -350,7 +349,7 @@ Partial Module modSkirtHemlineShapes
                     BSideHem.X = BSideHip.X
                     BSideHem.Y = SideBackFinLength
                 End If
-            Case 8 'Shorts
+            Case 8, 18 'Shorts
                 CbHem.X = -gdBodyWidth
                 CbHem.Y = BackFinLength - udtSetting.CbExtension
 
@@ -369,7 +368,6 @@ Partial Module modSkirtHemlineShapes
                 End If
             Case 5 'Petticoat
             Case 6 'Shirt
-            Case 7 'Blouse
         End Select
     End Sub
 

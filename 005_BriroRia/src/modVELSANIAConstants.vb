@@ -716,10 +716,11 @@ Friend Enum eGarmentType
     INFANT_BBS = 1
     INFANTS = 13
     TODDLERS = 14
-    BasicBlock = 20
+    ' The fitting garments' (1: "Fitting Skirt", "Fitting Top") and the tops' (2) screen types.
+    BasicBlock = 1
     HipBlock1 = 21
     HipBlock2 = 22
-    Top = 23
+    Top = 2
     Skirt = 8
     TrumpetSkirt = 24
     Jackets = 4
@@ -825,9 +826,10 @@ Friend Enum eBackClosure
     PLACKET_HORIZ = 2
     BACK_ZIPPER = 3
 End Enum
+' udtStyle.FDarts: "No Darts" 0 (GetFrontDartTag).
 Friend Enum eFrontDart
     BUST_CONE = 0
-    NO_DART = 1
+    NO_DART = 0
 End Enum
 Friend Enum eBackDart
     NO_DART = 0
