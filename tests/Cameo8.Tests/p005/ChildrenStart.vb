@@ -80,6 +80,46 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
         End Sub
 
+        ''' <summary>
+        ''' Opens a garment screen from the welcome screen's button as a user does: ChangeGarmentType works out
+        ''' the chart's derived measurements before the screen drafts. Returns the screen.
+        ''' </summary>
+        Friend Function OpenFromWelcome(ByVal sButton As String) As Form
+            OpenGarmentForm("frmBlouses")
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            CType(My.MyProject.Forms.frmWelcome.Controls.Find(sButton, True)(0), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Return My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name <> "frmWelcome")
+        End Function
+
+        ''' <summary>
+        ''' Saves the sample chart under another name, age (as the age list offers it), chest, waist and hip as the
+        ''' measurement screen's Save does behind the licence check (SaveMeasurementChart), then loads it as the
+        ''' program's start loads the stored chart (LoadMeasurementChart).
+        ''' </summary>
+        Friend Sub SaveAndLoadChart(ByVal sName As String, ByVal sAge As String, ByVal dChest As Double, ByVal dWaist As Double, ByVal dHip As Double)
+            Start()
+            udtMeas.ChartName = sName
+            udtMeas.Age = sAge
+            udtMeas.ChestCir = dChest
+            udtMeas.WaistCir = dWaist
+            udtMeas.HipCir = dHip
+            SaveMeasurementChart()
+            LoadMeasurementChart()
+        End Sub
+
+        ''' <summary>Deletes a chart SaveAndLoadChart made and loads the sample chart again, as the start does.</summary>
+        Friend Sub DropChart(ByVal sName As String)
+            udtMeas.ChartName = sName
+            DeleteMeasurementRecord()
+            ' Saving and deleting refresh the measurement screen's chart list, which makes the screen's default
+            ' instance without showing it; the screen opens afresh next time.
+            My.MyProject.Forms.frmMeasure.Dispose()
+            udtMeas.ChartName = "Cameo_Sample_Client_Child"
+            LoadMeasurementChart()
+            SetInitialMeasurements()
+        End Sub
+
         ''' <summary>Number of entities in a drawing.</summary>
         Friend Function EntityCount(cad As CADEngine.NET.CADControl) As Integer
             Dim lHandle As Long

@@ -1,0 +1,136 @@
+Imports Xunit
+
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>
+    ''' The classic screens' component lists and style tabs (issue 26), each through the screen's own
+    ''' handlers as a user picks it; the garment type numbers the screens set; toddler charts.
+    ''' </summary>
+    <Collection("p005")>
+    Public Class ChildrenComponentTests
+
+        ''' <summary>Picks an item of a screen's list as the user clicks it.</summary>
+        Private Shared Sub ClickItem(ByVal lst As DevExpress.XtraEditors.BaseListBoxControl, ByVal sItem As String)
+            lst.SelectedItem = sItem
+            Assert.Equal(sItem, lst.Text)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        <Fact>
+        Public Sub Tops_NecklineSleeveCuffCollarAndPocketArePickedFromTheirLists()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            ClickItem(frm.lstFNeckStyles, "Scoop")
+            Assert.Equal(2, udtStyle.FNeckline)
+            ' The sleeve tab fills its list for the style's armhole and drafts the sleeve picked from it.
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Assert.Equal(3, giComponentFlag)
+            Assert.True(frm.lstSleeveStyles.Enabled)
+            Assert.Contains("Set In", frm.lstSleeveStyles.Items.Cast(Of Object).Select(Function(o) o.ToString))
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstSleeveStyles, "Set In")
+            Assert.Equal(2, udtStyle.SleeveStyle)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
+            ClickItem(frm.lstSleeveCuffs, "Band")
+            Assert.Equal(3, udtStyle.SleeveCuff)
+            ' The collar tab drafts the collar picked.
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            Assert.Equal(2, giComponentFlag)
+            ' The list offers the collars the (scoop) neckline takes.
+            Dim sCollar As String = frm.lstCollarStyles.Items(1).ToString
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, sCollar)
+            Assert.Equal(sCollar, udtStyleText.CollarStyle)
+            Assert.NotEqual(0, udtStyle.CollarStyle)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
+            ' A pocket picked from the first pocket list.
+            frm.tabAll.SelectedTabPage = frm.tabPocket
+            Application.DoEvents()
+            Assert.Equal(4, giComponentFlag)
+            frm.cmbPocket1.SelectedIndex = 1
+            Application.DoEvents()
+            Assert.Equal(1, udtStyle.Pocket1)
+            Assert.Equal(frm.cmbPocket1.Text, udtStyleText.Pocket1)
+            ' Back on the style tab the bodice is drafted again.
+            frm.tabAll.SelectedTabPage = frm.tabStyle
+            Application.DoEvents()
+            Assert.Equal(1, giComponentFlag)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        <Fact>
+        Public Sub DressesAndJumpsuits_TheSkirtAndPantsTabsDraftTheirLowerPart()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            Assert.Equal(5, giComponentFlag)
+            Dim iLStyle As Integer = udtStyle.LStyle
+            Dim sSkirt As String = frm.lstSkirtStyles.Items(frm.lstSkirtStyles.Items.Count - 1).ToString
+            ClickItem(frm.lstSkirtStyles, sSkirt)
+            Assert.Equal(sSkirt, udtStyleText.LStyle)
+            Assert.NotEqual(iLStyle, udtStyle.LStyle)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
+            Dim frmJ = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Application.DoEvents()
+            frmJ.tabAll.SelectedTabPage = frmJ.tabPants
+            Application.DoEvents()
+            Assert.Equal(5, giComponentFlag)
+            Assert.True(ChildrenStart.EntityCount(frmJ.CAD1) > 0)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' Jackets opened as the first screen after the start: no skirt screen has bound its length
+        ''' buttons yet; the jacket's length options are its own (GarmentType.Jacket is the screen's 4).
+        ''' </summary>
+        <Fact>
+        Public Sub Jackets_OpenFirstWithoutAnError()
+            Array.Clear(SkirtLengthBtns, 0, SkirtLengthBtns.Length)
+            ChildrenStart.Boxes.Clear()
+            ChildrenStart.OpenFromWelcome("btnJackets")
+            Application.DoEvents()
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' Dresses opened before any screen with a pants gusset box: the screen takes the dress branches of the
+        ''' style settings, not the leotard's (which reads that box), so no error is logged.
+        ''' </summary>
+        <Fact>
+        Public Sub Dresses_OpenWithoutASilentError()
+            ' The install folder, where the program logs (the test runner may load a shadow copy).
+            Dim sLog As String = IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(frmMain).Assembly.CodeBase).LocalPath), "messages.txt")
+            ChildrenStart.OpenGarmentForm("frmBlouses")
+            If IO.File.Exists(sLog) Then IO.File.Delete(sLog)
+            chkPantGusset = Nothing
+            ChildrenStart.OpenFromWelcome("btnDresses")
+            Application.DoEvents()
+            Assert.False(IO.File.Exists(sLog) AndAlso IO.File.ReadAllText(sLog).Contains("EnableUpperStyleSettings"))
+        End Sub
+
+        ''' <summary>A chart saved with the age "2 T" from the list is a toddler chart when it is loaded, and opens Toddlers.</summary>
+        <Fact>
+        Public Sub ToddlerChart_AgeFromTheListOpensToddlers()
+            ChildrenStart.SaveAndLoadChart("p005 Toddler", "2 T", 21, 20, 21)
+            Try
+                Assert.True(gbToddlerChart)
+                ChildrenStart.Boxes.Clear()
+                Dim frm As Form = ChildrenStart.OpenFromWelcome("btnToddlers")
+                Assert.Equal("frmToddlers", frm.Name)
+                Assert.Empty(ChildrenStart.Boxes)
+                frm.Close()
+            Finally
+                ChildrenStart.DropChart("p005 Toddler")
+            End Try
+            Assert.False(gbToddlerChart)
+        End Sub
+
+    End Class
+
+End Namespace
