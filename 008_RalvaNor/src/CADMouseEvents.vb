@@ -332,6 +332,16 @@ Friend Module CADMouseEvents
                 frmDocker.Width = frmDocker.fraGR.Width + iWidth
                 frmDocker.fraGR.Location = ptDocker
                 frmDocker.fraGR.Visible = True
+            Case MTTool 'Mitre
+                frmDocker.Height = frmDocker.fraMT.Height + iHeight
+                frmDocker.Width = frmDocker.fraMT.Width + iWidth
+                frmDocker.fraMT.Location = ptDocker
+                frmDocker.fraMT.Visible = True
+            Case RNTool 'Rounding
+                frmDocker.Height = frmDocker.fraRN.Height + iHeight
+                frmDocker.Width = frmDocker.fraRN.Width + iWidth
+                frmDocker.fraRN.Location = ptDocker
+                frmDocker.fraRN.Visible = True
         End Select
 
         frmDocker.Show()

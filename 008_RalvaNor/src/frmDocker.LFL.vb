@@ -2,7 +2,7 @@
 ''' The Apply buttons of frmDocker's panels that the Line for Line editor's tools open and 011's
 ''' frmDocker leaves unjoined: offset, radial copy, rotate by units, segment, square line and
 ''' specification send their panel's values to the events of modEditorDockerEvents, grid settings
-''' to 012's modGridTools.
+''' to 012's modGridTools, mitre and rounding to 012's modDockerEvents.
 ''' </summary>
 Partial Public Class frmDocker
 
@@ -36,6 +36,14 @@ Partial Public Class frmDocker
 
     Private Sub cmdSKApply_Click(sender As Object, e As EventArgs) Handles cmdSKApply.Click
         Call SpecEvent()
+    End Sub
+
+    Private Sub cmdMTApply_Click(sender As Object, e As EventArgs) Handles cmdMTApply.Click
+        Call MitreEvent()
+    End Sub
+
+    Private Sub cmdRNApply_Click(sender As Object, e As EventArgs) Handles cmdRNApply.Click
+        Call RoundingEvent()
     End Sub
 
     Private Sub cmdGRApply_Click(sender As Object, e As EventArgs) Handles cmdGRApply.Click

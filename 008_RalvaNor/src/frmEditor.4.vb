@@ -905,9 +905,9 @@ Partial Friend Class frmEditor
     ''' Toolbar items whose tool ids the editor's dispatch already names (TrackUndo, ProcessCommands,
     ''' ToolComplete, EscapeKey, SelectionEvent, CADToolComplete): the ids of modResourceConstants
     ''' </summary>
-    Private Sub ToolIdMenu_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNameGroup.ItemClick, btnDecimalChart.ItemClick, btnMeasure.ItemClick, btnMeasureAngle.ItemClick, btnTapeMeasure.ItemClick, btnPlaceSymbol.ItemClick, btnRN.ItemClick, btnDartTransfer.ItemClick, btnMoveDart.ItemClick, btnSlashSpread.ItemClick, btnSlashPivot.ItemClick, btnSetGrid.ItemClick, btnViewGrid.ItemClick, btnDeleteGrid.ItemClick, btnCalcScale.ItemClick
-        Dim items() As DevExpress.XtraBars.BarItem = {btnNameGroup, btnDecimalChart, btnMeasure, btnMeasureAngle, btnTapeMeasure, btnPlaceSymbol, btnRN, btnDartTransfer, btnMoveDart, btnSlashSpread, btnSlashPivot, btnSetGrid, btnViewGrid, btnDeleteGrid, btnCalcScale}
-        Dim tools() As Integer = {NGTool, DCTool, MSTool, MATool, TMTool, PSTool, RNTool, DTTool, MDTool, SSTool, SVTool, GRTool, GVTool, GDTool, CalcScaleTool}
+    Private Sub ToolIdMenu_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNameGroup.ItemClick, btnDecimalChart.ItemClick, btnMeasure.ItemClick, btnMeasureAngle.ItemClick, btnTapeMeasure.ItemClick, btnPlaceSymbol.ItemClick, btnRN.ItemClick, btnDartTransfer.ItemClick, btnMoveDart.ItemClick, btnSlashSpread.ItemClick, btnSlashPivot.ItemClick, btnSetGrid.ItemClick, btnViewGrid.ItemClick, btnDeleteGrid.ItemClick, btnCalcScale.ItemClick, btnCalculator.ItemClick, btnMT.ItemClick
+        Dim items() As DevExpress.XtraBars.BarItem = {btnNameGroup, btnDecimalChart, btnMeasure, btnMeasureAngle, btnTapeMeasure, btnPlaceSymbol, btnRN, btnDartTransfer, btnMoveDart, btnSlashSpread, btnSlashPivot, btnSetGrid, btnViewGrid, btnDeleteGrid, btnCalcScale, btnCalculator, btnMT}
+        Dim tools() As Integer = {NGTool, DCTool, MSTool, MATool, TMTool, PSTool, RNTool, DTTool, MDTool, SSTool, SVTool, GRTool, GVTool, GDTool, CalcScaleTool, CATool, MTTool}
         glCurrUserTool = tools(Array.IndexOf(items, e.Item))
         TrackUndo()
     End Sub

@@ -349,6 +349,20 @@ Module modEditorCommands
                 Case 1072
                     frmCalcScale.Show()
 
+                Case 2030
+                    frmCalc.Show()
+
+                Case 2242
+                    frmTapeMeas.Show()
+
+                Case 2137
+                    lblCmd.Text = My.Resources.str830
+                    CADMouseEvents.ShowDocker()
+
+                Case 2195
+                    lblCmd.Text = My.Resources.str1120
+                    CADMouseEvents.ShowDocker()
+
                 Case 2120
                     gActiveCAD.LineTool()
                     glToolID = gActiveCAD.GetCurrentToolId()

@@ -10,6 +10,7 @@ Module modMenuItems
     Friend sbcboWidth As BarEditItem
     Friend sbcboStyle As BarEditItem
     Friend sbColorEdit As BarEditItem
+    Friend txtCopyLength As BarEditItem
 
     Friend ricboStyle As RepositoryItemComboBox
 
@@ -32,6 +33,7 @@ Module modMenuItems
         sbcboWidth = frmEditor.sbcboWidth
         sbcboStyle = frmEditor.sbcboStyle
         sbColorEdit = frmEditor.sbColorEdit
+        txtCopyLength = frmEditor.txtCopyLength
 
         ricboStyle = frmEditor.ricboStyle
 

@@ -245,9 +245,4 @@ Module modTagTools
         End Try
     End Sub
 
-    ''' <summary>Saves the tool settings (tape measure, object properties) with the program settings.</summary>
-    Friend Sub UpdateMTFSettings()
-        UpdateSettings()
-    End Sub
-
 End Module

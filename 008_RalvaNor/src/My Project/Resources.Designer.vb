@@ -154,6 +154,27 @@ Namespace My.Resources
             End Get
         End Property
 
+        ''' <summary>Enter the rounding radius in the docker and press Apply.</summary>
+        Friend ReadOnly Property str1120() As String
+            Get
+                Return ResourceManager.GetString("str1120", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Select the two lines to round.</summary>
+        Friend ReadOnly Property str1121() As String
+            Get
+                Return ResourceManager.GetString("str1121", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Enter the rounding radius.</summary>
+        Friend ReadOnly Property str1124() As String
+            Get
+                Return ResourceManager.GetString("str1124", resourceCulture)
+            End Get
+        End Property
+
         ''' <summary>Select the start point of the arc.</summary>
         Friend ReadOnly Property str120() As String
             Get
@@ -284,6 +305,20 @@ Namespace My.Resources
         Friend ReadOnly Property str1405() As String
             Get
                 Return ResourceManager.GetString("str1405", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Please select the objects to measure and fill in both lengths.</summary>
+        Friend ReadOnly Property str1420() As String
+            Get
+                Return ResourceManager.GetString("str1420", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Please fill in both lengths.</summary>
+        Friend ReadOnly Property str1421() As String
+            Get
+                Return ResourceManager.GetString("str1421", resourceCulture)
             End Get
         End Property
 
@@ -529,6 +564,27 @@ Namespace My.Resources
         Friend ReadOnly Property str827() As String
             Get
                 Return ResourceManager.GetString("str827", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Enter the mitre distances in the docker and press Apply.</summary>
+        Friend ReadOnly Property str830() As String
+            Get
+                Return ResourceManager.GetString("str830", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Select the two seam lines to mitre.</summary>
+        Friend ReadOnly Property str831() As String
+            Get
+                Return ResourceManager.GetString("str831", resourceCulture)
+            End Get
+        End Property
+
+        ''' <summary>Please enter both mitre distances.</summary>
+        Friend ReadOnly Property str833() As String
+            Get
+                Return ResourceManager.GetString("str833", resourceCulture)
             End Get
         End Property
 

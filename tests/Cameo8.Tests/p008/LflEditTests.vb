@@ -133,7 +133,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Radial Copy and Offset with a field left empty show its message and draw nothing.</summary>
+        ''' <summary>Radial Copy, Offset, Mitre and Rounding with a field left empty show its message and draw nothing.</summary>
         <Fact>
         Public Sub EmptyPanelFieldsShowTheirMessages()
             LflStart.Ui(
@@ -155,7 +155,145 @@ Namespace Global.RalvaNor.Tests
                     dock.txtOF.Text = ""
                     Assert.Equal({"Please enter the offset distance."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdOFApply.PerformClick()))
                     CADMouseEvents.CloseDocker()
+
+                    LflStart.Forms.frmEditor.btnMT.PerformClick()
+                    dock = LflStart.Forms.frmDocker
+                    dock.txtMT0.Text = "1"
+                    dock.txtMT1.Text = ""
+                    Assert.Equal({"Please enter both mitre distances."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdMTApply.PerformClick()))
+                    CADMouseEvents.CloseDocker()
+
+                    LflStart.Forms.frmEditor.btnRN.PerformClick()
+                    dock = LflStart.Forms.frmDocker
+                    dock.txtRN.Text = ""
+                    Assert.Equal({"Enter the rounding radius."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRNApply.PerformClick()))
+                    CADMouseEvents.CloseDocker()
                     Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
+                End Sub)
+        End Sub
+
+        ''' <summary>
+        ''' Two lines meeting at (10, 0), in view as a user sees them; the tool's button opens its
+        ''' panel, fill sets the panel's fields and gives its Apply, and the lines are picked. Returns
+        ''' each point of the entities left, as "kind:x,y".
+        ''' </summary>
+        Private Shared Function ToolOnCorner(btn As DevExpress.XtraBars.BarItem, fill As Func(Of frmDocker, DevExpress.XtraEditors.SimpleButton)) As List(Of String)
+            OpenEditor()
+            udtGlobal.dUnits = 1
+            gActiveCAD.AddLine(0, 0, 10, 0)
+            gActiveCAD.AddLine(10, 0, 10, 10)
+            gActiveCAD.ZoomAllTool()
+            btn.PerformClick()
+            fill(LflStart.Forms.frmDocker).PerformClick()
+            Clicks({5, 0}, {10, 5})
+            CADMouseEvents.CloseDocker()
+            gActiveCAD.PurgeErased()
+
+            Dim lPoints As New List(Of String)
+            Dim lHandle As Long
+            Dim dX, dY As Double
+            Dim bOK As Boolean = gActiveCAD.First(lHandle)
+            While bOK
+                Dim i As Integer = 0
+                While gActiveCAD.GetPoint(lHandle, i, dX, dY)
+                    lPoints.Add(CLng(gActiveCAD.GetKind(lHandle)) & ":" & Math.Round(dX, 6) & "," & Math.Round(dY, 6))
+                    i += 1
+                End While
+                bOK = gActiveCAD.Next(lHandle)
+            End While
+            Return lPoints
+        End Function
+
+        ''' <summary>Mitre: the panel's two distances, Apply, then the corner's two lines picked: a line cuts the corner.</summary>
+        <Fact>
+        Public Sub MitreCutsCornerAtPanelDistances()
+            LflStart.Ui(
+                Sub()
+                    Dim lPoints = ToolOnCorner(LflStart.Forms.frmEditor.btnMT,
+                        Function(dock)
+                            Assert.True(dock.fraMT.Visible)
+                            dock.txtMT0.Text = "1"
+                            dock.txtMT1.Text = "2"
+                            Return dock.cmdMTApply
+                        End Function)
+                    Assert.Equal(6, lPoints.Count)
+                    Assert.Contains("1:9,0", lPoints)
+                    Assert.Contains("1:10,2", lPoints)
+                    Assert.DoesNotContain("1:10,0", lPoints)
+                End Sub)
+        End Sub
+
+        ''' <summary>Rounding: the panel's radius, Apply, then the corner's two lines picked: an arc of that radius joins them.</summary>
+        <Fact>
+        Public Sub RoundingJoinsCornerWithArcOfPanelRadius()
+            LflStart.Ui(
+                Sub()
+                    Dim lPoints = ToolOnCorner(LflStart.Forms.frmEditor.btnRN,
+                        Function(dock)
+                            Assert.True(dock.fraRN.Visible)
+                            dock.txtRN.Text = "2"
+                            Return dock.cmdRNApply
+                        End Function)
+                    ' an arc's points: its ends with a point between
+                    Assert.Equal(7, lPoints.Count)
+                    Assert.Contains("8:8,0", lPoints)
+                    Assert.Contains("8:10,2", lPoints)
+                    Assert.DoesNotContain("1:10,0", lPoints)
+                End Sub)
+        End Sub
+
+        ''' <summary>
+        ''' Tape Measure: the selected lines' lengths taken into its two fields and added, the sum
+        ''' copied to the Length box; with nothing selected a field shows its message.
+        ''' </summary>
+        <Fact>
+        Public Sub TapeMeasureAddsSelectedLengths()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    udtGlobal.iUnits = 0
+                    Dim hLong, hShort As Long
+                    gActiveCAD.AddLine(0, 0, 10, 0)
+                    gActiveCAD.Last(hLong)
+                    gActiveCAD.AddLine(0, 2, 4, 2)
+                    gActiveCAD.Last(hShort)
+                    gActiveCAD.DeSelectAll()
+                    Dim frm = LflStart.Forms.frmEditor
+                    frm.btnTapeMeasure.PerformClick()
+                    Dim f = LflStart.Forms.frmTapeMeas
+                    Assert.True(f.Visible)
+                    Assert.Equal({"Please select the objects to measure and fill in both lengths."}, LflHelpTests.RunAnsweringDialogs(Sub() f.btnTM0.PerformClick()))
+                    Assert.Equal("", f.txtTM0.Text)
+
+                    gActiveCAD.Select(hLong)
+                    f.btnTM0.PerformClick()
+                    gActiveCAD.DeSelectAll()
+                    gActiveCAD.Select(hShort)
+                    f.btnTM1.PerformClick()
+                    f.TMSign0.PerformClick()
+                    Assert.Equal("14", f.lblTM0.Text)
+                    f.btnTMCopy0.PerformClick()
+                    Assert.Equal("14", CStr(frm.txtCopyLength.EditValue))
+                    f.btnTMDone.PerformClick()
+                End Sub)
+        End Sub
+
+        ''' <summary>Calculator: its keys add 12 and 3; Radius -> Circ takes the 15 as a radius.</summary>
+        <Fact>
+        Public Sub CalculatorAddsAndTurnsRadiusToCircumference()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    LflStart.Forms.frmEditor.btnCalculator.PerformClick()
+                    Dim f = LflStart.Forms.frmCalc
+                    Assert.True(f.Visible)
+                    For Each btn In {f.btn1, f.btn2, f.btnPlus, f.btn3, f.btnEquals}
+                        btn.PerformClick()
+                    Next
+                    Assert.Equal("15", f.lblDisplay.Text)
+                    f.cmdConvertRadians.PerformClick()
+                    Assert.Equal(Math.Round(30 * Math.PI, udtGlobal.RoundUnits), CDbl(f.lblDisplay.Text), 6)
+                    f.btnDone.PerformClick()
                 End Sub)
         End Sub
 
