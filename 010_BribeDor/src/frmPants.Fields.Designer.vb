@@ -163,6 +163,7 @@ Partial Public Class frmPants
         Me.PanelControl3 = New DevExpress.XtraEditors.PanelControl()
         Me.tabSummary = New DevExpress.XtraTab.XtraTabPage()
         Me.barTools = New DevExpress.XtraBars.BarManager(Me.components)
+        Me.Bar1 = New DevExpress.XtraBars.Bar()
         Me.RepositoryItemCalcEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit()
         Me.tabDefaults = New DevExpress.XtraTab.XtraTabPage()
         Me.tabDimensions = New DevExpress.XtraTab.XtraTabPage()
@@ -345,6 +346,7 @@ Partial Public Class frmPants
         Me.optGodetStyle2 = New DevExpress.XtraEditors.CheckEdit()
         Me.optGodetStyle3 = New DevExpress.XtraEditors.CheckEdit()
         Me.chkSkort = New DevExpress.XtraEditors.CheckEdit()
+        InitializeComponentPart1()
         InitializeComponentPart2()
         InitializeComponentPart3()
         InitializeComponentPart4()
@@ -497,6 +499,7 @@ Partial Public Class frmPants
     Friend WithEvents PanelControl3 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents tabSummary As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents barTools As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
     Friend WithEvents RepositoryItemCalcEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCalcEdit
     Friend WithEvents tabDefaults As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents tabDimensions As DevExpress.XtraTab.XtraTabPage

@@ -8,6 +8,11 @@
 ' SLEEVE_SEAM_CORD (no men's Cord seam) the Curved underarm seam, the one shaped to a full sleeve.
 ' PANT_LEG_CLASSIC_JEANS and PANT_LEG_HIPHUGGERS (no men's buttons of those names; always tested together) the
 ' Flared and Boot Cut legs, the leg cuts modsetGarmentLengths keeps from the short lengths.
+' The style defaults ResetStyles and ResetSloperStyles write (enumClosures, enumPantsLegs, enumWaistStyles, enumSeams,
+' enumHemShape ...) take the tag of the option button their text names or the code modContantsTables gives that text;
+' Layers and the u*/LS* layer constants the layers their colours pair with in AddSeams; the GarmentTypes members
+' compared with giGarmentType the men's garment type they name (Sleeve_Full 13 and Sleeve_Three_Quarter 14, as
+' modSleeves.3 notes them, are none of the men's).
 
 Friend Enum DialogBoxType
     YesNo = 0
@@ -133,21 +138,21 @@ Friend Enum GarmentTypes
     gtSource = 1
     gtNoSource = 2
     gtLining = 3
-    Sleeve_Full = 4
-    Sleeve_Three_Quarter = 5
-    Leotard = 6
-    Pants = 7
+    Sleeve_Full = 13
+    Sleeve_Three_Quarter = 14
+    Leotard = 5
+    Pants = 6
 End Enum
 Friend Enum Layers
     UCenter = 0
     UUnder = 1
     LightCollar = 2
-    Front = 3
-    Back = 4
-    BackSidePleat = 5
-    SideBack = 6
-    BackCenterPleat = 7
-    Y_Back = 8
+    Front = 100
+    Back = 104
+    BackSidePleat = 106
+    SideBack = 105
+    BackCenterPleat = 107
+    Y_Back = 132
 End Enum
 Friend Enum Closure
     None = 0
@@ -382,8 +387,8 @@ Friend Enum ENUM_GarmentType
     Skirt = 1
 End Enum
 Friend Enum eWaistFit
-    ePullon = 0
-    eFitted = 1
+    ePullon = 1
+    eFitted = 3
 End Enum
 Friend Enum ENUM_Blousing
     None = 0
@@ -412,75 +417,75 @@ Friend Enum enumGarmentTypes
     Sportswear = 5
 End Enum
 Friend Enum enumFitted
-    Fitted = 0
-    UnFitted = 1
+    Fitted = 1
+    UnFitted = 3
 End Enum
 Friend Enum enumFDarts
     NoDarts = 0
     DartsToWaist = 1
 End Enum
 Friend Enum enumBDarts
-    Shoulder = 0
+    Shoulder = 1
     NoDarts = 0
 End Enum
 Friend Enum enumSleeves
-    SetIn = 0
+    SetIn = 2
     NoSleeve = 0
 End Enum
 Friend Enum enumArmhole
-    Classic = 0
-    SleeveLess = 1
+    Classic = 1
+    SleeveLess = 3
 End Enum
 Friend Enum enumClosures
-    FrontZipper = 0
+    FrontZipper = 3
     NoClosure = 0
-    BackZipper = 2
-    SingleBreasted = 3
+    BackZipper = 6
+    SingleBreasted = 1
 End Enum
 Friend Enum enumUStyles
-    Classic = 0
+    Classic = 1
 End Enum
 Friend Enum enumPantsLenOptions
-    Pant = 0
+    Pant = 5
 End Enum
 Friend Enum enumPantsLegs
-    SlimCut = 0
+    SlimCut = 1
 End Enum
 Friend Enum enumWaistStyles
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumSeams
-    Tapered = 0
+    Tapered = 1
 End Enum
 Friend Enum enumHemShape
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumLStyles
-    Classic = 0
+    Classic = 1
 End Enum
 Friend Enum enumPkts
     NoPocket = 0
-    NoFlap = 1
+    NoFlap = 0
     CBFlap = 2
     SSFlap = 3
     FlapPocket4In = 4
 End Enum
 Friend Enum enumHemOptions
-    Ribbing = 0
+    Ribbing = 4
     None = 0
 End Enum
 Friend Enum enumPieceType
     SinglePiece = 0
 End Enum
 Friend Enum enumULength
-    WaistLength = 0
+    WaistLength = 1
 End Enum
 Friend Enum enumNumDarts
     NoDarts = 0
     WDart1 = 1
 End Enum
 Friend Enum enumLeotardLeg
-    Regular = 0
+    Regular = 1
 End Enum
 Friend Enum enumUYokes
     NoYoke = 0
@@ -489,10 +494,10 @@ Friend Enum enumLYokes
     Straight = 0
 End Enum
 Friend Enum enumYokeSeams
-    Armhole = 0
+    Armhole = 3
 End Enum
 Friend Enum enumBustShape
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumCollarLine
     Straight = 1
@@ -519,19 +524,19 @@ Friend Enum enumPlackets
     NoPlacket = 0
 End Enum
 Friend Enum enumGodets
-    Triangle = 0
+    Triangle = 1
 End Enum
 Friend Enum enumSleeveBoxPleat
-    Vertical = 0
+    Vertical = 1
 End Enum
 Friend Enum enumRaglans
-    OnePiece = 0
+    OnePiece = 1
 End Enum
 Friend Enum enumPeplumStyles
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum enumKimono
-    Rounded = 0
+    Rounded = 1
 End Enum
 Friend Enum enumStylelines
     Princess = 0
@@ -540,7 +545,7 @@ Friend Enum enumStrapTypes
     Regular = 0
 End Enum
 Friend Enum enumCrotchCut
-    Slack = 0
+    Slack = 1
 End Enum
 Friend Enum enumStretch
     None = 0
@@ -554,7 +559,7 @@ Friend Enum enGarmentType
     FitDefaults = 0
 End Enum
 Friend Enum udtHemShape
-    hmStraight = 0
+    hmStraight = 1
 End Enum
 ' enumCameoModule is udtGlobal.CameoModule, numbered as 005's enuModule (CameoT 6, CameoEPantsT 8, CameoS 5, CameoB 4).
 Friend Enum enumCameoModule
@@ -623,17 +628,17 @@ Friend Enum CYVERAStyleConstants
     Sleeveless = 0
 End Enum
 Friend Enum Fit
-    StraightFit = 0
+    StraightFit = 3
 End Enum
 Friend Enum CameoShapeConstants
     Peaked = 0
 End Enum
 Friend Enum CameoHemlineSweepConstants
-    Straight = 0
-    Flared = 1
+    Straight = 1
+    Flared = 2
 End Enum
 Friend Enum eBodice
-    SingleBreasted = 0
+    SingleBreasted = 1
     NoClosure = 0
 End Enum
 Friend Enum eCollar
@@ -804,7 +809,7 @@ Module modCYVERAConstants
     Friend Const MEAS_METRIC As Integer = 52
     Friend Const gtPantsNoRise As Integer = 53
     Friend Const FrontFacing As Integer = 54
-    Friend Const Uback As Integer = 55
+    Friend Const Uback As Integer = 104
     Friend Const Collar As Integer = 56
     Friend Const DOBBY As Integer = 57
     Friend Const PANT_LEN_SHORTS As Integer = 1
@@ -854,14 +859,14 @@ Module modCYVERAConstants
     Friend Const fCFPLACKET3 As Integer = 97
     Friend Const fPANTCROTCH As Integer = 98
     Friend Const fPANTWAIST As Integer = 99
-    Friend Const uLSFront As Integer = 310
-    Friend Const uLSBack As Integer = 311
+    Friend Const uLSFront As Integer = 109
+    Friend Const uLSBack As Integer = 113
     Friend Const uSFront As Integer = 102
     Friend Const uSBack As Integer = 105
     Friend Const fELASTIC As Integer = 100
     Friend Const TWO As Integer = 2
     Friend Const ONE As Integer = 1
-    Friend Const LSFRONT As Integer = 312
+    Friend Const LSFRONT As Integer = 109
     Friend Const USIDEBACK As Integer = 105
     ' Mitre argument of AddSeams for the skirt pieces of modSkirtStyles (seam corners mitred)
     Friend Const bOpenPGons As Boolean = True

@@ -77,13 +77,17 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
-        Public Sub GarmentDesign_AccessoriesScreenDraftsTheAccessoryPicked()
+        Public Sub GarmentDesign_AccessoriesScreenOpensDraftedOnItsFirstStyleAndDraftsTheOnePicked()
             MensStart.OpenGarmentForm("frmAccessories")
             Dim frm = My.MyProject.Forms.frmAccessories
             Assert.Equal(9, giGarmentType)
-            frm.lstMainStyles.SelectedIndex = 0
-            MensStart.ClickOption(frm.lstMainStyles)
+            ' the men's list begins with the Neck Tie, which the screen opens on and drafts
             Assert.Equal("Neck Tie", udtStyleText.UStyle)
+            Assert.Equal(1, udtStyle.UStyle)
+            Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Bow Tie")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Bow Tie", udtStyleText.UStyle)
             Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
         End Sub
 
@@ -524,6 +528,49 @@ Namespace Global.BribeDor.Tests
                 bOK = frm.CAD1.NextValid(lHandle)
             End While
             Assert.True(iCount > 0)
+        End Sub
+
+        ''' <summary>Entities of a layer crossing the level a quarter up from its lowest line: a drawn leg's side seam
+        ''' and inseam cross it besides the grainline.</summary>
+        Private Shared Function LegSeams(cad As CADEngine.NET.CADControl, lLayer As Long) As Integer
+            Dim e As Double() = MensRuleTests.LayerExtents(cad, lLayer)
+            Dim dLevel As Double = e(1) + (e(3) - e(1)) / 4
+            Dim iCount As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetLayer(lHandle) = lLayer AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso y0 < dLevel AndAlso y1 > dLevel Then iCount += 1
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return iCount
+        End Function
+
+        <Fact>
+        Public Sub StyleOptions_EachPantsAndJumpsuitLegCutDrawsBothLegs()
+            ' the pants' front and back legs (slacks layers 108 and 112) and the jumpsuit's (front and back pieces 100 and 104),
+            ' first as the Classic style opens (Slim Cut), then for each leg cut
+            For Each sForm In {"frmPants", "frmJumpsuits"}
+                MensStart.OpenGarmentForm(sForm)
+                Dim bPants As Boolean = sForm = "frmPants"
+                Dim frm As Form = If(bPants, CType(My.MyProject.Forms.frmPants, Form), My.MyProject.Forms.frmJumpsuits)
+                Dim lst = CType(frm.Controls.Find("lstMainStyles", True)(0), DevExpress.XtraEditors.ImageListBoxControl)
+                Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                Dim opts As Control() = Enumerable.Range(1, 5).Select(Function(i) frm.Controls.Find("optLegCut" & i, True)(0)).ToArray()
+                lst.SelectedIndex = lst.FindStringExact("Classic")
+                MensStart.ClickOption(lst)
+                Assert.Equal("Slim Cut", udtStyleText.PantLegStyle)
+                Try
+                    For Each opt As Control In {Nothing}.Concat(opts)
+                        If opt IsNot Nothing Then MensStart.ClickOption(opt)
+                        For Each iLayer In If(bPants, {108, 112}, {100, 104})
+                            Assert.True(LegSeams(cad, iLayer) >= 3, sForm & " " & udtStyleText.PantLegStyle & " layer " & iLayer)
+                        Next
+                    Next
+                Finally
+                    MensStart.ClickOption(opts(0))
+                End Try
+            Next
         End Sub
 
         ''' <summary>Every entity's extents in drawing order: two drafts are alike when these are.</summary>

@@ -126,6 +126,71 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub Summaries_TheJumpsuitsFrontClosureIsTheOneItsScreenShows()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Dim shown = {frm.optClosure0, frm.optClosure1, frm.optClosure2, frm.optClosure3, frm.optClosure4, frm.optClosure5, frm.optClosure14}.Single(Function(o) o.Checked)
+            Assert.Equal(shown.Text, udtStyleText.UClosure)
+            frm.tabPatterns.SelectedTabPage = frm.tabSummary
+            Application.DoEvents()
+            Assert.Contains(shown.Text, frm.rtfSummary.Text)
+            frm.tabPatterns.SelectedTabPage = frm.tabPatt
+        End Sub
+
+        <Fact>
+        Public Sub Draft_TheFittingShirtsBackIsDraftedAndSetApartWhole()
+            MensStart.OpenGarmentForm("frmSlopers")
+            Dim frm = My.MyProject.Forms.frmSlopers
+            Assert.Equal("Fitting Shirt", udtStyleText.UStyle)
+            ' the front (layer 100) with its side seam and hem, the back (104) beside it with its own, each from neck to hem
+            Dim f = LayerExtents(frm.CAD1, 100), b = LayerExtents(frm.CAD1, 104)
+            Dim sAt As String = String.Join(" ", f.Concat(b).Select(Function(d) Math.Round(d, 2)))
+            Assert.True(f(1) < f(3) AndAlso b(1) < b(3), sAt)
+            Assert.True(b(2) + 1 < f(0) OrElse f(2) + 1 < b(0), sAt)
+            Assert.True(Math.Abs((f(3) - f(1)) - (b(3) - b(1))) < 1, sAt)
+        End Sub
+
+        ''' <summary>Ends of a layer's lines and arcs (an inch long or more: notches and arrowheads left out) that meet no other.</summary>
+        Private Shared Function FreeEnds(cad As CADEngine.NET.CADControl, lLayer As Long) As List(Of String)
+            Dim ends As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim k As Integer = CInt(cad.GetKind(lHandle))
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetLayer(lHandle) = lLayer AndAlso (k = 1 OrElse k = 8) AndAlso cad.GetPoint(lHandle, 0, x0, y0) AndAlso
+                   cad.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) AndAlso Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) >= 1 Then
+                    ends.Add(Math.Round(x0, 1) & "," & Math.Round(y0, 1))
+                    ends.Add(Math.Round(x1, 1) & "," & Math.Round(y1, 1))
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return ends.GroupBy(Function(s) s).Where(Function(g) g.Count() = 1).Select(Function(g) g.Key).ToList()
+        End Function
+
+        <Fact>
+        Public Sub Draft_DolmanAndKimonoShirtsCloseTheirOutlines()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                For Each sStyle In {"Dolman", "Kimono"}
+                    frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
+                    MensStart.ClickOption(frm.lstMainStyles)
+                    ' the back (layer 104) is closed all round; the front (100) but for the centre front extension line
+                    Assert.Equal(New List(Of String), FreeEnds(frm.CAD1, 104))
+                    Dim f = FreeEnds(frm.CAD1, 100)
+                    Assert.Equal(2, f.Count)
+                    Assert.Equal(f(0).Split(","c)(0), f(1).Split(","c)(0))
+                Next
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
         ''' <summary>Lower-left and upper-right corners of the lines a layer holds.</summary>
         Friend Shared Function LayerExtents(cad As CADEngine.NET.CADControl, lLayer As Long) As Double()
             Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}

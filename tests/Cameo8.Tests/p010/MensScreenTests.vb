@@ -64,6 +64,29 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
+        Public Sub Pants_OpensWithItsToolbarAndPatternPanesAndItsHomeButtonGoesHome()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            ' the drafted pants lie on the Patterns page, the thumbnails in their panes below
+            For Each cad In {frm.CAD1, frm.CAD2, frm.CAD3}
+                Dim p As Control = cad
+                While p IsNot Nothing AndAlso p IsNot frm.tabPatt
+                    p = p.Parent
+                End While
+                Assert.Same(frm.tabPatt, p)
+            Next
+            Assert.Same(frm.tabPatt, frm.tabPatterns.SelectedTabPage)
+            Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            ' the toolbar stands at the top with its Home button, which leads back to the home screen
+            Dim home As ToolStripItem = frm.barDockControlTop.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Name = "tbHome")
+            Assert.NotNull(home)
+            Assert.Equal("Home", home.Text)
+            home.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmWelcome", gsFormFlag)
+        End Sub
+
+        <Fact>
         Public Sub StyleOptions_JumpsuitBackDartClosureLegHemAndWaistFitShowNoErrorBox()
             MensStart.OpenGarmentForm("frmJumpsuits")
             Dim frm = My.MyProject.Forms.frmJumpsuits
