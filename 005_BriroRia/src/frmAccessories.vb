@@ -33,9 +33,6 @@ Public Class frmAccessories
             ' These defaults apply only to a fresh open. A style being loaded keeps its own
             ' udtStyle and udtStyleText values.
             If (gbLoadStyle = False) Then
-                udtStyle.UStyle = 1
-                udtStyleText.UStyle = "Sun Hat"
-
                 udtStyle.LPocket = 0
                 udtStyle.Pocket1 = 0
                 udtStyle.Pocket2 = 0
@@ -60,6 +57,11 @@ Public Class frmAccessories
             ' The style list and combos are filled while bIsLoading is still True, before
             ' SetStyleOptions.
             LoadMainStylesListBox(udtStyle.sGarmentType)
+            ' A fresh open takes the first style of this library's own list.
+            If (gbLoadStyle = False) Then
+                udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            End If
             AccessoriesFactorySettings()
             LoadAccessoriesComboBoxes()
 
