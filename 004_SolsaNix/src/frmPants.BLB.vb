@@ -29,6 +29,25 @@ Partial Public Class frmPants
         AddBodywearGroup(page, "Panty Leg Style", {optPantyLeg1, optPantyLeg2, optPantyLeg3, optPantyLeg4}, {"Hip Cut", "High Hip Cut", "High Cut", "Thigh Cut"}, "optPantyLeg1,optPantyLeg2,optPantyLeg3,optPantyLeg4")
         AddBodywearGroup(page, "Panels", {chkCrotchPanel, chkSkortPanel}, {"Crotch Panel", "Skort Panel"}, "chkCrotchPanel,chkSkortPanel")
         AddBodywearGroup(page, "Settings", {cmbPantLength, cmbCrotchWidth, cmbPantHemMove}, {"Pant Length:", "Crotch Width:", "Pant Hem Move:"}, "cmbPantLength,cmbCrotchWidth,cmbPantHemMove")
+        ' The waistline, hemline and closure buttons 004's arrays bind (modBLBControlArrays) take the names
+        ' 004's Case lists and its own screens (frmActivewear) give their numbers; 005's buttons in those
+        ' groups that 004 gives no number are hidden, and the rows close up (Ribbing under Drawstring, the
+        ' hemlines Ribbing and Handkerchief under Casing).
+        optWaist1.Text = "Casing" : optWaist2.Text = "Waistband" : optWaist3.Text = "Drawstring" : optWaist4.Text = "Ribbing"
+        optHem3.Text = "Ruffles" : optHem6.Text = "Godets" : optHem7.Text = "Handkerchief" : optHem8.Text = "Ribbing" : optHem9.Text = "Casing"
+        optClosure2.Text = "Front Zipper" : optClosure3.Text = "Back Zipper" : optClosure4.Text = "Side Zipper"
+        For Each opt As Control In {optWaist5, optWaist6, optWaist7, optWaist8, optWaist9, optWaist10, optWaist11, optWaist12, optHem10, optHem11, optHem12, optHem14, optClosure5, optClosure6, optClosure7, optClosure8, optClosure9, optClosure10, optClosure15, optClosure16}
+            opt.Visible = False
+        Next
+        optWaist4.Top = optWaist7.Top
+        optHem7.Top = optHem8.Top : optHem8.Top = optHem10.Top
+    End Sub
+
+    Private Sub optWaist_BLBClick(sender As Object, e As EventArgs) Handles optWaist1.Click, optWaist2.Click, optWaist3.Click, optWaist4.Click
+        If bIsLoading Then Return
+        SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "LWaist")
+        udtStyleText.LWaistline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
+        SetStyleOptions("PantWaist")
     End Sub
 
     Private Sub optLDarts_BLBClick(sender As Object, e As EventArgs) Handles optLDarts0.Click

@@ -83,6 +83,30 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Pants_EachWaistlineButtonDraftsTheWaistlineItNames()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Classic")
+            Dim frm As frmPants = My.MyProject.Forms.frmPants
+            ' the waist piece each waistline drafts (the casings are drawn on the front and back)
+            Dim piece As New Dictionary(Of String, String) From {{"Casing", ""}, {"Waistband", "Pattern: Waistband"}, {"Drawstring", ""}, {"Ribbing", "Pattern: Ribbing Waistband"}}
+            For Each opt As DevExpress.XtraEditors.CheckEdit In {frm.optWaist1, frm.optWaist2, frm.optWaist3, frm.optWaist4}
+                Click(opt)
+                Dim sSummary As String = rtfSummary.Text
+                Assert.StartsWith(opt.Text, sSummary.Substring(sSummary.IndexOf("Waistline:") + 10).TrimStart())
+                Dim texts As New List(Of String)
+                Dim lHandle As Long
+                Dim bOK As Boolean = gActiveCAD.First(lHandle)
+                While bOK
+                    texts.Add(gActiveCAD.GetTextString(lHandle))
+                    bOK = gActiveCAD.Next(lHandle)
+                End While
+                For Each sPiece As String In {"Pattern: Waistband", "Pattern: Ribbing Waistband"}
+                    Assert.Equal(sPiece = piece(opt.Text), texts.Contains(sPiece))
+                Next
+            Next
+        End Sub
+
+        <Fact>
         Public Sub Skirts_LengthAndPanelWidthArePlaced()
             BodywearStart.OpenGarmentType(8)
             Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
