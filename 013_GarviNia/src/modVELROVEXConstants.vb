@@ -543,13 +543,15 @@ End Enum
 Friend Enum ObjectKindType
     Text = 0
 End Enum
+' GetLayer's piece numbers of the pieces whose hem allowances modDrawHemAllowances draws (the numbers the princess
+' and panel drafts pass GetLayer for the same pieces: centre 1/2, side 7/8, side panel 5/6).
 Friend Enum stylLayer
-    CF = 0
-    FSideSeam = 1
+    CF = 1
+    FSideSeam = 7
     CB = 2
-    BSideSeam = 3
-    FPanelSide = 4
-    BPanel = 5
+    BSideSeam = 8
+    FPanelSide = 5
+    BPanel = 6
 End Enum
 Friend Enum eULength
     Peplum = 0
@@ -711,8 +713,10 @@ End Enum
 Friend Enum eSkirtFlounce
     eFlounce = 0
 End Enum
+' The front dart choices (udtStyle.FDarts) whose side seam DrawSheathFrontSideseam draws in two parts around
+' the side bust dart: Side (1), as the side seam lengths pair 1 and 2; French (2) has its own case there.
 Friend Enum enumDartShape
-    TripleBoxPleatInBack = 0
+    TripleBoxPleatInBack = 1
     PleatInBack = 1
 End Enum
 ' Body sides: 0 drafts the piece at -x ("front left skirt block", as 005's BodySideLeft), 1 mirrors it to +x,
@@ -1205,18 +1209,22 @@ Friend Enum ePantsHemline
     Applique = 1
     None = 0
 End Enum
+' udtStyle.ArmholeType as the drafts read it (DrawFrontArmhole, CalcArmhole, the sleeve caps, the shoulder
+' length rule SetComboShoulderLength and the sleeve lists): 1 standard, 2 dropped (set-in) shoulder,
+' 3 shirt, 4 sleeveless (cut in), 5 open (oversized), 6 raglan, 7 dolman, 8 kimono; the peasant's is
+' a number of its own (the sleeve list's CutOnFlared). The values 005's copy of this enum takes.
 Friend Enum eArmholeType
-    Sleeveless = 0
-    Butterfly = 1
-    Open = 2
-    Peasant = 3
-    Dolman = 4
+    Sleeveless = 4
+    Butterfly = 3
+    Open = 5
+    Peasant = 9
+    Dolman = 7
     None = 0
     Raglan = 6
-    Kimono = 7
-    Standard = 8
-    SetIn = 9
-    atShirt = 10
+    Kimono = 8
+    Standard = 1
+    SetIn = 2
+    atShirt = 3
 End Enum
 Friend Enum eClosure
     CfFly = 0

@@ -1,0 +1,92 @@
+Imports Xunit
+
+Namespace Global
+
+    ''' <summary>
+    ''' The shape check of the libraries' drafting tests: each piece a draft puts on a layer is closed
+    ''' and none of its curves is a circle.
+    ''' </summary>
+    Friend Module PieceAssert
+
+        Private Const KIND_LINE As Long = 1
+        Private Const KIND_ARC As Long = 8
+        Private Const TOUCH As Double = 0.04
+
+        ''' <summary>
+        ''' Checks the pieces on the given layers of a drawing: every line or arc with an end that
+        ''' touches no other entity left (within 0.04 of any point along it) is dropped, again and
+        ''' again, so what stays is the closed outline with its darts and allowances. A layer fails
+        ''' when nothing stays, when a curve longer than 1 (an armhole, a neckline) was dropped, or
+        ''' when an arc turns half a circle or more.
+        ''' </summary>
+        Friend Sub AssertClosedPieces(cad As CADEngine.NET.CADControl, sDraft As String, ParamArray iLayers() As Integer)
+            For Each iLayer In iLayers
+                ' Each entity as the points along it, and whether it is an arc longer than 1.
+                Dim lstShapes As New List(Of (Pts As List(Of PointF), LongArc As Boolean))
+                Dim lHandle As Long
+                Dim bOK As Boolean = cad.FirstValid(lHandle)
+                While bOK
+                    Dim lKind As Long = cad.GetKind(lHandle)
+                    If cad.GetLayer(lHandle) = iLayer AndAlso (lKind = KIND_LINE OrElse lKind = KIND_ARC) Then
+                        Dim lstPts As New List(Of PointF)
+                        Dim bLongArc As Boolean = False
+                        If lKind = KIND_LINE Then
+                            Dim x0, y0, x1, y1 As Double
+                            cad.GetPoint(lHandle, 0, x0, y0)
+                            cad.GetPoint(lHandle, 1, x1, y1)
+                            lstPts.Add(New PointF(CSng(x0), CSng(y0)))
+                            lstPts.Add(New PointF(CSng(x1), CSng(y1)))
+                        Else
+                            Dim cx, cy, dRadius, dStart, dSpan As Double
+                            cad.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                            Assert.True(Math.Abs(dSpan) < Math.PI, String.Format("{0}: an arc on layer {1} turns {2:F2} rad", sDraft, iLayer, dSpan))
+                            For i = 0 To 32
+                                Dim dAngle As Double = dStart + dSpan * i / 32
+                                lstPts.Add(New PointF(CSng(cx + dRadius * Math.Cos(dAngle)), CSng(cy + dRadius * Math.Sin(dAngle))))
+                            Next
+                            bLongArc = dRadius * Math.Abs(dSpan) > 1
+                        End If
+                        lstShapes.Add((lstPts, bLongArc))
+                    End If
+                    bOK = cad.NextValid(lHandle)
+                End While
+                Assert.True(lstShapes.Count > 0, sDraft & ": nothing on layer " & iLayer)
+
+                Dim bKept = Enumerable.Repeat(True, lstShapes.Count).ToArray()
+                Dim bDropped As Boolean = True
+                While bDropped
+                    bDropped = False
+                    For i = 0 To lstShapes.Count - 1
+                        If Not bKept(i) Then Continue For
+                        Dim iShape As Integer = i
+                        Dim Touches = Function(pt As PointF) Enumerable.Range(0, lstShapes.Count).Any(
+                            Function(j) j <> iShape AndAlso bKept(j) AndAlso NearPolyline(pt, lstShapes(j).Pts))
+                        If Not Touches(lstShapes(i).Pts.First()) OrElse Not Touches(lstShapes(i).Pts.Last()) Then
+                            bKept(i) = False
+                            bDropped = True
+                        End If
+                    Next
+                End While
+                Assert.True(bKept.Any(Function(k) k), sDraft & ": the piece on layer " & iLayer & " is not closed")
+                Dim lstOpen = Enumerable.Range(0, lstShapes.Count).Where(Function(i) lstShapes(i).LongArc AndAlso Not bKept(i)).ToList()
+                Assert.True(lstOpen.Count = 0, String.Format("{0}: the piece on layer {1} is open at the curve from {2}", sDraft, iLayer,
+                    String.Join(", ", lstOpen.Select(Function(i) String.Format("({0:F2}, {1:F2})", lstShapes(i).Pts.First().X, lstShapes(i).Pts.First().Y)))))
+            Next
+        End Sub
+
+        ''' <summary>Whether a point lies within TOUCH of a polyline.</summary>
+        Private Function NearPolyline(pt As PointF, lstPts As List(Of PointF)) As Boolean
+            For i = 0 To lstPts.Count - 2
+                Dim a = lstPts(i), b = lstPts(i + 1)
+                Dim dx As Double = b.X - a.X, dy As Double = b.Y - a.Y
+                Dim dLen2 As Double = dx * dx + dy * dy
+                Dim t As Double = If(dLen2 = 0, 0, Math.Max(0, Math.Min(1, ((pt.X - a.X) * dx + (pt.Y - a.Y) * dy) / dLen2)))
+                Dim ex As Double = a.X + t * dx - pt.X, ey As Double = a.Y + t * dy - pt.Y
+                If ex * ex + ey * ey < TOUCH * TOUCH Then Return True
+            Next
+            Return False
+        End Function
+
+    End Module
+
+End Namespace

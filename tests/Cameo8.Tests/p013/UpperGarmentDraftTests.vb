@@ -1,0 +1,99 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>
+    ''' The upper-garment drafts as the screens draft them (issue 27): whole closed pieces, no
+    ''' circle for an armhole, armhole lengths a body has and that follow the chart.
+    ''' </summary>
+    <Collection("p013")>
+    Public Class UpperGarmentDraftTests
+
+        ''' <summary>Opens a garment screen through the home screen's button for it.</summary>
+        Private Shared Sub OpenFromHome(btn As Func(Of frmWelcome, Control))
+            DaywearStart.OpenForm("frmWelcome")
+            CType(btn(My.MyProject.Forms.frmWelcome), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The front and back armhole lengths the draft set lie within a body's.</summary>
+        Private Shared Sub AssertArmholeLengths(sDraft As String)
+            Assert.True(gdFArmLength > 6 AndAlso gdFArmLength < 13, sDraft & ": front armhole " & gdFArmLength)
+            Assert.True(gdBArmLength > 6 AndAlso gdBArmLength < 13, sDraft & ": back armhole " & gdBArmLength)
+        End Sub
+
+        <Fact>
+        Public Sub ClassicTopsJacketsAndSheaths_DraftClosedFrontAndBackWithTheirArmholes()
+            For Each pair In {Tuple.Create("Tops", New Func(Of frmWelcome, Control)(Function(w) w.btnBlouses)),
+                              Tuple.Create("Jackets", New Func(Of frmWelcome, Control)(Function(w) w.btnJackets)),
+                              Tuple.Create("Sheaths", New Func(Of frmWelcome, Control)(Function(w) w.btnToddlers))}
+                OpenFromHome(pair.Item2)
+                Assert.Equal("Classic", udtStyleText.UStyle)
+                AssertClosedPieces(CAD1, pair.Item1 & " Classic", LAYER_UFRONT, LAYER_UBACK)
+                AssertArmholeLengths(pair.Item1 & " Classic")
+            Next
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub PrincessTop_DraftsItsFourPanelsClosed()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim frm = My.MyProject.Forms.frmBlouses
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Princess")
+            DispatcherTests.ClickOn(frm.lstMainStyles)
+            Assert.Equal("Princess", udtStyleText.UStyle)
+            AssertClosedPieces(CAD1, "Tops Princess", LAYER_UFRONT, LAYER_USFRONT, LAYER_UBACK, LAYER_USBACK)
+            AssertArmholeLengths("Tops Princess")
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub WearableArtAndDecoSkirts_DraftTheirFirstStyleAsClosedPieces()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB07", 19)
+            Application.DoEvents()
+            ' The colour-block front is drafted whole on the first block's layer, the two backs apart.
+            AssertClosedPieces(CAD1, "Wearable Art " & udtStyleText.UStyle, 200, LAYER_UBACK, LAYER_USBACK)
+            AssertArmholeLengths("Wearable Art " & udtStyleText.UStyle)
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB06", 18)
+            Application.DoEvents()
+            Assert.Equal("Double U Yoke", udtStyleText.LStyle)
+            AssertClosedPieces(CAD1, "Double U Yoke", SkirtFront, SkirtSideFront, LAYER_LCFRONT, SkirtBack)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim dFront As Double = gdFArmLength, dBack As Double = gdBArmLength
+            Try
+                PickChart("Jane Doe")
+                Assert.Equal(38.0, udtMeas.ChestCir)
+                OpenFromHome(Function(w) w.btnBlouses)
+                AssertClosedPieces(CAD1, "Tops Classic, chest 38", LAYER_UFRONT, LAYER_UBACK)
+                AssertArmholeLengths("Tops Classic, chest 38")
+                Assert.True(gdFArmLength > dFront, gdFArmLength & " after " & dFront)
+                Assert.True(gdBArmLength > dBack, gdBArmLength & " after " & dBack)
+            Finally
+                PickChart("Cameo_Sample_Client_Women")
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
+        Private Shared Sub PickChart(sChart As String)
+            If Not My.MyProject.Forms.frmMeasure.Visible Then My.MyProject.Forms.frmMeasure.Dispose()
+            GarmentToolbars("tbCharts")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmMeasure
+            frm.lstCharts.SelectedItem = sChart
+            frm.btnOpen.PerformClick()
+            frm.btnDone.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(sChart, udtMeas.ChartName)
+        End Sub
+
+    End Class
+
+End Namespace
