@@ -71,10 +71,6 @@ Module modPDSDefinitions
         KEY_SWITCH_PROGRAM = 9005
     End Enum
 
-    Friend Enum enumUserTool
-        IDLE_TOOL = 0
-    End Enum
-
     Friend Enum Tools
         eSelect = 0
     End Enum

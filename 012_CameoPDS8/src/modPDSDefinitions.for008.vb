@@ -1,0 +1,8 @@
+' modPDSDefinitions names of modPDSDefinitions.vb that 008 also compiles (linked): moved here as they stand.
+Partial Module modPDSDefinitions
+
+    Friend Enum enumUserTool
+        IDLE_TOOL = 0
+    End Enum
+
+End Module
