@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The reminder box of Reminders (modSYSReminders/modReminders): an icon from imgList, the message
 ''' in lblInfo and either one button (btn0, OK) or two (btn1 Yes, btn2 No). The pressed button's
-''' number goes to intMsgReturn (0 OK, 1 Yes, 2 No) before the box closes.
+''' answer goes to intMsgReturn as its callers read it (0 OK, 2 Yes, 1 No) before the box closes.
 ''' </summary>
 Public Class frmReminder
     Inherits DevExpress.XtraEditors.XtraForm
@@ -34,7 +34,7 @@ Public Class frmReminder
     End Sub
 
     Private Sub Buttons_Click(sender As Object, e As EventArgs) Handles btn0.Click, btn1.Click, btn2.Click
-        intMsgReturn = If(sender Is btn1, 1, If(sender Is btn2, 2, 0))
+        intMsgReturn = If(sender Is btn1, 2, If(sender Is btn2, 1, 0))
         Me.Hide()
     End Sub
 End Class

@@ -141,235 +141,285 @@ Partial Class frmMSlopers
         Me.rtfSummary.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tpSummary.Controls.Add(Me.rtfSummary)
         Me.btnBArmReset.Name = "btnBArmReset"
-        Me.btnBArmReset.Text = "BArmReset"
+        Me.btnBArmReset.Text = "Reset Back Armhole"
         Me.btnBArmReset.Width = 230
         Me.pnlOptions.Controls.Add(Me.btnBArmReset)
         Me.btnBPantReset.Name = "btnBPantReset"
-        Me.btnBPantReset.Text = "BPantReset"
+        Me.btnBPantReset.Text = "Reset Back Crotch"
         Me.btnBPantReset.Width = 230
         Me.pnlOptions.Controls.Add(Me.btnBPantReset)
         Me.btnFArmReset.Name = "btnFArmReset"
-        Me.btnFArmReset.Text = "FArmReset"
+        Me.btnFArmReset.Text = "Reset Front Armhole"
         Me.btnFArmReset.Width = 230
         Me.pnlOptions.Controls.Add(Me.btnFArmReset)
         Me.btnFPantReset.Name = "btnFPantReset"
-        Me.btnFPantReset.Text = "FPantReset"
+        Me.btnFPantReset.Text = "Reset Front Crotch"
         Me.btnFPantReset.Width = 230
         Me.pnlOptions.Controls.Add(Me.btnFPantReset)
         Me.chkWildCut.Name = "chkWildCut"
-        Me.chkWildCut.Text = "WildCut"
+        Me.chkWildCut.Text = "Wild Cut"
         Me.chkWildCut.Width = 230
         Me.pnlOptions.Controls.Add(Me.chkWildCut)
         Me.cmbArmhole.Name = "cmbArmhole"
         Me.cmbArmhole.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Armhole Depth:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbArmhole)
         Me.cmbBCrotchExt.Name = "cmbBCrotchExt"
         Me.cmbBCrotchExt.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Crotch Extension:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBCrotchExt)
         Me.cmbBDartPosition.Name = "cmbBDartPosition"
         Me.cmbBDartPosition.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Dart Position:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBDartPosition)
         Me.cmbBLDartLength.Name = "cmbBLDartLength"
         Me.cmbBLDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Lower Back Dart Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBLDartLength)
         Me.cmbBNeckDepth.Name = "cmbBNeckDepth"
         Me.cmbBNeckDepth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Neckline Depth:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBNeckDepth)
         Me.cmbBShoulderDart.Name = "cmbBShoulderDart"
         Me.cmbBShoulderDart.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Shoulder Dart Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBShoulderDart)
         Me.cmbBUDartLength.Name = "cmbBUDartLength"
         Me.cmbBUDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Upper Back Dart Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbBUDartLength)
         Me.cmbCbDrop.Name = "cmbCbDrop"
         Me.cmbCbDrop.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Center Back Waist Drop:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbCbDrop)
         Me.cmbCfDrop.Name = "cmbCfDrop"
         Me.cmbCfDrop.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Center Front Waist Drop:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbCfDrop)
         Me.cmbChestEase.Name = "cmbChestEase"
         Me.cmbChestEase.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Chest Ease:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbChestEase)
         Me.cmbCrotchEase.Name = "cmbCrotchEase"
         Me.cmbCrotchEase.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Crotch Ease:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbCrotchEase)
         Me.cmbCrotchWidth.Name = "cmbCrotchWidth"
         Me.cmbCrotchWidth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Crotch Width:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbCrotchWidth)
         Me.cmbDartWidth.Name = "cmbDartWidth"
         Me.cmbDartWidth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Dart Width:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbDartWidth)
         Me.cmbFCrotchExt.Name = "cmbFCrotchExt"
         Me.cmbFCrotchExt.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Crotch Extension:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbFCrotchExt)
         Me.cmbFDartPosition.Name = "cmbFDartPosition"
         Me.cmbFDartPosition.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Dart Position:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbFDartPosition)
         Me.cmbFLDartLength.Name = "cmbFLDartLength"
         Me.cmbFLDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Lower Front Dart Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbFLDartLength)
         Me.cmbFNeckDepth.Name = "cmbFNeckDepth"
         Me.cmbFNeckDepth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Neckline Depth:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbFNeckDepth)
         Me.cmbFUDartLength.Name = "cmbFUDartLength"
         Me.cmbFUDartLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Upper Front Dart Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbFUDartLength)
         Me.cmbHipDepth.Name = "cmbHipDepth"
         Me.cmbHipDepth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Hip Depth:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbHipDepth)
         Me.cmbHipEase.Name = "cmbHipEase"
         Me.cmbHipEase.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Hip Ease:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbHipEase)
         Me.cmbHipShape.Name = "cmbHipShape"
         Me.cmbHipShape.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Hip Shape:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbHipShape)
         Me.cmbInseamLength.Name = "cmbInseamLength"
         Me.cmbInseamLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Inseam Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbInseamLength)
         Me.cmbLength.Name = "cmbLength"
         Me.cmbLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbLength)
         Me.cmbLowWaist.Name = "cmbLowWaist"
         Me.cmbLowWaist.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Skirt/Pant Circumference:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbLowWaist)
         Me.cmbNeckPoint.Name = "cmbNeckPoint"
         Me.cmbNeckPoint.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Neckline Point:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbNeckPoint)
         Me.cmbNeckWidth.Name = "cmbNeckWidth"
         Me.cmbNeckWidth.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Neckline Width:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbNeckWidth)
         Me.cmbPantHemMove.Name = "cmbPantHemMove"
         Me.cmbPantHemMove.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Pant Hem Movement:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbPantHemMove)
         Me.cmbSeams.Name = "cmbSeams"
         Me.cmbSeams.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Seams:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbSeams)
         Me.cmbShoulderHeight.Name = "cmbShoulderHeight"
         Me.cmbShoulderHeight.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Shoulder Height:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbShoulderHeight)
         Me.cmbShoulderLength.Name = "cmbShoulderLength"
         Me.cmbShoulderLength.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Shoulder Length:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbShoulderLength)
         Me.cmbShoulderPoint.Name = "cmbShoulderPoint"
         Me.cmbShoulderPoint.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Shoulder Point:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbShoulderPoint)
         Me.cmbSideArmPoint.Name = "cmbSideArmPoint"
         Me.cmbSideArmPoint.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Side/Arm Point:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbSideArmPoint)
         Me.cmbSsDrop.Name = "cmbSsDrop"
         Me.cmbSsDrop.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Sideseam Waist Drop:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbSsDrop)
         Me.cmbSsMove.Name = "cmbSsMove"
         Me.cmbSsMove.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Sideseam Movement:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbSsMove)
         Me.cmbStretch.Name = "cmbStretch"
         Me.cmbStretch.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Stretch:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbStretch)
         Me.cmbTummyAdj.Name = "cmbTummyAdj"
         Me.cmbTummyAdj.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Tummy Adjustment:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbTummyAdj)
         Me.cmbWaistEase.Name = "cmbWaistEase"
         Me.cmbWaistEase.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Waist Ease:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.cmbWaistEase)
         Me.optBWaistDarts1.Name = "optBWaistDarts1"
-        Me.optBWaistDarts1.Text = "BWaistDarts1"
+        Me.optBWaistDarts1.Text = "1 Dart"
         Me.optBWaistDarts1.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Waist Darts:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.optBWaistDarts1)
         Me.optBWaistDarts2.Name = "optBWaistDarts2"
-        Me.optBWaistDarts2.Text = "BWaistDarts2"
+        Me.optBWaistDarts2.Text = "2 Darts"
         Me.optBWaistDarts2.Width = 230
         Me.pnlOptions.Controls.Add(Me.optBWaistDarts2)
         Me.optBWaistDarts3.Name = "optBWaistDarts3"
-        Me.optBWaistDarts3.Text = "BWaistDarts3"
+        Me.optBWaistDarts3.Text = "3 Darts"
         Me.optBWaistDarts3.Width = 230
         Me.pnlOptions.Controls.Add(Me.optBWaistDarts3)
         Me.optFWaistDarts0.Name = "optFWaistDarts0"
-        Me.optFWaistDarts0.Text = "FWaistDarts0"
+        Me.optFWaistDarts0.Text = "0 Darts"
         Me.optFWaistDarts0.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Waist Darts:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.optFWaistDarts0)
         Me.optFWaistDarts1.Name = "optFWaistDarts1"
-        Me.optFWaistDarts1.Text = "FWaistDarts1"
+        Me.optFWaistDarts1.Text = "1 Dart"
         Me.optFWaistDarts1.Width = 230
         Me.pnlOptions.Controls.Add(Me.optFWaistDarts1)
         Me.optFWaistDarts2.Name = "optFWaistDarts2"
-        Me.optFWaistDarts2.Text = "FWaistDarts2"
+        Me.optFWaistDarts2.Text = "2 Darts"
         Me.optFWaistDarts2.Width = 230
         Me.pnlOptions.Controls.Add(Me.optFWaistDarts2)
         Me.optFWaistDarts3.Name = "optFWaistDarts3"
-        Me.optFWaistDarts3.Text = "FWaistDarts3"
+        Me.optFWaistDarts3.Text = "3 Darts"
         Me.optFWaistDarts3.Width = 230
         Me.pnlOptions.Controls.Add(Me.optFWaistDarts3)
         Me.optLeotardLeg1.Name = "optLeotardLeg1"
-        Me.optLeotardLeg1.Text = "LeotardLeg1"
+        Me.optLeotardLeg1.Text = "Straight Leg"
         Me.optLeotardLeg1.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Leotard Leg Style:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.optLeotardLeg1)
         Me.optLeotardLeg2.Name = "optLeotardLeg2"
-        Me.optLeotardLeg2.Text = "LeotardLeg2"
+        Me.optLeotardLeg2.Text = "Ribbed Tied Leg"
         Me.optLeotardLeg2.Width = 230
         Me.pnlOptions.Controls.Add(Me.optLeotardLeg2)
         Me.optLeotardLeg3.Name = "optLeotardLeg3"
-        Me.optLeotardLeg3.Text = "LeotardLeg3"
+        Me.optLeotardLeg3.Text = "Bell Bottom Tiple Leg"
         Me.optLeotardLeg3.Width = 230
         Me.pnlOptions.Controls.Add(Me.optLeotardLeg3)
         Me.optLeotardLeg4.Name = "optLeotardLeg4"
-        Me.optLeotardLeg4.Text = "LeotardLeg4"
+        Me.optLeotardLeg4.Text = "Tiple Leg"
         Me.optLeotardLeg4.Width = 230
         Me.pnlOptions.Controls.Add(Me.optLeotardLeg4)
         Me.optStyle1.Name = "optStyle1"
-        Me.optStyle1.Text = "Style1"
+        Me.optStyle1.Text = "Style 1"
         Me.optStyle1.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Garment Style:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.optStyle1)
         Me.optStyle2.Name = "optStyle2"
-        Me.optStyle2.Text = "Style2"
+        Me.optStyle2.Text = "Style 2"
         Me.optStyle2.Width = 230
         Me.pnlOptions.Controls.Add(Me.optStyle2)
         Me.optStyle3.Name = "optStyle3"
-        Me.optStyle3.Text = "Style3"
+        Me.optStyle3.Text = "Style 3"
         Me.optStyle3.Width = 230
         Me.pnlOptions.Controls.Add(Me.optStyle3)
         Me.optStyle4.Name = "optStyle4"
-        Me.optStyle4.Text = "Style4"
+        Me.optStyle4.Text = "Style 4"
         Me.optStyle4.Width = 230
         Me.pnlOptions.Controls.Add(Me.optStyle4)
         Me.optStyle5.Name = "optStyle5"
-        Me.optStyle5.Text = "Style5"
+        Me.optStyle5.Text = "Style 5"
         Me.optStyle5.Width = 230
         Me.pnlOptions.Controls.Add(Me.optStyle5)
         Me.optStyle6.Name = "optStyle6"
-        Me.optStyle6.Text = "Style6"
+        Me.optStyle6.Text = "Style 6"
         Me.optStyle6.Width = 230
         Me.pnlOptions.Controls.Add(Me.optStyle6)
         Me.optWaistFit1.Name = "optWaistFit1"
-        Me.optWaistFit1.Text = "WaistFit1"
+        Me.optWaistFit1.Text = "Fitted"
         Me.optWaistFit1.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Waist Fit:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.optWaistFit1)
         Me.optWaistFit3.Name = "optWaistFit3"
-        Me.optWaistFit3.Text = "WaistFit3"
+        Me.optWaistFit3.Text = "Unfitted"
         Me.optWaistFit3.Width = 230
         Me.pnlOptions.Controls.Add(Me.optWaistFit3)
         Me.seBArmLeftRight.Name = "seBArmLeftRight"
         Me.seBArmLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Armhole Left/Right:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seBArmLeftRight)
         Me.seBArmUpDown.Name = "seBArmUpDown"
         Me.seBArmUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Armhole Up/Down:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seBArmUpDown)
         Me.seBPantLeftRight.Name = "seBPantLeftRight"
         Me.seBPantLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Crotch Left/Right:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seBPantLeftRight)
         Me.seBPantUpDown.Name = "seBPantUpDown"
         Me.seBPantUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Back Crotch Up/Down:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seBPantUpDown)
         Me.seFArmLeftRight.Name = "seFArmLeftRight"
         Me.seFArmLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Armhole Left/Right:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seFArmLeftRight)
         Me.seFArmUpDown.Name = "seFArmUpDown"
         Me.seFArmUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Armhole Up/Down:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seFArmUpDown)
         Me.seFPantLeftRight.Name = "seFPantLeftRight"
         Me.seFPantLeftRight.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Crotch Left/Right:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seFPantLeftRight)
         Me.seFPantUpDown.Name = "seFPantUpDown"
         Me.seFPantUpDown.Width = 230
+        Me.pnlOptions.Controls.Add(New System.Windows.Forms.Label With {.Text = "Front Crotch Up/Down:", .AutoSize = True})
         Me.pnlOptions.Controls.Add(Me.seFPantUpDown)
         Me.lstMainStyles.Name = "lstMainStyles"
         Me.lstMainStyles.Width = 230

@@ -483,6 +483,9 @@ Module modCatalogForm
         frmCatalog.Dispose()
 
         gsReportName = gsSummaryRTF
+        ' The report editor shows and saves the style's summary, as 005's catalogue has it.
+        gsReportDocLoad = gsReportName
+        gsReportDocSave = gsReportDocLoad
         gsFooter = udtStyle.StyleName
         gsFormFlag = "frmReport"
 

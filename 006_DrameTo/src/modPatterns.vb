@@ -42,11 +42,11 @@ Module modPatterns
 				StraightDartedSkirtBack()
 				ptOffset.X = 15 : ptOffset.Y = -5
 				SeparatePieces(34, ptOffset)
-				' The skirt pieces move down by the finished length plus 5, so FinLength 24 gives
-				' Y -29. The offset is set again before each call.
-				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.FinLength + 5)
+				' The skirt pieces move down by the skirt length plus 5 (their waist stands at
+				' SkirtFinLength), so 24 gives Y -29, 5 below the bodice. The offset is set again before each call.
+				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.SkirtFinLength + 5)
 				SeparatePieces(8, ptOffset)
-				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.FinLength + 5)
+				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.SkirtFinLength + 5)
 				SeparatePieces(9, ptOffset)
 
 			Case "Princess Sheath"
@@ -209,9 +209,9 @@ Module modPatterns
 				ptOffset.X = 15 : ptOffset.Y = -5
 				Call SeparatePieces(34, ptOffset)
 				'sheath front and back, sleeve
-				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.FinLength + 5)
+				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.SkirtFinLength + 5)
 				Call SeparatePieces(8, ptOffset)
-				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.FinLength + 5)
+				ptOffset.X = 0 : ptOffset.Y = -(udtSetting.SkirtFinLength + 5)
 				Call SeparatePieces(9, ptOffset)
 
 			Case "Skirt"

@@ -380,6 +380,9 @@ Module modSkirtStyles
             'Add seams
             SkirtFrontSeams(CfWaistPt, CfHem)
 
+            ' 005's skirt dart routines draw a dress's waist from GetDressSkirtDimensions, as above,
+            ' only while the garment type is the dress's.
+            If udtStyleText.UStyle = "Dress" Then giGarmentType = GarmentCodes.GarmentTypeDress
             'Draw darts
             If udtGlobal.BodyType = 0 Then
                 ' A dart count outside 1 to 3 draws neither darts nor a waist line.
@@ -406,6 +409,7 @@ Module modSkirtStyles
                         End If
                 End Select
             End If
+            giGarmentType = eFGGarmentType.FitGarment
 
             Select Case udtStyle.WaistFit
                 Case 3
@@ -468,6 +472,7 @@ Module modSkirtStyles
         'Add seams
         SkirtBackSeams(CbWaistPt, CbHem)
 
+        If udtStyleText.UStyle = "Dress" Then giGarmentType = GarmentCodes.GarmentTypeDress
         'Draw darts and the curved waistline seam
         If udtGlobal.BodyType = 0 Then
             Select Case udtStyle.NumBWaistDarts
@@ -494,6 +499,7 @@ Module modSkirtStyles
 
             End Select
         End If
+        giGarmentType = eFGGarmentType.FitGarment
 
         Select Case udtStyle.WaistFit
             Case 3

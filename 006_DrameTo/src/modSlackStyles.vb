@@ -290,6 +290,9 @@ Module modSlackStyles
         ' Draw the Ss to Inseam marking
         AddLineBP(Ss, Inseam)
 
+        ' 005's back pant dart routines draw on the library's back layer 112: the darts and all
+        ' after them join the back on layer 9, which the seams, text and separation take.
+        ChangeJumpsuitLayers(112, 9)
         '
         ' Adds seams to black (marking) layer
         If udtSetting.SeamAll > 0.0 Then

@@ -129,7 +129,8 @@ Namespace Global.DrameTo.Tests
             FitStart.Pump()
             Assert.Equal("frmReport", gsFormFlag)
             Assert.True(My.MyProject.Forms.frmReport.Visible)
-            Assert.Equal(gsSummaryRTF, gsReportName)
+            ' the editor shows the style's summary
+            Assert.Contains("Knit Skirt", My.MyProject.Forms.frmReport.rtfEdit.Text)
             Assert.Empty(FitStart.Boxes)
             My.MyProject.Forms.frmReport.Close()
         End Sub

@@ -63,6 +63,91 @@ Namespace Global.DrameTo.Tests
             Assert.False(Double.IsNaN(gdCapDiff))
         End Sub
 
+        ''' <summary>
+        ''' The dress's skirt front (layer 8) and back (layer 9), women's with darts and children's
+        ''' without: the lines in the piece's colour run end to end as one outline (the front's two
+        ''' ends on its centre-front fold, the back closed on its centre back) and no two cross.
+        ''' </summary>
+        <Theory>
+        <InlineData(0)> <InlineData(2)>
+        Public Sub DressSkirt_PiecesAreClosedOutlinesThatDoNotCross(iBodyType As Integer)
+            FitStart.OpenSloperScreen(iBodyType)
+            FitStart.PickStyle("Dress")
+            For Each piece In {(8, colLFront), (9, colLBack)}
+                Dim lstSegments = PieceOutline(gActiveCAD, piece.Item1, piece.Item2)
+                Assert.True(lstSegments.Count >= 4, "layer " & piece.Item1)
+                Dim lstEnds = lstSegments.SelectMany(Function(sg) {sg.Item1, sg.Item2}).GroupBy(Function(pt) pt).
+                    Where(Function(grp) grp.Count() <> 2).Select(Function(grp) grp.Key).ToList()
+                If piece.Item1 = 8 Then
+                    Assert.Equal(2, lstEnds.Count)
+                    Assert.All(lstEnds, Sub(pt) Assert.Equal(0.0, pt.Item1, 3))
+                Else
+                    Assert.Empty(lstEnds)
+                End If
+                For i = 0 To lstSegments.Count - 1
+                    For j = i + 1 To lstSegments.Count - 1
+                        Assert.False(Cross(lstSegments(i), lstSegments(j)), "layer " & piece.Item1 & ": " & lstSegments(i).ToString() & " crosses " & lstSegments(j).ToString())
+                    Next
+                Next
+            Next
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        ''' <summary>The lines and arcs (as their points) of a layer in a colour, the points rounded to 0.001.</summary>
+        Private Shared Function PieceOutline(cad As CADEngine.NET.CADControl, iLayer As Integer, clr As Color) As List(Of (Tuple(Of Double, Double), Tuple(Of Double, Double)))
+            Dim lst As New List(Of (Tuple(Of Double, Double), Tuple(Of Double, Double)))
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim r, g, b As Long
+                cad.GetColorRGB(lHandle, r, g, b)
+                If cad.GetLayer(lHandle) = iLayer AndAlso r = clr.R AndAlso g = clr.G AndAlso b = clr.B Then
+                    Dim pts As New List(Of Tuple(Of Double, Double))
+                    For k As Long = 0 To cad.GetPointCount(lHandle) - 1
+                        Dim x, y As Double
+                        cad.GetPoint(lHandle, k, x, y)
+                        pts.Add(Tuple.Create(Math.Round(x, 3), Math.Round(y, 3)))
+                    Next
+                    For k = 1 To pts.Count - 1
+                        lst.Add((pts(k - 1), pts(k)))
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ''' <summary>Two segments that share no end point and cross or touch.</summary>
+        Private Shared Function Cross(s1 As (Tuple(Of Double, Double), Tuple(Of Double, Double)), s2 As (Tuple(Of Double, Double), Tuple(Of Double, Double))) As Boolean
+            If {s1.Item1, s1.Item2}.Intersect({s2.Item1, s2.Item2}).Any() Then Return False
+            Dim Side = Function(a As Tuple(Of Double, Double), b As Tuple(Of Double, Double), c As Tuple(Of Double, Double)) _
+                           Math.Sign((b.Item1 - a.Item1) * (c.Item2 - a.Item2) - (b.Item2 - a.Item2) * (c.Item1 - a.Item1))
+            Dim Apart = Function(p1 As Double, p2 As Double, q1 As Double, q2 As Double) Math.Max(p1, p2) < Math.Min(q1, q2) OrElse Math.Max(q1, q2) < Math.Min(p1, p2)
+            If Apart(s1.Item1.Item1, s1.Item2.Item1, s2.Item1.Item1, s2.Item2.Item1) OrElse Apart(s1.Item1.Item2, s1.Item2.Item2, s2.Item1.Item2, s2.Item2.Item2) Then Return False
+            Return Side(s1.Item1, s1.Item2, s2.Item1) * Side(s1.Item1, s1.Item2, s2.Item2) <= 0 AndAlso
+                   Side(s2.Item1, s2.Item2, s1.Item1) * Side(s2.Item1, s2.Item2, s1.Item2) <= 0
+        End Function
+
+        ''' <summary>Slacks: the back, whose waist darts 005's routines draw on their layer 112, takes its seam allowance as the front does.</summary>
+        <Fact>
+        Public Sub Slacks_FrontAndBackTakeTheirSeamAllowance()
+            FitStart.OpenSloperScreen(0)
+            FitStart.PickStyle("Slacks")
+            Dim lstSeamLayers As New List(Of Long)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                Dim r, g, b As Long
+                gActiveCAD.GetColorRGB(lHandle, r, g, b)
+                If r = colSeams.R AndAlso g = colSeams.G AndAlso b = colSeams.B Then lstSeamLayers.Add(gActiveCAD.GetLayer(lHandle))
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(udtSetting.SeamAll > 0)
+            Assert.Contains(8L, lstSeamLayers)
+            Assert.Contains(9L, lstSeamLayers)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Summary_TheStyleSummaryDocumentShowsTheSloper()
             FitStart.OpenSloperScreen(0)

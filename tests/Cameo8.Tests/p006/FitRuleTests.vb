@@ -23,6 +23,22 @@ Namespace Global.DrameTo.Tests
             End Try
         End Sub
 
+        ''' <summary>The sloper screens' options: no button or box shows its control's name, and a label stands before each list and spin box.</summary>
+        <Theory>
+        <InlineData(0)> <InlineData(1)> <InlineData(2)>
+        Public Sub SloperScreen_EveryOptionIsCaptioned(iBodyType As Integer)
+            FitStart.OpenSloperScreen(iBodyType)
+            Dim lstControls = CType(lstMainStyles, Control).Parent.Controls.Cast(Of Control)().ToList()
+            For i = 1 To lstControls.Count - 1
+                Dim ctl = lstControls(i)
+                If TypeOf ctl Is DevExpress.XtraEditors.ComboBoxEdit OrElse TypeOf ctl Is DevExpress.XtraEditors.SpinEdit Then
+                    Assert.IsType(Of Label)(lstControls(i - 1))
+                ElseIf TypeOf ctl Is DevExpress.XtraEditors.SimpleButton OrElse TypeOf ctl Is DevExpress.XtraEditors.CheckEdit Then
+                    Assert.NotEqual(ctl.Name.Substring(3), ctl.Text)
+                End If
+            Next
+        End Sub
+
         <Fact>
         Public Sub Women_FrontLengthAndCrotchDepthComeFromTheChart()
             FitStart.Home(0)

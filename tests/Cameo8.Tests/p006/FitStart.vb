@@ -16,6 +16,8 @@ Namespace Global.DrameTo.Tests
         ''' <summary>A file dialog whose window is answered with FileAnswer and Open, as a user picks a file.</summary>
         Friend FileDialog As FileDialog
         Friend FileAnswer As String
+        ''' <summary>The caption of the reminder box's button to press (Yes, No); Nothing closes the box.</summary>
+        Friend ReminderAnswer As String
 
         Friend Sub Start()
             If bStarted Then Exit Sub
@@ -65,6 +67,10 @@ Namespace Global.DrameTo.Tests
                     CType(FileDialogField("fileNameComboBox"), ComboBox).Text = FileAnswer
                     CType(FileDialogField("openSaveButton"), Button).PerformClick()
                     FileDialog = Nothing
+                ElseIf TypeOf f Is frmReminder AndAlso ReminderAnswer IsNot Nothing Then
+                    Dim box = CType(f, frmReminder)
+                    Boxes.Add("reminder:" & box.lblInfo.Text)
+                    Call {box.btn0, box.btn1, box.btn2}.First(Function(b) b.Visible AndAlso b.Text = ReminderAnswer).PerformClick()
                 Else
                     Boxes.Add("form:" & f.GetType().Name)
                     f.Close()
@@ -103,6 +109,7 @@ Namespace Global.DrameTo.Tests
             Application.DoEvents()
             Boxes.Clear()
             Answer = 0
+            ReminderAnswer = Nothing
         End Sub
 
         ''' <summary>The welcome screen's Fit Garments button: the sloper screen of the chart's body type.</summary>

@@ -64,13 +64,27 @@ Namespace Global.DrameTo.Tests
             Try
                 udtSetting.SeamAll = 0
                 udtReminders.PrintNoSeams = True
+                FitStart.ReminderAnswer = "No"
                 PrintStyle()
                 FitStart.Pump()
-                Assert.Equal({"form:frmReminder"}, FitStart.Boxes.ToArray())
-                Assert.Equal("Seam allowances are set to zero.  Do you want to print this style?", My.MyProject.Forms.frmReminder.lblInfo.Text)
+                Assert.Equal({"reminder:Seam allowances are set to zero.  Do you want to print this style?"}, FitStart.Boxes.ToArray())
             Finally
                 udtSetting.SeamAll = dSeams
+                FitStart.ReminderAnswer = Nothing
             End Try
+        End Sub
+
+        ''' <summary>The reminder's Yes and No answer as its callers read them (PrintStyle and frmPrint print on 2).</summary>
+        <Fact>
+        Public Sub Reminders_YesAndNoAnswerAsThePrintRoutinesRead()
+            FitStart.Home(0)
+            udtReminders.Reminder = eReminders.SEAMALLOWANCE
+            FitStart.ReminderAnswer = "Yes"
+            Assert.Equal(2, Reminders(2))
+            FitStart.ReminderAnswer = "No"
+            Assert.Equal(1, Reminders(2))
+            Assert.Equal(2, FitStart.Boxes.Count)
+            FitStart.ReminderAnswer = Nothing
         End Sub
 
     End Class
