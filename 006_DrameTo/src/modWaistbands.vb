@@ -99,8 +99,9 @@ Module modWaistbands
                 dpP0.Y = gdSideseam + 7
 
             Case "Skirt"
+                ' above the skirt, whose waist stands at SkirtFinLength
                 dpP0.X = 0
-                dpP0.Y = udtSetting.FinLength + 5
+                dpP0.Y = udtSetting.SkirtFinLength + 5
         End Select
 
         SeparatePieces(32, dpP0)
