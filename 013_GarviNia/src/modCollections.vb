@@ -55,7 +55,7 @@ Module modCollections
 
                         ' The image is opened only to read its size. With ImgScale 2, a 300x200
                         ' image would be shown at 150x100.
-                        Dim bmpRD As New Bitmap(TmpPath & FileName)
+                        Dim bmpRD As New Bitmap(System.IO.Path.GetFullPath(TmpPath & FileName))
 
                         ' The click passes the collection code and garment type to the host object
                         ' exposed as window.external.

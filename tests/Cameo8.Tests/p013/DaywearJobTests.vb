@@ -18,9 +18,19 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
-        Public Sub Collections_PickingDecoTopsOpensItsDesignerWithItsStyles()
-            DaywearStart.OpenForm("frmCollections")
-            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+        Public Sub Collections_PickingDecoTopsOnThePageOpensItsDesignerWithItsStyles()
+            ' The home screen's Collections button writes the collections page; each of the eight
+            ' collections is a picture linked to GetStyleName (window.external, the form).
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnInfants.PerformClick()
+            Application.DoEvents()
+            Dim lstLinks = System.Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(gsCollectionsHTML),
+                "window\.external\.getstylename\('(PMB0\d)', '(\d+)'\);").Cast(Of System.Text.RegularExpressions.Match)().ToList()
+            Assert.Equal({"PMB01", "PMB02", "PMB03", "PMB04", "PMB05", "PMB06", "PMB07", "PMB08"},
+                         lstLinks.Select(Function(m) m.Groups(1).Value).OrderBy(Function(s) s).ToArray())
+            ' The link's call, as the page makes it.
+            Dim link = lstLinks.First(Function(m) m.Groups(1).Value = "PMB05")
+            My.MyProject.Forms.frmCollections.GetStyleName(link.Groups(1).Value, CInt(link.Groups(2).Value))
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmEDresses
             Assert.Equal("frmEDresses", gsFormFlag)
