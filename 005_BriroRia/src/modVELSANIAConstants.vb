@@ -183,7 +183,8 @@ Friend Enum GarmentTypes
     Bustier = 8
     Petticoat = 9
     BallGown = 10
-    gtPantNormal = 11
+    ' The pants that go on from a bodice (their waist is the bodice's): the jumpsuits screen's type.
+    gtPantNormal = 5
     gtSource = 12
     gtNoSource = 13
     gtLining = 14
@@ -593,10 +594,11 @@ Friend Enum eCollarStyle
     T40 = 9
     NO_COLLAR = 0
 End Enum
+' udtStyle.HemlineSweep: the hem sweep buttons' Tags (Straight 1, Flared 2).
 Friend Enum eSweepType
     Flared = 2
     StairWalk = 2
-    Straight = 3
+    Straight = 1
 End Enum
 Friend Enum eBodyStyle
     PullOn = 0
@@ -1217,7 +1219,8 @@ Module modVELSANIAConstants
     Friend Const uLFront As Integer = 108
     Friend Const uLBack As Integer = 112
     Friend Const fCBSEAM As Integer = 51
-    Friend Const fREGULARWAIST As Integer = 52
+    ' udtStyle.WaistFit whose pants side runs straight from waist to hip (the jumpsuits' Unfitted button, 3).
+    Friend Const fREGULARWAIST As Integer = 3
     Friend Const uFront As Integer = 100
     Friend Const fCFSEAM As Integer = 53
     Friend Const fCFZIPPERED As Integer = 54
