@@ -62,11 +62,14 @@ Namespace Global.BelneLix.Tests
         End Sub
 
         <Fact>
-        Public Sub Accessories_ListShowsThePursesAndAPickDraftsIt()
+        Public Sub Accessories_OpensOnTheFirstPurseDraftedAndAPickDraftsIt()
             KnitsStart.OpenGarment(9)
             Dim frm = My.MyProject.Forms.frmAccessories
             Assert.Equal("Tiered Scallops Purse", frm.lstMainStyles.Items(0).ToString())
             Assert.Equal(6, frm.lstMainStyles.ItemCount)
+            ' the screen opens on the knits' first style, drafted
+            Assert.Equal("Tiered Scallops Purse", udtStyleText.UStyle)
+            Assert.True(KnitsStart.EntityCount(frm.CAD1) > 0)
             ' A click on the list's first style, as lstMainStyles' Click handler takes it.
             frm.lstMainStyles.SelectedIndex = 0
             GetType(frmAccessories).GetMethod("lstMainStyles_SelectedIndexChanged", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {frm.lstMainStyles, EventArgs.Empty})
