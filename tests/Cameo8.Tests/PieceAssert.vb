@@ -21,57 +21,79 @@ Namespace Global
         ''' </summary>
         Friend Sub AssertClosedPieces(cad As CADEngine.NET.CADControl, sDraft As String, ParamArray iLayers() As Integer)
             For Each iLayer In iLayers
-                ' Each entity as the points along it, and whether it is an arc longer than 1.
-                Dim lstShapes As New List(Of (Pts As List(Of PointF), LongArc As Boolean))
-                Dim lHandle As Long
-                Dim bOK As Boolean = cad.FirstValid(lHandle)
-                While bOK
-                    Dim lKind As Long = cad.GetKind(lHandle)
-                    If cad.GetLayer(lHandle) = iLayer AndAlso (lKind = KIND_LINE OrElse lKind = KIND_ARC) Then
-                        Dim lstPts As New List(Of PointF)
-                        Dim bLongArc As Boolean = False
-                        If lKind = KIND_LINE Then
-                            Dim x0, y0, x1, y1 As Double
-                            cad.GetPoint(lHandle, 0, x0, y0)
-                            cad.GetPoint(lHandle, 1, x1, y1)
-                            lstPts.Add(New PointF(CSng(x0), CSng(y0)))
-                            lstPts.Add(New PointF(CSng(x1), CSng(y1)))
-                        Else
-                            Dim cx, cy, dRadius, dStart, dSpan As Double
-                            cad.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
-                            Assert.True(Math.Abs(dSpan) < Math.PI, String.Format("{0}: an arc on layer {1} turns {2:F2} rad", sDraft, iLayer, dSpan))
-                            For i = 0 To 32
-                                Dim dAngle As Double = dStart + dSpan * i / 32
-                                lstPts.Add(New PointF(CSng(cx + dRadius * Math.Cos(dAngle)), CSng(cy + dRadius * Math.Sin(dAngle))))
-                            Next
-                            bLongArc = dRadius * Math.Abs(dSpan) > 1
-                        End If
-                        lstShapes.Add((lstPts, bLongArc))
-                    End If
-                    bOK = cad.NextValid(lHandle)
-                End While
-                Assert.True(lstShapes.Count > 0, sDraft & ": nothing on layer " & iLayer)
-
-                Dim bKept = Enumerable.Repeat(True, lstShapes.Count).ToArray()
-                Dim bDropped As Boolean = True
-                While bDropped
-                    bDropped = False
-                    For i = 0 To lstShapes.Count - 1
-                        If Not bKept(i) Then Continue For
-                        Dim iShape As Integer = i
-                        Dim Touches = Function(pt As PointF) Enumerable.Range(0, lstShapes.Count).Any(
-                            Function(j) j <> iShape AndAlso bKept(j) AndAlso NearPolyline(pt, lstShapes(j).Pts))
-                        If Not Touches(lstShapes(i).Pts.First()) OrElse Not Touches(lstShapes(i).Pts.Last()) Then
-                            bKept(i) = False
-                            bDropped = True
-                        End If
-                    Next
-                End While
-                Assert.True(bKept.Any(Function(k) k), sDraft & ": the piece on layer " & iLayer & " is not closed")
-                Dim lstOpen = Enumerable.Range(0, lstShapes.Count).Where(Function(i) lstShapes(i).LongArc AndAlso Not bKept(i)).ToList()
-                Assert.True(lstOpen.Count = 0, String.Format("{0}: the piece on layer {1} is open at the curve from {2}", sDraft, iLayer,
-                    String.Join(", ", lstOpen.Select(Function(i) String.Format("({0:F2}, {1:F2})", lstShapes(i).Pts.First().X, lstShapes(i).Pts.First().Y)))))
+                AssertClosedLayer(cad, sDraft, iLayer, Nothing, Nothing)
             Next
+        End Sub
+
+        ''' <summary>
+        ''' The same check of one piece's outline alone: its seam allowances (drawn in seamColour) left
+        ''' out, for drafts whose allowances do not go all round; a piece cut on the fold may have the
+        ''' fold line x = dFoldX for an edge.
+        ''' </summary>
+        Friend Sub AssertClosedOutline(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color, Optional dFoldX As Double? = Nothing)
+            AssertClosedLayer(cad, sDraft, iLayer, seamColour, dFoldX)
+        End Sub
+
+        Private Sub AssertClosedLayer(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color?, dFoldX As Double?)
+            ' Each entity as the points along it, and whether it is an arc longer than 1.
+            Dim lstShapes As New List(Of (Pts As List(Of PointF), LongArc As Boolean))
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim lKind As Long = cad.GetKind(lHandle)
+                Dim r, g, b As Long
+                cad.GetColorRGB(lHandle, r, g, b)
+                Dim bSeam As Boolean = seamColour.HasValue AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = seamColour.Value.ToArgb()
+                If cad.GetLayer(lHandle) = iLayer AndAlso (lKind = KIND_LINE OrElse lKind = KIND_ARC) AndAlso Not bSeam Then
+                    Dim lstPts As New List(Of PointF)
+                    Dim bLongArc As Boolean = False
+                    If lKind = KIND_LINE Then
+                        Dim x0, y0, x1, y1 As Double
+                        cad.GetPoint(lHandle, 0, x0, y0)
+                        cad.GetPoint(lHandle, 1, x1, y1)
+                        lstPts.Add(New PointF(CSng(x0), CSng(y0)))
+                        lstPts.Add(New PointF(CSng(x1), CSng(y1)))
+                    Else
+                        Dim cx, cy, dRadius, dStart, dSpan As Double
+                        cad.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                        Assert.True(Math.Abs(dSpan) < Math.PI, String.Format("{0}: an arc on layer {1} turns {2:F2} rad", sDraft, iLayer, dSpan))
+                        For i = 0 To 32
+                            Dim dAngle As Double = dStart + dSpan * i / 32
+                            lstPts.Add(New PointF(CSng(cx + dRadius * Math.Cos(dAngle)), CSng(cy + dRadius * Math.Sin(dAngle))))
+                        Next
+                        bLongArc = dRadius * Math.Abs(dSpan) > 1
+                    End If
+                    lstShapes.Add((lstPts, bLongArc))
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Assert.True(lstShapes.Count > 0, sDraft & ": nothing on layer " & iLayer)
+            Dim lstFold As New List(Of PointF)
+            If dFoldX.HasValue Then
+                Dim lstY = lstShapes.SelectMany(Function(sh) sh.Pts).Select(Function(pt) pt.Y).ToList()
+                lstFold.Add(New PointF(CSng(dFoldX.Value), lstY.Min()))
+                lstFold.Add(New PointF(CSng(dFoldX.Value), lstY.Max()))
+            End If
+
+            Dim bKept = Enumerable.Repeat(True, lstShapes.Count).ToArray()
+            Dim bDropped As Boolean = True
+            While bDropped
+                bDropped = False
+                For i = 0 To lstShapes.Count - 1
+                    If Not bKept(i) Then Continue For
+                    Dim iShape As Integer = i
+                    Dim Touches = Function(pt As PointF) NearPolyline(pt, lstFold) OrElse Enumerable.Range(0, lstShapes.Count).Any(
+                        Function(j) j <> iShape AndAlso bKept(j) AndAlso NearPolyline(pt, lstShapes(j).Pts))
+                    If Not Touches(lstShapes(i).Pts.First()) OrElse Not Touches(lstShapes(i).Pts.Last()) Then
+                        bKept(i) = False
+                        bDropped = True
+                    End If
+                Next
+            End While
+            Assert.True(bKept.Any(Function(k) k), sDraft & ": the piece on layer " & iLayer & " is not closed")
+            Dim lstOpen = Enumerable.Range(0, lstShapes.Count).Where(Function(i) lstShapes(i).LongArc AndAlso Not bKept(i)).ToList()
+            Assert.True(lstOpen.Count = 0, String.Format("{0}: the piece on layer {1} is open at the curve from {2}", sDraft, iLayer,
+                String.Join(", ", lstOpen.Select(Function(i) String.Format("({0:F2}, {1:F2})", lstShapes(i).Pts.First().X, lstShapes(i).Pts.First().Y)))))
         End Sub
 
         ''' <summary>Whether a point lies within TOUCH of a polyline.</summary>

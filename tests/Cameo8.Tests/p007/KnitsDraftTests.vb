@@ -1,0 +1,120 @@
+Imports Xunit
+
+Namespace Global.BelneLix.Tests
+
+    ''' <summary>
+    ''' The upper-garment drafts as the knit screens draft them (issue 27): whole closed front and
+    ''' back pieces, no circle for an armhole, armhole lengths a body has and that follow the chart.
+    ''' </summary>
+    <Collection("p007")>
+    Public Class KnitsDraftTests
+
+        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
+        Private Shared Sub ClickOn(c As Control)
+            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>A garment screen as the welcome screen's button for it opens it.</summary>
+        Private Shared Sub OpenFromHome(btn As Func(Of frmWelcome, Control))
+            KnitsStart.Start()
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            ClickOn(btn(My.MyProject.Forms.frmWelcome))
+        End Sub
+
+        ''' <summary>Picks an entry of one of the screen's lists as the user does: selects it and clicks.</summary>
+        Private Shared Sub PickFromList(lst As DevExpress.XtraEditors.BaseListBoxControl, sItem As String)
+            lst.SelectedIndex = lst.FindStringExact(sItem)
+            ClickOn(lst)
+        End Sub
+
+        ''' <summary>The front and back armhole lengths the draft set lie within a body's.</summary>
+        Private Shared Sub AssertArmholeLengths(sDraft As String)
+            Assert.True(gdFArmLength > 6 AndAlso gdFArmLength < 13, sDraft & ": front armhole " & gdFArmLength)
+            Assert.True(gdBArmLength > 6 AndAlso gdBArmLength < 13, sDraft & ": back armhole " & gdBArmLength)
+        End Sub
+
+        ' Job: the Tops screen opens on the Classic Top, a front cut on the fold and a back, each
+        ' with shoulder, armhole, side seam and neckline
+        <Fact>
+        Public Sub ClassicTop_DraftsClosedFrontAndBackWithTheirArmholes()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Assert.Equal("Classic", udtStyleText.UStyle)
+            AssertClosedOutline(gActiveCAD, "Classic Top front", 100, colSeams, 0)
+            AssertClosedOutline(gActiveCAD, "Classic Top back", 104, colSeams)
+            AssertArmholeLengths("Classic Top")
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Fit Garments screen opens on the Fitting Top, a bodice front and back
+        <Fact>
+        Public Sub FittingTop_DraftsClosedFrontAndBackWithTheirArmholes()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnFitGarments)
+            Assert.Equal("Fitting Top", udtStyleText.UStyle)
+            AssertClosedOutline(gActiveCAD, "Fitting Top front", 100, colSeams)
+            AssertClosedOutline(gActiveCAD, "Fitting Top back", 104, colSeams)
+            AssertArmholeLengths("Fitting Top")
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Cowl dress with its cowl neckline drafts the whole cowl front (both halves) and the back
+        <Fact>
+        Public Sub CowlDress_DraftsClosedFrontAndBackWithTheirArmholes()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            PickFromList(frm.lstMainStyles, "Cowl")
+            ' The cowl draft is made for the cowl neckline; the knit screens take no pick from the
+            ' neckline list yet, so it is set as the other screens' list handlers set it.
+            udtStyleText.FNeckline = "Cowl"
+            GetFrontNeckTag()
+            SetStyleOptions("FNeck")
+            Assert.Equal("Cowl", udtStyleText.UStyle)
+            Assert.Equal("Cowl", udtStyleText.FNeckline)
+            AssertClosedOutline(gActiveCAD, "Cowl dress front", 100, colSeams)
+            AssertClosedOutline(gActiveCAD, "Cowl dress back", 104, colSeams)
+            AssertArmholeLengths("Cowl dress")
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: a larger chart picked on the Charts screen gives the Classic Top longer armholes
+        <Fact>
+        Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim dFront As Double = gdFArmLength, dBack As Double = gdBArmLength
+            Try
+                PickChart("Jane Doe")
+                Assert.Equal(38.0, udtMeas.ChestCir)
+                OpenFromHome(Function(w) w.btnBlouses)
+                AssertClosedOutline(gActiveCAD, "Classic Top, chest 38, back", 104, colSeams)
+                AssertArmholeLengths("Classic Top, chest 38")
+                Assert.True(gdFArmLength > dFront, gdFArmLength & " after " & dFront)
+                Assert.True(gdBArmLength > dBack, gdBArmLength & " after " & dBack)
+            Finally
+                PickChart("Cameo_Sample_Client_Women")
+            End Try
+        End Sub
+
+        ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
+        Private Shared Sub PickChart(sChart As String)
+            GarmentToolbars("tbCharts")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmMeasure
+            frm.lstCharts.SelectedItem = sChart
+            frm.btnOpen.PerformClick()
+            frm.btnDone.PerformClick()
+            Application.DoEvents()
+            Assert.Equal(sChart, udtMeas.ChartName)
+        End Sub
+
+    End Class
+
+End Namespace
