@@ -402,19 +402,22 @@ Friend Enum ebtBodyTypes
     Vest = 0
     Shirt = 1
 End Enum
+' Compared with giGarmentType: the dresses' (3) and skirts' (8) screen types.
 Friend Enum GarmentCodes
-    GarmentTypeDress = 0
-    GarmentTypeSkirt = 1
+    GarmentTypeDress = 3
+    GarmentTypeSkirt = 8
 End Enum
 Friend Enum eGarmentFit
     BodyFit = 0
     LooseFit = 1
 End Enum
+' udtStyle.LWaist as modConstants numbers the waists: the elastic casing 3, the high waist 5, the faced elastic
+' waist 11 (the numbers 013's twin skirt dart routines compare).
 Friend Enum eWaistType
     StraightSkirtWaist = 0
-    ElasticWaist = 1
-    DressCenterFrontDartHighWaist = 2
-    DressCenterBackDartFacedWaist = 3
+    ElasticWaist = 3
+    DressCenterFrontDartHighWaist = 5
+    DressCenterBackDartFacedWaist = 11
 End Enum
 Friend Enum eUpperTorsoLength
     ShortTorso = 0
@@ -976,9 +979,10 @@ Friend Enum eID
     nSLIMLWC = 0
     nNORMAL = 1
 End Enum
+' udtGlobal.iUnits: 1 is metric (modSettings sets dUnits 2.54 for it), 0 inches.
 Friend Enum enumPatternUnitsType
-    METRIC = 0
-    ENGLISH = 1
+    METRIC = 1
+    ENGLISH = 0
 End Enum
 Friend Enum enumMsgBoxStyle
     OneButton = 1
@@ -1195,14 +1199,16 @@ Module modVELSANIAConstants
     Friend Const gciGT_Toddlers As Integer = 11
     Friend Const gciGT_Master As Integer = 9
     Friend Const gciGT_Slopers As Integer = 1
-    Friend Const gciIN As Integer = 0
+    ' iUnits compared in SaveDesignDefaultGlobals, whose gciIN branch turns centimetre entries into inches
+    ' (ConvertCMIN, / dUnits) and whose gciCM branch stores them as typed: metric 1 and inches 0.
+    Friend Const gciIN As Integer = 1
     Friend Const gciGT_Dresses As Integer = 3
     Friend Const gciGT_Jackets As Integer = 4
     Friend Const gciGT_Jumpsuits As Integer = 5
     Friend Const gciGT_Pants As Integer = 6
     Friend Const gciGT_Skirts As Integer = 7
     Friend Const gciGT_Swimsuits As Integer = 8
-    Friend Const gciCM As Integer = 1
+    Friend Const gciCM As Integer = 0
     Friend Const QTR_INCH As Double = 0.25
     Friend Const EIGHTH_INCH As Double = 0.125
     Friend Const HALF_INCH As Double = 0.5
