@@ -52,6 +52,43 @@ Namespace Global.DrameTo.Tests
             Assert.Equal("frmWSlopers", gsFormFlag)
         End Sub
 
+        ''' <summary>
+        ''' Defaults: the lists show the chart's settings, a changed ease is saved as the chart's fit
+        ''' default, and Done goes back to the sloper screen. The saved records leave the library after.
+        ''' </summary>
+        <Fact>
+        Public Sub Defaults_FillsItsListsFromTheChartAndSavesAChangedEase()
+            Click("tbDefaults")
+            Dim frm = My.MyProject.Forms.frmDefaults
+            Try
+                Assert.True(frm.cmbChestEase.Properties.Items.Count > 0)
+                Assert.Equal(udtSetting.ChestEase, CDbl(frm.cmbChestEase.Text))
+                Assert.Equal(udtSetting.SeamAll, CDbl(frm.cmbSeams.Text))
+                Dim dEase As Double = udtSetting.ChestEase + 2
+                frm.cmbChestEase.Text = CStr(dEase)
+                frm.btnSave.PerformClick()
+                FitStart.Pump()
+                udtDefault.ChestEase = 0
+                LoadFitDefaultsRecord(udtDefault.GarmentType)
+                Assert.Equal(dEase, udtDefault.ChestEase)
+                frm.btnDone.PerformClick()
+                FitStart.Pump()
+                Assert.Equal("frmWSlopers", gsFormFlag)
+                Assert.Empty(FitStart.Boxes)
+            Finally
+                Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsLibStylesData)
+                    cn.Open()
+                    For Each sTable In {"FitDefaults", "Defaults"}
+                        Using cmd As New System.Data.SqlServerCe.SqlCeCommand("DELETE FROM " & sTable & " WHERE ChartName = @ChartName AND ProgramFlag = @ProgramFlag", cn)
+                            cmd.Parameters.AddWithValue("@ChartName", udtMeas.ChartName)
+                            cmd.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    Next
+                End Using
+            End Try
+        End Sub
+
         <Fact>
         Public Sub Toolbar_SloperOverlayTogglesAndZoomsKeepTheDrawing()
             Dim bShown As Boolean = udtGlobal.ShowSloper
