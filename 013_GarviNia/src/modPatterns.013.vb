@@ -26,7 +26,7 @@ Partial Module modPatterns
                 Call HalterTie()
             Case "Strapped"
                 Select Case udtStyle.FDarts
-                    Case 0 : Call StrappedSheathFront()
+                    Case 0, 1, 2 : Call StrappedSheathFront()
                     Case 3 : Call StrappedSheathWaistFront()
                     Case 8, 9 : Call StrappedSheathArmscyePrincessFront()
                     Case Else

@@ -996,10 +996,10 @@ Module modShirtStyles
         dpP1.Y = FYokeNeck.Y - (ShoulderPt.Y - BShoulderPt.Y)
 
         LegLength = LINELENGTH(BShoulderPt, dpP1)
-        ' Keeps the shifted point's distance from BShoulderPt and turns its direction by pi -
-        ' dAngle, swinging the front yoke neck onto the back shoulder line. FYokeArm gets the same
-        ' turn below so the strip keeps its shape.
-        LinePt(BShoulderPt, dpP1, LegLength, Math.PI - dAngle, FYokeNeck)
+        ' Keeps the shifted point's distance from BShoulderPt and turns it by -dAngle, the turn
+        ' that takes the shifted front neck onto the back neck, so the front yoke strip lies on the
+        ' back shoulder line, above it. FYokeArm gets the same turn below so the strip keeps its shape.
+        LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeNeck)
 
         dpP1.X = -gdBodyWidth + 1 / 2
         dpP1.Y = udtMeas.Cb - udtSetting.BNeckDepth
@@ -1018,7 +1018,7 @@ Module modShirtStyles
         dpP1.Y = FYokeArm.Y - (ShoulderPt.Y - BShoulderPt.Y)
 
         LegLength = LINELENGTH(BShoulderPt, dpP1)
-        LinePt(BShoulderPt, dpP1, LegLength, Math.PI - dAngle, FYokeArm)
+        LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeArm)
 
         dpP0.X = FYokeArm.X - 1 / 20
         dpP0.Y = FYokeArm.Y - 1 / 4

@@ -115,6 +115,8 @@ Friend Enum eNeckline
     HalterNeck = 4
     PeterPan = 5
 End Enum
+' Compared with giGarmentType: Dress and Skirt are the numbers the Dresses (3) and Skirts (8) screens set
+' (the skirt modules fetch their waist and hip points by them).
 Friend Enum GarmentType
     Shirtdress = 0
     DARTEDSKIRT = 1
@@ -122,21 +124,24 @@ Friend Enum GarmentType
     BustleUnderskirt = 3
     Jacket = 4
     Sheath = 5
-    Skirt = 6
+    Skirt = 8
     Pant = 7
     Shorts = 8
     Toddler = 9
-    Dress = 10
+    Dress = 3
     SEPARATES = 11
     OUTERWEAR = 12
 End Enum
+' GetLayer's piece numbers (PATTERN_FRONT_PIECE 1, PATTERN_BACK_PIECE 2, PATTERN_YOKE_FRONT 9,
+' PATTERN_FACING_FRONT 13, PATTERN_FACING_BACK 15): the formal sheaths draw each piece on the layer
+' GetLayer gives for them (100, 104, 131, 129, 139), as their seams and labels are.
 Friend Enum Layers
-    UBack = 0
+    UBack = 2
     Lining = 1
-    UFront = 2
-    YFront = 3
-    UFacing = 4
-    BFacing = 5
+    UFront = 1
+    YFront = 9
+    UFacing = 13
+    BFacing = 15
     UCenter = 6
     UUnder = 7
     LightCollar = 8
@@ -1264,8 +1269,10 @@ Friend Enum ePantsULength
     HipLength = 1
     WaistLength = 2
 End Enum
+' EnableWaistFitByStyle locks these styles' waist fit to a WaistFitBtns slot: optWaistFit2 "Unfitted"
+' (Tag 2) for the straight ones, optWaistFit1 "Fitted" (Tag 1) for the closed-dart ones.
 Friend Enum WaistFit
-    Straight = 0
+    Straight = 2
     ClosedDart = 1
 End Enum
 Friend Enum PieceType
