@@ -109,21 +109,22 @@ Partial Module modPatterns
         EndPattern()
     End Sub
 
-    ''' <summary>The skirt of a waisted dress, by its lower style, added to the bodice pieces.</summary>
+    ''' <summary>
+    ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
+    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs.
+    ''' </summary>
     Friend Sub DrawDressSkirt()
-        gActiveCAD.Visible = False
+        BeginPattern()
         Select Case udtStyleText.LStyle
             Case "Flared", "A-Line", "Circle"
                 Call WaistLengthSkirtFlared()
+            ' These fronts draft their backs themselves.
             Case "Gored"
                 Call WaistLengthSkirtTenGoredFront()
-                Call WaistLengthSkirtTenGoredBack()
             Case "Flared Gored"
                 Call WaistLengthSkirtFlaredTenGoredFront()
-                Call WaistLengthSkirtFlaredTenGoredBack()
             Case "Princess"
                 Call WaistLengthSkirtPrincessFront()
-                Call WaistLengthSkirtPrincessBack()
             Case "Knife Pleats"
                 Call WaistLengthKnifePleatedSkirt()
             Case Else

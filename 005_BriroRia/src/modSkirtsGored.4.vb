@@ -19,9 +19,7 @@ Partial Module modSkirtsGored
                 Case 3
                     ' The dress variant takes the side waist points first. Its argument order
                     ' differs from GetSkirtDimensions, so match by position, not by pattern.
-                    GetDressSkirtDimensions(FSideWaist, BSideWaist, _
-                            CfWaistPt, CbWaistPt, FSideHip, BSideHip, FWaist, BWaist, FCwd, BCwd, _
-                            FDart, BDart)
+                    GetDressSkirtDimensions(FSideWaist:=FSideWaist, BSideWaist:=BSideWaist, CfWaistPt:=CfWaistPt, CbWaistPt:=CbWaistPt, FSideHip:=FSideHip, BSideHip:=BSideHip, FWaist:=FWaist, BWaist:=BWaist, FCwd:=FCwd, BCwd:=BCwd, FDart:=FDart, BDart:=BDart)
 
             End Select
             CalcOneFrontSkirtDartPoint(RDart1, LDart1, DartPt1)
@@ -351,9 +349,7 @@ Partial Module modSkirtsGored
                         FDart, BDart)
 
             Case 3
-                GetDressSkirtDimensions(FSideWaist, BSideWaist, _
-                        CfWaistPt, CbWaistPt, FSideHip, BSideHip, FWaist, BWaist, FCwd, BCwd, _
-                        FDart, BDart)
+                GetDressSkirtDimensions(FSideWaist:=FSideWaist, BSideWaist:=BSideWaist, CfWaistPt:=CfWaistPt, CbWaistPt:=CbWaistPt, FSideHip:=FSideHip, BSideHip:=BSideHip, FWaist:=FWaist, BWaist:=BWaist, FCwd:=FCwd, BCwd:=BCwd, FDart:=FDart, BDart:=BDart)
         End Select
 
         ' The dart legs are passed in the opposite order to the front. Here RDart1 is the
