@@ -43,13 +43,6 @@ Partial Public Class frmPants
         optHem7.Top = optHem8.Top : optHem8.Top = optHem10.Top
     End Sub
 
-    Private Sub optWaist_BLBClick(sender As Object, e As EventArgs) Handles optWaist1.Click, optWaist2.Click, optWaist3.Click, optWaist4.Click
-        If bIsLoading Then Return
-        SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "LWaist")
-        udtStyleText.LWaistline = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("PantWaist")
-    End Sub
-
     Private Sub optLDarts_BLBClick(sender As Object, e As EventArgs) Handles optLDarts0.Click
         If bIsLoading Then Return
         udtStyle.LDarts = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)

@@ -93,17 +93,30 @@ Partial Public Class frmBlouses
     End Sub
 
     Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure4.Click, optBDarts0.Click,
-            optBDarts1.Click, optBDarts2.Click, optBDarts3.Click, optBDarts4.Click, optFDarts0.Click, optFDarts1.Click,
-            optFDarts2.Click, optFDarts4.Click, optFDarts5.Click, optFDarts6.Click, optFDarts7.Click, optFDarts8.Click,
-            optFDarts9.Click, optFDarts10.Click, optFDarts11.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click,
-            optFDarts15.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click,
-            optHemShape6.Click, optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optLPocket0.Click, optLPocket1.Click,
-            optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click,
-            optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click,
-            optMidriffStyle4.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click,
-            optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+            optBDarts1.Click, optBDarts2.Click, optBDarts3.Click, optBDarts4.Click, optBTorsoDarts0.Click, optBTorsoDarts1.Click,
+            optBTorsoDarts2.Click, optBTorsoDarts3.Click, optBTorsoDarts4.Click, optCbBack1.Click, optCbBack2.Click, optClosure0.Click,
+            optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click,
+            optClosure7.Click, optClosure8.Click, optClosure17.Click, optFDarts0.Click, optFDarts1.Click, optFDarts2.Click,
+            optFDarts4.Click, optFDarts5.Click, optFDarts6.Click, optFDarts7.Click, optFDarts8.Click, optFDarts9.Click,
+            optFDarts10.Click, optFDarts11.Click, optFDarts12.Click, optFDarts13.Click, optFDarts14.Click, optFDarts15.Click,
+            optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click, optGodetStyle1.Click,
+            optGodetStyle2.Click, optGodetStyle3.Click, optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click,
+            optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click, optHem9.Click,
+            optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click,
+            optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click,
+            optInsetPanel1.Click, optInsetPanel2.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click,
+            optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click,
+            optLPocket10.Click, optLapelShape1.Click, optLapelShape2.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click,
+            optMidriffStyle4.Click, optPanelStyle0.Click, optPanelStyle1.Click, optPanelStyle2.Click, optPeplum1.Click, optPeplum2.Click,
+            optPeplum3.Click, optPeplum4.Click, optPeplum5.Click, optPeplum6.Click, optPeplum7.Click, optPeplum8.Click,
+            optPeplum9.Click, optPeplum10.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click,
+            optSleeveHemShape5.Click, optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click,
+            optWaistFit3.Click, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click,
+            optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged,
+            chkBYoke.CheckedChanged, chkBeltBack.CheckedChanged, chkBeltFront.CheckedChanged, chkCasing.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged,
+            chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkRuching.CheckedChanged, chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged
         If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
+        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub
 
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBNeckDepth.SelectedIndexChanged, cmbBYokeDepth.SelectedIndexChanged, cmbBeltWidth.SelectedIndexChanged, cmbBustCupAdj.SelectedIndexChanged, cmbCbExtension.SelectedIndexChanged, cmbCfExtension.SelectedIndexChanged,

@@ -93,15 +93,31 @@ Partial Public Class frmJumpsuits
     End Sub
 
     Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure4.Click, optBDarts0.Click,
-            optBDarts1.Click, optBDarts2.Click, optBWaistStyle1.Click, optBWaistStyle2.Click, optBWaistStyle3.Click, optFDarts0.Click,
-            optFDarts1.Click, optFDarts2.Click, optFDarts14.Click, optFDarts15.Click, optFWaistStyle1.Click, optFWaistStyle2.Click,
-            optFWaistStyle3.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click,
-            optHemShape6.Click, optHemShape7.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click,
-            optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click,
-            optLPocket10.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click,
-            optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
+            optBDarts1.Click, optBDarts2.Click, optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBWaistDarts1.Click, optBWaistDarts2.Click,
+            optBWaistDarts3.Click, optBWaistDarts4.Click, optBWaistStyle1.Click, optBWaistStyle2.Click, optBWaistStyle3.Click, optBodLength0.Click,
+            optBodLength1.Click, optBodLength2.Click, optBodLength3.Click, optBodLength4.Click, optBodLength5.Click, optClosure0.Click,
+            optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click,
+            optClosure7.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click, optFDarts0.Click, optFDarts1.Click,
+            optFDarts2.Click, optFDarts14.Click, optFDarts15.Click, optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFWaistDarts1.Click,
+            optFWaistDarts2.Click, optFWaistDarts3.Click, optFWaistDarts4.Click, optFWaistStyle1.Click, optFWaistStyle2.Click, optFWaistStyle3.Click,
+            optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click, optHem0.Click, optHem1.Click, optHem2.Click,
+            optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click,
+            optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click, optHem14.Click, optHemShape1.Click,
+            optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click, optHemShape7.Click,
+            optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click,
+            optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optLapelShape1.Click,
+            optLapelShape2.Click, optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click,
+            optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, optLeotardLegCut5.Click, optLeotardLegCut6.Click,
+            optPStyle1.Click, optPStyle2.Click, optPStyle3.Click, optPStyle4.Click, optPantCut1.Click, optPantCut2.Click,
+            optPantCut3.Click, optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click,
+            optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click,
+            optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optYokeSeam1.Click,
+            optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click,
+            optYokeStyle3.Click, optYokeStyle4.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged,
+            chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkPantGusset.CheckedChanged, chkSFPleat.CheckedChanged,
+            chkShoulderPlacket.CheckedChanged
         If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
+        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub
 
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged, cmbBNeckDepth.SelectedIndexChanged, cmbBYokeDepth.SelectedIndexChanged, cmbCbExtension.SelectedIndexChanged, cmbCfExtension.SelectedIndexChanged, cmbChestEase.SelectedIndexChanged,

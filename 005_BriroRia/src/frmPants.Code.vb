@@ -92,11 +92,23 @@ Partial Public Class frmPants
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
-    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click,
-            optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optWaistFit1.Click,
-            optWaistFit2.Click, optWaistFit3.Click
+    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click,
+            optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click,
+            optClosure9.Click, optClosure10.Click, optClosure15.Click, optClosure16.Click, optFWaistDarts0.Click, optFWaistDarts1.Click,
+            optFWaistDarts2.Click, optFWaistDarts3.Click, optGodetStyle1.Click, optGodetStyle2.Click, optGodetStyle3.Click, optHem0.Click,
+            optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click,
+            optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click,
+            optHem14.Click, optLDarts1.Click, optLDarts2.Click, optLDarts3.Click, optLDarts4.Click, optLPocket0.Click,
+            optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click,
+            optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optLegCut1.Click, optLegCut2.Click,
+            optLegCut3.Click, optLegCut4.Click, optLegCut5.Click, optPantCut1.Click, optPantCut2.Click, optPantCut3.Click,
+            optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click, optWaist1.Click,
+            optWaist2.Click, optWaist3.Click, optWaist4.Click, optWaist5.Click, optWaist6.Click, optWaist7.Click,
+            optWaist8.Click, optWaist9.Click, optWaist10.Click, optWaist11.Click, optWaist12.Click, optWaistFit1.Click,
+            optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click,
+            optWrapShape5.Click, optWrapShape6.Click, chkBeltLoops.CheckedChanged, chkPantGusset.CheckedChanged, chkSkort.CheckedChanged, chkWildCut.CheckedChanged
         If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
+        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub
 
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBCrotchExt.SelectedIndexChanged, cmbBDartPosition.SelectedIndexChanged, cmbCbDrop.SelectedIndexChanged, cmbCfDrop.SelectedIndexChanged, cmbCrotchEase.SelectedIndexChanged, cmbFCrotchExt.SelectedIndexChanged,

@@ -92,13 +92,25 @@ Partial Public Class frmSkirts
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
-    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click, optHemShape5.Click, optHemShape6.Click,
-            optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optInsetPleats1.Click, optInsetPleats2.Click, optLPocket0.Click,
-            optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click, optLPocket5.Click, optLPocket6.Click,
-            optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optWaistFit1.Click, optWaistFit2.Click,
-            optWaistFit3.Click
+    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optCircle1.Click, optCircle2.Click, optCircle3.Click, optCircle4.Click, optClosure0.Click, optClosure1.Click,
+            optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click,
+            optClosure8.Click, optClosure9.Click, optClosure10.Click, optClosure15.Click, optClosure16.Click, optClosure17.Click,
+            optFlounce1.Click, optFlounce2.Click, optFlounce3.Click, optFlounce4.Click, optFlounce5.Click, optGodetStyle1.Click,
+            optGodetStyle2.Click, optGodetStyle3.Click, optGores1.Click, optGores2.Click, optHem0.Click, optHem1.Click,
+            optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click,
+            optHem8.Click, optHem9.Click, optHemShape1.Click, optHemShape2.Click, optHemShape3.Click, optHemShape4.Click,
+            optHemShape5.Click, optHemShape6.Click, optHemShape7.Click, optHemShape8.Click, optHemShape9.Click, optInsetPleats1.Click,
+            optInsetPleats2.Click, optLPocket0.Click, optLPocket1.Click, optLPocket2.Click, optLPocket3.Click, optLPocket4.Click,
+            optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click,
+            optSkirtLength1.Click, optSkirtLength2.Click, optSkirtLength3.Click, optSkirtLength4.Click, optSkirtLength5.Click, optSkirtYoke1.Click,
+            optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, optSkirtYoke7.Click,
+            optTiers1.Click, optTiers2.Click, optTiers3.Click, optTrain0.Click, optTrain1.Click, optTrain2.Click,
+            optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click, optTrainWaist1.Click, optTrainWaist2.Click, optTrainWaist3.Click,
+            optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click,
+            optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click, chkBKickPleat.CheckedChanged, chkBeltLoops.CheckedChanged, chkCbBoxPleat.CheckedChanged,
+            chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkSFPleat.CheckedChanged
         If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
+        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub
 
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbCbDrop.SelectedIndexChanged, cmbCbExtension.SelectedIndexChanged, cmbCfDrop.SelectedIndexChanged, cmbCfExtension.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged,

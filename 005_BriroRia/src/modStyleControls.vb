@@ -29,6 +29,64 @@ Module modStyleControls
         Return sField
     End Function
 
+    ''' <summary>
+    ''' An option button whose name is not its field's (optSlvLength sets SleeveLenOption...): udtStyle's
+    ''' sField takes the button's Tag and udtStyleText's its caption; then SetStyleOptions(sGroup).
+    ''' </summary>
+    Friend Sub SetStyleFieldFromOption(opt As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
+        SetStyleFromOption(opt, sField)
+        SetStyleOptions(sGroup)
+    End Sub
+
+    ''' <summary>A check box: udtStyle's sField (Boolean) takes its state; then SetStyleOptions(sGroup).</summary>
+    Friend Sub SetStyleFieldFromCheck(chk As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
+        Dim o As ValueType = udtStyle
+        GetType(NewStyle).GetField(sField).SetValue(o, chk.Checked)
+        udtStyle = CType(o, NewStyle)
+        SetStyleOptions(sGroup)
+    End Sub
+
+    ''' <summary>
+    ''' The garment screens' option groups and check boxes named otherwise than their field: the udtStyle field their
+    ''' screen's control array is read under (optClosure: UClosureBtns(udtStyle.UClosure)) and the SetStyleOptions group
+    ''' whose routine takes it ("" only redrafts). A screen's own (the lower garments' closure and hem) stands under its
+    ''' garment type before the name.
+    ''' </summary>
+    Private ReadOnly StyleFieldsByControl As New Dictionary(Of String, String()) From {
+        {"optClosure", {"UClosure", "UClosure"}}, {"optHem", {"HemlineTreatment", "HemTreatment"}}, {"optHemSweep", {"HemlineSweep", "HemSweep"}},
+        {"optFTorsoDarts", {"NumFTorsoDarts", "NumFTorsoDarts"}}, {"optBTorsoDarts", {"NumBTorsoDarts", "NumBTorsoDarts"}},
+        {"optFWaistDarts", {"NumFWaistDarts", "NumFWaistDarts"}}, {"optBWaistDarts", {"NumBWaistDarts", "NumBWaistDarts"}}, {"optCbBack", {"CbBackStyle", ""}},
+        {"optPeplum", {"PeplumStyle", "PeplumStyle"}}, {"optYokeSeam", {"YokeSeam", "YokeSeams"}}, {"optYokeStyle", {"YokeStyle", "YokeSeamStyles"}},
+        {"optBodLength", {"ULength", "ULength"}}, {"optCircle", {"CircleType", ""}}, {"optFlounce", {"SkirtFlounce", "SkirtFlounce"}},
+        {"optGores", {"NumGores", "SkirtGores"}}, {"optTiers", {"NumTiers", ""}}, {"optSkirtLength", {"SkirtLenOption", "Length"}},
+        {"optSheathLength", {"SheathLenOption", "Length"}}, {"optPantLength", {"PantLenOption", "Length"}}, {"optSkirtYoke", {"LYoke", "SkirtYoke"}},
+        {"optWrapShape", {"SkirtWrapShape", "SkirtWrapShape"}}, {"optLegCut", {"PantLegStyle", "PantLegStyle"}}, {"optLeotardLegCut", {"LeotardLegStyle", ""}},
+        {"optPStyle", {"LStyle", "PantStyle"}}, {"optPantCut", {"CrotchCut", ""}},
+        {"optWaist", {"LWaist", "PantWaist"}}, {"optLDarts", {"LDarts", "PantDartStyle"}}, {"optTrain", {"TrainStyle", ""}},
+        {"optTrainHem", {"TrainHemline", ""}}, {"6optClosure", {"LClosure", "LClosure"}}, {"6optHem", {"PantsHemline", "HemTreatment"}},
+        {"8optClosure", {"LClosure", "LClosure"}}, {"5optHem", {"PantsHemline", "PantHem"}},
+        {"chkBKickPleat", {"BKickPleat", "BKickPleat"}}, {"chkFKickPleat", {"FKickPleat", "FKickPleat"}}, {"chkCbBoxPleat", {"CbBoxPleat", "CbPleat"}},
+        {"chkCfBoxPleat", {"CFBoxPleat", "CfPleat"}}, {"chkSFPleat", {"SsBoxPleat", "SsPleat"}}, {"chkBYoke", {"BYoke", "BYokes"}},
+        {"chkFYoke", {"FYoke", "FYokes"}}, {"chkBeltBack", {"BeltedBack", "BeltBack"}}, {"chkBeltFront", {"BeltedFront", "BeltFront"}},
+        {"chkCasing", {"Casing", "Casing"}}, {"chkFWaistPleats", {"FWaistPleats", "FWaistPleats"}}, {"chkBWaistPleats", {"BWaistPleats", ""}},
+        {"chkRuching", {"Ruching", ""}}, {"chkShoulderPlacket", {"ShoulderPlacket", ""}},
+        {"chkSkort", {"SkortPanel", "Skort"}}, {"chkWildCut", {"WildCut", "WildCut"}},
+        {"chkPantGusset", {"PantGusset", ""}}, {"chkBeltLoops", {"BeltLoops", ""}}}
+
+    ''' <summary>A garment screen's option button or check box clicked: sets the style field it stands for and redrafts.</summary>
+    Friend Sub SetStyleFromControl(ctl As DevExpress.XtraEditors.CheckEdit)
+        Dim sName As String = If(ctl.Name.StartsWith("opt"), ctl.Name.TrimEnd("0123456789".ToCharArray()), ctl.Name)
+        Dim sField As String() = Nothing
+        If Not StyleFieldsByControl.TryGetValue(giGarmentType & sName, sField) AndAlso Not StyleFieldsByControl.TryGetValue(sName, sField) Then
+            SetStyleOptions(SetStyleFromOption(ctl))
+        ElseIf sName.StartsWith("chk") Then
+            SetStyleFieldFromCheck(ctl, sField(0), sField(1))
+        Else
+            If sField(0) = "LWaist" Then udtStyleText.LWaistline = ctl.Text ' its caption's field is named otherwise
+            SetStyleFieldFromOption(ctl, sField(0), sField(1))
+        End If
+    End Sub
+
     ''' <summary>A control added beside a screen's own (the knit options 007's and 013's code drives): named,
     ''' sized as its sibling and placed below the sibling's group.</summary>
     Friend Function NewKnitOption(ByVal sibling As Control, ByVal sName As String, ByVal iTag As Integer, ByVal sCaption As String, ByVal iRadioGroup As Integer) As DevExpress.XtraEditors.CheckEdit

@@ -5,7 +5,9 @@ per option group (opt<Field><n>: Tag -> udtStyle.<Field>, Text -> udtStyleText.<
 SetStyleOptions("<Field>")) and one for all the measurement combos (cmb<Field> -> udtSetting.<Field> in stored
 units, then EnableSettingsByStyle), for the fields modStructures and SetStyleOptions know.
 The option groups named after their field share one handler (StyleOptions_Click) and the measurement
-combos another (MeasureCombos_SelectedIndexChanged); modStyleControls sets the field a control is named after."""
+combos another (MeasureCombos_SelectedIndexChanged); modStyleControls sets the field a control is named after.
+Option groups and check boxes named otherwise share that handler too: modStyleControls' StyleFieldsByControl names
+the field their screen's control array is read under and the SetStyleOptions group that takes it."""
 import re, os
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 st = open(os.path.join(src, 'modStructures.vb'), encoding='utf-8-sig').read()
@@ -13,7 +15,6 @@ def fields(struct):
     m = re.search(r'Structure %s\b(.*?)End Structure' % struct, st, re.S)
     return {f.group(1): f.group(2) for f in re.finditer(r'^\s*(?:Dim|Public)\s+(\w+)\s+As\s+(\w+)', m.group(1), re.M)}
 style, styletext, setting = fields('NewStyle'), fields('NewStyleText'), fields('NewStyleSetting')
-nav = set(re.findall(r'Case "([^"]+)"', open(os.path.join(src, 'modClassicNavigation.vb'), encoding='utf-8-sig').read()))
 def handles(name, events):  # one handler for many controls, six to a line
     rows = [', '.join(events[i:i + 6]) for i in range(0, len(events), 6)]
     return '    Private Sub %s(sender As Object, e As EventArgs) Handles %s' % (name, (',\r\n' + ' ' * 12).join(rows))
@@ -28,6 +29,13 @@ FORMS = {  # form: (title, garment type, combo loader)
     'frmInfants': ('Infants - Classic', 13, 'LoadInfantComboBoxes'),
     'frmToddlers': ('Toddlers - Classic', 14, 'LoadToddlerComboBoxes'),
 }
+# option groups and check boxes named otherwise than their field: the keys of modStyleControls' StyleFieldsByControl
+# (a garment type before the name: that screen's own)
+NAMED = re.findall(r'\{"(\d*)((?:opt|chk)\w+)", \{', open(os.path.join(src, 'modStyleControls.vb'), encoding='utf-8-sig').read())
+FORM_SKIP = {  # groups whose SetStyleOptions routine still fails on the screen (an unbound button or constant): no handler yet
+    'frmSkirts': {'Waist', 'HemSweep', 'FWaistDarts', 'BWaistDarts'},
+}
+FORM_UNNAMED = ('frmSlopers', 'frmToddlers', 'frmInfants')  # not yet tried: only the groups named after their field
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -121,27 +129,22 @@ for form, (title, gt, loader) in FORMS.items():
                 '        gbSortAlphabet = chkSort.Checked',
                 '        LoadMainStylesListBox(udtStyle.sGarmentType)',
                 '    End Sub', '']
+    comp = os.path.join(src, form + '.Components.vb')  # controls the screen's component handlers take
+    taken = set(re.findall(r'(\w+)\.(?:Click|CheckedChanged)', open(comp, encoding='utf-8').read())) if os.path.exists(comp) else set()
+    named = {k for t, k in NAMED if t in ('', str(gt)) and form not in FORM_UNNAMED}
     groups = {}
     for n, t in ctl.items():
         m = re.match(r'opt([A-Za-z]+?)(\d+)$', n)
-        if m and t.endswith('CheckEdit'): groups.setdefault(m.group(1), []).append(n)
+        if m and t.endswith('CheckEdit') and n not in taken: groups.setdefault(m.group(1), []).append(n)
     opts = []
     for g, names in sorted(groups.items()):
-        if g not in style or g not in nav: continue
+        if 'opt' + g not in named and g not in style or g in FORM_SKIP.get(form, ()): continue
         names.sort(key=lambda x: int(re.search(r'\d+$', x).group()))
-        if True:
-            opts += [x + '.Click' for x in names]
-            continue
-        out += ['    Private Sub opt%s_Click(sender As Object, e As EventArgs) Handles %s' % (g, ', '.join(x + '.Click' for x in names)),
-                '        If bIsLoading Then Return',
-                '        udtStyle.%s = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)' % g]
-        if g in styletext: out.append('        udtStyleText.%s = CType(sender, DevExpress.XtraEditors.CheckEdit).Text' % g)
-        out += ['        SetStyleOptions("%s")' % g, '    End Sub', '']
-    if opts:  # option groups named after their field: modStyleControls sets it from the button
-        out += [handles('StyleOptions_Click', opts),
-                '        If bIsLoading Then Return',
-                '        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))',
-                '    End Sub', '']
+        opts += [x + '.Click' for x in names]
+    opts += [n + '.CheckedChanged' for n in sorted(ctl) if n in named and n not in taken]
+    if opts:  # modStyleControls sets the field each control stands for
+        out += [handles('StyleOptions_Click', opts), '        If bIsLoading Then Return',
+                '        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))', '    End Sub', '']
     cmbs = []
     for n, t in sorted(ctl.items()):
         m = re.match(r'cmb(\w+)$', n)

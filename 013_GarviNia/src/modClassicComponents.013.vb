@@ -118,23 +118,6 @@ Module modClassicComponents
         EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
     End Sub
 
-    ''' <summary>
-    ''' An option button whose name is not its field's (optSlvLength sets SleeveLenOption...): udtStyle's
-    ''' sField takes the button's Tag and udtStyleText's its caption; then SetStyleOptions(sGroup).
-    ''' </summary>
-    Friend Sub SetStyleFieldFromOption(opt As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
-        SetStyleFromOption(opt, sField)
-        SetStyleOptions(sGroup)
-    End Sub
-
-    ''' <summary>A check box: udtStyle's sField (Boolean) takes its state; then SetStyleOptions(sGroup).</summary>
-    Friend Sub SetStyleFieldFromCheck(chk As DevExpress.XtraEditors.CheckEdit, sField As String, sGroup As String)
-        Dim o As ValueType = udtStyle
-        GetType(NewStyle).GetField(sField).SetValue(o, chk.Checked)
-        udtStyle = CType(o, NewStyle)
-        SetStyleOptions(sGroup)
-    End Sub
-
     Friend Sub SetCollarBandFromCheck(chk As DevExpress.XtraEditors.CheckEdit)
         udtStyle.CollarBand = chk.Checked
         ' The band sizes are usable only with a band; the collar routine (key "CollarStyle") would clear the band again.

@@ -62,6 +62,49 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>Width and height of the lines drafted.</summary>
+        Private Shared Function DraftSize(cad As CADEngine.NET.CADControl) As Double()
+            Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetKind(lHandle) = 1 AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                    r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0) : r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return {r(2) - r(0), r(3) - r(1)}
+        End Function
+
+        ''' <summary>
+        ''' Option buttons named otherwise than the field they set (optClosure sets UClosure, optBodLength ULength), clicked
+        ''' as the user clicks them: the field takes the button's number and the pieces are drafted again by it.
+        ''' </summary>
+        <Fact>
+        Public Sub Options_TheClosureAndBodiceLengthButtonsRedraftThePieces()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            OnClick(frm.optClosure4)
+            Assert.Equal(4, udtStyle.UClosure)
+            Dim dZipper As Double = DraftSize(frm.CAD1)(0)
+            ' The double-breasted front takes its wide extension beyond centre front.
+            OnClick(frm.optClosure2)
+            Assert.Equal(2, udtStyle.UClosure)
+            Assert.True(DraftSize(frm.CAD1)(0) > dZipper + 1)
+            Dim frmD = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
+            Application.DoEvents()
+            OnClick(frmD.optBodLength1)
+            Dim dWaist As Double = DraftSize(frmD.CAD1)(1)
+            ' The empire bodice ends under the bust.
+            OnClick(frmD.optBodLength3)
+            Assert.Equal(3, udtStyle.ULength)
+            Assert.True(DraftSize(frmD.CAD1)(1) < dWaist - 1)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub DressesAndJumpsuits_TheSkirtAndPantsTabsDraftTheirLowerPart()
             Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
