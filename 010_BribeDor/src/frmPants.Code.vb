@@ -20,6 +20,8 @@ Partial Public Class frmPants
                 If gbLoadStyle = False Then
                     udtDefault.GarmentType = 6
                     ResetStructures()
+                    ' the reset's Single Breasted is no pants button: with none, the style's rules give a fresh style its Front Zipper
+                    udtStyle.LClosure = enumClosures.NoClosure
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then

@@ -134,7 +134,8 @@ Friend Enum enumGarmentType
     Slopers = 1
 End Enum
 Friend Enum GarmentTypes
-    gtPantNormal = 0
+    ' the pants that go on from a bodice (their waist and mid hip are the bodice's): the jumpsuits
+    gtPantNormal = enumGarmentType.Jumpsuits
     gtSource = 1
     gtNoSource = 2
     gtLining = 3
@@ -850,7 +851,8 @@ Module modCYVERAConstants
     Friend Const uLFront As Integer = 108
     Friend Const uLBack As Integer = 112
     Friend Const fCBSEAM As Integer = 91
-    Friend Const fREGULARWAIST As Integer = 92
+    ' udtStyle.WaistFit whose jumpsuit pants side runs straight from waist to hip: Unfitted
+    Friend Const fREGULARWAIST As Integer = enumFitted.UnFitted
     Friend Const uFront As Integer = 100
     Friend Const fCFSEAM As Integer = 93
     Friend Const fCFZIPPERED As Integer = 94
