@@ -21,20 +21,19 @@ Namespace Global
         ''' </summary>
         Friend Sub AssertClosedPieces(cad As CADEngine.NET.CADControl, sDraft As String, ParamArray iLayers() As Integer)
             For Each iLayer In iLayers
-                AssertClosedLayer(cad, sDraft, iLayer, Nothing, Nothing)
+                AssertClosedLayer(cad, sDraft, iLayer, Nothing)
             Next
         End Sub
 
         ''' <summary>
         ''' The same check of one piece's outline alone: its seam allowances (drawn in seamColour) left
-        ''' out, for drafts whose allowances do not go all round; a piece cut on the fold may have the
-        ''' fold line x = dFoldX for an edge.
+        ''' out, for drafts whose allowances do not go all round.
         ''' </summary>
-        Friend Sub AssertClosedOutline(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color, Optional dFoldX As Double? = Nothing)
-            AssertClosedLayer(cad, sDraft, iLayer, seamColour, dFoldX)
+        Friend Sub AssertClosedOutline(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color)
+            AssertClosedLayer(cad, sDraft, iLayer, seamColour)
         End Sub
 
-        Private Sub AssertClosedLayer(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color?, dFoldX As Double?)
+        Private Sub AssertClosedLayer(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color?)
             ' Each entity as the points along it, and whether it is an arc longer than 1.
             Dim lstShapes As New List(Of (Pts As List(Of PointF), LongArc As Boolean))
             Dim lHandle As Long
@@ -68,12 +67,6 @@ Namespace Global
                 bOK = cad.NextValid(lHandle)
             End While
             Assert.True(lstShapes.Count > 0, sDraft & ": nothing on layer " & iLayer)
-            Dim lstFold As New List(Of PointF)
-            If dFoldX.HasValue Then
-                Dim lstY = lstShapes.SelectMany(Function(sh) sh.Pts).Select(Function(pt) pt.Y).ToList()
-                lstFold.Add(New PointF(CSng(dFoldX.Value), lstY.Min()))
-                lstFold.Add(New PointF(CSng(dFoldX.Value), lstY.Max()))
-            End If
 
             Dim bKept = Enumerable.Repeat(True, lstShapes.Count).ToArray()
             Dim bDropped As Boolean = True
@@ -82,7 +75,7 @@ Namespace Global
                 For i = 0 To lstShapes.Count - 1
                     If Not bKept(i) Then Continue For
                     Dim iShape As Integer = i
-                    Dim Touches = Function(pt As PointF) NearPolyline(pt, lstFold) OrElse Enumerable.Range(0, lstShapes.Count).Any(
+                    Dim Touches = Function(pt As PointF) Enumerable.Range(0, lstShapes.Count).Any(
                         Function(j) j <> iShape AndAlso bKept(j) AndAlso NearPolyline(pt, lstShapes(j).Pts))
                     If Not Touches(lstShapes(i).Pts.First()) OrElse Not Touches(lstShapes(i).Pts.Last()) Then
                         bKept(i) = False

@@ -36,17 +36,21 @@ Namespace Global.BelneLix.Tests
             Assert.True(gdBArmLength > 6 AndAlso gdBArmLength < 13, sDraft & ": back armhole " & gdBArmLength)
         End Sub
 
-        ' Job: the Tops screen opens on the Classic Top, a front cut on the fold and a back, each
-        ' with shoulder, armhole, side seam and neckline
+        ' Job: the Tops screen opens on the Classic Top, a front with its centre-front line and a back,
+        ' each with shoulder, armhole, side seam and neckline; a front closure button redrafts the front
         <Fact>
         Public Sub ClassicTop_DraftsClosedFrontAndBackWithTheirArmholes()
             KnitsStart.LoadWomensChart()
             KnitsStart.Boxes.Clear()
             OpenFromHome(Function(w) w.btnBlouses)
             Assert.Equal("Classic", udtStyleText.UStyle)
-            AssertClosedOutline(gActiveCAD, "Classic Top front", 100, colSeams, 0)
+            AssertClosedOutline(gActiveCAD, "Classic Top front", 100, colSeams)
             AssertClosedOutline(gActiveCAD, "Classic Top back", 104, colSeams)
             AssertArmholeLengths("Classic Top")
+            Dim optZipper = UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "Front Zipper")
+            ClickOn(optZipper)
+            Assert.Equal(2, udtStyle.UClosure)
+            AssertClosedOutline(gActiveCAD, "Classic Top front with a front zipper", 100, colSeams)
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
@@ -63,7 +67,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Cowl dress with its cowl neckline drafts the whole cowl front (both halves) and the back
+        ' Job: the Cowl dress with the cowl neckline picked in the list drafts the whole cowl front (both halves) and the back
         <Fact>
         Public Sub CowlDress_DraftsClosedFrontAndBackWithTheirArmholes()
             KnitsStart.LoadWomensChart()
@@ -71,11 +75,7 @@ Namespace Global.BelneLix.Tests
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
             PickFromList(frm.lstMainStyles, "Cowl")
-            ' The cowl draft is made for the cowl neckline; the knit screens take no pick from the
-            ' neckline list yet, so it is set as the other screens' list handlers set it.
-            udtStyleText.FNeckline = "Cowl"
-            GetFrontNeckTag()
-            SetStyleOptions("FNeck")
+            PickFromList(frm.lstFNeckStyles, "Cowl")
             Assert.Equal("Cowl", udtStyleText.UStyle)
             Assert.Equal("Cowl", udtStyleText.FNeckline)
             AssertClosedOutline(gActiveCAD, "Cowl dress front", 100, colSeams)

@@ -1,0 +1,37 @@
+''' <summary>
+''' 007's Tops and Dresses screens are 005's frmBlouses and frmDresses (linked), whose front closure buttons are
+''' tagged with 005's numbers and have no click handler. 007's front closures (modClosureNavigation,
+''' DrawFrontClosure) are No Closure 0, Front Zipper 2, Single Breasted 3, Double Breasted 4, Button Placket 5,
+''' Side Zipper 6 and Hidden Placket 8; UClosureBtns(n) is the button optClosure&lt;n&gt;, so each of these takes
+''' the place and caption 005 gives the same closure (005's 1 and 7 go). Both screens call this after their own
+''' Load has drafted the new style (frm*.FENTEVEX.vb).
+''' </summary>
+Module modKnitScreens
+    Friend Sub SetKnitScreenOptions()
+        Dim i005() As Integer = {1, 2, 8, 7, 3, 5, 0}
+        Dim i007() As Integer = {3, 4, 5, 8, 2, 6, 0}
+        Dim rcRows() As Rectangle = i005.Select(Function(i) UClosureBtns(i).Bounds).ToArray()
+        Dim sRows() As String = i005.Select(Function(i) UClosureBtns(i).Text).ToArray()
+        Dim grp As Control = UClosureBtns(0).Parent
+        UClosureBtns(1).Visible = False
+        UClosureBtns(7).Visible = False
+        For i As Integer = 0 To i007.Length - 1
+            With UClosureBtns(i007(i))
+                .Parent = grp
+                .Bounds = rcRows(i)
+                .Text = sRows(i)
+                .Visible = True
+                AddHandler .Click, AddressOf FrontClosure_Click
+            End With
+        Next
+        ' ResetStructures gives a new style 005's Single Breasted (1), which is 007's 3
+        If udtStyle.UClosure = 1 Then
+            UClosureBtns(3).Checked = True
+            FrontClosure_Click(UClosureBtns(3), EventArgs.Empty)
+        End If
+    End Sub
+
+    Private Sub FrontClosure_Click(sender As Object, e As EventArgs)
+        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "UClosure"))
+    End Sub
+End Module
