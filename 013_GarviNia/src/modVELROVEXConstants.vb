@@ -2168,7 +2168,8 @@ Module modVELROVEXConstants
     Friend Const LAYER_FACINGFRONT As Integer = 129
     Friend Const COMPONENT_CLASSIC As Integer = 1
     Friend Const COMPONENT_ALT_BRIDAL As Integer = 70
-    Friend Const COMPONENT_SRI_LANKA As Integer = 71
+    ' GetLayer puts the pieces of this component on the lower (skirt) layers: the dress skirt tab's (giComponentFlag 5).
+    Friend Const COMPONENT_SRI_LANKA As Integer = 5
     Friend Const PATTERN_BACK_PIECE As Integer = 2
     Friend Const PATTERN_FRONT_SIDE As Integer = 7
     Friend Const LAYER_USFRONT As Integer = 102

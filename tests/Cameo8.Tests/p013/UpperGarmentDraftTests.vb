@@ -64,6 +64,27 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub DressSkirtTab_TheSkirtPickedIsDraftedOnTheSkirtLayers()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            Try
+                For Each sSkirt In {"Knife Pleats", "Gored"}
+                    frm.lstSkirtStyles.SelectedIndex = frm.lstSkirtStyles.FindStringExact(sSkirt)
+                    DispatcherTests.ClickOn(frm.lstSkirtStyles)
+                    Assert.Equal(sSkirt, udtStyleText.LStyle)
+                    ' Every line and curve stands on a piece's layer (the skirt tab's pieces on GetLayer's lower layers).
+                    Assert.DoesNotContain(DaywearStart.Entities(CAD1), Function(e) e.Layer < 0)
+                Next
+                AssertClosedPieces(CAD1, "Dress skirt Gored", SkirtFront, SkirtBack)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
             OpenFromHome(Function(w) w.btnBlouses)
             Dim dFront As Double = gdFArmLength, dBack As Double = gdBArmLength
