@@ -179,6 +179,10 @@ Namespace Global.BribeDor.Tests
                 For Each sStyle In {"Dolman", "Kimono"}
                     frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
                     MensStart.ClickOption(frm.lstMainStyles)
+                    ' the outline alone: no seam allowance (the style's default is the chart's), picked as a user picks it
+                    frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.IndexOf(0.0)
+                    Application.DoEvents()
+                    Assert.Equal(0.0, udtSetting.SeamAll)
                     ' the back (layer 104) is closed all round; the front (100) but for the centre front extension line
                     Assert.Equal(New List(Of String), FreeEnds(frm.CAD1, 104))
                     Dim f = FreeEnds(frm.CAD1, 100)
