@@ -698,6 +698,8 @@ Module modSheathsFormal
             dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
             Call modText.DrawStyleText(dpP0, 100)
+            ' The text leaves its own colour set: the darts below take the piece's again, so its seams go round them.
+            modLIBGlobals.gActiveCAD.SetColor(-1, colLayerColor)
 
             ''Now draw the darts for the front
             Select Case udtStyle.FDarts

@@ -64,6 +64,14 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub OneShoulderSheath_DraftsItsWholeFrontClosed()
+            OpenFromHome(Function(w) w.btnToddlers)
+            DispatcherTests.PickStyle(My.MyProject.Forms.frmSheaths, "One Shoulder")
+            AssertClosedPieces(CAD1, "Sheaths One Shoulder", LAYER_UFRONT, LAYER_UBACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub DressSkirtTab_TheSkirtPickedIsDraftedOnTheSkirtLayers()
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
