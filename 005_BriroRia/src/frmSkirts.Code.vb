@@ -92,9 +92,10 @@ Partial Public Class frmSkirts
         LoadMainStylesListBox(udtStyle.sGarmentType)
     End Sub
 
-    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optCircle1.Click, optCircle2.Click, optCircle3.Click, optCircle4.Click, optClosure0.Click, optClosure1.Click,
-            optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click,
-            optClosure8.Click, optClosure9.Click, optClosure10.Click, optClosure15.Click, optClosure16.Click, optClosure17.Click,
+    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click, optCircle1.Click, optCircle2.Click, optCircle3.Click,
+            optCircle4.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click,
+            optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure9.Click, optClosure10.Click,
+            optClosure15.Click, optClosure16.Click, optClosure17.Click, optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click,
             optFlounce1.Click, optFlounce2.Click, optFlounce3.Click, optFlounce4.Click, optFlounce5.Click, optGodetStyle1.Click,
             optGodetStyle2.Click, optGodetStyle3.Click, optGores1.Click, optGores2.Click, optHem0.Click, optHem1.Click,
             optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click,
@@ -106,9 +107,11 @@ Partial Public Class frmSkirts
             optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, optSkirtYoke7.Click,
             optTiers1.Click, optTiers2.Click, optTiers3.Click, optTrain0.Click, optTrain1.Click, optTrain2.Click,
             optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click, optTrainWaist1.Click, optTrainWaist2.Click, optTrainWaist3.Click,
-            optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click,
-            optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click, chkBKickPleat.CheckedChanged, chkBeltLoops.CheckedChanged, chkCbBoxPleat.CheckedChanged,
-            chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkSFPleat.CheckedChanged
+            optWaist1.Click, optWaist2.Click, optWaist3.Click, optWaist4.Click, optWaist5.Click, optWaist6.Click,
+            optWaist7.Click, optWaist8.Click, optWaist9.Click, optWaist10.Click, optWaist11.Click, optWaistFit1.Click,
+            optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click,
+            optWrapShape5.Click, optWrapShape6.Click, chkBKickPleat.CheckedChanged, chkBeltLoops.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged,
+            chkFKickPleat.CheckedChanged, chkSFPleat.CheckedChanged
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub

@@ -64,7 +64,7 @@ Module modStyleControls
         {"optPStyle", {"LStyle", "PantStyle"}}, {"optPantCut", {"CrotchCut", ""}},
         {"optWaist", {"LWaist", "PantWaist"}}, {"optLDarts", {"LDarts", "PantDartStyle"}}, {"optTrain", {"TrainStyle", ""}},
         {"optTrainHem", {"TrainHemline", ""}}, {"6optClosure", {"LClosure", "LClosure"}}, {"6optHem", {"PantsHemline", "HemTreatment"}},
-        {"8optClosure", {"LClosure", "LClosure"}}, {"5optHem", {"PantsHemline", "PantHem"}},
+        {"8optClosure", {"LClosure", "LClosure"}}, {"8optWaist", {"LWaist", "SkirtWaist"}}, {"5optHem", {"PantsHemline", "PantHem"}},
         {"chkBKickPleat", {"BKickPleat", "BKickPleat"}}, {"chkFKickPleat", {"FKickPleat", "FKickPleat"}}, {"chkCbBoxPleat", {"CbBoxPleat", "CbPleat"}},
         {"chkCfBoxPleat", {"CFBoxPleat", "CfPleat"}}, {"chkSFPleat", {"SsBoxPleat", "SsPleat"}}, {"chkBYoke", {"BYoke", "BYokes"}},
         {"chkFYoke", {"FYoke", "FYokes"}}, {"chkBeltBack", {"BeltedBack", "BeltBack"}}, {"chkBeltFront", {"BeltedFront", "BeltFront"}},

@@ -1128,20 +1128,20 @@ Module modEnumeratedTypes
     End Enum
 End Module
 Module Constants
-    Friend Const SLACK As Integer = 21
-    Friend Const WRAP_CLOSURE As Integer = 22
+    Friend Const SLACK As Integer = 5
+    Friend Const WRAP_CLOSURE As Integer = 2
     Friend Const NO_CLOSURE As Integer = 0
-    Friend Const BACK_ZIPPER As Integer = 23
-    Friend Const ONE_DART As Integer = 24
-    Friend Const STRAIGHT_LINE As Integer = 25
-    Friend Const WAISTBAND As Integer = 26
+    Friend Const BACK_ZIPPER As Integer = 4
+    Friend Const ONE_DART As Integer = 1
+    Friend Const STRAIGHT_LINE As Integer = 1
+    Friend Const WAISTBAND As Integer = 1
     Friend Const SKORTS As Integer = 27
-    Friend Const ELASTIC_CLOSURE As Integer = 28
-    Friend Const ELASTIC_WAIST As Integer = 29
-    Friend Const LOW_ELASTIC_WAIST As Integer = 30
+    Friend Const ELASTIC_CLOSURE As Integer = 15
+    Friend Const ELASTIC_WAIST As Integer = 3
+    Friend Const LOW_ELASTIC_WAIST As Integer = 10
     Friend Const NO_DART As Integer = 0
-    Friend Const TWO_DARTS As Integer = 31
-    Friend Const KICK_PLEAT As Integer = 32
+    Friend Const TWO_DARTS As Integer = 2
+    Friend Const KICK_PLEAT As Integer = 3
     Friend Const STRAIGHT As Integer = 33
     Friend Const FRONT_ZIPPER As Integer = 3
     Friend Const SIDE_ZIPPER As Integer = 5
@@ -1158,9 +1158,9 @@ Module Constants
     Friend Const YOKED_TROUSER_PLEATS As Integer = 39
     Friend Const YOKED_RUCHED As Integer = 40
     Friend Const YOKED_SLACK As Integer = 41
-    Friend Const ONE_GORE As Integer = 42
-    Friend Const TWO_GORES As Integer = 43
-    Friend Const STRAIGHT_WRAP_SHAPE As Integer = 44
+    Friend Const ONE_GORE As Integer = 1
+    Friend Const TWO_GORES As Integer = 2
+    Friend Const STRAIGHT_WRAP_SHAPE As Integer = 1
 End Module
 Module modStringConstants
     Friend Enum BodySidePatternPiece

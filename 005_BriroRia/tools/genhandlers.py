@@ -32,8 +32,8 @@ FORMS = {  # form: (title, garment type, combo loader)
 # option groups and check boxes named otherwise than their field: the keys of modStyleControls' StyleFieldsByControl
 # (a garment type before the name: that screen's own)
 NAMED = re.findall(r'\{"(\d*)((?:opt|chk)\w+)", \{', open(os.path.join(src, 'modStyleControls.vb'), encoding='utf-8-sig').read())
-FORM_SKIP = {  # groups whose SetStyleOptions routine still fails on the screen (an unbound button or constant): no handler yet
-    'frmSkirts': {'Waist', 'HemSweep', 'FWaistDarts', 'BWaistDarts'},
+FORM_SKIP = {  # groups whose SetStyleOptions routine still fails on the screen (an unbound button) in a program linking it: no handler yet
+    'frmSkirts': {'HemSweep'},  # 004's HemSweep routine (SetActivewearHemSweepOptions) reads buttons 004 loads only for frmActivewear
 }
 FORM_UNNAMED = ('frmSlopers', 'frmToddlers', 'frmInfants')  # not yet tried: only the groups named after their field
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']

@@ -105,6 +105,32 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>The Skirts screen's waistline, waist dart and inset pleat buttons, clicked as the user clicks them.</summary>
+        <Fact>
+        Public Sub Skirts_TheWaistlineAndDartButtonsRedraftThePieces()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnSkirts"), frmSkirts)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            ' The faced elastic waist opens the waist darts; two front darts are drafted.
+            OnClick(frm.optWaist11)
+            Assert.Equal(11, udtStyle.LWaist)
+            Assert.True(frm.optFWaistDarts2.Enabled)
+            Dim iOneDart As Integer = ChildrenStart.EntityCount(frm.CAD1)
+            OnClick(frm.optFWaistDarts2)
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) > iOneDart)
+            ' Without inset pleats the darts go back to one.
+            OnClick(frm.optInsetPleats2)
+            Assert.Equal(1, udtStyle.NumFWaistDarts)
+            Assert.True(frm.optFWaistDarts1.Checked)
+            ' The full elastic waist closes the darts and the closures.
+            OnClick(frm.optWaist3)
+            Assert.False(frm.optFWaistDarts1.Enabled)
+            Assert.Equal(0, udtStyle.LClosure)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub DressesAndJumpsuits_TheSkirtAndPantsTabsDraftTheirLowerPart()
             Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
