@@ -249,6 +249,12 @@ Partial Public Class frmDresses
         SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
     End Sub
 
+    Private Sub YokeControls_Click(sender As Object, e As EventArgs) Handles chkBYoke.CheckedChanged, chkFYoke.CheckedChanged, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click,
+            optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
+        If bIsLoading Then Return
+        SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
+    End Sub
+
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbBNeckDepth.SelectedIndexChanged, cmbBYokeDepth.SelectedIndexChanged, cmbBustCupAdj.SelectedIndexChanged, cmbCbExtension.SelectedIndexChanged, cmbCbWaistDepth.SelectedIndexChanged,
             cmbCfExtension.SelectedIndexChanged, cmbCfWaistDepth.SelectedIndexChanged, cmbChestEase.SelectedIndexChanged, cmbCollarBandHeight.SelectedIndexChanged, cmbCollarBandWidth.SelectedIndexChanged, cmbCollarSpread.SelectedIndexChanged,
             cmbDartOverride.SelectedIndexChanged, cmbDartPtHorz.SelectedIndexChanged, cmbDartPtVert.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged, cmbFNeckDepth.SelectedIndexChanged, cmbFYokeDepth.SelectedIndexChanged,

@@ -72,6 +72,19 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub YokedSheath_FrontYokeBoxDraftsAClosedFrontWithItsYoke()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            frm.chkFYoke.Checked = True
+            Application.DoEvents()
+            ' For the Yoked style the front yoke brings the back yoke with it (EnableFrontYokes).
+            Assert.True(udtStyle.FYoke AndAlso udtStyle.BYoke AndAlso frm.chkBYoke.Checked)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, front yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub DressSkirtTab_TheSkirtPickedIsDraftedOnTheSkirtLayers()
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
