@@ -85,6 +85,19 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub SheathLengthButton_RedraftsTheSheathAtThatLength()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            Dim dKnee As Double = DaywearStart.Entities(CAD1).Where(Function(x) x.Layer = LAYER_UFRONT).Min(Function(x) x.YLL)
+            DispatcherTests.ClickOn(frm.optSheathLength2)
+            Dim dMini As Double = DaywearStart.Entities(CAD1).Where(Function(x) x.Layer = LAYER_UFRONT).Min(Function(x) x.YLL)
+            Assert.Equal("Mini", udtStyleText.SheathLenOption)
+            Assert.True(dMini > dKnee + 1, "Mini hem at " & dMini & ", knee at " & dKnee)
+            AssertClosedPieces(CAD1, "Sheaths Classic, Mini", LAYER_UFRONT, LAYER_UBACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub DressSkirtTab_TheSkirtPickedIsDraftedOnTheSkirtLayers()
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
