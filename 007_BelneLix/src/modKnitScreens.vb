@@ -1,10 +1,10 @@
 ''' <summary>
 ''' 007's Tops and Dresses screens are 005's frmBlouses and frmDresses (linked), whose front closure buttons are
-''' tagged with 005's numbers and have no click handler. 007's front closures (modClosureNavigation,
+''' tagged with 005's numbers. 007's front closures (modClosureNavigation,
 ''' DrawFrontClosure) are No Closure 0, Front Zipper 2, Single Breasted 3, Double Breasted 4, Button Placket 5,
 ''' Side Zipper 6 and Hidden Placket 8; UClosureBtns(n) is the button optClosure&lt;n&gt;, so each of these takes
-''' the place and caption 005 gives the same closure (005's 1 and 7 go). Both screens call this after their own
-''' Load has drafted the new style (frm*.FENTEVEX.vb).
+''' the place and caption 005 gives the same closure (005's 1 and 7 go); the screens' own handler (SetStyleFromControl)
+''' takes the button's number. Both screens call this after their own Load has drafted the new style (frm*.FENTEVEX.vb).
 ''' </summary>
 Module modKnitScreens
     Friend Sub SetKnitScreenOptions()
@@ -21,17 +21,12 @@ Module modKnitScreens
                 .Bounds = rcRows(i)
                 .Text = sRows(i)
                 .Visible = True
-                AddHandler .Click, AddressOf FrontClosure_Click
             End With
         Next
         ' ResetStructures gives a new style 005's Single Breasted (1), which is 007's 3
         If udtStyle.UClosure = 1 Then
             UClosureBtns(3).Checked = True
-            FrontClosure_Click(UClosureBtns(3), EventArgs.Empty)
+            SetStyleFromControl(UClosureBtns(3))
         End If
-    End Sub
-
-    Private Sub FrontClosure_Click(sender As Object, e As EventArgs)
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "UClosure"))
     End Sub
 End Module
