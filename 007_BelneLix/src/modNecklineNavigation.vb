@@ -480,6 +480,14 @@ Module modNecklineNavigation
                     cmbNeckWidth.Text = Math.Round(udtSetting.NeckWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                 Case "Ballet", "Scarf Wrap", "Deco", "Yoga Top", "Mock Wrap", "Infinity", "Bandeau", "Warm Up", "Wrap Dress", "Ballerina", "One Shoulder", "Criss Cross", "Shoulder Cut Out", "Shoulder Drape"
                     bEnabled = False
+                Case "Cowl"
+                    ' The cowl front (DressCowlFront) mirrors its second half from the neck point of
+                    ' neckline 20 or 33 only, so the Cowl style opens on the Cowl neckline.
+                    If udtStyle.FNeckline <> 20 And udtStyle.FNeckline <> 33 Then
+                        udtStyle.FNeckline = 20
+                        udtStyleText.FNeckline = "Cowl"
+                        lstFNeckStyles.SelectedItem = udtStyleText.FNeckline
+                    End If
 
             End Select
             ''========================================================================================

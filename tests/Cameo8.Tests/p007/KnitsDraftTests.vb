@@ -67,7 +67,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Cowl dress with the cowl neckline picked in the list drafts the whole cowl front (both halves) and the back
+        ' Job: the Cowl dress picked in the style list opens on the Cowl neckline and drafts the whole cowl front (both halves) and the back
         <Fact>
         Public Sub CowlDress_DraftsClosedFrontAndBackWithTheirArmholes()
             KnitsStart.LoadWomensChart()
@@ -75,9 +75,9 @@ Namespace Global.BelneLix.Tests
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
             PickFromList(frm.lstMainStyles, "Cowl")
-            PickFromList(frm.lstFNeckStyles, "Cowl")
             Assert.Equal("Cowl", udtStyleText.UStyle)
             Assert.Equal("Cowl", udtStyleText.FNeckline)
+            Assert.Equal("Cowl", frm.lstFNeckStyles.Text)
             AssertClosedOutline(gActiveCAD, "Cowl dress front", 100, colSeams)
             AssertClosedOutline(gActiveCAD, "Cowl dress back", 104, colSeams)
             AssertArmholeLengths("Cowl dress")
