@@ -188,7 +188,7 @@ End Enum
 Friend Enum eHemShape
     CurvedFront = 0
     eStraight = 1
-    Straight = 2
+    Straight = 1
     StairHalf = 3
     VCenter = 4
     Pointed = 5

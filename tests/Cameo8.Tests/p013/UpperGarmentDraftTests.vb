@@ -85,6 +85,16 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub PeasantSheath_TakesTheStraightHemAndDraftsAClosedFront()
+            OpenFromHome(Function(w) w.btnToddlers)
+            DispatcherTests.PickStyle(My.MyProject.Forms.frmSheaths, "Peasant")
+            Assert.Equal(1, udtStyle.HemShape)
+            Assert.True(HemShapeBtns(1).Checked, "Straight hem button")
+            AssertClosedPieces(CAD1, "Sheaths Peasant", LAYER_UFRONT)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub SheathLengthButton_RedraftsTheSheathAtThatLength()
             OpenFromHome(Function(w) w.btnToddlers)
             Dim frm = My.MyProject.Forms.frmSheaths
