@@ -14,7 +14,9 @@ Partial Module modPatterns
 
     Friend Sub DrawSheath()
         BeginPattern()
-        Select Case udtStyleText.UStyle
+        ' A Yoked sheath is drafted with its yokes only when its front yoke is on (chkFYoke), as its
+        ' side seam (DrawSheathFrontSideseam), front view and front dart choices take it; else plain.
+        Select Case If(udtStyleText.UStyle = "Yoked" And Not udtStyle.FYoke, "", udtStyleText.UStyle)
             Case "Halter"
                 Select Case udtStyle.FDarts
                     Case 0 : Call HalterSheathFront()
@@ -111,9 +113,10 @@ Partial Module modPatterns
             Case "Yoked"
                 Select Case udtStyle.FDarts
                     Case 0
-                        ' A dartless yoke sits at the shoulder, armscye, chest or neck (YokeStyle 1-4).
-                        Select Case udtStyle.YokeStyle
-                            Case 2
+                        ' A dartless yoke's seam is the yoke seam button's (YokeSeam 1 Armscye, 2 Shoulder,
+                        ' 3 Chest, 4 Neckline); each draft reads the yoke style (Straight, Curved, Vee) itself.
+                        Select Case udtStyle.YokeSeam
+                            Case 1
                                 Call SheathNoDartArmscyeYokeFront()
                                 Call SheathNoDartArmscyeYokeBack()
                             Case 3
