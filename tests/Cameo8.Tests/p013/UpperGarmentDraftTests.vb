@@ -72,15 +72,23 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
-        Public Sub YokedSheath_FrontYokeBoxDraftsAClosedFrontWithItsYoke()
+        Public Sub YokedSheath_PickedFromTheListDraftsClosedPieces()
             OpenFromHome(Function(w) w.btnToddlers)
             Dim frm = My.MyProject.Forms.frmSheaths
             DispatcherTests.PickStyle(frm, "Yoked")
-            frm.chkFYoke.Checked = True
-            Application.DoEvents()
-            ' For the Yoked style the front yoke brings the back yoke with it (EnableFrontYokes).
-            Assert.True(udtStyle.FYoke AndAlso udtStyle.BYoke AndAlso frm.chkBYoke.Checked)
-            AssertClosedPieces(CAD1, "Sheaths Yoked, front yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            ' Its yoke boxes stay off (EnableYokesByStyle), so it is the plain sheath with its side dart.
+            Assert.False(udtStyle.FYoke OrElse frm.chkFYoke.Checked)
+            AssertClosedPieces(CAD1, "Sheaths Yoked", LAYER_UFRONT, LAYER_UBACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub PeasantSheath_TakesTheStraightHemAndDraftsAClosedFront()
+            OpenFromHome(Function(w) w.btnToddlers)
+            DispatcherTests.PickStyle(My.MyProject.Forms.frmSheaths, "Peasant")
+            Assert.Equal(1, udtStyle.HemShape)
+            Assert.True(HemShapeBtns(1).Checked, "Straight hem button")
+            AssertClosedPieces(CAD1, "Sheaths Peasant", LAYER_UFRONT)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
