@@ -620,12 +620,13 @@ Friend Enum eBodyStyle
     StairHalf = 13
     Trumpet = 14
 End Enum
+' udtStyle.SleeveStyle as GetSleeveTag numbers the sleeves: No Sleeve 0, Raglan 30, Dolman 31, Kimono 32, Peasant 33.
 Friend Enum eSleeveStyle
-    Peasant = 0
-    Dolman = 1
-    Raglan = 2
-    Kimono = 3
-    NO_SLEEVE = 4
+    Peasant = 33
+    Dolman = 31
+    Raglan = 30
+    Kimono = 32
+    NO_SLEEVE = 0
 End Enum
 Friend Enum ePantsULength
     NoWaistLength = 0
