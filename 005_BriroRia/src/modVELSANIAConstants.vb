@@ -1038,8 +1038,10 @@ Module StyleConstants
     Friend Enum GarmentTypeConstants
         Vest = 0
     End Enum
+    ' Compared with udtStyle.FDarts/BDarts by the shoulder lines: Yes is the shoulder princess's 1 (GetFrontDartTag), whose
+    ' shoulder is drawn in two halves; No Darts is 0.
     Friend Enum YesNo
-        Yes = 0
+        Yes = 1
     End Enum
     Friend Enum BodySideConstants
         BSide = 0
