@@ -56,10 +56,8 @@ Partial Module modPatterns
                 Call ClassicVestFront()
             Case "Bolero Vest"
                 Call BoleroVestFront()
-                Call BoleroVestBack()
             Case "Pinafore Vest", "Pinafore"
                 Call PinaforeFront()
-                Call PinaforeBack()
             Case Else
                 Call BlouseFront()
                 Call BlouseBack()
@@ -164,7 +162,6 @@ Partial Module modPatterns
                 Call ClassicVestBack()
             Case "Bolero Vest"
                 Call BoleroVestFront()
-                Call BoleroVestBack()
             Case "Formal Vest"
                 Call FormalVest()
                 Call FormalVestBack()
