@@ -89,7 +89,6 @@ Partial Module modPatterns
                 Call DressSundressFront()
             Case "Ballerina"
                 Call DressBallerinaFront()
-                Call DressBallerinaBack()
             Case "Cowl"
                 Call DressCowlFront()
                 Call DressBack()
@@ -136,7 +135,6 @@ Partial Module modPatterns
         Select Case udtStyleText.UStyle
             Case "Jeans Jacket"
                 Call JeansJacketFront()
-                Call JeansJacketBack()
             Case "Shrug"
                 Call ShrugFront()
             Case "Bolero"
@@ -144,10 +142,8 @@ Partial Module modPatterns
                 Call BoleroJacketFront()
             Case "Hooded Jacket", "Hoodie"
                 Call HoodedJacketFront()
-                Call HoodedJacketBack()
             Case "Hooded Coverup"
                 Call HoodedCoverupFront()
-                Call HoodedCoverupBack()
             Case "Poncho"
                 Call PonchoFront()
             Case "Cape"
