@@ -28,7 +28,6 @@ Partial Module modPatterns
                 Call DressShirtBack()
             Case "Oversized Shirt", "Sweatshirt"
                 Call OversizedShirtFront()
-                Call OversizedShirtBack()
             Case "Caftan"
                 Call CaftanFront()
             Case "Tie Top"
