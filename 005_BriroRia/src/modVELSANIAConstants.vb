@@ -1001,9 +1001,10 @@ Friend Enum enumZipperType
     Lapped = 3
     Separating = 4
 End Enum
+' cUFront and cUBack are the front and back pattern layers the vests draft on (100 and 104, as every other bodice).
 Friend Enum LayerConstants
-    cUFront = 0
-    cUBack = 1
+    cUFront = 100
+    cUBack = 104
     cFacingFront = 2
     cFacingSideFront = 3
     cFacingBack = 4
