@@ -55,6 +55,61 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>Picks a style from the screen's style list as the user clicks it.</summary>
+        Private Shared Sub PickStyle(frm As Form, sStyle As String)
+            Dim lst = CType(frm.Controls.Find("lstMainStyles", True)(0), DevExpress.XtraEditors.BaseListBoxControl)
+            lst.SelectedItem = sStyle
+            Assert.Equal(sStyle, lst.Text)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>
+        ''' A style picked after another drafts closed pieces on the front and back layers at the armhole drop set:
+        ''' a sleeveless or cut-on-sleeve style runs no sleeve-cap armhole check (the reset's No Sleeve is 0), and an
+        ''' undarted back draws its shoulder seam whole.
+        ''' </summary>
+        <Theory>
+        <InlineData("btnBlouses", "Halter", "Classic Vest")>
+        <InlineData("btnBlouses", "Classic", "Raglan")>
+        <InlineData("btnBlouses", "Classic", "Dolman")>
+        <InlineData("btnDresses", "Classic", "Dolman")>
+        Public Sub UpperStyle_DraftsClosedBodicesAtTheArmholeDropSet(sButton As String, sBefore As String, sStyle As String)
+            Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+            ChildrenStart.Boxes.Clear()
+            PickStyle(frm, sBefore)
+            PickStyle(frm, sStyle)
+            Assert.Equal(udtSetting.ArmDropSetting, udtSetting.Armdrop)
+            ' The outlines, without their allowances (the vest's allowance is not checked here).
+            For Each iLayer In {100, 104}
+                PieceAssert.AssertClosedOutline(CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl), sStyle, iLayer, colSeams)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>A style whose front drafts its own back draws its back once: as many back labels as front labels.</summary>
+        <Theory>
+        <InlineData("btnBlouses", "Sweatshirt")>
+        <InlineData("btnBlouses", "Bolero Vest")>
+        <InlineData("btnBlouses", "Pinafore")>
+        <InlineData("btnJackets", "Jeans Jacket")>
+        <InlineData("btnJackets", "Hooded Jacket")>
+        Public Sub FrontThatDraftsItsBack_DrawsOneBack(sButton As String, sStyle As String)
+            Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+            PickStyle(frm, sStyle)
+            Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+            Dim iFronts As Integer = 0, iBacks As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetTextString(lHandle) = "Pattern: Front" Then iFronts += 1
+                If cad.GetTextString(lHandle) = "Pattern: Back" Then iBacks += 1
+                bOK = cad.NextValid(lHandle)
+            End While
+            Assert.True(iFronts > 0)
+            Assert.Equal(iFronts, iBacks)
+        End Sub
+
     End Class
 
 End Namespace
