@@ -28,7 +28,6 @@ Partial Module modPatterns
                 Call DressShirtBack()
             Case "Oversized Shirt", "Sweatshirt"
                 Call OversizedShirtFront()
-                Call OversizedShirtBack()
             Case "Caftan"
                 Call CaftanFront()
             Case "Tie Top"
@@ -56,10 +55,8 @@ Partial Module modPatterns
                 Call ClassicVestFront()
             Case "Bolero Vest"
                 Call BoleroVestFront()
-                Call BoleroVestBack()
             Case "Pinafore Vest", "Pinafore"
                 Call PinaforeFront()
-                Call PinaforeBack()
             Case Else
                 Call BlouseFront()
                 Call BlouseBack()
@@ -91,7 +88,6 @@ Partial Module modPatterns
                 Call DressSundressFront()
             Case "Ballerina"
                 Call DressBallerinaFront()
-                Call DressBallerinaBack()
             Case "Cowl"
                 Call DressCowlFront()
                 Call DressBack()
@@ -138,7 +134,6 @@ Partial Module modPatterns
         Select Case udtStyleText.UStyle
             Case "Jeans Jacket"
                 Call JeansJacketFront()
-                Call JeansJacketBack()
             Case "Shrug"
                 Call ShrugFront()
             Case "Bolero"
@@ -146,10 +141,8 @@ Partial Module modPatterns
                 Call BoleroJacketFront()
             Case "Hooded Jacket", "Hoodie"
                 Call HoodedJacketFront()
-                Call HoodedJacketBack()
             Case "Hooded Coverup"
                 Call HoodedCoverupFront()
-                Call HoodedCoverupBack()
             Case "Poncho"
                 Call PonchoFront()
             Case "Cape"
@@ -164,7 +157,6 @@ Partial Module modPatterns
                 Call ClassicVestBack()
             Case "Bolero Vest"
                 Call BoleroVestFront()
-                Call BoleroVestBack()
             Case "Formal Vest"
                 Call FormalVest()
                 Call FormalVestBack()

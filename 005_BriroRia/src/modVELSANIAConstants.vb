@@ -620,12 +620,13 @@ Friend Enum eBodyStyle
     StairHalf = 13
     Trumpet = 14
 End Enum
+' udtStyle.SleeveStyle as GetSleeveTag numbers the sleeves: No Sleeve 0, Raglan 30, Dolman 31, Kimono 32, Peasant 33.
 Friend Enum eSleeveStyle
-    Peasant = 0
-    Dolman = 1
-    Raglan = 2
-    Kimono = 3
-    NO_SLEEVE = 4
+    Peasant = 33
+    Dolman = 31
+    Raglan = 30
+    Kimono = 32
+    NO_SLEEVE = 0
 End Enum
 Friend Enum ePantsULength
     NoWaistLength = 0
@@ -1000,9 +1001,10 @@ Friend Enum enumZipperType
     Lapped = 3
     Separating = 4
 End Enum
+' cUFront and cUBack are the front and back pattern layers the vests draft on (100 and 104, as every other bodice).
 Friend Enum LayerConstants
-    cUFront = 0
-    cUBack = 1
+    cUFront = 100
+    cUBack = 104
     cFacingFront = 2
     cFacingSideFront = 3
     cFacingBack = 4
@@ -1037,8 +1039,10 @@ Module StyleConstants
     Friend Enum GarmentTypeConstants
         Vest = 0
     End Enum
+    ' Compared with udtStyle.FDarts/BDarts by the shoulder lines: Yes is the shoulder princess's 1 (GetFrontDartTag), whose
+    ' shoulder is drawn in two halves; No Darts is 0.
     Friend Enum YesNo
-        Yes = 0
+        Yes = 1
     End Enum
     Friend Enum BodySideConstants
         BSide = 0
