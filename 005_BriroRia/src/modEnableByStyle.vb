@@ -578,7 +578,7 @@ Module modEnableByStyle
     Friend Sub EnableYokesByStyle()
 
         Select Case udtStyleText.UStyle
-            Case "Classic", "Sleeveless", "Tee Shirt", "Dolman"
+            Case "Classic", "Sleeveless", "Tee Shirt", "Dolman", "Yoked"
                 chkFYoke.Enabled = True
                 chkBYoke.Enabled = True
         End Select
