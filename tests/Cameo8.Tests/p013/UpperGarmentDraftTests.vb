@@ -76,9 +76,11 @@ Namespace Global.GarviNia.Tests
             OpenFromHome(Function(w) w.btnToddlers)
             Dim frm = My.MyProject.Forms.frmSheaths
             DispatcherTests.PickStyle(frm, "Yoked")
-            ' Its yoke boxes stay off (EnableYokesByStyle), so it is the plain sheath with its side dart.
-            Assert.False(udtStyle.FYoke OrElse frm.chkFYoke.Checked)
             AssertClosedPieces(CAD1, "Sheaths Yoked", LAYER_UFRONT, LAYER_UBACK)
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            ' For the Yoked style the front yoke brings the back yoke with it (EnableFrontYokes).
+            Assert.True(udtStyle.FYoke AndAlso udtStyle.BYoke AndAlso frm.chkBYoke.Checked)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, front yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
