@@ -1654,9 +1654,9 @@ Friend Enum eYokeStyle
     eCurved = 1
     eStraight = 2
     eNone = 3
-    cnstYokeCurved = 4
-    cnstYokePointed = 5
-    cnstYokeCut = 6
+    cnstYokeCurved = 2
+    cnstYokePointed = 1
+    cnstYokeCut = 3
 End Enum
 Friend Enum ECategory
     cnstCategoryShorts = 0

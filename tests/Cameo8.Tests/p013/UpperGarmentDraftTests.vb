@@ -85,6 +85,18 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub YokedSheath_CurvedYokeButtonGivesTheBodyTheYokesCurve()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            DispatcherTests.ClickOn(frm.optYokeStyle2)
+            Assert.Equal(2, udtStyle.YokeStyle)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, armscye yoke, curved", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub PeasantSheath_TakesTheStraightHemAndDraftsAClosedFront()
             OpenFromHome(Function(w) w.btnToddlers)
             DispatcherTests.PickStyle(My.MyProject.Forms.frmSheaths, "Peasant")
