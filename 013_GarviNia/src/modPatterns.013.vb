@@ -111,10 +111,12 @@ Partial Module modPatterns
                 Call SheathCowlFront()
                 Call SheathCowlBack()
             Case "Yoked"
-                Select Case udtStyle.FDarts
+                ' Only the armscye seam offers front darts; the other seams' buttons are off (dartless).
+                Select Case If(udtStyle.YokeSeam = 1, udtStyle.FDarts, 0)
                     Case 0
                         ' A dartless yoke's seam is the yoke seam button's (YokeSeam 1 Armscye, 2 Shoulder,
-                        ' 3 Chest, 4 Neckline); each draft reads the yoke style (Straight, Curved, Vee) itself.
+                        ' 3 Chest, 4 Neckline, 5 Tuxedo with the armscye back its back view shows); each draft
+                        ' reads the yoke style (Straight, Curved, Vee) itself.
                         Select Case udtStyle.YokeSeam
                             Case 1
                                 Call SheathNoDartArmscyeYokeFront()
@@ -125,6 +127,9 @@ Partial Module modPatterns
                             Case 4
                                 Call SheathNoDartNeckYokeFront()
                                 Call SheathNoDartNeckYokeBack()
+                            Case 5
+                                Call SheathTuxedoYoke()
+                                Call SheathNoDartArmscyeYokeBack()
                             Case Else
                                 Call SheathNoDartShoulderYokeFront()
                                 Call SheathNoDartShoulderYokeBack()

@@ -97,6 +97,21 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub YokedSheath_NecklineAndTuxedoSeamsDraftTheirOwnYokes()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            DispatcherTests.ClickOn(frm.optYokeSeam4)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, neckline yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
+            ' The back's allowance at its sloped yoke seam stops short of the centre back's (left alone).
+            AssertClosedOutline(CAD1, "Sheaths Yoked, neckline yoke back", LAYER_UBACK, colSeams)
+            DispatcherTests.ClickOn(frm.optYokeSeam5)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, tuxedo yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub PeasantSheath_TakesTheStraightHemAndDraftsAClosedFront()
             OpenFromHome(Function(w) w.btnToddlers)
             DispatcherTests.PickStyle(My.MyProject.Forms.frmSheaths, "Peasant")
