@@ -76,9 +76,38 @@ Namespace Global.GarviNia.Tests
             OpenFromHome(Function(w) w.btnToddlers)
             Dim frm = My.MyProject.Forms.frmSheaths
             DispatcherTests.PickStyle(frm, "Yoked")
-            ' Its yoke boxes stay off (EnableYokesByStyle), so it is the plain sheath with its side dart.
-            Assert.False(udtStyle.FYoke OrElse frm.chkFYoke.Checked)
             AssertClosedPieces(CAD1, "Sheaths Yoked", LAYER_UFRONT, LAYER_UBACK)
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            ' For the Yoked style the front yoke brings the back yoke with it (EnableFrontYokes).
+            Assert.True(udtStyle.FYoke AndAlso udtStyle.BYoke AndAlso frm.chkBYoke.Checked)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, front yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub YokedSheath_CurvedYokeButtonGivesTheBodyTheYokesCurve()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            DispatcherTests.ClickOn(frm.optYokeStyle2)
+            Assert.Equal(2, udtStyle.YokeStyle)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, armscye yoke, curved", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
+        Public Sub YokedSheath_NecklineAndTuxedoSeamsDraftTheirOwnYokes()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            DispatcherTests.ClickOn(frm.optYokeSeam4)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, neckline yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
+            ' The back's allowance at its sloped yoke seam stops short of the centre back's (left alone).
+            AssertClosedOutline(CAD1, "Sheaths Yoked, neckline yoke back", LAYER_UBACK, colSeams)
+            DispatcherTests.ClickOn(frm.optYokeSeam5)
+            AssertClosedPieces(CAD1, "Sheaths Yoked, tuxedo yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
