@@ -72,7 +72,7 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
-        Public Sub YokedSheath_PickedFromTheListDraftsClosedPieces()
+        Public Sub YokedSheath_PickedFromTheListAndItsYokeChoicesDraftClosedPieces()
             OpenFromHome(Function(w) w.btnToddlers)
             Dim frm = My.MyProject.Forms.frmSheaths
             DispatcherTests.PickStyle(frm, "Yoked")
@@ -81,27 +81,11 @@ Namespace Global.GarviNia.Tests
             ' For the Yoked style the front yoke brings the back yoke with it (EnableFrontYokes).
             Assert.True(udtStyle.FYoke AndAlso udtStyle.BYoke AndAlso frm.chkBYoke.Checked)
             AssertClosedPieces(CAD1, "Sheaths Yoked, front yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
-            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
-        End Sub
-
-        <Fact>
-        Public Sub YokedSheath_CurvedYokeButtonGivesTheBodyTheYokesCurve()
-            OpenFromHome(Function(w) w.btnToddlers)
-            Dim frm = My.MyProject.Forms.frmSheaths
-            DispatcherTests.PickStyle(frm, "Yoked")
-            DispatcherTests.ClickOn(frm.chkFYoke)
+            ' The curved yoke button gives the body the yoke's curve
             DispatcherTests.ClickOn(frm.optYokeStyle2)
             Assert.Equal(2, udtStyle.YokeStyle)
             AssertClosedPieces(CAD1, "Sheaths Yoked, armscye yoke, curved", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_UBACK, LAYER_YOKE_BACK)
-            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
-        End Sub
-
-        <Fact>
-        Public Sub YokedSheath_NecklineAndTuxedoSeamsDraftTheirOwnYokes()
-            OpenFromHome(Function(w) w.btnToddlers)
-            Dim frm = My.MyProject.Forms.frmSheaths
-            DispatcherTests.PickStyle(frm, "Yoked")
-            DispatcherTests.ClickOn(frm.chkFYoke)
+            ' The neckline and tuxedo seams draft their own yokes
             DispatcherTests.ClickOn(frm.optYokeSeam4)
             AssertClosedPieces(CAD1, "Sheaths Yoked, neckline yoke", LAYER_UFRONT, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
             ' The back's allowance at its sloped yoke seam stops short of the centre back's (left alone).
