@@ -1,5 +1,6 @@
 ' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
 ' A front routine that drafts its own back (in each part that compiles this file) is called alone.
+' 005's DressShirtFront (004 links it) drafts its back; 013's (VELROVEX) drafts none.
 
 Partial Module modPatterns
 
@@ -25,7 +26,9 @@ Partial Module modPatterns
                 Call CasualShirtFront()
             Case "Dress Shirt"
                 Call DressShirtFront()
+#If VELROVEX Then
                 Call DressShirtBack()
+#End If
             Case "Oversized Shirt", "Sweatshirt"
                 Call OversizedShirtFront()
             Case "Caftan"

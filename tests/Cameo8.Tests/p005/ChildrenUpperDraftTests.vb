@@ -90,6 +90,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>A style whose front drafts its own back draws its back once: as many back labels as front labels.</summary>
         <Theory>
         <InlineData("btnBlouses", "Sweatshirt")>
+        <InlineData("btnBlouses", "Dress Shirt")>
         <InlineData("btnBlouses", "Bolero Vest")>
         <InlineData("btnBlouses", "Pinafore")>
         <InlineData("btnJackets", "Jeans Jacket")>
