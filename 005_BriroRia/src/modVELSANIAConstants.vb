@@ -628,10 +628,12 @@ Friend Enum eSleeveStyle
     Kimono = 32
     NO_SLEEVE = 0
 End Enum
+' The Dresses' and Jumpsuits' bodice length buttons (optBodLength Tag): 0 Dress Length / No Waistline,
+' 1 Waist Length, 4 Drop Length (at the hip); 2 is the hidden Midriff Waist, which drafts midriff pieces.
 Friend Enum ePantsULength
     NoWaistLength = 0
-    HipLength = 1
-    WaistLength = 2
+    HipLength = 4
+    WaistLength = 1
 End Enum
 Friend Enum WaistFit
     Straight = 0

@@ -98,17 +98,36 @@ Namespace Global.BriroRia.Tests
         Public Sub FrontThatDraftsItsBack_DrawsOneBack(sButton As String, sStyle As String)
             Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
             PickStyle(frm, sStyle)
+            Dim lstLabels = Labels(frm)
+            Dim iFronts As Integer = lstLabels.Where(Function(t) t = "Pattern: Front").Count()
+            Assert.True(iFronts > 0)
+            Assert.Equal(iFronts, lstLabels.Where(Function(t) t = "Pattern: Back").Count())
+        End Sub
+
+        ''' <summary>The texts drawn on the screen's drawing.</summary>
+        Private Shared Function Labels(frm As Form) As List(Of String)
             Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
-            Dim iFronts As Integer = 0, iBacks As Integer = 0
+            Dim lst As New List(Of String)
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
-                If cad.GetTextString(lHandle) = "Pattern: Front" Then iFronts += 1
-                If cad.GetTextString(lHandle) = "Pattern: Back" Then iBacks += 1
+                lst.Add(cad.GetTextString(lHandle))
                 bOK = cad.NextValid(lHandle)
             End While
-            Assert.True(iFronts > 0)
-            Assert.Equal(iFronts, iBacks)
+            Return lst
+        End Function
+
+        ''' <summary>
+        ''' The Tie Top dress keeps the Waist Length (1), not the hidden Midriff Waist (2) that drafts midriff pieces,
+        ''' so the Classic picked after it drafts no midriff either.
+        ''' </summary>
+        <Fact>
+        Public Sub ClassicDressAfterTheTieTop_DraftsNoMidriff()
+            Dim frm As Form = ChildrenStart.OpenFromWelcome("btnDresses")
+            PickStyle(frm, "Tie Top")
+            PickStyle(frm, "Classic")
+            Assert.Equal(1, udtStyle.ULength)
+            Assert.DoesNotContain("Pattern: Midriff Front", Labels(frm))
         End Sub
 
     End Class
