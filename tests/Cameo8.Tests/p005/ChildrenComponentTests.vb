@@ -155,6 +155,23 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Jackets' Convertible collar, a classic collar the toddler screen's collar dispatcher has no case for,
+        ''' drafts its closed collar piece.
+        ''' </summary>
+        <Fact>
+        Public Sub Jackets_TheConvertibleCollarDraftsItsPiece()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJackets"), frmJackets)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            ClickItem(frm.lstCollarStyles, "Convertible")
+            Assert.Equal(1, udtStyle.CollarStyle)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Convertible collar", 116)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
         ''' Jackets opened as the first screen after the start: no skirt screen has bound its length
         ''' buttons yet; the jacket's length options are its own (GarmentType.Jacket is the screen's 4).
         ''' </summary>
