@@ -761,10 +761,11 @@ Sub DressShirtYoke(ByVal BYokeArmPt As Point2d)
     LegLength = LINELENGTH(BShoulderPt, dpP1)
 
     ' The front yoke point, shifted so the front shoulder sits on BShoulderPt, is re-placed at the
-    ' same distance from BShoulderPt, turned by pi - dAngle. This joins the front yoke strip onto
-    ' the back yoke at the shoulder. FYokeNeck and FYokeArm are overwritten with these back
-    ' positions, so this must run only once per DressShirtFront.
-    Call LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeNeck)
+    ' same distance from BShoulderPt, turned by -dAngle, the turn that takes the shifted front neck
+    ' onto the back neck. This joins the front yoke strip onto the back yoke at the shoulder.
+    ' FYokeNeck and FYokeArm are overwritten with these back positions, so this must run only once
+    ' per DressShirtFront.
+    Call LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeNeck)
     dpP1.X = -(gdBodyWidth - 0.5)
     dpP1.Y = udtMeas.Cb - udtSetting.BNeckDepth
     dpP2.X = -gdBodyWidth
@@ -779,7 +780,7 @@ Sub DressShirtYoke(ByVal BYokeArmPt As Point2d)
     dpP1.Y = FYokeArm.Y - (ShoulderPt.Y - BShoulderPt.Y)
     LegLength = LINELENGTH(BShoulderPt, dpP1)
 
-    Call LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeArm)
+    Call LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeArm)
 
     dpP0.X = FYokeArm.X - 0.05
     dpP0.Y = FYokeArm.Y - 0.25

@@ -104,6 +104,34 @@ Namespace Global.BriroRia.Tests
             Assert.Equal(iFronts, lstLabels.Where(Function(t) t = "Pattern: Back").Count())
         End Sub
 
+        ''' <summary>
+        ''' The Dress Shirt's yoke (layer 132) takes the front yoke strip onto the back shoulder: none of its lines
+        ''' reaches further than its width across the armhole, which a strip turned half round past the shoulder does.
+        ''' </summary>
+        <Fact>
+        Public Sub DressShirt_TheFrontYokeStripLiesOnTheBackShoulder()
+            Dim frm As Form = ChildrenStart.OpenFromWelcome("btnBlouses")
+            PickStyle(frm, "Dress Shirt")
+            Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+            Dim lstLengths As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim r, g, b As Long
+                cad.GetColorRGB(lHandle, r, g, b)
+                If cad.GetLayer(lHandle) = 132 AndAlso cad.GetKind(lHandle) = KIND_LINE AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colYBack.ToArgb() Then
+                    Dim x0, y0, x1, y1 As Double
+                    cad.GetPoint(lHandle, 0, x0, y0)
+                    cad.GetPoint(lHandle, 1, x1, y1)
+                    lstLengths.Add(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            ' The first is the yoke's line across the armhole from centre back (DressShirtYoke)
+            Assert.True(lstLengths.Count > 3)
+            Assert.True(lstLengths.Max() <= lstLengths(0) + 0.001, String.Join(", ", lstLengths))
+        End Sub
+
         ''' <summary>The texts drawn on the screen's drawing.</summary>
         Private Shared Function Labels(frm As Form) As List(Of String)
             Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
