@@ -805,11 +805,12 @@ Module modClassicShirtStyles
         dpP2.Y = NeckPt.Y - (ShoulderPt.Y - BShoulderPt.Y)
         dAngle = CalcAngle(BShoulderPt, BNeckPt, dpP2)
         ' Each front yoke point is shifted by FXOffset and the shoulder height difference, then
-        ' placed LegLength from BShoulderPt using pi minus dAngle.
+        ' placed LegLength from BShoulderPt turned by -dAngle, the turn that takes the shifted
+        ' front neck onto the back neck.
         dpP1.X = FYokeNeck.X - FXOffset
         dpP1.Y = FYokeNeck.Y - (ShoulderPt.Y - BShoulderPt.Y)
         LegLength = LINELENGTH(BShoulderPt, dpP1)
-        Call LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeNeck)
+        Call LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeNeck)
 
         dpP1.X = -(gdBodyWidth - 1 / 2)
         dpP1.Y = CbNeckPt.Y
@@ -823,7 +824,7 @@ Module modClassicShirtStyles
         dpP1.X = FYokeArm.X - FXOffset
         dpP1.Y = FYokeArm.Y - (ShoulderPt.Y - BShoulderPt.Y)
         LegLength = LINELENGTH(BShoulderPt, dpP1)
-        Call LinePt(BShoulderPt, dpP1, LegLength, 3.14159265358979 - dAngle, FYokeArm)
+        Call LinePt(BShoulderPt, dpP1, LegLength, -dAngle, FYokeArm)
         dpP0.X = FYokeArm.X - (1 / 20)
         dpP0.Y = FYokeArm.Y - 1 / 4
         Call AddLineBP(FYokeArm, BShoulderPt)

@@ -195,6 +195,41 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Dress Shirt's yoke (layer 132) takes the front yoke strip onto the back shoulder: none of its lines
+        ''' reaches further than its width across the armhole, which a strip turned half round past the shoulder does.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheDressShirtsFrontYokeStripLiesOnTheBackShoulder()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dress Shirt")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.Equal("Dress Shirt", udtStyleText.UStyle)
+                Dim lstLengths As New List(Of Double)
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim r, g, b As Long
+                    frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If frm.CAD1.GetLayer(lHandle) = 132 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colYBack.ToArgb() Then
+                        Dim x0, y0, x1, y1 As Double
+                        frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                        frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                        lstLengths.Add(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                ' The first is the yoke's line across the armhole from centre back (DressShirtYoke)
+                Assert.True(lstLengths.Count > 3)
+                Assert.True(lstLengths.Max() <= lstLengths(0) + 0.001, String.Join(", ", lstLengths))
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
         ''' <summary>Lower-left and upper-right corners of the lines a layer holds.</summary>
         Friend Shared Function LayerExtents(cad As CADEngine.NET.CADControl, lLayer As Long) As Double()
             Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
