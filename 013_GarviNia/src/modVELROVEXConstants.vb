@@ -1264,10 +1264,12 @@ Friend Enum eBodyStyle
     StairHalf = 13
     Trumpet = 14
 End Enum
+' The Dresses' and Jumpsuits' bodice length buttons (optBodLength Tag): 0 No Waistline, 1 Waist Length,
+' 4 Drop Waist (at the hip); 2 is the Midriff Waist, which drafts midriff pieces.
 Friend Enum ePantsULength
     NoWaistLength = 0
-    HipLength = 1
-    WaistLength = 2
+    HipLength = 4
+    WaistLength = 1
 End Enum
 ' EnableWaistFitByStyle locks these styles' waist fit to a WaistFitBtns slot: optWaistFit2 "Unfitted"
 ' (Tag 2) for the straight ones, optWaistFit1 "Fitted" (Tag 1) for the closed-dart ones.

@@ -55,12 +55,18 @@ Namespace Global.GarviNia.Tests
         <Fact>
         Public Sub DressMidriffPieces_AreDraftedOnTheBeltAndPeplumLayers()
             DaywearStart.OpenForm("frmDresses")
-            For Each sStyle In {"Kimono", "Dolman"}
-                Dim r = DraftStyle(sStyle)
-                Dim sWhat = sStyle & ": " & String.Join(", ", r.Labels)
-                Assert.True(r.Labels.Contains("Pattern: Front@100") AndAlso r.Labels.Contains("Pattern: Back@104"), sWhat)
-                Assert.True(r.Labels.Contains("Pattern: Midriff Front@144") AndAlso r.Labels.Contains("Pattern: Midriff Back@145"), sWhat)
-            Next
+            ' The Midriff Waist bodice length drafts the midriff pieces.
+            ClickOn(My.MyProject.Forms.frmDresses.optBodLength2)
+            Try
+                For Each sStyle In {"Kimono", "Dolman"}
+                    Dim r = DraftStyle(sStyle)
+                    Dim sWhat = sStyle & ": " & String.Join(", ", r.Labels)
+                    Assert.True(r.Labels.Contains("Pattern: Front@100") AndAlso r.Labels.Contains("Pattern: Back@104"), sWhat)
+                    Assert.True(r.Labels.Contains("Pattern: Midriff Front@144") AndAlso r.Labels.Contains("Pattern: Midriff Back@145"), sWhat)
+                Next
+            Finally
+                ClickOn(My.MyProject.Forms.frmDresses.optBodLength1)
+            End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 

@@ -157,6 +157,22 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' The Tie Top dress greys out the Drop Waist, not the Waist Length: the length stays Waist Length (1), not
+        ''' the Midriff Waist (2) that drafts midriff pieces, so the Classic picked after it drafts no midriff either.
+        ''' </summary>
+        <Fact>
+        Public Sub ClassicDressAfterTheTieTop_DraftsNoMidriff()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            DispatcherTests.PickStyle(frm, "Tie Top")
+            Assert.True(frm.optBodLength1.Enabled AndAlso Not frm.optBodLength4.Enabled)
+            DispatcherTests.PickStyle(frm, "Classic")
+            Assert.Equal(1, udtStyle.ULength)
+            Assert.DoesNotContain(DispatcherTests.PieceLabels(), Function(s) s.Contains("Midriff"))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             If Not My.MyProject.Forms.frmMeasure.Visible Then My.MyProject.Forms.frmMeasure.Dispose()
