@@ -227,24 +227,20 @@ Partial Public Class frmBlouses
             optLPocket4.Click, optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click,
             optLPocket10.Click, optLPocket11.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click,
             optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click,
-            optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click,
-            optLapelShape1.Click, optLapelShape2.Click
-        If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
-    End Sub
-
-    Private Sub StyleControls_Click(sender As Object, e As EventArgs) Handles chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkBeltBack.CheckedChanged, chkBeltFront.CheckedChanged, chkCasing.CheckedChanged,
-            chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkSFPleat.CheckedChanged,
-            chkShoulderPlacket.CheckedChanged, optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click, optBTorsoDarts3.Click, optBTorsoDarts4.Click,
-            optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click,
-            optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click, optFTorsoDarts0.Click,
-            optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click, optHem0.Click, optHem1.Click,
-            optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click,
-            optHem8.Click, optHem9.Click, optHem10.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click,
-            optPeplum1.Click, optPeplum2.Click, optPeplum3.Click, optPeplum4.Click, optPeplum5.Click, optPeplum6.Click,
-            optPeplum7.Click, optPeplum8.Click, optPeplum9.Click, optPeplum10.Click, optSheathLength1.Click, optSheathLength2.Click,
-            optSheathLength3.Click, optSheathLength4.Click, optSheathLength5.Click, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click,
-            optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
+            optSleeveHemShape7.Click, optSleeveHemShape8.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optLapelShape1.Click,
+            optLapelShape2.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkBeltBack.CheckedChanged, chkBeltFront.CheckedChanged,
+            chkCasing.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged,
+            chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged, optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click, optBTorsoDarts3.Click,
+            optBTorsoDarts4.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click,
+            optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click,
+            optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click, optHem0.Click,
+            optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click,
+            optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHemSweep1.Click, optHemSweep2.Click,
+            optHemSweep3.Click, optPeplum1.Click, optPeplum2.Click, optPeplum3.Click, optPeplum4.Click, optPeplum5.Click,
+            optPeplum6.Click, optPeplum7.Click, optPeplum8.Click, optPeplum9.Click, optPeplum10.Click, optSheathLength1.Click,
+            optSheathLength2.Click, optSheathLength3.Click, optSheathLength4.Click, optSheathLength5.Click, optYokeSeam1.Click, optYokeSeam2.Click,
+            optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click,
+            optYokeStyle4.Click
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub

@@ -243,30 +243,25 @@ Partial Public Class frmDresses
             optLPocket8.Click, optLPocket9.Click, optLPocket10.Click, optLPocket11.Click, optMidriffStyle1.Click, optMidriffStyle2.Click,
             optMidriffStyle3.Click, optMidriffStyle4.Click, optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click,
             optSleeveHemShape5.Click, optSleeveHemShape6.Click, optSleeveHemShape7.Click, optSleeveHemShape8.Click, optStyleline4.Click, optWaistFit1.Click,
-            optWaistFit2.Click, optWaistFit3.Click,
-            optLapelShape1.Click, optLapelShape2.Click
-        If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
-    End Sub
-
-    Private Sub StyleControls_Click(sender As Object, e As EventArgs) Handles chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged,
-            chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged, optBTorsoDarts0.Click, optBTorsoDarts1.Click,
-            optBTorsoDarts2.Click, optBTorsoDarts3.Click, optBTorsoDarts4.Click, optBWaistDarts0.Click, optBWaistDarts1.Click, optBWaistDarts2.Click,
-            optBWaistDarts3.Click, optBWaistDarts4.Click, optBodLength0.Click, optBodLength1.Click, optBodLength2.Click, optBodLength3.Click,
-            optBodLength4.Click, optCircle1.Click, optCircle2.Click, optCircle3.Click, optCircle4.Click, optClosure0.Click,
-            optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click,
-            optClosure7.Click, optClosure8.Click, optClosure15.Click, optClosure17.Click, optFTorsoDarts0.Click, optFTorsoDarts1.Click,
-            optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click, optFWaistDarts0.Click, optFWaistDarts1.Click, optFWaistDarts2.Click,
-            optFWaistDarts3.Click, optFWaistDarts4.Click, optFlounce1.Click, optFlounce2.Click, optFlounce3.Click, optFlounce4.Click,
-            optFlounce5.Click, optGores1.Click, optGores2.Click, optHem0.Click, optHem1.Click, optHem2.Click,
-            optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click,
-            optHem9.Click, optHem10.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click, optSkirtLength1.Click,
-            optSkirtLength2.Click, optSkirtLength3.Click, optSkirtLength4.Click, optSkirtLength5.Click, optSkirtYoke1.Click, optSkirtYoke2.Click,
-            optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, optSkirtYoke7.Click, optTiers1.Click,
-            optTiers2.Click, optTiers3.Click, optTrain0.Click, optTrain1.Click, optTrain2.Click, optTrainHem1.Click,
-            optTrainHem2.Click, optTrainHem3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click,
-            optWrapShape5.Click, optWrapShape6.Click, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click,
-            optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
+            optWaistFit2.Click, optWaistFit3.Click, optLapelShape1.Click, optLapelShape2.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged,
+            chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged,
+            chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged, optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click, optBTorsoDarts3.Click,
+            optBTorsoDarts4.Click, optBWaistDarts0.Click, optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click, optBWaistDarts4.Click,
+            optBodLength0.Click, optBodLength1.Click, optBodLength2.Click, optBodLength3.Click, optBodLength4.Click, optCircle1.Click,
+            optCircle2.Click, optCircle3.Click, optCircle4.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click,
+            optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click,
+            optClosure15.Click, optClosure17.Click, optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click,
+            optFTorsoDarts4.Click, optFWaistDarts0.Click, optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click, optFWaistDarts4.Click,
+            optFlounce1.Click, optFlounce2.Click, optFlounce3.Click, optFlounce4.Click, optFlounce5.Click, optGores1.Click,
+            optGores2.Click, optHem0.Click, optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click,
+            optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click,
+            optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click, optSkirtLength1.Click, optSkirtLength2.Click, optSkirtLength3.Click,
+            optSkirtLength4.Click, optSkirtLength5.Click, optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click,
+            optSkirtYoke5.Click, optSkirtYoke6.Click, optSkirtYoke7.Click, optTiers1.Click, optTiers2.Click, optTiers3.Click,
+            optTrain0.Click, optTrain1.Click, optTrain2.Click, optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click,
+            optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click,
+            optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click,
+            optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub

@@ -228,28 +228,23 @@ Partial Public Class frmJumpsuits
             optLPocket5.Click, optLPocket6.Click, optLPocket7.Click, optLPocket8.Click, optLPocket9.Click, optLPocket10.Click,
             optLPocket11.Click, optMidriffStyle1.Click, optMidriffStyle2.Click, optMidriffStyle3.Click, optMidriffStyle4.Click, optSleeveHemShape1.Click,
             optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click, optSleeveHemShape7.Click,
-            optSleeveHemShape8.Click, optStyleline4.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click,
-            optLapelShape1.Click, optLapelShape2.Click
-        If bIsLoading Then Return
-        SetStyleOptions(SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit)))
-    End Sub
-
-    Private Sub StyleControls_Click(sender As Object, e As EventArgs) Handles chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged,
-            chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkPantGusset.CheckedChanged, chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged, chkWildCut.CheckedChanged,
-            optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click, optBTorsoDarts3.Click, optBTorsoDarts4.Click, optBWaistDarts1.Click,
-            optBWaistDarts2.Click, optBWaistDarts3.Click, optBWaistDarts4.Click, optBodLength0.Click, optBodLength1.Click, optBodLength2.Click,
-            optBodLength3.Click, optBodLength4.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click,
-            optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click, optClosure15.Click,
-            optClosure17.Click, optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click,
-            optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click, optFWaistDarts4.Click, optHem0.Click, optHem1.Click,
-            optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click,
-            optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click, optHem14.Click,
-            optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click, optLeotardLegCut1.Click,
-            optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, optLeotardLegCut5.Click, optLeotardLegCut6.Click, optPStyle1.Click,
-            optPStyle2.Click, optPStyle3.Click, optPStyle4.Click, optPantCut1.Click, optPantCut2.Click, optPantCut3.Click,
-            optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click, optYokeSeam1.Click,
-            optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click,
-            optYokeStyle3.Click, optYokeStyle4.Click
+            optSleeveHemShape8.Click, optStyleline4.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optLapelShape1.Click,
+            optLapelShape2.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged,
+            chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkPantGusset.CheckedChanged, chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged,
+            chkWildCut.CheckedChanged, optBTorsoDarts0.Click, optBTorsoDarts1.Click, optBTorsoDarts2.Click, optBTorsoDarts3.Click, optBTorsoDarts4.Click,
+            optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click, optBWaistDarts4.Click, optBodLength0.Click, optBodLength1.Click,
+            optBodLength2.Click, optBodLength3.Click, optBodLength4.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click,
+            optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click, optClosure7.Click, optClosure8.Click,
+            optClosure15.Click, optClosure17.Click, optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click, optFTorsoDarts3.Click,
+            optFTorsoDarts4.Click, optFWaistDarts1.Click, optFWaistDarts2.Click, optFWaistDarts3.Click, optFWaistDarts4.Click, optHem0.Click,
+            optHem1.Click, optHem2.Click, optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click,
+            optHem7.Click, optHem8.Click, optHem9.Click, optHem10.Click, optHem11.Click, optHem12.Click,
+            optHem14.Click, optLegCut1.Click, optLegCut2.Click, optLegCut3.Click, optLegCut4.Click, optLegCut5.Click,
+            optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click, optLeotardLegCut4.Click, optLeotardLegCut5.Click, optLeotardLegCut6.Click,
+            optPStyle1.Click, optPStyle2.Click, optPStyle3.Click, optPStyle4.Click, optPantCut1.Click, optPantCut2.Click,
+            optPantCut3.Click, optPantLength1.Click, optPantLength2.Click, optPantLength3.Click, optPantLength4.Click, optPantLength5.Click,
+            optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click,
+            optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub
