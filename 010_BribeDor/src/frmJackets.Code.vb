@@ -311,9 +311,9 @@ Partial Public Class frmJackets
     End Sub
 
     Private Sub chkCollarBand_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollarBand.CheckedChanged
-        If bIsLoading Then Return
+        If bIsLoading OrElse gbSetCollars Then Return
         udtStyle.CollarBand = chkCollarBand.Checked
-        SetStyleOptions("CollarStyle")
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub chkDetachable_CheckedChanged(sender As Object, e As EventArgs) Handles chkDetachable.CheckedChanged

@@ -46,7 +46,7 @@ ALIAS = {'SlvLength': ('SleeveLenOption', 'SleeveLength'), 'Closure': ('UClosure
 # option fields the drafting reads only through a garment-length routine, which runs before the redraw
 LENGTHS = {'SheathLenOption': 'GetSheathLength'}
 # check boxes: control -> (udtStyle field, SetStyleOptions key; None: no key of its own, so only the redraw)
-CHK = {'chkCollarBand': ('CollarBand', 'CollarStyle'), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
+CHK = {'chkCollarBand': ('CollarBand', None), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
        'chkFYoke': ('FYoke', 'FYokes'), 'chkBYoke': ('BYoke', 'BYokes'), 'chkSleeveGusset': ('SleeveGusset', None),
        'chkBKickPleat': ('BKickPleat', 'BKickPleat'), 'chkFKickPleat': ('FKickPleat', 'FKickPleat'),
        'chkCbBoxPleat': ('CbBoxPleat', 'CbPleat'), 'chkCfBoxPleat': ('CFBoxPleat', 'CfPleat'),
@@ -203,8 +203,10 @@ for form, (title, gt, loader, col) in FORMS.items():
         out += ['        SetStyleOptions(%s)' % ('"%s"' % grp if grp else 'String.Empty'), '    End Sub', '']
     for n, (f, key) in sorted(CHK.items()):
         if n not in ctl or f not in style or (key and key not in nav): continue
+        # the collar routine (SetCollarStyles, under gbSetCollars) clears and sets the band box itself: no pick of the user's,
+        # and the band is no collar style (SetCollarStyles would clear the band ticked)
         out += ['    Private Sub %s_CheckedChanged(sender As Object, e As EventArgs) Handles %s.CheckedChanged' % (n, n),
-                '        If bIsLoading Then Return',
+                '        If bIsLoading%s Then Return' % (' OrElse gbSetCollars' if n == 'chkCollarBand' else ''),
                 '        udtStyle.%s = %s.Checked' % (f, n),
                 '        SetStyleOptions(%s)' % ('"%s"' % key if key else 'String.Empty'), '    End Sub', '']
     if opts:  # option groups named after their field: modStyleControls sets it from the button

@@ -507,6 +507,71 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' Opens the Shirts or the Jackets screen on its Classic style and its collar tab, as the user does: its collar
+        ''' list, band box, tabs and pattern pane.
+        ''' </summary>
+        Private Shared Function OpenCollarTab(sForm As String) As (Collars As DevExpress.XtraEditors.ImageListBoxControl,
+                Band As DevExpress.XtraEditors.CheckEdit, Tabs As DevExpress.XtraTab.XtraTabControl, StyleTab As DevExpress.XtraTab.XtraTabPage,
+                Cad As CADEngine.NET.CADControl)
+            MensStart.OpenGarmentForm(sForm)
+            Dim lstStyles As DevExpress.XtraEditors.ImageListBoxControl, tabCollar As DevExpress.XtraTab.XtraTabPage
+            Dim r As (DevExpress.XtraEditors.ImageListBoxControl, DevExpress.XtraEditors.CheckEdit, DevExpress.XtraTab.XtraTabControl,
+                      DevExpress.XtraTab.XtraTabPage, CADEngine.NET.CADControl)
+            If sForm = "frmShirts" Then
+                With My.MyProject.Forms.frmShirts
+                    lstStyles = .lstMainStyles : tabCollar = .tabCollar
+                    r = (.lstCollarStyles, .chkCollarBand, .tabAll, .tabStyle, .CAD1)
+                End With
+            Else
+                With My.MyProject.Forms.frmJackets
+                    lstStyles = .lstMainStyles : tabCollar = .tabCollar
+                    r = (.lstCollarStyles, .chkCollarBand, .tabAll, .tabStyle, .CAD1)
+                End With
+            End If
+            lstStyles.SelectedIndex = lstStyles.FindStringExact("Classic")
+            MensStart.ClickOption(lstStyles)
+            r.Item3.SelectedTabPage = tabCollar
+            Application.DoEvents()
+            Return r
+        End Function
+
+        ''' <summary>Picks a collar from the collar tab's list as the user does.</summary>
+        Private Shared Sub PickCollar(lst As DevExpress.XtraEditors.ImageListBoxControl, sCollar As String)
+            lst.SelectedIndex = lst.FindStringExact(sCollar)
+            Assert.True(lst.SelectedIndex >= 0, sCollar)
+            MensStart.ClickOption(lst)
+        End Sub
+
+        ''' <summary>
+        ''' The Dress Shirt collar, on the Shirts and the Jackets screens, drafts its collar (116) and its stand (117)
+        ''' with the band box checked for it, and the screen goes on (the box's handler ran again each time the collar
+        ''' routine unchecked and checked it, until the stack overflowed); a band the user ticks on the Convertible
+        ''' collar stays ticked and drafts the stand.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheDressShirtCollarDraftsItsStandAndABandTickedIsKept()
+            For Each sForm In {"frmShirts", "frmJackets"}
+                Dim c = OpenCollarTab(sForm)
+                Try
+                    PickCollar(c.Collars, "Dress Shirt")
+                    Assert.Equal(26, udtStyle.CollarStyle)
+                    Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand, sForm)
+                    Assert.True(c.Cad.GetLayerHasData(116) AndAlso c.Cad.GetLayerHasData(117), sForm)
+                    PickCollar(c.Collars, "Convertible")
+                    Assert.False(c.Band.Checked OrElse udtStyle.CollarBand OrElse c.Cad.GetLayerHasData(117), sForm)
+                    c.Band.Checked = True
+                    Application.DoEvents()
+                    Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand, sForm)
+                    Assert.True(c.Cad.GetLayerHasData(116) AndAlso c.Cad.GetLayerHasData(117), sForm)
+                Finally
+                    PickCollar(c.Collars, "No Collar")
+                    c.Tabs.SelectedTabPage = c.StyleTab
+                    Application.DoEvents()
+                End Try
+            Next
+        End Sub
+
         <Fact>
         Public Sub Draft_AClassicJumpsuitHasEveryEntityWithinTheDraft()
             MensStart.OpenGarmentForm("frmJumpsuits")
