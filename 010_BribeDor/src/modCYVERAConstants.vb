@@ -162,14 +162,17 @@ Friend Enum Notes
     HAlign = 0
 End Enum
 Friend Enum enumBack
-    WideSinglePlacket = 0
-    WideContained = 1
-    MidButtons = 2
-    Slit = 3
-    Plain = 4
+    ' the back closure buttons (optBClosure Tag): 0 No Closure cuts a collar on the fold; 1 Back Zipper and
+    ' 2 Back Gusset seam it at centre back; 3 Back Placket and 4 Back Overlap extend it past centre back
+    WideSinglePlacket = 3
+    WideContained = 4
+    MidButtons = 1
+    Slit = 2
+    Plain = 1
 End Enum
 Friend Enum enumCollars
-    B = 0
+    ' the Stand/Fall collar (CollarStyle 21), whose stand and fall lie either side of the neck edge
+    B = 21
     Jewel = 1
     NoCollar = 0
 End Enum

@@ -572,6 +572,43 @@ Namespace Global.BribeDor.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' The Stand/Fall collar (116) on the Shirts and the Jackets screens is closed: its centre back runs across the
+        ''' stand and the fall, and with the back's No Closure it is the fold, with no placket extension past it.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheStandFallCollarIsClosedOnItsCentreBackFold()
+            For Each sForm In {"frmShirts", "frmJackets"}
+                Dim c = OpenCollarTab(sForm)
+                Try
+                    PickCollar(c.Collars, "Stand/Fall")
+                    Assert.Equal(21, udtStyle.CollarStyle)
+                    Assert.Equal(0, udtStyle.BClosure)
+                    PieceAssert.AssertClosedPieces(c.Cad, sForm & " Stand/Fall", 116)
+                    PieceAssert.AssertClosedOutline(c.Cad, sForm & " Stand/Fall", 116, colSeams)
+                    ' the centre back (x 0) runs from the stand's edge (-CollarWidth) to the fall's (CollarWidth), and nothing
+                    ' lies past it
+                    Dim bCB As Boolean = False
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = c.Cad.FirstValid(lHandle)
+                    While bOK
+                        Dim x0, y0, x1, y1 As Double
+                        If c.Cad.GetLayer(lHandle) = 116 AndAlso c.Cad.GetKind(lHandle) = 1 AndAlso c.Cad.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso
+                           Math.Abs(x0) < 0.01 AndAlso Math.Abs(x1) < 0.01 Then
+                            bCB = bCB OrElse (y0 <= 0.01 - udtSetting.CollarWidth AndAlso y1 >= udtSetting.CollarWidth - 0.01)
+                        End If
+                        bOK = c.Cad.NextValid(lHandle)
+                    End While
+                    Assert.True(bCB, sForm & ": no centre back across the stand and the fall")
+                    Assert.InRange(MensRuleTests.LayerExtents(c.Cad, 116)(0), -0.01, 0.01)
+                Finally
+                    PickCollar(c.Collars, "No Collar")
+                    c.Tabs.SelectedTabPage = c.StyleTab
+                    Application.DoEvents()
+                End Try
+            Next
+        End Sub
+
         <Fact>
         Public Sub Draft_AClassicJumpsuitHasEveryEntityWithinTheDraft()
             MensStart.OpenGarmentForm("frmJumpsuits")
