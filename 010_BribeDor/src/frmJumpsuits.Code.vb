@@ -20,6 +20,10 @@ Partial Public Class frmJumpsuits
                 If gbLoadStyle = False Then
                     udtDefault.GarmentType = 5
                     ResetStructures()
+                    ' the men's jumpsuit is drafted in one piece, its pants on from the bodice (the Waistline button is hidden),
+                    ' so its bodice takes the No Waistline length, not the reset's Waist Length
+                    udtStyle.ULength = CInt(optBodLength0.Tag)
+                    udtStyleText.ULength = optBodLength0.Text
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then

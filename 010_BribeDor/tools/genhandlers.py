@@ -53,6 +53,14 @@ CHK = {'chkCollarBand': ('CollarBand', None), 'chkDetachable': ('SleeveDetachabl
        'chkBeltBack': ('BeltedBack', 'BeltBack'), 'chkBeltFront': ('BeltedFront', 'BeltFront'),
        'chkShoulderPlacket': ('ShoulderPlacket', None), 'chkCasing': ('Casing', None),
        'chkPantGusset': ('PantGusset', None), 'chkSFPleat': ('SsBoxPleat', None)}
+# lines after the reset, where a screen's drafts take other values than ResetStructures gives every garment
+RESET = {
+    'frmPants': ["                    ' the reset's Single Breasted is no pants button: with none, the style's rules give a fresh style its Front Zipper",
+                 '                    udtStyle.LClosure = enumClosures.NoClosure'],
+    'frmJumpsuits': ["                    ' the men's jumpsuit is drafted in one piece, its pants on from the bodice (the Waistline button is hidden),",
+                     "                    ' so its bodice takes the No Waistline length, not the reset's Waist Length",
+                     '                    udtStyle.ULength = CInt(optBodLength0.Tag)',
+                     '                    udtStyleText.ULength = optBodLength0.Text']}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader, col) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -78,7 +86,7 @@ for form, (title, gt, loader, col) in FORMS.items():
            '                LoadMainStylesListBox(udtStyle.sGarmentType)',
            '                If gbLoadStyle = False Then',
            '                    udtDefault.GarmentType = %d' % gt,
-           '                    ResetStructures()',
+           '                    ResetStructures()'] + RESET.get(form, []) + [
            '                    LoadFitDefaultsRecord(udtDefault.GarmentType)',
            '                    LoadDesignDefaultsRecord(udtDefault.GarmentType)',
            '                    If lstMainStyles.ItemCount > 0 Then',

@@ -636,38 +636,48 @@ Namespace Global.BribeDor.Tests
         Public Sub Draft_TheJumpsuitsPantsGoOnFromItsBodiceWithoutAGap()
             MensStart.OpenGarmentForm("frmJumpsuits")
             Dim frm = My.MyProject.Forms.frmJumpsuits
-            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
-            MensStart.ClickOption(frm.lstMainStyles)
-            ' on the front (100) and back (104), at and below the waist (0), each end of an arc or of a straight seam
-            ' that lies on the line of a straight centre or side seam meets another line there, and every arc is drawn
-            For Each iLayer In {100, 104}
-                Dim segs As New List(Of Double())
-                Dim lHandle As Long
-                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
-                While bOK
-                    Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
-                    Dim x0, y0, x1, y1 As Double
-                    If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
-                       frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then
-                        segs.Add({x0, y0, x1, y1, k})
-                        ' an arc through three points in a line (the unfitted side as an arc) draws nothing
-                        Dim ex0, ey0, ex1, ey1 As Double
-                        If k = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, ex0, ey0, ex1, ey1) Then Assert.True(ex1 - ex0 > 0.01 AndAlso ey1 - ey0 > 0.01, iLayer & ": flat arc")
-                    End If
-                    bOK = frm.CAD1.NextValid(lHandle)
-                End While
-                Dim near = Function(o As Double(), x As Double, y As Double) (Math.Abs(o(0) - x) < 0.05 AndAlso Math.Abs(o(1) - y) < 0.05) OrElse
-                                                                             (Math.Abs(o(2) - x) < 0.05 AndAlso Math.Abs(o(3) - y) < 0.05)
-                Dim vertical = segs.Where(Function(o) o(4) = 1 AndAlso Math.Abs(o(2) - o(0)) < 0.01 AndAlso Math.Abs(o(3) - o(1)) > 0.1).ToList()
-                For Each s In vertical.Where(Function(o) Math.Abs(o(3) - o(1)) >= 1).Concat(segs.Where(Function(o) o(4) = 8))
-                    For Each e In {0, 2}
-                        Dim x As Double = s(e), y As Double = s(e + 1)
-                        If y < 0.01 AndAlso vertical.Any(Function(v) v IsNot s AndAlso Math.Abs(v(0) - x) < 0.05) Then
-                            Assert.True(segs.Any(Function(o) o IsNot s AndAlso near(o, x, y)), iLayer & ": " & Math.Round(x, 2) & "," & Math.Round(y, 2))
-                        End If
+            ' the Dolman and Kimono bodices run down their centre front and back to the pants as the Classic does (the
+            ' Kimono's, 005's, ended at the waist while the jumpsuit kept the reset's Waist Length)
+            Try
+                For Each sStyle In {"Classic", "Dolman", "Kimono"}
+                    frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
+                    MensStart.ClickOption(frm.lstMainStyles)
+                    Assert.Equal(sStyle, udtStyleText.UStyle)
+                    ' on the front (100) and back (104), at and below the waist (0), each end of an arc or of a straight seam
+                    ' that lies on the line of a straight centre or side seam meets another line there, and every arc is drawn
+                    For Each iLayer In {100, 104}
+                        Dim segs As New List(Of Double())
+                        Dim lHandle As Long
+                        Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                        While bOK
+                            Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
+                            Dim x0, y0, x1, y1 As Double
+                            If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                               frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then
+                                segs.Add({x0, y0, x1, y1, k})
+                                ' an arc through three points in a line (the unfitted side as an arc) draws nothing
+                                Dim ex0, ey0, ex1, ey1 As Double
+                                If k = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, ex0, ey0, ex1, ey1) Then Assert.True(ex1 - ex0 > 0.01 AndAlso ey1 - ey0 > 0.01, sStyle & " " & iLayer & ": flat arc")
+                            End If
+                            bOK = frm.CAD1.NextValid(lHandle)
+                        End While
+                        Dim near = Function(o As Double(), x As Double, y As Double) (Math.Abs(o(0) - x) < 0.05 AndAlso Math.Abs(o(1) - y) < 0.05) OrElse
+                                                                                     (Math.Abs(o(2) - x) < 0.05 AndAlso Math.Abs(o(3) - y) < 0.05)
+                        Dim vertical = segs.Where(Function(o) o(4) = 1 AndAlso Math.Abs(o(2) - o(0)) < 0.01 AndAlso Math.Abs(o(3) - o(1)) > 0.1).ToList()
+                        For Each s In vertical.Where(Function(o) Math.Abs(o(3) - o(1)) >= 1).Concat(segs.Where(Function(o) o(4) = 8))
+                            For Each e In {0, 2}
+                                Dim x As Double = s(e), y As Double = s(e + 1)
+                                If y < 0.01 AndAlso vertical.Any(Function(v) v IsNot s AndAlso Math.Abs(v(0) - x) < 0.05) Then
+                                    Assert.True(segs.Any(Function(o) o IsNot s AndAlso near(o, x, y)), sStyle & " " & iLayer & ": " & Math.Round(x, 2) & "," & Math.Round(y, 2))
+                                End If
+                            Next
+                        Next
                     Next
                 Next
-            Next
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
         End Sub
 
         <Fact>
