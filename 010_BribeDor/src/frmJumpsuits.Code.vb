@@ -20,6 +20,10 @@ Partial Public Class frmJumpsuits
                 If gbLoadStyle = False Then
                     udtDefault.GarmentType = 5
                     ResetStructures()
+                    ' the men's jumpsuit is drafted in one piece, its pants on from the bodice (the Waistline button is hidden),
+                    ' so its bodice takes the No Waistline length, not the reset's Waist Length
+                    udtStyle.ULength = CInt(optBodLength0.Tag)
+                    udtStyleText.ULength = optBodLength0.Text
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then
@@ -312,9 +316,9 @@ Partial Public Class frmJumpsuits
     End Sub
 
     Private Sub chkCollarBand_CheckedChanged(sender As Object, e As EventArgs) Handles chkCollarBand.CheckedChanged
-        If bIsLoading Then Return
+        If bIsLoading OrElse gbSetCollars Then Return
         udtStyle.CollarBand = chkCollarBand.Checked
-        SetStyleOptions("CollarStyle")
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub chkDetachable_CheckedChanged(sender As Object, e As EventArgs) Handles chkDetachable.CheckedChanged

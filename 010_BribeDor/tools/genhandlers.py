@@ -46,13 +46,21 @@ ALIAS = {'SlvLength': ('SleeveLenOption', 'SleeveLength'), 'Closure': ('UClosure
 # option fields the drafting reads only through a garment-length routine, which runs before the redraw
 LENGTHS = {'SheathLenOption': 'GetSheathLength'}
 # check boxes: control -> (udtStyle field, SetStyleOptions key; None: no key of its own, so only the redraw)
-CHK = {'chkCollarBand': ('CollarBand', 'CollarStyle'), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
+CHK = {'chkCollarBand': ('CollarBand', None), 'chkDetachable': ('SleeveDetachable', 'SleeveConvertible'),
        'chkFYoke': ('FYoke', 'FYokes'), 'chkBYoke': ('BYoke', 'BYokes'), 'chkSleeveGusset': ('SleeveGusset', None),
        'chkBKickPleat': ('BKickPleat', 'BKickPleat'), 'chkFKickPleat': ('FKickPleat', 'FKickPleat'),
        'chkCbBoxPleat': ('CbBoxPleat', 'CbPleat'), 'chkCfBoxPleat': ('CFBoxPleat', 'CfPleat'),
        'chkBeltBack': ('BeltedBack', 'BeltBack'), 'chkBeltFront': ('BeltedFront', 'BeltFront'),
        'chkShoulderPlacket': ('ShoulderPlacket', None), 'chkCasing': ('Casing', None),
        'chkPantGusset': ('PantGusset', None), 'chkSFPleat': ('SsBoxPleat', None)}
+# lines after the reset, where a screen's drafts take other values than ResetStructures gives every garment
+RESET = {
+    'frmPants': ["                    ' the reset's Single Breasted is no pants button: with none, the style's rules give a fresh style its Front Zipper",
+                 '                    udtStyle.LClosure = enumClosures.NoClosure'],
+    'frmJumpsuits': ["                    ' the men's jumpsuit is drafted in one piece, its pants on from the bodice (the Waistline button is hidden),",
+                     "                    ' so its bodice takes the No Waistline length, not the reset's Waist Length",
+                     '                    udtStyle.ULength = CInt(optBodLength0.Tag)',
+                     '                    udtStyleText.ULength = optBodLength0.Text']}
 TB = ['tbHome', 'tbCharts', 'tbDefaults', 'tbGuideSheet', 'tbSloper', 'tbZoomAll', 'tbZoomWin', 'tbFullScreen', 'tbDecimal', 'tbEase', 'tbSave', 'tbPrint', 'tbHelp']
 for form, (title, gt, loader, col) in FORMS.items():
     sf = 'LStyle' if gt in (6, 8) else 'UStyle'   # pants and skirts pick the lower style
@@ -78,7 +86,7 @@ for form, (title, gt, loader, col) in FORMS.items():
            '                LoadMainStylesListBox(udtStyle.sGarmentType)',
            '                If gbLoadStyle = False Then',
            '                    udtDefault.GarmentType = %d' % gt,
-           '                    ResetStructures()',
+           '                    ResetStructures()'] + RESET.get(form, []) + [
            '                    LoadFitDefaultsRecord(udtDefault.GarmentType)',
            '                    LoadDesignDefaultsRecord(udtDefault.GarmentType)',
            '                    If lstMainStyles.ItemCount > 0 Then',
@@ -203,8 +211,10 @@ for form, (title, gt, loader, col) in FORMS.items():
         out += ['        SetStyleOptions(%s)' % ('"%s"' % grp if grp else 'String.Empty'), '    End Sub', '']
     for n, (f, key) in sorted(CHK.items()):
         if n not in ctl or f not in style or (key and key not in nav): continue
+        # the collar routine (SetCollarStyles, under gbSetCollars) clears and sets the band box itself: no pick of the user's,
+        # and the band is no collar style (SetCollarStyles would clear the band ticked)
         out += ['    Private Sub %s_CheckedChanged(sender As Object, e As EventArgs) Handles %s.CheckedChanged' % (n, n),
-                '        If bIsLoading Then Return',
+                '        If bIsLoading%s Then Return' % (' OrElse gbSetCollars' if n == 'chkCollarBand' else ''),
                 '        udtStyle.%s = %s.Checked' % (f, n),
                 '        SetStyleOptions(%s)' % ('"%s"' % key if key else 'String.Empty'), '    End Sub', '']
     if opts:  # option groups named after their field: modStyleControls sets it from the button

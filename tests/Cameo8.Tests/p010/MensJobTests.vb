@@ -507,6 +507,108 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' Opens the Shirts or the Jackets screen on its Classic style and its collar tab, as the user does: its collar
+        ''' list, band box, tabs and pattern pane.
+        ''' </summary>
+        Private Shared Function OpenCollarTab(sForm As String) As (Collars As DevExpress.XtraEditors.ImageListBoxControl,
+                Band As DevExpress.XtraEditors.CheckEdit, Tabs As DevExpress.XtraTab.XtraTabControl, StyleTab As DevExpress.XtraTab.XtraTabPage,
+                Cad As CADEngine.NET.CADControl)
+            MensStart.OpenGarmentForm(sForm)
+            Dim lstStyles As DevExpress.XtraEditors.ImageListBoxControl, tabCollar As DevExpress.XtraTab.XtraTabPage
+            Dim r As (DevExpress.XtraEditors.ImageListBoxControl, DevExpress.XtraEditors.CheckEdit, DevExpress.XtraTab.XtraTabControl,
+                      DevExpress.XtraTab.XtraTabPage, CADEngine.NET.CADControl)
+            If sForm = "frmShirts" Then
+                With My.MyProject.Forms.frmShirts
+                    lstStyles = .lstMainStyles : tabCollar = .tabCollar
+                    r = (.lstCollarStyles, .chkCollarBand, .tabAll, .tabStyle, .CAD1)
+                End With
+            Else
+                With My.MyProject.Forms.frmJackets
+                    lstStyles = .lstMainStyles : tabCollar = .tabCollar
+                    r = (.lstCollarStyles, .chkCollarBand, .tabAll, .tabStyle, .CAD1)
+                End With
+            End If
+            lstStyles.SelectedIndex = lstStyles.FindStringExact("Classic")
+            MensStart.ClickOption(lstStyles)
+            r.Item3.SelectedTabPage = tabCollar
+            Application.DoEvents()
+            Return r
+        End Function
+
+        ''' <summary>Picks a collar from the collar tab's list as the user does.</summary>
+        Private Shared Sub PickCollar(lst As DevExpress.XtraEditors.ImageListBoxControl, sCollar As String)
+            lst.SelectedIndex = lst.FindStringExact(sCollar)
+            Assert.True(lst.SelectedIndex >= 0, sCollar)
+            MensStart.ClickOption(lst)
+        End Sub
+
+        ''' <summary>
+        ''' The Dress Shirt collar, on the Shirts and the Jackets screens, drafts its collar (116) and its stand (117)
+        ''' with the band box checked for it, and the screen goes on (the box's handler ran again each time the collar
+        ''' routine unchecked and checked it, until the stack overflowed); a band the user ticks on the Convertible
+        ''' collar stays ticked and drafts the stand.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheDressShirtCollarDraftsItsStandAndABandTickedIsKept()
+            For Each sForm In {"frmShirts", "frmJackets"}
+                Dim c = OpenCollarTab(sForm)
+                Try
+                    PickCollar(c.Collars, "Dress Shirt")
+                    Assert.Equal(26, udtStyle.CollarStyle)
+                    Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand, sForm)
+                    Assert.True(c.Cad.GetLayerHasData(116) AndAlso c.Cad.GetLayerHasData(117), sForm)
+                    PickCollar(c.Collars, "Convertible")
+                    Assert.False(c.Band.Checked OrElse udtStyle.CollarBand OrElse c.Cad.GetLayerHasData(117), sForm)
+                    c.Band.Checked = True
+                    Application.DoEvents()
+                    Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand, sForm)
+                    Assert.True(c.Cad.GetLayerHasData(116) AndAlso c.Cad.GetLayerHasData(117), sForm)
+                Finally
+                    PickCollar(c.Collars, "No Collar")
+                    c.Tabs.SelectedTabPage = c.StyleTab
+                    Application.DoEvents()
+                End Try
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' The Stand/Fall collar (116) on the Shirts and the Jackets screens is closed: its centre back runs across the
+        ''' stand and the fall, and with the back's No Closure it is the fold, with no placket extension past it.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheStandFallCollarIsClosedOnItsCentreBackFold()
+            For Each sForm In {"frmShirts", "frmJackets"}
+                Dim c = OpenCollarTab(sForm)
+                Try
+                    PickCollar(c.Collars, "Stand/Fall")
+                    Assert.Equal(21, udtStyle.CollarStyle)
+                    Assert.Equal(0, udtStyle.BClosure)
+                    PieceAssert.AssertClosedPieces(c.Cad, sForm & " Stand/Fall", 116)
+                    PieceAssert.AssertClosedOutline(c.Cad, sForm & " Stand/Fall", 116, colSeams)
+                    ' the centre back (x 0) runs from the stand's edge (-CollarWidth) to the fall's (CollarWidth), and nothing
+                    ' lies past it
+                    Dim bCB As Boolean = False
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = c.Cad.FirstValid(lHandle)
+                    While bOK
+                        Dim x0, y0, x1, y1 As Double
+                        If c.Cad.GetLayer(lHandle) = 116 AndAlso c.Cad.GetKind(lHandle) = 1 AndAlso c.Cad.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso
+                           Math.Abs(x0) < 0.01 AndAlso Math.Abs(x1) < 0.01 Then
+                            bCB = bCB OrElse (y0 <= 0.01 - udtSetting.CollarWidth AndAlso y1 >= udtSetting.CollarWidth - 0.01)
+                        End If
+                        bOK = c.Cad.NextValid(lHandle)
+                    End While
+                    Assert.True(bCB, sForm & ": no centre back across the stand and the fall")
+                    Assert.InRange(MensRuleTests.LayerExtents(c.Cad, 116)(0), -0.01, 0.01)
+                Finally
+                    PickCollar(c.Collars, "No Collar")
+                    c.Tabs.SelectedTabPage = c.StyleTab
+                    Application.DoEvents()
+                End Try
+            Next
+        End Sub
+
         <Fact>
         Public Sub Draft_AClassicJumpsuitHasEveryEntityWithinTheDraft()
             MensStart.OpenGarmentForm("frmJumpsuits")
@@ -534,38 +636,48 @@ Namespace Global.BribeDor.Tests
         Public Sub Draft_TheJumpsuitsPantsGoOnFromItsBodiceWithoutAGap()
             MensStart.OpenGarmentForm("frmJumpsuits")
             Dim frm = My.MyProject.Forms.frmJumpsuits
-            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
-            MensStart.ClickOption(frm.lstMainStyles)
-            ' on the front (100) and back (104), at and below the waist (0), each end of an arc or of a straight seam
-            ' that lies on the line of a straight centre or side seam meets another line there, and every arc is drawn
-            For Each iLayer In {100, 104}
-                Dim segs As New List(Of Double())
-                Dim lHandle As Long
-                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
-                While bOK
-                    Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
-                    Dim x0, y0, x1, y1 As Double
-                    If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
-                       frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then
-                        segs.Add({x0, y0, x1, y1, k})
-                        ' an arc through three points in a line (the unfitted side as an arc) draws nothing
-                        Dim ex0, ey0, ex1, ey1 As Double
-                        If k = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, ex0, ey0, ex1, ey1) Then Assert.True(ex1 - ex0 > 0.01 AndAlso ey1 - ey0 > 0.01, iLayer & ": flat arc")
-                    End If
-                    bOK = frm.CAD1.NextValid(lHandle)
-                End While
-                Dim near = Function(o As Double(), x As Double, y As Double) (Math.Abs(o(0) - x) < 0.05 AndAlso Math.Abs(o(1) - y) < 0.05) OrElse
-                                                                             (Math.Abs(o(2) - x) < 0.05 AndAlso Math.Abs(o(3) - y) < 0.05)
-                Dim vertical = segs.Where(Function(o) o(4) = 1 AndAlso Math.Abs(o(2) - o(0)) < 0.01 AndAlso Math.Abs(o(3) - o(1)) > 0.1).ToList()
-                For Each s In vertical.Where(Function(o) Math.Abs(o(3) - o(1)) >= 1).Concat(segs.Where(Function(o) o(4) = 8))
-                    For Each e In {0, 2}
-                        Dim x As Double = s(e), y As Double = s(e + 1)
-                        If y < 0.01 AndAlso vertical.Any(Function(v) v IsNot s AndAlso Math.Abs(v(0) - x) < 0.05) Then
-                            Assert.True(segs.Any(Function(o) o IsNot s AndAlso near(o, x, y)), iLayer & ": " & Math.Round(x, 2) & "," & Math.Round(y, 2))
-                        End If
+            ' the Dolman and Kimono bodices run down their centre front and back to the pants as the Classic does (the
+            ' Kimono's, 005's, ended at the waist while the jumpsuit kept the reset's Waist Length)
+            Try
+                For Each sStyle In {"Classic", "Dolman", "Kimono"}
+                    frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
+                    MensStart.ClickOption(frm.lstMainStyles)
+                    Assert.Equal(sStyle, udtStyleText.UStyle)
+                    ' on the front (100) and back (104), at and below the waist (0), each end of an arc or of a straight seam
+                    ' that lies on the line of a straight centre or side seam meets another line there, and every arc is drawn
+                    For Each iLayer In {100, 104}
+                        Dim segs As New List(Of Double())
+                        Dim lHandle As Long
+                        Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                        While bOK
+                            Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
+                            Dim x0, y0, x1, y1 As Double
+                            If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                               frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then
+                                segs.Add({x0, y0, x1, y1, k})
+                                ' an arc through three points in a line (the unfitted side as an arc) draws nothing
+                                Dim ex0, ey0, ex1, ey1 As Double
+                                If k = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, ex0, ey0, ex1, ey1) Then Assert.True(ex1 - ex0 > 0.01 AndAlso ey1 - ey0 > 0.01, sStyle & " " & iLayer & ": flat arc")
+                            End If
+                            bOK = frm.CAD1.NextValid(lHandle)
+                        End While
+                        Dim near = Function(o As Double(), x As Double, y As Double) (Math.Abs(o(0) - x) < 0.05 AndAlso Math.Abs(o(1) - y) < 0.05) OrElse
+                                                                                     (Math.Abs(o(2) - x) < 0.05 AndAlso Math.Abs(o(3) - y) < 0.05)
+                        Dim vertical = segs.Where(Function(o) o(4) = 1 AndAlso Math.Abs(o(2) - o(0)) < 0.01 AndAlso Math.Abs(o(3) - o(1)) > 0.1).ToList()
+                        For Each s In vertical.Where(Function(o) Math.Abs(o(3) - o(1)) >= 1).Concat(segs.Where(Function(o) o(4) = 8))
+                            For Each e In {0, 2}
+                                Dim x As Double = s(e), y As Double = s(e + 1)
+                                If y < 0.01 AndAlso vertical.Any(Function(v) v IsNot s AndAlso Math.Abs(v(0) - x) < 0.05) Then
+                                    Assert.True(segs.Any(Function(o) o IsNot s AndAlso near(o, x, y)), sStyle & " " & iLayer & ": " & Math.Round(x, 2) & "," & Math.Round(y, 2))
+                                End If
+                            Next
+                        Next
                     Next
                 Next
-            Next
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
         End Sub
 
         <Fact>
