@@ -598,7 +598,7 @@ namespace lorrira
             DB.m_RefPointOnlyForTextBoundsCompute = true;
             // first get this bounds
             pE.ResetBounds();
-            BRect2D bound = pE.GetBounds(ref DB);
+            BRect2D bound = new BRect2D(pE.GetBounds(ref DB));
 
             // grow the bounds by the buffer space
             bound.GrowByDistance(bufferSpace);
@@ -612,7 +612,7 @@ namespace lorrira
             for (int j = 0; j < cnt; ++j)
             {
                 A[j].ResetBounds();
-                BRect2D theOtherBound = A[j].GetBounds(ref DB);
+                BRect2D theOtherBound = new BRect2D(A[j].GetBounds(ref DB));
                 theOtherBound.GrowByDistance(bufferSpace);
                 bool boundsOverlap = bound.Intersect(ref theOtherBound);
                 // When both entities have a boundary outline, the outlines decide overlap. If
@@ -649,9 +649,9 @@ namespace lorrira
                     // -- Symbols (inserts of blocks) are the objects moved
                     if (pE.GetKind() == Entity.KIND_SYMBOL)
                     {
-                        // Every symbol is moved to the drawing's minimum corner before
-                        // spacing, so the spacing starts from one shared origin.
-                        pE.SetPoint(0, topLeft);
+                        // Every symbol's lower-left corner is moved to the drawing's minimum
+                        // corner before spacing, so the spacing starts from one shared origin.
+                        MoveSymbolCorner(ref DB, pE, topLeft);
                         thePoints.Add(ref pE);
                     }
                 } while (DB.NextValid(out pE));
@@ -662,7 +662,6 @@ namespace lorrira
                 return;
             }
             resultSet.Add(thePoints[0]);
-            resultSet[0].SetPoint(0, topLeft);
             // Each overlap step moves the symbol right by a third of the buffer. A buffer below
             // 0.0003 gives a step under 0.0001, which is replaced by 0.2 so the loop still
             // advances.
@@ -674,9 +673,9 @@ namespace lorrira
             for (int j = 1; j < numPoints; ++j)
             {
                 pE = thePoints[j];
-                // Each symbol starts at the last placed symbol's position and only moves in +x.
-                // Symbols end up in a row in DB order.
-                pE.SetPoint(0, resultSet[resultSet.GetCount() - 1].GetPoint(0));
+                // Each symbol starts at the last placed symbol's left edge, on the drawing's
+                // bottom edge, and only moves in +x. Symbols end up in a row in DB order.
+                MoveSymbolCorner(ref DB, pE, new Point2D(resultSet[resultSet.GetCount() - 1].GetBounds(ref DB).Min().x, topLeft.y));
                 //
                 // move incrementally and check for overlap
                 //
@@ -689,6 +688,12 @@ namespace lorrira
                 resultSet.Add(pE);
             }
 
+        }
+        /// <summary>Moves the symbol so that the lower-left corner of its bounds lies at corner.</summary>
+        private static void MoveSymbolCorner(ref DBase DB, Entity pE, Point2D corner)
+        {
+            pE.ResetBounds();
+            pE.SetPoint(0, pE.GetPoint(0) + corner - pE.GetBounds(ref DB).Min());
         }
         public static Entity ArrayOfEntitiesToPolyline(ref DBase DB, ref EntList A)
         {

@@ -73,13 +73,10 @@ namespace lorrira
     {
         #region Data
 
-        /// <summary>
-        /// Returns 1 when p0.x &lt; p1.x and 0 otherwise, never -1, so List.Sort is given an
-        /// inconsistent ordering.
-        /// </summary>
         private static int CompareAscendingX(Point2D p0, Point2D p1) {
   /* move min points up, like bubble sort */
-          if (p0.x < p1.x) { return 1; }
+          if (p0.x < p1.x) { return -1; }
+          if (p0.x > p1.x) { return 1; }
           return 0;
         }
 

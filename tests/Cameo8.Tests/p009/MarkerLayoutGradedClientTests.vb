@@ -354,19 +354,26 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, iBack)
         End Sub
 
-        ' Job 2: explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out in a row
+        ' Job 2: explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out
+        ' side by side on the fabric, none inside another
         <Fact>
         Public Sub ExplodeSetsTheNestedSizesApart()
             NewLayoutOfSample("P009 Explode", GRADED_OPTION, PatternTypeNum.Nests)
             giSizesQty(0, 1) = 2
-            giSizesQty(0, 2) = 1
+            giSizesQty(0, 3) = 1
+            giSizesQty(0, 5) = 3
             Dim frm = OpenEditor()
-            Dim dBefore As Double = PiecesSpan()
             MenuItem(frm, "BarSubItem1", "btnExplode").PerformClick()
-            Dim dAfter As Double = PiecesSpan()
+            Dim pieces As List(Of Double()) = PieceExtents()
             frm.Dispose()
             DeleteLayoutRecord()
-            Assert.True(dAfter > 2 * dBefore, "the pieces spanned " & dBefore & " and then " & dAfter)
+            Assert.Equal(12, pieces.Count)
+            For Each p In pieces
+                Assert.True(p(0) > -0.000001 AndAlso p(1) > -45.000001 AndAlso p(3) < 0.000001, "a piece lies off the fabric: " & String.Join(", ", p))
+                For Each q In pieces
+                    If q IsNot p Then Assert.False(p(0) < q(2) AndAlso q(0) < p(2) AndAlso p(1) < q(3) AndAlso q(1) < p(3), "pieces overlap: " & String.Join(", ", p) & " and " & String.Join(", ", q))
+                Next
+            Next
         End Sub
 
         ' Job 3: Change Setup (Setup menu) takes a new fabric width, and the status bar shows it
@@ -403,20 +410,17 @@ Namespace Global.CameoLYT8.Tests
             Return Nothing
         End Function
 
-        ''' <summary>The width the laid pieces take, from the leftmost to the rightmost edge.</summary>
-        Private Function PiecesSpan() As Double
-            Dim dMin As Double = Double.MaxValue, dMax As Double = Double.MinValue
+        ''' <summary>The extents (x0, y0, x1, y1) of each laid piece.</summary>
+        Private Function PieceExtents() As List(Of Double())
+            Dim extents As New List(Of Double())
             Dim lHandle As Long = -1
             Dim bFound As Boolean = gActiveCAD.FirstValid(lHandle)
             Do While bFound
                 Dim x0, y0, x1, y1 As Double
-                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
-                    dMin = Math.Min(dMin, x0)
-                    dMax = Math.Max(dMax, x1)
-                End If
+                If gActiveCAD.GetKind(lHandle) = SYMBOLTEXT AndAlso gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1) Then extents.Add({x0, y0, x1, y1})
                 bFound = gActiveCAD.NextValid(lHandle)
             Loop
-            Return dMax - dMin
+            Return extents
         End Function
 
         Private Function PlacedSymbolEndingWith(ByVal sEnd As String) As String
