@@ -64,13 +64,15 @@ Module modLYTConstants
     Friend Const MEN_OPTION As Integer = 1
     Friend Const CHILD_OPTION As Integer = 2
 
-    '*** udtShow.ShowView: cboShowView item order ***'
+    '*** udtShow.ShowView in frmLayoutSetup: its cboShowView item order ***'
     Friend Const SHOW_BY_ALL As Integer = 0
     Friend Const SHOW_BY_DATE As Integer = 1
 
+    '*** udtShow.ShowView in frmLayoutEdit: its cboShowView item order ***'
     Friend Enum EnumShowView
         ShowView_All = 0
-        ShowView_Date = 1
+        ShowView_Active = 1
+        ShowView_Date = 2
     End Enum
 
     Friend Enum EnumBodyType

@@ -183,8 +183,8 @@ Module modLayoutDBRecords
 
     ''' <summary>
     ''' Fills frmLayoutEdit.tvLayouts with the layouts of the current body type, one node per
-    ''' material, each layout's Tag its name. View 0 shows the active layouts, the date view
-    ''' those saved within udtShow.ShowFrom..ShowTo.
+    ''' material, each layout's Tag its name. The All view shows every layout, the Active view the
+    ''' active ones, the date view those saved within udtShow.ShowFrom..ShowTo.
     ''' </summary>
     Friend Sub LoadLayoutsListBox()
         Dim dt As New DataTable
@@ -202,7 +202,7 @@ Module modLayoutDBRecords
                     Dim dSaved As Date
                     If Not Date.TryParse(NzStr(dr("DateSaved")), dSaved) Then Continue For
                     If dSaved.Date < udtShow.ShowFrom.Date OrElse dSaved.Date > udtShow.ShowTo.Date Then Continue For
-                ElseIf Not DBNull.Value.Equals(dr("LayoutActive")) AndAlso Not CBool(dr("LayoutActive")) Then
+                ElseIf udtShow.ShowView = EnumShowView.ShowView_Active AndAlso Not DBNull.Value.Equals(dr("LayoutActive")) AndAlso Not CBool(dr("LayoutActive")) Then
                     Continue For
                 End If
                 Dim sGroup As String = NzStr(dr("MaterialName"))

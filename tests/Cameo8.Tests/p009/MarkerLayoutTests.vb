@@ -33,8 +33,8 @@ Namespace Global.CameoLYT8.Tests
             My.Forms.frmLayoutSetup.Dispose()
         End Sub
 
-        ' Jobs 1 and 3: a layout's record is saved, found, read back, set inactive (then left out of
-        ' the Edit Layouts list) and deleted
+        ' Jobs 1 and 3: a layout's record is saved, found, read back, listed in Edit Layouts and
+        ' deleted
         <Fact>
         Public Sub LayoutRecordSavedListedAndDeleted()
             udtLayout = New modStructures.NewLayout
@@ -61,13 +61,9 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(CInt(PatternTypeNum.Base), udtLayout.ModuleList(0))
             Assert.True(udtLayout.LayoutActive)
 
-            udtShow.ShowView = SHOW_BY_ALL
+            udtShow.ShowView = EnumShowView.ShowView_All
             LoadLayoutsListBox()
             Assert.NotNull(My.Forms.frmLayoutEdit.tvLayouts.Nodes("Muslin").Nodes("P009 Test Layout"))
-            udtLayout.LayoutActive = False
-            UpdateLayoutActiveRecord()
-            LoadLayoutsListBox()
-            Assert.False(My.Forms.frmLayoutEdit.tvLayouts.Nodes.ContainsKey("Muslin"))
 
             DeleteLayoutRecord()
             Assert.False(CheckForLayoutRecord())
@@ -360,6 +356,52 @@ Namespace Global.CameoLYT8.Tests
             frm.Dispose()
             DeleteLayoutRecord()
         End Sub
+
+        ' Job 3: in Edit Layouts a layout set inactive (Marker is Active unticked, Update) stays
+        ' listed under Show All Layouts and is left out under Show Active Layouts
+        <Fact>
+        Public Sub EditLayoutsInactiveListedUnderAllNotActive()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Inactive"
+            udtLayout.MaterialName = "Muslin"
+            udtLayout.FWidth = 45
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            DeleteLayoutRecord()
+            SaveLayoutRecord()
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnEdit)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmLayoutEdit
+            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("P009 Inactive"))
+            frm.chkLayoutActive.Checked = False
+            frm.btnUpdate.PerformClick()
+            Dim bListedUnderAll As Boolean = Listed(frm.tvLayouts, "P009 Inactive")
+            ' a date filter that opens instead is cancelled, as the user would
+            Dim t As New Timer With {.Interval = 300}
+            AddHandler t.Tick, Sub()
+                                   If My.Forms.frmFilter.Visible Then My.Forms.frmFilter.btnCancel.PerformClick()
+                               End Sub
+            t.Start()
+            frm.cboShowView.SelectedIndex = 1
+            t.Dispose()
+            Dim sView As String = frm.cboShowView.Text
+            Dim bListedUnderActive As Boolean = Listed(frm.tvLayouts, "P009 Inactive")
+            frm.Dispose()
+            DeleteLayoutRecord()
+            Assert.True(bListedUnderAll)
+            Assert.Equal("Show Active Layouts", sView)
+            Assert.False(bListedUnderActive)
+        End Sub
+
+        Private Function Listed(ByVal tv As TreeView, ByVal sName As String) As Boolean
+            Return tv.Nodes.Cast(Of TreeNode).Any(Function(n) n.Nodes.ContainsKey(sName))
+        End Function
 
         ' Job 3 rule: Edit Layouts previews the layout file where the marker editor keeps it
         <Fact>
