@@ -2,7 +2,8 @@
 ''' The Apply buttons of frmDocker's panels that the Line for Line editor's tools open and 011's
 ''' frmDocker leaves unjoined: offset, radial copy, rotate by units, segment, square line and
 ''' specification send their panel's values to the events of modEditorDockerEvents, grid settings
-''' to 012's modGridTools, mitre and rounding to 012's modDockerEvents.
+''' to 012's modGridTools, mitre and rounding to 012's modDockerEvents. Pattern Design's tools open
+''' the same panels: 012 links this file, where the events are its modDockerEvents'.
 ''' </summary>
 Partial Public Class frmDocker
 

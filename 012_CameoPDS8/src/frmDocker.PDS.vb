@@ -1,17 +1,11 @@
 ''' <summary>
 ''' The Apply buttons of frmDocker's panels that only Pattern Design uses (011's frmDocker lays them
-''' out): offset, segment, seam allowance, fold-out and grid send their panel's values to the events of
-''' modDockerEvents.
+''' out; the panels it shares with Line for Line are joined in 008's frmDocker.LFL.vb): seam
+''' allowance, fold-out, slash/spread, slash/pivot, dart transfer and move dart point send their
+''' panel's values to the events of modDockerEvents; the direction buttons set the direction the
+''' event takes.
 ''' </summary>
 Partial Public Class frmDocker
-
-    Private Sub cmdOFApply_Click(sender As Object, e As EventArgs) Handles cmdOFApply.Click
-        Call OffsetEvent(iOFWidth, iOFStyle, iOFLayer, iOFColor)
-    End Sub
-
-    Private Sub cmdSGApply_Click(sender As Object, e As EventArgs) Handles cmdSGApply.Click
-        Call SegmentEvent()
-    End Sub
 
     ' 011's handler of the same button checks the allowance; the seam is drawn once it is given
     Private Sub cmdSLApplyPDS_Click(sender As Object, e As EventArgs) Handles cmdSLApply.Click
@@ -27,8 +21,28 @@ Partial Public Class frmDocker
         Call FoldOutEvent(iFoldDirection)
     End Sub
 
-    Private Sub cmdGRApply_Click(sender As Object, e As EventArgs) Handles cmdGRApply.Click
-        Call GridEvent(CDbl(txtGRHeight.Text) / udtGlobal.dUnits, CDbl(txtGRWidth.Text) / udtGlobal.dUnits, CInt(txtGRRows.Text), CInt(txtGRSts.Text))
+    Private Sub optSSDirection_Click(sender As Object, e As EventArgs) Handles optSSDirection0.Click, optSSDirection1.Click, optSSDirection2.Click, optSSDirection3.Click
+        iSlashDirection = CInt(CType(sender, Control).Tag)
+    End Sub
+
+    Private Sub cmdSSApply_Click(sender As Object, e As EventArgs) Handles cmdSSApply.Click
+        Call SlashSpreadEvent(iSlashDirection)
+    End Sub
+
+    Private Sub cmdSVApply_Click(sender As Object, e As EventArgs) Handles cmdSVApply.Click
+        Call SlashPivotEvent(iSlashDirection)
+    End Sub
+
+    Private Sub optDT_Click(sender As Object, e As EventArgs) Handles optDT0.Click, optDT1.Click
+        iRotateDirection = CInt(CType(sender, Control).Tag)
+    End Sub
+
+    Private Sub cmdDTApply_Click(sender As Object, e As EventArgs) Handles cmdDTApply.Click
+        Call DartTransferEvent(iRotateDirection)
+    End Sub
+
+    Private Sub cmdMDApply_Click(sender As Object, e As EventArgs) Handles cmdMDApply.Click
+        Call MoveDartPointEvent()
     End Sub
 
 End Class

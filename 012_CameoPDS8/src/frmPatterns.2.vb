@@ -252,11 +252,13 @@ Partial Friend Class frmPatterns
             ' dUnits is 2.54 because one inch equals 2.54 centimetres.
             udtGlobal.dUnits = 2.54
             udtGlobal.RoundUnits = 1
+            udtGlobal.sUnits = "cm"
             btnUnits.Caption = "Units: CM"
         Else
             udtGlobal.iUnits = 0
             udtGlobal.dUnits = 1
             udtGlobal.RoundUnits = 3
+            udtGlobal.sUnits = "in"
             btnUnits.Caption = "Units: IN"
         End If
     End Sub

@@ -735,7 +735,8 @@ Partial Friend Class frmPatterns
 
         Try
             'Set the text for the measure distance if the text box is in use.
-            CAD1.ProcessEnterKey()
+            ' A keypad entry (in the label) is a distance, handed on as one typed in the drawing.
+            If bDirectDistanceEntry Then CAD1_DirectDistance(CDbl(lblCmd.Text)) Else CAD1.ProcessEnterKey()
             ' Also use the label control to display the data.
             lblCmd.Text = String.Empty
             bCmdLineCleared = True

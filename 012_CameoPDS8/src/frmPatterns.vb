@@ -51,11 +51,12 @@ Partial Friend Class frmPatterns
     Friend WithEvents btnSuperTips As DevExpress.XtraBars.BarButtonItem
 
     ''' <summary>
-    ''' Dim at class level declares Private fields. Until code assigns them, the Booleans are False,
-    ''' the three strings are Nothing, iResponse is 0 and TotalDist is 0.0.
+    ''' Dim at class level declares Private fields. Until code assigns them, the Booleans are False
+    ''' (but bCmdLineCleared: the command line starts with no keypad entry, so the first key replaces
+    ''' its prompt), the three strings are Nothing, iResponse is 0 and TotalDist is 0.0.
     ''' </summary>
     Dim bIsLoading As Boolean
-    Dim bCmdLineCleared As Boolean
+    Dim bCmdLineCleared As Boolean = True
     Dim bDirectDistanceEntry As Boolean
     Dim bReturnVal As Boolean
     ''' <summary>

@@ -77,6 +77,25 @@ Public Class PatternDesignDrawToolTests
         Assert.Equal(5.0, x, 6) : Assert.Equal(5.0, y, 6)
     End Sub
 
+    ' Line from the touch keypad: the start clicked, the length keyed (3 . 5) and Enter Key
+    <Fact>
+    Public Sub LineLengthFromKeypad()
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmPatterns
+        Tool(2120)
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub()
+                                                      cad.SetXYPoint(1, 1)
+                                                      frm.btn3.PerformClick() : frm.btnDec.PerformClick() : frm.btn5.PerformClick()
+                                                      Assert.Equal("3.5", frm.lblCmd.Text)
+                                                      frm.btnEnter.PerformClick()
+                                                  End Sub))
+        Dim lHandle As Long
+        Assert.Equal(CLng(CameoPDS8.Constants.objLines), LastKind(lHandle))
+        Dim x0, y0, x1, y1 As Double
+        cad.GetPoint(lHandle, 0, x0, y0) : cad.GetPoint(lHandle, 1, x1, y1)
+        Assert.Equal(1.0, x0, 6) : Assert.Equal(1.0, y0, 6)
+        Assert.Equal(3.5, Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2), 6)
+    End Sub
+
     ' Curve: a point each click; Escape ends it with the points clicked
     <Fact>
     Public Sub CurveThroughClickedPoints()

@@ -254,20 +254,34 @@ Public Class PatternDesignJobTests
     End Sub
 
     ' Job 2 (measurement, its option panel): Measure Distance opens frmDockerMS and shows the
-    ' length between the points taken
+    ' length between the points taken, in the units the Units button sets
     <Fact>
     Public Sub MeasureDistanceShowsLength()
         Dim frm = Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        CameoPDS8.modStructures.udtGlobal.iUnits = 0
         CameoPDS8.modStructures.udtGlobal.RoundUnits = 3
+        CameoPDS8.modStructures.udtGlobal.sUnits = "in"
         ' a tool panel still open is closed first (clicking a tool then only closes it)
         If CameoPDS8.modGlobals.gbShowDocker Then CameoPDS8.CADMouseEvents.CloseDocker()
-        Tool(2136)
-        Dim ms = CameoPDS8.My.MyProject.Forms.frmDockerMS
-        ms.lblMSDist1.Text = "00.00"
-        cad.SetXYPoint(0, 0) : cad.SetXYPoint(3, 4)
-        Assert.StartsWith("5 ", ms.lblMSDist0.Text)
-        CameoPDS8.CADMouseEvents.CloseDocker()
+        Dim measure = Function(x As Double, y As Double) As String
+                          Tool(2136)
+                          Dim ms = CameoPDS8.My.MyProject.Forms.frmDockerMS
+                          ms.lblMSDist1.Text = "00.00"
+                          cad.SetXYPoint(0, 0) : cad.SetXYPoint(x, y)
+                          Dim sShown As String = ms.lblMSDist0.Text
+                          CameoPDS8.CADMouseEvents.CloseDocker()
+                          Return sShown
+                      End Function
+        Assert.Equal("5 in", measure(3, 4))
+        ' the sample's hem in centimetres, then back in inches
+        frm.btnUnits.PerformClick()
+        Try
+            Assert.Equal("24.1 cm", measure(9.5, 0))
+        Finally
+            frm.btnUnits.PerformClick()
+        End Try
+        Assert.Equal("9.5 in", measure(9.5, 0))
     End Sub
 
     ' Job 2 (tool option panels): Rounding opens frmDocker on its own frame only
