@@ -144,7 +144,7 @@ Public Class PatternDesignDesignToolTests
     End Sub
 
     ' Dart Transfer: the new dart position on the side seam, the apex and the legs' ends picked,
-    ' the section between the slash and the dart picked; the transfer panel turns it about the
+    ' the dart's second leg and the hem beyond it picked; the transfer panel turns them about the
     ' apex by its share of the dart, so 100 % clockwise closes the waist dart
     <Fact>
     Public Sub DartTransferTurnsSectionByPanel()
