@@ -20,6 +20,20 @@ Namespace Global.SolsaNix.Tests
             Assert.False(udtDefault.WildCut)
         End Sub
 
+        ''' <summary>
+        ''' A garment screen works out the women's measurements from the chart (the bust point and depth
+        ''' as the chart gives them, the underbust by the bra cup, the bust radius from it), not a child's.
+        ''' </summary>
+        <Fact>
+        Public Sub Measurements_AScreenKeepsTheChartsBustPointAndDepth()
+            BodywearStart.OpenGarmentType(10)
+            Assert.Equal("Cameo_Sample_Client_Women", udtMeas.ChartName)
+            Assert.Equal(7.5, udtMeas.BustPoint)
+            Assert.Equal(10.0, udtMeas.BustDepth)
+            Assert.Equal(GetUnderbustMeasurement(), udtMeas.UnderBust)
+            Assert.Equal(3.5 + (udtMeas.ChestCir - udtMeas.UnderBust) / 8, udtMeas.BustRadius, 6)
+        End Sub
+
         <Fact>
         Public Sub GarmentTypes_TheBodywearScreensAndTheirDesignerColumns()
             Assert.Equal("frmFoundation", BodywearStart.FormFor(10))
