@@ -204,6 +204,13 @@ Partial Public Class frmFoundation
         EnableSettingsByStyle(String.Empty)
     End Sub
 
+    ''' <summary>The bra combos named after their setting less its Bra (cmbCbHeight sets BraCbHeight).</summary>
+    Private Sub BraCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCbHeight.SelectedIndexChanged, cmbCfHeight.SelectedIndexChanged, cmbCfWidth.SelectedIndexChanged, cmbUnderarmHeight.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
+        SetSettingFromCombo(CType(sender, Control), "Bra" & CType(sender, Control).Name.Substring(3))
+        EnableSettingsByStyle(String.Empty)
+    End Sub
+
     Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
         If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return
         udtSetting.SeamAll = CDbl(cmbSeams.Text)

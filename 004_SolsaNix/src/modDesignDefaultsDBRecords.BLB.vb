@@ -51,8 +51,8 @@ Partial Module modDesignDefaultsDBRecords
 
     ''' <summary>
     ''' Reads the bodywear defaults of the chart's row for the garment type into udtDefault (a null
-    ''' column keeps the value there) and, unless a style is being loaded, into the settings as
-    ''' LoadDesignDefaultsRecord does.
+    ''' column keeps the value there, for a new style the bra's factory settings) and, unless a style
+    ''' is being loaded, into the settings as LoadDesignDefaultsRecord does.
     ''' </summary>
     Friend Sub LoadBodywearDefaultsRecord(iGarmentType As Integer)
 
@@ -60,6 +60,7 @@ Partial Module modDesignDefaultsDBRecords
         Dim DBds As New DataTable
 
         Try
+            If gbLoadStyle = False Then GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
             Dim DBda As New SqlCeDataAdapter("SELECT BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
             DBda.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
             DBda.SelectCommand.Parameters.AddWithValue("@GarmentType", iGarmentType)
@@ -78,8 +79,8 @@ Partial Module modDesignDefaultsDBRecords
                 If (DBNull.Value.Equals(DBRow.Item("FStrapOffset")) = False) Then udtDefault.FStrapOffset = DBRow.Item("FStrapOffset")
                 If (DBNull.Value.Equals(DBRow.Item("BStrapOffset")) = False) Then udtDefault.BStrapOffset = DBRow.Item("BStrapOffset")
                 If (DBNull.Value.Equals(DBRow.Item("CrotchWidth")) = False) Then udtDefault.CrotchWidth = DBRow.Item("CrotchWidth")
-                If gbLoadStyle = False Then SetNewGlobals()
             End If
+            If gbLoadStyle = False Then SetNewGlobals()
 
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name

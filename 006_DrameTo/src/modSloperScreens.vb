@@ -46,6 +46,8 @@ Module modSloperScreens
             ResetStructures()
             LoadFitDefaultsRecord(udtDefault.GarmentType)
             LoadDesignDefaultsRecord(udtDefault.GarmentType)
+            ' no design default and no control of the screen sets the bra's settings: its factory ones
+            GetBraFactorySettings(udtSetting.BraHeight, udtSetting.BraCbHeight, udtSetting.BraCfHeight, udtSetting.BraCfWidth, udtSetting.BraUnderarmHeight, udtSetting.BraBand)
             udtStyleText.UStyle = sStyles(0)
         End If
         ' the screen's controls and lists, as OpenPatterns loads them (CAD1-3, rtfSummary ...)

@@ -132,6 +132,31 @@ Namespace Global.DrameTo.Tests
             Application.DoEvents()
         End Sub
 
+        ''' <summary>
+        ''' Saves the women's sample chart under another name with other chest, waist, hip and bra
+        ''' bust circumferences as the measurement screen's Save does behind the licence check
+        ''' (SaveMeasurementChart), loads it and works out its measurements as a chart picked does.
+        ''' </summary>
+        Friend Sub SaveAndLoadChart(ByVal sName As String, ByVal dChest As Double, ByVal dWaist As Double, ByVal dHip As Double, ByVal dBraBust As Double)
+            Home(0)
+            udtMeas.ChartName = sName
+            udtMeas.ChestCir = dChest
+            udtMeas.WaistCir = dWaist
+            udtMeas.HipCir = dHip
+            udtMeas.BraBustCir = dBraBust
+            SaveMeasurementChart()
+            LoadMeasurementChart()
+            SetInitialMeasurements()
+        End Sub
+
+        ''' <summary>Deletes a chart SaveAndLoadChart made and loads the women's sample chart again.</summary>
+        Friend Sub DropChart(ByVal sName As String)
+            udtMeas.ChartName = sName
+            DeleteMeasurementRecord()
+            My.MyProject.Forms.frmMeasure.Dispose()
+            Home(0)
+        End Sub
+
         ''' <summary>Number of entities in a drawing.</summary>
         Friend Function EntityCount(cad As CADEngine.NET.CADControl) As Integer
             Dim lHandle As Long
