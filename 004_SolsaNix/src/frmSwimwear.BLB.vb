@@ -46,6 +46,8 @@ Partial Public Class frmSwimwear
         ' A new style takes the chart's bodywear defaults for the screen's garment type; this handler
         ' runs before the screen's own Load, whose LoadDesignDefaultsRecord copies them into the settings.
         If gbHideForm = False And gbLoadStyle = False Then LoadBodywearDefaultsRecord(12)
+        ' the panties' stretch reduction of the panty stretch the screen shows (its list starts at No Stretch)
+        GetPantyStretchReduction()
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
         AddToOptionGroup(optPanties6, "optPanties6", "Chevron", optPanties4)
         Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)
@@ -63,6 +65,18 @@ Partial Public Class frmSwimwear
         AddBodywearGroup(page, "Panty Stretch", {cmbPantyStretch}, {""}, "cmbPantyStretch")
         AddBodywearGroup(page, "Neckline Settings", {cmbNeckWidth, cmbNeckPoint}, {"Neck Width:", "Neck Point:"}, "cmbNeckWidth,cmbNeckPoint")
         AddBodywearGroup(page, "Adjustments", {cmbCfDrop, cmbCbDrop, cmbSsDrop}, {"Cf/Waist Drop:", "Cb/Waist Drop:", "Side/Waist Drop:"}, "cmbCfDrop,cmbCbDrop,cmbSsDrop")
+    End Sub
+
+    ''' <summary>
+    ''' After the screen's Load, whose style rules are 005's (SetSwimwearStyleOptions("Style"):
+    ''' EnableSwimwearStyles), a new style takes 004's swimwear rules as a pick in the style list does
+    ''' (SetStyleOptions("Style"): ResetSwimwearStyles), and is drafted with them: the Maillot's waist
+    ''' fit is Fitted there, not the design default's Unfitted, which drafts it without side seams.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        Dim bNewStyle As Boolean = gbHideForm = False And gbLoadStyle = False
+        MyBase.OnLoad(e)
+        If bNewStyle Then SetStyleOptions("Style")
     End Sub
 
     Private Sub optWaistFit_BLBClick(sender As Object, e As EventArgs) Handles optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click
@@ -111,6 +125,13 @@ Partial Public Class frmSwimwear
         If bIsLoading Then Return
         udtStyle.CrotchPanel = chkCrotchPanel.Checked
         SetStyleOptions("CrotchPanel")
+    End Sub
+
+    Private Sub cmbPantyStretch_BLBChanged(sender As Object, e As EventArgs) Handles cmbPantyStretch.SelectedIndexChanged
+        If bIsLoading Or cmbPantyStretch.SelectedIndex < 0 Then Return
+        udtSetting.PantyStretchType = cmbPantyStretch.SelectedIndex
+        udtStyleText.PantyStretch = cmbPantyStretch.Text
+        EnableSettingsByStyle("PantyStretch")
     End Sub
 
     Private Sub cmbShoulderLength_BLBChanged(sender As Object, e As EventArgs) Handles cmbShoulderLength.SelectedIndexChanged

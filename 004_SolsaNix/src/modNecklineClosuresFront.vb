@@ -85,16 +85,16 @@ Module modNecklineClosuresFront
 
         End Select
 
-        ' CfProLine, taken from gdpFNeckPt, is what every closure sub receives as its CfHem
-        ' argument, so their hem end of the center front is this point.
-        CfProLine.X = gdpFNeckPt.X
-        CfProLine.Y = gdpFNeckPt.Y
-
         CFWaistPt.X = 0#
         CFWaistPt.Y = FinLength
 
-        ' gdCFLength is measured to (0, FinLength), not to CfProLine, so it does not depend on the
-        ' closure drawn below.
+        ' CfProLine is what every closure sub receives as its CfHem argument: the hem end of the
+        ' center front, the CF waist point (0, FinLength).
+        CfProLine.X = CFWaistPt.X
+        CfProLine.Y = CFWaistPt.Y
+
+        ' gdCFLength is measured to (0, FinLength), so it does not depend on the closure drawn
+        ' below.
         gdCFLength = LINELENGTH(CfNeckPt, CFWaistPt)
 
 
@@ -846,7 +846,7 @@ Module modNecklineClosuresFront
     End Sub
 
     ''' <summary>
-    ''' Builds its own hem point instead of using gdpFNeckPt, then dispatches by closure.
+    ''' Builds its own hem point (FinLength less CfExtension), then dispatches by closure.
     ''' </summary>
     Friend Sub DrawAlternateCenterFront(ByVal CfNeckPt As Point2d, ByVal FinLength As Double, _
                                         ByVal FExtension As Double, ByVal HemAllowance As Double, _

@@ -56,6 +56,36 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(1, udtSetting.StretchType)
         End Sub
 
+        ''' <summary>The sum of the line ends of a drawing: another for another draft.</summary>
+        Private Shared Function LineSum(ByVal cad As CADEngine.NET.CADControl) As Double
+            Dim dSum As Double = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    cad.GetPoint(lHandle, 0, x0, y0)
+                    cad.GetPoint(lHandle, 1, x1, y1)
+                    dSum += x0 + y0 + x1 + y1
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return dSum
+        End Function
+
+        <Fact>
+        Public Sub Foundation_TheBraHeightAndWidthCombosSetTheirSettingsAndRedraftTheBra()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm = My.MyProject.Forms.frmFoundation
+            For Each c In {(frm.cmbCbHeight, "BraCbHeight"), (frm.cmbCfHeight, "BraCfHeight"), (frm.cmbCfWidth, "BraCfWidth"), (frm.cmbUnderarmHeight, "BraUnderarmHeight")}
+                Dim dBefore As Double = LineSum(frm.CAD1)
+                Dim d As Double = Pick(c.Item1)
+                Assert.Equal(d, CDbl(GetType(NewStyleSetting).GetField(c.Item2).GetValue(udtSetting)), 6)
+                Assert.NotEqual(dBefore, LineSum(frm.CAD1))
+            Next
+        End Sub
+
         <Fact>
         Public Sub Pants_PantyLegAndCrotchWidthAreUsable()
             BodywearStart.OpenGarmentType(6)
@@ -128,6 +158,20 @@ Namespace Global.SolsaNix.Tests
             Assert.Same(frm.optPanties4.Parent, frm.optPanties6.Parent)
             Assert.True(frm.optPanties6.Top >= frm.optPanties4.Bottom)
             Assert.True(frm.optPanties6.Bottom <= frm.optPanties6.Parent.ClientSize.Height)
+        End Sub
+
+        <Fact>
+        Public Sub Swimwear_ThePantyStretchListSetsThePantiesStretch()
+            BodywearStart.OpenGarmentType(12)
+            BodywearStart.PickStyle("Bikini")
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            Assert.Equal("Panty Stretch", GroupOf(frm.cmbPantyStretch))
+            Assert.True(frm.cmbPantyStretch.Enabled)
+            frm.cmbPantyStretch.SelectedIndex = If(frm.cmbPantyStretch.SelectedIndex = 5, 6, 5)
+            Application.DoEvents()
+            Assert.Equal(frm.cmbPantyStretch.SelectedIndex, udtSetting.PantyStretchType)
+            Assert.Equal(frm.cmbPantyStretch.Text, udtStyleText.PantyStretch)
+            Assert.True(udtSetting.PantyStretchReduction > 0)
         End Sub
 
         <Fact>

@@ -110,6 +110,32 @@ Namespace Global.SolsaNix.Tests
             Return GetFormNameForCreateStyle()
         End Function
 
+        ''' <summary>
+        ''' Saves the sample chart under another name with other chest, waist, hip and bra bust
+        ''' circumferences as the measurement screen's Save does behind the licence check
+        ''' (SaveMeasurementChart) and loads it as the start loads the stored chart.
+        ''' </summary>
+        Friend Sub SaveAndLoadChart(ByVal sName As String, ByVal dChest As Double, ByVal dWaist As Double, ByVal dHip As Double, ByVal dBraBust As Double)
+            Start()
+            udtMeas.ChartName = sName
+            udtMeas.ChestCir = dChest
+            udtMeas.WaistCir = dWaist
+            udtMeas.HipCir = dHip
+            udtMeas.BraBustCir = dBraBust
+            SaveMeasurementChart()
+            LoadMeasurementChart()
+        End Sub
+
+        ''' <summary>Deletes a chart SaveAndLoadChart made and loads the sample chart again.</summary>
+        Friend Sub DropChart(ByVal sName As String)
+            udtMeas.ChartName = sName
+            DeleteMeasurementRecord()
+            My.MyProject.Forms.frmMeasure.Dispose()
+            udtMeas.ChartName = "Cameo_Sample_Client_Women"
+            LoadMeasurementChart()
+            SetInitialMeasurements()
+        End Sub
+
         ''' <summary>Number of entities in a drawing.</summary>
         Friend Function EntityCount(cad As CADEngine.NET.CADControl) As Integer
             Dim lHandle As Long
