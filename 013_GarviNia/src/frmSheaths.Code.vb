@@ -235,12 +235,30 @@ Partial Public Class frmSheaths
             optFTorsoDarts2.Click, optFTorsoDarts3.Click, optFTorsoDarts4.Click, optHem0.Click, optHem1.Click, optHem2.Click,
             optHem3.Click, optHem4.Click, optHem5.Click, optHem6.Click, optHem7.Click, optHem8.Click,
             optHem9.Click, optHem10.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click, optSheathLength1.Click,
-            optSheathLength2.Click, optSheathLength3.Click, optSheathLength4.Click, optSheathLength5.Click, optSheathLength6.Click, optTrain0.Click,
-            optTrain1.Click, optTrain2.Click, optTrain4.Click, optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click,
-            optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click,
-            optYokeStyle2.Click, optYokeStyle3.Click
+            optSheathLength2.Click, optSheathLength3.Click, optSheathLength4.Click, optSheathLength5.Click, optSheathLength6.Click, optTrainHem1.Click,
+            optTrainHem2.Click, optTrainHem3.Click, optTrainWaist1.Click, optTrainWaist2.Click, optTrainWaist3.Click, optGodetStyle1.Click,
+            optGodetStyle2.Click, optGodetStyle3.Click, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click,
+            optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
+    End Sub
+
+    Private Sub optFDartStyle_Click(sender As Object, e As EventArgs) Handles optFDartStyle0.Click, optFDartStyle1.Click, optFDartStyle2.Click
+        If bIsLoading Then Return
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "FDartShape", String.Empty)
+    End Sub
+
+    Private Sub optBDartStyle_Click(sender As Object, e As EventArgs) Handles optBDartStyle0.Click, optBDartStyle1.Click, optBDartStyle2.Click
+        If bIsLoading Then Return
+        SetStyleFieldFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "BDartShape", String.Empty)
+    End Sub
+
+    ' The train style enables its own settings (the train waist and hem buttons for the detachable train) before the redraft.
+    Private Sub optTrain_Click(sender As Object, e As EventArgs) Handles optTrain0.Click, optTrain1.Click, optTrain2.Click, optTrain4.Click
+        If bIsLoading Then Return
+        SetStyleFromOption(CType(sender, DevExpress.XtraEditors.CheckEdit), "TrainStyle")
+        EnableTrainStyleSettings()
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub MeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbBNeckDepth.SelectedIndexChanged, cmbBYokeDepth.SelectedIndexChanged, cmbBustCupAdj.SelectedIndexChanged, cmbCbExtension.SelectedIndexChanged, cmbCbWaistDepth.SelectedIndexChanged,

@@ -13,6 +13,7 @@
 Partial Module modPatterns
 
     Friend Sub DrawSheath()
+        Dim bGathered As Boolean
         BeginPattern()
         ' A Yoked sheath is drafted with its yokes only when its front yoke is on (chkFYoke), as its
         ' side seam (DrawSheathFrontSideseam), front view and front dart choices take it; else plain.
@@ -156,7 +157,11 @@ Partial Module modPatterns
                     Case 17 : Call SheathXDartFront()
                     Case 18 : Call BodiceIntersectingGatheredFront()
                     Case Else
-                        If udtStyle.FDartShape = 2 Then Call SheathGathersFront() Else Call SheathFront()
+                        ' Gathers (dart style 2) on the front or the back draft the gathered front and
+                        ' back together: each flares its side seam to the other's length (SheathGathersBack
+                        ' takes the gathered front's), so neither closes against a fitted partner.
+                        bGathered = udtStyle.FDartShape = 2 Or udtStyle.BDartShape = 2
+                        If bGathered Then Call SheathGathersFront() Else Call SheathFront()
                 End Select
                 ' SheathPanelStyleFront (10) drafts its back and side panel itself.
                 If udtStyle.FDarts <> 10 Then
@@ -166,10 +171,22 @@ Partial Module modPatterns
                         Case 7 : Call SheathNecklinePrincessBack()
                         Case 8 : Call SheathPrincessPanelBack()
                         Case Else
-                            If udtStyle.BDartShape = 2 Then Call SheathGathersBack() Else Call SheathBack()
+                            If bGathered Then Call SheathGathersBack() Else Call SheathBack()
                     End Select
                 End If
         End Select
+        ' The pieces the hem and train buttons add, and the overlay, as 004's dispatchers add them:
+        ' the godet of the Godet Style buttons (hem treatment 6 Godets), the detachable train (train
+        ' style 2; the cut-on train is the skirt's own), the sheath sloper.
+        If udtStyle.HemlineTreatment = 6 Then
+            Select Case udtStyle.GodetStyle
+                Case 1 : Call TriangleGodet()
+                Case 2 : Call SemiCircleGodet()
+                Case 3 : Call CircularGodet()
+            End Select
+        End If
+        If udtStyle.TrainStyle = 2 Then Call DrawTrain()
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 

@@ -2710,13 +2710,15 @@ Module modVELROVEXConstants
     Friend Const FRONT_YOKE_LEFT As Integer = 133
     Friend Const gbSewFDarts0 As Integer = 481
     Friend Const CENTERPLACKET As Integer = 482
-    Friend Const BodyStyle As Integer = 483
-    Friend Const BoxPleatStyle As Integer = 484
-    Friend Const GatherStyle As Integer = 485
-    Friend Const TShape As Integer = 486
-    Friend Const AShape As Integer = 487
-    Friend Const AshapeDisplacement As Integer = 488
-    Friend Const VShape As Integer = 489
+    ' DrawTrain's train waist (the Train Waist buttons 1 Fitted, 2 Pleated, 3 Gathered) and train hem
+    ' (the Train Hem buttons 1 Straight, 2 Oval, 3 Pointed; the angled hems end 8 up the side seam).
+    Friend Const BodyStyle As Integer = 1
+    Friend Const BoxPleatStyle As Integer = 2
+    Friend Const GatherStyle As Integer = 3
+    Friend Const TShape As Integer = 1
+    Friend Const AShape As Integer = 2
+    Friend Const AshapeDisplacement As Integer = 8
+    Friend Const VShape As Integer = 3
     Friend Const SEWLAYER As Integer = 146
     Friend Const FITTEDYOKE As Integer = 491
     Friend Const glNullHandle As Integer = -1
