@@ -14,6 +14,13 @@ Module modDecoSheaths
     Private iLayerNum As Integer = -1
     Private colLayerColor As Color
 
+    ''' <summary>
+    ''' The bodice length (udtStyle.ULength, the length buttons' Tag) whose front and back end at the
+    ''' dress waist seam, as modDecoPrincess's same lines read it: 4 Drop Waist, over the dress skirt
+    ''' drafted apart. The other lengths (0 No Waistline) run to the finished skirt length.
+    ''' </summary>
+    Friend Const DRESSLENGTH As Integer = 4
+
     Private SideFrontFinLength, SideBackFinLength As Double
 
     Private BArmDepth, BNeckPt, FSideHem, BSideHem, FSideHip, BSideHip, BUDartPoint As Point2d

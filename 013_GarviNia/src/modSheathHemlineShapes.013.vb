@@ -16,7 +16,7 @@ Partial Module modSheathHemlineShapes
     ' every other length the finished skirt length.
     Friend Sub GetFinLengthByStyle(ByRef FrontFinLength As Double, ByRef BackFinLength As Double)
         Select Case udtStyle.ULength
-            Case DRESSLENGTH
+            Case modDecoSheaths.DRESSLENGTH
                 GetDressWaistLength(FrontFinLength, BackFinLength)
             Case Else
                 GetSkirtFinLength(FrontFinLength, BackFinLength)

@@ -130,7 +130,7 @@ Partial Module modSkirtsYoked
             bReturnVal = gActiveCAD.Last(glEHandle0)
             If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
         End Select
-      Case 8  ' skirt
+      Case 8, 18  ' skirt (18: the Deco Skirts collection)
         Select Case udtStyle.LClosure
           Case 4    'CB Zipper
             AddLineBP(CbWaistPt, CbHem)

@@ -414,7 +414,8 @@ Friend Enum CADComponent
 End Enum
 Friend Enum GarmentID
     eldfStyleImage = 0
-    eldtEthnic = 1
+    ' The Ethnic Styles collection's garment type (ePMB08), as the collections page opens it.
+    eldtEthnic = 20
 End Enum
 ' The historic designer's own literals: "Back Lacing" is BClosure 16, "Cut on Fold" UClosure 0.
 Friend Enum eBClosure
@@ -650,11 +651,12 @@ End Enum
 Friend Enum eLPocket
     eNoPocket = 0
 End Enum
-' Compared with giGarmentType (modResetCollections) for designers 013 has no screen for: kept clear of
-' 013's own garment types (1-9, 14, 16, 18-20), which would otherwise take their branches.
+' Compared with giGarmentType (modResetCollections). eKaftan is the Ethnic Styles collection (ePMB08),
+' whose styles (Kaftan 1 ... Yoked Harem Pants) its cases name; the others are designers 013 has no
+' screen for, kept clear of 013's own garment types (1-9, 14, 16, 18-20).
 Friend Enum eGarment
     eDolmanSleeve = 100
-    eKaftan = 101
+    eKaftan = 20
     eSleeve = 102
     ePants = 103
     eRaglanSleeve = 104
@@ -1484,9 +1486,12 @@ Friend Enum ClosureEnum
     lcStrap = 7
     ucStrap = 8
 End Enum
+' SkirtFrontSeams' hem shapes (udtStyle.HemShape): shpCurved is the normal hemline, button 1, that takes
+' the hem width as SkirtBackSeams' same lines (Case 1) and GetHemAllowance take it; no button is a
+' stepped hem.
 Friend Enum ShapeEnum
-    shpCurved = 0
-    shpSteps = 1
+    shpCurved = 1
+    shpSteps = 0
     shpStraight = 2
 End Enum
 Friend Enum LineEnum
@@ -1858,10 +1863,11 @@ Friend NotInheritable Class modMuslinConstants
     Friend Enum eNeckline
         eJewel = 1
     End Enum
+    ' The dart buttons' numbers: the back's 1 Shoulder and the front's 1 Side (2 is the French dart).
     Friend Enum eDarts
         eNoDart = 0
         eShoulderDart = 1
-        eSideDart = 2
+        eSideDart = 1
     End Enum
     Friend Enum eULength
         eNoWaistline = 0

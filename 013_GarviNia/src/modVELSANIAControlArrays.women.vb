@@ -5,8 +5,9 @@
 ' option buttons of the arrays. LoadFormControlArrays aims the shared names at them after 005's routine.
 ' The sleeve hem and elbow circumference boxes are cmbSleeveHem and cmbSleeveElbowCir in 013's layout (005's
 ' routine names cmbSleeveHemCir and cmbSleeveElbow, which 013's forms do not create), as for frmSheaths.
-' The Deco Tops and Wearable Art designer (frmEDresses, types 16 and 19) gets the dart, hem shape, waist
-' pleat and shoulder placket controls those routines drive when its collection code calls them.
+' The Deco Tops and Wearable Art designer (frmEDresses, types 16 and 19) and the Ethnic designer (frmEthnic,
+' type 20) get the dart, hem shape, waist pleat and shoulder placket controls those routines drive when
+' their collection code calls them.
 Partial Module modVELSANIAControlArrays
 
     Friend Sub LoadWomenControlArrays()
@@ -377,6 +378,49 @@ Partial Module modVELSANIAControlArrays
                 chkFWaistPleats = frmEDresses.chkFWaistPleats
                 chkBWaistPleats = frmEDresses.chkBWaistPleats
                 chkShoulderPlacket = frmEDresses.chkShoulderPlacket
+            Case 20
+                UFDartBtns(0) = frmEthnic.optFDarts0
+                UFDartBtns(1) = frmEthnic.optFDarts1
+                UFDartBtns(2) = frmEthnic.optFDarts2
+                UFDartBtns(3) = frmEthnic.optFDarts3
+                UFDartBtns(4) = frmEthnic.optFDarts4
+                UFDartBtns(5) = frmEthnic.optFDarts5
+                UFDartBtns(6) = frmEthnic.optFDarts6
+                UFDartBtns(7) = frmEthnic.optFDarts7
+                UFDartBtns(8) = frmEthnic.optFDarts8
+                UFDartBtns(9) = frmEthnic.optFDarts9
+                UFDartBtns(10) = frmEthnic.optFDarts10
+                UFDartBtns(11) = frmEthnic.optFDarts11
+                UFDartBtns(12) = frmEthnic.optFDarts12
+                UFDartBtns(13) = frmEthnic.optFDarts13
+                UFDartBtns(14) = frmEthnic.optFDarts14
+                UFDartBtns(15) = frmEthnic.optFDarts15
+                UFDartBtns(16) = frmEthnic.optFDarts16
+                UFDartBtns(17) = frmEthnic.optFDarts17
+                UFDartBtns(18) = frmEthnic.optFDarts18
+                UBDartBtns(0) = frmEthnic.optBDarts0
+                UBDartBtns(1) = frmEthnic.optBDarts1
+                UBDartBtns(2) = frmEthnic.optBDarts2
+                UBDartBtns(3) = frmEthnic.optBDarts3
+                UBDartBtns(4) = frmEthnic.optBDarts4
+                UBDartBtns(5) = frmEthnic.optBDarts5
+                UBDartBtns(6) = frmEthnic.optBDarts6
+                UBDartBtns(7) = frmEthnic.optBDarts7
+                UBDartBtns(8) = frmEthnic.optBDarts8
+                UBDartBtns(9) = frmEthnic.optBDarts9
+                HemShapeBtns(1) = frmEthnic.optHemShape1
+                HemShapeBtns(2) = frmEthnic.optHemShape2
+                HemShapeBtns(3) = frmEthnic.optHemShape3
+                HemShapeBtns(4) = frmEthnic.optHemShape4
+                HemShapeBtns(5) = frmEthnic.optHemShape5
+                HemShapeBtns(6) = frmEthnic.optHemShape6
+                HemShapeBtns(7) = frmEthnic.optHemShape7
+                HemShapeBtns(8) = frmEthnic.optHemShape8
+                HemShapeBtns(9) = frmEthnic.optHemShape9
+                HemShapeBtns(10) = frmEthnic.optHemShape10
+                chkFWaistPleats = frmEthnic.chkFWaistPleats
+                chkBWaistPleats = frmEthnic.chkBWaistPleats
+                chkShoulderPlacket = frmEthnic.chkShoulderPlacket
             End Select
         Catch ex As Exception
             Dim strProc As String = System.Reflection.MethodBase.GetCurrentMethod().Name

@@ -4,7 +4,8 @@ Namespace Global.GarviNia.Tests
 
     ''' <summary>
     ''' The Sheaths screen's dart-style, godet and train buttons and the Show Overlay button, clicked as a user
-    ''' does on the screen opened through its home button (issue 45).
+    ''' does on the screen opened through its home button (issue 45), and the collections' and the Skirts'
+    ''' opening drafts.
     ''' </summary>
     <Collection("p013")>
     Public Class SheathOptionTests
@@ -131,6 +132,66 @@ Namespace Global.GarviNia.Tests
                 Application.DoEvents()
             End Try
             Assert.DoesNotContain(DaywearStart.Entities(CAD1), Function(e) e.Layer = LAYER_SLOPER)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        ''' <summary>The piece's centre line (its vertical lines on the centre front or back side) runs down to its cut hem.</summary>
+        Private Shared Sub AssertCentreLineToHem(sDraft As String, iLayer As Integer)
+            Dim lst = Piece(iLayer)
+            Dim dCentre As Double = If(iLayer = LAYER_UBACK, lst.Max(Function(e) e.XUR), 0.0)
+            Dim dLowest As Double = lst.Where(Function(e) e.Kind = KIND_LINE AndAlso Math.Abs(e.XLL - dCentre) < 0.05 AndAlso Math.Abs(e.XUR - dCentre) < 0.05).Min(Function(e) e.YLL)
+            Assert.True(dLowest < lst.Min(Function(e) e.YLL) + 0.04, String.Format("{0}: the centre line on layer {1} stops at {2:F2}, the hem at {3:F2}", sDraft, iLayer, dLowest, lst.Min(Function(e) e.YLL)))
+        End Sub
+
+        ''' <summary>The arcs of a layer drawn in black, as a draft's lines left out of the piece's colour are.</summary>
+        Private Shared Function BlackArcs(iLayer As Integer) As Integer
+            Dim iCount As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                Dim r, g, b As Long
+                CAD1.GetColorRGB(lHandle, r, g, b)
+                If CAD1.GetLayer(lHandle) = iLayer AndAlso CAD1.GetKind(lHandle) = KIND_ARC AndAlso r = 0 AndAlso g = 0 AndAlso b = 0 Then iCount += 1
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Return iCount
+        End Function
+
+        <Fact>
+        Public Sub OpeningDrafts_DecoTopsEthnicDecoSkirtsAndSkirtsDraftClosedPieces()
+            ' Deco Tops' Classic (No Waistline): front and back run whole to the hem.
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            AssertClosedPieces(CAD1, "Deco Tops " & udtStyleText.UStyle, LAYER_UFRONT, LAYER_UBACK)
+            AssertCentreLineToHem("Deco Tops " & udtStyleText.UStyle, LAYER_UFRONT)
+            AssertCentreLineToHem("Deco Tops " & udtStyleText.UStyle, LAYER_UBACK)
+            ' Ethnic Styles open on their first style, drafted as the Ethnic garment (20): its necklines in the
+            ' pieces' colours, the front's cut line closed round the neck.
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            Assert.Equal("Sari Blouse Classic", udtStyleText.UStyle)
+            Assert.Equal(20, giGarmentType)
+            Assert.Equal(0, BlackArcs(LAYER_UFRONT) + BlackArcs(LAYER_UBACK))
+            AssertClosedPieces(CAD1, "Ethnic Sari Blouse Classic", LAYER_UFRONT)
+            AssertClosedOutline(CAD1, "Ethnic Sari Blouse Classic back", LAYER_UBACK, colSeams)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            ' Deco Skirts' Flared Hip Yoke: the back yoke closed at centre back too.
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB06", 18)
+            Application.DoEvents()
+            Dim lst = My.MyProject.Forms.frmESkirts.lstStyles
+            lst.SelectedIndex = lst.FindStringExact("Flared Hip Yoke")
+            DispatcherTests.ClickOn(lst)
+            Assert.Equal("Flared Hip Yoke", udtStyleText.LStyle)
+            AssertClosedPieces(CAD1, "Deco Skirts Flared Hip Yoke", SkirtFront, 109, SkirtBack, 113, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
+            ' Skirts' opening straight skirt: the front's fold runs to its cut hem.
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnSkirts.PerformClick()
+            Application.DoEvents()
+            AssertClosedPieces(CAD1, "Skirts " & udtStyleText.LStyle, SkirtFront)
+            AssertCentreLineToHem("Skirts " & udtStyleText.LStyle, SkirtFront)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
