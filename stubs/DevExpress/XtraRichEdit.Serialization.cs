@@ -1103,7 +1103,11 @@ namespace DevExpress.XtraRichEdit.API.Native
                     for (int k = 0; k < cell.Paras.Count; k++)
                     {
                         RtfPara(m, b, cell.Paras[k], sb, fi, ci, true, false, false, true);
-                        sb.Append(k < cell.Paras.Count - 1 ? "\\line\n" : cell != row.Cells.Last() ? "\\tab\n" : "\\par\n");
+                        // the tab between cells ends the cell's last run: Mono's RichTextBox puts a run that follows
+                        // a one-character run (a tab on its own) into the run before that, and draws the split text over itself
+                        bool tab = k == cell.Paras.Count - 1 && cell != row.Cells.Last();
+                        if (tab && sb[sb.Length - 1] == '}') sb.Insert(sb.Length - 1, "\\tab").Append('\n');
+                        else sb.Append(k < cell.Paras.Count - 1 ? "\\line\n" : tab ? "\\tab\n" : "\\par\n");
                     }
         }
 

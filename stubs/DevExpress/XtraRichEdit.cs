@@ -120,6 +120,9 @@ namespace DevExpress.XtraRichEdit
             {
                 if (syncing) return;
                 ApplyUserEdit();
+                // Mono's RichTextBox repaints only what it measures as changed, and it measures a line with a tab or
+                // a change of font wider than it draws it: typed text would be drawn over the rest of the line
+                box.Invalidate();
                 H.Modified = true;
                 ModifiedChanged?.Invoke(this, EventArgs.Empty);
                 ContentChanged?.Invoke(this, EventArgs.Empty);
@@ -128,7 +131,9 @@ namespace DevExpress.XtraRichEdit
             box.SelectionChanged += (s, e) => SelectionChanged?.Invoke(this, EventArgs.Empty);
             box.KeyDown += (s, e) => OnKeyDown(e);
             box.KeyPress += (s, e) => OnKeyPress(e);
-            box.MouseClick += (s, e) => OnMouseClick(e);
+            // a click past a run's end leaves the caret in the run Mono keeps for the line's end, where typed text
+            // would be drawn apart from the run; placed again by position, the caret goes into the run before it
+            box.MouseClick += (s, e) => { if (box.SelectionLength == 0) box.Select(box.SelectionStart, 0); OnMouseClick(e); };
             box.DoubleClick += (s, e) => OnDoubleClick(e);
             Options.HorizontalScrollbar.Changed = Options.VerticalScrollbar.Changed = ApplyScrollbars;
             ActiveView.ZoomChanged = z => { try { box.ZoomFactor = z; } catch (ArgumentException) { } };

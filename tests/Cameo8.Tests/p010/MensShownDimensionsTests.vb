@@ -1,0 +1,48 @@
+Imports Xunit
+
+Namespace Global.BribeDor.Tests
+
+    ''' <summary>
+    ''' The Dimensions tab as the screen draws it. The document shows in a RichTextBox, which keeps a
+    ''' line as runs of one format (tags) and draws each run as one string where its first character
+    ''' lies: a value split over two runs is drawn over itself ("9.75" as "957").
+    ''' </summary>
+    <Collection("p010")>
+    Public Class MensShownDimensionsTests
+
+        ''' <summary>The runs the box draws on the line that begins with sLabel, without the line's end.</summary>
+        Private Shared Function DrawnRuns(ByVal box As RichTextBox, ByVal sLabel As String) As String()
+            Const f = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+            Dim doc As Object = GetType(TextBoxBase).GetField("document", f).GetValue(box)
+            Dim getLine = doc.GetType().GetMethod("GetLine", f, Nothing, {GetType(Integer)}, Nothing)
+            Dim runs As New List(Of String)
+            For i As Integer = 1 To CInt(doc.GetType().GetProperty("Lines", f).GetValue(doc))
+                Dim line As Object = getLine.Invoke(doc, New Object() {i})
+                Dim sText As String = line.GetType().GetField("text", f).GetValue(line).ToString()
+                If Not sText.StartsWith(sLabel) Then Continue For
+                Dim tag As Object = line.GetType().GetField("tags", f).GetValue(line)
+                While tag IsNot Nothing
+                    Dim t As Type = tag.GetType()
+                    Dim sRun As String = sText.Substring(CInt(t.GetProperty("Start").GetValue(tag)) - 1, CInt(t.GetProperty("Length").GetValue(tag))).TrimEnd(ChrW(10))
+                    If sRun <> "" Then runs.Add(sRun)
+                    tag = t.GetProperty("Next").GetValue(tag)
+                End While
+            Next
+            Return runs.ToArray()
+        End Function
+
+        <Fact>
+        Public Sub Dimensions_TheFrontNeckLengthIsDrawnAsOneRunBesideItsLabel()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.tabPatterns.SelectedTabPage = frm.tabDimensions
+            Application.DoEvents()
+            ' the value GarmentDimensionsRTF writes for the drafted neck
+            Dim sValue As String = RoundNum(gdFNeckLength * udtGlobal.dUnits * 2).ToString
+            Dim box As RichTextBox = frm.rtfDimensions.Controls.OfType(Of RichTextBox)().Single()
+            Assert.Equal({"Front Neck Length:" & vbTab, sValue}, DrawnRuns(box, "Front Neck Length:"))
+        End Sub
+
+    End Class
+
+End Namespace
