@@ -167,7 +167,8 @@ namespace DevExpress.XtraEditors
 
         public void Toggle()
         {
-            if (Properties.RadioGroupIndex >= 0) { if (!Checked) Checked = true; return; }
+            // the inner RadioButton (AutoCheck off) turns its own look over on a click: a checked member shows its value again
+            if (Properties.RadioGroupIndex >= 0) { if (!Checked) Checked = true; else ShowState(); return; }
             if (Properties.AllowGrayed)
             {
                 var s = CheckState;
