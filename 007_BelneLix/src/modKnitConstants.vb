@@ -45,23 +45,25 @@ Module modKnitConstants
     Friend Const NUM_DARTS_1 As Integer = 1
     Friend Const NUM_DARTS_2 As Integer = 2
 
-    Friend Const SWEEP_STRAIGHT As Integer = 0
-    Friend Const SWEEP_FLARE As Integer = 1
+    ' The screens' buttons: hem sweep 1 Straight, 2 Flared, 3 Tapered; hem shape 1 Straight, 3 V-Front,
+    ' 4 V-Center (the drafts' 7 Shaped, 8 Box Pleat); hem treatment 0 None ... 6 Godets; inset panel 1 Front, 2 Back
+    Friend Const SWEEP_STRAIGHT As Integer = 1
+    Friend Const SWEEP_FLARE As Integer = 2
 
-    Friend Const HEM_SHAPE_STRAIGHT As Integer = 0
-    Friend Const HEM_SHAPE_FVEE As Integer = 1
-    Friend Const HEM_SHAPE_CVEE As Integer = 2
-    Friend Const HEM_SHAPE_FSHAPED As Integer = 3
+    Friend Const HEM_SHAPE_STRAIGHT As Integer = 1
+    Friend Const HEM_SHAPE_FVEE As Integer = 3
+    Friend Const HEM_SHAPE_CVEE As Integer = 4
+    Friend Const HEM_SHAPE_FSHAPED As Integer = 7
     Friend Const HEM_SHAPE_BOX_PLEAT As Integer = 8
 
     Friend Const HEM_TREATMENT_NONE As Integer = 0
-    Friend Const HEM_TREATMENT_GODET As Integer = 1
+    Friend Const HEM_TREATMENT_GODET As Integer = 6
 
     Friend Const PANEL_STYLE_NONE As Integer = 0
     Friend Const PANEL_STYLE_SIDE_INSET As Integer = 1
 
-    Friend Const INSET_STYLE_RECOMMEND_ALL As Integer = 0
-    Friend Const INSET_STYLE_DISABLED As Integer = 1
+    Friend Const INSET_STYLE_RECOMMEND_ALL As Integer = 1
+    Friend Const INSET_STYLE_DISABLED As Integer = 2
 
     Friend Const TRAIN_STYLE_EXTENDED As Integer = 1
 
@@ -135,9 +137,14 @@ Friend Enum eUSkirtLength
     UMidCalf
 End Enum
 
+''' <summary>
+''' Front closures (udtStyle.UClosure) the hem drafts take apart: 12, the overlapped (surplice) closure whose
+''' edge ends at the waist at the extension GetExtensions gives, and 3, the closure GetExtensions gives the
+''' centre-back zipper's button extension. 0 is No Closure.
+''' </summary>
 Friend Enum eUClosure
-    LapBack
-    CenterBackZipperWaistbandButton
+    LapBack = 12
+    CenterBackZipperWaistbandButton = 3
 End Enum
 
 Friend Enum EnumSheathLength

@@ -54,6 +54,35 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: No Closure on the Tops screen drafts the front with a straight hem at centre front and its hem
+        ' allowance below it (issue 43: it took the lap-back hem, slanted to a point on a line down centre front)
+        <Fact>
+        Public Sub NoClosure_DraftsAStraightFrontHemWithItsHemAllowance()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            ClickOn(UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "No Closure"))
+            Assert.Equal(0, udtStyle.UClosure)
+            AssertClosedOutline(gActiveCAD, "Classic Top front with no closure", 100, colSeams)
+            ' The lines across the front from centre front: the hem and the allowance's edge, a hem width apart
+            Dim lstAcross As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(y0 - y1) < 0.01 AndAlso (Math.Abs(x0) < 0.01 OrElse Math.Abs(x1) < 0.01) Then lstAcross.Add(y0)
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(udtSetting.HemWidth > 0)
+            Assert.True(lstAcross.Any(Function(y) lstAcross.Any(Function(y2) Math.Abs(Math.Abs(y - y2) - udtSetting.HemWidth) < 0.01)),
+                "lines across the front from centre front at " & String.Join(", ", lstAcross.Select(Function(y) y.ToString("F2"))))
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Fit Garments screen opens on the Fitting Top, a bodice front and back
         <Fact>
         Public Sub FittingTop_DraftsClosedFrontAndBackWithTheirArmholes()

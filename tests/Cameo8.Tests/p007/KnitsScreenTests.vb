@@ -61,6 +61,24 @@ Namespace Global.BelneLix.Tests
             Assert.True(lstFNeckStyles.ItemCount > 0)
         End Sub
 
+        ' The Dresses' bodice length buttons (their handler, SetDressBodiceLengthOptions, greys the inset panel
+        ' buttons 1 and 2 while there is no panel) take the length and redraft with no error box
+        <Fact>
+        Public Sub Dresses_BodiceLengthButtonsTakeTheLengthWithNoErrorBox()
+            KnitsStart.OpenGarment(3)
+            KnitsStart.Boxes.Clear()
+            Dim frm = My.MyProject.Forms.frmDresses
+            For Each opt In {frm.optBodLength3, frm.optBodLength4}
+                opt.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                    New Type() {GetType(EventArgs)}, Nothing).Invoke(opt, New Object() {EventArgs.Empty})
+                Application.DoEvents()
+                Assert.Equal(CInt(opt.Tag), udtStyle.ULength)
+                Assert.True(KnitsStart.EntityCount(frm.CAD1) > 0)
+            Next
+            Assert.False(InsetPanelBtns(1).Enabled Or InsetPanelBtns(2).Enabled)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Accessories_OpensOnTheFirstPurseDraftedAndAPickDraftsIt()
             KnitsStart.OpenGarment(9)
