@@ -625,8 +625,8 @@ Module modCatalogForm
 
         gsReportName = udtStyle.StyleName
         ' Load and save use the same file, so edits overwrite it. For example, style "Wrap" gives
-        ' <summaries path>\Wrap.DOCX.
-        gsReportDocLoad = GetFilePathForSummaries(giGarmentType) & "\" & gsReportName & ".DOCX"
+        ' <summaries path>\Wrap.docx (as frmSave writes it).
+        gsReportDocLoad = GetFilePathForSummaries(giGarmentType) & "\" & gsReportName & ".docx"
         gsReportDocSave = gsReportDocLoad
         gsFooter = udtStyle.StyleName
 
