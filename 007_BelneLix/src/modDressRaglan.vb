@@ -60,15 +60,15 @@ Module modDressRaglan
             ' MidArm sits at 4 and LowerArm at 3.75.
             LocatePtArc(gdpFArmDepth, dpP1, gdpFShldPt, gdFArmLength / 2 - 1, gdpFMidArm)
             LocatePtArc(gdpFArmDepth, dpP1, gdpFShldPt, gdFArmLength / 2 - 1.25, gdpFLowerArm)
-            LocateMid(gdpFMidArm, gdpFMidNeck, gdpFMidChest)
+            LocateMid(gdpFMidArm, gdpRaglanFMidNeck, gdpFMidChest)
             Locate(gdpFMidChest, gdpFMidArm, 3.0 / 8.0, P0)
             ' The front uses -gdRAngle and the back uses +gdRAngle because the back piece lies on
             ' negative X.
             Call LinePt(gdpFMidChest, P0, 3.0 / 8.0, -gdRAngle, gdpFMidChest)
             DrawBustPt()
             'DRAW AND DIMENSION ARM CURVES
-            AddArcBP(gdpFMidNeck, gdpFMidChest, gdpFMidArm)
-            gdFUpperArmLength = LENGTHOFARC(gdpFMidNeck, gdpFMidChest, gdpFMidArm)
+            AddArcBP(gdpRaglanFMidNeck, gdpFMidChest, gdpFMidArm)
+            gdFUpperArmLength = LENGTHOFARC(gdpRaglanFMidNeck, gdpFMidChest, gdpFMidArm)
             AddArcBP(gdpFMidArm, gdpFLowerArm, gdpFArmDepth)
             gdFLowerArmLength = LENGTHOFARC(gdpFMidArm, gdpFLowerArm, gdpFArmDepth)
             FilledRectangleMarking(gdpFMidArm)
@@ -164,11 +164,11 @@ Module modDressRaglan
         gdBArmLength = LENGTHOFARC(gdpBShldPt, UarmMid, gdpBArmDepth)
         LocatePtArc(gdpBArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1, gdpBMidArm)
         LocatePtArc(gdpBArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1.25, gdpBLowerArm)
-        LocateMid(gdpBMidArm, gdpBMidNeck, gdpBMidChest)
+        LocateMid(gdpBMidArm, gdpRaglanBMidNeck, gdpBMidChest)
         Locate(gdpBMidChest, gdpBMidArm, 3.0 / 8.0, P0)
         Call LinePt(gdpBMidChest, P0, 3.0 / 8.0, gdRAngle, gdpBMidChest)
-        AddArcBP(gdpBMidNeck, gdpBMidChest, gdpBMidArm)
-        gdBUpperArmLength = LENGTHOFARC(gdpBMidNeck, gdpBMidChest, gdpBMidArm)
+        AddArcBP(gdpRaglanBMidNeck, gdpBMidChest, gdpBMidArm)
+        gdBUpperArmLength = LENGTHOFARC(gdpRaglanBMidNeck, gdpBMidChest, gdpBMidArm)
         AddArcBP(gdpBMidArm, gdpBLowerArm, gdpBArmDepth)
         gdBLowerArmLength = LENGTHOFARC(gdpBMidArm, gdpBLowerArm, gdpBArmDepth)
         FilledCircleMarking(gdpBMidArm)

@@ -113,6 +113,20 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
+        ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines)
+        <Theory>
+        <InlineData("Raglan")>
+        Public Sub DressStyles_DraftClosedFrontAndBack(sStyle As String)
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, sStyle)
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+            AssertClosedPieces(gActiveCAD, sStyle & " dress", 100, 104)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: a larger chart picked on the Charts screen gives the Classic Top longer armholes
         <Fact>
         Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
