@@ -180,7 +180,10 @@ Module modNecklines
         Call DrawCenterFront(0#, FrontFinLength, FExtension, 100, colUFront)
         Call DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
         Call DrawCenterBack(BackFinLength - udtSetting.CbExtension, BExtension, 104, colUBack)
-
+        ' The front goes on from here (its shoulder and sleeve), so the front layer is restored as the back
+        ' neckline routines restore it.
+        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetColor(-1, colUFront)
 
     End Sub
 

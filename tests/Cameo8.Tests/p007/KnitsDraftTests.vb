@@ -113,6 +113,24 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: a top picked in the Tops screen's list drafts a closed front and back outline (issue 43: the
+        ' cut-on-sleeve fronts drew their shoulder, sleeve and side on the back's layer)
+        <Theory>
+        <InlineData("Oversized")>
+        <InlineData("Caftan")>
+        <InlineData("Handkerchief")>
+        <InlineData("Pleated Tunic")>
+        Public Sub TopStyles_DraftClosedFrontAndBack(sStyle As String)
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            PickFromList(My.MyProject.Forms.frmBlouses.lstMainStyles, sStyle)
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+            AssertClosedOutline(gActiveCAD, sStyle & " front", 100, colSeams)
+            AssertClosedOutline(gActiveCAD, sStyle & " back", 104, colSeams)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
         ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines)
         <Theory>
