@@ -206,6 +206,9 @@ Module modNecklines
         Call DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 104, colUBack)
 
         Call DrawCenterBack(BackFinLength - udtSetting.CbExtension, BExtension, 104, colUBack)
+        ' The front goes on from here, so the front layer is restored as the back neckline routines restore it.
+        gActiveCAD.SetLayer(-1, 100)
+        gActiveCAD.SetColor(-1, colUFront)
 
     End Sub
 

@@ -145,6 +145,29 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Asian dress drafts its front halves on the front's layer and a closed back (issue 43: the
+        ' front's shoulders, armholes and sides were drawn on the back's layer, across the back)
+        <Fact>
+        Public Sub AsianDress_DraftsItsFrontOnItsOwnLayerAndAClosedBack()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Asian")
+            AssertClosedOutline(gActiveCAD, "Asian dress back", 104, colSeams)
+            ' the mirrored right half's armhole is on the front's layer too
+            Dim iArcs As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 8 Then
+                    Dim cx, cy, dRadius, dStart, dSpan As Double
+                    gActiveCAD.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                    If cx + dRadius * Math.Cos(dStart) > 0 OrElse cx + dRadius * Math.Cos(dStart + dSpan) > 0 Then iArcs += 1
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(iArcs >= 1, "no arc of the right front half on the front's layer")
+        End Sub
+
         ' Job: a larger chart picked on the Charts screen gives the Classic Top longer armholes
         <Fact>
         Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
