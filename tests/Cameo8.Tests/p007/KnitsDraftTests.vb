@@ -54,6 +54,35 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: No Closure on the Tops screen drafts the front with a straight hem at centre front and its hem
+        ' allowance below it (issue 43: it took the lap-back hem, slanted to a point on a line down centre front)
+        <Fact>
+        Public Sub NoClosure_DraftsAStraightFrontHemWithItsHemAllowance()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            ClickOn(UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "No Closure"))
+            Assert.Equal(0, udtStyle.UClosure)
+            AssertClosedOutline(gActiveCAD, "Classic Top front with no closure", 100, colSeams)
+            ' The lines across the front from centre front: the hem and the allowance's edge, a hem width apart
+            Dim lstAcross As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(y0 - y1) < 0.01 AndAlso (Math.Abs(x0) < 0.01 OrElse Math.Abs(x1) < 0.01) Then lstAcross.Add(y0)
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(udtSetting.HemWidth > 0)
+            Assert.True(lstAcross.Any(Function(y) lstAcross.Any(Function(y2) Math.Abs(Math.Abs(y - y2) - udtSetting.HemWidth) < 0.01)),
+                "lines across the front from centre front at " & String.Join(", ", lstAcross.Select(Function(y) y.ToString("F2"))))
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Fit Garments screen opens on the Fitting Top, a bodice front and back
         <Fact>
         Public Sub FittingTop_DraftsClosedFrontAndBackWithTheirArmholes()
@@ -82,6 +111,61 @@ Namespace Global.BelneLix.Tests
             AssertClosedOutline(gActiveCAD, "Cowl dress back", 104, colSeams)
             AssertArmholeLengths("Cowl dress")
             Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: a top picked in the Tops screen's list drafts a closed front and back outline (issue 43: the
+        ' cut-on-sleeve fronts drew their shoulder, sleeve and side on the back's layer)
+        <Theory>
+        <InlineData("Oversized")>
+        <InlineData("Caftan")>
+        <InlineData("Handkerchief")>
+        <InlineData("Pleated Tunic")>
+        Public Sub TopStyles_DraftClosedFrontAndBack(sStyle As String)
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            PickFromList(My.MyProject.Forms.frmBlouses.lstMainStyles, sStyle)
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+            AssertClosedOutline(gActiveCAD, sStyle & " front", 100, colSeams)
+            AssertClosedOutline(gActiveCAD, sStyle & " back", 104, colSeams)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
+        ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines)
+        <Theory>
+        <InlineData("Raglan")>
+        Public Sub DressStyles_DraftClosedFrontAndBack(sStyle As String)
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, sStyle)
+            Assert.Equal(sStyle, udtStyleText.UStyle)
+            AssertClosedPieces(gActiveCAD, sStyle & " dress", 100, 104)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Asian dress drafts its front halves on the front's layer and a closed back (issue 43: the
+        ' front's shoulders, armholes and sides were drawn on the back's layer, across the back)
+        <Fact>
+        Public Sub AsianDress_DraftsItsFrontOnItsOwnLayerAndAClosedBack()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Asian")
+            AssertClosedOutline(gActiveCAD, "Asian dress back", 104, colSeams)
+            ' the mirrored right half's armhole is on the front's layer too
+            Dim iArcs As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 8 Then
+                    Dim cx, cy, dRadius, dStart, dSpan As Double
+                    gActiveCAD.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                    If cx + dRadius * Math.Cos(dStart) > 0 OrElse cx + dRadius * Math.Cos(dStart + dSpan) > 0 Then iArcs += 1
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(iArcs >= 1, "no arc of the right front half on the front's layer")
         End Sub
 
         ' Job: a larger chart picked on the Charts screen gives the Classic Top longer armholes
