@@ -127,7 +127,7 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
             Assert.Equal("frmReport", gsFormFlag)
             Assert.Equal("p005_Report_Top", gsReportName)
-            Assert.EndsWith("\p005_Report_Top.DOCX", gsReportDocLoad)
+            Assert.EndsWith("\p005_Report_Top.docx", gsReportDocLoad)
             Assert.Equal(gsReportDocLoad, gsReportDocSave)
         End Sub
 
