@@ -2,6 +2,10 @@ Partial Public Class frmInfants
     Private bIsLoading As Boolean = True
 
     Private Sub frmInfants_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The designer makes this maximized screen auto-sized (GrowAndShrink); Mono sizes such a form by its
+        ' preferred size, which leaves out the panel docked to fill it (8 x 52), so the screen shrank and was
+        ' maximized again without end and never came up.
+        AutoSize = False
         Try
             If gbHideForm = False Then
                 bIsLoading = True

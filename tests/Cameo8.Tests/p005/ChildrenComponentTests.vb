@@ -200,21 +200,30 @@ Namespace Global.BriroRia.Tests
             Assert.False(IO.File.Exists(sLog) AndAlso IO.File.ReadAllText(sLog).Contains("EnableUpperStyleSettings"))
         End Sub
 
-        ''' <summary>A chart saved with the age "2 T" from the list is a toddler chart when it is loaded, and opens Toddlers.</summary>
-        <Fact>
-        Public Sub ToddlerChart_AgeFromTheListOpensToddlers()
-            ChildrenStart.SaveAndLoadChart("p005 Toddler", "2 T", 21, 20, 21)
+        ''' <summary>
+        ''' A chart saved with a toddler age ("2 T") or an infant age ("12 mo") from the list is that kind of chart when it is
+        ''' loaded, and the welcome screen's Toddlers or Infants button opens its screen full size (the screens are auto-sized
+        ''' in the designer, which under Mono shrank them to 8 x 52 and resized them without end) with its first style drafted.
+        ''' </summary>
+        <Theory>
+        <InlineData("2 T", "btnToddlers", "frmToddlers")>
+        <InlineData("12 mo", "btnInfants", "frmInfants")>
+        Public Sub ToddlerAndInfantCharts_OpenTheirScreenFullSizeWithADraft(sAge As String, sButton As String, sForm As String)
+            ChildrenStart.SaveAndLoadChart("p005 Small", sAge, 21, 20, 21)
             Try
-                Assert.True(gbToddlerChart)
+                Assert.True(gbToddlerChart Or gbInfantChart)
                 ChildrenStart.Boxes.Clear()
-                Dim frm As Form = ChildrenStart.OpenFromWelcome("btnToddlers")
-                Assert.Equal("frmToddlers", frm.Name)
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Assert.Equal(sForm, frm.Name)
+                Application.DoEvents()
+                Assert.True(frm.Width > 1000 AndAlso frm.Height > 600, String.Format("{0} is {1} x {2}", sForm, frm.Width, frm.Height))
+                Assert.True(ChildrenStart.EntityCount(CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)) > 0)
                 Assert.Empty(ChildrenStart.Boxes)
                 frm.Close()
             Finally
-                ChildrenStart.DropChart("p005 Toddler")
+                ChildrenStart.DropChart("p005 Small")
             End Try
-            Assert.False(gbToddlerChart)
+            Assert.False(gbToddlerChart Or gbInfantChart)
         End Sub
 
     End Class
