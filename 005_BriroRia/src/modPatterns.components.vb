@@ -1,6 +1,6 @@
 ' modPatterns component dispatchers of modPatterns.vb that only 005 compiles (013 links
 ' modPatterns.vb and drafts its components with 004's): moved here as they stand. They use the
-' same component routines as the toddler screen (DrawCollar adds the classic collars). DrawSlopers and DrawAccessories likewise (013 drafts
+' same component routines as the toddler screen (DrawCollar, DrawSleeve and DrawSleeveCuff add the classic ones). DrawSlopers and DrawAccessories likewise (013 drafts
 ' its own fitting garments, modPatterns.013.vb, and 004's accessories).
 
 Partial Module modPatterns
@@ -108,12 +108,90 @@ Partial Module modPatterns
         End Select
     End Sub
 
+    ''' <summary>
+    ''' The classic screens' sleeves, by the numbers GetSleeveTag gives: those the toddler screen's dispatcher has a case
+    ''' for are drafted by it, with its cuffs; the others as 004's DrawSleeve drafts them (the sleeves cut on with the
+    ''' bodice by drafting the garment again, the facing and the overarm seam as 010's DrawSleeve drafts them), then their cuff.
+    ''' </summary>
     Friend Sub DrawSleeve()
-        DrawToddlerSleeve()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+        Select Case udtStyle.SleeveStyle
+            Case 1 : Call SheathArmholeFacingFront()
+            Case 3 : Call DartedCapSleeve()
+            Case 6 : Call SplitSleeve()
+            Case 9 : Call DartedSplitSleeve()
+            Case 10 : Call CowlSleeve()
+            Case 11 : Call PleatedSleeve()
+            Case 12 : Call BishopSleeve()
+            Case 14, 44 : Call JulietSleeve()
+            Case 16, 20
+                Select Case giGarmentType
+                    Case 2 : Call DrawBlouse()
+                    Case 3 : Call DrawDressBodice()
+                    Case 4 : Call DrawJacket()
+                    Case 5 : Call DrawJumpsuit()
+                End Select
+            Case 17 : Call CoatSleeve()
+            Case 18 : Call LegOMuttonSleeve()
+            Case 19 : Call LanternSleeve()
+            Case 21 : Call ShortCapSleeve()
+            Case 22 : Call SlitSleeve()
+            Case 23 : Call RuchedSleeve()
+            Case 26 : Call FlaredGoredSleeve()
+            Case 27 : Call ShortFlangeSleeve()
+            Case 29 : Call FlangeSleeve()
+            Case 35 : Call CenterPlacketSleeve()
+            Case 40 : Call JacketUpperSleeve()
+            Case 42 : Call TwoPcCurvedSeamSleeve()
+            Case 43 : Call ThreePcCurvedSleeve()
+            Case 45 : Call ShirredSleeve()
+            Case 48 : Call MockTwoPcSleeve()
+            Case Else
+                Call DrawToddlerSleeve()
+                If udtStyle.SleeveCuff > 0 Then Call DrawClassicSleeveCuff()
+                Exit Sub
+        End Select
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
+        If udtStyle.SleeveCuff > 0 Then Call DrawSleeveCuff()
     End Sub
 
     Friend Sub DrawSleeveCuff()
         DrawToddlerSleeveCuffs()
+        DrawClassicSleeveCuff()
+    End Sub
+
+    ''' <summary>
+    ''' The cuffs the toddler screen's cuff dispatcher has no case for, by the numbers GetSleeveCuffTag gives, and the
+    ''' sleeve placket, as 004's DrawSleeveCuff drafts them.
+    ''' </summary>
+    Private Sub DrawClassicSleeveCuff()
+        gActiveCAD.Visible = False
+        Select Case udtStyle.SleeveCuff
+            Case 2
+                Call FrenchCuff()
+                Call FacingPlacket()
+            Case 3 : Call KnitCuff()
+            Case 4 : Call WesternCuff()
+            Case 6 : Call OffsetFlounceCuff()
+            Case 9 : Call WingCuff()
+            Case 11 : Call StandOutCuff()
+            Case 12 : Call AngledCuff()
+            Case 13 : Call TabbedCuff()
+            Case 15 : Call PetalCuff()
+            Case 17 : Call TieCuff()
+            Case 18 : Call PleatedCuff()
+            Case 24
+                If udtStyle.SleeveStyle <> 100 Then Call DrawSleeveFacedZipperFacing(0)
+        End Select
+        If udtStyle.SleeveCuff <> 2 Then
+            Select Case udtStyle.SleevePlacket
+                Case 1 : Call TailoredPlacket()
+                Case 2 : Call BiasPlacket()
+                Case 3 : Call FacingPlacket()
+            End Select
+        End If
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
     End Sub
 
     Friend Sub DrawPocket()

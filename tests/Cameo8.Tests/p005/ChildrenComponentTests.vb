@@ -171,6 +171,68 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>The layers the lines and arcs of a drawing stand on.</summary>
+        Private Shared Function PieceLayers(cad As CADEngine.NET.CADControl) As Integer()
+            Dim lstLayers As New SortedSet(Of Integer)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetKind(lHandle) = 1 OrElse cad.GetKind(lHandle) = 8 Then lstLayers.Add(CInt(cad.GetLayer(lHandle)))
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lstLayers.ToArray()
+        End Function
+
+        ''' <summary>
+        ''' Each sleeve of the Tops' sleeve list drafts closed pieces of its own, those the toddler screen's dispatcher has
+        ''' no case for too (Leg O Mutton, Bishop, Juliet, Cowl, Facing, Overarm Seam, Cut On Cap ...). Left out: Darted
+        ''' Cap, whose back cap arc loops at the underarm for a child's small bicep, and Half Circle, drawn as a half circle.
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_EachSleeveOfTheListDraftsItsClosedPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Dim lstSleeves As List(Of String) = frm.lstSleeveStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
+            Assert.Contains("Overarm Seam", lstSleeves)
+            For Each sSleeve In lstSleeves.Except({"No Sleeve", "Darted Cap", "Half Circle"})
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSleeveStyles, sSleeve)
+                Dim iLayers As Integer() = PieceLayers(frm.CAD1)
+                Assert.True(iLayers.Length > 0, sSleeve & " sleeve: nothing drafted")
+                PieceAssert.AssertClosedPieces(frm.CAD1, sSleeve & " sleeve", iLayers)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' Each cuff of the Tops' cuff list (a set-in sleeve with a curved underarm, which offers them all) drafts its closed
+        ''' cuff on the cuff layer 124, those the toddler screen's dispatcher has no case for too (Band, Western, Wing, Angled,
+        ''' Tab, Stand Out, Petal, Tie, Pleated, French). Left out: the flounces, drafted as circles, and the faced zipper,
+        ''' whose facing's arc loops.
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_EachCuffOfTheListDraftsItsClosedCuff()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            ClickItem(frm.lstSleeveStyles, "Set In")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optUnderarmSeam3, {EventArgs.Empty})
+            Application.DoEvents()
+            Dim lstCuffs As List(Of String) = frm.lstSleeveCuffs.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
+            Assert.Contains("Western", lstCuffs)
+            For Each sCuff In lstCuffs.Except({"No Cuff", "Flounce", "Offset Flounce", "Faced Zipper"})
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSleeveCuffs, sCuff)
+                PieceAssert.AssertClosedPieces(frm.CAD1, sCuff & " cuff", 124)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         ''' <summary>
         ''' Jackets opened as the first screen after the start: no skirt screen has bound its length
         ''' buttons yet; the jacket's length options are its own (GarmentType.Jacket is the screen's 4).
