@@ -101,6 +101,10 @@ Partial Module modPatterns
             Case 31 : Call InsetCowlCollar()
             Case 36 : Call StandFallCollar()
             Case 48 : Call CutOnBandCollar()
+            Case 42
+                ' The dress shirt collar on its stand, as 010's DrawCollar drafts it.
+                Call CollarStand()
+                Call DressShirtCollar()
             Case 44 : Call VeeNotchedCollar()
             Case 45 : Call VeeStarCollar()
             Case 46 : Call VeeWingCollar()

@@ -433,15 +433,20 @@ End Enum
 Friend Enum Notes
     HAlign = 0
 End Enum
+' The collars' centre back by the back closure buttons' numbers (optBClosure Tag; DrawCollarCB): 0 No Closure cuts
+' the collar on the fold, 1 Back Zipper and 2 Back Gusset give a plain centre-back edge, 3 Back Placket and
+' 4 Back Overlap the placket's extension past it, 004's 5 Back Opening a plain edge.
 Friend Enum enumBack
-    WideSinglePlacket = 0
-    WideContained = 1
-    MidButtons = 2
-    Slit = 3
-    Plain = 4
+    WideSinglePlacket = 3
+    WideContained = 4
+    MidButtons = 5
+    Slit = 2
+    Plain = 1
 End Enum
+' The collar drafted with its stand below the neck seam (GetCollarTag's 36, Stand/Fall): DrawCollarCB draws its
+' centre back across both halves.
 Friend Enum enumCollars
-    B = 0
+    B = 36
 End Enum
 Friend Enum CurrentModule
     SysMgr = 0

@@ -234,6 +234,43 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Tops' collar list for the jewel neckline and single-breasted front: the Dress Shirt collar drafts its collar
+        ''' (layer 116) on its stand (117), and the Stand/Fall collar, whose stand lies below the neck seam, is closed at centre
+        ''' back (No Closure: cut on the fold across both halves).
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_TheDressShirtAndStandFallCollarsDraftClosedPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, "Dress Shirt")
+            Assert.Equal(42, udtStyle.CollarStyle)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Dress Shirt collar", 116, 117)
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, "Stand/Fall")
+            Assert.Equal(0, udtStyle.BClosure)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Stand/Fall collar", 116)
+            ' Its centre back (x = 0) runs from the stand's edge to the fall's, CollarWidth either side of the neck seam.
+            Dim dCb As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                    frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                    frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(x0) < 0.01 AndAlso Math.Abs(x1) < 0.01 Then dCb.AddRange({y0, y1})
+                End If
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.True(dCb.Count > 0 AndAlso dCb.Min() <= -udtSetting.CollarWidth AndAlso dCb.Max() >= udtSetting.CollarWidth, "Stand/Fall collar: centre back " & String.Join(", ", dCb))
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
         ''' Jackets opened as the first screen after the start: no skirt screen has bound its length
         ''' buttons yet; the jacket's length options are its own (GarmentType.Jacket is the screen's 4).
         ''' </summary>
