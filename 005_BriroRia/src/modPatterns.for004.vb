@@ -126,6 +126,17 @@ Partial Module modPatterns
                 Call WaistLengthSkirtPrincessFront()
             Case "Knife Pleats"
                 Call WaistLengthKnifePleatedSkirt()
+            Case "Gathered"
+                Call StraightGatheredSkirtFront()
+                Call StraightGatheredSkirtBack()
+            ' The pleated front with the dress's darted back, which keeps clear of the front's pleat.
+            Case "Pleated"
+                Call StraightPleatedSkirtFront()
+                Call DressStraightDartedSkirtBack()
+            ' Box pleats take the flared sweep (EnableHemSweepByStyle): the flared skirt with its box pleat.
+            Case "Box Pleats"
+                Call FlaredPleatedSkirtFront()
+                Call FlaredPleatedSkirtBack()
             Case Else
                 Call WaistLengthSkirtStraight()
         End Select

@@ -244,4 +244,43 @@ Partial Module modSkirtStyles
         SeparatePieces(129, dpP0)
     End Sub
 
+    Friend Sub DressStraightDartedSkirtBack()
+        gActiveCAD.SetLayer(-1, 112)
+        gActiveCAD.SetColor(-1, colLBack)
+        GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip,
+                                FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+
+        CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
+
+        SkirtBackSeams(CbWaistPt, CbHem)
+
+        If udtStyle.NumBWaistDarts > 0 Then DressBackWaistDarts()
+        AddLineBP(CbWaistPt, BSideWaist)
+        dpP1.X = BSideHip.X : dpP1.Y = BSideHip.Y + 0.25
+        AddArcBP(BSideWaist, dpP1, BSideHip)
+
+        If udtStyle.SsBoxPleat Then
+            DrawSkirtBackSsBoxPleat(BSideHip, BSideHem)
+        Else
+            AddLineBP(BSideHip, BSideHem)
+        End If
+        FilledRectangleMarking(BSideHip)
+        SkirtBackHemShapes(CbHem, BSideHem)
+
+        If udtSetting.SeamAll > 0 Then AddSeams(112, colLBack, True)
+        If udtStyle.BKickPleat Then DrawBackKickPleat(0)
+        dpP0.X = -(gdBodyWidth - 2) : dpP0.Y = CbWaistPt.Y - 4
+        gsPieceName = "Skirt Back"
+        DrawText(dpP0, 112)
+
+        ' For LStyle 2 the back is moved by 6 plus the pleat width. Otherwise it is moved by the
+        ' front side-hip X.
+        If udtStyle.LStyle = 2 Then
+            dpP0.X = -(6 + udtSetting.PleatWidth) : dpP0.Y = 0
+        Else
+            dpP0.X = FSideHip.X : dpP0.Y = 0
+        End If
+        SeparatePieces(112, dpP0)
+    End Sub
+
 End Module

@@ -8,7 +8,6 @@ Partial Module modSkirtStyles
     Private dFSideseamLength As Double
     Private dBSideseamLength As Double
     Private HemAllowance As Double
-    Private dDartWidth As Double
 
     Private CfHem As Point2d
     Private CbHem As Point2d
@@ -32,7 +31,6 @@ Partial Module modSkirtStyles
     Private CbWaistPt As Point2d
 
     Private dAngle As Double
-    Private DartPoint As Point2d
     Private FMidHip As Point2d
     Private BMidHip As Point2d
     Private FSideHem As Point2d

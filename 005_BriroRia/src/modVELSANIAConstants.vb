@@ -899,9 +899,11 @@ End Enum
 Friend Enum StyleEnum
     lsSkirt = 0
 End Enum
+' The garment types (giGarmentType) the skirt drafts take their dimensions by: the dresses screen's 3 (its skirt hangs
+' from the bodice's waist, GetDressSkirtDimensions) and the skirts screen's 8 (GetSkirtDimensions).
 Friend Enum ModelTypes
-    Dress = 0
-    Skirt = 1
+    Dress = 3
+    Skirt = 8
 End Enum
 Friend Enum enumSkirtVentClosure
     zipCenterBack = 0

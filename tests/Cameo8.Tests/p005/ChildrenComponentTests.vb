@@ -62,14 +62,14 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
-        ''' <summary>Width and height of the lines drafted.</summary>
-        Private Shared Function DraftSize(cad As CADEngine.NET.CADControl) As Double()
+        ''' <summary>Width and height of the lines drafted (on one layer, where given).</summary>
+        Private Shared Function DraftSize(cad As CADEngine.NET.CADControl, Optional iLayer As Integer = -1) As Double()
             Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If cad.GetKind(lHandle) = 1 AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                If cad.GetKind(lHandle) = 1 AndAlso (iLayer < 0 OrElse cad.GetLayer(lHandle) = iLayer) AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
                     r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0) : r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
                 End If
                 bOK = cad.NextValid(lHandle)
@@ -151,6 +151,35 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
             Assert.Equal(5, giComponentFlag)
             Assert.True(ChildrenStart.EntityCount(frmJ.CAD1) > 0)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' The Dresses' skirt tab: the Gathered, Pleated and Box Pleats skirts picked from its list draft closed front and
+        ''' back pieces of their own (outlines alone, at no seam allowance), each front wider than the Classic straight skirt's
+        ''' by its gathers or pleats; the pleated one the same after the others.
+        ''' </summary>
+        <Fact>
+        Public Sub Dresses_TheGatheredAndPleatedSkirtsDraftTheirOwnPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.IndexOf(0.0)
+            Application.DoEvents()
+            ClickItem(frm.lstSkirtStyles, "Classic")
+            Dim dClassic As Double = DraftSize(frm.CAD1, 108)(0)
+            Dim dPleated As New List(Of Double)
+            For Each sSkirt In {"Gathered", "Pleated", "Box Pleats", "Pleated"}
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSkirtStyles, sSkirt)
+                PieceAssert.AssertClosedPieces(frm.CAD1, sSkirt & " skirt", 108, 112)
+                Assert.True(DraftSize(frm.CAD1, 108)(0) > dClassic + 0.5, sSkirt & " skirt front no wider than the Classic")
+                If sSkirt = "Pleated" Then dPleated.Add(DraftSize(frm.CAD1, 108)(0))
+            Next
+            ' The pleated skirt takes the dress's dimensions itself, not those the skirt drafted before it left.
+            Assert.Equal(dPleated(0), dPleated(1), 3)
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
