@@ -100,8 +100,13 @@ Module modPatterns
                 Call FlaredSkirtFront()
                 Call FlaredSkirtBack()
             Case "Gored"
-                Call StraightDartedGoredSkirtFront()
-                Call StraightDartedGoredSkirtBack()
+                If udtStyle.HemlineSweep = 2 Then
+                    Call modSkirtsGored.FlaredGoredSkirtFront()
+                    Call modSkirtsGored.FlaredGoredSkirtBack()
+                Else
+                    Call StraightDartedGoredSkirtFront()
+                    Call StraightDartedGoredSkirtBack()
+                End If
             Case "Chevron"
                 Call ChevronSkirtFront()
             Case "Sarong"
@@ -129,8 +134,14 @@ Module modPatterns
                 Call StraightElasticSkirtFront()
                 Call StraightElasticSkirtBack()
             Case Else
-                Call StraightDartedSkirtFront()
-                Call StraightDartedSkirtBack()
+                ' The hem sweep's Flared (2) flares the straight skirt, as 004's dispatcher flares its Classic and Gored.
+                If udtStyle.HemlineSweep = 2 Then
+                    Call FlaredSkirtFront()
+                    Call FlaredSkirtBack()
+                Else
+                    Call StraightDartedSkirtFront()
+                    Call StraightDartedSkirtBack()
+                End If
         End Select
         EndPattern()
     End Sub
