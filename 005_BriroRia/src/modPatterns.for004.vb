@@ -1,6 +1,8 @@
 ' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
 ' A front routine that drafts its own back (in each part that compiles this file) is called alone.
 ' 005's DressShirtFront (004 links it) drafts its back; 013's (VELROVEX) drafts none.
+' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) each adds its sloper as 004's first-commit
+' dispatchers do: the bodice sloper at its arm drop (GetSloperArmDrop), and the pants sloper under a jumpsuit's legs.
 
 Partial Module modPatterns
 
@@ -64,6 +66,7 @@ Partial Module modPatterns
                 Call BlouseFront()
                 Call BlouseBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 
@@ -105,6 +108,7 @@ Partial Module modPatterns
                 Call DressFront()
                 Call DressBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 
@@ -178,6 +182,7 @@ Partial Module modPatterns
                 Call BlouseFront()
                 Call BlouseBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 
@@ -214,6 +219,10 @@ Partial Module modPatterns
                         Call JumpsuitSlacksBack()
                 End Select
         End Select
+        If udtGlobal.ShowSloper = True Then
+            Call GetSloperArmDrop()
+            Call PantsSloperFront()
+        End If
         EndPattern()
     End Sub
 

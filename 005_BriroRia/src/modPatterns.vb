@@ -5,7 +5,8 @@
 ''' DrawInfants do for the toddler and infant screens. A style no case names gets the garment's
 ''' basic pieces; a front routine that drafts its own back is called alone. The facing dispatcher
 ''' uses the toddler screen's neckline facing; the sloper, accessory, collar, sleeve, cuff and pocket
-''' dispatchers are in modPatterns.components.vb (005's own).
+''' dispatchers are in modPatterns.components.vb (005's own). With the overlay on (udtGlobal.ShowSloper)
+''' the skirt and pants add their sloper, as 004's first-commit dispatchers do.
 ''' </summary>
 Module modPatterns
 
@@ -84,6 +85,12 @@ Module modPatterns
                 Call DartedSlacksFront()
                 Call DartedSlacksBack()
         End Select
+        ' Underwear cuts get no pants sloper, as in 004's dispatcher.
+        Select Case udtStyleText.LStyle
+            Case "Boxers", "Briefs", "Hip Huggers", "Bloomers"
+            Case Else
+                If udtGlobal.ShowSloper = True Then Call PantsSloperFront()
+        End Select
         EndPattern()
     End Sub
 
@@ -143,6 +150,7 @@ Module modPatterns
                     Call StraightDartedSkirtBack()
                 End If
         End Select
+        If udtGlobal.ShowSloper = True Then Call SkirtSloperFront()
         EndPattern()
     End Sub
 

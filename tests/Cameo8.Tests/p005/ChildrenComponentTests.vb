@@ -131,6 +131,33 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' Show Overlay (the toolbar's tbSloper) clicked on the Tops, Dresses, Jackets and Skirts screens: the draft is done
+        ''' again with the sloper added over the garment, and Hide Overlay takes it off.
+        ''' </summary>
+        <Fact>
+        Public Sub ShowOverlay_AddsTheSloperToTheDraft()
+            For Each sButton In {"btnBlouses", "btnDresses", "btnJackets", "btnSkirts"}
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Application.DoEvents()
+                ChildrenStart.Boxes.Clear()
+                Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                Dim tbSloper = CType(frm.GetType().GetProperty("tbSloper", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarItem)
+                Dim iGarment As Integer = ChildrenStart.EntityCount(cad)
+                Try
+                    tbSloper.PerformClick()
+                    Application.DoEvents()
+                    Assert.Equal("Hide Overlay", tbSloper.Caption)
+                    Assert.True(ChildrenStart.EntityCount(cad) > iGarment + 10, sButton & ": " & ChildrenStart.EntityCount(cad) & " against " & iGarment)
+                Finally
+                    If udtGlobal.ShowSloper Then tbSloper.PerformClick()
+                End Try
+                Application.DoEvents()
+                Assert.Equal(iGarment, ChildrenStart.EntityCount(cad))
+                Assert.Empty(ChildrenStart.Boxes)
+            Next
+        End Sub
+
         ''' <summary>The width of a front skirt (layer 108) at its hem: the span of its lines' ends within 1 of its lowest.</summary>
         Private Shared Function HemWidth(cad As CADEngine.NET.CADControl) As Double
             Dim lstPts As New List(Of PointF)
