@@ -62,14 +62,14 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
-        ''' <summary>Width and height of the lines drafted.</summary>
-        Private Shared Function DraftSize(cad As CADEngine.NET.CADControl) As Double()
+        ''' <summary>Width and height of the lines drafted (on one layer, where given).</summary>
+        Private Shared Function DraftSize(cad As CADEngine.NET.CADControl, Optional iLayer As Integer = -1) As Double()
             Dim r As Double() = {Double.MaxValue, Double.MaxValue, Double.MinValue, Double.MinValue}
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If cad.GetKind(lHandle) = 1 AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                If cad.GetKind(lHandle) = 1 AndAlso (iLayer < 0 OrElse cad.GetLayer(lHandle) = iLayer) AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
                     r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0) : r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
                 End If
                 bOK = cad.NextValid(lHandle)
@@ -131,6 +131,72 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' Show Overlay (the toolbar's tbSloper) clicked on the Tops, Dresses, Jackets and Skirts screens: the draft is done
+        ''' again with the sloper added over the garment, and Hide Overlay takes it off.
+        ''' </summary>
+        <Fact>
+        Public Sub ShowOverlay_AddsTheSloperToTheDraft()
+            For Each sButton In {"btnBlouses", "btnDresses", "btnJackets", "btnSkirts"}
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Application.DoEvents()
+                ChildrenStart.Boxes.Clear()
+                Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                Dim tbSloper = CType(frm.GetType().GetProperty("tbSloper", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarItem)
+                Dim iGarment As Integer = ChildrenStart.EntityCount(cad)
+                Try
+                    tbSloper.PerformClick()
+                    Application.DoEvents()
+                    Assert.Equal("Hide Overlay", tbSloper.Caption)
+                    Assert.True(ChildrenStart.EntityCount(cad) > iGarment + 10, sButton & ": " & ChildrenStart.EntityCount(cad) & " against " & iGarment)
+                Finally
+                    If udtGlobal.ShowSloper Then tbSloper.PerformClick()
+                End Try
+                Application.DoEvents()
+                Assert.Equal(iGarment, ChildrenStart.EntityCount(cad))
+                Assert.Empty(ChildrenStart.Boxes)
+            Next
+        End Sub
+
+        ''' <summary>The width of a front skirt (layer 108) at its hem: the span of its lines' ends within 1 of its lowest.</summary>
+        Private Shared Function HemWidth(cad As CADEngine.NET.CADControl) As Double
+            Dim lstPts As New List(Of PointF)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = 108 AndAlso cad.GetKind(lHandle) = 1 Then
+                    For i = 0 To 1
+                        Dim x, y As Double
+                        cad.GetPoint(lHandle, i, x, y)
+                        lstPts.Add(New PointF(CSng(x), CSng(y)))
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Dim dHem As Single = lstPts.Min(Function(p) p.Y)
+            Dim lstHem = lstPts.Where(Function(p) p.Y <= dHem + 1).ToList()
+            Return lstHem.Max(Function(p) p.X) - lstHem.Min(Function(p) p.X)
+        End Function
+
+        ''' <summary>The Skirts' hem sweep buttons, clicked as the user clicks them: Flared widens the straight skirt's hem, Tapered narrows it.</summary>
+        <Fact>
+        Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnSkirts"), frmSkirts)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Assert.Equal("Straight", udtStyleText.LStyle)
+            OnClick(frm.optHemSweep1)
+            Dim dStraight As Double = HemWidth(frm.CAD1)
+            OnClick(frm.optHemSweep2)
+            Assert.Equal(2, udtStyle.HemlineSweep)
+            Assert.True(HemWidth(frm.CAD1) > dStraight + 1, "Flared: " & HemWidth(frm.CAD1) & " against " & dStraight)
+            OnClick(frm.optHemSweep3)
+            Assert.Equal(3, udtStyle.HemlineSweep)
+            Assert.True(HemWidth(frm.CAD1) < dStraight - 0.5, "Tapered: " & HemWidth(frm.CAD1) & " against " & dStraight)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub DressesAndJumpsuits_TheSkirtAndPantsTabsDraftTheirLowerPart()
             Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
@@ -155,6 +221,35 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Dresses' skirt tab: the Gathered, Pleated and Box Pleats skirts picked from its list draft closed front and
+        ''' back pieces of their own (outlines alone, at no seam allowance), each front wider than the Classic straight skirt's
+        ''' by its gathers or pleats; the pleated one the same after the others.
+        ''' </summary>
+        <Fact>
+        Public Sub Dresses_TheGatheredAndPleatedSkirtsDraftTheirOwnPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.IndexOf(0.0)
+            Application.DoEvents()
+            ClickItem(frm.lstSkirtStyles, "Classic")
+            Dim dClassic As Double = DraftSize(frm.CAD1, 108)(0)
+            Dim dPleated As New List(Of Double)
+            For Each sSkirt In {"Gathered", "Pleated", "Box Pleats", "Pleated"}
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSkirtStyles, sSkirt)
+                PieceAssert.AssertClosedPieces(frm.CAD1, sSkirt & " skirt", 108, 112)
+                Assert.True(DraftSize(frm.CAD1, 108)(0) > dClassic + 0.5, sSkirt & " skirt front no wider than the Classic")
+                If sSkirt = "Pleated" Then dPleated.Add(DraftSize(frm.CAD1, 108)(0))
+            Next
+            ' The pleated skirt takes the dress's dimensions itself, not those the skirt drafted before it left.
+            Assert.Equal(dPleated(0), dPleated(1), 3)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
         ''' The Jackets' Convertible collar, a classic collar the toddler screen's collar dispatcher has no case for,
         ''' drafts its closed collar piece.
         ''' </summary>
@@ -168,6 +263,105 @@ Namespace Global.BriroRia.Tests
             ClickItem(frm.lstCollarStyles, "Convertible")
             Assert.Equal(1, udtStyle.CollarStyle)
             PieceAssert.AssertClosedPieces(frm.CAD1, "Convertible collar", 116)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>The layers the lines and arcs of a drawing stand on.</summary>
+        Private Shared Function PieceLayers(cad As CADEngine.NET.CADControl) As Integer()
+            Dim lstLayers As New SortedSet(Of Integer)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetKind(lHandle) = 1 OrElse cad.GetKind(lHandle) = 8 Then lstLayers.Add(CInt(cad.GetLayer(lHandle)))
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lstLayers.ToArray()
+        End Function
+
+        ''' <summary>
+        ''' Each sleeve of the Tops' sleeve list drafts closed pieces of its own, those the toddler screen's dispatcher has
+        ''' no case for too (Leg O Mutton, Bishop, Juliet, Cowl, Facing, Overarm Seam, Cut On Cap ...). Left out: Darted
+        ''' Cap, whose back cap arc loops at the underarm for a child's small bicep, and Half Circle, drawn as a half circle.
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_EachSleeveOfTheListDraftsItsClosedPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Dim lstSleeves As List(Of String) = frm.lstSleeveStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
+            Assert.Contains("Overarm Seam", lstSleeves)
+            For Each sSleeve In lstSleeves.Except({"No Sleeve", "Darted Cap", "Half Circle"})
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSleeveStyles, sSleeve)
+                Dim iLayers As Integer() = PieceLayers(frm.CAD1)
+                Assert.True(iLayers.Length > 0, sSleeve & " sleeve: nothing drafted")
+                PieceAssert.AssertClosedPieces(frm.CAD1, sSleeve & " sleeve", iLayers)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' Each cuff of the Tops' cuff list (a set-in sleeve with a curved underarm, which offers them all) drafts its closed
+        ''' cuff on the cuff layer 124, those the toddler screen's dispatcher has no case for too (Band, Western, Wing, Angled,
+        ''' Tab, Stand Out, Petal, Tie, Pleated, French). Left out: the flounces, drafted as circles, and the faced zipper,
+        ''' whose facing's arc loops.
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_EachCuffOfTheListDraftsItsClosedCuff()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            ClickItem(frm.lstSleeveStyles, "Set In")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optUnderarmSeam3, {EventArgs.Empty})
+            Application.DoEvents()
+            Dim lstCuffs As List(Of String) = frm.lstSleeveCuffs.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
+            Assert.Contains("Western", lstCuffs)
+            For Each sCuff In lstCuffs.Except({"No Cuff", "Flounce", "Offset Flounce", "Faced Zipper"})
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstSleeveCuffs, sCuff)
+                PieceAssert.AssertClosedPieces(frm.CAD1, sCuff & " cuff", 124)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' The Tops' collar list for the jewel neckline and single-breasted front: the Dress Shirt collar drafts its collar
+        ''' (layer 116) on its stand (117), and the Stand/Fall collar, whose stand lies below the neck seam, is closed at centre
+        ''' back (No Closure: cut on the fold across both halves).
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_TheDressShirtAndStandFallCollarsDraftClosedPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, "Dress Shirt")
+            Assert.Equal(42, udtStyle.CollarStyle)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Dress Shirt collar", 116, 117)
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, "Stand/Fall")
+            Assert.Equal(0, udtStyle.BClosure)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Stand/Fall collar", 116)
+            ' Its centre back (x = 0) runs from the stand's edge to the fall's, CollarWidth either side of the neck seam.
+            Dim dCb As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                    frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                    frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(x0) < 0.01 AndAlso Math.Abs(x1) < 0.01 Then dCb.AddRange({y0, y1})
+                End If
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.True(dCb.Count > 0 AndAlso dCb.Min() <= -udtSetting.CollarWidth AndAlso dCb.Max() >= udtSetting.CollarWidth, "Stand/Fall collar: centre back " & String.Join(", ", dCb))
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
@@ -200,21 +394,30 @@ Namespace Global.BriroRia.Tests
             Assert.False(IO.File.Exists(sLog) AndAlso IO.File.ReadAllText(sLog).Contains("EnableUpperStyleSettings"))
         End Sub
 
-        ''' <summary>A chart saved with the age "2 T" from the list is a toddler chart when it is loaded, and opens Toddlers.</summary>
-        <Fact>
-        Public Sub ToddlerChart_AgeFromTheListOpensToddlers()
-            ChildrenStart.SaveAndLoadChart("p005 Toddler", "2 T", 21, 20, 21)
+        ''' <summary>
+        ''' A chart saved with a toddler age ("2 T") or an infant age ("12 mo") from the list is that kind of chart when it is
+        ''' loaded, and the welcome screen's Toddlers or Infants button opens its screen full size (the screens are auto-sized
+        ''' in the designer, which under Mono shrank them to 8 x 52 and resized them without end) with its first style drafted.
+        ''' </summary>
+        <Theory>
+        <InlineData("2 T", "btnToddlers", "frmToddlers")>
+        <InlineData("12 mo", "btnInfants", "frmInfants")>
+        Public Sub ToddlerAndInfantCharts_OpenTheirScreenFullSizeWithADraft(sAge As String, sButton As String, sForm As String)
+            ChildrenStart.SaveAndLoadChart("p005 Small", sAge, 21, 20, 21)
             Try
-                Assert.True(gbToddlerChart)
+                Assert.True(gbToddlerChart Or gbInfantChart)
                 ChildrenStart.Boxes.Clear()
-                Dim frm As Form = ChildrenStart.OpenFromWelcome("btnToddlers")
-                Assert.Equal("frmToddlers", frm.Name)
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Assert.Equal(sForm, frm.Name)
+                Application.DoEvents()
+                Assert.True(frm.Width > 1000 AndAlso frm.Height > 600, String.Format("{0} is {1} x {2}", sForm, frm.Width, frm.Height))
+                Assert.True(ChildrenStart.EntityCount(CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)) > 0)
                 Assert.Empty(ChildrenStart.Boxes)
                 frm.Close()
             Finally
-                ChildrenStart.DropChart("p005 Toddler")
+                ChildrenStart.DropChart("p005 Small")
             End Try
-            Assert.False(gbToddlerChart)
+            Assert.False(gbToddlerChart Or gbInfantChart)
         End Sub
 
     End Class
