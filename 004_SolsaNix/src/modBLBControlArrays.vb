@@ -1255,6 +1255,10 @@ Partial Module modVELSANIAControlArrays
 		' activewear or pants routine.
 		HemBtns(8) = frmSkirts.optHem8
 
+		HemSweepBtns(1) = frmSkirts.optHemSweep1
+		HemSweepBtns(2) = frmSkirts.optHemSweep2
+		HemSweepBtns(3) = frmSkirts.optHemSweep3
+
 		SkirtCircleBtns(1) = frmSkirts.optCircle1
 		SkirtCircleBtns(2) = frmSkirts.optCircle2
 		SkirtCircleBtns(3) = frmSkirts.optCircle3

@@ -130,7 +130,13 @@ Module modClassicNavigation
             Case "HemShape"
                 Call SetActivewearHemShapeOptions()
             Case "HemSweep"
-                Call SetActivewearHemSweepOptions()
+                ' The skirts' sweep only redrafts; the activewear routine sets that screen's hem shape
+                ' and casing, which the skirts screen lacks.
+                Select Case giGarmentType
+                    Case enumGarmentType.Skirts
+                    Case Else
+                        Call SetActivewearHemSweepOptions()
+                End Select
             Case "HemTreatment"
                 Select Case giGarmentType
                     ' Skirts use a separate hem treatment routine; all other garment types share

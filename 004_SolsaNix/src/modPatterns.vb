@@ -1132,8 +1132,14 @@ Friend Module modPatterns
         gActiveCAD.ClearDrawing()
         Select Case udtStyleText.LStyle
             Case "Classic"
-                Call StraightSkirtFront()
-                Call StraightSkirtBack()
+                ' The hem sweep's Flared (2) flares it, as DrawActivewear and DrawLeotard flare their Classic.
+                If udtStyle.HemlineSweep = 2 Then
+                    Call FlaredSkirtFront()
+                    Call FlaredSkirtBack()
+                Else
+                    Call StraightSkirtFront()
+                    Call StraightSkirtBack()
+                End If
             Case "Flared"
                 Call FlaredSkirtFront()
                 Call FlaredSkirtBack()

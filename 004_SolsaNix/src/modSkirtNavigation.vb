@@ -13,6 +13,8 @@ Module modSkirtNavigation
             ' can switch them back on. The hem, fit and closure rules below then narrow what the
             ' style settings enabled.
             Call EnableInitialSkirtStyleSettings() ' Enable style options for new garment style 
+            ' The hem sweep the style settings left (Straight, Flared for the Flared style) shown on its button.
+            HemSweepBtns(udtStyle.HemlineSweep).Checked = True
 
             Select Case udtStyleText.LStyle
                 Case "Circle", "Handkerchief", "Slash Waist", "Scarf Hem", "Sarong", "Cabana"

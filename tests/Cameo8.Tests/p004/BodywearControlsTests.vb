@@ -144,6 +144,50 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal("Settings", GroupOf(frm.cmbPanelWidth))
         End Sub
 
+        ''' <summary>The width of the front skirt (layer 108) at its hem: the span of its lines' ends within 1 of its lowest.</summary>
+        Private Shared Function HemWidth(ByVal cad As CADEngine.NET.CADControl) As Double
+            Dim lstPts As New List(Of PointF)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = 108 AndAlso cad.GetKind(lHandle) = 1 Then
+                    For i = 0 To 1
+                        Dim x, y As Double
+                        cad.GetPoint(lHandle, i, x, y)
+                        lstPts.Add(New PointF(CSng(x), CSng(y)))
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Dim dHem As Single = lstPts.Min(Function(p) p.Y)
+            Dim lstHem = lstPts.Where(Function(p) p.Y <= dHem + 1).ToList()
+            Return lstHem.Max(Function(p) p.X) - lstHem.Min(Function(p) p.X)
+        End Function
+
+        ''' <summary>
+        ''' The Skirts' hem sweep buttons: on the Classic skirt Flared widens the hem and Tapered narrows it; a
+        ''' style picked afterwards shows the sweep it takes (the Classic Straight, the Flared style Flared).
+        ''' </summary>
+        <Fact>
+        Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()
+            BodywearStart.OpenGarmentType(8)
+            Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
+            BodywearStart.PickStyle("Classic")
+            Click(frm.optHemSweep1)
+            Dim dStraight As Double = HemWidth(frm.CAD1)
+            Click(frm.optHemSweep2)
+            Assert.Equal(2, udtStyle.HemlineSweep)
+            Assert.True(HemWidth(frm.CAD1) > dStraight + 1, "Flared: " & HemWidth(frm.CAD1) & " against " & dStraight)
+            Click(frm.optHemSweep3)
+            Assert.Equal(3, udtStyle.HemlineSweep)
+            Assert.True(HemWidth(frm.CAD1) < dStraight - 0.5, "Tapered: " & HemWidth(frm.CAD1) & " against " & dStraight)
+            BodywearStart.PickStyle("Flared")
+            Assert.True(frm.optHemSweep2.Checked)
+            BodywearStart.PickStyle("Classic")
+            Assert.True(frm.optHemSweep1.Checked)
+            Assert.Equal(dStraight, HemWidth(frm.CAD1), 6)
+        End Sub
+
         <Fact>
         Public Sub Swimwear_LegStyleAndNecklineSettingsAreUsable()
             BodywearStart.OpenGarmentType(12)
