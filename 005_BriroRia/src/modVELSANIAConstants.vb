@@ -702,7 +702,7 @@ Friend Enum eLayerNames
 End Enum
 Friend Enum eHemlineSweep
     SwapeBack = 0
-    Swept = 1
+    Swept = 3
 End Enum
 Friend Enum eWaistFit
     NoFit = 0

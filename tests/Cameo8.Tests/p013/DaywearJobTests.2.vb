@@ -78,6 +78,43 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The width of the front skirt (layer 108) at its hem: the span of its entities that reach within 1 of its lowest.</summary>
+        Private Shared Function HemWidth() As Double
+            Dim lst As New List(Of (XLL As Double, YLL As Double, XUR As Double))
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                Dim x1, y1, x2, y2 As Double
+                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso gActiveCAD.GetKind(lHandle) <> 7 AndAlso gActiveCAD.GetEntityExtents(lHandle, x1, y1, x2, y2) Then lst.Add((x1, y1, x2))
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Dim dHem As Double = lst.Min(Function(e) e.YLL)
+            Dim lstHem = lst.Where(Function(e) e.YLL <= dHem + 1).ToList()
+            Return lstHem.Max(Function(e) e.XUR) - lstHem.Min(Function(e) e.XLL)
+        End Function
+
+        ' Job: the Skirts' hem sweep buttons, clicked as the user clicks them, reach the straight skirt's draft:
+        ' Flared widens its hem, Tapered narrows it (they had no handler on 013's screen)
+        <Fact>
+        Public Sub ClassicDesign_TheHemSweepButtonsChangeTheStraightSkirtsHem()
+            DaywearStart.OpenForm("frmSkirts")
+            Dim frm = My.MyProject.Forms.frmSkirts
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Assert.Equal("Straight", udtStyleText.LStyle)
+            OnClick(frm.optHemSweep1)
+            Application.DoEvents()
+            Dim dStraight As Double = HemWidth()
+            OnClick(frm.optHemSweep2)
+            Application.DoEvents()
+            Assert.Equal(2, udtStyle.HemlineSweep)
+            Assert.True(HemWidth() > dStraight + 1, "Flared: " & HemWidth() & " against " & dStraight)
+            OnClick(frm.optHemSweep3)
+            Application.DoEvents()
+            Assert.Equal(3, udtStyle.HemlineSweep)
+            Assert.True(HemWidth() < dStraight - 0.5, "Tapered: " & HemWidth() & " against " & dStraight)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         <Fact>
         Public Sub ClassicDesign_StraplessSheathStaysWithinThePiecesWidth()
             DaywearStart.OpenForm("frmWelcome")

@@ -1,0 +1,67 @@
+Imports Xunit
+
+Namespace Global.BelneLix.Tests
+
+    ''' <summary>
+    ''' The knit screens' option buttons and lists as the user clicks them: the skirts' hem sweep, the accessories' purses,
+    ''' the dresses' dart and train buttons and the toolbar's Show Overlay (issues 43, 45).
+    ''' </summary>
+    <Collection("p007")>
+    Public Class KnitsStyleTests
+
+        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
+        Private Shared Sub ClickOn(c As Control)
+            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>A garment screen as the welcome screen's button for it opens it, the women's sample chart loaded.</summary>
+        Private Shared Sub OpenFromHome(btn As Func(Of frmWelcome, Control))
+            KnitsStart.LoadWomensChart()
+            GarmentToolbars("tbHome")
+            Application.DoEvents()
+            ClickOn(btn(My.MyProject.Forms.frmWelcome))
+            KnitsStart.Boxes.Clear()
+        End Sub
+
+        ''' <summary>The lines of a layer longer than 5 up or down, each as its run across (x) and down (y).</summary>
+        Private Shared Function SideLines(iLayer As Integer) As List(Of (Dx As Double, Dy As Double))
+            Dim lst As New List(Of (Dx As Double, Dy As Double))
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = iLayer AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(y1 - y0) > 5 Then lst.Add((Math.Abs(x1 - x0), Math.Abs(y1 - y0)))
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ' Job: the Skirts' hem sweep buttons: Straight drafts the Classic skirt's side seams straight down to the hem,
+        ' Tapered takes them in toward the hem (issue 43: Straight drafted the taper, Tapered drafted straight)
+        <Fact>
+        Public Sub Skirts_StraightDraftsStraightSidesAndTaperedTapersThem()
+            OpenFromHome(Function(w) w.btnSkirts)
+            ClickOn(HemSweepBtns(1))
+            Assert.Equal(1, udtStyle.HemlineSweep)
+            For Each iLayer In {108, 112}
+                Assert.True(SideLines(iLayer).All(Function(l) l.Dx < 0.01), "Straight, layer " & iLayer & ": " &
+                    String.Join(", ", SideLines(iLayer).Select(Function(l) l.Dx.ToString("F2"))))
+            Next
+            ClickOn(HemSweepBtns(3))
+            Assert.Equal(3, udtStyle.HemlineSweep)
+            For Each iLayer In {108, 112}
+                Assert.Contains(SideLines(iLayer), Function(l) l.Dx > 0.5)
+                AssertClosedOutline(gActiveCAD, "Tapered skirt, layer " & iLayer, iLayer, colSeams)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+    End Class
+
+End Namespace
