@@ -119,6 +119,21 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Height = 8
                 udtAccess.Depth = 4
                 udtAccess.Width = 12
+            ' The knit library's purses (007), with the sizes of the same purses under their older names (Scalloped Purse,
+            ' 013's Scalloped Clutch, Reticule, Hand Warmer); the clutch's bag base takes the Gathered Clutch's depth
+            Case "Tiered Scallops Purse"
+                udtAccess.Height = 10
+                udtAccess.Width = 12
+            Case "Scalloped Clutch"
+                udtAccess.Height = 10
+                udtAccess.Width = 12
+                udtAccess.Depth = 2
+            Case "Barrel Purse"
+                udtAccess.Height = 8
+                udtAccess.Circum = 15
+            Case "Muff Reticule"
+                udtAccess.Height = 7
+                udtAccess.Width = 12
         End Select
     End Sub
 

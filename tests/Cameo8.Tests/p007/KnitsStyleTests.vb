@@ -62,6 +62,37 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: each purse of the Accessories list drafts its closed pieces in the sizes its boxes show (issue 43: the
+        ' Barrel Purse, Muff Reticule, Tiered Scallops Purse and Scalloped Clutch took no sizes and drafted a dot or
+        ' garbled scallops)
+        <Fact>
+        Public Sub Accessories_EachPurseDraftsClosedPiecesInTheSizesItsBoxesShow()
+            OpenFromHome(Function(w) w.btnAccessories)
+            Dim lst = My.MyProject.Forms.frmAccessories.lstMainStyles
+            For Each sPurse In {"Barrel Purse", "Muff Reticule", "Tiered Scallops Purse", "Scalloped Clutch", "Clam Shell Purse", "Gathered Clutch"}
+                lst.SelectedIndex = lst.FindStringExact(sPurse)
+                ClickOn(lst)
+                Assert.Equal(sPurse, udtStyleText.UStyle)
+                Assert.True(cmbAHeight.Enabled AndAlso udtAccess.Height > 0, sPurse & ": height " & udtAccess.Height)
+                Assert.Equal(CInt(udtAccess.Height).ToString(), cmbAHeight.Text)
+                If sPurse = "Barrel Purse" Then
+                    Assert.True(cmbACircum.Enabled AndAlso udtAccess.Circum > 0, sPurse & ": circumference " & udtAccess.Circum)
+                Else
+                    Assert.True(cmbAWidth.Enabled AndAlso udtAccess.Width > 0, sPurse & ": width " & udtAccess.Width)
+                End If
+                Dim layers As New SortedSet(Of Integer)
+                Dim lHandle As Long
+                Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+                While bOK
+                    If gActiveCAD.GetKind(lHandle) = 1 OrElse gActiveCAD.GetKind(lHandle) = 8 Then layers.Add(CInt(gActiveCAD.GetLayer(lHandle)))
+                    bOK = gActiveCAD.NextValid(lHandle)
+                End While
+                Assert.NotEmpty(layers)
+                AssertClosedPieces(gActiveCAD, sPurse, layers.ToArray())
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
