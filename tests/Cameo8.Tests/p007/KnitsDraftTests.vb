@@ -132,9 +132,13 @@ Namespace Global.BelneLix.Tests
         End Sub
 
         ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
-        ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines)
+        ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines;
+        ' the Strapped back had no top edge and the Off Shoulder's front and back necks were open: they took the
+        ' children's neckline resets, the Jewel neck their drafts do not draw)
         <Theory>
         <InlineData("Raglan")>
+        <InlineData("Strapped")>
+        <InlineData("Off Shoulder")>
         Public Sub DressStyles_DraftClosedFrontAndBack(sStyle As String)
             KnitsStart.LoadWomensChart()
             KnitsStart.Boxes.Clear()
@@ -145,14 +149,18 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Asian dress drafts its front halves on the front's layer and a closed back (issue 43: the
-        ' front's shoulders, armholes and sides were drawn on the back's layer, across the back)
+        ' Job: the Asian dress drafts a closed front, its halves on the front's layer, and a closed back (issue 43:
+        ' the front's shoulders, armholes and sides were drawn on the back's layer, across the back)
         <Fact>
         Public Sub AsianDress_DraftsItsFrontOnItsOwnLayerAndAClosedBack()
             KnitsStart.LoadWomensChart()
             OpenFromHome(Function(w) w.btnDresses)
             PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Asian")
             AssertClosedOutline(gActiveCAD, "Asian dress back", 104, colSeams)
+            ' the front's side seam runs round its side dart, which the women's dart reset gives the dress (the
+            ' children's gave No Darts and left the side open at the dart)
+            Assert.Equal(1, udtStyle.FDarts)
+            AssertClosedOutline(gActiveCAD, "Asian dress front", 100, colSeams)
             ' the mirrored right half's armhole is on the front's layer too
             Dim iArcs As Integer = 0
             Dim lHandle As Long
