@@ -115,12 +115,14 @@ Partial Public Class frmDresses
             optSkirtLength1.Click, optSkirtLength2.Click, optSkirtLength3.Click, optSkirtLength4.Click, optSkirtLength5.Click, optSkirtYoke1.Click,
             optSkirtYoke2.Click, optSkirtYoke3.Click, optSkirtYoke4.Click, optSkirtYoke5.Click, optSkirtYoke6.Click, optSkirtYoke7.Click,
             optSleeveHemShape1.Click, optSleeveHemShape2.Click, optSleeveHemShape3.Click, optSleeveHemShape4.Click, optSleeveHemShape5.Click, optSleeveHemShape6.Click,
-            optSleeveHemShape7.Click, optSleeveHemShape8.Click, optTiers1.Click, optTiers2.Click, optTiers3.Click, optWaistFit1.Click,
-            optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click, optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click,
-            optWrapShape5.Click, optWrapShape6.Click, optYokeSeam1.Click, optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click,
-            optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click, optYokeStyle3.Click, optYokeStyle4.Click, chkBKickPleat.CheckedChanged,
-            chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged,
-            chkFYoke.CheckedChanged, chkRuching.CheckedChanged, chkSFPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged
+            optSleeveHemShape7.Click, optSleeveHemShape8.Click, optTiers1.Click, optTiers2.Click, optTiers3.Click, optTrain0.Click,
+            optTrain1.Click, optTrain2.Click, optTrainHem1.Click, optTrainHem2.Click, optTrainHem3.Click, optTrainWaist1.Click,
+            optTrainWaist2.Click, optTrainWaist3.Click, optWaistFit1.Click, optWaistFit2.Click, optWaistFit3.Click, optWrapShape1.Click,
+            optWrapShape2.Click, optWrapShape3.Click, optWrapShape4.Click, optWrapShape5.Click, optWrapShape6.Click, optYokeSeam1.Click,
+            optYokeSeam2.Click, optYokeSeam3.Click, optYokeSeam4.Click, optYokeSeam5.Click, optYokeStyle1.Click, optYokeStyle2.Click,
+            optYokeStyle3.Click, optYokeStyle4.Click, chkBKickPleat.CheckedChanged, chkBWaistPleats.CheckedChanged, chkBYoke.CheckedChanged, chkCbBoxPleat.CheckedChanged,
+            chkCfBoxPleat.CheckedChanged, chkFKickPleat.CheckedChanged, chkFWaistPleats.CheckedChanged, chkFYoke.CheckedChanged, chkRuching.CheckedChanged, chkSFPleat.CheckedChanged,
+            chkShoulderPlacket.CheckedChanged
         If bIsLoading Then Return
         SetStyleFromControl(CType(sender, DevExpress.XtraEditors.CheckEdit))
     End Sub

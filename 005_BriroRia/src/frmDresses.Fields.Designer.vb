@@ -659,6 +659,18 @@ Partial Public Class frmDresses
         optInsetPanel1 = NewKnitOption(optHemSweep1, "optInsetPanel1", 1, "Front", iGroup)
         optInsetPanel2 = NewKnitOption(optHemSweep1, "optInsetPanel2", 2, "Back", iGroup)
         chkRuching = NewKnitOption(optHemSweep1, "chkRuching", 0, "Ruching", -1)
+        iGroup += 1
+        optTrain0 = NewKnitOption(optHemSweep1, "optTrain0", 0, "No Train", iGroup)
+        optTrain1 = NewKnitOption(optHemSweep1, "optTrain1", 1, "Cut On", iGroup)
+        optTrain2 = NewKnitOption(optHemSweep1, "optTrain2", 2, "Fishtail", iGroup)
+        iGroup += 1
+        optTrainHem1 = NewKnitOption(optHemSweep1, "optTrainHem1", 1, "", iGroup)
+        optTrainHem2 = NewKnitOption(optHemSweep1, "optTrainHem2", 2, "", iGroup)
+        optTrainHem3 = NewKnitOption(optHemSweep1, "optTrainHem3", 3, "", iGroup)
+        iGroup += 1
+        optTrainWaist1 = NewKnitOption(optHemSweep1, "optTrainWaist1", 1, "Fitted", iGroup)
+        optTrainWaist2 = NewKnitOption(optHemSweep1, "optTrainWaist2", 2, "", iGroup)
+        optTrainWaist3 = NewKnitOption(optHemSweep1, "optTrainWaist3", 3, "", iGroup)
         lstBNeckStyles = NewKnitControl(New DevExpress.XtraEditors.ImageListBoxControl, scrollBNeck, "lstBNeckStyles")
         cmbSideWaistPoint = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbSideArmPoint, "cmbSideWaistPoint")
         cmbSideHipPoint = NewKnitControl(New DevExpress.XtraEditors.ComboBoxEdit, cmbSideArmPoint, "cmbSideHipPoint")
@@ -692,6 +704,15 @@ Partial Public Class frmDresses
     Friend WithEvents optInsetPanel1 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents optInsetPanel2 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents chkRuching As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain0 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrain2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainHem3 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist2 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents optTrainWaist3 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents lstBNeckStyles As DevExpress.XtraEditors.ImageListBoxControl
     Friend WithEvents cmbSideWaistPoint As DevExpress.XtraEditors.ComboBoxEdit
     Friend WithEvents cmbSideHipPoint As DevExpress.XtraEditors.ComboBoxEdit

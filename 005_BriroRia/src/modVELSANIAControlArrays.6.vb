@@ -445,6 +445,15 @@ Partial Module modVELSANIAControlArrays
             InsetPanelBtns(1) = frmDresses.optInsetPanel1
             InsetPanelBtns(2) = frmDresses.optInsetPanel2
             chkRuching = frmDresses.chkRuching
+            TrainStyleBtns(0) = frmDresses.optTrain0
+            TrainStyleBtns(1) = frmDresses.optTrain1
+            TrainStyleBtns(2) = frmDresses.optTrain2
+            TrainHemBtns(1) = frmDresses.optTrainHem1
+            TrainHemBtns(2) = frmDresses.optTrainHem2
+            TrainHemBtns(3) = frmDresses.optTrainHem3
+            TrainWaistBtns(1) = frmDresses.optTrainWaist1
+            TrainWaistBtns(2) = frmDresses.optTrainWaist2
+            TrainWaistBtns(3) = frmDresses.optTrainWaist3
             lstBNeckStyles = frmDresses.lstBNeckStyles
             cmbSideWaistPoint = frmDresses.cmbSideWaistPoint
             cmbSideHipPoint = frmDresses.cmbSideHipPoint

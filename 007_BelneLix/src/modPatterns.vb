@@ -109,11 +109,8 @@ Module modPatterns
         EndPattern()
     End Sub
 
-    ''' <summary>
-    ''' The dress skirt is drawn onto the bodice already in gActiveCAD, so the drawing is not
-    ''' cleared here.
-    ''' </summary>
     Friend Sub DrawDressSkirt()
+        BeginPattern()
         Select Case udtStyleText.LStyle
             Case "Yoked"
                 Call SkirtYokeFront()

@@ -93,6 +93,32 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Dresses' dart buttons redraft with no error box, and the skirt tab's train buttons add the train to
+        ' the dress skirt, each draft in place of the last (issue 43: every dart button raised "Error 91:
+        ' EnableTrainsByStyle", the screen had no train buttons)
+        <Fact>
+        Public Sub Dresses_DartButtonsRedraftAndTheSkirtTakesItsTrain()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            For Each opt In {frm.optFDarts0, frm.optFDarts1, frm.optFDarts2, frm.optBDarts1, frm.optBDarts0}
+                ClickOn(opt)
+                Assert.True(KnitsStart.Boxes.Count = 0, opt.Name & ": " & String.Join(" | ", KnitsStart.Boxes))
+                AssertClosedOutline(gActiveCAD, "Classic dress, " & opt.Name, 100, colSeams)
+            Next
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            Assert.Equal(5, giComponentFlag)
+            Dim iSkirt As Integer = KnitsStart.EntityCount(gActiveCAD)
+            AssertClosedPieces(gActiveCAD, "dress skirt", 108, 112)
+            ClickOn(TrainStyleBtns(2))
+            Assert.Equal(2, udtStyle.TrainStyle)
+            AssertClosedOutline(gActiveCAD, "dress skirt's train", 146, colSeams)
+            ClickOn(TrainStyleBtns(0))
+            Assert.Equal(0, udtStyle.TrainStyle)
+            Assert.Equal(iSkirt, KnitsStart.EntityCount(gActiveCAD))
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
