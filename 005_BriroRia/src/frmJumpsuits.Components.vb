@@ -16,7 +16,7 @@ Partial Public Class frmJumpsuits
             optSleeveGodet1.Click, optSleeveGodet2.Click, optSleeveGodet3.Click, optSlvLength1.Click, optSlvLength2.Click, optSlvLength3.Click,
             optSlvLength4.Click, optUnderarmSeam1.Click, optUnderarmSeam2.Click, optUnderarmSeam3.Click, optUnderarmSeam4.Click, optUnderarmSeam5.Click,
             optUnderarmSeam6.Click
-        If bIsLoading Then Return
+        If bIsLoading OrElse gbLoadStyle Then Return
         SetComponentFromControl(CType(sender, Control))
     End Sub
 

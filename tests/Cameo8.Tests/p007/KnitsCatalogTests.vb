@@ -79,6 +79,60 @@ Namespace Global.BelneLix.Tests
             End Try
         End Sub
 
+        ' Rule: the pocket lists filled while a style loads (the catalogue's Patterns) are not the user's pick of a
+        ' pocket (issue 47: the pick drew the pocket component, which the knits do not draft, in place of the style);
+        ' a pick on the screen is
+        <Fact>
+        Public Sub PocketLists_FilledWhileAStyleLoadsAreNotAPocketPick()
+            KnitsStart.OpenGarment(3)
+            Assert.Equal(1, giComponentFlag)
+            Try
+                gbLoadStyle = True
+                cmbPocket(1).SelectedIndex = 1
+                Application.DoEvents()
+                Assert.Equal(1, giComponentFlag)
+            Finally
+                gbLoadStyle = False
+            End Try
+            cmbPocket(1).SelectedIndex = 2
+            Application.DoEvents()
+            Assert.Equal(4, giComponentFlag)
+            cmbPocket(1).SelectedIndex = 0
+            Application.DoEvents()
+        End Sub
+
+        ' Job: the shipped knit samples open from the catalogue drafted as their names say (issue 47: the pocket lists'
+        ' fill during the load was taken for a pocket pick and the Cowl, with no text row, opened as the Classic)
+        <Fact>
+        Public Sub Catalogue_TheKnitSamplesOpenDraftedAsTheirNames()
+            For Each sample In {("Knit Cowl Dress", 3, "Cowl"), ("Knit Classic Top", 2, "Classic"), ("Knit Fitting Top", 1, "Fitting Top"),
+                                ("Knit Puzzle Skirt", 8, "Puzzle"), ("Knit Scalloped Clutch", 9, "Scalloped Clutch")}
+                KnitsStart.Boxes.Clear()
+                KnitsStart.OpenCatalogue()
+                My.MyProject.Forms.frmCatalog.GetOpenStyleName(sample.Item1, sample.Item2)
+                Application.DoEvents()
+                CatalogOpenBtn()
+                Application.DoEvents()
+                Assert.Equal(sample.Item3, If(sample.Item2 = 8, udtStyleText.LStyle, udtStyleText.UStyle))
+                Assert.True(gActiveCAD.Visible, sample.Item1 & ": the pattern pane is blank")
+                Select Case sample.Item2
+                    Case 8 : AssertClosedPieces(gActiveCAD, sample.Item1, 108, 112)
+                    Case 9 : AssertClosedPieces(gActiveCAD, sample.Item1, 100, 102, 104, 105, 107)
+                    Case Else
+                        AssertClosedOutline(gActiveCAD, sample.Item1 & " front", 100, colSeams)
+                        AssertClosedOutline(gActiveCAD, sample.Item1 & " back", 104, colSeams)
+                End Select
+                Assert.True(KnitsStart.Boxes.Count = 0, sample.Item1 & ": " & String.Join(" | ", KnitsStart.Boxes))
+            Next
+            ' the Cowl opens on its Cowl neckline, whose front the cowl draft mirrors
+            KnitsStart.OpenCatalogue()
+            My.MyProject.Forms.frmCatalog.GetOpenStyleName("Knit Cowl Dress", 3)
+            Application.DoEvents()
+            CatalogOpenBtn()
+            Application.DoEvents()
+            Assert.Equal("Cowl", My.MyProject.Forms.frmDresses.lstFNeckStyles.Text)
+        End Sub
+
     End Class
 
 End Namespace
