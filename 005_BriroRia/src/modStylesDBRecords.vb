@@ -115,7 +115,7 @@ Partial Module modStylesDBRecords
                         End If
                         sBodyText = sBodyText & "<td ""colspan=1"">" & vbCrLf
                         If IO.File.Exists(sNewPhotoPath) Then
-                            Dim styleBitmap As New Bitmap(sNewPhotoPath)
+                            Dim styleBitmap As New Bitmap(System.IO.Path.GetFullPath(sNewPhotoPath))
                             ' The two checks reduce to height/285 and then width/200, and the
                             ' width check overrides the height one. A 400x570 image scales by 2 to
                             ' 200x285, and a 300x300 image scales by 1.5 to 200x200.

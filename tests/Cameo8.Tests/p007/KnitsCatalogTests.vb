@@ -25,8 +25,8 @@ Namespace Global.BelneLix.Tests
             Return frm
         End Function
 
-        ' Job: a dress saved on the Dresses screen opens from the catalogue: Report shows its summary in the
-        ' editor (issue 47: Save writes <name>.docx, Report looked for <name>.DOCX), Patterns drafts it
+        ' Job: a dress saved on the Dresses screen opens from the catalogue: the catalogue lists it, Report shows its
+        ' summary in the editor (issue 47: Save writes <name>.docx, Report looked for <name>.DOCX), Patterns drafts it
         <Fact>
         Public Sub Catalogue_ReportShowsTheSavedStylesSummaryAndPatternsOpensItDrafted()
             KnitsStart.LoadWomensChart()
@@ -57,6 +57,8 @@ Namespace Global.BelneLix.Tests
                 End Try
                 Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
                 OpenInCatalogue("p007_Catalogue_Dress")
+                ' the catalogue lists the style with the drawing Save made of it (issue 47: loading it raised a GDI+ error box)
+                Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
                 CatalogReportBtn()
                 Application.DoEvents()
                 Assert.Equal("frmReport", gsFormFlag)
