@@ -6,6 +6,8 @@
 ''' is called alone, so those pieces are drawn once. Garment types the knit library has no
 ''' patterns for (jackets, jumpsuits, pants, swimwear, toddlers, infants) and the separate
 ''' components draw nothing.
+''' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) the tops and dresses add the bodice
+''' sloper at its arm drop (GetSloperArmDrop) and the skirts the skirt sloper, as 004's first-commit dispatchers do.
 ''' DisplaySummaries builds the pattern-guide summary from the knit summary and settings tables.
 ''' </summary>
 Module modPatterns
@@ -54,6 +56,7 @@ Module modPatterns
                 Call SheathFront()
                 Call SheathBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 
@@ -106,6 +109,7 @@ Module modPatterns
                 Call DressFront()
                 Call DressBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub
 
@@ -161,6 +165,7 @@ Module modPatterns
                 Call SkirtFront()
                 Call SkirtBack()
         End Select
+        If udtGlobal.ShowSloper = True Then Call SkirtSloperFront()
         EndPattern()
     End Sub
 

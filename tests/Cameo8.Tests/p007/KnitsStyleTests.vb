@@ -119,6 +119,29 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: Show Overlay on the Tops, Dresses and Skirts adds the sloper to the draft; Hide Overlay takes it off
+        ' (issue 45: the caption flipped and the draft was done again with nothing added)
+        <Fact>
+        Public Sub ShowOverlay_AddsTheSloperToTheDraft()
+            For Each btn As Func(Of frmWelcome, Control) In {Function(w As frmWelcome) CType(w.btnBlouses, Control), Function(w As frmWelcome) CType(w.btnDresses, Control), Function(w As frmWelcome) CType(w.btnSkirts, Control)}
+                OpenFromHome(btn)
+                Dim frm As Form = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Visible AndAlso f.Name <> "frmWelcome")
+                Dim tbSloper = CType(frm.GetType().GetProperty("tbSloper", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarItem)
+                Dim iGarment As Integer = KnitsStart.EntityCount(gActiveCAD)
+                Try
+                    tbSloper.PerformClick()
+                    Application.DoEvents()
+                    Assert.Equal("Hide Overlay", tbSloper.Caption)
+                    Assert.True(KnitsStart.EntityCount(gActiveCAD) > iGarment + 10, frm.Name & ": " & KnitsStart.EntityCount(gActiveCAD) & " against " & iGarment)
+                Finally
+                    If udtGlobal.ShowSloper Then tbSloper.PerformClick()
+                End Try
+                Application.DoEvents()
+                Assert.Equal(iGarment, KnitsStart.EntityCount(gActiveCAD))
+                Assert.Empty(KnitsStart.Boxes)
+            Next
+        End Sub
+
     End Class
 
 End Namespace
