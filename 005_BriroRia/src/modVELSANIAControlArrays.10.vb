@@ -41,6 +41,10 @@ Partial Module modVELSANIAControlArrays
             cmbFLDartLength = frmSkirts.cmbFLDartLength
             cmbBLDartLength = frmSkirts.cmbBLDartLength
             cmbSkirtLength = frmSkirts.cmbSkirtLength
+#If VELROVEX Then
+            ' 013's skirt length routine (SetSkirtLengthOptions) shows the length in cmbLength, the women's Skirts' length box.
+            cmbLength = frmSkirts.cmbSkirtLength
+#End If
             cmbHipDepth = frmSkirts.cmbHipDepth
             cmbLPocketHeight = frmSkirts.cmbLPocketHeight
             cmbPktDepth = frmSkirts.cmbPktDepth

@@ -78,40 +78,66 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
-        ''' <summary>The width of the front skirt (layer 108) at its hem: the span of its entities that reach within 1 of its lowest.</summary>
-        Private Shared Function HemWidth() As Double
-            Dim lst As New List(Of (XLL As Double, YLL As Double, XUR As Double))
+        ''' <summary>The front skirt's (layer 108) lines longer than 5 up or down, 3 or more from centre front: the most any runs across.</summary>
+        Private Shared Function SideSlant() As Double
+            Dim dSlant As Double = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Abs(y1 - y0) > 5 AndAlso Math.Max(x0, x1) < -3 Then dSlant = Math.Max(dSlant, Math.Abs(x1 - x0))
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Return dSlant
+        End Function
+
+        ''' <summary>How far the front skirt (layer 108) reaches to its side.</summary>
+        Private Shared Function SideReach() As Double
+            Dim dLeft As Double = 0
             Dim lHandle As Long
             Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
             While bOK
                 Dim x1, y1, x2, y2 As Double
-                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso gActiveCAD.GetKind(lHandle) <> 7 AndAlso gActiveCAD.GetEntityExtents(lHandle, x1, y1, x2, y2) Then lst.Add((x1, y1, x2))
+                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso (gActiveCAD.GetKind(lHandle) = 1 OrElse gActiveCAD.GetKind(lHandle) = 8) AndAlso
+                    gActiveCAD.GetEntityExtents(lHandle, x1, y1, x2, y2) Then dLeft = Math.Min(dLeft, x1)
                 bOK = gActiveCAD.NextValid(lHandle)
             End While
-            Dim dHem As Double = lst.Min(Function(e) e.YLL)
-            Dim lstHem = lst.Where(Function(e) e.YLL <= dHem + 1).ToList()
-            Return lstHem.Max(Function(e) e.XUR) - lstHem.Min(Function(e) e.XLL)
+            Return -dLeft
         End Function
 
         ' Job: the Skirts' hem sweep buttons, clicked as the user clicks them, reach the straight skirt's draft:
-        ' Flared widens its hem, Tapered narrows it (they had no handler on 013's screen)
+        ' Straight drafts its side seam straight down, Flared takes the side out, Tapered slants it in (they had no
+        ' handler on 013's screen); its length buttons take the length (the women's length routine wrote to a box the
+        ' screen did not bind)
         <Fact>
-        Public Sub ClassicDesign_TheHemSweepButtonsChangeTheStraightSkirtsHem()
+        Public Sub ClassicDesign_TheHemSweepButtonsChangeTheStraightSkirtsSides()
             DaywearStart.OpenForm("frmSkirts")
             Dim frm = My.MyProject.Forms.frmSkirts
             Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
             Assert.Equal("Straight", udtStyleText.LStyle)
+            DaywearStart.WatchDialogs()
+            OnClick(frm.optSkirtLength3)
+            Application.DoEvents()
+            Assert.Equal(3, udtStyle.SkirtLenOption)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            OnClick(frm.optSkirtLength2)
+            Application.DoEvents()
             OnClick(frm.optHemSweep1)
             Application.DoEvents()
-            Dim dStraight As Double = HemWidth()
+            Assert.True(SideSlant() < 0.01, "Straight: " & SideSlant())
+            Dim dStraight As Double = SideReach()
             OnClick(frm.optHemSweep2)
             Application.DoEvents()
             Assert.Equal(2, udtStyle.HemlineSweep)
-            Assert.True(HemWidth() > dStraight + 1, "Flared: " & HemWidth() & " against " & dStraight)
+            Assert.True(SideReach() > dStraight + 0.5, "Flared: " & SideReach() & " against " & dStraight)
             OnClick(frm.optHemSweep3)
             Application.DoEvents()
             Assert.Equal(3, udtStyle.HemlineSweep)
-            Assert.True(HemWidth() < dStraight - 0.5, "Tapered: " & HemWidth() & " against " & dStraight)
+            Assert.True(SideSlant() > 0.5, "Tapered: " & SideSlant())
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
