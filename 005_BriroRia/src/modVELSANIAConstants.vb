@@ -702,7 +702,7 @@ Friend Enum eLayerNames
 End Enum
 Friend Enum eHemlineSweep
     SwapeBack = 0
-    Swept = 1
+    Swept = 3
 End Enum
 Friend Enum eWaistFit
     NoFit = 0
@@ -1094,15 +1094,15 @@ Module Globals
     Friend Const CHILD As Integer = 2
     Friend Const iBABYBLANKETS As Integer = 6
     Friend Const iPATTCHART As Integer = 7
-    Friend Const iNOSTRETCH As Integer = 8
-    Friend Const i5PCT As Integer = 9
-    Friend Const i8PCT As Integer = 10
-    Friend Const i12PCT As Integer = 11
-    Friend Const i15PCT As Integer = 12
-    Friend Const i30PCT As Integer = 13
-    Friend Const i50PCT As Integer = 14
-    Friend Const i4WAYSTRETCH As Integer = 15
-    Friend Const i3WAYSTRETCH As Integer = 16
+    Friend Const iNOSTRETCH As Integer = 0
+    Friend Const i5PCT As Integer = 1
+    Friend Const i8PCT As Integer = 2
+    Friend Const i12PCT As Integer = 3
+    Friend Const i15PCT As Integer = 4
+    Friend Const i30PCT As Integer = 5
+    Friend Const i50PCT As Integer = 6
+    Friend Const i4WAYSTRETCH As Integer = 7
+    Friend Const i3WAYSTRETCH As Integer = 8
     Friend Const iCHEST_CIR As Integer = 1
     Friend Const iCB As Integer = 2
     Friend Const iBWIDTH As Integer = 3
