@@ -53,6 +53,12 @@ Partial Module modSkirtHemlineShapes
 
                         FSideHem.X = FSideHip.X
                         FSideHem.Y = SideFrontFinLength
+                    Case "Tankini" ' 004's swimwear: its skirt (component 5) hems as the "Skirt", its top as the "Top"
+                        CfHem.X = 0
+                        CfHem.Y = If(giComponentFlag = 5, 0, FrontFinLength - udtSetting.CfExtension)
+
+                        FSideHem.X = FSideHip.X
+                        FSideHem.Y = If(giComponentFlag = 5, 0, SideFrontFinLength)
                 End Select
             Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline
@@ -238,6 +244,12 @@ Partial Module modSkirtHemlineShapes
 
                         BSideHem.X = BSideHip.X
                         BSideHem.Y = SideBackFinLength
+                    Case "Tankini" ' 004's swimwear: its skirt (component 5) hems as the "Skirt", its top as the "Top"
+                        CbHem.X = -gdBodyWidth
+                        CbHem.Y = If(giComponentFlag = 5, 0, BackFinLength - udtSetting.CbExtension)
+
+                        BSideHem.X = BSideHip.X
+                        BSideHem.Y = If(giComponentFlag = 5, 0, SideBackFinLength)
                 End Select
             Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline

@@ -60,6 +60,10 @@ Namespace Global.SolsaNix.Tests
                 AssertClosedPieces(gActiveCAD, "Maillot", 100, 104, 107)
                 ClickStyle(My.MyProject.Forms.frmSwimwear, "Bikini")
                 AssertClosedPieces(gActiveCAD, "Bikini", 100, 104, 107, 131, 132)
+                ' the Tankini's top (No Waistline): its front and back outlines close at its hem
+                ClickStyle(My.MyProject.Forms.frmSwimwear, "Tankini")
+                AssertClosedOutline(gActiveCAD, "Tankini", 100, colSeams)
+                AssertClosedOutline(gActiveCAD, "Tankini", 104, colSeams)
                 ClickStyle(My.MyProject.Forms.frmSwimwear, "Maillot")
                 AssertClosedPieces(gActiveCAD, "Maillot picked", 100, 104, 107)
                 If bBigChart Then Assert.Equal(42.0, udtMeas.ChestCir)
