@@ -14,22 +14,10 @@ Partial Public Class frmEthnic
 
     Private Sub frmEthnic_WomenLoad(sender As Object, e As EventArgs) Handles Me.Load
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name = "tabWomen" Then Return
-        Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll, "Women")
-        AddBodywearGroup(page, "Front Darts", {optFDarts0, optFDarts1, optFDarts2, optFDarts3, optFDarts4, optFDarts5, optFDarts6, optFDarts7,
+        AddWomenDesignerPage(tabAll, {optFDarts0, optFDarts1, optFDarts2, optFDarts3, optFDarts4, optFDarts5, optFDarts6, optFDarts7,
             optFDarts8, optFDarts9, optFDarts11, optFDarts12, optFDarts13, optFDarts16, optFDarts18},
-            {"No Darts", "Side", "French", "Waist", "Shoulder", "Armscye", "Neckline", "Center Front", "Shoulder Princess",
-            "Armscye Princess", "Blouson", "Neckline Princess", "Princess Panel", "Side/Waist", "Intersecting Gathered"},
-            "optFDarts0,optFDarts1,optFDarts2,optFDarts3,optFDarts4,optFDarts5,optFDarts6,optFDarts7,optFDarts8,optFDarts9,optFDarts11,optFDarts12,optFDarts13,optFDarts16,optFDarts18")
-        AddBodywearGroup(page, "Back Darts", {optBDarts0, optBDarts1, optBDarts2, optBDarts3, optBDarts4, optBDarts5, optBDarts6, optBDarts7,
-            optBDarts8, optBDarts9},
-            {"No Darts", "Shoulder", "Neckline", "Armscye", "Center Back", "Shoulder Princess", "Armscye Princess", "Neckline Princess",
-            "Princess Panel", "Armscye Unsewn"},
-            "optBDarts0,optBDarts1,optBDarts2,optBDarts3,optBDarts4,optBDarts5,optBDarts6,optBDarts7,optBDarts8,optBDarts9")
-        AddBodywearGroup(page, "Hem Shape", {optHemShape1, optHemShape2, optHemShape3, optHemShape4, optHemShape5, optHemShape6, optHemShape7,
-            optHemShape8, optHemShape9, optHemShape10},
-            {"Straight", "Curved", "V-Front", "V-Center", "V-Side", "Rounded", "V-Back", "Fish Tail", "High/Low", "V Front/Back"},
-            "optHemShape1,optHemShape2,optHemShape3,optHemShape4,optHemShape5,optHemShape6,optHemShape7,optHemShape8,optHemShape9,optHemShape10")
-        AddBodywearGroup(page, "Pleats and Plackets", {chkFWaistPleats, chkBWaistPleats, chkShoulderPlacket},
-            {"Front Waist", "Back Waist", "Shoulder Placket"}, "chkFWaistPleats,chkBWaistPleats,chkShoulderPlacket")
+            {optBDarts0, optBDarts1, optBDarts2, optBDarts3, optBDarts4, optBDarts5, optBDarts6, optBDarts7, optBDarts8, optBDarts9},
+            {optHemShape1, optHemShape2, optHemShape3, optHemShape4, optHemShape5, optHemShape6, optHemShape7, optHemShape8, optHemShape9,
+            optHemShape10}, {chkFWaistPleats, chkBWaistPleats, chkShoulderPlacket})
     End Sub
 End Class
