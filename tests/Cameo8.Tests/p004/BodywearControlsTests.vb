@@ -215,7 +215,8 @@ Namespace Global.SolsaNix.Tests
             Application.DoEvents()
             Assert.Equal(frm.cmbPantyStretch.SelectedIndex, udtSetting.PantyStretchType)
             Assert.Equal(frm.cmbPantyStretch.Text, udtStyleText.PantyStretch)
-            Assert.True(udtSetting.PantyStretchReduction > 0)
+            ' the stretch's reduction: 5 (30 %) 0.85, 6 (50 %) 0.8
+            Assert.Equal(If(frm.cmbPantyStretch.SelectedIndex = 5, 0.85, 0.8), udtSetting.PantyStretchReduction)
         End Sub
 
         <Fact>

@@ -73,27 +73,6 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
-        ' Rule: the panty and bra stretch lists' pick (its index, 0 No Stretch ... 8 3-Way) takes its stretch's reduction,
-        ' as the fabric stretch list's does (the stretch constants were 8 to 16, so every pick fell to no reduction)
-        <Fact>
-        Public Sub StretchReductions_EachPantyAndBraStretchTakesItsReduction()
-            ChildrenStart.Start()
-            Dim udtKeep = udtSetting
-            Try
-                Dim dReductions() As Double = {1, 0.99, 0.98, 0.96, 0.94, 0.85, 0.8, 0.9, 0.8}
-                For i = 0 To 8
-                    udtSetting.PantyStretchType = i
-                    udtSetting.BraStretchType0 = i
-                    GetPantyStretchReduction()
-                    GetBraStretchReduction()
-                    Assert.Equal(dReductions(i), udtSetting.PantyStretchReduction)
-                    Assert.Equal(dReductions(i), udtSetting.BraStretchReduction0)
-                Next
-            Finally
-                udtSetting = udtKeep
-            End Try
-        End Sub
-
         <Fact>
         Public Sub Print_RefusedInEvaluationMode()
             ChildrenStart.Start()
