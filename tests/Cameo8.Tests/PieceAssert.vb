@@ -89,6 +89,26 @@ Namespace Global
                 String.Join(", ", lstOpen.Select(Function(i) String.Format("({0:F2}, {1:F2})", lstShapes(i).Pts.First().X, lstShapes(i).Pts.First().Y)))))
         End Sub
 
+        ''' <summary>The width of a front skirt (layer 108) at its hem, for the hem sweep tests: the span of its lines' ends within 1 of its lowest.</summary>
+        Friend Function HemWidth(cad As CADEngine.NET.CADControl) As Double
+            Dim lstPts As New List(Of PointF)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = 108 AndAlso cad.GetKind(lHandle) = 1 Then
+                    For i = 0 To 1
+                        Dim x, y As Double
+                        cad.GetPoint(lHandle, i, x, y)
+                        lstPts.Add(New PointF(CSng(x), CSng(y)))
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Dim dHem As Single = lstPts.Min(Function(p) p.Y)
+            Dim lstHem = lstPts.Where(Function(p) p.Y <= dHem + 1).ToList()
+            Return lstHem.Max(Function(p) p.X) - lstHem.Min(Function(p) p.X)
+        End Function
+
         ''' <summary>Whether a point lies within TOUCH of a polyline.</summary>
         Private Function NearPolyline(pt As PointF, lstPts As List(Of PointF)) As Boolean
             For i = 0 To lstPts.Count - 2

@@ -144,26 +144,6 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal("Settings", GroupOf(frm.cmbPanelWidth))
         End Sub
 
-        ''' <summary>The width of the front skirt (layer 108) at its hem: the span of its lines' ends within 1 of its lowest.</summary>
-        Private Shared Function HemWidth(ByVal cad As CADEngine.NET.CADControl) As Double
-            Dim lstPts As New List(Of PointF)
-            Dim lHandle As Long
-            Dim bOK As Boolean = cad.FirstValid(lHandle)
-            While bOK
-                If cad.GetLayer(lHandle) = 108 AndAlso cad.GetKind(lHandle) = 1 Then
-                    For i = 0 To 1
-                        Dim x, y As Double
-                        cad.GetPoint(lHandle, i, x, y)
-                        lstPts.Add(New PointF(CSng(x), CSng(y)))
-                    Next
-                End If
-                bOK = cad.NextValid(lHandle)
-            End While
-            Dim dHem As Single = lstPts.Min(Function(p) p.Y)
-            Dim lstHem = lstPts.Where(Function(p) p.Y <= dHem + 1).ToList()
-            Return lstHem.Max(Function(p) p.X) - lstHem.Min(Function(p) p.X)
-        End Function
-
         ''' <summary>
         ''' The Skirts' hem sweep buttons: on the Classic skirt Flared widens the hem and Tapered narrows it; a
         ''' style picked afterwards shows the sweep it takes (the Classic Straight, the Flared style Flared).

@@ -158,26 +158,6 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
-        ''' <summary>The width of a front skirt (layer 108) at its hem: the span of its lines' ends within 1 of its lowest.</summary>
-        Private Shared Function HemWidth(cad As CADEngine.NET.CADControl) As Double
-            Dim lstPts As New List(Of PointF)
-            Dim lHandle As Long
-            Dim bOK As Boolean = cad.FirstValid(lHandle)
-            While bOK
-                If cad.GetLayer(lHandle) = 108 AndAlso cad.GetKind(lHandle) = 1 Then
-                    For i = 0 To 1
-                        Dim x, y As Double
-                        cad.GetPoint(lHandle, i, x, y)
-                        lstPts.Add(New PointF(CSng(x), CSng(y)))
-                    Next
-                End If
-                bOK = cad.NextValid(lHandle)
-            End While
-            Dim dHem As Single = lstPts.Min(Function(p) p.Y)
-            Dim lstHem = lstPts.Where(Function(p) p.Y <= dHem + 1).ToList()
-            Return lstHem.Max(Function(p) p.X) - lstHem.Min(Function(p) p.X)
-        End Function
-
         ''' <summary>The Skirts' hem sweep buttons, clicked as the user clicks them: Flared widens the straight skirt's hem, Tapered narrows it.</summary>
         <Fact>
         Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()
