@@ -11,15 +11,7 @@ Public Class PatternDesignDrawToolTests
     Private ReadOnly cad As CADEngine.NET.CADControl
 
     Public Sub New()
-        CameoPDS8.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
-        CameoPDS8.modGlobals.gsUndoPath = CameoPDS8.modGlobals.gsSystemPath & "\Contents\Undo\TempUndo"
-        CameoPDS8.modGlobals.gsBackUpPath = CameoPDS8.modGlobals.gsSystemPath & "\Patterns\BackUp\"
-        CameoPDS8.Settings.GetDataSources()
-        CameoPDS8.Settings.LoadSettings()
-        CameoPDS8.modStructures.udtGlobal.BodyType = 0
-        CameoPDS8.modStructures.udtGlobal.dUnits = 1
-        PatternDesignJobTests.Drafting()
-        cad = CameoPDS8.modGlobals.gActiveCAD
+        cad = PatternDesignJobTests.ToolDrafting()
         ' a fresh drawing (New asks nothing for an unchanged one)
         CameoPDS8.modGlobals.gbDrawingHasChanged = False
         Tool(2054)

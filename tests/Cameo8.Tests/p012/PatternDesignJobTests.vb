@@ -34,6 +34,20 @@ Public Class PatternDesignJobTests
         Return frm
     End Function
 
+    ' The drafting screen of the tool tests, on the program's settings in inches, with no panel open
+    Friend Shared Function ToolDrafting() As CADEngine.NET.CADControl
+        CameoPDS8.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
+        CameoPDS8.modGlobals.gsUndoPath = CameoPDS8.modGlobals.gsSystemPath & "\Contents\Undo\TempUndo"
+        CameoPDS8.modGlobals.gsBackUpPath = CameoPDS8.modGlobals.gsSystemPath & "\Patterns\BackUp\"
+        CameoPDS8.Settings.GetDataSources()
+        CameoPDS8.Settings.LoadSettings()
+        CameoPDS8.modStructures.udtGlobal.BodyType = 0
+        CameoPDS8.modStructures.udtGlobal.dUnits = 1
+        Drafting()
+        If CameoPDS8.modGlobals.gbShowDocker Then CameoPDS8.CADMouseEvents.CloseDocker()
+        Return CameoPDS8.modGlobals.gActiveCAD
+    End Function
+
     ' What a toolbar button does: store its tool id and run it
     Friend Shared Sub Tool(ByVal lTool As Integer)
         CameoPDS8.modGlobals.glCurrUserTool = lTool
