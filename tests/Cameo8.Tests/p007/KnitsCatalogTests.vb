@@ -9,13 +9,6 @@ Namespace Global.BelneLix.Tests
     <Collection("p007")>
     Public Class KnitsCatalogTests
 
-        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
-        Private Shared Sub ClickOn(c As Control)
-            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
-                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
-            Application.DoEvents()
-        End Sub
-
         ''' <summary>The catalogue as the welcome screen's Style catalog button opens it, on a style picked.</summary>
         Private Shared Function OpenInCatalogue(sStyle As String) As frmCatalog
             KnitsStart.OpenCatalogue()
@@ -32,10 +25,10 @@ Namespace Global.BelneLix.Tests
             KnitsStart.LoadWomensChart()
             GarmentToolbars("tbHome")
             Application.DoEvents()
-            ClickOn(My.MyProject.Forms.frmWelcome.btnDresses)
+            KnitsStart.ClickOn(My.MyProject.Forms.frmWelcome.btnDresses)
             Dim lst = My.MyProject.Forms.frmDresses.lstMainStyles
             lst.SelectedIndex = lst.FindStringExact("One Shoulder")
-            ClickOn(lst)
+            KnitsStart.ClickOn(lst)
             ' The install folders Save (SavePatterns, frmSave) writes the pattern and the summary's drawings to
             ' (the data holds none for the women's dresses)
             Dim sReports As String = "", sImages As String = ""

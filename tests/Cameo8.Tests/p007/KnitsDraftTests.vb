@@ -9,25 +9,18 @@ Namespace Global.BelneLix.Tests
     <Collection("p007")>
     Public Class KnitsDraftTests
 
-        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
-        Private Shared Sub ClickOn(c As Control)
-            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
-                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
-            Application.DoEvents()
-        End Sub
-
         ''' <summary>A garment screen as the welcome screen's button for it opens it.</summary>
         Private Shared Sub OpenFromHome(btn As Func(Of frmWelcome, Control))
             KnitsStart.Start()
             GarmentToolbars("tbHome")
             Application.DoEvents()
-            ClickOn(btn(My.MyProject.Forms.frmWelcome))
+            KnitsStart.ClickOn(btn(My.MyProject.Forms.frmWelcome))
         End Sub
 
         ''' <summary>Picks an entry of one of the screen's lists as the user does: selects it and clicks.</summary>
         Private Shared Sub PickFromList(lst As DevExpress.XtraEditors.BaseListBoxControl, sItem As String)
             lst.SelectedIndex = lst.FindStringExact(sItem)
-            ClickOn(lst)
+            KnitsStart.ClickOn(lst)
         End Sub
 
         ''' <summary>The front and back armhole lengths the draft set lie within a body's.</summary>
@@ -48,7 +41,7 @@ Namespace Global.BelneLix.Tests
             AssertClosedOutline(gActiveCAD, "Classic Top back", 104, colSeams)
             AssertArmholeLengths("Classic Top")
             Dim optZipper = UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "Front Zipper")
-            ClickOn(optZipper)
+            KnitsStart.ClickOn(optZipper)
             Assert.Equal(2, udtStyle.UClosure)
             AssertClosedOutline(gActiveCAD, "Classic Top front with a front zipper", 100, colSeams)
             Assert.Empty(KnitsStart.Boxes)
@@ -61,7 +54,7 @@ Namespace Global.BelneLix.Tests
             KnitsStart.LoadWomensChart()
             KnitsStart.Boxes.Clear()
             OpenFromHome(Function(w) w.btnBlouses)
-            ClickOn(UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "No Closure"))
+            KnitsStart.ClickOn(UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "No Closure"))
             Assert.Equal(0, udtStyle.UClosure)
             AssertClosedOutline(gActiveCAD, "Classic Top front with no closure", 100, colSeams)
             ' The lines across the front from centre front: the hem and the allowance's edge, a hem width apart

@@ -8,6 +8,14 @@ Namespace Global.BelneLix.Tests
     ''' one collection on one thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module KnitsStart
+
+        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
+        Friend Sub ClickOn(c As Control)
+            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
+                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
         Private bStarted As Boolean
         Private WithEvents tmrBoxes As Timer
         Friend Boxes As New List(Of String)

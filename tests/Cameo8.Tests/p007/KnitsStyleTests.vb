@@ -9,19 +9,12 @@ Namespace Global.BelneLix.Tests
     <Collection("p007")>
     Public Class KnitsStyleTests
 
-        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
-        Private Shared Sub ClickOn(c As Control)
-            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
-                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
-            Application.DoEvents()
-        End Sub
-
         ''' <summary>A garment screen as the welcome screen's button for it opens it, the women's sample chart loaded.</summary>
         Private Shared Sub OpenFromHome(btn As Func(Of frmWelcome, Control))
             KnitsStart.LoadWomensChart()
             GarmentToolbars("tbHome")
             Application.DoEvents()
-            ClickOn(btn(My.MyProject.Forms.frmWelcome))
+            KnitsStart.ClickOn(btn(My.MyProject.Forms.frmWelcome))
             KnitsStart.Boxes.Clear()
         End Sub
 
@@ -47,13 +40,13 @@ Namespace Global.BelneLix.Tests
         <Fact>
         Public Sub Skirts_StraightDraftsStraightSidesAndTaperedTapersThem()
             OpenFromHome(Function(w) w.btnSkirts)
-            ClickOn(HemSweepBtns(1))
+            KnitsStart.ClickOn(HemSweepBtns(1))
             Assert.Equal(1, udtStyle.HemlineSweep)
             For Each iLayer In {108, 112}
                 Assert.True(SideLines(iLayer).All(Function(l) l.Dx < 0.01), "Straight, layer " & iLayer & ": " &
                     String.Join(", ", SideLines(iLayer).Select(Function(l) l.Dx.ToString("F2"))))
             Next
-            ClickOn(HemSweepBtns(3))
+            KnitsStart.ClickOn(HemSweepBtns(3))
             Assert.Equal(3, udtStyle.HemlineSweep)
             For Each iLayer In {108, 112}
                 Assert.Contains(SideLines(iLayer), Function(l) l.Dx > 0.5)
@@ -71,7 +64,7 @@ Namespace Global.BelneLix.Tests
             Dim lst = My.MyProject.Forms.frmAccessories.lstMainStyles
             For Each sPurse In {"Barrel Purse", "Muff Reticule", "Tiered Scallops Purse", "Scalloped Clutch", "Clam Shell Purse", "Gathered Clutch"}
                 lst.SelectedIndex = lst.FindStringExact(sPurse)
-                ClickOn(lst)
+                KnitsStart.ClickOn(lst)
                 Assert.Equal(sPurse, udtStyleText.UStyle)
                 Assert.True(cmbAHeight.Enabled AndAlso udtAccess.Height > 0, sPurse & ": height " & udtAccess.Height)
                 Assert.Equal(CInt(udtAccess.Height).ToString(), cmbAHeight.Text)
@@ -101,7 +94,7 @@ Namespace Global.BelneLix.Tests
             OpenFromHome(Function(w) w.btnDresses)
             Dim frm = My.MyProject.Forms.frmDresses
             For Each opt In {frm.optFDarts0, frm.optFDarts1, frm.optFDarts2, frm.optBDarts1, frm.optBDarts0}
-                ClickOn(opt)
+                KnitsStart.ClickOn(opt)
                 Assert.True(KnitsStart.Boxes.Count = 0, opt.Name & ": " & String.Join(" | ", KnitsStart.Boxes))
                 AssertClosedOutline(gActiveCAD, "Classic dress, " & opt.Name, 100, colSeams)
             Next
@@ -110,10 +103,10 @@ Namespace Global.BelneLix.Tests
             Assert.Equal(5, giComponentFlag)
             Dim iSkirt As Integer = KnitsStart.EntityCount(gActiveCAD)
             AssertClosedPieces(gActiveCAD, "dress skirt", 108, 112)
-            ClickOn(TrainStyleBtns(2))
+            KnitsStart.ClickOn(TrainStyleBtns(2))
             Assert.Equal(2, udtStyle.TrainStyle)
             AssertClosedOutline(gActiveCAD, "dress skirt's train", 146, colSeams)
-            ClickOn(TrainStyleBtns(0))
+            KnitsStart.ClickOn(TrainStyleBtns(0))
             Assert.Equal(0, udtStyle.TrainStyle)
             Assert.Equal(iSkirt, KnitsStart.EntityCount(gActiveCAD))
             Assert.Empty(KnitsStart.Boxes)
