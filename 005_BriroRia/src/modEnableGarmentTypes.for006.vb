@@ -44,7 +44,7 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Length = 30
             Case "Booties"
                 udtAccess.Length = 6
-            Case "Scalloped Purse"
+            Case "Scalloped Purse", "Tiered Scallops Purse"
                 udtAccess.Height = 10
                 udtAccess.Width = 12
             Case "Bow Top Bag"
@@ -54,7 +54,7 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Height = 6
                 udtAccess.Width = 10
                 udtAccess.Depth = 2
-            Case "Reticule"
+            Case "Reticule", "Barrel Purse"
                 udtAccess.Height = 8
                 udtAccess.Circum = 15
             Case "Clam Shell Purse"
@@ -81,7 +81,7 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Circum = 12
                 udtAccess.OpenWidth = 3
                 udtAccess.OpenHeight = 4
-            Case "Hand Warmer"
+            Case "Hand Warmer", "Muff Reticule"
                 udtAccess.Height = 7
                 udtAccess.Width = 12
             Case "Thumbed Mitts"
@@ -119,21 +119,11 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Height = 8
                 udtAccess.Depth = 4
                 udtAccess.Width = 12
-            ' The knit library's purses (007), with the sizes of the same purses under their older names (Scalloped Purse,
-            ' 013's Scalloped Clutch, Reticule, Hand Warmer); the clutch's bag base takes the Gathered Clutch's depth
-            Case "Tiered Scallops Purse"
-                udtAccess.Height = 10
-                udtAccess.Width = 12
+            ' The knit library's (007) Scalloped Clutch, with the size of 013's of that name; its bag base takes the Gathered Clutch's depth
             Case "Scalloped Clutch"
                 udtAccess.Height = 10
                 udtAccess.Width = 12
                 udtAccess.Depth = 2
-            Case "Barrel Purse"
-                udtAccess.Height = 8
-                udtAccess.Circum = 15
-            Case "Muff Reticule"
-                udtAccess.Height = 7
-                udtAccess.Width = 12
         End Select
     End Sub
 

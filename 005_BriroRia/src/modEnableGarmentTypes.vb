@@ -258,19 +258,19 @@ Friend Module modEnableGarmentTypes
                 cmbACircum.Enabled = True
                 cmbACircum.Text = CInt(udtAccess.Circum * udtGlobal.dUnits).ToString
                 cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
-            Case "Hand Warmer"
+            Case "Hand Warmer", "Tiered Scallops Purse", "Muff Reticule", "Clam Shell Purse"
                 cmbAHeight.Enabled = True
                 cmbAWidth.Enabled = True
                 cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
                 cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
-            Case "Gadget Case"
+            Case "Gadget Case", "Scalloped Clutch", "Gathered Clutch"
                 cmbAHeight.Enabled = True
                 cmbAWidth.Enabled = True
                 cmbADepth.Enabled = True
                 cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
                 cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
                 cmbADepth.Text = CInt(udtAccess.Depth * udtGlobal.dUnits).ToString
-            Case "Bottle Carrier"
+            Case "Bottle Carrier", "Barrel Purse"
                 cmbACircum.Enabled = True
                 cmbAHeight.Enabled = True
                 cmbACircum.Text = CInt(udtAccess.Circum * udtGlobal.dUnits).ToString
@@ -336,23 +336,6 @@ Friend Module modEnableGarmentTypes
                 cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
                 cmbADepth.Text = CInt(udtAccess.Depth * udtGlobal.dUnits).ToString
                 cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
-            Case "Tiered Scallops Purse", "Muff Reticule", "Clam Shell Purse"
-                cmbAHeight.Enabled = True
-                cmbAWidth.Enabled = True
-                cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
-                cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
-            Case "Scalloped Clutch", "Gathered Clutch"
-                cmbAHeight.Enabled = True
-                cmbAWidth.Enabled = True
-                cmbADepth.Enabled = True
-                cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
-                cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
-                cmbADepth.Text = CInt(udtAccess.Depth * udtGlobal.dUnits).ToString
-            Case "Barrel Purse"
-                cmbACircum.Enabled = True
-                cmbAHeight.Enabled = True
-                cmbACircum.Text = CInt(udtAccess.Circum * udtGlobal.dUnits).ToString
-                cmbAHeight.Text = CInt(udtAccess.Height * udtGlobal.dUnits).ToString
 
         End Select
         'DISPLAY LENGTH AND WIDTH BASED ON FACTORY DEFAULTS, OPENING, AND UNITS STRUCTURE
@@ -417,14 +400,14 @@ Friend Module modEnableGarmentTypes
             Case "Ruffle Tie"
                 udtAccess.bWidth = True
                 udtAccess.bCircum = True
-            Case "Hand Warmer"
+            Case "Hand Warmer", "Tiered Scallops Purse", "Muff Reticule", "Clam Shell Purse"
                 udtAccess.bHeight = True
                 udtAccess.bWidth = True
-            Case "Gadget Case"
+            Case "Gadget Case", "Scalloped Clutch", "Gathered Clutch"
                 udtAccess.bHeight = True
                 udtAccess.bWidth = True
                 udtAccess.bDepth = True
-            Case "Bottle Carrier"
+            Case "Bottle Carrier", "Barrel Purse"
                 udtAccess.bCircum = True
                 udtAccess.bHeight = True
             Case "Locker Caddy"
@@ -459,16 +442,6 @@ Friend Module modEnableGarmentTypes
                 udtAccess.bHeight = True
                 udtAccess.bDepth = True
                 udtAccess.bWidth = True
-            Case "Tiered Scallops Purse", "Muff Reticule", "Clam Shell Purse"
-                udtAccess.bHeight = True
-                udtAccess.bWidth = True
-            Case "Scalloped Clutch", "Gathered Clutch"
-                udtAccess.bHeight = True
-                udtAccess.bWidth = True
-                udtAccess.bDepth = True
-            Case "Barrel Purse"
-                udtAccess.bCircum = True
-                udtAccess.bHeight = True
         End Select
     End Sub
 
