@@ -132,11 +132,7 @@ Module modClassicNavigation
             Case "HemSweep"
                 ' The skirts' sweep only redrafts; the activewear routine sets that screen's hem shape
                 ' and casing, which the skirts screen lacks.
-                Select Case giGarmentType
-                    Case enumGarmentType.Skirts
-                    Case Else
-                        Call SetActivewearHemSweepOptions()
-                End Select
+                If giGarmentType <> enumGarmentType.Skirts Then Call SetActivewearHemSweepOptions()
             Case "HemTreatment"
                 Select Case giGarmentType
                     ' Skirts use a separate hem treatment routine; all other garment types share
