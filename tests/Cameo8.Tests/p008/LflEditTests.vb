@@ -145,7 +145,7 @@ Namespace Global.RalvaNor.Tests
                     Dim dock = LflStart.Forms.frmDocker
                     dock.txtRCDeg.Text = ""
                     dock.txtRCCopies.Text = ""
-                    Assert.Equal({"Please enter the angle between copies."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRCApply.PerformClick()))
+                    Assert.Equal({"Please enter the span angle."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRCApply.PerformClick()))
                     dock.txtRCDeg.Text = "90"
                     Assert.Equal({"Please enter the number of copies."}, LflHelpTests.RunAnsweringDialogs(Sub() dock.cmdRCApply.PerformClick()))
                     CADMouseEvents.CloseDocker()

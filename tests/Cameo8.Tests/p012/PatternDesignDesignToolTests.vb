@@ -107,13 +107,16 @@ Public Class PatternDesignDesignToolTests
         Assert.Equal(1, Lines(7, 0, 7, ShoulderY))
     End Sub
 
-    ' Slash/Pivot: the pivot point (shoulder end of the slash) and the slash line picked, the side
-    ' section picked; the pivot panel turns it about the pivot so that the slash opens the amount
+    ' Slash/Pivot: the pivot point (shoulder end of the slash) and, as its prompt asks, the slash's
+    ' other end on the hem picked, the side section picked; the pivot panel turns it about the
+    ' pivot so that the slash opens the amount
     <Fact>
     Public Sub SlashPivotTurnsSectionByPanel()
         cad.AddLine(7, 0, 7, ShoulderY)
         Tool(2226)
-        Clicks(7, ShoulderY, 7, 0)
+        Clicks(7, ShoulderY)
+        Assert.Equal("Select the other end of the slash line, on the seam the slash opens.", CameoPDS8.modControlArrays.lblCmd.Text)
+        Clicks(7, 0)
         SelectSection(Dock.cmdSE1, 7.05, -1, 12, 18)
         Assert.True(Dock.fraSV.Visible)
         Dock.txtSV.Text = ""
@@ -157,13 +160,16 @@ Public Class PatternDesignDesignToolTests
         Assert.Equal(1, Lines(9.75, 4.5, 4.5, 3.5))
     End Sub
 
-    ' Move Dart Point: the line the apex moves along (the dart's centre), both legs and the apex
-    ' picked; the panel's distance moves the apex along it and redraws the legs to it
+    ' Move Dart Point: the line the apex moves along (the dart's centre), both legs and, as the
+    ' fourth prompt asks, the apex picked; the panel's distance moves the apex along it and redraws
+    ' the legs to it
     <Fact>
     Public Sub MoveDartPointByPanel()
         cad.AddLine(4.5, 3.5, 4.5, 0)
         Tool(2131)
-        Clicks(4.5, 1.5, 3.75, 1.75, 5.25, 1.75, 4.5, 3.5)
+        Clicks(4.5, 1.5, 3.75, 1.75, 5.25, 1.75)
+        Assert.Equal("Select the dart apex, at the end of the first line; it moves along that line.", CameoPDS8.modControlArrays.lblCmd.Text)
+        Clicks(4.5, 3.5)
         Assert.True(Dock.fraMD.Visible)
         Dock.txtMD.Text = ""
         Assert.Equal({"Enter the distance to move the dart point."}, Apply(Dock.cmdMDApply))
@@ -203,7 +209,7 @@ Public Class PatternDesignDesignToolTests
         Tool(2041)
         Assert.True(Dock.fraRC.Visible)
         Dock.txtRCDeg.Text = ""
-        Assert.Equal({"Please enter the angle between copies."}, Apply(Dock.cmdRCApply))
+        Assert.Equal({"Please enter the span angle."}, Apply(Dock.cmdRCApply))
         CameoPDS8.CADMouseEvents.CloseDocker()
         ' Rotate by units: the selection, its pivot and a point
         selectLine()
