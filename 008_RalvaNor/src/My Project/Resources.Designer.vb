@@ -77,14 +77,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the opposite corner.</summary>
+        ''' <summary>Select the point that sets the rotation angle.</summary>
         Friend ReadOnly Property str1101() As String
             Get
                 Return ResourceManager.GetString("str1101", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>The drawing has changed. Save it before opening another drawing?</summary>
+        ''' <summary>Do you want to save the changes to this drawing?</summary>
         Friend ReadOnly Property str11083() As String
             Get
                 Return ResourceManager.GetString("str11083", resourceCulture)
@@ -112,14 +112,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the pivot point.</summary>
+        ''' <summary>Select the point to rotate.</summary>
         Friend ReadOnly Property str1113() As String
             Get
                 Return ResourceManager.GetString("str1113", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>Select the point to rotate; enter the distance in the docker.</summary>
+        ''' <summary>Enter the distance to rotate in the docker and press Apply.</summary>
         Friend ReadOnly Property str1114() As String
             Get
                 Return ResourceManager.GetString("str1114", resourceCulture)
@@ -217,7 +217,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Drag a window across the objects to select.</summary>
+        ''' <summary>Select the first corner of the crossing window.</summary>
         Friend ReadOnly Property str1220() As String
             Get
                 Return ResourceManager.GetString("str1220", resourceCulture)
@@ -238,14 +238,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the first point of the sketch.</summary>
+        ''' <summary>Select the end point of the specification line.</summary>
         Friend ReadOnly Property str1236() As String
             Get
                 Return ResourceManager.GetString("str1236", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>Select the next point; press Enter to finish.</summary>
+        ''' <summary>Select the position of the specification.</summary>
         Friend ReadOnly Property str1237() As String
             Get
                 Return ResourceManager.GetString("str1237", resourceCulture)
@@ -266,7 +266,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the first object to intersect.</summary>
+        ''' <summary>Select the object to meet.</summary>
         Friend ReadOnly Property str1291() As String
             Get
                 Return ResourceManager.GetString("str1291", resourceCulture)
@@ -280,7 +280,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the line to square from.</summary>
+        ''' <summary>Select the end of the selected line to square from.</summary>
         Friend ReadOnly Property str1300() As String
             Get
                 Return ResourceManager.GetString("str1300", resourceCulture)
@@ -336,7 +336,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the object to break, then the break point.</summary>
+        ''' <summary>Select the object to break.</summary>
         Friend ReadOnly Property str200() As String
             Get
                 Return ResourceManager.GetString("str200", resourceCulture)
@@ -406,14 +406,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Copies placed. Select objects or choose a tool.</summary>
+        ''' <summary>Select the base point of the copy.</summary>
         Friend ReadOnly Property str320() As String
             Get
                 Return ResourceManager.GetString("str320", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>Select the objects to copy.</summary>
+        ''' <summary>Select the point to copy to.</summary>
         Friend ReadOnly Property str321() As String
             Get
                 Return ResourceManager.GetString("str321", resourceCulture)
@@ -469,7 +469,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the cutting edge, then the part to trim.</summary>
+        ''' <summary>Select the object to lengthen or shorten.</summary>
         Friend ReadOnly Property str500() As String
             Get
                 Return ResourceManager.GetString("str500", resourceCulture)
@@ -490,14 +490,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the first corner of the rectangle.</summary>
+        ''' <summary>Select the opposite corner.</summary>
         Friend ReadOnly Property str701() As String
             Get
                 Return ResourceManager.GetString("str701", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>Select the line to locate points on.</summary>
+        ''' <summary>Select the end of the selected line to measure from.</summary>
         Friend ReadOnly Property str710() As String
             Get
                 Return ResourceManager.GetString("str710", resourceCulture)
@@ -518,7 +518,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the point to move.</summary>
+        ''' <summary>Select the object whose point to move.</summary>
         Friend ReadOnly Property str750() As String
             Get
                 Return ResourceManager.GetString("str750", resourceCulture)
@@ -553,7 +553,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Select the first line to fillet.</summary>
+        ''' <summary>Select the second line to round.</summary>
         Friend ReadOnly Property str825() As String
             Get
                 Return ResourceManager.GetString("str825", resourceCulture)
@@ -588,14 +588,14 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Enter the offset distance in the docker and select the side to offset.</summary>
+        ''' <summary>Enter the offset distance in the docker and press Apply.</summary>
         Friend ReadOnly Property str900() As String
             Get
                 Return ResourceManager.GetString("str900", resourceCulture)
             End Get
         End Property
 
-        ''' <summary>Select the side to offset to.</summary>
+        ''' <summary>Select the object to offset, then the side to offset to.</summary>
         Friend ReadOnly Property str901() As String
             Get
                 Return ResourceManager.GetString("str901", resourceCulture)
@@ -609,7 +609,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Enter the angle and the number of copies, then select the centre point.</summary>
+        ''' <summary>Enter the span angle and the number of copies, then select the centre point.</summary>
         Friend ReadOnly Property str950() As String
             Get
                 Return ResourceManager.GetString("str950", resourceCulture)
@@ -623,7 +623,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ''' <summary>Please enter the angle between copies.</summary>
+        ''' <summary>Please enter the span angle.</summary>
         Friend ReadOnly Property str952() As String
             Get
                 Return ResourceManager.GetString("str952", resourceCulture)
