@@ -46,6 +46,9 @@ Module modSloperScreens
             ResetStructures()
             LoadFitDefaultsRecord(udtDefault.GarmentType)
             LoadDesignDefaultsRecord(udtDefault.GarmentType)
+            ' the slopers are fitted at the waist (the reset and the design defaults give 005's Unfitted)
+            udtStyle.WaistFit = WaistFitted
+            udtStyleText.WaistFit = "Fitted"
             ' no design default and no control of the screen sets the bra's settings: its factory ones
             GetBraFactorySettings(udtSetting.BraHeight, udtSetting.BraCbHeight, udtSetting.BraCfHeight, udtSetting.BraCfWidth, udtSetting.BraUnderarmHeight, udtSetting.BraBand)
             udtStyleText.UStyle = sStyles(0)

@@ -128,6 +128,26 @@ Namespace Global.DrameTo.Tests
                    Side(s2.Item1, s2.Item2, s1.Item1) * Side(s2.Item1, s2.Item2, s1.Item2) <= 0
         End Function
 
+        ''' <summary>
+        ''' The slopers start fitted at the waist: the Sheath front's side seam (layer 0) comes in at
+        ''' the waist (Y 0) from its hip, the Leotard drafts a closed front and back, and the
+        ''' Bodysuit's bodice its sides from the armhole down to the waist.
+        ''' </summary>
+        <Fact>
+        Public Sub Slopers_AreFittedAtTheWaist()
+            FitStart.OpenSloperScreen(0)
+            FitStart.PickStyle("Sheath")
+            Dim lstPts = PieceOutline(gActiveCAD, 0, colUFront).SelectMany(Function(sg) {sg.Item1, sg.Item2}).ToList()
+            Dim dHem As Double = lstPts.Min(Function(pt) pt.Item2)
+            Dim SideAt = Function(dY As Double) lstPts.Where(Function(pt) pt.Item2 = dY).Min(Function(pt) pt.Item1)
+            Assert.True(SideAt(0.0) > SideAt(dHem) + 0.5, "side at the waist " & SideAt(0.0) & ", at the hem " & SideAt(dHem))
+            FitStart.PickStyle("Leotard")
+            AssertClosedPieces(gActiveCAD, "Leotard", 0, 1)
+            FitStart.PickStyle("Bodysuit")
+            Assert.Contains(PieceOutline(gActiveCAD, 0, colUFront), Function(sg) sg.Item2.Item2 = 0.0 AndAlso sg.Item1.Item2 > 0 AndAlso sg.Item2.Item1 < -1)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         ''' <summary>Slacks: the back, whose waist darts 005's routines draw on their layer 112, takes its seam allowance as the front does.</summary>
         <Fact>
         Public Sub Slacks_FrontAndBackTakeTheirSeamAllowance()
