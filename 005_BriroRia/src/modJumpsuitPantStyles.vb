@@ -627,7 +627,7 @@ Module modJumpsuitPantStyles
             'Now draw the rest of the pant
             DrawPrincessPantsFrontSSInseam(WaistDartCenter, FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem,
                        Ss, Inseam, SsAtKnee.Y)
-            DrawPrincessPantsFrontHemline(DartPt1, Ss, FSideHip, Inseam, FCrotchExt, FCrotchPt)
+            DrawPrincessPantsFrontHemline(WaistDartCenter, Ss, FSideHip, Inseam, FCrotchExt, FCrotchPt)
             dpP0.X = 0 : dpP0.Y = -CfWaistPt.Y
             SeparatePieces(uLFront, dpP0)
             ' The horizontal offset comes from GetSeparatePiecesFrontOffset. Y is reset straight

@@ -182,7 +182,7 @@ Partial Public Class frmJackets
         If bIsLoading Then Return
         udtStyle.CollarStyleLine = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtStyleText.CollarStyleLine = CType(sender, DevExpress.XtraEditors.CheckEdit).Text
-        SetStyleOptions("CollarStyle")
+        SetStyleOptions(String.Empty)
     End Sub
 
     Private Sub optFTorsoDarts_Click(sender As Object, e As EventArgs) Handles optFTorsoDarts0.Click, optFTorsoDarts1.Click, optFTorsoDarts2.Click

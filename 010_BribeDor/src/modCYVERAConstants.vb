@@ -809,8 +809,8 @@ Module modCYVERAConstants
     Friend Const Vps3 As Integer = 48
     Friend Const bsp3 As Integer = 49
     Friend Const ePText As Integer = 50
-    Friend Const MEAS_US As Integer = 51
-    Friend Const MEAS_METRIC As Integer = 52
+    Friend Const MEAS_US As Integer = 0
+    Friend Const MEAS_METRIC As Integer = 1
     Friend Const gtPantsNoRise As Integer = 53
     Friend Const FrontFacing As Integer = 54
     Friend Const Uback As Integer = 104

@@ -129,6 +129,8 @@ Module modNecklines
 
         'Print the neckline
         DrawRaglanBackNeckline()
+        ' The raglan sleeves (005's, linked) take the neck points under these names.
+        gdpFMidNeck = gdpRaglanFMidNeck : gdpBMidNeck = gdpRaglanBMidNeck
 
         'Print the back center line
         DrawCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance, BExtension, 104, colUBack)

@@ -67,6 +67,27 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(5, udtStyle.BDarts)
             Assert.Equal(2, udtStyle.LStyle)
             Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
+            ' each panel's hem allowance (its lowest line) ends at its own panel seam's allowance (the vertical seam
+            ' line down to the hem)
+            For Each iLayer In {uFront, uSFront, uBack, uSBack}
+                Dim dSeam As Double() = {0, Double.MaxValue}, dBottom As Double() = {0, 0, Double.MaxValue}
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    Dim r, g, b As Long
+                    frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                       frm.CAD1.GetPoint(lHandle, 1, x1, y1) Then
+                        If Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colSeams.ToArgb() AndAlso x0 = x1 AndAlso
+                           Math.Min(y0, y1) < dSeam(1) Then dSeam = {x0, Math.Min(y0, y1)}
+                        If Math.Max(y0, y1) < dBottom(2) Then dBottom = {x0, x1, Math.Max(y0, y1)}
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.True(Math.Min(Math.Abs(dBottom(0) - dSeam(0)), Math.Abs(dBottom(1) - dSeam(0))) < 0.01,
+                            String.Format("layer {0}: hem allowance {1:F2} to {2:F2}, panel seam at {3:F2}", iLayer, dBottom(0), dBottom(1), dSeam(0)))
+            Next
         End Sub
 
         <Fact>
@@ -320,6 +341,70 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(5, giComponentFlag)
         End Sub
 
+        ''' <summary>
+        ''' The Jeans pocket fills its Opening, Depth and Bag lists (inches: udtGlobal.iUnits 0) and shows the sizes it
+        ''' takes.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheJeansPocketsListsHoldItsSizes()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            Try
+                frm.tabAll.SelectedTabPage = frm.XtraTabPage4
+                Application.DoEvents()
+                MensStart.ClickOption(frm.optLPocket9)
+                Assert.Equal("Jeans", udtStyleText.LPocket)
+                For Each c In {(frm.cmbPktOpen, udtSetting.PktOpen), (frm.cmbPktDepth, udtSetting.PktDepth), (frm.cmbPktBag, udtSetting.BagDepth)}
+                    Assert.True(c.Item1.Properties.Items.Count > 0, c.Item1.Name)
+                    Assert.Contains(CObj(c.Item2), c.Item1.Properties.Items.Cast(Of Object)().ToList())
+                    Assert.Equal(c.Item2.ToString(), c.Item1.Text)
+                Next
+            Finally
+                MensStart.ClickOption(frm.optLPocket0)
+                frm.tabAll.SelectedTabPage = frm.XtraTabPage1
+                Application.DoEvents()
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' The Raglan jumpsuit's one-piece sleeve (119) takes its neck points from the raglan bodice: its shoulder dart
+        ''' runs down from the neck and ends above the hem, and no sleeve line lies below the underarm seams' hem ends.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheRaglanSleevesDartEndsAboveItsHem()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Raglan")
+                MensStart.ClickOption(frm.lstMainStyles)
+                frm.tabAll.SelectedTabPage = frm.tabSleeve
+                Application.DoEvents()
+                Assert.Equal(12, udtStyle.SleeveStyle)
+                Dim lstLines As New List(Of Double())
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    Dim r, g, b As Long
+                    frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If frm.CAD1.GetLayer(lHandle) = 119 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colSleeve.ToArgb() AndAlso
+                       frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso frm.CAD1.GetPoint(lHandle, 1, x1, y1) Then lstLines.Add({x0, y0, x1, y1})
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                ' the back underarm seam holds the sleeve's leftmost point; its lower end is on the hem
+                Dim dLeft = lstLines.OrderBy(Function(l) Math.Min(l(0), l(2))).First()
+                Dim dHem As Double = Math.Min(dLeft(1), dLeft(3))
+                For Each l In lstLines
+                    Assert.True(Math.Min(l(1), l(3)) >= dHem - 0.01, String.Format("({0:F2}, {1:F2}) to ({2:F2}, {3:F2}) runs below the hem at {4:F2}", l(0), l(1), l(2), l(3), dHem))
+                Next
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub StyleOptions_ShirtLengthShoulderPlacketLapelShapeAndSleevePlacketRedraft()
             MensStart.OpenGarmentForm("frmShirts")
@@ -564,6 +649,9 @@ Namespace Global.BribeDor.Tests
                     Application.DoEvents()
                     Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand, sForm)
                     Assert.True(c.Cad.GetLayerHasData(116) AndAlso c.Cad.GetLayerHasData(117), sForm)
+                    ' and through a collar style-line button
+                    MensStart.ClickOption(If(sForm = "frmShirts", My.MyProject.Forms.frmShirts.optCollarLine1, My.MyProject.Forms.frmJackets.optCollarLine1))
+                    Assert.True(c.Band.Checked AndAlso udtStyle.CollarBand AndAlso c.Cad.GetLayerHasData(117), sForm & " style line")
                 Finally
                     PickCollar(c.Collars, "No Collar")
                     c.Tabs.SelectedTabPage = c.StyleTab
