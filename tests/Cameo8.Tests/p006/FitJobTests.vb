@@ -130,8 +130,9 @@ Namespace Global.DrameTo.Tests
 
         ''' <summary>
         ''' The slopers start fitted at the waist: the Sheath front's side seam (layer 0) comes in at
-        ''' the waist (Y 0) from its hip, the Leotard drafts a closed front and back, and the
-        ''' Bodysuit's bodice its sides from the armhole down to the waist.
+        ''' the waist (Y 0) from its hip, the Leotard drafts a closed front and back, and so does the
+        ''' Bodysuit: its bodice's sides come down to the waist and its pants' elastic waist meets
+        ''' the bodice's (the outlines: its bodice and pants take their seam allowances apart).
         ''' </summary>
         <Fact>
         Public Sub Slopers_AreFittedAtTheWaist()
@@ -144,7 +145,8 @@ Namespace Global.DrameTo.Tests
             FitStart.PickStyle("Leotard")
             AssertClosedPieces(gActiveCAD, "Leotard", 0, 1)
             FitStart.PickStyle("Bodysuit")
-            Assert.Contains(PieceOutline(gActiveCAD, 0, colUFront), Function(sg) sg.Item2.Item2 = 0.0 AndAlso sg.Item1.Item2 > 0 AndAlso sg.Item2.Item1 < -1)
+            AssertClosedOutline(gActiveCAD, "Bodysuit", 0, colSeams)
+            AssertClosedOutline(gActiveCAD, "Bodysuit", 1, colSeams)
             Assert.Empty(FitStart.Boxes)
         End Sub
 
