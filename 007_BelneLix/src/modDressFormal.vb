@@ -397,6 +397,9 @@ Module modDressFormal
 
             gsPieceName = "Front"
             DrawStyleText(dpP0, CAMEO.tagLayerID.L_UFront)
+            ' The text took the text colour: the right half goes on in the front's, which its seam allowance follows
+            gActiveCAD.SetLayer(-1, CAMEO.tagLayerID.L_UFront)
+            gActiveCAD.SetColor(-1, colUFront)
 
 
             '-------------------------------------------------------

@@ -6,6 +6,14 @@ Partial Module modResetComponentOptions
     Friend Sub ResetFrontDartOption()
         Try
             Select Case udtStyleText.UStyle
+#If Not VELROVEX Then
+                ' 007's knit dresses (013 compiles this file too): its EnableFrontDartsByStyle gives the Ballerina no
+                ' front dart and keeps the Raglan's No Darts, whose draft puts a side dart at a set-in armhole's depth,
+                ' across its raglan line.
+                Case "Raglan", "Ballerina"
+                    udtStyle.FDarts = 0
+                    udtStyleText.FDarts = "No Darts"
+#End If
                 Case "Yoked"
                     If udtStyle.FYoke = True Then
                         ' Yoke seams 2, 3 and 5 take no front darts. Other seams keep 0, 1 or 8

@@ -129,7 +129,6 @@ Namespace Global.BelneLix.Tests
         ' the Strapped back had no top edge and the Off Shoulder's front and back necks were open: they took the
         ' children's neckline resets, the Jewel neck their drafts do not draw)
         <Theory>
-        <InlineData("Raglan")>
         <InlineData("Strapped")>
         <InlineData("Off Shoulder")>
         Public Sub DressStyles_DraftClosedFrontAndBack(sStyle As String)
@@ -140,6 +139,88 @@ Namespace Global.BelneLix.Tests
             Assert.Equal(sStyle, udtStyleText.UStyle)
             AssertClosedPieces(gActiveCAD, sStyle & " dress", 100, 104)
             Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ''' <summary>The lines on the front's layer (100): each one's colour and ends.</summary>
+        Private Shared Function FrontLines() As List(Of (Colour As Integer, A As PointF, B As PointF))
+            Dim lstLines As New List(Of (Colour As Integer, A As PointF, B As PointF))
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim r, g, b As Long
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetColorRGB(lHandle, r, g, b)
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    lstLines.Add((Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb(), New PointF(CSng(x0), CSng(y0)), New PointF(CSng(x1), CSng(y1))))
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Return lstLines
+        End Function
+
+        ' Job: the Raglan, Ballerina and Asian dresses draft closed pieces with no stray lines on the sample chart and a
+        ' larger one (issue 53: the women's dart reset gave the Raglan and Ballerina a side dart, which the Raglan's raglan
+        ' line crossed and the Ballerina's straight side ran through; the Asian's right half, drawn in the text's colour,
+        ' took no allowance)
+        <Theory>
+        <InlineData("Raglan")>
+        <InlineData("Ballerina")>
+        <InlineData("Asian")>
+        Public Sub DressStyles_DraftWithNoStrayLinesOnBothCharts(sStyle As String)
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            Try
+                For Each sChart In {"Cameo_Sample_Client_Women", "Jane Doe"}
+                    PickChart(sChart)
+                    OpenFromHome(Function(w) w.btnDresses)
+                    PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, sStyle)
+                    AssertClosedPieces(gActiveCAD, sStyle & " dress, " & sChart, 100, 104)
+                    ' the Asian front is drawn round its side dart; the others take no dart, and draw no dart leg
+                    Assert.Equal(If(sStyle = "Asian", 1, 0), udtStyle.FDarts)
+                    Dim lstLines = FrontLines()
+                    If sStyle <> "Asian" Then Assert.DoesNotContain(lstLines, Function(l) l.Colour = colDartLeg.ToArgb())
+                    ' the whole fronts (the Raglan's is a half on the fold) take their allowance past the right side too
+                    Dim MaxX = Function(c As Color) lstLines.Where(Function(l) l.Colour = c.ToArgb()).Max(Function(l) Math.Max(l.A.X, l.B.X))
+                    If sStyle <> "Raglan" Then Assert.True(MaxX(colSeams) > MaxX(colUFront), sStyle & ", " & sChart & ": no allowance past the front's right side")
+                Next
+            Finally
+                PickChart("Cameo_Sample_Client_Women")
+            End Try
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Tops' and Dresses' dart buttons show the names of the darts their picks draw, which the summary takes
+        ' (issue 53: front 4-13 and back 3-4 had no caption, 0-2 the children's; 1 is the side bust dart, not "Shoulder
+        ' Princess")
+        <Fact>
+        Public Sub DartButtons_ShowTheDartTheirPicksDraw()
+            KnitsStart.LoadWomensChart()
+            For Each btn In New Func(Of frmWelcome, Control)() {Function(w) w.btnBlouses, Function(w) w.btnDresses}
+                OpenFromHome(btn)
+                Assert.Equal({"No Darts", "Side", "French", "Shoulder", "Armscye", "Neckline", "Center Front", "Shoulder Princess",
+                    "Armscye Princess", "Panel Styleline", "Blouson", "Neckline Princess", "Princess Panel"},
+                    UFDartBtns.Where(Function(o) o IsNot Nothing).Select(Function(o) o.Text))
+                Assert.Equal({"No Darts", "Shoulder", "Neckline", "Armscye", "Center Back"},
+                    UBDartBtns.Where(Function(o) o IsNot Nothing).Select(Function(o) o.Text))
+            Next
+            ' on the Classic dress, Side draws its dart's legs to the side seam and Center Front to centre front: each
+            ' leg's far end, away from the dart point all legs share
+            For Each i In {1, 7}
+                KnitsStart.ClickOn(UFDartBtns(i))
+                Assert.Equal(UFDartBtns(i).Text, udtStyleText.FDarts)
+                Dim lstLines = FrontLines()
+                Dim lstLegs = lstLines.Where(Function(l) l.Colour = colDartLeg.ToArgb()).ToList()
+                Dim ptDart As PointF = If(lstLegs.All(Function(l) l.A = lstLegs(0).A OrElse l.B = lstLegs(0).A), lstLegs(0).A, lstLegs(0).B)
+                Dim lstEnds = lstLegs.Select(Function(l) If(l.A = ptDart, l.B, l.A)).ToList()
+                If i = 1 Then
+                    Dim dSide As Single = lstLines.Where(Function(l) l.Colour = colUFront.ToArgb()).Min(Function(l) Math.Min(l.A.X, l.B.X))
+                    Assert.True(lstEnds.All(Function(p) p.X < dSide + 1), "Side: the legs end off the side seam")
+                Else
+                    Assert.True(lstEnds.All(Function(p) Math.Abs(p.X) < 0.25), "Center Front: the legs end off centre front")
+                End If
+            Next
         End Sub
 
         ' Job: the Asian dress drafts a closed front, its halves on the front's layer, and a closed back (issue 43:
