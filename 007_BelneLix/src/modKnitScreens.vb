@@ -23,6 +23,17 @@ Module modKnitScreens
                 .Visible = True
             End With
         Next
+        ' The dart buttons (005's captions, or none for those AddKnitControls adds) take the names of the darts
+        ' 007's drafting draws for their numbers, which it shares with 013's women's dart buttons
+        Dim sFDarts() As String = {"No Darts", "Side", "French", "Waist", "Shoulder", "Armscye", "Neckline", "Center Front",
+            "Shoulder Princess", "Armscye Princess", "Panel Styleline", "Blouson", "Neckline Princess", "Princess Panel"}
+        Dim sBDarts() As String = {"No Darts", "Shoulder", "Neckline", "Armscye", "Center Back"}
+        For i As Integer = 0 To sFDarts.Length - 1
+            If UFDartBtns(i) IsNot Nothing Then UFDartBtns(i).Text = sFDarts(i)
+        Next
+        For i As Integer = 0 To sBDarts.Length - 1
+            UBDartBtns(i).Text = sBDarts(i)
+        Next
         ' ResetStructures gives a new style 005's Single Breasted (1), which is 007's 3
         If udtStyle.UClosure = 1 Then
             UClosureBtns(3).Checked = True
