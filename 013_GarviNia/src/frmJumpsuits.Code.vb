@@ -262,10 +262,18 @@ Partial Public Class frmJumpsuits
             cmbRuffleWidth.SelectedIndexChanged, cmbShoulderDartPos.SelectedIndexChanged, cmbShoulderHeight.SelectedIndexChanged, cmbShoulderLength.SelectedIndexChanged, cmbShoulderPoint.SelectedIndexChanged, cmbSideArmPoint.SelectedIndexChanged,
             cmbSideDartPos.SelectedIndexChanged, cmbSideHipPoint.SelectedIndexChanged, cmbSideWaistPoint.SelectedIndexChanged, cmbSleeveCapHeight.SelectedIndexChanged, cmbSleeveCuffLength.SelectedIndexChanged, cmbSleeveCuffWidth.SelectedIndexChanged,
             cmbSleeveElbowCir.SelectedIndexChanged, cmbSleeveElbowDepth.SelectedIndexChanged, cmbSleeveGathers.SelectedIndexChanged, cmbSleeveHemCir.SelectedIndexChanged, cmbSleeveHemWidth.SelectedIndexChanged, cmbSleeveLength.SelectedIndexChanged,
-            cmbSleevePleatWidth.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbYokeGathers.SelectedIndexChanged
+            cmbSleevePleatWidth.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbYokeGathers.SelectedIndexChanged, cmbBlousing.SelectedIndexChanged, cmbFlareDepth.SelectedIndexChanged
         If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
         SetSettingFromCombo(CType(sender, Control))
         EnableSettingsByStyle(String.Empty)
+    End Sub
+
+    ' The lists named otherwise than their field: modClassicComponents sets the field each stands for.
+    Private Sub SettingLists_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbArmhole.SelectedIndexChanged, cmbBLDartLength.SelectedIndexChanged, cmbBShoulderDartLen.SelectedIndexChanged, cmbBTorsoDartPos.SelectedIndexChanged, cmbBUDartLength.SelectedIndexChanged, cmbButton.SelectedIndexChanged,
+            cmbFLDartLength.SelectedIndexChanged, cmbFUDartLength.SelectedIndexChanged, cmbFacings.SelectedIndexChanged, cmbFlare.SelectedIndexChanged, cmbHem.SelectedIndexChanged, cmbHemCir.SelectedIndexChanged,
+            cmbLength.SelectedIndexChanged, cmbStretch.SelectedIndexChanged, cmbZipperType.SelectedIndexChanged
+        If bIsLoading Then Return
+        SetComponentFromControl(CType(sender, Control))
     End Sub
 
     Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged

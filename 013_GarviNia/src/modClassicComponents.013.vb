@@ -33,7 +33,8 @@ Module modClassicComponents
     ''' <summary>
     ''' A control of 005's screens, by its name: the neckline, skirt, sleeve, cuff, collar and pocket lists,
     ''' the back neckline buttons and the sleeve and collar tabs' option groups, boxes and measurement boxes
-    ''' (named otherwise than their fields).
+    ''' (named otherwise than their fields); and 013's screens' lists named otherwise than their fields,
+    ''' which set the fields the collection screens' handlers (frmEDresses) set from them.
     ''' </summary>
     Friend Sub SetComponentFromControl(ctl As Control)
         Dim chk As DevExpress.XtraEditors.CheckEdit = TryCast(ctl, DevExpress.XtraEditors.CheckEdit)
@@ -71,6 +72,31 @@ Module modClassicComponents
             Case "cmbCollar" : SetSettingFromBox(ctl, "CollarWidth")
             Case "cmbCollarPoints" : SetSettingFromBox(ctl, "CollarPoint")
             Case "cmbPktBag" : SetSettingFromBox(ctl, "BagDepth")
+            Case "cmbArmhole" : SetSettingFromBox(ctl, "ArmDropSetting")
+            Case "cmbBShoulderDartLen" : SetSettingFromBox(ctl, "BShoulderDartLength")
+            Case "cmbBTorsoDartPos" : SetSettingFromBox(ctl, "BTorsoDartPosition")
+            Case "cmbKickPleat" : SetSettingFromBox(ctl, "KickPleatHeight")
+            Case "cmbFacings" : SetSettingFromBox(ctl, "FacingWidth")
+            Case "cmbFUDartLength" : SetSettingFromBox(ctl, "UFDartLength")
+            Case "cmbFLDartLength" : SetSettingFromBox(ctl, "LFDartLength")
+            Case "cmbBUDartLength" : SetSettingFromBox(ctl, "UBDartLength")
+            Case "cmbBLDartLength" : SetSettingFromBox(ctl, "LBDartLength")
+            Case "cmbFHemDepth" : SetSettingFromBox(ctl, "FrontHemDepth")
+            Case "cmbHem" : SetSettingFromBox(ctl, "HemWidth")
+            Case "cmbButton" : SetSettingFromBox(ctl, "ButtonWidth")
+            Case "cmbHemCir" : SetSettingFromBox(ctl, "PantHemCir")
+            Case "cmbFlare"
+                If IsNumeric(ctl.Text) Then SetSettingFromCombo(ctl, "HemFlare") : EnableSettingsByStyle("Flare")
+            Case "cmbLength", "cmbSkirtLength" : If IsNumeric(ctl.Text) Then EnableSettingsByStyle("ComboLength")
+            Case "cmbNumPleats"
+                If IsNumeric(ctl.Text) Then udtStyle.NumPleats = CInt(ctl.Text) : EnableSettingsByStyle(String.Empty)
+            Case "cmbStretch"
+                udtSetting.StretchType = CType(ctl, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex
+                udtStyleText.StretchFactor = ctl.Text
+                EnableSettingsByStyle("StretchType")
+            Case "cmbZipperType"
+                udtSetting.ZipperType = CType(ctl, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex
+                EnableSettingsByStyle(String.Empty)
         End Select
     End Sub
 

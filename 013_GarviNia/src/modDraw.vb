@@ -159,6 +159,9 @@ Module modDraw
             gdBicepArmDrop = 0
             gdCapIncrement = 0
             giFBodySide = 0
+            ' The back's centre back hem point is this draft's: DrawCenterBack sets a bodice's, and
+            ' DrawStraightBackHemline takes -gdBodyWidth where none is set (a skirt), not an earlier draft's.
+            gdpCbHem = Nothing
             giBBodySide = 0
             ' Widths are recomputed on every redraw, so a change to chest or ease takes effect
             ' without reloading the style.

@@ -185,7 +185,12 @@ Partial Module modPatterns
                 Case 3 : Call CircularGodet()
             End Select
         End If
-        If udtStyle.TrainStyle = 2 Then Call DrawTrain()
+        If udtStyle.TrainStyle = 2 Then
+            Call DrawTrain()
+            ' DrawTrain draws the train's template (layer 200) at the origin, over the front's centre front:
+            ' it goes beside the train's waist, between the train and its moved copy.
+            SeparatePieces(200, New Point2d With {.X = 5, .Y = 3})
+        End If
         If udtGlobal.ShowSloper = True Then Call GetSloperArmDrop()
         EndPattern()
     End Sub

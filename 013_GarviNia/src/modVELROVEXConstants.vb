@@ -775,13 +775,13 @@ Friend Enum eArmType
     Asymmetrical = 0
 End Enum
 Friend Enum enumGarmentTypes
-    Esquivel = 0
-    DressSkirt = 1
-    SundressBohoDress = 2
-    Tunic = 3
-    LehengaSkirt = 4
-    WaistLengthDress = 5
-    Skirt = 6
+    Esquivel = 6
+    DressSkirt = 8
+    SundressBohoDress = 18
+    Tunic = 5
+    LehengaSkirt = 20
+    WaistLengthDress = 3
+    Skirt = 16
 End Enum
 Friend Enum enumLLengthsText
     Mini = 0

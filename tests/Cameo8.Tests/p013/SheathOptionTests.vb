@@ -13,6 +13,7 @@ Namespace Global.GarviNia.Tests
         Private Const LAYER_GODET As Integer = 142
         Private Const LAYER_TRAIN As Integer = 146
         Private Const LAYER_SLOPER As Integer = 195
+        Private Const LAYER_TEMPLATE As Integer = 200
         Private Const KIND_CIRCLE As Long = 3
 
         Private Shared Function OpenSheaths() As frmSheaths
@@ -20,6 +21,20 @@ Namespace Global.GarviNia.Tests
             My.MyProject.Forms.frmWelcome.btnToddlers.PerformClick()
             Application.DoEvents()
             Return My.MyProject.Forms.frmSheaths
+        End Function
+
+        ''' <summary>The extents (Top the lowest Y) of the entities drawn on a layer, not those a move erased.</summary>
+        Friend Shared Function Drawn(iLayer As Integer) As List(Of RectangleF)
+            Dim lst As New List(Of RectangleF)
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                Dim xLL, yLL, xUR, yUR As Double
+                CAD1.GetEntityExtents(lHandle, xLL, yLL, xUR, yUR)
+                If CAD1.GetLayer(lHandle) = iLayer Then lst.Add(RectangleF.FromLTRB(CSng(xLL), CSng(yLL), CSng(xUR), CSng(yUR)))
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Return lst
         End Function
 
         ''' <summary>The lines and arcs of a piece.</summary>
@@ -97,6 +112,12 @@ Namespace Global.GarviNia.Tests
                 Assert.True(frm.optTrainWaist2.Enabled AndAlso frm.optTrainWaist3.Enabled AndAlso frm.optTrainHem2.Enabled)
                 Assert.Contains("Pattern: Train on layer " & LAYER_TRAIN, DispatcherTests.PieceLabels())
                 AssertClosedPieces(CAD1, "Sheaths Classic, detachable train", LAYER_TRAIN)
+                ' Its template lies clear of the front, and a Train Length picked lengthens the train.
+                Assert.True(Drawn(LAYER_TEMPLATE).Min(Function(e) e.Left) > Drawn(LAYER_UFRONT).Max(Function(e) e.Right), "the train's template lies on the front")
+                Dim dHem As Double = Drawn(LAYER_TRAIN).Min(Function(e) e.Top)
+                frm.cmbTrainLength.SelectedIndex = frm.cmbTrainLength.Properties.Items.IndexOf(udtSetting.TrainLength + 10)
+                Application.DoEvents()
+                Assert.True(Drawn(LAYER_TRAIN).Min(Function(e) e.Top) < dHem - 9, "Train Length changes no train")
                 Dim dFitted As Double = Piece(LAYER_TRAIN).Max(Function(e) e.XUR)
                 ' Pleated: three pleats' width more at the waist, the pleats marked on it.
                 DispatcherTests.ClickOn(frm.optTrainWaist2)
