@@ -21,6 +21,15 @@ Partial Public Class frmEDresses
             {optHemShape1, optHemShape2, optHemShape3, optHemShape4, optHemShape5, optHemShape6, optHemShape7, optHemShape8, optHemShape9,
             optHemShape10}, {chkFWaistPleats, chkBWaistPleats, chkShoulderPlacket})
     End Sub
+
+    ' The designer's measurement lists no first-commit handler carries, each named after the udtSetting field it
+    ' sets: they join as the classic screens' generated MeasureCombos join theirs.
+    Private Sub WomenMeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged, cmbKneeDepth.SelectedIndexChanged,
+            cmbCollarBandHeight.SelectedIndexChanged, cmbCollarBandWidth.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
+        SetSettingFromCombo(CType(sender, Control))
+        EnableCollectionsSettingsByStyle(String.Empty)
+    End Sub
 End Class
 
 ''' <summary>The Women page of the collection designers (Deco Tops, Ethnic) with the controls above, in their groups.</summary>

@@ -20,4 +20,13 @@ Partial Public Class frmEthnic
             {optHemShape1, optHemShape2, optHemShape3, optHemShape4, optHemShape5, optHemShape6, optHemShape7, optHemShape8, optHemShape9,
             optHemShape10}, {chkFWaistPleats, chkBWaistPleats, chkShoulderPlacket})
     End Sub
+
+    ' The designer's measurement lists no first-commit handler carries, each named after the udtSetting field it
+    ' sets: they join as the classic screens' generated MeasureCombos join theirs.
+    Private Sub WomenMeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged, cmbCollarBandHeight.SelectedIndexChanged,
+            cmbCollarBandWidth.SelectedIndexChanged, cmbFYokeDepth.SelectedIndexChanged, cmbLowWaist.SelectedIndexChanged, cmbPleatWidth.SelectedIndexChanged, cmbSkirtGathers.SelectedIndexChanged
+        If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
+        SetSettingFromCombo(CType(sender, Control))
+        EnableCollectionsSettingsByStyle(String.Empty)
+    End Sub
 End Class
