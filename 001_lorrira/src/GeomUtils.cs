@@ -635,7 +635,9 @@ namespace lorrira
         }
         public static void NonOverlapSymbols(ref DBase DB, double bufferSpace)
         {
-            Point2D topLeft = DB.GetBounds().Min();
+            // The origin is the corner of what is neither symbol nor text (a marker's fabric
+            // outline); a drawing of pieces only takes the drawing's minimum corner.
+            BRect2D frame = new BRect2D();
 
             EntList thePoints = new EntList();
             EntList resultSet = new EntList();
@@ -649,10 +651,11 @@ namespace lorrira
                     // -- Symbols (inserts of blocks) are the objects moved
                     if (pE.GetKind() == Entity.KIND_SYMBOL)
                     {
-                        // Every symbol's lower-left corner is moved to the drawing's minimum
-                        // corner before spacing, so the spacing starts from one shared origin.
-                        MoveSymbolCorner(ref DB, pE, topLeft);
                         thePoints.Add(ref pE);
+                    }
+                    else if (pE.GetKind() != Entity.KIND_TEXT)
+                    {
+                        frame += pE.GetBounds(ref DB);
                     }
                 } while (DB.NextValid(out pE));
             }
@@ -661,6 +664,9 @@ namespace lorrira
             {
                 return;
             }
+            // The first symbol's lower-left corner goes to the origin; the row starts there.
+            Point2D topLeft = (frame.IsValid() ? frame : DB.GetBounds()).Min();
+            MoveSymbolCorner(ref DB, thePoints[0], topLeft);
             resultSet.Add(thePoints[0]);
             // Each overlap step moves the symbol right by a third of the buffer. A buffer below
             // 0.0003 gives a step under 0.0001, which is replaced by 0.2 so the loop still

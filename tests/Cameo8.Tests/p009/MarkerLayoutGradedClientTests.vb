@@ -355,21 +355,41 @@ Namespace Global.CameoLYT8.Tests
         End Sub
 
         ' Job 2: explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out
-        ' side by side on the fabric, none inside another
+        ' side by side on the fabric, none inside another: with MTF100's base pieces (laid left of
+        ' the fabric) and on Folded spreads (their Foldline label below the fabric)
         <Fact>
         Public Sub ExplodeSetsTheNestedSizesApart()
+            ExplodeOnFabric("Flat", 45, {0, 2, 0, 1, 0, 1}, True)
+            ExplodeOnFabric("Folded", 36, {3, 1, 0, 1, 0, 1}, True)
+            ExplodeOnFabric("Folded", 30, {2, 0, 1, 0, 0, 2}, False)
+        End Sub
+
+        ''' <summary>Explodes LYT100 nested in the quantities of sizes 6-16 given (with MTF100's
+        ''' base pieces if bBase) on a spread sSpread dWidth wide; each piece lies on the fabric
+        ''' (x from 0, y from 0 to -dWidth) and none overlaps another.</summary>
+        Private Sub ExplodeOnFabric(ByVal sSpread As String, ByVal dWidth As Double, ByVal qty As Integer(), ByVal bBase As Boolean)
+            MarkerLayoutStart.ClearSetupLists()
             NewLayoutOfSample("P009 Explode", GRADED_OPTION, PatternTypeNum.Nests)
-            giSizesQty(0, 1) = 2
-            giSizesQty(0, 3) = 1
-            giSizesQty(0, 5) = 3
+            udtLayout.SpreadType = sSpread
+            udtLayout.FWidth = dWidth
+            For i As Integer = 0 To 5
+                giSizesQty(0, i) = qty(i)
+            Next i
+            If bBase Then
+                udtLayout.StyleCount = 2
+                udtLayout.StylesList(1) = "MTF100"
+                udtLayout.ModuleList(1) = PatternTypeNum.Base
+                gbPatternList(1, 0) = True
+                gbPatternList(1, 1) = True
+            End If
             Dim frm = OpenEditor()
             MenuItem(frm, "BarSubItem1", "btnExplode").PerformClick()
             Dim pieces As List(Of Double()) = PieceExtents()
             frm.Dispose()
             DeleteLayoutRecord()
-            Assert.Equal(12, pieces.Count)
+            Assert.Equal(2 * qty.Sum() + If(bBase, 2, 0), pieces.Count)
             For Each p In pieces
-                Assert.True(p(0) > -0.000001 AndAlso p(1) > -45.000001 AndAlso p(3) < 0.000001, "a piece lies off the fabric: " & String.Join(", ", p))
+                Assert.True(p(0) > -0.000001 AndAlso p(1) > -dWidth - 0.000001 AndAlso p(3) < 0.000001, sSpread & " " & dWidth & ": a piece lies off the fabric: " & String.Join(", ", p))
                 For Each q In pieces
                     If q IsNot p Then Assert.False(p(0) < q(2) AndAlso q(0) < p(2) AndAlso p(1) < q(3) AndAlso q(1) < p(3), "pieces overlap: " & String.Join(", ", p) & " and " & String.Join(", ", q))
                 Next
