@@ -1088,7 +1088,9 @@ namespace DevExpress.XtraRichEdit.API.Native
         static string RtfFmt(DocModel.RunFmt f, Func<string, int> fi, Func<Color, int> ci)
         {
             var sb = new StringBuilder();
-            sb.Append("\\f").Append(fi(f.Font)).Append("\\fs").Append((int)Math.Round(f.Size * 2));
+            // 1 pt at least, as Measure draws it: the box (Mono's RichTextBox) fails on a smaller size and lays out no
+            // document it shows after that
+            sb.Append("\\f").Append(fi(f.Font)).Append("\\fs").Append(Math.Max(2, (int)Math.Round(f.Size * 2)));
             if (f.Bold) sb.Append("\\b"); if (f.Italic) sb.Append("\\i"); if (f.Underline) sb.Append("\\ul"); if (f.Strike) sb.Append("\\strike");
             if (f.Super) sb.Append("\\super"); else if (f.Sub) sb.Append("\\sub");
             int c = ci(f.Fore); if (c > 0) sb.Append("\\cf").Append(c);

@@ -445,6 +445,58 @@ Namespace Global.CameoLYT8.Tests
             frm.Dispose()
         End Sub
 
+        ' Job 4: a report opened (Open) after the shipped summary (Contents\Summary\summary.docx, put
+        ' where Open lists reports) in the same editor lays its lines apart, as the summary does
+        <Fact>
+        Public Sub ReportOpenedAfterSummaryKeepsItsLines()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "Report Test"
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            Dim sFolder As String = IO.Path.Combine(gsSystemPath, "Styles", "Reports", "Patterns")
+            YardageTable(IO.Path.Combine(sFolder, "p009_After.docx"))
+            ' the file as shipped (data/), which the libraries rewrite in bin/ as they run
+            IO.File.Copy(IO.Path.Combine(gsSystemPath, "..", "data", "Contents", "Summary", "summary.docx"), IO.Path.Combine(sFolder, "p009_Summary.docx"), True)
+            gsReportDocLoad = ""
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnReports)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmReport
+            Dim summaryTops As Integer() = OpenReport(frm, "p009_Summary.docx")
+            Dim reportTops As Integer() = OpenReport(frm, "p009_After.docx")
+            Dim sText As String = frm.rtfEdit.Text
+            frm.Dispose()
+            IO.File.Delete(IO.Path.Combine(sFolder, "p009_Summary.docx"))
+            IO.File.Delete(IO.Path.Combine(sFolder, "p009_After.docx"))
+            Assert.Contains("Layout Summary", sText)
+            For Each tops In {summaryTops, reportTops}
+                For i As Integer = 1 To tops.Length - 1
+                    Assert.True(tops(i) - tops(i - 1) >= 8, "paragraph " & i & " drawn at " & tops(i) & " after " & tops(i - 1))
+                Next
+            Next
+        End Sub
+
+        ''' <summary>Opens sName of the Reports' Patterns folder in the report editor (Open) and
+        ''' returns the tops of the paragraphs the editor shows, as it draws them.</summary>
+        Private Function OpenReport(ByVal frm As frmReport, ByVal sName As String) As Integer()
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmOpenReport,
+                                              Sub(f)
+                                                  Dim o = DirectCast(f, frmOpenReport)
+                                                  Dim reports = o.tvReports.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Reports")
+                                                  o.tvReports.SelectedNode = reports.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "Patterns")
+                                                  o.lvwFiles.Items.Cast(Of ListViewItem).First(Function(i) i.Text = sName).Selected = True
+                                                  MarkerLayoutStart.Click(o.lvwFiles)
+                                                  o.btnOpen.PerformClick()
+                                              End Sub)
+            frm.btnOpen.PerformClick()
+            Application.DoEvents()
+            Dim box = frm.rtfEdit.Controls.OfType(Of RichTextBox).First
+            Dim sText As String = box.Text
+            Return Enumerable.Range(0, sText.Length).Where(Function(j) j = 0 OrElse sText(j - 1) = vbLf).Select(Function(j) box.GetPositionFromCharIndex(j).Y).ToArray
+        End Function
+
         ' Job 5: a reminder shows its message and returns the button the user pressed (Yes = 2)
         <Fact>
         Public Sub ReminderReturnsPressedButton()
