@@ -35,10 +35,10 @@ Module modCalculations
     End Sub
 
     ''' <summary>
-    ''' The point dDistance from dpP0 along the direction from dpP0 to dpP1 turned about dpP0 by
-    ''' dAngle. With dAngle 0 this is Locate; with a right angle the point is square to the line
-    ''' (positive to the left of dpP0 toward dpP1); with the distance dpP0 to dpP1 it turns dpP1
-    ''' about dpP0. A line of no length has no direction, so ReturnPt is then dpP0.
+    ''' dpP1 turned about dpP0 by dAngle: the point keeps its distance from dpP0. dDistance is the
+    ''' caller's length of that line (the drafts locate dpP1 that far along an edge, then turn it
+    ''' square off the edge) and the turn does not read it. With a right angle the point is square
+    ''' to the line (positive to the left of dpP0 toward dpP1). A line of no length leaves dpP0.
     ''' </summary>
     Friend Sub LinePt(ByVal dpP0 As Point2d, ByVal dpP1 As Point2d, ByVal dDistance As Double, ByVal dAngle As Double, ByRef ReturnPt As Point2d)
         Dim dLength As Double
@@ -51,8 +51,8 @@ Module modCalculations
         End If
         dX = (dpP1.X - dpP0.X) / dLength
         dY = (dpP1.Y - dpP0.Y) / dLength
-        ReturnPt.X = dpP0.X + dDistance * (dX * Math.Cos(dAngle) - dY * Math.Sin(dAngle))
-        ReturnPt.Y = dpP0.Y + dDistance * (dX * Math.Sin(dAngle) + dY * Math.Cos(dAngle))
+        ReturnPt.X = dpP0.X + dLength * (dX * Math.Cos(dAngle) - dY * Math.Sin(dAngle))
+        ReturnPt.Y = dpP0.Y + dLength * (dX * Math.Sin(dAngle) + dY * Math.Cos(dAngle))
 
     End Sub
 

@@ -3043,9 +3043,8 @@ Module modMarkings
     End Sub
 
     ''' <summary>
-    ''' The aim point is first set straight up or down, then LinePt turns it by dAngle degrees,
-    ''' negated for the downward case. LinePt gets dSeamAll as its distance, so iIncrement affects
-    ''' only the aim point.
+    ''' The aim point is first set straight up or down, dSeamAll * iIncrement away as in
+    ''' DrawHorzCenterSeams, then LinePt turns it by dAngle degrees, negated for the downward case.
     ''' </summary>
     Friend Sub DrawDiagonalCenterSeams(ByVal dpP0 As Point2d, ByVal dSeamAll As Double, ByVal bAdd As Boolean, ByVal dAngle As Double, ByVal iIncrement As Double)
         Dim lEntityType As Long, dpP1 As Point2d

@@ -81,9 +81,9 @@ Module modWaistCasings
                             Case Else
                                 ' For a fitted facing, the reference point sits FacingWidth
                                 ' straight below the CF waist. The angle between it and the side
-                                ' waist is measured at CfWaistPt, then doubled, and LinePt is
-                                ' given twice the facing width. This places CfTopPt on the far
-                                ' side of the waistline from the reference point.
+                                ' waist is measured at CfWaistPt, then doubled, so LinePt mirrors
+                                ' the reference point about the waistline: CfTopPt lies FacingWidth
+                                ' from CfWaistPt on the far side of the waistline.
                                 dpP0.X = CfWaistPt.X : dpP0.Y = CfWaistPt.Y - udtSetting.FacingWidth
                                 dAngle = CalcAngle(CfWaistPt, dpP0, FSideWaist)
                                 LinePt(CfWaistPt, dpP0, udtSetting.FacingWidth * 2, dAngle * 2, CfTopPt)

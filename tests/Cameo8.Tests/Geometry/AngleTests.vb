@@ -15,8 +15,8 @@ Public Class AngleTests
     Public Sub TurningByCalcAngleReachesTheSecondLine()
         Dim dpReturn As Point2d
         Dim dAngle As Double = modCalculations.CalcAngle(Pt(0, 0), Pt(3, 4), Pt(-5, 0))
-        modCalculations.LinePt(Pt(0, 0), Pt(3, 4), 2, dAngle, dpReturn)
-        AssertPoint(-2, 0, dpReturn)
+        modCalculations.LinePt(Pt(0, 0), Pt(3, 4), 5, dAngle, dpReturn)
+        AssertPoint(-5, 0, dpReturn)
     End Sub
 
     <Fact>

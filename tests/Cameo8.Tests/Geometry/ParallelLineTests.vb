@@ -17,12 +17,13 @@ Public Class ParallelLineTests
 
     <Fact>
     Public Sub EdgeSquaredOutAtBothEndsIsParallel()
-        ' A seam allowance of 1 to the left of the edge (0, 0) to (4, 3).
+        ' A seam allowance of 1 to the left of the edge (0, 0) to (4, 3), as the drafts build it: a
+        ' point 1 along the edge from each end, turned square off it.
         Dim dpA As Point2d = Pt(0, 0)
         Dim dpB As Point2d = Pt(4, 3)
         Dim dpA1 As Point2d, dpB1 As Point2d
-        modCalculations.LinePt(dpA, dpB, 1, Math.PI / 2, dpA1)
-        modCalculations.LinePt(dpB, dpA, 1, -Math.PI / 2, dpB1)
+        modCalculations.Locate(dpA, dpB, 1, dpA1) : modCalculations.LinePt(dpA, dpA1, 1, Math.PI / 2, dpA1)
+        modCalculations.Locate(dpB, dpA, 1, dpB1) : modCalculations.LinePt(dpB, dpB1, 1, -Math.PI / 2, dpB1)
         AssertPoint(-0.6, 0.8, dpA1)
         AssertPoint(3.4, 3.8, dpB1)
         Assert.Equal(0.0, modCalculations.CalcAngle(dpA, dpB, Pt(dpA.X + dpB1.X - dpA1.X, dpA.Y + dpB1.Y - dpA1.Y)), 10)

@@ -1,22 +1,24 @@
 Imports Xunit
 
 ''' <summary>
-''' LinePt: a point at a distance from the first point, along the line turned by an angle
-''' (radians, counter-clockwise positive).
+''' LinePt: the second point turned about the first by an angle (radians, counter-clockwise
+''' positive); the distance passed is the caller's length of that line.
 ''' </summary>
 Public Class RotatedPointTests
 
     <Fact>
-    Public Sub NoTurnIsAPointAlongTheLine()
+    Public Sub TheTurnedPointKeepsItsDistanceFromThePivot()
+        ' The pockets' helper line: a point located 1.25 down an edge 10 long, turned square off it
+        ' with the edge's length passed, lies 1.25 off the edge.
         Dim dpReturn As Point2d
-        modCalculations.LinePt(Pt(1, 1), Pt(4, 5), 10, 0, dpReturn)
-        AssertPoint(7, 9, dpReturn)
+        modCalculations.LinePt(Pt(0, 10), Pt(0, 8.75), 10, -Math.PI / 2, dpReturn)
+        AssertPoint(-1.25, 10, dpReturn)
     End Sub
 
     <Fact>
     Public Sub RightAngleIsSquareToTheLineOnTheLeft()
         Dim dpReturn As Point2d
-        modCalculations.LinePt(Pt(0, 0), Pt(10, 0), 2, Math.PI / 2, dpReturn)
+        modCalculations.LinePt(Pt(0, 0), Pt(2, 0), 2, Math.PI / 2, dpReturn)
         AssertPoint(0, 2, dpReturn)
         ' Along (3, 4) the left square is (-4, 3).
         modCalculations.LinePt(Pt(1, 1), Pt(4, 5), 5, Math.PI / 2, dpReturn)
@@ -26,18 +28,18 @@ Public Class RotatedPointTests
     <Fact>
     Public Sub NegativeRightAngleIsSquareToTheLineOnTheRight()
         Dim dpReturn As Point2d
-        modCalculations.LinePt(Pt(0, 0), Pt(10, 0), 2, -Math.PI / 2, dpReturn)
+        modCalculations.LinePt(Pt(0, 0), Pt(2, 0), 2, -Math.PI / 2, dpReturn)
         AssertPoint(0, -2, dpReturn)
-        ' A sleeve's wrist line: from the top wrist point back toward the neck (+X), turned by
-        ' minus a right angle, points down to the bottom wrist point.
-        modCalculations.LinePt(Pt(-31, 10), Pt(0, 10), 8, -Math.PI / 2, dpReturn)
+        ' A sleeve's wrist line: a point located 8 from the top wrist point back toward the neck
+        ' (+X), turned by minus a right angle, is the bottom wrist point.
+        modCalculations.LinePt(Pt(-31, 10), Pt(-23, 10), 8, -Math.PI / 2, dpReturn)
         AssertPoint(-31, 2, dpReturn)
     End Sub
 
     <Fact>
     Public Sub FortyFiveDegrees()
         Dim dpReturn As Point2d
-        modCalculations.LinePt(Pt(0, 0), Pt(1, 0), Math.Sqrt(2), Math.PI / 4, dpReturn)
+        modCalculations.LinePt(Pt(0, 0), Pt(Math.Sqrt(2), 0), Math.Sqrt(2), Math.PI / 4, dpReturn)
         AssertPoint(1, 1, dpReturn)
     End Sub
 

@@ -343,12 +343,13 @@ Namespace Global.BribeDor.Tests
 
         ''' <summary>
         ''' The Jeans pocket fills its Opening, Depth and Bag lists (inches: udtGlobal.iUnits 0) and shows the sizes it
-        ''' takes.
+        ''' takes; no piece of it (bag 147, facing 149) is wider or taller than the pants front (108).
         ''' </summary>
         <Fact>
         Public Sub Draft_TheJeansPocketsListsHoldItsSizes()
             MensStart.OpenGarmentForm("frmPants")
             Dim frm = My.MyProject.Forms.frmPants
+            Dim dFront As Double() = MensRuleTests.LayerExtents(frm.CAD1, 108)
             Try
                 frm.tabAll.SelectedTabPage = frm.XtraTabPage4
                 Application.DoEvents()
@@ -359,6 +360,16 @@ Namespace Global.BribeDor.Tests
                     Assert.Contains(CObj(c.Item2), c.Item1.Properties.Items.Cast(Of Object)().ToList())
                     Assert.Equal(c.Item2.ToString(), c.Item1.Text)
                 Next
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    If {147L, 149L}.Contains(frm.CAD1.GetLayer(lHandle)) AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                        Assert.True(x1 - x0 < dFront(2) - dFront(0) AndAlso y1 - y0 < dFront(3) - dFront(1),
+                                    String.Format("layer {0}: {1:F2} by {2:F2}, the front {3:F2} by {4:F2}", frm.CAD1.GetLayer(lHandle), x1 - x0, y1 - y0, dFront(2) - dFront(0), dFront(3) - dFront(1)))
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
             Finally
                 MensStart.ClickOption(frm.optLPocket0)
                 frm.tabAll.SelectedTabPage = frm.XtraTabPage1
