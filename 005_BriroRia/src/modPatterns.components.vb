@@ -68,11 +68,11 @@ Partial Module modPatterns
             Case 3 : Call CrossOverCollar()
             Case 4 : Call MandarinCollar()
             Case 7 : Call WingCollar()
+            ' The toddler dispatcher drafts the Band collar's stand (cCCollarStand); with no closure the band is one piece.
             Case 5
                 If udtStyle.UClosure = 0 Then
+                    gActiveCAD.ClearDrawing()
                     Call BandCollarForNoClosure()
-                Else
-                    Call CollarStand()
                 End If
             Case 6 : Call NehruCollar()
             Case 23 : Call VeeRibbingCollar()
@@ -175,7 +175,6 @@ Partial Module modPatterns
             Case 2
                 Call FrenchCuff()
                 Call FacingPlacket()
-            Case 3 : Call KnitCuff()
             Case 4 : Call WesternCuff()
             Case 6 : Call OffsetFlounceCuff()
             Case 9 : Call WingCuff()

@@ -112,41 +112,6 @@ Partial Module modPatterns
         EndPattern()
     End Sub
 
-    ''' <summary>
-    ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
-    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs.
-    ''' </summary>
-    Friend Sub DrawDressSkirt()
-        BeginPattern()
-        Select Case udtStyleText.LStyle
-            Case "Flared", "A-Line", "Circle"
-                Call WaistLengthSkirtFlared()
-            ' These fronts draft their backs themselves.
-            Case "Gored"
-                Call WaistLengthSkirtTenGoredFront()
-            Case "Flared Gored"
-                Call WaistLengthSkirtFlaredTenGoredFront()
-            Case "Princess"
-                Call WaistLengthSkirtPrincessFront()
-            Case "Knife Pleats"
-                Call WaistLengthKnifePleatedSkirt()
-            Case "Gathered"
-                Call StraightGatheredSkirtFront()
-                Call StraightGatheredSkirtBack()
-            ' The pleated front with the dress's darted back, which keeps clear of the front's pleat.
-            Case "Pleated"
-                Call StraightPleatedSkirtFront()
-                Call DressStraightDartedSkirtBack()
-            ' Box pleats take the flared sweep (EnableHemSweepByStyle): the flared skirt with its box pleat.
-            Case "Box Pleats"
-                Call FlaredPleatedSkirtFront()
-                Call FlaredPleatedSkirtBack()
-            Case Else
-                Call WaistLengthSkirtStraight()
-        End Select
-        EndPattern()
-    End Sub
-
     Friend Sub DrawJacket()
         BeginPattern()
         Select Case udtStyleText.UStyle

@@ -154,6 +154,71 @@ Module modPatterns
         EndPattern()
     End Sub
 
+    ''' <summary>
+    ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
+    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs. Each style takes its first-commit
+    ''' routine (the dress one where there is one); 004 drafts no dress skirt, and 013 has no draped one.
+    ''' </summary>
+    Friend Sub DrawDressSkirt()
+        BeginPattern()
+        Select Case udtStyleText.LStyle
+            Case "Flared", "A-Line"
+                Call WaistLengthSkirtFlared()
+            ' The circle skirt takes its Circle Type (CircleType 1 to 4).
+            Case "Circle"
+                Call CircleSkirt()
+            ' These fronts draft their backs themselves.
+            Case "Gored"
+                Call WaistLengthSkirtTenGoredFront()
+            Case "Flared Gored"
+                Call WaistLengthSkirtFlaredTenGoredFront()
+            Case "Princess"
+                Call WaistLengthSkirtPrincessFront()
+            Case "Knife Pleats"
+                Call WaistLengthKnifePleatedSkirt()
+            Case "Flounced"
+                Call FlouncedSkirtFront()
+            Case "Tiered"
+                Call DropSkirtTieredFront()
+            Case "Handkerchief"
+                Call HandkerchiefSkirt()
+            Case "Eight Panel"
+                Call EmpirePanelSkirtFront()
+#If Not VELROVEX Then
+            Case "Draped"
+                Call DropDrapedSkirt()
+#End If
+            ' The dress yoke (front and back) over the skirt below it.
+            Case "Yoked"
+                Call DressDartedSkirtYokeFront()
+                Call modSkirtsYoked.StraightDartedYokeSkirtFront()
+                Call modSkirtsYoked.StraightDartedYokeSkirtBack()
+            Case "Scarf Hem"
+                Call ScarfHemSkirtFront()
+                Call ScarfHemSkirtBack()
+            Case "Chevron"
+                Call ChevronSkirtFront()
+                Call ChevronSkirtBack()
+            Case "Gathered"
+                Call StraightGatheredSkirtFront()
+                Call StraightGatheredSkirtBack()
+            ' The pleated and the asymmetrical fronts with the dress's darted back, which keeps clear of the front's pleat.
+            Case "Pleated"
+                Call StraightPleatedSkirtFront()
+                Call DressStraightDartedSkirtBack()
+            Case "Asymmetrical"
+                Call AsymmetricalSkirtFront()
+                Call DressStraightDartedSkirtBack()
+            ' Box pleats take the flared sweep (EnableHemSweepByStyle): the flared skirt with its box pleat.
+            Case "Box Pleats"
+                Call FlaredPleatedSkirtFront()
+                Call FlaredPleatedSkirtBack()
+            Case Else
+                Call WaistLengthSkirtStraight()
+        End Select
+        EndPattern()
+    End Sub
+
     Friend Sub DrawSwimwear()
         BeginPattern()
         Select Case udtStyleText.UStyle

@@ -77,15 +77,18 @@ Friend Enum NECKLINE_TYPE
     COWL_NECK = 0
     COWL_U_NECK = 1
 End Enum
+' udtStyle.SleeveSeam and SleeveHemShape: the Underarm Seam buttons (Tapered 1, Straight 2, Curved 3, Wrist Dart 4,
+' Elbow Dart 5, Flared 6) and the Hemline buttons (Straight 1). 004's and 013's LoadSleeveCuffsListBox write the same
+' rules in numbers: the short list for seams 4 and 5, Casing for seam 2 with hem 1, Roll Up for seams 1 to 3.
 Friend Enum eSleeveSeam
-    DiskSeam = 0
-    Raglan = 1
-    PrincessSeam = 2
-    InSeam = 3
-    Armscye = 4
+    InSeam = 1
+    DiskSeam = 2
+    Armscye = 3
+    Raglan = 4
+    PrincessSeam = 5
 End Enum
 Friend Enum eSleeveHemShape
-    Straight = 0
+    Straight = 1
 End Enum
 Friend Enum eULengths
     Waist = 0
@@ -139,34 +142,35 @@ End Enum
 Friend Enum LayerNumbers
     SleeveLayer = 0
 End Enum
-' udtStyle.SleeveStyle: the sleeves the armhole types force take their numbers in GetSleeveTag (Oversized 41,
-' Peasant 33, Dolman 31, Raglan 30, Kimono 32).
+' udtStyle.SleeveStyle: the numbers GetSleeveTag gives the sleeve list's names (Oversized 41, Peasant 33, Dolman 31,
+' Raglan 30, Kimono 32, Cut On Cap 16, Fit/Flare 24, Flared Gored 26, Ruffle 25, Flared 5); the names no sleeve of
+' the lists takes are -1, which no setter gives.
 Friend Enum eSleeveStyles
     None = 0
-    Palazzo = 1
+    Palazzo = -1
     CasualPoncho = 41
     PeasantFullCap = 33
     DeepArmhole = 31
     Raglan = 30
     Kimono = 32
-    CutOnCap = 7
-    SlitCap = 8
-    FitFlare = 9
-    Peasant = 10
-    FlaredGored = 11
-    Ruffle = 12
-    RuffledFlare = 13
-    Flare = 14
-    CaplessTunic = 15
-    Apron = 16
-    Bodysuit = 17
-    ButterflyTop = 18
-    Caplet = 19
-    HammockApron = 20
-    MeditationTunic = 21
-    SwingTop = 22
-    TankDress = 23
-    ShortFlare = 24
+    CutOnCap = 16
+    SlitCap = -1
+    FitFlare = 24
+    Peasant = 33
+    FlaredGored = 26
+    Ruffle = 25
+    RuffledFlare = -1
+    Flare = 5
+    CaplessTunic = -1
+    Apron = -1
+    Bodysuit = -1
+    ButterflyTop = -1
+    Caplet = -1
+    HammockApron = -1
+    MeditationTunic = -1
+    SwingTop = -1
+    TankDress = -1
+    ShortFlare = -1
 End Enum
 Friend Enum GarmentTypes
     Sleeve_Full = 0
@@ -766,22 +770,25 @@ Friend Enum eGarmentLayerType
     Jumpsuit = 0
     VertJumpsuit = 1
 End Enum
+' udtStyle.UClosure: the front closure buttons' tags (No Closure 0, Single Breasted 1, Double Breasted 2, Front
+' Zipper 3, Hidden Placket 7, Button Placket 8, Front Opening 17), Tn tag n; ROUND, FRONT_OPEN and
+' WITH_LAPELS_ON_CLOSURE take the 5, 4 and 6 of 013's ResetFrontClosureOption, which writes the same rules in numbers.
 Friend Enum eUpperClosure
-    SINGLEBREASTED = 0
-    BUTTONPLACKET = 1
-    NO_CLOSURE = 2
+    NO_CLOSURE = 0
+    SINGLEBREASTED = 1
+    T2 = 2
     FRONT_ZIPPER = 3
-    ROUND = 4
-    T7 = 5
-    T8 = 6
-    T2 = 7
-    T13 = 8
-    T12 = 9
-    T11 = 10
-    T14 = 11
-    T17 = 12
-    FRONT_OPEN = 13
-    WITH_LAPELS_ON_CLOSURE = 14
+    FRONT_OPEN = 4
+    ROUND = 5
+    WITH_LAPELS_ON_CLOSURE = 6
+    T7 = 7
+    T8 = 8
+    BUTTONPLACKET = 8
+    T11 = 11
+    T12 = 12
+    T13 = 13
+    T14 = 14
+    T17 = 17
 End Enum
 ' udtStyle.FNeckline: the front neckline tags (GetFrontNeckTag): Jewel 1, Tn n; V and PLUNGE the lapel (11)
 ' and shawl (12) necklines, which take a front closure (modCollarsNavigation sets them).
@@ -1480,10 +1487,12 @@ Module modVELSANIAConstants
     Friend Const icOptionICAD As Integer = 0
     ' The toddler component dispatchers' numbers (DrawToddlerCollar, DrawToddlerSleeve, DrawToddlerSleeveCuffs,
     ' DrawToddlerPockets): the tags GetCollarTag, GetSleeveTag and GetSleeveCuffTag give the names the lists
-    ' offer, and the lower pocket buttons' Tags.
+    ' offer, and the lower pocket buttons' Tags: the collar stand is the Band collar (5, as 004's collar dispatcher
+    ' draws CollarStand for 5), the knit cuff the Band cuff (3, 004's KnitCuff), the set sleeve the Raglan (30) the
+    ' Raglan and Sleeper styles set (EnableToddlerSleeveStyles).
     Friend Const cCSpecial As Integer = 38
     Friend Const cCShirt As Integer = 2
-    Friend Const cCCollarStand As Integer = 179
+    Friend Const cCCollarStand As Integer = 5
     Friend Const cCKnitBand As Integer = 8
     Friend Const cCGathered As Integer = 35
     Friend Const cCTurtleNeck As Integer = 9
@@ -1507,7 +1516,7 @@ Module modVELSANIAConstants
     Friend Const cSHalfCircle As Integer = 28
     Friend Const cSFitFlare As Integer = 24
     Friend Const cSOversized As Integer = 41
-    Friend Const cSSet As Integer = 203
+    Friend Const cSSet As Integer = 30
     Friend Const cSDolman As Integer = 31
     Friend Const cSRuffle As Integer = 25
     Friend Const cSPuffed As Integer = 34
@@ -1522,7 +1531,7 @@ Module modVELSANIAConstants
     Friend Const cCuHem As Integer = 21
     Friend Const cCuFoldBack As Integer = 23
     Friend Const cCuBarrel As Integer = 1
-    Friend Const cCuKnit As Integer = 218
+    Friend Const cCuKnit As Integer = 3
     Friend Const cCuFlounce As Integer = 5
     Friend Const cCuHandkerchief As Integer = 10
     Friend Const cCuRibbing As Integer = 8

@@ -283,10 +283,11 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
-        ''' Each cuff of the Tops' cuff list (a set-in sleeve with a curved underarm, which offers them all) drafts its closed
-        ''' cuff on the cuff layer 124, those the toddler screen's dispatcher has no case for too (Band, Western, Wing, Angled,
-        ''' Tab, Stand Out, Petal, Tie, Pleated, French). Left out: the flounces, drafted as circles, and the faced zipper,
-        ''' whose facing's arc loops.
+        ''' Each cuff of the Tops' cuff list (a set-in sleeve with a curved underarm) drafts its closed cuff on the cuff
+        ''' layer 124, those the toddler screen's dispatcher has no case for too (Band, Western, Wing, Angled, Tab, Stand Out,
+        ''' Petal, Tie, Pleated, French). Left out: the flounces, drafted as circles, the faced zipper, whose facing's arc
+        ''' loops, Casing and Roll Up, which lengthen the sleeve itself, and the Facing, whose hem facing
+        ''' (DrawSleeveHemFacing) the curved underarm leaves open.
         ''' </summary>
         <Fact>
         Public Sub Tops_EachCuffOfTheListDraftsItsClosedCuff()
@@ -300,7 +301,7 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
             Dim lstCuffs As List(Of String) = frm.lstSleeveCuffs.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList()
             Assert.Contains("Western", lstCuffs)
-            For Each sCuff In lstCuffs.Except({"No Cuff", "Flounce", "Offset Flounce", "Faced Zipper"})
+            For Each sCuff In lstCuffs.Except({"No Cuff", "Flounce", "Offset Flounce", "Faced Zipper", "Casing", "Roll Up", "Facing"})
                 frm.CAD1.ClearDrawing()
                 ClickItem(frm.lstSleeveCuffs, sCuff)
                 PieceAssert.AssertClosedPieces(frm.CAD1, sCuff & " cuff", 124)

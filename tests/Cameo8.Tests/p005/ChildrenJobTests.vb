@@ -12,7 +12,7 @@ Namespace Global.BriroRia.Tests
             Assert.False(gbRetailMode)
             Assert.EndsWith("Children's Library Evaluation", udtGlobal.ProgramTitle)
             Assert.Equal("Cameo_Sample_Client_Child", udtMeas.ChartName)
-            Assert.True(My.MyProject.Forms.frmWelcome.Visible)
+            Assert.True(ChildrenStart.bWelcomeAtStart)
         End Sub
 
         <Fact>

@@ -11,6 +11,8 @@ Namespace Global.BriroRia.Tests
         Private WithEvents tmrBoxes As Timer
         ''' <summary>The text of each message box (CustomBox, frmDialog) the program showed.</summary>
         Friend Boxes As New List(Of String)
+        ''' <summary>Whether the welcome screen showed when the start was over (a later test may open a garment screen).</summary>
+        Friend bWelcomeAtStart As Boolean
 
         Friend Sub Start()
             If bStarted Then Exit Sub
@@ -43,6 +45,7 @@ Namespace Global.BriroRia.Tests
             SetWordCharacterStyles()
             StartProgram()
             Application.DoEvents()
+            bWelcomeAtStart = My.MyProject.Forms.frmWelcome.Visible
         End Sub
 
         ''' <summary>Answers a modal message box with Yes where it asks, else with OK.</summary>
