@@ -157,7 +157,8 @@ Module modPatterns
     ''' <summary>
     ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
     ''' drawn alone as the sleeve, collar and pocket tabs draw theirs. Each style takes its first-commit
-    ''' routine (the dress one where there is one); 004 drafts no dress skirt, and 013 has no draped one.
+    ''' routine (the dress one where there is one); 004 drafts no dress skirt. 013 has no draped one, and its
+    ''' eight panel, asymmetrical and yoked routines draw stray pieces under its waisted dress: it keeps the straight skirt.
     ''' </summary>
     Friend Sub DrawDressSkirt()
         BeginPattern()
@@ -182,17 +183,20 @@ Module modPatterns
                 Call DropSkirtTieredFront()
             Case "Handkerchief"
                 Call HandkerchiefSkirt()
+#If Not VELROVEX Then
             Case "Eight Panel"
                 Call EmpirePanelSkirtFront()
-#If Not VELROVEX Then
             Case "Draped"
                 Call DropDrapedSkirt()
-#End If
             ' The dress yoke (front and back) over the skirt below it.
             Case "Yoked"
                 Call DressDartedSkirtYokeFront()
                 Call modSkirtsYoked.StraightDartedYokeSkirtFront()
                 Call modSkirtsYoked.StraightDartedYokeSkirtBack()
+            Case "Asymmetrical"
+                Call AsymmetricalSkirtFront()
+                Call DressStraightDartedSkirtBack()
+#End If
             Case "Scarf Hem"
                 Call ScarfHemSkirtFront()
                 Call ScarfHemSkirtBack()
@@ -202,12 +206,9 @@ Module modPatterns
             Case "Gathered"
                 Call StraightGatheredSkirtFront()
                 Call StraightGatheredSkirtBack()
-            ' The pleated and the asymmetrical fronts with the dress's darted back, which keeps clear of the front's pleat.
+            ' The pleated front with the dress's darted back, which keeps clear of the front's pleat.
             Case "Pleated"
                 Call StraightPleatedSkirtFront()
-                Call DressStraightDartedSkirtBack()
-            Case "Asymmetrical"
-                Call AsymmetricalSkirtFront()
                 Call DressStraightDartedSkirtBack()
             ' Box pleats take the flared sweep (EnableHemSweepByStyle): the flared skirt with its box pleat.
             Case "Box Pleats"
