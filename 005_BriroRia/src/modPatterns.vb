@@ -154,6 +154,72 @@ Module modPatterns
         EndPattern()
     End Sub
 
+    ''' <summary>
+    ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
+    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs. Each style takes its first-commit
+    ''' routine (the dress one where there is one); 004 drafts no dress skirt. 013 has no draped one, and its
+    ''' eight panel, asymmetrical and yoked routines draw stray pieces under its waisted dress: it keeps the straight skirt.
+    ''' </summary>
+    Friend Sub DrawDressSkirt()
+        BeginPattern()
+        Select Case udtStyleText.LStyle
+            Case "Flared", "A-Line"
+                Call WaistLengthSkirtFlared()
+            ' The circle skirt takes its Circle Type (CircleType 1 to 4).
+            Case "Circle"
+                Call CircleSkirt()
+            ' These fronts draft their backs themselves.
+            Case "Gored"
+                Call WaistLengthSkirtTenGoredFront()
+            Case "Flared Gored"
+                Call WaistLengthSkirtFlaredTenGoredFront()
+            Case "Princess"
+                Call WaistLengthSkirtPrincessFront()
+            Case "Knife Pleats"
+                Call WaistLengthKnifePleatedSkirt()
+            Case "Flounced"
+                Call FlouncedSkirtFront()
+            Case "Tiered"
+                Call DropSkirtTieredFront()
+            Case "Handkerchief"
+                Call HandkerchiefSkirt()
+#If Not VELROVEX Then
+            Case "Eight Panel"
+                Call EmpirePanelSkirtFront()
+            Case "Draped"
+                Call DropDrapedSkirt()
+            ' The dress yoke (front and back) over the skirt below it.
+            Case "Yoked"
+                Call DressDartedSkirtYokeFront()
+                Call modSkirtsYoked.StraightDartedYokeSkirtFront()
+                Call modSkirtsYoked.StraightDartedYokeSkirtBack()
+            Case "Asymmetrical"
+                Call AsymmetricalSkirtFront()
+                Call DressStraightDartedSkirtBack()
+#End If
+            Case "Scarf Hem"
+                Call ScarfHemSkirtFront()
+                Call ScarfHemSkirtBack()
+            Case "Chevron"
+                Call ChevronSkirtFront()
+                Call ChevronSkirtBack()
+            Case "Gathered"
+                Call StraightGatheredSkirtFront()
+                Call StraightGatheredSkirtBack()
+            ' The pleated front with the dress's darted back, which keeps clear of the front's pleat.
+            Case "Pleated"
+                Call StraightPleatedSkirtFront()
+                Call DressStraightDartedSkirtBack()
+            ' Box pleats take the flared sweep (EnableHemSweepByStyle): the flared skirt with its box pleat.
+            Case "Box Pleats"
+                Call FlaredPleatedSkirtFront()
+                Call FlaredPleatedSkirtBack()
+            Case Else
+                Call WaistLengthSkirtStraight()
+        End Select
+        EndPattern()
+    End Sub
+
     Friend Sub DrawSwimwear()
         BeginPattern()
         Select Case udtStyleText.UStyle
