@@ -1,5 +1,5 @@
-' frmHistoric (the historic collections PMB01-PMB04, garment type 14) is only a layout: its Load,
-' Resize, toolbar and style list handlers, as frmEDresses has them, with the historic routines:
+' frmHistoric (the historic collections PMB01-PMB04, garment type 14): its Load, Resize, toolbar, style
+' list and other lists' and options' handlers, as frmEDresses has them, with the historic routines:
 ' LoadPMB0nStylesListBox, LoadHistoricComboBoxes, SetHistoricStyleOptions (which drafts through
 ' UpdateHistoricStyle).
 Partial Public Class frmHistoric
@@ -81,6 +81,36 @@ Partial Public Class frmHistoric
         SetHistoricStyleOptions("Style")
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
         gActiveCAD.Visible = True
+    End Sub
+
+    ' The designer's lists and options, which no first-commit handler carries: modDesignerControls sets the field each
+    ' stands for, as the other designers' handlers (frmEDresses) set it, and redrafts.
+    Private Sub SettingLists_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbArmhole.SelectedIndexChanged, cmbBLDartLength.SelectedIndexChanged, cmbBNeckDepth.SelectedIndexChanged, cmbBUDartLength.SelectedIndexChanged, cmbBodiceGathers.SelectedIndexChanged, cmbBodiceLength.SelectedIndexChanged,
+            cmbBustCupAdj.SelectedIndexChanged, cmbButton.SelectedIndexChanged, cmbCbWaistDepth.SelectedIndexChanged, cmbCfLength.SelectedIndexChanged, cmbCfWaistDepth.SelectedIndexChanged, cmbChestEase.SelectedIndexChanged,
+            cmbCollar.SelectedIndexChanged, cmbCrotchEase.SelectedIndexChanged, cmbDartOverride.SelectedIndexChanged, cmbDartPtHorz.SelectedIndexChanged, cmbDartPtVert.SelectedIndexChanged, cmbFLDartLength.SelectedIndexChanged,
+            cmbFNeckDepth.SelectedIndexChanged, cmbFUDartLength.SelectedIndexChanged, cmbFacings.SelectedIndexChanged, cmbFlare.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged,
+            cmbHem.SelectedIndexChanged, cmbHipEase.SelectedIndexChanged, cmbMiscCircum.SelectedIndexChanged, cmbMiscDepth.SelectedIndexChanged, cmbMiscHeight.SelectedIndexChanged, cmbMiscLength.SelectedIndexChanged,
+            cmbMiscWidth.SelectedIndexChanged, cmbNeckWidth.SelectedIndexChanged, cmbRaiseWaist.SelectedIndexChanged, cmbRuffleGathers.SelectedIndexChanged, cmbRuffleWidth.SelectedIndexChanged, cmbSeams.SelectedIndexChanged,
+            cmbShoulderHeight.SelectedIndexChanged, cmbShoulderLength.SelectedIndexChanged, cmbShoulderPoint.SelectedIndexChanged, cmbSideArmPoint.SelectedIndexChanged, cmbSideHipPoint.SelectedIndexChanged, cmbSideWaistPoint.SelectedIndexChanged,
+            cmbSkirtGathers.SelectedIndexChanged, cmbSleeveCapHeight.SelectedIndexChanged, cmbSleeveCuffLength.SelectedIndexChanged, cmbSleeveCuffWidth.SelectedIndexChanged, cmbSleeveElbowCir.SelectedIndexChanged, cmbSleeveElbowDepth.SelectedIndexChanged,
+            cmbSleeveFlare.SelectedIndexChanged, cmbSleeveGathers.SelectedIndexChanged, cmbTorsoCirc.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbZipperType.SelectedIndexChanged
+        If bIsLoading Then Return
+        SetDesignerList(CType(sender, Control))
+    End Sub
+
+    Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBClosure0.Click, optBClosure1.Click, optBClosure2.Click, optBClosure3.Click, optBClosure5.Click, optBClosure16.Click, optBClosure20.Click, optClosure0.Click, optClosure1.Click, optClosure3.Click,
+            optClosure15.Click, optClosure17.Click, optClosure18.Click, optFNeck1.Click, optFNeck2.Click, optFNeck3.Click, optFNeck5.Click, optFNeck6.Click, optFNeck28.Click, optFNeck37.Click,
+            optFacing0.Click, optFacing1.Click, optFacing2.Click, optFacing3.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep11.Click, optSleeveSeam7.Click, optSleeveSeam8.Click, optSleeveSeam9.Click,
+            optTabs1.Click, optTabs2.Click, chkLacing.CheckedChanged
+        If bIsLoading Then Return
+        SetDesignerOption(CType(sender, DevExpress.XtraEditors.CheckEdit))
+    End Sub
+
+    Private Sub ComponentLists_Click(sender As Object, e As EventArgs) Handles lstSleeveStyles.Click, lstSleeveCuffs.Click, lstCollarStyles.Click
+        If bIsLoading Then Return
+        If sender Is lstSleeveStyles Then udtStyleText.SleeveStyle = lstSleeveStyles.Text : GetSleeveTag() : SetHistoricStyleOptions("SleeveStyle")
+        If sender Is lstSleeveCuffs Then udtStyleText.SleeveCuff = lstSleeveCuffs.Text : GetSleeveCuffTag() : SetHistoricStyleOptions("SleeveCuffs")
+        If sender Is lstCollarStyles Then udtStyleText.CollarStyle = lstCollarStyles.Text : GetCollarTag() : SetHistoricStyleOptions("CollarStyle")
     End Sub
 
 End Class
