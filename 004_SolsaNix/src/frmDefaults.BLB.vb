@@ -43,6 +43,11 @@ Partial Public Class frmDefaults
         Next
     End Sub
 
+    ''' <summary>Reset's factory settings of 004's own: the bra's and the waist fit.</summary>
+    Private Sub LoadPartFactorySettings()
+        GetBodywearFactorySettings()
+    End Sub
+
     ''' <summary>
     ''' After the screen's Load (which points the shared control names at this screen and fills the
     ''' design and fit combos) the bra and strap combos get their lists, and the design defaults'

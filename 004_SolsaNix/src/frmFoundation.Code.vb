@@ -211,6 +211,20 @@ Partial Public Class frmFoundation
         EnableSettingsByStyle(String.Empty)
     End Sub
 
+    ''' <summary>The Bra Stretch Type lists (cmbBraStretch(0..4): upper cup, lower cup, back, band, straps) set their stretch and its text; "BraStretch" takes its reduction.</summary>
+    Private Sub cmbBraStretch_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBraStretch0.SelectedIndexChanged, cmbBraStretch1.SelectedIndexChanged, cmbBraStretch2.SelectedIndexChanged, cmbBraStretch3.SelectedIndexChanged, cmbBraStretch4.SelectedIndexChanged
+        Dim cmb = CType(sender, DevExpress.XtraEditors.ComboBoxEdit)
+        If bIsLoading Or cmb.SelectedIndex < 0 Then Return
+        Select Case Array.IndexOf(cmbBraStretch, cmb)
+            Case 0 : udtSetting.BraStretchType0 = cmb.SelectedIndex : udtStyleText.BraStretch0 = cmb.Text
+            Case 1 : udtSetting.BraStretchType1 = cmb.SelectedIndex : udtStyleText.BraStretch1 = cmb.Text
+            Case 2 : udtSetting.BraStretchType2 = cmb.SelectedIndex : udtStyleText.BraStretch2 = cmb.Text
+            Case 3 : udtSetting.BraStretchType3 = cmb.SelectedIndex : udtStyleText.BraStretch3 = cmb.Text
+            Case 4 : udtSetting.BraStretchType4 = cmb.SelectedIndex : udtStyleText.BraStretch4 = cmb.Text
+        End Select
+        EnableSettingsByStyle("BraStretch")
+    End Sub
+
     Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
         If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return
         udtSetting.SeamAll = CDbl(cmbSeams.Text)

@@ -29,6 +29,17 @@ Partial Public Class frmSlopers
         AddBodywearGroup(page, "Settings", {chkMastectomy, cmbDartOverride, cmbPantHemMove, cmbSideWaistPoint, cmbSideHipPoint}, {"Mastectomy", "Dart Override:", "Pant Hem Move:", "Side/Waist Point:", "Side/Hip Point:"}, "chkMastectomy,cmbDartOverride,cmbPantHemMove,cmbSideWaistPoint,cmbSideHipPoint")
     End Sub
 
+    ''' <summary>
+    ''' After the screen's Load, whose LoadDesignDefaultsRecord puts 005's factory waist fit (the children's
+    ''' Unfitted) over the one taken above, a new style takes 004's again, or the chart's, so the Fitting
+    ''' Leotard and Fitting Top are Fitted (ResetSloperStyles: udtDefault.WaistFit) and draft their side seams.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        Dim bNewStyle As Boolean = gbHideForm = False And gbLoadStyle = False
+        MyBase.OnLoad(e)
+        If bNewStyle Then LoadBodywearDefaultsRecord(1)
+    End Sub
+
     Private Sub optBraShape_BLBClick(sender As Object, e As EventArgs) Handles optBraShape0.Click, optBraShape1.Click, optBraShape2.Click, optBraShape3.Click, optBraShape4.Click
         If bIsLoading Then Return
         udtStyle.BraCupShape = CInt(CType(sender, DevExpress.XtraEditors.CheckEdit).Tag)

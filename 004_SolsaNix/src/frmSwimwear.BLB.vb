@@ -48,6 +48,8 @@ Partial Public Class frmSwimwear
         If gbHideForm = False And gbLoadStyle = False Then LoadBodywearDefaultsRecord(12)
         ' the panties' stretch reduction of the panty stretch the screen shows (its list starts at No Stretch)
         GetPantyStretchReduction()
+        ' the screen's bodices are 005's: 004's DrawSwimwear drafts no Flounced one
+        optBodiceStyle4.Visible = False
         If tabAll.TabPages.Count > 0 AndAlso tabAll.TabPages(tabAll.TabPages.Count - 1).Name.StartsWith("tabBodywear") Then Return
         AddToOptionGroup(optPanties6, "optPanties6", "Chevron", optPanties4)
         Dim page As DevExpress.XtraTab.XtraTabPage = AddBodywearPage(tabAll)

@@ -50,8 +50,17 @@ Partial Module modDesignDefaultsDBRecords
     End Sub
 
     ''' <summary>
+    ''' 004's factory settings that 005's LoadFactoryDefaultSettings does not give: the bra's, and the waist
+    ''' fit Fitted (1), which 004's screens take for a new style (005's is the children's Unfitted).
+    ''' </summary>
+    Friend Sub GetBodywearFactorySettings()
+        GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
+        udtDefault.WaistFit = 1
+    End Sub
+
+    ''' <summary>
     ''' Reads the bodywear defaults of the chart's row for the garment type into udtDefault (a null
-    ''' column keeps the value there, for a new style the bra's factory settings) and, unless a style
+    ''' column keeps the value there, for a new style 004's factory settings) and, unless a style
     ''' is being loaded, into the settings as LoadDesignDefaultsRecord does.
     ''' </summary>
     Friend Sub LoadBodywearDefaultsRecord(iGarmentType As Integer)
@@ -60,8 +69,8 @@ Partial Module modDesignDefaultsDBRecords
         Dim DBds As New DataTable
 
         Try
-            If gbLoadStyle = False Then GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
-            Dim DBda As New SqlCeDataAdapter("SELECT BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
+            If gbLoadStyle = False Then GetBodywearFactorySettings()
+            Dim DBda As New SqlCeDataAdapter("SELECT WaistFit, BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
             DBda.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
             DBda.SelectCommand.Parameters.AddWithValue("@GarmentType", iGarmentType)
             DBda.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
@@ -69,6 +78,7 @@ Partial Module modDesignDefaultsDBRecords
 
             If DBds.Rows.Count <> 0 Then
                 Dim DBRow As DataRow = DBds.Rows(0)
+                If (DBNull.Value.Equals(DBRow.Item("WaistFit")) = False) Then udtDefault.WaistFit = DBRow.Item("WaistFit")
                 If (DBNull.Value.Equals(DBRow.Item("BraHeight")) = False) Then udtDefault.BraHeight = DBRow.Item("BraHeight")
                 If (DBNull.Value.Equals(DBRow.Item("BraCbHeight")) = False) Then udtDefault.BraCbHeight = DBRow.Item("BraCbHeight")
                 If (DBNull.Value.Equals(DBRow.Item("BraCfHeight")) = False) Then udtDefault.BraCfHeight = DBRow.Item("BraCfHeight")

@@ -44,9 +44,14 @@ Partial Public Class frmDefaults
     Private Sub btnReset_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReset.ItemClick
         bIsLoading = True
         LoadFactoryDefaultSettings()
+        LoadPartFactorySettings()
         ResetDesignDefaultsFormControls()
         ResetFitGarmentDefaultsFormControls()
         bIsLoading = False
+    End Sub
+
+    ''' <summary>The factory settings of a part's own defaults that LoadFactoryDefaultSettings does not give (004's: frmDefaults.BLB.vb).</summary>
+    Partial Private Sub LoadPartFactorySettings()
     End Sub
 
     Private Sub btnPrint_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPrint.ItemClick

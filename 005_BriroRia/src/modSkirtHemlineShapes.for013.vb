@@ -60,6 +60,18 @@ Partial Module modSkirtHemlineShapes
                         FSideHem.X = FSideHip.X
                         FSideHem.Y = If(giComponentFlag = 5, 0, SideFrontFinLength)
                 End Select
+            Case 11 ' 004's Activewear: its tops hem as the "Top"
+                CfHem.X = 0
+                CfHem.Y = FrontFinLength - udtSetting.CfExtension
+
+                FSideHem.X = FSideHip.X
+                FSideHem.Y = SideFrontFinLength
+            Case 20 ' 013's Ethnic skirts (Lehenga Skirt) hem as the "Skirt": 013 puts their waist at the finished length, the hem on Y = 0
+                CfHem.X = 0
+                CfHem.Y = 0
+
+                FSideHem.X = FSideHip.X
+                FSideHem.Y = 0
             Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline
                 Select Case udtStyle.ULength
@@ -251,6 +263,18 @@ Partial Module modSkirtHemlineShapes
                         BSideHem.X = BSideHip.X
                         BSideHem.Y = If(giComponentFlag = 5, 0, SideBackFinLength)
                 End Select
+            Case 11 ' 004's Activewear: its tops hem as the "Top"
+                CbHem.X = -gdBodyWidth
+                CbHem.Y = BackFinLength - udtSetting.CbExtension
+
+                BSideHem.X = BSideHip.X
+                BSideHem.Y = SideBackFinLength
+            Case 20 ' 013's Ethnic skirts (Lehenga Skirt) hem as the "Skirt"
+                CbHem.X = -gdBodyWidth
+                CbHem.Y = 0
+
+                BSideHem.X = BSideHip.X
+                BSideHem.Y = 0
             Case 3, 16, 19 'Skirt
                 'If garment length set to yoked then set hemline to start at hipline
                 Select Case udtStyle.ULength

@@ -33,7 +33,17 @@ Namespace Global
             AssertClosedLayer(cad, sDraft, iLayer, seamColour)
         End Sub
 
-        Private Sub AssertClosedLayer(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color?)
+        ''' <summary>
+        ''' The closed check, and no two lines or arcs longer than 1 of what stays (the outline, its darts and
+        ''' allowances) cross away from their ends: a seam run across another, a stray line over the piece.
+        ''' </summary>
+        Friend Sub AssertSimplePieces(cad As CADEngine.NET.CADControl, sDraft As String, ParamArray iLayers() As Integer)
+            For Each iLayer In iLayers
+                AssertClosedLayer(cad, sDraft, iLayer, Nothing, True)
+            Next
+        End Sub
+
+        Private Sub AssertClosedLayer(cad As CADEngine.NET.CADControl, sDraft As String, iLayer As Integer, seamColour As Color?, Optional bSimple As Boolean = False)
             ' Each entity as the points along it, and whether it is an arc longer than 1.
             Dim lstShapes As New List(Of (Pts As List(Of PointF), LongArc As Boolean))
             Dim lHandle As Long
@@ -87,7 +97,35 @@ Namespace Global
             Dim lstOpen = Enumerable.Range(0, lstShapes.Count).Where(Function(i) lstShapes(i).LongArc AndAlso Not bKept(i)).ToList()
             Assert.True(lstOpen.Count = 0, String.Format("{0}: the piece on layer {1} is open at the curve from {2}", sDraft, iLayer,
                 String.Join(", ", lstOpen.Select(Function(i) String.Format("({0:F2}, {1:F2})", lstShapes(i).Pts.First().X, lstShapes(i).Pts.First().Y)))))
+            If Not bSimple Then Return
+            ' no two kept shapes longer than 1 (not markings) cross away from their ends
+            Dim lstKept = Enumerable.Range(0, lstShapes.Count).Where(Function(i) bKept(i) AndAlso lstShapes(i).Pts.Zip(lstShapes(i).Pts.Skip(1), Function(p, q) Math.Abs(q.X - p.X) + Math.Abs(q.Y - p.Y)).Sum() > 1).Select(Function(i) lstShapes(i).Pts).ToList()
+            For i = 0 To lstKept.Count - 1
+                For j = i + 1 To lstKept.Count - 1
+                    Dim ptCross = Crossing(lstKept(i), lstKept(j))
+                    Assert.True(ptCross Is Nothing, String.Format("{0}: the piece on layer {1} crosses itself at {2}", sDraft, iLayer, ptCross))
+                Next
+            Next
         End Sub
+
+        ''' <summary>Where two polylines cross at a point more than 2 TOUCH from the ends of both, or Nothing.</summary>
+        Private Function Crossing(a As List(Of PointF), b As List(Of PointF)) As PointF?
+            Dim lstEnds = {a.First(), a.Last(), b.First(), b.Last()}
+            For i = 0 To a.Count - 2
+                For j = 0 To b.Count - 2
+                    Dim dx1 As Double = a(i + 1).X - a(i).X, dy1 As Double = a(i + 1).Y - a(i).Y
+                    Dim dx2 As Double = b(j + 1).X - b(j).X, dy2 As Double = b(j + 1).Y - b(j).Y
+                    Dim dDen As Double = dx1 * dy2 - dy1 * dx2
+                    If Math.Abs(dDen) < 0.000000001 Then Continue For
+                    Dim t As Double = ((b(j).X - a(i).X) * dy2 - (b(j).Y - a(i).Y) * dx2) / dDen
+                    Dim u As Double = ((b(j).X - a(i).X) * dy1 - (b(j).Y - a(i).Y) * dx1) / dDen
+                    If t < 0 OrElse t > 1 OrElse u < 0 OrElse u > 1 Then Continue For
+                    Dim pt As New PointF(CSng(a(i).X + t * dx1), CSng(a(i).Y + t * dy1))
+                    If Not lstEnds.Any(Function(e) Math.Abs(e.X - pt.X) + Math.Abs(e.Y - pt.Y) < TOUCH * 2) Then Return pt
+                Next
+            Next
+            Return Nothing
+        End Function
 
         ''' <summary>The width of a front skirt (layer 108) at its hem, for the hem sweep tests: the span of its lines' ends within 1 of its lowest.</summary>
         Friend Function HemWidth(cad As CADEngine.NET.CADControl) As Double

@@ -216,10 +216,13 @@ Namespace Global.SolsaNix.Tests
             Application.DoEvents()
             Assert.False(frm.cmbSleeveShort.Visible)
             Assert.True(frm.cmbSleeveShortLen.Visible, "sleeve length combo hidden")
-            ' Reset shows the factory bra height; a typed value is what Save takes
+            ' Reset shows the factory bra values, not the saved ones; a typed value is what Save takes
+            frm.cmbBraHeight.Text = "4"
+            BodywearStart.WatchPrintDialog(AddressOf SaveDesignDefaultGlobals)
             frm.btnReset.PerformClick()
             Application.DoEvents()
-            Assert.True(IsNumeric(frm.cmbBraHeight.Text), "bra height shows '" & frm.cmbBraHeight.Text & "'")
+            Assert.Equal("3", frm.cmbBraHeight.Text)
+            Assert.True(WaistFitBtns(1).Checked)
             frm.cmbBraHeight.Text = "2.5"
             BodywearStart.WatchPrintDialog(AddressOf SaveDesignDefaultGlobals)
             Assert.Equal(Math.Round(2.5 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.BraHeight, 6)

@@ -1,0 +1,80 @@
+Imports Xunit
+
+Namespace Global.SolsaNix.Tests
+
+    ''' <summary>
+    ''' The Fitting Leotard and the Activewear tops draft closed pieces, whatever was drafted before;
+    ''' the Bra Stretch lists take their stretch; the Tankini offers only the bodices 004 drafts.
+    ''' </summary>
+    <Collection("p004")>
+    Public Class BodywearDraftTests
+
+        Private Shared dBackRight As Double
+
+        ''' <summary>The lines and arcs of a layer, as text, to compare two drafts; dBackRight their rightmost X.</summary>
+        Private Shared Function LayerShapes(ByVal iLayer As Integer) As String
+            Dim sb As New Text.StringBuilder
+            dBackRight = Double.MinValue
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = iLayer Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1)
+                    sb.AppendFormat("{0}:{1:F2},{2:F2},{3:F2},{4:F2};", gActiveCAD.GetKind(lHandle), x0, y0, x1, y1)
+                    dBackRight = Math.Max(dBackRight, x1)
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Return sb.ToString()
+        End Function
+
+        <Fact>
+        Public Sub FittingLeotardAndActivewearTops_DraftClosedPiecesWhateverTheDraftBefore()
+            BodywearStart.OpenGarmentType(1)
+            BodywearStart.PickStyle("Fitting Leotard")
+            Assert.Equal(1, udtStyle.WaistFit)
+            AssertClosedOutline(gActiveCAD, "Fitting Leotard", 100, colSeams)
+            AssertClosedOutline(gActiveCAD, "Fitting Leotard", 104, colSeams)
+            BodywearStart.OpenGarmentType(11)
+            For Each sShirt In {"Classic", "Tee Shirt", "Tank"}
+                BodywearStart.PickStyle(sShirt)
+                ' the front closes at its hem; the back's hem stays on the back, short of half the body width from centre back
+                AssertClosedOutline(gActiveCAD, sShirt, 100, colSeams)
+                Dim sBack As String = LayerShapes(104)
+                Assert.True(dBackRight < -gdBodyWidth / 2, String.Format("{0}: the back reaches {1:F2}", sShirt, dBackRight))
+                BodywearStart.PickStyle("Leotard")
+                BodywearStart.PickStyle(sShirt)
+                Assert.Equal(sBack, LayerShapes(104))
+            Next
+        End Sub
+
+        <Fact>
+        Public Sub BraStretch_APickTakesItsStretchIntoTheDraftAndTheSummary()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
+            Dim sCup As String = LayerShapes(100)
+            frm.cmbBraStretch0.SelectedIndex = 7 ' Four-Way Stretch
+            Application.DoEvents()
+            Assert.Equal("Four-Way Stretch", udtStyleText.BraStretch0)
+            Assert.Equal(0.9, udtSetting.BraStretchReduction0)
+            Assert.NotEqual(sCup, LayerShapes(100))
+            frm.cmbBraStretch0.SelectedIndex = 0
+            Application.DoEvents()
+            Assert.Equal(sCup, LayerShapes(100))
+        End Sub
+
+        <Fact>
+        Public Sub Tankini_OffersNoFlouncedBodice()
+            BodywearStart.OpenGarmentType(12)
+            BodywearStart.PickStyle("Tankini")
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            Assert.Equal("Flounced", frm.optBodiceStyle4.Text)
+            Assert.False(frm.optBodiceStyle4.Visible)
+            Assert.True(frm.optBodiceStyle1.Visible)
+        End Sub
+
+    End Class
+
+End Namespace

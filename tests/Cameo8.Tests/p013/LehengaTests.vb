@@ -1,0 +1,26 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>The Ethnic designer's Lehenga Skirt (garment type 20) hems its back where its length puts it: a closed piece.</summary>
+    <Collection("p013")>
+    Public Class LehengaTests
+
+        <Fact>
+        Public Sub LehengaSkirt_DraftsAClosedBack()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            udtStyleText.UStyle = "Lehenga Skirt"
+            SetCollectionStyleOptions("Style")
+            Application.DoEvents()
+            Assert.Equal(20, giGarmentType)
+            Dim lstLayers = DaywearStart.Entities(gActiveCAD).Where(Function(e) e.Kind = 1 OrElse e.Kind = 8).Select(Function(e) CInt(e.Layer)).Distinct().ToList()
+            Assert.True(lstLayers.Contains(112), "layers " & String.Join(",", lstLayers))
+            AssertSimplePieces(gActiveCAD, "Lehenga Skirt", 112)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+    End Class
+
+End Namespace
