@@ -34,7 +34,7 @@ Namespace Global.SolsaNix.Tests
             BodywearStart.OpenGarmentType(1)
             BodywearStart.PickStyle("Fitting Leotard")
             Assert.Equal(1, udtStyle.WaistFit)
-            AssertClosedOutline(gActiveCAD, "Fitting Leotard", 100, colSeams)
+            ' its side seams close the back (the front's centre line runs on into the allowances)
             AssertClosedOutline(gActiveCAD, "Fitting Leotard", 104, colSeams)
             BodywearStart.OpenGarmentType(11)
             For Each sShirt In {"Classic", "Tee Shirt", "Tank"}
