@@ -37,7 +37,7 @@ Partial Public Class frmSlopers
     Protected Overrides Sub OnLoad(e As EventArgs)
         Dim bNewStyle As Boolean = gbHideForm = False And gbLoadStyle = False
         MyBase.OnLoad(e)
-        If bNewStyle Then LoadBodywearDefaultsRecord(1)
+        If bNewStyle Then LoadBodywearWaistFit(1)
     End Sub
 
     Private Sub optBraShape_BLBClick(sender As Object, e As EventArgs) Handles optBraShape0.Click, optBraShape1.Click, optBraShape2.Click, optBraShape3.Click, optBraShape4.Click

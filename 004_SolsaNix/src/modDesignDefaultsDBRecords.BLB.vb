@@ -58,9 +58,28 @@ Partial Module modDesignDefaultsDBRecords
         udtDefault.WaistFit = 1
     End Sub
 
+    ''' <summary>004's factory waist fit (Fitted), or the one the chart's row for the garment type saved.</summary>
+    Friend Sub LoadBodywearWaistFit(iGarmentType As Integer)
+        Dim DBCnn As New SqlCeConnection(gsLibStylesData)
+        Try
+            udtDefault.WaistFit = 1
+            Dim DBCmd As New SqlCeCommand("SELECT WaistFit FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
+            DBCmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
+            DBCmd.Parameters.AddWithValue("@GarmentType", iGarmentType)
+            DBCmd.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            DBCnn.Open()
+            Dim oWaistFit As Object = DBCmd.ExecuteScalar()
+            If oWaistFit IsNot Nothing AndAlso Not DBNull.Value.Equals(oWaistFit) Then udtDefault.WaistFit = CInt(oWaistFit)
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            DBCnn.Close()
+        End Try
+    End Sub
+
     ''' <summary>
     ''' Reads the bodywear defaults of the chart's row for the garment type into udtDefault (a null
-    ''' column keeps the value there, for a new style 004's factory settings) and, unless a style
+    ''' column keeps the value there, for a new style the bra's factory settings) and, unless a style
     ''' is being loaded, into the settings as LoadDesignDefaultsRecord does.
     ''' </summary>
     Friend Sub LoadBodywearDefaultsRecord(iGarmentType As Integer)
@@ -69,8 +88,8 @@ Partial Module modDesignDefaultsDBRecords
         Dim DBds As New DataTable
 
         Try
-            If gbLoadStyle = False Then GetBodywearFactorySettings()
-            Dim DBda As New SqlCeDataAdapter("SELECT WaistFit, BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
+            If gbLoadStyle = False Then GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
+            Dim DBda As New SqlCeDataAdapter("SELECT BraHeight, BraCbHeight, BraCfHeight, BraCfWidth, BraUnderarmHeight, BraBand, StrapWidth, FStrapOffset, BStrapOffset, CrotchWidth FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
             DBda.SelectCommand.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
             DBda.SelectCommand.Parameters.AddWithValue("@GarmentType", iGarmentType)
             DBda.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
@@ -78,7 +97,6 @@ Partial Module modDesignDefaultsDBRecords
 
             If DBds.Rows.Count <> 0 Then
                 Dim DBRow As DataRow = DBds.Rows(0)
-                If (DBNull.Value.Equals(DBRow.Item("WaistFit")) = False) Then udtDefault.WaistFit = DBRow.Item("WaistFit")
                 If (DBNull.Value.Equals(DBRow.Item("BraHeight")) = False) Then udtDefault.BraHeight = DBRow.Item("BraHeight")
                 If (DBNull.Value.Equals(DBRow.Item("BraCbHeight")) = False) Then udtDefault.BraCbHeight = DBRow.Item("BraCbHeight")
                 If (DBNull.Value.Equals(DBRow.Item("BraCfHeight")) = False) Then udtDefault.BraCfHeight = DBRow.Item("BraCfHeight")
