@@ -50,6 +50,34 @@ Partial Module modDesignDefaultsDBRecords
     End Sub
 
     ''' <summary>
+    ''' 004's factory settings that 005's LoadFactoryDefaultSettings does not give: the bra's, and the waist
+    ''' fit Fitted (1), which 004's screens take for a new style (005's is the children's Unfitted).
+    ''' </summary>
+    Friend Sub GetBodywearFactorySettings()
+        GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
+        udtDefault.WaistFit = 1
+    End Sub
+
+    ''' <summary>004's factory waist fit (Fitted), or the one the chart's row for the garment type saved.</summary>
+    Friend Sub LoadBodywearWaistFit(iGarmentType As Integer)
+        Dim DBCnn As New SqlCeConnection(gsLibStylesData)
+        Try
+            udtDefault.WaistFit = 1
+            Dim DBCmd As New SqlCeCommand("SELECT WaistFit FROM Defaults WHERE ChartName = @ChartName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag", DBCnn)
+            DBCmd.Parameters.AddWithValue("@ChartName", If(udtMeas.ChartName, String.Empty))
+            DBCmd.Parameters.AddWithValue("@GarmentType", iGarmentType)
+            DBCmd.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
+            DBCnn.Open()
+            Dim oWaistFit As Object = DBCmd.ExecuteScalar()
+            If oWaistFit IsNot Nothing AndAlso Not DBNull.Value.Equals(oWaistFit) Then udtDefault.WaistFit = CInt(oWaistFit)
+        Catch ex As Exception
+            GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
+        Finally
+            DBCnn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Reads the bodywear defaults of the chart's row for the garment type into udtDefault (a null
     ''' column keeps the value there, for a new style the bra's factory settings) and, unless a style
     ''' is being loaded, into the settings as LoadDesignDefaultsRecord does.
