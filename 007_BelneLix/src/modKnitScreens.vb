@@ -34,10 +34,20 @@ Module modKnitScreens
         For i As Integer = 0 To sBDarts.Length - 1
             UBDartBtns(i).Text = sBDarts(i)
         Next
-        ' ResetStructures gives a new style 005's Single Breasted (1), which is 007's 3
+        ' ResetStructures gives a new style 005's Single Breasted (1); so does 005's ResetFrontClosureOption (a style's or
+        ' a neckline's reset), which checks its button: hidden here, so its check takes 007's
+        AddHandler UClosureBtns(1).CheckedChanged, AddressOf TakeKnitSingleBreasted
         If udtStyle.UClosure = 1 Then
-            UClosureBtns(3).Checked = True
+            TakeKnitSingleBreasted()
             SetStyleFromControl(UClosureBtns(3))
         End If
+    End Sub
+
+    ''' <summary>005's Single Breasted (1) is 007's 3, the lower closure the reset copies from it too; the reset's caller redrafts.</summary>
+    Private Sub TakeKnitSingleBreasted()
+        If udtStyle.UClosure <> 1 Then Return
+        udtStyle.UClosure = 3
+        If udtStyle.LClosure = 1 Then udtStyle.LClosure = 3
+        UClosureBtns(3).Checked = True
     End Sub
 End Module

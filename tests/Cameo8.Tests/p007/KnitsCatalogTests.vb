@@ -126,6 +126,7 @@ Namespace Global.BelneLix.Tests
             CatalogOpenBtn()
             Application.DoEvents()
             Assert.Equal("Cowl", My.MyProject.Forms.frmDresses.lstFNeckStyles.Text)
+            Assert.True(UClosureBtns(0).Checked)
         End Sub
 
     End Class

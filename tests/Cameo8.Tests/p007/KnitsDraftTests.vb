@@ -127,17 +127,25 @@ Namespace Global.BelneLix.Tests
         ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
         ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines;
         ' the Strapped back had no top edge and the Off Shoulder's front and back necks were open: they took the
-        ' children's neckline resets, the Jewel neck their drafts do not draw)
+        ' children's neckline resets, the Jewel neck their drafts do not draw), with the closure its checked button shows
+        ' (the Peplum's reset, and the Tank after it, took the children's Single Breasted, 1: 007 hides its button and
+        ' draws no centre front for it)
         <Theory>
         <InlineData("Strapped")>
         <InlineData("Off Shoulder")>
-        Public Sub DressStyles_DraftClosedFrontAndBack(sStyle As String)
+        <InlineData("Peplum,Tank")>
+        Public Sub DressStyles_DraftClosedFrontAndBack(sStyles As String)
             KnitsStart.LoadWomensChart()
             KnitsStart.Boxes.Clear()
             OpenFromHome(Function(w) w.btnDresses)
-            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, sStyle)
-            Assert.Equal(sStyle, udtStyleText.UStyle)
-            AssertClosedPieces(gActiveCAD, sStyle & " dress", 100, 104)
+            For Each sStyle In sStyles.Split(","c)
+                PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, sStyle)
+                Assert.Equal(sStyle, udtStyleText.UStyle)
+                ' a Single Breasted front (3), like the Classic Top's, takes no allowance along its centre front
+                If udtStyle.UClosure = 3 Then AssertClosedOutline(gActiveCAD, sStyle & " dress front", 100, colSeams)
+                AssertClosedPieces(gActiveCAD, sStyle & " dress", If(udtStyle.UClosure = 3, {104}, {100, 104}))
+                Assert.Equal(udtStyleText.UClosure, UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Checked).Text)
+            Next
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
