@@ -4,7 +4,13 @@
 Module modCollectionsComboSettings
 
     Friend Sub SetCollectionsComboShoulderLength()
+        If giGarmentType <> 14 Then SetComboShoulderLength() : Return
+        ' The historic designer has no dart buttons: the routine makes its style settings (armhole, sleeve, darts)
+        ' with buttons of no screen in the dart arrays, and the arrays then hold again what the last screen left.
+        Dim bBtns() As CheckEdit = UBDartBtns, fBtns() As CheckEdit = UFDartBtns
+        UBDartBtns = bBtns.Select(Function(b) New CheckEdit).ToArray() : UFDartBtns = fBtns.Select(Function(b) New CheckEdit).ToArray()
         SetComboShoulderLength()
+        UBDartBtns = bBtns : UFDartBtns = fBtns
     End Sub
 
     Friend Sub SetCollectionsComboPocketSize()

@@ -50,5 +50,37 @@ Namespace Global.GarviNia.Tests
             Assert.NotEqual(iCount, DaywearStart.EntityCount(CAD1))
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>
+        ''' A Shoulder Length pick on Historic (no back dart buttons) and on Deco Tops (those of its Women page) sets the
+        ''' length with no error box; on Historic after Sheaths the Sheaths buttons are left as they were.
+        ''' </summary>
+        <Fact>
+        Public Sub HistoricAndDecoTops_AShoulderLengthPickSetsTheLength()
+            DaywearStart.OpenForm("frmSheaths")
+            DaywearStart.WatchDialogs()
+            Dim optSheath = UBDartBtns(1)
+            Dim bEnabled As Boolean = optSheath.Enabled
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB01", 14)
+            Application.DoEvents()
+            Dim lst = CType(lstMainStyles, ListBox)
+            lst.SelectedIndex = lst.FindStringExact("14th Cotehardie")
+            DispatcherTests.ClickOn(lst)
+            Dim frmHist = My.MyProject.Forms.frmHistoric
+            Pick(frmHist.cmbShoulderLength, 3)
+            Assert.Equal(CDbl(frmHist.cmbShoulderLength.Text) / udtGlobal.dUnits, udtSetting.ShoulderLength)
+            Assert.Equal(bEnabled, optSheath.Enabled)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            Dim frmTops = My.MyProject.Forms.frmEDresses
+            Pick(frmTops.cmbShoulderLength, 3)
+            Assert.Equal(CDbl(frmTops.cmbShoulderLength.Text) / udtGlobal.dUnits, udtSetting.ShoulderLength)
+            Assert.False(frmTops.optBDarts1.Enabled)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
     End Class
 End Namespace
