@@ -91,10 +91,10 @@ Friend Enum eSleeveHemShape
     Straight = 1
 End Enum
 Friend Enum eULengths
-    Waist = 0
-    BelowWaist = 1
-    Thigh = 2
-    Knee = 3
+    Waist = 1
+    BelowWaist = 2
+    Thigh = 3
+    Knee = 4
 End Enum
 Friend Enum eFitTypes
     BodyFit = 0

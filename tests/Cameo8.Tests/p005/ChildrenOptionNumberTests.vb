@@ -138,6 +138,28 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Dresses' bodice length buttons and the skirt list: Midriff offers Waist's list, Empire the thigh-length list
+        ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked).
+        ''' </summary>
+        <Fact>
+        Public Sub Dresses_EachBodiceLengthOffersItsSkirtList()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
+            Dim Pick = Function(opt As Control)
+                           frm.tabAll.SelectedTabPage = frm.tabStyle
+                           Click(opt)
+                           frm.tabAll.SelectedTabPage = frm.tabSkirt
+                           Application.DoEvents()
+                           Return Items(frm.lstSkirtStyles)
+                       End Function
+            Dim lstWaist = Pick(frm.optBodLength1)
+            Assert.Equal(lstWaist, Pick(frm.optBodLength2))
+            Dim lstEmpire = Pick(frm.optBodLength3)
+            Assert.Contains("Scarf Hem", lstEmpire)
+            Assert.DoesNotContain("Tiered", lstEmpire)
+            Assert.DoesNotContain("Yoked", Pick(frm.optBodLength4))
+        End Sub
+
     End Class
 
 End Namespace
