@@ -1,7 +1,7 @@
 ' frmESkirts (Deco Skirts, collection PMB06): its Load, Resize, toolbar and style list handlers, as
 ' frmEDresses has them for PMB05/PMB07, and its lists' and options' (modDesignerControls). The deco skirt
 ' styles are lower styles (LStyle, as GetPMB06Drawing and DrawPMB06 read them); the style name follows
-' UStyle, so both take the pick.
+' UStyle, so both take the pick. Its tabs join as frmEDresses' do.
 Partial Public Class frmESkirts
     Private bIsLoading As Boolean = True
 
@@ -90,9 +90,18 @@ Partial Public Class frmESkirts
             cmbHipEase.SelectedIndexChanged, cmbKickPleat.SelectedIndexChanged, cmbLPocketHeight.SelectedIndexChanged, cmbLPocketWidth.SelectedIndexChanged, cmbLYokeDepth.SelectedIndexChanged, cmbLength.SelectedIndexChanged,
             cmbLowWaist.SelectedIndexChanged, cmbNumPleats.SelectedIndexChanged, cmbPktBag.SelectedIndexChanged, cmbPktDepth.SelectedIndexChanged, cmbPktOpen.SelectedIndexChanged, cmbPleatWidth.SelectedIndexChanged,
             cmbRuffleGathers.SelectedIndexChanged, cmbRuffleWidth.SelectedIndexChanged, cmbSeams.SelectedIndexChanged, cmbSkirtGathers.SelectedIndexChanged, cmbSsDrop.SelectedIndexChanged, cmbSsMove.SelectedIndexChanged,
-            cmbStretch.SelectedIndexChanged, cmbTrainLength.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbWaistband.SelectedIndexChanged, cmbZipperType.SelectedIndexChanged
+            cmbStretch.SelectedIndexChanged, cmbTrainLength.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbWaistband.SelectedIndexChanged, cmbZipperType.SelectedIndexChanged,
+            cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged, cmbPktWidth1.SelectedIndexChanged, cmbPktWidth2.SelectedIndexChanged, cmbPktWidth3.SelectedIndexChanged, cmbPktWidth4.SelectedIndexChanged, cmbPktWidth5.SelectedIndexChanged, cmbPktWidth6.SelectedIndexChanged, cmbPktWidth7.SelectedIndexChanged, cmbPktWidth8.SelectedIndexChanged, cmbPktHeight1.SelectedIndexChanged, cmbPktHeight2.SelectedIndexChanged, cmbPktHeight3.SelectedIndexChanged, cmbPktHeight4.SelectedIndexChanged, cmbPktHeight5.SelectedIndexChanged, cmbPktHeight6.SelectedIndexChanged, cmbPktHeight7.SelectedIndexChanged, cmbPktHeight8.SelectedIndexChanged
         If bIsLoading Then Return
         SetDesignerList(CType(sender, Control))
+    End Sub
+
+    ' The tabs, as frmEDresses' tabAll handler (first commit) takes them: the Pocket tab drafts the pocket
+    ' (giComponentFlag 4), the others the style; each passes its group ("PocketTab", "DetailsTab" ...).
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        If bIsLoading Then Return
+        giComponentFlag = If(e.Page Is tabPocket, 4, 1)
+        SetCollectionStyleOptions(e.Page.Name.Substring(3) & "Tab")
     End Sub
 
     Private Sub StyleOptions_Click(sender As Object, e As EventArgs) Handles optBWaistDarts1.Click, optBWaistDarts2.Click, optBWaistDarts3.Click, optClosure0.Click, optClosure1.Click, optClosure2.Click, optClosure3.Click, optClosure4.Click, optClosure5.Click, optClosure6.Click,

@@ -22,11 +22,13 @@ Partial Public Class frmEthnic
     End Sub
 
     ' The designer's measurement lists no first-commit handler carries, each named after the udtSetting field it
-    ' sets: they join as the classic screens' generated MeasureCombos join theirs.
+    ' sets (Pant Length the PantsFinLength it shows, which the ethnic pants read): they join as the classic
+    ' screens' generated MeasureCombos join theirs.
     Private Sub WomenMeasureCombos_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbBDartPosition.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged, cmbCollarBandHeight.SelectedIndexChanged,
-            cmbCollarBandWidth.SelectedIndexChanged, cmbFYokeDepth.SelectedIndexChanged, cmbLowWaist.SelectedIndexChanged, cmbPleatWidth.SelectedIndexChanged, cmbSkirtGathers.SelectedIndexChanged
+            cmbCollarBandWidth.SelectedIndexChanged, cmbFYokeDepth.SelectedIndexChanged, cmbLowWaist.SelectedIndexChanged, cmbPleatWidth.SelectedIndexChanged, cmbSkirtGathers.SelectedIndexChanged,
+            cmbSsDrop.SelectedIndexChanged, cmbPantLength.SelectedIndexChanged
         If bIsLoading Or Not IsNumeric(CType(sender, Control).Text) Then Return
-        SetSettingFromCombo(CType(sender, Control))
+        SetSettingFromCombo(CType(sender, Control), If(sender Is cmbPantLength, "PantsFinLength", Nothing))
         EnableCollectionsSettingsByStyle(String.Empty)
     End Sub
 End Class

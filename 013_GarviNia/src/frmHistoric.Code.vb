@@ -91,7 +91,7 @@ Partial Public Class frmHistoric
             cmbFNeckDepth.SelectedIndexChanged, cmbFUDartLength.SelectedIndexChanged, cmbFacings.SelectedIndexChanged, cmbFlare.SelectedIndexChanged, cmbGodetHeight.SelectedIndexChanged, cmbGodetWidth.SelectedIndexChanged,
             cmbHem.SelectedIndexChanged, cmbHipEase.SelectedIndexChanged, cmbMiscCircum.SelectedIndexChanged, cmbMiscDepth.SelectedIndexChanged, cmbMiscHeight.SelectedIndexChanged, cmbMiscLength.SelectedIndexChanged,
             cmbMiscWidth.SelectedIndexChanged, cmbNeckWidth.SelectedIndexChanged, cmbRaiseWaist.SelectedIndexChanged, cmbRuffleGathers.SelectedIndexChanged, cmbRuffleWidth.SelectedIndexChanged, cmbSeams.SelectedIndexChanged,
-            cmbShoulderHeight.SelectedIndexChanged, cmbShoulderLength.SelectedIndexChanged, cmbShoulderPoint.SelectedIndexChanged, cmbSideArmPoint.SelectedIndexChanged, cmbSideHipPoint.SelectedIndexChanged, cmbSideWaistPoint.SelectedIndexChanged,
+            cmbShoulderHeight.SelectedIndexChanged, cmbShoulderLength.SelectedIndexChanged, cmbShoulderPoint.SelectedIndexChanged, cmbSkirtLength.SelectedIndexChanged, cmbSideArmPoint.SelectedIndexChanged, cmbSideHipPoint.SelectedIndexChanged, cmbSideWaistPoint.SelectedIndexChanged,
             cmbSkirtGathers.SelectedIndexChanged, cmbSleeveCapHeight.SelectedIndexChanged, cmbSleeveCuffLength.SelectedIndexChanged, cmbSleeveCuffWidth.SelectedIndexChanged, cmbSleeveElbowCir.SelectedIndexChanged, cmbSleeveElbowDepth.SelectedIndexChanged,
             cmbSleeveFlare.SelectedIndexChanged, cmbSleeveGathers.SelectedIndexChanged, cmbTorsoCirc.SelectedIndexChanged, cmbWaistEase.SelectedIndexChanged, cmbZipperType.SelectedIndexChanged
         If bIsLoading Then Return

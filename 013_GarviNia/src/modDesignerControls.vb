@@ -10,7 +10,7 @@ Module modDesignerControls
         {"cmbArmhole", {"ArmDropSetting", ""}}, {"cmbBLDartLength", {"LBDartLength", ""}}, {"cmbBUDartLength", {"UBDartLength", ""}},
         {"cmbFLDartLength", {"LFDartLength", ""}}, {"cmbFUDartLength", {"UFDartLength", ""}}, {"cmbButton", {"ButtonWidth", ""}},
         {"cmbCollar", {"CollarWidth", ""}}, {"cmbFHemDepth", {"FrontHemDepth", ""}}, {"cmbHem", {"HemWidth", ""}},
-        {"cmbKickPleat", {"KickPleatHeight", ""}}, {"cmbPktBag", {"BagDepth", ""}}, {"cmbWaistband", {"WaistbandWidth", ""}}, {"cmbTorsoCirc", {"TorsoCir", ""}},
+        {"cmbKickPleat", {"KickPleatHeight", ""}}, {"cmbSkirtLength", {"SkirtFinLength", ""}}, {"cmbPktBag", {"BagDepth", ""}}, {"cmbWaistband", {"WaistbandWidth", ""}}, {"cmbTorsoCirc", {"TorsoCir", ""}},
         {"cmbFacings", {"FacingWidth", "Facings"}}, {"cmbSeams", {Nothing, "Seams"}}, {"cmbFlare", {"HemFlare", "Flare"}},
         {"cmbDartPtVert", {"DartPtVert", "RaiseWaist"}}, {"cmbLength", {Nothing, "ComboLength"}}, {"cmbBodiceLength", {Nothing, "ComboLength"}},
         {"cmbCbExtension", {"CbExtension", "CbExtension"}}, {"cmbCfExtension", {"CfExtension", "CfExtension"}},
@@ -46,7 +46,10 @@ Module modDesignerControls
     ''' <summary>A designer's list picked: a number sets the field it stands for (in stored units) and redrafts.</summary>
     Friend Sub SetDesignerList(ctl As Control)
         Dim s As String() = Nothing
+        If ctl.Name Like "cmbPocket#" Then SetDesignerPocket(CInt(ctl.Tag)) : Return
         If Not SettingLists.TryGetValue(ctl.Name, s) Then s = {ctl.Name.Substring(3), ""}
+        ' a pocket's (Tag 1-4) or flap's (5-8) size, as frmEDresses' cmbPktWidth/Height handlers set it
+        If ctl.Name Like "cmbPkt*#" Then s = {If(CInt(ctl.Tag) > 4, "UFlap", "UPocket") & ctl.Name.Substring(6, ctl.Name.Length - 7), If(CInt(ctl.Tag) > 4, "FlapSize", "PktSize")}
         Select Case ctl.Name
             Case "cmbStretch", "cmbZipperType"
                 If ctl.Name = "cmbZipperType" Then udtSetting.ZipperType = CType(ctl, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex : s(1) = ""
@@ -73,6 +76,28 @@ Module modDesignerControls
             gdCapIncrement = 0
         End If
         UpdateDesigner(s(1), True)
+    End Sub
+
+    ''' <summary>
+    ''' A pocket (1-4) or flap (5-8) list picked, as frmEDresses' pocket handlers take it: the slot's pocket and
+    ''' its default size, then the size lists and a redraft (of the pocket while the Pocket tab is open).
+    ''' </summary>
+    Private Sub SetDesignerPocket(i As Integer)
+        Dim dHeight, dWidth As Double
+        Dim o As ValueType = udtStyle
+        GetType(NewStyle).GetField("Pocket" & i).SetValue(o, cmbPocket(i).SelectedIndex)
+        udtStyle = CType(o, NewStyle)
+        o = udtStyleText
+        GetType(NewStyleText).GetField("Pocket" & i).SetValue(o, cmbPocket(i).Text)
+        udtStyleText = CType(o, NewStyleText)
+        EnablePocketSettings()
+        If i > 4 Then GetDefaultFlapSizes(cmbPocket(i).Text, dHeight, dWidth) : udtSetting.UFLapHeight = dHeight : udtSetting.UFlapWidth = dWidth
+        If i <= 4 Then GetDefaultPocketSizes(cmbPocket(i).Text, dHeight, dWidth) : udtSetting.UPocketHeight = dHeight : udtSetting.UPocketWidth = dWidth
+        cmbPocketHeight(i).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(i).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        SetCollectionsComboPocketSize()
+        SetCollectionsComboFlapSize()
+        SetCollectionStyleOptions(String.Empty)
     End Sub
 
     ''' <summary>

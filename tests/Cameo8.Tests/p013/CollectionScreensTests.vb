@@ -3,8 +3,8 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>
-    ''' The Deco Skirts and Historic designers' lists and option buttons, picked as a user does on the designer
-    ''' opened from the collections page (issue 57).
+    ''' The Deco Skirts, Historic and Ethnic designers' lists and option buttons, picked as a user does on the
+    ''' designer opened from the collections page (issue 57).
     ''' </summary>
     <Collection("p013")>
     Public Class CollectionScreensTests
@@ -21,7 +21,7 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
-        Public Sub DecoSkirtsAndHistoric_ALengthPickedOrAButtonClickedRedraftsTheStyle()
+        Public Sub DecoSkirtsHistoricAndEthnic_AListPickedOrAButtonClickedRedraftsTheStyle()
             DaywearStart.OpenForm("frmCollections")
             DaywearStart.WatchDialogs()
             My.MyProject.Forms.frmCollections.GetStyleName("PMB06", 18)
@@ -34,6 +34,14 @@ Namespace Global.GarviNia.Tests
             DispatcherTests.ClickOn(frmSkirt.optClosure1)
             Assert.Equal(1, udtStyle.LClosure)
             Assert.Equal("Button Front", udtStyleText.LClosure)
+            ' On the Pocket tab a pocket picked is drafted, and its size list sets its size.
+            frmSkirt.tabAll.SelectedTabPage = frmSkirt.tabPocket
+            Dim iCount As Integer = DaywearStart.EntityCount(CAD1)
+            Pick(frmSkirt.cmbPocket1, 2)
+            Assert.Equal(frmSkirt.cmbPocket1.SelectedIndex, udtStyle.Pocket1)
+            Assert.NotEqual(iCount, DaywearStart.EntityCount(CAD1))
+            Pick(frmSkirt.cmbPktWidth1, 2)
+            Assert.Equal(CDbl(frmSkirt.cmbPktWidth1.Text) / udtGlobal.dUnits, udtSetting.UPocketWidth)
 
             DaywearStart.OpenForm("frmCollections")
             My.MyProject.Forms.frmCollections.GetStyleName("PMB01", 14)
@@ -44,11 +52,39 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(CInt(CInt(frmHist.cmbBodiceLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb), CInt(udtSetting.FinLength))
             Assert.True(Span().Low < dLow - 5, "Historic: Bodice Length changes no bodice")
             ' The historic buttons carry no Tag: each takes its slot in the control array the style is read under.
-            Dim iCount As Integer = DaywearStart.EntityCount(CAD1)
+            iCount = DaywearStart.EntityCount(CAD1)
             DispatcherTests.ClickOn(frmHist.optBClosure3)
             Assert.Equal(3, udtStyle.BClosure)
             Assert.NotEqual(iCount, DaywearStart.EntityCount(CAD1))
+            ' Skirt Length (the SkirtFinLength it shows, which the undergarments' skirts read).
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB03", 14)
+            Application.DoEvents()
+            SelectStyle("Petticoat")
+            Dim dLength As Double = Span().High - Span().Low
+            Pick(frmHist.cmbSkirtLength, 10)
+            Assert.Equal(CInt(frmHist.cmbSkirtLength.Text) / udtGlobal.dUnits, udtSetting.SkirtFinLength)
+            Assert.True(Span().High - Span().Low > dLength + 5, "Historic: Skirt Length changes no skirt")
+
+            ' Ethnic's Side Seam Drop and Pant Length (the PantsFinLength it shows).
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            SelectStyle("Harem Pants")
+            Dim frmEth = My.MyProject.Forms.frmEthnic
+            dLength = Span().High - Span().Low
+            Pick(frmEth.cmbPantLength, 5)
+            Assert.Equal(CInt(frmEth.cmbPantLength.Text) / udtGlobal.dUnits, udtSetting.PantsFinLength)
+            Assert.True(Span().High - Span().Low > dLength + 3, "Ethnic: Pant Length changes no pants")
+            Pick(frmEth.cmbSsDrop, 2)
+            Assert.Equal(CDbl(frmEth.cmbSsDrop.Text) / udtGlobal.dUnits, udtSetting.SsDrop)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        Private Shared Sub SelectStyle(sStyle As String)
+            Dim lst = CType(lstMainStyles, ListBox)
+            lst.SelectedIndex = lst.FindStringExact(sStyle)
+            DispatcherTests.ClickOn(lst)
         End Sub
 
         ''' <summary>
@@ -64,9 +100,7 @@ Namespace Global.GarviNia.Tests
             DaywearStart.OpenForm("frmCollections")
             My.MyProject.Forms.frmCollections.GetStyleName("PMB01", 14)
             Application.DoEvents()
-            Dim lst = CType(lstMainStyles, ListBox)
-            lst.SelectedIndex = lst.FindStringExact("14th Cotehardie")
-            DispatcherTests.ClickOn(lst)
+            SelectStyle("14th Cotehardie")
             Dim frmHist = My.MyProject.Forms.frmHistoric
             Pick(frmHist.cmbShoulderLength, 3)
             Assert.Equal(CDbl(frmHist.cmbShoulderLength.Text) / udtGlobal.dUnits, udtSetting.ShoulderLength)
