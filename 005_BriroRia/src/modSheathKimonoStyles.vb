@@ -70,9 +70,8 @@ Module modSheathKimonoStyles
             Locate(NeckPt, ShoulderPt, udtSetting.SleeveLength + dSleeveCapHeight + gdFShLth, TopWristPt)
             'drop the wrist
             dAngle = DEG2RAD(4)
-            ' The wrist is placed by length from NeckPt, using SleeveLength + 6 + shoulder rather
-            ' than the cap height used just above. For example, SleeveLength 20 and shoulder 5
-            ' give 29 in the Locate but 31 here.
+            ' LinePt turns the wrist about NeckPt: it keeps the length the Locate gave it (SleeveLength
+            ' + cap height + shoulder); the length passed here is not read.
             LinePt(NeckPt, TopWristPt, udtSetting.SleeveLength + 6 + gdFShLth, -dAngle, TopWristPt)
 
 
