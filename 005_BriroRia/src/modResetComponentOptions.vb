@@ -36,11 +36,17 @@ Module modResetComponentOptions
 
     End Sub
 
+    ''' <summary>A part that links these rules but numbers its closure buttons otherwise (007's knit screens) takes
+    ''' its closure to their numbers (bToRules) and back before the lower closure and the buttons take it.</summary>
+    Partial Private Sub TakePartClosureNumbers(bToRules As Boolean)
+    End Sub
+
     Friend Sub ResetFrontClosureOption()
 
         Dim strTitle As String
 
         Try
+            TakePartClosureNumbers(True)
             'BEGIN IMPLEMENTATION OF ADDTIONAL CLOSURES FOR Bodysuits
             'Add-on Closures for Bodysuits Only
             strTitle = udtStyleText.UStyle
@@ -197,6 +203,7 @@ Module modResetComponentOptions
 
             End Select
 
+            TakePartClosureNumbers(False)
             'IMPORTANT PART
             'SET THE LOWER CLOSURE TO THE UPPER CLOSURE.
             udtStyle.LClosure = udtStyle.UClosure

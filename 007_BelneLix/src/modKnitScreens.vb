@@ -7,9 +7,10 @@
 ''' takes the button's number. Both screens call this after their own Load has drafted the new style (frm*.FENTEVEX.vb).
 ''' </summary>
 Module modKnitScreens
+    Friend ReadOnly i005() As Integer = {1, 2, 8, 7, 3, 5, 0}
+    Friend ReadOnly i007() As Integer = {3, 4, 5, 8, 2, 6, 0}
+
     Friend Sub SetKnitScreenOptions()
-        Dim i005() As Integer = {1, 2, 8, 7, 3, 5, 0}
-        Dim i007() As Integer = {3, 4, 5, 8, 2, 6, 0}
         Dim rcRows() As Rectangle = i005.Select(Function(i) UClosureBtns(i).Bounds).ToArray()
         Dim sRows() As String = i005.Select(Function(i) UClosureBtns(i).Text).ToArray()
         Dim grp As Control = UClosureBtns(0).Parent
@@ -34,20 +35,27 @@ Module modKnitScreens
         For i As Integer = 0 To sBDarts.Length - 1
             UBDartBtns(i).Text = sBDarts(i)
         Next
-        ' ResetStructures gives a new style 005's Single Breasted (1); so does 005's ResetFrontClosureOption (a style's or
-        ' a neckline's reset), which checks its button: hidden here, so its check takes 007's
-        AddHandler UClosureBtns(1).CheckedChanged, AddressOf TakeKnitSingleBreasted
+        ' ResetStructures gives a new style 005's Single Breasted (1)
         If udtStyle.UClosure = 1 Then
             TakeKnitSingleBreasted()
             SetStyleFromControl(UClosureBtns(3))
         End If
     End Sub
 
-    ''' <summary>005's Single Breasted (1) is 007's 3, the lower closure the reset copies from it too; the reset's caller redrafts.</summary>
+    ''' <summary>005's Single Breasted (1) is 007's 3, the lower closure ResetStructures gives too.</summary>
     Private Sub TakeKnitSingleBreasted()
         If udtStyle.UClosure <> 1 Then Return
         udtStyle.UClosure = 3
         If udtStyle.LClosure = 1 Then udtStyle.LClosure = 3
         UClosureBtns(3).Checked = True
+    End Sub
+End Module
+
+''' <summary>005's ResetFrontClosureOption (linked) writes its rules in 005's closure numbers: 007's closure goes to them
+''' before the rules and back to 007's after, the number of the button SetKnitScreenOptions puts in 005's place.</summary>
+Partial Module modResetComponentOptions
+    Private Sub TakePartClosureNumbers(bToRules As Boolean)
+        Dim i As Integer = Array.IndexOf(If(bToRules, i007, i005), udtStyle.UClosure)
+        If i >= 0 Then udtStyle.UClosure = If(bToRules, i005, i007)(i)
     End Sub
 End Module

@@ -44,7 +44,30 @@ Namespace Global.BelneLix.Tests
             KnitsStart.ClickOn(optZipper)
             Assert.Equal(2, udtStyle.UClosure)
             AssertClosedOutline(gActiveCAD, "Classic Top front with a front zipper", 100, colSeams)
+            Dim dZipperCf As Double = FrontLines().Max(Function(l) Math.Max(l.A.X, l.B.X))
+            ' the closure resets (005's rules) in 007's numbers: Shelley takes no Button Placket (007's 5), the Yoga Top's
+            ' Mandarin collar takes the Front Zipper (007's 2; 005's 3 is 007's Single Breasted)
+            Dim frm = My.MyProject.Forms.frmBlouses
+            KnitsStart.ClickOn(UClosureBtns(5))
+            PickFromList(frm.lstFNeckStyles, "Shelley")
+            AssertClosureDrafted(3, "Single Breasted")
+            Assert.True(FrontLines().Max(Function(l) Math.Max(l.A.X, l.B.X)) > dZipperCf + 0.4, "Single Breasted draws its extension past the zipper's centre front")
+            PickFromList(frm.lstMainStyles, "Yoga Top")
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            PickFromList(frm.lstCollarStyles, "Mandarin")
+            frm.tabAll.SelectedTabPage = frm.tabStyle
+            Application.DoEvents()
+            AssertClosureDrafted(2, "Front Zipper")
             Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ''' <summary>The closure, its text and the visible checked button agree, and the front draft is closed.</summary>
+        Private Shared Sub AssertClosureDrafted(iClosure As Integer, sClosure As String)
+            Assert.Equal(iClosure, udtStyle.UClosure)
+            Assert.Equal(sClosure, udtStyleText.UClosure)
+            Assert.Equal(sClosure, UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Checked).Text)
+            AssertClosedOutline(gActiveCAD, udtStyleText.UStyle & " front, " & sClosure, 100, colSeams)
         End Sub
 
         ' Job: No Closure on the Tops screen drafts the front with a straight hem at centre front and its hem
