@@ -1,6 +1,6 @@
 ' ResetFrontDartOption, ResetFrontNecklineOption and ResetBackNecklineOption of modResetComponentOptions.vb, the women's rules,
 ' that 007 also compiles (linked; it takes the rest of its modResetComponentOptions from 005): moved here as they stand;
-' Single Breasted takes 007's number (3).
+' 007's Single Breasted is its own 3.
 
 Partial Module modResetComponentOptions
 
@@ -168,10 +168,14 @@ Partial Module modResetComponentOptions
                     End Select
                 Case Else
                     ' Closures 11 to 14 depend on a specific neckline, so they drop to Single
-                    ' Breasted (007's 3) before the neckline becomes Jewel.
+                    ' Breasted (013's 1, 007's 3) before the neckline becomes Jewel.
                     Select Case udtStyle.UClosure
                         Case 11, 12, 13, 14
+#If VELROVEX Then
+                            udtStyle.UClosure = 1
+#Else
                             udtStyle.UClosure = 3
+#End If
                             udtStyleText.UClosure = "Single Breasted"
                             UClosureBtns(udtStyle.UClosure).Checked = True
                     End Select
