@@ -97,7 +97,7 @@ Friend Enum eULengths
     Knee = 4
 End Enum
 Friend Enum eFitTypes
-    BodyFit = 0
+    BodyFit = 2
 End Enum
 Friend Enum eArmholeTypes
     Halter = 0
@@ -106,8 +106,8 @@ Friend Enum eArmholeTypes
 End Enum
 Friend Enum eUclosures
     NoClosure = 0
-    Sewn = 1
-    Tiers = 2
+    Sewn = 5
+    Tiers = 3
 End Enum
 Friend Enum eMainGarmentMenus
     SpecialEvent = 0
@@ -1328,9 +1328,9 @@ Module modVELSANIAConstants
     Friend Const ONE As Integer = 1
     Friend Const Symbols As Integer = 88
     Friend Const conSewLayer As Integer = 89
-    Friend Const UL_HIGH_WAISTLINE As Integer = 90
-    Friend Const UL_NATURAL_WAISTLINE As Integer = 91
-    Friend Const UL_SMOCKED_WAISTLINE As Integer = 92
+    Friend Const UL_HIGH_WAISTLINE As Integer = 4
+    Friend Const UL_NATURAL_WAISTLINE As Integer = 0
+    Friend Const UL_SMOCKED_WAISTLINE As Integer = 1
     Friend Const DART_ONE As Integer = 1
     Friend Const YOKE_SEAM As Integer = 94
     Friend Const ARMSCYE_YOKE_SEAM As Integer = 95
@@ -1545,8 +1545,8 @@ Module modVELSANIAConstants
     Friend Const nYOKE As Integer = 229
     Friend Const nNOTCHED As Integer = 230
     Friend Const nNOTCH_JEANS_WC As Integer = 231
-    Friend Const FBlock As Integer = 232
-    Friend Const BBlock As Integer = 233
+    Friend Const FBlock As Integer = 1
+    Friend Const BBlock As Integer = 1
     ' The armhole types LoadSleevesListBox lists sleeves for (eArmholeType).
     Friend Const SetIn As Integer = eArmholeType.SetIn
     Friend Const Halter As Integer = eArmholeType.Sleeveless

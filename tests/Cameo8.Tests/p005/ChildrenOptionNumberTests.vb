@@ -140,7 +140,8 @@ Namespace Global.BriroRia.Tests
 
         ''' <summary>
         ''' The Dresses' bodice length buttons and the skirt list: Midriff offers Waist's list, Empire the thigh-length list
-        ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked).
+        ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked)
+        ''' with the Straight waists' skirts; the closures and the waist fit pick their lists, each length its boxes.
         ''' </summary>
         <Fact>
         Public Sub Dresses_EachBodiceLengthOffersItsSkirtList()
@@ -158,6 +159,19 @@ Namespace Global.BriroRia.Tests
             Assert.Contains("Scarf Hem", lstEmpire)
             Assert.DoesNotContain("Tiered", lstEmpire)
             Assert.DoesNotContain("Yoked", Pick(frm.optBodLength4))
+            ' Drop: the raised waist and waist styles; both Straight offer the block-waist skirts.
+            Assert.True(frm.cmbRaiseWaist.Enabled And frm.optFWaistStyle1.Enabled)
+            Pick(frm.optFWaistStyle1)
+            Assert.Contains("Wrap", Pick(frm.optBWaistStyle1))
+            Pick(frm.optBodLength0)
+            Assert.True(frm.cmbLength.Enabled And Not frm.cmbSkirtLength.Enabled)
+            ' Waist: Single Breasted drops Knife Pleats, Side Zipper offers Asymmetrical, Semi-Fitted no Box Pleats.
+            Pick(frm.optBodLength1)
+            Assert.DoesNotContain("Knife Pleats", Pick(frm.optClosure1))
+            Assert.Contains("Asymmetrical", Pick(frm.optClosure5))
+            Dim lstFit = Pick(frm.optWaistFit2)
+            Assert.DoesNotContain("Box Pleats", lstFit)
+            Assert.Contains("Tiered", lstFit)
         End Sub
 
     End Class
