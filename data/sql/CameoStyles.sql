@@ -40,7 +40,7 @@ CREATE TABLE [Config] (
   [ShowSpecSheets] bit,
   [StylesExpand] bit
 );
-INSERT INTO [Config] ([ID], [LaunchInstance], [OpenExpand], [RemindPrintMarks], [RemindPrintNoSeams], [RemindPrintPDF], [RemindTakeMeas], [RemindUpdate], [SaveExpand], [ShowAllCharts], [ShowNoPatternSheets], [ShowNoSpecSheets], [ShowPatternSheets], [ShowSloper], [ShowSpecSheets], [StylesExpand]) VALUES (0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO [Config] ([ID], [LaunchInstance], [OpenExpand], [RemindPrintMarks], [RemindPrintNoSeams], [RemindPrintPDF], [RemindTakeMeas], [RemindUpdate], [SaveExpand], [ShowAllCharts], [ShowNoPatternSheets], [ShowNoSpecSheets], [ShowPatternSheets], [ShowSloper], [ShowSpecSheets], [StylesExpand]) VALUES (0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 1, 1, 1, 0, 1, 0);
 
 CREATE TABLE [FilePaths] (
   [ID] int PRIMARY KEY,
@@ -393,7 +393,7 @@ CREATE TABLE [Styles] (
   [NumDarts] int,
   [NumPieces] int,
   [PatternSheet] bit,
-  [PatternSpecSheet] bit,
+  [PatternSpecSheet] bit DEFAULT 0,
   [PieceNames] nvarchar(255) COLLATE NOCASE,
   [PieceTypes] nvarchar(255) COLLATE NOCASE,
   [RulesDone] int,
