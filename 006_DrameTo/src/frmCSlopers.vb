@@ -44,4 +44,21 @@ Partial Public Class frmCSlopers
         GarmentToolbars(CStr(e.Item.Tag))
     End Sub
 
+    Private Sub SettingLists_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbArmhole.SelectedIndexChanged, cmbBCrotchExt.SelectedIndexChanged, cmbBDartPosition.SelectedIndexChanged, cmbBLDartLength.SelectedIndexChanged, cmbBNeckDepth.SelectedIndexChanged, cmbCbDrop.SelectedIndexChanged,
+            cmbCfDrop.SelectedIndexChanged, cmbChestEase.SelectedIndexChanged, cmbCrotchEase.SelectedIndexChanged, cmbCrotchWidth.SelectedIndexChanged, cmbFCrotchExt.SelectedIndexChanged, cmbFDartPosition.SelectedIndexChanged,
+            cmbFLDartLength.SelectedIndexChanged, cmbFNeckDepth.SelectedIndexChanged, cmbHipDepth.SelectedIndexChanged, cmbHipEase.SelectedIndexChanged, cmbHipShape.SelectedIndexChanged, cmbInseamLength.SelectedIndexChanged,
+            cmbLength.SelectedIndexChanged, cmbLowWaist.SelectedIndexChanged, cmbNeckPoint.SelectedIndexChanged, cmbNeckWidth.SelectedIndexChanged, cmbPantHemMove.SelectedIndexChanged, cmbSeams.SelectedIndexChanged,
+            cmbShoulderHeight.SelectedIndexChanged, cmbShoulderLength.SelectedIndexChanged, cmbShoulderPoint.SelectedIndexChanged, cmbSideArmPoint.SelectedIndexChanged, cmbSsDrop.SelectedIndexChanged, cmbSsMove.SelectedIndexChanged,
+            cmbWaistEase.SelectedIndexChanged
+        If bIsLoading Then Return
+        SloperListChanged(CType(sender, Control))
+    End Sub
+
+    Private Sub Options_CheckedChanged(sender As Object, e As EventArgs) Handles chkWildCut.CheckedChanged, optBWaistDarts1.CheckedChanged, optBWaistDarts2.CheckedChanged, optBWaistDarts3.CheckedChanged, optFWaistDarts1.CheckedChanged, optFWaistDarts2.CheckedChanged,
+            optFWaistDarts3.CheckedChanged, optLeotardLeg1.CheckedChanged, optLeotardLeg2.CheckedChanged, optLeotardLeg3.CheckedChanged, optLeotardLeg4.CheckedChanged, optWaistFit1.CheckedChanged,
+            optWaistFit3.CheckedChanged
+        If bIsLoading Then Return
+        SloperOptionChanged(CType(sender, CheckEdit))
+    End Sub
+
 End Class

@@ -70,8 +70,57 @@ Module modSloperScreens
             btnSloper.Caption = "Hide Overlay"
         End If
 
+        LoadSloperOptions(lst.Parent)
         UpdateStyle()
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
+    End Sub
+
+    ''' <summary>The lists named otherwise than the udtSetting field modCommonComboBoxes shows in them (cmbX shows udtSetting.X).</summary>
+    Private ReadOnly SloperListFields As New Dictionary(Of String, String) From {
+        {"cmbArmhole", "ArmDropSetting"}, {"cmbBLDartLength", "LBDartLength"}, {"cmbBShoulderDart", "BShoulderDartLength"},
+        {"cmbBUDartLength", "UBDartLength"}, {"cmbFLDartLength", "LFDartLength"}, {"cmbFUDartLength", "UFDartLength"},
+        {"cmbInseamLength", "PantsFinLength"}, {"cmbSeams", "SeamAll"}}
+
+    ''' <summary>The option groups (optX1, optX2 ...) and the udtStyle field whose value is the button's number.</summary>
+    Private ReadOnly SloperOptionFields As New Dictionary(Of String, String) From {
+        {"optWaistFit", "WaistFit"}, {"optFWaistDarts", "NumFWaistDarts"}, {"optBWaistDarts", "NumBWaistDarts"},
+        {"optLeotardLeg", "LeotardLegStyle"}, {"optBraShape", "BraCupShape"}}
+
+    ''' <summary>The screen's option buttons take their number as Tag, act as one group each and show the style's value.</summary>
+    Private Sub LoadSloperOptions(ByVal pnl As Control)
+        For Each opt As CheckEdit In pnl.Controls.OfType(Of CheckEdit)()
+            Dim sGroup As String = opt.Name.TrimEnd("0123456789".ToCharArray())
+            If Not SloperOptionFields.ContainsKey(sGroup) Then Continue For
+            opt.Tag = opt.Name.Substring(sGroup.Length)
+            opt.Properties.RadioGroupIndex = SloperOptionFields.Keys.ToList().IndexOf(sGroup)
+            opt.Checked = CInt(GetType(NewStyle).GetField(SloperOptionFields(sGroup)).GetValue(udtStyle)) = CInt(opt.Tag)
+        Next
+    End Sub
+
+    ''' <summary>A list picked: the setting it shows takes its value and the sloper is drafted again.</summary>
+    Friend Sub SloperListChanged(ByVal cmb As Control)
+        If Not IsNumeric(cmb.Text) Then Exit Sub
+        If cmb.Name = "cmbLength" Then
+            udtSetting.FinLength = CDbl(cmb.Text) / udtGlobal.dUnits - udtMeas.Cb ' it shows Cb + FinLength
+        Else
+            SetSettingFromCombo(cmb, If(SloperListFields.ContainsKey(cmb.Name), SloperListFields(cmb.Name), Nothing))
+        End If
+        ' the drafts read Armdrop, which starts from ArmDropSetting (006 adds no bicep drop)
+        If cmb.Name = "cmbArmhole" Then udtSetting.Armdrop = udtSetting.ArmDropSetting
+        UpdateStyle()
+    End Sub
+
+    ''' <summary>An option button or Wild Cut clicked: the style field it stands for takes it and the sloper is drafted again.</summary>
+    Friend Sub SloperOptionChanged(ByVal opt As CheckEdit)
+        Dim sGroup As String = opt.Name.TrimEnd("0123456789".ToCharArray())
+        If opt.Name = "chkWildCut" Then
+            udtStyle.WildCut = opt.Checked
+        ElseIf opt.Checked AndAlso SloperOptionFields.ContainsKey(sGroup) Then
+            SetStyleFromOption(opt, SloperOptionFields(sGroup))
+        Else
+            Exit Sub
+        End If
+        UpdateStyle()
     End Sub
 
     ''' <summary>A click in the style list drafts the sloper picked.</summary>

@@ -170,6 +170,29 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The sloper screen's lists and option buttons take effect: Armhole Depth sets the armhole's drop the drafts
+        ''' read, Waist Fit and Front Waist Darts act as one group each and set the style, and the Skirt drafts the darts picked.
+        ''' </summary>
+        <Fact>
+        Public Sub SloperScreen_ListsAndOptionsRedraftTheSloper()
+            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Assert.True(frm.optWaistFit1.Checked)
+            frm.cmbArmhole.SelectedIndex = frm.cmbArmhole.Properties.Items.IndexOf(1.5)
+            Assert.Equal(1.5, udtSetting.ArmDropSetting)
+            Assert.Equal(1.5, udtSetting.Armdrop)
+            frm.optWaistFit3.Checked = True
+            Assert.False(frm.optWaistFit1.Checked)
+            Assert.Equal(3, udtStyle.WaistFit)
+            Assert.Equal("Unfitted", udtStyleText.WaistFit)
+            FitStart.PickStyle("Skirt")
+            Dim iEntities As Integer = FitStart.EntityCount(gActiveCAD)
+            frm.optFWaistDarts2.Checked = True
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            Assert.True(FitStart.EntityCount(gActiveCAD) > iEntities, "the second front dart")
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Summary_TheStyleSummaryDocumentShowsTheSloper()
             FitStart.OpenSloperScreen(0)
