@@ -462,6 +462,7 @@ Partial Class frmMSlopers
         Me.tbSloper.Caption = "Hide Overlay"
         Me.tbSloper.Id = 5
         Me.tbSloper.Name = "tbSloper"
+        Me.tbSloper.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph
         Me.tbSloper.Tag = "tbSloper"
         Me.tbZoomAll.Caption = "Zoom All"
         Me.tbZoomAll.Id = 6

@@ -63,4 +63,15 @@ Partial Public Class frmWSlopers
         SloperOptionChanged(CType(sender, CheckEdit))
     End Sub
 
+    Private Sub ShapeBoxes_EditValueChanged(sender As Object, e As EventArgs) Handles seFArmUpDown.EditValueChanged, seFArmLeftRight.EditValueChanged, seBArmUpDown.EditValueChanged, seBArmLeftRight.EditValueChanged,
+            seFPantUpDown.EditValueChanged, seFPantLeftRight.EditValueChanged, seBPantUpDown.EditValueChanged, seBPantLeftRight.EditValueChanged
+        If bIsLoading Then Return
+        SloperShapeChanged(CType(sender, SpinEdit))
+    End Sub
+
+    Private Sub ShapeResets_Click(sender As Object, e As EventArgs) Handles btnFArmReset.Click, btnBArmReset.Click, btnFPantReset.Click, btnBPantReset.Click
+        If bIsLoading Then Return
+        SloperShapeReset(CType(sender, Control))
+    End Sub
+
 End Class

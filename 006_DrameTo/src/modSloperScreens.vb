@@ -123,6 +123,30 @@ Module modSloperScreens
         UpdateStyle()
     End Sub
 
+    ''' <summary>An armhole or crotch shape box changed: the setting LoadShapeSettings shows in it takes its value and the sloper is drafted again.</summary>
+    Friend Sub SloperShapeChanged(ByVal se As SpinEdit)
+        Dim d As Double = Convert.ToDouble(se.Value)
+        Select Case se.Name
+            Case "seFArmUpDown" : udtSetting.FChestLevel = d
+            Case "seFArmLeftRight" : udtSetting.FChestWidth = d
+            Case "seBArmUpDown" : udtSetting.BChestLevel = d
+            Case "seBArmLeftRight" : udtSetting.BChestWidth = d
+            Case "seFPantUpDown" : udtSetting.FCrotchHeight = d
+            Case "seFPantLeftRight" : udtSetting.FCrotchWidth = d
+            Case "seBPantUpDown" : udtSetting.BCrotchHeight = d
+            Case "seBPantLeftRight" : udtSetting.BCrotchWidth = d
+        End Select
+        UpdateStyle()
+    End Sub
+
+    ''' <summary>A Reset button (btnFArmReset ...): its two shape boxes (seFArmUpDown, seFArmLeftRight) go back to 0.</summary>
+    Friend Sub SloperShapeReset(ByVal btn As Control)
+        Dim sBoxes As String = "se" & btn.Name.Substring(3).Replace("Reset", "")
+        For Each se As SpinEdit In btn.Parent.Controls.OfType(Of SpinEdit)().Where(Function(s) s.Name.StartsWith(sBoxes))
+            se.Value = 0
+        Next
+    End Sub
+
     ''' <summary>A click in the style list drafts the sloper picked.</summary>
     Friend Sub SloperStyleClick(ByVal lst As ImageListBoxControl)
         If lst.SelectedIndex < 0 Then Exit Sub

@@ -172,7 +172,7 @@ Namespace Global.DrameTo.Tests
 
         ''' <summary>
         ''' The sloper screen's lists and option buttons take effect: Armhole Depth sets the armhole's drop the drafts
-        ''' read, Waist Fit and Front Waist Darts act as one group each and set the style, and the Skirt drafts the darts picked.
+        ''' read, its shape box and Reset its chest level, Waist Fit and Front Waist Darts act as one group each and set the style, and the Skirt drafts the darts picked.
         ''' </summary>
         <Fact>
         Public Sub SloperScreen_ListsAndOptionsRedraftTheSloper()
@@ -181,6 +181,11 @@ Namespace Global.DrameTo.Tests
             frm.cmbArmhole.SelectedIndex = frm.cmbArmhole.Properties.Items.IndexOf(1.5)
             Assert.Equal(1.5, udtSetting.ArmDropSetting)
             Assert.Equal(1.5, udtSetting.Armdrop)
+            frm.seFArmUpDown.Value = 1
+            Assert.Equal(1.0, udtSetting.FChestLevel)
+            frm.btnFArmReset.PerformClick()
+            Assert.Equal(0.0, udtSetting.FChestLevel)
+            Assert.Equal(0D, frm.seFArmUpDown.Value)
             frm.optWaistFit3.Checked = True
             Assert.False(frm.optWaistFit1.Checked)
             Assert.Equal(3, udtStyle.WaistFit)

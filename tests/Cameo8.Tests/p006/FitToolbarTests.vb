@@ -95,6 +95,12 @@ Namespace Global.DrameTo.Tests
             Dim frm = Click("tbSloper")
             Assert.Equal(Not bShown, udtGlobal.ShowSloper)
             Assert.Equal(If(udtGlobal.ShowSloper, "Hide Overlay", "Show Overlay"), frm.tbSloper.Caption)
+            ' the click gives the button its overlay glyph: the caption still shows beside it
+            Dim All As Func(Of Control, IEnumerable(Of Control)) = Nothing
+            All = Function(c) c.Controls.Cast(Of Control)().SelectMany(Function(k) {k}.Concat(All(k)))
+            Dim ti = All(frm).OfType(Of ToolStrip)().SelectMany(Function(ts) ts.Items.Cast(Of ToolStripItem)()).First(Function(t) t.Text = frm.tbSloper.Caption)
+            Assert.NotNull(ti.Image)
+            Assert.Equal(ToolStripItemDisplayStyle.ImageAndText, ti.DisplayStyle)
             Dim iCount As Integer = FitStart.EntityCount(frm.CAD1)
             frm.tbZoomAll.PerformClick()
             frm.tbSloper.PerformClick()
