@@ -152,9 +152,9 @@ Module modSloperScreens
         If lst.SelectedIndex < 0 Then Exit Sub
         Application.DoEvents()
         udtStyleText.UStyle = lst.Text
-        ' the Bodysuit's pants, 006's casing slacks (SlacksFront/SlacksBack draw no darts), join its bodice at the
-        ' waist: 006's elastic waist, which GetPantDimensions takes no darts from; the others the reset's waistband
-        udtStyle.LWaist = If(lst.Text = "Bodysuit", WaistElastic, modConstants.Waistband)
+        ' the Knit Pants and the Bodysuit's pants, 006's casing slacks (SlacksFront/SlacksBack draw no darts): 006's elastic
+        ' waist, which GetPantDimensions takes no darts from (the Bodysuit's joins its bodice); the others the reset's waistband
+        udtStyle.LWaist = If(lst.Text = "Bodysuit" OrElse lst.Text = "Knit Pants", WaistElastic, modConstants.Waistband)
         UpdateStyle()
         gActiveCAD.DelayZoomAllTool(50)
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle
