@@ -152,9 +152,10 @@ Module modSloperScreens
         If lst.SelectedIndex < 0 Then Exit Sub
         Application.DoEvents()
         udtStyleText.UStyle = lst.Text
-        ' the Knit Pants and the Bodysuit's pants, 006's casing slacks (SlacksFront/SlacksBack draw no darts): 006's elastic
-        ' waist, which GetPantDimensions takes no darts from (the Bodysuit's joins its bodice); the others the reset's waistband
-        udtStyle.LWaist = If(lst.Text = "Bodysuit" OrElse lst.Text = "Knit Pants", WaistElastic, modConstants.Waistband)
+        ' the knits, drafted with no darts and no waistband piece (the Knit Pants and the Bodysuit's pants are 006's casing
+        ' slacks, SlacksFront/SlacksBack): 006's elastic waist, which GetPantDimensions takes no darts from (the Bodysuit's
+        ' joins its bodice) and the casings draw; the others the reset's waistband
+        udtStyle.LWaist = If({"Bodysuit", "Knit Pants", "Knit Skirt"}.Contains(lst.Text), WaistElastic, modConstants.Waistband)
         UpdateStyle()
         gActiveCAD.DelayZoomAllTool(50)
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle

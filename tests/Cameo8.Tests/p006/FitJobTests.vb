@@ -132,8 +132,8 @@ Namespace Global.DrameTo.Tests
         ''' The slopers start fitted at the waist: the Sheath front's side seam (layer 0) comes in at
         ''' the waist (Y 0) from its hip, the Leotard drafts a closed front and back, and so does the
         ''' Bodysuit: its bodice's sides come down to the waist and its pants' elastic waist meets
-        ''' the bodice's (the outlines: its bodice and pants take their seam allowances apart); the Knit Pants,
-        ''' the same casing slacks, take that elastic waist too.
+        ''' the bodice's (the outlines: its bodice and pants take their seam allowances apart); the Knit Skirt
+        ''' and Knit Pants take that elastic waist too.
         ''' </summary>
         <Fact>
         Public Sub Slopers_AreFittedAtTheWaist()
@@ -148,8 +148,14 @@ Namespace Global.DrameTo.Tests
             FitStart.PickStyle("Bodysuit")
             AssertClosedOutline(gActiveCAD, "Bodysuit", 0, colSeams)
             AssertClosedOutline(gActiveCAD, "Bodysuit", 1, colSeams)
-            ' the Knit Pants take the same elastic waist: no dart uptake (the centre front at X 0) up to its casing
-            FitStart.PickStyle("Knit Pants")
+            ' the Knit Skirt and Knit Pants take that elastic waist too: no zero-length line at the side waist (a spike in the
+            ' allowance) and no dart uptake (the pants' centre front at X 0 up to the top of their casing)
+            For Each sStyle In {"Knit Skirt", "Knit Pants"}
+                FitStart.PickStyle(sStyle)
+                For Each piece In {(8, colLFront), (9, colLBack), (8, colSeams), (9, colSeams)}
+                    Assert.DoesNotContain(PieceOutline(gActiveCAD, piece.Item1, piece.Item2), Function(sg) sg.Item1.Equals(sg.Item2))
+                Next
+            Next
             Dim lstFront = PieceOutline(gActiveCAD, 8, colLFront).SelectMany(Function(sg) {sg.Item1, sg.Item2}).ToList()
             Dim dTop As Double = lstFront.Max(Function(pt) pt.Item2)
             Assert.Equal(0.0, lstFront.Where(Function(pt) pt.Item2 = dTop).Max(Function(pt) pt.Item1))
