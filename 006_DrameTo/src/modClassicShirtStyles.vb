@@ -2,7 +2,8 @@
 ''' Woven shirt sloper (men's Shirt and Jumpsuit top, children's Top: modPatterns.DrawMenSlopers and
 ''' DrawChildrenSlopers). Written for 006, whose files call it and hold none: it follows the order of
 ''' 010's ClassicShirtFront/Back (chest, waist and hip, shirt neckline, shoulder, armhole, side seam,
-''' seams, label, back moved aside) with 006's own drafting routines, as MensKnitShirtFront/Back do.
+''' seams, label, back moved aside) with 006's own drafting routines, as MensKnitShirtFront/Back do (the men's
+''' chest from GetMenChest: GetChest's fitted back is the women's, from the underbust).
 ''' Front on layer 0, back on layer 1.
 ''' </summary>
 Module modClassicShirtStyles
@@ -36,7 +37,7 @@ Module modClassicShirtStyles
 
             GetSkirtFinLength(FrontFinLength, BackFinLength)
             HemAllowance = udtSetting.SeamAll
-            GetChest(FChest, BChest)
+            If udtGlobal.BodyType = eBodyType.Men Then GetMenChest(FChest, BChest) Else GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
             GetHip(FHip, BHip)
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
@@ -84,7 +85,7 @@ Module modClassicShirtStyles
         gActiveCAD.SetColor(-1, colUBack)
 
         GetSkirtFinLength(FrontFinLength, BackFinLength)
-        GetChest(FChest, BChest)
+        If udtGlobal.BodyType = eBodyType.Men Then GetMenChest(FChest, BChest) Else GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
         Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)

@@ -162,6 +162,17 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>The men's Shirt (and the Jumpsuit's top) takes the men's chest: its front is a quarter of the body, not the rest of a women's underbust back.</summary>
+        <Fact>
+        Public Sub MenShirt_FrontIsAQuarterOfTheChest()
+            FitStart.OpenSloperScreen(1)
+            FitStart.PickStyle("Shirt")
+            Dim lstX = PieceOutline(gActiveCAD, 0, colUFront).SelectMany(Function(sg) {sg.Item1.Item1, sg.Item2.Item1}).ToList()
+            Dim dQuarter As Double = Math.Max(udtMeas.ChestCir + udtSetting.ChestEase, udtMeas.HipCir + udtSetting.HipEase) / 4
+            Assert.InRange(lstX.Max() - lstX.Min(), dQuarter - 1, dQuarter + 1)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         ''' <summary>Slacks: the back, whose waist darts 005's routines draw on their layer 112, takes its seam allowance as the front does.</summary>
         <Fact>
         Public Sub Slacks_FrontAndBackTakeTheirSeamAllowance()
