@@ -132,7 +132,8 @@ Namespace Global.DrameTo.Tests
         ''' The slopers start fitted at the waist: the Sheath front's side seam (layer 0) comes in at
         ''' the waist (Y 0) from its hip, the Leotard drafts a closed front and back, and so does the
         ''' Bodysuit: its bodice's sides come down to the waist and its pants' elastic waist meets
-        ''' the bodice's (the outlines: its bodice and pants take their seam allowances apart).
+        ''' the bodice's (the outlines: its bodice and pants take their seam allowances apart); the Knit Skirt
+        ''' and Knit Pants take that elastic waist too.
         ''' </summary>
         <Fact>
         Public Sub Slopers_AreFittedAtTheWaist()
@@ -147,6 +148,28 @@ Namespace Global.DrameTo.Tests
             FitStart.PickStyle("Bodysuit")
             AssertClosedOutline(gActiveCAD, "Bodysuit", 0, colSeams)
             AssertClosedOutline(gActiveCAD, "Bodysuit", 1, colSeams)
+            ' the Knit Skirt and Knit Pants take that elastic waist too: no zero-length line at the side waist (a spike in the
+            ' allowance) and no dart uptake (the pants' centre front at X 0 up to the top of their casing)
+            For Each sStyle In {"Knit Skirt", "Knit Pants"}
+                FitStart.PickStyle(sStyle)
+                For Each piece In {(8, colLFront), (9, colLBack), (8, colSeams), (9, colSeams)}
+                    Assert.DoesNotContain(PieceOutline(gActiveCAD, piece.Item1, piece.Item2), Function(sg) sg.Item1.Equals(sg.Item2))
+                Next
+            Next
+            Dim lstFront = PieceOutline(gActiveCAD, 8, colLFront).SelectMany(Function(sg) {sg.Item1, sg.Item2}).ToList()
+            Dim dTop As Double = lstFront.Max(Function(pt) pt.Item2)
+            Assert.Equal(0.0, lstFront.Where(Function(pt) pt.Item2 = dTop).Max(Function(pt) pt.Item1))
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        ''' <summary>The men's Shirt (and the Jumpsuit's top) takes the men's chest: its front is a quarter of the body, not the rest of a women's underbust back.</summary>
+        <Fact>
+        Public Sub MenShirt_FrontIsAQuarterOfTheChest()
+            FitStart.OpenSloperScreen(1)
+            FitStart.PickStyle("Shirt")
+            Dim lstX = PieceOutline(gActiveCAD, 0, colUFront).SelectMany(Function(sg) {sg.Item1.Item1, sg.Item2.Item1}).ToList()
+            Dim dQuarter As Double = Math.Max(udtMeas.ChestCir + udtSetting.ChestEase, udtMeas.HipCir + udtSetting.HipEase) / 4
+            Assert.InRange(lstX.Max() - lstX.Min(), dQuarter - 1, dQuarter + 1)
             Assert.Empty(FitStart.Boxes)
         End Sub
 
@@ -167,6 +190,34 @@ Namespace Global.DrameTo.Tests
             Assert.True(udtSetting.SeamAll > 0)
             Assert.Contains(8L, lstSeamLayers)
             Assert.Contains(9L, lstSeamLayers)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' The sloper screen's lists and option buttons take effect: Armhole Depth sets the armhole's drop the drafts
+        ''' read, its shape box and Reset its chest level, Waist Fit and Front Waist Darts act as one group each and set the style, and the Skirt drafts the darts picked.
+        ''' </summary>
+        <Fact>
+        Public Sub SloperScreen_ListsAndOptionsRedraftTheSloper()
+            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Assert.True(frm.optWaistFit1.Checked)
+            frm.cmbArmhole.SelectedIndex = frm.cmbArmhole.Properties.Items.IndexOf(1.5)
+            Assert.Equal(1.5, udtSetting.ArmDropSetting)
+            Assert.Equal(1.5, udtSetting.Armdrop)
+            frm.seFArmUpDown.Value = 1
+            Assert.Equal(1.0, udtSetting.FChestLevel)
+            frm.btnFArmReset.PerformClick()
+            Assert.Equal(0.0, udtSetting.FChestLevel)
+            Assert.Equal(0D, frm.seFArmUpDown.Value)
+            frm.optWaistFit3.Checked = True
+            Assert.False(frm.optWaistFit1.Checked)
+            Assert.Equal(3, udtStyle.WaistFit)
+            Assert.Equal("Unfitted", udtStyleText.WaistFit)
+            FitStart.PickStyle("Skirt")
+            Dim iEntities As Integer = FitStart.EntityCount(gActiveCAD)
+            frm.optFWaistDarts2.Checked = True
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            Assert.True(FitStart.EntityCount(gActiveCAD) > iEntities, "the second front dart")
             Assert.Empty(FitStart.Boxes)
         End Sub
 
