@@ -53,11 +53,13 @@ Module modPDSDefinitions
     Friend Const PDS_USERTOOL_STYLEFILTER As Integer = 2214
     Friend Const PDS_USERTOOL_UNALIGN As Integer = 2260
 
-    ' selection filter tools: select all like the first selected object by ...
-    Friend Const MF_ATTACH_BYCOLOR As Integer = 4001
-    Friend Const MF_ATTACH_BYLAYER As Integer = 4002
-    Friend Const MF_ATTACH_BYLINEW As Integer = 4003
-    Friend Const MF_ATTACH_BYLTYPE As Integer = 4005
+    ' selection filter tools: select all like the first selected object by ... (the tool ids of
+    ' 011's SelectionFilter: 4004 kind, which BYCOLOR's case matches, 4000 layer, 4001 line type,
+    ' 4002 line width; ProcessCommands sends 4001 and 4002 here)
+    Friend Const MF_ATTACH_BYCOLOR As Integer = 4004
+    Friend Const MF_ATTACH_BYLAYER As Integer = 4000
+    Friend Const MF_ATTACH_BYLINEW As Integer = 4002
+    Friend Const MF_ATTACH_BYLTYPE As Integer = 4001
 
     ''' <summary>Program functions kept in glCurrUserTool while a file command runs; KEY_SYMBOL is
     ''' compared with an object kind.</summary>

@@ -197,4 +197,19 @@ Public Class PatternDesignEditToolTests
         Assert.Equal(4, PatternDesignJobTests.Count(cad))
     End Sub
 
+    ' Selection filter tools 4001 and 4002: all objects of the selected one's line type, then width
+    <Fact>
+    Public Sub SelectionFilterMatchesLineTypeThenWidth()
+        cad.AddLine(0, 1, 4, 1)
+        Dim lB As Long
+        cad.Last(lB)
+        Dim lA = SelectedLine(0, 0, 4, 0)
+        cad.SetLineType(lA, 18) : cad.SetLineWidth(lB, 3)
+        Tool(4001)
+        Assert.True(cad.IsSelected(lA)) : Assert.False(cad.IsSelected(lB))
+        cad.DeSelectAll() : cad.Select(lB)
+        Tool(4002)
+        Assert.True(cad.IsSelected(lB)) : Assert.False(cad.IsSelected(lA))
+    End Sub
+
 End Class
