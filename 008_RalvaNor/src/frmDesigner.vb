@@ -239,6 +239,7 @@ Friend Class frmDesigner
             Case "HemSweep" : Return "HemlineSweep"
             Case "CbStyle" : Return "CbBackStyle"
             Case "Waistline" : Return "LWaist"
+            Case "IntegratedPocket" : Return "LPocket"
             Case Else : Return sColumn
         End Select
     End Function

@@ -51,7 +51,7 @@ STEPS = {
     'Hem Shape': ['Straight', 'Curved'],
     'Hemline Sweep': ['Straight', 'Flared'],
     'Pant Leg Style': ['Straight', 'Tapered', 'Wide'],
-    'Pocket Style': ['None', 'Patch', 'Slash'],
+    'Integrated Pocket': ['None', 'Patch', 'Slash'],
     'Back Closure': ['None', 'Buttons', 'Zipper'],
 }
 def q(v):

@@ -20,6 +20,7 @@ Namespace Global.RalvaNor.Tests
         <InlineData("Hemline Sweep", "HemSweep", "HemlineSweep")>
         <InlineData("Sleeve Style", "SleeveStyle", "SleeveStyle")>
         <InlineData("Kimono/Dolman Underarm Style", "KimonoDolmanUnderarmStyle", "KimonoDolmanUnderarmStyle")>
+        <InlineData("Integrated Pocket", "IntegratedPocket", "LPocket")>
         Public Sub StepColumnsAndStyleFields(sNav As String, sColumn As String, sField As String)
             Assert.Equal(sColumn, frmDesigner.StepColumn(sNav))
             Assert.Equal(sField, frmDesigner.StyleField(sColumn))
