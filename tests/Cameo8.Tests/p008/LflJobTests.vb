@@ -123,6 +123,30 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Job 5: the men's pants walk ends at Integrated Pocket, which lists its pockets and keeps the pick.</summary>
+        <Fact>
+        Public Sub DesignerLastStepListsThePockets()
+            LflStart.Ui(
+                Sub()
+                    giGarmentType = gnPANTS
+                    gsFormFlag = "frmMDesigner"
+                    ShowForm()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmMDesigner
+                    frm.ShowGarment()
+                    For i As Integer = 1 To 20
+                        If gsCurrentNav = "Integrated Pocket" Then Exit For
+                        frm.btnNext.PerformClick()
+                    Next
+
+                    Assert.Equal("Integrated Pocket", gsCurrentNav)
+                    Dim items = frm.galleryOptions1.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().ToList()
+                    Assert.Equal({"None", "Patch", "Slash"}, items.Select(Function(i) i.Caption).ToList())
+                    frm.ApplyOption(gsCurrentNav, items(1))
+                    Assert.Equal(2, udtStyle.LPocket)
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
