@@ -423,6 +423,22 @@ Partial Public Class frmHistoric
         Me.optSleeveSeam9.Name = "optSleeveSeam9"
         Me.optTabs1.Name = "optTabs1"
         Me.optTabs2.Name = "optTabs2"
+        ' Each option group is one radio group; a button's caption is the name the historic routines give its value
+        ' (udtStyleText) and its Tag the slot of the control array (modCollectionsControlArrays) it stands in.
+        For Each g As Object() In New Object()() {
+            New Object() {1, Me.optClosure0, 0, "No Closure", Me.optClosure1, 1, "Front Buttons", Me.optClosure3, 3, "Front Zipper", Me.optClosure15, 15, "Front Opening", Me.optClosure17, 17, "Front Lacing", Me.optClosure18, 18, "Front Hooks"},
+            New Object() {2, Me.optBClosure0, 0, "No Closure", Me.optBClosure1, 1, "Back Zipper", Me.optBClosure2, 2, "Back Gusset", Me.optBClosure3, 3, "Back Placket", Me.optBClosure5, 5, "Back Opening", Me.optBClosure16, 16, "Back Lacing", Me.optBClosure20, 20, "Back Opening"},
+            New Object() {3, Me.optFNeck1, 1, "Round", Me.optFNeck2, 2, "Scoop Neck", Me.optFNeck3, 3, "Straight Vee", Me.optFNeck5, 5, "Sweetheart", Me.optFNeck6, 6, "Square", Me.optFNeck28, 28, "Jeweled Vee", Me.optFNeck37, 37, "Gathered"},
+            New Object() {4, Me.optFacing0, 0, "No Finish", Me.optFacing1, 1, "Neck Facing", Me.optFacing2, 2, "Deep Facing", Me.optFacing3, 3, "Binding"},
+            New Object() {5, Me.optHemSweep1, 1, "Straight", Me.optHemSweep2, 2, "Flared", Me.optHemSweep11, 4, "Godets"},
+            New Object() {6, Me.optSleeveSeam7, 7, "Cut On", Me.optSleeveSeam8, 8, "Sewn On", Me.optSleeveSeam9, 9, "Inset Strip"},
+            New Object() {7, Me.optTabs1, 1, "Sewn On", Me.optTabs2, 2, "Cut On"}}
+            For i As Integer = 1 To g.Length - 1 Step 3
+                Dim opt As DevExpress.XtraEditors.CheckEdit = CType(g(i), DevExpress.XtraEditors.CheckEdit)
+                opt.Properties.RadioGroupIndex = CInt(g(0)) : opt.Tag = g(i + 1) : opt.Properties.Caption = CStr(g(i + 2))
+            Next
+        Next
+        Me.chkLacing.Properties.Caption = "Lacing Adjustment"
         Me.picStyle.Name = "picStyle"
         Me.rtfDefaults.Name = "rtfDefaults"
         Me.rtfDimensions.Name = "rtfDimensions"

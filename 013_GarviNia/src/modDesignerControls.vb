@@ -102,18 +102,17 @@ Module modDesignerControls
 
     ''' <summary>
     ''' A designer's option button or check box clicked: its field takes the button's Tag and caption, or the
-    ''' box's state; the historic designer's buttons, which carry neither, their slot in its control arrays.
+    ''' box's state; then the designer's group is redrafted.
     ''' </summary>
     Friend Sub SetDesignerOption(ctl As DevExpress.XtraEditors.CheckEdit)
         Dim sName As String = If(ctl.Name.StartsWith("opt"), ctl.Name.TrimEnd("0123456789".ToCharArray()), ctl.Name)
         Dim s As String() = Nothing
         If Not StyleOptions.TryGetValue(giGarmentType & sName, s) Then s = StyleOptions(sName)
-        If sName.StartsWith("opt") AndAlso ctl.Tag IsNot Nothing Then
+        If sName.StartsWith("opt") Then
             SetStyleFromOption(ctl, s(0))
         Else
             Dim o As ValueType = udtStyle
-            GetType(NewStyle).GetField(s(0)).SetValue(o, If(sName.StartsWith("chk"), CObj(ctl.Checked),
-                {UClosureBtns, BClosureBtns, FNeckBtns, NeckFinishBtns, HemSweepBtns, SleeveSeamBtns, CorsetTabBtns}.Max(Function(a) Array.IndexOf(a, ctl))))
+            GetType(NewStyle).GetField(s(0)).SetValue(o, ctl.Checked)
             udtStyle = CType(o, NewStyle)
         End If
         If sName = "optWaist" Then udtStyleText.LWaistline = ctl.Text

@@ -51,10 +51,13 @@ Namespace Global.GarviNia.Tests
             Pick(frmHist.cmbBodiceLength, 10)
             Assert.Equal(CInt(CInt(frmHist.cmbBodiceLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb), CInt(udtSetting.FinLength))
             Assert.True(Span().Low < dLow - 5, "Historic: Bodice Length changes no bodice")
-            ' The historic buttons carry no Tag: each takes its slot in the control array the style is read under.
+            ' A historic button sets its slot and its caption (the summary's text), and is the only one of its group checked.
             iCount = DaywearStart.EntityCount(CAD1)
             DispatcherTests.ClickOn(frmHist.optBClosure3)
             Assert.Equal(3, udtStyle.BClosure)
+            Assert.Equal("Back Placket", udtStyleText.BClosure)
+            Assert.Equal({"optBClosure3"}, frmHist.tlpOptions.Controls.OfType(Of DevExpress.XtraEditors.CheckEdit)().
+                Where(Function(b) b.Checked AndAlso b.Name.StartsWith("optBClosure")).Select(Function(b) b.Name))
             Assert.NotEqual(iCount, DaywearStart.EntityCount(CAD1))
             ' Skirt Length (the SkirtFinLength it shows, which the undergarments' skirts read).
             DaywearStart.OpenForm("frmCollections")
