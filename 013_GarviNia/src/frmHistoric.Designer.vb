@@ -435,10 +435,10 @@ Partial Public Class frmHistoric
             New Object() {7, Me.optTabs1, 1, "Sewn On", Me.optTabs2, 2, "Cut On"}}
             For i As Integer = 1 To g.Length - 1 Step 3
                 Dim opt As DevExpress.XtraEditors.CheckEdit = CType(g(i), DevExpress.XtraEditors.CheckEdit)
-                opt.Properties.RadioGroupIndex = CInt(g(0)) : opt.Tag = g(i + 1) : opt.Properties.Caption = CStr(g(i + 2))
+                opt.Properties.RadioGroupIndex = CInt(g(0)) : opt.Tag = g(i + 1) : opt.Properties.Caption = CStr(g(i + 2)) : opt.Width = 150
             Next
         Next
-        Me.chkLacing.Properties.Caption = "Lacing Adjustment"
+        Me.chkLacing.Properties.Caption = "Lacing Adjustment" : Me.chkLacing.Width = 150
         Me.picStyle.Name = "picStyle"
         Me.rtfDefaults.Name = "rtfDefaults"
         Me.rtfDimensions.Name = "rtfDimensions"
