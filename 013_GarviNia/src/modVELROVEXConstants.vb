@@ -2540,7 +2540,9 @@ Module modVELROVEXConstants
     Friend Const BACKLEVELADJUSTMENT As Integer = 1
     Friend Const SQUAREYOKE As Integer = 323
     Friend Const FULLSMALL As Integer = 1
-    Friend Const BRA As Integer = 325
+    ' The garment's own component (giComponentFlag 1, under which the designers draft the pattern pieces): the deco kimono
+    ' fronts (modDecoSheaths) set the flag back to BRA after their seams drafted as SKIRT.
+    Friend Const BRA As Integer = 1
     Friend Const LEVEL As Integer = 326
     Friend Const MEDIUM As Integer = 327
     Friend Const NOTCHED As Integer = 5

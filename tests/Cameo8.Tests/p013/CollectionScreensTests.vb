@@ -119,5 +119,19 @@ Namespace Global.GarviNia.Tests
             Assert.False(frmTops.optBDarts1.Enabled)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>Deco Tops' Kimono Yoke with Pleats gives the designer back its pattern component, so the next style drafts its pieces.</summary>
+        <Fact>
+        Public Sub DecoTops_AfterTheKimonoYokeWithPleatsTheNextStyleDraftsItsPieces()
+            DaywearStart.OpenForm("frmCollections")
+            DaywearStart.WatchDialogs()
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            SelectStyle("Kimono Yoke with Pleats")
+            Assert.Equal(1, giComponentFlag)
+            SelectStyle("Scoop and Swoop")
+            AssertClosedPieces(CAD1, "Scoop and Swoop after the Kimono Yoke", LAYER_UFRONT, LAYER_UBACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
     End Class
 End Namespace
