@@ -25,7 +25,7 @@ Module modKnitConstants
 
     ' Skirt kinds set into giGarmentType by the skirt and dress-skirt code
     Friend Const GT_A_Skirt As Integer = 20
-    Friend Const GT_Wrap_Skirt As Integer = 21
+    Friend Const GT_Wrap_Skirt As Integer = 8
     Friend Const GT_Dress_Skirt As Integer = 22
 
     ' udtGlobal.CameoModule (this program sets 8)

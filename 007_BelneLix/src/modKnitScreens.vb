@@ -25,7 +25,8 @@ Module modKnitScreens
             End With
         Next
         ' The dart buttons (005's captions, or none for those AddKnitControls adds) take the names of the darts
-        ' 007's drafting draws for their numbers, which it shares with 013's women's dart buttons
+        ' 007's drafting draws for their numbers, which it shares with 013's women's dart buttons; the torso dart
+        ' buttons 2-4 the count they draw
         Dim sFDarts() As String = {"No Darts", "Side", "French", "Waist", "Shoulder", "Armscye", "Neckline", "Center Front",
             "Shoulder Princess", "Armscye Princess", "Panel Styleline", "Blouson", "Neckline Princess", "Princess Panel"}
         Dim sBDarts() As String = {"No Darts", "Shoulder", "Neckline", "Armscye", "Center Back"}
@@ -34,6 +35,10 @@ Module modKnitScreens
         Next
         For i As Integer = 0 To sBDarts.Length - 1
             UBDartBtns(i).Text = sBDarts(i)
+        Next
+        For i As Integer = 2 To 4
+            FTorsoDartBtns(i).Text = i & " Darts"
+            BTorsoDartBtns(i).Text = i & " Darts"
         Next
         ' ResetStructures gives a new style 005's Single Breasted (1)
         If udtStyle.UClosure = 1 Then

@@ -235,6 +235,10 @@ Namespace Global.BelneLix.Tests
                     UFDartBtns.Where(Function(o) o IsNot Nothing).Select(Function(o) o.Text))
                 Assert.Equal({"No Darts", "Shoulder", "Neckline", "Armscye", "Center Back"},
                     UBDartBtns.Where(Function(o) o IsNot Nothing).Select(Function(o) o.Text))
+                ' the torso dart buttons: 0 to 4 darts
+                For Each btns In {FTorsoDartBtns, BTorsoDartBtns}
+                    Assert.Equal({"0 Darts", "1 Dart", "2 Darts", "3 Darts", "4 Darts"}, btns.Take(5).Select(Function(o) o.Text))
+                Next
             Next
             ' on the Classic dress, Side draws its dart's legs to the side seam and Center Front to centre front: each
             ' leg's far end, away from the dart point all legs share

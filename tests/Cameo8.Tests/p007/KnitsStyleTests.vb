@@ -55,6 +55,32 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: on the Classic skirt (unfitted: its waistband takes waist fit 3) a waist dart button and a hemline button
+        ' redraft with no error, and the skirt keeps the length its Skirt Length box shows (the dart rule checks button 0,
+        ' which the screen lacked; the hemline rule reads the length from cmbLength, the screen's cmbSkirtLength, and
+        ' took off the centre back length as for a top)
+        <Fact>
+        Public Sub Skirts_WaistDartAndHemlineButtonsRedraftTheSkirtAtItsLength()
+            OpenFromHome(Function(w) w.btnSkirts)
+            Dim frm = My.MyProject.Forms.frmSkirts
+            Assert.Equal(3, udtStyle.WaistFit)
+            Dim dLength As Double = udtSetting.FinLength
+            Assert.Equal(CInt(dLength).ToString(), frm.cmbSkirtLength.Text)
+            KnitsStart.ClickOn(frm.optBWaistDarts2)
+            KnitsStart.ClickOn(frm.optFWaistDarts2)
+            Assert.Equal(0, udtStyle.NumBWaistDarts)
+            Assert.Equal(0, udtStyle.NumFWaistDarts)
+            frm.tabAll.SelectedTabPage = frm.tabAll.TabPages.Cast(Of DevExpress.XtraTab.XtraTabPage).First(Function(p) p.Text = "Details")
+            Application.DoEvents()
+            KnitsStart.ClickOn(frm.optHem1)
+            Assert.Equal(1, udtStyle.HemlineTreatment)
+            Assert.Equal(dLength, udtSetting.FinLength)
+            For Each iLayer In {108, 112}
+                AssertClosedOutline(gActiveCAD, "Classic skirt with a ruffle, layer " & iLayer, iLayer, colSeams)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: each purse of the Accessories list drafts its closed pieces in the sizes its boxes show (issue 43: the
         ' Barrel Purse, Muff Reticule, Tiered Scallops Purse and Scalloped Clutch took no sizes and drafted a dot or
         ' garbled scallops)
