@@ -133,6 +133,8 @@ Module modPatterns
 
     Friend Sub DrawSkirt()
         BeginPattern()
+        ' The Skirts' length buttons and box set SkirtFinLength (GetSkirtLength); the knit skirts draft at FinLength
+        udtSetting.FinLength = udtSetting.SkirtFinLength
         Select Case udtStyleText.LStyle
             Case "Stretch Yoke"
                 Call StretchYokeSkirtFront()

@@ -81,6 +81,20 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Skirts' length buttons draft the Classic skirt at the length its box shows (Mini 10 ... Floor 40 on the
+        ' sample: they set SkirtFinLength, the knit skirts drafted at FinLength, 20 whatever the button)
+        <Fact>
+        Public Sub Skirts_LengthButtonsDraftTheSkirtAtItsLength()
+            OpenFromHome(Function(w) w.btnSkirts)
+            Dim frm = My.MyProject.Forms.frmSkirts
+            For Each opt In {frm.optSkirtLength1, frm.optSkirtLength5}
+                KnitsStart.ClickOn(opt)
+                Dim dTop As Double = SideLines(108).Max(Function(l) l.Dy)
+                Assert.True(Math.Abs(dTop - CDbl(frm.cmbSkirtLength.Text)) < 1, opt.Text & ": the side seam runs " & dTop & " for a length of " & frm.cmbSkirtLength.Text)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: each purse of the Accessories list drafts its closed pieces in the sizes its boxes show (issue 43: the
         ' Barrel Purse, Muff Reticule, Tiered Scallops Purse and Scalloped Clutch took no sizes and drafted a dot or
         ' garbled scallops)
