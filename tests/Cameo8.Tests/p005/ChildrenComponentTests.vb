@@ -158,6 +158,52 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' The Pants' and Skirts' Pocket tab drafts the pockets picked there (the Slash pocket's bag and welt, a Patch
+        ''' picked from the Pocket 1 list) in place of the garment, and the Style tab drafts the garment again.
+        ''' </summary>
+        <Fact>
+        Public Sub PantsAndSkirts_ThePocketTabDraftsThePocketsPicked()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            For Each sButton In {"btnPants", "btnSkirts"}
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Application.DoEvents()
+                ChildrenStart.Boxes.Clear()
+                Dim Find = Function(sName As String) frm.Controls.Find(sName, True)(0)
+                Dim cad = CType(Find("CAD1"), CADEngine.NET.CADControl)
+                Dim tabAll = CType(Find("tabAll"), DevExpress.XtraTab.XtraTabControl)
+                tabAll.SelectedTabPage = CType(Find("XtraTabPage4"), DevExpress.XtraTab.XtraTabPage)
+                Application.DoEvents()
+                Assert.Equal(4, giComponentFlag)
+                OnClick(Find("optLPocket8"))
+                Assert.Equal(8, udtStyle.LPocket)
+                ' The pocket draft makes a block of each layer's piece, named by its layer: the welt 148, the bag 149.
+                Assert.Equal({"148", "149"}, Blocks(cad))
+                CType(Find("cmbPocket1"), DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = "Patch"
+                Application.DoEvents()
+                Assert.Equal("Patch", udtStyleText.Pocket1)
+                Assert.Contains("150", Blocks(cad))
+                tabAll.SelectedTabPage = tabAll.TabPages(0)
+                Application.DoEvents()
+                Assert.Equal(5, giComponentFlag)
+                Assert.Empty(Blocks(cad))
+                Assert.Empty(ChildrenStart.Boxes)
+            Next
+        End Sub
+
+        ''' <summary>The names of the blocks (symbols) in a drawing, sorted.</summary>
+        Private Shared Function Blocks(cad As CADEngine.NET.CADControl) As String()
+            Dim lst As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim sName As String = cad.GetSymbolName(lHandle)
+                If Not String.IsNullOrEmpty(sName) Then lst.Add(sName)
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lst.OrderBy(Function(n) n).ToArray()
+        End Function
+
         ''' <summary>The Skirts' hem sweep buttons, clicked as the user clicks them: Flared widens the straight skirt's hem, Tapered narrows it.</summary>
         <Fact>
         Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()
