@@ -1464,16 +1464,19 @@ Module modVELSANIAConstants
     Friend Const taBias As Integer = 155
     Friend Const taBiasZip As Integer = 156
     Friend Const taZipper As Integer = 157
-    Friend Const ELASTICWAIST As Integer = 158
+    ' The darted slacks' waist, dart, fit and closure numbers (modSlackStyles.for004_013): the Pants' buttons' Tags, as
+    ' the first-commit twin of the same rules (modSlackStyles.9.for013) writes them: Darts/Elastic 8, Full Elastic 3
+    ' and Drawstring 10 (casing), Faced/Elastic 11, 0-3 darts, Unfitted 3 (straight side), Side Button 15.
+    Friend Const ELASTICWAIST As Integer = 8
     Friend Const DRAWSTRING As Integer = 10
-    Friend Const ELASTICDRAWSTRING As Integer = 159
-    Friend Const ZERODART As Integer = 160
-    Friend Const FACEDWAIST As Integer = 161
-    Friend Const ONEDART As Integer = 162
-    Friend Const TWODART As Integer = 163
-    Friend Const THREEDART As Integer = 164
-    Friend Const STRAIGHTSTYLE As Integer = 165
-    Friend Const ZIPPERCLOSURE As Integer = 166
+    Friend Const ELASTICDRAWSTRING As Integer = 3
+    Friend Const ZERODART As Integer = 0
+    Friend Const FACEDWAIST As Integer = 11
+    Friend Const ONEDART As Integer = 1
+    Friend Const TWODART As Integer = 2
+    Friend Const THREEDART As Integer = 3
+    Friend Const STRAIGHTSTYLE As Integer = 3
+    Friend Const ZIPPERCLOSURE As Integer = 15
     Friend Const SHORTSGARMENT As Integer = 167
     Friend Const BOYFRIEND As Integer = 168
     Friend Const BELLBOTTOM As Integer = 169

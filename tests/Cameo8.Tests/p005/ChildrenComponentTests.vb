@@ -191,6 +191,30 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' The Pants' Classic (darted slacks) drafts its front's waist as the Front Darts and Waistline buttons give it: a
+        ''' closed front with no dart, two darts, or the Full Elastic casing.
+        ''' </summary>
+        <Fact>
+        Public Sub Pants_TheFrontWaistFollowsTheDartAndWaistlineButtons()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnPants"), frmPants)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Assert.Equal("Classic", udtStyleText.LStyle)
+            Assert.Equal(0, udtStyle.NumFWaistDarts)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, no front dart", 108, 112)
+            Dim iNoDart As Integer = ChildrenStart.EntityCount(frm.CAD1)
+            OnClick(frm.optFWaistDarts2)
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, two front darts", 108)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) >= iNoDart + 4)
+            OnClick(frm.optWaist3)
+            Assert.Equal(3, udtStyle.LWaist)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, full elastic", 108, 112)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         ''' <summary>The names of the blocks (symbols) in a drawing, sorted.</summary>
         Private Shared Function Blocks(cad As CADEngine.NET.CADControl) As String()
             Dim lst As New List(Of String)
