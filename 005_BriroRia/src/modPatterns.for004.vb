@@ -169,6 +169,12 @@ Partial Module modPatterns
             Case Else
                 Call BlouseFront()
                 Call BlouseBack()
+        End Select
+        ' Each top but the Leotard and Bodysuit is joined to the pants below it (the Overalls, Coveralls and Bib Top
+        ' stop at the hip, as 010's first-commit jumpsuit draft joins them).
+        Select Case udtStyleText.UStyle
+            Case "Leotard", "Bodysuit"
+            Case Else
                 Select Case udtStyleText.LStyle
                     Case "Culottes"
                         Call JumpsuitCulottesFront()

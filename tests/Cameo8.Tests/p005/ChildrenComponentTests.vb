@@ -215,6 +215,21 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>The Jumpsuits' Overalls, Coveralls and Bib Top, picked from the style list, draft their front with the pants below it, near as long as the Classic's (the Overalls' bib starts below the shoulder).</summary>
+        <Fact>
+        Public Sub Jumpsuits_EachTopIsJoinedToItsPants()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Dim dClassic As Double = DraftSize(frm.CAD1, 100)(1)
+            For Each sStyle In {"Overalls", "Coveralls", "Bib Top"}
+                ClickItem(frm.lstMainStyles, sStyle)
+                Assert.Equal(sStyle, udtStyleText.UStyle)
+                Assert.True(DraftSize(frm.CAD1, 100)(1) > dClassic * 0.8, sStyle & ": " & DraftSize(frm.CAD1, 100)(1) & " against " & dClassic)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         ''' <summary>The names of the blocks (symbols) in a drawing, sorted.</summary>
         Private Shared Function Blocks(cad As CADEngine.NET.CADControl) As String()
             Dim lst As New List(Of String)
