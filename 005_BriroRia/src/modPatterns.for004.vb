@@ -154,12 +154,25 @@ Partial Module modPatterns
     Friend Sub DrawJumpsuit()
         BeginPattern()
         Select Case udtStyleText.UStyle
+            ' The overalls draft their slacks themselves.
             Case "Overalls"
                 Call OverallsFront()
+            ' The coverall top stops at the hip and the coverall slacks (drafted with no waist) join it; 013 takes its own
+            ' coverall top and bib top.
             Case "Coveralls"
+#If VELROVEX Then
+                Call CoverallFront()
+#Else
                 Call OversizedCoverallFront()
+#End If
+                Call CoverallSlacks()
+                Call CoverallSlacksBack()
             Case "Bib Top"
+#If VELROVEX Then
+                Call BibTopFront()
+#Else
                 Call SheathBibTopFront()
+#End If
             Case "Leotard"
                 Call LeotardFront()
                 Call LeotardBack()
@@ -170,10 +183,13 @@ Partial Module modPatterns
                 Call BlouseFront()
                 Call BlouseBack()
         End Select
-        ' Each top but the Leotard and Bodysuit is joined to the pants below it (the Overalls, Coveralls and Bib Top
-        ' stop at the hip, as 010's first-commit jumpsuit draft joins them).
+        ' The other tops (the children's bib top too, which stops at the hip) are joined to the pants below them, as 010's
+        ' first-commit jumpsuit draft joins its tops.
         Select Case udtStyleText.UStyle
-            Case "Leotard", "Bodysuit"
+            Case "Overalls", "Coveralls", "Leotard", "Bodysuit"
+#If VELROVEX Then
+            Case "Bib Top"
+#End If
             Case Else
                 Select Case udtStyleText.LStyle
                     Case "Culottes"
