@@ -13,10 +13,12 @@ Partial Module modLayerConstants
     Friend colFacingSideFront As Color = System.Drawing.Color.DarkGreen
     Friend colFacingSideBack As Color = System.Drawing.Color.DarkRed
     Friend Const LAY_FACING_FRONT As Integer = 129
-    Friend Const BSSeamline As Integer = 1
-    Friend Const BInseam As Integer = 2
-    Friend Const FInseam As Integer = 3
-    Friend Const FSSeamline As Integer = 4
+    ' The pant seams' layers are their pieces' (modPantLengths.6 pairs each with its piece's colour): side back 113, back 112,
+    ' front 108, side front 109, as modPantLengths.5 writes them.
+    Friend Const BSSeamline As Integer = 113
+    Friend Const BInseam As Integer = 112
+    Friend Const FInseam As Integer = 108
+    Friend Const FSSeamline As Integer = 109
     Friend colSleeveShort As Color = System.Drawing.Color.DarkOrchid
     Friend colSleeveShortBack As Color = System.Drawing.Color.DarkGoldenrod
     Friend Const layWaistband As Integer = 135

@@ -206,14 +206,14 @@ Partial Module modPantsNavigation
             End If
 
             If udtStyleText.LStyle = "Princess" Or udtStyle.LDarts = 4 Then
-                HemBtns(1).Enabled = False
-                HemBtns(5).Enabled = False
-                HemBtns(14).Enabled = False
+                PantHemBtns(1).Enabled = False
+                PantHemBtns(5).Enabled = False
+                PantHemBtns(14).Enabled = False
                 Select Case udtStyle.PantsHemline
                     Case 1, 5
                         udtStyle.PantsHemline = 0
-                        udtStyleText.PantsHemline = HemBtns(udtStyle.PantsHemline).Text
-                        HemBtns(udtStyle.PantsHemline).Checked = True
+                        udtStyleText.PantsHemline = PantHemBtns(udtStyle.PantsHemline).Text
+                        PantHemBtns(udtStyle.PantsHemline).Checked = True
                 End Select
             End If
 

@@ -230,6 +230,29 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The Jumpsuits' Princess pants (the Pants tab's style) draft their back's side seams, inseam and hem on the
+        ''' pieces, none on layers 1-4, and set their hem buttons with no error box.
+        ''' </summary>
+        <Fact>
+        Public Sub Jumpsuits_ThePrincessPantsBackSeamsLieOnTheirPieces()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            ' At Waist Length the Pants tab offers the Princess pants.
+            OnClick(frm.optBodLength1)
+            frm.tabAll.SelectedTabPage = frm.tabPants
+            Application.DoEvents()
+            Assert.True(frm.optPStyle2.Enabled)
+            OnClick(frm.optPStyle2)
+            Assert.Equal("Princess", udtStyleText.LStyle)
+            For i = 1 To 4
+                Assert.True(DraftSize(frm.CAD1, i)(0) < 0, "a line on layer " & i)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
         ''' <summary>The names of the blocks (symbols) in a drawing, sorted.</summary>
         Private Shared Function Blocks(cad As CADEngine.NET.CADControl) As String()
             Dim lst As New List(Of String)
