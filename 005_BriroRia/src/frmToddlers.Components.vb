@@ -12,4 +12,29 @@ Partial Public Class frmToddlers
         SetComponentFromControl(CType(sender, Control))
     End Sub
 
+    ''' <summary>
+    ''' The toddler screen's option buttons: each sets its style field (the button's Tag and caption) and takes the
+    ''' toddler routine of its group (SetToddlerStyleOptions), as the screen's start does for its style.
+    ''' </summary>
+    Private Shared ReadOnly ToddlerFields As New Dictionary(Of String, String()) From {
+        {"optHemSweep", {"HemlineSweep", "HemSweep"}}, {"optHem", {"HemlineTreatment", "HemTreatment"}}, {"optClosure", {"UClosure", "Closure"}},
+        {"optWaist", {"LWaist", "PantWaist"}}, {"optLegCut", {"PantLegStyle", "PantLegStyle"}}, {"optPantLength", {"PantLenOption", "Length"}},
+        {"optBodLength", {"ULength", "ULength"}}, {"optSkirt", {"LStyle", "SkirtStyle"}}, {"optSkirtYoke", {"LYoke", "SkirtYoke"}},
+        {"optLeotardLegCut", {"LeotardLegStyle", "LeotardLegStyle"}}}
+
+    Private Sub ToddlerOptions_Click(sender As Object, e As EventArgs) Handles optBodLength0.Click, optBodLength1.Click, optBodLength2.Click, optBodLength3.Click, optBodLength4.Click, optBodLength5.Click,
+            optClosure0.Click, optClosure1.Click, optClosure3.Click, optClosure4.Click, optClosure6.Click, optHem0.Click, optHem1.Click, optHem2.Click,
+            optHem8.Click, optHem12.Click, optHemSweep1.Click, optHemSweep2.Click, optHemSweep3.Click, optLegCut1.Click, optLegCut2.Click,
+            optLegCut3.Click, optLegCut4.Click, optLegCut5.Click, optLeotardLegCut1.Click, optLeotardLegCut2.Click, optLeotardLegCut3.Click,
+            optLeotardLegCut4.Click, optLeotardLegCut5.Click, optLeotardLegCut6.Click, optPantLength1.Click, optPantLength2.Click,
+            optPantLength3.Click, optPantLength4.Click, optPantLength5.Click, optSkirt1.Click, optSkirt2.Click, optSkirt3.Click, optSkirt4.Click,
+            optSkirt5.Click, optSkirt6.Click, optSkirt7.Click, optSkirt8.Click, optSkirtYoke1.Click, optSkirtYoke2.Click, optSkirtYoke3.Click,
+            optWaist1.Click, optWaist3.Click, optWaist4.Click, optWaist10.Click, optWaist12.Click
+        If bIsLoading OrElse gbLoadStyle Then Return
+        Dim opt As DevExpress.XtraEditors.CheckEdit = CType(sender, DevExpress.XtraEditors.CheckEdit)
+        Dim sField As String() = ToddlerFields(opt.Name.TrimEnd("0123456789".ToCharArray()))
+        SetStyleFromOption(opt, sField(0))
+        SetToddlerStyleOptions(sField(1))
+    End Sub
+
 End Class

@@ -1484,9 +1484,11 @@ Module modVELSANIAConstants
     Friend Const JACKETGARMENT As Integer = 171
     Friend Const LENGTHWAIST As Integer = 172
     Friend Const LENGTHLEGREF As Integer = 173
-    Friend Const cHSweepStraight As Integer = 174
-    Friend Const cHSweepFlared As Integer = 175
-    Friend Const cHTRibbing As Integer = 176
+    ' The Toddlers' Hem Sweep buttons (Straight 1, Flared 2; Tapered 3 drafts straight) and Hemline button Footies (12),
+    ' for which DrawToddlers drafts the footies.
+    Friend Const cHSweepStraight As Integer = 1
+    Friend Const cHSweepFlared As Integer = 2
+    Friend Const cHTRibbing As Integer = 12
     Friend Const icOptionICAD As Integer = 0
     ' The toddler component dispatchers' numbers (DrawToddlerCollar, DrawToddlerSleeve, DrawToddlerSleeveCuffs,
     ' DrawToddlerPockets): the tags GetCollarTag, GetSleeveTag and GetSleeveCuffTag give the names the lists

@@ -139,6 +139,38 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Toddlers' Skirt drafts its straight skirt for the Straight and Tapered hem sweeps and its flared one for Flared,
+        ''' and the Footies hem adds the footies to the Classic Pants.
+        ''' </summary>
+        <Fact>
+        Public Sub Toddlers_TheHemSweepAndFootiesButtonsDraftTheirPieces()
+            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
+                ChildrenStart.Boxes.Clear()
+                ClickItem(frm.lstMainStyles, "Skirt")
+                Dim Drafted = Function(opt As Control)
+                                  Click(opt)
+                                  Return ChildrenStart.EntityCount(frm.CAD1)
+                              End Function
+                Dim iStraight As Integer = Drafted(frm.optHemSweep1)
+                Assert.True(iStraight > 0, "no straight skirt")
+                Assert.Equal(iStraight, Drafted(frm.optHemSweep3))
+                Dim iFlared As Integer = Drafted(frm.optHemSweep2)
+                Assert.True(iFlared > 0 AndAlso iFlared <> iStraight, "no flared skirt")
+                ClickItem(frm.lstMainStyles, "Classic Pants")
+                Dim iPants As Integer = Drafted(frm.optHem0)
+                Assert.True(Drafted(frm.optHem12) > iPants)
+                Assert.Empty(ChildrenStart.Boxes)
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Little")
+            End Try
+        End Sub
+
+        ''' <summary>
         ''' The Dresses' bodice length buttons and the skirt list: Midriff offers Waist's list, Empire the thigh-length list
         ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked)
         ''' with the Straight waists' skirts; the closures and the waist fit pick their lists, each length its boxes.
