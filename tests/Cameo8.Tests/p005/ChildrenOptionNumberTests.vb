@@ -170,6 +170,32 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>The Infants' Two Piece Dress takes the Circle skirt button's skirt and the Ruffle hem button's ruffle.</summary>
+        <Fact>
+        Public Sub Infants_TheSkirtAndHemButtonsDraftTheirPieces()
+            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
+                ChildrenStart.Boxes.Clear()
+                ClickItem(frm.lstMainStyles, "Two Piece Dress")
+                Click(frm.optSkirt1)
+                Dim iGathered As Integer = ChildrenStart.EntityCount(frm.CAD1)
+                Click(frm.optSkirt2)
+                Assert.Equal("Circle", udtStyleText.LStyle)
+                Assert.NotEqual(iGathered, ChildrenStart.EntityCount(frm.CAD1))
+                Dim iPlain As Integer = ChildrenStart.EntityCount(frm.CAD1)
+                Click(frm.optHem1)
+                Assert.Equal(1, udtStyle.HemlineTreatment)
+                Assert.True(ChildrenStart.EntityCount(frm.CAD1) > iPlain)
+                Assert.Empty(ChildrenStart.Boxes)
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Baby")
+            End Try
+        End Sub
+
         ''' <summary>
         ''' The Dresses' bodice length buttons and the skirt list: Midriff offers Waist's list, Empire the thigh-length list
         ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked)
