@@ -156,9 +156,8 @@ Friend Sub GetSkirtLength()
                udtStyle.SkirtLenOption = 2
                udtStyleText.SkirtLenOption = "Knee"
          End Select
-         ' A dress whose ULength is zero takes its bodice FinLength from the skirt length; so do the knits' skirts (007), which
-         ' draft at FinLength.
-         If (giGarmentType = GarmentType.Dress And udtStyle.ULength = 0) Or (giGarmentType = 8 And udtGlobal.ProgramExt = "FENTEVEX") Then udtSetting.FinLength = udtSetting.SkirtFinLength
+         ' A dress whose ULength is zero takes its bodice FinLength from the skirt length.
+         If giGarmentType = GarmentType.Dress And udtStyle.ULength = 0 Then udtSetting.FinLength = udtSetting.SkirtFinLength
       End If
 End Sub
 
