@@ -154,12 +154,25 @@ Partial Module modPatterns
     Friend Sub DrawJumpsuit()
         BeginPattern()
         Select Case udtStyleText.UStyle
+            ' The overalls draft their slacks themselves.
             Case "Overalls"
                 Call OverallsFront()
+            ' The coverall top stops at the hip and the coverall slacks (drafted with no waist) join it; 013 takes its own
+            ' coverall top and bib top.
             Case "Coveralls"
+#If VELROVEX Then
+                Call CoverallFront()
+#Else
                 Call OversizedCoverallFront()
+#End If
+                Call CoverallSlacks()
+                Call CoverallSlacksBack()
             Case "Bib Top"
+#If VELROVEX Then
+                Call BibTopFront()
+#Else
                 Call SheathBibTopFront()
+#End If
             Case "Leotard"
                 Call LeotardFront()
                 Call LeotardBack()
@@ -169,6 +182,15 @@ Partial Module modPatterns
             Case Else
                 Call BlouseFront()
                 Call BlouseBack()
+        End Select
+        ' The other tops (the children's bib top too, which stops at the hip) are joined to the pants below them, as 010's
+        ' first-commit jumpsuit draft joins its tops.
+        Select Case udtStyleText.UStyle
+            Case "Overalls", "Coveralls", "Leotard", "Bodysuit"
+#If VELROVEX Then
+            Case "Bib Top"
+#End If
+            Case Else
                 Select Case udtStyleText.LStyle
                     Case "Culottes"
                         Call JumpsuitCulottesFront()

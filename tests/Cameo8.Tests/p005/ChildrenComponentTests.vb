@@ -158,6 +158,114 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' The Pants' and Skirts' Pocket tab drafts the pockets picked there (the Slash pocket's bag and welt, a Patch
+        ''' picked from the Pocket 1 list) in place of the garment, and the Style tab drafts the garment again.
+        ''' </summary>
+        <Fact>
+        Public Sub PantsAndSkirts_ThePocketTabDraftsThePocketsPicked()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            For Each sButton In {"btnPants", "btnSkirts"}
+                Dim frm As Form = ChildrenStart.OpenFromWelcome(sButton)
+                Application.DoEvents()
+                ChildrenStart.Boxes.Clear()
+                Dim Find = Function(sName As String) frm.Controls.Find(sName, True)(0)
+                Dim cad = CType(Find("CAD1"), CADEngine.NET.CADControl)
+                Dim tabAll = CType(Find("tabAll"), DevExpress.XtraTab.XtraTabControl)
+                tabAll.SelectedTabPage = CType(Find("XtraTabPage4"), DevExpress.XtraTab.XtraTabPage)
+                Application.DoEvents()
+                Assert.Equal(4, giComponentFlag)
+                OnClick(Find("optLPocket8"))
+                Assert.Equal(8, udtStyle.LPocket)
+                ' The pocket draft makes a block of each layer's piece, named by its layer: the welt 148, the bag 149.
+                Assert.Equal({"148", "149"}, Blocks(cad))
+                CType(Find("cmbPocket1"), DevExpress.XtraEditors.ComboBoxEdit).SelectedItem = "Patch"
+                Application.DoEvents()
+                Assert.Equal("Patch", udtStyleText.Pocket1)
+                Assert.Contains("150", Blocks(cad))
+                tabAll.SelectedTabPage = tabAll.TabPages(0)
+                Application.DoEvents()
+                Assert.Equal(5, giComponentFlag)
+                Assert.Empty(Blocks(cad))
+                Assert.Empty(ChildrenStart.Boxes)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' The Pants' Classic (darted slacks) drafts its front's waist as the Front Darts and Waistline buttons give it: a
+        ''' closed front with no dart, two darts, or the Full Elastic casing.
+        ''' </summary>
+        <Fact>
+        Public Sub Pants_TheFrontWaistFollowsTheDartAndWaistlineButtons()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnPants"), frmPants)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Assert.Equal("Classic", udtStyleText.LStyle)
+            Assert.Equal(0, udtStyle.NumFWaistDarts)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, no front dart", 108, 112)
+            Dim iNoDart As Integer = ChildrenStart.EntityCount(frm.CAD1)
+            OnClick(frm.optFWaistDarts2)
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, two front darts", 108)
+            Assert.True(ChildrenStart.EntityCount(frm.CAD1) >= iNoDart + 4)
+            OnClick(frm.optWaist3)
+            Assert.Equal(3, udtStyle.LWaist)
+            PieceAssert.AssertClosedPieces(frm.CAD1, "Classic pants, full elastic", 108, 112)
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>The Jumpsuits' Overalls, Coveralls and Bib Top, picked from the style list, draft their front with the pants below it, near as long as the Classic's (the Overalls' bib starts below the shoulder).</summary>
+        <Fact>
+        Public Sub Jumpsuits_EachTopIsJoinedToItsPants()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Dim dClassic As Double = DraftSize(frm.CAD1, 100)(1)
+            For Each sStyle In {"Overalls", "Coveralls", "Bib Top"}
+                ClickItem(frm.lstMainStyles, sStyle)
+                Assert.Equal(sStyle, udtStyleText.UStyle)
+                Assert.True(DraftSize(frm.CAD1, 100)(1) > dClassic * 0.8, sStyle & ": " & DraftSize(frm.CAD1, 100)(1) & " against " & dClassic)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>
+        ''' The Jumpsuits' Princess pants (the Pants tab's style) draft their back's side seams, inseam and hem on the
+        ''' pieces, none on layers 1-4, and set their hem buttons with no error box.
+        ''' </summary>
+        <Fact>
+        Public Sub Jumpsuits_ThePrincessPantsBackSeamsLieOnTheirPieces()
+            Dim OnClick = Sub(c As Control) GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            ' At Waist Length the Pants tab offers the Princess pants.
+            OnClick(frm.optBodLength1)
+            frm.tabAll.SelectedTabPage = frm.tabPants
+            Application.DoEvents()
+            Assert.True(frm.optPStyle2.Enabled)
+            OnClick(frm.optPStyle2)
+            Assert.Equal("Princess", udtStyleText.LStyle)
+            For i = 1 To 4
+                Assert.True(DraftSize(frm.CAD1, i)(0) < 0, "a line on layer " & i)
+            Next
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
+        ''' <summary>The names of the blocks (symbols) in a drawing, sorted.</summary>
+        Private Shared Function Blocks(cad As CADEngine.NET.CADControl) As String()
+            Dim lst As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim sName As String = cad.GetSymbolName(lHandle)
+                If Not String.IsNullOrEmpty(sName) Then lst.Add(sName)
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lst.OrderBy(Function(n) n).ToArray()
+        End Function
+
         ''' <summary>The Skirts' hem sweep buttons, clicked as the user clicks them: Flared widens the straight skirt's hem, Tapered narrows it.</summary>
         <Fact>
         Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()

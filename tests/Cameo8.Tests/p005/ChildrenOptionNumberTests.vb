@@ -139,6 +139,64 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Toddlers' Skirt drafts its straight skirt for the Straight and Tapered hem sweeps and its flared one for Flared,
+        ''' and the Footies hem adds the footies to the Classic Pants.
+        ''' </summary>
+        <Fact>
+        Public Sub Toddlers_TheHemSweepAndFootiesButtonsDraftTheirPieces()
+            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
+                ChildrenStart.Boxes.Clear()
+                ClickItem(frm.lstMainStyles, "Skirt")
+                Dim Drafted = Function(opt As Control)
+                                  Click(opt)
+                                  Return ChildrenStart.EntityCount(frm.CAD1)
+                              End Function
+                Dim iStraight As Integer = Drafted(frm.optHemSweep1)
+                Assert.True(iStraight > 0, "no straight skirt")
+                Assert.Equal(iStraight, Drafted(frm.optHemSweep3))
+                Dim iFlared As Integer = Drafted(frm.optHemSweep2)
+                Assert.True(iFlared > 0 AndAlso iFlared <> iStraight, "no flared skirt")
+                ClickItem(frm.lstMainStyles, "Classic Pants")
+                Dim iPants As Integer = Drafted(frm.optHem0)
+                Assert.True(Drafted(frm.optHem12) > iPants)
+                Assert.Empty(ChildrenStart.Boxes)
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Little")
+            End Try
+        End Sub
+
+        ''' <summary>The Infants' Two Piece Dress takes the Circle skirt button's skirt and the Ruffle hem button's ruffle.</summary>
+        <Fact>
+        Public Sub Infants_TheSkirtAndHemButtonsDraftTheirPieces()
+            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
+                ChildrenStart.Boxes.Clear()
+                ClickItem(frm.lstMainStyles, "Two Piece Dress")
+                Click(frm.optSkirt1)
+                Dim iGathered As Integer = ChildrenStart.EntityCount(frm.CAD1)
+                Click(frm.optSkirt2)
+                Assert.Equal("Circle", udtStyleText.LStyle)
+                Assert.NotEqual(iGathered, ChildrenStart.EntityCount(frm.CAD1))
+                Dim iPlain As Integer = ChildrenStart.EntityCount(frm.CAD1)
+                Click(frm.optHem1)
+                Assert.Equal(1, udtStyle.HemlineTreatment)
+                Assert.True(ChildrenStart.EntityCount(frm.CAD1) > iPlain)
+                Assert.Empty(ChildrenStart.Boxes)
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Baby")
+            End Try
+        End Sub
+
+        ''' <summary>
         ''' The Dresses' bodice length buttons and the skirt list: Midriff offers Waist's list, Empire the thigh-length list
         ''' (Scarf Hem, no Tiered), Drop the knee-length one (no Yoked)
         ''' with the Straight waists' skirts; the closures and the waist fit pick their lists, each length its boxes.
