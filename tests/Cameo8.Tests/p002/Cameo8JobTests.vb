@@ -45,6 +45,21 @@ Namespace Global.Cameo8.P002Tests
             Application.DoEvents()
         End Sub
 
+        ' Measurements opens on the client charts: the start reads the chart type the settings hold (0 there lists none).
+        <Fact>
+        Public Sub Measurements_OpensOnTheClientCharts()
+            Cameo8Start.OpenForm("frmWelcome")
+            udtMeas.ChartType = 0
+            LoadSettings()
+            My.MyProject.Forms.frmWelcome.btnMeasurements.PerformClick()
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmMeasure
+            Assert.Contains("Jane Doe", frm.lstCharts.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+            Assert.DoesNotContain("Size 10", frm.lstCharts.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+            frm.Close()
+            Application.DoEvents()
+        End Sub
+
         <Fact>
         Public Sub Costing_LabourAndTotalManufacturingCost()
             Cameo8Start.Start()
