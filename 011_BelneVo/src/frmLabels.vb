@@ -57,9 +57,18 @@ Public Class frmLabels
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         gbAddLabels = False
+        giLabelCount = 0
         For i As Integer = 0 To 9
             gsPatternLabels(i) = txtLabel(i).Text
-            If txtLabel(i).Text <> "" Then gbAddLabels = True
+            If txtLabel(i).Text <> "" Then
+                gbAddLabels = True
+                giLabelCount = i + 1
+            End If
+        Next
+        ' AddLabels writes giLabelCount lines on each piece marked here: every piece (XData piece numbers 10 to 99).
+        ReDim gbPatternSelected(89)
+        For i As Integer = 0 To 89
+            gbPatternSelected(i) = True
         Next
         Me.Hide()
     End Sub

@@ -208,6 +208,40 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: the lines typed on the Labels dialog are written on each altered piece
+    <Fact>
+    Public Sub AlterationWritesTheLabelsOnEachPiece()
+        Dim labels = BelneVo.My.MyProject.Forms.frmLabels
+        Try
+            BelneVo.My.MyProject.Forms.frmMain.Show()
+            Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+            setup.Show()
+            PickStyle(setup.tvStyles, "MTF100")
+            setup.cboBaseSize.SelectedItem = "Size 10"
+            setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf("Jane Doe"), True)
+            setup.btnAlter.PerformClick()
+            Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+            labels.Show()
+            labels.txtLabel0.Text = "JANE DOE"
+            labels.btnOK.PerformClick()
+            Assert.Empty(Answering(Sub() frm.btnGrade.PerformClick()))
+            Dim iTexts As Integer = 0
+            Dim lHandle As Long
+            Dim bRet As Boolean = frm.CAD1.First(lHandle)
+            Do While bRet
+                If frm.CAD1.GetLayer(lHandle) = 43 AndAlso frm.CAD1.GetKind(lHandle) = 7 Then iTexts += 1
+                bRet = frm.CAD1.Next(lHandle)
+            Loop
+            ' "JANE DOE" on the front and on the back
+            Assert.Equal(2, iTexts)
+            frm.Dispose()
+        Finally
+            labels.txtLabel0.Text = ""
+            labels.btnOK.PerformClick()
+            RestoreSampleData()
+        End Try
+    End Sub
+
     ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
     ' base pattern without one
     <Fact>
