@@ -42,6 +42,7 @@ Public Class frmEdit
         Me.btnSave.Caption = "Save"
         Me.btnSave.Name = "btnSave"
         Me.txtCopyLength.Caption = "Copy length"
+        Me.txtCopyLength.PaintStyle = DevExpress.XtraBars.BarItemPaintStyle.Caption
         Me.txtCopyLength.Edit = Me.riCopyLength
         Me.txtCopyLength.Name = "txtCopyLength"
         Me.btnDone.Caption = "Done"

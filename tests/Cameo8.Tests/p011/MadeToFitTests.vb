@@ -269,6 +269,32 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 5: the Edit screen's copy length box (which the tape measure fills) carries its caption on the toolbar
+    <Fact>
+    Public Sub EditToolbarLabelsTheCopyLength()
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmEditSetup
+        setup.Show()
+        PickStyle(setup.tvStyles, "MTF100")
+        Assert.Empty(Answering(Sub() setup.btnEdit.PerformClick()))
+        Dim edit = BelneVo.My.MyProject.Forms.frmEdit
+        Try
+            Application.DoEvents()
+            Dim captions As New List(Of String)
+            Dim strips As New Queue(Of Control)({edit})
+            Do While strips.Count > 0
+                Dim c = strips.Dequeue()
+                If TypeOf c Is ToolStrip Then captions.AddRange(CType(c, ToolStrip).Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+                For Each child As Control In c.Controls
+                    strips.Enqueue(child)
+                Next
+            Loop
+            Assert.Contains("Copy length", captions)
+        Finally
+            edit.Dispose()
+        End Try
+    End Sub
+
     ' Job 3: the tags offered are rule 0 (no change) and the body's places, odd rules for the right
     ' side, even for the left
     <Fact>
