@@ -102,7 +102,12 @@ Public Class frmAlterSetup
             LoadStylesTree(tvStyles, cboShowBodyType, False)
             cboBaseSize.Properties.Items.Clear()
             cboBaseSize.Properties.Items.AddRange(GetChartNames(MeasureChartType.Grade).ToArray())
-            If cboBaseSize.Properties.Items.Count > 0 Then cboBaseSize.SelectedIndex = 0
+            ' the base size chosen under Settings (gsBaseSizeName), else the first
+            If cboBaseSize.Properties.Items.Contains(gsBaseSizeName) Then
+                cboBaseSize.Text = gsBaseSizeName
+            ElseIf cboBaseSize.Properties.Items.Count > 0 Then
+                cboBaseSize.SelectedIndex = 0
+            End If
             lstCharts.Items.Clear()
             For Each sName As String In GetChartNames(MeasureChartType.Client)
                 lstCharts.Items.Add(sName)

@@ -242,6 +242,39 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: Alter Patterns starts from the base size chosen under Settings
+    <Fact>
+    Public Sub AlterSetupStartsFromTheSettingsBaseSize()
+        Dim settings = BelneVo.My.MyProject.Forms.frmPrintSettings
+        Try
+            ' a second base chart
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(BelneVo.modGlobals.gsStylesData)
+                cn.Open()
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("INSERT INTO Charts (ChartName, BodyType, ChartType, Units, ChartActive) VALUES ('Size 12', 0, 2, 0, 1)", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            settings.Show()
+            settings.cboBaseSize.Text = "Size 12"
+            settings.btnOK.PerformClick()
+            BelneVo.My.MyProject.Forms.frmMain.Show()
+            BelneVo.My.MyProject.Forms.frmAlterSetup = Nothing
+            Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+            setup.Show()
+            Assert.Equal("Size 12", setup.cboBaseSize.Text)
+            setup.Close()
+        Finally
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(BelneVo.modGlobals.gsStylesData)
+                cn.Open()
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("DELETE FROM Charts WHERE ChartName = 'Size 12'", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            settings.cboBaseSize.Text = "Size 10"
+            settings.btnOK.PerformClick()
+        End Try
+    End Sub
+
     ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
     ' base pattern without one
     <Fact>
