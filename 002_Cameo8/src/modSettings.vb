@@ -360,10 +360,9 @@ Module modSettings
                 'DIMENSIONS AND CALCULATIONS SETTINGS
                 If Not DBNull.Value.Equals(dRow.Item("MeasLabelDefaults")) Then _
                     udtGlobal.MeasLabelDefaults = dRow.Item("MeasLabelDefaults")
-                If Not DBNull.Value.Equals(dRow.Item("ChartType")) Then _
-                    udtMeas.ChartType = dRow.Item("ChartType")
-                ' 0 (unset, or written before it was read here) lists no charts: the client charts (1) are taken.
-                If udtMeas.ChartType = 0 Then udtMeas.ChartType = 1
+                ' Measurements lists the charts of this type before its Load sets Chart Type to Client (1):
+                ' the client charts, whatever type was saved last (0 listed none).
+                udtMeas.ChartType = 1
                 If Not DBNull.Value.Equals(dRow.Item("CalcBraBustCir")) Then _
                     Calc.BraBustCir = dRow.Item("CalcBraBustCir")
                 If Not DBNull.Value.Equals(dRow.Item("CalcBraBustPt")) Then _
