@@ -360,6 +360,9 @@ Module modSettings
                 'DIMENSIONS AND CALCULATIONS SETTINGS
                 If Not DBNull.Value.Equals(dRow.Item("MeasLabelDefaults")) Then _
                     udtGlobal.MeasLabelDefaults = dRow.Item("MeasLabelDefaults")
+                ' Measurements lists the charts of this type before its Load sets Chart Type to Client (1):
+                ' the client charts, whatever type was saved last (0 listed none).
+                udtMeas.ChartType = 1
                 If Not DBNull.Value.Equals(dRow.Item("CalcBraBustCir")) Then _
                     Calc.BraBustCir = dRow.Item("CalcBraBustCir")
                 If Not DBNull.Value.Equals(dRow.Item("CalcBraBustPt")) Then _

@@ -208,6 +208,73 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: the lines typed on the Labels dialog are written on each altered piece
+    <Fact>
+    Public Sub AlterationWritesTheLabelsOnEachPiece()
+        Dim labels = BelneVo.My.MyProject.Forms.frmLabels
+        Try
+            BelneVo.My.MyProject.Forms.frmMain.Show()
+            Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+            setup.Show()
+            PickStyle(setup.tvStyles, "MTF100")
+            setup.cboBaseSize.SelectedItem = "Size 10"
+            setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf("Jane Doe"), True)
+            setup.btnAlter.PerformClick()
+            Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+            labels.Show()
+            labels.txtLabel0.Text = "JANE DOE"
+            labels.btnOK.PerformClick()
+            Assert.Empty(Answering(Sub() frm.btnGrade.PerformClick()))
+            Dim iTexts As Integer = 0
+            Dim lHandle As Long
+            Dim bRet As Boolean = frm.CAD1.First(lHandle)
+            Do While bRet
+                If frm.CAD1.GetLayer(lHandle) = 43 AndAlso frm.CAD1.GetKind(lHandle) = 7 Then iTexts += 1
+                bRet = frm.CAD1.Next(lHandle)
+            Loop
+            ' "JANE DOE" on the front and on the back
+            Assert.Equal(2, iTexts)
+            frm.Dispose()
+        Finally
+            labels.txtLabel0.Text = ""
+            labels.btnOK.PerformClick()
+            RestoreSampleData()
+        End Try
+    End Sub
+
+    ' Job 2: Alter Patterns starts from the base size chosen under Settings
+    <Fact>
+    Public Sub AlterSetupStartsFromTheSettingsBaseSize()
+        Dim settings = BelneVo.My.MyProject.Forms.frmPrintSettings
+        Try
+            ' a second base chart
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(BelneVo.modGlobals.gsStylesData)
+                cn.Open()
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("INSERT INTO Charts (ChartName, BodyType, ChartType, Units, ChartActive) VALUES ('Size 12', 0, 2, 0, 1)", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            settings.Show()
+            settings.cboBaseSize.Text = "Size 12"
+            settings.btnOK.PerformClick()
+            BelneVo.My.MyProject.Forms.frmMain.Show()
+            BelneVo.My.MyProject.Forms.frmAlterSetup = Nothing
+            Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+            setup.Show()
+            Assert.Equal("Size 12", setup.cboBaseSize.Text)
+            setup.Close()
+        Finally
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(BelneVo.modGlobals.gsStylesData)
+                cn.Open()
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("DELETE FROM Charts WHERE ChartName = 'Size 12'", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            settings.cboBaseSize.Text = "Size 10"
+            settings.btnOK.PerformClick()
+        End Try
+    End Sub
+
     ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
     ' base pattern without one
     <Fact>
@@ -232,6 +299,32 @@ Public Class MadeToFitTests
             Assert.Equal({"MTF100_Jane Doe.mtf", "MTF100.tag"}, sFiles)
         Finally
             RestoreSampleData()
+        End Try
+    End Sub
+
+    ' Job 5: the Edit screen's copy length box (which the tape measure fills) carries its caption on the toolbar
+    <Fact>
+    Public Sub EditToolbarLabelsTheCopyLength()
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmEditSetup
+        setup.Show()
+        PickStyle(setup.tvStyles, "MTF100")
+        Assert.Empty(Answering(Sub() setup.btnEdit.PerformClick()))
+        Dim edit = BelneVo.My.MyProject.Forms.frmEdit
+        Try
+            Application.DoEvents()
+            Dim captions As New List(Of String)
+            Dim strips As New Queue(Of Control)({edit})
+            Do While strips.Count > 0
+                Dim c = strips.Dequeue()
+                If TypeOf c Is ToolStrip Then captions.AddRange(CType(c, ToolStrip).Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
+                For Each child As Control In c.Controls
+                    strips.Enqueue(child)
+                Next
+            Loop
+            Assert.Contains("Copy length", captions)
+        Finally
+            edit.Dispose()
         End Try
     End Sub
 
