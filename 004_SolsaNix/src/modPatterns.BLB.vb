@@ -18,9 +18,16 @@ Module modBLBPatterns
         udtSetting.PantsFinLength = dLength
     End Sub
 
-    ''' <summary>Leggings: the one-piece leg with no side seam and elastic waist (front and back in one).</summary>
+    ''' <summary>
+    ''' Leggings: the one-piece leg with no side seam and elastic waist (front and back in one). That draft
+    ''' hems only the Tapered (2) and Straight (4) legs, the No Sideseam style's (EnablePantLegsByStyle);
+    ''' the Leggings keep the Slim Cut their buttons show and are hemmed as Tapered.
+    ''' </summary>
     Friend Sub NoSideseamTightsFront()
+        Dim iLegStyle As Integer = udtStyle.PantLegStyle
+        If iLegStyle <> 4 Then udtStyle.PantLegStyle = 2
         Call NoSideseamElasticSlacksFront()
+        udtStyle.PantLegStyle = iLegStyle
     End Sub
 
     ''' <summary>The raglan sleeve of the style's raglan choice (1 one piece, 2 two piece, 3 no dart), as 010's DrawSleeve picks it.</summary>

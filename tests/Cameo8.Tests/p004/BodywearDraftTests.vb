@@ -66,6 +66,14 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Leggings_DraftAHemmedLegAtTheirSlimCut()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Leggings")
+            Assert.Equal(1, udtStyle.PantLegStyle)
+            AssertClosedPieces(gActiveCAD, "Leggings", 108)
+        End Sub
+
+        <Fact>
         Public Sub Tankini_OffersNoFlouncedBodice()
             BodywearStart.OpenGarmentType(12)
             BodywearStart.PickStyle("Tankini")
