@@ -228,7 +228,10 @@ Partial Public Class frmFoundation
     Private Sub cmbSeams_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSeams.SelectedIndexChanged
         If bIsLoading Or Not IsNumeric(cmbSeams.Text) Then Return
         udtSetting.SeamAll = CDbl(cmbSeams.Text)
-        EnableSettingsByStyle("Seams")
+        ' The Seams group (SetComboSeamAllowance) also sets the hem width lists, which this screen has
+        ' none of (cmbHemWidth is another screen's or Nothing): its unit conversion, then the redraft.
+        If udtGlobal.iUnits = 1 Then udtSetting.SeamAll = ConvertCMIN(udtSetting.SeamAll)
+        EnableSettingsByStyle(String.Empty)
     End Sub
 
 End Class

@@ -1021,6 +1021,16 @@ Partial Module modVELSANIAControlArrays
 		PantyLegBtns(3) = frmPants.optPantyLeg3
 		PantyLegBtns(4) = frmPants.optPantyLeg4 'D128
 
+		' The Front and Back Darts buttons of the pants screen (005's frmPants), which the pocket and dart
+		' rules (EnableLowerPockets, EnablePantDartsByStyle) set through these arrays as 005's arrays bind them
+		FWaistDartBtns(0) = frmPants.optFWaistDarts0
+		FWaistDartBtns(1) = frmPants.optFWaistDarts1
+		FWaistDartBtns(2) = frmPants.optFWaistDarts2
+		FWaistDartBtns(3) = frmPants.optFWaistDarts3
+		BWaistDartBtns(1) = frmPants.optBWaistDarts1
+		BWaistDartBtns(2) = frmPants.optBWaistDarts2
+		BWaistDartBtns(3) = frmPants.optBWaistDarts3
+
 		LDartBtns(0) = frmPants.optLDarts0
 		LDartBtns(1) = frmPants.optLDarts1
 		LDartBtns(2) = frmPants.optLDarts2
@@ -1209,6 +1219,14 @@ Partial Module modVELSANIAControlArrays
 
 		'hemwidth
 		cmbHemWidth = frmSkirts.cmbHem 'D53
+
+		' The skirts screen's Front and Back Darts buttons (005's frmSkirts), as for the pants
+		FWaistDartBtns(1) = frmSkirts.optFWaistDarts1
+		FWaistDartBtns(2) = frmSkirts.optFWaistDarts2
+		FWaistDartBtns(3) = frmSkirts.optFWaistDarts3
+		BWaistDartBtns(1) = frmSkirts.optBWaistDarts1
+		BWaistDartBtns(2) = frmSkirts.optBWaistDarts2
+		BWaistDartBtns(3) = frmSkirts.optBWaistDarts3
 
 		WaistBtns(1) = frmSkirts.optWaist1
 		WaistBtns(2) = frmSkirts.optWaist2

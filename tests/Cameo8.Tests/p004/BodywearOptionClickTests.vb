@@ -32,6 +32,47 @@ Namespace Global.SolsaNix.Tests
             Assert.False(Drawn(frm.optPantCut2).Checked)
         End Sub
 
+        ''' <summary>A click on an option or check button's drawn button (an error box is answered).</summary>
+        Private Shared Sub ClickAnswered(ByVal opt As DevExpress.XtraEditors.CheckEdit)
+            Dim btn = opt.Controls.OfType(Of ButtonBase)().Single()
+            BodywearStart.WatchPrintDialog(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(btn, {EventArgs.Empty}))
+        End Sub
+
+        <Fact>
+        Public Sub Pockets_TheJeansPocketLeavesThePantsAndSkirtsOneFrontDart()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Classic")
+            Dim pants As frmPants = My.MyProject.Forms.frmPants
+            ClickAnswered(pants.optFWaistDarts2)
+            Assert.Equal(2, udtStyle.NumFWaistDarts)
+            ClickAnswered(pants.optLPocket9)
+            Assert.Equal(9, udtStyle.LPocket)
+            Assert.Equal(1, udtStyle.NumFWaistDarts)
+            Assert.True(pants.optFWaistDarts1.Checked)
+            Assert.False(pants.optFWaistDarts2.Enabled)
+            BodywearStart.OpenGarmentType(8)
+            BodywearStart.PickStyle("Classic")
+            Dim skirts As frmSkirts = My.MyProject.Forms.frmSkirts
+            ClickAnswered(skirts.optLPocket9)
+            Assert.Equal(9, udtStyle.LPocket)
+            Assert.False(skirts.optFWaistDarts3.Enabled)
+        End Sub
+
+        <Fact>
+        Public Sub Foundation_TheSeamsListRedraftsTheBra()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
+            Dim iCount As Integer = BodywearStart.EntityCount(gActiveCAD)
+            ' as the start leaves it when the Foundation is the first screen opened (no screen with a hem list yet)
+            cmbHemWidth = Nothing
+            frm.cmbSeams.SelectedIndex = 0 ' no seam allowance
+            Assert.Equal(0.0, udtSetting.SeamAll)
+            Assert.True(BodywearStart.EntityCount(gActiveCAD) < iCount)
+            frm.cmbSeams.SelectedIndex = 3
+            Assert.Equal(0.375, udtSetting.SeamAll)
+        End Sub
+
     End Class
 
 End Namespace
