@@ -87,6 +87,39 @@ Partial Public Class frmActivewear
         gActiveCAD.Visible = True
     End Sub
 
+    ''' <summary>The Sleeve, Collar and Pocket tabs draft their component (UpdateStyle's giComponentFlag 3, 2, 4),
+    ''' the Pants/Skirts tab fills its lists, the other tabs draft the style.</summary>
+    Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
+        If bIsLoading Then Return
+        If e.Page Is tabSleeve Then
+            giComponentFlag = 3 : SetStyleOptions("SleeveTab")
+        ElseIf e.Page Is tabCollar Then
+            giComponentFlag = 2 : SetStyleOptions("CollarTab")
+        ElseIf e.Page Is tabPocket Then
+            giComponentFlag = 4 : SetStyleOptions("PocketTab")
+        ElseIf e.Page Is tabPants Then
+            giComponentFlag = 1 : SetStyleOptions("PantsTab")
+        ElseIf giComponentFlag <> 1 Then
+            giComponentFlag = 1 : SetStyleOptions(String.Empty)
+        End If
+    End Sub
+
+    ''' <summary>A pick in the neckline, bodice, sleeve, cuff, collar, pants or skirt list sets its style (text and tag).</summary>
+    Private Sub StyleLists_Click(sender As Object, e As EventArgs) Handles lstFNeckStyles.Click, lstBNeckStyles.Click, lstBodiceStyle.Click, lstSleeveStyles.Click, lstSleeveCuffs.Click, lstCollarStyles.Click, lstPantStyle.Click, lstSkirtStyles.Click
+        Dim lst As DevExpress.XtraEditors.ImageListBoxControl = CType(sender, DevExpress.XtraEditors.ImageListBoxControl)
+        If bIsLoading Or lst.SelectedIndex < 0 Then Return
+        Select Case lst.Name
+            Case "lstFNeckStyles" : udtStyleText.FNeckline = lst.Text : GetFrontNeckTag() : SetStyleOptions("FNeck")
+            Case "lstBNeckStyles" : udtStyleText.BNeckline = lst.Text : GetBackNeckTag() : SetStyleOptions("BNeck")
+            Case "lstBodiceStyle" : udtStyleText.BodiceStyle = lst.Text : GetBodiceStyleTag() : SetStyleOptions("BodiceStyle")
+            Case "lstSleeveStyles" : udtStyleText.SleeveStyle = lst.Text : GetSleeveTag() : SetStyleOptions("SleeveStyle")
+            Case "lstSleeveCuffs" : udtStyleText.SleeveCuff = lst.Text : GetSleeveCuffTag() : SetStyleOptions("SleeveCuffs")
+            Case "lstCollarStyles" : udtStyleText.CollarStyle = lst.Text : GetCollarTag() : SetStyleOptions("CollarStyle")
+            Case "lstPantStyle" : udtStyleText.LStyle = lst.Text : GetPantsTag() : SetStyleOptions("PantStyle")
+            Case "lstSkirtStyles" : udtStyleText.LStyle = lst.Text : GetSkirtTag() : SetStyleOptions("SkirtStyle")
+        End Select
+    End Sub
+
     Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
         If bIsLoading Then Return
         gbSortAlphabet = chkSort.Checked

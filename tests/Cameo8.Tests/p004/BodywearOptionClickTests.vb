@@ -59,6 +59,30 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Activewear_TheTabsAndTheSkirtAndNecklineListsTakeTheirPick()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Leotard")
+            Dim frm As frmActivewear = My.MyProject.Forms.frmActivewear
+            Dim PickIn = Sub(lst As DevExpress.XtraEditors.ImageListBoxControl, sItem As String)
+                             lst.SelectedIndex = lst.FindStringExact(sItem)
+                             GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+                             Application.DoEvents()
+                         End Sub
+            frm.tabAll.SelectedTabPage = frm.tabPants
+            Dim iCount As Integer = BodywearStart.EntityCount(gActiveCAD)
+            PickIn(frm.lstSkirtStyles, "Classic")
+            Assert.Equal(1, udtStyle.LStyle)
+            Assert.True(BodywearStart.EntityCount(gActiveCAD) > iCount)
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Assert.Equal(3, giComponentFlag)
+            frm.tabAll.SelectedTabPage = frm.tabStyle
+            Assert.Equal(1, giComponentFlag)
+            PickIn(frm.lstFNeckStyles, "Scoop")
+            Assert.Equal("Scoop", udtStyleText.FNeckline)
+            Assert.Equal(3, udtStyle.FNeckline)
+        End Sub
+
+        <Fact>
         Public Sub Foundation_TheSeamsListRedraftsTheBra()
             BodywearStart.OpenGarmentType(10)
             BodywearStart.PickStyle("Underwire Bra")
