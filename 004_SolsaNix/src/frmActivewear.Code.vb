@@ -120,6 +120,32 @@ Partial Public Class frmActivewear
         End Select
     End Sub
 
+    ''' <summary>A pick in a Pocket (1-4) or Flap (5-8) list sets the pockets, gives the changed slot its default
+    ''' size and drafts the pockets (giComponentFlag 4), as the accessories screen's pocket lists do.</summary>
+    Private Sub Pockets_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged, cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged
+        Dim iPocket As Integer = Array.IndexOf(cmbPocket, sender)
+        If bIsLoading Or iPocket < 1 Then Return
+        Dim dHeight, dWidth As Double
+        udtStyle.Pocket1 = cmbPocket(1).SelectedIndex : udtStyleText.Pocket1 = cmbPocket(1).Text
+        udtStyle.Pocket2 = cmbPocket(2).SelectedIndex : udtStyleText.Pocket2 = cmbPocket(2).Text
+        udtStyle.Pocket3 = cmbPocket(3).SelectedIndex : udtStyleText.Pocket3 = cmbPocket(3).Text
+        udtStyle.Pocket4 = cmbPocket(4).SelectedIndex : udtStyleText.Pocket4 = cmbPocket(4).Text
+        udtStyle.Pocket5 = cmbPocket(5).SelectedIndex : udtStyleText.Pocket5 = cmbPocket(5).Text
+        udtStyle.Pocket6 = cmbPocket(6).SelectedIndex : udtStyleText.Pocket6 = cmbPocket(6).Text
+        udtStyle.Pocket7 = cmbPocket(7).SelectedIndex : udtStyleText.Pocket7 = cmbPocket(7).Text
+        udtStyle.Pocket8 = cmbPocket(8).SelectedIndex : udtStyleText.Pocket8 = cmbPocket(8).Text
+        giComponentFlag = 4
+        EnablePocketSettings()
+        If iPocket > 4 Then
+            GetDefaultFlapSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        Else
+            GetDefaultPocketSizes(cmbPocket(iPocket).Text, dHeight, dWidth)
+        End If
+        cmbPocketHeight(iPocket).Text = RoundNum(dHeight * udtGlobal.dUnits).ToString
+        cmbPocketWidth(iPocket).Text = RoundNum(dWidth * udtGlobal.dUnits).ToString
+        EnableSettingsByStyle(If(iPocket > 4, "FlapSize", "PktSize"))
+    End Sub
+
     Private Sub chkSort_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles chkSort.ItemClick
         If bIsLoading Then Return
         gbSortAlphabet = chkSort.Checked

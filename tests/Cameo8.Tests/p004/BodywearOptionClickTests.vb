@@ -80,6 +80,14 @@ Namespace Global.SolsaNix.Tests
             PickIn(frm.lstFNeckStyles, "Scoop")
             Assert.Equal("Scoop", udtStyleText.FNeckline)
             Assert.Equal(3, udtStyle.FNeckline)
+            ' the Pocket tab's first list drafts the pocket picked
+            frm.tabAll.SelectedTabPage = frm.tabPocket
+            frm.cmbPocket1.SelectedIndex = frm.cmbPocket1.Properties.Items.IndexOf("Patch")
+            Application.DoEvents()
+            Assert.Equal("Patch", udtStyleText.Pocket1)
+            Assert.Equal(4, giComponentFlag)
+            Assert.True(BodywearStart.EntityCount(gActiveCAD) > 0)
+            frm.tabAll.SelectedTabPage = frm.tabStyle
         End Sub
 
         <Fact>
