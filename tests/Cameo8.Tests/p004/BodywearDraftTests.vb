@@ -66,6 +66,14 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub BikeShirt_FrontNeckTakesTheChartsNeck()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Bike Shirt")
+            ' the front's Jewel neck is a curve from the chart's neck point, not a half circle at centre front
+            AssertClosedPieces(gActiveCAD, "Bike Shirt", 100)
+        End Sub
+
+        <Fact>
         Public Sub Leggings_DraftAHemmedLegAtTheirSlimCut()
             BodywearStart.OpenGarmentType(6)
             BodywearStart.PickStyle("Leggings")
