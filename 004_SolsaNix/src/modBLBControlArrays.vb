@@ -1034,6 +1034,8 @@ Partial Module modVELSANIAControlArrays
 		LDartBtns(0) = frmPants.optLDarts0
 		LDartBtns(1) = frmPants.optLDarts1
 		LDartBtns(2) = frmPants.optLDarts2
+		LDartBtns(3) = frmPants.optLDarts3 ' Box Pleats and Princess of 005's Dart Style group, which EnableLowerDarts sets
+		LDartBtns(4) = frmPants.optLDarts4
 
 		PantLegStyleBtns(1) = frmPants.optLegCut1
 		PantLegStyleBtns(2) = frmPants.optLegCut2

@@ -50,6 +50,10 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(1, udtStyle.NumFWaistDarts)
             Assert.True(pants.optFWaistDarts1.Checked)
             Assert.False(pants.optFWaistDarts2.Enabled)
+            ' another pocket gives the Classic its dart rules back (EnablePantDartsByStyle: the dart styles, both dart groups)
+            ClickAnswered(pants.optLPocket2)
+            Assert.Equal(2, udtStyle.LPocket)
+            Assert.True(pants.optFWaistDarts2.Enabled)
             BodywearStart.OpenGarmentType(8)
             BodywearStart.PickStyle("Classic")
             Dim skirts As frmSkirts = My.MyProject.Forms.frmSkirts
