@@ -128,7 +128,8 @@ Module modClassicNavigation
                         Call SetFrontNeckStyles()
                 End Select
             Case "HemShape"
-                Call SetActivewearHemShapeOptions()
+                ' The skirts' hem shape (its Details buttons, on 005's screen) only redrafts, as its sweep does.
+                If giGarmentType <> enumGarmentType.Skirts Then Call SetActivewearHemShapeOptions()
             Case "HemSweep"
                 ' The skirts' sweep only redrafts; the activewear routine sets that screen's hem shape
                 ' and casing, which the skirts screen lacks.

@@ -95,6 +95,15 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Fact>
+        Public Sub Skirts_TheHemShapeButtonsSetTheHemShape()
+            BodywearStart.OpenGarmentType(8)
+            BodywearStart.PickStyle("Classic")
+            Dim skirts As frmSkirts = My.MyProject.Forms.frmSkirts
+            ClickAnswered(skirts.optHemShape2)
+            Assert.Equal("Shirt Tail", udtStyleText.HemShape)
+        End Sub
+
+        <Fact>
         Public Sub Foundation_TheSeamsListRedraftsTheBra()
             BodywearStart.OpenGarmentType(10)
             BodywearStart.PickStyle("Underwire Bra")
