@@ -905,6 +905,32 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(1, udtStyle.CrotchCut)
         End Sub
 
+        ''' <summary>
+        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the Split back peplum (132) slants, the
+        ''' Waistband takes a band (135) for the two peplum pieces (131, 132).
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_APeplumJacketsSplitAndWaistbandButtonsRedraft()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                Dim dStraight As Double() = MensRuleTests.LayerExtents(frm.CAD1, 132)
+                MensStart.ClickOption(frm.optPeplum2)
+                Assert.Equal("Split", udtStyleText.PeplumStyle)
+                Assert.NotEqual(dStraight, MensRuleTests.LayerExtents(frm.CAD1, 132))
+                MensStart.ClickOption(frm.optPeplum3)
+                Assert.Equal(3, udtStyle.PeplumStyle)
+                Assert.True(frm.CAD1.GetLayerHasData(135))
+                Assert.False(frm.CAD1.GetLayerHasData(132))
+            Finally
+                MensStart.ClickOption(frm.optPeplum1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
