@@ -31,7 +31,8 @@ Module modLiningNecklines
     ' Lengths are passed without the CF/CB extension settings.
     DrawFrontNeckline(FinLength - udtSetting.CfExtension, 129, colFacingFront)
     DrawCenterFront(FinLength - udtSetting.CfExtension, FExtension, HemAllowance, 129, colFacingFront)
-    DrawLiningBackNeckline(udtMeas.Cb, BackFinLength - udtSetting.CbExtension)
+    ' The chart's Cb goes as a copy: the routine lowers its Cb, which must not change the measurement.
+    DrawLiningBackNeckline((udtMeas.Cb), BackFinLength - udtSetting.CbExtension)
     DrawLiningCenterBack(BackFinLength - udtSetting.CbExtension, HemAllowance)
   End Sub
   Friend Sub DrawLiningCenterBack(BackFinLength As Double, HemAllowance As Double)

@@ -931,6 +931,32 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' A jacket's lining (Lining and Facings) draws its back neckline without lowering the chart's centre back
+        ''' length: the measurement stays and the back bodice drafts as before.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_AJacketsLiningLeavesTheChartsCentreBackLength()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Dim dCb As Double = udtMeas.Cb
+            Dim dBack As Double() = MensRuleTests.LayerExtents(frm.CAD1, 104)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                MensStart.ClickOption(frm.optLining2)
+                Assert.True(frm.CAD1.GetLayerHasData(178))
+                Assert.Equal(dCb, udtMeas.Cb)
+            Finally
+                MensStart.ClickOption(frm.optLining1)
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.Equal(dBack, MensRuleTests.LayerExtents(frm.CAD1, 104))
+        End Sub
+
     End Class
 
 End Namespace
