@@ -905,6 +905,58 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(1, udtStyle.CrotchCut)
         End Sub
 
+        ''' <summary>
+        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the Split back peplum (132) slants, the
+        ''' Waistband takes a band (135) for the two peplum pieces (131, 132).
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_APeplumJacketsSplitAndWaistbandButtonsRedraft()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                Dim dStraight As Double() = MensRuleTests.LayerExtents(frm.CAD1, 132)
+                MensStart.ClickOption(frm.optPeplum2)
+                Assert.Equal("Split", udtStyleText.PeplumStyle)
+                Assert.NotEqual(dStraight, MensRuleTests.LayerExtents(frm.CAD1, 132))
+                MensStart.ClickOption(frm.optPeplum3)
+                Assert.Equal(3, udtStyle.PeplumStyle)
+                Assert.True(frm.CAD1.GetLayerHasData(135))
+                Assert.False(frm.CAD1.GetLayerHasData(132))
+            Finally
+                MensStart.ClickOption(frm.optPeplum1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' A jacket's lining (Lining and Facings) draws its back neckline without lowering the chart's centre back
+        ''' length: the measurement stays and the back bodice drafts as before.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_AJacketsLiningLeavesTheChartsCentreBackLength()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Dim dCb As Double = udtMeas.Cb
+            Dim dBack As Double() = MensRuleTests.LayerExtents(frm.CAD1, 104)
+            Try
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                MensStart.ClickOption(frm.optLining2)
+                Assert.True(frm.CAD1.GetLayerHasData(178))
+                Assert.Equal(dCb, udtMeas.Cb)
+            Finally
+                MensStart.ClickOption(frm.optLining1)
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.Equal(dBack, MensRuleTests.LayerExtents(frm.CAD1, 104))
+        End Sub
+
     End Class
 
 End Namespace
