@@ -58,6 +58,23 @@ Namespace Global.GarviNia.Tests
             Next
         End Sub
 
+        ''' <summary>013's own coverall draws its top with its legs, as long as the Classic jumpsuit.</summary>
+        <Fact>
+        Public Sub Jumpsuits_CoverallsHaveTheirLegs()
+            DaywearStart.OpenForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            Dim height = Function() As Double
+                             Dim lst = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = LAYER_UFRONT).ToList()
+                             Return lst.Max(Function(e) e.YUR) - lst.Min(Function(e) e.YLL)
+                         End Function
+            PickStyle(frm, "Classic")
+            Dim dClassic As Double = height()
+            ' the coverall top and its legs (it drew the top alone, open at the hip)
+            PickStyle(frm, "Coveralls")
+            Assert.True(height() > 0.9 * dClassic, "Coveralls front " & height() & " long, Classic " & dClassic)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         <Fact>
         Public Sub HalterBlouseAndDress_DraftTheirBackOnce()
             ' 013's HalterSheathFront and DressHalterFront draft the back themselves (004's do not).
