@@ -36,6 +36,8 @@ Module modClassicShirtStyles
             gActiveCAD.SetColor(-1, colUFront)
 
             GetSkirtFinLength(FrontFinLength, BackFinLength)
+            ' the Jumpsuit's body ends where its pants (JumpsuitSlacks) start, half the hip depth below the waist, as 010's does
+            If udtStyleText.UStyle = "Jumpsuit" Then FrontFinLength = -udtSetting.HipDepth / 2
             HemAllowance = udtSetting.SeamAll
             If udtGlobal.BodyType = eBodyType.Men Then GetMenChest(FChest, BChest) Else GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
@@ -65,7 +67,7 @@ Module modClassicShirtStyles
             ArmscyeTop.Y = ((udtMeas.Cf - Depth) / 2) + Depth + udtSetting.FChestLevel
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
             Call DrawFrontSideWaist(FSideWaist, FArmDepth, 0.0)
-            Call DrawSheathFrontSkirt(FSideWaist, FHip)
+            If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(FSideWaist, -FHip) Else DrawSheathFrontSkirt(FSideWaist, FHip)
 
             If udtSetting.SeamAll > 0 Then AddSeams(0, modLayerConstants.colUFront, True)
 
@@ -107,7 +109,7 @@ Module modClassicShirtStyles
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
         Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
         Call DrawBackSideWaist(BSideWaist, BArmDepth, 0.0)
-        Call DrawSheathBackSkirt(BSideWaist, BHip)
+        If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(BSideWaist, -(gdBodyWidth - BHip)) Else DrawSheathBackSkirt(BSideWaist, BHip)
 
         If udtSetting.SeamAll > 0 Then AddSeams(1, modLayerConstants.colUBack, True)
 
@@ -119,6 +121,17 @@ Module modClassicShirtStyles
         dpP0.X = -7 : dpP0.Y = 0.0
         Call SeparatePieces(1, dpP0)
         gdBackXOffset = dpP0.X
+    End Sub
+
+    ''' <summary>
+    ''' The Jumpsuit's side from the waist to its pants' start, with no hem: the pants' side and allowance go on from
+    ''' there. It curves as the slacks' side does (SlacksFront), straight when Unfitted.
+    ''' </summary>
+    Private Sub JumpsuitSide(ByVal SideWaist As Point2d, ByVal dHipX As Double)
+        Dim SideEnd As Point2d, MidSide As Point2d
+        SideEnd.X = dHipX : SideEnd.Y = -udtSetting.HipDepth / 2
+        MidSide.X = dHipX : MidSide.Y = SideEnd.Y + 0.25
+        If udtStyle.WaistFit = 3 Then AddLineBP(SideWaist, SideEnd) Else AddArcBP(SideWaist, MidSide, SideEnd)
     End Sub
 
 End Module

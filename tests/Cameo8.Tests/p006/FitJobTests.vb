@@ -162,6 +162,23 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The men's Jumpsuit: its body ends where its pants begin, half the hip depth below the waist, so no line of the
+        ''' piece or its allowance runs on across there, and front and back are each one closed piece that nowhere crosses itself.
+        ''' </summary>
+        <Fact>
+        Public Sub MenJumpsuit_BodyEndsWhereItsPantsBegin()
+            FitStart.OpenSloperScreen(1)
+            FitStart.PickStyle("Jumpsuit")
+            Dim dStart As Double = -udtSetting.HipDepth / 2
+            For Each piece In {(0, colUFront), (1, colUBack), (0, colSeams), (1, colSeams)}
+                Assert.DoesNotContain(PieceOutline(gActiveCAD, piece.Item1, piece.Item2),
+                    Function(sg) Math.Max(sg.Item1.Item2, sg.Item2.Item2) > dStart + 0.01 AndAlso Math.Min(sg.Item1.Item2, sg.Item2.Item2) < dStart - 0.01)
+            Next
+            AssertSimplePieces(gActiveCAD, "men's Jumpsuit", 0, 1)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         ''' <summary>The men's Shirt (and the Jumpsuit's top) takes the men's chest: its front is a quarter of the body, not the rest of a women's underbust back.</summary>
         <Fact>
         Public Sub MenShirt_FrontIsAQuarterOfTheChest()
