@@ -115,6 +115,9 @@ Module modSloperScreens
         Dim sGroup As String = opt.Name.TrimEnd("0123456789".ToCharArray())
         If opt.Name = "chkWildCut" Then
             udtStyle.WildCut = opt.Checked
+        ElseIf sGroup = "optWaistFit" AndAlso opt.Checked AndAlso opt.Name <> "optWaistFit1" AndAlso udtStyleText.UStyle = "Bodysuit" Then
+            CType(opt.Parent.Controls("optWaistFit1"), CheckEdit).Checked = True ' the Bodysuit stays Fitted, as at its pick
+            Exit Sub
         ElseIf opt.Checked AndAlso SloperOptionFields.ContainsKey(sGroup) Then
             SetStyleFromOption(opt, SloperOptionFields(sGroup))
         Else
@@ -156,6 +159,9 @@ Module modSloperScreens
         ' slacks, SlacksFront/SlacksBack): 006's elastic waist, which GetPantDimensions takes no darts from (the Bodysuit's
         ' joins its bodice) and the casings draw; the others the reset's waistband
         udtStyle.LWaist = If({"Bodysuit", "Knit Pants", "Knit Skirt"}.Contains(lst.Text), WaistElastic, modConstants.Waistband)
+        ' the Bodysuit is Fitted whatever the Waist Fit: its bodice keeps the waist width, and its pants' elastic waist (which
+        ' a looser fit widens toward the hip) so meets it
+        If lst.Text = "Bodysuit" Then CType(lst.Parent.Controls("optWaistFit1"), CheckEdit).Checked = True
         UpdateStyle()
         gActiveCAD.DelayZoomAllTool(50)
         frmMain.sbStyleName.Caption = "Style Name: " & udtStyleText.UStyle

@@ -163,6 +163,21 @@ Namespace Global.DrameTo.Tests
         End Sub
 
         ''' <summary>
+        ''' Women's Bodysuit, Waist Fit Semi-Fitted: the Bodysuit stays Fitted (its bodice keeps the waist width whatever
+        ''' the fit), so its pants' elastic waist is not widened and front and back stay closed at the side waist.
+        ''' </summary>
+        <Fact>
+        Public Sub Bodysuit_SemiFittedStaysClosedAtTheSideWaist()
+            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            FitStart.PickStyle("Bodysuit")
+            frm.optWaistFit2.Checked = True
+            AssertClosedOutline(gActiveCAD, "Bodysuit Semi-Fitted", 0, colSeams)
+            AssertClosedOutline(gActiveCAD, "Bodysuit Semi-Fitted", 1, colSeams)
+            Assert.True(frm.optWaistFit1.Checked)
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
+        ''' <summary>
         ''' The men's Jumpsuit: its body ends where its pants begin, half the hip depth below the waist, so no line of the
         ''' piece or its allowance runs on across there, and front and back are each one closed piece that nowhere crosses itself.
         ''' </summary>
