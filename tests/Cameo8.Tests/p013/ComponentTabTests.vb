@@ -88,6 +88,27 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The Pants' and Skirts' Pocket tab drafts the Slash pocket's welt and bag (layers 148, 149) in place of the garment.</summary>
+        <Fact>
+        Public Sub PantsAndSkirts_ThePocketTabsSlashDraftsItsPieces()
+            For Each sForm In {"frmPants", "frmSkirts"}
+                DaywearStart.OpenForm(sForm)
+                Dim frm = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = sForm)
+                Dim Find = Function(sName As String) frm.Controls.Find(sName, True)(0)
+                Dim tabAll = CType(Find("tabAll"), DevExpress.XtraTab.XtraTabControl)
+                Try
+                    ShowTab(tabAll, CType(Find("XtraTabPage4"), DevExpress.XtraTab.XtraTabPage))
+                    ClickOn(Find("optLPocket8"))
+                    Assert.Equal(8, udtStyle.LPocket)
+                    Assert.Equal({148L, 149L}, DaywearStart.Entities(CAD1).Select(Function(e) e.Layer).Distinct().OrderBy(Function(l) l))
+                Finally
+                    ShowTab(tabAll, tabAll.TabPages(0))
+                End Try
+                Assert.Equal(5, giComponentFlag)
+                Assert.True(DaywearStart.Messages.Count = 0, sForm & ": " & String.Join(" || ", DaywearStart.Messages))
+            Next
+        End Sub
+
         <Fact>
         Public Sub Jackets_ACuffPickedWithTheSleeveIsDrafted()
             DaywearStart.OpenForm("frmJackets")
