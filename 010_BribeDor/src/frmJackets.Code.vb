@@ -27,9 +27,9 @@ Partial Public Class frmJackets
                         GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
                     End If
                 End If
-                LoadJacketComboBoxes()
                 LoadDrawingSymbolFiles()
                 SetStyleOptions("Style")
+                LoadJacketComboBoxes()
             End If
             If udtGlobal.ShowSloper = False Then
                 tbSloper.Caption = "Show Overlay"

@@ -31,9 +31,9 @@ Partial Public Class frmJumpsuits
                         GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
                     End If
                 End If
-                LoadJumpsuitComboBoxes()
                 LoadDrawingSymbolFiles()
                 SetStyleOptions("Style")
+                LoadJumpsuitComboBoxes()
             End If
             If udtGlobal.ShowSloper = False Then
                 tbSloper.Caption = "Show Overlay"

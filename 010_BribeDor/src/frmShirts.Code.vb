@@ -27,9 +27,9 @@ Partial Public Class frmShirts
                         GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
                     End If
                 End If
-                LoadBlouseComboBoxes()
                 LoadDrawingSymbolFiles()
                 SetStyleOptions("Style")
+                LoadBlouseComboBoxes()
             End If
             If udtGlobal.ShowSloper = False Then
                 tbSloper.Caption = "Show Overlay"

@@ -957,6 +957,20 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(dBack, MensRuleTests.LayerExtents(frm.CAD1, 104))
         End Sub
 
+        ''' <summary>
+        ''' On a fresh start (no chest drafted yet) the Shirts screen opens with its torso dart position lists filled (up to half
+        ''' the front chest it drafts), holding the positions it shows.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_TheShirtsDartPositionListsHoldTheirPositionsWhenTheScreenOpens()
+            gdFrontChest = 0
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            For Each c In {(frm.cmbFTorsoDartPosition, udtSetting.FTorsoDartPosition), (frm.cmbBTorsoDartPosition, udtSetting.BTorsoDartPosition)}
+                Assert.Contains(CObj(c.Item2), c.Item1.Properties.Items.Cast(Of Object)().ToList())
+            Next
+        End Sub
+
     End Class
 
 End Namespace
