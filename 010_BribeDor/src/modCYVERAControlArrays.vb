@@ -795,6 +795,10 @@ Module modCYVERAControlArrays
         UClosureBtns(5) = frmJackets.optClosure5
         ' As on the shirt form, closure slots 6 to 13 are not set.
         UClosureBtns(14) = frmJackets.optClosure14
+        ' SetPeplumStyles also sets closure slot 7 and the midriff's waistband button 2, which this screen lacks: its
+        ' hidden buttons (frmJackets.CYVERA.vb).
+        UClosureBtns(7) = frmJackets.optClosure7
+        MidriffBtns(2) = frmJackets.optMidriff2
 
         BClosureBtns(0) = frmJackets.optBClosure0
         BClosureBtns(1) = frmJackets.optBClosure1

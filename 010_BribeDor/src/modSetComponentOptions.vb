@@ -8,7 +8,7 @@ Module modSetComponentOptions
 
 		'Disable for all styles
 		UClosureBtns(0).Enabled = False
-		If UClosureBtns(7) IsNot Nothing Then UClosureBtns(7).Enabled = False
+		UClosureBtns(7).Enabled = False
 
 		'Reset closure option if set and disabled
 		With udtStyle
@@ -24,7 +24,7 @@ Module modSetComponentOptions
 		With udtStyle
 			' Gathered, below, disables this button again even when a belt is set.
 			If .BeltedFront = True Or .BeltedBack = True Then
-				If MidriffBtns(2) IsNot Nothing Then MidriffBtns(2).Enabled = True
+				MidriffBtns(2).Enabled = True
 			End If
 		End With
 

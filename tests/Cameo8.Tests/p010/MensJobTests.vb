@@ -906,8 +906,8 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>
-        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the Split back peplum (132) slants, the
-        ''' Waistband takes a band (135) for the two peplum pieces (131, 132).
+        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the belted Split back peplum (132) slants, the
+        ''' Waistband takes a band (135) for the two peplum pieces (131, 132) and the belt away.
         ''' </summary>
         <Fact>
         Public Sub StyleOptions_APeplumJacketsSplitAndWaistbandButtonsRedraft()
@@ -917,6 +917,7 @@ Namespace Global.BribeDor.Tests
             MensStart.ClickOption(frm.lstMainStyles)
             Try
                 Dim dStraight As Double() = MensRuleTests.LayerExtents(frm.CAD1, 132)
+                frm.chkBeltBack.Checked = True
                 MensStart.ClickOption(frm.optPeplum2)
                 Assert.Equal("Split", udtStyleText.PeplumStyle)
                 Assert.NotEqual(dStraight, MensRuleTests.LayerExtents(frm.CAD1, 132))
@@ -924,6 +925,7 @@ Namespace Global.BribeDor.Tests
                 Assert.Equal(3, udtStyle.PeplumStyle)
                 Assert.True(frm.CAD1.GetLayerHasData(135))
                 Assert.False(frm.CAD1.GetLayerHasData(132))
+                Assert.False(udtStyle.BeltedBack)
             Finally
                 MensStart.ClickOption(frm.optPeplum1)
                 frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
