@@ -416,7 +416,7 @@ Friend Enum enumGarmentTypes
     Leotard = 0
     CustomTop = 1
     Accessories = enumGarmentType.Accessories
-    Dress = 3
+    Dress = enumGarmentType.Shirts
     Coat = 4
     Sportswear = 5
 End Enum

@@ -973,6 +973,32 @@ Namespace Global.BribeDor.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' A shirt picked after the Classic Vest (drafted to the waist) takes its own length back: the Dolman shows its length
+        ''' and drafts its front (100) down to its hem as it does before the vest.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_AShirtPickedAfterTheVestTakesItsOwnLengthBack()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dolman")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Dim sLength As String = frm.cmbLength.Text
+                Dim dHem As Double = MensRuleTests.LayerExtents(frm.CAD1, 100)(1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic Vest")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.NotEqual(sLength, frm.cmbLength.Text)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dolman")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.Equal(sLength, frm.cmbLength.Text)
+                Assert.Equal(dHem, MensRuleTests.LayerExtents(frm.CAD1, 100)(1))
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
