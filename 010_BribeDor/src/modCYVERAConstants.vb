@@ -563,7 +563,9 @@ Friend Enum enGarmentType
     FitDefaults = 0
 End Enum
 Friend Enum udtHemShape
-    hmStraight = 1
+    ' the hem shape for which the gored jackets (modJacketGoredStyles) stop the front hem 3 short of centre front, where the
+    ' closure's rounded corner takes over: the jackets' Round Front (optHemShape4, tag 4), as the Classic jacket front's Case 4
+    hmStraight = 4
 End Enum
 ' enumCameoModule is udtGlobal.CameoModule, numbered as 005's enuModule (CameoT 6, CameoEPantsT 8, CameoS 5, CameoB 4).
 Friend Enum enumCameoModule

@@ -1,10 +1,12 @@
 Partial Module modLayerConstants
     ' layer numbers and colours the 010 code names that 006's modLayerConstants lacks
     Friend colLtCollar As Color = System.Drawing.Color.DarkBlue
-    Friend Const lSideFront As Integer = 1
-    Friend Const lMainFront As Integer = 2
-    Friend Const lMainBack As Integer = 3
-    Friend Const lSideBack As Integer = 4
+    ' the gored jackets' (modJacketGoredStyles) pieces, on the layers 010's other drafts give them (the side front 102 and
+    ' front 100 of modClassicGoredStyles, the back 104 and side back 105)
+    Friend Const lSideFront As Integer = 102
+    Friend Const lMainFront As Integer = 100
+    Friend Const lMainBack As Integer = 104
+    Friend Const lSideBack As Integer = 105
     Friend colFacingSideFront As Color = System.Drawing.Color.DarkGreen
     Friend colFlap5 As Color = System.Drawing.Color.DarkRed
     Friend colFlap6 As Color = System.Drawing.Color.DarkOrchid

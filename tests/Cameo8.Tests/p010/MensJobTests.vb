@@ -999,6 +999,38 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Blazer's front hem (on the front, 100) runs to centre front (0) with the Straight hem, and with the Round Front
+        ''' stops 3 short of it, where the closure's rounded corner begins.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_TheBlazersStraightHemRunsToCentreFrontAndItsRoundFrontStopsAtTheCorner()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Blazer")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                For Each h In {(frm.optHemShape1, 0.0), (frm.optHemShape4, -3.0)}
+                    MensStart.ClickOption(h.Item1)
+                    ' the centre front end of the hem: the level lines longer than the front extension at the finished length
+                    Dim dEnd As Double = Double.MinValue
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                    While bOK
+                        Dim x0, y0, x1, y1 As Double
+                        If frm.CAD1.GetLayer(lHandle) = 100 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso
+                           Math.Abs(y0 + udtSetting.FinLength) < 0.01 AndAlso Math.Abs(y1 + udtSetting.FinLength) < 0.01 AndAlso x1 - x0 > 1 Then dEnd = Math.Max(dEnd, x1)
+                        bOK = frm.CAD1.NextValid(lHandle)
+                    End While
+                    Assert.Equal(h.Item2, dEnd, 3)
+                Next
+            Finally
+                MensStart.ClickOption(frm.optHemShape1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace

@@ -231,6 +231,56 @@ Namespace Global.BribeDor.Tests
             Assert.Equal("frmCatalog", gsFormFlag)
         End Sub
 
+        ''' <summary>
+        ''' The Blazer goes to the print screen as pieces (CreateBlocks makes blocks of the layers 100 to 300), laid apart
+        ''' from its sleeve and facings: nothing is left outside a piece and no two pieces overlap.
+        ''' </summary>
+        <Fact>
+        Public Sub Print_TheBlazersPiecesLieApartOnThePrintScreen()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim jackets = My.MyProject.Forms.frmJackets
+            jackets.lstMainStyles.SelectedIndex = jackets.lstMainStyles.FindStringExact("Blazer")
+            MensStart.ClickOption(jackets.lstMainStyles)
+            jackets.tabAll.SelectedTabPage = jackets.tabSleeve
+            Application.DoEvents()
+            jackets.lstSleeveStyles.SelectedIndex = jackets.lstSleeveStyles.FindStringExact("Two Piece")
+            MensStart.ClickOption(jackets.lstSleeveStyles)
+            jackets.tabAll.SelectedTabPage = jackets.tabStyle
+            Application.DoEvents()
+            udtStyle.StyleName = "p010_Print_Blazer"
+            udtStyle.DateEntered = Today.ToShortDateString
+            udtStyle.StyleActive = True
+            If CheckForStyleRecord() Then UpdateStyleRecord() Else SaveStyleRecord()
+            Assert.Equal(New List(Of String), AnswerBoxes(Sub() GarmentToolbars("tbPrint")))
+            Dim lst = My.MyProject.Forms.frmStyleName
+            lst.lstStyles.SelectedIndex = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("p010_Print_Blazer")
+            lst.btnOK.PerformClick()
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmPrint
+            Assert.Equal("frmPrint", gsFormFlag)
+            Try
+                Dim pieces As New List(Of Double())
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CADAll.First(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    Assert.Equal(14, CInt(frm.CADAll.GetKind(lHandle)))
+                    frm.CADAll.GetEntityExtents(lHandle, x0, y0, x1, y1)
+                    pieces.Add({x0, x1})
+                    bOK = frm.CADAll.Next(lHandle)
+                End While
+                Assert.True(pieces.Count >= 4)
+                pieces = pieces.OrderBy(Function(p) p(0)).ToList()
+                For i = 1 To pieces.Count - 1
+                    Assert.True(pieces(i)(0) >= pieces(i - 1)(1), String.Format("{0:F2} to {1:F2} overlaps {2:F2} to {3:F2}", pieces(i)(0), pieces(i)(1), pieces(i - 1)(0), pieces(i - 1)(1)))
+                Next
+            Finally
+                frm.btnBack.PerformClick()
+                Application.DoEvents()
+            End Try
+            Assert.Equal("frmJackets", gsFormFlag)
+        End Sub
+
     End Class
 
 End Namespace
