@@ -648,7 +648,7 @@ Module modPatterns
                 ' other code gives plain slacks.
                 Case 1 To 4
                     udtStyle.LStyle = 2
-                    Call JumpsuitPrincessSeamPantFront()
+                    Call JumpsuitGoredPantFront()
                 Case Else
                     udtStyle.LStyle = 1
                     Call JumpsuitSlacks()
@@ -657,7 +657,7 @@ Module modPatterns
             Select Case udtStyle.BDarts
                 Case 5, 6
                     udtStyle.LStyle = 2
-                    Call JumpsuitPrincessSeamPantBack()
+                    Call JumpsuitGoredPantBack()
                 Case Else
                     udtStyle.LStyle = 1
                     Call JumpsuitSlacksBack()

@@ -1031,6 +1031,43 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Shoulder Gore jumpsuit's side front (102) and side back (105) go on from the top to the pants at the waist (0):
+        ''' each end there of a piece or allowance line meets another line of its colour, as the No Darts jumpsuit's do.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheShoulderGoreJumpsuitsSidePanelsMeetAtTheWaist()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                MensStart.ClickOption(frm.optFDarts1)
+                MensStart.ClickOption(frm.optBDarts5)
+                For Each iLayer In {uSFront, uSBack}
+                    Dim ends As New List(Of Double())
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                    While bOK
+                        Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
+                        Dim x0, y0, x1, y1 As Double
+                        Dim r, g, b As Long
+                        frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                        If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso r + g + b > 0 AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                           frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then ends.AddRange({New Double() {x0, y0, r, g}, New Double() {x1, y1, r, g}})
+                        bOK = frm.CAD1.NextValid(lHandle)
+                    End While
+                    For Each e In ends.Where(Function(o) Math.Abs(o(1)) < 0.1)
+                        Assert.True(ends.Where(Function(o) o(2) = e(2) AndAlso o(3) = e(3) AndAlso Math.Abs(o(0) - e(0)) < 0.05 AndAlso Math.Abs(o(1) - e(1)) < 0.05).Count() > 1,
+                                    String.Format("layer {0}: ({1:F2}, {2:F2}) meets nothing", iLayer, e(0), e(1)))
+                    Next
+                Next
+            Finally
+                MensStart.ClickOption(frm.optFDarts0)
+                MensStart.ClickOption(frm.optBDarts0)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
