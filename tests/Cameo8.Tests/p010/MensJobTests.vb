@@ -906,8 +906,8 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>
-        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the Split back peplum (132) slants, the
-        ''' Waistband takes a band (135) for the two peplum pieces (131, 132).
+        ''' The Peplum jacket's Split and Waistband buttons draft their peplum: the belted Split back peplum (132) slants, the
+        ''' Waistband takes a band (135) for the two peplum pieces (131, 132) and the belt away.
         ''' </summary>
         <Fact>
         Public Sub StyleOptions_APeplumJacketsSplitAndWaistbandButtonsRedraft()
@@ -917,6 +917,7 @@ Namespace Global.BribeDor.Tests
             MensStart.ClickOption(frm.lstMainStyles)
             Try
                 Dim dStraight As Double() = MensRuleTests.LayerExtents(frm.CAD1, 132)
+                frm.chkBeltBack.Checked = True
                 MensStart.ClickOption(frm.optPeplum2)
                 Assert.Equal("Split", udtStyleText.PeplumStyle)
                 Assert.NotEqual(dStraight, MensRuleTests.LayerExtents(frm.CAD1, 132))
@@ -924,6 +925,7 @@ Namespace Global.BribeDor.Tests
                 Assert.Equal(3, udtStyle.PeplumStyle)
                 Assert.True(frm.CAD1.GetLayerHasData(135))
                 Assert.False(frm.CAD1.GetLayerHasData(132))
+                Assert.False(udtStyle.BeltedBack)
             Finally
                 MensStart.ClickOption(frm.optPeplum1)
                 frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
@@ -955,6 +957,115 @@ Namespace Global.BribeDor.Tests
                 Application.DoEvents()
             End Try
             Assert.Equal(dBack, MensRuleTests.LayerExtents(frm.CAD1, 104))
+        End Sub
+
+        ''' <summary>
+        ''' On a fresh start (no chest drafted yet) the Shirts screen opens with its torso dart position lists filled (up to half
+        ''' the front chest it drafts), holding the positions it shows.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_TheShirtsDartPositionListsHoldTheirPositionsWhenTheScreenOpens()
+            gdFrontChest = 0
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            For Each c In {(frm.cmbFTorsoDartPosition, udtSetting.FTorsoDartPosition), (frm.cmbBTorsoDartPosition, udtSetting.BTorsoDartPosition)}
+                Assert.Contains(CObj(c.Item2), c.Item1.Properties.Items.Cast(Of Object)().ToList())
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' A shirt picked after the Classic Vest (drafted to the waist) takes its own length back: the Dolman shows its length
+        ''' and drafts its front (100) down to its hem as it does before the vest.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_AShirtPickedAfterTheVestTakesItsOwnLengthBack()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dolman")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Dim sLength As String = frm.cmbLength.Text
+                Dim dHem As Double = MensRuleTests.LayerExtents(frm.CAD1, 100)(1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic Vest")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.NotEqual(sLength, frm.cmbLength.Text)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dolman")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.Equal(sLength, frm.cmbLength.Text)
+                Assert.Equal(dHem, MensRuleTests.LayerExtents(frm.CAD1, 100)(1))
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' The Blazer's front hem (on the front, 100) runs to centre front (0) with the Straight hem, and with the Round Front
+        ''' stops 3 short of it, where the closure's rounded corner begins.
+        ''' </summary>
+        <Fact>
+        Public Sub StyleOptions_TheBlazersStraightHemRunsToCentreFrontAndItsRoundFrontStopsAtTheCorner()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Blazer")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                For Each h In {(frm.optHemShape1, 0.0), (frm.optHemShape4, -3.0)}
+                    MensStart.ClickOption(h.Item1)
+                    ' the centre front end of the hem: the level lines longer than the front extension at the finished length
+                    Dim dEnd As Double = Double.MinValue
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                    While bOK
+                        Dim x0, y0, x1, y1 As Double
+                        If frm.CAD1.GetLayer(lHandle) = 100 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso
+                           Math.Abs(y0 + udtSetting.FinLength) < 0.01 AndAlso Math.Abs(y1 + udtSetting.FinLength) < 0.01 AndAlso x1 - x0 > 1 Then dEnd = Math.Max(dEnd, x1)
+                        bOK = frm.CAD1.NextValid(lHandle)
+                    End While
+                    Assert.Equal(h.Item2, dEnd, 3)
+                Next
+            Finally
+                MensStart.ClickOption(frm.optHemShape1)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        ''' <summary>
+        ''' The Shoulder Gore jumpsuit's side front (102) and side back (105) go on from the top to the pants at the waist (0):
+        ''' each end there of a piece or allowance line meets another line of its colour, as the No Darts jumpsuit's do.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheShoulderGoreJumpsuitsSidePanelsMeetAtTheWaist()
+            MensStart.OpenGarmentForm("frmJumpsuits")
+            Dim frm = My.MyProject.Forms.frmJumpsuits
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                MensStart.ClickOption(frm.optFDarts1)
+                MensStart.ClickOption(frm.optBDarts5)
+                For Each iLayer In {uSFront, uSBack}
+                    Dim ends As New List(Of Double())
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                    While bOK
+                        Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
+                        Dim x0, y0, x1, y1 As Double
+                        Dim r, g, b As Long
+                        frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                        If frm.CAD1.GetLayer(lHandle) = iLayer AndAlso (k = 1 OrElse k = 8) AndAlso r + g + b > 0 AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                           frm.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then ends.AddRange({New Double() {x0, y0, r, g}, New Double() {x1, y1, r, g}})
+                        bOK = frm.CAD1.NextValid(lHandle)
+                    End While
+                    For Each e In ends.Where(Function(o) Math.Abs(o(1)) < 0.1)
+                        Assert.True(ends.Where(Function(o) o(2) = e(2) AndAlso o(3) = e(3) AndAlso Math.Abs(o(0) - e(0)) < 0.05 AndAlso Math.Abs(o(1) - e(1)) < 0.05).Count() > 1,
+                                    String.Format("layer {0}: ({1:F2}, {2:F2}) meets nothing", iLayer, e(0), e(1)))
+                    Next
+                Next
+            Finally
+                MensStart.ClickOption(frm.optFDarts0)
+                MensStart.ClickOption(frm.optBDarts0)
+            End Try
         End Sub
 
     End Class
