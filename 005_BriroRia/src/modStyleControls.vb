@@ -88,7 +88,7 @@ Module modStyleControls
     End Sub
 
     ''' <summary>A control added beside a screen's own (the knit options 007's and 013's code drives): named,
-    ''' sized as its sibling and placed below the sibling's group.</summary>
+    ''' sized and lettered as its sibling and placed below the sibling's group.</summary>
     Friend Function NewKnitOption(ByVal sibling As Control, ByVal sName As String, ByVal iTag As Integer, ByVal sCaption As String, ByVal iRadioGroup As Integer) As DevExpress.XtraEditors.CheckEdit
         Dim opt As DevExpress.XtraEditors.CheckEdit = NewKnitControl(New DevExpress.XtraEditors.CheckEdit, sibling, sName)
         opt.Tag = CStr(iTag)
@@ -102,6 +102,7 @@ Module modStyleControls
 
     Friend Function NewKnitControl(Of T As Control)(ByVal ctl As T, ByVal sibling As Control, ByVal sName As String) As T
         ctl.Name = sName
+        ctl.Font = sibling.Font
         ctl.Size = New Size(Math.Max(sibling.Width, 120), If(TypeOf ctl Is DevExpress.XtraEditors.ImageListBoxControl, 120, sibling.Height))
         If sibling.Parent IsNot Nothing Then
             ctl.Location = New Point(sibling.Left, sibling.Parent.Controls.Cast(Of Control).Max(Function(c) c.Bottom) + 3)

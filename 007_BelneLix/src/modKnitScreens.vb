@@ -16,6 +16,10 @@ Module modKnitScreens
         Dim grp As Control = UClosureBtns(0).Parent
         UClosureBtns(1).Visible = False
         UClosureBtns(7).Visible = False
+        ' 005's own front dart buttons 14 and 15 (Asymmetric, Intersecting): 007 draws no such darts
+        For Each sName In {"optFDarts14", "optFDarts15"}
+            grp.FindForm().Controls.Find(sName, True)(0).Visible = False
+        Next
         For i As Integer = 0 To i007.Length - 1
             With UClosureBtns(i007(i))
                 .Parent = grp

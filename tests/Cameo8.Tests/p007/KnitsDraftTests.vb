@@ -172,13 +172,13 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ''' <summary>The lines on the front's layer (100): each one's colour and ends.</summary>
-        Private Shared Function FrontLines() As List(Of (Colour As Integer, A As PointF, B As PointF))
+        ''' <summary>The lines on the front's layer (100, or another): each one's colour and ends.</summary>
+        Private Shared Function FrontLines(Optional iLayer As Integer = 100) As List(Of (Colour As Integer, A As PointF, B As PointF))
             Dim lstLines As New List(Of (Colour As Integer, A As PointF, B As PointF))
             Dim lHandle As Long
             Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
             While bOK
-                If gActiveCAD.GetLayer(lHandle) = 100 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                If gActiveCAD.GetLayer(lHandle) = iLayer AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
                     Dim r, g, b As Long
                     Dim x0, y0, x1, y1 As Double
                     gActiveCAD.GetColorRGB(lHandle, r, g, b)
@@ -302,6 +302,61 @@ Namespace Global.BelneLix.Tests
             Finally
                 PickChart("Cameo_Sample_Client_Women")
             End Try
+        End Sub
+
+        ' Job: the Dresses' Skirt tab drafts a closed front and back skirt at the length its Mini and Floor buttons give
+        ' (issue 63: the front skirt was a point at the hem, the back slanted, and the length did not change)
+        <Fact>
+        Public Sub DressSkirtTab_MiniAndFloorDraftClosedSkirtsOfTheirLengths()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            Dim dLengths As New List(Of Double)
+            For Each opt In {frm.optSkirtLength1, frm.optSkirtLength5}
+                KnitsStart.ClickOn(opt)
+                AssertClosedPieces(gActiveCAD, opt.Text & " dress skirt", lSkirtFront, lSkirtBack)
+                Dim lstY = FrontLines(lSkirtFront).SelectMany(Function(l) {l.A.Y, l.B.Y}).ToList()
+                dLengths.Add(lstY.Max() - lstY.Min() - udtSetting.SkirtFinLength)
+            Next
+            ' the piece spans the length the box shows and its allowances: as much more for Floor as its length is
+            Assert.True(Math.Abs(dLengths(1) - dLengths(0)) < 0.1, "past the length: " & String.Join(", ", dLengths))
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Darts tab shows each front dart button's whole caption in its neighbours' letters, and not 005's own
+        ' Asymmetric and Intersecting buttons (issue 63: 8, 9 and 12 showed "Shoulder", "Armscye", "Neckline", the rest
+        ' wrapped out of sight; 15 lay over 13 and could be picked)
+        <Fact>
+        Public Sub DartButtons_ShowTheirWholeCaptionsAndNotThe14And15Of005()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            frm.tabAll.SelectedTabPage = frm.tabDarts
+            Application.DoEvents()
+            For Each btn In UFDartBtns.Where(Function(o) o IsNot Nothing)
+                Assert.Equal(UFDartBtns(0).Font, btn.Font)
+                Assert.True(TextRenderer.MeasureText(btn.Text, btn.Font).Width < btn.Width - 20, btn.Text & " is wider than its button")
+            Next
+            Assert.True(UFDartBtns(13).Visible)
+            Assert.False(frm.optFDarts14.Visible OrElse frm.optFDarts15.Visible)
+        End Sub
+
+        ' Job: the Shoulder dart on the Classic dress drafts a closed front whose shoulder runs to the dart's legs, and a
+        ' back whose shoulder matches the front's seam (issue 63: the front's shoulder ran straight across the dart under
+        ' its cap, and the back took that longer shoulder, its armhole a small half circle)
+        <Fact>
+        Public Sub ShoulderDart_DraftsTheClassicDressFrontAndBackWithTheirArmholes()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            KnitsStart.ClickOn(UFDartBtns(4))
+            Assert.Equal(4, udtStyle.FDarts)
+            AssertSimplePieces(gActiveCAD, "Classic dress, Shoulder dart", 100, 104)
+            AssertArmholeLengths("Classic dress, Shoulder dart")
+            Assert.Empty(KnitsStart.Boxes)
         End Sub
 
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
