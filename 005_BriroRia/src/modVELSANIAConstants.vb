@@ -733,13 +733,14 @@ Friend Enum eGarmentType
     INFANT_BBS = 1
     INFANTS = 13
     TODDLERS = 14
-    ' The fitting garments' (1: "Fitting Skirt", "Fitting Top") and the tops' (2) screen types.
+    ' The fitting garments' (1: "Fitting Skirt", "Fitting Top"), tops' (2), dresses' (3: ULength, skirt pieces),
+    ' sheaths' (7) and skirts' (8) screen types, as 007's hemlines read them.
     BasicBlock = 1
-    HipBlock1 = 21
-    HipBlock2 = 22
+    HipBlock1 = 7
+    HipBlock2 = 3
     Top = 2
     Skirt = 8
-    TrumpetSkirt = 24
+    TrumpetSkirt = 7
     Jackets = 4
 End Enum
 Friend Enum eSkirtClosures
