@@ -123,9 +123,10 @@ Friend Class CAMEO
     End Enum
 End Class
 
+''' <summary>The skirt pieces the dresses' hemlines (giComponentFlag) draft: LongSkirt the Skirt tab's (5).</summary>
 Friend Enum ePatternPiece
     ShortSkirt
-    LongSkirt
+    LongSkirt = 5
     ShortPettiSkirt
     ExtraShortPettiSkirt
 End Enum

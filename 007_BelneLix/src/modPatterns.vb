@@ -115,6 +115,8 @@ Module modPatterns
 
     Friend Sub DrawDressSkirt()
         BeginPattern()
+        ' The Skirt tab's length buttons and box set SkirtFinLength; the knit skirts draft at FinLength
+        udtSetting.FinLength = udtSetting.SkirtFinLength
         Select Case udtStyleText.LStyle
             Case "Yoked"
                 Call SkirtYokeFront()

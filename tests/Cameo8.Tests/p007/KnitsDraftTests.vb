@@ -318,8 +318,14 @@ Namespace Global.BelneLix.Tests
             For Each opt In {frm.optSkirtLength1, frm.optSkirtLength5}
                 KnitsStart.ClickOn(opt)
                 AssertClosedPieces(gActiveCAD, opt.Text & " dress skirt", lSkirtFront, lSkirtBack)
-                Dim lstY = FrontLines(lSkirtFront).SelectMany(Function(l) {l.A.Y, l.B.Y}).ToList()
-                dLengths.Add(lstY.Max() - lstY.Min() - udtSetting.SkirtFinLength)
+                ' each piece falls straight from its hips to a hem as wide as they are
+                For Each iLayer In {lSkirtFront, lSkirtBack}
+                    Dim lstPts = FrontLines(iLayer).SelectMany(Function(l) {l.A, l.B}).ToList()
+                    Dim dHem As Single = lstPts.Min(Function(p) p.Y)
+                    Dim Width = Function(bHem As Boolean) lstPts.Where(Function(p) (p.Y < dHem + 1) = bHem).Max(Function(p) p.X) - lstPts.Where(Function(p) (p.Y < dHem + 1) = bHem).Min(Function(p) p.X)
+                    Assert.True(Math.Abs(Width(True) - Width(False)) < 1, String.Format("{0}: layer {1}'s hem is {2:F2} wide, above it {3:F2}", opt.Text, iLayer, Width(True), Width(False)))
+                    If iLayer = lSkirtFront Then dLengths.Add(lstPts.Max(Function(p) p.Y) - dHem - udtSetting.SkirtFinLength)
+                Next
             Next
             ' the piece spans the length the box shows and its allowances: as much more for Floor as its length is
             Assert.True(Math.Abs(dLengths(1) - dLengths(0)) < 0.1, "past the length: " & String.Join(", ", dLengths))
