@@ -6,7 +6,7 @@ Imports System.Data.SqlServerCe
 ''' </summary>
 Module modSetupLists
 
-    Friend ReadOnly BodyTypeNames() As String = {"All", "Bodice", "Skirt", "Pant"}
+    Friend ReadOnly BodyTypeNames() As String = {"All", "Women", "Men", "Children"}
 
     ''' <summary>
     ''' Fills tv with the styles whose body type matches cboShowBodyType (index 0 all, otherwise the

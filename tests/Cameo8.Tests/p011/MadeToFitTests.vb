@@ -275,6 +275,23 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: the Alter set-up's body-type list filters the styles by the body they are for
+    <Fact>
+    Public Sub AlterSetupBodyTypeListsThatBodysStyles()
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+        setup.Show()
+        setup.cboShowBodyType.SelectedItem = "Women"
+        Dim women = setup.tvStyles.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList()
+        setup.cboShowBodyType.SelectedItem = "Men"
+        Dim men = setup.tvStyles.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList()
+        setup.cboShowBodyType.SelectedIndex = 0
+        setup.Close()
+        Assert.Contains("ST100", women)
+        Assert.Contains("MTF100", women)
+        Assert.DoesNotContain("MTF100", men)
+    End Sub
+
     ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
     ' base pattern without one
     <Fact>
