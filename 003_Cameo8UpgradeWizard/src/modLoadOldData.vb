@@ -239,19 +239,28 @@ Module modLoadOldData
     End Sub
 
     ''' <summary>
-    ''' Carries the old installation's marker layouts and marks the v8 styles whose layout it had saved.
+    ''' Carries the old installation's marker layouts, marked Upgraded, and marks the v8 styles whose
+    ''' layout it had saved.
     ''' </summary>
     Friend Sub LoadLayouts(ByVal sSource As String)
 
         Call CopyOldRows(sSource, "Layouts", gsStylesData, {"Name"})
 
         Dim dtOld As DataTable = ReadOldTable(sSource, "Styles")
+        Dim dtLayouts As DataTable = ReadOldTable(sSource, "Layouts")
         Dim cn As New SqlCeConnection(gsStylesData)
         Dim cm As New SqlCeCommand
 
         Try
             cm.Connection = cn
             cn.Open()
+            cm.CommandText = "UPDATE Layouts SET Upgraded = @Upgraded WHERE Name = @Name"
+            For Each dr As DataRow In dtLayouts.Rows
+                cm.Parameters.Clear()
+                cm.Parameters.AddWithValue("@Upgraded", "True")
+                cm.Parameters.AddWithValue("@Name", OldText(dr, "Name"))
+                cm.ExecuteNonQuery()
+            Next
             cm.CommandText = "UPDATE Styles SET LayoutSaved = @LayoutSaved WHERE StyleNum = @StyleNum AND BodyType = @BodyType"
             For Each dr As DataRow In dtOld.Rows
                 If OldBool(dr, "LayoutSaved") Then
@@ -267,6 +276,7 @@ Module modLoadOldData
         Finally
             cn.Close()
             dtOld.Dispose()
+            dtLayouts.Dispose()
         End Try
 
     End Sub

@@ -38,6 +38,7 @@ Module modLayoutDBRecords
                 udtLayout.DateSaved = NzStr(dr("DateSaved"))
                 udtLayout.Notes = NzStr(dr("Notes"))
                 udtLayout.Efficiency = NzNum(dr("Efficiency"))
+                udtLayout.Upgraded = Not DBNull.Value.Equals(dr("Upgraded")) AndAlso CBool(dr("Upgraded"))
                 ReDim udtLayout.StylesList(100)
                 ReDim udtLayout.ModuleList(100)
                 ReDim udtLayout.SizesList(100)

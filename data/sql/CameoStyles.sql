@@ -612,5 +612,6 @@ CREATE TABLE [Layouts] (
   [SizesList] nvarchar(4000) COLLATE NOCASE,
   [DateSaved] nvarchar(100) COLLATE NOCASE,
   [Notes] nvarchar(4000) COLLATE NOCASE,
-  [Efficiency] float
+  [Efficiency] float,
+  [Upgraded] bit
 );

@@ -155,7 +155,10 @@ Public Class UpgradeWizardTests
         Assert.Equal(2, CInt(dt.Rows(0)("TagsDone")))
         Assert.Equal(2, CInt(dt.Rows(0)("NumDarts")))
         Assert.True(CBool(dt.Rows(0)("LayoutSaved")))
-        Assert.Equal(58.0, CDbl(Query(sStyles, "SELECT FWidth FROM Layouts WHERE Name = 'Old Marker 1'").Rows(0)(0)))
+        ' the layout, marked as brought over for Marker Layout's upgraded-layout path
+        Dim dtLayout = Query(sStyles, "SELECT FWidth, Upgraded FROM Layouts WHERE Name = 'Old Marker 1'")
+        Assert.Equal(58.0, CDbl(dtLayout.Rows(0)(0)))
+        Assert.True(CBool(dtLayout.Rows(0)(1)))
         ' library styles
         Assert.Equal(1, Query(Path.Combine(sNew, "Databases", "CameoLibStyles.sdf"), "SELECT * FROM StyleOptions WHERE StyleName = 'Old Lib Shirt'").Rows.Count)
         ' files, and the upgrade is recorded

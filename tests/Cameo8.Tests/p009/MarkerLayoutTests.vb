@@ -399,6 +399,47 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(bListedUnderActive)
         End Sub
 
+        ' Job 3: Edit Layouts opens a layout the upgrade wizard brought over (its record marked
+        ' Upgraded) with the pieces of its own layout file listed in the Patterns tree
+        <Fact>
+        Public Sub EditLayoutsUpgradedLayoutListsItsPieces()
+            udtLayout = New modStructures.NewLayout
+            udtLayout.Name = "P009 Upgraded"
+            udtLayout.MaterialName = "Muslin"
+            udtLayout.FWidth = 45
+            udtLayout.StyleCount = 1
+            ReDim udtLayout.StylesList(100)
+            ReDim udtLayout.ModuleList(100)
+            ReDim udtLayout.SizesList(100)
+            udtLayout.StylesList(0) = "MTF100"
+            udtLayout.ModuleList(0) = PatternTypeNum.Base
+            DeleteLayoutRecord()
+            SaveLayoutRecord()
+            Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsStylesData)
+                cn.Open()
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Layouts SET Upgraded = 1 WHERE Name = 'P009 Upgraded'", cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            udtGlobal.PatternType = 6
+            GetPatternFilePath()
+            Dim sFile As String = gsFilePath & udtLayout.Name & gsFileExt
+            MarkerLayoutStart.NewMarkerWithPiece().SaveLAS(sFile)
+            gsFormFlag = "frmWelcome"
+            ShowForm()
+            MarkerLayoutStart.Click(My.Forms.frmWelcome.btnEdit)
+            Application.DoEvents()
+            Dim frm = My.Forms.frmLayoutEdit
+            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("P009 Upgraded"))
+            frm.btnEdit.PerformClick()
+            Application.DoEvents()
+            Dim pieces = My.Forms.frmYardage.tvPatterns.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
+            My.Forms.frmYardage.Dispose()
+            IO.File.Delete(sFile)
+            DeleteLayoutRecord()
+            Assert.Equal({"FRONT"}, pieces)
+        End Sub
+
         Private Function Listed(ByVal tv As TreeView, ByVal sName As String) As Boolean
             Return tv.Nodes.Cast(Of TreeNode).Any(Function(n) n.Nodes.ContainsKey(sName))
         End Function
