@@ -208,6 +208,21 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: the measurement page shows the sample client's and base size's back shoulder slope in
+    ' the charts' unit (inches), within the Cb + 1/2 to Cb + 2 the drafts hold it to
+    <Fact>
+    Public Sub AlterPageShowsTheSampleBackShoulderSlopes()
+        Try
+            Dim frm = AlterMTF100("Jane Doe")
+            frm.tabAll.SelectedTabPageIndex = 1
+            Dim dSlopes = {CDbl(frm.txtBSlope.Text) - CDbl(frm.txtCb.Text), CDbl(frm.txtBBSlope.Text) - CDbl(frm.txtBCb.Text)}
+            frm.Dispose()
+            Assert.All(dSlopes, Sub(d) Assert.InRange(d, 0.5, 2.0))
+        Finally
+            RestoreSampleData()
+        End Try
+    End Sub
+
     ' Job 2: the lines typed on the Labels dialog are written on each altered piece
     <Fact>
     Public Sub AlterationWritesTheLabelsOnEachPiece()
