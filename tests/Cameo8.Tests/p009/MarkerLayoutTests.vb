@@ -437,6 +437,8 @@ Namespace Global.CameoLYT8.Tests
             My.Forms.frmYardage.Dispose()
             IO.File.Delete(sFile)
             DeleteLayoutRecord()
+            ' the editor sized the piece array for this layout; the next tests' editors start from the program's size
+            ReDim gsPieceArray(20, 20)
             Assert.Equal({"FRONT"}, pieces)
         End Sub
 
