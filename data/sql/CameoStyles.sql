@@ -541,8 +541,8 @@ CREATE TABLE [Charts] (
 INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [BustDepth], [BustPt], [BraBustCir], [BraBustPt], [BustMound], [BustCurve], [BustRadius], [BraSize], [Age]) VALUES ('Cameo_Sample_Client_Women', 0, 1, 0, 1, 36.0, 16.5, 14.5, 17.0, 14.0, 28.0, 38.0, 27.0, 23.0, 11.0, 65.0, 10.0, 7.5, 36.0, 7.5, 12.0, 14.0, 3.5, '34B', '30');
 INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [Age]) VALUES ('Cameo_Sample_Client_Men', 1, 1, 0, 1, 40.0, 18.0, 16.5, 19.0, 15.5, 34.0, 40.0, 28.0, 25.0, 13.0, 70.0, '35');
 INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [Age]) VALUES ('Cameo_Sample_Client_Child', 2, 1, 0, 1, 26.0, 11.0, 10.5, 13.0, 11.5, 23.0, 27.0, 20.0, 15.5, 7.5, 48.0, '7');
-INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [BustDepth], [BustPt]) VALUES ('Size 10', 0, 2, 0, 1, 36.0, 16.5, 14.0, 1.5, 14.0, 28.0, 38.0, 27.0, 23.0, 11.0, 64.0, 9.5, 7.5);
-INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [BustDepth], [BustPt]) VALUES ('Jane Doe', 0, 1, 0, 1, 38.0, 16.5, 14.0, 1.5, 14.0, 30.0, 40.0, 27.0, 23.0, 11.0, 64.0, 9.5, 7.5);
+INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [BustDepth], [BustPt]) VALUES ('Size 10', 0, 2, 0, 1, 36.0, 16.5, 14.0, 17.0, 14.0, 28.0, 38.0, 27.0, 23.0, 11.0, 64.0, 9.5, 7.5);
+INSERT INTO [Charts] ([ChartName], [BodyType], [ChartType], [Units], [ChartActive], [Chest], [Cb], [BWidth], [BSlope], [Neck], [Waist], [Hip], [CrotchLength], [ShWrist], [Bicep], [Height], [BustDepth], [BustPt]) VALUES ('Jane Doe', 0, 1, 0, 1, 38.0, 16.5, 14.0, 17.0, 14.0, 30.0, 40.0, 27.0, 23.0, 11.0, 64.0, 9.5, 7.5);
 
 CREATE TABLE [ChartsOptional] (
   [ChartName] nvarchar(255) COLLATE NOCASE,
@@ -612,5 +612,6 @@ CREATE TABLE [Layouts] (
   [SizesList] nvarchar(4000) COLLATE NOCASE,
   [DateSaved] nvarchar(100) COLLATE NOCASE,
   [Notes] nvarchar(4000) COLLATE NOCASE,
-  [Efficiency] float
+  [Efficiency] float,
+  [Upgraded] bit
 );

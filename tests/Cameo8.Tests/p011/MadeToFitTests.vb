@@ -208,6 +208,21 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: the measurement page shows the sample client's and base size's back shoulder slope in
+    ' the charts' unit (inches), within the Cb + 1/2 to Cb + 2 the drafts hold it to
+    <Fact>
+    Public Sub AlterPageShowsTheSampleBackShoulderSlopes()
+        Try
+            Dim frm = AlterMTF100("Jane Doe")
+            frm.tabAll.SelectedTabPageIndex = 1
+            Dim dSlopes = {CDbl(frm.txtBSlope.Text) - CDbl(frm.txtCb.Text), CDbl(frm.txtBBSlope.Text) - CDbl(frm.txtBCb.Text)}
+            frm.Dispose()
+            Assert.All(dSlopes, Sub(d) Assert.InRange(d, 0.5, 2.0))
+        Finally
+            RestoreSampleData()
+        End Try
+    End Sub
+
     ' Job 2: the lines typed on the Labels dialog are written on each altered piece
     <Fact>
     Public Sub AlterationWritesTheLabelsOnEachPiece()
@@ -273,6 +288,23 @@ Public Class MadeToFitTests
             settings.cboBaseSize.Text = "Size 10"
             settings.btnOK.PerformClick()
         End Try
+    End Sub
+
+    ' Job 2: the Alter set-up's body-type list filters the styles by the body they are for
+    <Fact>
+    Public Sub AlterSetupBodyTypeListsThatBodysStyles()
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+        setup.Show()
+        setup.cboShowBodyType.SelectedItem = "Women"
+        Dim women = setup.tvStyles.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList()
+        setup.cboShowBodyType.SelectedItem = "Men"
+        Dim men = setup.tvStyles.Nodes.Cast(Of TreeNode)().Select(Function(n) CStr(n.Tag)).ToList()
+        setup.cboShowBodyType.SelectedIndex = 0
+        setup.Close()
+        Assert.Contains("ST100", women)
+        Assert.Contains("MTF100", women)
+        Assert.DoesNotContain("MTF100", men)
     End Sub
 
     ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
