@@ -30,7 +30,7 @@ INSERT INTO [Styles] VALUES (1, 'Fitting Dress', 1, 'Classic', 1, 'Classic', 1, 
 INSERT INTO [Styles] VALUES (2, 'Strapless Fitting Dress', 2, 'Princess', 2, 'Princess', 2, 'Bolero', 2, 'Overalls', 2, 'Pull On', 2, 'Tent', 2, 'A-Line', 2, 'Neck Roll', 2);
 INSERT INTO [Styles] VALUES (3, 'Fitting Skirt', 3, 'Armscye Princess', 3, 'Armscye Princess', 3, 'Shrug', 3, 'Coveralls', 3, 'Trouser Pleats', 3, 'Halter', 3, 'Gathered', 3, 'Neck Pillow', 3);
 INSERT INTO [Styles] VALUES (4, 'Fitting Pants', 4, 'Casual Shirt', 4, 'Raglan', 4, 'Cape', 4, 'Bib Top', 4, 'Contoured', 4, 'Strapped', 4, 'Flared', 4, 'Eye Mask', 4);
-INSERT INTO [Styles] VALUES (5, NULL, NULL, 'Dress Shirt', 5, 'Kimono', 5, 'Capelet', 5, 'Leotard', 5, 'Pegged', 5, 'Sundress', 5, 'Gored', 5, 'Bath Mitt', 5);
+INSERT INTO [Styles] VALUES (5, NULL, NULL, 'Dress Shirt', 5, 'Kimono', 5, 'Capelet', 5, NULL, NULL, 'Pegged', 5, 'Sundress', 5, 'Gored', 5, 'Bath Mitt', 5);
 INSERT INTO [Styles] VALUES (6, NULL, NULL, 'Raglan', 6, 'Dolman', 6, 'Poncho', 6, NULL, NULL, 'Hip Huggers', 6, 'Strapless', 6, 'Chevron', 6, 'Turban', 6);
 INSERT INTO [Styles] VALUES (7, NULL, NULL, 'Kimono', 7, 'Halter', 7, 'Classic Vest', 7, NULL, NULL, 'No Sideseam', 7, 'Dolman', 7, 'Sarong', 7, 'Thumbed Mitts', 7);
 INSERT INTO [Styles] VALUES (8, NULL, NULL, 'Dolman', 8, 'Sundress', 8, NULL, NULL, NULL, NULL, 'Culottes', 8, 'Kimono', 8, 'Paper Bag', 8, 'Sun Hat', 8);

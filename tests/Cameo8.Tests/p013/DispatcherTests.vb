@@ -76,6 +76,14 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub Jumpsuits_ListOnlyTheStylesThisLibraryDrafts()
+            ' 013 has no leotard (no leg cut buttons, no leotard drafting); its list had the children's Leotard, drafted open
+            DaywearStart.OpenForm("frmJumpsuits")
+            Dim lst As Object = My.MyProject.Forms.frmJumpsuits.Controls.Find("lstMainStyles", True)(0)
+            Assert.Equal(-1, CInt(lst.FindStringExact("Leotard")))
+        End Sub
+
+        <Fact>
         Public Sub HalterBlouseAndDress_DraftTheirBackOnce()
             ' 013's HalterSheathFront and DressHalterFront draft the back themselves (004's do not).
             For Each sForm In {"frmBlouses", "frmDresses"}
