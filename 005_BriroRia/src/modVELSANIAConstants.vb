@@ -1238,10 +1238,10 @@ Module modVELSANIAConstants
     Friend Const glLayer104 As Integer = 104
     Friend Const glLayer113 As Integer = 113
     Friend Const glLayer109 As Integer = 109
-    Friend Const fPANTCUFF As Integer = 46
+    Friend Const fPANTCUFF As Integer = 5
     Friend Const fCROPPEDPANT As Integer = 47
-    Friend Const fSTRAIGHTLEG As Integer = 48
-    Friend Const fFLAREDPANT As Integer = 49
+    Friend Const fSTRAIGHTLEG As Integer = 4
+    Friend Const fFLAREDPANT As Integer = 3
     Friend Const fDROPPEDSEATPANT As Integer = 50
     Friend Const uLFront As Integer = 108
     Friend Const uLBack As Integer = 112
@@ -1409,7 +1409,7 @@ Module modVELSANIAConstants
     Friend Const STR_STRAIGHT As String = "Straight"
     Friend Const STR_CLASSIC As String = "Classic"
     Friend Const STR_INSET_PANEL As String = "Inset Panel"
-    Friend Const STR_A_LINE As String = "A Line"
+    Friend Const STR_A_LINE As String = "A-Line"
     Friend Const STR_NO_CLOSURE As String = "No Closure"
     Friend Const STR_CHEVRON As String = "Chevron"
     Friend Const STR_PETTICOAT As String = "Petticoat"
