@@ -1,8 +1,12 @@
 Partial Public Class frmInfants
 
+    ''' <summary>The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4) as SetComponentTab sets it, through the screen's own routine.</summary>
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
         If bIsLoading Then Return
-        SetComponentTab(e.Page, tabSleeve, tabCollar, tabPocket)
+        Dim iFlag As Integer = If(e.Page Is tabSleeve, 3, If(e.Page Is tabCollar, 2, If(e.Page Is tabPocket, 4, 1)))
+        If iFlag = 1 And giComponentFlag = 1 Then Return
+        giComponentFlag = iFlag
+        SetInfantStyleOptions(Choose(iFlag, String.Empty, "CollarTab", "SleeveTab", "PocketTab").ToString)
     End Sub
 
     Private Sub Components_Changed(sender As Object, e As EventArgs) Handles cmbCollar.SelectedIndexChanged, cmbPktBag.SelectedIndexChanged, lstFNeckStyles.Click, lstSleeveStyles.Click, lstSleeveCuffs.Click, lstCollarStyles.Click,
@@ -25,6 +29,13 @@ Partial Public Class frmInfants
             Case "optHem" : SetStyleFromOption(opt, "HemlineTreatment") : SetInfantStyleOptions("HemTreatment")
             Case "optSkirt" : SetStyleFromOption(opt, "LStyle") : SetInfantStyleOptions("SkirtStyle")
         End Select
+    End Sub
+
+    ''' <summary>The Lapped Shoulder and Shoulder Placket boxes: each sets its style field and takes the infants' shoulder group (SetInfantShoulderOptions).</summary>
+    Private Sub InfantChecks_CheckedChanged(sender As Object, e As EventArgs) Handles chkLapShoulder.CheckedChanged, chkShoulderPlacket.CheckedChanged
+        If bIsLoading OrElse gbLoadStyle Then Return
+        If sender Is chkLapShoulder Then udtStyle.LappedShoulder = chkLapShoulder.Checked Else udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked
+        SetStyleOptions("ShoulderOptions")
     End Sub
 
 End Class

@@ -1,8 +1,12 @@
 Partial Public Class frmToddlers
 
+    ''' <summary>The sleeve, collar and pocket tabs draft their component (giComponentFlag 3, 2, 4) as SetComponentTab sets it, through the screen's own routine.</summary>
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
         If bIsLoading Then Return
-        SetComponentTab(e.Page, tabSleeve, tabCollar, tabPocket)
+        Dim iFlag As Integer = If(e.Page Is tabSleeve, 3, If(e.Page Is tabCollar, 2, If(e.Page Is tabPocket, 4, 1)))
+        If iFlag = 1 And giComponentFlag = 1 Then Return
+        giComponentFlag = iFlag
+        SetToddlerStyleOptions(Choose(iFlag, String.Empty, "CollarTab", "SleeveTab", "PocketTab").ToString)
     End Sub
 
     Private Sub Components_Changed(sender As Object, e As EventArgs) Handles cmbCollar.SelectedIndexChanged, cmbPktBag.SelectedIndexChanged, lstFNeckStyles.Click, lstSleeveStyles.Click, lstSleeveCuffs.Click, lstCollarStyles.Click,
@@ -35,6 +39,18 @@ Partial Public Class frmToddlers
         Dim sField As String() = ToddlerFields(opt.Name.TrimEnd("0123456789".ToCharArray()))
         SetStyleFromOption(opt, sField(0))
         SetToddlerStyleOptions(sField(1))
+    End Sub
+
+    ''' <summary>The Details tab's boxes: each sets its style field and takes the toddler routine of its group (the placket only redrafts).</summary>
+    Private Sub ToddlerChecks_CheckedChanged(sender As Object, e As EventArgs) Handles chkCfBoxPleat.CheckedChanged, chkCbBoxPleat.CheckedChanged, chkShoulderPlacket.CheckedChanged
+        If bIsLoading OrElse gbLoadStyle Then Return
+        If sender Is chkCfBoxPleat Then
+            udtStyle.CFBoxPleat = chkCfBoxPleat.Checked : SetToddlerStyleOptions("CfPleat")
+        ElseIf sender Is chkCbBoxPleat Then
+            udtStyle.CbBoxPleat = chkCbBoxPleat.Checked : SetToddlerStyleOptions("CbPleat")
+        Else
+            udtStyle.ShoulderPlacket = chkShoulderPlacket.Checked : SetToddlerStyleOptions(String.Empty)
+        End If
     End Sub
 
 End Class
