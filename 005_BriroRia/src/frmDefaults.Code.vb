@@ -67,6 +67,6 @@ Partial Public Class frmDefaults
         gsFormFlag = gsPrevFormLoadedFlag
         Me.Close()
         gbLoadStyle = True
-        ShowForm()
+        OpenPatterns()
     End Sub
 End Class
