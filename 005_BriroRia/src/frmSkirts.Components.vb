@@ -1,5 +1,15 @@
 Partial Public Class frmSkirts
 
+    ''' <summary>SetSkirtNumF/BWaistDarts check waist dart button 0 for an unfitted skirt, which this screen lacks:
+    ''' the arrays LoadSkirtControlArrays filled take a hidden one (as 007's frmSkirts.FENTEVEX.vb).</summary>
+    Protected Overrides Sub OnLoad(e As EventArgs)
+        FWaistDartBtns(0) = NewKnitOption(optFWaistDarts1, "optFWaistDarts0", 0, "0 Darts", optFWaistDarts1.Properties.RadioGroupIndex)
+        BWaistDartBtns(0) = NewKnitOption(optBWaistDarts1, "optBWaistDarts0", 0, "0 Darts", optBWaistDarts1.Properties.RadioGroupIndex)
+        FWaistDartBtns(0).Visible = False
+        BWaistDartBtns(0).Visible = False
+        MyBase.OnLoad(e)
+    End Sub
+
     ''' <summary>The Pocket tab drafts the pockets (giComponentFlag 4), the other tabs the skirt (5).</summary>
     Private Sub tabAll_SelectedPageChanged(sender As Object, e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles tabAll.SelectedPageChanged
         If bIsLoading Then Return
