@@ -115,8 +115,8 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
-        ''' The Toddlers' Raglan: a raglan sleeve picked on the sleeve tab drafts the raglan sleeve (layer 120) with the front
-        ''' (100) it is cut with, not armhole facings.
+        ''' The Toddlers' Raglan: the sleeve tab (its list locked, the toddler routine sets the raglan sleeve) drafts the raglan
+        ''' sleeve (layer 120) with the front (100) it is cut with, not armhole facings.
         ''' </summary>
         <Fact>
         Public Sub Toddlers_TheRaglanSleeveTabDraftsTheRaglanSleeve()
@@ -124,10 +124,10 @@ Namespace Global.BriroRia.Tests
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 ClickItem(frm.lstMainStyles, "Raglan")
+                frm.CAD1.ClearDrawing()
                 frm.tabAll.SelectedTabPage = frm.tabSleeve
                 Application.DoEvents()
-                frm.CAD1.ClearDrawing()
-                ClickItem(frm.lstSleeveStyles, "One Piece")
+                Assert.False(frm.lstSleeveStyles.Enabled)
                 Assert.Equal(30, udtStyle.SleeveStyle)
                 PieceAssert.AssertClosedPieces(frm.CAD1, "toddler raglan sleeve", 100, 120)
             Finally
