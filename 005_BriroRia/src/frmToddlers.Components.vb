@@ -13,7 +13,16 @@ Partial Public Class frmToddlers
             cmbPocket1.SelectedIndexChanged, cmbPocket2.SelectedIndexChanged, cmbPocket3.SelectedIndexChanged, cmbPocket4.SelectedIndexChanged, cmbPocket5.SelectedIndexChanged, cmbPocket6.SelectedIndexChanged,
             cmbPocket7.SelectedIndexChanged, cmbPocket8.SelectedIndexChanged, optUnderarmSeam1.Click, optUnderarmSeam2.Click
         If bIsLoading OrElse gbLoadStyle Then Return
-        SetComponentFromControl(CType(sender, Control))
+        Dim ctl As Control = CType(sender, Control)
+        ' The neckline, sleeve, cuff, collar and underarm seam take the screen's own routine of their group.
+        Select Case ctl.Name.TrimEnd("0123456789".ToCharArray())
+            Case "lstFNeckStyles" : udtStyleText.FNeckline = ctl.Text : GetFrontNeckTag() : SetToddlerStyleOptions("FNeck")
+            Case "lstSleeveStyles" : udtStyleText.SleeveStyle = ctl.Text : GetSleeveTag() : SetToddlerStyleOptions("SleeveStyle")
+            Case "lstSleeveCuffs" : udtStyleText.SleeveCuff = ctl.Text : GetSleeveCuffTag() : SetToddlerStyleOptions("SleeveCuff")
+            Case "lstCollarStyles" : udtStyleText.CollarStyle = ctl.Text : GetCollarTag() : SetToddlerStyleOptions("CollarStyle")
+            Case "optUnderarmSeam" : SetStyleFromOption(CType(ctl, DevExpress.XtraEditors.CheckEdit), "SleeveSeam") : SetToddlerStyleOptions("SleeveSeam")
+            Case Else : SetComponentFromControl(ctl)
+        End Select
     End Sub
 
     ''' <summary>

@@ -14,7 +14,7 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
-        ''' <summary>The toddlers' Collar tab lists the toddler collars (no Nehru) and it and the Sleeve tab raise no box.</summary>
+        ''' <summary>The toddlers' Collar tab lists the toddler collars (no Nehru) and drafts the one picked; it and the Sleeve tab raise no box.</summary>
         <Fact>
         Public Sub Toddlers_TheCollarAndSleeveTabsTakeTheToddlerLists()
             ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
@@ -26,6 +26,10 @@ Namespace Global.BriroRia.Tests
                 Assert.Equal(2, giComponentFlag)
                 Assert.Contains("No Collar", Items(frm.lstCollarStyles))
                 Assert.DoesNotContain("Nehru", Items(frm.lstCollarStyles))
+                frm.CAD1.ClearDrawing()
+                ClickItem(frm.lstCollarStyles, "Peter Pan")
+                Assert.Equal("Peter Pan", udtStyleText.CollarStyle)
+                Assert.True(ChildrenStart.EntityCount(frm.CAD1) > 0)
                 frm.tabAll.SelectedTabPage = frm.tabSleeve
                 Application.DoEvents()
                 Assert.Equal(3, giComponentFlag)
