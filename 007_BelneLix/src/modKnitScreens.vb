@@ -68,3 +68,11 @@ Partial Module modResetComponentOptions
         If i >= 0 Then udtStyle.UClosure = If(bToRules, i005, i007)(i)
     End Sub
 End Module
+
+''' <summary>So does 005's FinishFrontSeamAllowances (linked), for the allowance at the foot of the centre front.</summary>
+Partial Module modMarkings
+    Private Sub TakePartClosureNumbers(bToRules As Boolean)
+        Dim i As Integer = Array.IndexOf(If(bToRules, i007, i005), udtStyle.UClosure)
+        If i >= 0 Then udtStyle.UClosure = If(bToRules, i005, i007)(i)
+    End Sub
+End Module

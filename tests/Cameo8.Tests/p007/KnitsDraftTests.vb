@@ -365,6 +365,24 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
+        ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
+        <Fact>
+        Public Sub SingleBreasted_HemAllowanceRunsUnderTheExtension()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Assert.Equal("Single Breasted", udtStyleText.UClosure)
+            Dim lstLines = FrontLines()
+            Dim dFoot As Single = lstLines.Min(Function(l) Math.Min(l.A.Y, l.B.Y))
+            Dim lstFoot = lstLines.Where(Function(l) Math.Max(l.A.Y, l.B.Y) < dFoot + 0.01).Select(Function(l) (Left:=Math.Min(l.A.X, l.B.X), Right:=Math.Max(l.A.X, l.B.X))).OrderBy(Function(l) l.Left).ToList()
+            Dim dReach As Single = lstFoot(0).Right
+            For Each l In lstFoot.Skip(1)
+                Assert.True(l.Left < dReach + 0.01, String.Format("the hem allowance's foot breaks off from {0:F2} to {1:F2}", dReach, l.Left))
+                dReach = Math.Max(dReach, l.Right)
+            Next
+            Assert.True(dReach > lstLines.Max(Function(l) Math.Max(l.A.X, l.B.X)) - 0.01, "the foot stops at " & dReach)
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             GarmentToolbars("tbCharts")
