@@ -27,6 +27,11 @@ Module modMarkings
     ''' </summary>
     Dim bReturnVal As Boolean
 
+    ''' <summary>A part that links these rules but numbers its closure buttons otherwise (007's knit screens) takes
+    ''' its closure to their numbers (bToRules) and back.</summary>
+    Partial Private Sub TakePartClosureNumbers(bToRules As Boolean)
+    End Sub
+
     ''' <summary>
     ''' Draws the small allowance marks at the centre front neck and hem once the front outline
     ''' exists. FExtension is added to CfHem.X for the etave closures but used as a plain X
@@ -38,6 +43,7 @@ Module modMarkings
         'redraw center front seam
 
         GetHemAllowance(HemAllowance)
+        TakePartClosureNumbers(True)
 
         ' Example for the hem corner: CfHem (0, 24), SeamAll 0.625 and HemAllowance 1.5 give a
         ' drop from (0.625, 24) to (0.625, 22.5) and a run from (0, 22.5) to (0.625, 22.5).
@@ -137,6 +143,7 @@ Module modMarkings
                 dpP1.Y = CfHem.Y - HemAllowance
                 DrawHemlineSeam(dpP0, dpP1)
         End Select
+        TakePartClosureNumbers(False)
 
     End Sub
 
