@@ -79,6 +79,25 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Tops' dart buttons take the dart with no error box (007's dart routines set the train buttons for
+        ' every garment type but 5, which this screen lacks: Error 91 in EnableTrainsByStyle). Tops opened as the
+        ' first screen after the start, before any screen has filled the train arrays.
+        <Fact>
+        Public Sub Tops_DartButtonsTakeTheDartWithNoErrorBox()
+            For Each btns In {TrainStyleBtns, TrainHemBtns, TrainWaistBtns}
+                Array.Clear(btns, 0, btns.Length)
+            Next
+            KnitsStart.OpenGarment(2)
+            KnitsStart.Boxes.Clear()
+            For Each i In {4, 0}
+                KnitsStart.ClickOn(UFDartBtns(i))
+                Assert.Equal(i, udtStyle.FDarts)
+                KnitsStart.ClickOn(UBDartBtns(i))
+                Assert.Equal(i, udtStyle.BDarts)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Accessories_OpensOnTheFirstPurseDraftedAndAPickDraftsIt()
             KnitsStart.OpenGarment(9)
