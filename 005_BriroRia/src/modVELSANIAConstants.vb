@@ -1357,9 +1357,9 @@ Module modVELSANIAConstants
     Friend Const ZIPPER_CLOSURE As Integer = 114
     Friend Const BUTTONS_CLOSURE As Integer = 115
     Friend Const HEMLINE_SWEEP_SAME_AS_FRONT As Integer = 1
-    Friend Const PLAIN_WAIST As Integer = 117
-    Friend Const FACING_WAIST As Integer = 118
-    Friend Const NO_WAIST As Integer = 0
+    Friend Const PLAIN_WAIST As Integer = 1
+    Friend Const FACING_WAIST As Integer = 2
+    Friend Const NO_WAIST As Integer = 6
     Friend Const STANDARD_ARMHOLE As Integer = eArmholeType.Standard
     Friend Const DELTOID_ARMHOLE As Integer = eArmholeType.SetIn
     Friend Const NO_SLEEVE As Integer = 0
