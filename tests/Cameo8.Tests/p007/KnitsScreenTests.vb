@@ -98,6 +98,41 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Dresses' bodice-length and yoke-seam buttons take their pick with no error box (007's routines set
+        ' the midriff buttons for dresses, which this screen lacks: Error 91 in EnableMidriffStyles). Dresses opened
+        ' before any screen has filled the midriff array.
+        <Fact>
+        Public Sub Dresses_MidriffClearingBodiceLengthsAndYokeSeamsRaiseNoErrorBox()
+            Array.Clear(MidriffBtns, 0, MidriffBtns.Length)
+            KnitsStart.OpenGarment(3)
+            KnitsStart.Boxes.Clear()
+            For Each i In {1, 2}
+                KnitsStart.ClickOn(ULengthBtns(i))
+                Assert.Equal(i, udtStyle.ULength)
+            Next
+            For Each i In {1, 5}
+                KnitsStart.ClickOn(YokeSeamBtns(i))
+                Assert.Equal(i, udtStyle.YokeSeam)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+        ' Job: the Skirts' wrap-shape buttons take the shape and leave the waistband, facing and contoured waists
+        ' (SetWrapShape indexed WaistBtns with PLAIN_WAIST 117: IndexOutOfRangeException).
+        <Fact>
+        Public Sub Skirts_WrapShapeButtonsTakeTheShapeAndKeepTheirWaists()
+            KnitsStart.OpenGarment(8)
+            KnitsStart.Boxes.Clear()
+            Dim frm = My.MyProject.Forms.frmSkirts
+            For Each opt In {frm.optWrapShape1, frm.optWrapShape2}
+                KnitsStart.ClickOn(opt)
+                Assert.Equal(CInt(opt.Tag), udtStyle.SkirtWrapShape)
+                Assert.True(frm.optWaist1.Enabled And frm.optWaist6.Enabled And Not frm.optWaist3.Enabled)
+                Assert.Equal(opt Is frm.optWrapShape1, frm.optWaist2.Enabled)
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Accessories_OpensOnTheFirstPurseDraftedAndAPickDraftsIt()
             KnitsStart.OpenGarment(9)
