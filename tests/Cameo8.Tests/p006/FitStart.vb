@@ -37,6 +37,8 @@ Namespace Global.DrameTo.Tests
                 .CameoModule = 11
             End With
             gbReleaseMode = True
+            ' Mono's file dialog may start in its Desktop folder (the user's Desktop), which a fresh machine lacks
+            IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
             tmrBoxes = New Timer With {.Interval = 200}
             tmrBoxes.Start()
             GetDataSources()
@@ -65,7 +67,9 @@ Namespace Global.DrameTo.Tests
                 ElseIf FileDialog IsNot Nothing AndAlso f Is FileDialogField("form") Then
                     Boxes.Add("file:" & FileAnswer)
                     CType(FileDialogField("fileNameComboBox"), ComboBox).Text = FileAnswer
-                    CType(FileDialogField("openSaveButton"), Button).PerformClick()
+                    ' clicked once the tick returns, so that a box the click raises is answered by the next tick
+                    Dim btnOpen = CType(FileDialogField("openSaveButton"), Button)
+                    f.BeginInvoke(New Action(AddressOf btnOpen.PerformClick))
                     FileDialog = Nothing
                 ElseIf TypeOf f Is frmReminder AndAlso ReminderAnswer IsNot Nothing Then
                     Dim box = CType(f, frmReminder)
