@@ -1,6 +1,7 @@
 ' The gored pants 010's DrawJumpsuit draws under its gored tops (JumpsuitGoredPantFront/Back, which no part holds): 005's
 ' princess seam pants (modJumpsuitPantStyles), their side waist kept where GetPantDimensions puts it, at the bodice's
-' waist where 010's tops end their side seams (as JumpsuitSlacks meets them), not moved to 0.75 off the side hip.
+' waist where 010's tops end their side seams (as JumpsuitSlacks meets them), not moved to 0.75 off the side hip; the side
+' front moves as its top's does (the Dolman fronts 4 left, the others by GetSeparatePiecesFrontOffset).
 Partial Module modJumpsuitPantStyles
 
     Friend Sub JumpsuitGoredPantFront()
@@ -58,7 +59,7 @@ Partial Module modJumpsuitPantStyles
             DrawPrincessPantsFrontHemline(WaistDartCenter, Ss, FSideHip, Inseam, FCrotchExt, FCrotchPt)
             dpP0.X = 0 : dpP0.Y = -CfWaistPt.Y
             SeparatePieces(uLFront, dpP0)
-            GetSeparatePiecesFrontOffset(dpP0)
+            If udtStyleText.UStyle = "Dolman" Then dpP0.X = -4# Else GetSeparatePiecesFrontOffset(dpP0)
             dpP0.Y = -CfWaistPt.Y
             SeparatePieces(uLSFront, dpP0)
             gdSloperYOffset = -CfWaistPt.Y

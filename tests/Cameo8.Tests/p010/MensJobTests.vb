@@ -1032,14 +1032,17 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>
-        ''' The Shoulder Gore jumpsuit's side front (102) and side back (105) go on from the top to the pants at the waist (0):
-        ''' each end there of a piece or allowance line meets another line of its colour, as the No Darts jumpsuit's do.
+        ''' The Shoulder Gore jumpsuit's side front (102) and side back (105) go on from the top to the pants at the waist (0),
+        ''' the Classic's and the Dolman's: each end there of a piece or allowance line meets another line of its colour, as the
+        ''' No Darts jumpsuit's do.
         ''' </summary>
-        <Fact>
-        Public Sub Draft_TheShoulderGoreJumpsuitsSidePanelsMeetAtTheWaist()
+        <Theory>
+        <InlineData("Classic")>
+        <InlineData("Dolman")>
+        Public Sub Draft_TheShoulderGoreJumpsuitsSidePanelsMeetAtTheWaist(sStyle As String)
             MensStart.OpenGarmentForm("frmJumpsuits")
             Dim frm = My.MyProject.Forms.frmJumpsuits
-            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
             MensStart.ClickOption(frm.lstMainStyles)
             Try
                 MensStart.ClickOption(frm.optFDarts1)
@@ -1065,6 +1068,8 @@ Namespace Global.BribeDor.Tests
             Finally
                 MensStart.ClickOption(frm.optFDarts0)
                 MensStart.ClickOption(frm.optBDarts0)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
             End Try
         End Sub
 
