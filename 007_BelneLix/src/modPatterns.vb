@@ -100,8 +100,13 @@ Module modPatterns
                 Call DressWrapSideDartFront()
                 Call DressBack()
             Case "Peplum"
-                Call PeplumArmscyePrincessFront()
-                Call PeplumArmscyePrincessBack()
+                ' The princess seam is the front dart button's (007's 8, 12, 13; 9 and the rest Armscye)
+                Select Case udtStyle.FDarts
+                    Case 8 : Call PeplumShoulderPrincessFront() : Call PeplumShoulderPrincessBack()
+                    Case 12 : Call PeplumNecklinePrincessFront() : Call PeplumNecklinePrincessBack()
+                    Case 13 : Call PeplumPrincessPanelFront() : Call PeplumPrincessPanelBack()
+                    Case Else : Call PeplumArmscyePrincessFront() : Call PeplumArmscyePrincessBack()
+                End Select
             Case "Tank"
                 Call DressFront()
                 Call DressTankBack()

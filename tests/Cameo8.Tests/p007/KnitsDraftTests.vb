@@ -383,6 +383,22 @@ Namespace Global.BelneLix.Tests
             Assert.True(dReach > lstLines.Max(Function(l) Math.Max(l.A.X, l.B.X)) - 0.01, "the foot stops at " & dReach)
         End Sub
 
+        ' Job: the Peplum dress drafts the princess seam its front dart button picks (the pattern dispatcher drew the
+        ' Armscye Princess peplum whatever the pick): Shoulder Princess and Princess Panel draft other, closed fronts
+        <Fact>
+        Public Sub PeplumDress_DraftsThePrincessSeamItsDartButtonPicks()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Peplum")
+            KnitsStart.ClickOn(UFDartBtns(9))
+            Dim lstArmscye = FrontLines()
+            For Each i In {8, 13}
+                KnitsStart.ClickOn(UFDartBtns(i))
+                AssertClosedPieces(gActiveCAD, "Peplum dress, " & UFDartBtns(i).Text, 100, 104)
+                Assert.False(lstArmscye.SequenceEqual(FrontLines()), UFDartBtns(i).Text & " drafts the Armscye Princess front")
+            Next
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             GarmentToolbars("tbCharts")
