@@ -6,6 +6,7 @@ Partial Module modDefaultsStructures
         Dim UBDartLength As Double
         Dim LFDartLength As Double
         Dim LBDartLength As Double
+        Dim BShoulderDartLength As Double
         Dim FDartPosition As Double
         Dim BDartPosition As Double
         Dim BTorsoDartPosition As Double

@@ -268,6 +268,7 @@ Module modFitDefaultSaveGlobals
         udtSetting.UBDartLength = udtDefault.UBDartLength
         udtSetting.LFDartLength = udtDefault.LFDartLength
         udtSetting.LBDartLength = udtDefault.LBDartLength
+        udtSetting.BShoulderDartLength = udtDefault.BShoulderDartLength
         udtSetting.FDartPosition = udtDefault.FDartPosition
         udtSetting.BDartPosition = udtDefault.BDartPosition
         udtSetting.FTorsoDartPosition = udtDefault.FTorsoDartPosition

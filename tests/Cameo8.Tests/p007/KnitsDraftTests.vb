@@ -365,6 +365,20 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the back Shoulder dart on the Classic Top drafts a closed back (its dart length, 3 in 007's fit defaults, never
+        ' reached the settings: 005's SetNewFitDefaultsGlobals, which 007 links, copied no BShoulderDartLength, and the legs
+        ' ran from the shoulder across the back)
+        <Fact>
+        Public Sub Tops_BackShoulderDartDraftsAClosedBack()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            KnitsStart.ClickOn(UBDartBtns(1))
+            Assert.Equal(1, udtStyle.BDarts)
+            AssertSimplePieces(gActiveCAD, "Classic top, back Shoulder dart", 104)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
         ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
         <Fact>
