@@ -4,6 +4,11 @@ Option Strict On
 
 Partial Module modArmholeCalculations
 
+    ''' <summary>
+    ''' This is a scratch length shared by several routines and overwritten before each read.
+    ''' </summary>
+    Dim LegLength As Double
+
     Friend Sub CalcFrontArmhole(ByVal FArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d, _
                                                         ByRef LArmMid As Point2d, ByRef ArmscyeBottom As Point2d)
 
@@ -52,6 +57,74 @@ Partial Module modArmholeCalculations
         gdBArmTop = LENGTHOFARC(ShoulderPt, UArmMid, BArmscyeTop)
         gdBArmBot = LENGTHOFARC(BArmscyeTop, LArmMid, BArmDepth)
         gdBArmLength = gdBArmTop + gdBArmBot
+
+    End Sub
+
+    ''' <summary>
+    ''' This subroutine draws the upper part of the back armhole.
+    ''' </summary>
+    ''' <remarks></remarks>
+
+    Friend Sub DrawUpperBackArmhole(ByVal ShoulderPt As Point2d, ByVal UarmMid As Point2d, ByVal ArmscyeTop As Point2d)
+
+        Select Case udtStyle.BNeckline
+            Case 16
+                AddLineBP(gdpBArmscyeInt, ArmscyeTop)
+                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+
+            Case Else
+
+                If udtStyle.SleeveStyle = 27 Then
+                    Locate(ShoulderPt, gdpBNeckPt, -3, P0)
+                    Locate(P0, ShoulderPt, 0.5, P1)
+                    ' This turns with +gdRAngle where the front uses -gdRAngle, mirroring the
+                    ' front construction.
+                    LinePt(P0, P1, 0.5, gdRAngle, P0)
+                    Locate(P0, ShoulderPt, 0.25, P1)
+                    P1.Y += 0.05
+                    AddArcBP(P0, P1, ShoulderPt)
+                    Locate(P0, ArmscyeTop, 0.25, P2)
+                    P2.Y -= 0.05
+                    AddArcBP(P0, P2, ArmscyeTop)
+                Else
+                    Select Case udtStyle.ArmholeType
+                        Case 0
+                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+
+                        Case 5
+                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+
+                        Case 3
+                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+
+                        Case Else
+                            ' DART INTAKE
+                            Select Case udtStyle.BDarts
+                                Case 6
+
+                                    AddLineBP(ShoulderPt, ArmscyeTop)
+
+                                    gdBArmTop = LINELENGTH(ShoulderPt, ArmscyeTop)
+
+                                Case 3
+                                    AddLineBP(ShoulderPt, gdpRightBackDt)
+                                    AddLineBP(gdpLeftBackDt, ArmscyeTop)
+
+                                    LegLength = LINELENGTH(ShoulderPt, gdpRightBackDt)
+                                    gdBArmTop = LINELENGTH(gdpLeftBackDt, ArmscyeTop) + LegLength
+
+                                Case Else
+                                    AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                                    gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+
+                            End Select
+                    End Select
+                End If
+
+        End Select
 
     End Sub
 

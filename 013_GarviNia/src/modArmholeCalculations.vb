@@ -23,11 +23,6 @@ Module modArmholeCalculations
     Dim P1 As Point2d
     Dim P2 As Point2d
 
-    ''' <summary>
-    ''' This is a scratch length shared by several routines and overwritten before each read.
-    ''' </summary>
-    Dim LegLength As Double
-
     Dim dpP0 As Point2d
 
     Dim NeckPt As Point2d
@@ -310,74 +305,6 @@ Module modArmholeCalculations
         gdFArmBot = LENGTHOFARC(ArmscyeBottom, LArmMid, FArmDepth)
         ' gdFArmTop must already hold the upper length, so the upper part is drawn before this.
         gdFArmLength = gdFArmTop + gdFArmBot
-
-    End Sub
-
-    ''' <summary>
-    ''' This subroutine draws the upper part of the back armhole.
-    ''' </summary>
-    ''' <remarks></remarks>
-
-    Friend Sub DrawUpperBackArmhole(ByVal ShoulderPt As Point2d, ByVal UarmMid As Point2d, ByVal ArmscyeTop As Point2d)
-
-        Select Case udtStyle.BNeckline
-            Case 16
-                AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-
-            Case Else
-
-                If udtStyle.SleeveStyle = 27 Then
-                    Locate(ShoulderPt, gdpBNeckPt, -3, P0)
-                    Locate(P0, ShoulderPt, 0.5, P1)
-                    ' This turns with +gdRAngle where the front uses -gdRAngle, mirroring the
-                    ' front construction.
-                    LinePt(P0, P1, 0.5, gdRAngle, P0)
-                    Locate(P0, ShoulderPt, 0.25, P1)
-                    P1.Y += 0.05
-                    AddArcBP(P0, P1, ShoulderPt)
-                    Locate(P0, ArmscyeTop, 0.25, P2)
-                    P2.Y -= 0.05
-                    AddArcBP(P0, P2, ArmscyeTop)
-                Else
-                    Select Case udtStyle.ArmholeType
-                        Case 0
-                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-
-                        Case 5
-                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-
-                        Case 3
-                            AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-                            gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-
-                        Case Else
-                            ' DART INTAKE
-                            Select Case udtStyle.BDarts
-                                Case 6
-
-                                    AddLineBP(ShoulderPt, ArmscyeTop)
-
-                                    gdBArmTop = LINELENGTH(ShoulderPt, ArmscyeTop)
-
-                                Case 3
-                                    AddLineBP(ShoulderPt, gdpRightBackDt)
-                                    AddLineBP(gdpLeftBackDt, ArmscyeTop)
-
-                                    LegLength = LINELENGTH(ShoulderPt, gdpRightBackDt)
-                                    gdBArmTop = LINELENGTH(gdpLeftBackDt, ArmscyeTop) + LegLength
-
-                                Case Else
-                                    AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
-                                    gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
-
-                            End Select
-                    End Select
-                End If
-
-        End Select
 
     End Sub
 

@@ -379,6 +379,25 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the back Armscye dart on the Classic Top opens the back armhole at its legs (the armhole ran on whole, a little
+        ' outside the legs' ends: 007 took 005's DrawUpperBackArmhole, which draws no back dart, for 013's, which 007's
+        ' back dart numbers and its dart drawing, 013's DrawBackShoulderLine, are made for)
+        <Fact>
+        Public Sub Tops_BackArmscyeDartOpensTheArmholeAtItsLegs()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnBlouses)
+            KnitsStart.ClickOn(UBDartBtns(3))
+            Assert.Equal("Armscye", udtStyleText.BDarts)
+            Dim lstBack = FrontLines(104)
+            For Each pt In {gdpLeftBackDt, gdpRightBackDt}
+                Dim Near = Function(p As PointF, q As Point2d) Math.Abs(p.X - q.X - gdBackXOffset) + Math.Abs(p.Y - q.Y) < 0.01
+                Assert.True(lstBack.Any(Function(l) Math.Abs(l.A.Y - l.B.Y) > 1 AndAlso (Near(l.A, pt) AndAlso Not Near(l.B, gdpBShoulderDtPt) OrElse
+                    Near(l.B, pt) AndAlso Not Near(l.A, gdpBShoulderDtPt))), String.Format("no armhole runs from the dart leg at ({0:F2}, {1:F2})", pt.X + gdBackXOffset, pt.Y))
+            Next
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
         ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
         <Fact>
