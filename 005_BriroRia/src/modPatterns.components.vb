@@ -1,59 +1,11 @@
-' modPatterns component dispatchers of modPatterns.vb that only 005 compiles (013 links
+' modPatterns component dispatchers of modPatterns.vb that 005 and 007 compile (013 links
 ' modPatterns.vb and drafts its components with 004's): moved here as they stand. They use the
-' same component routines as the toddler screen (DrawCollar, DrawSleeve and DrawSleeveCuff add the classic ones). DrawSlopers and DrawAccessories likewise (013 drafts
-' its own fitting garments, modPatterns.013.vb, and 004's accessories).
+' same component routines as the toddler screen (DrawCollar, DrawSleeve and DrawSleeveCuff add the classic ones), in the
+' numbers of 005's GetSleeveTag, GetSleeveCuffTag and GetCollarTag, which 007 compiles too. 005's DrawSlopers and
+' DrawAccessories are in modPatterns.for005.vb (013 drafts its own fitting garments, modPatterns.013.vb, and 004's
+' accessories; 007 its own).
 
 Partial Module modPatterns
-
-    Friend Sub DrawAccessories()
-        BeginPattern()
-        Select Case udtStyleText.UStyle
-            Case "Sun Hat" : Call SunHat()
-            Case "Thumbed Mitts", "Mittens" : Call ThumbedMitts()
-            Case "Tied Bow Tie" : Call TiedBowTie()
-            Case "Bow Tie" : Call BowTie()
-            Case "Cummerbund" : Call Cummerbund()
-            Case "Garment Bag" : Call GarmentBag()
-            Case "Bottle Carrier" : Call BottleCarrier()
-            Case "Locker Caddy" : Call LockerCaddy()
-            Case "Ruffle Tie" : Call RuffleTie()
-            Case "Diaper Bag" : Call DiaperBag()
-            Case "Tote Bag" : Call ToteBag()
-            Case "Gym Bag" : Call GymBag()
-            Case "Disposal Cover" : Call DisposalCover()
-            Case "Drawstring Bag" : Call DrawstringBag()
-            Case "Tiered Scallops Purse" : Call TieredScallopsPurse()
-            Case "Lunch Bag" : Call LunchBag()
-            Case "Tie Top Bag" : Call TieTopBag()
-            Case "Muff Reticule" : Call MuffReticule()
-            Case "Camera Case" : Call CameraCase()
-            Case "Armband Case" : Call ArmbandCase()
-            Case "Diaper" : Call Diaper()
-            Case "Diaper Stacker" : Call DiaperStacker()
-        End Select
-        EndPattern()
-    End Sub
-
-    Friend Sub DrawSlopers()
-        BeginPattern()
-        Select Case udtStyleText.UStyle
-            Case "Fitting Top"
-                Call BodiceSloperFront()
-                Call BodiceSloperBack()
-                Call SleeveSloper()
-            Case "Fitting Leotard"
-                Call LeotardFront()
-                Call LeotardBack()
-                Call SleeveSloper()
-            Case "Fitting Pants"
-                Call PantsSloperFront()
-                Call PantsSloperBack()
-            Case "Fitting Skirt"
-                Call SkirtSloperFront()
-                Call SkirtSloperBack()
-        End Select
-        EndPattern()
-    End Sub
 
     ''' <summary>
     ''' The classic screens' collars: the toddler screen's dispatcher drafts those it shares with them

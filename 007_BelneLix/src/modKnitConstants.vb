@@ -173,8 +173,9 @@ Friend Enum enmNaturals
     Paneled
     ShoulderSeam
     Single_Needle_Set_In
-    SleeveCuff_No_Cuff
-    SleeveStyle_Covered_Placket
+    ' "No Cuff": the number GetSleeveCuffTag gives it, which LoadSleeveCuffsListBox sets with the text when the cuffs are off
+    SleeveCuff_No_Cuff = 0
+    SleeveStyle_Covered_Placket = 5
     SleeveStyle_Covered_Placket_With_Vent
     SleeveStyle_Cut_On_Sleeve
     SleeveStyle_Dolman

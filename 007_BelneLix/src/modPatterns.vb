@@ -4,8 +4,11 @@
 ''' dresses and sheaths, LStyle for skirts) with the knit drafting routines. A style no case names
 ''' gets the garment's basic pieces. A front routine that draws its own back (and rib panel, skirt)
 ''' is called alone, so those pieces are drawn once. Garment types the knit library has no
-''' patterns for (jackets, jumpsuits, pants, swimwear, toddlers, infants) and the separate
-''' components draw nothing.
+''' patterns for (jackets, jumpsuits, pants, swimwear, toddlers, infants) and the facing draw
+''' nothing. The collar, sleeve, cuff and pocket dispatchers are 005's (modPatterns.components.vb,
+''' with its toddler pocket dispatcher, modToddlerPatterns.for007.vb), in the numbers of 005's
+''' GetSleeveTag, GetSleeveCuffTag and GetCollarTag, which 007's lists set; the toddler collar,
+''' sleeve and cuff dispatchers they call first are here, less the children's pieces.
 ''' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) the tops and dresses add the bodice
 ''' sloper at its arm drop (GetSloperArmDrop) and the skirts the skirt sloper, as 004's first-commit dispatchers do.
 ''' DisplaySummaries builds the pattern-guide summary from the knit summary and settings tables.
@@ -216,7 +219,34 @@ Module modPatterns
         EndPattern()
     End Sub
 
+    ''' <summary>
+    ''' The collars 005's DrawCollar (modPatterns.components.vb) takes from the toddler screen's collar dispatcher, which
+    ''' it calls first: those of 005's first-commit DrawToddlerCollar (modToddlerPatterns.vb), in its numbers, that the
+    ''' knit library compiles (no children's pieces: the hood is 004's Fitted Hood, 16 as in 004's DrawCollar; no vest,
+    ''' tie front or no-collar facings, which 007's DrawFacing leaves out too).
+    ''' </summary>
     Friend Sub DrawToddlerCollar()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+        Select Case udtStyle.CollarStyle
+            Case cCSpecial : Call BindingCollar()
+            Case cCShirt : Call ShirtCollar()
+            Case cCCollarStand : Call CollarStand()
+            Case cCKnitBand : Call KnitBand()
+            Case cCGathered : Call GatheredCollar()
+            Case cCTurtleNeck : Call TurtleNeckCollar()
+            Case cCRibbingCollar : Call RibbingCollar()
+            Case cCRuffle : Call RuffleCollar()
+            Case cCFlounce : Call FlounceCollar()
+            Case cCFlat : Call FlatCollar()
+            Case cCPeterPan : Call PeterPanCollar()
+            Case cCSquare : Call SquareCollar()
+            Case cCHood : Call FittedHood()
+            Case cCSailor : Call SailorCollar()
+            Case cCNotched : Call LapelNecklineFacing()
+            Case cCReverse : Call RevereNecklineFacing()
+        End Select
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
     End Sub
 
     Friend Sub DrawInfants()
@@ -230,19 +260,50 @@ Module modPatterns
     Friend Sub DrawInfantSleeve()
     End Sub
 
+    ''' <summary>
+    ''' The sleeves 005's DrawSleeve leaves to the toddler screen's sleeve dispatcher (its Case Else), as 005's first-commit
+    ''' DrawToddlerSleeve drafts them, in its numbers, with their cuffs; the raglan and dolman pieces it drafts with the
+    ''' children's fronts (30, 31) are not the knit library's.
+    ''' </summary>
     Friend Sub DrawToddlerSleeve()
+        gActiveCAD.Visible = False
+        gActiveCAD.ClearDrawing()
+        Select Case udtStyle.SleeveStyle
+            Case cSBinding : Call BoundArmholeFacing()
+            Case cSFitted : Call FittedSleeve()
+            Case cSPetal : Call PetalSleeve()
+            Case cSCap : Call CapSleeve()
+            Case cSPuff : Call PuffSleeve()
+            Case cSOffsetCircle : Call OffsetCircleSleeve()
+            Case cSHalfCircle : Call HalfCircleSleeve()
+            Case cSFitFlare : Call FitFlareSleeve()
+            Case cSOversized : Call OversizedSleeve()
+            Case cSRuffle : Call RuffleSleeve()
+            Case cSPuffed : Call PuffedCapSleeve()
+            Case cSBell : Call BellSleeve()
+        End Select
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
+        If udtStyle.SleeveCuff > 0 Then Call DrawToddlerSleeveCuffs()
     End Sub
 
-    Friend Sub DrawCollar()
-    End Sub
-
-    Friend Sub DrawSleeve()
-    End Sub
-
-    Friend Sub DrawSleeveCuff()
-    End Sub
-
-    Friend Sub DrawPocket()
+    ''' <summary>The cuffs of 005's first-commit DrawToddlerSleeveCuffs, which 005's DrawSleeveCuff calls first.</summary>
+    Friend Sub DrawToddlerSleeveCuffs()
+        gActiveCAD.Visible = False
+        Select Case udtStyle.SleeveCuff
+            Case cCuBinding : Call SleeveHemBinding()
+            Case cCuHem : Call DrawSleeveHemFacing(udtSetting.SleeveLength, 0)
+            Case cCuFoldBack : Call FoldBackCuff()
+            Case cCuBarrel : Call BarrelCuff()
+            Case cCuKnit : Call KnitCuff()
+            Case cCuFlounce : Call FlounceCuff()
+            Case cCuHandkerchief : Call HandkerchiefCuff()
+            Case cCuRibbing : Call RibbingCuff()
+            Case cCuMittens : Call Mittens()
+            Case cCuRuffle : Call RuffleCuff()
+            Case cCuCuff : Call ShirtCuff()
+            Case cCuFrench : Call MockFrenchCuff()
+        End Select
+        If (udtGlobal.InterfaceStyle = icOptionICAD) Or (gbReleaseMode = False) Then gActiveCAD.Visible = True
     End Sub
 
     Friend Sub DrawFacing()

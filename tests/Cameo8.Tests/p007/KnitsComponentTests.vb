@@ -1,0 +1,53 @@
+Imports Xunit
+
+Namespace Global.BelneLix.Tests
+
+    ''' <summary>The Tops screen's component tabs: sleeve, cuff, collar and pocket, picked as the user picks them.</summary>
+    <Collection("p007")>
+    Public Class KnitsComponentTests
+
+        ''' <summary>Picks an entry of one of the screen's lists as the user does: selects it and clicks.</summary>
+        Private Shared Sub PickFromList(lst As DevExpress.XtraEditors.BaseListBoxControl, sItem As String)
+            lst.SelectedIndex = lst.FindStringExact(sItem)
+            KnitsStart.ClickOn(lst)
+        End Sub
+
+        ' Job: a sleeve with a cuff, a collar and a pocket picked on the Tops screen's tabs draft their closed pieces (issue 69:
+        ' 007's DrawSleeve, DrawSleeveCuff, DrawCollar and DrawPocket drew nothing), a sleeve that takes no cuff none
+        <Fact>
+        Public Sub Tops_SleeveWithCuffCollarAndPocketDraftClosedPieces()
+            KnitsStart.OpenGarment(2)
+            KnitsStart.Boxes.Clear()
+            Dim frm = My.MyProject.Forms.frmBlouses
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            PickFromList(frm.lstSleeveStyles, "Set In")
+            PickFromList(frm.lstSleeveCuffs, "Barrel")
+            Assert.Equal({2, 1}, {udtStyle.SleeveStyle, udtStyle.SleeveCuff})
+            AssertClosedPieces(gActiveCAD, "Set In sleeve, Barrel cuff", 119, 124)
+            ' the Bell turns the cuff list off, to No Cuff (0; enmNaturals.SleeveCuff_No_Cuff was 4, Western)
+            PickFromList(frm.lstSleeveStyles, "Bell")
+            Assert.False(frm.lstSleeveCuffs.Enabled)
+            Assert.Equal(0, udtStyle.SleeveCuff)
+            AssertClosedPieces(gActiveCAD, "Bell sleeve", 119)
+            Assert.False(gActiveCAD.GetLayerHasData(124), "Bell sleeve: a cuff")
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            PickFromList(frm.lstCollarStyles, "Peter Pan")
+            Assert.Equal(14, udtStyle.CollarStyle)
+            AssertClosedPieces(gActiveCAD, "Peter Pan collar", 116)
+            frm.tabAll.SelectedTabPage = frm.tabPocket
+            Application.DoEvents()
+            frm.cmbPocket1.SelectedItem = "Patch"
+            Application.DoEvents()
+            ' the pocket dispatcher makes each piece a symbol (CreateBlocks): broken up again as the Ungroup tool does
+            gActiveCAD.SetSelectionFilterActive(False)
+            gActiveCAD.SelectAll()
+            UngroupPatterns(gActiveCAD)
+            AssertClosedPieces(gActiveCAD, "Patch pocket", 150)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
+    End Class
+
+End Namespace
