@@ -9,6 +9,83 @@ Partial Module modArmholeCalculations
     ''' </summary>
     Dim LegLength As Double
 
+    ''' <summary>
+    ''' This subroutine draws the front armhole.
+    ''' </summary>
+    ''' <remarks></remarks>
+
+    Friend Sub DrawFrontArmhole(ByVal NeckPt As Point2d, ByVal ShoulderPt As Point2d, _
+                                    ByVal dFChest As Double, _
+                                    ByRef FArmDepth As Point2d, _
+                                    ByRef UarmMid As Point2d, _
+                                    ByRef ArmscyeTop As Point2d, _
+                                    ByRef ArmscyeBottom As Point2d, _
+                                    ByVal LArmMid As Point2d)
+
+        Dim dFArmLeg As Double = udtMeas.FWidth / 2 + gdDesignEase - 0.25 + udtSetting.FChestWidth
+
+        Select Case udtStyle.ArmholeType
+
+            Case 10
+                UarmMid.X = ShoulderPt.X
+                UarmMid.Y = ShoulderPt.Y - 0.75
+                LArmMid.X = ShoulderPt.X - 1
+                LArmMid.Y = FArmDepth.Y
+                If giFBodySide = 1 Then
+                    LArmMid.X = ShoulderPt.X + 1
+                    LArmMid.Y = FArmDepth.Y
+                End If
+
+                AddArcBP(ShoulderPt, UarmMid, LArmMid)
+                AddLineBP(FArmDepth, LArmMid)
+
+            Case 3, 11
+                ' Types 3 and 11 run one arc from the shoulder to the arm depth, through a point
+                ' 0.25 below the shoulder and offset by the chest width.
+                ArmscyeTop.X = ShoulderPt.X + udtSetting.FChestWidth
+                ArmscyeTop.Y = ShoulderPt.Y - 0.25
+                AddArcBP(ShoulderPt, ArmscyeTop, FArmDepth)
+                gdFArmLength = (LENGTHOFARC(ShoulderPt, ArmscyeTop, FArmDepth))
+
+            Case 5
+                ' Type 5 puts the shoulder level with the neck, at minus the chest width.
+                ' ShoulderPt is ByVal, so the caller's point is unchanged.
+                ShoulderPt.X = -dFChest
+                ShoulderPt.Y = NeckPt.Y
+                DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
+                AddLineBP(ShoulderPt, FArmDepth)
+
+            Case Else
+                DrawUpperFrontArmhole(NeckPt, ShoulderPt, UarmMid, ArmscyeTop)
+                ' By name: the 005 lower arc that 007 compiles takes LArmMid second.
+                DrawLowerFrontArmhole(ArmscyeBottom:=ArmscyeBottom, FArmDepth:=FArmDepth, LArmMid:=LArmMid)
+
+        End Select
+
+        gdpFArmDepth.X = FArmDepth.X
+        gdpFArmDepth.Y = FArmDepth.Y
+
+        Select Case udtStyle.SleeveStyle
+            Case 50, 51
+
+                Locate(ShoulderPt, NeckPt, 1, P0)
+
+                P1.X = ArmscyeTop.X + 1
+                P1.Y = ArmscyeTop.Y
+
+                P2.X = P1.X
+                P2.Y = FArmDepth.Y
+
+                ' For sleeve styles 50 and 51, the length set by the armhole branch above is
+                ' replaced by one measured through P0, P1 and P2.
+                gdFArmLength = LENGTHOFARC(P0, P1, P2)
+                DrawArcMarkings(P0, P1, P2)
+                FilledRectangleMarking(P2)
+
+        End Select
+
+    End Sub
+
     Friend Sub CalcFrontArmhole(ByVal FArmDepth As Point2d, ByRef UarmMid As Point2d, ByRef ArmscyeTop As Point2d, _
                                                         ByRef LArmMid As Point2d, ByRef ArmscyeBottom As Point2d)
 

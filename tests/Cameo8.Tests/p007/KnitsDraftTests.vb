@@ -398,6 +398,24 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the front Armscye dart on the Classic dress opens the armhole between two legs (issue 69: one leg was drawn:
+        ' 007 took 005's children's DrawFrontArmhole, which sets ArmscyeBottom back to ArmscyeTop, for 013's women's)
+        <Fact>
+        Public Sub Dresses_FrontArmscyeDartOpensTheArmholeBetweenTwoLegs()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            KnitsStart.ClickOn(UFDartBtns(5))
+            Assert.Equal("Armscye", udtStyleText.FDarts)
+            Dim lstLines = FrontLines()
+            Dim lstLegs = lstLines.Where(Function(l) l.Colour = colDartLeg.ToArgb()).ToList()
+            Dim ptDart As PointF = If(lstLegs.All(Function(l) l.A = lstLegs(0).A OrElse l.B = lstLegs(0).A), lstLegs(0).A, lstLegs(0).B)
+            Dim lstEnds = lstLegs.Select(Function(l) If(l.A = ptDart, l.B, l.A)).ToList()
+            Assert.True(lstEnds.Any(Function(p) lstEnds.Any(Function(q) Math.Abs(p.X - q.X) + Math.Abs(p.Y - q.Y) > 0.25)), "the legs meet the armhole at one point")
+            AssertSimplePieces(gActiveCAD, "Classic dress, Armscye dart", 100)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
         ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
         <Fact>
