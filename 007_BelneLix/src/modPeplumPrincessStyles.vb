@@ -1750,7 +1750,7 @@ Module modPeplumPrincessStyles
 
 
             'Adding for separate pieces.
-            Call GetSeparatePiecesBackOffset(dpP0)
+            Call GetSeparatePiecesFrontOffset(dpP0)
             Call SeparatePieces(102, dpP0)
 
             ' The side front is placed 3 units further left than the middle panel.

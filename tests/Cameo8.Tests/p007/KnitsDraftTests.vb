@@ -450,6 +450,25 @@ Namespace Global.BelneLix.Tests
             Next
         End Sub
 
+        ' Job: the Peplum's Princess Panel lays the front's pieces apart from the back's (issue 69: its side front panels
+        ' lay on the back's: PeplumPrincessPanelFront placed them by the back's offset)
+        <Fact>
+        Public Sub PeplumDress_PrincessPanelFrontAndBackPiecesDoNotOverlap()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Peplum")
+            KnitsStart.ClickOn(UFDartBtns(13))
+            Dim Box = Function(iLayer As Integer)
+                          Dim lst = FrontLines(iLayer).SelectMany(Function(l) {l.A, l.B}).ToList()
+                          Return RectangleF.FromLTRB(lst.Min(Function(p) p.X), lst.Min(Function(p) p.Y), lst.Max(Function(p) p.X), lst.Max(Function(p) p.Y))
+                      End Function
+            For Each iFront In {100, 102, 103}
+                For Each iBack In {104, 105, 106}
+                    Assert.False(Box(iFront).IntersectsWith(Box(iBack)), String.Format("the front's layer {0} lies on the back's {1}", iFront, iBack))
+                Next
+            Next
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             GarmentToolbars("tbCharts")
