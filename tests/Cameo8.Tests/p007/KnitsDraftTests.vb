@@ -398,6 +398,24 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the front Armscye dart on the Classic dress opens the armhole between two legs (issue 69: one leg was drawn:
+        ' 007 took 005's children's DrawFrontArmhole, which sets ArmscyeBottom back to ArmscyeTop, for 013's women's)
+        <Fact>
+        Public Sub Dresses_FrontArmscyeDartOpensTheArmholeBetweenTwoLegs()
+            KnitsStart.LoadWomensChart()
+            KnitsStart.Boxes.Clear()
+            OpenFromHome(Function(w) w.btnDresses)
+            KnitsStart.ClickOn(UFDartBtns(5))
+            Assert.Equal("Armscye", udtStyleText.FDarts)
+            Dim lstLines = FrontLines()
+            Dim lstLegs = lstLines.Where(Function(l) l.Colour = colDartLeg.ToArgb()).ToList()
+            Dim ptDart As PointF = If(lstLegs.All(Function(l) l.A = lstLegs(0).A OrElse l.B = lstLegs(0).A), lstLegs(0).A, lstLegs(0).B)
+            Dim lstEnds = lstLegs.Select(Function(l) If(l.A = ptDart, l.B, l.A)).ToList()
+            Assert.True(lstEnds.Any(Function(p) lstEnds.Any(Function(q) Math.Abs(p.X - q.X) + Math.Abs(p.Y - q.Y) > 0.25)), "the legs meet the armhole at one point")
+            AssertSimplePieces(gActiveCAD, "Classic dress, Armscye dart", 100)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
         ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
         <Fact>
@@ -429,6 +447,25 @@ Namespace Global.BelneLix.Tests
                 KnitsStart.ClickOn(UFDartBtns(i))
                 AssertClosedPieces(gActiveCAD, "Peplum dress, " & UFDartBtns(i).Text, 100, 104)
                 Assert.False(lstArmscye.SequenceEqual(FrontLines()), UFDartBtns(i).Text & " drafts the Armscye Princess front")
+            Next
+        End Sub
+
+        ' Job: the Peplum's Princess Panel lays the front's pieces apart from the back's (issue 69: its side front panels
+        ' lay on the back's: PeplumPrincessPanelFront placed them by the back's offset)
+        <Fact>
+        Public Sub PeplumDress_PrincessPanelFrontAndBackPiecesDoNotOverlap()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnDresses)
+            PickFromList(My.MyProject.Forms.frmDresses.lstMainStyles, "Peplum")
+            KnitsStart.ClickOn(UFDartBtns(13))
+            Dim Box = Function(iLayer As Integer)
+                          Dim lst = FrontLines(iLayer).SelectMany(Function(l) {l.A, l.B}).ToList()
+                          Return RectangleF.FromLTRB(lst.Min(Function(p) p.X), lst.Min(Function(p) p.Y), lst.Max(Function(p) p.X), lst.Max(Function(p) p.Y))
+                      End Function
+            For Each iFront In {100, 102, 103}
+                For Each iBack In {104, 105, 106}
+                    Assert.False(Box(iFront).IntersectsWith(Box(iBack)), String.Format("the front's layer {0} lies on the back's {1}", iFront, iBack))
+                Next
             Next
         End Sub
 
