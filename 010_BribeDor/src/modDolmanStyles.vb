@@ -1779,4 +1779,12 @@ Module modDolmanStyles
 
     End Sub
 
+    ' (written for the build) The side hem DolmanUnderarmSeamFront draws the side seam to (FrontFinLength, FHip), which only
+    ' this module's Dolman fronts set: the Kimono fronts 010 links from 005 draw their underarm seam with it and set it first
+    ' (modSheathKimonoStyles.from005.vb), as DolmanFront does.
+    Friend Sub SetFrontSideHem(ByVal dFinLength As Double, ByVal dHip As Double)
+        FrontFinLength = dFinLength
+        FHip = dHip
+    End Sub
+
 End Module

@@ -1073,6 +1073,56 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Kimono with a Fitted waist, drafted short after a knee length Dolman: the front's outline (layer 100) reaches down
+        ''' to its own hem and no further, and none of its arcs swings past its ends (the side seam was a half circle from the
+        ''' waist, or ran down to the Dolman's hem).
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheFittedKimonosFrontSideSeamRunsToItsHem()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Dolman")
+                MensStart.ClickOption(frm.lstMainStyles)
+                MensStart.ClickOption(frm.optSheathLength3)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Kimono")
+                MensStart.ClickOption(frm.lstMainStyles)
+                MensStart.ClickOption(frm.optWaistFit1)
+                MensStart.ClickOption(frm.optSheathLength1)
+                Assert.Equal(1, udtStyle.WaistFit)
+                Dim dLowest As Double = Double.MaxValue
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim k As Integer = CInt(frm.CAD1.GetKind(lHandle))
+                    Dim x0, y0, x1, y1 As Double
+                    Dim r, g, b As Long
+                    frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If frm.CAD1.GetLayer(lHandle) = 100 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colUFront.ToArgb() AndAlso
+                       (k = 1 OrElse k = 8) AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                        dLowest = Math.Min(dLowest, y0)
+                        If k = 8 Then
+                            Dim p = Enumerable.Range(0, 3).Select(Function(i)
+                                                                     Dim px, py As Double
+                                                                     frm.CAD1.GetPoint(lHandle, i, px, py)
+                                                                     Return New Double() {px, py}
+                                                                 End Function).ToList()
+                            Assert.True(x0 > p.Min(Function(o) o(0)) - 0.1 AndAlso x1 < p.Max(Function(o) o(0)) + 0.1 AndAlso
+                                        y0 > p.Min(Function(o) o(1)) - 0.1 AndAlso y1 < p.Max(Function(o) o(1)) + 0.1,
+                                        String.Format("arc ({0:F2}, {1:F2}) to ({2:F2}, {3:F2}) swings to {4:F2}, {5:F2} .. {6:F2}, {7:F2}", p(0)(0), p(0)(1), p(2)(0), p(2)(1), x0, y0, x1, y1))
+                        End If
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.Equal(-udtSetting.FinLength, dLowest, 3)
+            Finally
+                MensStart.ClickOption(frm.optWaistFit3)
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
