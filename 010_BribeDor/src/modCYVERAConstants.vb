@@ -377,10 +377,10 @@ Friend Enum eGarmentType
     Sloper = enumGarmentType.Slopers
 End Enum
 Friend Enum eUnits
-    Centimeters = 0
-    Inches = 1
-    Centimeter = 2
-    MetricUnits = 3
+    Inches = 0
+    Centimeters = 1
+    Centimeter = 1
+    MetricUnits = 1
 End Enum
 Friend Enum LenOpt
     Elbow = 2

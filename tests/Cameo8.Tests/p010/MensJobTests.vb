@@ -131,13 +131,26 @@ Namespace Global.BribeDor.Tests
             Dim frm = My.MyProject.Forms.frmDefaults
             Assert.True(frm.Visible)
             Assert.False(String.IsNullOrEmpty(frm.rtfDefaults.Text))
+            frm.cmbSeams.Text = "0.625"
             frm.btnSave.PerformClick()
             Application.DoEvents()
             Assert.True(CheckforDesignDefaultsRecord())
             Assert.True(CheckforFitDefaultsRecord())
+            ' the design row stores the seam allowance shown (an inch user's, as entered)
+            Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
+                cn.Open()
+                Using cmd As New SqlServerCe.SqlCeCommand("SELECT Seams FROM Defaults WHERE ChartName = @c AND GarmentType = @g AND ProgramFlag = @f", cn)
+                    cmd.Parameters.AddWithValue("@c", udtMeas.ChartName)
+                    cmd.Parameters.AddWithValue("@g", udtDefault.GarmentType)
+                    cmd.Parameters.AddWithValue("@f", udtGlobal.ProgramFlag)
+                    Assert.Equal(Math.Round(0.625, udtGlobal.RoundUnits), CDbl(cmd.ExecuteScalar()))
+                End Using
+            End Using
             frm.btnDone.PerformClick()
             Application.DoEvents()
             Assert.Equal("frmShirts", gsFormFlag)
+            ' the shirt keeps its seam allowance
+            Assert.Equal(Math.Round(0.625, udtGlobal.RoundUnits), udtSetting.SeamAll)
         End Sub
 
         <Fact>
