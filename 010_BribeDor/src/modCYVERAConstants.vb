@@ -814,9 +814,9 @@ Module modCYVERAConstants
     Friend Const MEAS_US As Integer = 0
     Friend Const MEAS_METRIC As Integer = 1
     Friend Const gtPantsNoRise As Integer = 53
-    Friend Const FrontFacing As Integer = 54
+    Friend Const FrontFacing As Integer = 129
     Friend Const Uback As Integer = 104
-    Friend Const Collar As Integer = 56
+    Friend Const Collar As Integer = 116
     Friend Const DOBBY As Integer = 57
     Friend Const PANT_LEN_SHORTS As Integer = 1
     Friend Const PANT_LEN_SHORT_BERMUDA As Integer = 2

@@ -233,14 +233,41 @@ Namespace Global.BribeDor.Tests
 
         ''' <summary>
         ''' The Blazer goes to the print screen as pieces (CreateBlocks makes blocks of the layers 100 to 300), laid apart
-        ''' from its sleeve and facings: nothing is left outside a piece and no two pieces overlap.
+        ''' from its sleeve and facings: nothing is left outside a piece and no two pieces overlap; so do the Blazer with a
+        ''' Shawl neckline (its Shawl Collar Facing) and the Classic with a Band neckline, whose front is closed.
         ''' </summary>
-        <Fact>
-        Public Sub Print_TheBlazersPiecesLieApartOnThePrintScreen()
+        <Theory>
+        <InlineData("Blazer", "")>
+        <InlineData("Blazer", "Shawl")>
+        <InlineData("Classic", "Band")>
+        Public Sub Print_TheJacketsPiecesLieApartOnThePrintScreen(sStyle As String, sNeck As String)
             MensStart.OpenGarmentForm("frmJackets")
             Dim jackets = My.MyProject.Forms.frmJackets
-            jackets.lstMainStyles.SelectedIndex = jackets.lstMainStyles.FindStringExact("Blazer")
+            jackets.lstMainStyles.SelectedIndex = jackets.lstMainStyles.FindStringExact(sStyle)
             MensStart.ClickOption(jackets.lstMainStyles)
+            If sNeck <> "" Then
+                jackets.lstFNeckStyles.SelectedIndex = jackets.lstFNeckStyles.FindStringExact(sNeck)
+                MensStart.ClickOption(jackets.lstFNeckStyles)
+                ' the front (100) is closed: each end of its outline meets another of its lines
+                Dim ends As New List(Of String), allEnds As New List(Of String)
+                Dim lHandle As Long
+                Dim bOK As Boolean = jackets.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim k As Integer = CInt(jackets.CAD1.GetKind(lHandle))
+                    Dim x0, y0, x1, y1 As Double
+                    Dim r, g, b As Long
+                    jackets.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If jackets.CAD1.GetLayer(lHandle) = 100 AndAlso (k = 1 OrElse k = 8) AndAlso jackets.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                       jackets.CAD1.GetPoint(lHandle, If(k = 1, 1, 2), x1, y1) Then
+                        Dim e = {Math.Round(x0, 2) & "," & Math.Round(y0, 2), Math.Round(x1, 2) & "," & Math.Round(y1, 2)}
+                        allEnds.AddRange(e)
+                        If Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colUFront.ToArgb() Then ends.AddRange(e)
+                    End If
+                    bOK = jackets.CAD1.NextValid(lHandle)
+                End While
+                Assert.True(ends.Count > 0)
+                Assert.Equal(New List(Of String), ends.Where(Function(e) allEnds.LastIndexOf(e) = allEnds.IndexOf(e)).ToList())
+            End If
             jackets.tabAll.SelectedTabPage = jackets.tabSleeve
             Application.DoEvents()
             jackets.lstSleeveStyles.SelectedIndex = jackets.lstSleeveStyles.FindStringExact("Two Piece")
