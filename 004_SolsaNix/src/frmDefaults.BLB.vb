@@ -43,7 +43,7 @@ Partial Public Class frmDefaults
         Next
     End Sub
 
-    ''' <summary>Reset's factory settings of 004's own: the bra's and the waist fit.</summary>
+    ''' <summary>Reset's factory settings of 004's own: the bra's, the waist fit, the strap and crotch widths.</summary>
     Private Sub LoadPartFactorySettings()
         GetBodywearFactorySettings()
     End Sub

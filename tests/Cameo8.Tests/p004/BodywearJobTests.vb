@@ -191,6 +191,26 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(1.5 + iType / 8, udtSetting.CrotchWidth, 6)
         End Sub
 
+        ''' <summary>Reset then Done (no Save): the Underwire Bra drafts with the strap and crotch widths the screen shows.</summary>
+        <Fact>
+        Public Sub Defaults_ResetThenDoneDraftsTheBraWithTheWidthsTheScreenShows()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Underwire Bra")
+            gsPrevFormLoadedFlag = gsFormFlag
+            gsFormFlag = "frmDefaults"
+            ShowForm()
+            Application.DoEvents()
+            Dim frm As frmDefaults = My.MyProject.Forms.frmDefaults
+            frm.btnReset.PerformClick()
+            Dim dStrap As Double = CDbl(frm.cmbStrapWidth.Text) / udtGlobal.dUnits
+            Dim dCrotch As Double = CDbl(frm.cmbCrotchWidth.Text) / udtGlobal.dUnits
+            BodywearStart.WatchPrintDialog(AddressOf frm.btnDone.PerformClick)
+            Application.DoEvents()
+            Assert.Equal("Underwire Bra", udtStyleText.UStyle)
+            Assert.Equal(dStrap, udtSetting.StrapWidth, 6)
+            Assert.Equal(dCrotch, udtSetting.CrotchWidth, 6)
+        End Sub
+
         <Fact>
         Public Sub Defaults_TheBraCombosAreFilledWhenTheScreenOpens()
             BodywearStart.OpenGarmentType(10)
