@@ -240,11 +240,13 @@ Friend Enum MidriffStyles
     Front = 3
     Back = 4
 End Enum
+' LeotardLegCutBtns by the Leg Style buttons' tags (Hip Cut 1, High Hip Cut 2, High Cut 3, Thigh Cut 4, Little Boy 5,
+' Flounced 6): EnableLeotardLegStyle enables one button a name, and greys 5 and 6 (CalfCut, AnkleCut) for the Skirted Leotard.
 Friend Enum LeotardLegCutStyles
     HipCut = 1
     ThighCut = 4
     KneeCut = 3
-    ThreeQuarterCut = 4
+    ThreeQuarterCut = 2
     CalfCut = 5
     AnkleCut = 6
 End Enum

@@ -110,6 +110,19 @@ Namespace Global.BriroRia.Tests
             Assert.Equal(iSlim + 2, LevelLines(frm.CAD1, 100))
         End Sub
 
+        ''' <summary>The Leotard's Leg Style buttons (Hip Cut to Flounced) can each be picked, and give their number.</summary>
+        <Fact>
+        Public Sub Jumpsuits_EveryLeotardLegButtonCanBePicked()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            ClickItem(frm.lstMainStyles, "Leotard")
+            For i = 1 To 6
+                Dim opt = CType(frm.Controls.Find("optLeotardLegCut" & i, True)(0), DevExpress.XtraEditors.CheckEdit)
+                Assert.True(opt.Enabled, opt.Text & " greyed")
+                Click(opt)
+                Assert.Equal(i, udtStyle.LeotardLegStyle)
+            Next
+        End Sub
+
         ''' <summary>A-Line as the skirts' first pick presets two darts front and back and drafts as it does after Gathered.</summary>
         <Fact>
         Public Sub Skirts_ALineFirstDraftsItsTwoDarts()
