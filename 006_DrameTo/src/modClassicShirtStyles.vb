@@ -67,7 +67,7 @@ Module modClassicShirtStyles
             ArmscyeTop.Y = ((udtMeas.Cf - Depth) / 2) + Depth + udtSetting.FChestLevel
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
             Call DrawFrontSideWaist(FSideWaist, FArmDepth, 0.0)
-            If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(FSideWaist, -FHip) Else DrawSheathFrontSkirt(FSideWaist, FHip)
+            If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(FSideWaist, -(PantsHip() + udtSetting.SSMove)) Else DrawSheathFrontSkirt(FSideWaist, FHip)
 
             If udtSetting.SeamAll > 0 Then AddSeams(0, modLayerConstants.colUFront, True)
 
@@ -109,7 +109,7 @@ Module modClassicShirtStyles
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
         Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
         Call DrawBackSideWaist(BSideWaist, BArmDepth, 0.0)
-        If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(BSideWaist, -(gdBodyWidth - BHip)) Else DrawSheathBackSkirt(BSideWaist, BHip)
+        If udtStyleText.UStyle = "Jumpsuit" Then JumpsuitSide(BSideWaist, -(gdBodyWidth - (PantsHip() - udtSetting.SSMove))) Else DrawSheathBackSkirt(BSideWaist, BHip)
 
         If udtSetting.SeamAll > 0 Then AddSeams(1, modLayerConstants.colUBack, True)
 
@@ -122,6 +122,14 @@ Module modClassicShirtStyles
         Call SeparatePieces(1, dpP0)
         gdBackXOffset = dpP0.X
     End Sub
+
+    ''' <summary>
+    ''' The hip quarter the Jumpsuit's pants (JumpsuitSlacks) start at, as GetPantDimensions gives it before the side seam
+    ''' move: GetHip's, which Unfitted widens to a fuller chest, would end the body's side off the pants'.
+    ''' </summary>
+    Private Function PantsHip() As Double
+        Return (udtMeas.HipCir + udtSetting.HipEase) / 4 * udtSetting.StretchReduction
+    End Function
 
     ''' <summary>
     ''' The Jumpsuit's side from the waist to its pants' start, with no hem: the pants' side and allowance go on from

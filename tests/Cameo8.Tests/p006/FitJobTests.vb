@@ -194,6 +194,23 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>The Unfitted men's Jumpsuit on a chart whose chest is over its hip: the body's side seam ends where the pants' starts.</summary>
+        <Fact>
+        Public Sub MenJumpsuit_UnfittedOnAFullChestHasOneSideSeam()
+            Dim frm = CType(FitStart.OpenSloperScreen(1), frmMSlopers)
+            Try
+                udtMeas.ChestCir = 48 : udtMeas.HipCir = 47
+                SetInitialMeasurements()
+                FitStart.PickStyle("Jumpsuit")
+                frm.optWaistFit3.Checked = True
+                Assert.Equal(3, udtStyle.WaistFit)
+                AssertClosedPieces(gActiveCAD, "Unfitted men's Jumpsuit", 0, 1)
+                Assert.Empty(FitStart.Boxes)
+            Finally
+                FitStart.Home(1)
+            End Try
+        End Sub
+
         ''' <summary>The men's Shirt (and the Jumpsuit's top) takes the men's chest: its front is a quarter of the body, not the rest of a women's underbust back.</summary>
         <Fact>
         Public Sub MenShirt_FrontIsAQuarterOfTheChest()
