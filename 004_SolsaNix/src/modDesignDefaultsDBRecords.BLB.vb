@@ -50,14 +50,16 @@ Partial Module modDesignDefaultsDBRecords
     End Sub
 
     ''' <summary>
-    ''' 004's factory settings that 005's LoadFactoryDefaultSettings does not give: the bra's, and the waist
-    ''' fit Fitted (1), which 004's screens take for a new style (005's is the children's Unfitted); and in
-    ''' place of its children's strap and crotch widths (2 and 2) in the current settings, 004's: the strap 1
-    ''' (its Maillot reset's), the crotch 0 (004's SetNewGlobals takes the crotch from the defaults alone,
-    ''' which no 004 code sets but a saved chart row).
+    ''' 004's factory settings that 005's LoadFactoryDefaultSettings does not give: the bra's (in the defaults
+    ''' and, as Reset puts the factory settings in force, the current settings), and the waist fit Fitted (1),
+    ''' which 004's screens take for a new style (005's is the children's Unfitted); and in place of its
+    ''' children's strap and crotch widths (2 and 2) in the current settings, 004's: the strap 1 (its Maillot
+    ''' reset's), the crotch 0 (004's SetNewGlobals takes the crotch from the defaults alone, which no 004 code
+    ''' sets but a saved chart row).
     ''' </summary>
     Friend Sub GetBodywearFactorySettings()
         GetBraFactorySettings(udtDefault.BraHeight, udtDefault.BraCbHeight, udtDefault.BraCfHeight, udtDefault.BraCfWidth, udtDefault.BraUnderarmHeight, udtDefault.BraBand)
+        GetBraFactorySettings(udtSetting.BraHeight, udtSetting.BraCbHeight, udtSetting.BraCfHeight, udtSetting.BraCfWidth, udtSetting.BraUnderarmHeight, udtSetting.BraBand)
         udtDefault.WaistFit = 1
         udtDefault.StrapWidth = 1 : udtSetting.StrapWidth = udtDefault.StrapWidth
         udtDefault.CrotchWidth = 0 : udtSetting.CrotchWidth = udtDefault.CrotchWidth

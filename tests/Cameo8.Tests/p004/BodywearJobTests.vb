@@ -191,9 +191,9 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(1.5 + iType / 8, udtSetting.CrotchWidth, 6)
         End Sub
 
-        ''' <summary>Reset then Done (no Save): the Underwire Bra drafts with the strap and crotch widths the screen shows.</summary>
+        ''' <summary>Reset then Done (no Save): the Underwire Bra drafts with the strap, crotch and cup the screen shows.</summary>
         <Fact>
-        Public Sub Defaults_ResetThenDoneDraftsTheBraWithTheWidthsTheScreenShows()
+        Public Sub Defaults_ResetThenDoneDraftsTheBraWithTheSettingsTheScreenShows()
             BodywearStart.OpenGarmentType(10)
             BodywearStart.PickStyle("Underwire Bra")
             gsPrevFormLoadedFlag = gsFormFlag
@@ -204,11 +204,13 @@ Namespace Global.SolsaNix.Tests
             frm.btnReset.PerformClick()
             Dim dStrap As Double = CDbl(frm.cmbStrapWidth.Text) / udtGlobal.dUnits
             Dim dCrotch As Double = CDbl(frm.cmbCrotchWidth.Text) / udtGlobal.dUnits
+            Dim dCup As Double = CDbl(frm.cmbBraHeight.Text) / udtGlobal.dUnits
             BodywearStart.WatchPrintDialog(AddressOf frm.btnDone.PerformClick)
             Application.DoEvents()
             Assert.Equal("Underwire Bra", udtStyleText.UStyle)
             Assert.Equal(dStrap, udtSetting.StrapWidth, 6)
             Assert.Equal(dCrotch, udtSetting.CrotchWidth, 6)
+            Assert.Equal(dCup, udtSetting.BraHeight, 6)
         End Sub
 
         <Fact>
