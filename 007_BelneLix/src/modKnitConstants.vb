@@ -167,35 +167,40 @@ Friend Enum eFDartSize
     eFDartsBreastOut
 End Enum
 
-''' <summary>Sleeve, seam and hem options the sleeve and cuff lists are filled by.</summary>
+''' <summary>
+''' The seams, hem and sleeves LoadSleeveCuffsListBox reads, in the numbers its first-commit twin in 013 gives its Case
+''' lists, member by member in the same order (the names are of no list of 007's): the Underarm Seam buttons Tapered 1,
+''' Straight 2, Curved 3, Wrist Dart 4, Elbow Dart 5 and the Straight hem 1 (004's twin and 005's eSleeveSeam the same),
+''' and the sleeves as 013 numbers them, whose Raglan 21, Dolman 22, Kimono 23, Peasant 24 007's own code sets too.
+''' </summary>
 Friend Enum enmNaturals
-    Contour
-    Paneled
-    ShoulderSeam
-    Single_Needle_Set_In
+    Contour = 3
+    Paneled = 2
+    ShoulderSeam = 5
+    Single_Needle_Set_In = 1
     ' "No Cuff": the number GetSleeveCuffTag gives it, which LoadSleeveCuffsListBox sets with the text when the cuffs are off
     SleeveCuff_No_Cuff = 0
-    SleeveStyle_Covered_Placket = 5
-    SleeveStyle_Covered_Placket_With_Vent
-    SleeveStyle_Cut_On_Sleeve
-    SleeveStyle_Dolman
-    SleeveStyle_Double_Wing
-    SleeveStyle_Front_Placket_With_Holes
-    SleeveStyle_Hidden_Placket
-    SleeveStyle_Hidden_Placket_With_Vent
-    SleeveStyle_Kimono
-    SleeveStyle_Kimono_Faced_Foldover
-    SleeveStyle_Princess
-    SleeveStyle_PrintCenter
-    SleeveStyle_Raglan
-    SleeveStyle_Raglan_Kimono
-    SleeveStyle_Rolled
-    SleeveStyle_Rolled_With_Openings
-    SleeveStyle_Self_Faced_Foldover
-    SleeveStyle_Single_Wing
-    SleeveStyle_Waterfall
-    SleeveStyle_WideBodyNarrowSleeve
-    SleeveStyle_Zip
-    StraightHem
-    Yoke
+    SleeveStyle_Covered_Placket = 14
+    SleeveStyle_Covered_Placket_With_Vent = 15
+    SleeveStyle_Cut_On_Sleeve = 35
+    SleeveStyle_Dolman = 26
+    SleeveStyle_Double_Wing = 46
+    SleeveStyle_Front_Placket_With_Holes = 23
+    SleeveStyle_Hidden_Placket = 18
+    SleeveStyle_Hidden_Placket_With_Vent = 29
+    SleeveStyle_Kimono = 20
+    SleeveStyle_Kimono_Faced_Foldover = 24
+    SleeveStyle_Princess = 8
+    SleeveStyle_PrintCenter = 33
+    SleeveStyle_Raglan = 47
+    SleeveStyle_Raglan_Kimono = 6
+    SleeveStyle_Rolled = 11
+    SleeveStyle_Rolled_With_Openings = 17
+    SleeveStyle_Self_Faced_Foldover = 9
+    SleeveStyle_Single_Wing = 44
+    SleeveStyle_Waterfall = 36
+    SleeveStyle_WideBodyNarrowSleeve = 32
+    SleeveStyle_Zip = 22
+    StraightHem = 1
+    Yoke = 4
 End Enum

@@ -48,6 +48,28 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Tops screen's cuff list offers the cuffs the sleeve's seam and straight hem take (enmNaturals, written for
+        ' the build: StraightHem was 26, a hem no button gives, and the seams Tapered 1 and Straight 2 took the Paneled and
+        ' Shoulder Seam rules): Facing and Roll Up on the Tapered seam, Casing too on the Straight one, which a Puff keeps
+        <Fact>
+        Public Sub Tops_CuffListOffersTheStraightHemCuffsOfTheSeam()
+            KnitsStart.OpenGarment(2)
+            Dim frm = My.MyProject.Forms.frmBlouses
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            PickFromList(frm.lstSleeveStyles, "Set In")
+            Dim Cuffs = Function() frm.lstSleeveCuffs.Items.Cast(Of String).Where(Function(c) c = "Facing" Or c = "Casing" Or c = "Roll Up")
+            Assert.Equal({1, 1}, {udtStyle.SleeveSeam, udtStyle.SleeveHemShape})
+            Assert.Equal({"Facing", "Roll Up"}, Cuffs())
+            KnitsStart.ClickOn(frm.optUnderarmSeam2)
+            Assert.Equal(2, udtStyle.SleeveSeam)
+            Assert.Equal({"Facing", "Casing", "Roll Up"}, Cuffs())
+            ' the Puff (8) takes Casing, never Roll Up (enmNaturals' sleeves numbered alphabetically made 8 the Dolman: neither)
+            PickFromList(frm.lstSleeveStyles, "Puff")
+            Assert.Equal({8, 2}, {udtStyle.SleeveStyle, udtStyle.SleeveSeam})
+            Assert.Equal({"Facing", "Casing"}, Cuffs())
+        End Sub
+
     End Class
 
 End Namespace
