@@ -18,7 +18,8 @@ Module modChangeSettings
 		modGlobalControls.cmbCollarBandWidth.Properties.Items.Clear()
 		modGlobalControls.cmbCollarBandHeight.Properties.Items.Clear()
 		Select Case udtStyle.CollarStyle
-			Case 10, 16, 17
+			' The hoods: 10 is the Sport Hood in this file's numbers; the screens' collar list (005's GetCollarTag) gives it 39
+			Case 10, 16, 17, 39
 				' Math.Round rounds halves to even, and the Double then goes into an Integer.
 				' Example: back 3.2 + front 4.6 + 1 = 8.8, so l = 9 and the list runs 9, 9.5 … 12;
 				' a sum of 8.5 would give 8.

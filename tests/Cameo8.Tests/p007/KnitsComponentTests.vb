@@ -48,6 +48,18 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Sport Hood drafts its three closed pieces; it drafted a curled side and an hourglass center with a collar band's
+        ' sizes: 007's ChangeCollarBand gave the hood sizes to its own number (10), not to the list's (39)
+        <Fact>
+        Public Sub Tops_SportHoodDraftsClosedPieces()
+            KnitsStart.OpenGarment(2)
+            Dim frm = My.MyProject.Forms.frmBlouses
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            PickFromList(frm.lstCollarStyles, "Sport Hood")
+            AssertSimplePieces(gActiveCAD, "Sport Hood", 0, 1, 2)
+        End Sub
+
     End Class
 
 End Namespace
