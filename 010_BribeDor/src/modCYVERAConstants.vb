@@ -144,10 +144,12 @@ Friend Enum GarmentTypes
     Leotard = 5
     Pants = 6
 End Enum
+' modCollars.3's hoods and collars: the layers their first-commit twins (013's modCollars.3) draw them on, the
+' under collar 116 (colUCollar), the center 117 (colLCollar), the brim 177 (colLtCollar), so CreateBlocks makes pieces of them.
 Friend Enum Layers
-    UCenter = 0
-    UUnder = 1
-    LightCollar = 2
+    UCenter = 117
+    UUnder = 116
+    LightCollar = 177
     Front = 100
     Back = 104
     BackSidePleat = 106

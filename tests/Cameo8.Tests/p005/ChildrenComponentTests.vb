@@ -455,6 +455,38 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
+        ''' The Tops' Sport Hood on the print screen: its side, centre and brim become pieces (blocks) as CreateBlocks makes
+        ''' them of layers 100-300 (kind 14, a symbol a layer); no loose line of the hood is left.
+        ''' </summary>
+        <Fact>
+        Public Sub Print_TheSportHoodIsMadeOfItsPieces()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            ClickItem(frm.lstCollarStyles, "Sport Hood")
+            Assert.Equal(39, udtStyle.CollarStyle)
+            ChildrenStart.SaveTestStyle("p005_Print_Hood")
+            GarmentToolbars("tbPrint")
+            Application.DoEvents()
+            Dim lst = My.MyProject.Forms.frmStyleName
+            lst.lstStyles.SelectedItem = "p005_Print_Hood"
+            lst.btnOK.PerformClick()
+            Application.DoEvents()
+            Dim cad = My.MyProject.Forms.frmPrint.CADCollar
+            Dim pieces As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                pieces.Add(CInt(cad.GetKind(lHandle)) & " on " & cad.GetLayer(lHandle))
+                bOK = cad.NextValid(lHandle)
+            End While
+            My.MyProject.Forms.frmPrint.btnBack.PerformClick()
+            Application.DoEvents()
+            DeleteStyleRecord()
+            Assert.Equal({"14 on 116", "14 on 117", "14 on 177"}, pieces)
+        End Sub
+
+        ''' <summary>
         ''' Jackets opened as the first screen after the start: no skirt screen has bound its length
         ''' buttons yet; the jacket's length options are its own (GarmentType.Jacket is the screen's 4).
         ''' </summary>

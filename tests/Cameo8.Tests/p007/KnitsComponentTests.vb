@@ -79,7 +79,7 @@ Namespace Global.BelneLix.Tests
             frm.tabAll.SelectedTabPage = frm.tabCollar
             Application.DoEvents()
             PickFromList(frm.lstCollarStyles, "Sport Hood")
-            AssertSimplePieces(gActiveCAD, "Sport Hood", 0, 1, 2)
+            AssertSimplePieces(gActiveCAD, "Sport Hood", 116, 117, 177)
         End Sub
 
     End Class
