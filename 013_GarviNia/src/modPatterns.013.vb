@@ -198,9 +198,12 @@ Partial Module modPatterns
     ' 004's DrawSleeve (linked: 004_SolsaNix/src/modPatterns.components.vb) redraws the whole
     ' garment through DrawActivewear for the sleeves cut on with the bodice, and calls RaglanSleeve
     ' for a raglan sleeve. 013 has no activewear screen: the garment's own dispatcher (giGarmentType
-    ' as UpdateStyle reads it) redraws it, and the raglan sleeve is the one-piece, two-piece or
+    ' as UpdateStyle reads it) redraws it with the Style tab's flag 1 (GetLayer gives a dress piece
+    ' its layer only for that flag), and the raglan sleeve is the one-piece, two-piece or
     ' no-dart raglan sleeve of the style's raglan choice (udtStyle.RaglanStyle 1-3).
     Friend Sub DrawActivewear()
+        Dim iTabFlag As Integer = giComponentFlag
+        giComponentFlag = 1
         Select Case giGarmentType
             Case 2 : Call DrawBlouse()
             Case 3 : Call DrawDressBodice()
@@ -208,6 +211,7 @@ Partial Module modPatterns
             Case 5 : Call DrawJumpsuit()
             Case 7 : Call DrawSheath()
         End Select
+        giComponentFlag = iTabFlag
     End Sub
 
     Friend Sub RaglanSleeve()

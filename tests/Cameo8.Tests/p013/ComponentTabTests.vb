@@ -148,6 +148,23 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The Sleeve tab's Cut On Cap redrafts the dress: the front a closed piece on its own layer, not open with its seams on the back's.</summary>
+        <Fact>
+        Public Sub Dresses_CutOnCapDraftsAClosedFrontApartFromTheBack()
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnDresses.PerformClick()
+            Dim frm = My.MyProject.Forms.frmDresses
+            Try
+                ShowTab(frm.tabAll, frm.tabSleeve)
+                Pick(frm.lstSleeveStyles, "Cut On Cap")
+                Assert.Equal(3, giComponentFlag)
+                AssertClosedPieces(CAD1, "Dresses Cut On Cap", LAYER_UFRONT, LAYER_UBACK)
+            Finally
+                ShowTab(frm.tabAll, frm.tabStyle)
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         <Fact>
         Public Sub Sheaths_ACollarPickedOnTheCollarTabIsDrafted()
             DaywearStart.OpenForm("frmSheaths")
