@@ -256,8 +256,8 @@ Friend Enum LayerNumbers
     SleeveLayer = 0
 End Enum
 Friend Enum enumPatternUnitsType
-    METRIC = 0
-    ENGLISH = 1
+    ENGLISH = 0
+    METRIC = 1
 End Enum
 Friend Enum enumMsgBoxStyle
     OneButton = 1

@@ -1587,8 +1587,8 @@ Friend Enum eID
     nNORMAL = 1
 End Enum
 Friend Enum enumPatternUnitsType
-    METRIC = 0
-    ENGLISH = 1
+    ENGLISH = 0
+    METRIC = 1
 End Enum
 Friend Enum enumMsgBoxStyle
     OneButton = 1

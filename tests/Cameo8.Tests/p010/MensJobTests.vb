@@ -153,6 +153,62 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(Math.Round(0.625, udtGlobal.RoundUnits), udtSetting.SeamAll)
         End Sub
 
+        ''' <summary>
+        ''' A centimetre user (Settings.Units 1, as 002's Settings -> Units stores it) saves 2 cm as the shirt's seam
+        ''' allowance: the design row stores its 0.75 in (rounded to the centimetres' one decimal, as Save rounds every
+        ''' value). Back in inches, the shirt's Seams box and its style summary show 0.75.
+        ''' </summary>
+        <Fact>
+        Public Sub Defaults_ACentimetreSeamAllowanceIsSavedConvertedAndShownInInches()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmDefaults
+            Try
+                SetUnits(1)
+                GarmentToolbars("tbDefaults")
+                Application.DoEvents()
+                frm.cmbSeams.Text = "2"
+                frm.btnSave.PerformClick()
+                Application.DoEvents()
+                Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
+                    cn.Open()
+                    Using cmd As New SqlServerCe.SqlCeCommand("SELECT Seams FROM Defaults WHERE ChartName = @c AND GarmentType = 2 AND ProgramFlag = @f", cn)
+                        cmd.Parameters.AddWithValue("@c", udtMeas.ChartName)
+                        cmd.Parameters.AddWithValue("@f", udtGlobal.ProgramFlag)
+                        Assert.Equal(Math.Round(0.75, udtGlobal.RoundUnits), CDbl(cmd.ExecuteScalar()))
+                    End Using
+                End Using
+                SetUnits(0)
+                frm.btnDone.PerformClick()
+                Application.DoEvents()
+                Dim shirts = My.MyProject.Forms.frmShirts
+                Assert.Equal("0.75", shirts.cmbSeams.Text)
+                shirts.tabPatterns.SelectedTabPage = shirts.tabSummary
+                Application.DoEvents()
+                Assert.Contains("Seam Allowance:" & vbCrLf & "0.75" & vbCrLf, shirts.rtfSummary.Text)
+                shirts.tabPatterns.SelectedTabPage = shirts.tabPatt
+                Application.DoEvents()
+            Finally
+                SetUnits(0)
+                If gsFormFlag = "frmDefaults" Then frm.btnDone.PerformClick()
+                Application.DoEvents()
+                ' the next screens take the factory defaults again, not the ones saved in centimetres
+                DeleteDefaultsRecord()
+                DeleteFitDefaultsRecord()
+            End Try
+        End Sub
+
+        ''' <summary>Stores the units as 002's Settings -> Units does and reads them as the program's start does.</summary>
+        Private Shared Sub SetUnits(iUnits As Integer)
+            Using cn As New SqlServerCe.SqlCeConnection(gsStylesData)
+                cn.Open()
+                Using cmd As New SqlServerCe.SqlCeCommand("UPDATE Settings SET Units = @u", cn)
+                    cmd.Parameters.AddWithValue("@u", iUnits)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            LoadSettings()
+        End Sub
+
         <Fact>
         Public Sub StyleOptions_KneeLengthPantsTakeTheKneeLengthAndNoBandHem()
             MensStart.OpenGarmentForm("frmPants")

@@ -42,6 +42,20 @@ Namespace Global.GarviNia.Tests
             Assert.Equal("frmSkirts", gsFormFlag)
         End Sub
 
+        <Fact>
+        Public Sub Defaults_DoneShowsAnInchUsersSeamAllowanceInTheTopsSeamsBox()
+            DaywearStart.OpenForm("frmBlouses")
+            Dim dSeams As Double = udtSetting.SeamAll
+            GarmentToolbars("tbDefaults")
+            Application.DoEvents()
+            My.MyProject.Forms.frmDefaults.btnDone.PerformClick()
+            Application.DoEvents()
+            Assert.Equal("frmBlouses", gsFormFlag)
+            ' the box shows the inches the draft takes, and the draft keeps them
+            Assert.Equal(dSeams.ToString, My.MyProject.Forms.frmBlouses.cmbSeams.Text)
+            Assert.Equal(dSeams, udtSetting.SeamAll)
+        End Sub
+
     End Class
 
 End Namespace
