@@ -91,9 +91,23 @@ Partial Module modPatterns
             Case 17 : Call CoatSleeve()
             Case 18 : Call LegOMuttonSleeve()
             Case 19 : Call LanternSleeve()
-            Case 21 : Call ShortCapSleeve()
-            Case 22 : Call SlitSleeve()
-            Case 23 : Call RuchedSleeve()
+            Case 21
+                ' 007's Raglan and Warm Up give their raglan sleeve 21 with the text "Raglan" (007's EnableArmShapeByStyle): the
+                ' raglan sleeve of the style's Raglan choice, as 010's DrawSleeve picks it, its neck edge on the raglan neck points
+                ' 007's bodice sets (gdpRaglanFMidNeck/BMidNeck, as 013's), which these sleeves read as gdpFMidNeck/BMidNeck
+                If udtStyleText.SleeveStyle <> "Raglan" Then
+                    Call ShortCapSleeve()
+                Else
+                    gdpFMidNeck = gdpRaglanFMidNeck : gdpBMidNeck = gdpRaglanBMidNeck
+                    Select Case udtStyle.RaglanStyle
+                        Case 1 : Call RaglanOnePieceSleeve()
+                        Case 2 : Call RaglanTwoPieceSleeve()
+                        Case 3 : Call RaglanNoDartSleeve()
+                    End Select
+                End If
+            ' 007's Dolman (22) and Kimono (23) armholes (7, 8) cut the sleeve on with the bodice: no piece, as 007's print set
+            Case 22 : If udtStyle.ArmholeType <> 7 Then Call SlitSleeve()
+            Case 23 : If udtStyle.ArmholeType <> 8 Then Call RuchedSleeve()
             Case 26 : Call FlaredGoredSleeve()
             Case 27 : Call ShortFlangeSleeve()
             Case 29 : Call FlangeSleeve()

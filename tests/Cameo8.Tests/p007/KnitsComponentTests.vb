@@ -82,6 +82,43 @@ Namespace Global.BelneLix.Tests
             AssertSimplePieces(gActiveCAD, "Sport Hood", 116, 117, 177)
         End Sub
 
+        ' Job: the Raglan dress's Sleeve tab drafts its raglan sleeve, closed, as long as the sleeve below its cap and narrow at
+        ' its neck edge (issue 75: 007's raglan sleeve, 21, drafted 005's Short Cap crescent; 005's raglan sleeves aimed the neck
+        ' edge at neck points 007 never sets); the Dolman's (22), cut on with the bodice, no Slit sleeve
+        <Fact>
+        Public Sub Dresses_RaglanSleeveTabDraftsTheRaglanSleeve()
+            KnitsStart.OpenGarment(3)
+            Dim frm = My.MyProject.Forms.frmDresses
+            PickFromList(frm.lstMainStyles, "Raglan")
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Assert.Equal(21, udtStyle.SleeveStyle)
+            AssertClosedPieces(gActiveCAD, "Raglan sleeve", 119)
+            Dim pts As New List(Of PointF)
+            Dim lHandle As Long, x0, y0, x1, y1 As Double
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 119 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0) : gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    pts.AddRange({New PointF(CSng(x0), CSng(y0)), New PointF(CSng(x1), CSng(y1))})
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Dim dHigh = pts.Max(Function(p) p.Y), dHeight = dHigh - pts.Min(Function(p) p.Y)
+            Dim Span = Function(q As IEnumerable(Of PointF)) q.Max(Function(p) p.X) - q.Min(Function(p) p.X)
+            Assert.True(dHeight > udtSetting.SleeveLength, "Raglan sleeve " & dHeight & " high, sleeve length " & udtSetting.SleeveLength)
+            Assert.True(Span(pts.Where(Function(p) p.Y > dHigh - dHeight / 10)) < Span(pts) / 3, "Raglan sleeve: wide at its top")
+            frm.tabAll.SelectedTabPage = frm.tabStyle
+            Application.DoEvents()
+            udtStyleText.UStyle = "Dolman"
+            GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
+            SetStyleOptions("Style")
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Assert.Equal(22, udtStyle.SleeveStyle)
+            Assert.False(gActiveCAD.GetLayerHasData(119), "Dolman: a Slit sleeve")
+        End Sub
+
     End Class
 
 End Namespace
