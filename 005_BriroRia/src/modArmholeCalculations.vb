@@ -93,6 +93,12 @@ Module modArmholeCalculations
                     BSleeveCap = gdBArmLength + udtSetting.SleeveCapEase
                     dDelta = 0.3 - gdCapIncrement
 
+                Case Is = 6
+                    ' The raglan armhole is cut by the raglan seam: no set-in cap to fit (007's Raglan and Warm Up
+                    ' give their raglan sleeve 21, which UpdateStyle checks as 005's Short Cap)
+                    DropArmHole = False
+                    Exit Sub
+
                 Case Is = 7
                     FSleeveCap = gdFArmLength + 0.15 + udtSetting.SleeveCapEase
                     BSleeveCap = gdBArmLength + 0.15 + udtSetting.SleeveCapEase

@@ -84,7 +84,8 @@ Namespace Global.BelneLix.Tests
 
         ' Job: the Raglan dress's Sleeve tab drafts its raglan sleeve, closed, as long as the sleeve below its cap and narrow at
         ' its neck edge (issue 75: 007's raglan sleeve, 21, drafted 005's Short Cap crescent; 005's raglan sleeves aimed the neck
-        ' edge at neck points 007 never sets); the Dolman's (22), cut on with the bodice, no Slit sleeve
+        ' edge at neck points 007 never sets; 005's armhole check took 21 for its Short Cap and dropped the armhole 4 in, a sleeve
+        ' twice the bicep round); the Dolman's (22), cut on with the bodice, no Slit sleeve
         <Fact>
         Public Sub Dresses_RaglanSleeveTabDraftsTheRaglanSleeve()
             KnitsStart.OpenGarment(3)
@@ -108,6 +109,7 @@ Namespace Global.BelneLix.Tests
             Dim Span = Function(q As IEnumerable(Of PointF)) q.Max(Function(p) p.X) - q.Min(Function(p) p.X)
             Assert.True(dHeight > udtSetting.SleeveLength, "Raglan sleeve " & dHeight & " high, sleeve length " & udtSetting.SleeveLength)
             Assert.True(Span(pts.Where(Function(p) p.Y > dHigh - dHeight / 10)) < Span(pts) / 3, "Raglan sleeve: wide at its top")
+            Assert.True(Span(pts) < udtMeas.Bicep * 1.5, "Raglan sleeve " & Span(pts) & " round, bicep " & udtMeas.Bicep)
             frm.tabAll.SelectedTabPage = frm.tabStyle
             Application.DoEvents()
             udtStyleText.UStyle = "Dolman"
