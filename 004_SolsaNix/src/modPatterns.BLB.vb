@@ -29,15 +29,6 @@ Module modBLBPatterns
         Call NoSideseamElasticSlacksFront()
         udtStyle.PantLegStyle = iLegStyle
     End Sub
-
-    ''' <summary>The raglan sleeve of the style's raglan choice (1 one piece, 2 two piece, 3 no dart), as 010's DrawSleeve picks it.</summary>
-    Friend Sub RaglanSleeve()
-        Select Case udtStyle.RaglanStyle
-            Case 2 : RaglanTwoPieceSleeve()
-            Case 3 : RaglanNoDartSleeve()
-            Case Else : RaglanOnePieceSleeve()
-        End Select
-    End Sub
 End Module
 
 ' The front/back sketches of the two bodywear screens 005's sketches do not cover, placed as 005's

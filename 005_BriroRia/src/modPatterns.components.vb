@@ -99,11 +99,7 @@ Partial Module modPatterns
                     Call ShortCapSleeve()
                 Else
                     gdpFMidNeck = gdpRaglanFMidNeck : gdpBMidNeck = gdpRaglanBMidNeck
-                    Select Case udtStyle.RaglanStyle
-                        Case 1 : Call RaglanOnePieceSleeve()
-                        Case 2 : Call RaglanTwoPieceSleeve()
-                        Case 3 : Call RaglanNoDartSleeve()
-                    End Select
+                    Call RaglanSleeve()
                 End If
             ' 007's Dolman (22) and Kimono (23) armholes (7, 8) cut the sleeve on with the bodice: no piece, as 007's print set
             Case 22 : If udtStyle.ArmholeType <> 7 Then Call SlitSleeve()

@@ -197,10 +197,9 @@ Partial Module modPatterns
 
     ' 004's DrawSleeve (linked: 004_SolsaNix/src/modPatterns.components.vb) redraws the whole
     ' garment through DrawActivewear for the sleeves cut on with the bodice, and calls RaglanSleeve
-    ' for a raglan sleeve. 013 has no activewear screen: the garment's own dispatcher (giGarmentType
-    ' as UpdateStyle reads it) redraws it with the Style tab's flag 1 (GetLayer gives a dress piece
-    ' its layer only for that flag), and the raglan sleeve is the one-piece, two-piece or
-    ' no-dart raglan sleeve of the style's raglan choice (udtStyle.RaglanStyle 1-3).
+    ' (005's modSleeves.raglan.vb) for a raglan sleeve. 013 has no activewear screen: the garment's
+    ' own dispatcher (giGarmentType as UpdateStyle reads it) redraws it with the Style tab's flag 1
+    ' (GetLayer gives a dress piece its layer only for that flag).
     Friend Sub DrawActivewear()
         Dim iTabFlag As Integer = giComponentFlag
         giComponentFlag = 1
@@ -212,14 +211,6 @@ Partial Module modPatterns
             Case 7 : Call DrawSheath()
         End Select
         giComponentFlag = iTabFlag
-    End Sub
-
-    Friend Sub RaglanSleeve()
-        Select Case udtStyle.RaglanStyle
-            Case 2 : Call RaglanTwoPieceSleeve()
-            Case 3 : Call RaglanNoDartSleeve()
-            Case Else : Call RaglanOnePieceSleeve()
-        End Select
     End Sub
 
     ' UpdateStyle and UpdateDesignerPatterns call DrawSlopers for the fitting garments (type 1) by the
