@@ -217,10 +217,10 @@ Friend Enum eHemlineTreatment
 End Enum
 Friend Enum eSleeveStyle
     eNoSleeve = 0
-    Peasant = 1
-    Dolman = 2
-    Raglan = 3
-    Kimono = 4
+    Peasant = 24
+    Dolman = 22
+    Raglan = 21
+    Kimono = 23
     NO_SLEEVE = 5
 End Enum
 Friend Enum eSleeveCuff

@@ -165,6 +165,38 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>A Raglan top's Sleeve tab drafts the raglan sleeve (as long as the sleeve, narrow at its neck edge), not the
+        ''' Short Cap crescent; a Dolman top's redrafts the garment, its sleeves cut on, with no Slit sleeve beside it.</summary>
+        <Fact>
+        Public Sub Tops_RaglanSleeveTabDraftsTheRaglanSleeveAndDolmanNoSlitSleeve()
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnBlouses.PerformClick()
+            Dim frm = My.MyProject.Forms.frmBlouses
+            Try
+                Pick(frm.lstMainStyles, "Raglan")
+                ShowTab(frm.tabAll, frm.tabSleeve)
+                Dim pts As New List(Of RectangleF)
+                Dim lHandle As Long, x0, y0, x1, y1 As Double
+                Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+                While bOK
+                    If CAD1.GetKind(lHandle) <> 7 AndAlso CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then pts.Add(RectangleF.FromLTRB(CSng(x0), CSng(y0), CSng(x1), CSng(y1)))
+                    bOK = CAD1.NextValid(lHandle)
+                End While
+                Dim dHigh = pts.Max(Function(r) r.Bottom), dHeight = dHigh - pts.Min(Function(r) r.Top)
+                Dim Span = Function(q As IEnumerable(Of RectangleF)) q.Max(Function(r) r.Right) - q.Min(Function(r) r.Left)
+                Assert.True(dHeight > udtSetting.SleeveLength, "Raglan sleeve " & dHeight & " high, sleeve length " & udtSetting.SleeveLength)
+                Assert.True(Span(pts.Where(Function(r) r.Top > dHigh - dHeight / 10)) < Span(pts) / 2, "Raglan sleeve: wide at its top " & Span(pts.Where(Function(r) r.Top > dHigh - dHeight / 10)) & " of " & Span(pts))
+                ShowTab(frm.tabAll, frm.tabStyle)
+                Pick(frm.lstMainStyles, "Dolman")
+                ShowTab(frm.tabAll, frm.tabSleeve)
+                Assert.False(PieceLabels().Any(Function(s) s.Contains("Sleeve")), String.Join(", ", PieceLabels()))
+                AssertClosedPieces(CAD1, "Tops Dolman, Sleeve tab", LAYER_UFRONT, LAYER_UBACK)
+            Finally
+                ShowTab(frm.tabAll, frm.tabStyle)
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         <Fact>
         Public Sub Sheaths_ACollarPickedOnTheCollarTabIsDrafted()
             DaywearStart.OpenForm("frmSheaths")
