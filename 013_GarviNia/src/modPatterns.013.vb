@@ -199,7 +199,8 @@ Partial Module modPatterns
     ' garment through DrawActivewear for the sleeves cut on with the bodice, and calls RaglanSleeve
     ' (005's modSleeves.raglan.vb) for a raglan sleeve. 013 has no activewear screen: the garment's
     ' own dispatcher (giGarmentType as UpdateStyle reads it) redraws it with the Style tab's flag 1
-    ' (GetLayer gives a dress piece its layer only for that flag).
+    ' (GetLayer gives a dress piece its layer only for that flag); a collection's screen (Deco Tops,
+    ' Wearable Art, Ethnic Styles) by its collection, as UpdateCollectionsStyle draws it.
     Friend Sub DrawActivewear()
         Dim iTabFlag As Integer = giComponentFlag
         giComponentFlag = 1
@@ -209,6 +210,12 @@ Partial Module modPatterns
             Case 4 : Call DrawJacket()
             Case 5 : Call DrawJumpsuit()
             Case 7 : Call DrawSheath()
+            Case Else
+                Select Case udtStyle.CollectionName
+                    Case "PMB05" : Call DrawPMB05()
+                    Case "PMB07" : Call DrawPMB07()
+                    Case "PMB08" : Call DrawPMB08()
+                End Select
         End Select
         giComponentFlag = iTabFlag
     End Sub

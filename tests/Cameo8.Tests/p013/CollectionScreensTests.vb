@@ -133,5 +133,26 @@ Namespace Global.GarviNia.Tests
             AssertClosedPieces(CAD1, "Scoop and Swoop after the Kimono Yoke", LAYER_UFRONT, LAYER_UBACK)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>Deco Tops' Kimono Yoke with Pleats (a dolman cut on with the bodice): its Sleeve tab redrafts the garment, no Slit sleeve.</summary>
+        <Fact>
+        Public Sub DecoTops_TheKimonoYokeSleeveTabRedraftsTheGarmentWithNoSlitSleeve()
+            DaywearStart.OpenForm("frmCollections")
+            DaywearStart.WatchDialogs()
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            SelectStyle("Kimono Yoke with Pleats")
+            Dim frm = My.MyProject.Forms.frmEDresses
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Try
+                Assert.False(CAD1.GetLayerHasData(119) Or CAD1.GetLayerHasData(120), "Kimono Yoke with Pleats: a Slit sleeve")
+                AssertClosedPieces(CAD1, "Kimono Yoke with Pleats, Sleeve tab", LAYER_UBACK)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
     End Class
 End Namespace
