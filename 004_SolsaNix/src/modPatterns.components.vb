@@ -102,6 +102,9 @@ Partial Module modPatterns
     ''' Draws the sleeve for udtStyle.SleeveStyle, an optional gusset and sloper, and then any cuff.
     ''' </summary>
     Friend Sub DrawSleeve()
+        ' 013 gives its Raglan, Dolman, Kimono and Peasant sleeves 21-24 under those names (013's modLoadListBoxes.2):
+        ' the raglan sleeve of the Raglan choice; the others are cut on with the bodice, as 16, 20, 33 and 34.
+        Dim bCutOn As Boolean = udtStyleText.SleeveStyle = "Dolman" Or udtStyleText.SleeveStyle = "Kimono" Or udtStyleText.SleeveStyle = "Peasant"
         giFBodySide = 0
         giBBodySide = 0
         gActiveCAD.Visible = False
@@ -122,13 +125,11 @@ Partial Module modPatterns
             ' sleeves, so no separate sleeve piece is drawn for these styles.
             Case 16 : Call DrawActivewear()
             Case 20 : Call DrawActivewear()
-            ' 013 gives its Raglan, Dolman, Kimono and Peasant sleeves 21-24 under those names (013's modLoadListBoxes.2):
-            ' the raglan sleeve of the Raglan choice; the others are cut on with the bodice, as 16, 20, 33 and 34.
             Case 21 : If udtStyleText.SleeveStyle = "Raglan" Then Call RaglanSleeve() Else Call ShortCapSleeve()
             Case 9 : Call DartedSplitSleeve()
             Case 28 : Call HalfCircleSleeve()
             Case 15 : Call FlangeSleeve()
-            Case 24 : If udtStyleText.SleeveStyle = "Peasant" Then Call DrawActivewear() Else Call FitFlareSleeve()
+            Case 24 : If bCutOn Then Call DrawActivewear() Else Call FitFlareSleeve()
             Case 30 : Call TwoPcCurvedSeamSleeve()
             Case 31 : Call ThreePcCurvedSleeve()
             Case 26 : Call FlaredGoredSleeve()
@@ -142,7 +143,7 @@ Partial Module modPatterns
             ' Sleeve style 37 draws nothing.
             Case 37
 
-            Case 23 : If udtStyleText.SleeveStyle = "Kimono" Then Call DrawActivewear() Else Call RuchedSleeve()
+            Case 23 : If bCutOn Then Call DrawActivewear() Else Call RuchedSleeve()
             Case 18 : Call LegOMuttonSleeve()
             Case 17 : Call OffShoulderSleeve()
             Case 29 : Call OversizedSleeve()
@@ -160,7 +161,7 @@ Partial Module modPatterns
             Case 34 : Call DrawActivewear()
             Case 25 : Call RuffleSleeve()
             Case 27 : Call ShortFlangeSleeve()
-            Case 22 : If udtStyleText.SleeveStyle = "Dolman" Then Call DrawActivewear() Else Call SlitSleeve()
+            Case 22 : If bCutOn Then Call DrawActivewear() Else Call SlitSleeve()
             Case 40 : Call CenterPlacketSleeve()
         End Select
         ' The gusset is drawn even for the styles that redrew the whole garment.
@@ -174,10 +175,7 @@ Partial Module modPatterns
                     ' Keep this list in step with the DrawActivewear cases above, or a sloper will
                     ' be drawn over a full garment.
                     Case 16, 20, 33, 34
-                    Case 22, 23, 24
-                        If udtStyleText.SleeveStyle <> "Dolman" And udtStyleText.SleeveStyle <> "Kimono" And udtStyleText.SleeveStyle <> "Peasant" Then
-                            Call SleeveSloper()
-                        End If
+                    Case 22, 23, 24 : If Not bCutOn Then Call SleeveSloper()
                     Case 32
                         If udtStyleText.UStyle <> "Warm Up" And udtStyleText.UStyle <> "Warm Up" Then
                             Call SleeveSloper()
