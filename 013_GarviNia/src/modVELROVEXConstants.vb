@@ -706,7 +706,7 @@ Friend Enum eSleevePlacket
     eNoPlacket = 0
 End Enum
 Friend Enum eKimonoStyle
-    eRounded = 0
+    eRounded = 1
 End Enum
 Friend Enum eWrapShape
     eStraight = 0

@@ -154,5 +154,25 @@ Namespace Global.GarviNia.Tests
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>
+        ''' Wearable Art's Crossover 2 and Deco Tops' Flapper with the Dolman armscye: the collections' reset gives the dolman a
+        ''' rounded underarm, so each front closes from the wrist to the side waist.
+        ''' </summary>
+        <Fact>
+        Public Sub WearableArtAndDecoTops_TheDolmanArmscyeDraftsClosedFronts()
+            DaywearStart.WatchDialogs()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            For Each t In {("PMB07", 19, "Crossover 2", {200, 201, 202, 203}), ("PMB05", 16, "Flapper", {LAYER_UFRONT})}
+                DaywearStart.OpenForm("frmCollections")
+                My.MyProject.Forms.frmCollections.GetStyleName(t.Item1, t.Item2)
+                Application.DoEvents()
+                SelectStyle(t.Item3)
+                frm.optBodiceStyle2.Checked = True
+                DispatcherTests.ClickOn(frm.optBodiceStyle2)
+                AssertClosedPieces(CAD1, t.Item3 & ", Dolman", t.Item4)
+            Next
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
     End Class
 End Namespace
