@@ -168,7 +168,6 @@ Namespace Global.GarviNia.Tests
                 My.MyProject.Forms.frmCollections.GetStyleName(t.Item1, t.Item2)
                 Application.DoEvents()
                 SelectStyle(t.Item3)
-                frm.optBodiceStyle2.Checked = True
                 DispatcherTests.ClickOn(frm.optBodiceStyle2)
                 AssertClosedPieces(CAD1, t.Item3 & ", Dolman", t.Item4)
             Next
