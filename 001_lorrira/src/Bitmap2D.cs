@@ -117,6 +117,10 @@ namespace lorrira
         public override void ResetBounds()
         {
             base.ResetBounds();
+            if (m_Image != null)
+            {
+                m_Image.Dispose();
+            }
             m_Image = null;
         }
         private void WriteLASEntityDataCore(ref System.IO.BinaryWriter binWriter)
@@ -314,6 +318,7 @@ namespace lorrira
                     Point[] pa1 = new Point[]{
                         pul,pur,plr,pll};
                     g.FillPolygon(fill, pa1);
+                    fill.Dispose();
                 }
             }
         }
@@ -348,6 +353,10 @@ namespace lorrira
                 // entity unchanged.
                 Bitmap2D np = (Bitmap2D)Clone(M);
                 np.DrawNoTransform(ref g, ref DB, ref PL);
+                if (np.m_Image != null)
+                {
+                    np.m_Image.Dispose();
+                }
             }
         }
         public override BRect2D ComputeBounds(ref DBase DB, Matrix M)
