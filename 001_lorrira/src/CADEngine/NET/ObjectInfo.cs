@@ -185,7 +185,7 @@ namespace CADEngine.NET
                     V = string.Format("Layer:{0}/Color:{1}/Width{2}/LType:{3}\n",
                         e.GetLayer(), e.GetColor(), e.GetWidth(), e.GetLType());
                     // Scales are shown to three decimals, so 1.5 appears as 1.500.
-                    V += string.Format("Scale({0},{1}\n)", scalX.ToString("F3"), scalY.ToString("F3"));
+                    V += string.Format("Scale({0},{1})\n", scalX.ToString("F3"), scalY.ToString("F3"));
                     V += ((lorrira.Insert2D)e).GetName();
                     break;
                 default:
