@@ -183,6 +183,7 @@ namespace lorrira
                     DB.m_BackBuffer = new BackBufferInfo(DeviceSize.Width, DeviceSize.Height, iEntHash, ref DB.m_Pipeline, ref DB);
                     Graphics graphic = Graphics.FromImage(DB.m_BackBuffer.m_Bitmap);
                     DBDraw.Draw(ref DB, ref graphic);
+                    graphic.Dispose();
                 }
                 G.DrawImageUnscaled(DB.m_BackBuffer.m_Bitmap, 0, 0);
             }
