@@ -48,6 +48,7 @@ namespace lorrira
                     p2 = new Point(p0.X, p1.Y);
                     G.DrawLine(pen, p2.X + markLen, p2.Y, p2.X, p2.Y);
                     G.DrawLine(pen, p2.X, p2.Y + markLen, p2.X, p2.Y);
+                    pen.Dispose();
                     return;
                 }
                 SolidBrush br = new SolidBrush(Color.Black);
@@ -62,7 +63,9 @@ namespace lorrira
                 G.FillEllipse(br, p2.X - markLen, p2.Y - markLen, markDiameter, markDiameter);
                 p2 = new Point(p0.X, p1.Y);
                 G.FillEllipse(br, p2.X - markLen, p2.Y - markLen, markDiameter, markDiameter);
+                br.Dispose();
             }
+            pen.Dispose();
         }
 
         public static void PrintPageNumber(ref Graphics G, string sPageNumber, Point p0)
@@ -77,6 +80,9 @@ namespace lorrira
             };
             // Centre alignment on both axes puts the text's midpoint at p0.
             G.DrawString(sPageNumber, f, Brushes.Black, (float)p0.X, (float)p0.Y, sf);
+            sf.Dispose();
+            br.Dispose();
+            f.Dispose();
         }
 
         /// <summary>
