@@ -2,6 +2,7 @@ using System;
 using System.IO;
 using System.Windows.Forms;
 using System.Drawing;
+using System.Globalization;
 
 namespace lorrira
 {
@@ -1489,7 +1490,7 @@ namespace lorrira
 							"  5" + "\r\n" +
 							"1C" + "\r\n" +
 							"330" + "\r\n" +
-							"1B" + "\r\n" +
+							"1E" + "\r\n" +
 							"100" + "\r\n" +
 							"AcDbEntity" + "\r\n" +
 							"  8" + "\r\n" +
@@ -1515,7 +1516,7 @@ namespace lorrira
 							"  5" + "\r\n" +
 							"1D" + "\r\n" +
 							"330" + "\r\n" +
-							"1F" + "\r\n" +
+							"1E" + "\r\n" +
 							"100" + "\r\n" +
 							"AcDbEntity" + "\r\n" +
 							"  8" + "\r\n" +
@@ -1701,12 +1702,12 @@ namespace lorrira
 		public void WritePoint(StreamWriter writer, int baseCode, Point2D p)
 		{
 			writer.WriteLine("  " + baseCode.ToString());
-			writer.WriteLine(p.x);
+			writer.WriteLine(p.x.ToString(CultureInfo.InvariantCulture));
 			// The caller must pass the X code (10, 11, ...). Passing a Y code would produce a
 			// 30-series code, which is a Z slot.
 			baseCode += 10;
 			writer.WriteLine("  " + baseCode.ToString());
-			writer.WriteLine(p.y);
+			writer.WriteLine(p.y.ToString(CultureInfo.InvariantCulture));
 		}
 
 		/// <summary>
@@ -1715,7 +1716,7 @@ namespace lorrira
 		public void WriteValue(StreamWriter writer, int code, double d)
 		{
 			writer.WriteLine("  " + code.ToString());
-			writer.WriteLine(d);
+			writer.WriteLine(d.ToString(CultureInfo.InvariantCulture));
 		}
 
 		/// <summary>
@@ -1747,8 +1748,8 @@ namespace lorrira
 		{
 			writer.WriteLine("  0");
 			writer.WriteLine(entityType);
-			writer.WriteLine("  4");
-			writer.WriteLine(entityType);
+			writer.WriteLine("  5");
+			writer.WriteLine(handle.ToString("X"));
 			writer.WriteLine("100");
 			writer.WriteLine("AcDbEntity");
 			writer.WriteLine("100");
