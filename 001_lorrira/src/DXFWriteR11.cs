@@ -1,6 +1,7 @@
 using System;
 using System.IO;
 using System.Collections.Generic;
+using System.Globalization;
 
 
 namespace lorrira
@@ -37,10 +38,10 @@ namespace lorrira
         private void WriteTables(ref DBase db)
         {
             BRect2D br = db.GetBounds();
-            string centerx = "" + br.Center().x;
-            string centery = "" + br.Center().y;
-            string height = "" + br.DeltaY();
-            string aspect = "" + (br.DeltaX() / br.DeltaY());
+            string centerx = br.Center().x.ToString(CultureInfo.InvariantCulture);
+            string centery = br.Center().y.ToString(CultureInfo.InvariantCulture);
+            string height = br.DeltaY().ToString(CultureInfo.InvariantCulture);
+            string aspect = (br.DeltaX() / br.DeltaY()).ToString(CultureInfo.InvariantCulture);
 
             m_writer.WriteLine("0");
             m_writer.WriteLine("SECTION");
