@@ -189,6 +189,7 @@ namespace lorrira
             if (index >= 0 && index < j)
             {
                 m_Points.RemoveAt(index);
+                ResetBounds();
             }
         }
 
@@ -497,9 +498,9 @@ namespace lorrira
             int n = A.Count;
             if (n > 0)
             {
-                // The starting distance is taken to the first sample before M is applied, while
-                // the chords below use the transformed samples.
-                d = A[0].Distance(p);
+                // The starting distance is taken to the first sample after M is applied, like
+                // the transformed samples used by the chords below.
+                d = (A[0] * M).Distance(p);
 
                 for (int i = 0; i < n; i++)
                 {
