@@ -1740,6 +1740,7 @@ namespace lorrira
                     TransferEntities(ref intermed, ref results1);
                     while (intermed.GetCount() > 0)
                     {
+                        results0.Clear();
                         ClosedPathStringSort(ref intermed, ref results0, ref results1);
                         if (results0.GetCount() > oneChain.GetCount())
                         {
@@ -1821,7 +1822,7 @@ namespace lorrira
                     Point2D alpt_backIpt = ArcPolyPoints[alpt_backoneindex];
                     // Chords shorter than SHORT_POINT_STEP_DIST give an unreliable direction. The
                     // loop walks back to an earlier sample that is far enough from the arc's end.
-                    while (Math2D.Dist(alastpt, alpt_backIpt) < Constant.SHORT_POINT_STEP_DIST)
+                    while (alpt_backoneindex > 0 && Math2D.Dist(alastpt, alpt_backIpt) < Constant.SHORT_POINT_STEP_DIST)
                     {
                         alpt_backoneindex -= 1;
                         if (alpt_backoneindex < 0)
@@ -1966,7 +1967,7 @@ namespace lorrira
                                                         out Entity pNew2,
                                                         out Entity pNew3)
         {
-            bool B = true;
+            bool B = false;
             pNew1 = null;
             pNew2 = null;
             pNew3 = null;
@@ -2028,7 +2029,7 @@ namespace lorrira
                 Point2D arc1lastpt = arc1PolyPoints[sideCount1 - 1];
                 int arc1_backoneindex = sideCount1 - 2;
                 Point2D arc1_backIpt = arc1PolyPoints[arc1_backoneindex];
-                while (Math2D.Dist(arc1lastpt, arc1_backIpt) < Constant.SHORT_POINT_STEP_DIST)
+                while (arc1_backoneindex > 0 && Math2D.Dist(arc1lastpt, arc1_backIpt) < Constant.SHORT_POINT_STEP_DIST)
                 {
                     arc1_backoneindex -= 1;
                     if (arc1_backoneindex < 0)
@@ -2054,7 +2055,7 @@ namespace lorrira
                 Point2D arc2lastpt = arc2PolyPoints[sidecount2 - 1];
                 int arc2_backoneindex = sidecount2 - 2;
                 Point2D arc2_backIpt = arc2PolyPoints[arc2_backoneindex];
-                while (Math2D.Dist(arc2lastpt, arc2_backIpt) < Constant.SHORT_POINT_STEP_DIST)
+                while (arc2_backoneindex > 0 && Math2D.Dist(arc2lastpt, arc2_backIpt) < Constant.SHORT_POINT_STEP_DIST)
                 {
                     arc2_backoneindex -= 1;
                     if (arc2_backoneindex < 0)
@@ -2113,6 +2114,7 @@ namespace lorrira
                         pNew2.SetPoint(1, newArc2Middle);
                         pNew2.SetPoint(2, newArc2End);
                         ((Arc2D)pNew2).SetPointAdjustMiddleIfNecessaryKeepExistingRadius(0, IP);
+                        B = true;
                     }
                     else
                     {
@@ -2147,6 +2149,7 @@ namespace lorrira
                             pNew2.SetPoint(0, newArc2Start);
                             pNew2.SetPoint(1, newArc2Middle);
                             pNew2.SetPoint(2, newArc2End);
+                            B = true;
                         }
                         else
                         {
@@ -2170,7 +2173,7 @@ namespace lorrira
                                 pNew2.SetPoint(1, newArc2Middle);
                                 pNew2.SetPoint(2, newArc2End);
                                 ((Arc2D)pNew2).SetPointAdjustMiddleIfNecessaryKeepExistingRadius(0, IP);
-
+                                B = true;
                             }
                             else
                             {
@@ -2320,7 +2323,7 @@ namespace lorrira
                     Point2D alastpt = ArcPolyPoints[sideCount - 1];
                     int alpt_backoneindex = sideCount - 2;
                     Point2D alpt_backIpt = ArcPolyPoints[alpt_backoneindex];
-                    while (Math2D.Dist(alastpt, alpt_backIpt) < Constant.SHORT_POINT_STEP_DIST)
+                    while (alpt_backoneindex > 0 && Math2D.Dist(alastpt, alpt_backIpt) < Constant.SHORT_POINT_STEP_DIST)
                     {
                         alpt_backoneindex -= 1;
                         if (alpt_backoneindex < 0)
