@@ -431,8 +431,8 @@ namespace lorrira
                             Point2D dpA = borderpoints[i];
                             Point2D dpB = borderpoints[i + 1];
 
-                            Point pA = PL.WorldToScreen(dpA);
-                            Point pB = PL.WorldToScreen(dpB);
+                            Point pA = PL.WorldToScreen(dpA * M);
+                            Point pB = PL.WorldToScreen(dpB * M);
 
                             shape.AddLine(pA, pB);
                         }
@@ -444,6 +444,8 @@ namespace lorrira
                         SolidBrush sb = new SolidBrush(DB.m_PenMgr.GetColor(ref pEntity));
 
                         G.FillPath(sb, shape);
+                        sb.Dispose();
+                        shape.Dispose();
                     }
 
                 }
