@@ -491,7 +491,7 @@ namespace lorrira
             {
                 List<NamePair> NameArray = new List<NamePair>();
 
-                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open));
+                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open, FileAccess.Read, FileShare.Read));
 
                 try
                 {
@@ -527,7 +527,7 @@ namespace lorrira
 
             if (File.Exists(fileName))
             {
-                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open));
+                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open, FileAccess.Read, FileShare.Read));
 
                 try
                 {
@@ -715,7 +715,7 @@ namespace lorrira
             {
                 List<NamePair> NameArray = new List<NamePair>(); ;
 
-                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open));
+                BinaryReader binReader = new BinaryReader(File.Open(fileName, FileMode.Open, FileAccess.Read, FileShare.Read));
 
                 try
                 {
@@ -819,6 +819,7 @@ namespace lorrira
                 }
                 catch(Exception e)
                 {
+                    bRet = false;
                     MessageBox.Show(e.Message);
                 }
 
@@ -842,8 +843,8 @@ namespace lorrira
         }
 
         /// <summary>
-        /// Returns false even after a successful write; callers cannot tell success from failure by
-        /// the result. FileMode.Create truncates an existing file before any data is written.
+        /// Returns true only when every part of the file was written, false otherwise.
+        /// FileMode.Create truncates an existing file before any data is written.
         /// </summary>
         static private bool SaveLASCore(ref DBase DB, string fileName, bool SelectedOnly)
         {
@@ -951,6 +952,7 @@ namespace lorrira
                     }
                 }
 
+                bRet = true;
             }
 
             catch (Exception e)
