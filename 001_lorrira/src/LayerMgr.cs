@@ -108,8 +108,7 @@ namespace lorrira
 
         /// <summary>
         /// Builds the default layers first and then replaces each with a separate copy, so changes
-        /// to the new manager do not change lmIn. lmIn must hold at least LAYER_MAX layers or the
-        /// indexer throws.
+        /// to the new manager do not change lmIn. Layers in lmIn beyond LAYER_MAX are appended.
         /// </summary>
         public LayerMgr(LayerMgr lmIn)
         {
@@ -120,10 +119,18 @@ namespace lorrira
                 AddLayer(i, i.ToString());
             }
 
-            for (int i = 0; i < LAYER_MAX; i++)
+            for (int i = 0; i < lmIn.m_LayerList.Count; i++)
             {
                 LayerRec lr = (LayerRec)lmIn.m_LayerList[i];
-                m_LayerList[i] = new LayerRec(lr.m_Name, lr.m_Index, lr.m_Color, lr.m_Type, lr.m_Show, lr.m_Thaw, lr.m_Locked);
+                LayerRec copy = new LayerRec(lr.m_Name, lr.m_Index, lr.m_Color, lr.m_Type, lr.m_Show, lr.m_Thaw, lr.m_Locked);
+                if (i < m_LayerList.Count)
+                {
+                    m_LayerList[i] = copy;
+                }
+                else
+                {
+                    m_LayerList.Add(copy);
+                }
             }
         }
 
