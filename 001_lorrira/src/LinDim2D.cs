@@ -185,8 +185,9 @@ namespace lorrira
 					xg += dg;
 					yg += dg;
 
-					// A and B are still at their default values here, so both candidate lines
-					// start from the same point; xl..yg are widened but not read after this.
+					// A and B are the widened lower and upper bounds, so the candidate lines
+					// run dg outside the measured points on either side.
+					A = new Point2D(xl, yl); B = new Point2D(xg, yg);
 					a0 = A; a1 = Math2D.PolarPoint(a0, s, rot);
 					b0 = B; b1 = Math2D.PolarPoint(b0, s, rot);
 				}
@@ -471,10 +472,11 @@ namespace lorrira
 			this.ComputeExtLine(ref A, p0, end0, end1);
 			this.ComputeExtLine(ref A, p1, end1, end0);
 
-			// For BELOW, and for any other position value, only arrows and extension lines are
+			// For any other position value, only arrows and extension lines are
 			// produced. There is no dimension line, no text, and no selection or erase copy.
 			if(m_D.m_textPosition == DimSettings.CENTER || 
-				m_D.m_textPosition == DimSettings.ABOVE)
+				m_D.m_textPosition == DimSettings.ABOVE ||
+				m_D.m_textPosition == DimSettings.BELOW)
 			{
 				//Then fracture the dimension based off the text box coordinates
 
@@ -491,7 +493,7 @@ namespace lorrira
 				double tl = 0.0, ts = 0.0;
 				// The dimension line is tested against the four edges. At most two crossings that
 				// lie within both segments are kept.
-				for(int i=0; i<4; i++)
+				for(int i=0; i<4 && nx<2; i++)
 				{
 					//These MUST intersect to be included
 					if(Math2D.LineIntersect(out x[nx], end0, end1,//Line 0
