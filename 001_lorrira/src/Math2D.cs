@@ -42,12 +42,12 @@ namespace lorrira
 
         /// <summary>
         /// Foot of the perpendicular from drop onto line p0-p1, found by subtracting the component
-        /// of (drop - p1) along the normal a. Returns whether the foot lies between p0 and p1. Only
-        /// the same object is rejected as degenerate; distinct equal points divide by zero.
+        /// of (drop - p1) along the normal a. Returns whether the foot lies between p0 and p1.
+        /// Coincident end points are rejected as degenerate.
         /// </summary>
         public static bool DropPointToLine(out Point2D computedp, Point2D p0, Point2D p1, Point2D drop)
         {
-            if (ReferenceEquals(p0, p1))
+            if (ReferenceEquals(p0, p1) || ((p0.x == p1.x) && (p0.y == p1.y)))
             {
                 computedp = new Point2D(p0);
                 return false;
@@ -438,24 +438,24 @@ namespace lorrira
         }
 
         /// <summary>
-        /// Polygon centroid: sum of (Pi + Pi+1) * cross(Pi, Pi+1) over 6A. The weight here is
-        /// DotProduct, not a cross product, and only the open chain up to Count - 1 is summed; with
-        /// two points or fewer the sums stay zero.
+        /// Polygon centroid: sum of (Pi + Pi+1) * cross(Pi, Pi+1) over 6A, with A the signed area.
+        /// The ring is closed by wrapping the last point to index 0; with two points or fewer the
+        /// sums stay zero.
         /// </summary>
         public static Point2D ComputeCentroid(ref Point2DArray aP)
         {
             Point2D item = new Point2D(0.0, 0.0);
             Point2D v = new Point2D(0.0, 0.0);
-            double num = Math.Abs(ComputeAreaRaw(ref aP));
+            double num = ComputeAreaRaw(ref aP);
             int count = aP.Count;
             if (count > 2)
             {
-                int num4 = count - 2;
+                int num4 = count - 1;
                 for (int i = 0; i <= num4; i++)
                 {
                     Point2D p = aP[i];
-                    Point2D p2 = aP[i + 1];
-                    double num3 = DotProduct(p, p2);
+                    Point2D p2 = aP[(i + 1) > num4 ? 0 : (i + 1)];
+                    double num3 = (p.x * p2.y) - (p2.x * p.y);
                     v.x += (p.x + p2.x) * num3;
                     v.y += (p.y + p2.y) * num3;
                 }
@@ -706,13 +706,21 @@ namespace lorrira
                 int2 = c2 + (v * num3);
                 return false;
             }
-            // Circle 2 contains circle 1; the outputs are the points opposite v, yet this branch
-            // returns true.
+            // Circle 2 contains circle 1; the outputs are the points opposite v, and the result is
+            // false.
             if (num3 > (d + num2))
             {
                 int1 = c1 - (v * num2);
                 int2 = c2 - (v * num3);
-                return true;
+                return false;
+            }
+            // Circles too far apart to meet; the outputs are the near-side circle points. A gap
+            // within rounding is left to the tangent fallback below.
+            if (d > (num2 + num3) + 0.0001)
+            {
+                int1 = c1 + (v * num2);
+                int2 = c2 - (v * num3);
+                return false;
             }
             // Distance from c2 back toward c1 along the centre line to the chord through both
             // crossing points, from the two circle equations: a = (r2^2 - r1^2 + d^2) / (2d).
