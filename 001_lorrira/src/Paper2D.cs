@@ -32,8 +32,8 @@ namespace lorrira
                 Point P2 = PL.WorldToScreen(this.GetPoint(2));
                 Rectangle r = new Rectangle(P3.X, P3.Y, (P2.X - P3.X), (P0.Y - P3.Y));
                 // Filling first means the outline drawn by base.Draw ends up on top of the fill.
-                SolidBrush brush = new SolidBrush(m_FillColor);
-                G.FillRectangle(brush, r);
+                using (SolidBrush brush = new SolidBrush(m_FillColor))
+                    G.FillRectangle(brush, r);
             }
             // draw the polyline
             base.Draw(ref G, ref DB, ref PL, M);
