@@ -25,6 +25,10 @@ namespace lorrira
 
 			string s = cmdStr;
 			s = s.Trim();
+			if(s == string.Empty)
+			{
+				return false;
+			}
 
 			int pos = s.IndexOf(',');
 
@@ -57,9 +61,9 @@ namespace lorrira
 						ch = s[0];
 						s = s.Remove(0, 1);
 
-						ToDist(s, ref d);
-
 						int iRemoveLen = s.IndexOfAny(new char[]{'r', 'l', 'u', 'd'}, 1);
+						ToDist(iRemoveLen > 0 ? s.Substring(0, iRemoveLen) : s, ref d);
+
 						if(iRemoveLen > 0)
 						{	
 							cmdStr = s.Remove(0, iRemoveLen);
@@ -161,6 +165,10 @@ namespace lorrira
 						dFeet = iWholePart + dDigit;
 						iWholePart = 0;
 						bFeet = true;
+						bFractionalPart = false;
+						bDecimal = false;
+						dFractionalPart = 0;
+						dDigit = 0;
 					}
 				}
 				else if( crTest == '\"' )
@@ -229,8 +237,8 @@ namespace lorrira
 					dDigit *= 12;
 			}
 
-			// The sign applies only to the feet part.
-			d = iSign * dFeet * 12 + dInch + dDigit;
+			// The sign applies to the whole distance.
+			d = iSign * ( dFeet * 12 + dInch + dDigit );
 		}
 
 
