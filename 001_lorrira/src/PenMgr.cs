@@ -327,7 +327,7 @@ namespace lorrira
           }
           if (e.IsErased()) {
             // Index 15 is white, so erased entities draw white.
-            return GetColor(15);
+            return m_List[15];
           }
           if (m_AllBlack) {
             // Index 0 is checked after the erased test, so erased entities stay white even in
