@@ -73,12 +73,15 @@ namespace lorrira
 
 
         /// <summary>
-        /// The argument is ignored: every call clears all flags, which makes the polyline linear
-        /// and also clears the closed bit.
+        /// True clears all flags, which makes the polyline linear and also clears the closed bit;
+        /// false sets the curve-fit bit and keeps the other flags.
         /// </summary>
         public void SetIsLinear(bool b)
         {
-            m_PolyFlag = 0;
+            if (b)
+                m_PolyFlag = 0;
+            else
+                m_PolyFlag |= (short)AD_PLINE_CURVEFIT;
         }
         public bool GetIsLinear()
         {
