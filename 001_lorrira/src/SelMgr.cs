@@ -82,9 +82,9 @@ namespace lorrira
         public void ClearSelectionFilter()
         {
             m_FilterOn = false;
-            // The kind resets to Typ.NONE, not -1. FilterCheckOK only skips the kind test for -1,
-            // but it does nothing at all while m_FilterOn is false.
-            m_FilterKind = (int)Typ.NONE;
+            // The kind resets to -1, so FilterCheckOK skips the kind test when the filter is
+            // reactivated; it does nothing at all while m_FilterOn is false.
+            m_FilterKind = -1;
             m_FilterLayer = -1;
             m_FilterColor = -1;
 
@@ -156,17 +156,18 @@ namespace lorrira
             // The scan moves the database cursor, so the cursor is saved here and restored
             // afterwards so callers keep their position.
             int Save = DB.m_EntList.m_CurrentIndex;
+            bool Clear = (Select == 0);
 
             Entity e = null;
             if (DB.FirstValid(out e))
             {
                 do
                 {
-                    if (Select == 0)
+                    if (Clear)
                     {
                         SetSelectAndDraw(ref DB, ref e, false);
-                        // Clearing happens on the first entity only; changing Select to 1 stops
-                        // the clear from running again on later entities.
+                        // Clearing happens on every entity; changing Select to 1 makes the
+                        // window test below select the entities inside.
                         Select = 1; // in case select == 2 (invert)
                     }
 
