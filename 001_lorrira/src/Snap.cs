@@ -183,7 +183,7 @@ namespace lorrira
 			// this will mark objects purged only if m_UndoLevel < m_UndoMax
 			// if this is not called the highest UndoLevel objects will remain
 			// undeleted.
-			bool PurgeIndicator = false;
+			bool PurgeIndicator = DB.GetPurge();
 			if (m_UndoLevel < m_UndoMax)   // there are undone objects to purge
 			{
 				if (DB.First(out Entity o))
@@ -205,7 +205,7 @@ namespace lorrira
 					} while (DB.Next(out o));
 				}
 			}
-			// The flag is always written, so it is cleared when there is nothing to purge.
+			// The flag is always written, and a purge that is still pending stays set.
 			DB.SetPurge(PurgeIndicator);
 		}
 
