@@ -97,12 +97,16 @@ namespace lorrira {
 					EntList resultList = new EntList();
 
 					// Undo is recorded only when the break produced pieces; otherwise the original
-					// stays hidden until abort.
+					// is shown again.
 					if (GeomUtils.BreakEntity(m_ObjectToBreak, m_pick1, m_pick2, ref resultList) > 0)
 					{
 						DB.InitUndo(2);
 						DB.MarkOriginalUndo(ref m_ObjectToBreak, true);
 						DB.AddNewUndo(ref resultList);
+					}
+					else
+					{
+						m_ObjectToBreak.SetErase(0);
 					}
 
 					break;
