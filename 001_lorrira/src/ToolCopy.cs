@@ -38,16 +38,17 @@ namespace lorrira {
                     // The count dialog is shown only while no count is set; cancel ends the tool.
                     if (m_NumCopies == 0)
                     {
-                        CopyDlg copyDlg = new CopyDlg();
-
-                        if (copyDlg.ShowDialog() == System.Windows.Forms.DialogResult.OK)
+                        using (CopyDlg copyDlg = new CopyDlg())
                         {
-							m_NumCopies = copyDlg.GetCopies();
-                        }
-                        else
-                        {
-                            IAmDone();
-                            break;
+                            if (copyDlg.ShowDialog() == System.Windows.Forms.DialogResult.OK)
+                            {
+                                m_NumCopies = copyDlg.GetCopies();
+                            }
+                            else
+                            {
+                                IAmDone();
+                                break;
+                            }
                         }
                     }
 					DB.m_SelMgr.GetSelectedList(ref DB, out m_Selected);
