@@ -512,9 +512,9 @@ namespace lorrira
 
             else if (e.KeyChar == (char)Keys.Back)    // Backspace key
             {
-                // m_Input is never initialised in this class, so this relies on it being set
-                // before the first key arrives.
-                if (m_Input.Length > 0)
+                // m_Input is never initialised in this class, so it may still be null when the
+                // first key arrives.
+                if (!string.IsNullOrEmpty(m_Input))
                     m_Input = m_Input.Remove(m_Input.Length - 1, 1);
             }
 
@@ -631,8 +631,7 @@ namespace lorrira
 
         /// <summary>
         /// KeyUp version of OnKeypress. Unlike that version it does not adjust the decimal
-        /// separator, does not flag direct distance as a snap, and a Space always repeats the last
-        /// tool.
+        /// separator, and a Space always repeats the last tool.
         /// </summary>
         public bool OnKeyUp(ref System.Windows.Forms.KeyEventArgs e, ref DBase DB, bool InterceptCommand)
         {
@@ -648,7 +647,7 @@ namespace lorrira
 
             else if (e.KeyCode == Keys.Back)    // Backspace key
             {
-                if (m_Input.Length > 0)
+                if (!string.IsNullOrEmpty(m_Input))
                     m_Input = m_Input.Remove(m_Input.Length - 1, 1);
             }
 
@@ -677,7 +676,11 @@ namespace lorrira
                         {
                             DB.m_CAD.FireOnDirectDistance(pi.X); // Fire the OnDirectDistance event
                             if (!DB.m_CAD.m_InterceptCommand)
+                            {
+                                m_IsSnapPoint = true;
                                 OnLButtonDown(p, ref DB);
+                                m_IsSnapPoint = false;
+                            }
                         }
                         HandledKey = true;
                         m_Input = string.Empty;
