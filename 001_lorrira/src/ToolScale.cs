@@ -46,17 +46,19 @@ namespace lorrira
 			// used again without asking.
 			if(m_ScaleX == 0 && m_ScaleY == 0)
 			{
-				ScaleDlg dlg = new ScaleDlg();
-				if(dlg.ShowDialog() == System.Windows.Forms.DialogResult.OK)
+				using (ScaleDlg dlg = new ScaleDlg())
 				{
-					m_ScaleX = dlg.GetScaleX();
-					m_ScaleY = dlg.GetScaleY();
-				}
-				else
-				{
-					// Cancelling the dialog ends the tool without any change.
-					IAmDone();
-					return;
+					if(dlg.ShowDialog() == System.Windows.Forms.DialogResult.OK)
+					{
+						m_ScaleX = dlg.GetScaleX();
+						m_ScaleY = dlg.GetScaleY();
+					}
+					else
+					{
+						// Cancelling the dialog ends the tool without any change.
+						IAmDone();
+						return;
+					}
 				}
 			}
 			
