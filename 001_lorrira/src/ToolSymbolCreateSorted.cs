@@ -110,7 +110,7 @@ namespace lorrira
             switch (state)
             {
                 case 0: 
-                    m_refPoint = new Point2D(p); 
+                    m_refPoint = (p == null) ? null : new Point2D(p); 
                     MessageBox.Show("Enter sort start point.");
                     break;
                 case 1:
@@ -131,13 +131,13 @@ namespace lorrira
 
                     DB.AddSymDefSorted(m_name, m_refPoint, m_startSortPoint, m_clockwise, ref m_selected, sortOverwrite, ref m_layers, out m_sortOK);
 
-                    // The new insert is placed at the sort start point, not at the reference
+                    // The new insert is placed at the reference point, not at the sort start
                     // point.
                     if (m_replace)
                     {
                         Entity e = new Insert2D();
                         ((Insert2D)e).SetName(m_name);
-                        e.SetPoint(0, p);
+                        e.SetPoint(0, m_refPoint);
                         e.SetLayer(DB.GetCurrentLayer());
 
                         AddRubber(ref e, ref DB);
