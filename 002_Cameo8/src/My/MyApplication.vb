@@ -41,7 +41,8 @@ Partial Class MyApplication
 
 		Catch ex As Exception
 			Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-			GeneralErrorNoDialog(sProcedureName, ex)
+			GeneralError(sProcedureName, ex)
+			e.Cancel = True
 		End Try
 
 	End Sub
