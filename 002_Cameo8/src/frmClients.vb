@@ -89,6 +89,9 @@ Public Class frmClients
             txtEmail.Text = udtClient.Email
             txtURL.Text = udtClient.URL
             txtNotes.Text = udtClient.Notes
+            bIsLoading = True
+            chkChartActive.Checked = udtClient.ChartActive
+            bIsLoading = False
 
             ' The photo is shown only when its file exists in Charts\Photos; a missing file leaves
             ' the box as ClearClientInfo left it.
@@ -153,6 +156,9 @@ Public Class frmClients
         udtClient.Notes = ""
         udtClient.Photo = ""
         udtClient.ChartActive = True
+        bIsLoading = True
+        chkChartActive.Checked = True
+        bIsLoading = False
         bSaveClient = False
         ' Empties the summary document so a previous client's page is not left on the Summary tab.
         rtfEdit.Document.Delete(rtfEdit.Document.Range)
