@@ -42,7 +42,9 @@ Public Class frmColors
 
         If txtNumColors.Text <> "" Then
 
-            udtColor.NumColors = CInt(txtNumColors.Text)
+            Dim iNumColors As Integer
+            If Not Integer.TryParse(txtNumColors.Text, iNumColors) Then iNumColors = 0
+            udtColor.NumColors = iNumColors
 
             ' The limit of 1 to 10 matches the ten color slots. A value out of range blanks the
             ' field and sets the count to 0.
