@@ -226,7 +226,9 @@ Partial Public Class frmCosting
             Exit Sub
         End If
 
+        bSaveCostSheet = True
         SaveCostSheet()
+        If Not bSaveCostSheet Then Exit Sub
         sMsg = "The cost sheet has been saved."
         Call TimedDialog(sMsg, 3000)
         ' With EditFlag set, the next load of this form reads the saved record and rebuilds the
@@ -317,6 +319,7 @@ Partial Public Class frmCosting
                 rtfEdit.SaveDocument(udtFilePaths.ReportCurrPath & udtCosting.Name & ".docx", DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
             End If
         Catch ex As Exception
+            bSaveCostSheet = False
             Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
         End Try
@@ -359,9 +362,9 @@ Partial Public Class frmCosting
 
     Private Sub txtPatterns0_Leave(sender As Object, e As EventArgs) Handles txtPatterns1.Leave, txtPatterns0.Leave
         ' Both Leave events of the pair come here. Nothing is stored or recalculated until both
-        ' boxes hold text, so leaving one box of a half-filled pair has no effect. The other cost
+        ' boxes hold numbers, so leaving one box of a half-filled pair has no effect. The other cost
         ' pairs below follow the same rule.
-        If Not txtPatterns0.Text = "" AndAlso Not txtPatterns1.Text = "" Then
+        If Not txtPatterns0.Text = "" AndAlso Not txtPatterns1.Text = "" AndAlso IsNumeric(txtPatterns0.Text) AndAlso IsNumeric(txtPatterns1.Text) Then
             udtCosting.Patterns0 = CDbl(txtPatterns0.Text)
             udtCosting.Patterns1 = CDbl(txtPatterns1.Text)
             CalcLaborCost()
@@ -371,7 +374,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtFitting0_Leave(sender As Object, e As EventArgs) Handles txtFitting1.Leave, txtFitting0.Leave
-        If Not txtFitting0.Text = "" AndAlso Not txtFitting1.Text = "" Then
+        If Not txtFitting0.Text = "" AndAlso Not txtFitting1.Text = "" AndAlso IsNumeric(txtFitting0.Text) AndAlso IsNumeric(txtFitting1.Text) Then
             udtCosting.Fitting0 = CDbl(txtFitting0.Text)
             udtCosting.Fitting1 = CDbl(txtFitting1.Text)
             CalcLaborCost()
@@ -381,7 +384,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtSample0_Leave(sender As Object, e As EventArgs) Handles txtSample1.Leave, txtSample0.Leave
-        If Not txtSample0.Text = "" AndAlso Not txtSample1.Text = "" Then
+        If Not txtSample0.Text = "" AndAlso Not txtSample1.Text = "" AndAlso IsNumeric(txtSample0.Text) AndAlso IsNumeric(txtSample1.Text) Then
             udtCosting.Sample0 = CDbl(txtSample0.Text)
             udtCosting.Sample1 = CDbl(txtSample1.Text)
             CalcLaborCost()
@@ -391,7 +394,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtFabric0_Leave(sender As Object, e As EventArgs) Handles txtFabric1.Leave, txtFabric0.Leave
-        If Not txtFabric0.Text = "" AndAlso Not txtFabric1.Text = "" Then
+        If Not txtFabric0.Text = "" AndAlso Not txtFabric1.Text = "" AndAlso IsNumeric(txtFabric0.Text) AndAlso IsNumeric(txtFabric1.Text) Then
             udtCosting.Fabric0 = CDbl(txtFabric0.Text)
             udtCosting.Fabric1 = CDbl(txtFabric1.Text)
             CalcLaborCost()
@@ -401,7 +404,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtLayout0_Leave(sender As Object, e As EventArgs) Handles txtLayout1.Leave, txtLayout0.Leave
-        If Not txtLayout0.Text = "" AndAlso Not txtLayout1.Text = "" Then
+        If Not txtLayout0.Text = "" AndAlso Not txtLayout1.Text = "" AndAlso IsNumeric(txtLayout0.Text) AndAlso IsNumeric(txtLayout1.Text) Then
             udtCosting.Layout0 = CDbl(txtLayout0.Text)
             udtCosting.Layout1 = CDbl(txtLayout1.Text)
             CalcLaborCost()
@@ -411,7 +414,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtCutting0_Leave(sender As Object, e As EventArgs) Handles txtCutting1.Leave, txtCutting0.Leave
-        If Not txtCutting0.Text = "" AndAlso Not txtCutting1.Text = "" Then
+        If Not txtCutting0.Text = "" AndAlso Not txtCutting1.Text = "" AndAlso IsNumeric(txtCutting0.Text) AndAlso IsNumeric(txtCutting1.Text) Then
             udtCosting.Cutting0 = CDbl(txtCutting0.Text)
             udtCosting.Cutting1 = CDbl(txtCutting1.Text)
             CalcLaborCost()
@@ -421,7 +424,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtSewing0_Leave(sender As Object, e As EventArgs) Handles txtSewing1.Leave, txtSewing0.Leave
-        If Not txtSewing0.Text = "" AndAlso Not txtSewing1.Text = "" Then
+        If Not txtSewing0.Text = "" AndAlso Not txtSewing1.Text = "" AndAlso IsNumeric(txtSewing0.Text) AndAlso IsNumeric(txtSewing1.Text) Then
             udtCosting.Sewing0 = CDbl(txtSewing0.Text)
             udtCosting.Sewing1 = CDbl(txtSewing1.Text)
             CalcLaborCost()
@@ -431,7 +434,7 @@ Partial Public Class frmCosting
     End Sub
 
     Private Sub txtFinish0_Leave(sender As Object, e As EventArgs) Handles txtFinish1.Leave, txtFinish0.Leave
-        If Not txtFinish0.Text = "" AndAlso Not txtFinish1.Text = "" Then
+        If Not txtFinish0.Text = "" AndAlso Not txtFinish1.Text = "" AndAlso IsNumeric(txtFinish0.Text) AndAlso IsNumeric(txtFinish1.Text) Then
             udtCosting.Finishing0 = CDbl(txtFinish0.Text)
             udtCosting.Finishing1 = CDbl(txtFinish1.Text)
             CalcLaborCost()
