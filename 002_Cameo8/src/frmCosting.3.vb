@@ -82,38 +82,66 @@ Partial Public Class frmCosting
 
     ' Labour, then the manufacturing total, are recalculated before the reload, because
     ' LoadCostFields only displays and derives from what udtCosting already holds. Text that is
-    ' not numeric makes CDbl throw, and this handler has no Try block.
-    udtCosting.MaterialsCost = Math.Round(CDbl(txtMaterials.Text), 2)
-    CalcLaborCost()
-    CalcTotalMfgCost()
-    LoadCostFields()
+    ' not numeric makes CDbl throw, and the Catch reports it.
+    Try
+
+      udtCosting.MaterialsCost = Math.Round(CDbl(txtMaterials.Text), 2)
+      CalcLaborCost()
+      CalcTotalMfgCost()
+      LoadCostFields()
+
+    Catch ex As Exception
+      Dim sFunctionName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+      GeneralError(sFunctionName, ex)
+    End Try
 
   End Sub
 
   Private Sub txtIDLabor_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIDLabor.Leave
 
-    udtCosting.ILabor = Math.Round(CDbl(txtIDLabor.Text), 2)
-    CalcLaborCost()
-    CalcTotalMfgCost()
-    LoadCostFields()
+    Try
+
+      udtCosting.ILabor = Math.Round(CDbl(txtIDLabor.Text), 2)
+      CalcLaborCost()
+      CalcTotalMfgCost()
+      LoadCostFields()
+
+    Catch ex As Exception
+      Dim sFunctionName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+      GeneralError(sFunctionName, ex)
+    End Try
 
   End Sub
 
   Private Sub txtIDCosts_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIDCosts.Leave
 
-    udtCosting.ICosts = Math.Round(CDbl(txtIDCosts.Text), 2)
-    CalcLaborCost()
-    CalcTotalMfgCost()
-    LoadCostFields()
+    Try
+
+      udtCosting.ICosts = Math.Round(CDbl(txtIDCosts.Text), 2)
+      CalcLaborCost()
+      CalcTotalMfgCost()
+      LoadCostFields()
+
+    Catch ex As Exception
+      Dim sFunctionName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+      GeneralError(sFunctionName, ex)
+    End Try
 
   End Sub
 
   Private Sub txtMargin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMargin.Leave
 
-    udtCosting.Margin = Math.Round(CDbl(txtMargin.Text), 2)
-    CalcLaborCost()
-    CalcTotalMfgCost()
-    LoadCostFields()
+    Try
+
+      udtCosting.Margin = Math.Round(CDbl(txtMargin.Text), 2)
+      CalcLaborCost()
+      CalcTotalMfgCost()
+      LoadCostFields()
+
+    Catch ex As Exception
+      Dim sFunctionName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
+      GeneralError(sFunctionName, ex)
+    End Try
 
   End Sub
 
