@@ -472,6 +472,8 @@ Partial Public Class frmMaterials
         If iResponse = 2 Then
             txtColors.Text = ""
             udtColor.NumColors = 0
+            udtMaterial.Colors = ""
+            udtMaterial.ColorName = ""
 
             For iCtr = 0 To 9
                 picColors(iCtr).BackColor = Color.White
