@@ -235,12 +235,10 @@ Public Class frmPatternInfo
 
 
     ''' <summary>
-    ''' giPieceCounter is reset before the prompt, so it is 0 even when the user declines and stays
+    ''' giPieceCounter is reset only when the form closes, so it keeps its value when the user declines and stays
     ''' on the form. CustomBox style 2 returns 2 to confirm and 1 to decline, as used here.
     ''' </summary>
     Private Sub btnDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick
-
-        giPieceCounter = 0
 
         Try
             If iSaveDataFlag = 0 And gbRetailMode Then
@@ -256,6 +254,8 @@ Public Class frmPatternInfo
                     gbDelete = False
                     gbSave = False
 
+                    giPieceCounter = 0
+
                     Me.Dispose()
 
                     gsFormFlag = "frmWelcome"
@@ -269,6 +269,8 @@ Public Class frmPatternInfo
                 End If
 
             Else
+
+                giPieceCounter = 0
 
                 Me.Dispose()
 
@@ -649,6 +651,7 @@ Public Class frmPatternInfo
 
             iChangeFlag = False
             iChangeIndex = -1
+            bPatternSelected = False
 
             'deselect all patterns
 
@@ -775,8 +778,8 @@ Public Class frmPatternInfo
 
 
     ''' <summary>
-    ''' Names are stored upper case, so the entry is upper-cased before comparing. The loop runs to
-    ''' giPieceCounter inclusive, which covers the slot of the piece being entered. An empty name is
+    ''' Names are stored upper case, so the entry is upper-cased before comparing. The loop stops
+    ''' before giPieceCounter, which excludes the slot of the piece being entered. An empty name is
     ''' never checked. On a duplicate, focus returns to the box and the back color is not reset.
     ''' </summary>
     Private Sub txtPieceName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPieceName.Leave
@@ -786,7 +789,7 @@ Public Class frmPatternInfo
         Try
             If giPieceCounter <= udtPatterns.NumPieces Then
 
-                For i As Integer = 0 To giPieceCounter
+                For i As Integer = 0 To giPieceCounter - 1
 
                     If Not (txtPieceName.Text = "") Then
 
