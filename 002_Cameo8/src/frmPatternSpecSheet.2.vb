@@ -111,12 +111,12 @@ Partial Public Class frmPatternSpecSheet
                     End If
                 End If
 
-                If udtPatternSpecSheet.DateCreated <> "" Then txtDateCreated.Text = udtSpecSheet.DateCreated
+                If udtPatternSpecSheet.DateCreated <> "" Then txtDateCreated.Text = udtPatternSpecSheet.DateCreated
 
                 If udtPatternSpecSheet.Comments <> "" Then txtNotes.Text = udtPatternSpecSheet.Comments
             End If
 
-            If udtSpecSheet.DateCreated = "" Then txtDateCreated.Text = GetDate(Today.Date.ToString)
+            If txtDateCreated.Text = "" Then txtDateCreated.Text = GetDate(Today.Date.ToString)
 
             lblStyleNum.Caption = "Style Number: " & udtStyle.StyleNum
             lblGarmentType.Caption = ("Garment Type: " & udtStyle.sGarmentType)
@@ -294,9 +294,9 @@ Partial Public Class frmPatternSpecSheet
 
         For i As Integer = 0 To udtPatterns.NumPieces - 1
             If i > 9 Then
-                ' Image indexes wrap after ten pieces, so piece 12 shows image 2. The subtraction
-                ' happens only once, so piece 23 asks for image 13.
-                imageindex = i - 10
+                ' Image indexes wrap every ten pieces, so piece 12 shows image 2 and piece 23
+                ' shows image 3.
+                imageindex = i Mod 10
             Else
                 imageindex = i
             End If
@@ -307,13 +307,15 @@ Partial Public Class frmPatternSpecSheet
             RootNode.SelectedImageIndex = imageindex
         Next
 
-        ' With zero pieces Nodes(0) raises, and the Try block in the Load handler catches it.
-        tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+        ' With zero pieces no node is selected, expanded or scrolled to.
+        If tvPatterns.Nodes.Count > 0 Then
+            tvPatterns.SelectedNode = tvPatterns.Nodes(0)
 
-        ' RootNode is the last node added in the loop, so this expands and scrolls to the last
-        ' piece, not the selected first one.
-        RootNode.ExpandAll()
-        RootNode.EnsureVisible()
+            ' RootNode is the last node added in the loop, so this expands and scrolls to the last
+            ' piece, not the selected first one.
+            RootNode.ExpandAll()
+            RootNode.EnsureVisible()
+        End If
     End Sub
     Private Sub btnOpenPhoto_Click(sender As Object, e As EventArgs) Handles btnOpen1.Click, btnOpen2.Click, btnOpen3.Click
         ' Each open button's Tag holds its photo slot number, 1 to 3.
@@ -490,7 +492,7 @@ Partial Public Class frmPatternSpecSheet
     Private Sub btnSave_ItemClick(sender As Object, e As EventArgs) Handles btnSave.ItemClick
         Try
             'save patterns
-            If txtNotes.Text <> "" Then udtPatternSpecSheet.Comments = txtNotes.Text
+            udtPatternSpecSheet.Comments = txtNotes.Text
 
             udtPatternSpecSheet.DateCreated = txtDateCreated.Text.ToString
 
