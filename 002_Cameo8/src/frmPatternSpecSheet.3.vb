@@ -111,9 +111,19 @@ Partial Public Class frmPatternSpecSheet
                 ' Only a response of 2 deletes. Any other response leaves the list unchanged.
                 If iResponse = 2 Then
                     ' Only the first selected item is removed, even when several are selected.
+                    Dim iRemoved As Integer = lvwPatterns.SelectedItems(0).Index
                     lvwPatterns.Items.Remove(lvwPatterns.SelectedItems(0)) ' delete the item
-                    ' Only the count is resynced to the list here; the structure arrays are left
-                    ' as they are.
+                    ' The structure rows after the deleted one are moved up, then the count is
+                    ' resynced to the list.
+                    For i As Integer = iRemoved To udtPatternSpecSheet.PatternCount - 2
+                        udtPatternSpecSheet.PieceNames(i) = udtPatternSpecSheet.PieceNames(i + 1)
+                        udtPatternSpecSheet.MaterialGroup(i) = udtPatternSpecSheet.MaterialGroup(i + 1)
+                        udtPatternSpecSheet.MaterialName(i) = udtPatternSpecSheet.MaterialName(i + 1)
+                        udtPatternSpecSheet.PatternQty(i) = udtPatternSpecSheet.PatternQty(i + 1)
+                        udtPatternSpecSheet.PatternCut(i) = udtPatternSpecSheet.PatternCut(i + 1)
+                        udtPatternSpecSheet.PatternFuse(i) = udtPatternSpecSheet.PatternFuse(i + 1)
+                        udtPatternSpecSheet.PatternComments(i) = udtPatternSpecSheet.PatternComments(i + 1)
+                    Next
                     udtPatternSpecSheet.PatternCount = lvwPatterns.Items.Count
 
                     bSavePatterns = False
@@ -139,9 +149,14 @@ Partial Public Class frmPatternSpecSheet
 
         If sTrimName <> "" Then
             If txtTrimQty.Text <> "" Then
-                ' This handler has no Try, so a non-numeric quantity raises out of it before any
-                ' row is added.
-                dTrimQty = CDbl(txtTrimQty.Text)
+                ' A non-numeric quantity is reported and the add stops before any row is added.
+                Try
+                    dTrimQty = CDbl(txtTrimQty.Text)
+                Catch ex As Exception
+                    sMsg = "Please enter a numeric trim quantity."
+                    CustomBox(sMsg, 1)
+                    Exit Sub
+                End Try
             End If
 
             If txtTrimSize.Text <> "" Then
@@ -209,7 +224,28 @@ Partial Public Class frmPatternSpecSheet
             sMsg = "Delete selected trim?"
             iResponse = CustomBox(sMsg, 2)
             If iResponse = 2 Then
-                lvwTrims.Items.Remove(lvwTrims.SelectedItems(0)) ' delete the item
+                ' The list is sorted by trim name, so the structure row is found by the values the
+                ' list row shows, not by its place in the list.
+                Dim itmX As ListViewItem = lvwTrims.SelectedItems(0)
+                Dim iRemoved As Integer = udtPatternSpecSheet.TrimCount - 1
+                For i As Integer = 0 To udtPatternSpecSheet.TrimCount - 1
+                    If udtPatternSpecSheet.TrimName(i) = itmX.Text AndAlso
+                        udtPatternSpecSheet.TrimQty(i) & " " & udtPatternSpecSheet.TrimUnits(i) = itmX.SubItems(1).Text AndAlso
+                        udtPatternSpecSheet.TrimSize(i) & " " & udtPatternSpecSheet.TrimSizeUnits(i) = itmX.SubItems(2).Text AndAlso
+                        udtPatternSpecSheet.TrimComments(i) = itmX.SubItems(3).Text Then
+                        iRemoved = i
+                        Exit For
+                    End If
+                Next
+                lvwTrims.Items.Remove(itmX) ' delete the item
+                For i As Integer = iRemoved To udtPatternSpecSheet.TrimCount - 2
+                    udtPatternSpecSheet.TrimName(i) = udtPatternSpecSheet.TrimName(i + 1)
+                    udtPatternSpecSheet.TrimQty(i) = udtPatternSpecSheet.TrimQty(i + 1)
+                    udtPatternSpecSheet.TrimSize(i) = udtPatternSpecSheet.TrimSize(i + 1)
+                    udtPatternSpecSheet.TrimUnits(i) = udtPatternSpecSheet.TrimUnits(i + 1)
+                    udtPatternSpecSheet.TrimSizeUnits(i) = udtPatternSpecSheet.TrimSizeUnits(i + 1)
+                    udtPatternSpecSheet.TrimComments(i) = udtPatternSpecSheet.TrimComments(i + 1)
+                Next
                 udtPatternSpecSheet.TrimCount = lvwTrims.Items.Count
 
                 bSavePatterns = False
