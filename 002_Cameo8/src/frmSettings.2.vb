@@ -167,14 +167,14 @@ Partial Public Class frmSettings
             udtGuideText.sSectionTitleFont = cboSectionTitleFont.Text
             udtGuideText.sStepLabelFont = cboStepLabelFont.Text
             udtGuideText.sBodyFont = cboBodyFont.Text
-            udtGuideText.sTableBodyFont = cboBodyFont.Text
+            udtGuideText.sTableBodyFont = cboTableBodyFont.Text
             udtGuideText.sBulletFont = cboBodyFont.Text
 
             ' The size combos must hold numeric text. CSng throws on empty or non-numeric text.
             udtGuideText.SectionTitleFontSize = CSng(cboSectionTitleFontSize.Text)
             udtGuideText.StepLabelFontSize = CSng(cboStepLabelFontSize.Text)
             udtGuideText.BodyFontSize = CSng(cboBodyFontSize.Text)
-            udtGuideText.TableBodyFontSize = CSng(cboBodyFontSize.Text)
+            udtGuideText.TableBodyFontSize = CSng(cboTableBodyFontSize.Text)
 
             udtGuideText.cSectionTitleColor = cboSectionTitleColor.Color
             udtGuideText.cStepLabelColor = cboStepLabelColor.Color
@@ -442,7 +442,7 @@ Partial Public Class frmSettings
 
             ' Updates tab.
         ElseIf e.Page Is tabAll.TabPages.Item(2) Then
-            btnDownload.Enabled = gbRetailMode
+            btnDownload.Enabled = gbRetailMode And gbInternetConnection
             ' The update link and Download need both retail mode and a connection.
             If gbRetailMode = True And gbInternetConnection = True Then
                 lnkUpdate.Enabled = True
