@@ -163,12 +163,11 @@ Partial Public Class frmSettings
                 End If
 
                 UpdateSettings()
+                End
             Catch ex As Exception
 
                 Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-                GeneralErrorNoDialog(st, ex)
-            Finally
-                End
+                GeneralError(st, ex)
             End Try
         End If
 
