@@ -345,8 +345,13 @@ Public Class frmSewingSpecSheet
     End Sub
 
     Private Sub gridView1_InitNewRow(sender As Object, e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) Handles GridView1.InitNewRow
-        ' The new row's ID is the view's current row count, not the highest existing ID.
-        GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+        ' The new row's ID is one more than the highest existing ID, or the row count when the table is empty.
+        Dim oMaxID As Object = SourceDataSet.Tables(0).Compute("Max(ID)", "")
+        If IsDBNull(oMaxID) Then
+            GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+        Else
+            GridView1.SetRowCellValue(e.RowHandle, "ID", Convert.ToInt32(oMaxID) + 1)
+        End If
     End Sub
 
     Private Sub btnDelete_ItemClick(sender As Object, e As EventArgs) Handles btnDelete.ItemClick
@@ -475,11 +480,8 @@ Public Class frmSewingSpecSheet
 
     Private Sub SaveGrid()
         Try
-            ' Empty notes leave the previous Comments in place. Otherwise the text is stored
-            ' trimmed.
-            If Not txtNotes.Text = "" Then
-                udtSpecSheet.Comments = Trim(txtNotes.Text)
-            End If
+            ' The notes text is stored trimmed, so empty notes clear the previous Comments.
+            udtSpecSheet.Comments = Trim(txtNotes.Text)
             UpdateSpecSheetInMasterTable()
             Dim CurView As ColumnView = tblSpecs.FocusedView
             With CurView
