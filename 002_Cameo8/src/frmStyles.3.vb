@@ -150,7 +150,7 @@ Partial Public Class frmStyles
         ' Skips the write while the form is loading its combos.
         If bIsLoading Then Return
 
-        udtStyle.Season = cboSeason.SelectedItem.ToString()
+        If cboSeason.SelectedIndex >= 0 Then udtStyle.Season = cboSeason.SelectedItem.ToString()
 
     End Sub
 
