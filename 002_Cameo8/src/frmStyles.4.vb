@@ -512,7 +512,7 @@ Partial Public Class frmStyles
     Private Sub btnClear2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearPic2.Click
 
         picPhoto2.Image = Nothing
-        GetReportsFilePath("TechDrawing", udtFilePaths.ReportCurrPath, sImagePath)
+        GetReportsFilePath("Tech Drawing", udtFilePaths.ReportCurrPath, sImagePath)
         If System.IO.File.Exists(sImagePath & udtStyle.TechDrawing) And Not FileInUse(sImagePath & udtStyle.TechDrawing) Then
             Kill(sImagePath & udtStyle.TechDrawing)
         End If
