@@ -151,6 +151,7 @@ Public Class frmVendors
             udtVendor.TaxID = ""
             udtVendor.Terms = ""
             udtVendor.VendorActive = True
+            chkVendorActive.Checked = True
         Catch ex As Exception
             Dim sRoutine As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sRoutine, ex)
@@ -298,7 +299,6 @@ Public Class frmVendors
                 Call UpdateVendorRecord
             Else
                 Call SaveVendorRecord()
-                Call ClearVendorInfo
             End If
             ' Save file in folder
             Call GetReportsFilePath("Vendor", udtFilePaths.ReportCurrPath, sImagePath)
