@@ -320,6 +320,8 @@ Module modClientsDB
 
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(st, ex)
+        Finally
+            dbcStylesData.Close()
         End Try
 
         ' Outside the Try, so the list is refreshed even after a failed delete.
