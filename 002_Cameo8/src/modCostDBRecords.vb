@@ -403,6 +403,8 @@ Module modCostDBRecords
         Catch ex As Exception
             Dim sThisProcedure As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sThisProcedure, ex)
+        Finally
+            cn.Close()
         End Try
     End Sub
 End Module
