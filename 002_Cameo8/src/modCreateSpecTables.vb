@@ -155,7 +155,7 @@ Module modCreateSpecTables
             strSQL2 &= "0"
 
             For i As Integer = 0 To udtSpecTemplate.SpecDescCount - 1
-                cmd.CommandText = "INSERT INTO " & udtSpecSheet.Name & "(Description, Tolerance, " & strSQL & ")" &
+                cmd.CommandText = "INSERT INTO [" & udtSpecSheet.Name & "](Description, Tolerance, " & strSQL & ")" &
                 " VALUES (@Description, ' ', " & strSQL2 & ")"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@Description", If(udtSpecTemplate.SpecDesc(i), ""))
@@ -193,7 +193,7 @@ Module modCreateSpecTables
         Try
             If udtSpecTemplate.SpecDescCount > 0 Then
                 For j As Integer = 0 To udtSpecTemplate.Count - 1
-                    strSQLTemplate = "SELECT * FROM " & udtSpecTemplate.Templates(j)
+                    strSQLTemplate = "SELECT * FROM [" & udtSpecTemplate.Templates(j) & "]"
                     daTemplate = New SqlCeDataAdapter(strSQLTemplate, conTemplates)
                     ' Each Fill appends to the same DataTable, so rows from all selected templates
                     ' end up here in template order.
@@ -235,7 +235,7 @@ Module modCreateSpecTables
 
         Try
             For j As Integer = 0 To udtSpecTemplate.Count - 1
-                strSQLTemplate = "SELECT * FROM " & udtSpecTemplate.Templates(j)
+                strSQLTemplate = "SELECT * FROM [" & udtSpecTemplate.Templates(j) & "]"
                 daTemplate = New SqlCeDataAdapter(strSQLTemplate, conTemplates)
                 daTemplate.Fill(dsDesc)
                 TempRecCount = dsDesc.Rows.Count
@@ -277,6 +277,8 @@ Module modCreateSpecTables
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
+        Finally
+            Conn.Close()
         End Try
 
     End Sub
@@ -287,7 +289,7 @@ Module modCreateSpecTables
         Dim strSQL As String
         ' In Visual Basic Nothing compares equal to "", so a missing name also skips the DROP.
         If udtSpecSheet.Name <> "" Then
-            strSQL = "DROP TABLE " & udtSpecSheet.Name
+            strSQL = "DROP TABLE [" & udtSpecSheet.Name & "]"
             ExecuteSQLStmt(strSQL)
         End If
 
