@@ -112,7 +112,7 @@ Module modCreateTemplates
             cmd.Connection = Conn
             Conn.Open()
             For i As Integer = 0 To udtSpecTemplate.SpecDescCount - 1
-                cmd.CommandText = "INSERT INTO " & udtSpecTemplate.Name & "(Description) VALUES (@Description)"
+                cmd.CommandText = "INSERT INTO [" & udtSpecTemplate.Name & "](Description) VALUES (@Description)"
                 cmd.Parameters.Clear()
                 cmd.Parameters.AddWithValue("@Description", If(udtSpecTemplate.SpecDesc(i), ""))
                 cmd.ExecuteNonQuery()
@@ -149,6 +149,9 @@ Module modCreateTemplates
         Catch ex As Exception
             Dim sProcName As String = Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(sProcName, ex)
+        Finally
+            Conn.Close()
+            Conn.Dispose()
         End Try
 
     End Sub
@@ -203,7 +206,7 @@ Module modCreateTemplates
         Try
             If udtSpecTemplate.SpecDescCount > 0 Then
                 For i As Integer = 0 To udtSpecTemplate.Count - 1
-                    strSQL = "SELECT * FROM " & udtSpecTemplate.Templates(i)
+                    strSQL = "SELECT * FROM [" & udtSpecTemplate.Templates(i) & "]"
                     ' This uses the shared module connection. Fill opens and closes it when it is
                     ' closed.
                     Dim da As New SqlCeDataAdapter(strSQL, Conn)
@@ -244,7 +247,7 @@ Module modCreateTemplates
 
         Try
             For i As Integer = 0 To udtSpecTemplate.Count - 1
-                strSQL = "SELECT * FROM " & udtSpecTemplate.Templates(i)
+                strSQL = "SELECT * FROM [" & udtSpecTemplate.Templates(i) & "]"
                 Dim da As New SqlCeDataAdapter(strSQL, Conn)
                 da.Fill(ds)
                 TotalCount = ds.Rows.Count
@@ -271,7 +274,7 @@ Module modCreateTemplates
         'Delete the spec template table from the database
         Dim strSQL As String
         If udtSpecTemplate.Name <> "" Then
-            strSQL = "DROP TABLE " & udtSpecTemplate.Name
+            strSQL = "DROP TABLE [" & udtSpecTemplate.Name & "]"
             ' Only the table is dropped. The master row is removed by
             ' DeleteSpecTemplateInMasterTable.
             ExecuteSQLStmt(strSQL)
@@ -293,6 +296,7 @@ Module modCreateTemplates
             cmd.ExecuteNonQuery()
         Catch ex As SqlCeException
             Dim sProcName As String = Reflection.MethodInfo.GetCurrentMethod.Name
+            GeneralError(sProcName, ex)
         Finally
             Conn.Close()
         End Try
