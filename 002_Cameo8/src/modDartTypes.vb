@@ -8,8 +8,8 @@ Imports System.Data.SqlServerCe
 Module modDartTypes
 
     ''' <summary>
-    ''' Returns True whenever a Styles row matches the current style and body type, and False when
-    ''' none matches or the query throws.
+    ''' Returns True when the Styles row matching the current style and body type holds a NumDarts
+    ''' value, and False when that value is null, none matches or the query throws.
     ''' </summary>
     Friend Function CheckForDartTypes() As Boolean
 
@@ -30,9 +30,8 @@ Module modDartTypes
 
             ' With no matching row the function result keeps its default of False.
             If ds.Rows.Count = 0 Then Exit Function
-            ' This tests the column, not the row's value, so any matching row reaches the
-            ' assignment.
-            If Not DBNull.Value.Equals(ds.Columns("NumDarts")) Then CheckForDartTypes = True
+            ' This tests the first matching row's value, so a null NumDarts keeps the result False.
+            If Not DBNull.Value.Equals(ds.Rows(0)("NumDarts")) Then CheckForDartTypes = True
 
         Catch ex As Exception
             Dim methodName As String = MethodBase.GetCurrentMethod().Name
@@ -467,6 +466,15 @@ end_loop8:
             dr("NumDarts") = Y
             Y = ""
 
+            Dim cmd As New SqlCeCommand("UPDATE Styles SET CenterDart = @CenterDart, NeckDart = @NeckDart, ShoulderDart = @ShoulderDart, ArmscyeDart = @ArmscyeDart, SideDart = @SideDart, AboveWaistDart = @AboveWaistDart, BelowWaistDart = @BelowWaistDart, NumDarts = @NumDarts WHERE StyleNum = @StyleNum AND BodyType = @BodyType", cn)
+            For Each sCol As String In {"CenterDart", "NeckDart", "ShoulderDart", "ArmscyeDart", "SideDart", "AboveWaistDart", "BelowWaistDart", "NumDarts"}
+                cmd.Parameters.AddWithValue("@" & sCol, dr(sCol))
+            Next
+            cmd.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
+            cmd.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+
             ' Reached only when all seven lists were rebuilt. An exception leaves giPieceCounter
             ' unchanged.
             giPieceCounter = 0
@@ -475,6 +483,7 @@ end_loop8:
             Dim methodName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(methodName, ex)
         Finally
+            cn.Close()
             ds.Dispose()
         End Try
 
