@@ -31,9 +31,12 @@ Module modFieldUpdate
 
         Try
             sql = "SELECT * FROM FitDefaults"
-            Dim fitAdapter As SqlCeDataAdapter = New SqlCeDataAdapter(sql, Conn)
-            ' Fill opens and closes the connection itself when it is closed.
-            fitAdapter.Fill(dt)
+            Using fitAdapter As SqlCeDataAdapter = New SqlCeDataAdapter(sql, Conn)
+                Using fitAdapter.SelectCommand
+                    ' Fill opens and closes the connection itself when it is closed.
+                    fitAdapter.Fill(dt)
+                End Using
+            End Using
 
             If dt.Columns("BustDepth") Is Nothing Then
                 sql = "ALTER TABLE FitDefaults ADD BustDepth FLOAT NULL"
@@ -57,7 +60,7 @@ Module modFieldUpdate
         ' ConnectionString cannot be changed on an open connection, so the connection is closed
         ' first.
         If Conn.State = ConnectionState.Open Then Conn.Close()
-        Conn.ConnectionString = gsStylesData
+        Conn.ConnectionString = gsLibStylesData
         Conn.Open()
 
         cmd = New SqlCeCommand(sql, Conn)
@@ -70,6 +73,7 @@ Module modFieldUpdate
             GeneralErrorNoDialog(sCurrProc, sqlEx)
         Finally
             Conn.Close()
+            cmd.Dispose()
         End Try
     End Sub
 End Module
