@@ -665,6 +665,8 @@ Module modPatternSpecsDBRecords
 		Catch ex As Exception
 			Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 			GeneralError(sProcName, ex)
+		Finally
+			cnSpecsDB.Close()
 		End Try
 
 	End Sub
