@@ -405,7 +405,7 @@ skip_obj:
 
         Try
             bContinue = gActiveCAD.SelectAll()
-            bWorking = gActiveCAD.FirstSelected(lFirst)
+            bWorking = gActiveCAD.First(lFirst)
             Do While bWorking = True
                 Dim lKind As Long = gActiveCAD.GetKind(lFirst)
                 gActiveCAD.GetLayer(lFirst)
@@ -423,12 +423,11 @@ skip_obj:
                     gActiveCAD.DeSelectAll()
                     bContinue = gActiveCAD.SetSelectionFilter(-1, -1, -1, -1, -1)
                     gActiveCAD.SetSelectionFilterActive(False)
-                    ' This returns to the drawing before the outer walk moves to the next selected
-                    ' object.
+                    ' This returns to the drawing before the outer walk moves to the next object.
                     bContinue = gActiveCAD.SetEntitySection() 'back to drawing
                     gActiveCAD.DeSelectAll()
                 End If
-                bWorking = gActiveCAD.NextSelected(lFirst)
+                bWorking = gActiveCAD.Next(lFirst)
             Loop
 
         Catch ex As Exception
