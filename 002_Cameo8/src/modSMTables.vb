@@ -678,6 +678,8 @@ Module modSMTables
             'Re-enable automatic recalculation
             docTable.EndUpdate()
 
+            docTable.BeginUpdate() 'Disable automatic recalculation
+
             'Table Header Row
             For cntCol = 0 To 2 Step 1
                 docTableCell = docTable.Rows(0).Cells(cntCol)
@@ -823,12 +825,11 @@ Module modSMTables
                 docTableCell.Height = 0.3
                 docTableCell.VerticalAlignment = TableCellVerticalAlignment.Center
 
-                ' Body size values always start at gdSpecSizeArray(0) and run for
-                ' udtSpecSheet.SizeCount cells, whatever iInc and iNumEnd are. Each data row
-                ' therefore needs at least SizeCount + 3 cells, and the array is read right after
-                ' LoadSpecGrid for the same row.
-                For cntCol = 0 To (udtSpecSheet.SizeCount - 1) Step 1
-                    sCntSize = gdSpecSizeArray(cntCol).ToString
+                ' Body size values start at gdSpecSizeArray(iInc) and fill cells 3 to iNumEnd + 3,
+                ' matching the size headings above. The array is read right after LoadSpecGrid
+                ' for the same row.
+                For cntCol = 0 To iNumEnd Step 1
+                    sCntSize = gdSpecSizeArray(cntCol + iInc).ToString
                     range = doc.InsertSingleLineText(docTable.Rows(cntRow).Cells(cntCol + 3).Range.Start, sCntSize)
                     SetCharacterStyles(range, "TableBodyStyle")
                     ParagraphAlignmentStyle(range, 2, 0)
@@ -905,7 +906,7 @@ Module modSMTables
     Friend Sub CreateMaterialsListTable()
 
         Const ciNumCols As Integer = 4 'Number of columns in my table
-        Const csEuroSign As String = "&#8364;"
+        Const csEuroSign As String = ChrW(8364)
 
         Dim iNumRows As Integer
         Dim sHeader As String
@@ -1024,7 +1025,7 @@ Module modSMTables
     Friend Sub CreateLaborCostTable()
 
         Const ciNumCols As Integer = 3 'Number of columns in my table
-        Const csEuroSign As String = "&#8364;"
+        Const csEuroSign As String = ChrW(8364)
 
         ' This local sLabel hides the module-level one, so the shared field is left unchanged by
         ' this method.
@@ -1340,7 +1341,7 @@ Module modSMTables
     Friend Sub CreateCostSummaryTable()
 
         Const ciNumCols As Integer = 2 'Number of columns in my table
-        Const csEuroSign As String = "&#8364;"
+        Const csEuroSign As String = ChrW(8364)
 
         ' This local sLabel hides the module-level one, so the shared field is left unchanged by
         ' this method.
@@ -2104,7 +2105,7 @@ Module modSMTables
     Friend Sub CreateMaterialPurchaseTable()
 
         Const ciNumCols As Integer = 1 'Number of columns in my table  
-        Const csEuroSign As String = "&#8364;"
+        Const csEuroSign As String = ChrW(8364)
         Dim cntRow As Integer
         Dim cntCol As Integer
         Dim iNumRows As Integer
@@ -2205,7 +2206,7 @@ Module modSMTables
         Dim conStyles As New SqlCeConnection(gsStylesData)
         Dim dTable As New DataTable
         Dim dItem As DataRow
-        Dim dAdapter As SqlCeDataAdapter
+        Dim dAdapter As SqlCeDataAdapter = Nothing
         Dim iCount As Integer
         Dim docTable As Table
         Dim docTableCell As TableCell
@@ -2230,7 +2231,7 @@ Module modSMTables
             docTable.Rows(0).Cells.Append()
 
             'Use the table
-            docTable = doc.Tables(0)
+            docTable = doc.Tables(iCount)
 
             'Column headings
             cntCol = 0
@@ -2355,6 +2356,7 @@ Module modSMTables
                 cntCol = cntCol + 1
                 ' Each flag is checked for DBNull before CType, since converting DBNull to Boolean
                 ' throws.
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("Schedule")) Then
                     sDataValue = GetYesNo(CType(dItem("Schedule"), Boolean))
 
@@ -2365,6 +2367,7 @@ Module modSMTables
 
                 'Pattern Sheet
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("PatternSheet")) Then
                     sDataValue = GetYesNo(CType(dItem("PatternSheet"), Boolean))
 
@@ -2413,6 +2416,7 @@ Module modSMTables
 
                 'Layout Saved
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("LayoutSaved")) Then
                     sDataValue = GetYesNo(CType(dItem("LayoutSaved"), Boolean))
                 End If
@@ -2422,6 +2426,7 @@ Module modSMTables
 
                 'Specs   
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("SpecSheet")) Then
                     sDataValue = GetYesNo(CType(dItem("SpecSheet"), Boolean))
                 End If
@@ -2431,6 +2436,7 @@ Module modSMTables
 
                 'Sewing
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("SewingSpecSheet")) Then
                     sDataValue = GetYesNo(CType(dItem("SewingSpecSheet"), Boolean))
                 End If
@@ -2440,6 +2446,7 @@ Module modSMTables
 
                 'Pattern Specs    
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("PatternSpecSheet")) Then
                     sDataValue = GetYesNo(CType(dItem("PatternSpecSheet"), Boolean))
                 End If
@@ -2449,6 +2456,7 @@ Module modSMTables
 
                 'Costing
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("CostSheet")) Then
                     sDataValue = GetYesNo(CType(dItem("CostSheet"), Boolean))
                 End If
@@ -2458,6 +2466,7 @@ Module modSMTables
 
                 'Style Active
                 cntCol = cntCol + 1
+                sDataValue = ""
                 If Not DBNull.Value.Equals(dItem("StyleActive")) Then
                     sDataValue = GetYesNo(CType(dItem("StyleActive"), Boolean))
                 End If
@@ -2491,6 +2500,8 @@ Module modSMTables
         Finally
             ' The DataTable is disposed whether the build succeeded or failed.
             dTable.Dispose()
+            If dAdapter IsNot Nothing Then dAdapter.Dispose()
+            conStyles.Dispose()
         End Try
 
     End Sub
