@@ -1202,6 +1202,8 @@ Module modSettings
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
+        Finally
+            cn.Close()
         End Try
 
         Call LoadSeasonListBox()
@@ -1228,6 +1230,8 @@ Module modSettings
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             Call GeneralError(sProcName, ex)
+        Finally
+            cn.Close()
         End Try
 
         Call LoadGarmentTypeListBox()
@@ -1637,6 +1641,7 @@ Module modSettings
             ' This runs from UpdateSettings after every table has been saved, and errors here are
             ' reported without a dialog.
             Call GeneralErrorNoDialog(sProcName, ex)
+            frmMain.Cursor = Cursors.Default
         End Try
 
     End Sub
