@@ -120,13 +120,13 @@ Module modSpecTablesDBRecords
                 SpecsRow = SpecsDta.Rows(Ndx)
 
                 If udtShow.ShowView = enuShowView.All Then
-                    If Not DBNull.Value.Equals(SpecsRow("StyleActive")) And CBool(SpecsRow("StyleActive")) Then
-                        If Not DBNull.Value.Equals(SpecsRow("BodyType")) And CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
+                    If Not DBNull.Value.Equals(SpecsRow("StyleActive")) AndAlso CBool(SpecsRow("StyleActive")) Then
+                        If Not DBNull.Value.Equals(SpecsRow("BodyType")) AndAlso CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
                             ' "All" turns off the season filter, and the garment type filter below
                             ' works the same way.
-                            If (Not DBNull.Value.Equals(SpecsRow("Season")) And CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
+                            If (Not DBNull.Value.Equals(SpecsRow("Season")) AndAlso CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
                                 udtShow.ShowSeason = "All" Then
-                                If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) And CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
+                                If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) AndAlso CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
                                     udtShow.ShowGarmentType = "All" Then
                                     SetSpecStyleTree(CStr(SpecsRow("StyleNum")), CStr(SpecsRow("GarmentType")), CBool(SpecsRow("SpecSheet")), CBool(SpecsRow("SewingSpecSheet")), CBool(SpecsRow("CostSheet")), CBool(SpecsRow("PatternSpecSheet")))
                                 End If
@@ -137,10 +137,10 @@ Module modSpecTablesDBRecords
                 ElseIf udtShow.ShowView = enuShowView.DateRange Then
                     ' Both ends of the date range are inclusive.
                     If CDate(SpecsRow("DateCreated")) >= udtShow.ShowFrom And CDate(SpecsRow("DateCreated")) <= udtShow.ShowTo Then
-                        If Not DBNull.Value.Equals(SpecsRow("BodyType")) And CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
-                            If (Not DBNull.Value.Equals(SpecsRow("Season")) And CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
+                        If Not DBNull.Value.Equals(SpecsRow("BodyType")) AndAlso CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
+                            If (Not DBNull.Value.Equals(SpecsRow("Season")) AndAlso CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
                                 udtShow.ShowSeason = "All" Then
-                                If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) And CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
+                                If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) AndAlso CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
                                     udtShow.ShowGarmentType = "All" Then
                                     SetSpecStyleTree(CStr(SpecsRow("StyleNum")), CStr(SpecsRow("GarmentType")), CBool(SpecsRow("SpecSheet")), CBool(SpecsRow("SewingSpecSheet")), CBool(SpecsRow("CostSheet")), CBool(SpecsRow("PatternSpecSheet")))
                                 End If
@@ -149,10 +149,10 @@ Module modSpecTablesDBRecords
                     End If
 
                 Else
-                    If Not DBNull.Value.Equals(SpecsRow("BodyType")) And CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
-                        If (Not DBNull.Value.Equals(SpecsRow("Season")) And CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
+                    If Not DBNull.Value.Equals(SpecsRow("BodyType")) AndAlso CInt(SpecsRow("BodyType")) = udtShow.ShowBodyType Then
+                        If (Not DBNull.Value.Equals(SpecsRow("Season")) AndAlso CStr(SpecsRow("Season")) = udtShow.ShowSeason) Or _
                             udtShow.ShowSeason = "All" Then
-                            If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) And CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
+                            If (Not DBNull.Value.Equals(SpecsRow("GarmentType")) AndAlso CStr(SpecsRow("GarmentType")) = udtShow.ShowGarmentType) Or _
                                 udtShow.ShowGarmentType = "All" Then
                                 SetSpecStyleTree(CStr(SpecsRow("StyleNum")), CStr(SpecsRow("GarmentType")), CBool(SpecsRow("SpecSheet")), CBool(SpecsRow("SewingSpecSheet")), CBool(SpecsRow("CostSheet")), CBool(SpecsRow("PatternSpecSheet")))
                             End If
