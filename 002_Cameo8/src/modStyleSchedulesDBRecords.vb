@@ -253,6 +253,8 @@ Module modStyleSchedulesDBRecords
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            oConnection.Close()
         End Try
     End Sub
 End Module
