@@ -495,6 +495,8 @@ Module modStylesDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            MyConnection.Close()
         End Try
     End Sub
 
