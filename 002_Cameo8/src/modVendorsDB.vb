@@ -323,6 +323,8 @@ Module modVendorsDB
         Catch ex As Exception
             Dim cMethod As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
             GeneralError(cMethod, ex)
+        Finally
+            cn.Close()
         End Try
 
         ' The list box is reloaded even when the delete failed.
