@@ -25,10 +25,10 @@ Module modVersion
 
         Try
             Dim Request As HttpWebRequest = WebRequest.Create(Link.ToString)
-            Dim response As HttpWebResponse = Request.GetResponse()
+            Using response As HttpWebResponse = Request.GetResponse()
 
             ' open the stream from the response
-            Dim stream As Stream = response.GetResponseStream()
+            Using stream As Stream = response.GetResponseStream()
 
             ' Create a array of bytes used as a buffer
             Dim bytes() As Byte = New Byte(((4 * 25000))) {}
@@ -45,21 +45,25 @@ Module modVersion
             End While
 
             ' Write the buffer value to file
-            Dim fstream As FileStream = New FileStream(LocalPath, FileMode.OpenOrCreate, FileAccess.Write)
+            Using fstream As FileStream = New FileStream(LocalPath, FileMode.Create, FileAccess.Write)
             fstream.Write(bytes, 0, Count)
 
             ' close the streams and web responses
             stream.Close()
             fstream.Close()
+            End Using
+            End Using
+            End Using
 
             ' Get Version from file and compare against current version
             ' Read the version out of the text file 'Version.txt
-            Dim rStream As StreamReader = New StreamReader(LocalPath)
+            Using rStream As StreamReader = New StreamReader(LocalPath)
 
             WebVersion = rStream.ReadToEnd().Replace(".", "").Substring(0, 4)
             rStream.Close()
+            End Using
 
-            CurrVersion = Application.ProductVersion.Replace(".", "")
+            CurrVersion = Left(Application.ProductVersion.Replace(".", ""), 4)
 
             ' if web version higher
             If WebVersion > CurrVersion Then
