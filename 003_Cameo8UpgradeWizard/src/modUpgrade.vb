@@ -25,7 +25,7 @@ Module modUpgrade
 
             frmUpgrade.ProgressBar1.Properties.Step = 1
             frmUpgrade.ProgressBar1.Properties.PercentView = True
-            frmUpgrade.ProgressBar1.Properties.Maximum = 5
+            frmUpgrade.ProgressBar1.Properties.Maximum = If(gbCameo6 = True, 8, 7)
             frmUpgrade.ProgressBar1.Properties.Minimum = 0
 
             If gbCameo7 = True Then
@@ -284,7 +284,7 @@ Module modUpgrade
     End Sub
 
     Friend Sub UpgradeSettings()
-        ' The handler is empty. An error in any call skips the remaining loads without a message.
+        ' The handler logs an error in any call and carries on with the remaining loads.
         On Error GoTo ErrorHandler
 
         Dim sSource As String = "Data Source=" & gsNewDBPath & "\Databases\CameoStyles.sdf;" & "Password=" & sPassword & ";"
@@ -308,6 +308,8 @@ Module modUpgrade
         Exit Sub
 
 ErrorHandler:
+        Call GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod().Name, Err.GetException())
+        Resume Next
     End Sub
     Friend Sub UpdateLibDefaults()
         Dim sSource As String = "Data Source=" & gsNewDBPath & "\Databases\CameoLibStyles.sdf;" & "Password=" & sPassword & ";"
