@@ -416,6 +416,7 @@ Module AllFormSettings
         ' Front neckline 7 turns the back neck controls off even when bOn is True.
         Select Case udtStyle.FNeckline
             Case 7
+                seFNeckUpDown.Enabled = bOn
                 btnBNeckReset.Enabled = False
                 seBNeckLeftRight.Enabled = False
                 seBNeckUpDown.Enabled = False
@@ -483,8 +484,8 @@ Module AllFormSettings
                             'choose frayed
                             HemBtns(5).Enabled = True
 
-                            'if the hem treatment is a cuff or frayed, make it no hem treatment
-                            If udtStyle.HemlineTreatment = 1 Or udtStyle.HemlineTreatment = 5 Then
+                            'if the hem treatment is a cuff, make it no hem treatment
+                            If udtStyle.HemlineTreatment = 1 Then
                                 udtStyle.HemlineTreatment = 0
                                 udtStyleText.HemlineTreatment = "None"
                                 HemBtns(udtStyle.HemlineTreatment).Checked = True
