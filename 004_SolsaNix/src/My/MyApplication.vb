@@ -30,8 +30,9 @@ Partial Friend Class MyApplication
             StartProgram()
         Catch ex As Exception
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            ' e.Cancel stays unset, so the main form still opens after a failed startup step.
+            ' e.Cancel is set, so the main form does not open after a failed startup step.
             GeneralErrorNoDialog(sMethodName, ex)
+            e.Cancel = True
         End Try
 
     End Sub
