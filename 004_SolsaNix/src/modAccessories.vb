@@ -236,8 +236,6 @@ Module modAccessories
         Call Locate(P4, P5a, 3, P5a)
         Call AddLineBP(P4, P5a)
 
-        Call AddLineBP(P1, P2)
-
         Call Locate(P5, P2, dLength / 3, P1a)
         P1a.X = P1a.X - 0.5
         dpP0.X = P2.X
