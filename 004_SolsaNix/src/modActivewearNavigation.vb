@@ -40,9 +40,8 @@ Module modActivewearNavigation
                     EnableLeotardLegStyle(True)
                     EnableActivewearPantStyles(False)
                     EnablePantsLegStyle(False)
-                    ' And binds tighter than Or, so the skirt is enabled for ULength 1 with any
-                    ' closure, or for ULength 2 only when UClosure is 0.
-                    If udtStyle.ULength = 1 Or udtStyle.ULength = 2 And udtStyle.UClosure = 0 Then
+                    ' The skirt is enabled for ULength 1 or 2 only when UClosure is 0.
+                    If (udtStyle.ULength = 1 Or udtStyle.ULength = 2) And udtStyle.UClosure = 0 Then
                         EnableLeotardSkirt(True)
                     Else
                         EnableLeotardSkirt(False)
@@ -1024,10 +1023,11 @@ Module modActivewearNavigation
             cmbLPocketHeight.Enabled = True
             cmbLPocketHeight.Enabled = True
             chkCasing.Enabled = True
-            ' Leotard dart buttons 0 and 1 start disabled. SetActivewearLeotardLegStyleOptions
+            ' Leotard dart buttons 0, 1 and 2 start disabled. SetActivewearLeotardLegStyleOptions
             ' re-enables them for lengths 1 and 2.
             LDartBtns(0).Enabled = False
             LDartBtns(1).Enabled = False
+            LDartBtns(2).Enabled = False
             cmbCrotchEase.Enabled = False
             cmbCrotchWidth.Enabled = False
             cmbPantLength.Enabled = False
