@@ -230,10 +230,11 @@ Module modArmholeCalculations
                     Select Case udtStyle.FNeckline
                         Case 18 ' Square
                             AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                            gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                         Case Else
                             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                     End Select
-                    gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
 
                 Case 5
                     Select Case udtStyle.FNeckline
@@ -280,6 +281,7 @@ Module modArmholeCalculations
             Locate(P0, ArmscyeTop, 0.25, P2)
             P2.Y = P2.Y - 0.05
             AddArcBP(P0, P2, ArmscyeTop)
+            gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
         Else
             Select Case udtStyle.ArmholeType
                 Case 0      ' Modified Block
@@ -363,13 +365,12 @@ Module modArmholeCalculations
             ' Standard the factor is 0.5 with a zero increment and 0.44 after three calls.
             CapPtAdjust = CapPtAdjust - gdCapIncrement
 
-            ' When BArm equals FArm neither branch runs. CapDepth stays 0 and each cap height
-            ' equals its full armhole length.
+            ' When BArm equals FArm the front branch sets CapDepth.
             If BArm > FArm Then     ' Back Armhole is larger
                 CapDepth = BArm * CapPtAdjust + udtSetting.SleeveCapHeight
             End If
 
-            If FArm > BArm Then     ' Front Armhole is larger
+            If FArm >= BArm Then     ' Front Armhole is larger
                 CapDepth = FArm * CapPtAdjust + udtSetting.SleeveCapHeight
             End If
 
