@@ -321,11 +321,13 @@ Module modBodyShapers
         dpP1.x = P0.x - 1.5
         dpP1.y = P0.y
         Call Locate(dpP0, dpP1, 2, P1)
+        Call CircleMarking(P1)
         dpP0.x = -FChest
         dpP0.y = Depth + 2
         dpP1.x = P0.x - 1.5
         dpP1.y = P0.y
         Call Locate(dpP1, dpP0, 1, P1)
+        Call CircleMarking(P1)
 
         'neckline measurement
         dpP0.x = 0
