@@ -212,7 +212,7 @@ Module modBraDartCalculations
         WaistBustDif = udtMeas.BraBustCir - udtMeas.WaistCir
 
         BraBackDartWidth = 0
-        If (WaistBustDif <> 0 And WaistBustDif <= 1) Then
+        If (WaistBustDif > 0 And WaistBustDif <= 1) Then
             BraBackDartWidth = 0.25
         ElseIf (WaistBustDif > 1 And WaistBustDif <= 2) Then
             BraBackDartWidth = 0.3125
