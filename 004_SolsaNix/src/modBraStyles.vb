@@ -1135,10 +1135,10 @@ Module modBraStyles
             FilledRectangleMarking(dpP0)
         ElseIf udtStyle.BraLowerBand = 2 Then
             'Rectangle marking for wire curve
-            LocatePtArc(UFSSMid, WaistLeft, CFLowerMid, LtWireCurveLength / 2, dpP0)
+            LocatePtArc(LFSSMid, WaistLeft, CFLowerMid, LtWireCurveLength / 2, dpP0)
             FilledRectangleMarking(dpP0)
 
-            LocatePtArc(CFLowerMid, WaistLeft, UFSSMid, RtWireCurveLength / 2, dpP0)
+            LocatePtArc(CFLowerMid, WaistLeft, LFSSMid, RtWireCurveLength / 2, dpP0)
             FilledRectangleMarking(dpP0)
         End If
 
@@ -1400,13 +1400,15 @@ Module modBraStyles
 
                 LocatePtArc(FSSTop, P1, P3, LegLength / 3 + 0.25, MidLtDiagTop)
                 AddArcBP(LtDiagTop, MidLtDiagTop, P3)
-                gdFLTopBand = LENGTHOFARC(FSSTop, P1, P3)
+                gdFLTopBand = LENGTHOFARC(LtDiagTop, MidLtDiagTop, P3)
 
             Case 3 'Seam with Cup
                 LegLength = LENGTHOFARC(CfTop, dpS0, FSSTop)
                 LocatePtArc(FSSTop, dpS0, CfTop, LegLength / 3, LtDiagTop)
                 AddArcBP(CfTop, dpS0, LtDiagTop)
                 gdNecklineElastic = LENGTHOFARC(CfTop, dpS0, LtDiagTop)
+                dpS1.x = dpS0.x
+                dpS1.y = dpS0.y
         End Select
 
         RectangleMarking(LtDiagTop)
@@ -2017,7 +2019,11 @@ Module modBraStyles
             ' Unlike UnderwireBraBase, only a curve that is too long is adjusted here, and the
             ' excess is split by 6. Example: 14 against 13 gives about 0.167.
             If CurveLength4 - udtMeas.BustCurve < 0.25 Then
-                'length is well within range. Do nothing.
+                'length is within range or short. Both side seam points stay at FSSMid.
+                UFSSMid.x = FSSMid.x
+                UFSSMid.y = FSSMid.y
+                LFSSMid.x = FSSMid.x
+                LFSSMid.y = FSSMid.y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 0.25 Then
                 dCurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
 
@@ -2123,14 +2129,15 @@ Module modBraStyles
 
     ''' <summary>
     ''' Estimates the lower diagonal seam length for DrawBraUpperCupDiagonal. It writes to the
-    ''' module-level LtDiagBottom, BustSeamAdj and MidLtBustCurve as it works. SSDartAngle,
+    ''' module-level BustSeamAdj and MidLtBustCurve as it works. SSDartAngle,
     ''' LtDiagTop and LtDiagBottom must already be set.
     ''' </summary>
     Friend Function GetLowerBustlineSeamLength() As Double
 
+        Dim dpDiagBottom As Point2d
         LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
-        LinePt(FUDartPoint, LtDiagBottom, LegLength, -SSDartAngle, LtDiagBottom)
-        LegLength = LINELENGTH(FUDartPoint, LtDiagBottom)
+        LinePt(FUDartPoint, LtDiagBottom, LegLength, -SSDartAngle, dpDiagBottom)
+        LegLength = LINELENGTH(FUDartPoint, dpDiagBottom)
 
         Select Case udtStyle.BraCupShape
             Case 0
@@ -2145,9 +2152,9 @@ Module modBraStyles
                 BustSeamAdj = 0
         End Select
 
-        Locate(FUDartPoint, LtDiagBottom, BustSeamAdj, MidLtBustCurve)
+        Locate(FUDartPoint, dpDiagBottom, BustSeamAdj, MidLtBustCurve)
 
-        GetLowerBustlineSeamLength = Math.Round(LENGTHOFARC(LtDiagTop, MidLtBustCurve, LtDiagBottom), 1)
+        GetLowerBustlineSeamLength = Math.Round(LENGTHOFARC(LtDiagTop, MidLtBustCurve, dpDiagBottom), 1)
 
     End Function
 
