@@ -115,7 +115,7 @@ Module modBrasArmstrong
             LegLength = LINELENGTH(DartPoint, SideseamInt)
             LinePt(DartPoint, SideseamInt, LegLength, BotAngle, LowerSide)
             AddLineBP(BRContour, SBContour)
-            gdFLBottomBand = LINELENGTH(CBContour, BRContour)
+            gdFLBottomBand = LINELENGTH(BRContour, SBContour)
             AddLineBP(SBContour, LowerSide)
             Locate(DartPoint, LowerSide, 1, P1)
             Locate(DartPoint, LowerSide, 0.75, P2)
@@ -180,6 +180,7 @@ Module modBrasArmstrong
         Dim Sv As Point2d
         Try
             GetContourPoints(DartPoint, CTContour, CBContour, CBraTop, CBraBot, LContour, RContour, BLContour, BRContour, STContour, SBContour, SideseamInt, TopAngle, BotAngle, CfAngle)
+            GetChest(FChest, BChest)
 
             SideDist = Math.Abs(-(gdBodyWidth - (BChest - 0.5)) - STContour.X)
             Sb.X = STContour.X - SideDist
