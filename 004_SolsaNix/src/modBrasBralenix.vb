@@ -387,7 +387,6 @@ Module modBrasBralenix
             LocateMid(gdpFNeckPt, gdpFShldPt, ShoulderRight)
             CalcBraBodiceSideBustDart(WaistLeft, WaistRight, SideDartAngle, SideWaist, ArmDepth)
 
-            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             SideDartAngle = SideDartAngle * 2
             Locate(FUDartPoint, ShoulderRight, udtSetting.BraHeight, ShoulderRight)
 
