@@ -88,6 +88,7 @@ Module modBrasSelletro
             CalcBodiceSideBustDart(WaistLeftDart, WaistRightDart, SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt, WaistDartCenter, WaistDartPt)
 
             WaistDartAngle = CalcAngle(FUDartPoint, WaistRightDart, WaistLeftDart)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             dpP0.X = 0 : dpP0.Y = FUDartPoint.Y + udtSetting.BraCfHeight - 0.25
             LegLength = LINELENGTH(FUDartPoint, dpP0)
             LinePt(FUDartPoint, dpP0, LegLength, SideDartAngle, CenterBottom)
@@ -447,7 +448,7 @@ Module modBrasSelletro
         gdBRTopBand = LENGTHOFARC(CenterTop, dpP1, BArmDepth)
 
         AddLineBP(CenterBottom, BSideWaist)
-        gdBRBottomBand = LENGTHOFARC(CenterBottom, WaistRightDart, BSideWaist)
+        gdBRBottomBand = LINELENGTH(CenterBottom, BSideWaist)
 
         dpP0.X = CenterBottom.X + 1
         dpP0.Y = CenterBottom.Y + 1
