@@ -35,7 +35,7 @@ Module modChangeSettings
                 ' The lower bound follows iTemp. If iTemp is above 12 the inch list below gets no
                 ' entries at all.
                 If udtSetting.CollarBandWidth < iTemp Or udtSetting.CollarBandWidth > 12 Then
-                    udtSetting.CollarBandWidth = 10
+                    udtSetting.CollarBandWidth = Math.Max(10, iTemp)
                 End If
 
                 If udtSetting.CollarBandHeight < 10 Then udtSetting.CollarBandHeight = 14
@@ -132,6 +132,7 @@ Module modChangeSettings
             cmbCollar.Properties.Items.Clear()
             Select Case udtStyle.FNeckline
                 Case 15
+                    udtSetting.CollarWidth = 1
                     Select Case udtGlobal.iUnits
                         Case 0
                             For dTemp = 1.0 To 2.0 Step 0.5
@@ -149,7 +150,6 @@ Module modChangeSettings
 
                     ' Exit Sub skips the collar-style ranges below, so front neckline 15 takes
                     ' precedence over every collar style.
-                    udtSetting.CollarWidth = 1
                     Exit Sub
 
             End Select
@@ -373,7 +373,7 @@ Module modChangeSettings
 
                             End Select
 
-                        Case "Strapless""Bustier"
+                        Case "Strapless", "Bustier"
                             Select Case udtStyleText.UStyle
                                 Case "Strapless"
                                     Select Case udtStyle.FNeckline
@@ -467,7 +467,7 @@ Module modChangeSettings
                 Case 13, 44
                     cmbFNeckDepth.Properties.Items.Clear()
 
-                    If gbLoadStyle = False And udtSetting.FNeckDepth > 8 Or udtSetting.FNeckDepth < 5 Then
+                    If gbLoadStyle = False And (udtSetting.FNeckDepth > 8 Or udtSetting.FNeckDepth < 3) Then
                         udtSetting.FNeckDepth = 5
                     End If
 
@@ -801,6 +801,10 @@ Module modChangeSettings
                 Case 37
                     cmbBNeckDepth.Properties.Items.Clear()
 
+                    If gbLoadStyle = False And udtSetting.BNeckDepth > 8 Or udtSetting.BNeckDepth < 3 Then
+                        udtSetting.BNeckDepth = 5
+                    End If
+
                     Select Case udtGlobal.iUnits
 
                         Case 0
@@ -817,10 +821,6 @@ Module modChangeSettings
                             cmbBNeckDepth.Text = Math.Round((udtSetting.BNeckDepth * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString
 
                     End Select
-
-                    If gbLoadStyle = False And udtSetting.BNeckDepth > 8 Or udtSetting.BNeckDepth < 3 Then
-                        udtSetting.BNeckDepth = 5
-                    End If
 
                 Case 35
                     cmbBNeckDepth.Properties.Items.Clear()
