@@ -650,7 +650,7 @@ Module modCollarsNavigation
                     lstCollarStyles.Items.Add("Cowl", ImageIndex)
                     lstCollarStyles.Items.Add("Mock Turtleneck", ImageIndex)
                     If udtStyle.UClosure = 0 And udtStyle.BClosure = 0 Then
-                        lstCollarStyles.Items.Add("TurtleNeck", ImageIndex)
+                        lstCollarStyles.Items.Add("Turtleneck", ImageIndex)
                         lstCollarStyles.Items.Add("Henley", ImageIndex)
                         lstCollarStyles.Items.Add("Tab", ImageIndex)
                     End If
@@ -843,7 +843,7 @@ Module modCollarsNavigation
                     lstCollarStyles.Items.Add("Cowl", ImageIndex)
                     lstCollarStyles.Items.Add("Mock Turtleneck", ImageIndex)
                     If udtStyle.UClosure = 0 Then
-                        lstCollarStyles.Items.Add("TurtleNeck", ImageIndex)
+                        lstCollarStyles.Items.Add("Turtleneck", ImageIndex)
                         lstCollarStyles.Items.Add("Henley", ImageIndex)
                         lstCollarStyles.Items.Add("Tab", ImageIndex)
                     End If
