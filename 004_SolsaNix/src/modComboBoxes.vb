@@ -101,7 +101,7 @@ Module modComboBoxes
                         cmbCfLength.Text = udtSetting.CfLength.ToString
                     Case 1
                         For r As Double = CInt(CDbl(udtMeas.Cf) / 2 * udtGlobal.dUnits) To CInt((udtMeas.Cf + 3) * udtGlobal.dUnits) Step 0.6
-                            cmbCfLength.Properties.Items.Add(r)
+                            cmbCfLength.Properties.Items.Add(Math.Round(r, udtGlobal.RoundUnits))
                         Next
                         cmbCfLength.Text = (Math.Round(udtSetting.CfLength * udtGlobal.dUnits, udtGlobal.RoundUnits)).ToString
                 End Select
