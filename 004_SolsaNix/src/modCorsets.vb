@@ -2741,7 +2741,7 @@ Module modCorsets
         dpP0.x = -udtSetting.StrapWidth
         dpP0.y = 25 - udtSetting.StrapWidth - 1
         dpP1.x = -udtSetting.StrapWidth
-        dpP1.y = 25 - udtSetting.StrapWidth - 0.25
+        dpP1.y = 25 - udtSetting.StrapWidth - 1.25
         dpP2.x = -(udtSetting.StrapWidth + 1)
         dpP2.y = 0
         AddArcBP(dpP0, dpP1, dpP2)
