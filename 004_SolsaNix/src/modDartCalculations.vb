@@ -208,9 +208,10 @@ Module modDartCalculations
     Dim BustCur As modStructures.Point2d
     BustCur.X = -(modStructures.udtMeas.BustPoint / 2.0#)
     BustCur.Y = modStructures.udtMeas.Cf + 2.75 - modStructures.udtMeas.BustDepth
-    ' When BraBustPt reaches BustPoint, Cwd is taken from the bust point's X less 0.125 instead.
+    ' When BraBustPt reaches BustPoint, Cwd is taken from the bust point's distance from centre
+    ' front less 0.125 instead.
     If Cwd >= modStructures.udtMeas.BustPoint Then
-      Cwd = BustCur.X - 0.125
+      Cwd = -BustCur.X - 0.125
     End If
     ' Reads the module-level BHip, so GetChest or GetHip must run first. The result also lands in
     ' the module-level BWDart through GetBackDartWidth.
@@ -571,7 +572,7 @@ Module modDartCalculations
     GetChest(FChest, BChest)
     GetWaist(FWaist, BWaist)
     Cwd = modStructures.udtMeas.BraBustPt
-    FSideWaist.X = -(FHip - 1.5)
+    FSideWaist.X = FHip - 1.5
     FSideWaist.Y = Depth + 1.0# - modStructures.udtMeas.Cb / 2.0#
     Dim BustCur As modStructures.Point2d
     BustCur.X = -Chest
