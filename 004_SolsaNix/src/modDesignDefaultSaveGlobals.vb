@@ -382,14 +382,14 @@ Module modDesignDefaultSaveGlobals
 			cmbPktDepth.Text = Math.Round(udtDefault.PktDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 			cmbPktBag.Text = Math.Round(udtDefault.BagDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
-			' Adds the unrounded Cb back to undo the offset. With Cb = 16.6 and a stored 23,
-			' CInt(39.6) shows 40 again.
-			DcmbSheathBlouseLen.Text = CInt((udtMeas.Cb + udtDefault.SheathShortLen) * udtGlobal.dUnits).ToString
-			DcmbSheathMiniLen.Text = CInt((udtMeas.Cb + udtDefault.SheathMiniLen) * udtGlobal.dUnits).ToString
-			DcmbSheathKneeLen.Text = CInt((udtMeas.Cb + udtDefault.SheathKneeLen) * udtGlobal.dUnits).ToString
-			DcmbSheathMidiLen.Text = CInt((udtMeas.Cb + udtDefault.SheathMidiLen) * udtGlobal.dUnits).ToString
-			DcmbSheathMaxiLen.Text = CInt((udtMeas.Cb + udtDefault.SheathMaxiLen) * udtGlobal.dUnits).ToString
-			DcmbSheathFloorLen.Text = CInt((udtMeas.Cb + udtDefault.SheathFloorLen) * udtGlobal.dUnits).ToString
+			' Adds the rounded Cb back to undo the offset. With Cb = 16.6 and a stored 23,
+			' CInt(40) shows 40 again.
+			DcmbSheathBlouseLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathShortLen) * udtGlobal.dUnits).ToString
+			DcmbSheathMiniLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathMiniLen) * udtGlobal.dUnits).ToString
+			DcmbSheathKneeLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathKneeLen) * udtGlobal.dUnits).ToString
+			DcmbSheathMidiLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathMidiLen) * udtGlobal.dUnits).ToString
+			DcmbSheathMaxiLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathMaxiLen) * udtGlobal.dUnits).ToString
+			DcmbSheathFloorLen.Text = CInt((CInt(udtMeas.Cb) + udtDefault.SheathFloorLen) * udtGlobal.dUnits).ToString
 
 			' Skirt and pant fields are shown as whole numbers through CInt, while the other
 			' fields keep RoundUnits decimals.
