@@ -125,8 +125,8 @@ Module modDrawSideWaist
                     ' Mirrored from the front: the centre joins WaistLeftDart and the side joins
                     ' WaistRightDart. No lengths are recorded for the back.
                     AddLineBP(dpP0, WaistLeftDart)
-                    gActiveCAD.SetLayer(-1, 104)
-                    gActiveCAD.SetColor(-1, colUBack)
+                    gActiveCAD.SetLayer(-1, 105)
+                    gActiveCAD.SetColor(-1, colUSBack)
                     AddLineBP(WaistRightDart, BSideWaist)
                 End If
         End Select
