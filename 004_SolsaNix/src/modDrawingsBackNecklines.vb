@@ -43,12 +43,6 @@ Module modDrawingsBackNecklines
                     Case "Sundress", "Off Shoulder"
 
                         If udtStyleText.UStyle = "Sundress" Then sNeck = "Straight"
-                        If udtStyleText.UStyle = "Sundress" Then sBClosure = "Sundress" & sBClosure
-
-                        If udtStyleText.UStyle = "Sundress" Then sOpenExt = "Sundress" & sOpenExt
-
-                        If udtStyleText.UStyle = "Off Shoulder" Then sBClosure = "OffShoulder" & sBClosure
-                        If udtStyleText.UStyle = "Off Shoulder" Then sOpenExt = "OffShoulder" & sOpenExt
 
                         SymbolName = sBClosure & sNeck
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
@@ -411,7 +405,7 @@ Module modDrawingsBackNecklines
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Else
 
-                    SymbolName = "FOpen" & udtStyleText.FNeckline
+                    SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
         End If
