@@ -773,34 +773,38 @@ Module modDrawingsNecklines
                             Select Case udtStyle.UClosure
                                 Case Is = 1, 2
                                     SymbolName = "TriangleExtForBand"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case Is = 0, 7
                                     SymbolName = "FOpenTriangleExtForBand"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Is = 16, 17, 39
                             Select Case udtStyle.UClosure
                                 Case Is = 1, 2
                                     SymbolName = "TriangleExtForHood"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case Is = 0, 7
                                     SymbolName = "FOpenTriangleExtForHood"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Is = 1, 2, 42
                             Select Case udtStyle.UClosure
                                 Case Is = 1, 2
                                     SymbolName = "TriangleExtForShirt"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case Is = 0, 7
                                     SymbolName = "FOpenTriangleExtForShirt"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Is = 7, 8, 30, 35, 36, 43
                             Select Case udtStyle.UClosure
                                 Case Is = 1, 2
                                     SymbolName = "TriangleExtForDarted"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 Case Is = 0, 7
                                     SymbolName = "FOpenTriangleExtForDarted"
+                                    PlaceDrawingSymbolBP(SymbolName, dpP0)
                             End Select
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         Case Is = 3
                         Case Is = 9
                         Case Is = 10
@@ -838,7 +842,7 @@ Module modDrawingsNecklines
                     Case Else
                         'Box Pleat Than OPen
                         If udtStyle.CollarStyle <> 32 Then
-                            SymbolName = "FOpen" & udtStyleText.FNeckline
+                            SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                             PlaceDrawingSymbolBP(SymbolName, dpP0)
                         End If
 
@@ -1069,12 +1073,15 @@ Module modDrawingsNecklines
                     SymbolName = "RaglanFlat"
                 Case Is = 40
                     Select Case udtStyle.FNeckline
-                        Case Is = 1
+                        Case Is = 1, 15
                             SymbolName = "RaglanHenleyJewel"
                         Case Is = 3
                             SymbolName = "RaglanHenleyScoop"
                         Case Is = 4, 5
                             SymbolName = "RaglanHenleyVNeck"
+                        Case Else
+                            'Default to the Jewel Neck
+                            SymbolName = "RaglanJewelNeck"
                     End Select
                 Case Is = 21
                     SymbolName = "RaglanItalianCollar"
@@ -1473,7 +1480,7 @@ Module modDrawingsNecklines
 
 
     ''' <summary>
-    ''' The back neckline symbol is placed for every call. Leotard leg style 5 adds the front
+    ''' The back neckline symbol is placed for each listed neckline. Leotard leg style 5 adds the front
     ''' opening and the back empire line for ULength 0, and only the back empire line for ULength 2.
     ''' </summary>
     Friend Sub GetSwimwearNecklineDrawing()
@@ -1513,8 +1520,11 @@ Module modDrawingsNecklines
                 Case Is = 18
                     SymbolName = "BackStraight"
 
+                Case Else
+                    SymbolName = String.Empty
+
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
+            If SymbolName <> String.Empty Then PlaceDrawingSymbolBP(SymbolName, dpP0)
 
             If udtStyle.LeotardLegStyle = 5 Then
 
