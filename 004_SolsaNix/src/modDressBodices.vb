@@ -512,7 +512,7 @@ Module modDressBodices
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = (UarmMid.X - 0.25 + udtSetting.BChestWidth)
         ArmscyeTop.Y = (ShoulderPt.Y) - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
 
         Select Case udtStyle.ULength
             Case 2
@@ -1025,7 +1025,7 @@ Module modDressBodices
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = (UarmMid.X - 0.25 + udtSetting.BChestWidth)
         ArmscyeTop.Y = (ShoulderPt.Y) - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 
         Select Case udtStyle.ULength
             Case 2
@@ -1106,6 +1106,7 @@ Module modDressBodices
             FArmDepth.Y = (udtMeas.Cb / 2) + (BustAdj * 2) - udtSetting.Armdrop
 
             ' Calculate Front darts for bodice
+            GetFrontDartPoint(FUDartPoint, dpP0)
             CalcEmpireFrontDarts(FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
 
             ' DRAW THE NECKLINE and Shoulder line
