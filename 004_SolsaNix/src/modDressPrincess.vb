@@ -77,6 +77,8 @@ Module modDressPrincess
             Call GetChest(FChest, BChest)
             Call GetWaist(FWaist, BWaist)
             Call GetHip(FHip, BHip)
+            Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             Call GetFrontSideWaist(FChest, FWaist, FSideWaist)
             ' Replaces the hem allowance returned by GetDressWaistLength with the seam allowance,
             ' so DrawNecklineFront receives SeamAll.
@@ -307,7 +309,7 @@ Module modDressPrincess
 
         AddLineBP(gdpBShoulderDtPt, gdpRightBackDt)
         AddLineBP(ShoulderPt, gdpRightBackDt)
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        Call DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
         dpP1.X = BUDartPoint.X
         dpP1.Y = BUDartPoint.Y + 0.25
         AddArcBP(gdpBShoulderDtPt, dpP1, BUDartPoint)
@@ -377,6 +379,8 @@ Module modDressPrincess
             Call GetChest(FChest, BChest)
             Call GetWaist(FWaist, BWaist)
             Call GetHip(FHip, BHip)
+            Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             Call GetFrontSideWaist(FChest, FWaist, FSideWaist)
             HemAllowance = udtSetting.SeamAll
             Depth = udtMeas.Cb / 2
@@ -785,7 +789,7 @@ Module modDressPrincess
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 0.25
 
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 
         Call FilledCircleMarking(BUDartPoint)
 
