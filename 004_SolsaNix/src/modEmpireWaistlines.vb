@@ -321,7 +321,6 @@ Module modEmpireWaistlines
                 gActiveCAD.SetColor(-1, colUSBack)
                 AddLineBP(WaistRightDart, SideWaistPt)
                 AddLineBP(WaistRightDart, BUDartPoint)
-                AddLineBP(WaistRightDart, gdpEmpireBRDart)
                 gActiveCAD.SetLayer(-1, 104)
                 gActiveCAD.SetColor(-1, colUBack)
                 AddLineBP(WaistLeftDart, BUDartPoint)
