@@ -128,7 +128,7 @@ Module modEnableGarmentTypes
             udtStyle.LWaist = 1
             udtStyleText.LWaistline = "Casing"
             udtStyle.BClosure = 1
-            udtStyleText.UClosure = "Back Zipper"
+            udtStyleText.BClosure = "Back Zipper"
             udtStyle.LClosure = 3
             udtStyleText.LClosure = "Back Zipper"
             udtStyle.SleeveStyle = 2
@@ -248,7 +248,7 @@ Module modEnableGarmentTypes
             udtStyle.PantLenOption = 5
             udtStyleText.PantLenOption = "Pant"
             udtStyle.PantLegStyle = 1
-            udtStyleText.PantLegStyle = "Sliim Cut"
+            udtStyleText.PantLegStyle = "Slim Cut"
             udtStyle.CrotchPanel = True
             If udtGlobal.InterfaceStyle = 0 Then chkCrotchPanel.Checked = True
         End If
