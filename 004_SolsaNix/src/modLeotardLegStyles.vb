@@ -650,7 +650,7 @@ Module modLeotardLegStyles
 
                         dpP0.X = -(gdBodyWidth + BHip)
                         dpP0.Y = -(dHipDepth - 0.125)
-                        dpP1.X = -(gdBodyWidth + (BHip - 2))
+                        dpP1.X = -(gdBodyWidth + (BHip - 1.75))
                         dpP1.Y = -(dHipDepth + 2.25)
                         dpP2.X = -(gdBodyWidth + (BHip - 2.75))
                         dpP2.Y = -(dHipDepth + 2.75)
@@ -1176,6 +1176,8 @@ Module modLeotardLegStyles
                 dpP1.Y = -(Crotch - 0.5)
                 dpP2.X = -(gdBodyWidth - BInseam)
                 dpP2.Y = -(Crotch - 0.25)
+
+                LocatePtArc(dpP2, dpP1, dpP0, 5, BInseamPt)
 
                 P1.X = RDart1.X
                 P1.Y = RDart1.Y - 15
