@@ -12,8 +12,8 @@ Module modLoadControls
         '--Purpose: set appropriate values for current sloper style
 
         Try
-            ' gbLoadStyle stays True through every control write below and is cleared only after
-            ' SetStyleOptions. Anything that reads the flag while these values change sees a load
+            ' gbLoadStyle stays True through every control write below and is cleared after
+            ' SetStyleOptions or in the Catch block. Anything that reads the flag while these values change sees a load
             ' in progress, not a user edit.
             gbLoadStyle = True
             cmbStretch.SelectedIndex = udtSetting.StretchType
@@ -88,6 +88,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -144,6 +145,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -361,6 +363,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -492,6 +495,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -586,6 +590,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -650,6 +655,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
@@ -704,6 +710,7 @@ Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim erName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(erName, ex)
         End Try
