@@ -1105,6 +1105,7 @@ Module modLoadListBoxes
 
             End Select
 
+            lstPantStyle.SelectedItem = udtStyleText.LStyle
 
         Catch exc As Exception
             Dim sProcedure As String = System.Reflection.MethodBase.GetCurrentMethod().Name
