@@ -765,7 +765,7 @@ Module modMaillotStyles
         AddArcBP(BArmDepth, dpP1, dpTNotch)
 
 
-        gdBNeckLength = LENGTHOFARC(BArmDepth, dpP1, dpTNotch)
+        gdBArmLength = LENGTHOFARC(BArmDepth, dpP1, dpTNotch)
 
         'BOTTOM
         dpP1.X = -(gdBodyWidth - BHip)
@@ -852,10 +852,10 @@ Module modMaillotStyles
             ' CutLength is 16 + 1 - 9 - 3 = 5.
             CutLength = udtMeas.Cb + 1 - udtMeas.BustDepth - udtMeas.BustRadius
 
-            DrawNecklineFront(0, CutLength, BustAdj, udtSetting.SeamAll, 100, colUFront)
+            DrawNecklineFront(0, CutLength, BustAdj, udtSetting.SeamAll, 101, colUCFront)
 
-            ' DrawNecklineFront is given layer 100, so 101 is set again to keep the lines below on
-            ' the lining layer.
+            ' 101 is set again after DrawNecklineFront to keep the lines below on the lining
+            ' layer.
             gActiveCAD.SetLayer(-1, 101)
             gActiveCAD.SetColor(-1, colUCFront)
 
