@@ -1867,6 +1867,10 @@ Module modMarkings
                     gActiveCAD.EntityLength(lEHandle, dStraightTotal)
                     dArcTotal = 0
                     dLineTotal = 0
+                Case Else
+                    dLineTotal = 0
+                    dArcTotal = 0
+                    dStraightTotal = 0
             End Select
 
             dTotal = dTotal + dLineTotal + dArcTotal + dStraightTotal
@@ -1900,6 +1904,7 @@ Module modMarkings
         For lTempCount = 0 To (lEHSelectionCount - 1)
             lEType = gsDrawFrontCAD.GetKind(lEHandle)
             If lEType = 14 Then sMeasSelected = gsDrawFrontCAD.GetSymbolName(lEHandle)
+            Call gsDrawFrontCAD.NextSelected(lEHandle)
         Next lTempCount
         If lEType = 14 Then frmMain.sbShowMeas.Caption = sMeasSelected
     End Sub
@@ -1914,6 +1919,7 @@ Module modMarkings
         For lTempCount = 0 To (lEHSelectionCount - 1)
             lEType = gsDrawBackCAD.GetKind(lEHandle)
             If lEType = 14 Then sMeasSelected = gsDrawBackCAD.GetSymbolName(lEHandle)
+            Call gsDrawBackCAD.NextSelected(lEHandle)
         Next lTempCount
         If lEType = 14 Then frmMain.sbShowMeas.Caption = sMeasSelected
     End Sub
@@ -2819,7 +2825,7 @@ Module modMarkings
 
                     Select Case giGarmentType
                         Case 5
-                            If (udtStyleText.LStyle = "Princess") Or (udtStyle.BDarts = 1) Or (udtStyle.BDarts = 2) Or (udtStyle.BDarts = 3) Then
+                            If (udtStyleText.LDarts = "Princess") Or (udtStyle.BDarts = 1) Or (udtStyle.BDarts = 2) Or (udtStyle.BDarts = 3) Then
                                 ' dpP1 is replaced by a point 0.5 from dpP0, so these arcs end
                                 ' there rather than at the far end of the kneeline.
                                 dpP1.X = dpP0.X
