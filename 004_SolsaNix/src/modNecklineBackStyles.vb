@@ -949,7 +949,7 @@ Module modNecklineBackStyles
 		LegLength = LENGTHOFARC(CbNeckPt, dpP1, BNeckPt)
 		LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1, ArcPt)
 		LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1.25, P1)
-		gdBNeckLength = LENGTHOFARC(P0, P1, BNeckPt)
+		gdBNeckLength = LENGTHOFARC(ArcPt, P1, BNeckPt)
 		
 		CbWaistPt.X = CbNeckPt.X
 		CbWaistPt.Y = BackFinLength
