@@ -298,7 +298,7 @@ Module modNecklineCalculations
             gdpBNeckPt.Y = gdpBNeckPt.Y + (BustAdj * 2.0#)
         End If
         If (udtStyle.FDarts = 0) Then
-            gdpBShldPt.Y = BShldPt.Y + (BustAdj * 2.0#)
+            gdpBShldPt.Y = gdpBShldPt.Y + (BustAdj * 2.0#)
         End If
 
         ' Runs after the bust adjustment so the back heights copy the adjusted front ones. Dolman
