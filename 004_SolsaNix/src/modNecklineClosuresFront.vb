@@ -109,7 +109,7 @@ Module modNecklineClosuresFront
                     'DXF only
                     dpP0.X = 0#
                     dpP0.Y = FinLength
-                    Call AddLineBP(CfNeckPt, dpP1)
+                    Call AddLineBP(CfNeckPt, dpP0)
                 Else
                     'Pro version use only
                     dpP0.X = 0#
@@ -303,8 +303,8 @@ Module modNecklineClosuresFront
         If udtSetting.ButtonWidth >= 0.75 Then FExtension2 = 0.5
 
         Call DrawCF(CfHem, CfNeckPt)
-        gdFinCFLength = LINELENGTH(CfHem, dpP1)
-        gdStartButton = dpP1.Y
+        gdFinCFLength = LINELENGTH(CfHem, CfNeckPt)
+        gdStartButton = CfNeckPt.Y
 
         dpP0.X = -0.125
         dpP0.Y = CfNeckPt.Y - 1
