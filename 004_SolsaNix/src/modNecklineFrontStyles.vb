@@ -229,6 +229,7 @@ Friend Module modNecklineFrontStyles
             PtP.X = -PtP.X
             PtN.X = -PtN.X
             PtC.X = -PtC.X
+            PtNeck.X = -PtNeck.X
         End If
 
         AddLineBP(FNeckPt, PtP)
@@ -653,15 +654,18 @@ Friend Module modNecklineFrontStyles
         LinePt(P1, PtB, Cf, -gdRAngle, P1)
         LinePt(P2, PtA, Cf, -gdRAngle, P2)
 
-        AddArcBP(CfNeckPt, P0, PtB)
-        AddArcBP(PtB, P1, PtA)
-        AddArcBP(FNeckPt, P2, PtA)
-
         If giFBodySide = 1 Then
             FNeckPt.X = -FNeckPt.X
             PtA.X = -PtA.X
             PtB.X = -PtB.X
+            P0.X = -P0.X
+            P1.X = -P1.X
+            P2.X = -P2.X
         End If
+
+        AddArcBP(CfNeckPt, P0, PtB)
+        AddArcBP(PtB, P1, PtA)
+        AddArcBP(FNeckPt, P2, PtA)
 
     End Sub
 
