@@ -224,11 +224,10 @@ Friend Sub EnableBackNecklines(ByVal bEnabled As Boolean)
 	Try
     
 Select Case udtStyle.FNeckline
-	' These front necklines override the passed value and always disable and reset the back
-	' neckline list.
+	' These front necklines override the passed value and always disable the back neckline
+	' list.
 	Case 6, 7, 13, 14, 15, 16, 17, 18, 20, 21, 22, 23, 24, 46, 100
 		bEnabled = False
-		Call ResetBackNecklineOption()
 		
 	Case 8, 9, 10, 11, 12, 19
 
@@ -338,7 +337,7 @@ Select Case udtStyleText.UStyle		'lstTopStyle.SelectedItem
 				If udtStyle.BNeckline = 7 Then
 					udtStyle.BNeckline = 1
 					udtStyleText.BNeckline = "Jewel"
-					lstBNeckStyles.SelectedItem = udtStyle.BNeckline
+					lstBNeckStyles.SelectedItem = udtStyleText.BNeckline
 				End If
 		End Select
 
