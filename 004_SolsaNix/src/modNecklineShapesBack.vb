@@ -234,6 +234,13 @@ Module modNecklineShapesBack
 						dpP1.X = CBNeckPt.X - 0.5
 						dpP1.Y = CBNeckPt.Y
 						
+						dpP0.X = p3.X + 1
+						dpP0.Y = p3.Y
+						
+						AddLineBP(p3, dpP0)
+						
+						AddArcBP(CBNeckPt, dpP1, dpP0)
+						
 					Case Else
 						
 						dpP1.X = CBNeckPt.X + 0.5
@@ -488,6 +495,8 @@ Module modNecklineShapesBack
 		dpP0.Y = CBNeckPt.Y + udtSetting.BNeckHeight
 		
 		AddLineBP(dpP0, CBNeckPt)
+		
+		gdBNeckLength = LINELENGTH(dpP0, BNeckPt) + LINELENGTH(dpP0, CBNeckPt)
 		
 		If udtStyle.CbBoxPleat Then
 			
@@ -870,6 +879,8 @@ Module modNecklineShapesBack
 	Friend Sub DrawRaglanBackNeckline()
 		
 		Dim CBNeckPt As Point2d
+		
+		GetCbNeckPoint(CBNeckPt)
 		
 		gActiveCAD.SetLayer(-1, 104)
 		gActiveCAD.SetColor(-1, colUBack)
