@@ -633,11 +633,11 @@ Module modNecklineShapesFront
                 dpP1.X = dpP0.X - 0.25 + udtSetting.FNeckWidth
                 dpP1.Y = dpP0.Y + 0.25 + udtSetting.FNeckHeight
 
-                ' This branch leaves gdFNeckLength at its previous value; only the markings branch
-                ' sets it.
+                ' Both the boundary branch and the markings branch set gdFNeckLength.
                 If (udtStyle.CFBoxPleat Or (udtStyle.FDarts = 12)) Or _
                     udtStyleText.UStyle = "Bodysuit" Then
                     AddArcBP(dpP0, dpP1, FNeckPt)
+                    gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
                 Else
                     DrawArcMarkings(dpP0, dpP1, FNeckPt)
                     gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
@@ -1797,6 +1797,7 @@ Module modNecklineShapesFront
     Friend Sub DrawRaglanFrontNeckline(ByVal FrontFinLength As Double, _
                                        ByVal BustAdj As Double)
         Dim CfNeckPt As New Point2d
+        Dim RaglanArcLength As Double
 
         GetCfNeckPoint(CfNeckPt)
         GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -1833,8 +1834,9 @@ Module modNecklineShapesFront
 
                 ' The triangle, keyhole and diamond routines leave gdpFNeckPt alone, so these
                 ' lengths run to the original neck point.
+                RaglanArcLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
                 DrawTriangleNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
-                gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
+                gdFNeckLength = RaglanArcLength
 
             Case 11         ' KeyholeNeckline
                 dpP0.X = 0
@@ -1843,8 +1845,9 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 LocatePtArc(gdpFNeckPt, dpP1, dpP0, _
                              1.25, gdpFMidNeck)
+                RaglanArcLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
                 DrawKeyholeNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
-                gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
+                gdFNeckLength = RaglanArcLength
 
             Case 12         ' Diamond
                 dpP0.X = 0
@@ -1853,13 +1856,13 @@ Module modNecklineShapesFront
                 dpP1.Y = udtMeas.Cf + (BustAdj * 2) - 0.5
                 LocatePtArc(gdpFNeckPt, dpP1, dpP0, _
                              1.25, gdpFMidNeck)
+                RaglanArcLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
                 DrawDiamondNeckline(FrontFinLength, BustAdj, gdpFMidNeck)
-                gdFNeckLength = LENGTHOFARC(dpP0, dpP1, gdpFNeckPt)
+                gdFNeckLength = RaglanArcLength
 
             Case 3          ' ScoopNeckline
 
                 DrawScoopNeckline(gdpFMidNeck)
-                gdFNeckLength = LegLength + LINELENGTH(dpP2, gdpFMidNeck)
 
             Case 8          ' SweetHeartNeckline
                 DrawSweetHeartNeckline(gdpFMidNeck)
@@ -2087,7 +2090,7 @@ Module modNecklineShapesFront
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
                 dpP1.X = 2.25 - udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-                AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                AddArcBP(dpP0, dpP1, FNeckPt)
 
                 dpP0.X = 2 - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
@@ -2103,8 +2106,8 @@ Module modNecklineShapesFront
                 Locate(FShldPt, FNeckPt, (udtMeas.ShLth / 2) + 1.5, P1)
                 dAngle = INCHtoRAD(gdpBShldPt, P1, 1)
 
-                LegLength = LINELENGTH(dpP1, P1)
-                LinePt(dpP1, P1, LegLength, dAngle, P1)
+                LegLength = LINELENGTH(FShldPt, P1)
+                LinePt(FShldPt, P1, LegLength, dAngle, P1)
                 Locate(FNeckPt, P1, 1 / 4, dpP1)
                 dpP1.Y = dpP1.Y - 1 / 10
                 AddArcBP(FNeckPt, dpP1, P1)
@@ -2171,33 +2174,33 @@ Module modNecklineShapesFront
                 HypLength = gdpFNeckPt.Y - CfNeckPt.Y
                 SideLength = Math.Abs(gdpFNeckPt.X)
 
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - HypLength * 0.3
                 AddLineBP(FNeckPt, dpP1)
 
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = FNeckPt.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - HypLength * 0.3
-                dpP1.X = gdpFNeckPt.X + SideLength * 0.3
+                dpP1.X = FNeckPt.X - SideLength * 0.3
                 dpP1.Y = gdpFNeckPt.Y - HypLength * 0.3
                 AddLineBP(dpP0, dpP1)
-                dpP0.X = gdpFNeckPt.X + SideLength * 0.3
+                dpP0.X = FNeckPt.X - SideLength * 0.3
                 dpP0.Y = gdpFNeckPt.Y - HypLength * 0.3
-                dpP1.X = gdpFNeckPt.X + SideLength * 0.3
+                dpP1.X = FNeckPt.X - SideLength * 0.3
                 dpP1.Y = gdpFNeckPt.Y - HypLength * 0.67
                 AddLineBP(dpP0, dpP1)
-                dpP0.X = gdpFNeckPt.X + SideLength * 0.3
+                dpP0.X = FNeckPt.X - SideLength * 0.3
                 dpP0.Y = gdpFNeckPt.Y - HypLength * 0.67
-                dpP1.X = gdpFNeckPt.X + SideLength * 0.67
+                dpP1.X = FNeckPt.X - SideLength * 0.67
                 dpP1.Y = gdpFNeckPt.Y - HypLength * 0.67
                 AddLineBP(dpP0, dpP1)
-                dpP0.X = gdpFNeckPt.X + SideLength * 0.67
+                dpP0.X = FNeckPt.X - SideLength * 0.67
                 dpP0.Y = gdpFNeckPt.Y - HypLength * 0.67
-                dpP1.X = gdpFNeckPt.X + SideLength * 0.67
+                dpP1.X = FNeckPt.X - SideLength * 0.67
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 AddLineBP(dpP0, dpP1)
                 dpP0.X = 0
                 dpP0.Y = CfNeckPt.Y
-                dpP1.X = gdpFNeckPt.X + SideLength * 0.67
+                dpP1.X = FNeckPt.X - SideLength * 0.67
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 AddLineBP(dpP0, dpP1)
 
