@@ -761,7 +761,7 @@ Module modPMVSettingsTables
 
                 '   notch angle
                 sLabel = "Notch Angle:"
-                sData = RoundNum(udtSetting.NotchAngle * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtSetting.NotchAngle).ToString
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
                 Dim newTblRow4 As TableRow = table.Rows.InsertAfter((col))
                 col += 1
@@ -775,7 +775,7 @@ Module modPMVSettingsTables
 
                 '    lapel angle
                 sLabel = "Lapel Angle:"
-                sData = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtSetting.LapelAngle).ToString
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
                 Dim newTblRow6 As TableRow = table.Rows.InsertAfter((col))
                 col += 1
