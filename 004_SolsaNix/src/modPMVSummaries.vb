@@ -9,7 +9,7 @@ Module modPMVSummaries
 
         Try
 
-            Dim server As RichEditDocumentServer = New RichEditDocumentServer()
+            Using server As RichEditDocumentServer = New RichEditDocumentServer()
 
             doc = server.Document
             ' Inches govern the header and all tables until the reset before the drawings.
@@ -649,14 +649,22 @@ Module modPMVSummaries
             'CORRECTED 060322-END
 
             server.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.[OpenXml])   'CORRECTED 032522
+            End Using
 
         Catch ex As Exception
 
             ' On failure nothing is saved here. DisplaySummaries only checks that gsSummaryRTF
-            ' exists, so a file left by an earlier run would be loaded instead.
+            ' exists, so a file left by an earlier run is removed rather than loaded.
             ' GetCurrentMethod.Name passes "PMVCreateSummaries" as the error source.
             Dim strErrorSource As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(strErrorSource, ex)
+
+            Try
+                If File.Exists(gsSummaryRTF) Then
+                    File.Delete(gsSummaryRTF)
+                End If
+            Catch delEx As Exception
+            End Try
 
         End Try
 
