@@ -1533,9 +1533,10 @@ Module modPMVSummaryTables
 
             End Select
 
-            ' This block sets sLabel and sData without adding a row. The next row that is added
-            ' overwrites both values.
+            ' This block adds the Collar Band row only when the flag is set.
             If udtStyle.CollarBand = True Then
+                rw = tbl.Rows.InsertAfter(i)
+                i += 1
                 sLabel = "Collar Band:"
                 Select Case udtStyle.CollarBand
                     Case False
@@ -1543,6 +1544,7 @@ Module modPMVSummaryTables
                     Case True
                         sData = "Yes"
                 End Select
+                AddTableCells(tbl, i, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             End If
 
