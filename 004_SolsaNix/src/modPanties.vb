@@ -615,7 +615,7 @@ Module modPanties
             ' The front crotch depth has 1.5 added before scaling. For example, gdCrotchDepth 10
             ' and a factor of 0.9 give 10.35.
             Crotch = (gdCrotchDepth + 1.5) * udtSetting.FourWayStretchReduction
-            BCrotch = gdCrotchDepth + 2.75 * udtSetting.FourWayStretchReduction
+            BCrotch = (gdCrotchDepth + 2.75) * udtSetting.FourWayStretchReduction
 
             FSideWaist.X = -FHip
             FSideWaist.Y = 0
@@ -865,7 +865,7 @@ Module modPanties
             ' The front and back use the same hip width.
             BHip = FHip
             Crotch = (gdCrotchDepth + 1.5) * udtSetting.FourWayStretchReduction
-            BCrotch = gdCrotchDepth + 2.75 * udtSetting.FourWayStretchReduction
+            BCrotch = (gdCrotchDepth + 2.75) * udtSetting.FourWayStretchReduction
 
             FSideWaist.X = -FHip
             FSideWaist.Y = 0
@@ -1021,7 +1021,7 @@ Module modPanties
             DrawStyleText(dpP0, 108)
             dpP0.X = -(gdBodyWidth - 4)
             dpP0.Y = -2
-            gsPieceName = "Pantes Back"
+            gsPieceName = "Panties Back"
             DrawText(dpP0, 112)
             dpP0.X = -1.5
             dpP0.Y = -(Crotch + 1)
