@@ -739,7 +739,7 @@ Module modPantsNavigation
                 udtStyleText.LWaistline = "Casing"
                 WaistBtns(udtStyle.LWaist).Checked = True
                 udtStyle.WaistFit = 3
-                udtStyleText.WaistDart = "Unfitted"
+                udtStyleText.WaistFit = "Unfitted"
                 WaistFitBtns(3).Checked = True
         End Select
 
@@ -813,14 +813,16 @@ Module modPantsNavigation
 
         End Select
 
-        ' This last step sets LClosure from WaistFit alone, so it decides the final closure for
-        ' every caller of this method.
+        ' This last step moves a closure that the waist fit does not allow: a fitted waist takes
+        ' 3 in place of 0 or 15; an unfitted waist takes none, and closure 15 off a casing falls back to 0.
         If udtStyle.WaistFit = 1 Then
             LClosureBtns(0).Enabled = False
-            udtStyle.LClosure = 3
-            udtStyleText.LClosure = "Back Zipper"
-            LClosureBtns(udtStyle.LClosure).Checked = True
-        Else
+            If udtStyle.LClosure = 0 Or udtStyle.LClosure = 15 Then
+                udtStyle.LClosure = 3
+                udtStyleText.LClosure = "Back Zipper"
+                LClosureBtns(udtStyle.LClosure).Checked = True
+            End If
+        ElseIf udtStyle.WaistFit = 3 Or (udtStyle.LClosure = 15 And udtStyle.LWaist <> 1) Then
             udtStyle.LClosure = 0
             udtStyleText.LClosure = "No Closure"
             LClosureBtns(udtStyle.LClosure).Checked = True
@@ -957,7 +959,7 @@ Module modPantsNavigation
             Select Case udtStyleText.LStyle
                 Case "Boyfriend", "No Ss Boyfriend"
                     HemBtns(1).Enabled = False
-                    If udtStyle.HemlineTreatment = 5 Then
+                    If udtStyle.HemlineTreatment = 1 Then
                         udtStyle.HemlineTreatment = 0
                         udtStyleText.HemlineTreatment = "None"
                         HemBtns(udtStyle.HemlineTreatment).Checked = True
