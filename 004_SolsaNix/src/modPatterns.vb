@@ -325,7 +325,7 @@ Friend Module modPatterns
                                     Case Else : Call DressOffShoulderFront()
                                 End Select
                                 Select Case udtStyle.BDarts
-                                    Case 1 : Call DressHalterArmscyePrincessBack()
+                                    Case 2 : Call DressHalterArmscyePrincessBack()
                                     Case Else : Call DressHalterBack()
                                 End Select
                             Case Else
@@ -334,7 +334,7 @@ Friend Module modPatterns
                                     Case Else : Call SheathOffShoulderFront()
                                 End Select
                                 Select Case udtStyle.BDarts
-                                    Case 1 : Call HalterSheathArmscyePrincessBack()
+                                    Case 2 : Call HalterSheathArmscyePrincessBack()
                                     Case Else : Call HalterSheathBack()
                                 End Select
 
@@ -551,7 +551,7 @@ Friend Module modPatterns
                         End Select
 
                         Select Case udtStyle.BDarts
-                            Case 1 : Call DressHalterArmscyePrincessBack()
+                            Case 2 : Call DressHalterArmscyePrincessBack()
                             Case Else : Call DressHalterBack()
                         End Select
 
@@ -562,7 +562,7 @@ Friend Module modPatterns
                         End Select
 
                         Select Case udtStyle.BDarts
-                            Case 1 : Call HalterSheathArmscyePrincessBack()
+                            Case 2 : Call HalterSheathArmscyePrincessBack()
                             Case Else : Call HalterSheathBack()
                         End Select
 
@@ -775,8 +775,8 @@ Friend Module modPatterns
                             Case Else : Call DressHalterFront()
                         End Select
 
-                        Select Case udtStyle.FDarts
-                            Case 1 : Call DressHalterArmscyePrincessBack()
+                        Select Case udtStyle.BDarts
+                            Case 2 : Call DressHalterArmscyePrincessBack()
                             Case Else : Call DressHalterBack()
                         End Select
                     Case Else
@@ -785,8 +785,8 @@ Friend Module modPatterns
                             Case Else : Call HalterSheathFront()
                         End Select
 
-                        Select Case udtStyle.FDarts
-                            Case 1 : Call HalterSheathArmscyePrincessBack()
+                        Select Case udtStyle.BDarts
+                            Case 2 : Call HalterSheathArmscyePrincessBack()
                             Case Else : Call HalterSheathBack()
                         End Select
 
