@@ -106,7 +106,7 @@ Module modResetComponentOptions
         End Select
 
         If Not lstBNeckStyles Is Nothing And udtGlobal.InterfaceStyle = gciClassic Then
-            lstBNeckStyles.SelectedItem = udtStyle.BNeckline
+            lstBNeckStyles.SelectedItem = udtStyleText.BNeckline
         End If
         Select Case udtGlobal.InterfaceStyle
             Case gciDesigner
