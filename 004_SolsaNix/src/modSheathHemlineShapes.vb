@@ -649,8 +649,8 @@ Friend Module modSheathHemlineShapes
         Call GetDressWaistLength(FrontFinLength, BackFinLength, HemAllowance)
         'Calculate bottom of back
         Select Case udtStyle.ULength
-            ' Length 0 is not listed here, so for it CbHem and BSideHem keep the values passed in.
-            Case 1, 4
+            ' Lengths 0, 1 and 4 put the hem on Y=0, and 2 and 3 use the computed back length.
+            Case 0, 1, 4
                 CbHem.X = -gdBodyWidth
                 CbHem.Y = 0.0#
                 BSideHem.X = BSideHip.X
@@ -741,15 +741,11 @@ Friend Module modSheathHemlineShapes
     End Sub
 
     Friend Sub ScarfHemBack(ByVal BSideWaist As modStructures.Point2d)
-        ' This local Integer hides the module-level BackFinLength, so the module field is not
-        ' updated. With Option Strict Off the Double is rounded on assignment using banker's
-        ' rounding: FinLength 20.5 gives -20 and 21.5 gives -22. Every back scarf point therefore
-        ' uses a whole-number length.
-        Dim BackFinLength As Integer = -udtSetting.FinLength
+        ' This sets the module-level BackFinLength, so later routines see the back scarf length.
+        BackFinLength = -udtSetting.FinLength
         HemAllowance = udtSetting.SeamAll
         Dim BSideComponent As modStructures.Point2d
-        ' This mirrors the front, measured from the centre back, using the rounded local
-        ' BackFinLength.
+        ' This mirrors the front, measured from the centre back, using BackFinLength.
         BSideComponent.X = -(gdBodyWidth - (udtMeas.HipCir / 2))
         BSideComponent.Y = (BackFinLength * 0.67)
         Call Locate(BSideWaist, BSideComponent, udtSetting.FinLength, BSideComponent)
