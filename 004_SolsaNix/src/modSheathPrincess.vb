@@ -953,6 +953,8 @@ Friend Sub SheathArmscyePrincessFront()
         Call DrawBackShoulderLine(gdpBNeckPt, gdpBShldPt)
         ' Runs after the back neckline is drawn and before the armhole that uses BArmDepth.
         Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
@@ -2198,6 +2200,12 @@ Friend Sub SheathArmscyePrincessFront()
             dpP0.Y = ArmscyeTop.Y
 
             Call OffShoulderFrontNeckline(dpP0, FrontFinLength, LayerFrontStyle, colUFront)
+
+            NeckPt.X = gdpFNeckPt.X
+            NeckPt.Y = gdpFNeckPt.Y
+
+            ShoulderPt.X = gdpFShldPt.X
+            ShoulderPt.Y = gdpFShldPt.Y
 
             gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
 
