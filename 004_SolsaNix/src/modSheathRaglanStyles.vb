@@ -75,9 +75,10 @@ Module modSheathRaglanStyles
             gActiveCAD.SetColor(-1, colUFront)
             dpP1.X = gdpFShldPt.X + 0.125
             dpP1.Y = gdpFShldPt.Y - 0.75
-            ' This reads the gdFArmLength held on entry, because CalcRaglanSleeveFrontArmhole
-            ' recomputes it only at the end of this sub. The two distances differ by 0.25: a
+            ' The arm length is measured here along this arc, and CalcRaglanSleeveFrontArmhole
+            ' recomputes it at the end of this sub. The two distances differ by 0.25: a
             ' length of 10 gives 4 and 3.75.
+            gdFArmLength = LENGTHOFARC(gdpFShldPt, dpP1, FArmDepth)
             LocatePtArc(FArmDepth, dpP1, gdpFShldPt, (gdFArmLength / 2) - 1, gdpFMidArm)
             LocatePtArc(FArmDepth, dpP1, gdpFShldPt, (gdFArmLength / 2) - 1.25, gdpFLowerArm)
             LocateMid(gdpFMidArm, gdpFMidNeck, gdpFMidChest)
@@ -139,8 +140,9 @@ Module modSheathRaglanStyles
         ' back side seams come out the same length. The front drawing must set that value before
         ' this sub runs.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
-        ' This reads the gdBArmLength held on entry, because CalcRaglanSleeveBackArmhole
-        ' recomputes it only after the piece is drawn.
+        ' The arm length is measured here along this arc, and CalcRaglanSleeveBackArmhole
+        ' recomputes it after the piece is drawn.
+        gdBArmLength = LENGTHOFARC(gdpBShldPt, UarmMid, BArmDepth)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, (gdBArmLength / 2) - 1, gdpBMidArm)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, (gdBArmLength / 2) - 1.25, gdpBLowerArm)
         LocateMid(gdpBMidArm, gdpBMidNeck, gdpBMidChest)
