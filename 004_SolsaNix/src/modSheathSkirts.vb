@@ -863,13 +863,13 @@ Module modSheathSkirts
 			BSideHip.Y = -udtSetting.HipDepth
 		End If
 		CalcBackSkirtHemline(BPoint, BSideHip, BSideHem)
-		BLDartPoint.X = BLDartPoint.X
-		BLDartPoint.Y = -udtSetting.LBDartLength
+		modSheathSkirts.BLDartPoint.X = BLDartPoint.X
+		modSheathSkirts.BLDartPoint.Y = -udtSetting.LBDartLength
 		BCenterHem.X = BLDartPoint.X
 		BCenterHem.Y = BPoint.Y
 		' Same 0.5 lift of the dart point as on the front, applied to the back dart.
 		If BPoint.Y > -udtSetting.LBDartLength Then
-			BLDartPoint.Y = BPoint.Y + 0.5
+			modSheathSkirts.BLDartPoint.Y = BPoint.Y + 0.5
 		End If
 		Select Case udtStyle.ULength
 			Case 1, 2
@@ -884,8 +884,8 @@ Module modSheathSkirts
 				If BSideWaist.X > BSideHem.X Then
 					AddLineBP(BSideWaist, BSideHip)
 				Else
-					If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-						AddLineBP(FSideWaist, BSideHip)
+					If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+						AddLineBP(BSideWaist, BSideHip)
 					Else
 						dpP1.X = BSideHem.X
 						dpP1.Y = BSideHem.Y + 0.25
@@ -898,10 +898,10 @@ Module modSheathSkirts
 		ElseIf BSideHem.Y > -udtSetting.HipDepth Then
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
 				If BSideWaist.X > BSideHem.X Then
-					AddLineBP(BSideWaist, BSideHip)
+					AddLineBP(BSideWaist, BSideHem)
 				Else
-					If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-						AddLineBP(FSideWaist, BSideHip)
+					If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+						AddLineBP(BSideWaist, BSideHem)
 					Else
 						dpP1.X = BSideHem.X
 						dpP1.Y = BSideHem.Y + 0.25
@@ -928,7 +928,7 @@ Module modSheathSkirts
 		End If
 		' The back hem-shape call takes the left dart before the right, the opposite of the front
 		' call.
-		SkirtBackPrincessHemShapes(BPoint, BCenterHem, WaistLeftDart, WaistRightDart, BLDartPoint, BSideHem)
+		SkirtBackPrincessHemShapes(BPoint, BCenterHem, WaistLeftDart, WaistRightDart, modSheathSkirts.BLDartPoint, BSideHem)
 		If udtStyle.ULength = 2 Or udtStyle.ULength = 1 Then
 			' The back uses gdBackXOffset as its X, where the front uses 0.
 			dpP0.X = gdBackXOffset
@@ -1070,7 +1070,6 @@ Module modSheathSkirts
 			DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
 			gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem)
 			gdFHemline = gdFHemline + gdHemLength
-			gdFHemline = gdFHemline + gdBHemlineExt
 			' From here on the centre-front piece is drawn on layer 100.
 			gActiveCAD.SetLayer(-1, 100)
 			gActiveCAD.SetColor(-1, colUFront)
@@ -1107,7 +1106,7 @@ Module modSheathSkirts
 			dpP1.X = CfHem.X - 0.25
 			dpP1.Y = CfHem.Y
 			DrawHemlineCurve(CfHem, dpP1, FCenterHem)
-			gdFHemline = LENGTHOFARC(CfHem, dpP1, FCenterHem)
+			gdFHemline = gdFHemline + LENGTHOFARC(CfHem, dpP1, FCenterHem)
 			gdFHemline = gdFHemline + gdFHemlineExt
 			If udtSetting.SeamAll > 0 Then
 				Call DrawFlaredGoredFrontHemline(CfHem, WaistRightDart, WaistLeftDart, FlareWaistpt, FCenterHem, SideFrontHem, FSideHem)
@@ -1253,7 +1252,7 @@ Module modSheathSkirts
 				LegLength = LINELENGTH(BLDartPoint, BCenterHem)
 				Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
 				AddLineBP(BLDartPoint, BCenterHem)
-			ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+			ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 				AddLineBP(WaistLeftDart, BLDartPoint)
 				FilledCircleMarking(BLDartPoint)
 				BCenterHem.X = BLDartPoint.X
@@ -1429,10 +1428,10 @@ Module modSheathSkirts
 				BSideHem.Y = -udtSetting.FinLength
 			End If
 			If BSideWaist.X > BSideHem.X Then
-				AddLineBP(BSideWaist, BSideHip)
+				AddLineBP(BSideWaist, BSideHem)
 			Else
-				If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-					AddLineBP(FSideWaist, BSideHip)
+				If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+					AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
@@ -1445,10 +1444,10 @@ Module modSheathSkirts
 			End If
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
 				If BSideWaist.X > BSideHem.X Then
-					AddLineBP(BSideWaist, BSideHip)
+					AddLineBP(BSideWaist, BSideHem)
 				Else
-					If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-						AddLineBP(FSideWaist, BSideHip)
+					If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+						AddLineBP(BSideWaist, BSideHem)
 					Else
 						dpP1.X = BSideHem.X
 						dpP1.Y = BSideHem.Y + 0.25
@@ -1457,7 +1456,7 @@ Module modSheathSkirts
 				End If
 			Else
 				If udtStyle.ULength <> 3 Then
-					BSideHem.Y = FrontFinLength
+					BSideHem.Y = -udtSetting.FinLength
 				End If
 				AddLineBP(BSideWaist, BSideHem)
 			End If
@@ -1467,10 +1466,10 @@ Module modSheathSkirts
 			End If
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
 				If BSideWaist.X > BSideHem.X Then
-					AddLineBP(BSideWaist, BSideHip)
+					AddLineBP(BSideWaist, BSideHem)
 				Else
-					If Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-						AddLineBP(FSideWaist, BSideHip)
+					If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+						AddLineBP(BSideWaist, BSideHem)
 					Else
 						dpP1.X = BSideHem.X
 						dpP1.Y = BSideHem.Y + 0.25
@@ -1479,7 +1478,7 @@ Module modSheathSkirts
 				End If
 			Else
 				If udtStyle.ULength <> 3 Then
-					BSideHem.Y = FrontFinLength
+					BSideHem.Y = -udtSetting.FinLength
 				End If
 				AddLineBP(BSideWaist, BSideHem)
 			End If
@@ -1918,16 +1917,16 @@ Module modSheathSkirts
 			BackHipPt.Y = SideBLDartPoint.Y
 			BaclWaistPt.X = SideBLDartPoint.X
 			BaclWaistPt.Y = SideBLDartPoint.Y
-			AddLineBP(SideWaistRightDart, SideBLDartPoint)
+			AddLineBP(SideWaistLeftDart, SideBLDartPoint)
 			LegLength = LINELENGTH(BackHipPt, SideBackHempt)
-			Call LinePt(BackHipPt, SideBackHempt, LegLength, -dAngle, SideBackHempt)
+			Call LinePt(BackHipPt, SideBackHempt, LegLength, dAngle, SideBackHempt)
 			AddLineBP(BackHipPt, SideBackHempt)
 			BackHipPt.X = BLDartPoint.X
 			BackHipPt.Y = BLDartPoint.Y
-			AddLineBP(BLDartPoint, WaistLeftDart)
+			AddLineBP(BLDartPoint, WaistRightDart)
 			AddLineBP(BLDartPoint, BackHipPt)
 			LegLength = LINELENGTH(BackHipPt, SideBackHem)
-			Call LinePt(BackHipPt, SideBackHem, LegLength, dAngle, SideBackHem)
+			Call LinePt(BackHipPt, SideBackHem, LegLength, -dAngle, SideBackHem)
 			AddLineBP(BackHipPt, SideBackHem)
 			FilledRectangleMarking(BLDartPoint)
 			FilledRectangleMarking(SideBLDartPoint)
@@ -1946,7 +1945,7 @@ Module modSheathSkirts
 			LegLength = LINELENGTH(BLDartPoint, BCenterHem)
 			Call LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
 			AddLineBP(BLDartPoint, BCenterHem)
-		ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+		ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 			AddLineBP(WaistLeftDart, BLDartPoint)
 			FilledCircleMarking(BLDartPoint)
 			BCenterHem.X = BLDartPoint.X
@@ -2141,7 +2140,7 @@ Module modSheathSkirts
 			Else
 				DrawHemlineCurve(BSideHem, dpP1, BCenterHem)
 			End If
-			LegLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+			LegLength = LENGTHOFARC(BSideHem, dpP1, BCenterHem)
 			gActiveCAD.SetLayer(-1, 104)
 			gActiveCAD.SetColor(-1, colUBack)
 			AddLineBP(MidBSideWaist, BCenterHem)
