@@ -304,11 +304,11 @@ Module modSheathStyles
         BackNeckPt.X = gdpBNeckPt.X
         BackNeckPt.Y = gdpBNeckPt.Y
 
-        ShoulderPt.X = ShoulderPt.X
-        ShoulderPt.Y = ShoulderPt.Y
+        ShoulderPt.X = gdpBShldPt.X
+        ShoulderPt.Y = gdpBShldPt.Y
 
-        ' ShoulderPt is not loaded from gdpBShldPt in this sub. It carries the value last set by
-        ' another sub in this module, so the call order decides where the shoulder line ends.
+        ' ShoulderPt is loaded from gdpBShldPt above, so the shoulder line ends at the back
+        ' shoulder point.
         DrawBackShoulderLine(BackNeckPt, ShoulderPt)
 
         UarmMid.X = ShoulderPt.X - 0.125
@@ -694,7 +694,7 @@ Module modSheathStyles
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
         If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X  '  if sheath?????
 
         AddLineBP(BArmDepth, BSideWaist)
@@ -967,7 +967,7 @@ Module modSheathStyles
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
 
         DrawBackSideWaist(BSideWaist, BArmDepth, BackFinLength)
 
