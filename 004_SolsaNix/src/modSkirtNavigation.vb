@@ -69,11 +69,13 @@ Module modSkirtNavigation
                         EnableLowerClosures(True)
                         ' Button index matches the LClosure value: 0 is "No Closure" and 3 is
                         ' "Back Zipper". A fitted waist must have a closure, so none is disabled
-                        ' and back zipper is selected.
+                        ' and back zipper replaces a choice of none.
                         LClosureBtns(0).Enabled = False ' disable none
-                        udtStyle.LClosure = 3
-                        udtStyleText.LClosure = "Back Zipper"
-                        LClosureBtns(udtStyle.LClosure).Checked = True
+                        If udtStyle.LClosure = 0 Then
+                            udtStyle.LClosure = 3
+                            udtStyleText.LClosure = "Back Zipper"
+                            LClosureBtns(udtStyle.LClosure).Checked = True
+                        End If
                     End If
             End Select
         Catch ex As Exception
