@@ -1199,6 +1199,9 @@ Module modSlackStyles
                         Case 4
                             dpP0.X = 0
                             dpP0.Y = -(CfWaistPt.Y + 7)
+                        Case Else
+                            dpP0.X = 0
+                            dpP0.Y = -CfWaistPt.Y
                     End Select
 
                     SeparatePieces(108, dpP0)
@@ -1346,6 +1349,9 @@ Module modSlackStyles
                     Case 4
                         dpP0.X = gdBackXOffset
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = gdBackXOffset
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
             Case Else
                 dpP0.X = FSideHip.X
@@ -1474,6 +1480,8 @@ Module modSlackStyles
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 4
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.Y = -CfWaistPt.Y
                 End Select
                 dpP0.X = 2
                 SeparatePieces(113, dpP0)
@@ -2051,9 +2059,9 @@ Module modSlackStyles
 
             Case 2, 4
                 'Variable, Fixed 1/2" elastic width 
-                AddLineBP(CbWaistPt, RDart1)
+                AddLineBP(CbWaistPt, LDart1)
                 ' The recorded back waist is the full CB-to-side length, though the drawn line
-                ' stops at RDart1.
+                ' stops at LDart1.
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
