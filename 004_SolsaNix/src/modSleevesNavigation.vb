@@ -646,11 +646,11 @@ Module modSleevesNavigation
                     ' Warm Up gets no hem or seam choice and is never detachable. This overrides
                     ' the detachable enable made above for style 32.
                     If udtStyleText.UStyle = "Warm Up" Then
-                        EnableSleeveHemShape(False)
-                        EnableSleeveUnderarmSeam(False)
                         chkDetachableSleeve.Enabled = False
                         chkDetachableSleeve.Checked = False
                         udtStyle.SleeveDetachable = False
+                        EnableSleeveHemShape(False)
+                        EnableSleeveUnderarmSeam(False)
                     Else
                         ' A Two Piece raglan keeps hem shapes locked while seams stay open.
                         Select Case udtStyleText.RaglanStyle
@@ -1363,7 +1363,8 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
 
@@ -1390,7 +1391,8 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1421,7 +1423,8 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                            cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1485,7 +1488,8 @@ Module modSleevesNavigation
                     udtStyle.SleeveLenOption = 4
                     udtStyleText.SleeveLenOption = "Wrist"
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                    udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                 ' Hems 5 and 6 take no cuff. The cuff is cleared here and the cuff fields are
                 ' disabled at the end.
                 Case 5, 6
