@@ -28,7 +28,7 @@ Module modSloperNavigation
 					udtStyle.ULength = 0
 					udtStyleText.ULength = "No Waistline"
 					udtStyle.BClosure = 1
-					udtStyleText.UClosure = "Back Zipper"
+					udtStyleText.BClosure = "Back Zipper"
 					udtStyle.LClosure = 3
 					udtStyleText.LClosure = "Back Zipper"
 					udtStyle.FDarts = 0
