@@ -154,10 +154,10 @@ Module modSloperStyles
 		FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
 		FChest = FChest + udtShell.SideArmPoint
 
-		CalcSloperSheathSideBustDart(FUDartPoint, SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter)
-
 		SloperFShoulderPt.X = -FSw
 		SloperFShoulderPt.Y = FShHt + BustAdj * 2
+
+		CalcSloperSheathSideBustDart(FUDartPoint, SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter)
 
 		UarmMid.X = SloperFShoulderPt.X + 1 * 0.125
 		UarmMid.Y = SloperFShoulderPt.Y - 0.75
@@ -293,10 +293,7 @@ Module modSloperStyles
 			FSideHip.Y = -udtShell.HipDepth
 
 			CalcSloperSheathSideBustDart(FUDartPoint, SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter)
-			' The dart routine moved FArmDepth by ArmDrop, so it is put back to chest width and
-			' depth before the armhole is drawn.
-			FArmDepth.X = -FChest
-			FArmDepth.Y = Depth
+			' The dart routine moved FArmDepth by ArmDrop, and the armhole is drawn from that point.
 			GetSloperFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 			FArmDepth.Y = FArmDepth.Y + BustAdj * 2
 			UarmMid.X = SloperFShoulderPt.X + 1 * 0.125
@@ -539,12 +536,12 @@ Module modSloperStyles
 
 			' The cap factor comes from the last increment the armhole drop loop reached, so
 			' GetSloperArmDrop and the bodice must run before the sleeve.
-			Dim dTrueCapIncrement = 0.5 - gdSloperCapIncrement
+			Dim dTrueCapIncrement = 0.5 - gdSloperCapIncrement * 2
 
 			Dim dHalfArm = (BArmLength + FArmLength) / 2 * dTrueCapIncrement '//measured diagonally from armscye to sleeve, with split on cap height
 
 			' ElbowPitch is the cap top height. With armholes 9 and 8 and increment 0.02 it is 8.5
-			' * 0.48 = 4.08 above the underarm line at SleeveLength.
+			' * 0.46 = 3.91 above the underarm line at SleeveLength.
 			ElbowPitch = (BArmLength + FArmLength) / 2 * dTrueCapIncrement + udtShell.SleeveLength
 
 			BtmArmsThickness = Math.Sqrt(BArmLength ^ 2 - dHalfArm ^ 2)   '//the part of arm that hangs below the level of seat of cap
@@ -969,7 +966,7 @@ Module modSloperStyles
 						dpP0.Y = -(udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2)
 						SeparatePieces(198, dpP0)
 					Case "Sweat Pants", "Work Out", "Dojo Pants"
-						SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase + udtSetting.WaistbandWidth * 2
+						SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase + udtSetting.WaistbandWidth * 2
 						dpP0.X = gdSloperXOffset
 						dpP0.Y = -(CFront - SideLength)
 						SeparatePieces(198, dpP0)
@@ -978,7 +975,7 @@ Module modSloperStyles
 					Case "Boxers"
 
 					Case "Tap Pants"
-						SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase
+						SideLength = udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase
 						dpP0.X = gdSloperXOffset
 						dpP0.Y = -(SideLength - gdSloperYOffset)
 						SeparatePieces(198, dpP0)
@@ -1167,6 +1164,8 @@ Module modSloperStyles
 			Case Else
 				FWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4
 				BWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4
+				FHip = (udtMeas.HipCir + udtShell.HipEase) / 4
+				BHip = (udtMeas.HipCir + udtShell.HipEase) / 4
 				Select Case udtShell.WaistFit
 					Case Is = 2
 						FWaist = FWaist + (FHip - FWaist) / 2
@@ -1182,9 +1181,6 @@ Module modSloperStyles
 					FWaist = FWaist + udtShell.SsMove
 					BWaist = BWaist + System.Math.Abs(udtShell.SsMove)
 				End If
-
-				FHip = (udtMeas.HipCir + udtShell.HipEase) / 4
-				BHip = (udtMeas.HipCir + udtShell.HipEase) / 4
 
 				If udtShell.SsMove > 0 Then
 					FHip = FHip + udtShell.SsMove
@@ -1352,9 +1348,9 @@ Module modSloperStyles
 			ChestDiff = (udtMeas.ChestCir + udtShell.ChestEase) / 4 - BChest
 			If ChestDiff < 0 Then ChestDiff = 0
 			FChest = (udtMeas.ChestCir + udtShell.ChestEase) / 4 + ChestDiff
+			FChest = FChest + udtShell.SideArmPoint
 		End If
 
-		FChest = FChest + udtShell.SideArmPoint
 		FHip += udtShell.SideHipPoint
 
 		Dim WaistDartAngle, Dart90 As Double
