@@ -236,6 +236,9 @@ Module modSwimwearNavigation
                         LDartBtns(0).Enabled = False
                         LDartBtns(1).Enabled = False
                         LDartBtns(2).Enabled = False
+                        udtStyle.LDarts = 0
+                        udtStyleText.LDarts = "None"
+                        LDartBtns(udtStyle.LDarts).Checked = True
                         udtStyle.LStyle = 1
                         udtStyleText.LStyle = "Classic"
                         CType(lstSkirtStyles, BaseListBoxControl).SelectedItem = udtStyleText.LStyle
@@ -617,11 +620,11 @@ Module modSwimwearNavigation
         PantyBtns(6).Enabled = bEnabled
 
         ' Outside a style load, disabling the panty styles also puts the selection back on button
-        ' 1 and sets udtStyle.LStyle to 1.
+        ' 1 and sets udtStyle.PantyStyle to 1.
         If gbLoadStyle = False And bEnabled = False Then
-            udtStyle.LStyle = 1
-            udtStyleText.LStyle = "Briefs"
-            PantyBtns(udtStyle.LStyle).Checked = True
+            udtStyle.PantyStyle = 1
+            udtStyleText.PantyStyle = "Briefs"
+            PantyBtns(udtStyle.PantyStyle).Checked = True
         End If
 
 	End Sub
@@ -676,7 +679,7 @@ Module modSwimwearNavigation
 
                             udtStyle.BNeckline = 1
                             udtStyleText.BNeckline = "Jewel"
-                            CType(lstBNeckStyles, BaseListBoxControl).SelectedItem = udtStyle.BNeckline
+                            CType(lstBNeckStyles, BaseListBoxControl).SelectedItem = udtStyleText.BNeckline
                     End Select
 
                 ' Front necklines 6 and 7 disable the back necklines and force back neckline 4.
