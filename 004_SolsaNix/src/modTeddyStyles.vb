@@ -500,6 +500,10 @@ Module modTeddyStyles
             ' SBR is a third of BraLength down from SBL. With BraLength 9 it lands at (0, 6),
             ' where the bra top meets the bra bottom.
             Locate(SBL, dpP1, BraLength / 3, SBR)
+            ShoulderRightX = -ShoulderPt.X
+            ShoulderRightY = ShoulderPt.Y
+            ArmDepthX = FChest
+            ArmDepthY = Depth
             dpP0.X = -ShoulderRightX
             dpP0.Y = ShoulderRightY + BustAdj * 2
             dpP1.X = -ArmDepthX
@@ -520,6 +524,7 @@ Module modTeddyStyles
             LegLength = LINELENGTH(ShoulderRight, FUDartPoint)
             LinePt(FUDartPoint, ShoulderRight, LegLength, SideBustAngle, ShoulderLeft)
             ShoulderDartAngle = CalcAngle(FUDartPoint, ShoulderRight, ShoulderLeft)
+            WaistMaxDartWidth = (FHip - 0.25) - FWaist
             dpP0.X = FUDartPoint.X - WaistMaxDartWidth / 2
             dpP0.Y = 0
             ' The left dart leg is half the bust point height from the bust point. The right leg
