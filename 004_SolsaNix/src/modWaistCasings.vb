@@ -1962,7 +1962,8 @@ Module modWaistCasings
                 ' dptSSRDart is both an input and the output here, so this call has to follow the
                 ' Y adjustment above it.
                 FindInt(dpP0, dptSSRDart, gdpEmpireFSideWaist, CfWaistPt, dptSSRDart)
-                FindInt(dpP0, dptSSRDart, gdpEmpireFSideWaist, CfWaistPt, dptSSLDart)
+                dpP0.X = dptSSLDart.X
+                FindInt(dpP0, dptSSLDart, gdpEmpireFSideWaist, CfWaistPt, dptSSLDart)
             Case 3
                 CfWaistPt.Y = CfWaistPt.Y - udtSetting.CfWaistDepth
                 dptSSRDart.Y = dptSSRDart.Y - (udtSetting.CfWaistDepth / 2)
@@ -1970,7 +1971,8 @@ Module modWaistCasings
                 dpP0.X = dptSSRDart.X
                 dpP0.Y = 0
                 FindInt(dpP0, dptSSRDart, gdpEmpireFSideWaist, CfWaistPt, dptSSRDart)
-                FindInt(dpP0, dptSSRDart, gdpEmpireFSideWaist, CfWaistPt, dptSSLDart)
+                dpP0.X = dptSSLDart.X
+                FindInt(dpP0, dptSSLDart, gdpEmpireFSideWaist, CfWaistPt, dptSSLDart)
         End Select
 
         ' Reset to the origin because every closure branch below draws from (0, 0).
@@ -2074,7 +2076,8 @@ Module modWaistCasings
                 dpP0.X = dptSSRDart.X
                 dpP0.Y = 0
                 FindInt(dpP0, dptSSRDart, gdpEmpireBSideWaist, CbWaistPt, dptSSRDart)
-                FindInt(dpP0, dptSSRDart, gdpEmpireBSideWaist, CbWaistPt, dptSSLDart)
+                dpP0.X = dptSSLDart.X
+                FindInt(dpP0, dptSSLDart, gdpEmpireBSideWaist, CbWaistPt, dptSSLDart)
             Case 3
                 CbWaistPt.Y = CbWaistPt.Y - udtSetting.CbWaistDepth
                 dptSSRDart.Y = dptSSRDart.Y - (udtSetting.CbWaistDepth / 2)
@@ -2082,7 +2085,8 @@ Module modWaistCasings
                 dpP0.X = dptSSRDart.X
                 dpP0.Y = 0
                 FindInt(dpP0, dptSSRDart, gdpEmpireBSideWaist, CbWaistPt, dptSSRDart)
-                FindInt(dpP0, dptSSRDart, gdpEmpireBSideWaist, CbWaistPt, dptSSLDart)
+                dpP0.X = dptSSLDart.X
+                FindInt(dpP0, dptSSLDart, gdpEmpireBSideWaist, CbWaistPt, dptSSLDart)
         End Select
 
         Select Case udtStyle.BClosure
