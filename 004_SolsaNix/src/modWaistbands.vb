@@ -386,9 +386,9 @@ Module modWaistbands
                         DrawNotch(dpP0, dpP1)
 
                         'Center back of printed pattern
-                        dpP0.X = -(gdFWaistLength * 2)
+                        dpP0.X = -(gdFWaistLength + gdBWaistLength)
                         dpP0.Y = 0
-                        dpP1.X = -(gdFWaistLength * 2)
+                        dpP1.X = -(gdFWaistLength + gdBWaistLength)
                         dpP1.Y = (udtSetting.WaistbandWidth * 2)
                         DrawNotch(dpP0, dpP1)
 
