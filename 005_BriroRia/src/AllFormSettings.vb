@@ -872,9 +872,8 @@ Module AllFormSettings
             ' back yoke, so that this setting is the one left in place.
             If gbSetBackClosure = False Then EnableBackClosuresByStyle()
             BClosureBtns(LeftClosures.Pullover).Enabled = Not udtStyle.BYoke
-            ' Pullover is cleared whenever it is the current back closure, whether or not a back
-            ' yoke is set.
-            If udtStyle.BClosure = LeftClosures.Pullover Then ResetBackClosureOption()
+            ' Pullover is cleared when it is the current back closure and a back yoke is set.
+            If udtStyle.BYoke = True And udtStyle.BClosure = LeftClosures.Pullover Then ResetBackClosureOption()
 
             If udtStyle.BYoke = True Then
                 If udtStyle.YokeSeam = YokeTypes.Armscye Then
@@ -1163,6 +1162,7 @@ Module AllFormSettings
             ' A holster vee neckline allows front shaping only. The back neck controls are all
             ' off.
             Case FrontNecklineStyles.VeeNeckline_Holster
+                seFNeckUpDown.Enabled = bEnableNeckShape
                 btnBNeckReset.Enabled = False
                 seBNeckLeftRight.Enabled = False
                 seBNeckUpDown.Enabled = False
