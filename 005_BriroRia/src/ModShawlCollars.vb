@@ -3,7 +3,7 @@ Module modShawlCollars
     ''' Every point and length here is a module-level field that all routines share, so values
     ''' survive from one call to the next. A routine that reads a field it does not set gets
     ''' whatever the last routine left there. BandNeckline and BandNeckFacing read dRollAmount that
-    ''' way, and BandNeckFacing reads CfHem, which nothing in this module assigns.
+    ''' way.
     ''' </summary>
     Dim FHip, BHip As Double, CfNeckPt, CbNeckPt, CbStylePt As Point2d, dRollAmount, LegLength, dAngle As Double,
         FExtension, BExtension, FrontFinLength, HemAllowance, Distance As Double, FSideHem, CfHem, dpP0, dpP1, dpP2,
@@ -841,9 +841,11 @@ Module modShawlCollars
                     AddLineBP(dpP0, dpP1)
                     DrawWeskitHemShape(FrontFinLength)
                 Case 6
+                    CfHem.X = 0.0#
+                    CfHem.Y = FrontFinLength
                     dpP0.X = FExtension
-                    ' CfHem is never assigned in this module, so CfHem.Y is 0 here. The front edge
-                    ' runs from (FExtension, 3) up to the neck, and the arc ends at (-3, 0).
+                    ' CfHem sits at the facing end, so the front edge runs from 3 above
+                    ' FrontFinLength up to the neck, and the arc ends at (-3, FrontFinLength).
                     dpP0.Y = CfHem.Y + 3.0#
                     dpP1.X = FExtension
                     dpP1.Y = CfNeckPt.Y
