@@ -125,6 +125,8 @@ Module modVintageWraps
         dpP0.X = 0 : dpP0.Y = -udtSetting.SeamAll
         dpP1.X = 0 : dpP1.Y = 2 + udtSetting.SeamAll
         DrawCB(dpP0, dpP1)
+        bReturnVal = gActiveCAD.Last(glEHandle0)
+        If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
 
         dpP0.X = 0 : dpP0.Y = 2
         dpP1.X = FrontLength + 15 : dpP1.Y = 2
@@ -1067,7 +1069,7 @@ Module modVintageWraps
         dpP1.X = FrontLength + 15 : dpP1.Y = 4
         AddLineBP(dpP0, dpP1)
         dpP0.X = 0 : dpP0.Y = -udtSetting.SeamAll
-        dpP1.X = 0 : dpP1.Y = 4
+        dpP1.X = 0 : dpP1.Y = 4 + udtSetting.SeamAll
         DrawCB(dpP0, dpP1)
 
         bReturnVal = gActiveCAD.Last(glEHandle0)
