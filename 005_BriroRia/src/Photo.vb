@@ -22,7 +22,8 @@ Public Class Photo
         g.InterpolationMode = InterpolationMode.HighQualityBicubic
 
         ' Draw the resized image to the graphics
-        g.DrawImage(CType(newPhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        g.DrawImage(CType(isourcePhoto, Image), 0, 0, newSize.Width, newSize.Height)
+        g.Dispose()
 
         Return newPhoto
     End Function
