@@ -68,6 +68,7 @@ Public Class frmCatalog
 
             ' Runs after the fit and design defaults were loaded for the incoming garment type.
             ' The type is zeroed only once those records are in place.
+            Dim iIncomingGarmentType As Integer = giGarmentType
             giGarmentType = 0
             udtStyle.GarmentType = 0
 
@@ -89,7 +90,7 @@ Public Class frmCatalog
                 ' The browser only navigates when the generated file exists. If it is missing, the
                 ' current page is kept.
                 If File.Exists(sHTMLCatalog) Then webCatalog.Navigate(sHTMLCatalog)
-                giTempGarmentType = giGarmentType
+                giTempGarmentType = iIncomingGarmentType
                 giGarmentType = 0
                 ResetStyleName(True)
                 sTabSelected = "Catalog"
