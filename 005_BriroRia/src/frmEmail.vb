@@ -122,7 +122,7 @@ Public Class frmEmail
                 sBody = sBody & "<div>" & txtNotes.Text & "</div>"
                 sBody = sBody & "<div>&nbsp;</div>"
                 sBody = sBody & "<div>&nbsp;</div>"
-                Dim Mail As New MailMessage
+                Using Mail As New MailMessage
                 Dim StyleSummary As New System.Net.Mail.Attachment(sFileRrzCameoChartsxNew) 'path to file
                 Mail.To.Add("support@supportdesk.example")
                 Mail.From = New MailAddress(sEmailFrom, txtName.Text)
@@ -145,6 +145,7 @@ Public Class frmEmail
                 With SmtpServer
                     .Send(Mail)
                 End With
+                End Using
                 sMsg = "Your style summary has been sent to Vendor Technical Support.  Please allow one business day for a reply."
                 CustomBox(sMsg, 1)
             Catch ex As Exception
@@ -200,7 +201,7 @@ Public Class frmEmail
                 sBody = sBody & "<div>" & txtNotes.Text & "</div>"
                 sBody = sBody & "<div>&nbsp;</div>"
                 sBody = sBody & "<div>&nbsp;</div>"
-                Dim Mail As New MailMessage
+                Using Mail As New MailMessage
                 Mail.To.Add(sEmailTo)
                 Mail.From = New MailAddress(sEmailFrom, txtName.Text)
                 Mail.CC.Add("fitting@supportdesk.example")
@@ -216,12 +217,14 @@ Public Class frmEmail
                     Dim att As New System.Net.Mail.Attachment(sChartPDF)
                     Mail.Attachments.Add(att)
                 End If
-                Dim SmtpServer As New SmtpClient("mail.supportdesk.example")
+                Using SmtpServer As New SmtpClient("mail.supportdesk.example")
                 SmtpServer.EnableSsl = True
                 SmtpServer.Credentials = New System.Net.NetworkCredential("SMTP_USERNAME", "SMTP_PASSWORD")
                 With SmtpServer
                     .Send(Mail)
                 End With
+                End Using
+                End Using
                 sMsg = "Your measurement chart for " & udtGlobal.Name & " " & "has been sent to Vendor Technical Support.  Please allow 24 hours for a reply."
                 CustomBox(sMsg, 1)
             Catch ex As Exception
@@ -268,9 +271,9 @@ Public Class frmEmail
             sText = sText & Environment.NewLine
             sText = sText & "Cameo v8 Measurement Chart" & Environment.NewLine
             sText = sText & "Last Update:  " & udtGlobal.LastUpdate & Environment.NewLine & Environment.NewLine
-            sText = sText & "Name:  " & udtGlobal.Name & Environment.NewLine
-            sText = sText & "Telephone:  " & udtGlobal.Telephone & Environment.NewLine
-            sText = sText & "Email:  " & udtGlobal.Email & Environment.NewLine
+            sText = sText & "Name:  " & txtName.Text & Environment.NewLine
+            sText = sText & "Telephone:  " & txtTelephone.Text & Environment.NewLine
+            sText = sText & "Email:  " & txtEmail.Text & Environment.NewLine
             sText = sText & "Chart Name:  " & txtChart.Text & Environment.NewLine
             sText = sText & Environment.NewLine
             sText = sText & txtNotes.Text & Environment.NewLine
@@ -342,9 +345,9 @@ Public Class frmEmail
             sText = sText & Environment.NewLine
             sText = sText & "Cameo v8 Style Summary" & Environment.NewLine
             sText = sText & "Last Update:  " & udtGlobal.LastUpdate & Environment.NewLine & Environment.NewLine
-            sText = sText & "Name:  " & udtGlobal.Name & Environment.NewLine
-            sText = sText & "Telephone:  " & udtGlobal.Telephone & Environment.NewLine
-            sText = sText & "Email:  " & udtGlobal.Email & Environment.NewLine
+            sText = sText & "Name:  " & txtName.Text & Environment.NewLine
+            sText = sText & "Telephone:  " & txtTelephone.Text & Environment.NewLine
+            sText = sText & "Email:  " & txtEmail.Text & Environment.NewLine
             sText = sText & "Chart Name:  " & txtChart.Text & Environment.NewLine
             sText = sText & "Style Name:  " & txtStyleName.Text & Environment.NewLine
             sText = sText & Environment.NewLine
