@@ -201,7 +201,7 @@ Partial Class frmJumpsuits
         optHem14.Size = New System.Drawing.Size(109, 20)
         optHem14.TabIndex = 14
         optHem14.TabStop = False
-        optHem14.Tag = "11"
+        optHem14.Tag = "14"
         optHem11.Location = New System.Drawing.Point(10, 278)
         optHem11.Name = "optHem11"
         optHem11.Properties.Appearance.Font = New System.Drawing.Font("Verdana", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
