@@ -171,11 +171,15 @@ Partial Public Class frmMeasure
 
         If Not bIsLoading Then
             giMeasIndex = 21
-            ' Also runs on Click and GotFocus, so just focusing the age box marks the chart
-            ' unsaved.
-            bChartSaved = False
+            ' Also runs on Click and GotFocus to show the age help.
             GetMeasuresHelp()
         End If
+
+    End Sub
+
+    Private Sub cmbAge_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbAge.SelectedIndexChanged
+
+        If Not bIsLoading Then bChartSaved = False
 
     End Sub
 
