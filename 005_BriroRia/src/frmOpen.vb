@@ -115,7 +115,7 @@ Public Class frmOpen
         Nodx.SelectedImageIndex = 6
 
         Nodx = tvOpenFiles.Nodes.Add("Downloads")
-        Nodx.Tag = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Nodx.Tag = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")
         Nodx.ImageIndex = 2
         Nodx.SelectedImageIndex = 2
         Dim newNode As System.Windows.Forms.TreeNode = tvOpenFiles.Nodes.Add("Computer")
@@ -158,9 +158,9 @@ Public Class frmOpen
         Next I1
     End Sub
     Private Sub lvwFiles_Click(sender As Object, e As EventArgs) Handles lvwFiles.Click
-        ' The folder comes from the tree selection, not from the item's Tag, which holds the full
-        ' path.
-        Dim OpenPath As String = tvOpenFiles.SelectedNode.Tag
+        ' The folder comes from the current file listing, not from the tree selection, which may
+        ' not match the listed files.
+        Dim OpenPath As String = sPathName
         Dim sFileName As String
         Try
             ' Cleared first, so an empty or multiple selection leaves the preview blank.
@@ -359,7 +359,7 @@ Public Class frmOpen
 
     Private Sub OpenFile()
         Dim pPtA, pPtB, pPtC As Point2d
-        Dim OpenPath As String = tvOpenFiles.SelectedNode.Tag
+        Dim OpenPath As String = sPathName
         Dim sFullName As String
         Dim sExt As String, bPlace As Boolean
         Try
