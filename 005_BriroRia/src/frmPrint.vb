@@ -79,6 +79,7 @@ Public Class frmPrint
             CAD2.DelayZoomAllTool(100)
             CAD3.DelayZoomAllTool(100)
 
+            sImagePath = GetGarmentTypeName(giGarmentType) & "\Images\"
             With udtStyle
                 If .FrontView <> String.Empty And File.Exists(sImagePath & .FrontView) Then
                     picFront.Load(System.IO.Path.GetFullPath(sImagePath & .FrontView))
@@ -237,6 +238,7 @@ Public Class frmPrint
             ' checked.
             CreatePatternFiles()
             OpenStyle()
+            If chkSquare.Checked Then PrintRectangle()
             'recall printing to flip immediately
             If chkFlip.Checked Then
                 FlipVerticalForPrint()
@@ -273,6 +275,7 @@ Public Class frmPrint
             udtGlobal.ShowSloper = chkSloper.Checked
             CreatePatternFiles()
             OpenStyle()
+            If chkSquare.Checked Then PrintRectangle()
             If chkFlip.Checked Then FlipVerticalForPrint()
         End If
     End Sub
