@@ -205,9 +205,9 @@ Public Class frmSave
                 Dispose()
 
                 frmSaveNext.Show()
-            End If
 
-            bStyleSaved = True
+                bStyleSaved = True
+            End If
 
         Catch ex As Exception
             Cursor = Cursors.Default
