@@ -183,8 +183,10 @@ Partial Public Class frmSwimwear
     End Sub
 
     Private Sub cmbSeams_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeams.SelectedIndexChanged
-        udtSetting.SeamAll = CDbl(cmbSeams.Text)
-        EnableSettingsByStyle("Seams")
+        If bIsLoading = False AndAlso cmbSeams.Text <> String.Empty Then
+            udtSetting.SeamAll = CDbl(cmbSeams.Text)
+            EnableSettingsByStyle("Seams")
+        End If
     End Sub
 
     Private Sub cmbStrapWidth_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStrapWidth.SelectedIndexChanged
