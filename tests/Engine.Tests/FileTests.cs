@@ -1,5 +1,7 @@
 using System;
+using System.Globalization;
 using System.IO;
+using System.Threading;
 using Xunit;
 
 namespace Engine.Tests
@@ -46,6 +48,51 @@ namespace Engine.Tests
             Assert.True(loaded.IsLAS(file));
             Assert.True(loaded.LoadLAS(file));
             AssertSameSample(this, loaded);
+        }
+
+        [Fact]
+        public void LasFileOpenForReadingElsewhereIsLoaded()
+        {
+            DrawSample();
+            string file = Path.Combine(Dir, "open.las");
+            Assert.True(CAD.SaveLAS(file));
+
+            // another window has the drawing open for reading
+            using (FileStream other = File.OpenRead(file))
+            {
+                var loaded = NewControl();
+                Assert.True(loaded.IsLAS(file));
+                Assert.True(loaded.LoadLAS(file));
+                AssertSameSample(this, loaded);
+            }
+        }
+
+        [Fact]
+        public void DxfNumbersAreWrittenWithAPointUnderACommaCulture()
+        {
+            CultureInfo culture = Thread.CurrentThread.CurrentCulture;
+            Thread.CurrentThread.CurrentCulture = new CultureInfo("de-DE");
+            try
+            {
+                CAD.AddLine(0.5, 0, 4.25, 1.5);
+                string r11 = Path.Combine(Dir, "r11.dxf"), r2000 = Path.Combine(Dir, "r2000.dxf");
+                Assert.True(CAD.SaveDXF(r11));
+                Assert.True(CAD.SaveDxfR2000(r2000));
+
+                foreach (string file in new[] { r11, r2000 })
+                {
+                    string[] lines = File.ReadAllLines(file);
+                    Assert.Contains("4.25", lines);
+                    Assert.Contains("1.5", lines);
+                    // the centre of the view
+                    Assert.Contains("2.375", lines);
+                    Assert.DoesNotContain("4,25", lines);
+                }
+            }
+            finally
+            {
+                Thread.CurrentThread.CurrentCulture = culture;
+            }
         }
 
         [Fact]
