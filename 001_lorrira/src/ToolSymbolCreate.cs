@@ -23,15 +23,17 @@ namespace lorrira
 				IAmDone("No Objects are Selected");
 				return;
 			}
-			CADEngine.NET.SymbolCreateDlg dlg = new CADEngine.NET.SymbolCreateDlg();
-			if (dlg.ShowDialog() == DialogResult.OK)
+			using (CADEngine.NET.SymbolCreateDlg dlg = new CADEngine.NET.SymbolCreateDlg())
 			{
-				m_Name = dlg.GetName();
-				m_Replace = dlg.GetReplace();
-			}
-			else
-			{
-				IAmDone( );
+				if (dlg.ShowDialog() == DialogResult.OK)
+				{
+					m_Name = dlg.GetName();
+					m_Replace = dlg.GetReplace();
+				}
+				else
+				{
+					IAmDone( );
+				}
 			}
 		}
 
