@@ -34,19 +34,21 @@ namespace lorrira
             }
 
 
-            SymbolCreateSortedDlg dlg1 = new SymbolCreateSortedDlg();
-            System.Windows.Forms.DialogResult result = dlg1.ShowDialog();
+            using (SymbolCreateSortedDlg dlg1 = new SymbolCreateSortedDlg())
+            {
+                System.Windows.Forms.DialogResult result = dlg1.ShowDialog();
 
-            if (result == System.Windows.Forms.DialogResult.OK)
-            {
-                m_name = dlg1.GetName();
-                m_replace = dlg1.GetReplace();
-                m_clockwise = dlg1.GetClockwise();
-            }
-            else
-            {
-                IAmDone();
-                return;
+                if (result == System.Windows.Forms.DialogResult.OK)
+                {
+                    m_name = dlg1.GetName();
+                    m_replace = dlg1.GetReplace();
+                    m_clockwise = dlg1.GetClockwise();
+                }
+                else
+                {
+                    IAmDone();
+                    return;
+                }
             }
 
         }
