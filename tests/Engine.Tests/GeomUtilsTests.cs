@@ -36,5 +36,19 @@ namespace Engine.Tests
             Assert.True(GeomUtils.PointInsidePolygon(ref u, new Point2D(7.5, 7)));
             Assert.False(GeomUtils.PointInsidePolygon(ref u, new Point2D(4.5, 7)));
         }
+
+        [Fact]
+        public void CirclesThatDoNotMeetHaveNoCrossing()
+        {
+            Point2D a, b;
+            // radius 1 at the origin and radius 1 at (5,0): apart
+            Assert.False(Math2D.CircleCircleIntersect(out a, out b, new Point2D(0, 0), new Point2D(1, 0), new Point2D(5, 0), new Point2D(6, 0)));
+            // radius 1 at (1,0) inside radius 5 at the origin
+            Assert.False(Math2D.CircleCircleIntersect(out a, out b, new Point2D(1, 0), new Point2D(2, 0), new Point2D(0, 0), new Point2D(5, 0)));
+            // radius 5 at the origin and at (6,0) cross at (3,4) and (3,-4)
+            Assert.True(Math2D.CircleCircleIntersect(out a, out b, new Point2D(0, 0), new Point2D(5, 0), new Point2D(6, 0), new Point2D(1, 0)));
+            Assert.Equal(3, a.x, 6);
+            Assert.Equal(4, System.Math.Abs(a.y), 6);
+        }
     }
 }

@@ -201,6 +201,41 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void WindowSelectReplacesTheEarlierSelection()
+        {
+            CAD.AddLine(0, 0, 2, 0);
+            CAD.AddLine(0, 5, 2, 5);
+            CAD.AddLine(0, 9, 2, 9);
+            CAD.ZoomAllTool();
+            CAD.SelectAll();
+
+            // a window round the middle line only, drawn left to right
+            CAD.SelectWindowTool();
+            CAD.SetXYPoint(-1, 4);
+            CAD.SetXYPoint(3, 6);
+            var h = Handles(CAD);
+            Assert.False(CAD.IsSelected(h[0]));
+            Assert.True(CAD.IsSelected(h[1]));
+            Assert.False(CAD.IsSelected(h[2]));
+        }
+
+        [Fact]
+        public void BreakThatCutsNothingLeavesTheLineShown()
+        {
+            CAD.AddLine(0, 0, 10, 0);
+            CAD.ZoomAllTool();
+
+            // both break points beyond the line's ends: no piece is made, the line stays
+            CAD.BreakEntityTool();
+            CAD.SetXYPoint(5, 0);
+            CAD.SetXYPoint(-3, 2);
+            CAD.SetXYPoint(13, 2);
+            var h = Handles(CAD);
+            Assert.Single(h);
+            AssertPoint(10, 0, Point(CAD, h[0], 1));
+        }
+
+        [Fact]
         public void ZoomMarkerShowsThePaperAndBitmapFillsTheClickedCorners()
         {
             Assert.True(PrinterSettings.InstalledPrinters.Count > 0, "printing needs a CUPS printer (see README)");
