@@ -519,9 +519,9 @@ Public Class frmSpecSheet
         ' Pending window messages are processed before the form values are read.
         Application.DoEvents()
 
-        ' Blank notes or a blank date leave the stored values unchanged. Emptying the notes box
-        ' does not clear Comments.
-        If txtNotes.Text <> "" Then udtSpecSheet.Comments = Trim(txtNotes.Text)
+        ' The notes text is stored trimmed, so empty notes clear the previous Comments. A blank
+        ' date leaves the stored value unchanged.
+        udtSpecSheet.Comments = Trim(txtNotes.Text)
         If txtDateCreated.Text <> "" Then udtSpecSheet.DateCreated = txtDateCreated.Text
 
         UpdateSpecSheetInMasterTable()
