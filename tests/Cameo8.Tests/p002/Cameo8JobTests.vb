@@ -504,6 +504,47 @@ Namespace Global.Cameo8.P002Tests
             Assert.Contains("Computer ID:  " & frm.lblComputerID.Text, sText)
         End Sub
 
+        <Fact>
+        Public Sub Clients_InactiveClientOpensInactiveAndStaysSoWhenSaved()
+            Application.OpenForms.OfType(Of frmClients).ToList().ForEach(Sub(f) f.Dispose())
+            Cameo8Start.OpenForm("frmClients")
+            Dim frm = My.MyProject.Forms.frmClients
+            frm.txtFirstName.Text = "Ida" : frm.txtLastName.Text = "Pvier"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            ' unticking the box writes the flag to the record at once
+            frm.chkChartActive.Checked = False
+            frm.Dispose()
+            ' the sheet opens again, lists inactive clients too, and the client is opened and saved
+            Cameo8Start.OpenForm("frmClients")
+            frm = My.MyProject.Forms.frmClients
+            frm.chkActive.Checked = False
+            frm.lstClients.SelectedIndex = frm.lstClients.FindString("Pvier Ida")
+            Assert.True(frm.lstClients.SelectedIndex >= 0)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.False(frm.chkChartActive.Checked)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            udtClient.FirstName = "Ida" : udtClient.LastName = "Pvier"
+            LoadClientRecord()
+            Assert.False(udtClient.ChartActive)
+            frm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub Vendors_NewVendorIsSavedWithItsSummaryUnderItsName()
+            Cameo8Start.OpenForm("frmVendors")
+            Dim fv = My.MyProject.Forms.frmVendors
+            udtVendor.VendorName = "P002 Weavers"
+            If CheckForVendorRecord() Then DeleteVendorRecord()
+            fv.txtVendorName.Text = "P002 Weavers" : fv.txtAccountNum.Text = "A-77" : fv.txtCity.Text = "Lyon"
+            Assert.Empty(Cameo8Start.Answering(0, Sub() fv.btnSave.PerformClick()))
+            Assert.True(CheckForVendorRecord())
+            ' the new vendor stays on the sheet and its summary is saved under its name
+            Assert.Equal("Lyon", fv.txtCity.Text)
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & "P002 Weavers.docx")))
+            Assert.Contains("Lyon", fv.rtfEdit.Text)
+            fv.Dispose()
+        End Sub
+
     End Class
 
 End Namespace
