@@ -545,6 +545,34 @@ Namespace Global.Cameo8.P002Tests
             fv.Dispose()
         End Sub
 
+        <Fact>
+        Public Sub PatternSpec_DeletedTrimIsTheOneLeftOutOfTheSheet()
+            Cameo8Start.Start()
+            udtGlobal.BodyType = eBodyType.Women
+            udtStyle = New NewStyle With {.StyleNum = "ST100"}
+            LoadStyleRecord()
+            udtPatternSpecSheet.EditFlag = False
+            Dim frm = My.MyProject.Forms.frmPatternSpecSheet
+            frm.MdiParent = My.MyProject.Forms.frmMain
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.Show()))
+            frm.tabAll.SelectedTabPage = frm.tabTrims
+            Application.DoEvents()
+            ' two trims, each picked in the trims tree and added; the list shows them by name
+            Dim fTrim = GetType(frmPatternSpecSheet).GetField("sTrimName", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each sTrim As String In {"ZIPPER", "BUTTON"}
+                fTrim.SetValue(frm, sTrim)
+                frm.txtTrimQty.Text = "2"
+                Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAddTrim.PerformClick()))
+            Next
+            Assert.Equal("BUTTON", frm.lvwTrims.Items(0).Text)
+            ' the zipper is deleted from the list, and from what Save writes
+            frm.lvwTrims.Items(1).Selected = True
+            Cameo8Start.Answering(2, Sub() frm.btnDeleteTrim.PerformClick())
+            Assert.Equal(1, udtPatternSpecSheet.TrimCount)
+            Assert.Equal("BUTTON", udtPatternSpecSheet.TrimName(0))
+            frm.Dispose()
+        End Sub
+
     End Class
 
 End Namespace
