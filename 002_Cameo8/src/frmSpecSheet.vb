@@ -369,8 +369,13 @@ Public Class frmSpecSheet
     Private Sub gridView1_InitNewRow(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.InitNewRowEventArgs) _
         Handles GridView1.InitNewRow
         Try
-            ' The new row's ID is taken from the view's row count when the row is created.
-            Me.GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+            ' The new row's ID is one more than the highest existing ID, or the row count when the table is empty.
+            Dim oMaxID As Object = SourceDataSet.Tables(0).Compute("Max(ID)", "")
+            If IsDBNull(oMaxID) Then
+                Me.GridView1.SetRowCellValue(e.RowHandle, "ID", GridView1.RowCount)
+            Else
+                Me.GridView1.SetRowCellValue(e.RowHandle, "ID", Convert.ToInt32(oMaxID) + 1)
+            End If
         Catch ex As Exception
             Dim sFunction As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sFunction, ex)
