@@ -573,6 +573,33 @@ Namespace Global.Cameo8.P002Tests
             frm.Dispose()
         End Sub
 
+        <Fact>
+        Public Sub SpecSheet_RowAddedAfterADeleteGetsAnIdOfItsOwnAndIsSaved()
+            Cameo8Start.OpenForm("frmSpecs")
+            Dim setup = My.MyProject.Forms.frmSpecSetup
+            udtGlobal.BodyType = eBodyType.Women
+            Cameo8Start.Click(setup.optSpecSheet0)
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
+            GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+            setup.cboSizeRange.SelectedIndex = 0
+            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Dim frm = My.MyProject.Forms.frmSpecSheet
+            Dim tbl = CType(frm.tblSpecs.DataSource, DataTable)
+            Dim save As Action = Sub() GetType(frmSpecSheet).GetMethod("SaveGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
+            ' two descriptions are added and saved (what Save does behind the evaluation check)
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(0, save))
+            ' the first description is deleted, then one is added
+            frm.GridView1.FocusedRowHandle = 0
+            Cameo8Start.Answering(2, Sub() frm.btnDelete.PerformClick())
+            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
+            Dim ids = tbl.Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) CInt(r("ID"))).ToList()
+            Assert.Equal(ids.Count, ids.Distinct().Count())
+            Assert.Empty(Cameo8Start.Answering(0, save))
+            frm.Dispose()
+        End Sub
+
     End Class
 
 End Namespace
