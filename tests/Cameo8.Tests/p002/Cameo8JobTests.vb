@@ -600,6 +600,35 @@ Namespace Global.Cameo8.P002Tests
             frm.Dispose()
         End Sub
 
+        <Fact>
+        Public Sub PatternInfo_NameOfAPieceNotYetAppliedIsNotTakenAsUsed()
+            Cameo8Start.Start()
+            giPieceCounter = 0      ' as Done leaves it
+            udtGlobal.BodyType = eBodyType.Women
+            udtStyle = New NewStyle With {.StyleNum = "P002PN", .StyleName = "Piece Name Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
+            If Not CheckForStyleRecord() Then SaveStyleRecord()
+            udtGlobal.PatternType = 1
+            GetPatternFilePath()
+            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "P002PN" & gsFileExt)
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sLas))
+            Dim cad As New CADControl With {.Size = New Size(400, 300)}
+            cad.AddLine(5, 0, 5, 0.5) : cad.SelectAll() : cad.SymbolCreate("NOTCH", 5, 0) : cad.DeSelectAll()
+            cad.AddLine(0, 0, 10, 0) : cad.AddLine(10, 0, 10, 20) : cad.AddLine(10, 20, 0, 20) : cad.AddLine(0, 20, 0, 0)
+            Assert.True(cad.SaveLAS(sLas))
+            Dim frm = My.MyProject.Forms.frmPatternInfo
+            frm.MdiParent = My.MyProject.Forms.frmMain
+            frm.Show()
+            Application.DoEvents()
+            frm.txtNumPieces.Text = "2"
+            Cameo8Start.Answering(0, Sub() frm.btnSetQty.PerformClick())
+            ' Apply without a piece type stops at its question, after the name is written to the piece's slot
+            frm.txtPieceName.Text = "back"
+            Assert.Contains("Please select a pattern type.", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnApply.PerformClick())))
+            ' leaving the name box to pick the type does not call the name used
+            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternInfo).GetMethod("txtPieceName_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPieceName, EventArgs.Empty})))
+            frm.Dispose()
+        End Sub
+
     End Class
 
 End Namespace
