@@ -761,6 +761,7 @@ Module modSettings
 		Catch ex As Exception
 			Dim sProcName As String = Reflection.MethodBase.GetCurrentMethod().Name
 			Call GeneralErrorNoDialog(sProcName, ex)
+			frmMain.Cursor = Cursors.Default
 		End Try
 	End Sub
 	
