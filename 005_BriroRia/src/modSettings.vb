@@ -938,6 +938,7 @@ Module modSettings
         Catch ex As Exception
             Dim sErrLocation As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralErrorNoDialog(sErrLocation, ex)
+            frmMain.Cursor = Cursors.Default
         End Try
     End Sub
 
