@@ -466,6 +466,25 @@ Namespace Global.Cameo8.P002Tests
         End Sub
 
         <Fact>
+        Public Sub SpecTemplate_NameWithASpaceKeepsItsLines()
+            ' a template name may hold a space (letters, digits, underscores and spaces pass the name check)
+            Cameo8Start.OpenForm("frmSpecs")
+            My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Waist", "Hip"}
+            Assert.Empty(Cameo8Start.Answering(0, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
+            My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Assert.Equal({"Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
+            My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            Assert.Empty(Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick()).Skip(1))
+            My.MyProject.Forms.frmSpecTemplateSetup.Close()
+        End Sub
+
+        <Fact>
         Public Sub SpecTemplate_BlankLinesAreLeftOut()
             frmSpecTemplate.SetDescriptions({"Chest", " ", "Waist  ", ""})
             Assert.Equal(2, udtSpecTemplate.SpecDescCount)
