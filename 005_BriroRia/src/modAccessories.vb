@@ -246,7 +246,6 @@ Module modAccessories
 
 
         'Back
-        Call AddLineBP(P1, P2) '96
         ' This reuses dLength from the front so both sides use the same distance.
         Call Locate(P5, P2, dLength / 3, P1a)
         P1a.X = P1a.X - 0.5
