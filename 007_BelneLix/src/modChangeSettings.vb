@@ -297,7 +297,7 @@ Module modChangeSettings
 									modGlobalControls.cmbFNeckDepth.Text = System.Math.Round(udtSetting.FNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 							End Select
 
-						Case "Strapless""Bustier"
+						Case "Strapless", "Bustier"
 							If udtStyleText.UStyle = "Strapless" Then
 								Select Case udtStyle.FNeckline
 									Case 3, 5
