@@ -939,9 +939,7 @@ Module modCollarsNavigation
                             ' qualifies on its own, while side qualifies only with no back
                             ' closure.
                             If udtStyle.UClosure = FrontClosures.ufNone Or udtStyle.UClosure = FrontClosures.ufSide And udtStyle.BClosure = BackClosures.bcNone Then
-                                ' Spelled "TurtleNeck" here and "Turtleneck" in the frOpen branch.
-                                ' Selection goes by text, so the two are distinct items.
-                                lstCollarStyles.Items.Add("TurtleNeck", iCollarIndex)
+                                lstCollarStyles.Items.Add("Turtleneck", iCollarIndex)
                                 lstCollarStyles.Items.Add("Henley", iCollarIndex)
                                 lstCollarStyles.Items.Add("Tab", iCollarIndex)
                             End If
