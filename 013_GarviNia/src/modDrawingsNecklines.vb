@@ -1289,9 +1289,7 @@ Module modDrawingsNecklines
                     If udtStyle.CollarStyle = 32 Then
                         'Do nothing
                     Else
-                        ' Built from the raw neckline text, which is used as it stands. For
-                        ' example, "Straight" gives "FOpenStraight".
-                        SymbolName = "FOpen" & udtStyleText.FNeckline
+                        SymbolName = "FOpen" & Replace(udtStyleText.FNeckline, " ", String.Empty)
                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                     End If
             End Select
