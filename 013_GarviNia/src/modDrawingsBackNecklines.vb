@@ -343,7 +343,7 @@ Module modDrawingsBackNecklines
                     SymbolName = "CfPleatForJeweled"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Else
-                    SymbolName = "FOpen" & udtStyleText.FNeckline
+                    SymbolName = "FOpen" & Replace(udtStyleText.FNeckline, " ", "")
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
         End If
