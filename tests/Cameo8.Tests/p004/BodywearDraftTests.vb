@@ -81,6 +81,44 @@ Namespace Global.SolsaNix.Tests
             AssertClosedPieces(gActiveCAD, "Leggings", 108)
         End Sub
 
+        ''' <summary>The Pasties draft the same whether or not the Seamless Bra (of their module) was drafted before on another chart.</summary>
+        <Fact>
+        Public Sub Pasties_DraftTheSameAfterTheSeamlessBraOnAnotherChart()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("Seamless Bra")
+            BodywearStart.SaveAndLoadChart("Bodywear Chest 42", 42, 36, 46, 42)
+            Try
+                BodywearStart.OpenGarmentType(10)
+                BodywearStart.PickStyle("Pasties")
+                Dim sPasties As String = LayerShapes(100)
+                BodywearStart.PickStyle("Seamless Bra")
+                BodywearStart.PickStyle("Pasties")
+                Assert.Equal(sPasties, LayerShapes(100))
+            Finally
+                BodywearStart.DropChart("Bodywear Chest 42")
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub EighteenthCorset_StrapStaysAsWideAsItsBase()
+            BodywearStart.OpenGarmentType(10)
+            BodywearStart.PickStyle("18th Corset")
+            Dim dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = 107 AndAlso (gActiveCAD.GetKind(lHandle) = 1 OrElse gActiveCAD.GetKind(lHandle) = 8) Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1)
+                    dLeft = Math.Min(dLeft, x0)
+                    dRight = Math.Max(dRight, x1)
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            ' the strap's edge curves out to StrapWidth + 1 at its base (and its seam allowances)
+            Assert.True(dRight - dLeft < udtSetting.StrapWidth + 2 + 2 * udtSetting.SeamAll, String.Format("the strap is {0:F2} wide", dRight - dLeft))
+        End Sub
+
         <Fact>
         Public Sub Tankini_OffersNoFlouncedBodice()
             BodywearStart.OpenGarmentType(12)
