@@ -295,7 +295,7 @@ Module modDartsNavigation
       Select Case udtStyleText.UStyle
         Case "Classic", "Bodysuit", "Leotard"
           Select Case udtStyleText.BodiceStyle
-            Case "Halter"
+            Case "Halter", "Spaghetti Strap"
               AllFormSettings.EnableBackDarts(False)
               UBDartBtns(0).Enabled = True
               UBDartBtns(2).Enabled = True
@@ -304,7 +304,7 @@ Module modDartsNavigation
                 Case Else
                   ResetBackDartOption()
               End Select
-            Case "Bandeau", "Spaghetti Strap"
+            Case "Bandeau"
               AllFormSettings.EnableBackDarts(False)
               UBDartBtns(0).Enabled = True
               UBDartBtns(1).Enabled = True
