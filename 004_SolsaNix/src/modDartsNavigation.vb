@@ -157,7 +157,7 @@ Module modDartsNavigation
           If udtStyle.BNeckline = 7 Then
             udtStyle.BNeckline = 1
             udtStyleText.BNeckline = "Jewel"
-            lstBNeckStyles.SelectedItem = udtStyle.BNeckline
+            lstBNeckStyles.SelectedItem = udtStyleText.BNeckline
           End If
 
         Case 3
