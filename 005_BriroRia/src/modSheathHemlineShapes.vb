@@ -449,7 +449,7 @@ Friend Module modSheathHemlineShapes
     ''' </summary>
     Friend Sub ScarfHemBack(ByVal BSideWaist As Point2d)
 
-        Dim BackFinLength As Integer = -udtSetting.FinLength
+        BackFinLength = -udtSetting.FinLength
         HemAllowance = udtSetting.SeamAll
 
         Dim BSideHip As Point2d
