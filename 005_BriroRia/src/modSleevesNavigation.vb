@@ -1544,7 +1544,7 @@ Module modSleevesNavigation
                             ' This stores the wrist default already scaled by dUnits and rounded,
                             ' e.g. 23.5 with dUnits 2.54 and RoundUnits 1 stores 59.7. The length
                             ' box text is not updated here.
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1569,7 +1569,7 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1595,7 +1595,7 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            udtSetting.SleeveLength = udtDefault.SleeveWristLen
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
                             SleeveLengthBtns(3).Enabled = False
@@ -1663,7 +1663,7 @@ Module modSleevesNavigation
                     udtStyle.SleeveLenOption = 4
                     udtStyleText.SleeveLenOption = "Wrist"
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                    udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    udtSetting.SleeveLength = udtDefault.SleeveWristLen
 
                 Case 5, 6
                     ' Shapes 5 and 6 drop cuffs and placket together and turn off hem
