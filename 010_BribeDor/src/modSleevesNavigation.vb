@@ -1023,7 +1023,7 @@ Module modSleevesNavigation
                         udtStyle.SleeveLenOption = 4
                         udtStyleText.SleeveLenOption = "Wrist"
                         SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                        udtSetting.SleeveLength = Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                        udtSetting.SleeveLength = udtDefault.SleeveWristLen
                         chkDetachableSleeve.Enabled = False
                         chkDetachableSleeve.Checked = False
                         udtStyle.SleeveDetachable = False
