@@ -826,11 +826,11 @@ Module modSleevesNavigation
                     ' detachable are shut off for style 30; otherwise the raglan text decides
                     ' whether hem shapes are offered.
                     If udtStyleText.UStyle = "Warm Up" Then
-                        EnableSleeveHemShape(False)
-                        EnableSleeveUnderarmSeam(False)
                         chkDetachableSleeve.Enabled = False
                         chkDetachableSleeve.Checked = False
                         udtStyle.SleeveDetachable = False
+                        EnableSleeveHemShape(False)
+                        EnableSleeveUnderarmSeam(False)
                     Else
                         Select Case udtStyleText.RaglanStyle
                             Case "Two Piece"
