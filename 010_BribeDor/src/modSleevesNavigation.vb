@@ -397,11 +397,11 @@ Module modSleevesNavigation
                 ' overriding the block at the top of this routine.
                 If udtStyleText.UStyle = "Warm Up" Then
 
-                    EnableSleeveHemShape(False)
-                    EnableSleeveUnderarmSeam(False)
                     chkDetachableSleeve.Enabled = False
                     chkDetachableSleeve.Checked = False
                     udtStyle.SleeveDetachable = False
+                    EnableSleeveHemShape(False)
+                    EnableSleeveUnderarmSeam(False)
                 Else
 
 
