@@ -795,11 +795,11 @@ Module modSleevesNavigation
 					' cannot be detachable. For other styles, a "Two Piece" raglan still hides the
 					' hem shapes.
 					If udtStyleText.UStyle = "Warm Up" Then
-						Call EnableSleeveHemShape(False)
-						Call EnableSleeveUnderarmSeam(False)
 						chkDetachableSleeve.Enabled = False
 						chkDetachableSleeve.Checked = False
 						udtStyle.SleeveDetachable = False
+						Call EnableSleeveHemShape(False)
+						Call EnableSleeveUnderarmSeam(False)
 					Else
 						Select Case udtStyleText.RaglanStyle
 							Case "Two Piece"
