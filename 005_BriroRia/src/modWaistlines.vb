@@ -470,9 +470,9 @@ Module modWaistlines
 							dpP0.Y = modStructures.udtSetting.WaistbandWidth
 							DrawDiamondMarking(dpP0)
 						End If
-						dpP0.X = -(gdFWaistLength * 2)
+						dpP0.X = -(gdFWaistLength + gdBWaistLength)
 						dpP0.Y = 0
-						dpP1.X = -(gdFWaistLength * 2)
+						dpP1.X = -(gdFWaistLength + gdBWaistLength)
 						dpP1.Y = modStructures.udtSetting.WaistbandWidth * 2
 						DrawNotch(dpP0, dpP1)
 						If udtStyle.BeltLoops = True Then
