@@ -402,8 +402,8 @@ Module modWaistlines
                         End If
 
                         'Draw extension and CF
-                        dpP0.X = -(gdFWaistLength * 2) : dpP0.Y = 0
-                        dpP1.X = -(gdFWaistLength * 2) : dpP1.Y = udtSetting.WaistbandWidth * 2
+                        dpP0.X = -(gdFWaistLength + gdBWaistLength) : dpP0.Y = 0
+                        dpP1.X = -(gdFWaistLength + gdBWaistLength) : dpP1.Y = udtSetting.WaistbandWidth * 2
                         DrawNotch(dpP0, dpP1)
                         'First Belt Loop
                         If udtStyle.BeltLoops = True Then
