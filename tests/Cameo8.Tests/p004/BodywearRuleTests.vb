@@ -78,6 +78,55 @@ Namespace Global.SolsaNix.Tests
             Assert.True(BClosureBtns(udtStyle.BClosure).Checked)
         End Sub
 
+        ''' <summary>A closure the waist allows stays when the closures are offered again; a fitted waist moves only "No Closure" to the back zipper.</summary>
+        <Fact>
+        Public Sub Closures_APantClosureTheWaistAllowsStays()
+            BodywearStart.OpenGarmentType(6)
+            BodywearStart.PickStyle("Classic")
+            gbLoadStyle = False
+            udtStyle.LWaist = 2
+            udtStyle.WaistFit = 1
+            udtStyle.LClosure = 4
+            udtStyleText.LClosure = "Side Zipper"
+            EnableLowerClosures(True)
+            Assert.Equal(4, udtStyle.LClosure)
+            udtStyle.LClosure = 0
+            EnableLowerClosures(True)
+            Assert.Equal(3, udtStyle.LClosure)
+            udtStyle.WaistFit = 2
+            udtStyle.LClosure = 2
+            udtStyleText.LClosure = "Front Zipper"
+            EnableLowerClosures(True)
+            Assert.Equal(2, udtStyle.LClosure)
+        End Sub
+
+        <Fact>
+        Public Sub Closures_TheFittingLeotardClosesWithTheBackZipper()
+            BodywearStart.OpenGarmentType(1)
+            udtStyle.BClosure = 0
+            udtStyleText.BClosure = "No Closure"
+            BodywearStart.PickStyle("Fitting Leotard")
+            Assert.Equal(1, udtStyle.BClosure)
+            Assert.Equal("Back Zipper", udtStyleText.BClosure)
+        End Sub
+
+        ''' <summary>A wrist-only sleeve hem stores the wrist length in inches and shows it in the screen's units.</summary>
+        <Fact>
+        Public Sub SleeveLength_AWristOnlyHemKeepsTheLengthInInchesWhateverTheUnits()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Classic")
+            Dim dUnits As Double = udtGlobal.dUnits
+            Try
+                udtGlobal.dUnits = 2.54
+                udtStyle.SleeveHemShape = 8
+                SetSleeveHemShape()
+                Assert.InRange(udtSetting.SleeveLength, udtDefault.SleeveWristLen - 0.1, udtDefault.SleeveWristLen + 0.1)
+                Assert.Equal(Math.Round(udtDefault.SleeveWristLen * 2.54, udtGlobal.RoundUnits).ToString(), cmbSleeveLength.Text)
+            Finally
+                udtGlobal.dUnits = dUnits
+            End Try
+        End Sub
+
         <Fact>
         Public Sub DressWaistLength_FollowsTheBodiceLengthButtonsAndTheGarmentType()
             BodywearStart.OpenGarmentType(11)
