@@ -129,6 +129,24 @@ Namespace Global.SolsaNix.Tests
             Assert.True(frm.optBodiceStyle1.Visible)
         End Sub
 
+        ''' <summary>A spaghetti strap bodice offers the back's Armscye Princess, which drafts the side back (layer 105).</summary>
+        <Fact>
+        Public Sub SpaghettiStrap_TheArmscyePrincessBackDraftsTheSideBack()
+            BodywearStart.OpenGarmentType(11)
+            BodywearStart.PickStyle("Classic")
+            udtStyleText.BodiceStyle = "Spaghetti Strap"
+            GetBodiceStyleTag()
+            SetStyleOptions("BodiceStyle")
+            Application.DoEvents()
+            Assert.False(gActiveCAD.GetLayerHasData(105))
+            Assert.True(UBDartBtns(2).Enabled)
+            udtStyle.BDarts = 2
+            udtStyleText.BDarts = UBDartBtns(2).Text
+            SetStyleOptions("BDarts")
+            Application.DoEvents()
+            Assert.True(gActiveCAD.GetLayerHasData(105))
+        End Sub
+
     End Class
 
 End Namespace
