@@ -1152,7 +1152,7 @@ Module AllFormSettings
             ' Back closure 4 is not offered while a back yoke is on. If it is selected, it is
             ' reset.
             BClosureBtns(4).Enabled = Not udtStyle.BYoke
-            If udtStyle.BClosure = 4 Then ResetBackClosureOption()
+            If udtStyle.BYoke = True And udtStyle.BClosure = 4 Then ResetBackClosureOption()
 
             If udtStyle.BYoke = True Then
 
