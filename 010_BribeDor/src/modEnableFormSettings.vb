@@ -578,7 +578,7 @@ Module modEnableFormSettings
         ' back yoke exists.
         Call EnableBackClosures(True)
         BClosureBtns(4).Enabled = Not udtStyle.BYoke
-        If udtStyle.BClosure = 4 Then Call ResetBackClosureOption()
+        If udtStyle.BYoke = True And udtStyle.BClosure = 4 Then Call ResetBackClosureOption()
         cmbBYokeDepth.Enabled = bEnabled
         If udtStyle.BYoke = True Then
             Call EnableBackNecklines(False)
