@@ -1578,6 +1578,8 @@ Module modShawlCollars
             Case 6 '************************************************************* Round Front
                 ' The round front draws the CF edge from 3 past CfHem.Y to the CF neck, then an
                 ' arc from there to X = -3 at CfHem.Y with its middle point at X = -2.75.
+                CfHem.X = 0
+                CfHem.Y = FrontFinLength
                 dpP0.X = FExtension
                 dpP0.Y = CfHem.Y + 3
                 dpP1.X = FExtension
