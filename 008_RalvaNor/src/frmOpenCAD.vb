@@ -207,7 +207,7 @@ Public Class frmOpenCAD
 
         'Add Searched path to Tree
         tNod = tvOpenFiles.Nodes.Add("Downloads")
-        tNod.Tag = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        tNod.Tag = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "Downloads")
         'with folder icon
         tNod.ImageIndex = 2
         tNod.SelectedImageIndex = 2
