@@ -136,11 +136,14 @@ Partial Public Class frmMeasure
 
     Private Sub cmbAge_Click(sender As Object, e As System.EventArgs) Handles cmbAge.Click, cmbAge.GotFocus, cmbAge.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
-        ' Any click, focus or selection change on the age box marks the chart unsaved, even if the
-        ' value stays the same.
+        ' Also runs on Click and GotFocus to show the age help.
         giMeasIndex = 25
-        bChartSaved = False
         Call GetMeasuresHelp()
+    End Sub
+
+    Private Sub cmbAge_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cmbAge.SelectedIndexChanged
+        If bIsLoading = True Then Exit Sub
+        bChartSaved = False
     End Sub
 
     Private Sub TextBoxesLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHeight.Leave, txtHip.Leave, txtWaist.Leave, txtNeck.Leave, txtBWidth.Leave, _
