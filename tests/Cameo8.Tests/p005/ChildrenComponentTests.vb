@@ -541,6 +541,37 @@ Namespace Global.BriroRia.Tests
             Assert.False(gbToddlerChart Or gbInfantChart)
         End Sub
 
+        ''' <summary>
+        ''' The band neckline's facing (layer 129) with the Round Front hem: its round front corner (the facing's arcs) sits at
+        ''' the facing's end, the hem FinLength below the neck line's zero, where the hem line it joins starts, not up by the zero.
+        ''' </summary>
+        <Fact>
+        Public Sub Tops_TheRoundFrontBandNeckFacingTurnsItsCornerAtTheHem()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Dim iHemShape As Integer = udtStyle.HemShape
+            Try
+                udtStyle.HemShape = 6
+                gActiveCAD = frm.CAD1
+                frm.CAD1.ClearDrawing()
+                modShawlCollars.BandNeckFacing()
+                Dim iArcs As Integer = 0
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    If frm.CAD1.GetLayer(lHandle) = 129 AndAlso frm.CAD1.GetKind(lHandle) = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                        iArcs += 1
+                        Assert.InRange(y0, -udtSetting.FinLength - 1, -udtSetting.FinLength + 0.5)
+                        Assert.InRange(y1, -udtSetting.FinLength + 2, -udtSetting.FinLength + 4)
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.True(iArcs > 0)
+            Finally
+                udtStyle.HemShape = iHemShape
+            End Try
+        End Sub
+
     End Class
 
 End Namespace

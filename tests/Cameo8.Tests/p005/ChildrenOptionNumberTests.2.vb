@@ -123,6 +123,16 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
+        ''' <summary>The Jumpsuits' Pleats and Casing hem buttons give their own hemline numbers (11 and 14).</summary>
+        <Fact>
+        Public Sub Jumpsuits_PleatsAndCasingHemsGiveTheirOwnNumbers()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Click(frm.optHem11)
+            Assert.Equal(11, udtStyle.PantsHemline)
+            Click(frm.optHem14)
+            Assert.Equal(14, udtStyle.PantsHemline)
+        End Sub
+
         ''' <summary>A-Line as the skirts' first pick presets two darts front and back and drafts as it does after Gathered.</summary>
         <Fact>
         Public Sub Skirts_ALineFirstDraftsItsTwoDarts()
