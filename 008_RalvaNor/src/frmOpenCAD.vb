@@ -334,7 +334,7 @@ Public Class frmOpenCAD
         Dim objNode As TreeNode = tvOpenFiles.SelectedNode
 
         Dim sFileName As String,
-            sFilePath As String = objNode.Tag
+            sFilePath As String = sPathName
 
         Try
 
@@ -759,7 +759,7 @@ Public Class frmOpenCAD
 
         Dim objNode As TreeNode = tvOpenFiles.SelectedNode
 
-        Dim sCurrentPath As String = objNode.Tag.ToString
+        Dim sCurrentPath As String = sPathName
 
         Dim sFileName As String,
             a As Point2d,
