@@ -2478,7 +2478,7 @@ Module modMarkings
                         Case gtPMB06
                             ' The princess form also moves the arc ends 0.5 off dpP1, so the two
                             ' arcs open out from a single start.
-                            If (udtStyleText.LStyle = "Princess") Or (udtStyle.BDarts = bsp3) Or (udtStyle.BDarts = sp3) Or (udtStyle.BDarts = Vps3) Then
+                            If (udtStyleText.LDarts = "Princess") Or (udtStyle.BDarts = bsp3) Or (udtStyle.BDarts = sp3) Or (udtStyle.BDarts = Vps3) Then
                                 dpp12.X = dpP1.X
                                 dpp12.Y = dpP1.Y - 0.5
                                 dpP3.X = dpP2.X
