@@ -967,7 +967,7 @@ Module modNecklineBackStyles
         LegLength = LENGTHOFARC(CbNeckPt, dpP1, BNeckPt)
         LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1, ArcMidPt)
         LocatePtArc(CbNeckPt, dpP1, BNeckPt, 1.25, P1)
-        gdBNeckLength = LENGTHOFARC(P0, P1, BNeckPt)
+        gdBNeckLength = LENGTHOFARC(ArcMidPt, P1, BNeckPt)
 
         CbWaistPt.X = CbNeckPt.X
         CbWaistPt.Y = BackFinLength
