@@ -644,8 +644,8 @@ SkipSeam:
         If udtSetting.ButtonWidth >= 0.75 Then dGlue = 0.5
 
         DrawCF(CfHem, CfNeckPt)
-        gdFinCFLength = LINELENGTH(CfHem, dpP1)
-        gdStartButton = dpP1.Y
+        gdFinCFLength = LINELENGTH(CfHem, CfNeckPt)
+        gdStartButton = CfNeckPt.Y
         dpP0.X = -0.125
         dpP0.Y = CfNeckPt.Y / 2
         DrawCFText(dpP0)
