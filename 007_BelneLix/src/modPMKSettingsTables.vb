@@ -454,7 +454,7 @@ Module modPMKSettingsTables
 
                 sLabel = "Notch Angle:"
 
-                sData = RoundNum(udtSetting.NotchAngle * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtSetting.NotchAngle).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
                 tRow = tTable.Rows.InsertAfter(iIndA)
                 iIndA += 1
@@ -470,7 +470,7 @@ Module modPMKSettingsTables
 
                 sLabel = "Lapel Angle:"
 
-                sData = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtSetting.LapelAngle).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
                 tRow = tTable.Rows.InsertAfter(iIndA)
                 iIndA += 1
