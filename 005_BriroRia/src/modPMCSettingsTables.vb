@@ -353,7 +353,7 @@ Module modPMCSettingsTables
                 NewRow = newTable.Rows.InsertAfter(iRowIndex)
                 iRowIndex += 1
                 sLabel = "Notch Angle:"
-                sData = RoundNum(udtSetting.NotchAngle * udtGlobal.dUnits).ToString()
+                sData = RoundNum(udtSetting.NotchAngle).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 NewRow = newTable.Rows.InsertAfter(iRowIndex)
                 iRowIndex += 1
@@ -363,7 +363,7 @@ Module modPMCSettingsTables
                 NewRow = newTable.Rows.InsertAfter(iRowIndex)
                 iRowIndex += 1
                 sLabel = "Lapel Angle:"
-                sData = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString()
+                sData = RoundNum(udtSetting.LapelAngle).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 NewRow = newTable.Rows.InsertAfter(iRowIndex)
                 iRowIndex += 1
