@@ -763,7 +763,7 @@ Module modPMTSettingsTables
             tableRow2 = tableWord.Rows.InsertAfter(iRow)
             iRow += 1
             sLabel = "Notch Angle:"
-            sData = RoundNum(udtSetting.NotchAngle * udtGlobal.dUnits).ToString
+            sData = RoundNum(udtSetting.NotchAngle).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             tableRow2 = tableWord.Rows.InsertAfter(iRow)
@@ -775,7 +775,7 @@ Module modPMTSettingsTables
             tableRow2 = tableWord.Rows.InsertAfter(iRow)
             iRow += 1
             sLabel = "Lapel Angle:"
-            sData = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+            sData = RoundNum(udtSetting.LapelAngle).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             tableRow2 = tableWord.Rows.InsertAfter(iRow)
