@@ -2345,6 +2345,8 @@ Friend Module modPMCSummaryTables
             End Select
 
             If udtStyle.CollarBand Then
+                trRow = tblTable.Rows.InsertAfter(intI)
+                intI = intI + 1
                 sLabel = "Collar Band:"
 
                 Select Case udtStyle.CollarBand
@@ -2353,6 +2355,7 @@ Friend Module modPMCSummaryTables
                     Case bTwo
                         sData = "Yes"
                 End Select
+                Call AddTableCells(tblTable, intI, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
             If udtStyle.CollarStyle = eCollarStyles.Shawl Then
