@@ -1977,6 +1977,8 @@ Module modPMKSummaryTables
             End Select
 
             If udtStyle.CollarBand Then
+                Dim otempTableRowB As TableRow = oTable.Rows.InsertAfter(iRow)
+                iRow += 1
                 sLabel = "Collar Band:"
                 Select Case udtStyle.CollarBand
                     Case False
@@ -1984,6 +1986,7 @@ Module modPMKSummaryTables
                     Case = blnData
                         sData = "Yes"
                 End Select
+                AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
 
