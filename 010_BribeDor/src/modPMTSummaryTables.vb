@@ -1001,6 +1001,8 @@ Module modPMTSummaryTables
             End Select
 
             If udtStyle.CollarBand Then
+                Dim bandRow As TableRow = NewTable.Rows.InsertAfter(x)
+                x += 1
                 sLabel = "Collar Band:"
                 Select Case udtStyle.CollarBand
                     Case False
@@ -1008,6 +1010,7 @@ Module modPMTSummaryTables
                     Case True
                         sData = "Yes"
                 End Select
+                AddTableCells(NewTable, x, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
 
