@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.SolsaNix.Tests
 
-    ''' <summary>Neck lengths the necklines record (issue 84).</summary>
+    ''' <summary>Values the drafts and the summary record (issue 84).</summary>
     <Collection("p004")>
     Public Class BodywearNecklineTests
 
@@ -16,6 +16,31 @@ Namespace Global.SolsaNix.Tests
             Dim dRaglan As Double = gdFNeckLength
             DrawScoopNeckline(gdpFMidNeck)
             Assert.Equal(gdFNeckLength, dRaglan, 6)
+        End Sub
+
+        ''' <summary>The summary's collar table shows the notch and lapel angles in degrees, in metric too.</summary>
+        <Fact>
+        Public Sub CollarSettingsTable_ShowsTheAnglesInDegrees()
+            BodywearStart.Start()
+            Dim dUnits As Double = udtGlobal.dUnits
+            Dim iCollar As Integer = udtStyle.CollarStyle
+            Dim oldDoc = doc
+            Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+                doc = server.Document
+                udtStyle.CollarStyle = 26
+                udtSetting.NotchAngle = 80
+                udtSetting.LapelAngle = -15
+                udtGlobal.dUnits = 2.54
+                CollarSettingsTable()
+                udtGlobal.dUnits = dUnits
+                udtStyle.CollarStyle = iCollar
+                doc = oldDoc
+                Dim sText As String = server.Document.GetText(server.Document.Range)
+                Assert.Contains("80", sText)
+                Assert.Contains("-15", sText)
+                Assert.DoesNotContain("203", sText)
+                Assert.DoesNotContain("38.1", sText)
+            End Using
         End Sub
 
     End Class
