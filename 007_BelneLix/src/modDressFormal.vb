@@ -1130,7 +1130,7 @@ Module modDressFormal
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
 
         AddLineBP(BArmDepth, BSideWaist)
 
