@@ -208,6 +208,7 @@ Partial Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' This names the method in the log entry. The error is logged without a dialog and is
             ' not rethrown.
             Dim sModule As String = System.Reflection.MethodBase.GetCurrentMethod().Name
