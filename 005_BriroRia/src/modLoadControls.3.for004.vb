@@ -292,6 +292,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
 
             ' The current method name is passed along so the log entry shows where the failure
             ' happened. The error is only logged, so the user sees no message.
