@@ -237,6 +237,7 @@ Partial Module modLoadControls
 			gbLoadStyle = False
 
 		Catch ex As Exception
+			gbLoadStyle = False
 			' Any exception ends the load at the failing step and is logged under this method's
 			' name without a dialog. Controls after that step keep their earlier values.
 			Dim strProcName As String = System.Reflection.MethodBase.
