@@ -381,6 +381,7 @@ Partial Module modLoadControls
       gbLoadStyle = False
 
     Catch ex As Exception
+      gbLoadStyle = False
       ' The error is logged under this method's name and not rethrown, so the caller carries on
       ' with a partly filled screen.
       GeneralErrorNoDialog(MethodBase.GetCurrentMethod().Name, ex)
