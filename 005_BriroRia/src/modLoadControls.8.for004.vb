@@ -179,6 +179,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The current method name is passed to the error routine, which reports the error
             ' without a dialog.
             Dim sMsg As String = Reflection.MethodBase.GetCurrentMethod().Name
