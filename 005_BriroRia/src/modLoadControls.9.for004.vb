@@ -141,6 +141,7 @@ Partial Module modLoadControls
             ' still see the loading flag.
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' Failures are logged under this routine's name with no dialog, and the caller is not
             ' told.
             GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
