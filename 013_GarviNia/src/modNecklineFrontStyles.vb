@@ -823,17 +823,20 @@ Friend Module modNecklineFrontStyles
         LinePt(P0, CfNeckPt, dDepth, -gdRAngle, P0)
         LinePt(P1, Locate2, dDepth, -gdRAngle, P1)
         LinePt(P2, Locate1, dDepth, -gdRAngle, P2)
-        AddArcBP(CfNeckPt, P0, Locate2)
-        AddArcBP(Locate2, P1, Locate1)
-        AddArcBP(FNeckPt, P2, Locate1)
-
         Select Case giFBodySide
             Case 1
                 FNeckPt.X = -FNeckPt.X
                 Locate1.X = -Locate1.X
                 Locate2.X = -Locate2.X
+                P0.X = -P0.X
+                P1.X = -P1.X
+                P2.X = -P2.X
             Case Else
         End Select
+
+        AddArcBP(CfNeckPt, P0, Locate2)
+        AddArcBP(Locate2, P1, Locate1)
+        AddArcBP(FNeckPt, P2, Locate1)
 
     End Sub
 
