@@ -2928,35 +2928,35 @@ DefineDiamondNeckline:
                 StepHt = gdpFNeckPt.Y - CfNeckPt.Y
                 StepWd = System.Math.Abs(gdpFNeckPt.X)
                 'STEP CORNER 1
-                dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP1.X = udtFNeckPt.X - udtSetting.FNeckWidth
                 dpP1.Y = gdpFNeckPt.Y - (StepHt * 0.3)
                 Call AddLineBP(udtFNeckPt, dpP1)
-                dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+                dpP0.X = udtFNeckPt.X - udtSetting.FNeckWidth
                 dpP0.Y = gdpFNeckPt.Y - (StepHt * 0.3)
-                dpP1.X = gdpFNeckPt.X + (StepWd * 0.3)
+                dpP1.X = udtFNeckPt.X - (StepWd * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (StepHt * 0.3)
                 Call AddLineBP(dpP0, dpP1)
                 'STEP CORNER 2
-                dpP0.X = gdpFNeckPt.X + (StepWd * 0.3)
+                dpP0.X = udtFNeckPt.X - (StepWd * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (StepHt * 0.3)
-                dpP1.X = gdpFNeckPt.X + (StepWd * 0.3)
+                dpP1.X = udtFNeckPt.X - (StepWd * 0.3)
                 dpP1.Y = gdpFNeckPt.Y - (StepHt * 0.67)
                 Call AddLineBP(dpP0, dpP1)
                 'STEP CORNER 3
-                dpP0.X = gdpFNeckPt.X + (StepWd * 0.3)
+                dpP0.X = udtFNeckPt.X - (StepWd * 0.3)
                 dpP0.Y = gdpFNeckPt.Y - (StepHt * 0.67)
-                dpP1.X = gdpFNeckPt.X + (StepWd * 0.67)
+                dpP1.X = udtFNeckPt.X - (StepWd * 0.67)
                 dpP1.Y = gdpFNeckPt.Y - (StepHt * 0.67)
                 Call AddLineBP(dpP0, dpP1)
                 'STEP CORNER 4
-                dpP0.X = gdpFNeckPt.X + (StepWd * 0.67)
+                dpP0.X = udtFNeckPt.X - (StepWd * 0.67)
                 dpP0.Y = gdpFNeckPt.Y - (StepHt * 0.67)
-                dpP1.X = gdpFNeckPt.X + (StepWd * 0.67)
+                dpP1.X = udtFNeckPt.X - (StepWd * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
                 dpP0.X = 0
                 dpP0.Y = CfNeckPt.Y
-                dpP1.X = gdpFNeckPt.X + (StepWd * 0.67)
+                dpP1.X = udtFNeckPt.X - (StepWd * 0.67)
                 dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
                 Call AddLineBP(dpP0, dpP1)
         End Select
