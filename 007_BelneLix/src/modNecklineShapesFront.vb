@@ -2704,37 +2704,37 @@ Module modNecklineShapesFront
 				' Calculate the points for a stepped neckline
 				NeckHeight = gdpFNeckPt.Y - NeckTempPt.Y
 				NeckWidth = Math.Abs(gdpFNeckPt.X)
-				dpP1.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+				dpP1.X = NeckPoint.X - udtSetting.FNeckWidth
 				dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
 				AddLineBP(NeckPoint, dpP1)
 
-				dpP0.X = gdpFNeckPt.X + udtSetting.FNeckWidth
+				dpP0.X = NeckPoint.X - udtSetting.FNeckWidth
 				dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
-				dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+				dpP1.X = NeckPoint.X - (NeckWidth * 0.3)
 				dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
 				AddLineBP(dpP0, dpP1)
 
-				dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+				dpP0.X = NeckPoint.X - (NeckWidth * 0.3)
 				dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.3)
-				dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+				dpP1.X = NeckPoint.X - (NeckWidth * 0.3)
 				dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
 				AddLineBP(dpP0, dpP1)
 
-				dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.3)
+				dpP0.X = NeckPoint.X - (NeckWidth * 0.3)
 				dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
-				dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+				dpP1.X = NeckPoint.X - (NeckWidth * 0.67)
 				dpP1.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
 				AddLineBP(dpP0, dpP1)
 
-				dpP0.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+				dpP0.X = NeckPoint.X - (NeckWidth * 0.67)
 				dpP0.Y = gdpFNeckPt.Y - (NeckHeight * 0.67)
-				dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+				dpP1.X = NeckPoint.X - (NeckWidth * 0.67)
 				dpP1.Y = NeckTempPt.Y + udtSetting.FNeckHeight
 				AddLineBP(dpP0, dpP1)
 
 				dpP0.X = 0
 				dpP0.Y = NeckTempPt.Y
-				dpP1.X = gdpFNeckPt.X + (NeckWidth * 0.67)
+				dpP1.X = NeckPoint.X - (NeckWidth * 0.67)
 				dpP1.Y = NeckTempPt.Y + udtSetting.FNeckHeight
 				AddLineBP(dpP0, dpP1)
 		End Select
