@@ -1541,9 +1541,8 @@ Module modSleevesNavigation
                             udtStyle.SleeveLenOption = 4
                             udtStyleText.SleeveLenOption = "Wrist"
                             SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
-                            ' This stores the wrist default already scaled by dUnits and rounded,
-                            ' e.g. 23.5 with dUnits 2.54 and RoundUnits 1 stores 59.7. The length
-                            ' box text is not updated here.
+                            ' The wrist default is stored in inches, as every other length; the
+                            ' length box text is not updated here.
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
                             SleeveLengthBtns(1).Enabled = False
                             SleeveLengthBtns(2).Enabled = False
