@@ -141,7 +141,7 @@ Public Class frmTechSupport
         ' the delete and copy are skipped. The copy's name carries the registered user's name so
         ' the attachment identifies the sender.
         If IO.File.Exists(sFilePath_1) Then
-            sFilePath_2 = gsSystemPath & "\error_" & txtName.Text() & ".txt"
+            sFilePath_2 = gsSystemPath & "\error_" & String.Join("_", txtName.Text().Split(IO.Path.GetInvalidFileNameChars())) & ".txt"
         End If
         If IO.File.Exists(sFilePath_2) Then
             IO.File.Delete(sFilePath_2)
@@ -153,7 +153,7 @@ Public Class frmTechSupport
         ' Same pattern as the error log, for messages.txt.
         sAttachmentPath_1 = gsSystemPath & "\messages.txt"
         If IO.File.Exists(sAttachmentPath_1) Then
-            sAttachmentPath_2 = gsSystemPath & "\messages_" & txtName.Text() & ".txt"
+            sAttachmentPath_2 = gsSystemPath & "\messages_" & String.Join("_", txtName.Text().Split(IO.Path.GetInvalidFileNameChars())) & ".txt"
         End If
         If IO.File.Exists(sAttachmentPath_2) Then
             IO.File.Delete(sAttachmentPath_2)
@@ -169,7 +169,7 @@ Public Class frmTechSupport
                 Cursor = Cursors.WaitCursor
 
                 'Set the body of the message
-                sBodyText = "  Date: " & Today.ToShortDateString
+                sBodyText = "  Date: " & Today.ToShortDateString & "<br />"
                 sBodyText = sBodyText & "  Registered Owner: " & sRegOwner & "<br />"
                 sBodyText = sBodyText & "  Telephone: " & sTelephone & "<br />"
                 sBodyText = sBodyText & "  Email: " & sEmail & "<br />"
@@ -180,17 +180,17 @@ Public Class frmTechSupport
                 sBodyText = sBodyText & "  Cameo Module: " & sModule & "<br /><br />"
                 ' Empty error and comment sections are left out of the body.
                 If sErrors.Length > 0 Then
-                    sBodyText = sBodyText & "  Error Messages: " & sErrors & "<br /><br />"
+                    sBodyText = sBodyText & "  Error Messages: " & System.Net.WebUtility.HtmlEncode(sErrors).Replace(vbCrLf, "<br />").Replace(vbLf, "<br />") & "<br /><br />"
                 End If
                 If sComments.Length > 0 Then
-                    sBodyText = sBodyText & "  Comments: " & sComments & "<br /><br />"
+                    sBodyText = sBodyText & "  Comments: " & System.Net.WebUtility.HtmlEncode(sComments).Replace(vbCrLf, "<br />").Replace(vbLf, "<br />") & "<br /><br />"
                 End If
 
                 sBodyText += "<div>&nbsp;</div>"
                 sBodyText += "<div>&nbsp;</div>"
 
                 ' Create the email message
-                Dim email As New System.Net.Mail.MailMessage()
+                Using email As New System.Net.Mail.MailMessage()
 
                 ' Attach the error log to the email, if it exists
                 If IO.File.Exists(sFilePath_2) Then
@@ -198,6 +198,9 @@ Public Class frmTechSupport
                     ' copied.
                     Dim attachment As New System.Net.Mail.Attachment(sFilePath_2)
                     email.Attachments.Add(attachment)
+                End If
+                If IO.File.Exists(sAttachmentPath_2) Then
+                    email.Attachments.Add(New System.Net.Mail.Attachment(sAttachmentPath_2))
                 End If
 
                 ' Set the recipient of the email
@@ -215,12 +218,14 @@ Public Class frmTechSupport
                 email.IsBodyHtml = True
 
                 ' Create the SMTP client to send the email
-                Dim smtpClient As New System.Net.Mail.SmtpClient("mail.examplesoftware.example")
+                Using smtpClient As New System.Net.Mail.SmtpClient("mail.examplesoftware.example")
                 smtpClient.EnableSsl = True
                 smtpClient.Credentials = New System.Net.NetworkCredential("<smtp-user>", "<smtp-password>")
 
                 ' Send the email
                 smtpClient.Send(email)
+                End Using
+                End Using
 
                 sMsg = "Your support ticket has been sent to Example Software Technical Support." & vbCrLf & vbCrLf &
                     " A copy of this email has also been sent to your email address listed on this form.  If you do not receive this email, then your email address is likely incorrect." & vbCrLf & vbCrLf &
