@@ -35,10 +35,11 @@ Module modArmholeCalculations
                     Select Case udtStyle.FNeckline
                         Case Is = 22
                             AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                            gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                         Case Else
                             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                     End Select
-                    gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
 
                 ' This type leaves gdFArmTop at the value it held before.
                 Case Is = 5
