@@ -221,7 +221,7 @@ Module modArmholeFacings
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
         If udtSetting.ShoulderLength > 0.0# Then
-            gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+            ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         End If
         ' The back shoulder is cut to gdFShLth from the neck point, and NeckPt is then moved to
         ' FacingWidth from that shoulder end.
