@@ -205,7 +205,7 @@ Module modBlouses
 		ShoulderPt.X = gdpBShldPt.X
 		ShoulderPt.Y = gdpBShldPt.Y
 
-		If udtSetting.ShoulderLength > 0.0# Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+		If udtSetting.ShoulderLength > 0.0# Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
 
 		' Uses the front shoulder length stored by BlouseFront, so BlouseFront must run first or
 		' the back shoulder will not match the front.
