@@ -508,7 +508,7 @@ Module modBlousesPrincess
         ShoulderPt.Y = gdpBShldPt.Y
 
         If udtSetting.ShoulderLength > 0 Then
-            gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+            ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         End If
 
         ' The back shoulder is cut to the front shoulder length stored in gdFShLth, so the two
