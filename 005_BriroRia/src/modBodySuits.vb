@@ -78,7 +78,7 @@ Module modBodySuits
             Locate(dpP1, dpP0, 2, FSideWaist)
             dpP0.X = -FHip : dpP0.Y = -udtSetting.HipDepth
             dpP1.X = -(FHip - FGrain + FHem / 2 + udtSetting.KneeCir)
-            dpP1.Y = -(KneeDepth * udtSetting.StretchReduction)
+            dpP1.Y = -KneeDepth
             Locate(dpP0, dpP1, 2, FSideHip)
             'Neck and Shoulder
             gdFShLth = LINELENGTH(gdpFNeckPt, gdpFShldPt)
@@ -260,8 +260,8 @@ Module modBodySuits
         Locate(dpP0, BSideWaist, udtSetting.Armdrop, BArmDepth)
         BSideWaist.X = -(gdBodyWidth - BWaist) : BSideWaist.Y = 0
         Locate(BSideWaist, BArmDepth, 1, dpTNotch)
-        dpP1.X = -(gdBodyWidth - FHip) : dpP1.Y = -(udtSetting.HipDepth - 0.5)
-        dpP2.X = -(gdBodyWidth - FHip) : dpP2.Y = -(udtSetting.HipDepth - 0.125)
+        dpP1.X = -(gdBodyWidth - BHip) : dpP1.Y = -(udtSetting.HipDepth - 0.5)
+        dpP2.X = -(gdBodyWidth - BHip) : dpP2.Y = -(udtSetting.HipDepth - 0.125)
         LocatePtArc(BSideWaist, dpP1, dpP2, 1, dpBNotch)
         dpP0.X = -(gdBodyWidth - BHip) : dpP0.Y = -udtSetting.HipDepth
         dpP1.X = -(gdBodyWidth - BHip + BGrain - BHem / 2 - udtSetting.KneeCir) : dpP1.Y = -KneeDepth
@@ -288,8 +288,8 @@ Module modBodySuits
         AddLineBP(BArmDepth, dpTNotch)
         dpP0.X = -(gdBodyWidth - BWaist) : dpP0.Y = 0
         AddLineBP(dpP0, BSideWaist)
-        dpP1.X = -(gdBodyWidth - FHip) : dpP1.Y = -(udtSetting.HipDepth - 0.5)
-        dpP2.X = -(gdBodyWidth - FHip) : dpP2.Y = -(udtSetting.HipDepth - 0.125)
+        dpP1.X = -(gdBodyWidth - BHip) : dpP1.Y = -(udtSetting.HipDepth - 0.5)
+        dpP2.X = -(gdBodyWidth - BHip) : dpP2.Y = -(udtSetting.HipDepth - 0.125)
         LocatePtArc(BSideWaist, dpP1, dpP2, 0.75, dpP1)
         AddArcBP(dpTNotch, dpP1, dpBNotch)
         dpP0.X = -(gdBodyWidth - (BHip - 0.2)) : dpP0.Y = -udtSetting.HipDepth
@@ -371,7 +371,7 @@ Module modBodySuits
         DrawDOGS(P0, dpP0)
         dpP0.X = -(gdBodyWidth + 2) : dpP0.Y = Depth
         gsPieceName = "Back"
-        DrawText(dpP0, 100)
+        DrawText(dpP0, 104)
 
         If udtSetting.SeamAll > 0.0 Then AddSeams(104, colUBack, True)
 
