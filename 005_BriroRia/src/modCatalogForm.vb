@@ -157,7 +157,7 @@ Module modCatalogForm
 
     Friend Sub CatalogOpenStyleRecord(ByRef bSummaryLoaded As Boolean)
 
-        Dim sImagePath As String = GetGarmentTypeName(giGarmentType) & "\Images\"
+        Dim sImagePath As String = GetGarmentTypeName(giGarmentType) & "\Photos\"
 
         Try
 
