@@ -89,6 +89,7 @@ Module modChangeSettings
             cmbCollar.Properties.Items.Clear()
             Select Case udtStyle.FNeckline
                 Case 21 ' Tunic
+                    udtSetting.CollarWidth = 1
                     Select Case udtGlobal.iUnits
                         Case 0 ' Inches
                             For i As Double = 1 To 2 Step 0.5
@@ -103,7 +104,6 @@ Module modChangeSettings
                             Next
                             cmbCollar.Text = Math.Round(udtSetting.CollarWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     End Select
-                    udtSetting.CollarWidth = 1
                 Case Else
                     Select Case udtStyle.CollarStyle
                         Case 19, 20
