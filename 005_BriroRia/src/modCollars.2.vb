@@ -141,9 +141,9 @@ Partial Module modCollars
             Case 3, 16, 29
                 NeckDiff = gdBNeckLength + (gdFNeckLength / 2)
             Case Else
-                ' The extension widens the neck only for the other necklines. Necklines 3, 16 and
+                ' The other necklines take the full front neck length. Necklines 3, 16 and
                 ' 29 keep the half-front length from above.
-                NeckDiff = gdBNeckLength + gdFNeckLength + FExtension
+                NeckDiff = gdBNeckLength + gdFNeckLength
         End Select
 
         ShldNeckPt.X = gdBNeckLength
@@ -173,10 +173,10 @@ Partial Module modCollars
 
         AddArcBP(ShldNeckPt, dpP1, CfStylePt)
 
-        ' With an extension, the center-front notch point is moved onto the drawn neck curve at
-        ' distance NeckDiff.
+        ' With an extension, the center-front notch point is moved onto the drawn neck curve, the
+        ' front neck length from the shoulder.
         If FExtension > 0 Then
-            LocatePtArc(ShldNeckPt, dpP1, CfStylePt, NeckDiff, CfNeckPt)
+            LocatePtArc(ShldNeckPt, dpP1, CfStylePt, NeckDiff - gdBNeckLength, CfNeckPt)
         End If
 
         dpP0.X = 0
@@ -209,7 +209,7 @@ Partial Module modCollars
         FilledCircleMarking(dpP0)
 
         If udtStyle.CollarBand = False Then
-            DrawDiamondMarking(CfStylePt)
+            DrawDiamondMarking(CfNeckPt)
         End If
 
         If udtSetting.SeamAll > 0 Then
