@@ -289,11 +289,11 @@ Partial Module modCollars
         Dim W As Double
         Dim pt0, pt1, pt2, dpTemp As Point2d
 
-        dpP0.X = gdBNeckLength + 3
+        dpP0.X = gdBNeckLength
         dpP0.Y = 0
-        dpP1.X = modLIBGlobals.gdBNeckLength + 3 + 1 / 4
+        dpP1.X = modLIBGlobals.gdBNeckLength + 1 / 4
         dpP1.Y = 0
-        dpP2.X = modLIBGlobals.gdFNeckLength + modLIBGlobals.gdBNeckLength + 3 : dpP2.Y = -1.25
+        dpP2.X = modLIBGlobals.gdFNeckLength + modLIBGlobals.gdBNeckLength : dpP2.Y = -1.25
         modFunctionCalls.LocatePtArc(dpP0, dpP1, dpP2, modLIBGlobals.gdFNeckLength, pt1)
         W = modStructures.udtSetting.CollarBandWidth - pt1.X
         pt0.X = 0 : pt0.Y = 0
