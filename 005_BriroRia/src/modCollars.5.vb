@@ -74,9 +74,9 @@ Partial Module modCollars
 		Call LinePt(ShldNeckPt, dpP1, LegLength, dAngle, dpP1)
 		Call AddArcBP(CbNeckPt, dpP1, ShldNeckPt)
 		Call LocatePtArc(CbNeckPt, dpP1, ShldNeckPt, 0.25, P0)
-		Call LocatePtArc(ShldNeckPt, dpP1, CbNeckPt, 0.25, P0)
 		Call LinePt(P0, CbNeckPt, 0.25, gdRAngle, P2)
 		Call Locate(P0, P2, udtSetting.CollarWidth, P2)
+		Call LocatePtArc(ShldNeckPt, dpP1, CbNeckPt, 0.25, P0)
 		P2.X = P2.X - 0.1
 
 		dpP1.X = gdpFNeckPt.X - BackNeck
@@ -367,7 +367,7 @@ Partial Module modCollars
         dpP0.X = P1.X - 2.0#
         dpP0.Y = udtSetting.CollarWidth - 3.0#
  		dpP1.X = P1.X - 0.5
-        dpP1.Y = dpP1.Y - 0.25
+        dpP1.Y = P1.Y - 0.25
         ' The point (P1.X - 2, CollarWidth - 3) is shared with the next arc. Change both together
         ' or the outer edge splits.
         Call AddArcBP(dpP0, dpP1, P1)
