@@ -191,10 +191,10 @@ Partial Module modCollars
         ''ARC VERSION
         If udtSetting.CollarBandHeight = 0 Then
             AddLineBP(dpP0, CbStyleBotPt)
-            dStyleLineLength = LINELENGTH(dpP0, CfStylePt)
+            dStyleLineLength = LINELENGTH(dpP0, CbStyleBotPt)
         Else
             AddArcBP(dpP0, dpP1, CbStyleBotPt)
-            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CfStylePt)
+            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CbStyleBotPt)
         End If
 
         Locate(CbStyleTopPt, CbStyleBotPt, FExtension, P0)
