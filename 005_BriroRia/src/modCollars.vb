@@ -163,7 +163,7 @@ Partial Module modCollars
         AddArcBP(ShldNeckPt, dpP1, CfExtPt)
 
         If FExtension > 0 Then
-            LocatePtArc(ShldNeckPt, dpP1, CfExtPt, dTemp, CfNeckPt)
+            LocatePtArc(ShldNeckPt, dpP1, CfExtPt, dTemp - gdBNeckLength, CfNeckPt)
         End If
 
         dpP0.X = 0
@@ -234,7 +234,7 @@ Partial Module modCollars
                 AddArcBP(dpP0, dpP1, dpP2)
         End Select
         ' The CF diamond notch is drawn only when there is no band.
-        If udtStyle.CollarBand = False Then DrawDiamondMarking(CfExtPt)
+        If udtStyle.CollarBand = False Then DrawDiamondMarking(CfNeckPt)
         dpP0.X = gdBNeckLength
         dpP0.Y = 0
         FilledRectangleMarking(dpP0)
