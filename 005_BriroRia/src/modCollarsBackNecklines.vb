@@ -203,6 +203,8 @@ Module modCollarsBackNecklines
 		gActiveCAD.SetLayer(-1, modLayerConstants.LCollar)
 		gActiveCAD.SetColor(-1, modLayerConstants.colLCollar)
 
+		GetExtensions(FExtension, BExtension)
+
 		CbNeckPt.X = -gdBodyWidth
 		CbNeckPt.Y = udtMeas.Cb
 		dpP0.X = CbNeckPt.X + (0.25)
@@ -319,6 +321,8 @@ Module modCollarsBackNecklines
 		'*
 		gActiveCAD.SetLayer(-1, modLayerConstants.LCollar)
 		gActiveCAD.SetColor(-1, modLayerConstants.colLCollar)
+
+		GetExtensions(FExtension, BExtension)
 
 		CbNeckPt.X = -gdBodyWidth
 		CbNeckPt.Y = udtMeas.Cb
@@ -503,6 +507,8 @@ Module modCollarsBackNecklines
 		gActiveCAD.SetLayer(-1, modLayerConstants.UCollar)
 		gActiveCAD.SetColor(-1, modLayerConstants.colUCollar)
 
+		GetExtensions(FExtension, BExtension)
+
 		CbNeckPt.X = -gdBodyWidth
 		CbNeckPt.Y = udtMeas.Cb
 		dpP0.X = CbNeckPt.X + (0.25)
@@ -655,8 +661,8 @@ Module modCollarsBackNecklines
 			dpP0.Y = dCollarHeight - 0.25
 			AddText(dpP0, sText, -90, 0.125)
 
-			' The back extension width comes from the module-level BExtension, not a parameter.
-			' Callers that do not assign it get whatever value the last routine left.
+			' The back extension width comes from the module-level BExtension, not a parameter,
+			' as the calling routine set it.
 			dpP0.X = -BExtension
 			dpP0.Y = 0
 			dpP1.X = -BExtension
