@@ -113,7 +113,7 @@ Module modCollarsNavigation
                     ' The same rule applies to each disabled button below: if it is the current
                     ' selection, the option is reset so the choice matches an enabled button.
                     BClosureBtns(4).Enabled = False
-                    Select Case udtStyle.UClosure
+                    Select Case udtStyle.BClosure
                         Case 4
                             ResetBackClosureOption()
                     End Select
@@ -403,6 +403,7 @@ Module modCollarsNavigation
                     LapelBtns(3).Enabled = False
                     If udtStyle.LapelStyle = 3 Then
                         udtStyle.LapelStyle = 1
+                        udtStyleText.LapelStyle = "Traditional"
                         LapelBtns(1).Checked = True
                     End If
                     CollarRollBtns(1).Enabled = bEnableRoll
