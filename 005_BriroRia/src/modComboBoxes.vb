@@ -16,7 +16,7 @@ Module modComboBoxes
             ' The button arrays are indexed by the stored counts. An index outside their bounds
             ' throws, and the Catch then skips every loader below. A Nothing slot is only skipped.
             If FWaistDartBtns(udtStyle.NumFTorsoDarts) IsNot Nothing Then FWaistDartBtns(udtStyle.NumFTorsoDarts).Checked = True
-            If BWaistDartBtns(udtStyle.NumBTorsoDarts) IsNot Nothing Then BWaistDartBtns(udtStyle.NumBTorsoDarts).Checked = True
+            If BWaistDartBtns(udtDefault.NumBWaistDarts) IsNot Nothing Then BWaistDartBtns(udtDefault.NumBWaistDarts).Checked = True
             LoadSeamsCombo()
             LoadEaseComboBoxes()
             LoadNecklineComboBoxes()
