@@ -2289,6 +2289,7 @@ Module modCommonComboBoxes
                     End If
                 End If
             Case 16, 18
+                cmbStretch.Properties.Items.Clear()
                 cmbStretch.Properties.Items.Add("No Stretch")
                 cmbStretch.Properties.Items.Add("Stretch Woven")
                 cmbStretch.Properties.Items.Add("Stable")
@@ -3053,6 +3054,7 @@ Module modCommonComboBoxes
 
             Next
             '*******************Load Lower pocket height combo with data
+            cmbLPocketHeight.Properties.Items.Clear()
             Select Case udtGlobal.iUnits
                 Case INCHES
                     For dEase = 2 To 15 Step 0.5
@@ -3136,11 +3138,11 @@ Module modCommonComboBoxes
     ''' </summary>
     Friend Sub LoadAccessoriesComboBoxes()
         '*******************************SEAMS TO ACCESSORIES*******************************
-        Call LoadSeamsCombo()             'Seams are the same everywhere
-
-        ' This default comes after LoadSeamsCombo has set its text. A zero seam still shows as
-        ' zero on this call, and the 0.5 reaches the combo the next time the seam list is loaded.
+        ' This default comes before LoadSeamsCombo sets its text, so a zero seam is shown as the
+        ' 0.5 that is stored.
         If udtSetting.SeamAll = 0.0 Then udtSetting.SeamAll = 0.5
+
+        Call LoadSeamsCombo()             'Seams are the same everywhere
 
         Dim dEase As Double
         'We have star inch and max inch sizes which must be changed if units is centimeters
