@@ -265,8 +265,8 @@ Module modConvertPatterns
 
             lCurrentEntHandle = -1
             iNumInvalid = 0
+            gActiveCAD.DeSelectAll()
             bFound = gActiveCAD.First(lCurrentEntHandle)
-            bFound = gActiveCAD.DeSelectAll()
             While bFound = True
 
                 'The object type
@@ -295,6 +295,7 @@ Module modConvertPatterns
                             If Double.IsNaN(dpPnt0.X) Then
                                 bSuccess = gActiveCAD.SetSelected(lCurrentEntHandle, True)
                                 iNumInvalid = iNumInvalid + 1
+                                Exit For
                             End If
                         Next iPoint
 
@@ -350,8 +351,8 @@ Module modConvertPatterns
         Try
 
             lCurrentEntHandle = -1
+            gActiveCAD.DeSelectAll()
             bFound = gActiveCAD.First(lCurrentEntHandle)
-            bFound = gActiveCAD.DeSelectAll()
 
             While bFound = True
 
