@@ -551,6 +551,12 @@ Module modCulottes
         dpP1.Y = 0
         DartAngle = INCHtoRAD(dpP0, dpP1, udtSetting.PantFlare)     ' Calc pant Flare
 
+        ' Get Center Hem level for the markers
+        CenterHem.X = CbWaistPt.X - BCrotchExt
+        CenterHem.Y = 0
+        InseamDiff = LINELENGTH(CenterHem, BCrotchPt)
+        Locate(CenterHem, BCrotchPt, InseamDiff - udtSetting.PantsFinLength, CenterHem)
+
         ' Draw the Back waist markers
         dpP0.X = CbWaistPt.X
         dpP0.Y = CbWaistPt.Y - 4.5
@@ -756,7 +762,7 @@ Module modCulottes
                 ' here and gdFWaistLength stays at FWaist.
                 Case 2, 3, 5, 10
                     DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
-                Case 1, 7, 9, 12
+                Case 1, 4, 7, 9, 12
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
             End Select
@@ -914,9 +920,9 @@ Module modCulottes
         Select Case udtStyle.LWaist
             Case 2, 3, 5, 10
                 DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
-            ' This list differs from the front list, so an LWaist value that is in only one list
-            ' draws a waist line on one panel alone.
-            Case 1, 4, 9, 12
+            ' This list matches the front list, so both panels draw their waist lines for the
+            ' same LWaist values.
+            Case 1, 4, 7, 9, 12
                 AddLineBP(CbWaistPt, BSideWaist)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
@@ -1010,6 +1016,7 @@ Module modCulottes
         Select Case udtStyle.NumFWaistDarts
             ' Any other NumFWaistDarts value draws neither a waist line nor darts here.
             Case 0  ' Nodart style
+                CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
                 AddLineBP(CfWaistPt, FSideWaist)
                 gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
             Case 1
