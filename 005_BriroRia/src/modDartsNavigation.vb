@@ -38,6 +38,7 @@ Module modDartsNavigation
                     If udtStyle.SleeveStyle = 16 Or udtStyle.SleeveStyle = 20 Then
                         ' The model value, its display text and the list selection are kept in
                         ' step. Sleeve 0 is shown as "No Sleeve".
+                        If udtStyle.SleeveStyle = 20 Then gdCapDiff = 0
                         udtStyle.SleeveStyle = 0
                         udtStyleText.SleeveStyle = "No Sleeve"
                         lstSleeveStyles.SelectedItem = udtStyleText.SleeveStyle
