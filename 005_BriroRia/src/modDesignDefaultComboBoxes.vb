@@ -1129,7 +1129,7 @@ Module modDesignDefaultComboBoxes
                     Loop
                     frmDefaults.cmbSheathMidi.Text = (CInt(udtMeas.Cb) + udtDefault.SheathMidiLen).ToString
                 Case 1 'cm
-                    n = CInt((CInt(udtMeas.Cb) + (udtSetting.HipDepth / 3)) * udtGlobal.dUnits)
+                    n = CInt((udtMeas.Cb + (udtSetting.HipDepth / 3)) * udtGlobal.dUnits)
                     Do While n <= CInt((udtMeas.Cb + gdSideseam + 4) * udtGlobal.dUnits)
                         frmDefaults.cmbSheathMidi.Properties.Items.Add(n)
                         n += 3
