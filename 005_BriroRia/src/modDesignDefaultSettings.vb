@@ -122,9 +122,9 @@ Module modDesignDefaultSettings
             udtSetting.SleeveHemWidth = 1
             udtSetting.SleeveFlare = 2
             udtSetting.SleeveCuffWidth = 1
+            gdWristCir = 5
             udtSetting.SleeveCuffLength = RoundNum(gdWristCir + 1.5)
             udtSetting.SleeveGathers = 2
-            gdWristCir = 5
         End If
 
         LoadPantFactoryDefaultSettings()
