@@ -656,6 +656,8 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(st, ex)
+        Finally
+            DBCnn.Close()
         End Try
 
 
@@ -681,6 +683,8 @@ Module modDesignDefaultsDBRecords
         Catch ex As Exception
             Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(st, ex)
+        Finally
+            DBCnn.Close()
         End Try
 
     End Sub
