@@ -346,9 +346,9 @@ Module modDrawingsBackNecklines
                     SymbolName = "CfPleatForJeweled"
                     Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case Else
-                    ' The front neckline text is used as it stands, spaces included, unlike the
-                    ' RemoveSpaces names elsewhere.
-                    SymbolName = "FOpen" & udtStyleText.FNeckline
+                    ' The front neckline text is used with spaces removed, like the RemoveSpaces
+                    ' names elsewhere.
+                    SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                     Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
         End If
