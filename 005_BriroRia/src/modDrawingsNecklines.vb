@@ -392,47 +392,51 @@ End Sub
         PlaceDrawingSymbolBP(SymbolName, dpP0)
         Select Case udtStyle.CollarStyle
         Case 4, 5, 6, 37, 41
-            ' Closures not assigned here (2, 4 and unlisted) leave SymbolName as set just above,
-            ' so that name is passed again. The same holds for the three blocks below.
+            ' Closures not assigned here (2, 4 and unlisted) place no triangle extension.
+            ' The same holds for the three blocks below.
             Select Case udtStyle.UClosure
             Case 1, 3
                 SymbolName = "TriangleExtForBand"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 0, 5, 17
                 SymbolName = "FOpenTriangleExtForBand"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 2
             Case 4
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
         Case 16, 17, 39
             Select Case udtStyle.UClosure
             Case 1, 3
                 SymbolName = "TriangleExtForHood"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 0, 5, 17
                 SymbolName = "FOpenTriangleExtForHood"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 2
             Case 4
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
         Case 1, 2, 42
             Select Case udtStyle.UClosure
             Case 1, 3
                 SymbolName = "TriangleExtForShirt"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 0, 5, 17
                 SymbolName = "FOpenTriangleExtForShirt"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 2
             Case 4
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
         Case 7, 8, 30, 35, 36, 43
             Select Case udtStyle.UClosure
             Case 1, 3
                 SymbolName = "TriangleExtForDarted"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 0, 5, 17
                 SymbolName = "FOpenTriangleExtForDarted"
+                PlaceDrawingSymbolBP(SymbolName, dpP0)
             Case 2
             Case 4
             End Select
-            PlaceDrawingSymbolBP(SymbolName, dpP0)
         Case 3
         Case 9
         Case 10
@@ -476,6 +480,8 @@ End Sub
         Select Case giGarmentType
         Case 3, 5
             Select Case udtStyle.ULength
+            Case 0
+                sClosure = "DiagonalJumpsuit"
             Case 1
                 sClosure = "DiagonalWaist"
             Case 2, 3
@@ -1249,7 +1255,7 @@ End Sub
             SymbolName = "RaglanFlat"
         Case 40
             Select Case udtStyle.FNeckline
-            Case 1
+            Case 1, 21
                 SymbolName = "RaglanHenleyJewel"
             Case 2
                 SymbolName = "RaglanHenleyScoop"
