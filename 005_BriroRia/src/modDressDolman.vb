@@ -86,6 +86,7 @@ Module modDressDolman
             NeckPt.Y = gdpFNeckPt.Y
             ShoulderPt.X = gdpFShldPt.X
             ShoulderPt.Y = gdpFShldPt.Y
+            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
             ' The top of the wrist lies on the neck-to-shoulder line, extended by sleeve length
             ' plus cap height plus shoulder length from the neck. For example, 22 + 4 + 5 = 31
             ' from the neck point.
@@ -184,7 +185,6 @@ Module modDressDolman
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
         WaistLeftDart.Y = WaistLeftDart.Y - udtSetting.Blousing
         WaistRightDart.Y = WaistRightDart.Y - udtSetting.Blousing
         WaistDartCenter.Y = WaistDartCenter.Y - udtSetting.Blousing
@@ -874,7 +874,6 @@ Module modDressDolman
             Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
             ShoulderLeft.X = ShoulderRight.X
             ShoulderLeft.Y = ShoulderRight.Y
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
 
             AddLineBP(NeckPt, ShoulderRight)
             AddLineBP(ShoulderRight, FUDartPoint)
@@ -1706,6 +1705,7 @@ Module modDressDolman
                     CircleMarking(P0)
             End Select
 
+            gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             ' The side-front grainline runs 2 left of the dart point, from 2 above the yoke line
             ' to 2 past the finished length.
             dpP0.X = FUDartPoint.X - 2
@@ -1722,7 +1722,7 @@ Module modDressDolman
 
             dpP0.X = ShoulderLeft.X - 3
             dpP0.Y = YokeMidPt.Y - 2
-            gsPieceName = "Front"
+            gsPieceName = "Side Front"
             DrawText(dpP0, 102)
 
             dpP0.X = gdpFShldPt.X + 2
