@@ -495,7 +495,7 @@ Module modDressDropSkirts
 							End If
 						End If
 						If udtStyle.FKickPleat Then
-							DrawFrontKickPleat(CbHem.Y)
+							DrawFrontKickPleat(CfHem.Y)
 						End If
 					' Closure 13 always draws the extension hem as hemline and adds seam stubs
 					' whatever the hem shape is.
@@ -1433,6 +1433,7 @@ Module modDressDropSkirts
 
 		GetHip(FHip, BHip)
 
+		GetDropFrontWaistHip(FSideWaist, FSideHip)
 		CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
 		DropSkirtFrontSeams(CfWaistPt, CfHem)
 		' The gathered front is a plain rectangle SkirtGathers times the hip wide. Gathers 2 with
@@ -1886,6 +1887,7 @@ Module modDressDropSkirts
 					Case 3
 						' The finished length is negated so the hem lies below the zero line.
 						FrontFinLength = -udtSetting.FinLength
+						CfWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
 						FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
 						FSideWaist.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
 						Select Case udtStyle.NumTiers
@@ -2612,7 +2614,7 @@ Module modDressDropSkirts
 		End If
 
 		SkirtBackHemShapes(CbHem, BSideHem)
-		gdFHemline = LINELENGTH(CbHem, BSideHem) + gdFHemlineExt
+		gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
 
 		dpPleat.X = -(gdBodyWidth - BHip)
 		dpPleat.Y = BSideHip.Y
@@ -2755,9 +2757,9 @@ Module modDressDropSkirts
 			WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
 			WaistLeftDart.Y = CbWaistPt.Y
 			LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-			LegLength = LegLength - udtSetting.BTorsoDartPosition / 2
+			LegLength = LegLength - udtSetting.BTorsoDartPosition
 			WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-			WaistRightDart.Y = CfWaistPt.Y
+			WaistRightDart.Y = CbWaistPt.Y
 		End If
 		BCenterHem.X = WaistLeftDart.X
 		BCenterHem.Y = BSideHem.Y
@@ -2917,9 +2919,9 @@ Module modDressDropSkirts
 				LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
 				AddLineBP(FSidePivot, FPanelHem)
 			Else
-				FSidePivot.X = FSideWaist.X
+				FSidePivot.X = WaistLeftDart.X
 				FSidePivot.Y = CenterPivot.Y
-				AddLineBP(FSideWaist, FSidePivot)
+				AddLineBP(WaistLeftDart, FSidePivot)
 				LegLength = LINELENGTH(FSidePivot, FPanelHem)
 				LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
 				AddLineBP(FSidePivot, FPanelHem)
@@ -3144,7 +3146,7 @@ Module modDressDropSkirts
 		dpP1.Y = BSideHem.Y - (1 / 4)
 		DrawHemlineCurve(BSideHem, dpP1, SidePanelHem)
 
-		gdBHemline = LENGTHOFARC(BSideHem, dpP1, SidePanelHem) + gdHemLength + gdBHemlineExt
+		gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, SidePanelHem)
 
 		'Add the seam lines
 		If udtSetting.SeamAll > 0 Then DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, _
@@ -3256,7 +3258,7 @@ Module modDressDropSkirts
 		FilledRectangleMarking(BSideWaist)
 		'Get two points to be used as the base of the intercept triangle for the extension
 		'Put the hip line at a 1/3 the finished height
-		ScarfPt.X = -(gdBodyWidth - (Math.Abs(BSideWaist.X) * 2))
+		ScarfPt.X = -(gdBodyWidth - (Math.Abs(BSideWaist.X + gdBodyWidth) * 2))
 		ScarfPt.Y = (udtSetting.FinLength * 0.33)
 		Locate(BSideWaist, ScarfPt, udtSetting.FinLength - udtSetting.FlareDepth, ScarfPt)
 		ScarfSideHem.X = ScarfPt.X
