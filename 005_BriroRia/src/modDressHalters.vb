@@ -249,6 +249,8 @@ Module modDressHalters
             'calculate the empire dress/ skirt length
             GetDressWaistLength(FrontFinLength, BackFinLength)
 
+            HemAllowance = udtSetting.SeamAll
+
             'get all needed measurements
             GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
@@ -450,12 +452,12 @@ Module modDressHalters
 
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
 
-        ' The back side seam is matched to gdFSideseamLength from the front draft. Here it is
-        ' measured from the side waist before blousing lowers it.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
-
         'lower the side waist to set blousing
         BSideWaist.Y = BSideWaist.Y - udtSetting.Blousing
+
+        ' The back side seam is matched to gdFSideseamLength from the front draft. Here it is
+        ' measured from the side waist after blousing lowers it.
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         CbNeckPt.X = -gdBodyWidth
         ' On the princess back the center-back top is level with the upper dart point.
@@ -463,6 +465,9 @@ Module modDressHalters
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
 
+        Dim lCenterOpening As Double = 0
+
+        GetExtensions(lCenterOpening, BExtension)
         DrawAlternateCenterBack(CbNeckPt, BackFinLength, HemAllowance, BExtension, 104, colUBack)
 
         AddLineBP(BUDartPoint, CbNeckPt)
