@@ -112,7 +112,7 @@ Module modDressRaglan
         AddArcBP(gdpBMidArm, gdpBLowerArm, gdpBArmDepth)
         gdBLowerArmLength = LENGTHOFARC(gdpBMidArm, gdpBLowerArm, gdpBArmDepth)
         FilledCircleMarking(gdpBMidArm)
-        AddLineBP(BArmDepth, BSideWaist)
+        AddLineBP(gdpBArmDepth, BSideWaist)
         dpP0.X = -gdBodyWidth
         dpP0.Y = BSideWaist.Y
         AddLineBP(dpP0, BSideWaist)
