@@ -251,7 +251,7 @@ Module modDressSheathsPrincess
         gdBArmLength = gdBArmTop + gdBArmBot
         FilledCircleMarking(ArmscyeTop)
         gdpBSideWaist.X = BSideWaist.X
-        gdpBSideWaist.X = BSideWaist.X
+        gdpBSideWaist.Y = BSideWaist.Y
 
         AddLineBP(BArmDepth, BSideWaist)
         dpP0.X = ArmscyeTop.X - 1
@@ -489,7 +489,7 @@ Module modDressSheathsPrincess
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
         DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
         gdpBSideWaist.X = BSideWaist.X
-        gdpBSideWaist.X = BSideWaist.X
+        gdpBSideWaist.Y = BSideWaist.Y
         AddLineBP(BArmDepth, BSideWaist)
         dpP0.X = ArmscyeTop.X - 1
         dpP0.Y = BArmDepth.Y
