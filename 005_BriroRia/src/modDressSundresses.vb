@@ -184,6 +184,8 @@ Module modDressSundresses
             GetExtensions(FExtension, BExtension)
             CalcNeckline()
             CalcNeckShoulderPoints()
+            HemAllowance# = udtSetting.SeamAll
+            Depth# = udtMeas.Cb * 0.44
             FArmDepth.X = -FChest
             FArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
             CalcEmpireFrontDarts(FArmDepth, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
@@ -442,7 +444,6 @@ Module modDressSundresses
                 ArcCenter.X = ArcCenter.X + udtSetting.YokeGathers
                 ArmHem.X = ArmHem.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
             Case Else
                 ' The angle is negated because the back is mirrored, so rotation still moves the
                 ' top away from centre.
