@@ -99,6 +99,7 @@ Module modDressWaistSkirts
 		End If
 		
 		Call modSkirtHemlineShapes.SkirtFrontHemShapes(CfHem, FSideHem)
+		If modStructures.udtMeas.SeatedFigure Then Call modSkirtStyles.DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
 		' Seams are added after the hem shape is drawn, so the allowance follows the finished
 		' outline of layer 108.
 		If modStructures.udtSetting.SeamAll > 0# Then Call modMarkings.AddSeams(108, colLFront)
@@ -140,7 +141,6 @@ Module modDressWaistSkirts
 		End If
 		
 		Call modSkirtHemlineShapes.SkirtBackHemShapes(CbHem, BSideHem)
-		If modStructures.udtMeas.SeatedFigure Then Call modSkirtStyles.DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
 		If modStructures.udtSetting.SeamAll > 0# Then Call modMarkings.AddSeams(112, colLBack, True)
 		
 		dpP0.X = - ((gdBodyWidth) - 2)
@@ -994,11 +994,11 @@ Module modDressWaistSkirts
 				Call modCalculations.LinePt(FSidePivot, FPanelHem, LegLength, - dAngle, FPanelHem)
 				Call modFunctionCalls.AddLineBP(FSidePivot, FPanelHem)
 			Else
-				' With a flare depth, this gore edge drops from the side waist to the shared pivot
+				' With a flare depth, this gore edge drops from the second gore seam to the shared pivot
 				' level before flaring.
-				FSidePivot.X = FSideWaist.X
+				FSidePivot.X = WaistLeftDart.X
 				FSidePivot.Y = CenterPivot.Y
-				Call modFunctionCalls.AddLineBP(FSideWaist, FSidePivot)
+				Call modFunctionCalls.AddLineBP(WaistLeftDart, FSidePivot)
 				LegLength = modCalculations.LINELENGTH(FSidePivot, FPanelHem)
 				Call modCalculations.LinePt(FSidePivot, FPanelHem, LegLength, - dAngle, FPanelHem)
 				Call modFunctionCalls.AddLineBP(FSidePivot, FPanelHem)
@@ -1131,7 +1131,7 @@ Module modDressWaistSkirts
 			WaistLeftDart.X = - (gdBodyWidth - modStructures.udtSetting.BTorsoDartPosition)
 			WaistLeftDart.Y = CbWaistPt.Y
 			LegLength = modCalculations.LINELENGTH(BSideWaist, CbWaistPt)
-			LegLength = LegLength - ((modStructures.udtSetting.BTorsoDartPosition) / 2)
+			LegLength = LegLength - (modStructures.udtSetting.BTorsoDartPosition)
 			WaistRightDart.X = BSideWaist.X - (LegLength / 2)
 			WaistRightDart.Y = CfWaistPt.Y
 		End If
@@ -1174,7 +1174,7 @@ Module modDressWaistSkirts
 		gActiveCAD.SetColor((-1), colLSBack)
 		
 		SideBackHem.X = WaistLeftDart.X
-		SideBackHem.Y = CfHem.Y
+		SideBackHem.Y = CbHem.Y
 		Call modFunctionCalls.AddLineBP(WaistRightDart, WaistLeftDart)
 		If modStructures.udtSetting.FlareDepth = 0 Then
 			BSidePivot.X = WaistLeftDart.X
@@ -1216,7 +1216,7 @@ Module modDressWaistSkirts
 		gActiveCAD.SetColor((-1), colLSSBack)
 		
 		SidePanelHem.X = WaistRightDart.X
-		SidePanelHem.Y = CfHem.Y
+		SidePanelHem.Y = CbHem.Y
 		Call modFunctionCalls.AddLineBP(WaistRightDart, BSideWaist)
 		
 		If modStructures.udtSetting.FlareDepth = 0 Then
@@ -1253,7 +1253,7 @@ Module modDressWaistSkirts
 		dpP1.Y = BSideHem.Y - 0.25
 		
 		Call modMarkings.DrawHemlineCurve(BSideHem, dpP1, SidePanelHem)
-		gdBHemline = modCalculations.LENGTHOFARC(BSideHem, dpP1, SidePanelHem) + gdHemLength + gdBHemlineExt
+		gdBHemline = gdBHemline + modCalculations.LENGTHOFARC(BSideHem, dpP1, SidePanelHem)
 		
 		If modStructures.udtSetting.SeamAll > 0# Then Call modSkirtLengths.DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, SidePanelHem)
 		
@@ -1430,7 +1430,7 @@ Module modDressWaistSkirts
 			WaistLeftDart.X = - (gdBodyWidth - modStructures.udtSetting.BTorsoDartPosition)
 			WaistLeftDart.Y = CbWaistPt.Y
 			LegLength = modCalculations.LINELENGTH(BSideWaist, CbWaistPt)
-			LegLength = LegLength - ((modStructures.udtSetting.BTorsoDartPosition) / 2)
+			LegLength = LegLength - (modStructures.udtSetting.BTorsoDartPosition)
 			WaistRightDart.X = BSideWaist.X - (LegLength / 2)
 			WaistRightDart.Y = CfWaistPt.Y
 		End If
