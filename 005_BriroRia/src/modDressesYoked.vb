@@ -969,7 +969,7 @@ Module modDressesYoked
         Select Case udtStyle.YokeStyle
 
             Case 2, 3
-                CbExt.X = 0
+                CbExt.X = -gdBodyWidth
                 CbExt.Y = CbChYoke.Y - udtSetting.FYokeDepth
 
         End Select
@@ -1605,7 +1605,7 @@ Module modDressesYoked
                 Case Else
 
                     udtStyle.BeltedFront = False
-                    CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
+                    CalcEmpireFrontDarts(FArmDepth, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
                     GetEmpireFinLength(FrontFinLength, BackFinLength)
                     FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
             End Select
