@@ -874,6 +874,7 @@ Module modEmpireSkirts
         gActiveCAD.SetColor(-1, colLBack)
 
         GetEmpireFinLength(FrontFinLength, CbWaistPt.Y)
+        CbWaistPt.X = -gdBodyWidth
 
         GetHip(FHip, BHip)
 
@@ -1106,6 +1107,7 @@ Module modEmpireSkirts
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y + 1 / 4
             LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.LYokeDepth, FSideHem)
+            FSideHem.Y = CfHem.Y
 
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If FSideWaist.X < FSideHem.X Then
@@ -1293,9 +1295,13 @@ Module modEmpireSkirts
 
         GetHip(FHip, BHip)
 
-        ' FSideHip and FSideWaist are not assigned in this routine. The hemline is calculated from
-        ' whatever values the last drafting routine left in those module fields, unless WaistFit 3
-        ' replaces the X below.
+        FSideHip.X = -FHip
+        FSideHip.Y = -udtSetting.HipDepth
+        FSideWaist.X = FSideHip.X + 3 / 4
+        FSideWaist.Y = 0
+
+        ' The hemline is calculated from the hip point set above, before WaistFit 3 replaces the
+        ' X below.
         CalcFrontSkirtHemline(FrontHem, FSideHip, FrontWrapCorner)
 
 
@@ -1360,6 +1366,10 @@ Module modEmpireSkirts
         GetHip(FHip, BHip)
 
         'calculate the hip point
+        BSideHip.X = -(gdBodyWidth - BHip)
+        BSideHip.Y = -udtSetting.HipDepth
+        BSideWaist.X = BSideHip.X - 3 / 4
+        BSideWaist.Y = 0
         'extend it down to the fin line
         CalcBackSkirtHemline(BackFinLength, BSideHip, BackMidHemPoint)
 
