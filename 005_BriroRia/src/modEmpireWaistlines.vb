@@ -184,7 +184,7 @@ Module modEmpireWaistlines
                 LeftDart.X = gdpEmpireBLDart.X
                 LeftDart.Y = gdpEmpireBLDart.Y - udtSetting.Blousing
             Case 1
-                BMidSideWaist.X = gdpBSideWaist.X
+                BMidSideWaist.X = -(gdBodyWidth - Math.Abs(gdpBSideWaist.X) + gdBodyWidth)
                 BMidSideWaist.Y = gdpBSideWaist.Y - udtSetting.Blousing
                 ' Mirrors the stored x across the center back line at -gdBodyWidth, using -(2·W -
                 ' |x|). With W = 10 and x = -3 (7 from center back), the result is -17 (7 past
@@ -270,7 +270,7 @@ Module modEmpireWaistlines
                 LeftDart.X = gdpEmpireBLDart.X
                 LeftDart.Y = gdpEmpireBLDart.Y - udtSetting.Blousing
             Case 1
-                ' Unlike the plain back, the princess back also mirrors the side waist point
+                ' Like the plain back, the princess back also mirrors the side waist point
                 ' across center back.
                 BMidSideWaist.X = -(gdBodyWidth - Math.Abs(gdpBSideWaist.X) + gdBodyWidth)
                 BMidSideWaist.Y = gdpBSideWaist.Y - udtSetting.Blousing
