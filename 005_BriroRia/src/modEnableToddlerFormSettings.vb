@@ -200,9 +200,9 @@ Module modEnableToddlerFormSettings
         modGlobalControls.cmbNeckWidth.Enabled = bEnabled
         modGlobalControls.cmbNeckPoint.Enabled = bEnabled
 
-        ' The front neckline is reset to Jewel on every style change, whatever bEnabled or
-        ' gbLoadStyle is.
-        If modLIBGlobals.gbToddlerStyleChanged = True Then
+        ' The front neckline is reset to Jewel on every style change outside style loading,
+        ' whatever bEnabled is.
+        If (modLIBGlobals.gbToddlerStyleChanged = True) And (modLIBGlobals.gbLoadStyle = False) Then
             modStructures.udtStyle.FNeckline = 1
             modStructures.udtStyleText.FNeckline = "Jewel"
             modGlobalControls.lstFNeckStyles.SelectedItem = modStructures.udtStyleText.FNeckline
@@ -482,21 +482,24 @@ Module modEnableToddlerFormSettings
                 modGlobalControls.HemBtns(12).Enabled = False
                 modGlobalControls.HemBtns(8).Enabled = False
                 Select Case modStructures.udtStyle.HemlineTreatment
-                    Case 10
+                    Case 8, 12
                         modStructures.udtStyle.HemlineTreatment = 0
                         modStructures.udtStyleText.HemlineTreatment = "None"
                         modGlobalControls.HemBtns(modStructures.udtStyle.HemlineTreatment).Checked = True
 
                 End Select
 
-            ' Every style not named above loses its hem treatment on each call, even when a saved
+            ' Every style not named above loses hem treatment 12 on each call, even when a saved
             ' style is loading.
             Case Else
                 modGlobalControls.HemBtns(12).Enabled = False
 
-                modStructures.udtStyle.HemlineTreatment = 0
-                modStructures.udtStyleText.HemlineTreatment = "None"
-                modGlobalControls.HemBtns(modStructures.udtStyle.HemlineTreatment).Checked = True
+                Select Case modStructures.udtStyle.HemlineTreatment
+                    Case 12
+                        modStructures.udtStyle.HemlineTreatment = 0
+                        modStructures.udtStyleText.HemlineTreatment = "None"
+                        modGlobalControls.HemBtns(modStructures.udtStyle.HemlineTreatment).Checked = True
+                End Select
 
 
         End Select
@@ -752,10 +755,9 @@ Module modEnableToddlerFormSettings
 
             End Select
 
-            ' FNeckDepth is stored in inches and shown converted by dUnits. CInt drops the
-            ' fraction before RoundNum sees it, so the text is always a whole number even where
-            ' the list holds half or eighth steps.
-            modGlobalControls.cmbFNeckDepth.Text = modUtilties.RoundNum(CInt(modStructures.udtSetting.FNeckDepth * modStructures.udtGlobal.dUnits)).ToString
+            ' FNeckDepth is stored in inches and shown converted by dUnits, then passed to
+            ' RoundNum with its fraction.
+            modGlobalControls.cmbFNeckDepth.Text = modUtilties.RoundNum(modStructures.udtSetting.FNeckDepth * modStructures.udtGlobal.dUnits).ToString
         Catch ex As Exception
             Dim sMethod = MethodBase.GetCurrentMethod().Name
             GeneralError(sMethod, ex)
