@@ -38,7 +38,7 @@ Module modErrorCodes
         ErrMsg = ErrMsg & "Error Line Number: " & strLine & vbCrLf
         ErrMsg = ErrMsg & "Error: " & theError.Message & vbCrLf
         If theError.InnerException IsNot Nothing Then
-            ErrMsg = ErrMsg & "Error - Inner: " & theError.InnerException.Message
+            ErrMsg = ErrMsg & "Error - Inner: " & theError.InnerException.Message & vbCrLf
         End If
         ErrMsg = ErrMsg & "Source: " & theError.Source & vbCrLf
 
@@ -144,16 +144,16 @@ Module modErrorCodes
         Dim MsgText As String = ""
         Dim ExtraMsg As String = ""
 
-        Select Case sError
+        Select Case sError.TrimEnd("."c).ToLowerInvariant()
             Case "parsing the query"
                 MsgText = "An error was generated when trying to save this record.  " &
                     "Please remove all apostrophes and then press Save again."
                 MsgText = MsgText & "If you are still unable to save, please contact technical support."
-            Case "Attempted to divide by zero"
+            Case "attempted to divide by zero"
                 MsgText = "The paper margins for your printer are set to 0.  " &
                     "Printer margins must be 0.25 inches (6 mm) on all sides.  " &
                     "If you are unable to change your printer margins, try printing to PDF as described in our documentation."
-            Case "Input String was Not in a correct format"
+            Case "input string was not in a correct format"
                 If gbCommaSep Then
                     MsgText = "The data you entered is not in a correct format.  " &
                         "Likely you entered a period for the decimal separator instead of the comma.  " &
