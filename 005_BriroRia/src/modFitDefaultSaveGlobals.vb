@@ -76,9 +76,8 @@ Module modFitDefaultSaveGlobals
             udtDefault.ShellSleeveHemCir = Math.Round(CDbl(cmbShellSleeveHemCir.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellKneeWidth = Math.Round(CDbl(cmbShellKneeWidth.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellKneeDepth = Math.Round(CDbl(cmbShellKneeDepth.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            ' Pant length is kept as a whole number. CInt on the text uses banker's rounding, so
-            ' "30.5" becomes 30 before the division by dUnits.
-            udtDefault.ShellPantLength = CInt(Math.Round(CInt(cmbShellPantLength.Text) / udtGlobal.dUnits))
+            ' Pant length is kept as a whole number, rounded after the division by dUnits.
+            udtDefault.ShellPantLength = CInt(Math.Round(CDbl(cmbShellPantLength.Text) / udtGlobal.dUnits))
             udtDefault.ShellPantHemCir = Math.Round(CDbl(cmbShellPantHemCir.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 
             'update defaults based on a few special cases.
@@ -476,13 +475,13 @@ Module modFitDefaultSaveGlobals
             seBPantLeftRight.Text = udtDefault.BCrotchWidth.ToString
 
             'shell garment
-            udtDefault.ShellFinLength = CInt(CDbl(cmbShellLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            udtDefault.ShellSleeveLength = Math.Round(CDbl(cmbShellSleeveLength.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            udtDefault.ShellSleeveHemCir = Math.Round(CDbl(cmbShellSleeveHemCir.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            udtDefault.ShellKneeWidth = Math.Round(CDbl(cmbShellKneeWidth.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            udtDefault.ShellKneeDepth = Math.Round(CDbl(cmbShellKneeDepth.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            udtDefault.ShellPantLength = CInt(Math.Round(CInt(cmbShellPantLength.Text) / udtGlobal.dUnits))
-            udtDefault.ShellPantHemCir = Math.Round(CDbl(cmbShellPantHemCir.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
+            cmbShellLength.Text = Math.Round((udtDefault.ShellFinLength + CInt(udtMeas.Cb)) * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellSleeveLength.Text = Math.Round(udtDefault.ShellSleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellSleeveHemCir.Text = Math.Round(udtDefault.ShellSleeveHemCir * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellKneeWidth.Text = Math.Round(udtDefault.ShellKneeWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellKneeDepth.Text = Math.Round(udtDefault.ShellKneeDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellPantLength.Text = Math.Round(udtDefault.ShellPantLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
+            cmbShellPantHemCir.Text = Math.Round(udtDefault.ShellPantHemCir * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
 
             ' The button arrays are indexed by dart count. A Nothing entry leaves the previous
