@@ -687,6 +687,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            DBConnection.Close()
         End Try
 
     End Sub
@@ -713,6 +715,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            DBConnection.Close()
         End Try
 
     End Sub
