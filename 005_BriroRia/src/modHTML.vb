@@ -165,6 +165,7 @@ Module modHTML
             sBodyText = sBodyText & "<tr>" & vbCrLf
             sBodyText = sBodyText & "<td colspan=""3"">" & vbCrLf
             sBodyText &= "<div><img src=""" & sImageName & """" & "alt=""" & """ width=""" & CInt(lTempImage.Width / lResizedWidth) & """ height=""" & CInt(lTempImage.Height / lResizedWidth) & """ /></div>" & vbCrLf
+            lTempImage.Dispose()
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
 
@@ -208,6 +209,7 @@ Module modHTML
             Else
                 sBodyText &= "<div><img src=""" & sImageName & """class=""center""" & "alt=""" & """ width=""" & CInt(lTempImage.Width / lResizedWidth) & """ height=""" & CInt(lTempImage.Height / lResizedWidth) & """ /></div>" & vbCrLf
             End If
+            lTempImage.Dispose()
 
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
