@@ -131,7 +131,6 @@ Module modHelpHTML
         sBodyText = sBodyText & "<div class=""textHelpBody"">" & sText & "</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
-        sBodyText = sBodyText & "<td>" & vbCrLf
 
     End Sub
     ''' <summary>
