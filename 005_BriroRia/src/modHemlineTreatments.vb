@@ -692,6 +692,8 @@ Module modHemlineTreatments
 		
 		dpP0.X = 0.0#
 		dpP0.Y = (udtSetting.GodetHeight) - 0.75
+		dArcPoint.X = udtSetting.GodetWidth / 2.0#
+		dArcPoint.Y = 0.0#
 		dpP1.X = dArcPoint.X
 		dpP1.Y = dArcPoint.Y + (udtSetting.GodetHeight)
 		dpP2.X = udtSetting.GodetWidth
