@@ -100,10 +100,6 @@ Module modIndexHelpTrees
         RootNode.Tag = "L"
         FillChildNode1(1, "", "Lay All Patterns") : Nodx.Tag = "LYT"
         FillChildNode1(1, "", "Lay Marker") : Nodx.Tag = "LYT"
-        ' Topics go under whichever heading was filled most recently, not by their own first
-        ' letter. The same text may also appear under more than one heading.
-        FillChildNode1(1, "", "Marker Information") : Nodx.Tag = "LYT"
-        FillChildNode1(1, "", "Marker Text") : Nodx.Tag = "LYT"
         FillChildNode1(1, "", "Line for Line") : Nodx.Tag = "LFL"
         RootNode.ExpandAll() : RootNode.EnsureVisible()
 
@@ -111,6 +107,7 @@ Module modIndexHelpTrees
         RootNode.Tag = "M"
         FillChildNode1(1, "", "Made to Fit") : Nodx.Tag = "MTF"
         FillChildNode1(1, "", "Marker Guides") : Nodx.Tag = "LYT"
+        FillChildNode1(1, "", "Marker Information") : Nodx.Tag = "LYT"
         FillChildNode1(1, "", "Marker Layout") : Nodx.Tag = "LYT"
         FillChildNode1(1, "", "Marker Material Selection") : Nodx.Tag = "LYT"
         FillChildNode1(1, "", "Marker Placement Tools") : Nodx.Tag = "LYT"
