@@ -75,7 +75,7 @@ Module modInfantAccessories
         Length1 = LINELENGTH(tempPt0, dpP1)
         Call LinePt(tempPt0, dpP1, Length1, DEG2RAD(45), P0)
         Length2 = LINELENGTH(tempPt0, dpP2)
-        Call LinePt(tempPt0, dpP2, Length1, DEG2RAD(45), P1)
+        Call LinePt(tempPt0, dpP2, Length2, DEG2RAD(45), P1)
         Call AddArcBP(tempPt0, P0, P1)
 
         ' P2 is both an input and the output of the next call, so it must already hold the point
@@ -2465,6 +2465,8 @@ Module modInfantAccessories
 
         dpP0.Y = dpP0.Y - 0.25
         gsPieceName = "No Seams - Serge All Edges"
+        gActiveCAD.SetLayer(-1, 100)
+        Call AddTextBP(dpP0, gsPieceName)
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = udtAccess.Length / 2
         gsPieceName = "Soaker Pad"
