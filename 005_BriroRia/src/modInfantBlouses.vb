@@ -232,6 +232,7 @@ Module modInfantBlouses
         FrontDifPt.X = gdpBShldPt.X
         FrontDifPt.Y = gdpBShldPt.Y - 0.75
         Dim BArmDepth As New Point2d
+        GetBackChestHip(BChest, BHip)
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
         OverlapPt.X = Math.Abs(YokeDifPt.X - BShoulderPt.X)
@@ -723,6 +724,7 @@ Module modInfantBlouses
     End Sub
 
     Friend Sub BuntingBack()
+        GetBackChestHip(BChest, BHip)
         BHip = (udtMeas.ChestCir + udtSetting.ChestEase) / 4
         BackFinLength = -(gdSideseam + 2)
         HemAllowance = udtSetting.SeamAll
@@ -838,6 +840,8 @@ Module modInfantBlouses
             FilledCircleMarking(FSideWaist)
             Select Case udtStyleText.UStyle 'dolman skirt is cut on straight grain, not flared sweep
                 Case "I1105-C"
+                    FSideHem.X = FSideWaist.X
+                    FSideHem.Y = FrontFinLength
                     AddLineBP(FSideWaist, FSideHem)
                 Case Else
                     InfantSheathStraightSkirtFront(FSideWaist)
@@ -899,6 +903,8 @@ Module modInfantBlouses
         FilledCircleMarking(BSideWaist)
         Select Case udtStyleText.UStyle  'dolman skirt is cut on straight grain, not flared sweep
             Case "I1105-C"
+                BSideHem.X = BSideWaist.X
+                BSideHem.Y = BackFinLength
                 AddLineBP(BSideWaist, BSideHem)
             Case Else
                 InfantSheathStraightSkirtBack(BSideWaist)
