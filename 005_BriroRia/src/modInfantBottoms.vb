@@ -777,6 +777,7 @@ Module modInfantBottoms
                     dpP0.Y = CbHem.Y
                     dpP1.X = CbHem.X
                     dpP1.Y = CbHem.Y - HemAllowance
+                    DrawHemlineSeam(dpP0, dpP1)
             End Select
         End If
 
