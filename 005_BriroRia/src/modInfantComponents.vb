@@ -138,7 +138,7 @@ Module modInfantComponents
 		
 		DrawFacingFrontShoulderLine(CfNeckPt)
 		
-		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+		DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 		
 		If udtSetting.SeamAll > 0 Then
 			AddSeams(129, colFacingFront, True)
@@ -274,10 +274,8 @@ Module modInfantComponents
 		GetHemAllowance(HemAllowance)
 		GetCbNeckPoint(CbNeckPt)
 		
-		' This sets the module-level BackFinLength, replacing the value chosen by
-		' InfantBackNecklineFacings for its remaining steps.
-		BackFinLength = -udtSetting.FinLength
-		
+		' Closure 6 runs the centre back down to the BackFinLength InfantBackNecklineFacings chose
+		' for the style, where its outside edge lines end.
 		Select Case udtStyle.UClosure
 			Case 6
 				BHem.X = CbNeckPt.X
