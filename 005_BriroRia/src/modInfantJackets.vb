@@ -210,7 +210,7 @@ Module modInfantJackets
         Dim SleHem As Double = udtSetting.SleeveHemCir / 2
         Dim SleLen As Double = udtSetting.SleeveLength
         ' ** NECK TO SHOULDER BACK **
-        Dim BCBCent As Double = udtMeas.Cb - udtSetting.BNeckDepth
+        Dim BCBCent As Double = udtMeas.Cb
         ' This keeps the back sleeve top level with the front.
         gdpBNeckPt.Y = gdpFNeckPt.Y
         dpP0.X = 0 - gdBodyWidth
