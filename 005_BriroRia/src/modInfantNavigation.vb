@@ -398,20 +398,22 @@ Module modInfantNavigation
 
         ' Reads the shown length back into the stored setting. The combo text must hold a number,
         ' because CInt throws on empty or non-numeric text. Pants-type styles store the pant
-        ' length as shown, and two piece dress and skirt store the skirt length as shown. All
+        ' length as shown, and skirt stores the skirt length as shown. Two piece dress and all
         ' others subtract Cb, because cmbLength shows Cb plus FinLength.
-        If udtStyle.HemlineTreatment > 0 Then
-            Select Case udtStyleText.UStyle
-                Case "Pants", "Panel Pants", "Playsuit", "Overalls", "Sleeper"
-                    udtSetting.PantsFinLength = (CInt(cmbPantLength.Text) / udtGlobal.dUnits)
-                Case "Two Piece Dress", "Skirt"
-                    udtSetting.SkirtFinLength = (CInt(cmbLength.Text) / udtGlobal.dUnits)
-                Case Else
+        Select Case udtStyleText.UStyle
+            Case "Pants", "Panel Pants", "Playsuit", "Overalls", "Sleeper"
+                udtSetting.PantsFinLength = (CInt(cmbPantLength.Text) / udtGlobal.dUnits)
+            Case "Two Piece Dress"
+                udtSetting.SkirtFinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+            Case "Skirt"
+                udtSetting.SkirtFinLength = (CInt(cmbLength.Text) / udtGlobal.dUnits)
+            Case Else
+                If udtStyle.HemlineTreatment > 0 Then
                     ' Both parts are rounded to whole units before subtracting. For example, text
                     ' "35" with dUnits 1 and Cb 20.4 gives 35 - 20 = 15.
                     udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb)
-            End Select
-        End If
+                End If
+        End Select
     End Sub
 
 #End Region
