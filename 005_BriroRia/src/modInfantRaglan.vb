@@ -932,12 +932,12 @@ Module modInfantRaglan
 
         AlignPieces(119, gdpBNeckPt, FBottomEyeOfArm, dpP0, dpP1)
 
-        ChangeLayers(119, 120, colUSleeve)
-
         dpP0.X = 7
         dpP0.Y = -4
         gsPieceName = "Sleeve"
         DrawText(dpP0, 119)
+
+        ChangeLayers(119, 120, colUSleeve)
         '-------------------------------------------------------------------------------
         dpP0.X = 8
         dpP0.Y = -2
