@@ -165,8 +165,6 @@ Module modInfants
         ' the offsets set above feed these calls.
         modCalculations.Locate(FSideHip, FMidHip, FHip, FMidHip)
         modCalculations.Locate(FMidHip, CfWaistPt, -0.25, FMidCrotch)
-        FMidCrotch.X = FMidCrotch.X + udtSetting.FCrotchWidth
-        FMidCrotch.Y = FMidCrotch.Y + udtSetting.FCrotchHeight
         modCalculations.Locate(BSideHip, BMidHip, BHip, BMidHip)
         modCalculations.Locate(BMidHip, CbWaistPt, -0.25, BMidCrotch)
     End Sub
