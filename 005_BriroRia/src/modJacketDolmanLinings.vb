@@ -151,6 +151,23 @@ Module modJacketDolmanLinings
 			FilledRectangleMarking(P0)
 			FilledRectangleMarking(P1)
 
+			Select Case giGarmentType
+				Case 3
+					Select Case udtStyle.ULength
+						Case 4
+						Case Else
+							dpP0.X = 0 : dpP0.Y = WaistRightDart.Y
+							AddLineBP(WaistRightDart, dpP0)
+					End Select
+
+				Case 5
+					Select Case udtStyle.ULength
+						Case 1
+							dpP0.X = 0 : dpP0.Y = WaistRightDart.Y
+							AddLineBP(WaistRightDart, dpP0)
+					End Select
+			End Select
+
 			' AddSeams and SeparatePieces work by layer, so everything after this line belongs to
 			' the side-front lining until the layer changes.
 			gActiveCAD.SetLayer(-1, 177)
@@ -221,7 +238,24 @@ Module modJacketDolmanLinings
 			DrawGrainline(dpP0, dpP1)
 
 			gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
-			DrawLiningPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+			Select Case giGarmentType
+				Case 3
+					Select Case udtStyle.ULength
+						Case 4
+							DrawLiningPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+						Case Else
+							AddLineBP(WaistLeftDart, FSideWaist)
+					End Select
+
+				Case 5
+					Select Case udtStyle.ULength
+						Case 1
+							AddLineBP(WaistLeftDart, FSideWaist)
+					End Select
+
+				Case Else
+					DrawLiningPrincessFrontSkirt(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
+			End Select
 
 			dpP0.X = ShoulderRight.X + 2
 			dpP0.Y = Depth + 2
