@@ -454,7 +454,7 @@ Module modJacketLiningSkirts
             LegLength = LINELENGTH(FSideWaist, FSideHem)
             ' FSideHem is both the input and the output, so the original side-hem point is lost
             ' after this call.
-            Call LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+            Call LinePt(FSideWaist, FSideHem, LegLength, If(giFBodySide = 1, dAngle, -dAngle), FSideHem)
             Call AddLineBP(FSideWaist, FSideHem)
         ElseIf udtSetting.FlareDepth < udtSetting.HipDepth Then 'Draw flare above hipline
             dpP1.X = FSideHip.X
@@ -610,7 +610,7 @@ Module modJacketLiningSkirts
             dpP1.Y = BSideHem.Y
             dAngle = INCHtoRAD(BMidHip, dpP1, udtSetting.HemFlare) 'applied to side seam line
             LegLength = LINELENGTH(BMidHip, dpP1)
-            Call LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+            Call LinePt(BMidHip, dpP1, LegLength, If(giBBodySide = 1, -dAngle, dAngle), BSideHem)
             Call AddLineBP(BMidHip, BSideHem)
         End If
         'Draw CB hemline and side seam hemline
@@ -810,7 +810,6 @@ Module modJacketLiningSkirts
                     End If
                 End If
             Else
-                BSideHem.Y = 0.0
                 Call AddLineBP(BSideWaist, BSideHem)
             End If
         Else
