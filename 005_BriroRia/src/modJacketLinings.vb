@@ -357,6 +357,7 @@ Module modJacketLinings
             '*** get waist
             modDartCalculations.GetWaist(FWaist, BWaist)  'get the waist
             modDartCalculations.GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)     'get the side waist
+            modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
             '**** BEGIN FERONT USER drop def ****
             Depth = modStructures.udtMeas.Cb * 0.44
@@ -674,6 +675,8 @@ Module modJacketLinings
                     dpP1.X = -udtMeas.BustPoint
                     dpP1.Y = FrontFinLength - udtSetting.FrontHemDepth
                     AddLineBP(dpP0, dpP1)
+                    FSideWaist.X = FArmDepth.X
+                    FSideWaist.Y = FrontFinLength
                     AddLineBP(FSideWaist, dpP1)
 
                 Else
@@ -902,6 +905,7 @@ Module modJacketLinings
             modLIBGlobals.gActiveCAD.SetColor(-1, modLayerConstants.colFacingFront)
             '**** BEGIN USER DROP def ****
             FrontFinLength = -modStructures.udtSetting.FinLength
+            modDartCalculations.GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Depth = modStructures.udtMeas.Cb * 0.44 - 2
             Chest = (modStructures.udtMeas.ChestCir + modStructures.udtSetting.ChestEase) / 4 + 0.5
             Dim dsbust As Double = Chest + (Chest / 4)
