@@ -250,7 +250,14 @@ Module modJacketPeplumLinings
         AddArcBP(FacingTopPt, FacingMidPt, FacingBotPt)
 
         'PRINCESS LINE GARMENT
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+
+        'Bulge fix.
+        If BackFinLength <> 0 Then
+            BSideWaist.X = -(gdBodyWidth - BWaist)
+            BSideWaist.Y = 0
+            Locate(BSideWaist, BArmDepth, BackFinLength, BSideWaist)
+        End If
 
         Select Case udtStyleText.UStyle
 
@@ -260,13 +267,6 @@ Module modJacketPeplumLinings
             Case Else
 
         End Select
-
-        'Bulge fix.
-        If BackFinLength <> 0 Then
-            BSideWaist.X = -(gdBodyWidth - BWaist)
-            BSideWaist.Y = 0
-            Locate(BSideWaist, BArmDepth, BackFinLength, BSideWaist)
-        End If
 
         AddLineBP(BArmDepth, BSideWaist)
 
@@ -482,7 +482,7 @@ Module modJacketPeplumLinings
             End If
 
             Select Case udtStyleText.UStyle
-                Case "Cropped"
+                Case "Crop Top", "Cropped"
                     FSideWaist.X = FArmDepth.X
                 Case Else
             End Select
