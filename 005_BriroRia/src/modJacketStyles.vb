@@ -805,7 +805,7 @@ Module modJacketStyles
 
             Dim NeckExtension As Double
 
-            StartY = NeckPt.Y / 4
+            StartY = gdpFNeckPt.Y / 4
 
             ' UClosure 1 gives an extension of 2 past center front, and 2 gives 4. Any other
             ' value leaves 0.
@@ -1137,10 +1137,9 @@ Module modJacketStyles
             FHip = (udtMeas.HipCir + udtSetting.HipEase) / 4 + 1.5
             FChest = (udtMeas.ChestCir + udtSetting.ChestEase) / 4 + 1.5
 
-            ' This is read before gdpFNeckPt is reassigned below, so it halves the neck-point
-            ' height left by earlier drafting, not Ff. Moving it after the reassignment would
-            ' change the gusset.
-            GussetDepth = gdpFNeckPt.Y / 2
+            ' This halves Ff, the neck-point height that gdpFNeckPt is given below, so the
+            ' gusset matches the one HoodedCoverupBack draws.
+            GussetDepth = Ff / 2
 
             ' FChest 11.5 (ChestCir 36, ease 4) and NeckWidth 1 give a shoulder of 8. The
             ' gusset line and side drop straight down from its end.
