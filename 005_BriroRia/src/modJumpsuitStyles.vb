@@ -214,15 +214,15 @@ Module modJumpsuitStyles
         dpP0.X = -gdBodyWidth + BChest
         dpP0.Y = 0.5
         ' Mirrors the front extension but is measured from the back center line toward +X.
-        dpP1.X = (-gdBodyWidth + BHip + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
+        dpP1.X = (-gdBodyWidth + BChest + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
         dpP1.Y = 0.5
         AddLineBP(dpP0, dpP1)
-        dpP0.X = (-gdBodyWidth + BHip + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
+        dpP0.X = (-gdBodyWidth + BChest + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
         dpP0.Y = 0.5
-        dpP1.X = (-gdBodyWidth + BHip + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
+        dpP1.X = (-gdBodyWidth + BChest + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
         dpP1.Y = -(udtSetting.HipDepth + 1)
         AddLineBP(dpP0, dpP1)
-        dpP0.X = (-gdBodyWidth + BHip + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
+        dpP0.X = (-gdBodyWidth + BChest + udtSetting.ButtonWidth * 2) + udtSetting.SeamAll
         dpP0.Y = -(udtSetting.HipDepth + 1)
         dpP1.X = -gdBodyWidth + BHip
         dpP1.Y = -(udtSetting.HipDepth + 1)
