@@ -245,6 +245,8 @@ Module modLeotards
             modDartCalculations.GetSwimwearWaist(FWaist, BWaist)
             modDartCalculations.GetSwimwearHip(FHip, BHip)
 
+            If FWaist = FHip Then FWaist = FHip - 0.25
+
             Depth = udtMeas.Cb * 0.44
 
 
@@ -309,7 +311,7 @@ Module modLeotards
 
             AddLineBP(dpP0, Int3)
 
-            gdFWaistLength = LENGTHOFARC(dpP0, FUDartPoint, Int3)
+            gdFWaistLength = LINELENGTH(dpP0, Int3)
 
             gdEmpireFWaistLength = gdFWaistLength
 
@@ -416,6 +418,7 @@ Module modLeotards
         modDartCalculations.GetSwimwearWaist(FWaist, BWaist)
         modDartCalculations.GetSwimwearHip(FHip, BHip)
 
+        If BWaist = BHip Then BWaist = BHip - 0.25
 
         Dim CrotchDepth, CrotchWidth As Double
         Dim CBOffset As Double = 0.5
@@ -586,6 +589,8 @@ Module modLeotards
             modDartCalculations.GetSwimwearWaist(FWaist, BWaist)
             modDartCalculations.GetSwimwearHip(FHip, BHip)
 
+            If FWaist = FHip Then FWaist = FHip - 0.25
+
             Depth = udtMeas.Cb * 0.44
 
             Crotch = ((udtMeas.CrotchLength / 2) - 1.25) * udtSetting.StretchReduction
@@ -744,6 +749,8 @@ Module modLeotards
         modDartCalculations.GetSwimwearChest(FChest, BChest)
         modDartCalculations.GetSwimwearWaist(FWaist, BWaist)
         modDartCalculations.GetSwimwearHip(FHip, BHip)
+
+        If BWaist = BHip Then BWaist = BHip - 0.25
 
         Depth = udtMeas.Cb * 0.44
 
