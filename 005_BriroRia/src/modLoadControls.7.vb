@@ -25,8 +25,8 @@ Partial Module modLoadControls
 
             If chkCfBoxPleat IsNot Nothing Then chkCfBoxPleat.Checked = udtStyle.CFBoxPleat
             If chkCbBoxPleat IsNot Nothing Then chkCbBoxPleat.Checked = udtStyle.CbBoxPleat
-            If chkFWaistPleats IsNot Nothing Then chkFKickPleat.Checked = udtStyle.FKickPleat
-            If chkBWaistPleats IsNot Nothing Then chkBKickPleat.Checked = udtStyle.BKickPleat
+            If chkFKickPleat IsNot Nothing Then chkFKickPleat.Checked = udtStyle.FKickPleat
+            If chkBKickPleat IsNot Nothing Then chkBKickPleat.Checked = udtStyle.BKickPleat
 
             ' CInt shows a whole number using banker's rounding. For example, 2.5 shows as "2" and
             ' 3.5 shows as "4".
@@ -171,6 +171,7 @@ Partial Module modLoadControls
             ' The skirt screen logs through GeneralErrorNoDialog, while the accessories screen
             ' uses GeneralError.
             GeneralErrorNoDialog(st, ex)
+            gbLoadStyle = False
 
         End Try
 
