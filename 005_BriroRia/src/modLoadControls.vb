@@ -9,8 +9,8 @@ Partial Module modLoadControls
         Dim z As String
         Try
 
-            ' The flag is raised before any control is filled and lowered only after
-            ' SetStyleOptions, so it stays up while every value below is loaded.
+            ' The flag is raised before any control is filled and lowered after
+            ' SetStyleOptions or when loading fails, so it stays up while every value below is loaded.
             gbLoadStyle = True
 
 
@@ -70,9 +70,8 @@ Partial Module modLoadControls
             If BWaistDartBtns(udtStyle.NumBWaistDarts) IsNot Nothing Then BWaistDartBtns(udtStyle.NumBWaistDarts).Checked = True
             If UBDartBtns(udtStyle.BDarts) IsNot Nothing Then UBDartBtns(udtStyle.BDarts).Checked = True
             If WaistFitBtns(udtStyle.WaistFit) IsNot Nothing Then WaistFitBtns(udtStyle.WaistFit).Checked = True
-            ' A set WildCut only ever checks the box; a clear one leaves the box as it already
-            ' was.
-            If udtStyle.WildCut Then chkWildCut.Checked = True
+            ' The box follows WildCut: a set one checks it and a clear one unchecks it.
+            chkWildCut.Checked = udtStyle.WildCut
 
 
             ' The front offset is always the negated NeckPoint and the back equals NeckPoint: 0.5
@@ -120,6 +119,7 @@ Partial Module modLoadControls
         Catch ex As Exception
             ' The error is logged under this method's name without a dialog, so the load stops
             ' quietly.
+            gbLoadStyle = False
             z = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralErrorNoDialog(z, ex)
         End Try
