@@ -310,6 +310,7 @@ Module modLoadListBoxes
 
 			ElseIf udtStyle.ArmholeType = NarrowArmhole Then
 				With lstSleeveStyles
+				.Items.Clear()
 				' A narrow armhole forces the kimono sleeve, and the selection also uses
 				' KimonoStyle.
 				udtStyle.SleeveStyle = eSleeveStyles.Kimono
@@ -379,6 +380,7 @@ Module modLoadListBoxes
 					bEnabled = False
 					udtStyle.SleeveStyle = 0
 					udtStyleText.SleeveStyle = "No Sleeve"
+					gdCapDiff = 0
 				' A Peter Pan neckline does not allow the cut-on cap or slit cap sleeves.
 				Case eNeckline.PeterPan
 					Select Case udtStyle.SleeveStyle
