@@ -271,6 +271,7 @@ Module modMaillotStyles
             CalcNeckShoulderPoints()
             If FWaist = FHip Then FHip = FWaist + 0.25
             Crotch = (udtMeas.CrotchLength / 2 - 1.25) * udtSetting.StretchReduction
+            dHipDepth = Crotch / 2 - 1
             'FInseam width /2
             Dim FInseam As Double = udtSetting.CrotchWidth / 2
             ' The neckline ends at 67% of half of FWidth. For example, FWidth 14 puts the end
@@ -329,7 +330,7 @@ Module modMaillotStyles
             LocatePtArc(dpP0, dpP1, dpP2, 0.75, dpP0)
             AddArcBP(dpTNotch, dpP0, dpBNotch)
 
-            dpP0.X = FSideWaist.X / 2 : dpP0.Y = 3
+            dpP0.X = -(FWaist / 2) : dpP0.Y = 3
             dpP1.X = dpP0.X : dpP1.Y = -3
             DrawDOGS(dpP0, dpP1)
 
@@ -529,9 +530,11 @@ Module modMaillotStyles
                     DrawCF(CfWaistPt, dpP1)
                     bReturnVal = gActiveCAD.Last(glEHandle0)
                     If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
-                    dpP1.X = CfWaistPt.X
-                    dpP1.Y = CfWaistPt.Y + udtSetting.SeamAll
-                    DrawCF(CfWaistPt, dpP1)
+                    If udtSetting.SeamAll > 0 Then
+                        dpP1.X = CfWaistPt.X
+                        dpP1.Y = CfWaistPt.Y + udtSetting.SeamAll
+                        DrawCF(CfWaistPt, dpP1)
+                    End If
             End Select
             ' The CF length is a fixed 6, not measured from the drawing.
             gdCFLength = 6
@@ -1069,6 +1072,7 @@ Module modMaillotStyles
         ' P0 is half a unit down from the chest-depth point toward the side waist, and it is
         ' where the back top edge reaches the side.
         Locate(dpP0, dpP1, 0.5, P0)
+        BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
         BSideWaist.X = -(gdBodyWidth - BWaist) : BSideWaist.Y = 0
         Locate(BSideWaist, BArmDepth, 1, dpTNotch)
 
