@@ -1786,6 +1786,10 @@ Module modMarkings
                     gActiveCAD.EntityLength(eHandle, CircleCirc)
                     LineLength = 0
                     ArcLength = 0
+                Case Else
+                    LineLength = 0
+                    ArcLength = 0
+                    CircleCirc = 0
             End Select
 
             TotalLength = TotalLength + LineLength + ArcLength + CircleCirc
@@ -1825,6 +1829,7 @@ Module modMarkings
             If EntKind = KIND_SYMBOL Then
                 FSymbol = gsDrawFrontCAD.GetSymbolName(eHandle)
             End If
+            Call gsDrawFrontCAD.NextSelected(eHandle)
         Next
         If EntKind = KIND_SYMBOL Then
             frmMain.sbShowMeas.Caption = FSymbol
@@ -1851,6 +1856,7 @@ Module modMarkings
             If EntKind = KIND_SYMBOL Then
                 sbSymbol = gsDrawBackCAD.GetSymbolName(eHandle)
             End If
+            Call gsDrawBackCAD.NextSelected(eHandle)
         Next
         If EntKind = KIND_SYMBOL Then
             frmMain.sbShowMeas.Caption = sbSymbol
@@ -2753,7 +2759,7 @@ Module modMarkings
                     Case 5
                         ' In split form the arcs end 1/2 above and below dpP1, opening a 1 in gap
                         ' there; otherwise both arcs meet at dpP1.
-                        If udtStyleText.LStyle = "Princess" Or udtStyle.BDarts = 1 Or udtStyle.BDarts = 2 Or udtStyle.BDarts = 100 Then
+                        If udtStyleText.LDarts = "Princess" Or udtStyle.BDarts = 1 Or udtStyle.BDarts = 2 Or udtStyle.BDarts = 100 Then
                             dpP2.X = dpP1.X
                             dpP2.Y = dpP1.Y - 1 / 2
                             CurvePt.X = MidPt.X
