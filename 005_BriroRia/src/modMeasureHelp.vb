@@ -152,7 +152,7 @@ Module modMeasureHelp
 
             Case 13
                 sPicFile = sPicFolder & "BustPt.png"
-                InsertHelpHeading("Bra Bust Point", sBodyText)
+                InsertHelpHeading("Bust Point", sBodyText)
                 InsertHelpRow("From bust apex to bust apex.", sBodyText)
         End Select
 
@@ -314,6 +314,7 @@ Module modMeasureHelp
                 " /></div>" & vbCrLf
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
+            oImage.Dispose()
         End If
     End Sub
 End Module
