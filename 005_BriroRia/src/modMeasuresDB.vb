@@ -447,6 +447,10 @@ Module modMeasuresDB
             'call general error handler
             GeneralError(sProcName, ex)
 
+        Finally
+
+            cnnDatabase.Close()
+
         End Try
 
         'refresh the listbox
