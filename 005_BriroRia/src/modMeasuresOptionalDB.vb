@@ -302,6 +302,8 @@ Module modMeasuresOptionalDB
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
 
+        Finally
+            dbConnection.Close()
         End Try
 
     End Sub
