@@ -132,6 +132,7 @@ Module modMeasuresTables
 
             ' Both bounds are inclusive. With intNumRows 2 and intNumColumns 1, the loop styles
             ' rows 0 to 2 and columns 0 to 1, or rows 0 to 3 when the seated row is present.
+            table.BeginUpdate()
             For intRow = 0 To intNumRows
                 For intColumn = 0 To intNumColumns
                     cell = table.Rows(intRow).Cells(intColumn)
