@@ -86,10 +86,11 @@ Module modNavBars
         sSQL = "SELECT * FROM StyleOptions WHERE ProgramFlag = @ProgramFlag AND BodyType = @BodyType ORDER BY StyleName"
         ' Sorting by StyleName keeps items alphabetical inside each group, since items are
         ' appended in row order. Fill opens and closes the connection itself.
-        Dim dtaUse As New SqlCeDataAdapter(sSQL, cnSource)
+        Using dtaUse As New SqlCeDataAdapter(sSQL, cnSource)
         dtaUse.SelectCommand.Parameters.AddWithValue("@ProgramFlag", udtGlobal.ProgramFlag)
         dtaUse.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
         dtaUse.Fill(dtStyles)
+        End Using
 
         For Each dtrStyle In dtStyles.Rows
 
@@ -127,9 +128,9 @@ Module modNavBars
               ' set for ability to view group
               grpInfants.Visible = True
 
-            End If
+              .EndUpdate()
 
-            .EndUpdate()
+            End If
 
           ElseIf gbToddlerChart And (iGarmentType = 14) Then
 
@@ -153,9 +154,9 @@ Module modNavBars
               ' set for ability to view group
               grpToddlers.Visible = True
 
-            End If
+              .EndUpdate()
 
-            .EndUpdate()
+            End If
 
           ElseIf Not (gbToddlerChart) And Not (gbInfantChart) Then
 
@@ -243,9 +244,9 @@ Module modNavBars
 
               End Select
 
-            End If
+              .EndUpdate()
 
-            .EndUpdate()
+            End If
 
           End If
 
@@ -263,6 +264,7 @@ Module modNavBars
     Finally
 
       dtStyles.Dispose()
+      cnSource.Dispose()
 
     End Try
 
