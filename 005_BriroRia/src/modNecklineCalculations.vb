@@ -67,7 +67,7 @@ Module modNecklineCalculations
                 ' This subtracts from the value the caller passed in, so the result depends on
                 ' CbNeckPt.Y on entry.
                 CbNeckPt.Y -= udtSetting.BNeckDepth
-                If CbNeckPt.Y - udtSetting.BNeckDepth < Chestline Then CbNeckPt.Y = Chestline + 1.0
+                If CbNeckPt.Y < Chestline Then CbNeckPt.Y = Chestline + 1.0
             Case 4
                 CbNeckPt.X = -gdBodyWidth
                 ' This reads gdpBNeckPt, so CalcNeckShoulderPoints must run first. Cases 13 and 16
