@@ -125,8 +125,8 @@ Module modNecklineFacings
                 End Select
                 DrawCenterFrontFacing((FrontFinLength - udtSetting.CfExtension), FExtension)
                 DrawFacingFrontShoulderLine(CfNeckPt)
-                ' The lower edge receives the length less CbExtension, not CfExtension.
-                DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CbExtension))
+                ' The lower edge receives the length less CfExtension, matching the centre front.
+                DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CfExtension))
                 If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
         End Select
 
@@ -214,7 +214,7 @@ Module modNecklineFacings
         End Select
         DrawCenterFrontFacing((FrontFinLength - udtSetting.CfExtension), FExtension)
         DrawFacingFrontShoulderLine(CfNeckPt)
-        DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CbExtension))
+        DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CfExtension))
         If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
 
         ' In the shirt the back facing also needs one of these three styles.
@@ -270,7 +270,7 @@ Module modNecklineFacings
         End Select
         DrawCenterFrontFacing((FrontFinLength - udtSetting.CfExtension), FExtension)
         DrawFacingFrontShoulderLine(CfNeckPt)
-        DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CbExtension))
+        DrawLowerOutsideEdge(CfNeckPt, (FrontFinLength - udtSetting.CfExtension))
         If udtStyleText.UStyle <> "Tie Front" Then
             If udtSetting.SeamAll > 0 Then Call AddSeams(129, colFacingFront, True)
         End If
