@@ -367,6 +367,7 @@ Module modNecklineFacingsSheaths
             ' The halter underarm sits 0.5 in from the front chest width.
             FArmDepth.X = -(FChest - 0.5)
             FArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
+            HemAllowance = udtSetting.SeamAll
 
 
             Select Case udtStyle.UClosure
