@@ -332,7 +332,7 @@ Module modNecklineFrontStyles
 		LegLength = LENGTHOFARC(CfNeckPt, dpP1, FNeckPt)
 		Call LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1, MidNeck)
 		Call LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1.25, P1)
-		gdFNeckLength = LENGTHOFARC(P0, P1, FNeckPt)
+		gdFNeckLength = LENGTHOFARC(MidNeck, P1, FNeckPt)
 		CfWaistPt.X = CfNeckPt.X
 		CfWaistPt.Y = FrontFinLength
 		' CfWaistPt first takes FrontFinLength as its Y, then moves to halfway between the neck
