@@ -21,7 +21,7 @@ Module modPMCDefaultsTables
     ''' </summary>
     Friend Sub DefaultsSummaries()
         Try
-            Dim rtf As New RichEditDocumentServer
+            Using rtf As New RichEditDocumentServer
             ' doc is assigned here, and every table method in this module reads it, so those
             ' methods depend on this assignment having run first.
             doc = rtf.Document
@@ -89,6 +89,7 @@ Module modPMCDefaultsTables
             ' OpenXml writes the Word document format whatever extension gsDefaultsRTF carries. If
             ' anything above throws, this save is skipped.
             rtf.SaveDocument(gsDefaultsRTF, DocumentFormat.OpenXml)
+            End Using
         Catch ex As Exception
             ' The current method name tells GeneralError where the failure happened.
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod().Name
