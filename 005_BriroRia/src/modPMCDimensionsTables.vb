@@ -23,7 +23,7 @@ Module modPMCDimensionsTables
     'Decription:  Garment Dimensions
     '*******************************************************************************************
     Friend Sub GarmentDimensions()
-        Dim rds As DevExpress.XtraRichEdit.RichEditDocumentServer
+        Dim rds As DevExpress.XtraRichEdit.RichEditDocumentServer = Nothing
         Dim sPath As String
 
         Try
@@ -103,6 +103,10 @@ Module modPMCDimensionsTables
             ' not written.
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, myException)
             Exit Sub
+        Finally
+            If rds IsNot Nothing Then
+                rds.Dispose()
+            End If
         End Try
     End Sub
     '*******************************************************************************************
@@ -444,7 +448,7 @@ Module modPMCDimensionsTables
                     iRow += 1
 
                     sLabel = "Total Hem Width:"
-                    sData = (RoundNum(dFHemLine * udtGlobal.dUnits) + RoundNum(dBHemline * udtGlobal.dUnits)).ToString
+                    sData = (dFHemLine + dBHemline).ToString
                     Call AddTableCells(t, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                     ' Type 1 ends the table at the hem totals, with no trailing divider and no
@@ -1033,7 +1037,7 @@ Module modPMCDimensionsTables
                             iRow += 1
 
                             sLabel = "Strap Length:"
-                            sData = RoundNum((gdBNeckLength + gdFArmLength + 20 * udtGlobal.dUnits) * 2).ToString
+                            sData = RoundNum(((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + 20 * udtGlobal.dUnits) * 2).ToString
                             Call AddTableCells(t, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                             tr = t.Rows.InsertAfter(iRow)
@@ -1132,7 +1136,7 @@ Module modPMCDimensionsTables
                             iRow += 1
 
                             sLabel = "Strap Length:"
-                            sData = RoundNum((gdBNeckLength + gdFArmLength + 20 * udtGlobal.dUnits) * 2).ToString
+                            sData = RoundNum(((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + 20 * udtGlobal.dUnits) * 2).ToString
                             Call AddTableCells(t, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                             tr = t.Rows.InsertAfter(iRow)
@@ -1267,7 +1271,7 @@ Module modPMCDimensionsTables
                             iRow += 1
 
                             sLabel = "Strap Length:"
-                            sData = RoundNum((gdBNeckLength + gdFArmLength + 20 * udtGlobal.dUnits) * 2).ToString
+                            sData = RoundNum(((gdBNeckLength + gdFArmLength) * udtGlobal.dUnits + 20 * udtGlobal.dUnits) * 2).ToString
                             Call AddTableCells(t, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                             tr = t.Rows.InsertAfter(iRow)
@@ -1858,9 +1862,6 @@ Module modPMCDimensionsTables
                             ' udtMeas.Cb, unlike the other infant styles.
                             sData = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString
                             Call AddTableCells(t, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
-
-                            tr = t.Rows.InsertAfter(iRow)
-                            iRow += 1
 
                             If udtStyle.HemlineTreatment > 0 And udtStyle.HemlineTreatment <> 6 Then
                                 tr = t.Rows.InsertAfter(iRow)
