@@ -424,8 +424,10 @@ Module modPMCInfantsTables
                 ' leaves the table unchanged here.
                 Select Case udtStyle.HemlineTreatment
                     Case 1
-                        St = T1.Rows.InsertAfter(RCount)
-                        RCount += 1
+                        If NeckCheck Then
+                            St = T1.Rows.InsertAfter(RCount)
+                            RCount += 1
+                        End If
                         sLabel = "Ruffle Width:"
                         sData = RoundNum(udtSetting.RuffleWidth * udtGlobal.dUnits).ToString
                         AddTableCells(T1, RCount, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -437,24 +439,31 @@ Module modPMCInfantsTables
                             sData = RoundNum(udtSetting.RuffleGathers * udtGlobal.dUnits).ToString
                             AddTableCells(T1, RCount, "StepLabel", "TableBodyStyle", sLabel, sData)
                         End If
+                        NeckCheck = True
 
                     Case 2, 8
 
-                        St = T1.Rows.InsertAfter(RCount)
-                        RCount += 1
+                        If NeckCheck Then
+                            St = T1.Rows.InsertAfter(RCount)
+                            RCount += 1
+                        End If
                         sLabel = "Hemline Width:"
                         ' For codes 2 and 8 the Hemline Width row shows the same RuffleWidth
                         ' setting as the ruffle row for code 1.
                         sData = RoundNum(udtSetting.RuffleWidth * udtGlobal.dUnits).ToString
                         AddTableCells(T1, RCount, "StepLabel", "TableBodyStyle", sLabel, sData)
+                        NeckCheck = True
 
                     Case 12
 
-                        St = T1.Rows.InsertAfter(RCount)
-                        RCount += 1
+                        If NeckCheck Then
+                            St = T1.Rows.InsertAfter(RCount)
+                            RCount += 1
+                        End If
                         sLabel = "Foot Length:"
                         sData = RoundNum(udtSetting.FootLength * udtGlobal.dUnits).ToString
                         AddTableCells(T1, RCount, "StepLabel", "TableBodyStyle", sLabel, sData)
+                        NeckCheck = True
                 End Select
             End If
 
