@@ -121,11 +121,14 @@ Module modPMCSettingsTables
             'Add the 'Flare' step
             If udtStyle.SleeveSeam = 6 Then
                 ' Flare depends on SleeveSeam 6, not on the sleeve style code.
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Flare:"
                 sData = RoundNum(udtSetting.SleeveFlare * udtGlobal.dUnits).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             'Add the 'Pleat Width' step (if appropriate)
             If udtStyle.SleeveStyle = 11 Then
@@ -143,22 +146,28 @@ Module modPMCSettingsTables
                 Case 1, 15, 16, 25, 27, 30 To 32
                     'Do Nothing
                 Case Else
-                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                    iRowIndex += 1
+                    If bHasPart Then
+                        NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                        iRowIndex += 1
+                    End If
                     sLabel = "Cap Ease:"
                     ' gdCapDiff goes through RoundNum alone, with no multiplication by
                     ' udtGlobal.dUnits, unlike the other measured rows in this table.
                     sData = RoundNum(gdCapDiff).ToString()
                     AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                    bHasPart = True
             End Select
             'Add the 'Cap Height Adjust' step (if appropriate)
             If udtSetting.SleeveCapHeight <> 0 Then
                 ' Cap Height Adj appears for any nonzero setting, including a negative one.
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Cap Height Adj:"
                 sData = RoundNum(udtSetting.SleeveCapHeight * udtGlobal.dUnits).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             'Add the 'Gathers' step (if appropriate)
             If udtStyle.SleeveStyle = 8 Then
@@ -170,29 +179,38 @@ Module modPMCSettingsTables
             End If
             'Add the 'Godet' step (if appropriate)
             If udtStyle.SleeveHemShape = 7 Then
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Godet Style:"
                 ' Godet Style is text from udtStyleText, so it is written as it stands, with no
                 ' unit conversion or rounding.
                 sData = udtStyleText.SleeveGodetStyle
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             If udtStyle.SleeveDetachable = True Then
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Convertible Sleeve:"
                 ' Boolean options show the fixed text "Yes". When the option is off, the row is
                 ' left out rather than showing "No".
                 sData = "Yes"
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             If udtStyle.SleeveGusset = True Then
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Gusset:"
                 sData = "Yes"
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             'Add the 'Cuff' steps (if appropriate)
             If udtStyle.SleeveCuff > 0 Then
@@ -301,8 +319,10 @@ Module modPMCSettingsTables
             End Select
             'Add the 'Collar Band' steps
             If udtStyle.CollarBand = True Then
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 ' The band rows depend only on CollarBand and are independent of the collar style
                 ' code.
                 sLabel = "Collar Band Width:"
@@ -313,14 +333,19 @@ Module modPMCSettingsTables
                 sLabel = "Collar Band Height:"
                 sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             'Add the 'Width at Center Back' and 'Height at Center Front' steps
             Select Case udtStyle.CollarStyle
                 ' For styles 16 and 39, the band width and band height settings are shown as Width
                 ' at Center Back and Height at Center Front; style 17 shows the width only. These
-                ' rows are written at the current iRowIndex without a prior insert, because the
-                ' width step above added nothing for these styles.
+                ' rows follow the band rows when a band was added; otherwise they take row 0,
+                ' because the width step above added nothing for these styles.
                 Case 16, 39
+                    If bHasPart Then
+                        NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                        iRowIndex += 1
+                    End If
                     sLabel = "Width at Center Back:"
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString()
                     AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -330,6 +355,10 @@ Module modPMCSettingsTables
                     sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString()
                     AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 Case 17
+                    If bHasPart Then
+                        NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                        iRowIndex += 1
+                    End If
                     sLabel = "Width at Center Back:"
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString()
                     AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -2083,6 +2112,7 @@ Module modPMCSettingsTables
             newTable = doc.Tables(iTableIndex)
             SetColumnWidth(newTable, 4.0F)
             Dim NewRow As XRC.TableRow
+            Dim bHasPart As Boolean
 
             'Add the 'Front Yoke Depth' step
             If udtStyle.FYoke = True Then
@@ -2090,31 +2120,34 @@ Module modPMCSettingsTables
                 ' seam, it shows whenever there is a front yoke.
                 If udtStyle.YokeSeam = 1 Then
                     If udtStyle.FDarts = 0 Then
-                        NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                        iRowIndex += 1
                         sLabel = "Front Yoke Depth:"
                         sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString()
                         AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                        bHasPart = True
                     End If
                 Else
-                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                    iRowIndex += 1
                     sLabel = "Front Yoke Depth:"
                     sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString()
                     AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                    bHasPart = True
                 End If
             End If
             'Add the 'Back Yoke Depth' step
             If udtStyle.BYoke = True Then
-                NewRow = newTable.Rows.InsertAfter(iRowIndex)
-                iRowIndex += 1
+                If bHasPart Then
+                    NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                    iRowIndex += 1
+                End If
                 sLabel = "Back Yoke Depth:"
                 sData = RoundNum(udtSetting.BYokeDepth * udtGlobal.dUnits).ToString()
                 AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bHasPart = True
             End If
             'Add the 'Yoke Gathers' step
-            NewRow = newTable.Rows.InsertAfter(iRowIndex)
-            iRowIndex += 1
+            If bHasPart Then
+                NewRow = newTable.Rows.InsertAfter(iRowIndex)
+                iRowIndex += 1
+            End If
             sLabel = "Yoke Gathers:"
             sData = RoundNum(udtSetting.YokeGathers * udtGlobal.dUnits).ToString()
             AddTableCells(newTable, iRowIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
