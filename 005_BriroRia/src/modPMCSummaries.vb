@@ -16,7 +16,7 @@ Module modPMCSummaries
         Try
             ' A new server is created on every call, so each summary starts from an empty document
             ' and the styles are added again each time.
-            Dim processor As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()      
+            Using processor As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
 
 			'this sets the global variable doc to the document in the rich text edit server
 			doc = processor.Document
@@ -247,7 +247,7 @@ Module modPMCSummaries
                     'chStyleName is the name of the character style in the document
                     'pCode is the index of the paragraph mark
                     'mCode is the index of the character style to apply to the paragraph mark	
-                    InsertHeader("SectionTitle", 1, 0, "", "Skirt")  'Component Placement
+                    InsertHeader("SectionTitle", 1, 0, "", "Style")  'Component Placement
                     'indicates a number of line feeds to insert
                     AppendLineFeedText(1)
                     'style table
@@ -273,10 +273,9 @@ Module modPMCSummaries
 
                     'style data
                     If udtGuideText.IncludeSectionDividers = True Then InsertSectionDivider(4, 25)
-                    ' For dresses this first "Details" header holds DressSkirtsStyleTable. A
-                    ' second "Details" header with DetailsTable follows further down, so the dress
-                    ' summary has two sections with the same title.
-                    InsertHeader("SectionTitle", 1, 0, "", "Details")  'Component Placement
+                    ' For dresses this "Skirt" header holds DressSkirtsStyleTable. The "Details"
+                    ' header with DetailsTable follows further down.
+                    InsertHeader("SectionTitle", 1, 0, "", "Skirt")  'Component Placement
                     AppendLineFeedText(1)
                     'summary
                     DressSkirtsStyleTable()
@@ -796,12 +795,10 @@ Module modPMCSummaries
             If udtGlobal.InterfaceStyle = 0 Then
 
                 'style description
-                If udtStyle.Description <> String.Empty Or _
-                   udtStyle.Notes <> String.Empty Then
+                If udtStyle.Description <> String.Empty Then
 
-                    ' This section is added when either text is set. With notes but no
-                    ' description, the header appears over an empty description paragraph, and the
-                    ' notes then follow under their own header.
+                    ' This section is added only when a description is set. Notes follow under
+                    ' their own header.
                     If udtGuideText.IncludeSectionDividers = True Then InsertSectionDivider(4, 25)
                     'file title
                     InsertHeader("SectionTitle", 1, 0, "", "Style Description")
@@ -965,6 +962,7 @@ Module modPMCSummaries
 
             'save document to the summary file
             processor.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+            End Using
 
         Catch excError As System.Exception
             ' The name is read at run time so the report always names this procedure, even after a
