@@ -358,7 +358,7 @@ Friend Module modPMCSummaryTables
             trRow = tblTable.Rows.InsertAfter(intI)
             intI = intI + 1
             sLabel = "Back Waist Style:"
-            sData = udtStyleText.FWaistStyle
+            sData = udtStyleText.BWaistStyle
 
             Call AddTableCells(tblTable, intI, "StepLabel", "TableBodyStyle", sLabel, sData)
 
