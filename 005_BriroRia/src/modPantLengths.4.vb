@@ -172,7 +172,7 @@ Partial Module modPantLengths
             End Select
         Else
             dpP0.X = FSideHipNew.X
-            dpP0.Y = FSideHipNew.Y - 1
+            dpP0.Y = FSideHipNew.Y - (1 + udtSetting.HipShape)
             AddLineBP(dpP0, Ss)
             dpP0.X = FCrotchExt
             dpP0.Y = FCrotchPt.Y
