@@ -52,7 +52,7 @@ Partial Module modPantLengths
 
                     dpP1.X = FIns.X
                     dpP1.Y = FIns.Y + 0.25
-                    Call AddLineBP(ShortsInseam, FIns)
+                    Call AddArcBP(ShortsInseam, dpP1, FIns)
                     Call AddLineBP(FIns, Inseam)
                 End If
             Case 3 'BELLBOTTOMS
@@ -304,7 +304,7 @@ Partial Module modPantLengths
                 dpP1.Y = BIns.Y + 0.25
                 dpP2.X = ShortsInseam.X
                 dpP2.Y = BIns.Y
-                Call AddArcBP(ShortsInseam, dpP1, dpP2)
+                Call AddLineBP(ShortsInseam, dpP2)
                 Call AddLineBP(Inseam, ShortsInseam)
             Case 5 'TAPERED LEG
                 'GOTTA LENGTHEN OUT THE LEG FOR A TAPER
