@@ -76,6 +76,7 @@ Partial Module modPantLengths
                     FSideHip.X = -(System.Math.Abs(FSideHip.X) + (FHip / 2))
                     FSideWaist.X = FSideHip.X
                     Ss.X = FSideHip.X
+                    P0.X = FSideHip.X
                 End If
                 ' gdPantSsLength is the front side-seam length that SlackBackPantLength copies.
                 ' The front routine must therefore run before the back one.
@@ -256,7 +257,7 @@ Partial Module modPantLengths
         ' Any styled hemline (non-zero) turns back only a seam allowance. The plain hemline uses
         ' the full HemWidth.
         If udtStyle.PantsHemline > 0 Then HemAllowance = udtSetting.SeamAll Else HemAllowance = udtSetting.HemWidth
-        dAllow.X = FSideHip.X + FGrain - (FHem / 2) - udtSetting.KneeCir
+        dAllow.X = FSideHip.X + FGrain - (FHem / 2) + udtSetting.KneeCir
         dAllow.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
         ' Both extensions are cleared on every call so a seated-figure setting from an earlier
@@ -408,7 +409,7 @@ Partial Module modPantLengths
                 End Select
                 P2.X = Inseam.X - 0.25
                 P2.Y = Inseam.Y
-                Call AddArcBP(P1, P2, Inseam)
+                If udtStyle.PantLegStyle <> 4 Then Call AddArcBP(P1, P2, Inseam)
             Case 1
                 ' Stirrups take the two knee points, each KneeCir in from the hem edges at knee
                 ' depth.
@@ -418,7 +419,7 @@ Partial Module modPantLengths
                 dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 Call StirrupsFront(Ss, Inseam, dpP1, dpP0)
             Case 2, 3, 4, 6, 7, 8, 9, 10, 11, 12 'Custom hemlines and cuffs
-                Call AddLineBP(Ss, Inseam)
+                If udtStyle.PantLegStyle <> 4 Then Call AddLineBP(Ss, Inseam)
             Case Else
                 Select Case udtStyle.PantLegStyle
                     Case 1, 2, 5
