@@ -182,9 +182,9 @@ Module modPanties
 
                 dpP0.X = -(gdBodyWidth - BWaist)
                 dpP0.Y = 0
-                dpP1.X = -(gdBodyWidth - FHip)
+                dpP1.X = -(gdBodyWidth - BHip)
                 dpP1.Y = -(nHipDepth - 0.5)
-                dpP2.X = -(gdBodyWidth - FHip)
+                dpP2.X = -(gdBodyWidth - BHip)
                 dpP2.Y = -(nHipDepth - 0.125)
 
                 Call LocatePtArc(dpP0, dpP1, dpP2, nHipHeight, SideAtHip)
@@ -238,7 +238,7 @@ Module modPanties
             ' 9.
             BHip = udtMeas.HipCir / 4 * udtSetting.StretchReduction
             Crotch = (gdCrotchDepth + 1.5) * udtSetting.StretchReduction
-            BCrotch = gdCrotchDepth + 2.75 * udtSetting.StretchReduction
+            BCrotch = (gdCrotchDepth + 2.75) * udtSetting.StretchReduction
 
             FSideWaist.X = -FHip
             FSideWaist.Y = 0
