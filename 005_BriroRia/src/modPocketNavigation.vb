@@ -248,9 +248,9 @@ Module modPocketNavigation
                         If udtSetting.PktOpen < 5 Then udtSetting.PktOpen = 5
                         If udtSetting.BagDepth < 5 Then udtSetting.BagDepth = 5
                     End If
-                    ' Pocket height is set back to 1 every time this case runs, even while a style
+                    ' Pocket height is set back to 1 every time this case runs, unless a style
                     ' is loading.
-                    udtSetting.LPocketHeight = 1
+                    If gbLoadStyle = False Then udtSetting.LPocketHeight = 1
                     cmbLPocketHeight.Text = Math.Round(udtSetting.LPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                     cmbPktOpen.Properties.Items.Clear()
                     cmbPktBag.Properties.Items.Clear()
@@ -615,7 +615,7 @@ Module modPocketNavigation
 
                 Select Case udtStyle.LPocket
 
-                    Case 5, 6, 7, 9
+                    Case 4, 5, 6, 7, 9
 
                         ' LPocket is set to 0 first so that the next line checks button 0, the "No
                         ' Pocket" choice.
@@ -637,7 +637,7 @@ Module modPocketNavigation
 
         Select Case udtStyle.LStyle
 
-            ' Lower styles 4, 7 and 15 disable buttons 1, 2 and 8. Nothing in this routine turns
+            ' Lower styles 4, 7 and 15 disable buttons 1, 2 and 8. Other lower styles turn
             ' them back on.
             Case 4, 7, 15
 
@@ -645,12 +645,28 @@ Module modPocketNavigation
                 LPockets(2).Enabled = False
                 LPockets(8).Enabled = False
 
+                Select Case udtStyle.LPocket
+
+                    Case 1, 2, 8
+
+                        udtStyle.LPocket = 0
+                        udtStyleText.LPocket = "No Pocket"
+                        LPockets(udtStyle.LPocket).Checked = True
+
+                End Select
+
+            Case Else
+
+                LPockets(1).Enabled = True
+                LPockets(2).Enabled = True
+                LPockets(8).Enabled = True
+
         End Select
 
     End Sub
     ''' <summary>
     ''' On jumpsuits, buttons 4, 5, 6, 7 and 9 are allowed only for upper length 1 or 2. For other
-    ''' lengths, a chosen pocket 5, 6, 7 or 9 falls back to "No Pocket".
+    ''' lengths, a chosen pocket 4, 5, 6, 7 or 9 falls back to "No Pocket".
     ''' </summary>
     Friend Sub EnableIntegratedJumpsuitPockets()
 
@@ -676,7 +692,7 @@ Module modPocketNavigation
 
                 Select Case udtStyle.LPocket
 
-                    Case 5, 6, 7, 9
+                    Case 4, 5, 6, 7, 9
 
                         udtStyle.LPocket = 0
                         udtStyleText.LPocket = "No Pocket"
@@ -913,7 +929,7 @@ Module modPocketNavigation
     End Sub
     ''' <summary>
     ''' General upper-style rules. The listed styles block pockets 3 and 8. Other styles re-enable
-    ''' only button 3.
+    ''' both buttons.
     ''' </summary>
     Friend Sub EnableIntegratedPocketStyles()
 
@@ -942,6 +958,7 @@ Module modPocketNavigation
             Case Else
 
                 LPockets(3).Enabled = True
+                LPockets(8).Enabled = True
 
         End Select
 
@@ -1009,7 +1026,7 @@ Module modPocketNavigation
                         Select Case udtStyle.LPocket
 
                             Case 3, 5, 6,
-                                 7, 9, 10
+                                 7, 10
 
                                 udtStyle.LPocket = 0
                                 udtStyleText.LPocket = "No Pocket"
