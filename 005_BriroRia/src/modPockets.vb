@@ -157,7 +157,11 @@ Module modPockets
                 Case Else
                     dpP1.x = FSideHip.x
                     dpP1.y = FSideHip.y + 0.25
-                    AddArcBP(FSideWaist, dpP1, FSideHip)
+                    If FSideWaist.x = FSideHip.x Then
+                        AddLineBP(FSideWaist, FSideHip)
+                    Else
+                        AddArcBP(FSideWaist, dpP1, FSideHip)
+                    End If
                 End Select
         End Select
 
@@ -406,12 +410,22 @@ Module modPockets
                     dpP1.x = FSideHip.x
                     dpP1.y = FSideHip.y + 0.25
 
-                    LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
-                    If LegLength > udtSetting.PktDepth Then
-                        LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    If FSideWaist.x = FSideHip.x Then
+                        LegLength = LINELENGTH(FSideWaist, FSideHip)
+                        If LegLength > udtSetting.PktDepth Then
+                            Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
+                        Else
+                            Distance = LegLength - 0.25
+                            Locate(FSideWaist, FSideHip, Distance, PktAtSide)
+                        End If
                     Else
-                        LegLength = LegLength - 0.25
-                        LocatePtArc(FSideWaist, dpP1, FSideHip, LegLength, PktAtSide)
+                        LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
+                        If LegLength > udtSetting.PktDepth Then
+                            LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                        Else
+                            LegLength = LegLength - 0.25
+                            LocatePtArc(FSideWaist, dpP1, FSideHip, LegLength, PktAtSide)
+                        End If
                     End If
                 End Select
         End Select
