@@ -92,7 +92,7 @@ Module modPrintDocs
 
         Try
             If IsNothing(rtfCtrl) = True Then Exit Sub
-            Dim wordProcessor As New RichEditDocumentServer
+            Using wordProcessor As New RichEditDocumentServer
 
             'LOAD DOCUMENT
             '---------------------------------------------------------------------------------------
@@ -143,6 +143,7 @@ Module modPrintDocs
                 End Using
 
             End With
+            End Using
 
         Catch ex As Exception
             GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
@@ -171,6 +172,7 @@ Module modPrintDocs
 
             If IsNothing(rtfCtrl) = True Then Exit Sub
             rtfCtrl.BeginUpdate()
+            Try
 
             'FOOTER SETTINGS
             '-----------------------------------------------
@@ -178,6 +180,7 @@ Module modPrintDocs
             ' Only section 0 is edited. Later sections take this footer through
             ' LinkFooterToPrevious below.
             Dim footer As SubDocument = sect.BeginUpdateFooter()
+            Try
 
             'add footer
             footer.InsertText(footer.CreatePosition(footer.Range.End.ToInt), sFooter & " ")
@@ -189,7 +192,8 @@ Module modPrintDocs
                     ' Offsets are in the control's current document unit, so SetRTFPageStyle
                     ' should run first to set mm (180, 280 on A4) or inches (7.25, 10.375 on
                     ' Letter).
-                    Dim shpWatermark As DevExpress.XtraRichEdit.API.Native.Shape = footer.Shapes.InsertPicture(footer.CreatePosition(footer.Range.End.ToInt), Image.FromFile(sImage))
+                    Using imgWatermark As Image = Image.FromFile(sImage)
+                    Dim shpWatermark As DevExpress.XtraRichEdit.API.Native.Shape = footer.Shapes.InsertPicture(footer.CreatePosition(footer.Range.End.ToInt), New Bitmap(imgWatermark))
                     Select Case udtGlobal.iUnits
                         Case 1
                             shpWatermark.OffsetX = 180
@@ -198,6 +202,7 @@ Module modPrintDocs
                             shpWatermark.OffsetX = 7.25
                             shpWatermark.OffsetY = 10.375
                     End Select
+                    End Using
 
                 End If
             End If
@@ -223,17 +228,21 @@ Module modPrintDocs
 
             'end update footer and pagination
             footer.Fields.Update()
+            Finally
             sect.EndUpdateFooter(footer)
+            End Try
+            Finally
             rtfCtrl.EndUpdate()
+            End Try
 
             'link footer of all additional sections
             '-----------------------------------------------
             Dim i As Integer
-            ' For every section after the first, the top margin is set to 0.25 in the current
-            ' unit, replacing the marginTop from SetRTFPageStyle.
+            ' For every section after the first, the top margin is set to 0.25 inch (its
+            ' millimeter equivalent in mm mode), replacing the marginTop from SetRTFPageStyle.
             For i = 1 To rtfCtrl.Document.Sections.Count - 1
                 With rtfCtrl.Document.Sections.Item(i)
-                    .Margins.Top = 0.25
+                    .Margins.Top = If(udtGlobal.iUnits = 1, 0.25F * 25.4F, 0.25F)
                     .LinkFooterToPrevious()
                     .DifferentFirstPage = False
                 End With
