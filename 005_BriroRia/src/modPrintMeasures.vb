@@ -147,7 +147,7 @@ Module modPrintMeasures
         End With
 
         'return
-        GetOptionalMeasurmentsRowCount = i - 1
+        GetOptionalMeasurmentsRowCount = i
 
     End Function
 
