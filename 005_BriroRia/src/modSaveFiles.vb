@@ -67,11 +67,11 @@ Module modSaveFiles
             ' Save Front View  
             sFileName = udtStyle.StyleName & "_FrontView.tdr"
             ' This is plain concatenation, so sPath must end with a path separator.
-            bReturnVal = CAD2.SaveLAS(sPath + sFileName)
+            bReturnVal = bReturnVal And CAD2.SaveLAS(sPath + sFileName)
 
             ' Save Back View
             sFileName = udtStyle.StyleName & "_BackView.tdr"
-            bReturnVal = CAD3.SaveLAS(sPath + sFileName)
+            bReturnVal = bReturnVal And CAD3.SaveLAS(sPath + sFileName)
 
             ' Get rid of Front and Back View names
             ' to show correct paths to CAD Ref Images
@@ -80,12 +80,14 @@ Module modSaveFiles
 
             LoadDrawingSymbolFiles()
 
-            ' Set whenever no exception occurs, whatever the SaveLAS calls returned.
-            gbPatternsSaved = True
+            ' Set only when every SaveLAS call succeeded.
+            If bReturnVal Then
+                gbPatternsSaved = True
 
-            ' Store pattern name and update settings
-            udtGlobal.OpenStyleName = udtStyle.StyleName
-            UpdateSettings()
+                ' Store pattern name and update settings
+                udtGlobal.OpenStyleName = udtStyle.StyleName
+                UpdateSettings()
+            End If
 
 
         Catch ex As Exception
@@ -169,11 +171,13 @@ Module modSaveFiles
         gActiveCAD.SetSelectionFilterActive(True)
         gActiveCAD.SelectAll()
         boolAnyErasedFound = gActiveCAD.FirstSelected(ppVarName)
-        Do       'Look at every erased item one-at-a-time
-            gActiveCAD.SetLayer(ppVarName, 15)
-            gActiveCAD.SetColor(ppVarName, colText)
-            boolAnyErasedFound = gActiveCAD.NextSelected(ppVarName)
-        Loop While boolAnyErasedFound
+        If gActiveCAD.IsAnythingSelected() = True Then
+            Do       'Look at every erased item one-at-a-time
+                gActiveCAD.SetLayer(ppVarName, 15)
+                gActiveCAD.SetColor(ppVarName, colText)
+                boolAnyErasedFound = gActiveCAD.NextSelected(ppVarName)
+            Loop While boolAnyErasedFound
+        End If
         gActiveCAD.ClearSelectionFilter()       'This call clears the selection filter
         gActiveCAD.SetSelectionFilterActive(False)
         gActiveCAD.DeSelectAll()
