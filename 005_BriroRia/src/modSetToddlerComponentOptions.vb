@@ -134,7 +134,7 @@ Module modSetToddlerComponentOptions
         Select Case udtStyleText.LYoke
             Case "Gathered" : EnableToddlerClosures(True)
                 cmbSkirtGathers.Enabled = True
-            Case "Circle", "Handlerchief"
+            Case "Circle", "Handkerchief"
                 EnableToddlerClosures(False)
                 udtStyle.UClosure = 4 : udtStyleText.UClosure = "Back Zipper"
                 udtStyle.LClosure = 4
