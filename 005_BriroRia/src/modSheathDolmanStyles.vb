@@ -1481,7 +1481,7 @@ Friend Module modSheathDolmanStyles
 
             dpP0.X = ShoulderLeft.X - 3
             dpP0.Y = pYoke.Y - 2
-            modLIBGlobals.gsPieceName = "Front"
+            modLIBGlobals.gsPieceName = "Side Front"
             modText.DrawText(dpP0, 102)
 
             dpP0.X = modLIBGlobals.gdpFShldPt.X + 2
@@ -1914,7 +1914,7 @@ Friend Module modSheathDolmanStyles
         Dim iButtonWidth As Double = (modStructures.udtSetting.ButtonWidth * 2) + 0.375
         Call modCalculations.Locate(NeckPt, ShoulderPt, modDefaultsStructures.udtDefault.SleeveShortLen + 6 + modLIBGlobals.gdFShLth, ShortTopPt)
         Call modCalculations.Locate(ShortTopPt, NeckPt, modStructures.udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        Call modCalculations.LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, -modLIBGlobals.gdRAngle, ShortBottomPt)
+        Call modCalculations.LinePt(ShortTopPt, ShortBottomPt, modStructures.udtSetting.SleeveHemCir / 2, modLIBGlobals.gdRAngle, ShortBottomPt)
 
         Select Case modStructures.udtStyle.KimonoStyle
             Case 1
