@@ -178,8 +178,8 @@ Module modSheathHalters
         'Get the hem & neckline.
         GetSkirtFinLength(FrontFinLength, BackFinLength, 0, 0, HemAllowance)
 
-        ' Only the plain back fetches BExtension. The princess back uses the value last stored in
-        ' the module field.
+        ' The plain back fetches BExtension here. The princess back fetches it the same way in its
+        ' own routine.
         GetExtensions(0, BExtension)
 
         'Get the Chest, Waist and Hip
@@ -496,6 +496,8 @@ Module modSheathHalters
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
+        GetExtensions(0, BExtension)
+        GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
         WaistDartWidth = GetBackDartWidth(BWaist, BHip)
 
