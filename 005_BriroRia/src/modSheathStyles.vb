@@ -318,6 +318,8 @@ Friend Module modSheathStyles
             ArmscyeTop.Y = ((ShoulderPt.Y - (ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel) - udtSetting.Armdrop
             LArmMid.X = ArmscyeTop.X : LArmMid.Y = ArmscyeTop.Y - 0.25
 
+            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
+
             'SHOULDER LINE FRONT
             ' This must overwrite the ShoulderPt for the rest of the construction
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
@@ -418,6 +420,7 @@ Friend Module modSheathStyles
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ((ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel) - udtSetting.Armdrop
 
+        BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
         DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
 
         'SIDE SHAPE
@@ -492,6 +495,9 @@ Friend Module modSheathStyles
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             Depth = udtMeas.Cb * 0.44
 
+            FArmDepth.X = -FChest
+            FArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
+
             'NECKSHAPES
             DrawNecklineFront(FrontFinLength, HemAllowance, 100, colUFront)
             'NECKSHAPES
@@ -558,6 +564,8 @@ Friend Module modSheathStyles
             Select Case (udtStyle.FNeckline)
                 Case 20
                     NeckPt2.X = -NeckPt.X : NeckPt2.Y = NeckPt.Y
+                Case Else
+                    NeckPt2.X = -NeckPt.X : NeckPt2.Y = NeckPt.Y
             End Select
             ShoulderPt2.X = -ShoulderPt.X : ShoulderPt2.Y = ShoulderPt.Y
             ArmscyeBottom.X = -ArmscyeBottom.X
@@ -581,7 +589,12 @@ Friend Module modSheathStyles
             'FRIGHT WAIST DART
             If udtStyle.NumFTorsoDarts > 0 Then SheathFrontWaistDarts()
             'FRIGHT SKIRT
-            If giGarmentType <> 5 Then DrawSheathFrontSkirt(FSideWaist, FHip)
+            If giGarmentType = 3 And udtStyle.ULength <> 4 Then
+                dpP0.X = 0 : dpP0.Y = FSideWaist.Y
+                Call AddLineBP(dpP0, FSideWaist)
+            ElseIf giGarmentType <> 5 Then
+                DrawSheathFrontSkirt(FSideWaist, FHip)
+            End If
             'FRCASING
             If udtStyle.Casing Then DrawFrontWaistCasing(FChest)
             'SEPARATING MARKINGS
