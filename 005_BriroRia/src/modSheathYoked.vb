@@ -529,7 +529,7 @@ Module modSheathYoked
            Select Case udtStyle.YokeStyle
                Case 2, 3
                    CbYokePt.X = -gdBodyWidth
-                   CbYokePt.Y = YokePoint.Y - udtSetting.FYokeDepth
+                   CbYokePt.Y = YokePoint.Y - udtSetting.BYokeDepth
                Case Else
            End Select
            gActiveCAD.SetLayer(-1, 104)
