@@ -237,7 +237,7 @@ Module modSheathsCasual
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         If udtSetting.ShoulderLength > 0 Then
-            gdpBShldPt.Y = gdpBNeckPt.Y - 1 / 2
+            ShoulderPt.Y = gdpBNeckPt.Y - 1 / 2
         End If
         ' The back shoulder is cut to the front shoulder length (gdFShLth) so the shoulder seams
         ' match.
