@@ -110,7 +110,7 @@ Sub CasualShirtFront()
         dpP1.X = FSideWaist.X
         dpP1.Y = 0.25  'end of armhole arc
 
-        If dpP0.X = FSideWaist.X Then
+        If FArmDepth.X = FSideWaist.X Then
             Call AddLineBP(FArmDepth, FSideWaist)
         Else
             Call AddArcBP(FArmDepth, dpP1, FSideWaist)
@@ -145,7 +145,7 @@ Sub CasualShirtBack()
     Depth = udtMeas.Cb * 0.44 + 2
     ' The back piece is laid out from the centre back at -gdBodyWidth; its side lies the chest
     ' width toward 0.
-    BSideWaist.X = -(gdBodyWidth - FChest)
+    BSideWaist.X = -(gdBodyWidth - BChest)
     BSideWaist.Y = 0
     BNeckPt.X = gdpBNeckPt.X 'back neckline point
     BNeckPt.Y = gdpBNeckPt.Y
@@ -165,7 +165,7 @@ Sub CasualShirtBack()
     dpP1.X = BSideWaist.X
     dpP1.Y = 0.25  'end of armhole arc
 
-    If dpP0.X = BSideWaist.X Then
+    If BArmDepth.X = BSideWaist.X Then
         Call AddLineBP(BArmDepth, BSideWaist)
     Else
         Call AddArcBP(BArmDepth, dpP1, BSideWaist)
@@ -964,7 +964,6 @@ Sub DressShirtFrontOLD()
         gsPieceName = "Front"
         Call DrawStyleText(dpP0, 100)
         Call DressShirtBack()
-        Call DressShirtYoke(BYokeArmPt)
     Catch ex As Exception
         Dim strProcName As String = MethodBase.GetCurrentMethod.Name
         Call GeneralError(strProcName, ex)
@@ -1410,6 +1409,7 @@ Sub DressTieTopFront()
         CfNeckPt.X = 0
         CfNeckPt.Y = ArmscyeTop.Y - 2
 
+        HemAllowance = udtSetting.SeamAll
         Call GetExtensions(FExtension, BExtension)
         Call DrawAlternateCenterFront(CfNeckPt, FrontFinLength - udtSetting.CfExtension, FExtension, HemAllowance, 100, colUFront)
 
