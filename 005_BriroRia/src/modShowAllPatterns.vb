@@ -309,8 +309,8 @@ Module modShowAllPatterns
                                 End If
 
                             Case Collar
+                                BandNeckFacing()
                                 If Not (gActiveCAD.IsDrawingEmpty) Then
-                                    BandNeckFacing()
                                     CreateBlocks(gActiveCAD)
 
                                     'Make Facing pattern file
@@ -974,7 +974,7 @@ Module modShowAllPatterns
 
                 ' newPoint.Y is never assigned in this routine, so every piece is merged at the
                 ' same Y and the layout grows in one row.
-                CADAll.MergeDXFWithPoint(strFileName, newPoint.X, newPoint.Y)
+                If gbTorsoFile Then CADAll.MergeDXFWithPoint(strFileName, newPoint.X, newPoint.Y)
                 If gbPocketFile Then
                     If Not (CADAll.IsDrawingEmpty) Then
                         bResult = CADAll.SelectAll()
@@ -1160,7 +1160,7 @@ Module modShowAllPatterns
 
             ' The selection is cleared first, so only entities picked by the length test below are
             ' erased.
-            bResult = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             Do While bResult = True
                 lObjectKind = gActiveCAD.GetKind(lLineIndex)
@@ -1743,7 +1743,7 @@ Module modShowAllPatterns
             End If
 
             ' Deletes the copy saved above once PrintFile has returned.
-            Kill(strPrintFileName)
+            If strPrintFileName <> String.Empty Then Kill(strPrintFileName)
 
         Catch ex As Exception
             Dim strProcName As String
