@@ -125,7 +125,7 @@ Module modSkirtHemlineShapes
                             End If
 
                             AddArcBP(dpP0, dpP1, FSideHem)
-                            gdFHemline = LENGTHOFARC(FSideHem, dpP1, CfHem)
+                            gdFHemline = LENGTHOFARC(FSideHem, dpP1, dpP0)
                             gdFHemline = gdFHemline + gdFHemlineExt
                         Else
                             If udtStyleText.HemlineTreatment = "None" Then
