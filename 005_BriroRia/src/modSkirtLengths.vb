@@ -310,7 +310,7 @@ Module modSkirtLengths
                 Select Case giComponentFlag
                     Case 1
                         gActiveCAD.SetLayer(-1, 103)
-                        gActiveCAD.SetColor(-1, colUSFront)
+                        gActiveCAD.SetColor(-1, colUSSFront)
                     Case 5
                         gActiveCAD.SetLayer(-1, 110)
                         gActiveCAD.SetColor(-1, colLSSFront)
@@ -1141,7 +1141,7 @@ Module modSkirtLengths
             End If
         End If
 
-        gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
+        If udtSetting.CbExtension = 0 Then gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
 
     End Sub
 
