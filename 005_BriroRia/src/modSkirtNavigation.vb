@@ -894,8 +894,8 @@ Module modSkirtNavigation
                 Case Constants.SLACK
                     LClosureBtns(Constants.WRAP_CLOSURE).Enabled = False
                     LClosureBtns(Constants.NO_CLOSURE).Enabled = False
-                    Select Case udtStyle.LWaist
-                        Case 0, 2
+                    Select Case udtStyle.LClosure
+                        Case Constants.NO_CLOSURE, Constants.WRAP_CLOSURE
                             udtStyle.LClosure = Constants.BACK_ZIPPER
                             udtStyleText.LClosure = STR_BACK_ZIPPER
                             LClosureBtns(udtStyle.LClosure).Checked = True
@@ -919,8 +919,8 @@ Module modSkirtNavigation
                 Case 9
                     LClosureBtns(Constants.WRAP_CLOSURE).Enabled = False
                     LClosureBtns(Constants.NO_CLOSURE).Enabled = False
-                    Select Case udtStyle.LWaist
-                        Case 0, 2
+                    Select Case udtStyle.LClosure
+                        Case Constants.NO_CLOSURE, Constants.WRAP_CLOSURE
                             udtStyle.LClosure = Constants.BACK_ZIPPER
                             udtStyleText.LClosure = STR_BACK_ZIPPER
                             LClosureBtns(udtStyle.LClosure).Checked = True
@@ -950,8 +950,8 @@ Module modSkirtNavigation
                     LClosureBtns(Constants.NO_CLOSURE).Enabled = False
                     LClosureBtns(1).Enabled = False
                     LClosureBtns(Constants.WRAP_CLOSURE).Enabled = False
-                    Select Case udtStyle.LWaist
-                        Case 0, Constants.WAISTBAND, 2
+                    Select Case udtStyle.LClosure
+                        Case Constants.NO_CLOSURE, 1, Constants.WRAP_CLOSURE
                             udtStyle.LClosure = Constants.BACK_ZIPPER
                             udtStyleText.LClosure = STR_BACK_ZIPPER
                             LClosureBtns(udtStyle.LClosure).Checked = True
