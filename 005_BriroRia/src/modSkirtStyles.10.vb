@@ -116,23 +116,23 @@ Partial Module modSkirtStyles
 		Select Case udtStyle.NumTiers
 			Case 1
 				Select Case udtStyle.LClosure
-					' Closures 4 and 5 cut the front on the fold; every other closure cuts it
-					' flat.
-					Case 4, 5
+					' Closures 0, 4 and 5 cut the front on the fold; every other closure cuts
+					' it flat.
+					Case 0, 4, 5
 						gsPieceName = "Cut 3 On Fold"
 					Case Else
 						gsPieceName = "Cut 3"
 				End Select
 			Case 2
 				Select Case udtStyle.LClosure
-					Case 4, 5
+					Case 0, 4, 5
 						gsPieceName = "Cut 4 On Fold"
 					Case Else
 						gsPieceName = "Cut 4"
 				End Select
 			Case 3
 				Select Case udtStyle.LClosure
-					Case 4, 5
+					Case 0, 4, 5
 						gsPieceName = "Cut 5 On Fold"
 					Case Else
 						gsPieceName = "Cut 5"
