@@ -544,6 +544,7 @@ Partial Module modSkirtStyles
             Tmp1.Y = FSideHip.Y
             FSideHip.Y = DartPt1.Y
             FSideHem.X = FSideHip.X - 2
+            FSideHem.Y = 0
             Dim Tmp2 As Point2d
             Tmp2.X = Tmp1.X + 2
             Tmp2.Y = FSideHem.Y
@@ -639,10 +640,10 @@ Partial Module modSkirtStyles
             Locate(FSideHip, FSideHem, FinLen - udtSetting.HipDepth, FSideHem)
             Locate(FSideHip, FSideWaist, FWaist / 2, P1)
             LinePt(FSideHip, P1, FWaist / 2, -gdRAngle, P1)
-            ' This length is measured to the original centre-front waist, before the next line
-            ' moves CfWaistPt to the midpoint.
-            LegLength = LINELENGTH(CfWaistPt, P1)
             LocateMid(FSideWaist, CfWaistPt, CfWaistPt)
+            ' This length is measured to the centre-front waist after it has been moved to the
+            ' midpoint.
+            LegLength = LINELENGTH(CfWaistPt, P1)
             AddLineBP(CfWaistPt, FSideWaist)
             ' P2 lies 0.25 beyond P1, so the hem arc bulges slightly past the waist-side corner.
             Locate(CfWaistPt, P1, LegLength + 0.25, P2)
