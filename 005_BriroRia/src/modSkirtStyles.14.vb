@@ -265,6 +265,8 @@ Partial Module modSkirtStyles
         CfHem.Y = 0
         CbHem.X = -dEnd1
         CbHem.Y = -udtSetting.TrainLength
+        FSideHem.X = -dEnd1 / 2
+        FSideHem.Y = CfHem.Y
         'Draw waist line and front/back hem heights from the waist and hem
         AddLineBP(CfWaistPt, CbWaistPt)
         DrawMarkings(CfWaistPt, CfHem)
