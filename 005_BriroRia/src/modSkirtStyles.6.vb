@@ -278,7 +278,7 @@ EndPiece:
 			dRadius = dRadius - 0.01
             dpP1.X = 0
             dpP1.Y = -dRadius
-            dArcLength = LENGTHOFARC(CbWaistPt, dpP1, CfWaistPt)
+            dArcLength = LENGTHOFARC(CbHem, dpP1, CfHem)
 		End If
 		
 		' This Sub declares no local LegLength, so this writes the module-level field. Half of the
@@ -287,7 +287,7 @@ EndPiece:
 		
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, dpP2)
 		
-		LegLength = dArcLength - (dArcLength / 3)
+		LegLength = dArcLength - (dArcLength / 4)
 		
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, CbHem)
 		
@@ -509,14 +509,14 @@ EndPiece:
 			
             Call Locate(CbWaistPt, CbHem, BExtension, P0)
 
-			' The turn signs are the reverse of those in ThreeQtrCircleSkirt: here the waist-side
-			' point uses +gdRAngle.
-			Call LinePt(CbWaistPt, P0, BExtension, gdRAngle, P0)
+			' The turn signs match those in ThreeQtrCircleSkirt: here the waist-side
+			' point uses -gdRAngle.
+			Call LinePt(CbWaistPt, P0, BExtension, - gdRAngle, P0)
 
 
 			Call Locate(CbHem, CbWaistPt, BExtension, P1)
 
-			Call LinePt(CbHem, P1, BExtension, - gdRAngle, P1)
+			Call LinePt(CbHem, P1, BExtension, gdRAngle, P1)
 
             AddLineBP(P0, P1)
 
