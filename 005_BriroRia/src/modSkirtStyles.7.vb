@@ -198,6 +198,7 @@ Partial Module modSkirtStyles
 						dSkirtLength = modStructures.udtSetting.SkirtFinLength - (modStructures.udtSetting.HipDepth - modStructures.udtSetting.RaiseWaist)
 						
 					Case 1 ' knee length
+						dHipWidth = (udtMeas.HipCir + modStructures.udtSetting.HipEase) / 2
 						dSkirtLength = modStructures.udtSetting.SkirtFinLength
 						
 					Case Else
