@@ -149,7 +149,7 @@ Partial Module modSkirtStyles
         BDartPt1.X = -(gdBodyWidth - (BCwd + BDart / 2))
         BSideWaist.X = BSideHip.X
         AddLineBP(CbWaistPt, BSideWaist)
-        gdFWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
+        gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         '******************************************
         'Pleated Panel 
         '******************************************
