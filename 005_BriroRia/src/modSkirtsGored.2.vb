@@ -63,9 +63,9 @@ Partial Module modSkirtsGored
             SkirtFrontSeams(CfWaistPt, CfHem)
             AddLineBP(RDart1, DartPt1)
 
-            ' The dart-end marking is placed at dart depth below the center-front waist height.
+            ' The dart-end marking is placed at the dart point.
             dpP0.X = DartPt1.X
-            dpP0.Y = CfWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = DartPt1.Y
             FilledRectangleMarking(dpP0)
 
             If udtStyle.FKickPleat = True Then
@@ -299,7 +299,7 @@ Partial Module modSkirtsGored
 
         dpP0.X = DartPt1.X + 0.5
         dpP0.Y = CbWaistPt.Y - 4.0
-        gsPieceName = "Skirt Side Back"
+        gsPieceName = "Center Back"
         DrawText(dpP0, 113)
 
 
@@ -421,10 +421,9 @@ Partial Module modSkirtsGored
             AddLineBP(CfWaistPt, RDart1)
 
             '-Front flare elastic strip
+            dpP1.X = DartPt1.X
+            dpP1.Y = 0
             If udtStyle.TrainStyle <> 1 Then
-                dpP1.X = DartPt1.X
-                dpP1.Y = 0
-
                 If udtStyle.HemlineTreatment > 0 Then
                     AddLineBP(CfHem, dpP1)
                 Else
@@ -525,17 +524,15 @@ Partial Module modSkirtsGored
             DrawGrainline(dpP0, dpP1)
 
             '-Front side hemline
+            dpP1.X = DartPt1.X
+            dpP1.Y = 0
             If udtStyle.TrainStyle <> 1 Then
-                dpP1.X = DartPt1.X
-                dpP1.Y = 0
                 If udtStyle.HemlineTreatment > 0 Then
                     AddLineBP(FSideHem, dpP1)
                 Else
                     DrawHemline(FSideHem, dpP1)
                 End If
             End If
-            ' This reads dpP1 from 514. With TrainStyle 1, dpP1 instead keeps the value set at 411
-            ' or 486, depending on LWaist.
             gdFHemline = LINELENGTH(FSideHem, dpP1) + gdHemLength + gdFHemlineExt
 
             '----- Hemline shape
@@ -615,9 +612,9 @@ Partial Module modSkirtsGored
         AddLineBP(CbWaistPt, LDart1)
 
         '-Back side flare
+        dpP0.X = DartPt1.X
+        dpP0.Y = 0
         If udtStyle.TrainStyle <> 1 Then
-            dpP0.X = DartPt1.X
-            dpP0.Y = 0
             If udtStyle.HemlineTreatment > 0 Then
                 AddLineBP(dpP0, CbHem)
             Else
@@ -692,9 +689,9 @@ Partial Module modSkirtsGored
         FilledRectangleMarking(BSideHip)
 
         '-Back side flare
+        dpP1.X = LDart1.X
+        dpP1.Y = 0
         If udtStyle.TrainStyle <> 1 Then
-            dpP1.X = LDart1.X
-            dpP1.Y = 0
             If udtStyle.HemlineTreatment > 0 Then
                 AddLineBP(BSideHem, dpP1)
             Else
