@@ -466,6 +466,7 @@ Partial Module modSkirtsGored
                 FilledCircleMarking(DartPt1)
             Else
 
+                BackDartPt.X = DartPt1.X
                 BackDartPt.Y = DartPt1.Y
                 LegLength = LINELENGTH(BackDartPt, SideBackHem)
                 LinePt(BackDartPt, SideBackHem, LegLength, -dAngle, SideBackHem)
@@ -542,7 +543,7 @@ Partial Module modSkirtsGored
                 LinePt(CbWaistPt, CbHem, LegLength, -dAngle, CbHem)
                 Call AddLineBP(CbWaistPt, CbHem)
             End If
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 
             Call AddLineBP(LDart1, DartPt1)
             FilledCircleMarking(DartPt1)
