@@ -227,7 +227,7 @@ Partial Module modSkirtsGored
         BPanelHem.Y = 0
 
         ' Only this branch recomputes dAngle. The other two reuse the center-back value, and they
-        ' also use LFDartLength rather than HipDepth as the limit.
+        ' also use LBDartLength rather than HipDepth as the limit.
         If udtSetting.FlareDepth = 0 Then  'no flare 
             FH.X = DartPt1.X
             FH.Y = DartPt1.Y
@@ -251,7 +251,7 @@ Partial Module modSkirtsGored
             LinePt(FH, SideBackHem, LegLength, -dAngle, SideBackHem)
             Call AddLineBP(FH, SideBackHem)
 
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then 'Flare is greater than 0 but less than side back dart
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then 'Flare is greater than 0 but less than side back dart
 
             Call AddLineBP(RDart1, DartPt1)
             Call FilledRectangleMarking(DartPt1)
@@ -341,7 +341,7 @@ Partial Module modSkirtsGored
 
             Call AddLineBP(DartPt1, BCenterHem)
 
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(LDart1, DartPt1)
             Call FilledCircleMarking(DartPt1)
 
