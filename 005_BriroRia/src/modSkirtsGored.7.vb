@@ -254,7 +254,7 @@ Partial Module modSkirtsGored
 			DrawHemline(FSideHem, SideFrontHem)
 			
 			' Compute the length of the FrontSide Hemline
-			gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdFHemlineExt
+			gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem)
 			
 			' Connect Waist Line of Front Side to Waist Line of Front.
 			gActiveCAD.SetLayer(-1, 108)
@@ -330,7 +330,7 @@ Partial Module modSkirtsGored
 					AddLineBP(PointX, FCenterHem)
 			End Select
 			
-			gdFHemline = LINELENGTH(PointX, FCenterHem) + gdFHemlineExt
+			gdFHemline = gdFHemline + LINELENGTH(PointX, FCenterHem) + gdFHemlineExt
 			
 			'Locate and draw ease
 			If udtSetting.SeamAll > 0 Then DrawFlaredGoredFrontHemline(PointX, DartPt1, DartPt1, FSideHip, FCenterHem, SideFrontHem, FSideHem)
@@ -525,6 +525,7 @@ Partial Module modSkirtsGored
 				FilledCircleMarking(DartPt1)
 			Else
 				
+				PointX.X = DartPt1.X
 				PointX.Y = DartPt1.Y
 				
 				LegLength = LINELENGTH(PointX, SideBackHem)
@@ -580,7 +581,7 @@ Partial Module modSkirtsGored
 		dpP1.X = SideBackHem.X + 3
 		dpP1.Y = SideBackHem.Y - 0.25
 		DrawHemline(BSideHem, SideBackHem)
-		gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+		gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem)
 		
 		' Calculate Back Waist Length
 		gdBWaistLength = gdBodyWidth - (System.Math.Abs(LDart1.X)) + LINELENGTH(RDart1, BSideWaist)
@@ -615,7 +616,7 @@ Partial Module modSkirtsGored
 				Call LinePt(CbWaistPt, CbHem, LegLength, -dAngle, CbHem)
 				AddLineBP(CbWaistPt, CbHem)
 			End If
-		ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+		ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 			
 			AddLineBP(LDart1, DartPt1)
 			FilledCircleMarking(DartPt1)
@@ -661,7 +662,7 @@ Partial Module modSkirtsGored
 		End If
 		
 		DrawHemline(CbHem, BCenterHem)
-		gdHemLength = LINELENGTH(CbHem, BCenterHem)
+		gdBHemline = gdBHemline + LINELENGTH(CbHem, BCenterHem) + gdBHemlineExt
 		
 		dpP0.X = LDart1.X + 2
 		dpP0.Y = LDart1.Y - 2
