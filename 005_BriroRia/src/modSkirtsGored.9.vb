@@ -256,7 +256,7 @@ Partial Module modSkirtsGored
             LegLength = LINELENGTH(bp, SideBackHem)
             LinePt(bp, SideBackHem, LegLength, -dAngle, SideBackHem)
             AddLineBP(bp, SideBackHem)
-        ElseIf (udtSetting.FlareDepth <= udtSetting.LFDartLength) Then
+        ElseIf (udtSetting.FlareDepth <= udtSetting.LBDartLength) Then
             AddLineBP(RDart1, DartPt1)
             Call FilledRectangleMarking(DartPt1)
 
@@ -337,7 +337,7 @@ Partial Module modSkirtsGored
             LinePt(DartPt1, BCenterHem, LegLength, dAngle, BCenterHem)
             AddLineBP(DartPt1, BCenterHem)
 
-        ElseIf (udtSetting.FlareDepth <= udtSetting.LFDartLength) Then
+        ElseIf (udtSetting.FlareDepth <= udtSetting.LBDartLength) Then
             AddLineBP(LDart1, DartPt1)
             FilledCircleMarking(DartPt1)
 
