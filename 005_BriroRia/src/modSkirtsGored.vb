@@ -478,9 +478,10 @@ Partial Module modSkirtsGored
         gActiveCAD.SetColor(-1, colLSBack)
         Select Case giGarmentType
             Case GarmentType.Dress
-                ' For a dress, no side back waist line is drawn here, whatever ULength is. Only
-                ' other garments with LWaist 1, 6, 9 or 12 get it.
+                ' For a dress, the side back waist line is skipped when ULength is 3. For other
+                ' garments, it is drawn only for LWaist 1, 6, 9 or 12.
                 If udtStyle.ULength = 3 Then Exit Select
+                AddLineBP(BSideWaist, RDart1)
             Case Else
                 Select Case udtStyle.LWaist
                     Case 1, 6, 9, 12 : AddLineBP(BSideWaist, RDart1)
