@@ -93,7 +93,11 @@ Module modSkirtsJeans
         gActiveCAD.SetLayer(-1, 112)
         gActiveCAD.SetColor(-1, colLBack)
 
-        Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        If giGarmentType = 3 Then
+            Call GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip, FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+        Else
+            Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        End If
         Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 
         BackYokePt.X = CbWaistPt.X
@@ -148,7 +152,11 @@ Module modSkirtsJeans
         Dim dInc As Double
         ' Refetching resets BSideWaist, so its rotation never builds up over calls. YokeSideWaist
         ' is not refetched, so every call must follow YokeJeansSkirtBack.
-        Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        If giGarmentType = 3 Then
+            Call GetDressSkirtDimensions(FSideWaist, BSideWaist, CfWaistPt, CbWaistPt, FSideHip, BSideHip, FWaist, BWaist, FCwd, BCwd, FDart, BDart)
+        Else
+            Call GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        End If
         Call CalcOneBackSkirtDartPoint(cdp, sdp, bdp)
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
