@@ -940,6 +940,7 @@ Module modSkirtsYoked
           GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
       End Select
 
+      GetSkirtYokeFrontHemline(CfWaistPt, CfHem, FSideHem)
       SkirtYokeFrontSeams(CfWaistPt, CfHem)
       ' The side curve ends at the yoke bottom rather than at the hip.
       FSideHip.Y = CfHem.Y
@@ -1098,7 +1099,7 @@ Module modSkirtsYoked
           ExtFront = (udtSetting.ButtonWidth / 2 + ButtonLength) * 2 + 2 + udtSetting.SeamAll
         End If
       Case 2
-        ExtFront = BCwd * 2 + 2
+        ExtFront = FCwd * 2 + 2
       Case 3, 9, 10
         ExtFront = udtSetting.SeamAll
       Case Else
