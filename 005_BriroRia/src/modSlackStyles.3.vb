@@ -67,7 +67,7 @@ Partial Module modSlackStyles
                             RolledCuff(dpP0, Ss, dpP1, Inseam)
                         Case PantLegs.Straight_Leg, PantLegs.Straight_Slim_Leg
                             'StraightLegRolledCuff
-                            dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
+                            dpP0.X = FSideHip.X + FGrain + FHem / 2 - udtSetting.KneeCir
                             dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                             dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
                             dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
