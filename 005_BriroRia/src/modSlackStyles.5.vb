@@ -297,7 +297,7 @@ Partial Module modSlackStyles
 			P1.X = P0.X - 0.25
 			P1.Y = P0.Y + 0.1
 			AddArcBP(FMidHip, P1, P0)
-			gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LegLength
+			gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LineLength(CfWaistPt, FMidHip)
 			
 			dpP1.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
 			dpP1.Y = SsDropKnee + 0.25
@@ -367,10 +367,10 @@ Partial Module modSlackStyles
 		
 		gdBWaistLength = BWaist
 		
-		INPivotPt.X = BSideHip.X - BGrain - BHem / 2 + udtSetting.KneeCir
+		INPivotPt.X = BSideHip.X - BGrain - BHem / 2 - udtSetting.KneeCir
 		INPivotPt.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 		
-		SsPivotPt.X = BSideHip.X - BGrain + BHem / 2 - udtSetting.KneeCir
+		SsPivotPt.X = BSideHip.X - BGrain + BHem / 2 + udtSetting.KneeCir
 		SsPivotPt.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 		
 		'********************************************************************************
@@ -425,7 +425,7 @@ Partial Module modSlackStyles
 		' from the moved point.
 		LinePt(INPivotPt, BCrotchPt, LegLength, dAngle, BCrotchPt)
 		AddLineBP(BCrotchPt, MidCrotch)
-		gdBCrotchLength = LegLength + LineLength(BCrotchPt, MidCrotch)
+		gdBCrotchLength = LineLength(P0, BMidHip) + LENGTHOFARC(MidCrotch, P1, BMidHip) + LineLength(BCrotchPt, MidCrotch)
 		
 		dpP1.X = BSideHip.X - BGrain - BHem / 2 - udtSetting.KneeCir
 		dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop + 0.25
