@@ -50,7 +50,7 @@ Partial Module modSlackStyles
             '
             dpP1.X = FSideHip.X
             dpP1.Y = FSideHip.Y + 0.25
-            If BSideHip.Y < BSideWaist.Y + 0.25 Then
+            If FSideHip.Y < FSideWaist.Y + 0.25 Then
                 AddLineBP(FSideWaist, FSideHip)
             Else
                 AddArcBP(FSideWaist, dpP1, FSideHip)
