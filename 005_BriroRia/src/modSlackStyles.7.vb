@@ -325,7 +325,7 @@ Partial Module modSlackStyles
         LinePt(FSideWaist, P0, udtSetting.SeamAll, -gdRAngle, P0)
         Locate(FSideHip, FSideWaist, udtSetting.SeamAll, P1)
         LinePt(FSideHip, P1, udtSetting.SeamAll, gdRAngle, P1)
-        Locate(BSideWaist, dpP0, udtSetting.SeamAll, P2)
+        Locate(BSideWaist, BSideHip, udtSetting.SeamAll, P2)
         LinePt(BSideWaist, P2, udtSetting.SeamAll, gdRAngle, P2)
         Locate(BSideHip, BSideWaist, udtSetting.SeamAll, P3)
         LinePt(BSideHip, P3, udtSetting.SeamAll, -gdRAngle, P3)
