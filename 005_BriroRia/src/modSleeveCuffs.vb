@@ -1247,7 +1247,7 @@ Module modSleeveCuffs
 
         'Add Text
         dpP0.X = 2 : dpP0.Y = CuffWidth - 1
-        gsPieceName = "Stand Out Cuff"
+        gsPieceName = "Petal Cuff"
         DrawText(dpP0, 124)
 
         'Add Seams
