@@ -326,9 +326,11 @@ UnderarmMarkings:
 			Case 1, 3
 				Select Case udtStyle.SleeveHemShape
 					Case 1, 7
+						Dim dWristLength As Double = udtSetting.SleeveLength
 						If udtStyle.SleeveStyle = 11 Then
                             'pleated
                             If udtStyle.SleevePleat = 2 Then
+                                dWristLength = udtSetting.SleeveLength + udtSetting.SleevePleatWidth
                                 BWristPt.X = CenterBicep - dHalfWrist
                                 BWristPt.Y = BUArmPt.Y - (udtSetting.SleeveLength + udtSetting.SleevePleatWidth)
                                 FWristPt.X = CenterBicep + dHalfWrist + XOffset
@@ -346,8 +348,8 @@ UnderarmMarkings:
                             FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
                         End If
 						'center on sleeve length line
-						Call Locate(BUArmPt, BWristPt, udtSetting.SleeveLength, BWristPt)
-						Call Locate(FUarmPt, FWristPt, udtSetting.SleeveLength, FWristPt)
+						Call Locate(BUArmPt, BWristPt, dWristLength, BWristPt)
+						Call Locate(FUarmPt, FWristPt, dWristLength, FWristPt)
 						'set the same height
 						FWristPt.Y = BWristPt.Y
 					Case 2
