@@ -127,6 +127,7 @@ Partial Module modSleeves
                             modFunctionCalls.AddLineBP(FUarmPt, FElbowPt)
                             modFunctionCalls.AddLineBP(BUArmPt, BElbowPt)
                             modCalculations.Locate((BWristPt), (FWristPt), 2, B2Start)
+                            modCalculations.Locate((FWristPt), (BWristPt), 2, B1Base)
                             ' Dolman: the wrist points are swung by plus and minus the angle about
                             ' a pivot 2 past the back elbow. The angle comes from INCHtoRAD over
                             ' the span from elbow height to SlvLength.
@@ -148,6 +149,7 @@ Partial Module modSleeves
                             ' swung by that same length.
                             LegLength = modCalculations.LINELENGTH(B1Start, FWristPt)
                             modCalculations.LinePt(B1Start, B2Start, LegLength, -dblAngle, B2Start)
+                            modCalculations.LinePt(B1Start, B1Base, LegLength, dblAngle, B1Base)
                             modCalculations.Locate(B1Base, B1Start, 2, P1)
                             modCalculations.Locate(B2Start, B1Start, 2, P2)
                             modFunctionCalls.AddLineBP((P1), (P2))
