@@ -414,6 +414,7 @@ Partial Module modSleeves
 
                         Case 8 'Dolman
                             Locate(BWristPt, FWristPt, 2, CenterCrot)
+                            Locate(FWristPt, BWristPt, 2, RealignPt)
                             ' dpP1 shares ElbowRefPt's X, so the reference line through the elbow
                             ' is vertical.
                             ElbowRefPt.X = BElbowPt.X + 2
@@ -434,6 +435,7 @@ Partial Module modSleeves
                             AddLineBP(FUArmMove, BUArmMove)
                             LegLength = LINELENGTH(ElbowRefPt, FWristPt)
                             LinePt(ElbowRefPt, CenterCrot, LegLength, -RefAngle, CenterCrot)
+                            LinePt(ElbowRefPt, RealignPt, LegLength, RefAngle, RealignPt)
                             Locate(RealignPt, ElbowRefPt, 2, P1)
                             Locate(CenterCrot, ElbowRefPt, 2, P2)
                             AddLineBP(P1, P2)
