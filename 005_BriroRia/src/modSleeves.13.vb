@@ -156,6 +156,7 @@ Partial Module modSleeves
                     AddArcBP(BWristPt, dpP1, dpP2)
                     Length = LENGTHOFARC(BWristPt, dpP1, dpP2)
 
+                    dpP0.X = BWristPt.X : dpP0.Y = BWristPt.Y
                     LocatePtArc(dpP0, dpP1, dpP2, 2.0, dpSPt)
                     LocatePtArc(dpP0, dpP1, dpP2, 3.0, dpEPt)
                     LocatePtArc(dpP0, dpP1, dpP2, 1.5, dpFMidPt)
