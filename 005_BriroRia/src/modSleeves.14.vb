@@ -173,6 +173,11 @@ Partial Module modSleeves
             FBicep = Math.Sqrt(FCapline ^ 2 - Cap ^ 2)
 
             Bicep = BBicep + FBicep
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = udtSetting.SleeveElbowCir / 2
 
@@ -193,8 +198,7 @@ Partial Module modSleeves
 
             PtA.X = -(BBicep - BBicep / 2)
             PtA.Y = UArmLength
-            ' Elbow is not assigned in this routine, so PtB uses whatever value the shared field
-            ' holds.
+            ' PtB uses the Elbow set above from the bicep.
             PtB.X = -(Elbow / 4)
             PtB.Y = ShldElbow
             PtC.X = -(Bicep / 8)
