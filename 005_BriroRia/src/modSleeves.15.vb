@@ -516,14 +516,6 @@ Partial Module modSleeves
                     gActiveCAD.SetLayer(-1, 120)
                     gActiveCAD.SetColor(-1, colUSleeve)
 
-                    '*** Label 1
-                    dpP0.X = -(CapDiff)
-                    dpP0.Y = SlvLength
-
-                    dpP1.X = -(CapDiff)
-                    dpP1.Y = SlvLength - 1 / 4
-                    DrawNotch(dpP0, dpP1)
-
                     dpP0.X = 0
                     dpP0.Y = SlvLength
 
@@ -601,6 +593,21 @@ Partial Module modSleeves
 
                     gdFCapLength = FCap1 + FCap2 + FCap3
 
+                    '*** Determine the Cap difference
+                    CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
+
+                    '*** Label 1 on the mid sleeve
+                    gActiveCAD.SetLayer(-1, 120)
+                    gActiveCAD.SetColor(-1, colUSleeve)
+                    dpP0.X = -(CapDiff)
+                    dpP0.Y = SlvLength
+
+                    dpP1.X = -(CapDiff)
+                    dpP1.Y = SlvLength - 1 / 4
+                    DrawNotch(dpP0, dpP1)
+                    gActiveCAD.SetLayer(-1, 101)
+                    gActiveCAD.SetColor(-1, colUCFront)
+
                     Locate(Cap4, Cap5, gdFArmBot - FCap3, dpP1)
 
                     FilledRectangleMarking(dpP1)
@@ -639,6 +646,10 @@ Partial Module modSleeves
                     DrawText(dpP0, 101)
 
                 Case 3 ' Shirt
+
+                    '*** Set the layer to 119 and the color to sleeve
+                    gActiveCAD.SetLayer(-1, 119)
+                    gActiveCAD.SetColor(-1, colSleeve)
 
                     '--Add the whole bicep line
                     dpP0.X = 0
