@@ -242,6 +242,7 @@ Partial Module modSleeves
             End Select
 
             modLIBGlobals.gdFinWrist = modCalculations.LINELENGTH(BWristPt, FWristPt)
+            CapDiff = 0
             modLIBGlobals.gdCapDiff = 0
             modLIBGlobals.gdSleeveSloperYOffset = SlvLength
 
@@ -363,7 +364,7 @@ Partial Module modSleeves
             dpP1.Y = SleeveHeight
             AddLineBP((dpP0), (dpP1))
             'Draw Crosshair for Centers
-            modLIBGlobals.gdSleeveSloperYOffset = SlvLength
+            modLIBGlobals.gdSleeveSloperYOffset = SleeveHeight
 
             ' Draw the cross centerlines
             dpP0.X = 0
