@@ -406,16 +406,6 @@ Partial Module modSleeves
             Call AddArcBP(dpP0, dpP1, PtO)
             Call LocatePtArc(dpP0, dpP1, PtO, 3, P0)
             RectangleMarking(P0)
-            dpP0.X = -CapDiff
-            dpP0.Y = PtO.Y + 2
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 2
-            Call DrawGrainline(dpP0, dpP1)
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 0.25
-            Call DrawNotch(dpP0, dpP1)
             ' Layer 101 holds the third, front piece. It reuses PtLA and the rotated BWristPt, so
             ' it shares those seam points with the back.
             gActiveCAD.SetLayer(-1, 101)
@@ -436,6 +426,22 @@ Partial Module modSleeves
             Call Locate(Cap4, Cap5, gdFArmBot - FCap3, dpP1)
             FilledRectangleMarking(dpP1)
             Call CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
+            ' The mid piece's grainline and notch take the cap difference, which needs the front
+            ' cap length just worked out.
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+            dpP0.X = -CapDiff
+            dpP0.Y = PtO.Y + 2
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 2
+            Call DrawGrainline(dpP0, dpP1)
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 0.25
+            Call DrawNotch(dpP0, dpP1)
+            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetColor(-1, colUCFront)
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             dpP0.X = PtLA.X + 3
