@@ -719,10 +719,10 @@ Partial Module modSleeves
 					dpP1.X = BWristPt.X
 					dpP1.Y = BWristPt.Y + 0.25
 					LocatePtArc(BWristPt, dpP1, BUArmPt, udtSetting.FacingWidth, GrainPt2)
+					AddArcBP(GrainPt2, dpP1, BWristPt)
 					dpP1.X = FWristPt.X
 					dpP1.Y = FWristPt.Y + 0.25
 					LocatePtArc(FWristPt, dpP1, FUarmPt, udtSetting.FacingWidth, GrainPt1)
-					AddArcBP(GrainPt2, dpP1, BWristPt)
 					AddArcBP(GrainPt1, dpP1, FWristPt)
 					AddLineBP(BWristPt, FWristPt)
 			End Select
