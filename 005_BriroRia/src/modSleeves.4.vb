@@ -147,7 +147,7 @@ Partial Module modSleeves
 
             LegLength = LINELENGTH(Pivot1, Cap2)
             LinePt(Pivot1, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(Pivot1, Cap1)
+            LegLength = LINELENGTH(Pivot1, Cap3)
             LinePt(Pivot1, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
             BCap2 = LINELENGTH(Cap1, Cap3)
@@ -485,7 +485,7 @@ Partial Module modSleeves
 
             LegLength = LINELENGTH(Pivot1, Cap2)
             LinePt(Pivot1, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(Pivot1, Cap1)
+            LegLength = LINELENGTH(Pivot1, Cap3)
             LinePt(Pivot1, Cap3, LegLength, DartAngle, Cap3)
             ' Here Cap1 to Cap3 is an arc through Cap2, so the notch below is placed along the
             ' arc. This sub does not set BCap2, BCap3, FCap1, FCap2, gdBCapLength or gdFCapLength.
