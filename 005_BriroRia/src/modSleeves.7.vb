@@ -213,6 +213,11 @@ Partial Module modSleeves
                     BWristPt.X = MidCenter.X - udtSetting.SleeveHemCir / 2
                     BElbowPt.Y = FElbowPt.Y
                     AddLineBP(BUArmPt, BElbowPt)
+                    dpP0.X = 0
+                    dpP0.Y = 2
+                    dpP1.X = 0
+                    dpP1.Y = SlvLength
+                    dAngle = INCHtoRAD(dpP0, dpP1, udtSetting.SleeveFlare)
                     dpP1.X = BElbowPt.X
                     dpP1.Y = 0
                     LegLength = LINELENGTH(BElbowPt, dpP1)
