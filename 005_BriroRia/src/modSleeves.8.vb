@@ -170,7 +170,7 @@ Partial Module modSleeves
 			
 			Dim ptE3, ptE1 As Point2d
 			Dim ptCenter As Point2d
-			LocateMid(ptF4, ptB3, ptB4)
+			LocateMid(ptF4, ptB3, ptCenter)
 			Locate(ptB3, ptB4, 2, ptE1)
 			Locate(ptF4, ptB4, 2, ptE3)
 			
