@@ -491,6 +491,17 @@ Partial Module modSleeves
             Else
                 Call AddLineBP(BWristPt, dpP1)
             End If
+            Select Case udtStyle.SleeveSeam
+                Case 1 'STRAIGHT SEAM
+                    FWristPt.X = CenterBicep + Wrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                Case 2 'MIDDLE OF THE UNDERARM
+                    FWristPt.X = FUarmPt.X
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                Case 3 'UNDERARM SEAM
+                    FWristPt.X = Wrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+            End Select
             gdFinWrist = LINELENGTH(BWristPt, FWristPt)
             '*************************************************************
             'SLEEVE DART FOR CUFFED SLEEVES
