@@ -285,19 +285,19 @@ Module modSettings
             If udtFormSettings.formMainY < 0 Then udtFormSettings.formMainY = 100
             If udtFormSettings.formMainWidth < 0 Then udtFormSettings.formMainWidth = 1300
             If udtFormSettings.formMainHeight < 0 Then udtFormSettings.formMainHeight = 900
-            If udtFormSettings.formHelpPt.X < 0 Then udtFormSettings.formHelpPt.X = 200
-            If udtFormSettings.formHelpPt.Y < 0 Then udtFormSettings.formHelpPt.Y = 200
+            If udtFormSettings.formHelpX < 0 Then udtFormSettings.formHelpX = 200
+            If udtFormSettings.formHelpY < 0 Then udtFormSettings.formHelpY = 200
             ' The help window size is treated as too small below 200 rather than below 0, and both
             ' sides are then reset to 1000 x 800.
-            If udtFormSettings.formHelpSize.Width < 200 Then udtFormSettings.formHelpSize.Width = 1000
-            If udtFormSettings.formHelpSize.Height < 200 Then udtFormSettings.formHelpSize.Height = 800
+            If udtFormSettings.formHelpWidth < 200 Then udtFormSettings.formHelpWidth = 1000
+            If udtFormSettings.formHelpHeight < 200 Then udtFormSettings.formHelpHeight = 800
 
             ' The Size and Point are built from the clamped integers, so they never carry the
             ' negative values.
             udtFormSettings.formMainSize = New Size(udtFormSettings.formMainWidth, udtFormSettings.formMainHeight)
             udtFormSettings.formMainPt = New Point(udtFormSettings.formMainX, udtFormSettings.formMainY)
-            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpSize.Width, udtFormSettings.formHelpSize.Height)
-            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpPt.X, udtFormSettings.formHelpPt.Y)
+            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpWidth, udtFormSettings.formHelpHeight)
+            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpX, udtFormSettings.formHelpY)
         Catch ex As Exception
             sErrLocation = System.Reflection.MethodInfo.GetCurrentMethod().Name
             GeneralError(sErrLocation, ex)
