@@ -149,8 +149,6 @@ Module modHelpHTML
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
 
-        sBodyText = sBodyText & "<td>" & vbNewLine
-
     End Sub
 
     ''' <summary>
