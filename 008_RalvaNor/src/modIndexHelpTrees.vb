@@ -265,16 +265,6 @@ Module modIndexHelpTrees
         Nodx.Tag = "LYT"
 
 
-        ' Topic text is not checked for uniqueness, so a title may appear under more than one
-        ' heading. "Marker Text" is listed under both L and M, each with its own node.
-        FillChildNode1(1, "", "Marker Information")
-        Nodx.Tag = "LYT"
-
-
-        FillChildNode1(1, "", "Marker Text")
-        Nodx.Tag = "LYT"
-
-
         FillChildNode1(1, "", "Line for Line")
         Nodx.Tag = "LFL"
 
@@ -289,6 +279,10 @@ Module modIndexHelpTrees
 
 
         FillChildNode1(1, "", "Marker Guides")
+        Nodx.Tag = "LYT"
+
+
+        FillChildNode1(1, "", "Marker Information")
         Nodx.Tag = "LYT"
 
 
