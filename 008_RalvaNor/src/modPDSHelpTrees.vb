@@ -109,6 +109,7 @@ Module modPDSHelpTrees
 
 		FillChildNode1(1, "PDS", "Flip Horizontal (FH)")
 		FillChildNode1(1, "PDS", "Flip Vertical (FV)")
+		FillChildNode1(1, "PDS", "Fold Out (FO)")
 
 		RootNode.ExpandAll()
 		RootNode.EnsureVisible()
@@ -117,13 +118,6 @@ Module modPDSHelpTrees
 
 		FillChildNode1(1, "PDS", "Grid (GR)")
 		FillChildNode1(1, "PDS", "Group (Ctrl G)")
-
-		RootNode.ExpandAll()
-		RootNode.EnsureVisible()
-
-		FillRootNode(tvIndex, 0, "", "F")
-
-		FillChildNode1(1, "PDS", "Fold Out (FO)")
 
 		RootNode.ExpandAll()
 		RootNode.EnsureVisible()
