@@ -159,17 +159,17 @@ Module modErrorCodes
 
         sMsg = ""
 
-        ' The match is on the whole string. Text that matches no case leaves sMsg empty, and it is
-        ' still passed to CustomBox.
-        Select Case sError
+        ' The match is on the whole string, without a trailing period and in any case. Text that
+        ' matches no case leaves sMsg empty, and it is still passed to CustomBox.
+        Select Case sError.TrimEnd("."c).ToLowerInvariant()
             Case "parsing the query"
                 'This error occurs when an apostrophe is used in any text field.  Notify that user cannot use apostrophes and re-enters data.
                 sMsg = "An error was generated when trying to save this record.  Please remove all apostrophes and then press Save again."
                 sMsg = sMsg & "If you are still unable to save, please contact technical support."
-            Case "Attempted to divide by zero"
+            Case "attempted to divide by zero"
                 'default printer does not have 0 margins, issue must be addressed by user.  cannot change via vba
                 sMsg = "The paper margins for your printer are set to 0.  Printer margins must be 0.25 inches (6 mm) on all sides.  If you are unable to change your printer margins, try printing to PDF as described in our documentation."
-            Case "Input String was Not in a correct format"
+            Case "input string was not in a correct format"
                 'occurs if user enters "," instead of "." or vice versa
                 'Default Regional settings towards numbers
                 If gbCommaSep = True Then
