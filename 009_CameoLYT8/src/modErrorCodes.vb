@@ -38,7 +38,7 @@ Module modErrorCodes
         sProgMsg = sProgMsg & "Error Line Number: " & sLine & vbCrLf
         sProgMsg = sProgMsg & "Error: " & theError.Message & vbCrLf
         If theError.InnerException IsNot Nothing Then
-            sProgMsg = sProgMsg & "Error - Inner: " & theError.InnerException.Message
+            sProgMsg = sProgMsg & "Error - Inner: " & theError.InnerException.Message & vbCrLf
         End If
         sProgMsg = sProgMsg & "Source: " & theError.Source & vbCrLf
         sMsg = sProgMsg
@@ -141,17 +141,17 @@ Module modErrorCodes
 
         Dim sMsg As String = ""
 
-        Select Case sError
+        Select Case sError.TrimEnd("."c).ToLowerInvariant()
 
             Case "parsing the query"
                 sMsg = "An error was generated when trying to save this record.  Please remove all apostrophes and then press Save again."
                 sMsg = sMsg & "If you are still unable to save, please contact technical support."
 
 
-            Case "Attempted to divide by zero"
+            Case "attempted to divide by zero"
                 sMsg = "The paper margins for your printer are set to 0.  Printer margins must be 0.25 inches (6 mm) on all sides.  If you are unable to change your printer margins, try printing to PDF as described in our documentation."
 
-            Case "Input String was Not in a correct format"
+            Case "input string was not in a correct format"
                 If gbCommaSep Then
                     sMsg = "The data you entered is not in a correct format.  Likely you entered a period for the decimal separator instead of the comma.  Please correct and re-enter the data."
                 Else
