@@ -111,14 +111,14 @@ Public Class frmTechSupport
         If File.Exists(sSourceFile) Then
             ' The copy is named after the registered user, and it is this copy, not error.txt,
             ' that gets attached.
-            sDestinationFile = gsSystemPath & "\error_" & txtName.Text & ".txt"
+            sDestinationFile = gsSystemPath & "\error_" & String.Join("_", txtName.Text.Split(Path.GetInvalidFileNameChars())) & ".txt"
         End If
         If File.Exists(sDestinationFile) Then File.Delete(sDestinationFile)
         If File.Exists(sSourceFile) Then File.Copy(sSourceFile, sDestinationFile, True)
 
         sErrorPath = gsSystemPath & "\messages.txt"
         If File.Exists(sErrorPath) Then
-            sDestinationErrorFile = gsSystemPath & "\messages_" & txtName.Text & ".txt"
+            sDestinationErrorFile = gsSystemPath & "\messages_" & String.Join("_", txtName.Text.Split(Path.GetInvalidFileNameChars())) & ".txt"
         End If
         If File.Exists(sDestinationErrorFile) Then File.Delete(sDestinationErrorFile)
         If File.Exists(sErrorPath) Then File.Copy(sErrorPath, sDestinationErrorFile, True)
@@ -127,7 +127,7 @@ Public Class frmTechSupport
             Try
                 Me.Cursor = Cursors.WaitCursor
 
-                sBody = "  Date: " & Today.ToShortDateString
+                sBody = "  Date: " & Today.ToShortDateString & "<br />"
                 sBody = sBody & "  Registered Owner: " & sRegOwner & "<br />"
                 sBody = sBody & "  Telephone: " & sTelephone & "<br />"
                 sBody = sBody & "  Email: " & sEmail & "<br />"
@@ -139,21 +139,22 @@ Public Class frmTechSupport
 
                 ' Empty optional sections are left out so the ticket has no bare headings.
                 If sErrors.Length > 0 Then
-                    sBody = sBody & "  Error Messages: " & sErrors & "<br /><br />"
+                    sBody = sBody & "  Error Messages: " & System.Net.WebUtility.HtmlEncode(sErrors).Replace(vbCrLf, "<br />").Replace(vbLf, "<br />") & "<br /><br />"
                 End If
                 If sComments.Length > 0 Then
-                    sBody = sBody & "  Comments: " & sComments & "<br /><br />"
+                    sBody = sBody & "  Comments: " & System.Net.WebUtility.HtmlEncode(sComments).Replace(vbCrLf, "<br />").Replace(vbLf, "<br />") & "<br /><br />"
                 End If
                 sBody = sBody & "<div>&nbsp;</div>"
                 sBody = sBody & "<div>&nbsp;</div>"
 
-                Dim MailMsg = New System.Net.Mail.MailMessage()
+                Using MailMsg As New System.Net.Mail.MailMessage()
 
                 ' An attachment is added only when the per-user error copy was made above.
                 If File.Exists(sDestinationFile) Then
                     Dim FileToAttach As System.Net.Mail.Attachment = New Net.Mail.Attachment(sDestinationFile)
                     MailMsg.Attachments.Add(FileToAttach)
                 End If
+                If File.Exists(sDestinationErrorFile) Then MailMsg.Attachments.Add(New Net.Mail.Attachment(sDestinationErrorFile))
                 MailMsg.To.Add("tickets@helpdesk.example")
                 ' The ticket is sent from the user's own address and copied to it, which is why
                 ' the confirmation below asks users to check their inbox.
@@ -162,12 +163,14 @@ Public Class frmTechSupport
                 MailMsg.Subject = "Cameo v8 Support Ticket"
                 MailMsg.Body = sBody
                 MailMsg.IsBodyHtml = True
-                Dim SmtpMail = New System.Net.Mail.SmtpClient("webmail.helpdesk.example")
+                Using SmtpMail As New System.Net.Mail.SmtpClient("webmail.helpdesk.example")
                 SmtpMail.EnableSsl = True
                 SmtpMail.Credentials = New System.Net.NetworkCredential("<smtp-user>", "<smtp-password>")
                 ' Send is synchronous, and any failure here, including bad credentials or TLS,
                 ' falls through to the text file fallback.
                 SmtpMail.Send(MailMsg)
+                End Using
+                End Using
 
                 sMsg = "Your support ticket has been sent to BrivoMex Technical Support." & ControlChars.NewLine & ControlChars.NewLine &
                 " A copy of this email has also been sent to your email address listed on this form.  If you do not receive this email, then your email address is likely incorrect." &
