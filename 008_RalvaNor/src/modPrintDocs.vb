@@ -135,6 +135,7 @@ Module modPrintDocs
 			If Not IsNothing(rtfCtrl) Then
 
 				rtfDoc = New RichEditDocumentServer()
+				Using rtfDoc
 
 				rtfDoc.LoadDocument(sFileName)
 
@@ -182,6 +183,7 @@ Module modPrintDocs
 					rtfCtrl.LoadDocument(mStream, DocumentFormat.Rtf)
 
 				End Using
+				End Using
 
 			End If
 
@@ -216,9 +218,11 @@ Module modPrintDocs
 			If Not IsNothing(rtfCtrl) Then
 
 				rtfCtrl.BeginUpdate()
+				Try
 
 				Dim Section As Section = rtfCtrl.Document.Sections(0)
 				Dim sd = Section.BeginUpdateFooter()
+				Try
 
 				Dim docRange As DocumentRange
 
@@ -234,7 +238,9 @@ Module modPrintDocs
 
 					'   If the watermark doesnt exist, just bypass it
 					If File.Exists(sWatermarkFile) Then
-						shpWatermark = sd.Shapes.InsertPicture(sd.CreatePosition(sd.Range.End.ToInt), Image.FromFile(Path.GetFullPath(sWatermarkFile)))
+						Using imgWatermark As Image = Image.FromFile(Path.GetFullPath(sWatermarkFile))
+						shpWatermark = sd.Shapes.InsertPicture(sd.CreatePosition(sd.Range.End.ToInt), New Bitmap(imgWatermark))
+						End Using
 
 						' The offsets are given as separate values for metric and imperial units.
 						Select Case udtGlobal.iUnits
@@ -275,16 +281,19 @@ Module modPrintDocs
 
 				' Fields are updated before the footer edit is closed so that PAGE shows numbers.
 				sd.Fields.Update()
+				Finally
 				Section.EndUpdateFooter(sd)
-
+				End Try
+				Finally
 				rtfCtrl.EndUpdate()
+				End Try
 
 				' Only section 0 gets its own footer. Later sections link to the previous footer,
 				' so they all show it.
 				For iSectionCounter As Integer = 1 To rtfCtrl.Document.Sections.Count - 1
 					Dim sec As Section = rtfCtrl.Document.Sections(iSectionCounter)
-					' The value 0.25 is read in whatever unit the document currently uses.
-					sec.Margins.Top = 0.25F
+					' The value is 0.25 inch, or its millimetre equivalent in metric mode.
+					sec.Margins.Top = If(udtGlobal.iUnits = enumUOM.Metric, 0.25F * 25.4F, 0.25F)
 					sec.LinkFooterToPrevious()
 					sec.DifferentFirstPage = False
 				Next
