@@ -284,7 +284,7 @@ Module modConvertPatterns
             bRetVal = gActiveCAD.First(lEHandle)
 
             'Turn off selection;
-            bRetVal = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             ' The selection is cleared first so EraseSelected removes only the entities flagged in
             ' this loop.
@@ -356,7 +356,7 @@ Module modConvertPatterns
             bRetVal = gActiveCAD.First(lEHandle)
 
             'Turn off selection;
-            bRetVal = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             While bRetVal
                 lEKind = gActiveCAD.GetKind(lEHandle)
