@@ -629,7 +629,7 @@ Module modCameoCommands
         Try
 
             bReturnVal = gActiveCAD.First(eHandle)
-            bReturnVal = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             Do Until bReturnVal = False
                 eLayer = gActiveCAD.GetKind(eHandle)
@@ -696,7 +696,7 @@ Module modCameoCommands
         Try
 
             bReturnVal = gActiveCAD.First(eHandle)
-            bReturnVal = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             Do Until bReturnVal = False
                 eLayer = gActiveCAD.GetKind(eHandle)
