@@ -1132,7 +1132,7 @@ Module modEditorCommands
             ' The whole drawing is walked, not just the selection, so any selection the user had
             ' is dropped first. After that, only the flagged entities are selected when
             ' EraseSelected runs.
-            bReturnValue = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             Do While bReturnValue
                 kind = gActiveCAD.GetKind(lVertexHandle)
@@ -1204,7 +1204,7 @@ Module modEditorCommands
         ' Puts back the defaults that MatchObjects (2134) or SetTraceMode stored in TempObj.
         Try
             bReturnValue = gActiveCAD.First(lEHandle)
-            bReturnValue = gActiveCAD.DeSelectAll()
+            gActiveCAD.DeSelectAll()
 
             Do While bReturnValue
                 kind = gActiveCAD.GetKind(lEHandle)
