@@ -40,6 +40,7 @@ Module modNavBars
                 " AND BodyType = " & udtGlobal.BodyType & " ORDER BY StyleName"
             da = New SqlCeDataAdapter(sSQL, Conn)
             da.Fill(dt)
+            da.Dispose()
 
             For Each dr In dt.Rows
                 dr = dt.Rows(iRow)
@@ -75,6 +76,7 @@ Module modNavBars
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             dt.Dispose()
+            Conn.Dispose()
         End Try
     End Sub
 
