@@ -65,6 +65,7 @@ Module modNavBars
             CatalogAdapter.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
 
             CatalogAdapter.Fill(dtblCatalog)
+            CatalogAdapter.Dispose()
 
             For Each dr In dtblCatalog.Rows
                 ' iRow advances once per row, so this fetches the row For Each already holds.
@@ -126,6 +127,7 @@ Module modNavBars
             GeneralError(sProcName, ex)
         Finally
             dtblCatalog.Dispose()
+            conLibStyles.Dispose()
         End Try
     End Sub
 End Module
