@@ -79,6 +79,7 @@ Module modNavBars
             ad.SelectCommand.Parameters.AddWithValue("@BodyType", udtGlobal.BodyType)
             ' Fill opens and closes conTemp itself.
             ad.Fill(StyleTable)
+            ad.Dispose()
 
             For Each StyleRow In StyleTable.Rows
                 ' i moves in step with the For Each, so this is the same row.
@@ -173,6 +174,7 @@ Module modNavBars
             GeneralError(sProc, ex)
         Finally
             StyleTable.Dispose()
+            conTemp.Dispose()
 
         End Try
     End Sub
