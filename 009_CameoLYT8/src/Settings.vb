@@ -424,26 +424,26 @@ Module Settings
                 udtFormSettings.formMainHeight = 900
             End If
 
-            If udtFormSettings.formHelpPt.X < 0 Then
-                udtFormSettings.formHelpPt.X = 200
+            If udtFormSettings.formHelpX < 0 Then
+                udtFormSettings.formHelpX = 200
             End If
 
-            If udtFormSettings.formHelpPt.Y < 0 Then
-                udtFormSettings.formHelpPt.Y = 200
+            If udtFormSettings.formHelpY < 0 Then
+                udtFormSettings.formHelpY = 200
             End If
 
-            If udtFormSettings.formHelpSize.Width < 200 Then
-                udtFormSettings.formHelpSize.Width = 1000
+            If udtFormSettings.formHelpWidth < 200 Then
+                udtFormSettings.formHelpWidth = 1000
             End If
 
-            If udtFormSettings.formHelpSize.Height < 200 Then
-                udtFormSettings.formHelpSize.Height = 800
+            If udtFormSettings.formHelpHeight < 200 Then
+                udtFormSettings.formHelpHeight = 800
             End If
 
             udtFormSettings.formMainSize = New Size(udtFormSettings.formMainWidth, udtFormSettings.formMainHeight)
             udtFormSettings.formMainPt = New Point(udtFormSettings.formMainX, udtFormSettings.formMainY)
-            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpSize.Width, udtFormSettings.formHelpSize.Height)
-            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpPt.X, udtFormSettings.formHelpPt.Y)
+            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpWidth, udtFormSettings.formHelpHeight)
+            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpX, udtFormSettings.formHelpY)
             ' The docker, text and tape measure points get no fallback, so a null column leaves
             ' the earlier coordinates in place.
             udtFormSettings.formDockerPt = New Point(udtFormSettings.formDockerX, udtFormSettings.formDockerY)
