@@ -241,16 +241,16 @@ Friend Module Settings
             If udtFormSettings.formMainHeight < 0 Then udtFormSettings.formMainHeight = 900
 
             'locations
-            If udtFormSettings.formHelpPt.X < 0 Then udtFormSettings.formHelpPt.X = 200
-            If udtFormSettings.formHelpPt.Y < 0 Then udtFormSettings.formHelpPt.Y = 200
-            If udtFormSettings.formHelpSize.Width < 200 Then udtFormSettings.formHelpSize.Width = 1000
-            If udtFormSettings.formHelpSize.Height < 200 Then udtFormSettings.formHelpSize.Height = 800
+            If udtFormSettings.formHelpX < 0 Then udtFormSettings.formHelpX = 200
+            If udtFormSettings.formHelpY < 0 Then udtFormSettings.formHelpY = 200
+            If udtFormSettings.formHelpWidth < 200 Then udtFormSettings.formHelpWidth = 1000
+            If udtFormSettings.formHelpHeight < 200 Then udtFormSettings.formHelpHeight = 800
 
             'convert to Points
             udtFormSettings.formMainSize = New Size(udtFormSettings.formMainWidth, udtFormSettings.formMainHeight)
             udtFormSettings.formMainPt = New Point(udtFormSettings.formMainX, udtFormSettings.formMainY)
-            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpSize.Width, udtFormSettings.formHelpSize.Height)
-            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpPt.X, udtFormSettings.formHelpPt.Y)
+            udtFormSettings.formHelpSize = New Size(udtFormSettings.formHelpWidth, udtFormSettings.formHelpHeight)
+            udtFormSettings.formHelpPt = New Point(udtFormSettings.formHelpX, udtFormSettings.formHelpY)
             udtFormSettings.formDockerPt = New Point(udtFormSettings.formDockerX, udtFormSettings.formDockerY)
             udtFormSettings.formTextPt = New Point(udtFormSettings.formTextX, udtFormSettings.formTextY)
             udtFormSettings.formTapeMeasPt = New Point(udtFormSettings.formTapeMeasX, udtFormSettings.formTapeMeasY)
