@@ -193,6 +193,7 @@ Module modHTML
             sBodyText = sBodyText & "<tr>" & vbNewLine
             sBodyText = sBodyText & "<td colspan=""3"">" & vbNewLine
             sBodyText = sBodyText & "<div>" & "<img src=" & """" & sFile & """" & "alt=""" & """" & " width=""" & CInt(image.Width / iRatio) & """" & " height=""" & CInt(image.Height / iRatio) & """" & " />" & "</div>" & vbNewLine
+            image.Dispose()
             sBodyText = sBodyText & "</td>" & vbNewLine
             sBodyText = sBodyText & "</tr>" & vbNewLine
         End If
@@ -234,6 +235,7 @@ Module modHTML
             Else
                 sBodyText = sBodyText & "<div>" & "<img src=" & """" & sImageName & """" & "class=""" & "center" & """" & "alt=""" & """" & " width=""" & CInt(image.Width / iRatio) & """" & " height=""" & CInt(image.Height / iRatio) & """" & " />" & "</div>" & vbNewLine
             End If
+            image.Dispose()
 
             sBodyText = sBodyText & "</td>" & vbNewLine
             sBodyText = sBodyText & "</tr>" & vbNewLine
