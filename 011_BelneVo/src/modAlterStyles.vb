@@ -559,6 +559,8 @@ Module modAlterStyles
         Catch ex As Exception
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
+        Finally
+            ccnConnection.Close()
         End Try
 
     End Sub
