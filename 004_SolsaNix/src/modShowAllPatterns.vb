@@ -431,8 +431,7 @@ Module modShowAllPatterns
             gActiveCAD = CADAll
             gActiveCAD.ClearDrawing()
 
-            ' Accessories merge only torso and pocket. Torso.pat is merged here without checking
-            ' gbTorsoFile.
+            ' Accessories merge only torso and pocket.
             If giGarmentType = 9 Then
                 If Not CADAll.IsDrawingEmpty Then
                     bReturn = CADAll.SelectAll
@@ -446,7 +445,7 @@ Module modShowAllPatterns
                 End If
 
                 sMergeFile = gsSystemPath & "\Contents\Torso.pat"
-                CADAll.MergeDXFWithPoint(sMergeFile, vPoint4.X, vPoint4.Y)
+                If gbTorsoFile Then CADAll.MergeDXFWithPoint(sMergeFile, vPoint4.X, vPoint4.Y)
                 If gbPocketFile = True Then
                     If Not CADAll.IsDrawingEmpty Then
                         bReturn = CADAll.SelectAll
