@@ -781,9 +781,7 @@ Module modShowAllPatterns
                 End If
 
                 sFileName = gsSystemPath & "\Contents\Torso.pat"
-                ' Type 9 merges the torso without checking gbTorsoFile, so it relies on Torso.pat
-                ' having been written.
-                CADAll.MergeDXFWithPoint(sFileName, Newp1.X, Newp1.Y)
+                If gbTorsoFile Then CADAll.MergeDXFWithPoint(sFileName, Newp1.X, Newp1.Y)
 
                 If gbPocketFile Then
                     If Not CADAll.IsDrawingEmpty() Then
