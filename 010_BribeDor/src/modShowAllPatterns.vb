@@ -490,7 +490,7 @@ Friend Module modShowAllPatterns
 					sngDist.X = udtPointA.X
 				End If
 				sFile = gsSystemPath & "\Contents\Torso.pat"
-				CADAll.MergeDXFWithPoint(sFile, sngDist.X, sngDist.Y)
+				If gbTorsoFile Then CADAll.MergeDXFWithPoint(sFile, sngDist.X, sngDist.Y)
 
 				If gbPocketFile = True Then
 					If CADAll.IsDrawingEmpty() = False Then
