@@ -675,8 +675,8 @@ Module modShowAllPatterns
             ' the layout.
             gActiveCAD.ClearDrawing()
 
-            ' Accessories merge Torso.pat without checking gbTorsoFile, followed by the pocket if
-            ' one was saved. All other types merge only the pieces whose flag is set. They go in
+            ' Accessories merge Torso.pat and then the pocket, other types all their pieces, each
+            ' only when its flag is set. They go in
             ' the fixed order torso, sleeve, collar, lower, pocket, facing, and that is their
             ' order along X in the layout.
             If giGarmentType = 9 Then
@@ -696,7 +696,7 @@ Module modShowAllPatterns
                 ' ptOffset.Y is never assigned, so every piece is merged at the same Y and only X
                 ' moves. When the drawing is still empty, the first piece is merged at ptOffset's
                 ' starting X.
-                CADAll.MergeDXFWithPoint(sDXFName, ptOffset.X, ptOffset.Y)
+                If gbTorsoFile Then CADAll.MergeDXFWithPoint(sDXFName, ptOffset.X, ptOffset.Y)
 
                 If gbPocketFile Then
                     If Not CADAll.IsDrawingEmpty Then
