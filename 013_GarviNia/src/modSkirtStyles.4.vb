@@ -650,6 +650,7 @@ Partial Module modSkirtStyles
 
 
                     Case 1
+                        WHip = (udtMeas.HipCir + udtSetting.HipEase) / 2
                         FinlengthAdjust = udtSetting.FinLength
 
                     Case Else
