@@ -87,9 +87,9 @@ Partial Module modSkirtStyles
             Case 3
                 Call modMarkings.DrawCB(CbWaistPt, CbHem)
                 Call modCalc.Locate(CbWaistPt, CbHem, BExtension, P0)
-                Call modCalc.LinePt(CbWaistPt, P0, BExtension, gdRAngle, P0)
+                Call modCalc.LinePt(CbWaistPt, P0, BExtension, -gdRAngle, P0)
                 Call modCalc.Locate(CbHem, CbWaistPt, BExtension, P1)
-                Call modCalc.LinePt(CbHem, P1, BExtension, -gdRAngle, P1)
+                Call modCalc.LinePt(CbHem, P1, BExtension, gdRAngle, P1)
                 Call modFunctionCalls.AddLineBP(P0, P1)
                 Call modFunctionCalls.AddLineBP(CbWaistPt, P0)
                 Call modFunctionCalls.AddLineBP(CbHem, P1)
