@@ -640,20 +640,20 @@ Module modSkirtStyles
         LocatePtArc(CfWaistPt, dpP1, CbWaistPt, FullCircleCircumference / 2, CbWaistPt)
         dpP1.X = 0 : dpP1.Y = -CRadius
         Dim waistArcLen As Double = LENGTHOFARC(CbHem, dpP1, CfHem)
-        ' On NaN the radius drops by 0.01 and one more length is taken, here through CbWaistPt and
-        ' CfWaistPt with the new middle point.
+        ' On NaN the radius drops by 0.01 and one more length is taken through the hem points with
+        ' the new middle point.
         If Double.IsNaN(waistArcLen) Then
             CRadius -= 0.01
             dpP1.X = 0 : dpP1.Y = -CRadius
-            waistArcLen = LENGTHOFARC(CbWaistPt, dpP1, CfWaistPt)
+            waistArcLen = LENGTHOFARC(CbHem, dpP1, CfHem)
         End If
 
         ' LegLength is module scratch. Here it is half the hem half circle, so HemArcPt is the
         ' point halfway round from CfHem.
         LegLength = waistArcLen - waistArcLen / 2
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, HemArcPt)
-        ' Two thirds of the hem half circle, measured from CfHem, becomes the new CbHem.
-        LegLength = waistArcLen - waistArcLen / 3
+        ' Three quarters of the hem half circle, measured from CfHem, becomes the new CbHem.
+        LegLength = waistArcLen - waistArcLen / 4
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, CbHem)
         AddArcBP(CbWaistPt, WaistArcPt, CfWaistPt)
         AddArcBP(CbHem, HemArcPt, CfHem)
