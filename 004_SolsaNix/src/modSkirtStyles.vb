@@ -664,7 +664,7 @@ Module modSkirtStyles
                 DrawCB(CbWaistPt, CbHem)
                 ' The facing is built by stepping BExtension along CB from each end and turning a
                 ' right angle. The angle signs decide which side of CB it falls on;
-                ' QuarterCircleSkirt uses the opposite signs.
+                ' QuarterCircleSkirt uses the same signs.
                 Locate(CbWaistPt, CbHem, BExtension, P0)
                 LinePt(CbWaistPt, P0, BExtension, -gdRAngle, P0)
                 Locate(CbHem, CbWaistPt, BExtension, P1)
@@ -816,9 +816,9 @@ Module modSkirtStyles
             Case 3
                 DrawCB(CbWaistPt, CbHem)
                 Locate(CbWaistPt, CbHem, BExtension, P0)
-                LinePt(CbWaistPt, P0, BExtension, gdRAngle, P0)
+                LinePt(CbWaistPt, P0, BExtension, -gdRAngle, P0)
                 Locate(CbHem, CbWaistPt, BExtension, P1)
-                LinePt(CbHem, P1, BExtension, -gdRAngle, P1)
+                LinePt(CbHem, P1, BExtension, gdRAngle, P1)
                 AddLineBP(P0, P1)
                 AddLineBP(CbWaistPt, P0)
                 AddLineBP(CbHem, P1)
