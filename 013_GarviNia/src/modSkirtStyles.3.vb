@@ -621,15 +621,15 @@ Partial Module modSkirtStyles
             hRadius = hRadius - 0.01
             dpP1.X = 0
             dpP1.Y = -hRadius
-            d = LENGTHOFARC(CbWaistPt, dpP1, CfWaistPt)
+            d = LENGTHOFARC(CbHem, dpP1, CfHem)
         End If
 
-        ' LegLength is scratch here. d - d/2 places D2 halfway along the hem from CF, and d - d/3
-        ' then moves CbHem two thirds of the way; with d = 300 these are 150 and 200. D2 must be
-        ' found before CbHem is overwritten.
+        ' LegLength is scratch here. d - d/2 places D2 halfway along the hem from CF, and d - d/4
+        ' then moves CbHem three quarters of the way; with d = 300 these are 150 and 225. D2 must
+        ' be found before CbHem is overwritten.
         LegLength = d - (d / 2)
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, D2)
-        LegLength = d - (d / 3)
+        LegLength = d - (d / 4)
         LocatePtArc(CfHem, dpP1, CbHem, LegLength, CbHem)
         AddArcBP(CbWaistPt, D1, CfWaistPt)
         AddArcBP(CbHem, D2, CfHem)
