@@ -565,21 +565,21 @@ Partial Module modSkirtStyles
     DrawText(dpP0, 108)
     dpP0.Y = dpP0.Y - 1.5
 
-    ' The label reads Cut 3, 4 or 5, with On Fold only for closures 4 and 5.
+    ' The label reads Cut 3, 4 or 5, with On Fold only for closures 0, 4 and 5.
     Select Case udtStyle.NumTiers
       Case 1
         Select Case udtStyle.LClosure
-          Case 4, 5 : gsPieceName = "Cut 3 On Fold"
+          Case 0, 4, 5 : gsPieceName = "Cut 3 On Fold"
           Case Else : gsPieceName = "Cut 3"
         End Select
       Case 2
         Select Case udtStyle.LClosure
-          Case 4, 5 : gsPieceName = "Cut 4 On Fold"
+          Case 0, 4, 5 : gsPieceName = "Cut 4 On Fold"
           Case Else : gsPieceName = "Cut 4"
         End Select
       Case 3
         Select Case udtStyle.LClosure
-          Case 4, 5 : gsPieceName = "Cut 5 On Fold"
+          Case 0, 4, 5 : gsPieceName = "Cut 5 On Fold"
           Case Else : gsPieceName = "Cut 5"
         End Select
     End Select
