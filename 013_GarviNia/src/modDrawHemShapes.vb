@@ -163,7 +163,7 @@ NotWrap:
                         dpP1.Y = CfHem.Y
                     End If
                     AddArcBP(dpP0, dpP1, FSideHem)
-                    gdFHemline = LENGTHOFARC(FSideHem, dpP1, CfHem) + gdFHemlineExt
+                    gdFHemline = LENGTHOFARC(FSideHem, dpP1, dpP0) + gdFHemlineExt
                 Else
                     If udtStyleText.HemlineTreatment = "None" Then
                         If udtStyle.HemShape = 6 Then 'wide leg
