@@ -619,7 +619,7 @@ Module modCulottes
 			Select Case udtStyle.LWaist
 				Case LSS.StraightWaist, LSS.PlainWaist, LSS.PleatedWaist, LSS.SepEaseClScallop
 					DrawPantsFrontCasing(CfWaistPt, FSideWaist, FSideHip)
-				Case LSS.TuckWaist, LSS.DartWaist, LSS.BandWaist, LSS.DrawstringWaist
+				Case LSS.TuckWaist, LSS.DartWaist, LSS.ElasticWaist, LSS.BandWaist, LSS.DrawstringWaist
 					AddLineBP(CfWaistPt, FSideWaist)
 					gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
 			End Select
@@ -745,7 +745,7 @@ Module modCulottes
 		Select Case udtStyle.LWaist
 			Case LSS.StraightWaist, LSS.PlainWaist, LSS.PleatedWaist, LSS.SepEaseClScallop
 				DrawPantsBackCasing(CbWaistPt, BSideWaist, BSideHip)
-			Case LSS.TuckWaist, LSS.ElasticWaist, LSS.BandWaist, LSS.DrawstringWaist
+			Case LSS.TuckWaist, LSS.DartWaist, LSS.ElasticWaist, LSS.BandWaist, LSS.DrawstringWaist
 				AddLineBP(CbWaistPt, BSideWaist)
 				gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
 		End Select
