@@ -1706,8 +1706,9 @@ Module modDrawHemAllowances
             End If
         End If
 
-        ' The back hemline length is the distance from BSideHem to CbHem plus gdBHemlineExt.
-        gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
+        ' Without a centre back extension, the back hemline length is the distance from BSideHem
+        ' to CbHem plus gdBHemlineExt.
+        If udtSetting.CbExtension = 0 Then gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
 
     End Sub
 
