@@ -441,9 +441,9 @@ Module modGarmentLengths
             DrawStraightActionPleatBackHemline(CbHem, BSideHem, BCenterHem)
         End If
 
-        ' This replaces any length set in the CbExtension branch above. The recorded value is
-        ' therefore always the straight side-hem to centre-back distance plus gdBHemlineExt.
-        gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
+        ' Without a centre back extension, the recorded value is the straight side-hem to
+        ' centre-back distance plus gdBHemlineExt.
+        If udtSetting.CbExtension = 0 Then gdBHemline = LINELENGTH(BSideHem, CbHem) + gdBHemlineExt
     End Sub
 
     Friend Sub DrawFlaredActionPleatBackHemline(CbHem As modStructures.Point2d, CenterHem As modStructures.Point2d,
