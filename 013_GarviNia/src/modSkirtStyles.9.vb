@@ -707,6 +707,7 @@ Partial Module modSkirtStyles
 			' At the hem each edge flares 2 more than at the hip, e.g. FSideHem.X -11 and HipPt.X
 			' 4 in the example above.
 			FSideHem.X = FSideHip.X - 2
+			FSideHem.Y = 0
 
 			Dim HipPt As Point2d
 			HipPt.X = DartPt.X + 2
