@@ -84,14 +84,12 @@ Partial Module modSkirtStyles
 			Locate(FSideHip, FSideWaist, FWaist / 2, P1)
 			LinePt(FSideHip, P1, FWaist / 2, -gdRAngle, P1)
 			
-			' LegLength is measured from the old CfWaistPt, but P2 is then located from the
-			' midpoint that replaces it. This means P2 is not exactly 0.25 past P1 along the new
-			' line.
-			LegLength = LINELENGTH(CfWaistPt, P1)
-			
 			' CfWaistPt is a module field, so any code after this sees the midpoint instead of the
 			' centre front waist.
 			LocateMid(FSideWaist, CfWaistPt, CfWaistPt)
+			
+			' LegLength is measured from the midpoint, so P2 is 0.25 past P1.
+			LegLength = LINELENGTH(CfWaistPt, P1)
 			
 			AddLineBP(CfWaistPt, FSideWaist)
 			
