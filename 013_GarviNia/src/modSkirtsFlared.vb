@@ -1596,6 +1596,7 @@ cntn:
                 Call AddLineBP(P, SideBackHem)
                 Call modMarkings.FilledCircleMarking(DartPt1)
             Else
+                P.X = DartPt1.X
                 P.Y = DartPt1.Y
                 LegLength = LINELENGTH(P, SideBackHem)
                 Call LinePt(P, SideBackHem, LegLength, -dAngle, SideBackHem)
@@ -1657,7 +1658,7 @@ cntn:
                 Call LinePt(CbWaistPt, CbHem, LegLength, -dAngle, CbHem)
                 Call AddLineBP(CbWaistPt, CbHem)
             End If
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(LDart1, DartPt1)
             Call modMarkings.FilledCircleMarking(DartPt1)
             BCenterHem.X = DartPt1.X
