@@ -2243,7 +2243,7 @@ cntn:
             LegLength = LINELENGTH(P, SideBackHem)
             Call LinePt(P, SideBackHem, LegLength, -dAngle, SideBackHem)
             Call AddLineBP(P, SideBackHem)
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(RDart1, DartPt1)
             Call modMarkings.FilledRectangleMarking(DartPt1)
 
@@ -2317,7 +2317,7 @@ cntn:
             Call LinePt(DartPt1, BCenterHem, LegLength, dAngle, BCenterHem)
             Call AddLineBP(DartPt1, BCenterHem)
 
-        ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+        ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
             Call AddLineBP(LDart1, DartPt1)
             Call modMarkings.FilledCircleMarking(DartPt1)
             BCenterHem.X = DartPt1.X
