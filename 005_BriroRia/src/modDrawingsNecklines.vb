@@ -467,7 +467,7 @@ End Sub
         Case Else
             If udtStyle.CollarStyle <> 32 Then
                 ' This name is built from the neckline display text, not from sOpenExt.
-                SymbolName = "FOpen" & udtStyleText.FNeckline
+                SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                 PlaceDrawingSymbolBP(SymbolName, dpP0)
             End If
         End Select
