@@ -167,7 +167,7 @@ Partial Module modCollars
         ' CfNeckPt is moved along the arc only when there is an extension. Otherwise it keeps the
         ' straight point (LENGTH, 0.5).
         If FExtension > 0 Then
-            LocatePtArc(ShldNeckPt, dpP1, p, LENGTH, CfNeckPt)
+            LocatePtArc(ShldNeckPt, dpP1, p, LENGTH - gdBNeckLength, CfNeckPt)
         End If
 
         'Draw GP 
@@ -223,7 +223,7 @@ Partial Module modCollars
         End Select
 
         If udtStyle.CollarBand = False Then
-            DrawDiamondMarking(p)
+            DrawDiamondMarking(CfNeckPt)
         End If
 
         'Draw BP 
