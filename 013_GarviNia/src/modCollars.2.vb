@@ -141,9 +141,7 @@ Partial Module modCollars
             Case 3, 16, 29 ' - Asymmetrical Necklines
                 dNeck = gdBNeckLength + gdFNeckLength / 2
             Case Else
-                ' For asymmetrical necklines, the extension is left out of dNeck but still added
-                ' to FE below.
-                dNeck = gdBNeckLength + gdFNeckLength + FExtension
+                dNeck = gdBNeckLength + gdFNeckLength
         End Select
 
         ShldNeckPt.X = gdBNeckLength
@@ -177,7 +175,7 @@ Partial Module modCollars
         ' CfNeckPt moves onto the arc only when there is an extension; otherwise it stays at
         ' (dNeck, 0.5).
         If FExtension > 0 Then
-            LocatePtArc(ShldNeckPt, dpP1, FE, dNeck, CfNeckPt)
+            LocatePtArc(ShldNeckPt, dpP1, FE, dNeck - gdBNeckLength, CfNeckPt)
         End If
 
         dpP0.X = 0
@@ -211,7 +209,7 @@ Partial Module modCollars
             'Do not draw the marking if the collar is cut in one with the band
         Else
             'draw the diamond locate marking at the center front with the band
-            DrawDiamondMarking(FE)
+            DrawDiamondMarking(CfNeckPt)
         End If
 
         If udtSetting.SeamAll > 0 Then
