@@ -365,11 +365,11 @@ Partial Module modCollars
         gActiveCAD.SetColor(-1, colUCollar)
 
         'Find the Front Neck Pt
-        dpP0.X = gdBNeckLength + 3
+        dpP0.X = gdBNeckLength
         dpP0.Y = 0
-        dpP1.X = gdBNeckLength + 3 + 0.25
+        dpP1.X = gdBNeckLength + 0.25
         dpP1.Y = 0
-        dpP2.X = gdFNeckLength + gdBNeckLength + 3
+        dpP2.X = gdFNeckLength + gdBNeckLength
         dpP2.Y = -1.25
         LocatePtArc(dpP0, dpP1, dpP2, gdFNeckLength, dp0)
 
