@@ -196,10 +196,10 @@ Partial Module modCollars
 
         If udtSetting.CollarBandHeight = 0 Then
             AddLineBP(dpP0, CbExtStylePt)
-            dStyleLineLength = LINELENGTH(dpP0, CfStylePt)
+            dStyleLineLength = LINELENGTH(dpP0, CbExtStylePt)
         Else
             AddArcBP(dpP0, dpP1, CbExtStylePt)
-            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CfStylePt)
+            dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CbExtStylePt)
         End If
 
         Locate(CbExtPt, CbExtStylePt, FExtension, P0)
