@@ -255,6 +255,8 @@ Module modCollarsBackNecklines
 		gActiveCAD.SetLayer(-1, Layer.LCollar)
 		gActiveCAD.SetColor(-1, colLCollar)
 
+		GetExtensions(FExtension, BExtension)
+
 		'*****************************Define global values*********************************
 
 		CbNeckPt.X = -gdBodyWidth 'X direction
@@ -385,6 +387,8 @@ Module modCollarsBackNecklines
 
 		gActiveCAD.SetLayer(-1, Layer.LCollar)
 		gActiveCAD.SetColor(-1, colLCollar)
+
+		GetExtensions(FExtension, BExtension)
 
 		'******************************Define global values*******************************
 
@@ -603,6 +607,8 @@ Module modCollarsBackNecklines
 		gActiveCAD.SetLayer(-1, Layer.UCollar)
 		gActiveCAD.SetColor(-1, colUCollar)
 
+		GetExtensions(FExtension, BExtension)
+
 		'*****************************Define global values*******************************
 
 		CbNeckPt.X = -gdBodyWidth 'X direction
@@ -741,8 +747,8 @@ Module modCollarsBackNecklines
 
 	''' <summary>
 	''' Unlike DrawCollarCF, the extension width here is the module-level BExtension, not a
-	''' parameter, so it is whatever the last routine left there. After BandCollarOpenBack the box
-	''' spans X -0.5 to 0. The mandarin, Nehru, tie and cut-on routines never assign it.
+	''' parameter, as the calling routine set it. After BandCollarOpenBack the box spans X -0.5
+	''' to 0. The mandarin, Nehru and cut-on routines take it from GetExtensions.
 	''' </summary>
 	Private Sub DrawCollarCB(ByVal dCollarHeight As Double, ByVal sText As String)
 		'********************************************************************************
