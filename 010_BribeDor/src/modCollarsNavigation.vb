@@ -262,6 +262,7 @@ Module modCollarsNavigation
                     LapelBtns(3).Enabled = False
                     If udtStyle.LapelStyle = 3 Then
                         udtStyle.LapelStyle = 1
+                        udtStyleText.LapelStyle = "Traditional"
                         LapelBtns(1).Checked = True
                     End If
                     CollarRollBtns(1).Enabled = EnableRoll
