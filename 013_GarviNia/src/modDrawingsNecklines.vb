@@ -1228,45 +1228,49 @@ Module modDrawingsNecklines
                         Select Case udtStyle.UClosure
                             Case Is = 1, 3
                                 SymbolName = "TriangleExtForBand"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForBand"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 2
                             Case Is = 4
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case Is = 16, 17, 41 'fitted hood and loose hood
                         Select Case udtStyle.UClosure
                             Case Is = 1, 3
                                 SymbolName = "TriangleExtForHood"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForHood"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 2
                             Case Is = 4
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case Is = 1, 2, 3
                         Select Case udtStyle.UClosure
                             Case Is = 1, 3
                                 SymbolName = "TriangleExtForShirt"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForShirt"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 2
                             Case Is = 4
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case Is = 7, 8, 30, 35, 36, 39 'tuxedo and ties and bow ties
                         Select Case udtStyle.UClosure
                             Case Is = 1, 3
                                 SymbolName = "TriangleExtForDarted"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 0, 5, 15
                                 SymbolName = "FOpenTriangleExtForDarted"
+                                PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case Is = 2
                             Case Is = 4
                         End Select
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                 End Select
 
@@ -1304,6 +1308,8 @@ Module modDrawingsNecklines
                 Select Case giGarmentType
                     Case Is = 3, 5
                         Select Case udtStyle.ULength
+                            Case Is = 0
+                                sClosure = sNeck & "Jumpsuit"
                             Case Is = 1
                                 sClosure = sNeck & "Waist"
                             Case Is = 2, 3
@@ -1698,7 +1704,7 @@ Module modDrawingsNecklines
 
                 Case Is = 42
                     Select Case udtStyle.FNeckline
-                        Case Is = 1
+                        Case Is = 1, 33
                             SymbolName = "RaglanHenleyJewel"
                         Case Is = 2
                             SymbolName = "RaglanHenleyScoop"
