@@ -158,7 +158,7 @@ Module modDrawingsBackNecklines
                 Case Else
                     ' Front necklines other than 2 use the open symbol named from the front
                     ' neckline display text.
-                    SymbolName = "FOpen" & udtStyleText.FNeckline
+                    SymbolName = "FOpen" & RemoveSpaces(udtStyleText.FNeckline)
                     Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
             End Select
         End If
