@@ -533,7 +533,7 @@ Module modDrawingsNecklines
 				Case Else
 					' Built from the neckline's display text, which must match a "FOpen..." symbol
 					' name.
-					SymbolName = "FOpen" & modStructures.udtStyleText.FNeckline
+					SymbolName = "FOpen" & RemoveSpaces(modStructures.udtStyleText.FNeckline)
 			End Select
 			modFunctionCalls.PlaceDrawingSymbolBP(SymbolName, dpP0)
 		End If
@@ -543,10 +543,12 @@ Module modDrawingsNecklines
 			Case 12
 
 				Select Case modLIBGlobals.giGarmentType
-					' For types 3 and 5, only ULength 1 changes the name. Any other length keeps
-					' "Diagonal" from GetNeckClosure.
+					' For types 3 and 5, only ULength 0 and 1 change the name. Any other length
+					' keeps "Diagonal" from GetNeckClosure.
 					Case 3, 5
 						Select Case modStructures.udtStyle.ULength
+							Case 0
+								sClosure = "DiagonalJumpsuit"
 							Case 1
 								sClosure = "DiagonalWaist"
 						End Select
