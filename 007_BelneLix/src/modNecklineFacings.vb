@@ -146,7 +146,7 @@ Module modNecklineFacings
                 ' DrawLowerOutsideEdge reads.
                 Call DrawCenterFrontFacing(FrontFinLength - udtSetting.CfExtension, FExtension)
                 Call DrawFacingFrontShoulderLine(CfNeckPt)
-                Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+                Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 
                 If udtSetting.SeamAll > 0 Then
                     Call modMarkings.AddSeams(modLayerConstants.NECKLINE_FRONT_LAYER, colFacingFront, True)
@@ -267,7 +267,7 @@ Module modNecklineFacings
 		End Select
 		Call DrawCenterFrontFacing(FrontFinLength - udtSetting.CfExtension, FExtension)
 		Call DrawFacingFrontShoulderLine(CfNeckPt)
-		Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+		Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 		'***pattern markings added****
 		If udtSetting.SeamAll > 0 Then
 			Call modMarkings.AddSeams(modLayerConstants.NECKLINE_FRONT_LAYER, colFacingFront, True)
@@ -330,7 +330,7 @@ Module modNecklineFacings
 		End Select
 		Call DrawCenterFrontFacing(FrontFinLength - udtSetting.CfExtension, FExtension)
 		Call DrawFacingFrontShoulderLine(CfNeckPt)
-		Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CbExtension)
+		Call DrawLowerOutsideEdge(CfNeckPt, FrontFinLength - udtSetting.CfExtension)
 
 		'***pattern markings added****
 		If udtStyleText.UStyle <> "Tie Front" Then
