@@ -499,7 +499,7 @@ Friend Module modNecklineFrontStyles
 
         LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1, CtrArc1)
         LocatePtArc(CfNeckPt, dpP1, FNeckPt, 1.25, P1)
-        gdFNeckLength = LENGTHOFARC(P0, P1, FNeckPt)
+        gdFNeckLength = LENGTHOFARC(CtrArc1, P1, FNeckPt)
 
         CfWaistPt.X = CfNeckPt.X
         CfWaistPt.Y = FrontFinLength
