@@ -174,10 +174,11 @@ Module modArmholeCalculations
                 Select Case udtStyle.FNeckline
                     Case 22
                         Call AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                        gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
                     Case Else
                         Call AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                        gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
                 End Select
-                gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
             ' Type 5 does not set gdFArmTop, so it keeps its earlier value.
             Case 5
                 Select Case udtStyle.FNeckline
