@@ -202,13 +202,13 @@ Module modArmholeCalculations
 
                         Case 22
                             AddLineBP(ArmscyeTop, gdpFArmscyeInt)
+                            gdFArmTop = LINELENGTH(ArmscyeTop, gdpFArmscyeInt)
 
                         Case Else
                             AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
+                            gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
 
                     End Select
-
-                    gdFArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
 
             End Select
         End If
