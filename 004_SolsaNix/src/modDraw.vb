@@ -255,7 +255,7 @@ Friend Module modDraw
                     If lKind = eDrawingType.eText Then 'Text Entity
                         strText = .GetTextString(lEntity)
                         'Check if it is a pattern name
-                        If InStr(strText, "Pattern:", CompareMethod.Text) = 0 Then
+                        If InStr(strText, "Pattern:", CompareMethod.Text) <> 0 Then
                             ' The text is reversed to find the last colon. Left drops one extra
                             ' character, normally the space after the colon. For example, "Name:
                             ' Front" reverses to "tnorF :emaN", the colon is at 7, Left gives 5
