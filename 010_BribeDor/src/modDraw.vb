@@ -465,10 +465,9 @@ Module modDraw
                 If lnKind = ePText Then
                     sText = cTempCad.GetTextString(slyr)
 
-                    ' Only texts that do not contain "Pattern:" are processed. The match ignores
-                    ' case.
+                    ' Only texts that contain "Pattern:" are processed. The match ignores case.
                     iPosR = InStr(sText, "Pattern:", CompareMethod.Text)
-                    If iPosR = 0 Then
+                    If iPosR <> 0 Then
                         sString = sText
                         sReverseString = StrReverse(sString)
                         ' This keeps what follows the last colon, minus one character. Example:
