@@ -918,7 +918,7 @@ Module modDraw
                         sString = .GetTextString(i)
 
                         'break the string passed from dialog into pieces containing the pattern number
-                        If InStr(sString, "Pattern:", CompareMethod.Text) = 0 Then
+                        If InStr(sString, "Pattern:", CompareMethod.Text) <> 0 Then
                             sReverse = StrReverse(sString)
 
                             ' Text reaching this line needs a colon no closer than the second
