@@ -1390,6 +1390,12 @@ Module modMarkings
                     dEntLenLines = 0
                     dEntLenArcs = 0
 
+                Case Else
+
+                    dEntLenLines = 0
+                    dEntLenArcs = 0
+                    dEntLenSplines = 0
+
             End Select
 
             dSelLength = dSelLength + dEntLenLines + dEntLenArcs + dEntLenSplines
@@ -1435,6 +1441,7 @@ Module modMarkings
             If lKind = 14 Then
                 sSymName = gsDrawFrontCAD.GetSymbolName(lEHandle0)
             End If
+            Call gsDrawFrontCAD.NextSelected(lEHandle0)
         Next y
 
         ' The caption changes only when the kind last read is 14. With nothing selected, lKind
@@ -1466,6 +1473,7 @@ Module modMarkings
             If lKind = 14 Then
                 sSymName = gsDrawBackCAD.GetSymbolName(lEHandle0)
             End If
+            Call gsDrawBackCAD.NextSelected(lEHandle0)
         Next y
 
         If lKind = 14 Then
