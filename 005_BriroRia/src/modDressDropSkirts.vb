@@ -3030,9 +3030,9 @@ Module modDressDropSkirts
 			WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
 			WaistLeftDart.Y = CbWaistPt.Y
 			LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-			LegLength = LegLength - udtSetting.BTorsoDartPosition / 2
+			LegLength = LegLength - udtSetting.BTorsoDartPosition
 			WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-			WaistRightDart.Y = CfWaistPt.Y
+			WaistRightDart.Y = CbWaistPt.Y
 		End If
 		BCenterHem.X = WaistLeftDart.X
 		BCenterHem.Y = BSideHem.Y
@@ -3067,7 +3067,7 @@ Module modDressDropSkirts
 		gActiveCAD.SetLayer(-1, 113)
 		gActiveCAD.SetColor(-1, modLayerConstants.colLSBack)
 		SideBackHem.X = WaistLeftDart.X
-		SideBackHem.Y = CfHem.Y
+		SideBackHem.Y = CbHem.Y
 		'Waistline
 		AddLineBP(WaistRightDart, WaistLeftDart)
 		If udtSetting.FlareDepth = 0 Then
@@ -3111,7 +3111,7 @@ Module modDressDropSkirts
 		'SIDEBACK
 		Dim SidePanelHem As Point2d
 		SidePanelHem.X = WaistRightDart.X
-		SidePanelHem.Y = CfHem.Y
+		SidePanelHem.Y = CbHem.Y
 
 		AddLineBP(WaistRightDart, BSideWaist)
 		If udtSetting.FlareDepth = 0 Then
