@@ -467,7 +467,7 @@ Module modDressDropSkirts
                         End If
 
                         If udtStyle.FKickPleat Then
-                            DrawFrontKickPleat(CbHem.Y)
+                            DrawFrontKickPleat(CfHem.Y)
                         End If
 
                     ' Closure 13 always uses DrawHemline. It draws the hem seam corner whenever
@@ -1377,14 +1377,15 @@ Module modDressDropSkirts
     Friend Sub DropSkirtGatheredFront()
         GetLayer(iLayerNum, colLayerColor, 1)
         GetHip(FHip, BHip)
+        GetDropFrontWaistHip(FSideWaist, FSideHip)
         CalcFrontDropSkirtHemline(CfHem, FSideHip, FSideHem)
         DropSkirtFrontSeams(CfWaistPt, CfHem, iLayerNum, colLayerColor)
 
         '20Dec2013
         FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
         ' Front width is SkirtGathers × FHip from centre front; for example, SkirtGathers 2 and
-        ' FHip 10 put the side at X −20. Only X is set here. This routine makes no call that sets
-        ' FSideWaist, so its Y is whatever an earlier routine left.
+        ' FHip 10 put the side at X −20. Only X is set here. Its Y is the one GetDropFrontWaistHip
+        ' set.
         FSideHem.X = -(udtSetting.SkirtGathers * FHip)
 
         AddLineBP(FSideWaist, CfWaistPt)
@@ -1883,6 +1884,7 @@ Module modDressDropSkirts
                 Select Case udtStyle.ULength
                     Case 3
                         FrontFinLength = -udtSetting.FinLength
+                        CfWaistPt.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                         FSideWaist.X = -(udtSetting.SkirtGathers * FHip)
                         FSideWaist.Y = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
 
@@ -2665,7 +2667,7 @@ Module modDressDropSkirts
         If bReturnVal = True Then SetDoNotCopyXData(glEHandle0)   'Used to erase the double black lines drawn onscreen when marking has been copied.
         SkirtBackHemShapes(CbHem, BSideHem)            'Draws the Hemline
 
-        gdFHemline = LINELENGTH(CbHem, BSideHem) + gdFHemlineExt
+        gdBHemline = LINELENGTH(CbHem, BSideHem) + gdBHemlineExt
         'Adds Rectangle marking at the left of the back...still a mystery
 
         PanHem.X = -(gdBodyWidth - BHip)
@@ -2807,9 +2809,9 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -2962,9 +2964,9 @@ Module modDressDropSkirts
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -3073,9 +3075,9 @@ Module modDressDropSkirts
             WaistLeftDart.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
             WaistLeftDart.Y = CbWaistPt.Y
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
-            WaistRightDart.Y = CfWaistPt.Y
+            WaistRightDart.Y = CbWaistPt.Y
         End If
         BCenterHem.X = WaistLeftDart.X
         BCenterHem.Y = BSideHem.Y
@@ -3110,7 +3112,7 @@ Module modDressDropSkirts
         GetLayer(iLayerNum, colLayerColor, 8)
 
         SideBackHem.X = WaistLeftDart.X
-        SideBackHem.Y = CfHem.Y
+        SideBackHem.Y = CbHem.Y
 
         AddLineBP(WaistRightDart, WaistLeftDart)
 
@@ -3155,7 +3157,7 @@ Module modDressDropSkirts
         Dim PivotCfHem As Point2d
 
         PivotCfHem.X = WaistRightDart.X
-        PivotCfHem.Y = CfHem.Y
+        PivotCfHem.Y = CbHem.Y
 
         AddLineBP(WaistRightDart, BSideWaist)
 
@@ -3193,7 +3195,7 @@ Module modDressDropSkirts
         dpP1.Y = BSideHem.Y - 0.25
         DrawHemlineCurve(BSideHem, dpP1, PivotCfHem)
 
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, PivotCfHem) + gdHemLength + gdBHemlineExt
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, PivotCfHem)
 
         If udtSetting.SeamAll > 0 Then
             DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, PivotCfHem)
@@ -3312,7 +3314,7 @@ Module modDressDropSkirts
         Dim ScarfHem As Point2d     'scarf hem of skirt
         ' The back aim point is gdBodyWidth less twice the side waist distance, at a third of
         ' FinLength.
-        ScarfHem.X = -(gdBodyWidth - System.Math.Abs(BSideWaist.X) * 2)
+        ScarfHem.X = -(gdBodyWidth - System.Math.Abs(BSideWaist.X + gdBodyWidth) * 2)
         ScarfHem.Y = udtSetting.FinLength * 0.33
 
         Locate(BSideWaist, ScarfHem, (udtSetting.FinLength - udtSetting.FlareDepth), ScarfHem)
