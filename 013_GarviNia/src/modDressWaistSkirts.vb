@@ -108,6 +108,7 @@ Module modDressWaistSkirts
 			Case Else
                 Call SkirtFrontHemShapes(CfHem, FSideHem)
         End Select
+        If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
 
         ' Seam allowances are added only when SeamAll is above 0. Piece 108 is the front and piece
         ' 112 is the back.
@@ -160,9 +161,6 @@ Module modDressWaistSkirts
             Case Else
                 SkirtBackHemShapes(CbHem, BSideHem)
         End Select
-
-        ' This reuses CfWaistPt and FSideHip from the front, which the module fields still hold.
-        If udtMeas.SeatedFigure Then DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
 
         If udtSetting.SeamAll > 0 Then Call AddSeams(112, colLBack, True)
         dpP0.X = -gdBodyWidth + 2
@@ -943,9 +941,9 @@ Module modDressWaistSkirts
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
             Else
-                FSidePivot.X = FSideWaist.X
+                FSidePivot.X = WaistLeftDart.X
                 FSidePivot.Y = CenterPivot.Y
-                AddLineBP(FSideWaist, FSidePivot)
+                AddLineBP(WaistLeftDart, FSidePivot)
                 LegLength = LINELENGTH(FSidePivot, FPanelHem)
                 LinePt(FSidePivot, FPanelHem, LegLength, -dAngle, FPanelHem)
                 AddLineBP(FSidePivot, FPanelHem)
@@ -1073,7 +1071,7 @@ Module modDressWaistSkirts
             WaistLeftDart.Y = CbWaistPt.Y
 
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
             WaistRightDart.Y = CfWaistPt.Y
         End If
@@ -1112,7 +1110,7 @@ Module modDressWaistSkirts
 
         GetLayer(iLayerNum, colLayerColor, 8)
         SideBackHem.X = WaistLeftDart.X
-        SideBackHem.Y = CfHem.Y
+        SideBackHem.Y = CbHem.Y
         AddLineBP(WaistRightDart, WaistLeftDart)
 
 
@@ -1152,7 +1150,7 @@ Module modDressWaistSkirts
 
         GetLayer(iLayerNum, colLayerColor, 6)
         SidePanelHem.X = WaistRightDart.X
-        SidePanelHem.Y = CfHem.Y
+        SidePanelHem.Y = CbHem.Y
         AddLineBP(WaistRightDart, BSideWaist)
         If udtSetting.FlareDepth = 0 Then
             BSidePivot.X = WaistRightDart.X
@@ -1187,7 +1185,7 @@ Module modDressWaistSkirts
         dpP1.Y = BSideHem.Y - 0.25
 
         Call DrawHemlineCurve(BSideHem, dpP1, SidePanelHem)
-        gdBHemline = LENGTHOFARC(BSideHem, dpP1, SidePanelHem) + gdHemLength + gdBHemlineExt
+        gdBHemline = gdBHemline + LENGTHOFARC(BSideHem, dpP1, SidePanelHem)
         If udtSetting.SeamAll > 0 Then
             Call DrawFlaredPrincessPanelBackHemline(CbHem, WaistLeftDart, WaistLeftDart, BSideWaist, WaistRightDart, BCenterHem, SideBackHem, BSideHem, BPanelHem, SidePanelHem)
         End If
@@ -1350,7 +1348,7 @@ Module modDressWaistSkirts
             WaistLeftDart.Y = CbWaistPt.Y
 
             LegLength = LINELENGTH(BSideWaist, CbWaistPt)
-            LegLength = LegLength - (udtSetting.BTorsoDartPosition / 2)
+            LegLength = LegLength - udtSetting.BTorsoDartPosition
             WaistRightDart.X = BSideWaist.X - (LegLength / 2)
             WaistRightDart.Y = CfWaistPt.Y
         End If
