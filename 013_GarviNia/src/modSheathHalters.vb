@@ -929,6 +929,7 @@ Module modSheathHalters
 		modDartCalculations.GetChest(FChest, BChest)
 		modDartCalculations.GetWaist(FWaist, BWaist)
 		modDartCalculations.GetHip(FHip, BHip)
+		GetExtensions(FExtension, BExtension)
 		modDartCalculations.GetBackDartPoint(BUDartPoint, BLDartPoint)
 		BWDart = modSheathWaistDarts.GetBackDartWidth(BWaist, BHip)
 		Depth = (udtMeas.Cf / 3) * 2
