@@ -970,7 +970,7 @@ Module modDressesYoked
 
             Case 2, 3
                 CbExt.X = -gdBodyWidth
-                CbExt.Y = CbChYoke.Y - udtSetting.FYokeDepth
+                CbExt.Y = CbChYoke.Y - udtSetting.BYokeDepth
 
         End Select
 
