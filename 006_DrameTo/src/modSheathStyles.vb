@@ -498,7 +498,7 @@ Friend Module modSheathStyles
         BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        If udtSetting.ShoulderLength > 0 Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         AddLineBP(BNeckPt, ShoulderPt)
 
