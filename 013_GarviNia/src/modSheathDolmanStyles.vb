@@ -1257,7 +1257,7 @@ Module modSheathDolmanStyles
         Dim SeamSA As Double = (udtSetting.ButtonWidth * 2) + 0.375
         Locate(NeckPt, ShoulderPt, udtDefault.SleeveShortLen + 6 + gdFShLth, ShortTopPt)
         Locate(ShortTopPt, NeckPt, udtSetting.SleeveHemCir / 2, ShortBottomPt)
-        LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, -gdRAngle, ShortBottomPt)
+        LinePt(ShortTopPt, ShortBottomPt, udtSetting.SleeveHemCir / 2, gdRAngle, ShortBottomPt)
 
         Select Case udtStyle.KimonoStyle
             Case 1
