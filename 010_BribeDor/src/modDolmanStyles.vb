@@ -1012,7 +1012,7 @@ Module modDolmanStyles
             Call DrawStyleText(dpP0, 100)
             dpP0.X = ShoulderLeft.X - 3#
             dpP0.Y = udtYokeBottomPt.Y - 2#
-            gsPieceName = "Front"
+            gsPieceName = "Side Front"
             Call DrawText(dpP0, 102)
             dpP0.X = gdpFShldPt.X + 2#
             dpP0.Y = udtYokeBottomPt.Y + 4#
