@@ -873,6 +873,7 @@ Module modEmpireSkirts
 		Call GetLayer(iLayerNum, colLayerColor, 2)
 		' Mirror of the front call: here the back value lands in CbWaistPt.Y.
 		Call GetEmpireFinLength(FrontFinLength, CbWaistPt.Y)
+		CbWaistPt.X = -gdBodyWidth
 		Call GetHip(FHip, BHip)
 		
 		BSideHip.X = -(gdBodyWidth - BHip)
@@ -1133,6 +1134,7 @@ Module modEmpireSkirts
 			dpP1.X = FSideHip.X
 			dpP1.Y = FSideHip.Y + 0.25
 			Call LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.LYokeDepth, FSideHem)
+			FSideHem.Y = CfHem.Y
 			
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
 				If FSideWaist.X < FSideHem.X Then
@@ -1347,6 +1349,11 @@ Module modEmpireSkirts
 		
 		Call GetHip(FHip, BHip)
 		
+		FSideHip.X = -FHip
+		FSideHip.Y = -udtSetting.HipDepth
+		FSideWaist.X = FSideHip.X + 0.75
+		FSideWaist.Y = 0
+		
 		' Arguments are positional. SideHem takes the slot the other styles fill with CfHem, and
 		' crScarfHem takes the side-hem slot. Only crScarfHem.Y from that call is kept; X is
 		' replaced below.
@@ -1410,6 +1417,11 @@ Module modEmpireSkirts
 		
 		Call GetWaist(FWaist, BWaist)
 		Call GetHip(FHip, BHip)
+		
+		BSideHip.X = -(gdBodyWidth - BHip)
+		BSideHip.Y = -udtSetting.HipDepth
+		BSideWaist.X = BSideHip.X - 0.75
+		BSideWaist.Y = 0
 		
 		Call CalcBackSkirtHemline(SideHem, BSideHip, crScarfHem)
 		' Depends on EmpireScarfHemFront having just set gdFHemline. The back scarf point is
