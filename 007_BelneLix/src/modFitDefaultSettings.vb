@@ -195,8 +195,8 @@ Module modFitDefaultSettings
     udtShell.BChestWidth = udtDefault.BChestWidth
     udtShell.FNeckWidth = udtDefault.FNeckWidth
     udtShell.FNeckHeight = udtDefault.FNeckHeight
-    udtShell.BNeckWidth = udtDefault.FNeckWidth
-    udtShell.BNeckHeight = udtDefault.FNeckHeight
+    udtShell.BNeckWidth = udtDefault.BNeckWidth
+    udtShell.BNeckHeight = udtDefault.BNeckHeight
     udtShell.FCrotchHeight = udtDefault.FCrotchHeight
     udtShell.BCrotchHeight = udtDefault.BCrotchHeight
     udtShell.FCrotchWidth = udtDefault.FCrotchWidth
