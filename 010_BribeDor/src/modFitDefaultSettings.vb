@@ -254,8 +254,8 @@ Module modFitDefaultSettings
             .FNeckWidth = udtDefault.FNeckWidth
             .FNeckHeight = udtDefault.FNeckHeight
 
-            .BNeckWidth = udtDefault.FNeckWidth
-            .BNeckHeight = udtDefault.FNeckHeight
+            .BNeckWidth = udtDefault.BNeckWidth
+            .BNeckHeight = udtDefault.BNeckHeight
 
             .FCrotchHeight = udtDefault.FCrotchHeight
             .BCrotchHeight = udtDefault.BCrotchHeight
