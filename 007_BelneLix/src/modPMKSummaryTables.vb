@@ -352,7 +352,7 @@ Module modPMKSummaryTables
             otempTableRow = oTable.Rows.InsertAfter(iRow)
             iRow += 1
             sLabel = "Back Waist Style:"
-            sData = udtStyleText.FWaistStyle
+            sData = udtStyleText.BWaistStyle
             AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             ' Same text match as in the other style tables: only "Kimono" or "Dolman" exactly adds
