@@ -789,7 +789,7 @@ Module modCollectionsTables
                         I = I + 1
 
                         sLabel = "Back Waist Style:"
-                        sData = udtStyleText.FWaistStyle
+                        sData = udtStyleText.BWaistStyle
                         AddTableCells(tbl, I, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End Select
                 ' A Boolean style option shows the fixed text Yes. When it is False the row is
