@@ -75,10 +75,9 @@ Module modFitDefaultSaveGlobals
 				.ShellSleeveHemCir = Math.Round(CDbl(CType(cmbShellSleeveHemCir, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 				.ShellKneeWidth = Math.Round(CDbl(CType(cmbShellKneeWidth, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 				.ShellKneeDepth = Math.Round(CDbl(CType(cmbShellKneeDepth, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
-				' CInt rounds the typed pant length to a whole display unit before dividing, half
-				' to even. For example, "30.5" becomes 30. Unlike its neighbours, the result is
-				' not passed through Math.Round.
-				.ShellPantLength = (CInt(CType(cmbShellPantLength, TextEdit).Text) / udtGlobal.dUnits)
+				' The typed pant length is divided with its fraction; the Integer field rounds the
+				' result. Unlike its neighbours, the result is not passed through Math.Round.
+				.ShellPantLength = (CDbl(CType(cmbShellPantLength, TextEdit).Text) / udtGlobal.dUnits)
 				.ShellPantHemCir = Math.Round(CDbl(CType(cmbShellPantHemCir, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 
 			End With
