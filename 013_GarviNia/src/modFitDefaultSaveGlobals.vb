@@ -77,9 +77,9 @@ Module modFitDefaultSaveGlobals
             udtDefault.ShellSleeveHemCir = Math.Round(cmbShellSleeveHemCir.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellKneeWidth = Math.Round(cmbShellKneeWidth.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellKneeDepth = Math.Round(cmbShellKneeDepth.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
-            ' CInt rounds the entry to a whole display value before the division, and the result
-            ' is not rounded to RoundUnits; 40.6 with dUnits 1 stores 41.
-            udtDefault.ShellPantLength = (CInt(cmbShellPantLength.Text) / udtGlobal.dUnits)
+            ' The entry is divided with its fraction and the Integer field rounds the result; it
+            ' is not rounded to RoundUnits, so 40.6 with dUnits 1 stores 41.
+            udtDefault.ShellPantLength = (CDbl(cmbShellPantLength.Text) / udtGlobal.dUnits)
             udtDefault.ShellPantHemCir = Math.Round(cmbShellPantHemCir.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
 
             ' Runs before any record is written because it also replaces a zero HipDepth in
