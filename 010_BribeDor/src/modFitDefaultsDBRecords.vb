@@ -1184,6 +1184,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name()
             Call GeneralError(MethodName, ex)
+        Finally
+            LibSQLConnection.Dispose()
         End Try
 
     End Sub
@@ -1208,6 +1210,8 @@ Module modFitDefaultsDBRecords
         Catch ex As Exception
             Dim MethodName As String = MethodBase.GetCurrentMethod().Name()
             Call GeneralError(MethodName, ex)
+        Finally
+            LibSQLConnection.Dispose()
         End Try
 
     End Sub
