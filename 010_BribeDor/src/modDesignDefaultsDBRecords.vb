@@ -713,6 +713,8 @@ Module modDesignDefaultsDBRecords
     Catch ex As Exception
       Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
       GeneralError(sProcName, ex)
+    Finally
+      cn.Close()
     End Try
 
 
@@ -748,6 +750,8 @@ Module modDesignDefaultsDBRecords
     Catch ex As Exception
       Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
       GeneralError(sProcName, ex)
+    Finally
+      cn.Close()
     End Try
 
   End Sub
