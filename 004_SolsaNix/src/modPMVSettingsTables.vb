@@ -486,13 +486,16 @@ Module modPMVSettingsTables
 
             'flare
             If udtStyle.SleeveSeam = 6 Then
-                ' From flare through gusset, each optional row inserts before writing and does not
-                ' look at bChgs. Each one therefore begins on a new row below col.
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                ' From flare through gusset, each optional row inserts before writing only when
+                ' bChgs shows that row col is already filled.
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 sLabel = "Flare:"
                 sData = RoundNum(udtSetting.SleeveFlare * udtGlobal.dUnits).ToString
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
             End If
 
             'pleat width
@@ -511,24 +514,30 @@ Module modPMVSettingsTables
                 Case 1, 16, 25, 27, 100
                     'do nothing
                 Case Else
-                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                    col += 1
+                    If bChgs = True Then
+                        Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                        col += 1
+                    End If
                     sLabel = "Cap Ease:"
                     ' Unlike the other rows in this table, gdCapDiff is not multiplied by
                     ' udtGlobal.dUnits here, so it is shown as stored.
                     sData = RoundNum(gdCapDiff).ToString
                     Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                    bChgs = True
             End Select
 
             'cap height
             If udtSetting.SleeveCapHeight <> 0 Then
                 ' A zero adjustment adds no row. A positive or negative value is shown with its
                 ' sign after scaling by the unit factor.
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 sLabel = "Cap Height Adj:"
                 sData = RoundNum(udtSetting.SleeveCapHeight * udtGlobal.dUnits).ToString
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
             End If
 
             'gathers
@@ -544,30 +553,39 @@ Module modPMVSettingsTables
             If udtStyle.SleeveHemShape = 7 Then
                 ' This test uses SleeveHemShape 7, not the style code. The value shown is the
                 ' godet style text, with no unit factor applied.
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 sLabel = "Godet Style:"
                 sData = udtStyleText.SleeveGodetStyle
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
             End If
 
             'Detachable sleeve
             If udtStyle.SleeveDetachable = True Then
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 sLabel = "Convertible Sleeve:"
                 sData = "Yes"
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
 
             End If
 
             'Gusset
             If udtStyle.SleeveGusset = True Then
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 sLabel = "Gusset:"
                 sData = "Yes"
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
 
             End If
 
@@ -698,10 +716,12 @@ Module modPMVSettingsTables
 
             'collar band
             If udtStyle.CollarBand = True Then
-                ' The band rows insert before writing and do not set bChgs. Width and height are
-                ' always written together as two rows.
-                Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
-                col += 1
+                ' The band rows take row 0 when nothing is written yet, and set bChgs. Width and
+                ' height are always written together as two rows.
+                If bChgs = True Then
+                    Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                    col += 1
+                End If
                 '    collar band width & height
                 sLabel = "Collar Band Width:"
                 sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
@@ -711,17 +731,21 @@ Module modPMVSettingsTables
                 sLabel = "Collar Band Height:"
                 sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString
                 Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bChgs = True
 
             End If
 
             'stand variables
             Select Case udtStyle.CollarStyle
-                ' These cases write into row col without inserting a row first. Codes 16, 17 and
-                ' 39 add nothing in the first block, so this row is expected to be empty here. The
-                ' band width and height fields are reused under the center back and center front
-                ' labels.
+                ' Codes 16, 17 and 39 add nothing in the first block, so these cases take row 0
+                ' unless the band rows were written. The band width and height fields are reused
+                ' under the center back and center front labels.
                 Case 16, 39
                     'collar band width & height
+                    If bChgs = True Then
+                        Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                        col += 1
+                    End If
                     sLabel = "Width at Center Back:"
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
                     Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -731,6 +755,10 @@ Module modPMVSettingsTables
                     sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString
                     Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
                 Case 17
+                    If bChgs = True Then
+                        Dim newTblRow As TableRow = table.Rows.InsertAfter((col))
+                        col += 1
+                    End If
                     sLabel = "Width at Center Back:"
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
                     Call AddTableCells(table, col, "StepLabel", "TableBodyStyle", sLabel, sData)
