@@ -149,14 +149,17 @@ Module modPMKSettingsTables
             End Select
 
             If udtStyle.SleeveSeam = 6 Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Flare:"
 
                 sData = RoundNum(udtSetting.SleeveFlare * udtGlobal.dUnits).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
             If udtStyle.SleeveStyle = 11 Then
@@ -177,8 +180,10 @@ Module modPMKSettingsTables
                 Case 1, 25, 27, 37, 43
 
                 Case Else
-                    tRow = tTable.Rows.InsertAfter(iIndA)
-                    iIndA += 1
+                    If bAddRow Then
+                        tRow = tTable.Rows.InsertAfter(iIndA)
+                        iIndA += 1
+                    End If
 
 
                     sLabel = "Cap Ease:"
@@ -187,20 +192,24 @@ Module modPMKSettingsTables
                     ' is applied here.
                     sData = RoundNum(gdCapDiff).ToString
                     AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                    bAddRow = True
 
             End Select
 
             ' The test is <> 0, so a negative cap height adjustment is printed as well as a
             ' positive one.
             If udtSetting.SleeveCapHeight <> 0 Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Cap Height Adj:"
 
                 sData = RoundNum(udtSetting.SleeveCapHeight * udtGlobal.dUnits).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
 
@@ -216,38 +225,47 @@ Module modPMKSettingsTables
             End If
 
             If udtStyle.SleeveHemShape = 7 Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Godet Style:"
 
                 sData = udtStyleText.SleeveGodetStyle
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
             ' These two Boolean options print a fixed "Yes". When the option is off, no row is
             ' written at all; a "No" row is never written.
             If udtStyle.SleeveDetachable = True Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Convertible Sleeve:"
 
                 sData = "Yes"
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
             If udtStyle.SleeveGusset = True Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Gusset:"
 
                 sData = "Yes"
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
             If udtStyle.SleeveCuff > 0 Then
@@ -386,8 +404,10 @@ Module modPMKSettingsTables
             ' CollarBand is tested as a Boolean, independent of CollarStyle, so any style can add
             ' the two band rows.
             If udtStyle.CollarBand Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Collar Band Width:"
@@ -402,11 +422,16 @@ Module modPMKSettingsTables
 
                 sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
             Select Case udtStyle.CollarStyle
 
                 Case 10, 16
+                    If bAddRow Then
+                        tRow = tTable.Rows.InsertAfter(iIndA)
+                        iIndA += 1
+                    End If
                     sLabel = "Width at Center Back:"
 
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
@@ -421,6 +446,10 @@ Module modPMKSettingsTables
                     AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 Case 17
+                    If bAddRow Then
+                        tRow = tTable.Rows.InsertAfter(iIndA)
+                        iIndA += 1
+                    End If
                     sLabel = "Width at Center Back:"
 
                     sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
@@ -2718,6 +2747,7 @@ Module modPMKSettingsTables
             SetColumnWidth(tTable, 4.0!)
 
             Dim tRow As TableRow
+            Dim bAddRow As Boolean
             If udtStyle.FYoke Then
                 Select Case udtStyle.YokeSeam
 
@@ -2727,41 +2757,52 @@ Module modPMKSettingsTables
                     Case 3
                         '--1 Piece bodice yoke
                         If udtStyle.FDarts = 0 Then
-                            tRow = tTable.Rows.InsertAfter(iIndA)
-                            iIndA += 1
+                            If bAddRow Then
+                                tRow = tTable.Rows.InsertAfter(iIndA)
+                                iIndA += 1
+                            End If
 
 
                             sLabel = "Front Yoke Depth:"
 
                             sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString
                             AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                            bAddRow = True
                         End If
 
                     Case Else
-                        tRow = tTable.Rows.InsertAfter(iIndA)
-                        iIndA += 1
+                        If bAddRow Then
+                            tRow = tTable.Rows.InsertAfter(iIndA)
+                            iIndA += 1
+                        End If
 
 
                         sLabel = "Front Yoke Depth:"
 
                         sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString
                         AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                        bAddRow = True
                 End Select
             End If
 
             If udtStyle.BYoke Then
-                tRow = tTable.Rows.InsertAfter(iIndA)
-                iIndA += 1
+                If bAddRow Then
+                    tRow = tTable.Rows.InsertAfter(iIndA)
+                    iIndA += 1
+                End If
 
 
                 sLabel = "Back Yoke Depth:"
 
                 sData = RoundNum(udtSetting.BYokeDepth * udtGlobal.dUnits).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                bAddRow = True
             End If
 
-            tRow = tTable.Rows.InsertAfter(iIndA)
-            iIndA += 1
+            If bAddRow Then
+                tRow = tTable.Rows.InsertAfter(iIndA)
+                iIndA += 1
+            End If
 
 
             sLabel = "Yoke Gathers:"
