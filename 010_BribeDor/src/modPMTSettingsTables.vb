@@ -520,11 +520,14 @@ Module modPMTSettingsTables
 
          ' Flare is keyed on SleeveSeam, not SleeveStyle, so it can follow any sleeve style.
          If udtStyle.SleeveSeam = 4 Then
-            Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Flare:"
             sData = RoundNum(udtSetting.SleeveFlare * udtGlobal.dUnits).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
 
@@ -541,22 +544,28 @@ Module modPMTSettingsTables
          Select Case udtStyle.SleeveStyle
             Case 1, 15, 100
             Case Else
-               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-               iRow += 1
+               If bUsed Then
+                  Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+                  iRow += 1
+               End If
                sLabel = "Cap Ease:"
                ' gdCapDiff goes to RoundNum as it stands, without the dUnits factor the other rows
                ' use.
                sData = RoundNum(gdCapDiff).ToString
                AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+               bUsed = True
          End Select
 
          ' Only a non-zero cap height adjustment is listed, and negative values are listed too.
          If udtSetting.SleeveCapHeight <> 0 Then
-            Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Cap Height Adj:"
             sData = RoundNum(udtSetting.SleeveCapHeight * udtGlobal.dUnits).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
          ' Gathers appear only for style 100, which gets no elbow or hem allowance rows.
@@ -570,29 +579,38 @@ Module modPMTSettingsTables
 
          ' Keyed on SleeveHemShape, not SleeveStyle. The godet style text is copied unchanged.
          If udtStyle.SleeveHemShape = 100 Then
-            Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Godet Style:"
             sData = udtStyleText.SleeveGodetStyle
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
          ' These are Yes-only rows. When the flag is False no row is written, and "No" never
          ' appears.
          If udtStyle.SleeveDetachable = True Then
-            Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Convertible Sleeve:"
             sData = "Yes"
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
          If udtStyle.SleeveGusset = True Then
-            Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Gusset:"
             sData = "Yes"
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
 
@@ -711,8 +729,10 @@ Module modPMTSettingsTables
          ' The band rows depend on CollarBand alone, whatever the CollarStyle.
          If udtStyle.CollarBand = True Then
 
-            Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Collar Band Width:"
             sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -722,12 +742,17 @@ Module modPMTSettingsTables
             sLabel = "Collar Band Height:"
             sData = RoundNum(udtSetting.CollarBandHeight * udtGlobal.dUnits).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
          ' Styles 12 and 27 show CollarBandWidth and CollarBandHeight under centre-back and
          ' centre-front labels. Style 100 shows only the width.
          Select Case udtStyle.CollarStyle
             Case 12, 27
+               If bUsed Then
+                  Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+                  iRow += 1
+               End If
                sLabel = "Width at Center Back:"
                sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
                AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -738,6 +763,10 @@ Module modPMTSettingsTables
                AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
             Case 100
 
+               If bUsed Then
+                  Dim tableRow As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+                  iRow += 1
+               End If
                sLabel = "Width at Center Back:"
                sData = RoundNum(udtSetting.CollarBandWidth * udtGlobal.dUnits).ToString
                AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
@@ -1998,6 +2027,7 @@ Module modPMTSettingsTables
       ' Builds the yoke table from FYoke, BYoke, YokeSeam and FDarts.
       Dim iRow As Integer, iCol As Integer, iRows As Integer
       Dim iColumns As Integer = 1
+      Dim bUsed As Boolean
       Try
          ' Captured before Create so it equals the new table's index.
          Dim tableIndex As Integer = doc.Tables.Count
@@ -2016,33 +2046,44 @@ Module modPMTSettingsTables
          If udtStyle.FYoke = True Then
             If udtStyle.YokeSeam = 3 Then 'Gathers
                If udtStyle.FDarts = 0 Then
-                  Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-                  iRow += 1
+                  If bUsed Then
+                     Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+                     iRow += 1
+                  End If
                   sLabel = "Front Yoke Depth:"
                   sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString
                   AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+                  bUsed = True
                End If
             Else
-               Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-               iRow += 1
+               If bUsed Then
+                  Dim tableRow2 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+                  iRow += 1
+               End If
                sLabel = "Front Yoke Depth:"
                sData = RoundNum(udtSetting.FYokeDepth * udtGlobal.dUnits).ToString
                AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+               bUsed = True
             End If
          End If
 
 
          If udtStyle.BYoke = True Then
-            Dim tableRow8 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-            iRow += 1
+            If bUsed Then
+               Dim tableRow8 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+               iRow += 1
+            End If
             sLabel = "Back Yoke Depth:"
             sData = RoundNum(udtSetting.BYokeDepth * udtGlobal.dUnits).ToString
             AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
+            bUsed = True
          End If
 
          ' Yoke Gathers is written whether or not FYoke or BYoke is set.
-         Dim tableRow3 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
-         iRow += 1
+         If bUsed Then
+            Dim tableRow3 As API.Native.TableRow = tableWord.Rows.InsertAfter(iRow)
+            iRow += 1
+         End If
          sLabel = "Yoke Gathers:"
          sData = RoundNum(udtSetting.YokeGathers * udtGlobal.dUnits).ToString
          AddTableCells(tableWord, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
