@@ -15,7 +15,7 @@ Module modPMVDefaultsTables
     ''' </summary>
     Friend Sub DefaultsSummaries()
         Try
-            Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+            Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
 
             ' The table builders below all work on doc, so doc must point at this server's
             ' document before any of them run.
@@ -116,6 +116,7 @@ Module modPMVDefaultsTables
             ' not decide how the file is written.
             server.SaveDocument(gsDefaultsRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch ex As Exception
             ' GetCurrentMethod gives this routine's name, so the error report names the method
             ' that failed.
