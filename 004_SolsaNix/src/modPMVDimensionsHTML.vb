@@ -22,7 +22,7 @@ Module modPMVDimensionsHTML
     Friend Sub GarmentDimensions()
 
         Try
-            Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+            Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
             ' doc is replaced on every call, so tables from an earlier run are not carried into
             ' this document.
             doc = server.Document
@@ -94,6 +94,7 @@ Module modPMVDimensionsHTML
             ' Written in the OpenXml format to the path held in gsDimensionsRTF.
             server.SaveDocument(gsDimensionsRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch ex As Exception
             ' Any failure, including one during the save, goes to GeneralError under this method's
             ' name and is not rethrown here.
