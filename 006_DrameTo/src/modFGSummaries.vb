@@ -25,7 +25,7 @@ Module modFGSummaries
         '********************************************************************
 
         Try
-            Dim richEdit As New RichEditDocumentServer
+            Using richEdit As New RichEditDocumentServer
 
             ' doc is module level, and the helper modules append to it, so it must be set before
             ' any of their calls.
@@ -254,6 +254,7 @@ Module modFGSummaries
             ' GeneralError and not rethrown, so the caller only sees whether a file exists.
             richEdit.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch ex As Exception
             Dim ssource As String = Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(ssource, ex)
