@@ -315,7 +315,7 @@ Module modPatterns
     ''' </summary>
     Friend Sub PMKCreateSummaries()
         Try
-            Dim processor As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
+            Using processor As DevExpress.XtraRichEdit.RichEditDocumentServer = New DevExpress.XtraRichEdit.RichEditDocumentServer()
             doc = processor.Document
             doc.Unit = DevExpress.Office.DocumentUnit.Inch
             AddParagraphStyles()
@@ -365,6 +365,7 @@ Module modPatterns
             InsertCopyright()
             processor.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch excError As System.Exception
             Dim sProcName As String
             sProcName = System.Reflection.MethodBase.GetCurrentMethod().Name
