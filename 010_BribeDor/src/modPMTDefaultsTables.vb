@@ -20,7 +20,7 @@ Module modPMTDefaultsTables
     Friend Sub DefaultsSummaries()
 
         Try
-            Dim server As New RichEditDocumentServer()
+            Using server As New RichEditDocumentServer()
             ' Every helper in this module writes through doc. It must point at this server's
             ' document before any of them run.
             doc = server.Document
@@ -93,6 +93,7 @@ Module modPMTDefaultsTables
             ' it. The save sits inside the Try, so an exception raised outside the table builders'
             ' own handlers skips it.
             server.SaveDocument(gsDefaultsRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
+            End Using
         Catch ex As Exception
             Dim sProcName As String = System.Reflection.MethodInfo.GetCurrentMethod().Name
             ' Reports the error under this method's name. Each table builder has its own handler.
