@@ -19,7 +19,7 @@ Module modPMTDimensionsTables
         ' summary ' creates the hardcopy of the garment  dimensions
 
         Try
-            Dim rtf As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Using rtf As New DevExpress.XtraRichEdit.RichEditDocumentServer
 
             ' doc is shared by this module's table routines, so it must point at this server's
             ' document before any of them run. Each call makes a new server, so an earlier
@@ -73,6 +73,7 @@ Module modPMTDimensionsTables
             'save document 
             rtf.SaveDocument(gsDimensionsRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             ' The error is reported under this method's name and not rethrown. A failure before
