@@ -21,7 +21,7 @@ Module modPMTSummaries
         Try
             ' A new document server is made on every call, and doc is pointed at its document.
             ' Nothing from the previous summary carries over into this one.
-            Dim ds As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Using ds As New DevExpress.XtraRichEdit.RichEditDocumentServer
             doc = ds.Document
             ' Positions and sizes given while building the text sections are read in inches. The
             ' unit is switched to Document units before the photo pages, so sizes set there are in
@@ -510,6 +510,7 @@ Module modPMTSummaries
             ' Whatever reads this file has to accept OpenXml.
             ds.SaveDocument(gsSummaryRTF, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 
+            End Using
         Catch ex As Exception
             ' Any exception skips the save, so no new file is written. A file left at gsSummaryRTF
             ' by an earlier run still exists, and DisplaySummaries will load that older summary.
