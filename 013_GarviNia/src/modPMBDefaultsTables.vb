@@ -21,7 +21,7 @@ Module modPMBDefaultsTables
 
         Try
 
-            Dim server As New RichEditDocumentServer
+            Using server As New RichEditDocumentServer
             ' The table subs and this sub build on doc, so doc must be assigned before any of them
             ' runs. The server that owns it lives only until this sub ends, and the save happens
             ' before then.
@@ -112,6 +112,7 @@ Module modPMBDefaultsTables
             ' fails, the handler below reports it and nothing is rethrown.
             server.SaveDocument(gsDefaultsRTF, DocumentFormat.OpenXml)
 
+            End Using
         Catch Ex As Exception
             ' The procedure name is taken from reflection, so the report always names this sub.
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
