@@ -9,7 +9,7 @@ Module modCollectionsSummaries
     ''' </summary>
     Friend Sub CollectionsCreateSummaries()
 
-        Dim doc As DevExpress.XtraRichEdit.RichEditDocumentServer
+        Dim doc As DevExpress.XtraRichEdit.RichEditDocumentServer = Nothing
 
         Try
             doc = New DevExpress.XtraRichEdit.RichEditDocumentServer()
@@ -750,6 +750,8 @@ Module modCollectionsSummaries
             ' method name is passed so the error report shows where it failed.
             Dim ProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             Call GeneralError(ProcName, ex)
+        Finally
+            If doc IsNot Nothing Then doc.Dispose()
         End Try
 
     End Sub
