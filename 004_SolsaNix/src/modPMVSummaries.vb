@@ -470,10 +470,9 @@ Module modPMVSummaries
 
                 Case 0
 
-                    ' The heading appears when either field has text, but only Description is
-                    ' written under it. Notes gets its own section just below.
-                    If Not udtStyle.Description = String.Empty Or
-                    Not udtStyle.Notes = String.Empty Then
+                    ' The heading appears only when Description has text. Notes gets its own
+                    ' section just below.
+                    If Not udtStyle.Description = String.Empty Then
 
                         If udtGuideText.IncludeSectionDividers Then
                             Call InsertSectionDivider(1, 25)
