@@ -112,7 +112,7 @@ Module modFGSummaries
             End Select
 
             'Description
-            If udtStyle.Description <> String.Empty Or udtStyle.Notes <> String.Empty Then
+            If udtStyle.Description <> String.Empty Then
 
                 If udtGuideText.IncludeSectionDividers Then
                     modWordProcessor.InsertSectionDivider(4, 25)
