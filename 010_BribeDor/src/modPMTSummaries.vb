@@ -408,9 +408,8 @@ Module modPMTSummaries
             'Only included for the regular sizes interface.
             If udtGlobal.InterfaceStyle = 0 Then
                 ' VB string comparison treats Nothing the same as an empty string, so either
-                ' counts as no text here. The heading also appears when only Notes has text. In
-                ' that case the paragraph written is the empty Description.
-                If (udtStyle.Description <> String.Empty) Or (udtStyle.Notes <> String.Empty) Then
+                ' counts as no text here.
+                If (udtStyle.Description <> String.Empty) Then
                     If udtGuideText.IncludeSectionDividers Then InsertSectionDivider(4, 25)
                     InsertHeader("SectionTitle", 1, 0, "", "Style Description")
                     ' No line feed follows this heading, unlike the table sections. The same holds
