@@ -573,8 +573,7 @@ Module modCollectionsSummaries
 
                 If modStructures.udtGlobal.InterfaceStyle = 0 Then
                     ' Add Style Description and Notes if it exists
-                    If modStructures.udtStyle.Description <> String.Empty _
-                    Or modStructures.udtStyle.Notes <> String.Empty Then
+                    If modStructures.udtStyle.Description <> String.Empty Then
                         If modWordGlobals.udtGuideText.IncludeSectionDividers Then
                             InsertSectionDivider(1, 25)
                         End If
