@@ -324,6 +324,17 @@ Partial Module modSleeves
             End If
 
             'LOCATES FRONT WRIST
+            Select Case udtStyle.SleeveSeam
+                Case 1
+                    FWristPt.X = CenterBicep + dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                Case 2
+                    FWristPt.X = FUarmPt.X
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                Case 3
+                    FWristPt.X = dHalfWrist
+                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+            End Select
             gdFinWrist = LINELENGTH(BWristPt, FWristPt)
 
             'adds sleeve placket
