@@ -130,6 +130,7 @@ Module modPantLengths
                     FSideHip.X = -(Math.Abs(FSideHip.X) + (FHip / 2))
                     FSideWaist.X = FSideHip.X
                     Ss.X = FSideHip.X
+                    P0.X = FSideHip.X
                 End If
                 ' Stored for SlackBackPantLength, which walks the same length down the back
                 ' sideseam so that the two sideseams match.
@@ -450,7 +451,7 @@ Module modPantLengths
             HemAllowance = udtSetting.HemWidth
         End If
         'KneeLine Front Leg
-        Bot.X = FSideHip.X + FGrain - FHem / 2 - udtSetting.KneeCir
+        Bot.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
         Bot.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
         ' Both extensions are reset on every front call. DrawPantsBackHemline keeps a CbExtension
         ' already set here, so the front hemline has to be drawn before the back.
@@ -614,7 +615,7 @@ Module modPantLengths
                 End Select
                 P2.X = Inseam.X - 0.25
                 P2.Y = Inseam.Y
-                AddArcBP(P1, P2, Inseam)
+                If udtStyle.PantLegStyle <> 4 Then AddArcBP(P1, P2, Inseam)
             Case Is = 1
                 'KneeLine Front Leg
                 dpP0.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
@@ -623,7 +624,7 @@ Module modPantLengths
                 dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 StirrupsFront(Ss, Inseam, dpP1, dpP0)
             Case Is = 2, 3, 4, 6, 7, 8, 9, 10, 11
-                AddLineBP(Ss, Inseam)
+                If udtStyle.PantLegStyle <> 4 Then AddLineBP(Ss, Inseam)
             Case Else
                 Select Case udtStyle.PantLegStyle
                     Case Is = 1, 2, 5
