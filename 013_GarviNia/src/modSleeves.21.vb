@@ -402,6 +402,7 @@ Partial Module modSleeves
                     dpP2.X = 0 : dpP2.Y = FWristPt.Y
                     Call AddArcBP(BWristPt, dpP1, dpP2)
                     Call LENGTHOFARC(BWristPt, dpP1, dpP2)
+                    dpP0.X = BWristPt.X : dpP0.Y = BWristPt.Y
                     Call LocatePtArc(dpP0, dpP1, dpP2, 2, P41)
                     Call LocatePtArc(dpP0, dpP1, dpP2, 3, P42)
                     Call LocatePtArc(dpP0, dpP1, dpP2, 1.5, P43)
