@@ -38,6 +38,11 @@ Partial Module modSleeves
 			FBicep = Math.Sqrt(Math.Pow(FCapline, 2) - Math.Pow(Cap, 2))
 
 			Bicep = BBicep + FBicep
+			If Bicep > udtMeas.Bicep Then
+				Elbow = udtMeas.Bicep - 0.125
+			Else
+				Elbow = Bicep - 0.25
+			End If
 
 			FElbow = udtSetting.SleeveElbowCir / 2
 			BElbow = udtSetting.SleeveElbowCir / 2
