@@ -205,6 +205,7 @@ Partial Module modSleeves
 
 			'Shared
 			gdFinWrist = LINELENGTH(BWristPt, FWristPt)		'Hem circumference
+			CapDiff = 0
 			gdCapDiff = 0
 			gdSleeveSloperYOffset = SlvLength	'So the slope has a y offset
 
@@ -287,7 +288,7 @@ Partial Module modSleeves
 			dpP1.Y = dFolding
 			AddLineBP(dpP0, dpP1)
 
-			gdSleeveSloperYOffset = SlvLength	'So the slope has a y offset
+			gdSleeveSloperYOffset = dFolding	'So the slope has a y offset
 
 			dpP0.X = 0
 			dpP0.Y = dFolding / 2
