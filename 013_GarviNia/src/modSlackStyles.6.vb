@@ -95,7 +95,7 @@ Partial Module modSlackStyles
             P1.X = P0.X - 0.25
             P1.Y = P0.Y + 0.1
             AddArcBP(FMidHip, P1, P0)
-            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LegLength
+            gdFCrotchLength = LENGTHOFARC(FMidHip, P1, P0) + LINELENGTH(CfWaistPt, FMidHip)
 
             'Curve P0 to knee line
             dpP1.X = InseamAtKnee.X
@@ -232,7 +232,7 @@ Partial Module modSlackStyles
         LinePt(INPivotPt, BCrotchPt, LegLength, dAngle, BCrotchPt)
 
         AddLineBP(BCrotchPt, MidCrotch)
-        gdBCrotchLength = LegLength + LINELENGTH(BCrotchPt, MidCrotch)
+        gdBCrotchLength = LINELENGTH(P0, BMidHip) + LENGTHOFARC(MidCrotch, P1, BMidHip) + LINELENGTH(BCrotchPt, MidCrotch)
 
         'curve back crotchpoint to inseam
         dpP1.X = InseamAtKnee.X
