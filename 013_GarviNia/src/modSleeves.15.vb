@@ -532,24 +532,6 @@ Partial Module modSleeves
             Call RectangleMarking(P0)
 
 
-            'get the cap difference
-            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
-            dpP0.X = -CapDiff
-            dpP0.Y = P3.Y + 2
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 2
-
-            Call DrawGrainline(dpP0, dpP1)
-
-            'get the cap diff
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - 0.25
-
-            'draw the notch
-            Call DrawNotch(dpP0, dpP1)
-
 
             'draw the front underarm
             gActiveCAD.SetLayer(-1, 101)
@@ -570,6 +552,28 @@ Partial Module modSleeves
 
             'save the cap length for use in wksht1
             gdFCapLength = FCap1 + FCap2 + FCap3
+
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+            'get the cap difference
+            CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
+            dpP0.X = -CapDiff
+            dpP0.Y = P3.Y + 2
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 2
+
+            Call DrawGrainline(dpP0, dpP1)
+
+            'get the cap diff
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - 0.25
+
+            'draw the notch
+            Call DrawNotch(dpP0, dpP1)
+            gActiveCAD.SetLayer(-1, 101)
+            gActiveCAD.SetColor(-1, colUCFront)
 
             'add the ease circle to the front cap
             Call EaseCircleMarking(Cap4)
