@@ -764,6 +764,7 @@ Module modHemlineTreatments
         AddLineBP(dpP0, RadEndPt)                                           ' Draw the left radians
 
         dpP0.X = 0 : dpP0.Y = udtSetting.GodetHeight - 0.75
+        RadStartPt.X = udtSetting.GodetWidth / 2 : RadStartPt.Y = 0
         dpP1.X = RadStartPt.X : dpP1.Y = RadStartPt.Y + udtSetting.GodetHeight               ' Point of the arc
         dpP2.X = udtSetting.GodetWidth : dpP2.Y = udtSetting.GodetHeight - 0.75
         AddArcBP(dpP0, dpP1, dpP2)                                                           ' Draw an arc
