@@ -586,7 +586,7 @@ Module modToddlersBlouses
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        If (udtSetting.ShoulderLength > 0) Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If (udtSetting.ShoulderLength > 0) Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         AddLineBP(BNeckPt, ShoulderPt)
 
@@ -735,7 +735,7 @@ Module modToddlersBlouses
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        If (udtSetting.ShoulderLength > 0) Then gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+        If (udtSetting.ShoulderLength > 0) Then ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
 
