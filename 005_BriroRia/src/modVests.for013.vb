@@ -24,10 +24,8 @@ Partial Module modVests
         BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        ' ShoulderPt was already copied from gdpBShldPt, so this change reaches only later
-        ' readers of gdpBShldPt, not the shoulder drawn here.
         If udtSetting.ShoulderLength > 0 Then
-            gdpBShldPt.Y = gdpBNeckPt.Y - 0.5
+            ShoulderPt.Y = gdpBNeckPt.Y - 0.5
         End If
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         UarmMid.X = ShoulderPt.X - 0.125
