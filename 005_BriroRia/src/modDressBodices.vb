@@ -225,9 +225,7 @@ Module modDressBodices
         ShoulderPt.Y = gdpBShldPt.Y
 
         If udtSetting.ShoulderLength > 0# Then
-            ' ShoulderPt was already copied from gdpBShldPt, so this change reaches only later
-            ' readers of gdpBShldPt, not the shoulder drawn here.
-            gdpBShldPt.Y = gdpBNeckPt.Y - QTR_INCH * 2
+            ShoulderPt.Y = gdpBNeckPt.Y - QTR_INCH * 2
         End If
 
         ' The back shoulder is set to gdFShLth measured from the back neck, and the result
