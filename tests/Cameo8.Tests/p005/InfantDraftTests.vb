@@ -1,0 +1,51 @@
+Imports Xunit
+
+Namespace Global.BriroRia.Tests
+
+    ''' <summary>Infant styles picked on the infants' screen draft what the screen shows (issue 86).</summary>
+    <Collection("p005")>
+    Public Class InfantDraftTests
+
+        Private Shared Sub ClickItem(lst As DevExpress.XtraEditors.BaseListBoxControl, sItem As String)
+            lst.SelectedItem = sItem
+            Assert.Equal(sItem, lst.Text)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(lst, {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The texts on a layer of a drawing.</summary>
+        Private Shared Function Texts(cad As CADEngine.NET.CADControl, iLayer As Integer) As List(Of String)
+            Dim lst As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim s As String = cad.GetTextString(lHandle)
+                If cad.GetLayer(lHandle) = iLayer AndAlso Not String.IsNullOrEmpty(s) Then lst.Add(s)
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ''' <summary>
+        ''' The raglan's sleeve label goes with the sleeve piece (layer 120, where its back half is merged): none is
+        ''' left behind on the back sleeve's layer 119.
+        ''' </summary>
+        <Fact>
+        Public Sub Infants_TheRaglanSleeveLabelGoesWithTheSleeve()
+            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
+                ClickItem(frm.lstMainStyles, "Raglan")
+                Assert.Contains("Pattern: Sleeve", Texts(frm.CAD1, 120))
+                Assert.Empty(Texts(frm.CAD1, 119))
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Baby")
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
