@@ -172,9 +172,8 @@ Module modPocketNavigation
                         If udtSetting.PktOpen < 5 Then udtSetting.PktOpen = 5
                         If udtSetting.BagDepth < 5 Then udtSetting.BagDepth = 5
                     End If
-                    ' This is assigned on every call, including while a style is loading, so a
-                    ' stored pocket height is always replaced by 1 here.
-                    udtSetting.LPocketHeight = 1
+                    ' Set back to 1 on every call, unless a style is loading.
+                    If gbLoadStyle = False Then udtSetting.LPocketHeight = 1
                     cmbLPocketHeight.Text = Math.Round(udtSetting.LPocketHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                     cmbPktOpen.Properties.Items.Clear()
@@ -787,8 +786,7 @@ Module modPocketNavigation
     '******************************************************************************************
     Friend Sub EnableIntegratedPocketStyles()
 
-        ' The match is on the exact upper style text. Case Else re-enables only button 3; buttons
-        ' 8 and 10 keep whatever state they had.
+        ' The match is on the exact upper style text. Case Else re-enables buttons 3, 8 and 10.
         Select Case udtStyleText.UStyle
             Case "Box", "Classic Vest", "Bolero Vest", "Formal Vest", "Bolero", "Side Placket", "Panel Shirt", "Wrap Shirt", "Tail Coat", "Poncho", "Cape"
 
@@ -803,6 +801,8 @@ Module modPocketNavigation
                 End Select
             Case Else
                 LPockets(3).Enabled = True
+                LPockets(8).Enabled = True
+                LPockets(10).Enabled = True
         End Select
     End Sub
 
