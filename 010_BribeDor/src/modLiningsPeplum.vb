@@ -299,7 +299,7 @@ Module modLiningsPeplum
         'R2262 5/20/2014
         AddArcBP(FacingTopPt, FacingMidPt, FacingBotPt)
 
-        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth)
         '11/17/06
         If BackFinLength <> 0 Then
             BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
