@@ -10,7 +10,7 @@ Partial Module modLoadControls
     Friend Sub LoadSloperControls()
         Try
             ' gbLoadStyle stays True while every control below is filled, including the SetCombo
-            ' and SetStyleOptions calls, and is reset only after they all finish.
+            ' and SetStyleOptions calls, and is reset after they all finish or when loading fails.
             gbLoadStyle = True
 
             seFNeckUpDown.Text = udtSetting.FNeckHeight.ToString
@@ -95,6 +95,7 @@ Partial Module modLoadControls
 
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The method name is passed so GeneralError can report where the failure happened.
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
