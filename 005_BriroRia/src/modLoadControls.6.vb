@@ -60,6 +60,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             Dim ProcName As String
             ProcName = System.Reflection.MethodInfo.GetCurrentMethod.Name
             Call GeneralErrorNoDialog(ProcName, ex)
