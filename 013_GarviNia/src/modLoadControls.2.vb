@@ -287,6 +287,7 @@ Partial Module modLoadControls
 
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' Any failure is reported under this method's name. Controls later in the sequence are
             ' left as they were.
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
