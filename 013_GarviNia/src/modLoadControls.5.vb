@@ -327,6 +327,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As System.Exception
+            gbLoadStyle = False
             ' The method name is taken by reflection, so the error report names this routine.
             Dim sMsg As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralError(sMsg, ex)
