@@ -127,10 +127,11 @@ Partial Module modLoadControls
             Call EnablePocketSettings()
             Call EnableLowerPockets()
             Call SetStyleOptions("Style")
-            ' The flag stays True while SetStyleOptions runs. It is cleared only after the refresh
-            ' completes.
+            ' The flag stays True while SetStyleOptions runs. It is cleared after the refresh
+            ' completes, or when loading fails.
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The error is reported under this routine's name and not rethrown, so the caller
             ' carries on. Controls already set keep their new values.
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
@@ -194,6 +195,7 @@ Partial Module modLoadControls
             Call SetStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
     End Sub
