@@ -241,6 +241,7 @@ Partial Module modLoadControls
             ' Logs under "LoadAccessoriesControls".
             Dim st As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(st, ex)
+            gbLoadStyle = False
 
         End Try
 
