@@ -447,7 +447,7 @@ Module modJacketLiningSkirts
 			LegLength = modCalc.LINELENGTH(FSideWaist, FSideHem)
 			' The rotated leg keeps its length, so the hem end swings on a circle about the pivot
 			' by the angle from HemFlare.
-			LinePt(FSideWaist, FSideHem, LegLength, -dAngle, FSideHem)
+			LinePt(FSideWaist, FSideHem, LegLength, If(giFBodySide = 1, dAngle, -dAngle), FSideHem)
 			modFunctionCalls.AddLineBP(FSideWaist, FSideHem)
 		ElseIf udtSetting.FlareDepth < udtSetting.HipDepth Then
 			dpP1.X = FSideHip.X
@@ -605,7 +605,7 @@ Module modJacketLiningSkirts
 			dpP1.Y = BSideHem.Y
 			dAngle = modCalc.INCHtoRAD(BMidHip, dpP1, udtSetting.HemFlare)
 			LegLength = modCalc.LINELENGTH(BMidHip, dpP1)
-			LinePt(BMidHip, dpP1, LegLength, dAngle, BSideHem)
+			LinePt(BMidHip, dpP1, LegLength, If(giBBodySide = 1, -dAngle, dAngle), BSideHem)
 			modFunctionCalls.AddLineBP(BMidHip, BSideHem)
 		End If
 
@@ -819,7 +819,6 @@ Module modJacketLiningSkirts
 					modFunctionCalls.AddArcBP(BSideWaist, dpP1, BSideHem)
 				End If
 			Else
-				BSideHem.Y = 0
 				modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
 			End If
 		Else
