@@ -956,7 +956,7 @@ Module modJacketPeplumLinings
 
             Select Case udtStyleText.UStyle
                 Case Is = "Fitted", "Slim", "Aline 6-Gore", "Aline 6-Gore"
-                Case "Cropped"
+                Case "Crop Top", "Cropped"
                     FSideWaist.X = FArmDepth.X
 
             End Select
