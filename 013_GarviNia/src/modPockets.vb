@@ -387,15 +387,24 @@ Module modPockets
                 Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
             Case Else
                 dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
-                LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
                 ' When the side arc is no longer than PktDepth, the pocket end stops 1/4 short of
                 ' the arc's end so it cannot land on or past FSideHip. For example, an arc of 6
-                ' with PktDepth 7 gives 5.75.
-                If LegLength > udtSetting.PktDepth Then
-                    LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                ' with PktDepth 7 gives 5.75. A side waist and hip on one X take the straight side.
+                If FSideWaist.X = FSideHip.X Then
+                    LegLength = LINELENGTH(FSideWaist, FSideHip)
+                    If LegLength > udtSetting.PktDepth Then
+                        Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    Else
+                        Locate(FSideWaist, FSideHip, LegLength - 0.25, PktAtSide)
+                    End If
                 Else
-                    LegLength = LegLength - 0.25 'shrink length of line
-                    LocatePtArc(FSideWaist, dpP1, FSideHip, LegLength, PktAtSide)
+                    LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
+                    If LegLength > udtSetting.PktDepth Then
+                        LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    Else
+                        LegLength = LegLength - 0.25 'shrink length of line
+                        LocatePtArc(FSideWaist, dpP1, FSideHip, LegLength, PktAtSide)
+                    End If
                 End If
         End Select
 
@@ -568,7 +577,11 @@ Module modPockets
                 AddLineBP(FSideWaist, FSideHip)
             Case Else
                 dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
-                AddArcBP(FSideWaist, dpP1, FSideHip)
+                If FSideWaist.X = FSideHip.X Then
+                    AddLineBP(FSideWaist, FSideHip)
+                Else
+                    AddArcBP(FSideWaist, dpP1, FSideHip)
+                End If
         End Select
 
         FilledRectangleMarking(FSideHip)
