@@ -298,15 +298,26 @@ Module modPockets
                 Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
             Case Else
                 dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
-                LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
 
                 ' If the side arc is no longer than PktDepth, the opening ends 0.25 short of the
-                ' hip: an arc of 7.5 with PktDepth 8 gives 7.25.
-                If LegLength > udtSetting.PktDepth Then
-                    LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                ' hip: an arc of 7.5 with PktDepth 8 gives 7.25. A side waist and hip on one X
+                ' take the straight side.
+                If FSideWaist.X = FSideHip.X Then
+                    LegLength = LINELENGTH(FSideWaist, FSideHip)
+                    If LegLength > udtSetting.PktDepth Then
+                        Locate(FSideWaist, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    Else
+                        Distance = LegLength - 0.25
+                        Locate(FSideWaist, FSideHip, Distance, PktAtSide)
+                    End If
                 Else
-                    Distance = LegLength - 0.25
-                    LocatePtArc(FSideWaist, dpP1, FSideHip, Distance, PktAtSide)
+                    LegLength = LENGTHOFARC(FSideWaist, dpP1, FSideHip)
+                    If LegLength > udtSetting.PktDepth Then
+                        LocatePtArc(FSideWaist, dpP1, FSideHip, udtSetting.PktDepth, PktAtSide)
+                    Else
+                        Distance = LegLength - 0.25
+                        LocatePtArc(FSideWaist, dpP1, FSideHip, Distance, PktAtSide)
+                    End If
                 End If
         End Select
 
@@ -489,7 +500,11 @@ Module modPockets
                 AddLineBP(FSideWaist, FSideHip)
             Case Else
                 dpP1.X = FSideHip.X : dpP1.Y = FSideHip.Y + 0.25
-                AddArcBP(FSideWaist, dpP1, FSideHip)
+                If FSideWaist.X = FSideHip.X Then
+                    AddLineBP(FSideWaist, FSideHip)
+                Else
+                    AddArcBP(FSideWaist, dpP1, FSideHip)
+                End If
         End Select
 
         FilledRectangleMarking(FSideHip)
