@@ -491,6 +491,7 @@ Partial Module modSleeves
             Else
                 Call AddLineBP(BWristPt, dpP1)
             End If
+            ' These are the same three seam rules as the back, mirrored onto positive X.
             Select Case udtStyle.SleeveSeam
                 Case 1 'STRAIGHT SEAM
                     FWristPt.X = CenterBicep + Wrist
@@ -643,19 +644,6 @@ Partial Module modSleeves
                     dpP0.X = P0.X
                     dpP0.Y = P0.Y - 0.25
                     DrawMarkings(P0, dpP0)
-            End Select
-            ' These are the same three seam rules as the back, mirrored onto positive X.
-            Select Case udtStyle.SleeveSeam
-                Case 1 'STRAIGHT SEAM
-                    FWristPt.X = CenterBicep + Wrist
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-                Case 2 'MIDDLE OF THE UNDERARM
-                    FWristPt.X = FUarmPt.X
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-                Case 3 'UNDERARM SEAM
-                    FWristPt.X = Wrist
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-
             End Select
             Select Case udtStyle.SleeveSeam
                 Case 1, 2

@@ -324,6 +324,8 @@ Partial Module modSleeves
             End If
 
             'LOCATES FRONT WRIST
+            ' The front wrist X follows the back rules: centre plus half wrist, straight below the
+            ' front underarm, or +dHalfWrist.
             Select Case udtStyle.SleeveSeam
                 Case 1
                     FWristPt.X = CenterBicep + dHalfWrist
@@ -468,20 +470,6 @@ Partial Module modSleeves
                     dpP0.X = P0.X
                     dpP0.Y = P0.Y - 0.25
                     DrawMarkings(P0, dpP0)
-            End Select
-
-            ' The front wrist X follows the back rules: centre plus half wrist, straight below the
-            ' front underarm, or +dHalfWrist.
-            Select Case udtStyle.SleeveSeam
-                Case 1
-                    FWristPt.X = CenterBicep + dHalfWrist
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-                Case 2
-                    FWristPt.X = FUarmPt.X
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
-                Case 3
-                    FWristPt.X = dHalfWrist
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
             End Select
 
             Select Case udtStyle.SleeveSeam
