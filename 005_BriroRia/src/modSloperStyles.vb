@@ -148,11 +148,11 @@ Module modSloperStyles
         BodiceSloperFrontArmhole()
         Dim SloperDropArmHole As Boolean
         CalcSloperDropArmhole(SloperDropArmHole)
-        ' The loop ends only when CalcSloperDropArmhole reports False. Each pass adds 1/8 to
+        ' The loop ends when CalcSloperDropArmhole reports False or the drop passes 4. Each pass adds 1/8 to
         ' udtShell.ArmDrop, which BodiceSloperFront uses for the underarm height. The call also
         ' adds 0.01 to the cap increment, and a smaller cap ratio gives a lower cap and a wider
         ' drape for the same armhole lengths.
-        Do While SloperDropArmHole = True And udtShell.ArmDropSetting <= 4.0#
+        Do While SloperDropArmHole = True And udtShell.ArmDrop <= 4.0#
             udtShell.ArmDrop = udtShell.ArmDrop + (1.0# / 8.0#)
             SloperArmDrop = udtShell.ArmDrop
             BodiceSloperFrontArmhole()
@@ -268,7 +268,7 @@ Module modSloperStyles
         'underarm
         If ArmShelf < 0.25 Then ArmShelf = 0.25
         FArmDepth.X = -FChest
-        FArmDepth.Y = FArmDepth.Y
+        FArmDepth.Y = (udtMeas.Cf - Depth) - udtShell.ArmDrop
         'Establish the Shoulder Point of the Sloper
         SloperFShoulderPt.X = -FSw
         SloperFShoulderPt.Y = FShHt
