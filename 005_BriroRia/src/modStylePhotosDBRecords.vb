@@ -215,10 +215,10 @@ Module modStylePhotosDBRecords
 
         Try
 
-            ' This lookup matches style name and garment type only, without ProgramFlag, and reads
+            ' This lookup matches style name, garment type and ProgramFlag, and reads
             ' the first row returned.
             strSelect = "SELECT * FROM StylePhotos WHERE StyleName = @StyleName" &
-                        " AND GarmentType = " & giGarmentType
+                        " AND GarmentType = " & giGarmentType & " AND ProgramFlag = " & udtGlobal.ProgramFlag
             Dim Adapter As New SqlServerCe.SqlCeDataAdapter(strSelect, dbConnection)
             Adapter.SelectCommand.Parameters.AddWithValue("@StyleName", If(udtStyle.StyleName, ""))
             Adapter.Fill(dTable)
@@ -307,6 +307,8 @@ Module modStylePhotosDBRecords
             Dim sProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
             GeneralErrorNoDialog(sProcName, ex)
 
+        Finally
+            dbConnection.Dispose()
         End Try
 
     End Sub
