@@ -15,9 +15,9 @@ Module modStyleSettingsHelpTrees
         ' FillRootNode sets image 2, an empty tag and a font from tvSettings. The lines below
         ' overwrite all of these, so the later values are the ones that apply.
         FillRootNode(tvSettings, 2, "", "A")
-        ' This bold font is derived from tvIndex.Font, not tvSettings.Font, and replaces the one
-        ' FillRootNode set.
-        RootNode.NodeFont = New Font(tvIndex.Font, FontStyle.Bold)
+        ' This bold font is derived from tvSettings.Font, like the one FillRootNode set, and
+        ' replaces it.
+        RootNode.NodeFont = New Font(tvSettings.Font, FontStyle.Bold)
         RootNode.Tag = "A"
         RootNode.ImageIndex = 2
         RootNode.SelectedImageIndex = 2
