@@ -191,6 +191,10 @@ Partial Module modStylesDBRecords
     Finally
       ' Disposing here covers all three outcomes: a row found, no row, or an exception.
       dSet.Dispose()
+      If DTAdapter IsNot Nothing Then
+        If DTAdapter.SelectCommand IsNot Nothing Then DTAdapter.SelectCommand.Dispose()
+        DTAdapter.Dispose()
+      End If
       srcLibConnect.Dispose()
     End Try
 
