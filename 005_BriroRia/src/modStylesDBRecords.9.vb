@@ -37,6 +37,9 @@ Partial Module modStylesDBRecords
             ' procedure, for example "DeleteStyleRecord".
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            cmd.Dispose()
+            cnn.Dispose()
         End Try
 
         '** Delete associated StyleSettings, StyleSettings2, StyleText and photo records if they exist
@@ -96,6 +99,9 @@ Partial Module modStylesDBRecords
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            cmd.Dispose()
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -131,6 +137,9 @@ Partial Module modStylesDBRecords
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            cmd.Dispose()
+            cnn.Dispose()
         End Try
 
     End Sub
@@ -166,6 +175,9 @@ Partial Module modStylesDBRecords
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
             GeneralError(strProcName, ex)
+        Finally
+            cmd.Dispose()
+            cnn.Dispose()
         End Try
 
     End Sub
