@@ -81,6 +81,8 @@ Partial Module modStylesDBRecords
 
                 Dim bStyleActive As Boolean = dr("Active")
                 Dim lThisGarm As Integer = dr("GarmentType")
+                sDesc = ""
+                sDateEntered = ""
                 If DBNull.Value.Equals(dr("ShortDesc")) = False Then
                     sDesc = dr("ShortDesc")
                 End If
@@ -119,6 +121,7 @@ Partial Module modStylesDBRecords
                             ' The two checks reduce to height/285 and then width/200, and the
                             ' width check overrides the height one. A 400x570 image scales by 2 to
                             ' 200x285, and a 300x300 image scales by 1.5 to 200x200.
+                            dPictureRatio = 1
                             If styleBitmap.Height > 285 Then
                                 dPictureRatio = (styleBitmap.Height - 285) / 285 + 1
                             End If
@@ -128,18 +131,19 @@ Partial Module modStylesDBRecords
                             ' Clicking a picture calls the host's getopenstylename with the style
                             ' name and garment type.
                             sBodyText = sBodyText & "<div align=""center""><a href=""#"" onClick=""window.external.getopenstylename('" &
-                                udtStyle.StyleName & "', '" & lThisGarm & "');"" return false"">" &
-                                " <img src=""" & sNewPhotoPath & """ width=""" & (styleBitmap.Width / dPictureRatio).ToString &
+                                System.Net.WebUtility.HtmlEncode(udtStyle.StyleName.Replace("\", "\\").Replace("'", "\'")) & "', '" & lThisGarm & "'); return false;"">" &
+                                " <img src=""" & System.Net.WebUtility.HtmlEncode(sNewPhotoPath) & """ width=""" & (styleBitmap.Width / dPictureRatio).ToString &
                                 """ height=""" & (styleBitmap.Height / dPictureRatio).ToString & """ border = ""0"" /></a></div>" & vbCrLf
+                            styleBitmap.Dispose()
                         End If
                         sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
-                        sBodyText = sBodyText & "<div class=""gray-blue-med-bold"">" & udtStyle.StyleName & "</div>" & vbCrLf
+                        sBodyText = sBodyText & "<div class=""gray-blue-med-bold"">" & System.Net.WebUtility.HtmlEncode(udtStyle.StyleName) & "</div>" & vbCrLf
                         sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
                         If sDesc <> "" Then
-                            sBodyText = sBodyText & "<div class=""gray-blue-med"">" & sDesc & "</div>" & vbCrLf
+                            sBodyText = sBodyText & "<div class=""gray-blue-med"">" & System.Net.WebUtility.HtmlEncode(sDesc) & "</div>" & vbCrLf
                         End If
                         If sDateEntered <> "" Then
-                            sBodyText = sBodyText & "<div class=""gray-blue-med"">" & sDateEntered & "</div>" & vbCrLf
+                            sBodyText = sBodyText & "<div class=""gray-blue-med"">" & System.Net.WebUtility.HtmlEncode(sDateEntered) & "</div>" & vbCrLf
                         End If
                         sBodyText = sBodyText & "</td>" & vbCrLf
                         If IsEvenNum(iCount) = True And iCellCount = 4 Then
@@ -156,6 +160,7 @@ Partial Module modStylesDBRecords
             GeneralError(sProcName, ex)
         Finally
             dt.Dispose()
+            cn.Dispose()
         End Try
     End Sub
 
