@@ -512,11 +512,11 @@ Module modSundressSheaths
         Select Case udtStyle.WaistFit
             Case 3
                 'Sheath
-                ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
+                ArmSC1.X = ArmSC1.X + udtSetting.YokeGathers
                 ArmSC2.X = ArmSC2.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                ' In the sheath case the armhole depth point is also moved to Y = Depth.
-                BArmDepth.Y = Depth
+                ' In the sheath case the armhole depth point stays at the armhole level.
+                BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
             Case Else
                 'With fullness
                 dAngle = INCHtoRAD(BSideWaist, BArmDepth, udtSetting.YokeGathers)
