@@ -694,7 +694,7 @@ Module modToddlerNavigation
     Friend Sub EnableToddlerPleatsByStyle()
 
         Select Case udtStyleText.UStyle
-            Case "Shirt", "Tee Shirt", "Tank", "Raglan", "Tie Top", "Kimono", "Sweat Shirt", "Yoked Dress", "One Piece Dress", "Sundress", "Jumper", "Princess"
+            Case "Shirt", "Tee Shirt", "Tank", "Raglan", "Tie Top", "Kimono", "Sweatshirt", "Yoked Dress", "One Piece Dress", "Sundress", "Jumper", "Princess"
                 ' A front opening disables the centre-front pleat and a back opening disables the
                 ' centre-back pleat. Disabling does not clear CFBoxPleat or CbBoxPleat; only the
                 ' Case Else branch clears them. A closure not listed leaves both controls as they
