@@ -127,7 +127,11 @@ Module modToddlerPockets
             Case Else
                 dpP1.X = FSideHip.X
                 dpP1.Y = FSideHip.Y + 0.25
-                AddArcBP(FSideWaist, dpP1, FSideHip)
+                If FSideWaist.X = FSideHip.X Then
+                    AddLineBP(FSideWaist, FSideHip)
+                Else
+                    AddArcBP(FSideWaist, dpP1, FSideHip)
+                End If
 
         End Select
 
@@ -754,7 +758,7 @@ Module modToddlerPockets
         ' Label is set 2 in from the hip, further than the other facings.
         dpP0.X = FSideHip.X + 2
         dpP0.Y = FSideHip.Y
-        gsPieceName = "Jeans Pocket Bag"
+        gsPieceName = "Pointed Pocket Bag"
         DrawText(dpP0, 147)
         dpP0.X = 15
         dpP0.Y = 0
