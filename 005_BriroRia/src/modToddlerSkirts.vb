@@ -489,9 +489,9 @@ Module modToddlerSkirts
 
     Friend Sub ToddlerFlaredSkirtFront()
 
-        ' This assigns the module-wide HemAllowance, not a local, so every later piece in this
-        ' module that passes HemAllowance uses the seam allowance instead of HemWidth.
-        HemAllowance = udtSetting.SeamAll
+        ' This local shadows the module-wide HemAllowance, so only this piece uses the seam
+        ' allowance and later pieces in this module keep HemWidth.
+        Dim HemAllowance As Double = udtSetting.SeamAll
 
         Try
 
@@ -539,7 +539,7 @@ Module modToddlerSkirts
 
     Friend Sub ToddlerFlaredSkirtBack()
 
-        HemAllowance = udtSetting.SeamAll
+        Dim HemAllowance As Double = udtSetting.SeamAll
 
         Try
 
@@ -560,7 +560,7 @@ Module modToddlerSkirts
             dpP1.X = CbHem.X + 3
             dpP1.Y = CbHem.Y
             AddArcBP(CbHem, dpP1, BSideHem)
-            gdFHemline = (LENGTHOFARC(CbHem, dpP1, BSideHem) + gdFHemlineExt)
+            gdBHemline = (LENGTHOFARC(CbHem, dpP1, BSideHem) + gdBHemlineExt)
 
             'Seams
             If udtSetting.SeamAll > 0.0 Then AddSeams(112, colLBack)
@@ -582,10 +582,9 @@ Module modToddlerSkirts
     Friend Sub ToddlerCircleSkirt()
 
         Dim CirLength As Double
-        ' yOffset is an Integer, so each Double assigned to it is rounded to the nearest whole
-        ' number, with halves going to the even one: a SkirtFinLength of 12.5 gives 12 and 13.5
-        ' gives 14. The skirt length drawn is therefore always a whole unit.
-        Dim yOffset As Integer = 0
+        ' yOffset is a Double, so a fractional SkirtFinLength such as 12.5 is kept as given and
+        ' the skirt length drawn matches it.
+        Dim yOffset As Double = 0
 
         gActiveCAD.SetLayer(-1, 108)
         gActiveCAD.SetColor(-1, colLFront)
@@ -1384,6 +1383,7 @@ Module modToddlerSkirts
         dpP0.X = -2
         dpP0.Y = FSideHem.Y + 2
         gsPieceName = "Skirt Front"
+        DrawText(dpP0, 108)
         gActiveCAD.SetLayer(-1, 109)
         gActiveCAD.SetColor(-1, colLSFront)
         AddLineBP(WaistLeftDart, FSideWaist)
