@@ -513,6 +513,7 @@ Module modToddlersBlouses
             ShoulderPt.Y = gdpFShldPt.Y
             If (udtSetting.ShoulderLength > 0) Then ShoulderPt.Y = gdpFShldPt.Y + 0.25
             Locate(ShoulderPt, NeckPt, -udtSetting.ShoulderLength, ShoulderPt)
+            gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
 
             UArmMid.X = ShoulderPt.X + 0.125
             UArmMid.Y = ShoulderPt.Y - 0.75
@@ -672,7 +673,7 @@ Module modToddlersBlouses
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25
 
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UArmMid, ArmscyeTop, ArmscyeBottom)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UArmMid, ArmscyeTop, ArmscyeTop)
 
             ' With WaistFit 3 and HemlineSweep 2 no side seam is drawn. The skirt starts at the
             ' underarm and gdFSideseamLength is 0.
@@ -1226,9 +1227,8 @@ Module modToddlersBlouses
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        ' Any non-zero ShoulderLength, negative included, raises the back shoulder here; elsewhere
-        ' only a positive value does.
-        If udtSetting.ShoulderLength <> 0 Then ShoulderPt.Y = ShoulderPt.Y + 0.25
+        ' Only a positive ShoulderLength raises the back shoulder here, as on the front.
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = ShoulderPt.Y + 0.25
         Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         UArmMid.X = ShoulderPt.X - 0.125
