@@ -55,6 +55,7 @@ Module modUtilties
         ' date. Empty input returns an empty string.
         If sOldDate <> "" Then
             iPos = InStr(sOldDate, " ", CompareMethod.Text)
+            If iPos = 0 Then iPos = Len(sOldDate) + 1
             sTemp = Mid$(sOldDate, 1, iPos - 1)
             sNewDate = sTemp
         Else
