@@ -24,7 +24,7 @@ Partial Module modVELSANIAControlArrays
             tbFullScreen = frmSwimwear.tbFullScreen
 
             tbEase = frmSwimwear.tbEase
-            tbDecimal = frmSwimwear.tbEase
+            tbDecimal = frmSwimwear.tbDecimal
 
             CAD1 = frmSwimwear.CAD1
             CAD2 = frmSwimwear.CAD2
