@@ -43,7 +43,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmBlouses.tbZoomWin
             tbFullScreen = frmBlouses.tbFullScreen
             tbEase = frmBlouses.tbEase
-            tbDecimal = frmBlouses.tbEase
+            tbDecimal = frmBlouses.tbDecimal
 
             'drawing views
             CAD1 = frmBlouses.CAD1
