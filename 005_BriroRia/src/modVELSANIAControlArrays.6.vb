@@ -32,7 +32,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmDresses.tbZoomWin
             tbFullScreen = frmDresses.tbFullScreen
             tbEase = frmDresses.tbEase
-            tbDecimal = frmDresses.tbEase
+            tbDecimal = frmDresses.tbDecimal
             CAD1 = frmDresses.CAD1
             CAD2 = frmDresses.CAD2
             CAD3 = frmDresses.CAD3
