@@ -40,7 +40,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmJackets.tbZoomWin
             tbFullScreen = frmJackets.tbFullScreen
             tbEase = frmJackets.tbEase
-            tbDecimal = frmJackets.tbEase
+            tbDecimal = frmJackets.tbDecimal
 
             CAD1 = frmJackets.CAD1
             CAD2 = frmJackets.CAD2
