@@ -34,7 +34,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmJumpsuits.tbZoomWin
             tbFullScreen = frmJumpsuits.tbFullScreen
             tbEase = frmJumpsuits.tbEase
-            tbDecimal = frmJumpsuits.tbEase
+            tbDecimal = frmJumpsuits.tbDecimal
 
             CAD1 = frmJumpsuits.CAD1
             CAD2 = frmJumpsuits.CAD2
