@@ -31,7 +31,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmPants.tbZoomWin
             tbFullScreen = frmPants.tbFullScreen
             tbEase = frmPants.tbEase
-            tbDecimal = frmPants.tbEase
+            tbDecimal = frmPants.tbDecimal
             CAD1 = frmPants.CAD1
             CAD2 = frmPants.CAD2
             CAD3 = frmPants.CAD3
