@@ -33,7 +33,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = My.Forms.frmSlopers.tbZoomWin
             tbFullScreen = My.Forms.frmSlopers.tbFullScreen
             tbEase = My.Forms.frmSlopers.tbEase
-            tbDecimal = My.Forms.frmSlopers.tbEase
+            tbDecimal = My.Forms.frmSlopers.tbDecimal
 
             'Panel Controls
             CAD1 = My.Forms.frmSlopers.CAD1
