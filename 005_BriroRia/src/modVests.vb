@@ -158,9 +158,9 @@ Module modVests
 
 
         Depth = udtMeas.Cb * 0.44
-        ' BHip 10 and FWaist 8 give 0.625. The outer legs end BWDart either side of the dart
+        ' BHip 10 and BWaist 8 give 0.625. The outer legs end BWDart either side of the dart
         ' point, a spread of 1.25 at the hem.
-        BWDart = (BHip - 0.75 - FWaist) / 2
+        BWDart = (BHip - 0.75 - BWaist) / 2
         HemAllowance = udtSetting.SeamAll
         ' neckline
         DrawNecklineBack(BackFinLength, HemAllowance, LayerConstants.cUBack, colUBack)
@@ -271,7 +271,7 @@ Module modVests
             P0.X = FUDartPoint.X + FWDart / 2
             P0.Y = 0
             P1.X = FUDartPoint.X + FWDart / 2
-            P1.Y = WDartLength - 0.25 - udtSetting.SeamAll
+            P1.Y = WDartLength - 0.25 - 2
             FindArcInt(P0, P1, dpP0, dpP1, dpP2, Int1, Int2, lReturnVal)
 
             AddLineBP(P0, Int1)
@@ -372,7 +372,7 @@ Module modVests
         GetBackDartPoint(BUDartPoint, dpP0)
         FinLength = -udtSetting.FinLength
         Depth = udtMeas.Cb * 0.44
-        BWDart = (BHip - 0.75 - FWaist) / 2
+        BWDart = (BHip - 0.75 - BWaist) / 2
 
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
@@ -411,14 +411,13 @@ Module modVests
         AddArcBP(ShoulderPt, UarmMid, ArmscyeTop)
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - 0.25
-        ' FArmDepth is not set in this sub; it holds the front arm depth left by
-        ' ClassicVestLiningFront, which calls this sub.
-        AddArcBP(ArmscyeTop, LArmMid, FArmDepth)
+        ' The armhole and side seam run from the back arm depth set above in this sub.
+        AddArcBP(ArmscyeTop, LArmMid, BArmDepth)
         dpP1.X = -(FChest + 0.15)
         dpP1.Y = 0.5
         dpP2.X = -FChest
         dpP2.Y = FinLength
-        AddArcBP(FArmDepth, dpP1, dpP2)
+        AddArcBP(BArmDepth, dpP1, dpP2)
         'add bottom
         dpP0.X = -FChest
         dpP0.Y = FinLength
@@ -429,7 +428,7 @@ Module modVests
         dpP1.Y = 0
         DrawDartLeg(BUDartPoint, dpP1)
         dpP1.X = BUDartPoint.X
-        dpP1.Y = BackFinLength
+        dpP1.Y = FinLength
         DrawDartLeg(BUDartPoint, dpP1)
         dpP1.X = BUDartPoint.X - BWDart
         dpP1.Y = 0
