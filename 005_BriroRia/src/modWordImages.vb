@@ -297,17 +297,14 @@ Module modWordImages
 
     End Sub
     ''' <summary>
-    ''' Images no wider than iSize keep their size. A wider one loses its excess width, and the
-    ''' height is cut by the same number of pixels, not in proportion. For example, 500x400 with
-    ''' iSize 340 becomes 340x240.
+    ''' Images no wider than iSize keep their size. A wider one is scaled down to width iSize,
+    ''' and the height is scaled in proportion. For example, 500x400 with
+    ''' iSize 340 becomes 340x272.
     ''' </summary>
     Private Sub SetImageSize(ByVal iSize As Integer, ByRef nWidth As Single, ByRef nHeight As Single)
         Try
             If nWidth > iSize Then
-                ' CInt rounds the excess width to the nearest integer (ties to even) before it is
-                ' taken off the height.
-                Dim iWidthBy As Integer = CInt(nWidth - iSize)
-                nHeight = nHeight - iWidthBy
+                nHeight = nHeight * iSize / nWidth
                 nWidth = iSize
             End If
 
@@ -378,6 +375,7 @@ Module modWordImages
             If Not File.Exists(sImageName) = True Or gbPrintImages = False Then Exit Sub
 
             Dim SourceImage As New Drawing.Bitmap(sImageName)
+            SourceImage.Dispose()
 
             shape = doc.Shapes.InsertPicture(doc.Range.End, DocumentImageSource.FromFile(sImageName))
 
