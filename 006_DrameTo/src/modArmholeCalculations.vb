@@ -228,11 +228,11 @@ Module modArmholeCalculations
             ' armhole type.
             Case 16 'Straight
                 Call AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
                 Exit Sub
         End Select
 
-        ' gdBArmTop is not updated on this path.
+        ' gdBArmTop counts only the lower arc on this path.
         If udtStyle.SleeveStyle = 27 Then
             'Found it OK 30/jan/23
             Call Locate(ShoulderPt, gdpBNeckPt, -3, P0)
@@ -247,6 +247,7 @@ Module modArmholeCalculations
             Call Locate(P0, ArmscyeTop, 0.25, P2)
             P2.Y = P2.Y - 0.05
             Call AddArcBP(P0, P2, ArmscyeTop)
+            gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
             Exit Sub
         End If
 
@@ -312,7 +313,7 @@ Module modArmholeCalculations
         Dim DiagLth As Double, dCapLth As Double
 
         Try
-            ' Other ArmholeType values leave cA, cB and DiagLth at 0.
+            ' Other ArmholeType values leave cA and cB at 0.
             Select Case udtStyle.ArmholeType
                 Case 1 'Compromise
                     ' cA comes from the front armhole and cB from the back. Compromise, raglan and
@@ -342,10 +343,9 @@ Module modArmholeCalculations
             dCapPt = dCapPt - gdCapIncrement
 
             ' gdCapIncrement is taken off twice; for example, Modified with 0.02 gives 0.4 - 0.04
-            ' = 0.36. DiagLth uses the longer side. If cA equals cB, neither line runs and DiagLth
-            ' stays 0.
+            ' = 0.36. DiagLth uses the longer side. If cA equals cB, the front side is used.
             If cB > cA Then DiagLth = cB * dCapPt + udtSetting.SleeveCapHeight
-            If cA > cB Then DiagLth = cA * dCapPt + udtSetting.SleeveCapHeight
+            If cA >= cB Then DiagLth = cA * dCapPt + udtSetting.SleeveCapHeight
 
             'Calculate the length of the sleeve cap (dCapLth)...
             SleeveRadius = System.Math.Sqrt(cB ^ 2 - DiagLth ^ 2)
