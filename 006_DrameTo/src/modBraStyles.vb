@@ -1297,9 +1297,11 @@ Module modBraStyles
             dpP0.X = FUDartPoint.X - 2
             dpP0.Y = FUDartPoint.Y - 2.25
             gsPieceName = "Lower Mastectomy Pocket"
+            AddTextBP(dpP0, gsPieceName)
             dpP0.X = FUDartPoint.X - 2
             dpP0.Y = FUDartPoint.Y - 2.375
             gsPieceName = "Cut Four"
+            AddTextBP(dpP0, gsPieceName)
 
         End If
 
@@ -1430,10 +1432,10 @@ Module modBraStyles
                 Locate(CfTop, CurvePt, 1 / 4, P0)
 
                 ' Lower CF Bind
-                CurvePt.Y -= 1 / 10
-                AddArcBP(CfTop, CurvePt, P2)
+                P0.Y -= 1 / 10
+                AddArcBP(CfTop, P0, P2)
 
-                gdNecklineElastic = LENGTHOFARC(CfTop, CurvePt, P2)
+                gdNecklineElastic = LENGTHOFARC(CfTop, P0, P2)
 
                 Locate(FSSTop, P1, 1 / 4, P1)
                 P1.Y -= 1 / 10
@@ -1443,7 +1445,7 @@ Module modBraStyles
                 'draw ss upper from FSSTop going to coherent point at left underarm
                 AddArcBP(LtDiagTop, MidLtDiagTop, P3)
 
-                gdFLTopBand = LENGTHOFARC(FSSTop, P1, P3)
+                gdFLTopBand = LENGTHOFARC(LtDiagTop, MidLtDiagTop, P3)
 
             Case 3 'no top band at bra top
 
@@ -1452,6 +1454,8 @@ Module modBraStyles
                 LocatePtArc(FSSTop, FStrapPt, CfTop, LegLength / 3, LtDiagTop)
                 AddArcBP(CfTop, FStrapPt, LtDiagTop)
                 gdNecklineElastic = LENGTHOFARC(CfTop, FStrapPt, LtDiagTop)
+                CurvePt.X = FStrapPt.X
+                CurvePt.Y = FStrapPt.Y
 
         End Select
 
@@ -1850,7 +1854,7 @@ Module modBraStyles
                 AddLineBP(FSSTop, UFSSMid)
                 dpP0.X = BDartPoint.X
                 dpP0.Y = BDartPoint.Y + udtSetting.StrapWidth
-                Locate(SSTop, dpP0, 1 / 4, P0)
+                Locate(FSSTop, dpP0, 1 / 4, P0)
                 P0.Y -= 1 / 10
                 AddArcBP(dpP0, P0, FSSTop)
                 gdBRTopBand = LENGTHOFARC(dpP0, P0, FSSTop)
@@ -2105,9 +2109,15 @@ Module modBraStyles
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
 
             ' There is no Math.Abs here, so only a curve longer than BustCurve by 1/4 or more is
-            ' adjusted, by a sixth of the excess. UFSSMid and LFSSMid are assigned only inside the
-            ' ElseIf.
+            ' adjusted, by a sixth of the excess. Otherwise both seam mids are the unadjusted
+            ' FSSMid.
             If (CurveLength4 - udtMeas.BustCurve) < 1 / 4 Then
+
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
+
             ElseIf (CurveLength4 - udtMeas.BustCurve) >= 1 / 4 Then
 
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
