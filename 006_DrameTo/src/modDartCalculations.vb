@@ -150,10 +150,10 @@ Module modDartCalculations
         SideWaistToBust = Depth + 1 - udtMeas.Cb / 2
         FDartPoint.X = -udtSetting.DartPtHorz
         FDartPoint.Y = udtMeas.Cf + 2.75 - udtSetting.DartPtVert
-        ' When BraBustPt reaches BustPoint, Cwd becomes -DartPtHorz - 0.125, which puts
-        ' WaistRightDart at X = DartPtHorz + 0.125.
+        ' When BraBustPt reaches BustPoint, Cwd is held 1/8 inside the dart point, so
+        ' WaistRightDart stays on the dart's side of center front.
         If Cwd >= udtMeas.BustPoint Then
-            Cwd = FDartPoint.X - 0.125
+            Cwd = -FDartPoint.X - 0.125
         End If
 
         ' Find front/back waist dart widths
@@ -614,6 +614,9 @@ Module modDartCalculations
         Dim ExtraLength As Double
 
         'Set and find preliminary points
+        ChestEase = udtSetting.ChestEase
+        WaistEase = udtSetting.WaistEase
+        HipEase = udtSetting.HipEase
         Depth = udtMeas.Cb / 2
 
         '******************************CALCULATE CHEST**************************************
@@ -1012,8 +1015,8 @@ Module modDartCalculations
     End Sub
 
     Friend Sub GetFrontSideWaist(ByVal FChest As Double, ByVal FWaist As Double, ByVal FHip As Double, ByRef FSideWaist As Point2d)
-        ' FWDart is module-level and is refreshed only when there are front darts. Otherwise cases
-        ' 2 and 3 subtract the last value stored.
+        ' FWDart is module-level. It is cleared here and set only when there are front darts.
+        FWDart = 0
         If udtStyle.NumFTorsoDarts > 0 Then
             FWDart = GetFrontDartWidth(FWaist, FHip)
         End If
