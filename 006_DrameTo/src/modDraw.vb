@@ -105,7 +105,7 @@ Module modDraw
 		End If
 		
 		If udtMeas.BSlope > udtMeas.Cb + 2 Then
-			udtMeas.BSlope = udtMeas.Cb + 1.5
+			udtMeas.BSlope = udtMeas.Cb + 2
 		End If
 		
 		' Cf must be set before FSlope and gdFSlope, which are derived from it.
