@@ -155,8 +155,8 @@ Module modDrawSideWaist
         AddLineBP(BArmDepth, BSideWaist)
 
         If udtStyle.ULength = 1 Or udtStyle.ULength = 3 Then
-            ' This mirrors the front: the first piece ends at the left dart, and both pieces go on
-            ' the lyUBack layer.
+            ' This mirrors the front: the first piece ends at the left dart and goes on the
+            ' lyUBack layer, and the side piece goes on the lyUSBack layer.
             gActiveCAD.SetLayer(-1, lyUBack)
             gActiveCAD.SetColor(-1, colUBack)
 
@@ -164,8 +164,8 @@ Module modDrawSideWaist
             dpP0.Y = BackFinLength
             AddLineBP(dpP0, WaistLeftDart)
 
-            gActiveCAD.SetLayer(-1, lyUBack)
-            gActiveCAD.SetColor(-1, colUBack)
+            gActiveCAD.SetLayer(-1, lyUSBack)
+            gActiveCAD.SetColor(-1, colUSBack)
             AddLineBP(WaistRightDart, BSideWaist)
         End If
     End Sub
