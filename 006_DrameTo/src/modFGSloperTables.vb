@@ -552,13 +552,13 @@ Friend Sub WomenSloperStyleTable()
                 sData = udtStyle.NumBWaistDarts.ToString
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 If udtGuideText.IncludeImageDividers Then
                     row = tblFG.Rows.InsertAfter(nIndex)
@@ -702,13 +702,13 @@ Friend Sub WomenSloperStyleTable()
                 sData = "Back Zipper"
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 row = tblFG.Rows.InsertAfter(nIndex)
                 nIndex = nIndex + 1
@@ -1037,13 +1037,13 @@ Friend Sub WomenSloperStyleTable()
                 sData = udtStyleText.BraCupShape
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.Mastectomy Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Mastectomy Style:"
                     sData = "Yes"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 ' As in the sheath styles, the Dart Override row is added only when the override
                 ' is nonzero.
@@ -1440,13 +1440,13 @@ End Sub
                 sData = "Slack Cut"
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 row = tblFG.Rows.InsertAfter(nIndex)
                 nIndex = nIndex + 1
@@ -1598,13 +1598,13 @@ End Sub
                 sData = "Slack Cut"
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 row = tblFG.Rows.InsertAfter(nIndex)
                 nIndex = nIndex + 1
@@ -1724,13 +1724,13 @@ End Sub
                 sData = udtStyleText.LeotardLegStyle
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.CrotchPanel Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Crotch Panel:"
                     sData = "Yes"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 row = tblFG.Rows.InsertAfter(nIndex)
                 nIndex = nIndex + 1
@@ -2396,13 +2396,13 @@ End Sub
                 sData = udtStyle.NumBWaistDarts.ToString
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 If udtGuideText.IncludeImageDividers Then
                     row = tblFG.Rows.InsertAfter(nIndex)
@@ -2533,13 +2533,13 @@ End Sub
                 sData = "Back Zipper"
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.WildCut Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Back Crotch:"
                     sData = "Wild Cut"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 If udtGuideText.IncludeImageDividers Then
                     row = tblFG.Rows.InsertAfter(nIndex)
@@ -2652,13 +2652,13 @@ End Sub
                 sData = udtStyleText.LeotardLegStyle
                 AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-                row = tblFG.Rows.InsertAfter(nIndex)
-                nIndex = nIndex + 1
                 If udtStyle.CrotchPanel Then
+                    row = tblFG.Rows.InsertAfter(nIndex)
+                    nIndex = nIndex + 1
                     sLabel = "Crotch Panel:"
                     sData = "Yes"
+                    AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
-                AddTableCells(tblFG, nIndex, "StepLabel", "TableBodyStyle", sLabel, sData)
 
                 If udtGuideText.IncludeImageDividers Then
                     row = tblFG.Rows.InsertAfter(nIndex)
