@@ -213,7 +213,7 @@ Module modNecklines
         If udtStyle.FDarts = 0 Then gdpBNeckPt.Y = gdpBNeckPt.Y + BustAdj * 2
 
         If udtStyle.FDarts = 0 Then
-			gdpBShldPt.Y = CDbl(dpP33.Y + BustAdj * 2)
+			gdpBShldPt.Y = CDbl(gdpBShldPt.Y + BustAdj * 2)
 		End If
 		
 	End Sub
