@@ -97,7 +97,7 @@ Module modPantLengths
 			dpP0.X = Ss.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
 			DrawHemlineSeam(dpP0, P1)
 			dpP0.X = Inseam.X + udtSetting.SeamAll : dpP0.Y = Inseam.Y
-			dpP1.X = FCrotchExt + 0.75 - udtSetting.SeamAll : dpP1.Y = CrotchPt.Y - FCrotchExt
+			dpP1.X = FCrotchExt - 0.75 + udtSetting.SeamAll : dpP1.Y = CrotchPt.Y - FCrotchExt
 			Locate(dpP0, dpP1, udtSetting.HemWidth, P0)
 			dpP1.X = dpP0.X - udtSetting.HemWidth : dpP1.Y = Ss.Y
 			If P0.X - dpP0.X <> 0 Then
