@@ -190,7 +190,7 @@ Module modSheathSkirts
             ' The hem is above the hip line, so the seam ends at the hem and never reaches the hip
             ' point.
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
-                If FSideWaist.X < FSideHem.X Then
+                If (giFBodySide = 0 And FSideWaist.X < FSideHem.X) Or (giFBodySide = 1 And FSideWaist.X > FSideHem.X) Then
                     AddLineBP(FSideWaist, FSideHem)
                 ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
                     AddLineBP(FSideWaist, FSideHem)
@@ -529,9 +529,9 @@ Module modSheathSkirts
                 If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
 
                     If BSideWaist.X > BSideHem.X Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X
                         dpP1.Y = BSideHem.Y + 0.25
