@@ -889,7 +889,7 @@ Module modSheathWaistDarts
         dpP0.X = -(FChest - ddSpace)
         dpP0.Y = 0.0
         dpP1.X = -FChest
-        dpP1.Y = -udtSetting.LBDartLength
+        dpP1.Y = -udtSetting.LFDartLength
         DrawDartLeg(dpP0, dpP1)
 
     End Sub
