@@ -210,6 +210,9 @@ Module modSlackStyles
         '
         ' Draw Back Darts
         Select Case udtStyle.NumBWaistDarts
+            Case 0
+                AddLineBP(CbWaistPt, BSideWaist)
+                gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
             Case 1
                 If udtStyle.WildCut Then
                     Call DrawWildCutOneBackPantDart(BSideWaist, CbWaistPt)
