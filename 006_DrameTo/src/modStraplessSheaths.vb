@@ -91,7 +91,7 @@ Module modStraplessSheaths
             ' after the BustAdj raise.
             Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
             FArmDepth.X = FArmDepth.X + 0.5
-            FArmDepth.Y = FArmDepth.Y + (BustAdj * 2) - udtSetting.Armdrop
+            FArmDepth.Y = FArmDepth.Y - udtSetting.Armdrop
 
             ' The waist dart takes the difference between FHip less 0.75 and FWaist, split between
             ' two darts when there are two. Either way it is never narrower than 0.25. For
@@ -302,12 +302,13 @@ Module modStraplessSheaths
             dpP0.Y = 0
             SeparatePieces(2, dpP0)
 
-            ' The back is reached only if nothing above throws. An exception skips it and is not
-            ' rethrown.
+            ' The back is reached only if nothing above throws. An exception skips it and is
+            ' reported.
             StraplessSheathBack(FSideLength)
 
         Catch ex As Exception
             Dim currentMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            GeneralError(currentMethodName, ex)
         End Try
     End Sub
 
@@ -397,9 +398,9 @@ Module modStraplessSheaths
             DrawHemlineSeam(dpP0, dpP1)
 
             dpP0.X = -gdBodyWidth
-            dpP0.Y = FrontFinLength - HemAllowance
+            dpP0.Y = BackFinLength - HemAllowance
             dpP1.X = -gdBodyWidth - udtSetting.SeamAll
-            dpP1.Y = FrontFinLength - HemAllowance
+            dpP1.Y = BackFinLength - HemAllowance
             DrawHemlineSeam(dpP0, dpP1)
 
         End If
