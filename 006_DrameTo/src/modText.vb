@@ -77,7 +77,7 @@ Module modText
 	End Sub
 	Friend Sub DrawPlaceOnFoldText(ByVal dpP0 As Point2d)
 		If udtText.PrintText Then
-			gActiveCAD.SetTextAngle(-1, 90)
+			gActiveCAD.SetTextAngle(-1, DEG2RAD(90))
 			gActiveCAD.SetTextHeight(-1, 0.125)
 			Dim sText As String
 			sText = "Place On Fold"
@@ -95,7 +95,7 @@ Module modText
 			sText = "Foldline"
 			AddTextBP(dpP0, sText)
 			gActiveCAD.SetTextAngle(-1, 0)
-			gActiveCAD.SetTextHeight(-1, 0.125)
+			gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
 		End If
 	End Sub
 	Friend Sub DrawFoldlineTextWithNumbers(ByVal dpP0 As Point2d, ByVal PieceText As String, ByVal dAngle As Double)
@@ -105,7 +105,7 @@ Module modText
 			gActiveCAD.SetTextHeight(-1, 0.125)
 			AddTextBP(dpP0, PieceText)
 			gActiveCAD.SetTextAngle(-1, 0)
-			gActiveCAD.SetTextHeight(-1, 0.125)
+			gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
 		End If
 	End Sub
 	Friend Sub DrawTextToAngle(ByVal dpP0 As Point2d, ByVal dAngle As Double)
