@@ -18,6 +18,8 @@ Module modWaistbands
 
         ' The extensions must be set before the outline is drawn, because they push its two ends
         ' past the front edge at 0 and the back edge at -2(F+B).
+        FExtension = 0
+        BExtension = 0
         WaistbandExtensions(FExtension, BExtension)
 
         dpP0.X = FExtension
@@ -39,7 +41,6 @@ Module modWaistbands
         ' The fold line sits at WaistbandWidth, halfway up the doubled height.
         DrawMarkings(dpP0, dpP1)
 
-        FExtension = 0
         dpP0.X = -gdBWaistLength
         dpP0.Y = 0
         dpP1.X = -gdBWaistLength
@@ -61,9 +62,9 @@ Module modWaistbands
         dpP1.Y = udtSetting.WaistbandWidth * 2
         DrawNotch(dpP0, dpP1)
 
-        dpP0.X = 0
+        dpP0.X = FExtension
         dpP0.Y = udtSetting.WaistbandWidth * 2
-        dpP1.X = 0
+        dpP1.X = FExtension
         dpP1.Y = 0
         AddLineBP(dpP0, dpP1)
 
