@@ -857,7 +857,7 @@ Module modSheathStyles
             LArmMid.Y = ArmscyeTop.Y - 0.25
 
             Select Case udtStyle.FDarts
-                Case 4 To 6
+                Case 4 To 7
                     CalcUpperFrontDarts(NeckPt, ShoulderPt, FUDartPoint, UarmMid, LArmMid, FArmDepth, SideDartAngle, ShoulderRight, ShoulderLeft, ArmscyeTop, ArmscyeBottom)
                 Case Else
                     ArmscyeBottom.X = ArmscyeTop.X
@@ -1114,6 +1114,8 @@ Module modSheathStyles
             Depth = udtMeas.Cb / 2.0#
             'calculate the front side waist point, the front armhole depth and get the front bust dart points
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2.0#
 
@@ -1488,7 +1490,7 @@ Module modSheathStyles
 
         AddLineBP(BNeckPt, ShoulderPt)
 
-        DrawBackArmhole(NeckPt, ShoulderPt, LBArmDepth, LUArmMid, LArmscyeTop)
+        DrawBackArmhole(BNeckPt, ShoulderPt, LBArmDepth, LUArmMid, LArmscyeTop)
 
         AddLineBP(LBArmDepth, LBSideWaist)
         If giGarmentType <> 5 Then DrawSheathBackSkirt(LBSideWaist, BHip)
@@ -1654,7 +1656,7 @@ Module modSheathStyles
 
             Select Case udtStyle.FDarts
                 Case 1, 2
-                    DrawFrontUpperDarts(gdpFNeckPt, RFUDartPoint, SideTop, SideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, SideDartCenter, SideDartPt, FArmDepth)
+                    DrawFrontUpperDarts(gdpFNeckPt, RFUDartPoint, SideTop, SideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, SideDartCenter, SideDartPt, RFArmDepth)
                     AddLineBP(RFArmDepth, SideTop)
                     ' Single-line If with a colon: both assignments run only for WaistFit 3, and
                     ' the Else covers only the AddLineBP. So no lower side-seam segment is drawn
@@ -2120,7 +2122,7 @@ Module modSheathStyles
         dpP0.Y = LBArmDepth.Y
 
         AddArcBP(BNeckPt, dpP0, LBArmDepth)
-        gdFNeckLength = LENGTHOFARC(BNeckPt, dpP0, LBArmDepth)
+        gdBNeckLength = LENGTHOFARC(BNeckPt, dpP0, LBArmDepth)
 
         AddLineBP(LBArmDepth, LBSideWaist)
         If giGarmentType <> 5 Then DrawSheathBackSkirt(LBSideWaist, BHip)
