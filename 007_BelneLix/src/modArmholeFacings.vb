@@ -527,7 +527,7 @@ Module modArmholeFacings
 
         ' P3, the upper inner corner, starts 0.25 along the armhole arc from ArmscyeTop. It is
         ' then turned at a right angle and set FacingWidth from ArmscyeTop.
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
 
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3) 'armhole facing shape
@@ -1449,7 +1449,7 @@ Module modArmholeFacings
         Select Case udtStyle.FDarts
             Case 4
                 Dim Len As Double
-                Len = Len / 2 + udtSetting.ShoulderDartPos
+                Len = LINELENGTH(NeckPt, ShoulderPt) / 2 + udtSetting.ShoulderDartPos
                 Locate(NeckPt, ShoulderPt, Len, ShoulderRight)
 
                 ' Each point is passed with its own distance from FUDartPoint, so the moved point
