@@ -21,6 +21,7 @@ Module modCalcSheathHemlineInt
 
     Friend Sub GetBackDartPointHemInt(WaistLeftDart As modStructures.Point2d, BLDartPoint As modStructures.Point2d, CbHem As modStructures.Point2d, BSideHem As modStructures.Point2d, ByRef BDartPtInt As modStructures.Point2d)
 
+        gbBDartHemInt = False
         Select Case udtStyle.BWaistStyle
             Case 1
                 If BLDartPoint.Y < CbHem.Y Then gbBDartHemInt = True
@@ -61,7 +62,7 @@ Module modCalcSheathHemlineInt
     ''' Finds the front side hem point at the front skirt length from the side waist, or at the yoke
     ''' depth for a yoked dress.
     ''' </summary>
-    Friend Sub CalcFrontSideHemInt(FSideWaist As modStructures.Point2d, FSideHip As modStructures.Point2d, FSideHem As modStructures.Point2d)
+    Friend Sub CalcFrontSideHemInt(FSideWaist As modStructures.Point2d, FSideHip As modStructures.Point2d, ByRef FSideHem As modStructures.Point2d)
 
         Dim dPara1 As Double
 
@@ -82,7 +83,7 @@ Module modCalcSheathHemlineInt
     ''' <summary>
     ''' Back version, using the fourth output of GetSkirtFinLength as the back length.
     ''' </summary>
-    Friend Sub CalcBackSideHemInt(BSideWaist As modStructures.Point2d, BSideHip As modStructures.Point2d, BSideHem As modStructures.Point2d)
+    Friend Sub CalcBackSideHemInt(BSideWaist As modStructures.Point2d, BSideHip As modStructures.Point2d, ByRef BSideHem As modStructures.Point2d)
 
         Dim dPara As Double
 
