@@ -340,15 +340,14 @@ Module modClosureNavigation
             UClosureBtns(5).Enabled = bEnabled
             UClosureBtns(17).Enabled = bEnabled
 
-            ' The button picker is set from the front closure alone. After SetFrontClosureStyles
-            ' this replaces its result, including the enable for back closure 3, and it is decided
-            ' before any reset below changes the closure.
+            ' The button picker is set from the front closure, and back closure 3 keeps it on as in
+            ' SetFrontClosureStyles. It is decided before any reset below changes the closure.
             Select Case udtStyle.UClosure
                 Case 3, 4, 5
                     cmbButton.Enabled = True
 
                 Case Else
-                    cmbButton.Enabled = False
+                    cmbButton.Enabled = (udtStyle.BClosure = 3)
 
             End Select
 
@@ -420,7 +419,10 @@ Module modClosureNavigation
                     UClosureBtns(2).Enabled = False
                     UClosureBtns(17).Enabled = False
                     UClosureBtns(5).Enabled = False
-                    ResetFrontClosureOption()
+                    If Not ((udtStyle.UClosure = 13 And udtStyle.FNeckline = 14) Or _
+                            (udtStyle.UClosure = 12 And udtStyle.FNeckline = 13)) Then
+                        ResetFrontClosureOption()
+                    End If
 
                 Case 24, 25
                     UClosureBtns(3).Enabled = False
