@@ -226,6 +226,7 @@ Friend Module modComboSettings
             cmbNeckPoint.Enabled = False
         Else
             If gbLoadStyle = False Then udtSetting.NeckPoint = udtDefault.NeckPoint
+            If bEnabled Then cmbNeckPoint.Enabled = True
         End If
 
         ' This runs before SetComboNeckPoint because that method reads the sign from this combo's
