@@ -440,7 +440,8 @@ Module modDartsNavigation
                     UFDartBtns(9).Enabled = True
 
                     Select Case udtStyle.FDarts
-                        Case 0, 1, 2, 9
+                        Case 0, 1, 2, 4, 5, 9
+                        Case Else
                             ResetFrontDartOption()
                     End Select
 
@@ -456,6 +457,7 @@ Module modDartsNavigation
 
                     Select Case udtStyle.FDarts
                         Case 0, 4, 5, 6, 7
+                        Case Else
                             ResetFrontDartOption()
                     End Select
 
@@ -562,8 +564,9 @@ Module modDartsNavigation
                     UFDartBtns(11).Enabled = True
 
                     Select Case udtStyle.FDarts
-                        Case 1, 2, 3,
+                        Case 0, 1, 2, 3,
                             9, 11
+                        Case Else
                             ResetFrontDartOption()
                     End Select
 
