@@ -106,6 +106,7 @@ Friend Module modDressBodices
             gdpFSideWaist.Y = FSideWaist.Y
             EmpireFrontWaistline()
 
+            Depth = udtMeas.Cb / 2
             dpP0.X = ShoulderPt.X + 2
             dpP0.Y = Depth + 2
             gsPieceName = "Front"
@@ -252,7 +253,7 @@ Friend Module modDressBodices
             LArmMid.X = ArmscyeTop.X
             LArmMid.Y = ArmscyeTop.Y - 0.25   '20071219
             Select Case udtStyle.FDarts
-                Case 4, 5, 6
+                Case 4, 5, 6, 7
                     ' Draw upper darts
                     CalcUpperFrontDarts(NeckPt, ShoulderPt, FUDartPoint, UarmMid, LArmMid, FArmDepth, SideDartAngle, ShoulderRight, ShoulderLeft, ArmscyeTop, ArmscyeBottom)
                 Case Else
@@ -387,7 +388,7 @@ Friend Module modDressBodices
         UarmMid.Y = ShoulderPt.Y - 0.75
         ArmscyeTop.X = UarmMid.X - 0.25 + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
 
         If udtStyle.WaistFit = 3 Then BSideWaist.X = BArmDepth.X
         gdpBSideWaist.X = BSideWaist.X
@@ -489,7 +490,6 @@ Friend Module modDressBodices
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
             giFBodySide = 1
-            FSideWaist.Y = FSideWaist.Y - udtSetting.Blousing
 
             DrawBustPt()
 
@@ -754,6 +754,8 @@ Friend Module modDressBodices
 
             DrawBustPt()
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
+            ArmscyeBottom.X = ArmscyeTop.X
+            ArmscyeBottom.Y = ArmscyeTop.Y
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, _
                 ArmscyeTop, ArmscyeBottom)
 
@@ -825,10 +827,10 @@ Friend Module modDressBodices
         GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
         Depth = udtMeas.Cb / 2
 
-        CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
-
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
+
+        CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         BSideWaist.Y = -udtSetting.Blousing
 
         Locate(BSideWaist, BArmDepth, BackFinLength, BSideWaist)
@@ -1065,6 +1067,7 @@ Friend Module modDressBodices
     Friend Sub DressShoulderCutOutBack()
         giBBodySide = 0
         GetDressWaistLength(FrontFinLength, BackFinLength)
+        GetBackDartPoint(BUDartPoint, BLDartPoint)
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
@@ -1114,7 +1117,7 @@ Friend Module modDressBodices
         LShoulderPt.Y = ShoulderPt.Y
         LUArmMid.X = LShoulderPt.X + 0.125
         LUArmMid.Y = LShoulderPt.Y - 0.75
-        LArmscyeTop.X = LUArmMid.X + 0.25 + udtSetting.BChestWidth
+        LArmscyeTop.X = LUArmMid.X + 0.25 - udtSetting.BChestWidth
         LArmscyeTop.Y = ArmscyeTop.Y
         LLArmMid.X = LArmscyeTop.X
         LLArmMid.Y = LArmscyeTop.Y - 0.25
