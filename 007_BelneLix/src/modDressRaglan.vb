@@ -99,7 +99,7 @@ Module modDressRaglan
                     SideBottomLength = LINELENGTH(SideBottom, FSideWaist)
                     gdFSideseamLength = SideTopLength + SideBottomLength
                 Case Else
-                    If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
+                    If udtStyle.WaistFit = 3 Then FSideWaist.X = gdpFArmDepth.X
                     If udtStyle.FDarts = 11 Then FSideWaist.X -= 3.0
                     AddLineBP(gdpFArmDepth, FSideWaist)
                     gdFSideseamLength = LINELENGTH(gdpFArmDepth, FSideWaist)
@@ -134,7 +134,7 @@ Module modDressRaglan
 
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, colUBack)
-        GetDressWaistLength(FrontFinLength, BackFinLength)
+        GetEmpireFinLength(FrontFinLength, BackFinLength)
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
