@@ -26,8 +26,7 @@ Module modDressStrapped
 	Private LArmMid As modStructures.Point2d
 	Private UarmMid As modStructures.Point2d
 	''' <summary>
-	''' SideDartAngle is set only in StrappedDressFrontDarts and StrappedDressArmscyePrincessFront.
-	''' StrappedDressFront passes on whatever value the field still holds.
+	''' SideDartAngle is set in each front routine before StrappedFrontNecklines reads it.
 	''' </summary>
 	Private SideDartAngle As Double
 	Private SideDartCenter As modStructures.Point2d
@@ -80,6 +79,7 @@ Module modDressStrapped
 			
 			'~~~ Calculate Perpendicular Side Bust Dart.
 			Call modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+			SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 			
 			'~~Add Cup adjustment to front armscye depth point
 			FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
@@ -402,6 +402,9 @@ Module modDressStrapped
 		Call GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
 		
 		Depth = udtMeas.Cb / 2
+		
+		BArmDepth.X = -(gdBodyWidth - BChest)
+		BArmDepth.Y = Depth
 		
 		'~~~ Create sloper darts.
 		Call CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
@@ -734,8 +737,8 @@ Module modDressStrapped
 		
 		Depth = udtMeas.Cb / 2
 		
-		' Here BArmDepth is set before CalcEmpireBackDarts reads it. In StrappedDressBack it is
-		' set after.
+		' Here BArmDepth is set before CalcEmpireBackDarts reads it. StrappedDressBack sets it
+		' before and again after.
 		BArmDepth.X = -(gdBodyWidth - BChest)
 		BArmDepth.Y = Depth
 		
