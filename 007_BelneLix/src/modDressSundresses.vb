@@ -125,10 +125,10 @@ Friend Module modDressSundresses
                     gdFSideseamLength = SideTopLength + SideBottomLength
                 Case Else
                     If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
-                    ' FDarts 11 moves the front hem side out by 3. This comes before the length is
-                    ' measured, so the length includes it.
-                    If udtStyle.FDarts = 11 Then FSideWaist.X = FSideWaist.X - 3.0#
                     gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
+                    ' FDarts 11 moves the front hem side out by 3. This comes after the length is
+                    ' measured, so the length does not include it.
+                    If udtStyle.FDarts = 11 Then FSideWaist.X = FSideWaist.X - 3.0#
                     AddLineBP(FArmDepth, FSideWaist)
             End Select
             ' Saved in the shared side-waist point before the waistline is drawn.
@@ -234,6 +234,7 @@ Friend Module modDressSundresses
             ' Get the cup size adjustment    
             BustCupAdjustment(BustAdj)
             GetHip(FHip, BHip)
+            GetWaist(FWaist, BWaist)
             GetExtensions(FExtension, BExtension)
             CalcNeckline()
             CalcNeckShoulderPoints(BustAdj)
@@ -443,6 +444,8 @@ Friend Module modDressSundresses
         GetDressWaistLength(FrontFinLength, BackFinLength)
         GetChest(FChest, BChest)
         GetHip(FHip, BHip)
+        GetWaist(FWaist, BWaist)
+        GetBackDartPoint(BUDartPoint, BLDartPoint)
         Depth = udtMeas.Cb / 2.0#
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
@@ -542,7 +545,7 @@ Friend Module modDressSundresses
             Case 3
                 ' Shift the entire finished size waist length to the side bottom
                 ' and increase the arc by the amount indicated
-                ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
+                CurveMid.X = CurveMid.X + udtSetting.YokeGathers
                 YLegMid.X = YLegMid.X + udtSetting.YokeGathers
                 BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
                 ' Puts the armhole depth back at half of Cb, dropping any height the side seam
