@@ -533,6 +533,10 @@ Module modDressesWrap
 			
 			DrawBustPt()
 			
+			If udtStyle.WaistFit = 3 Then
+				FSideWaist.X = FArmDepth.X
+			End If
+			
 			'Draw CF hemline
 			RFSideWaist.X = - FSideWaist.X - 1
 			RFSideWaist.Y = FSideWaist.Y
