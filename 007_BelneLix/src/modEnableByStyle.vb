@@ -669,6 +669,19 @@ Module modEnableByStyle
                 Case 0, 6
                     chkCfBoxPleat.Enabled = True
             End Select
+            If udtStyle.PanelStyle > 0 Then
+                If udtStyle.PanelStyle = 1 Then
+                    chkCfBoxPleat.Enabled = False
+                    chkCfBoxPleat.Checked = False
+                    udtStyle.CFBoxPleat = False
+                ElseIf udtStyle.PanelStyle = 2 And udtStyle.InsetPanel = 1 Then
+                    chkCfBoxPleat.Enabled = False
+                    chkCfBoxPleat.Checked = False
+                    udtStyle.CFBoxPleat = False
+                Else
+                    If udtStyle.UClosure = 0 Then chkCfBoxPleat.Enabled = True
+                End If
+            End If
 
             'Disable the rear center panel pleats for open center
             Select Case udtStyle.BClosure
@@ -727,19 +740,6 @@ Module modEnableByStyle
                     chkCfBoxPleat.Checked = False
                     udtStyle.CFBoxPleat = False
             End Select
-            If udtStyle.PanelStyle > 0 Then
-                If udtStyle.PanelStyle = 1 Then
-                    chkCfBoxPleat.Enabled = False
-                    chkCfBoxPleat.Checked = False
-                    udtStyle.CFBoxPleat = False
-                ElseIf udtStyle.PanelStyle = 2 And udtStyle.InsetPanel = 1 Then
-                    chkCfBoxPleat.Enabled = False
-                    chkCfBoxPleat.Checked = False
-                    udtStyle.CFBoxPleat = False
-                Else
-                    If udtStyle.UClosure = 0 Then chkCfBoxPleat.Enabled = True
-                End If
-            End If
             Select Case udtStyle.HemShape
                 Case 10
                     chkCbBoxPleat.Enabled = False
