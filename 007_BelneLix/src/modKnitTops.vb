@@ -73,10 +73,8 @@ Module modKnitTops
             Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom)
             FSideWaist.X = FArmDepth.X
             gdpFSideWaist.X = FSideWaist.X
-            ' Only waist style 1 sets Y here. Otherwise the field keeps the Y it already holds.
-            If udtStyle.FWaistStyle = 1 Then
-                FSideWaist.Y = FrontFinLength
-            End If
+            ' The side waist Y is set to the rib join for every waist style.
+            FSideWaist.Y = FrontFinLength
             AddLineBP(FArmDepth, FSideWaist)
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             dpP0.X = 0
@@ -128,9 +126,7 @@ Module modKnitTops
         BArmDepth.Y = Depth
 
         BSideWaist.X = BArmDepth.X
-        If udtStyle.BWaistStyle = 1 Then
-            BSideWaist.Y = BackFinLength
-        End If
+        BSideWaist.Y = BackFinLength
         gdpBSideWaist.X = BSideWaist.X
         ' Uses the front side seam length from InsetTopFront, so the back must be drafted after
         ' the front for the side seams to match.
