@@ -25,7 +25,7 @@ Partial Module modLoadListBoxes
             'yoke - restricted items
             If udtStyle.FYoke Then
                 ' Yoke designs get only this short list and leave the method here. That skips the
-                ' preset section and the reselection of the stored neckline at the end. Seam value
+                ' preset section, so the stored neckline is reselected before leaving. Seam value
                 ' 3 gives three entries and 2 gives seven. Any other value, zero included, gives
                 ' the ten-entry list.
                 Select Case udtStyle.YokeSeam
@@ -56,6 +56,7 @@ Partial Module modLoadListBoxes
                 End Select
 
                 'quit here
+                lstFNeckStyles.SelectedItem = udtStyleText.FNeckline
                 Exit Sub
             End If
 
