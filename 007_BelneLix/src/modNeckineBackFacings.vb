@@ -59,6 +59,9 @@ Module modNeckineBackFacings
             ' The empty case means these named styles never draw a back shoulder line from this
             ' routine.
             Case "Asymmetry 1", "Rectangles 1", "Arcs 1", "Flower Power 1"
+                BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
+                BShoulderPt.X = gdpBShldPt.X : BShoulderPt.Y = gdpBShldPt.Y
+                If gbComboFacing = True Then Locate(BNeckPt, BShoulderPt, gdFShLth, BShoulderPt)
             Case Else
                 ' Necklines 13 and 16 get no separate shoulder line here because
                 ' DrawBackUpperOutsideEdge draws their edge down from the shoulder point or the
@@ -68,9 +71,9 @@ Module modNeckineBackFacings
                 End If
         End Select
 
-        ' The upper edge gets BackFinLength unchanged, while the neckline, center back lines and
-        ' lower edge all get it less CbExtension.
-        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+        ' The upper edge, neckline, center back lines and lower edge all get BackFinLength less
+        ' CbExtension.
+        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
         DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
 
         ' Seams are added only after the outline pieces on layer 139 are drawn, and a SeamAll of
@@ -233,7 +236,7 @@ Module modNeckineBackFacings
                             dpP1.Y = BShoulderCurve.Y
                         Case Else
                             dpP1.X = -gdBodyWidth
-                            dpP1.Y = CbNeckPt.Y - udtSetting.FacingWidth
+                            dpP1.Y = BShoulderCurve.Y
                     End Select
                     Call AddLineBP(dpP0, dpP1)
                 Case 16
@@ -437,7 +440,7 @@ Module modNeckineBackFacings
                         dpP0.Y = LowerCurve.Y
                         AddLineBP(dpP0, LowerCurve)
                     Case 1, 4, 10, 11, 17, 43
-                        If udtStyle.BClosure = 3 And udtStyle.HemShape = 7 Or udtStyle.HemShape = 9 Then
+                        If udtStyle.BClosure = 3 And (udtStyle.HemShape = 7 Or udtStyle.HemShape = 9) Then
                         Else
                             dpP0.X = CbNeckPt.X + udtSetting.FacingWidth
                             dpP0.Y = CbNeckPt.Y - udtSetting.FacingWidth
