@@ -121,7 +121,7 @@ Module modNecklineClosuresBack
                         dpP1.X = -(gdBodyWidth - 0.5)
                         dpP1.Y = 0
                         AddLineBP(dpP0, dpP1)
-                        AddLineBP(dpCbNeckPt, dpP1)
+                        AddLineBP(dpCbHemAtWaist, dpP1)
                     Case Else
                         'Center back cut on fold (conventional fitting)
                         dpP1.X = -(gdBodyWidth - 0.5)
