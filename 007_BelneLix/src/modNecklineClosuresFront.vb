@@ -80,7 +80,7 @@ Module modNecklineClosuresFront
                 gActiveCAD.SetLayer(-1, 101)
                 gActiveCAD.SetColor(-1, colUCFront)
                 dpP0.X = CfNeckPt.X
-                dpP0.Y = FUDartPoint.Y + 0.25
+                dpP0.Y = dpP0.Y + 0.25
                 DrawAlternateCenterFront(CfNeckPt, dpP0.Y, FExtension, 101, colUCFront)
                 gActiveCAD.SetLayer(-1, 100)
                 gActiveCAD.SetColor(-1, colUFront)
@@ -788,7 +788,7 @@ Module modNecklineClosuresFront
                 LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
                 LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
 
-                LegLength = LINELENGTH(FUDartPoint, gdpCenterTop)
+                LegLength = LINELENGTH(FUDartPoint, gdpCenterBottom)
                 LinePt(FUDartPoint, gdpCenterBottom, LegLength, SideDartAngle, gdpCenterTop)
 
                 modFunctionCalls.AddLineBP(CfNeckPt, gdpCenterTop)
@@ -1639,7 +1639,7 @@ Module modNecklineClosuresFront
             Case 2, 17, 100
                 DrawFrontZipperClosure(FExtension, CfNeckPt, CfHem, 0, iLayerNum, LayerColor)
             Case 12
-                DrawSurpliceClosure(FExtension, CfWaistPt, CfHem, iLayerNum, LayerColor)
+                DrawSurpliceClosure(FExtension, gdpFNeckPt, CfHem, iLayerNum, LayerColor)
             Case 5
                 DrawButtonPlacketClosure(FExtension, CfNeckPt, CfHem, iLayerNum, LayerColor)
             Case 8
