@@ -917,7 +917,7 @@ Module modNecklineFacings
 							dpP1.X = -fFacingWidth - udtSetting.SeamAll
 							dpP1.Y = FrontFinLength - udtSetting.SeamAll
 							Call modMarkings.DrawMarkings(dpP0, dpP1)
-							dpP0.X = -fFacingWidth
+							dpP0.X = 0
 							dpP0.Y = FrontFinLength - udtSetting.SeamAll
 							dpP1.X = -fFacingWidth - udtSetting.SeamAll
 							dpP1.Y = FrontFinLength - udtSetting.SeamAll
