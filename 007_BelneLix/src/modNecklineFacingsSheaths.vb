@@ -994,7 +994,7 @@ Module modNecklineFacingsSheaths
 
 		Call GetExtensions(FExtension, BExtension)
 
-		Call DrawAlternateCenterBack(CBNeckPt, CenterBackLength, HemAllowance, 139, colFacingBack)
+		Call DrawAlternateCenterBack(CBNeckPt, CenterBackLength, BExtension, 139, colFacingBack)
 
 		gActiveCAD.SetLayer(-1, 139)
 		gActiveCAD.SetColor(-1, colFacingBack)
@@ -1307,6 +1307,9 @@ Module modNecklineFacingsSheaths
 		Depth = udtMeas.Cb / 2
 
 		BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
+		' This runs before BackFinLength is taken from BArmDepth.Y, so the closure 0/1 finish line
+		' uses the adjusted arm depth.
+		Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
 		' Closures 0 and 1 end the facing FacingWidth below the arm depth. Others take the skirt
 		' fin length and add a centre-back strip FacingWidth wide.
@@ -1318,9 +1321,6 @@ Module modNecklineFacingsSheaths
 		End Select
 
 		HemAllowance = udtSetting.SeamAll
-		' This runs after BackFinLength was taken from BArmDepth.Y, so the closure 0/1 finish line
-		' uses Depth = Cb/2, not the adjusted arm depth.
-		Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
 		Call StrappedBackNecklines(BackFinLength, 139, colFacingBack)
 
