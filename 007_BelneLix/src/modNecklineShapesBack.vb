@@ -85,6 +85,11 @@ Module modNecklineShapesBack
                         BShoulderPt.X = -(gdBodyWidth + (gdBodyWidth - Math.Abs(BShoulderPt.X)))
                         dpP1.X = CBNeckPt.X - 0.5
                         dpP1.Y = CBNeckPt.Y
+
+                        dpP0.X = BShoulderPt.X + 1
+                        dpP0.Y = BShoulderPt.Y
+                        AddLineBP(BShoulderPt, dpP0)
+                        AddArcBP(CBNeckPt, dpP1, dpP0)
                     Case Else
                         dpP1.X = CBNeckPt.X + 0.5
                         dpP1.Y = CBNeckPt.Y
@@ -395,7 +400,7 @@ Module modNecklineShapesBack
                                 AddArcBP(CBNeckPt, dpP1, gdpLeftBackDt)
                         End Select
 
-                        LegLength = LENGTHOFARC(dpP0, dpP1, gdpLeftBackDt)
+                        LegLength = LENGTHOFARC(CBNeckPt, dpP1, gdpLeftBackDt)
                         Locate(gdpRightBackDt, BNeckPt, 0.25, P0)
                         P0.Y = P0.Y - 0.1
                         Select Case giGarmentType
@@ -992,7 +997,7 @@ Module modNecklineShapesBack
 
                 gActiveCAD.SetLayer(-1, 104)
                 gActiveCAD.SetColor(-1, colUBack)
-                AddLineBP(dpP0, NeckInt2)
+                AddLineBP(BElbowPt, NeckInt2)
             Case Else
                 dpP1.X = -(gdBodyWidth - 0.25) + udtSetting.BNeckWidth
                 dpP1.Y = BElbowPt.Y + udtSetting.BNeckHeight
@@ -1006,7 +1011,7 @@ Module modNecklineShapesBack
                 ' BWaistDartPt as NeckInt1, which keeps the dart legs equal.
                 LegLength = LINELENGTH(BWaistDartPt, NeckInt1)
                 Locate(BWaistDartPt, gdpBShoulderDtPt, LegLength, NeckInt2)
-                AddArcBP(dpP0, dpP1, NeckInt2)
+                AddArcBP(BElbowPt, dpP1, NeckInt2)
         End Select
     End Sub
 
