@@ -246,7 +246,7 @@ Module modPantsNavigation
                 ' flare combo again for Contoured. The flare value of 3 is kept.
                 cmbPantFlare.Enabled = True
 
-                cmbLength.Text = udtDefault.PantAnkleLen.ToString
+                cmbLength.Text = CInt(udtDefault.PantAnkleLen * udtGlobal.dUnits).ToString
                 udtSetting.PantsFinLength = udtDefault.PantAnkleLen
 
                 udtSetting.PantFlare = 3
@@ -1188,7 +1188,7 @@ Module modPantsNavigation
                 WaistBtns(udtStyle.LWaist).Checked = True
 
                 udtStyle.WaistFit = 3
-                udtStyleText.WaistDart = "Unfitted"
+                udtStyleText.WaistFit = "Unfitted"
                 WaistFitBtns(3).Checked = True
 
         End Select
@@ -1621,7 +1621,7 @@ Module modPantsNavigation
 
                     Select Case udtStyle.PantsHemline
 
-                        Case 5
+                        Case 1
 
                             udtStyle.PantsHemline = 0
                             udtStyleText.PantsHemline = "None"
