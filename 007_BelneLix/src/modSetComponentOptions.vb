@@ -213,13 +213,13 @@ Module modSetComponentOptions
             cmbRuffleGathers.Enabled = False
         End If
 
+        Try
         Select Case giGarmentType
             Case GT_Dress_Skirt, GT_Wrap_Skirt
                 ' Dress and wrap skirts keep FinLength as the whole displayed length. Other
                 ' garment types store only the part below Cb, matching the Cb added in
                 ' SetSheathLength. cmbLength.Text must hold a number, because CInt throws
-                ' otherwise and this routine has no handler, so the flag reset at the end would be
-                ' skipped.
+                ' otherwise; the flag is still reset in the Finally block below.
                 udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits)
             Case Else
                 ' This reverses SetSheathLength, so the stored value is rounded on the way back.
@@ -228,9 +228,11 @@ Module modSetComponentOptions
                 udtSetting.FinLength = CInt(CInt(cmbLength.Text) / udtGlobal.dUnits - udtMeas.Cb)
         End Select
 
+        Finally
         ' This must stay the last step. Leaving it True would stop the other routines from ever
         ' refreshing hem treatments again.
         gbSetHemTreatment = False
+        End Try
 
 
     End Sub
