@@ -988,6 +988,7 @@ Friend Sub SheathFlaredSkirtFront(ByRef CfHem As Point2d, ByRef FSideWaist As Po
                     dpP1.X = CfHem.X + 3
                     dpP1.Y = CfHem.Y
                     DrawHemlineCurve(CfHem, dpP1, FSideHem)
+                    gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
             End Select
             With udtStyle
                 If .FNeckline = 29 Then
@@ -1472,9 +1473,9 @@ Friend Sub SheathPrincessStraightSkirtBack(ByRef BLDartPoint As Point2d, ByRef W
                 With udtStyle
                     If .WaistFit = 1 Or .WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
-                            AddLineBP(BSideWaist, BSideHip)
-                        ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                            AddLineBP(FSideWaist, BSideHip)
+                            AddLineBP(BSideWaist, BSideHem)
+                        ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                            AddLineBP(BSideWaist, BSideHem)
                         Else
                             dpP1.X = BSideHem.X
                             dpP1.Y = BSideHem.Y + 0.25
@@ -1489,8 +1490,8 @@ Friend Sub SheathPrincessStraightSkirtBack(ByRef BLDartPoint As Point2d, ByRef W
                     If .WaistFit = 1 Or .WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
                             AddLineBP(BSideWaist, BSideHip)
-                        ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                            AddLineBP(FSideWaist, BSideHip)
+                        ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                            AddLineBP(BSideWaist, BSideHip)
                         Else
                             dpP1.X = BSideHem.X
                             dpP1.Y = BSideHem.Y + 0.25
@@ -1505,9 +1506,9 @@ Friend Sub SheathPrincessStraightSkirtBack(ByRef BLDartPoint As Point2d, ByRef W
                 With udtStyle
                     If .WaistFit = 1 Or .WaistFit = 2 Then
                         If BSideWaist.X > BSideHem.X Then
-                            AddLineBP(BSideWaist, BSideHip)
-                        ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                            AddLineBP(FSideWaist, BSideHip)
+                            AddLineBP(BSideWaist, BSideHem)
+                        ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                            AddLineBP(BSideWaist, BSideHem)
                         Else
                             dpP1.X = BSideHem.X
                             dpP1.Y = BSideHem.Y + 0.25
@@ -1785,10 +1786,9 @@ Friend Sub SheathPrincessFlaredSkirtFront(ByRef DartPoint As Point2d, ByRef Wais
         dpP1.X = SideFrontHem.X - 3
         dpP1.Y = FrontFinLength
         DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
-        ' gdHemLength is written by SheathPrincessFlaredSkirtBack. This front total therefore
-        ' includes whatever that routine last stored, and the order in which front and back are
-        ' drawn changes the value.
-        gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdBHemlineExt
+        ' The side-panel hem length plus gdFHemlineExt. The centre-panel hem is added further
+        ' below.
+        gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
         Select Case giGarmentType
             Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 100)
@@ -1959,14 +1959,16 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
                     LinePt(SideBLDartPoint1, dpP1, LegLength, dAngle, BSideHem)
                     AddLineBP(SideBLDartPoint1, BSideHem)
 
-                    AddLineBP(WaistRightDart, BLDartPoint)
-
                     If .FlareDepth >= .LBDartLength Then
                         SideBLDartPoint0.X = BLDartPoint.X
                         SideBLDartPoint0.Y = BLDartPoint.Y
                         LegLength = LINELENGTH(SideBLDartPoint0, SideBackHem)
                         LinePt(SideBLDartPoint0, SideBackHem, LegLength, -dAngle, SideBackHem)
-                        AddLineBP(WaistRightDart, BLDartPoint)
+                        Select Case giGarmentType
+                            Case 3
+                            Case Else
+                                AddLineBP(WaistRightDart, BLDartPoint)
+                        End Select
                         AddLineBP(SideBLDartPoint0, SideBackHem)
                         FilledCircleMarking(BLDartPoint)
 
@@ -1976,7 +1978,11 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
 
                         LegLength = LINELENGTH(SideBLDartPoint0, SideBackHem)
                         LinePt(SideBLDartPoint0, SideBackHem, LegLength, -dAngle, SideBackHem)
-                        AddLineBP(WaistRightDart, BLDartPoint)
+                        Select Case giGarmentType
+                            Case 3
+                            Case Else
+                                AddLineBP(WaistRightDart, BLDartPoint)
+                        End Select
                         AddLineBP(SideBLDartPoint0, SideBackHem)
                         FilledCircleMarking(BLDartPoint)
                     End If
@@ -2004,6 +2010,7 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
                         FilledCircleMarking(BLDartPoint)
 
                     Else
+                        SideBLDartPoint0.X = BLDartPoint.X
                         SideBLDartPoint0.Y = BLDartPoint.Y
                         LegLength = LINELENGTH(SideBLDartPoint0, SideBackHem)
                         LinePt(SideBLDartPoint0, SideBackHem, LegLength, -dAngle, SideBackHem)
@@ -2042,7 +2049,7 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
         dpP1.X = SideBackHem.X + 3
         dpP1.Y = BackFinLength
         DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
-        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+        gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
         Select Case giGarmentType
             Case 1, 2, 4, 7
                 gActiveCAD.SetLayer(-1, 104)
@@ -2071,7 +2078,7 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf .FlareDepth <= .LFDartLength Then
+            ElseIf .FlareDepth <= .LBDartLength Then
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
 
@@ -2105,8 +2112,9 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
                 dpP1.Y = BackFinLength - 0.05
                 DrawHemline(CbHem, BCenterHem)
                 ' Measures the centre-back panel hem with a guide point 0.25 in and 0.05 below.
-                ' SheathPrincessFlaredSkirtFront reads this value.
+                ' It is added to the side-panel total in gdBHemline.
                 gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                gdBHemline = gdBHemline + gdHemLength
                 With udtSetting
                     If .SeamAll > 0 Then
                         DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, SideBLDartPoint1, BCenterHem, SideBackHem, BSideHem)
@@ -2307,7 +2315,7 @@ Friend Sub SheathRightStraightSkirtForWaist(ByRef DartPoint As Point2d, ByVal dA
             LocatePtArc(FSideWaist, dpP1, SideHip, Math.Abs(FrontFinLength), SideHem)
             If FSideWaist.X > SideHip.X Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHem)
@@ -2323,7 +2331,7 @@ Friend Sub SheathRightStraightSkirtForWaist(ByRef DartPoint As Point2d, ByVal dA
             LocatePtArc(FSideWaist, dpP1, SideHip, Math.Abs(FrontFinLength), SideHem)
             If FSideWaist.X > SideHip.X Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Math.Abs(SideHip.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(SideHip.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHem)
@@ -2337,7 +2345,7 @@ Friend Sub SheathRightStraightSkirtForWaist(ByRef DartPoint As Point2d, ByVal dA
             LinePt(DartPoint, SideHip, LegLength, dAngle, SideHip)
             If FSideWaist.X > dpP1.X Then
                 AddLineBP(FSideWaist, SideHip)
-            ElseIf Math.Abs(dpP1.X - FSideWaist.X) > 0.1 Then
+            ElseIf Math.Abs(dpP1.X - FSideWaist.X) < 0.1 Then
                 AddLineBP(FSideWaist, SideHip)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHip)
@@ -2600,9 +2608,9 @@ Friend Sub SheathPrincessPanelStraightSkirtBack(ByRef BUDartPoint As Point2d, By
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = -.FinLength
             If BSideWaist.X > BSideHem.X Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 dpP1.Y = BSideHem.Y + 0.25
@@ -2613,15 +2621,15 @@ Friend Sub SheathPrincessPanelStraightSkirtBack(ByRef BUDartPoint As Point2d, By
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
                     AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHip)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
                 End If
             Else
-                If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = FrontFinLength
+                If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = -.FinLength
                 If Not BSideWaist.Y = BSideHem.Y Then AddLineBP(BSideWaist, BSideHem)
             End If
         ElseIf BSideHem.Y > -.HipDepth Then
@@ -2629,16 +2637,16 @@ Friend Sub SheathPrincessPanelStraightSkirtBack(ByRef BUDartPoint As Point2d, By
             If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = -.FinLength
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
                 End If
             Else
-                If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = FrontFinLength
+                If Not (giGarmentType = 3) And Not udtStyle.ULength = 4 Then BSideHem.Y = -.FinLength
                 If Not BSideWaist.Y = BSideHem.Y Then AddLineBP(BSideWaist, BSideHem)
             End If
         Else
@@ -2696,7 +2704,7 @@ Friend Sub SheathPrincessPanelFlaredSkirtFront(ByVal FUDartPoint As Point2d, ByV
     FSideHem.Y = 0
 
     Select Case giGarmentType
-        Case 2, 4, 7
+        Case 1, 2, 4, 7
             gActiveCAD.SetLayer(-1, 103)
             gActiveCAD.SetColor(-1, colUSSFront)
         Case 3, 8
@@ -2875,7 +2883,7 @@ Friend Sub SheathPrincessPanelFlaredSkirtFront(ByVal FUDartPoint As Point2d, ByV
     ' Side-panel hem length, kept for the total at the end.
     Dim LegLength0 As Double = LINELENGTH(FSideHem, SideDartHem)
     Select Case giGarmentType
-        Case 2, 4, 7
+        Case 1, 2, 4, 7
             gActiveCAD.SetLayer(-1, 102)
             gActiveCAD.SetColor(-1, colUSFront)
         Case 3, 8
@@ -2982,7 +2990,7 @@ Friend Sub SheathPrincessPanelFlaredSkirtFront(ByVal FUDartPoint As Point2d, ByV
     Dim LegLength1 As Double = LINELENGTH(SideCenterHem, SideFrontHem)
 
     Select Case giGarmentType
-        Case 2, 4, 7
+        Case 1, 2, 4, 7
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
         Case 3, 8
@@ -3327,17 +3335,17 @@ Friend Sub SheathPrincessPanelFlaredSkirtBack(ByVal BUDartPoint As Point2d, ByVa
             SideBLDartPoint1.X = SideBLDartPoint.X
             SideBLDartPoint1.Y = SideBLDartPoint.Y
 
-            AddLineBP(SideWaistRightDart, SideBLDartPoint)
+            AddLineBP(SideWaistLeftDart, SideBLDartPoint)
             LegLength = LINELENGTH(SideBLDartPoint0, SideCenterHem)
-            LinePt(SideBLDartPoint0, SideCenterHem, LegLength, -dAngle, SideCenterHem)
+            LinePt(SideBLDartPoint0, SideCenterHem, LegLength, dAngle, SideCenterHem)
             AddLineBP(SideBLDartPoint0, SideCenterHem)
 
             SideBLDartPoint0.X = BLDartPoint.X
             SideBLDartPoint0.Y = BLDartPoint.Y
-            AddLineBP(BLDartPoint, WaistLeftDart)
+            AddLineBP(BLDartPoint, WaistRightDart)
             AddLineBP(BLDartPoint, SideBLDartPoint0)
             LegLength = LINELENGTH(SideBLDartPoint0, SideBackHem)
-            LinePt(SideBLDartPoint0, SideBackHem, LegLength, dAngle, SideBackHem)
+            LinePt(SideBLDartPoint0, SideBackHem, LegLength, -dAngle, SideBackHem)
             SideBackHem.Y = SideCenterHem.Y
             AddLineBP(SideBLDartPoint0, SideBackHem)
             FilledRectangleMarking(BLDartPoint)
@@ -3376,7 +3384,7 @@ Friend Sub SheathPrincessPanelFlaredSkirtBack(ByVal BUDartPoint As Point2d, ByVa
         LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
         BCenterHem.Y = BackFinLength
         AddLineBP(BLDartPoint, BCenterHem)
-    ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+    ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
         AddLineBP(WaistLeftDart, BLDartPoint)
         FilledCircleMarking(BLDartPoint)
         BCenterHem.X = BLDartPoint.X
