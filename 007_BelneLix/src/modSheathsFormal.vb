@@ -426,6 +426,8 @@ Module modSheathsFormal
 
         Try
 
+            giFBodySide = 0
+
             GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength, HemAllowance)
             BustCupAdjustment(BustAdj)
 
@@ -1065,7 +1067,7 @@ Module modSheathsFormal
         ArmscyeTop.X = UarmMid.X - (1 / 4) + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - BArmDepth.Y) / 2) + udtSetting.BChestLevel
 
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
+        DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop)
 
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
