@@ -113,6 +113,10 @@ Module modSheathsStrapped
             '' get a point locating the side bust dart
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
+            ' This front keeps the bust dart at the side and rotates nothing, so the neckline
+            ' gets no dart angle.
+            SideDartAngle = 0
+
             'Modify the front depth point by adding in the bust cup adjustment
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
@@ -962,7 +966,7 @@ Module modSheathsStrapped
 
         ' Locate points to draw grainline
         dpP0.X = BArmDepth.X - 3 : dpP0.Y = BArmDepth.Y
-        dpP1.X = BArmDepth.X - 3 : dpP1.Y = FrontFinLength + 3
+        dpP1.X = BArmDepth.X - 3 : dpP1.Y = BackFinLength + 3
         DrawGrainline(dpP0, dpP1)
 
         ' add waist darst to front torso pattern piece from sheath waiste dart library
