@@ -920,18 +920,17 @@ Module modShirtStyles
 
             'Waist and Side Seam
 
-            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
-                ' The side seam is drawn only for waist fits 1 and 2, but its length is stored
+            ' For fit 3 the side waist is moved under the underarm before the seam is drawn and
+            ' measured, so gdFSideseamLength uses the moved position.
+            If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
+
+            If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Or udtStyle.WaistFit = 3 Then
+                ' The side seam is drawn only for waist fits 1, 2 and 3, but its length is stored
                 ' below for every fit.
                 AddLineBP(FArmDepth, FSideWaist)
             End If
 
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
-
-
-            ' For fit 3 the side waist is moved under the underarm after the seam length was
-            ' measured, so gdFSideseamLength keeps the earlier position.
-            If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
 
 
             'slot waistline
