@@ -359,6 +359,8 @@ Module modSkirtNavigation
 		' still holds 4 is cleared to 0.
 		If udtStyleText.LStyle = "Wrap" Then
 			udtStyle.LClosure = 4
+			udtStyleText.LClosure = LClosureBtns(udtStyle.LClosure).Text
+			LClosureBtns(udtStyle.LClosure).Checked = True
 		Else
 			If udtStyle.LClosure = 4 Then
 				udtStyle.LClosure = 0
@@ -417,7 +419,7 @@ Module modSkirtNavigation
 				WaistBtns(5).Enabled = False
 				WaistBtns(7).Enabled = False
 				Select Case udtStyle.LWaist
-					Case 5, 6, 15
+					Case 5, 6, 7
 						udtStyle.LWaist = 1
 						udtStyleText.LWaistline = "Casing"
 				End Select
@@ -438,7 +440,7 @@ Module modSkirtNavigation
 				EnableWaistlines(True)
 				WaistBtns(7).Enabled = False
 				WaistBtns(5).Enabled = False
-				If udtStyle.LWaist <> 7 And udtStyle.LWaist <> 5 Then
+				If udtStyle.LWaist = 7 Or udtStyle.LWaist = 5 Then
 					udtStyle.LWaist = 2
 					udtStyleText.LWaistline = "Waistband"
 				End If
