@@ -104,6 +104,12 @@ Module modTrainStyles
         '1. Make trainline
         DrawCB(CbWaist, CbHem)
 
+        '2. Make xdata on the trainline
+        bReturnVal = gActiveCAD.Last(glEHandle0)
+        If bReturnVal = True Then
+            SetMirrorLineXData(glEHandle0)
+        End If
+
         ' The fold line is extended by SeamAll past both the waist and the hem so it reaches the
         ' seam allowance edge. This is skipped when SeamAll is 0 or less.
         If udtSetting.SeamAll > 0 Then
@@ -113,13 +119,6 @@ Module modTrainStyles
             dpP0.X = CbHem.X
             dpP0.Y = CbHem.Y - udtSetting.SeamAll
             DrawCB(dpP0, CbHem)
-        End If
-
-
-        '2. Make xdata on the trainline
-        bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal = True Then
-            SetMirrorLineXData(glEHandle0)
         End If
 
         'Drawing back waist
@@ -542,7 +541,7 @@ Module modTrainStyles
         LocatePtArc(midpoint, Formula, MidCbWaist, 0.25, P2)
         LocatePtArc(MidCbWaist, Formula, midpoint, 0.25, P3)
 
-        AddLineBP(midpoint, F2)
+        AddArcBP(midpoint, P2, F2)
         AddLineBP(F2, BCenterHem)
 
         'Flare pivot point
@@ -1233,13 +1232,13 @@ Module modTrainStyles
 
         dpP0.X = (udtSetting.GodetHeight + udtSetting.TrainLength) * 2
         dpP0.Y = 0
-        dpP1.X = udtSetting.GodetHeight
-        dpP1.Y = udtSetting.GodetHeight
+        dpP1.X = udtSetting.GodetHeight + udtSetting.TrainLength
+        dpP1.Y = udtSetting.GodetHeight + udtSetting.TrainLength
         dpP2.X = 0
         dpP2.Y = 0
 
-        ' Arc over the straight edge passing through (GodetHeight, GodetHeight); its ends are the
-        ' two ends of the straight edge.
+        ' Arc over the straight edge passing through the apex (GodetHeight + TrainLength,
+        ' GodetHeight + TrainLength); its ends are the two ends of the straight edge.
         AddArcBP(dpP0, dpP1, dpP2)
         dpP0.X = udtSetting.GodetHeight
         dpP0.Y = 0
