@@ -370,6 +370,7 @@ Friend Module CADMouseEvents
             gActiveCAD.RedrawTool()
 
             'End of operation, cleanup...
+            Dim lClosingTool As Long = glCurrUserTool
             Select Case glCurrUserTool
                 ' These two tools also abort the engine operation, and glPrevUserTool records
                 ' them.
@@ -390,7 +391,7 @@ Friend Module CADMouseEvents
             udtFormSettings.formDockerPt.X = frmDocker.Location.X
             udtFormSettings.formDockerPt.Y = frmDocker.Location.Y
 
-            Select Case glCurrUserTool
+            Select Case lClosingTool
                 Case CTypes.cmObjectInfo
                     frmObjectInfo.Dispose()
                 Case Else
@@ -593,7 +594,7 @@ Friend Module CADMouseEvents
                     Case CTypes.cmEndPoint, CTypes.cmMidPoint, CTypes.cmIntersection
                         If CmdID = glCurrSnapTool Then
                             lblCmd.Text = ""
-                            glCurrZoomTool = 0
+                            glCurrSnapTool = 0
                         End If
                 End Select
 
