@@ -190,7 +190,7 @@ Module PDSBook
         InsertHelpRow("<span class=""txt-dkgreenbold"">SNAPPING</span> is indicated when an exact location or point is required to execute the command correctly.", sBodyText)
 
         CreateBulletListRowHTML(sColSpan, sBodyText)
-        AppendBulletItemHTMLArrow(GetArrowColor, "To <span class=""txt-dkbluebold""><span class=""txt-dkbluebold"">CLICK</span>, press down on the <span class=""txt-dkbluebold"">LEFT</span> mouse button and then, without dragging the mouse, let up the <span class=""txt-dkbluebold"">LEFT</span> mouse button.", sBodyText)
+        AppendBulletItemHTMLArrow(GetArrowColor, "To <span class=""txt-dkbluebold"">CLICK</span>, press down on the <span class=""txt-dkbluebold"">LEFT</span> mouse button and then, without dragging the mouse, let up the <span class=""txt-dkbluebold"">LEFT</span> mouse button.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "To <span class=""txt-dkgreenbold"">SNAP</span>, move the cursor near the object or point and press down on the <span class=""txt-dkgreenbold"">RIGHT</span> mouse button and then let up the <span class=""txt-dkgreenbold"">RIGHT</span> mouse button.  The <span class=""txt-dkgreenbold"">RIGHT</span> mouse button has been programmed with the Snap to Nearest Point command.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "Watch the <span class=""txt-dkbluebold"">COMMAND LINE</span> for instructions on when to <span class=""txt-dkbluebold"">CLICK</span> and when to <span class=""txt-dkgreenbold"">SNAP</span>.", sBodyText)
         EndBulletListRowHTML(sBodyText)
@@ -272,6 +272,7 @@ Module PDSBook
         AppendBulletItemHTMLArrow(GetArrowColor, "<span class=""txt-dkbluebold"">ESCAPE KEY:</span> Press the <span class=""txt-dkbluebold"">ESCAPE</span> key to indicate completion of a task or to abort a command.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "<span class=""txt-dkbluebold"">DELETE KEY:</span> Select objects to be erased and press the <span class=""txt-dkbluebold"">DELETE</span> key to remove them from the drawing.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "<span class=""txt-dkbluebold"">ALT KEY:</span> To PAN the screen, press the <span class=""txt-dkbluebold"">ALT</span> key, <span class=""txt-dkbluebold"">CLICK</span> and hold the <span class=""txt-dkbluebold"">LEFT</span> mouse button down, and drag the mouse in the direction you wish to move the screen.  Press the <span class=""txt-dkbluebold"">ESCAPE</span> key to end Pan.", sBodyText)
+        EndBulletListRowHTML(sBodyText)
 
         sImageName = sImagePath + "learning\pds\concepts\keyboard.png"
         PlaceArticleImageBelow(sBodyText, sImageName, "Special Keys")
@@ -299,7 +300,6 @@ Module PDSBook
         AppendBulletItemHTMLArrow(GetArrowColor, "In addition, you can use the built in ""trap angle"" to draw orthogonal lines.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "As the cursor gets close to 0, 90,180, or 270 degrees, it will ""<span class=""txt-dkgreenbold"">SNAP</span>"" exactly horizontal or vertical.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor, "Release the <span class=""txt-dkbluebold"">CTRL</span> key to <span class=""txt-dkbluebold"">CLICK</span> to place a point or <span class=""txt-dkbluebold"">ENTER</span> a distance.", sBodyText)
-        EndBulletListRowHTML(sBodyText)
         EndBulletListRowHTML(sBodyText)
 
         sImageName = sImagePath + "learning\pds\concepts\controlkey.png"
