@@ -139,7 +139,7 @@ Partial Public Class frmHelp
 
             sArticleName = sArticlePath & "articles.html"
             If File.Exists(sArticleName) = True Then
-                webArticles.Navigate(gsArticleHTML)
+                webArticles.Navigate(sArticleName)
             End If
 
             sHTMLName = sTutorialsPath & "learning.html"
