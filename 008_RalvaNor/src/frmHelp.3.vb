@@ -180,7 +180,7 @@ Partial Public Class frmHelp
             ElseIf e.Page Is tabAll.TabPages(6) Then 'Movies
 
                 sHelpItem = ""
-                CreateHelpDoc("Article", sArticleName, False)
+                GenerateIndexHelpHTML(sModule, sHelpItem)
                 If File.Exists(gsHelpHTML) Then webVideos.Navigate(gsHelpHTML)
 
             ElseIf e.Page Is tabAll.TabPages(7) Then
@@ -514,7 +514,16 @@ Partial Public Class frmHelp
             ' RTF editor with its name in the footer before it is sent to the printer.
             Select Case iTabSelected
                 Case 3, 4, 5, 8
-                    CreateHelpDoc("Article", sArticleName, False)
+                    Select Case iTabSelected
+                        Case 3
+                            CreateHelpDoc("Learning", sArticleName, False)
+                        Case 4
+                            CreateHelpDoc("Class", sArticleName, False)
+                        Case 5
+                            CreateHelpDoc("Article", sArticleName, False)
+                        Case 8
+                            CreateHelpDoc("GetFit", sArticleName, False)
+                    End Select
                     If File.Exists(gsArticleHTML) Then
 
                         webPrint.Navigate(gsArticleHTML)
