@@ -206,6 +206,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                     Case CADEngine.NET.eEntityKinds.kArc
@@ -328,6 +329,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         ' Clears the arc length held in the shared field before the loop moves on
                         ' to the next selected entity.
@@ -416,6 +418,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                     ' A raster image block shows only the object line and its first base point,
@@ -729,6 +732,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                     Case CADEngine.NET.eEntityKinds.kArc
@@ -754,6 +758,9 @@ Public Class frmObjectInfo
                         ' As with lines, the arc length is scaled only after the engine has filled
                         ' it.
                         dELength = dELength * udtGlobal.dUnits
+                        ArcCenter.X = ArcCenter.X * udtGlobal.dUnits
+                        ArcCenter.Y = ArcCenter.Y * udtGlobal.dUnits
+                        dArcRadius = dArcRadius * udtGlobal.dUnits
 
                         txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                         txtObjectInfo.SelectedText = "# "
@@ -858,6 +865,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New Font("Verdana", 9, FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                         dELength = 0
 
@@ -1127,6 +1135,7 @@ Public Class frmObjectInfo
     Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         ' Clears the current user tool before the window goes away.
         glCurrUserTool = 0
+        CloseDocker()
         Me.Dispose()
     End Sub
 
