@@ -489,7 +489,7 @@ Partial Class frmSettings
         Me.optMarks1.Properties.Appearance.Options.UseFont = True
         Me.optMarks1.Properties.Caption = "L-shape"
         Me.optMarks1.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        Me.optMarks1.Properties.RadioGroupIndex = 1
+        Me.optMarks1.Properties.RadioGroupIndex = 2
         Me.optMarks1.Size = New System.Drawing.Size(85, 19)
         Me.optMarks1.TabIndex = 417
         Me.optMarks1.Tag = "1"
@@ -503,7 +503,7 @@ Partial Class frmSettings
         Me.optMarks0.Properties.Appearance.Options.UseFont = True
         Me.optMarks0.Properties.Caption = "Pie-shape"
         Me.optMarks0.Properties.CheckStyle = DevExpress.XtraEditors.Controls.CheckStyles.Radio
-        Me.optMarks0.Properties.RadioGroupIndex = 1
+        Me.optMarks0.Properties.RadioGroupIndex = 2
         Me.optMarks0.Size = New System.Drawing.Size(85, 19)
         Me.optMarks0.TabIndex = 416
         Me.optMarks0.TabStop = False
