@@ -81,10 +81,17 @@ Public Class frmSettings
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.ItemClick
         'save all the global variables
+        Dim dHeight As Double
+        Dim dAngle As Double
+        If Not Double.TryParse(Me.cboHeight.Text, dHeight) OrElse Not Double.TryParse(Me.txtRotation.Text, dAngle) Then
+            sMsg = "Please enter a numeric text height and rotation."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End If
         udtText.TextColor = Me.cboTEColorEdit.Color
         udtText.FontName = Me.cboFont.Text
-        udtText.TextHeight = CDbl(Me.cboHeight.Text)
-        udtText.TextAngle = CDbl(Me.txtRotation.Text)
+        udtText.TextHeight = dHeight
+        udtText.TextAngle = dAngle
         UpdateTDRSettings()
         UpdateSettings()
         sMsg = "Settings have been saved."
@@ -144,7 +151,7 @@ Public Class frmSettings
             udtPrint.LineWidth = LW
         End If
     End Sub
-    Private Sub optMarks(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optMarks(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optMarks0.Click, optMarks1.Click
         Dim Marks As Short = CShort(DirectCast(sender, DevExpress.XtraEditors.CheckEdit).Tag)
         udtPrint.PrintMarkStyle = Marks
     End Sub
