@@ -911,7 +911,7 @@ Module modArticlesGetFit
 		AppendBulletItemHTMLArrow(GetArrowColor(), "If you need fitting assistance, contact <span class=""txt-dkgreenbold"">support@northwindpatterns.example</span>.", sBodyText)
 		EndBulletListRowHTML(sBodyText)
 
-		sImageName = sImagePath & "articles\draftfitgarments\.png"
+		sImageName = sImageSubPath & "PhotosTop.png"
 		PlaceArticleImageBelow(sBodyText, sImageName, "Fit Garment Photos")
 
 	End Sub
@@ -1287,12 +1287,12 @@ Module modArticlesGetFit
 		InsertHelpImageDivider(sBodyText)
 
 		CreateBulletListRowHTML(sColSpan, sBodyText)
-		AppendBulletItemHTMLArrow(GetArrowColor(), "Mark the chest, waist, hip, and biceps level and the bust point on the fabric before sewing (as shown below).", sBodyText)
+		AppendBulletItemHTMLArrow(GetArrowColor(), "Mark the waist, hip, crotch, and knee level on the fabric before sewing (as shown below).", sBodyText)
 		AppendBulletItemHTMLArrow(GetArrowColor(), "Use a dark marker that will be visible in a photo.", sBodyText)
 		EndBulletListRowHTML(sBodyText)
 
 		sImageName = sImageSubPath & "PantsMarkings.png"
-		PlaceArticleImageBelow(sBodyText, sImageName, "Balance Lines on Fitting Shirt")
+		PlaceArticleImageBelow(sBodyText, sImageName, "Balance Lines on Fitting Pants")
 		InsertHelpImageDivider(sBodyText)
 
 		CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -1328,7 +1328,7 @@ Module modArticlesGetFit
 		AppendBulletItemHTMLArrow(GetArrowColor(), "If you need fitting assistance, contact <span class=""txt-dkgreenbold"">support@northwindpatterns.example</span>.", sBodyText)
 		EndBulletListRowHTML(sBodyText)
 
-		sImageName = sImagePath & "articles\draftfitgarments\.png"
+		sImageName = sImageSubPath & "PhotosPants.png"
 		PlaceArticleImageBelow(sBodyText, sImageName, "Fit Garment Photos")
 
 	End Sub
@@ -1339,6 +1339,7 @@ Module modArticlesGetFit
 	''' </summary>
 	Friend Sub FittingKnitPantsArticle(ByRef sBodyText As String)
 		sImageSubPath = sImagePath & "Articles\DraftFitGarments\PMK\"
+		Dim iSavedCameoModule = udtGlobal.CameoModule
 		udtGlobal.CameoModule = 8
 		InsertHelpH1("Drafting the Fitting Pants", sBodyText)
 		InsertHelpRow("To test the body measurements and obtain support for measuring and fit, You <span class=""txt-dkredbold"">MUST</span> make the fit garment as described in this article.", sBodyText)
@@ -1476,6 +1477,7 @@ Module modArticlesGetFit
 
 		sImageName = sImageSubPath & "PhotosPants.png"
 		PlaceArticleImageBelow(sBodyText, sImageName, "Fit Garment Photos")
+		udtGlobal.CameoModule = iSavedCameoModule
 
 	End Sub
 
