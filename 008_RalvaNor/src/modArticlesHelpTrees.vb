@@ -116,7 +116,7 @@ Friend Module modArticlesHelpTrees
         RootNode.EnsureVisible()
 
         'Style Guides
-        FillRootNode(tvFit, 6, "Get Fit", "Style Guides   ")
+        FillRootNode(tvFit, 6, "Style Guides", "Style Guides   ")
         FillChildNode1(4, "Fit and Flatter a Tummy")
         FillChildNode1(4, "Understanding Ease")
         FillChildNode1(4, "Understanding Darts")
