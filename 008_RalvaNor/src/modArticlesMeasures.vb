@@ -376,7 +376,6 @@ Module modArticlesMeasures
         AppendBulletItemHTMLArrow(GetArrowColor(), "The Bra Cup Size is used to determine the amount of fabric needed to cover the breasts.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "As the bra cup size increases, the side bust dart will increase to provide more room for the breasts.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "The center front length will increase 3/8 inch (1 cm) per cup size for C cup and higher and decrease for the A cup.", sBodyText)
-        AppendBulletItemHTMLArrow(GetArrowColor(), "", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "The width across the front bodice will increase and the width across the back bodice will decrease. Bra cup size DOES NOT change the overall chest circumference only the division between the front and back bodice.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "As the size of the side bust dart increases, additional ease will be drafted across the front bodice at the bust point location.", sBodyText)
         AppendBulletItemHTMLArrow(GetArrowColor(), "If you do not see the specific bra cup size letter that you usually purchase, select the next largest size. For example, a DD would be E and DDD would be F in the Women's Daywear Library.", sBodyText)
