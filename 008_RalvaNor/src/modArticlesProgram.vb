@@ -184,7 +184,6 @@ Module modArticlesProgram
         AppendNumberedListItemHTML("Browse to the location of the Cameo folders shown below and select the desired files.", sBodyText)
         AppendNumberedListItemHTML("Click Open.", sBodyText)
         AppendNumberedListItemHTML("Address the email to <span class=""txt-dkgreenbold"">support@brivomex.com</span>", sBodyText)
-        AppendNumberedListItemHTML("Include your name and a contact email address and a brief message.", sBodyText)
         AppendNumberedListItemHTML("Include your first AND Last name and a contact email address and a brief message.", sBodyText)
         AppendNumberedListItemHTML("Once you are ready to send the message, click the Send button.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
