@@ -92,6 +92,8 @@ Module modBLBDesignerDB
 
                     If Not IsDBNull(vDR(sColumn & "Image")) Then
                         sImageFileName = vDR(sColumn & "Image")
+                    Else
+                        sImageFileName = ""
                     End If
 
                     ' special cases for group image names
@@ -1038,6 +1040,7 @@ Module modBLBDesignerDB
 
                     ' Front Clasp is offered only for an Underwire Bra with BraLowerBand 2.
                     If udtStyleText.UStyle = "Underwire Bra" And udtStyle.BraLowerBand = 2 Then
+                        sFileName = "ClosureFrontClasp"
                         If Not File.Exists(sFilePath & sFileName & ".png") Then sFileName = "Blank"
                         sDisplayName = "Front Clasp"
                         iTag = 3
