@@ -1651,7 +1651,7 @@ Module modSleevesNavigation
             Select Case udtStyle.SleeveHemShape
                 Case 8 'tapered cuff
                     ' Hem 8 fixes the sleeve at wrist length with every length button off. The
-                    ' stored length is scaled by dUnits and rounded, as for the wrist-dart seam.
+                    ' stored length is the wrist default in inches, as for the wrist-dart seam.
                     bCuffStyles = False
                     EnableSleevePlacket(False)
                     cmbSleeveHemCir.Enabled = False
@@ -1663,6 +1663,7 @@ Module modSleevesNavigation
                     udtStyleText.SleeveLenOption = "Wrist"
                     SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                    cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                 Case 5, 6
                     ' Shapes 5 and 6 drop cuffs and placket together and turn off hem
@@ -1673,7 +1674,7 @@ Module modSleevesNavigation
                     udtStyle.SleeveCuff = 0
                     udtStyleText.SleeveCuff = "No Cuff"
                     udtStyle.SleevePlacket = 0
-                    udtStyleText.SleevePlacket = "None"
+                    udtStyleText.SleevePlacket = "No Placket"
                     SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
 
                 Case 3 'gathered
