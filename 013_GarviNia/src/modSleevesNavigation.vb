@@ -1786,7 +1786,7 @@ Module modSleevesNavigation
 					lstSleeveCuffStyles.SelectedItem = udtStyleText.SleeveCuff
 
 					udtStyle.SleevePlacket = 0
-					udtStyleText.SleevePlacket = "None"
+					udtStyleText.SleevePlacket = "No Placket"
 					SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
 				Case 3		' cuff
 					cmbSleeveHemCir.Enabled = False
