@@ -1090,7 +1090,7 @@ Module modCollectionsSleevesNavigation
                     udtStyleText.SleeveLenOption = "Wrist"
                     modGlobalControls.SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                     udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                    Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                    modGlobalControls.cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
                 Case 5, 6
                     EnableSleeveCuffs = False
@@ -1102,8 +1102,8 @@ Module modCollectionsSleevesNavigation
                     udtStyleText.SleeveCuff = "No Cuff"
                     'turn off placket
                     udtStyle.SleevePlacket = 0
-                    udtStyleText.SleevePlacket = "None"
-                    ' Placket 0 "None" is checked by index, so the placket button array must
+                    udtStyleText.SleevePlacket = "No Placket"
+                    ' Placket 0 "No Placket" is checked by index, so the placket button array must
                     ' include index 0.
                     modGlobalControls.SleevePlacketBtns(udtStyle.SleevePlacket).Checked = True
                 Case 3
