@@ -59,7 +59,7 @@ Module modSloperStyles
 
 		' Repeats while the bicep check asks for a deeper armhole, lowering it 0.125 per pass.
 		' Each pass recomputes both armholes, because the sleeve check depends on their lengths.
-		Do Until Not SloperDropArmHole Or udtShell.ArmDropSetting > 4
+		Do Until Not SloperDropArmHole Or udtShell.ArmDrop > 4
 			udtShell.ArmDrop = udtShell.ArmDrop + 0.125
 			BodiceSloperFrontArmhole()
 			CalcSloperDropArmhole(SloperDropArmHole)
