@@ -93,10 +93,9 @@ Partial Module modSloperStyles
         udtShell.ArmDrop = SloperArmDrop + udtShell.ArmDropSetting
         BodiceSloperFrontArmhole()
         CalcSloperDropArmhole(SloperDropArmHole)
-        ' Lowers the armhole 1/8 per pass until the cap check passes. ArmDropSetting is not
-        ' changed inside the loop, so a setting above 4 skips the loop entirely. SloperArmDrop
-        ' stays 0 when no drop is needed.
-        Do Until Not SloperDropArmHole Or udtShell.ArmDropSetting > 4
+        ' Lowers the armhole 1/8 per pass until the cap check passes or the drop passes 4.
+        ' SloperArmDrop stays 0 when no drop is needed.
+        Do Until Not SloperDropArmHole Or udtShell.ArmDrop > 4
             udtShell.ArmDrop = udtShell.ArmDrop + 1 / 8
             SloperArmDrop = udtShell.ArmDrop
             BodiceSloperFrontArmhole()
