@@ -193,8 +193,8 @@ Module modSheathYoked
                    UArmMid.X = UArmMid.X + udtSetting.YokeGathers
                    ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
                    BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                   ' Unlike the front, case 3 on the back also moves BArmDepth.Y to Depth itself.
-                   BArmDepth.Y = Depth
+                   ' The back underarm stays at the armhole level set above, as on the front.
+                   BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
                Case Else
                    ' The back rotates by -dAngle so that it turns outward, mirroring the front.
                    dAngle = INCHtoRAD(BSideWaist, BArmDepth, udtSetting.YokeGathers)
@@ -379,7 +379,7 @@ Module modSheathYoked
                Case 3
                    ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
                    BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                   BArmDepth.Y = Depth
+                   BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
                Case Else
                    dAngle = INCHtoRAD(BSideWaist, BArmDepth, udtSetting.YokeGathers)
                    LegLength = LINELENGTH(ArmscyeTop, BSideWaist)
@@ -792,7 +792,7 @@ Module modSheathYoked
                Case 3
                    ArmscyeTop.X = ArmscyeTop.X + udtSetting.YokeGathers
                    BArmDepth.X = BArmDepth.X + udtSetting.YokeGathers
-                   BArmDepth.Y = Depth
+                   BArmDepth.Y = udtMeas.Cf - Depth - udtSetting.Armdrop
                Case Else
                    dAngle = INCHtoRAD(BSideWaist, BArmDepth, udtSetting.YokeGathers)
                    LegLength = LINELENGTH(ArmscyeTop, BSideWaist)
