@@ -787,7 +787,7 @@ Module modPockets
         End If
         dpP0.x = FSideHip.x + 2
         dpP0.y = FSideHip.y
-        gsPieceName = "Jeans Pocket Bag"
+        gsPieceName = "Pointed Pocket Bag"
         DrawText(dpP0, 147)
 
         dpP0.x = 15
