@@ -737,7 +737,7 @@ Module modPockets
             AddSeams(147, colLPocket, True)
         End If
         dpP0.X = FSideHip.X + 2 : dpP0.Y = FSideHip.Y
-        gsPieceName = "Jeans Pocket Bag"
+        gsPieceName = "Pointed Pocket Bag"
         DrawText(dpP0, 147)
         dpP0.X = 15 : dpP0.Y = 0
         SeparatePieces(147, dpP0)
