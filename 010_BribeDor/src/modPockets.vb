@@ -638,7 +638,7 @@ Module modPockets
         P1.X = RPocketWaist.X - 0.5 : P1.Y = RPocketBottom.Y + 1
         DrawGrainline(P0, P1)
         If udtSetting.SeamAll > 0 Then AddSeams(147, colLPocket, True)
-        dpP0.X = FSideHip.X + 2 : dpP0.Y = FSideHip.Y : gsPieceName = "Jeans Pocket Bag"
+        dpP0.X = FSideHip.X + 2 : dpP0.Y = FSideHip.Y : gsPieceName = "Pointed Pocket Bag"
         DrawText(dpP0, 147) : dpP0.X = 15 : dpP0.Y = 0 : SeparatePieces(147, dpP0)
     End Sub
 
