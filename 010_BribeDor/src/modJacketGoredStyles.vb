@@ -347,9 +347,8 @@ Module modJacketGoredStyles
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        ' Unlike the front routines, this raises the shoulder whenever ShoulderLength is non-zero,
-        ' including negative values.
-        If udtSetting.ShoulderLength <> 0 Then ShoulderPt.Y = ShoulderPt.Y + 0.25
+        ' Only a positive ShoulderLength raises the back shoulder here, as on the front.
+        If udtSetting.ShoulderLength > 0 Then ShoulderPt.Y = ShoulderPt.Y + 0.25
 
         ' The back shoulder is first set to the front shoulder length, then moved a further 0.5
         ' along the same line.
