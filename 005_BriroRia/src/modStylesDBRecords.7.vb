@@ -22,6 +22,7 @@ Partial Module modStylesDBRecords
         Dim drDB As DataRow
         Dim psSQL As String
         Dim rsSQL As DataTable
+        Dim adpt As SqlCeDataAdapter = Nothing
 
         ' Set Connection to DataBase
         dbCon = New SqlCeConnection(gsLibStylesData)
@@ -36,7 +37,7 @@ Partial Module modStylesDBRecords
             psSQL = "SELECT * FROM StyleSettings2 WHERE StyleName = @StyleName AND GarmentType = @GarmentType AND ProgramFlag = @ProgramFlag AND BodyType = @BodyType"
 
             ' Fill Tables from database
-            Dim adpt As New SqlCeDataAdapter(psSQL, dbCon)
+            adpt = New SqlCeDataAdapter(psSQL, dbCon)
             ' DbText sends an empty string instead of Nothing, so a style with no name is looked
             ' up by an empty text value.
             adpt.SelectCommand.Parameters.AddWithValue("@StyleName", DbText(udtStyle.StyleName))
@@ -148,6 +149,11 @@ Partial Module modStylesDBRecords
         Finally
             ' This runs even when the sub leaves early because no row was found.
             rsSQL.Dispose()
+            If adpt IsNot Nothing Then
+                adpt.SelectCommand.Dispose()
+                adpt.Dispose()
+            End If
+            dbCon.Dispose()
 
         End Try
     End Sub
