@@ -48,6 +48,35 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>The Toddlers' Two Piece Dress with a Gored skirt names its skirt front on the pattern, as its back.</summary>
+        <Fact>
+        Public Sub ToddlersGoredSkirt_TheFrontIsNamedAsTheBack()
+            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
+                frm.lstMainStyles.SelectedItem = "Two Piece Dress"
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lstMainStyles, {EventArgs.Empty})
+                Application.DoEvents()
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optSkirt4, {EventArgs.Empty})
+                Application.DoEvents()
+                Assert.Equal("Gored", udtStyleText.LStyle)
+                Dim lstLabels As New List(Of String)
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    lstLabels.Add(frm.CAD1.GetTextString(lHandle))
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.Contains("Pattern: Skirt Back", lstLabels)
+                Assert.Contains("Pattern: Skirt Front", lstLabels)
+            Finally
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("p005 Little")
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
