@@ -568,6 +568,7 @@ Module modUtilities
     Friend Function GetDate(sOldDate As String) As String
         If sOldDate <> "" Then
             Dim intSpaceMarker As Integer = InStr(sOldDate, " ", CompareMethod.Text)    'date in database contains additional time stamp
+            If intSpaceMarker = 0 Then intSpaceMarker = Len(sOldDate) + 1
             ' Keeps only the text before the first space, dropping the time stamp.
             Dim sDateOnly As String = Mid(sOldDate, 1, intSpaceMarker - 1)
             GetDate = sDateOnly
