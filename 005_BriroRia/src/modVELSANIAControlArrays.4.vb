@@ -31,7 +31,7 @@ Partial Module modVELSANIAControlArrays
                 tbFullScreen = .tbFullScreen
 
                 tbEase = .tbEase
-                tbDecimal = .tbEase
+                tbDecimal = .tbDecimal
 
                 CAD1 = .CAD1
                 CAD2 = .CAD2
