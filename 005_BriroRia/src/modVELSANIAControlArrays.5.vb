@@ -38,7 +38,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmToddlers.tbZoomWin
             tbFullScreen = frmToddlers.tbFullScreen
             tbEase = frmToddlers.tbEase
-            tbDecimal = frmToddlers.tbEase
+            tbDecimal = frmToddlers.tbDecimal
             '=================CAD
             CAD1 = frmToddlers.CAD1
             ' The three drawing views keep their window numbering, so shared code that draws to
