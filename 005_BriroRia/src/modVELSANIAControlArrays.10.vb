@@ -26,7 +26,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmSkirts.tbZoomWin
             tbFullScreen = frmSkirts.tbFullScreen
             tbEase = frmSkirts.tbEase
-            tbDecimal = frmSkirts.tbEase
+            tbDecimal = frmSkirts.tbDecimal
             CAD1 = frmSkirts.CAD1
             CAD2 = frmSkirts.CAD2
             CAD3 = frmSkirts.CAD3
@@ -292,7 +292,7 @@ Partial Module modVELSANIAControlArrays
             tbZoomWin = frmAccessories.tbZoomWin
             tbFullScreen = frmAccessories.tbFullScreen
             tbEase = frmAccessories.tbEase
-            tbDecimal = frmAccessories.tbEase
+            tbDecimal = frmAccessories.tbDecimal
             CAD1 = frmAccessories.CAD1
             CAD2 = frmAccessories.CAD2
             CAD3 = frmAccessories.CAD3
