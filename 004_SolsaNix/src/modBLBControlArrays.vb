@@ -289,7 +289,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmSlopers.tbZoomWin
 		tbFullScreen = frmSlopers.tbFullScreen
 		tbEase = frmSlopers.tbEase
-		tbDecimal = frmSlopers.tbEase
+		tbDecimal = frmSlopers.tbDecimal
 		'cad
 		CAD1 = frmSlopers.CAD1
 		CAD2 = frmSlopers.CAD2
@@ -426,7 +426,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmFoundation.tbZoomWin
 		tbFullScreen = frmFoundation.tbFullScreen
 		tbEase = frmFoundation.tbEase
-		tbDecimal = frmFoundation.tbEase
+		tbDecimal = frmFoundation.tbDecimal
 
 		'cad controls
 		CAD1 = frmFoundation.CAD1
@@ -577,7 +577,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmActivewear.tbZoomWin
 		tbFullScreen = frmActivewear.tbFullScreen
 		tbEase = frmActivewear.tbEase
-		tbDecimal = frmActivewear.tbEase
+		tbDecimal = frmActivewear.tbDecimal
 
 		'cad controls
 		CAD1 = frmActivewear.CAD1
@@ -943,7 +943,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmPants.tbZoomWin
 		tbFullScreen = frmPants.tbFullScreen
 		tbEase = frmPants.tbEase
-		tbDecimal = frmPants.tbEase
+		tbDecimal = frmPants.tbDecimal
 
 		'cad controls
 		CAD1 = frmPants.CAD1
@@ -1167,7 +1167,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmSkirts.tbZoomWin
 		tbFullScreen = frmSkirts.tbFullScreen
 		tbEase = frmSkirts.tbEase
-		tbDecimal = frmSkirts.tbEase
+		tbDecimal = frmSkirts.tbDecimal
 
 		'cad controls
 		CAD1 = frmSkirts.CAD1
@@ -1345,7 +1345,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmSwimwear.tbZoomWin
 		tbFullScreen = frmSwimwear.tbFullScreen
 		tbEase = frmSwimwear.tbEase
-		tbDecimal = frmSwimwear.tbEase
+		tbDecimal = frmSwimwear.tbDecimal
 
 		'cad controls
 		CAD1 = frmSwimwear.CAD1
@@ -1481,7 +1481,7 @@ Partial Module modVELSANIAControlArrays
 		tbZoomWin = frmAccessories.tbZoomWin
 		tbFullScreen = frmAccessories.tbFullScreen
 		tbEase = frmAccessories.tbEase
-		tbDecimal = frmAccessories.tbEase
+		tbDecimal = frmAccessories.tbDecimal
 
 		'cad
 		CAD1 = frmAccessories.CAD1
