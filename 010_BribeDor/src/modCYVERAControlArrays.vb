@@ -219,7 +219,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmSlopers.tbZoomWin
         tbFullScreen = frmSlopers.tbFullScreen
         tbEase = frmSlopers.tbEase
-        tbDecimal = frmSlopers.tbEase
+        tbDecimal = frmSlopers.tbDecimal
 
         ' CAD1 to CAD3 are rebound by every loader except the defaults one, which leaves them on
         ' the last garment form.
@@ -354,7 +354,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmShirts.tbZoomWin
         tbFullScreen = frmShirts.tbFullScreen
         tbEase = frmShirts.tbEase
-        tbDecimal = frmShirts.tbEase
+        tbDecimal = frmShirts.tbDecimal
 
         CAD1 = frmShirts.CAD1
         CAD2 = frmShirts.CAD2
@@ -665,7 +665,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmJackets.tbZoomWin
         tbFullScreen = frmJackets.tbFullScreen
         tbEase = frmJackets.tbEase
-        tbDecimal = frmJackets.tbEase
+        tbDecimal = frmJackets.tbDecimal
 
         CAD1 = frmJackets.CAD1
         CAD2 = frmJackets.CAD2
@@ -975,7 +975,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmJumpsuits.tbZoomWin
         tbFullScreen = frmJumpsuits.tbFullScreen
         tbEase = frmJumpsuits.tbEase
-        tbDecimal = frmJumpsuits.tbEase
+        tbDecimal = frmJumpsuits.tbDecimal
 
         CAD1 = frmJumpsuits.CAD1
         CAD2 = frmJumpsuits.CAD2
@@ -1331,7 +1331,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmPants.tbZoomWin
         tbFullScreen = frmPants.tbFullScreen
         tbEase = frmPants.tbEase
-        tbDecimal = frmPants.tbEase
+        tbDecimal = frmPants.tbDecimal
 
         CAD1 = frmPants.CAD1
         CAD2 = frmPants.CAD2
@@ -1540,7 +1540,7 @@ Module modCYVERAControlArrays
         tbZoomWin = frmAccessories.tbZoomWin
         tbFullScreen = frmAccessories.tbFullScreen
         tbEase = frmAccessories.tbEase
-        tbDecimal = frmAccessories.tbEase
+        tbDecimal = frmAccessories.tbDecimal
 
         CAD1 = frmAccessories.CAD1
         CAD2 = frmAccessories.CAD2
