@@ -37,7 +37,7 @@ Module modCollectionsControlArrays
         tbZoomWin = frmHistoric.tbZoomWin
         tbFullScreen = frmHistoric.tbFullScreen
         tbEase = frmHistoric.tbEase
-        tbDecimal = frmHistoric.tbEase
+        tbDecimal = Nothing
         'Top Tabs
         CAD1 = frmHistoric.CAD1
         CAD2 = frmHistoric.CAD2
@@ -224,7 +224,7 @@ Module modCollectionsControlArrays
         tbZoomWin = frmEDresses.tbZoomWin
         tbFullScreen = frmEDresses.tbFullScreen
         tbEase = frmEDresses.tbEase
-        tbDecimal = frmEDresses.tbEase
+        tbDecimal = frmEDresses.tbDecimal
 
         'summary controls
         rtfSummary = frmEDresses.rtfSummary
@@ -589,7 +589,7 @@ Module modCollectionsControlArrays
         tbZoomWin = frmEthnic.tbZoomWin
         tbFullScreen = frmEthnic.tbFullScreen
         tbEase = frmEthnic.tbEase
-        tbDecimal = frmEthnic.tbEase
+        tbDecimal = frmEthnic.tbDecimal
 
         'summary controls
         rtfSummary = frmEthnic.rtfSummary
@@ -894,7 +894,7 @@ Module modCollectionsControlArrays
         tbZoomWin = frmESkirts.tbZoomWin
         tbFullScreen = frmESkirts.tbFullScreen
         tbEase = frmESkirts.tbEase
-        tbDecimal = frmESkirts.tbEase
+        tbDecimal = frmESkirts.tbDecimal
 
         'summary controls
         rtfSummary = frmESkirts.rtfSummary
