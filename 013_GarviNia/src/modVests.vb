@@ -137,7 +137,7 @@ Module modVests
             P0.X = FUDartPoint.X - (FWDart / 2)
             P0.Y = 0
             P1.X = FUDartPoint.X - (FWDart / 2)
-            P1.Y = WDartLength - 0.25 - udtSetting.SeamAll
+            P1.Y = WDartLength - 0.25 - 2
             ' Int1 is where the vertical line through the dart leg meets the hem curve, and it
             ' ends the leg below Y = 0.
             FindArcInt(P0, P1, dpP0, dpP1, FSideHem, Int1, Int2, lReturnVal)
@@ -212,7 +212,7 @@ Module modVests
 
         Depth = (udtMeas.Cf / 3) * 2
         CbWaist = Depth + 1 - udtMeas.Cb / 2
-        BWDart = (BHip - 0.75 - FWaist) / 2
+        BWDart = (BHip - 0.75 - BWaist) / 2
 
         DrawNecklineBack(FinLength, 104, colUBack)
         gActiveCAD.SetLayer(-1, 104)
@@ -361,7 +361,7 @@ Module modVests
             P0.X = FUDartPoint.X + (FWDart / 2)
             P0.Y = 0
             P1.X = FUDartPoint.X + (FWDart / 2)
-            P1.Y = WDartLength - 0.25 - udtSetting.SeamAll
+            P1.Y = WDartLength - 0.25 - 2
             FindArcInt(P0, P1, dpP0, dpP1, FSideHem, Int1, Int2, lReturnVal)
 
             AddLineBP(P0, Int1)
@@ -460,8 +460,7 @@ Module modVests
     End Sub
 
     ''' <summary>
-    ''' Reads BWDart, CbHem and BSideHem as ClassicVestBack left them in the module fields, because
-    ''' this sub never sets them.
+    ''' Sets BWDart, CbHem and BSideHem as ClassicVestBack does, from this draft's finished length.
     ''' </summary>
     Friend Sub ClassicVestLiningBack()
         'Purpose Comment: To draw the back of the waistcoat facings and Lining
@@ -478,6 +477,11 @@ Module modVests
 
         Depth = (udtMeas.Cf / 3) * 2
         CbWaist = Depth + 1 - udtMeas.Cb / 2
+        BWDart = (BHip - 0.75 - BWaist) / 2
+        CbHem.X = -gdBodyWidth
+        CbHem.Y = FinLength
+        BSideHem.X = -(gdBodyWidth - BChest)
+        BSideHem.Y = FinLength
 
         BNeckPt.X = gdpBNeckPt.X
         BNeckPt.Y = gdpBNeckPt.Y
