@@ -695,7 +695,7 @@ Module modVests
 			P0.X = FUDartPoint.X - FWDart / 2
 			P0.Y = 0
 			P1.X = FUDartPoint.X - FWDart / 2
-			P1.Y = WDartLength - 0.25 - udtSetting.SeamAll
+			P1.Y = WDartLength - 0.25 - 5
 			
 			Call FindArcInt(P0, P1, dpP0, dpP1, dpP2, Int1, Int2, lReturnVal)
 			
@@ -888,9 +888,8 @@ Module modVests
 		
 		Call AddArcBP(ShoulderPt, UArmMid, ArmscyeTop)
 		
-		' FArmDepth and FChest are not set in this routine; they still hold the values
-		' ClassicVestLiningFront left before calling here.
-		Call AddArcBP(ArmscyeTop, LArmMid, FArmDepth)
+		' The armhole and side seam run from the back arm depth set above in this routine.
+		Call AddArcBP(ArmscyeTop, LArmMid, BArmDepth)
 		
 		dpP1.X = -(FChest + 0.15)
 		dpP1.Y = 0.5
@@ -898,7 +897,7 @@ Module modVests
 		dpP2.X = -FChest
 		dpP2.Y = FinLength
 		
-		Call AddArcBP(FArmDepth, dpP1, dpP2)
+		Call AddArcBP(BArmDepth, dpP1, dpP2)
 		
 		dpP0.X = -FChest
 		dpP0.Y = FinLength
