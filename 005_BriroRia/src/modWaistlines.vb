@@ -808,14 +808,14 @@ Module modWaistlines
 				DrawCFText(dpP0)
 
 				' Pb is overwritten the same way and becomes the CB point. The label drawn after
-				' it is the CF text, not the CB text.
+				' it is the CB text.
 				LocatePtArc(Pb, Pc, Pa, BExtension, Pb)
 				dpP1.X = Pb.X
 				dpP1.Y = Pb.Y + 1
 				DrawCB(Pb, dpP1)
 				dpP0.X = Pb.X
 				dpP0.Y = Pb.Y + 0.5
-				DrawCFText(dpP0)
+				DrawCBText(dpP0)
 
 			Case "Front Zipper", "Zipper Fly", "Button Fly"
 				LocatePtArc(Pa, Pc, Pb, gdFWaistLength + FExtension, dpP0)
@@ -2014,7 +2014,7 @@ Module modWaistlines
 	Friend Sub TieWaistband()
 
 		Dim dLen, dW As Double
-		Dim iHalfcir As Integer
+		Dim iHalfcir As Double
 
 		dW = 1
 
@@ -2024,9 +2024,8 @@ Module modWaistlines
 		' The tie adds 20 to the waist. For example, a waist of 28 gives 48.
 		dLen = modStructures.udtMeas.WaistCir + 20
 
-		' CInt rounds halves to even, so a 49 tie gives a centre of 24, not 25. The centre mark
-		' then sits half a unit off the true middle.
-		iHalfcir = CInt(dLen / 2)
+		' The centre is half the tie length: a 49 tie gives 24.5, the true middle.
+		iHalfcir = dLen / 2
 		dpP0.X = 0
 		dpP0.Y = 0
 		dpP1.X = dLen
