@@ -1488,7 +1488,7 @@ Module modWaistlines
                 'Draw CB MARKINGS
                 LocatePtArc(ptBack, ptSide, ptFront, BExtension, ptBack)
                 dpP1.X = ptBack.X : dpP1.Y = ptBack.Y + 1 : DrawCB(ptBack, dpP1)
-                dpP0.X = ptBack.X : dpP0.Y = ptBack.Y + 0.5 : DrawCFText(dpP0) 'first text line
+                dpP0.X = ptBack.X : dpP0.Y = ptBack.Y + 0.5 : DrawCBText(dpP0) 'first text line
             Case "Front Zipper", "Zipper Fly", "Button Fly"
                 'Draw notches FRONT
                 LocatePtArc(ptFront, ptSide, ptBack, gdFWaistLength + FExtension, dpP0)
