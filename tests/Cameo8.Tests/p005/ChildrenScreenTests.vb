@@ -29,6 +29,26 @@ Namespace Global.BriroRia.Tests
             Assert.True(ChildrenStart.EntityCount(cad) > 0)
         End Sub
 
+        <Theory>
+        <InlineData("frmSlopers")>
+        <InlineData("frmBlouses")>
+        <InlineData("frmDresses")>
+        <InlineData("frmJackets")>
+        <InlineData("frmJumpsuits")>
+        <InlineData("frmPants")>
+        <InlineData("frmSkirts")>
+        <InlineData("frmSwimwear")>
+        <InlineData("frmAccessories")>
+        Public Sub GarmentScreen_TheEaseAndDecimalButtonsShowTheirOwnHints(sForm As String)
+            ChildrenStart.OpenGarmentForm(sForm)
+            Dim frm As Form = My.MyProject.Forms.frmMain.MdiChildren.First(Function(f) f.Name = sForm)
+            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+            Dim tbEase = CType(frm.GetType().GetProperty("tbEase", flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem)
+            Dim tbDecimal = CType(frm.GetType().GetProperty("tbDecimal", flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem)
+            Assert.Equal("Open Ease Chart", tbEase.Hint)
+            Assert.Equal("Open Decimal Chart", tbDecimal.Hint)
+        End Sub
+
         <Fact>
         Public Sub GarmentDesign_ADesignMeasurementAndAnOptionButtonArePicked()
             ChildrenStart.OpenGarmentForm("frmBlouses")
