@@ -132,6 +132,49 @@ Namespace Global.BriroRia.Tests
             Assert.True(lstLengths.Max() <= lstLengths(0) + 0.001, String.Join(", ", lstLengths))
         End Sub
 
+        ''' <summary>
+        ''' The Classic Vest's back dart (three legs from one point to the hem, layer 104) spreads as much as the back
+        ''' hip less 0.75 and the back waist, with the side arm point moving width from the back to the front.
+        ''' </summary>
+        <Fact>
+        Public Sub ClassicVest_TheBackDartTakesTheBackWaist()
+            Dim frm As Form = ChildrenStart.OpenFromWelcome("btnBlouses")
+            PickStyle(frm, "Classic Vest")
+            Dim cmb = CType(frm.Controls.Find("cmbSideArmPoint", True)(0), DevExpress.XtraEditors.ComboBoxEdit)
+            Dim iZero As Integer = cmb.SelectedIndex
+            Try
+                cmb.SelectedIndex = iZero + 4
+                Application.DoEvents()
+                Assert.True(udtSetting.SideArmPoint > 0)
+                Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                Dim lstLines As New List(Of Double())
+                Dim lHandle As Long
+                Dim bOK As Boolean = cad.FirstValid(lHandle)
+                While bOK
+                    If cad.GetLayer(lHandle) = 104 AndAlso cad.GetKind(lHandle) = KIND_LINE Then
+                        Dim x0, y0, x1, y1 As Double
+                        cad.GetPoint(lHandle, 0, x0, y0)
+                        cad.GetPoint(lHandle, 1, x1, y1)
+                        lstLines.Add({x0, y0, x1, y1})
+                    End If
+                    bOK = cad.NextValid(lHandle)
+                End While
+                ' The legs: three lines from one point whose other ends lie level.
+                Dim dSpread As Double = -1
+                For Each a In lstLines
+                    Dim lstEnds = lstLines.Where(Function(l) Math.Abs(l(0) - a(0)) < 0.0001 AndAlso Math.Abs(l(1) - a(1)) < 0.0001 AndAlso Math.Abs(l(3) - a(3)) < 0.0001).Select(Function(l) l(2)).ToList()
+                    If lstEnds.Count = 3 Then dSpread = lstEnds.Max() - lstEnds.Min()
+                Next
+                Dim dFWaist, dBWaist, dFHip, dBHip As Double
+                GetWaist(dFWaist, dBWaist)
+                GetHip(dFHip, dBHip)
+                Assert.Equal(dBHip - 0.75 - dBWaist, dSpread, 3)
+            Finally
+                cmb.SelectedIndex = iZero
+                Application.DoEvents()
+            End Try
+        End Sub
+
         ''' <summary>The texts drawn on the screen's drawing.</summary>
         Private Shared Function Labels(frm As Form) As List(Of String)
             Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
