@@ -1440,12 +1440,13 @@ Module modMarkings
             lKind = gsDrawFrontCAD.GetKind(lEHandle0)
             If lKind = 14 Then
                 sSymName = gsDrawFrontCAD.GetSymbolName(lEHandle0)
+                Exit For
             End If
             Call gsDrawFrontCAD.NextSelected(lEHandle0)
         Next y
 
-        ' The caption changes only when the kind last read is 14. With nothing selected, lKind
-        ' stays 0 and the caption keeps its old text.
+        ' The caption changes only when a symbol (kind 14) was found; the loop stops there. With
+        ' nothing selected, lKind stays 0 and the caption keeps its old text.
         If lKind = 14 Then
             frmMain.sbShowMeas.Caption = sSymName
         End If
@@ -1472,6 +1473,7 @@ Module modMarkings
             lKind = gsDrawBackCAD.GetKind(lEHandle0)
             If lKind = 14 Then
                 sSymName = gsDrawBackCAD.GetSymbolName(lEHandle0)
+                Exit For
             End If
             Call gsDrawBackCAD.NextSelected(lEHandle0)
         Next y
