@@ -1903,7 +1903,7 @@ Module modMarkings
         gsDrawFrontCAD.FirstSelected(lEHandle)
         For lTempCount = 0 To (lEHSelectionCount - 1)
             lEType = gsDrawFrontCAD.GetKind(lEHandle)
-            If lEType = 14 Then sMeasSelected = gsDrawFrontCAD.GetSymbolName(lEHandle)
+            If lEType = 14 Then sMeasSelected = gsDrawFrontCAD.GetSymbolName(lEHandle) : Exit For
             Call gsDrawFrontCAD.NextSelected(lEHandle)
         Next lTempCount
         If lEType = 14 Then frmMain.sbShowMeas.Caption = sMeasSelected
@@ -1918,7 +1918,7 @@ Module modMarkings
         gsDrawBackCAD.FirstSelected(lEHandle)
         For lTempCount = 0 To (lEHSelectionCount - 1)
             lEType = gsDrawBackCAD.GetKind(lEHandle)
-            If lEType = 14 Then sMeasSelected = gsDrawBackCAD.GetSymbolName(lEHandle)
+            If lEType = 14 Then sMeasSelected = gsDrawBackCAD.GetSymbolName(lEHandle) : Exit For
             Call gsDrawBackCAD.NextSelected(lEHandle)
         Next lTempCount
         If lEType = 14 Then frmMain.sbShowMeas.Caption = sMeasSelected
