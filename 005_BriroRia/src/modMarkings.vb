@@ -1811,8 +1811,8 @@ Module modMarkings
 
     End Sub
     ''' <summary>
-    ''' Shows the name of the selected symbol on the front drawing in the status bar. The caption
-    ''' changes only when the kind read last is KIND_SYMBOL; otherwise it keeps its previous text.
+    ''' Shows the name of the first selected symbol on the front drawing in the status bar. With
+    ''' no symbol selected, the caption keeps its previous text.
     ''' </summary>
     Friend Sub GetFrontSymbolName()
 
@@ -1828,6 +1828,7 @@ Module modMarkings
             EntKind = gsDrawFrontCAD.GetKind(eHandle)
             If EntKind = KIND_SYMBOL Then
                 FSymbol = gsDrawFrontCAD.GetSymbolName(eHandle)
+                Exit For
             End If
             Call gsDrawFrontCAD.NextSelected(eHandle)
         Next
@@ -1838,8 +1839,7 @@ Module modMarkings
     End Sub
 
     ''' <summary>
-    ''' Back-drawing counterpart of GetFrontSymbolName, on gsDrawBackCAD. The caption changes only
-    ''' when the kind read last is KIND_SYMBOL.
+    ''' Back-drawing counterpart of GetFrontSymbolName, on gsDrawBackCAD.
     ''' </summary>
     Friend Sub GetBackSymbolName()
 
@@ -1855,6 +1855,7 @@ Module modMarkings
             EntKind = gsDrawBackCAD.GetKind(eHandle)
             If EntKind = KIND_SYMBOL Then
                 sbSymbol = gsDrawBackCAD.GetSymbolName(eHandle)
+                Exit For
             End If
             Call gsDrawBackCAD.NextSelected(eHandle)
         Next
