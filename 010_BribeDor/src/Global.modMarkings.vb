@@ -1622,7 +1622,9 @@ Module modMarkings
             ltype = gsDrawFrontCAD.GetKind(lselect)
             If ltype = 14 Then
                 Temp1 = gsDrawFrontCAD.GetSymbolName(lselect)
+                Exit For
             End If
+            gsDrawFrontCAD.NextSelected(lselect)
         Next iL5
         If ltype = 14 Then
             frmMain.sbShowMeas.Caption = Temp1
@@ -1639,7 +1641,9 @@ Module modMarkings
             ltype = gsDrawBackCAD.GetKind(lselect)
             If ltype = 14 Then
                 Temp1 = gsDrawBackCAD.GetSymbolName(lselect)
+                Exit For
             End If
+            gsDrawBackCAD.NextSelected(lselect)
         Next iL5
         If ltype = 14 Then
             frmMain.sbShowMeas.Caption = Temp1
