@@ -261,11 +261,11 @@ Module modArmholeCalculations
                                     ByVal UarmMid As Point2d, _
                                     ByVal ArmscyeTop As Point2d)
         ' A square back neckline draws one straight segment and returns early, skipping the petal
-        ' and armhole type cases. gdBArmTop is still the shoulder to ArmscyeTop arc length.
+        ' and armhole type cases. gdBArmTop is the length of that segment.
         Select Case udtStyle.BNeckline
             Case 16     ' Square
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
                 Exit Sub
         End Select
 
