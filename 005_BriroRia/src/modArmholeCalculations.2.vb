@@ -7,7 +7,7 @@ Partial Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case Is = 16
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
             Case Else
                 If udtStyle.SleeveStyle = 16 Then
                     Locate(ShoulderPt, gdpBNeckPt, -3, P0)
@@ -19,6 +19,7 @@ Partial Module modArmholeCalculations
                     Locate(P0, ArmscyeTop, 1 / 4, P2)
                     P2.Y = P2.Y - 0.05
                     AddArcBP(P0, P2, ArmscyeTop)
+                    gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
                 Else
                     Select Case udtStyle.ArmholeType
                         Case Is = 0
