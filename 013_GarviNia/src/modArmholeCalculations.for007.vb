@@ -147,7 +147,7 @@ Partial Module modArmholeCalculations
         Select Case udtStyle.BNeckline
             Case 16
                 AddLineBP(gdpBArmscyeInt, ArmscyeTop)
-                gdBArmTop = LENGTHOFARC(ShoulderPt, UarmMid, ArmscyeTop)
+                gdBArmTop = LINELENGTH(gdpBArmscyeInt, ArmscyeTop)
 
             Case Else
 
@@ -163,6 +163,7 @@ Partial Module modArmholeCalculations
                     Locate(P0, ArmscyeTop, 0.25, P2)
                     P2.Y -= 0.05
                     AddArcBP(P0, P2, ArmscyeTop)
+                    gdBArmTop = LENGTHOFARC(P0, P2, ArmscyeTop)
                 Else
                     Select Case udtStyle.ArmholeType
                         Case 0
