@@ -1789,7 +1789,7 @@ Module modBraStyles
 
                 dpP0.x = BDartPoint.x
                 dpP0.y = BDartPoint.y + udtSetting.StrapWidth
-                Locate(SSTop, dpP0, 0.25, P0)
+                Locate(FSSTop, dpP0, 0.25, P0)
                 P0.y = P0.y - 0.1
                 AddArcBP(dpP0, P0, FSSTop)
                 gdBRTopBand = LENGTHOFARC(dpP0, P0, FSSTop)
