@@ -282,6 +282,20 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>With its option off (no wild cut, mastectomy or crotch panel), the summary's style table shows the row before the option's once.</summary>
+        <Theory>
+        <InlineData(0, "Slacks", "Back Waist Darts:")> <InlineData(0, "Knit Pants", "Closure:")> <InlineData(0, "Bra", "Bra Cup Shape:")>
+        <InlineData(1, "Slacks", "Crotch Cut:")> <InlineData(1, "Knit Pants", "Crotch Cut:")> <InlineData(1, "Leotard", "Leotard Leg:")>
+        <InlineData(2, "Slacks", "Back Waist Darts:")> <InlineData(2, "Knit Pants", "Closure:")> <InlineData(2, "Leotard", "Leotard Leg:")>
+        Public Sub Summary_AnOptionLeftOffAddsNoRow(iBodyType As Integer, sStyle As String, sLabel As String)
+            FitStart.OpenSloperScreen(iBodyType)
+            FitStart.PickStyle(sStyle)
+            Assert.False(udtStyle.WildCut OrElse udtStyle.Mastectomy OrElse udtStyle.CrotchPanel)
+            Dim sText As String = CType(rtfSummary, DevExpress.XtraRichEdit.RichEditControl).Document.Text
+            Assert.Single(Text.RegularExpressions.Regex.Matches(sText, Text.RegularExpressions.Regex.Escape(sLabel)))
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
