@@ -95,7 +95,6 @@ Friend Module modSheathStyles
 
             DrawFrontUpperDarts(SideTop, SideBottom, SideDartCenter, SideDartPt)
             AddLineBP(FArmDepth, SideTop)
-            AddLineBP(SideBottom, FSideWaist)
 
             ' WaistFit 3 moves the side waist to Y = 0, straight under the arm depth (no front
             ' darts) or under the lower dart leg. This happens before the seam lengths below are
@@ -109,6 +108,7 @@ Friend Module modSheathStyles
                     FSideWaist.Y = 0.0
                 End If
             End If
+            AddLineBP(SideBottom, FSideWaist)
             SideTopLength = LINELENGTH(FArmDepth, SideTop)
             SideBottomLength = LINELENGTH(SideBottom, FSideWaist)
             ' Front side seam length is the seam above the dart plus the seam below it, without
@@ -213,8 +213,8 @@ Friend Module modSheathStyles
         gsPieceName = "Back"
         Call DrawText(dpP0, 1)
         ' This is the offset that moves the back beside the front. For HemlineSweep 2 with
-        ' HemFlare 2, it is -10. For any value not listed, dpP0 still holds the label point set
-        ' above.
+        ' HemFlare 2, it is -10. For any value not listed, the back is moved by -FHip with no
+        ' vertical offset.
         Select Case udtStyle.HemlineSweep
             Case 1, 3 'open flare so back has less flare than front
                 If udtStyle.FDarts = 3 Then
@@ -226,6 +226,8 @@ Friend Module modSheathStyles
                 End If
             Case 2
                 dpP0.X = (-udtSetting.HemFlare * 5) : dpP0.Y = 0.0
+            Case Else
+                dpP0.X = -FHip : dpP0.Y = 0.0
         End Select
         Call SeparatePieces(1, dpP0)
         ' The offset is recorded for the shoulder drape method.
@@ -331,9 +333,8 @@ Friend Module modSheathStyles
             GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
             Depth = udtMeas.Cb / 2
             FArmDepth.X = -FChest
-            ' BustAdj is not recomputed here and keeps the value from the last routine that called
-            ' BustCupAdjustment.
-            FArmDepth.Y = Depth - udtSetting.Armdrop + BustAdj * 2
+            ' Men's styles have no bust cup adjustment, so the arm depth is not raised.
+            FArmDepth.Y = Depth - udtSetting.Armdrop
             'Draw Necklines
             SheathNecklines(FrontFinLength, BackFinLength, 0, HemAllowance)       'set Bustcup to zero
             NeckPt.X = gdpFNeckPt.X
