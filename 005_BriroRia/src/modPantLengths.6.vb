@@ -280,7 +280,7 @@ Partial Module modPantLengths
             dpP0.X = DartPt1.X - udtSetting.SeamAll : dpP0.Y = Ss.Y
             DrawHemlineSeam(dpP0, P1)
             dpP0.X = Inseam.X + udtSetting.SeamAll : dpP0.Y = Ss.Y
-            dpP1.X = FCrotchExt + 0.75 - udtSetting.SeamAll : dpP1.Y = FCrotchPt.Y - FCrotchExt
+            dpP1.X = FCrotchExt - 0.75 + udtSetting.SeamAll : dpP1.Y = FCrotchPt.Y - FCrotchExt
             Locate(dpP0, dpP1, HemAllowance, P0)
             ' The turned-up hem edge mirrors the seam line across the hemline. dpP1 lies level
             ' with the hem, and CalcAngle gives the angle between the seam and that level.
