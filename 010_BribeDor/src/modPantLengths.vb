@@ -2626,7 +2626,7 @@ Module modPantLengths
             dpP0.Y = Ss.Y
             ' The inseam corner mirrors about the hem line toward the crotch arc end, offset by
             ' SeamAll, so the allowance edge folds back onto the inseam.
-            dpP1.X = FCrotchExt + 0.75 - udtSetting.SeamAll
+            dpP1.X = FCrotchExt - 0.75 + udtSetting.SeamAll
             dpP1.Y = FCrotchPt.Y - FCrotchExt
             Call modCalculations.Locate(dpP0, dpP1, HemAllowance, P0)
             dpP1.X = dpP0.X - HemAllowance
@@ -3136,7 +3136,7 @@ Module modPantLengths
             dpP0.Y = Inseam.Y
             ' Reads the module-level FCrotchExt and FCrotchPt, so these depend on the last
             ' GetPantDimensions call.
-            dpP1.X = FCrotchExt + 0.75 - udtSetting.SeamAll
+            dpP1.X = FCrotchExt - 0.75 + udtSetting.SeamAll
             dpP1.Y = FCrotchPt.Y - FCrotchExt
             Call modCalculations.Locate(dpP0, dpP1, udtSetting.HemWidth, P0)
             dpP1.X = dpP0.X - udtSetting.HemWidth
