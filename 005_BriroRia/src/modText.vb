@@ -193,7 +193,7 @@ Module modText
 
             'reset text angle to 0
             gActiveCAD.SetTextAngle(-1, 0)
-            gActiveCAD.SetTextHeight(-1, 0.125)
+            gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
 
         End If
 
@@ -217,7 +217,7 @@ Module modText
 
             'reset text angle to 0
             gActiveCAD.SetTextAngle(-1, 0)
-            gActiveCAD.SetTextHeight(-1, 0.125)
+            gActiveCAD.SetTextHeight(-1, udtText.TextHeight)
 
         End If
 
