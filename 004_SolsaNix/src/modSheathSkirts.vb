@@ -2002,10 +2002,10 @@ Module modSheathSkirts
 			Case 1, 2
 				If BSideHem.Y >= -udtSetting.LBDartLength Then
 					If BSideWaist.X > BSideHem.X Then
-						AddLineBP(BSideWaist, BSideHip)
+						AddLineBP(BSideWaist, BSideHem)
 					Else
 						If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-							AddLineBP(BSideWaist, BSideHip)
+							AddLineBP(BSideWaist, BSideHem)
 						Else
 							dpP1.X = BSideHem.X
 							dpP1.Y = BSideHem.Y + 0.25
@@ -2026,10 +2026,10 @@ Module modSheathSkirts
 					End If
 				ElseIf BSideHem.Y > -udtSetting.HipDepth Then
 					If BSideWaist.X > BSideHem.X Then
-						AddLineBP(BSideWaist, BSideHip)
+						AddLineBP(BSideWaist, BSideHem)
 					Else
 						If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-							AddLineBP(BSideWaist, BSideHip)
+							AddLineBP(BSideWaist, BSideHem)
 						Else
 							dpP1.X = BSideHem.X
 							dpP1.Y = BSideHem.Y + 0.25
