@@ -409,11 +409,11 @@ Partial Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
                     ''//Right Side
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     ''//Check for very small interval of hemline and waist
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                         AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -450,11 +450,11 @@ Partial Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 2 Then
                 If BSideWaist.X > BSideHem.X Then
                     ''//Right Side
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     ''//Check for very small interval of hemline and waist
                     If Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                        AddLineBP(BSideWaist, BSideHip)
+                        AddLineBP(BSideWaist, BSideHem)
                     Else
                         dpP1.X = BSideHem.X : dpP1.Y = BSideHem.Y + 0.25
                         AddArcBP(BSideWaist, dpP1, BSideHem)
