@@ -306,9 +306,9 @@ Partial Module modSheathSkirts
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -335,9 +335,9 @@ Partial Module modSheathSkirts
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 ElseIf Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
-                    AddLineBP(BSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
