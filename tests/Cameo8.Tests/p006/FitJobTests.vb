@@ -270,6 +270,23 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>The Skirt's "Place On Fold" label stands upright along its centre-front fold: the engine takes the angle in radians.</summary>
+        <Fact>
+        Public Sub Skirt_PlaceOnFoldLabelStandsUpright()
+            FitStart.OpenSloperScreen(0)
+            FitStart.PickStyle("Skirt")
+            Dim lstAngles As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetTextString(lHandle) = "Place On Fold" Then lstAngles.Add(gActiveCAD.GetTextAngle(lHandle))
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.NotEmpty(lstAngles)
+            Assert.All(lstAngles, Sub(a) Assert.Equal(Math.PI / 2, a, 6))
+            Assert.Empty(FitStart.Boxes)
+        End Sub
+
         <Fact>
         Public Sub Summary_TheStyleSummaryDocumentShowsTheSloper()
             FitStart.OpenSloperScreen(0)
