@@ -165,12 +165,11 @@ Module modStraplessSheaths
         FArmDepth.Y = Depth + (BustAdj * 2) - udtSetting.Armdrop
         'locate armscye point/also the width of the shoulder
         Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
-        ' FArmDepth is pulled 0.5 toward FSideWaist, then pushed 0.5 out in x and raised another 2
-        ' * BustAdj on top of the 2 * BustAdj already in its y. FSideWaist at this point is still
+        ' FArmDepth is pulled 0.5 toward FSideWaist, then pushed 0.5 out in x; its y keeps the
+        ' 2 * BustAdj raise it was given above. FSideWaist at this point is still
         ' the value from CalcSheathSideBustDart; it is reset to -(FHip - 0.75) only in the side
         ' section.
         FArmDepth.X = FArmDepth.X + 0.5
-        FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
         ' The waist dart is centred under FUDartPoint. For example, FWDart 1.5 puts the legs at
         ' FUDartPoint.X +/- 0.75 on the waistline y = 0.
@@ -1441,7 +1440,6 @@ Module modStraplessSheaths
         Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
         ' Unlike the sheath front, FArmDepth.Y has no Armdrop deduction.
         FArmDepth.X = FArmDepth.X + 0.5
-        FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
         ' CalcEmpireFrontDarts has to run before gdpEmpireFRDart and gdpEmpireFLDart are copied.
         ' It is given the dress waist length, before GetEmpireFinLength replaces it.
@@ -2272,7 +2270,6 @@ Module modStraplessSheaths
         'locate armscye point/also the width of the shoulder
         Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
         FArmDepth.X = FArmDepth.X + 0.5
-        FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
         WaistRightDart.X = gdpEmpireFRDart.X
         WaistRightDart.Y = gdpEmpireFRDart.Y
