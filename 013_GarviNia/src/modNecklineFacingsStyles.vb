@@ -1510,7 +1510,6 @@ Module modNecklineFacingsStyles
             FArmDepth.Y = Depth + (BustAdj * 2)
             Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
             FArmDepth.X = FArmDepth.X + 0.5
-            FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
             ' FWDart is the waist dart intake and is never less than 0.25. Example for one dart:
             ' FHip = 10 and FWaist = 8.5 give 10 - 0.75 - 8.5 = 0.75; FWaist = 9.1 gives 0.15,
@@ -2703,7 +2702,6 @@ Module modNecklineFacingsStyles
         FArmDepth.Y = Depth + (BustAdj * 2)
         Locate(FArmDepth, FSideWaist, 0.5, FArmDepth)
         FArmDepth.X = FArmDepth.X + 0.5
-        FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
 
         WaistRightDart.X = gdpEmpireFRDart.X
         WaistRightDart.Y = gdpEmpireFRDart.Y
