@@ -690,6 +690,7 @@ Module modChangeSettings
 
 				Case 39
 					modGlobalControls.cmbBNeckDepth.Properties.Items.Clear()
+					If gbLoadStyle = 0 And udtSetting.BNeckDepth > 8 Or udtSetting.BNeckDepth < 3 Then udtSetting.BNeckDepth = 5
 					Select Case udtGlobal.iUnits
 						Case 0
 							For d = 3 To 8 Step 0.25
@@ -705,8 +706,6 @@ Module modChangeSettings
 
 							modGlobalControls.cmbBNeckDepth.Text = System.Math.Round(udtSetting.BNeckDepth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 					End Select
-
-					If gbLoadStyle = 0 And udtSetting.BNeckDepth > 8 Or udtSetting.BNeckDepth < 3 Then udtSetting.BNeckDepth = 5
 
 				Case 33
 					modGlobalControls.cmbBNeckDepth.Properties.Items.Clear()
