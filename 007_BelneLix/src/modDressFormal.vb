@@ -374,6 +374,12 @@ Module modDressFormal
             '-----------------------------------------------------------------------------------
             'DRAW FRONT SIDE SEAM AND HORIZ AT WAIST
             '-----------------------------------------------------------------------------------
+            ' This runs before the side seam is drawn and measured, so the stored seam length
+            ' includes this change to FSideWaist.Y. The waist line drawn below also uses it.
+            If udtStyle.FWaistStyle = 1 Then
+                FSideWaist.Y = FrontFinLength
+            End If
+
             AddLineBP(FArmDepth, SideTop)
             AddLineBP(SideBottom, FSideWaist)
 
@@ -381,12 +387,6 @@ Module modDressFormal
             SideTopLength = LINELENGTH(FArmDepth, SideTop)
             SideBottomLength = LINELENGTH(SideBottom, FSideWaist)
             gdFSideseamLength = SideTopLength + SideBottomLength
-
-            ' This runs after gdFSideseamLength is stored, so the stored seam length does not
-            ' include this change to FSideWaist.Y. The waist line drawn below does use it.
-            If udtStyle.FWaistStyle = 1 Then
-                FSideWaist.Y = FrontFinLength
-            End If
 
             dpP0.X = 0
             dpP0.Y = FSideWaist.Y
