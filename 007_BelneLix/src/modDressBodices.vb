@@ -95,8 +95,8 @@ Friend Module modDressBodices
                     ' WaistFit 3 drops the side waist straight under the arm depth. FDarts 11 then
                     ' shifts it 3 in -X, and the back shifts the same amount in +X.
                     If udtStyle.WaistFit = 3 Then FSideWaist.X = FArmDepth.X
-                    If udtStyle.FDarts = 11 Then FSideWaist.X = FSideWaist.X - 3
                     gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
+                    If udtStyle.FDarts = 11 Then FSideWaist.X = FSideWaist.X - 3
                     AddLineBP(FArmDepth, FSideWaist)
             End Select
 
