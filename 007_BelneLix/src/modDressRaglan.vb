@@ -100,9 +100,9 @@ Module modDressRaglan
                     gdFSideseamLength = SideTopLength + SideBottomLength
                 Case Else
                     If udtStyle.WaistFit = 3 Then FSideWaist.X = gdpFArmDepth.X
+                    gdFSideseamLength = LINELENGTH(gdpFArmDepth, FSideWaist)
                     If udtStyle.FDarts = 11 Then FSideWaist.X -= 3.0
                     AddLineBP(gdpFArmDepth, FSideWaist)
-                    gdFSideseamLength = LINELENGTH(gdpFArmDepth, FSideWaist)
             End Select
             ' This copy is made after the Select so the global holds the final waist point,
             ' including any WaistFit change.
