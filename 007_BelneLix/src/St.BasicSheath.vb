@@ -764,7 +764,7 @@ Module modSheathStyles
         LShoulderPt.Y = ShoulderPt.Y
         LUArmMid.X = LShoulderPt.X + 1.0# / 8.0#
         LUArmMid.Y = LShoulderPt.Y - 3.0# / 4.0#
-        LArmscyeTop.X = LUArmMid.X + 0.25 + udtSetting.BChestWidth
+        LArmscyeTop.X = LUArmMid.X + 0.25 - udtSetting.BChestWidth
         ' Both halves share the right half's chest level.
         LArmscyeTop.Y = ArmscyeTop.Y
 
@@ -1485,7 +1485,7 @@ Module modSheathStyles
         ShoulderPt.Y = gdpBShldPt.Y
         LUArmMid.X = ShoulderPt.X + 1.0# / 8.0#
         LUArmMid.Y = ShoulderPt.Y - 3.0# / 4.0#
-        LArmscyeTop.X = LUArmMid.X + 1.0# / 4.0# + udtSetting.BChestWidth
+        LArmscyeTop.X = LUArmMid.X + 1.0# / 4.0# - udtSetting.BChestWidth
         LArmscyeTop.Y = ArmscyeTop.Y
 
         AddLineBP(BNeckPt, ShoulderPt)
@@ -1811,7 +1811,7 @@ Module modSheathStyles
         LShoulderPt.Y = ShoulderPt.Y
         LUArmMid.X = LShoulderPt.X + 1.0# / 8.0#
         LUArmMid.Y = LShoulderPt.Y - 3.0# / 4.0#
-        LArmscyeTop.X = LUArmMid.X + 0.25 + udtSetting.BChestWidth
+        LArmscyeTop.X = LUArmMid.X + 0.25 - udtSetting.BChestWidth
         LArmscyeTop.Y = ArmscyeTop.Y
         LLArmMid.X = LArmscyeTop.X
         LLArmMid.Y = LArmscyeTop.Y - 0.25
@@ -2115,7 +2115,7 @@ Module modSheathStyles
         LShoulderPt.Y = ShoulderPt.Y
         LUArmMid.X = LShoulderPt.X + 1.0# / 8.0#
         LUArmMid.Y = LShoulderPt.Y - 3.0# / 4.0#
-        LArmscyeTop.X = LUArmMid.X + 0.25 + udtSetting.BChestWidth
+        LArmscyeTop.X = LUArmMid.X + 0.25 - udtSetting.BChestWidth
         LArmscyeTop.Y = ArmscyeTop.Y
 
         dpP0.X = (LBArmDepth.X) + 1.0# / 4.0#
