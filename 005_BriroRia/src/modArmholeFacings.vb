@@ -140,7 +140,7 @@ Module modArmholeFacings
         LinePt(UarmMid, ShoulderPt, 0.25, -gdRAngle, P2)
         Locate(UarmMid, P2, udtSetting.FacingWidth, P2)
 
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
 
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
@@ -378,7 +378,7 @@ Module modArmholeFacings
 
         'SHOULDER BEND POINTS
 
-        LocatePtArc(ArmscyeTop, UarmMid, dpP0, 0.25, P3)
+        LocatePtArc(ArmscyeTop, UarmMid, ShoulderPt, 0.25, P3)
         LinePt(ArmscyeTop, P3, 0.25, -gdRAngle, P3)
         Locate(ArmscyeTop, P3, udtSetting.FacingWidth, P3)
 
