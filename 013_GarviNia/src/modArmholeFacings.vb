@@ -952,11 +952,8 @@ Module modArmholeFacings
 		Select Case modStructures.udtStyle.FDarts
 			Case 4
 				
-				' ShoulderDip is declared here and GetExtensions was given a literal 0 for it, so
-				' it is still 0 at this point. The dart therefore sits ShoulderDartPos along the
-				' shoulder from NeckPt. For example, with ShoulderDartPos 1.5, ShoulderRight is
-				' 1.5 from the neck point.
-				ShoulderDip = (ShoulderDip / 2) + modStructures.udtSetting.ShoulderDartPos 'Fraction of the shoulder
+				' The dart sits ShoulderDartPos past the middle of the shoulder, as in CalcUpperFrontDarts.
+				ShoulderDip = (LINELENGTH(NeckPt, ShoulderPt) / 2) + modStructures.udtSetting.ShoulderDartPos 'Fraction of the shoulder
 				Locate(NeckPt, ShoulderPt, ShoulderDip, ShoulderRight) 'Shoulder point on set shoulder length at dip of dart
 				' Each pair of lines measures a point's distance from FUDartPoint and then
 				' rebuilds the point at that same distance, turned by SideDartAngle. This swings
