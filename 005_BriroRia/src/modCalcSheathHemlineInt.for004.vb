@@ -29,6 +29,7 @@ Partial Module modCalcSheathHemlineInt
     Point2d, ByVal CbHem As Point2d, ByVal BSideHem As _
     Point2d, ByRef BDartPtInt As Point2d)
 
+        gbBDartHemInt = False
         Select Case udtStyle.BWaistStyle
             Case 2, 3
                 FindInt(WaistLeftDart, BLDartPoint, CbHem, BSideHem, BDartPtInt)
@@ -40,7 +41,7 @@ Partial Module modCalcSheathHemlineInt
     End Sub
 
     Friend Sub CalcFrontSideHemInt(ByVal FSideWaist As Point2d, ByVal FSideHip As Point2d, _
-    ByVal FSideHem As Point2d)
+    ByRef FSideHem As Point2d)
 
         Dim SkirtFin As Double
         ' Garment 3, and garment 13 with ULength 3 and the Yoked lower style, measure the side
@@ -64,7 +65,7 @@ Partial Module modCalcSheathHemlineInt
     End Sub
 
     Friend Sub CalcBackSideHemInt(ByVal BSideWaist As Point2d, ByVal BSideHip As Point2d,
-                             ByVal BSideHem As Point2d)
+                             ByRef BSideHem As Point2d)
         Dim SkirtFin As Double
         If (giGarmentType = 3 Or (giGarmentType = 13 And
                 udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked")) Then
