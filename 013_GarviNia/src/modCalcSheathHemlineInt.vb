@@ -17,6 +17,7 @@ Module modCalcSheathHemlineInt
     End Sub
     Friend Sub GetBackDartPointHemInt(ByVal WaistLeftDart As Point2d, ByVal BLDartPoint As Point2d, ByVal CbHem As Point2d,
                 ByVal BSideHem As Point2d, ByRef BDartPtInt As Point2d)
+        gbBDartHemInt = False
         Select Case udtStyle.BWaistStyle
             Case 1
                 If BLDartPoint.Y < CbHem.Y Then gbBDartHemInt = True
@@ -46,7 +47,7 @@ Module modCalcSheathHemlineInt
                 gdpLeftDartInt1.Y = gdpRightDartInt1.Y
         End Select
     End Sub
-    Friend Sub CalcFrontSideHemInt(ByVal FSideWaist As Point2d, ByVal FSideHip As Point2d, ByVal FSideHem As Point2d)
+    Friend Sub CalcFrontSideHemInt(ByVal FSideWaist As Point2d, ByVal FSideHip As Point2d, ByRef FSideHem As Point2d)
         Dim DartLength, Length As Double
         ' For a yoked style the yoke depth replaces the finished length.
         If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
@@ -62,7 +63,7 @@ Module modCalcSheathHemlineInt
         ' through the point 0.25 above the hip.
         LocatePtArc(FSideWaist, CtrHem, FSideHip, Math.Abs(DartLength), FSideHem)
     End Sub
-    Friend Sub CalcBackSideHemInt(ByVal BSideWaist As Point2d, ByVal BSideHip As Point2d, ByVal BSideHem As Point2d)
+    Friend Sub CalcBackSideHemInt(ByVal BSideWaist As Point2d, ByVal BSideHip As Point2d, ByRef BSideHem As Point2d)
         Dim DartLength, Length As Double
         If giGarmentType = 3 And udtStyle.ULength = 3 And udtStyleText.LStyle = "Yoked" Then
             DartLength = udtSetting.FYokeDepth
