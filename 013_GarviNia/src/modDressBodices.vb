@@ -641,7 +641,7 @@ Module modDressBodices
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             ' *** Calculate front shoulder dart position ***
             Select Case udtStyle.FDarts
-                Case 4 To 6
+                Case 4 To 7
                     CalcUpperFrontDarts(NeckPt, ShoulderPt, FUDartPoint, UarmMid, LArmMid, FArmDepth, SideDartAngle, ShoulderRight, ShoulderLeft, ArmscyeTop, ArmscyeBottom)
             End Select
 
@@ -796,7 +796,7 @@ Module modDressBodices
         ' *** calculate back 1/2 armhole ***
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         ' *** draw back 1/2 armhole ***
-        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
         If udtStyle.WaistFit = 2 Then
             BSideWaist.X = BArmDepth.X
