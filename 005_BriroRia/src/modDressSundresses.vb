@@ -360,6 +360,7 @@ Module modDressSundresses
         GetDressWaistLength(FrontFinLength, BackFinLength)
         GetChest(FChest, BChest)
         GetWaist(FWaist, BWaist)
+        GetBackDartPoint(BUDartPoint, BLDartPoint)
         GetHip(FHip, BHip)
         GetBackSideWaist(BChest, BWaist, BHip, BSideWaist)
         Depth# = udtMeas.Cb * 0.44
