@@ -152,6 +152,24 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: on the Wrap Dress the French dart, which it offers, stays picked and drafted when a neckline is picked after
+        ' it (issue 88: the dart rule reset the darts it offers, so Scoop took French back to Side)
+        <Fact>
+        Public Sub Dresses_WrapDressKeepsItsFrenchDartAcrossANecklinePick()
+            OpenFromHome(Function(w) w.btnDresses)
+            Dim frm = My.MyProject.Forms.frmDresses
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Wrap Dress")
+            KnitsStart.ClickOn(frm.lstMainStyles)
+            Assert.Equal("Wrap Dress", udtStyleText.UStyle)
+            KnitsStart.ClickOn(UFDartBtns(2))
+            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Scoop")
+            KnitsStart.ClickOn(frm.lstFNeckStyles)
+            Assert.Equal(2, udtStyle.FNeckline)
+            Assert.True(udtStyle.FDarts = 2 AndAlso UFDartBtns(2).Checked AndAlso UFDartBtns(2).Enabled, "the Wrap Dress took " & udtStyleText.FDarts)
+            AssertClosedPieces(gActiveCAD, "Wrap Dress, French dart, Scoop neckline", 100, 104)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: Show Overlay on the Tops, Dresses and Skirts adds the sloper to the draft; Hide Overlay takes it off
         ' (issue 45: the caption flipped and the draft was done again with nothing added)
         <Fact>
