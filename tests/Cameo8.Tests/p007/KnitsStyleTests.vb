@@ -170,6 +170,21 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: the Tops' Surplice and Band necklines keep the front closure each sets, Surplice and Band, and the Band's
+        ' front and back draft closed (issue 88: the closure rule reset it to Single Breasted as the neckline was picked)
+        <Fact>
+        Public Sub Tops_SurpliceAndBandNecklinesKeepTheirClosures()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim lst = My.MyProject.Forms.frmBlouses.lstFNeckStyles
+            For Each sNeck In {"Surplice", "Band"}
+                lst.SelectedIndex = lst.FindStringExact(sNeck)
+                KnitsStart.ClickOn(lst)
+                Assert.Equal(sNeck, udtStyleText.UClosure)
+            Next
+            AssertClosedPieces(gActiveCAD, "Classic Top, Band neckline", 100, 104)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' Job: Show Overlay on the Tops, Dresses and Skirts adds the sloper to the draft; Hide Overlay takes it off
         ' (issue 45: the caption flipped and the draft was done again with nothing added)
         <Fact>
