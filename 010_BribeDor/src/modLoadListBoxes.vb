@@ -457,6 +457,7 @@ Module modLoadListBoxes
                             .Items.Add("Square", iImage)
                         End With
                 End Select
+                lstFNeckStyles.SelectedItem = udtStyleText.FNeckline
                 Exit Sub
             Else 'No Yoke Front
 
