@@ -45,7 +45,7 @@ Module modNecklineClosuresBack
 					dpP1.X = -(gdBodyWidth - 0.5)
 					dpP1.Y = 0
 					AddLineBP(dpP0, dpP1)
-					AddLineBP(CbNeckPt, dpP1)
+					AddLineBP(BHem, dpP1)
 				Case Else
 					dpP1.X = -(gdBodyWidth - 0.5)
 					dpP1.Y = 0
