@@ -83,7 +83,7 @@ Module modNecklineClosuresFront
                 dpP0.X = FinCfNeckPt.X
                 ' The lower end passed on is 0.25 above the upper dart point.
                 ' DrawAlternateCenterFront then subtracts CfExtension from it.
-                dpP0.Y = FUDartPoint.Y + 0.25
+                dpP0.Y = dpP0.Y + 0.25
                 DrawAlternateCenterFront(FinCfNeckPt, dpP0.Y, FExtension, 101, colUCFront)
                 ' The layer and colour are set back to 100 and colUFront after drawing on layer
                 ' 101, so anything drawn next does not land on 101.
@@ -810,7 +810,7 @@ Module modNecklineClosuresFront
                 LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
                 LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
 
-                LegLength = LINELENGTH(FUDartPoint, gdpCenterTop)
+                LegLength = LINELENGTH(FUDartPoint, gdpCenterBottom)
                 LinePt(FUDartPoint, gdpCenterBottom, LegLength, SideDartAngle, gdpCenterTop)
 
                 AddLineBP(CfNeckPt, gdpCenterTop)
@@ -1706,7 +1706,6 @@ Module modNecklineClosuresFront
         gActiveCAD.SetLayer(-1, iLayerNum)
         gActiveCAD.SetColor(-1, LayerColor)
 
-        Dim FHipCf As Point2d
         Dim FinCfNeckPt As Point2d
         Dim HemAllowance As Double
 
@@ -1728,7 +1727,7 @@ Module modNecklineClosuresFront
             Case 3, 15, 17, 18
                 DrawFrontZipperClosure(FExtension, CfNeckPt, FinCfNeckPt, 0, iLayerNum, LayerColor)
             Case 13
-                Call DrawSurpliceClosure(FExtension, FHipCf, FinCfNeckPt, iLayerNum, LayerColor)
+                Call DrawSurpliceClosure(FExtension, gdpFNeckPt, FinCfNeckPt, iLayerNum, LayerColor)
             Case 8
                 DrawButtonPlacketClosure(FExtension, CfNeckPt, FinCfNeckPt, iLayerNum, LayerColor)
             Case 7
