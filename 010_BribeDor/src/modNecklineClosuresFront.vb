@@ -880,7 +880,6 @@ SkipSeam:
         ' example, FinLength 20 and CfExtension 1 give 19.
         FrontHem.Y = FinLength - udtSetting.CfExtension
 
-        Dim FNeckPt As Point2d
         ' Unlike DrawCenterFront, code 16 is not routed here, so it draws nothing. The neck point
         ' is passed through as given rather than replaced by the back neck point.
         Select Case udtStyle.UClosure
@@ -893,7 +892,7 @@ SkipSeam:
             Case 5
                 DrawHiddenPlacketClosure(FExtension, CfNeckPt, FrontHem, HemAllowance, iLayerNum, LayerColor)
             Case 10
-                DrawSurpliceClosure(FExtension, FNeckPt, FrontHem, HemAllowance, iLayerNum, LayerColor)
+                DrawSurpliceClosure(FExtension, gdpFNeckPt, FrontHem, HemAllowance, iLayerNum, LayerColor)
             Case 12
                 DrawDiagonalClosure(FExtension, CfNeckPt, FrontHem, HemAllowance, iLayerNum, LayerColor)
             Case 3, 14
