@@ -293,7 +293,6 @@ Partial Module modNecklineClosuresFront
 	'==================================================================================================
 	Friend Sub DrawAlternateCenterFront(ByVal CfNeckPt As modStructures.Point2d, ByVal FinLength As Double, ByVal FExtension As Double, ByVal HemAllowance As Double, ByVal iLayerNum As Integer, ByVal LayerColor As System.Drawing.Color)
 
-		Dim FNeckPt As modStructures.Point2d
 		Dim CfHem As modStructures.Point2d
 
 		gActiveCAD.SetLayer(-1, iLayerNum)
@@ -329,7 +328,7 @@ Partial Module modNecklineClosuresFront
 				DrawFrontZipperClosure(FExtension, CfNeckPt, CfHem, HemAllowance, iLayerNum, LayerColor)
 
 			Case 13
-				DrawSurpliceClosure(FExtension, FNeckPt, CfHem, HemAllowance, iLayerNum, LayerColor)
+				DrawSurpliceClosure(FExtension, gdpFNeckPt, CfHem, HemAllowance, iLayerNum, LayerColor)
 
 			Case 8
 				DrawButtonPlacketClosure(FExtension, CfNeckPt, CfHem, HemAllowance, iLayerNum, LayerColor)
