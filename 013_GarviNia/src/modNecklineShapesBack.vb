@@ -151,6 +151,9 @@ Module modNecklineShapesBack
                         ' -13, 3 past the centre-back line.
                         BShoulderPt.X = -(gdBodyWidth + (gdBodyWidth - Math.Abs(BShoulderPt.X)))
                         dpP1.X = CBNeckPt.X - 0.5 : dpP1.Y = CBNeckPt.Y
+                        dpP0.X = BShoulderPt.X + 1 : dpP0.Y = BShoulderPt.Y
+                        AddLineBP(BShoulderPt, dpP0)
+                        AddArcBP(CBNeckPt, dpP1, dpP0)
                     Case Else
                         dpP1.X = CBNeckPt.X + 0.5 : dpP1.Y = CBNeckPt.Y
                         dpP0.X = BShoulderPt.X - 1 : dpP0.Y = BShoulderPt.Y
@@ -429,7 +432,7 @@ Module modNecklineShapesBack
                             DrawArcMarkings(CBNeckPt, dpP1, gdpLeftBackDt)
                         Case Else : AddArcBP(CBNeckPt, dpP1, gdpLeftBackDt)
                     End Select
-                    LegLength = LENGTHOFARC(dpP0, dpP1, gdpLeftBackDt)
+                    LegLength = LENGTHOFARC(CBNeckPt, dpP1, gdpLeftBackDt)
                     Locate(gdpRightBackDt, BNeckPt, 0.25, P0)
                     P0.Y = P0.Y - 0.1
 
