@@ -39,9 +39,9 @@ Module modNeckineBackFacings
                 End Select
         End Select
 
-        ' The neckline, centre-back line and lower edge take BackFinLength less the centre-back
-        ' extension, while the upper edge and the hem shapes take it unreduced. Example:
-        ' RaiseWaist 3 and CbExtension 1 give 2 here and 3 for the upper edge.
+        ' The neckline, centre-back line and both outside edges take BackFinLength less the
+        ' centre-back extension, while the hem shapes take it unreduced. Example: RaiseWaist 3
+        ' and CbExtension 1 give 2 here and 3 for the hem shapes.
         DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 139, colFacingBack)
         DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
         Select Case udtStyleText.UStyle
@@ -52,7 +52,7 @@ Module modNeckineBackFacings
                     DrawFacingBackShoulderLine()
                 End If
         End Select
-        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
         DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
         ' Seams are added once the centre-back, shoulder and outer edges are on layer 139, and
         ' before the hem shape is drawn.
@@ -208,7 +208,7 @@ Module modNeckineBackFacings
                             dpP1.Y = BNeckPoint.Y
                         Case Else
                             dpP1.X = -gdBodyWidth
-                            dpP1.Y = CbNeckPt.Y - udtSetting.FacingWidth
+                            dpP1.Y = BNeckPoint.Y
                     End Select
                     AddLineBP(dpP0, dpP1)
                 Case 16
@@ -417,9 +417,9 @@ Module modNeckineBackFacings
 
 
                     Case 1, 4, 10, 11, 17, 47
-                        ' And binds tighter than Or, so these edges are skipped for closure 3 with
-                        ' hem shape 7, and also for hem shape 10 with any closure.
-                        If udtStyle.BClosure = 3 And udtStyle.HemShape = 7 Or udtStyle.HemShape = 10 Then
+                        ' Closure 3 with a V hem (7 or 10) skips these edges; its V hem guide
+                        ' draws them on the facing.
+                        If udtStyle.BClosure = 3 And (udtStyle.HemShape = 7 Or udtStyle.HemShape = 10) Then
 
                         Else
                             dpP0.X = CbNeckPt.X + udtSetting.FacingWidth
