@@ -31,9 +31,8 @@ Partial Module modNeckineBackFacings
     ' DrawCenterBackFacing passes this field to GetHemAllowance before handing it to the closure
     ' routines.
     HemAllowance = udtSetting.SeamAll
-    ' The neckline, the centre back and the lower edge get the length less CbExtension, but the
-    ' upper edge below gets the plain length. For example, FinLength 3 and CbExtension 1 on
-    ' closure 3 give -3 for the upper edge and -4 for the rest.
+    ' The neckline, the centre back and both outside edges get the length less CbExtension. For
+    ' example, FinLength 3 and CbExtension 1 on closure 3 give -4.
     DrawBackNeckline(BackFinLength - udtSetting.CbExtension, 139, colFacingBack)
     DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
     ' Necklines 13 and 16 get no shoulder line here because DrawBackUpperOutsideEdge draws their
@@ -43,7 +42,7 @@ Partial Module modNeckineBackFacings
     End If
     ' This relies on BNeckPt and BShoulderPt as left by DrawFacingBackShoulderLine for front
     ' neckline 20 and back necklines 10 and 11, so it must run after that call.
-    DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+    DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
     DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
     ' Seams are added only for a positive allowance, and the hem shapes below are drawn after this
     ' call.
@@ -194,7 +193,7 @@ Partial Module modNeckineBackFacings
             dpP1.Y = BPt.Y
           Case Else
             dpP1.X = -(gdBodyWidth)
-            dpP1.Y = CbNeckPt.Y - udtSetting.FacingWidth
+            dpP1.Y = BPt.Y
         End Select
         Call AddLineBP(dpP0, dpP1)
       Case 16
@@ -402,7 +401,7 @@ Partial Module modNeckineBackFacings
             dpP0.Y = TPt.Y
             Call AddLineBP(dpP0, TPt)
           Case 1, 4, 10, 11, 17, 18
-            If udtStyle.BClosure = 3 And udtStyle.HemShape = 7 Or udtStyle.HemShape = 8 Then
+            If udtStyle.BClosure = 3 And (udtStyle.HemShape = 7 Or udtStyle.HemShape = 8) Then
             Else
               dpP0.X = CbNeckPt.X + udtSetting.FacingWidth
               dpP0.Y = CbNeckPt.Y - udtSetting.FacingWidth
