@@ -102,9 +102,8 @@ Module modNecklineFacings
                         DrawBackNeckline((BackFinLength - udtSetting.CbExtension), 139, colFacingBack)
                         DrawCenterBackFacing((BackFinLength - udtSetting.CbExtension), BExtension)
                         DrawFacingBackShoulderLine()
-                        ' The upper back edge gets the full back length. The lower edge and the
-                        ' centre back get the length less CbExtension.
-                        DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+                        ' Both outside edges and the centre back get the length less CbExtension.
+                        DrawBackUpperOutsideEdge(CbNeckPt, (BackFinLength - udtSetting.CbExtension))
                         DrawBackLowerOutsideEdge(CbNeckPt, (BackFinLength - udtSetting.CbExtension))
                         If udtSetting.SeamAll > 0 Then Call AddSeams(139, colFacingBack, True)
                         ' Tunic, shawl and shelley necklines leave here, so they skip the
