@@ -120,7 +120,7 @@ Module modNecklineFacings
                         Call modNecklineShapesBack.DrawBackNeckline(BackFinLength - udtSetting.CbExtension, modLayerConstants.NECKLINE_BACK_LAYER, colFacingBack)
                         Call modNeckineBackFacings.DrawCenterBackFacing(BackFinLength - udtSetting.CbExtension, BExtension)
                         Call modNeckineBackFacings.DrawFacingBackShoulderLine()
-                        Call modNeckineBackFacings.DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength)
+                        Call modNeckineBackFacings.DrawBackUpperOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
                         Call modNeckineBackFacings.DrawBackLowerOutsideEdge(CbNeckPt, BackFinLength - udtSetting.CbExtension)
                         If udtSetting.SeamAll > 0 Then
                             Call modMarkings.AddSeams(modLayerConstants.NECKLINE_BACK_LAYER, colFacingBack, True)
