@@ -61,6 +61,23 @@ Namespace Global.BelneLix.Tests
             Assert.True(lstFNeckStyles.ItemCount > 0)
         End Sub
 
+        ' On the Tops screen a closed front with a panel style keeps the front box pleat off once a neckline that rules it
+        ' out is picked (issue 88: the panel check ran after the neckline rules and turned the pleat back on)
+        <Fact>
+        Public Sub Tops_NecklineThatRulesOutTheFrontBoxPleatKeepsItOffWithAPanelStyle()
+            KnitsStart.OpenGarment(2)
+            KnitsStart.Boxes.Clear()
+            Dim frm = My.MyProject.Forms.frmBlouses
+            KnitsStart.ClickOn(UClosureBtns.Single(Function(o) o IsNot Nothing AndAlso o.Visible AndAlso o.Text = "No Closure"))
+            KnitsStart.ClickOn(frm.optPanelStyle2)
+            frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Scoop")
+            KnitsStart.ClickOn(frm.lstFNeckStyles)
+            Assert.Equal({0, 2, 2}, {udtStyle.UClosure, udtStyle.FNeckline, udtStyle.PanelStyle})
+            Assert.False(frm.chkCfBoxPleat.Enabled)
+            Assert.False(udtStyle.CFBoxPleat)
+            Assert.Empty(KnitsStart.Boxes)
+        End Sub
+
         ' The Dresses' bodice length buttons (their handler, SetDressBodiceLengthOptions, greys the inset panel
         ' buttons 1 and 2 while there is no panel) take the length and redraft with no error box
         <Fact>
