@@ -491,6 +491,7 @@ Module modPDS
 
         AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkbluebold"">ALT KEY:</span> To PAN the screen, press the <span class=""txt-dkbluebold"">ALT</span> key, <span class=""txt-dkbluebold"">CLICK</span> and hold the <span class=""txt-dkbluebold"">LEFT</span> mouse button down" &
             ", and drag the mouse in the direction you wish to move the screen.  Press the <span class=""txt-dkbluebold"">ESCAPE</span> key to end Pan.", sBodyText)
+        EndBulletListRowHTML(sBodyText)
 
         '************************
         ' Special Keys
@@ -537,8 +538,6 @@ Module modPDS
         AppendBulletItemHTMLArrow(GetArrowColor(), "As the cursor gets close to 0, 90,180, or 270 degrees, it will ""<span class=""txt-dkgreenbold"">SNAP</span>"" exactly horizontal or vertical.", sBodyText)
 
         AppendBulletItemHTMLArrow(GetArrowColor(), "Release the <span class=""txt-dkbluebold"">CTRL</span> key to <span class=""txt-dkbluebold"">CLICK</span> to place a point or <span class=""txt-dkbluebold"">ENTER</span> a distance.", sBodyText)
-
-        EndBulletListRowHTML(sBodyText)
 
         EndBulletListRowHTML(sBodyText)
 
