@@ -410,7 +410,7 @@ Public Class frmOpenCAD
 
             End If
 
-            bRecentFile = True
+            bRecentFile = (lstRecentFiles.SelectedItems.Count = 1)
             bBackUpFile = False
 
         End If
@@ -439,7 +439,7 @@ Public Class frmOpenCAD
             End If
 
             bRecentFile = False
-            bBackUpFile = True
+            bBackUpFile = (lstBackUpFiles.SelectedItems.Count = 1)
 
         End If
 
@@ -806,6 +806,7 @@ Public Class frmOpenCAD
 
                 If bBackUpFile Then
                     sFullFilePath = gsBackUpPath & lstBackUpFiles.Text
+                    udtGlobal.FileExt = GetFileExtension(sFullFilePath).ToLower
                     ' An opened backup keeps the name Drawing 1 rather than its file name.
                     If glCurrUserTool = 2086 Then gsDrawingName = "Drawing 1"
                 Else
@@ -817,7 +818,7 @@ Public Class frmOpenCAD
                     udtFilePaths.LastCADOpenPath = sPathName
                     If glCurrUserTool = 2086 Then udtFilePaths.CurrPath = sPathName & "\"
                     ' Files from the Examples folder also open as Drawing 1.
-                    If udtFilePaths.CurrPath = gsSystemPath & "Examples\" Then gsDrawingName = "Drawing 1"
+                    If glCurrUserTool = 2086 AndAlso udtFilePaths.CurrPath = gsSystemPath & "Examples\" Then gsDrawingName = "Drawing 1"
                 End If
 
             End If
