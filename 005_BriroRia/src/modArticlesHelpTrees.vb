@@ -109,7 +109,7 @@ Module modArticlesHelpTrees
         RootNode.EnsureVisible()
 
         ' Same Tag as the first root, so only the Text tells these two roots apart.
-        FillRootNode(tvFit, 6, "Get Fit", "Style Guides   ")
+        FillRootNode(tvFit, 6, "Style Guides", "Style Guides   ")
         FillChildNode1(4, "Fit and Flatter a Tummy")
         FillChildNode1(4, "Understanding Ease")
         FillChildNode1(4, "Understanding Darts")
