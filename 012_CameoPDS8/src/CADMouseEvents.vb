@@ -1729,7 +1729,7 @@ Module CADMouseEvents
 
                         If (CmdID = glCurrSnapTool) Then
                             lblCmd.Text = ""
-                            glCurrZoomTool = 0
+                            glCurrSnapTool = 0
                         End If
                 End Select
 
