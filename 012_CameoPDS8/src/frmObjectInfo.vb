@@ -208,6 +208,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New System.Drawing.Font("Verdana", 10, System.Drawing.FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     ' Base points 0, 1 and 2 are shown as P1, P2 and P3. Arcs get the same
                     ' zero-length guard as lines but no Angle row.
@@ -309,6 +310,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New System.Drawing.Font("Verdana", 10, System.Drawing.FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                         ' dELength is a field shared by all iterations. It is set back to 0 after
@@ -402,6 +404,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New System.Drawing.Font("Verdana", 10, System.Drawing.FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     ' Raster images print no Type or Handle rows and have no length guard. P1 is
                     ' always shown, and its Y value ends the entry with a blank line.
@@ -743,6 +746,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New System.Drawing.Font("Verdana", 10, System.Drawing.FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
                     Case 8
                         sEType = "Arc"
@@ -850,6 +854,7 @@ Public Class frmObjectInfo
                             txtObjectInfo.SelectionFont = New System.Drawing.Font("Verdana", 10, System.Drawing.FontStyle.Bold)
                             txtObjectInfo.SelectionColor = Color.Red
                             txtObjectInfo.SelectedText = "Length: 0" & vbCrLf & vbLf
+                            txtObjectInfo.SelectionColor = txtObjectInfo.ForeColor
                         End If
 
                         dELength = 0
@@ -1192,6 +1197,7 @@ Public Class frmObjectInfo
     ''' </summary>
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         glCurrUserTool = 0
+        CADMouseEvents.CloseDocker()
         Me.Dispose()
     End Sub
 #End Region
