@@ -380,6 +380,33 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Issue 88: in converted units an arc's centre and radius are scaled like its points and length.</summary>
+        <Fact>
+        Public Sub ObjectInfoScalesArcCentreAndRadius()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    gActiveCAD.AddArc(4, 2, 2, 4, 0, 2)
+                    gActiveCAD.SelectAll()
+                    Dim iUnits As Integer = udtGlobal.iUnits
+                    Dim dUnits As Double = udtGlobal.dUnits
+                    udtGlobal.iUnits = 1
+                    udtGlobal.dUnits = 2.54
+
+                    Dim f = LflStart.Forms.frmObjectInfo
+                    f.Show()
+                    Application.DoEvents()
+                    Dim sInfo As String = f.txtObjectInfo.Text
+                    f.Close()
+                    udtGlobal.iUnits = iUnits
+                    udtGlobal.dUnits = dUnits
+
+                    Dim s508 As String = CStr(Math.Round(5.08, udtGlobal.RoundUnits))
+                    Assert.Contains("Center: " & vbTab & s508 & ", " & s508, sInfo)
+                    Assert.Contains("Radius: " & vbTab & s508, sInfo)
+                End Sub)
+        End Sub
+
         ''' <summary>Match (2134) takes a line's width/style/colour as defaults; Quick Change (1089) puts them on another.</summary>
         <Fact>
         Public Sub MatchThenQuickChangeCopiesProperties()
