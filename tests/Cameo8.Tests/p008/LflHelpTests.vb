@@ -295,6 +295,25 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Issue 88: Save with an empty text height says so and changes nothing, instead of failing.</summary>
+        <Fact>
+        Public Sub SettingsSaveAsksForNumericHeight()
+            LflStart.Ui(
+                Sub()
+                    Dim frm = LflStart.Forms.frmSettings
+                    frm.Show()
+                    Application.DoEvents()
+                    Dim dHeight As Double = udtText.TextHeight
+                    frm.cboHeight.Text = ""
+                    Dim lShown = RunAnsweringDialogs(Sub() frm.btnSave.PerformClick())
+                    frm.Dispose()
+
+                    Assert.Single(lShown)
+                    Assert.Contains("numeric", lShown(0))
+                    Assert.Equal(dHeight, udtText.TextHeight)
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Job 3: a toolbar item joined to its tool id: Name and Group starts tool 1056 on the
         ''' selection (ProcessCommands asks for the symbol's handle point).
