@@ -938,8 +938,6 @@ Module modNecklineShapesFront
 
 											LegLength = LINELENGTH(FUDartPoint, FNeckPt)
 											LinePt(FUDartPoint, FNeckPt, LegLength, SideDartAngle, FNeckPt)
-											LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
-											LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
 									End Select
 									AddLineBP(CfNeckPt, FNeckPt)
 									gdFNeckLength = LINELENGTH(CfNeckPt, FNeckPt)
@@ -1322,8 +1320,8 @@ Module modNecklineShapesFront
 					End Select
 					AddLineBP(FNeckPt, NeckPoint)
 					gdFNeckLength = LINELENGTH(FNeckPt, NeckPoint)
-					' CfNeckPt is rotated only after gdFNeckLength is taken, so the recorded
-					' length covers just the shoulder-side line.
+					' CfNeckPt is rotated after the shoulder-side length is taken; the center
+					' front line is added to gdFNeckLength once it is drawn.
 					Select Case udtStyle.FDarts
 						Case 7
 							LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
@@ -1331,6 +1329,7 @@ Module modNecklineShapesFront
 					End Select
 
 					AddLineBP(CfNeckPt, NeckPoint)
+					gdFNeckLength = gdFNeckLength + LINELENGTH(CfNeckPt, NeckPoint)
 
 					gdpFNeckPt.X = FNeckPt.X
 					gdpFNeckPt.Y = FNeckPt.Y
@@ -2611,7 +2610,7 @@ Module modNecklineShapesFront
 				dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
 				dpP1.X = 2.25 - udtSetting.FNeckWidth
 				dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-				AddArcBP(dpP0, dpP1, gdpFNeckPt)
+				AddArcBP(dpP0, dpP1, NeckPoint)
 
 				dpP0.X = 2 - udtSetting.FNeckWidth
 				dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
@@ -2627,8 +2626,8 @@ Module modNecklineShapesFront
 				' Calculate point on shoulder for band collar
 				Locate(ShoulderTempPt, NeckPoint, udtMeas.ShLth / 2 + 1 + 1 / 2, RightShoulderPt)
 				dAngle = INCHtoRAD(gdpBShldPt, RightShoulderPt, 1)
-				LegLength = LINELENGTH(dpP1, RightShoulderPt)
-				LinePt(dpP1, RightShoulderPt, LegLength, dAngle, RightShoulderPt)
+				LegLength = LINELENGTH(ShoulderTempPt, RightShoulderPt)
+				LinePt(ShoulderTempPt, RightShoulderPt, LegLength, dAngle, RightShoulderPt)
 				Locate(NeckPoint, RightShoulderPt, 1 / 4, dpP1)
 				dpP1.Y = dpP1.Y - 1 / 10
 				AddArcBP(NeckPoint, dpP1, RightShoulderPt)
@@ -2649,6 +2648,8 @@ Module modNecklineShapesFront
 				gdFNeckLength = LINELENGTH(NeckTempPt, NeckPoint)
 
 			Case 47
+				PtOne.X = NeckPoint.X - 0.6875 - udtSetting.FNeckWidth
+				PtOne.Y = NeckTempPt.Y + 1.8125 + udtSetting.FNeckHeight
 				CurvePt.X = PtOne.X + 1 + udtSetting.FNeckWidth
 				CurvePt.Y = PtOne.Y + udtSetting.FNeckHeight
 				AddLineBP(NeckPoint, CurvePt)
