@@ -2037,7 +2037,7 @@ Module modPMKSettingsTables
 
                 sLabel = "Number of Pleats:"
 
-                sData = CInt(udtStyle.NumPleats * udtGlobal.dUnits).ToString
+                sData = CInt(udtStyle.NumPleats).ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
                 tRow = tTable.Rows.InsertAfter(iIndA)
                 iIndA += 1
@@ -2514,6 +2514,7 @@ Module modPMKSettingsTables
 
                                 sData = RoundNum(udtSetting.FDartPosition * udtGlobal.dUnits).ToString
                                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
+                                bAddRow = True
                             End If
                             If udtStyle.NumBWaistDarts > 0 Then
                                 If bAddRow Then
