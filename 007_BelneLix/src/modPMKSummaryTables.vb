@@ -806,12 +806,6 @@ Module modPMKSummaryTables
             sData = udtStyleText.HemlineSweep
             AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
-            otempTableRow = oTable.Rows.InsertAfter(iRow)
-            iRow += 1
-            sLabel = "Jacket Length:"
-            sData = GetSheathLengthOptionText()
-            AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
-
             oTable.BeginUpdate()
             'This formats the table element within the document
             For iRows = 0 To iRow
