@@ -55,7 +55,7 @@ Module modPantsNavigation
                 cmbLength.Enabled = False
                 cmbHemCir.Enabled = False
                 cmbPantFlare.Enabled = True
-                cmbLength.Text = udtDefault.PantAnkleLen.ToString
+                cmbLength.Text = CInt(udtDefault.PantAnkleLen * udtGlobal.dUnits).ToString
                 udtSetting.PantsFinLength = udtDefault.PantAnkleLen
                 udtSetting.PantFlare = 3
                 ' Settings are kept in internal units and shown as value × dUnits, rounded to
