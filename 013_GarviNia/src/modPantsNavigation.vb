@@ -77,7 +77,7 @@ Module modPantsNavigation
           cmbHemCir.Enabled = False
           cmbPantFlare.Enabled = True
           If gbLoadStyle = False Then
-            cmbLength.Text = udtDefault.PantAnkleLen.ToString
+            cmbLength.Text = CInt(udtDefault.PantAnkleLen * udtGlobal.dUnits).ToString
             udtSetting.PantsFinLength = udtDefault.PantAnkleLen
           End If
           If gbLoadStyle = False Then udtSetting.PantFlare = 3
