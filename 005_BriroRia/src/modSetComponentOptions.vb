@@ -613,13 +613,13 @@ Module modSetComponentOptions
 
             End Select
 
-            gbSetHemTreatment = False
-
         Catch ex As Exception
 
             Dim strProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(strProcName, ex)
 
+        Finally
+            gbSetHemTreatment = False
         End Try
 
     End Sub
