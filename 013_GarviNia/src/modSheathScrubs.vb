@@ -659,6 +659,7 @@ Module modSheathScrubs
 	'********************************************************************************************************
 	Friend Sub SheathCrossPanelFront()
 		Try
+            giFBodySide = 0
 			' Get the layer and color for the front patterns
 			GetLayer(iLayerNum, colLayerColor, 1)
 			GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
