@@ -877,8 +877,8 @@ Module modTrainStyles
         ' DRAW CENTER
         dpP0.X = (udtSetting.GodetHeight + udtSetting.TrainLength) * 2
         dpP0.Y = ZERO
-        dpP1.X = udtSetting.GodetHeight
-        dpP1.Y = udtSetting.GodetHeight
+        dpP1.X = udtSetting.GodetHeight + udtSetting.TrainLength
+        dpP1.Y = udtSetting.GodetHeight + udtSetting.TrainLength
         dpP2.X = ZERO
         dpP2.Y = ZERO
 
