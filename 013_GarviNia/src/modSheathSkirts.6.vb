@@ -63,9 +63,9 @@ Partial Module modSheathSkirts
             End If
 
             If BSideWaist.X > BSideHem.X Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.X = BSideHem.X
                 ' The second point passed to AddArcBP is placed 0.25 above the end point.
@@ -79,19 +79,16 @@ Partial Module modSheathSkirts
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
                     AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHip)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHem)
                 End If
             Else
-                ' FrontFinLength is set to -FinLength by SheathPrincessPanelFlaredSkirtFront.
-                ' Until that routine has run, it keeps its earlier value, which is 0 for a new
-                ' module.
                 If giGarmentType <> 3 And udtStyle.ULength <> 4 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = (-udtSetting.FinLength)
                 End If
                 ' Skips a zero-length seam when waist and hem are level.
                 If BSideWaist.Y <> BSideHem.Y Then
@@ -105,9 +102,9 @@ Partial Module modSheathSkirts
             End If
             If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
                 If BSideWaist.X > BSideHem.X Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.X = BSideHem.X
                     dpP1.Y = BSideHem.Y + 0.25
@@ -115,7 +112,7 @@ Partial Module modSheathSkirts
                 End If
             Else
                 If giGarmentType <> 3 And udtStyle.ULength <> 4 Then
-                    BSideHem.Y = FrontFinLength
+                    BSideHem.Y = (-udtSetting.FinLength)
                 End If
                 If BSideWaist.Y <> BSideHem.Y Then
                     AddLineBP(BSideWaist, BSideHem)
