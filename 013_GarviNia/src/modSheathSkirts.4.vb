@@ -500,12 +500,10 @@ Partial Module modSheathSkirts
 				dpP0.X = SideBackHem.X + 0.25
 				dpP0.Y = SideBackHem.Y
 				AddArcBP(BSideHem, dpP0, SideBackHem)
-				' gdHemLength is reassigned near the end of this sub, so the value added here is
-				' the one held on entry.
-				gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdHemLength + gdBHemlineExt
+				gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdBHemlineExt
 			Else
 				DrawHemline(BSideHem, SideBackHem)
-				gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdHemLength + gdBHemlineExt
+				gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdBHemlineExt
 			End If
 			GetLayer(iLayerNum, colLayerColor, 2)
 
@@ -526,7 +524,7 @@ Partial Module modSheathSkirts
 				BCenterHem.Y = CbHem.Y
 				AddLineBP(BLDartPoint, BCenterHem)
 
-			ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+			ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
 				AddLineBP(WaistLeftDart, BLDartPoint)
 				FilledCircleMarking(BLDartPoint)
 				BCenterHem.X = BLDartPoint.X
@@ -561,6 +559,7 @@ Partial Module modSheathSkirts
 					CbHem.Y = BackFinLength
 					DrawHemline(CbHem, BCenterHem)
 					gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+					gdBHemline = gdBHemline + gdHemLength
 
 					If udtSetting.SeamAll > 0 Then _
 						DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, SideWaist, BCenterHem, SideBackHem, BSideHem)
