@@ -1450,8 +1450,8 @@ DrawSquareNeck:
                     Call AddLineBP(FNeckPt, FShldPt0)
                     gdFNeckLength = LINELENGTH(FNeckPt, FShldPt0)
 
-                    ' CfNeckPt is turned only after the first line has been measured.
-                    ' gdFNeckLength counts the shoulder-side line only.
+                    ' CfNeckPt is turned only after the first line has been measured; the
+                    ' center front line is added to gdFNeckLength once it is drawn.
                     Select Case udtStyle.FDarts
                         Case 7
                             LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
@@ -1459,6 +1459,7 @@ DrawSquareNeck:
                     End Select
 
                     Call AddLineBP(CfNeckPt, FShldPt0)
+                    gdFNeckLength = gdFNeckLength + LINELENGTH(CfNeckPt, FShldPt0)
 
                     gdpFNeckPt.X = FNeckPt.X
                     gdpFNeckPt.Y = FNeckPt.Y
@@ -2830,7 +2831,7 @@ DefineDiamondNeckline:
 
                 dpP1.X = 2.25 - udtSetting.FNeckWidth
                 dpP1.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
-                Call AddArcBP(dpP0, dpP1, gdpFNeckPt)
+                Call AddArcBP(dpP0, dpP1, udtFNeckPt)
 
                 dpP0.X = 2 - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
@@ -2846,8 +2847,8 @@ DefineDiamondNeckline:
             Case 15
                 Locate(udtFShldPt, udtFNeckPt, (udtMeas.ShLth / 2 + 1.5), OppleConBtnhole)
                 dAngle = INCHtoRAD(gdpBShldPt, OppleConBtnhole, 1.0#)
-                LegLength = LINELENGTH(dpP1, OppleConBtnhole)
-                LinePt(dpP1, OppleConBtnhole, LegLength, dAngle, OppleConBtnhole)
+                LegLength = LINELENGTH(udtFShldPt, OppleConBtnhole)
+                LinePt(udtFShldPt, OppleConBtnhole, LegLength, dAngle, OppleConBtnhole)
                 Locate(udtFNeckPt, OppleConBtnhole, 0.25, dpP1)
                 dpP1.Y = dpP1.Y - 0.1
                 Call AddArcBP(udtFNeckPt, dpP1, OppleConBtnhole)
