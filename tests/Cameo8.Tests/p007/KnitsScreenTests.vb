@@ -150,6 +150,26 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
+        ' Job: a Dresses hem treatment picked while the length box is empty leaves the hem treatments to be set again
+        ' (SetHemTreatmentOptions' length read threw and left gbSetHemTreatment True: no hem shape or peplum pick
+        ' rebuilt the treatment buttons for the rest of the session)
+        <Fact>
+        Public Sub Dresses_HemTreatmentPickedWithAnEmptyLengthLeavesTheTreatmentsToBeSetAgain()
+            KnitsStart.OpenGarment(3)
+            Dim sLength As String = cmbLength.Text
+            Try
+                cmbLength.Text = ""
+                Try
+                    KnitsStart.ClickOn(HemBtns(1))
+                Catch ex As Reflection.TargetInvocationException
+                    ' the program's UnhandledException handler reports it and the program goes on
+                End Try
+                Assert.False(gbSetHemTreatment)
+            Finally
+                cmbLength.Text = sLength
+            End Try
+        End Sub
+
         <Fact>
         Public Sub Accessories_OpensOnTheFirstPurseDraftedAndAPickDraftsIt()
             KnitsStart.OpenGarment(9)
