@@ -1069,7 +1069,6 @@ Module modSheathSkirts
 			dpP1.Y = FrontFinLength
 			DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
 			gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem)
-			gdFHemline = gdFHemline + gdHemLength
 			' From here on the centre-front piece is drawn on layer 100.
 			gActiveCAD.SetLayer(-1, 100)
 			gActiveCAD.SetColor(-1, colUFront)
@@ -1240,7 +1239,6 @@ Module modSheathSkirts
 			dpP1.Y = BackFinLength
 			DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
 			gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem)
-			gdBHemline = gdBHemline + gdHemLength
 			gdBHemline = gdBHemline + gdBHemlineExt
 			gActiveCAD.SetLayer(-1, 104)
 			gActiveCAD.SetColor(-1, colUBack)
@@ -1278,9 +1276,9 @@ Module modSheathSkirts
 			dpP1.X = CbHem.X + 0.25
 			dpP1.Y = BackFinLength - 0.05
 			DrawHemlineCurve(CbHem, dpP1, BCenterHem)
-			' This centre-back hem length is stored in gdHemLength, not gdBHemline. gdBHemline
-			' keeps the side-back total computed above.
+			' The centre-back hem length, added to the side-back total in gdBHemline.
 			gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+			gdBHemline = gdBHemline + gdHemLength
 			If udtSetting.SeamAll > 0 Then
 				Call DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, BaclWaistPt, BCenterHem, SideBackHem, BSideHem)
 			End If
