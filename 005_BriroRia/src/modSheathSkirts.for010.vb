@@ -665,7 +665,7 @@ Partial Module modSheathSkirts
             ''//Draw Hemline Curve
             dpP1.X = SideFrontHem.X - 3 : dpP1.Y = FrontFinLength
             DrawHemlineCurve(FSideHem, dpP1, SideFrontHem)
-            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdBHemlineExt
+            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdFHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 14  '//Bodice/Blouse/Jacket/Vest
                     gActiveCAD.SetLayer(-1, 100)
@@ -711,7 +711,7 @@ Partial Module modSheathSkirts
             ''//Draw Sheath Kick Pleat
             dpP1.X = CfHem.X - 0.25 : dpP1.Y = CfHem.Y
             DrawHemlineCurve(CfHem, dpP1, FCenterHem)
-            gdFHemline = LENGTHOFARC(CfHem, dpP1, FCenterHem) + gdFHemlineExt
+            gdFHemline = gdFHemline + LENGTHOFARC(CfHem, dpP1, FCenterHem)
 
             If udtSetting.SeamAll > 0 Then
                 DrawFlaredGoredFrontHemline(CfHem, WaistRightDart, WaistLeftDart, FCenterHemP, FCenterHem, SideFrontHem, FSideHem)
@@ -861,7 +861,7 @@ Partial Module modSheathSkirts
             ''//Draw Hemline Curve
             dpP1.X = SideBackHem.X + 3 : dpP1.Y = BackFinLength
             DrawHemlineCurve(BSideHem, dpP1, SideBackHem)
-            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdHemLength + gdBHemlineExt
+            gdBHemline = LENGTHOFARC(SideBackHem, dpP1, BSideHem) + gdBHemlineExt
             Select Case giGarmentType
                 Case 1, 2, 4, 14  '//Bodice/Blouse/Jacket/Vest
                     gActiveCAD.SetLayer(-1, 104)
@@ -889,7 +889,7 @@ Partial Module modSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X : BCenterHem.Y = BackFinLength
@@ -911,6 +911,7 @@ Partial Module modSheathSkirts
             dpP1.X = CbHem.X + 0.25 : dpP1.Y = CbHem.Y
             DrawHemlineCurve(CbHem, dpP1, BCenterHem)
             gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            gdBHemline = gdBHemline + gdHemLength
             If udtSetting.SeamAll > 0 Then
                 DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, CenterHemP, BCenterHem, SideBackHem, BSideHem)
             End If
