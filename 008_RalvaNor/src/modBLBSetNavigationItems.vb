@@ -136,6 +136,8 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle Then
@@ -168,6 +170,8 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle Then
@@ -198,7 +202,7 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
-                    ElseIf udtStyleText.UStyle = "Dolman" Then
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -230,7 +234,7 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
-                    ElseIf udtStyleText.UStyle = "Dolman" Then
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -260,7 +264,7 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
-                    ElseIf udtStyleText.UStyle = "Dolman" Then
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -288,7 +292,7 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
-                    ElseIf udtStyleText.UStyle = "Dolman" Then
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -314,7 +318,7 @@ Module modBLBSetNavigationItems
                 Case "Closure"
                     If udtCount.WaistFit Then
                         gsCurrentNav = "Waist Fit"
-                    ElseIf udtStyleText.UStyle = "Dolman" Then
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -338,7 +342,7 @@ Module modBLBSetNavigationItems
                     End If
 
                 Case "Waist Fit"
-                    If udtStyleText.UStyle = "Dolman" Then
+                    If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
@@ -856,7 +860,6 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle Then
                         gsCurrentNav = "Pant Style"
-                        navNext.Enabled = False
                     Else
                         gsCurrentNav = "Pant Style"
                     End If
@@ -1247,24 +1250,42 @@ Module modBLBSetNavigationItems
                             If Not udtCount.PantyStyle And Not udtCount.LDarts And Not udtCount.LStyle Then
                                 navNext.Enabled = False
                             End If
+                        Else
+                            If udtCount.PantyStyle Then
+                                gsCurrentNav = "Panty Style"
+                            Else
+                                If udtCount.LDarts Then
+                                    gsCurrentNav = "Panty Styleline"
+                                Else
+                                    If udtCount.LStyle Then
+                                        gsCurrentNav = "Skirt Style"
+                                        navNext.Enabled = False
+                                    End If
+                                End If
+                            End If
                         End If
                     End If
                 Case "Waist Fit"
                     If udtCount.LeotardLegStyle Then
                         gsCurrentNav = "Leg Style"
-                        If Not udtCount.PantyStyle And Not udtCount.LStyle Then
+                        If Not udtCount.PantyStyle And Not udtCount.LDarts And Not udtCount.LStyle Then
                             navNext.Enabled = False
                         End If
                     Else
                         If udtCount.PantyStyle Then
                             gsCurrentNav = "Panty Style"
-                            If Not udtCount.LStyle Then
+                            If Not udtCount.LDarts And Not udtCount.LStyle Then
                                 navNext.Enabled = False
                             End If
                         Else
-                            If udtCount.LStyle Then
-                                gsCurrentNav = "Skirt Style"
+                            If udtCount.LDarts Then
+                                gsCurrentNav = "Panty Styleline"
                                 navNext.Enabled = False
+                            Else
+                                If udtCount.LStyle Then
+                                    gsCurrentNav = "Skirt Style"
+                                    navNext.Enabled = False
+                                End If
                             End If
                         End If
                     End If
@@ -1273,17 +1294,17 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Leg Style"
                         navNext.Enabled = False
                     Else
-                        ' Panty Styleline is a last screen in swimwear, so Next goes off as soon
-                        ' as it is chosen.
-                        If udtCount.LDarts Then
-                            gsCurrentNav = "Panty Styleline"
-                            navNext.Enabled = False
+                        If udtCount.PantyStyle Then
+                            gsCurrentNav = "Panty Style"
+                            If Not udtCount.LDarts And Not udtCount.LStyle Then
+                                navNext.Enabled = False
+                            End If
                         Else
-                            If udtCount.PantyStyle Then
-                                gsCurrentNav = "Panty Style"
-                                If Not udtCount.LStyle Then
-                                    navNext.Enabled = False
-                                End If
+                            ' Panty Styleline is a last screen in swimwear, so Next goes off as soon
+                            ' as it is chosen.
+                            If udtCount.LDarts Then
+                                gsCurrentNav = "Panty Styleline"
+                                navNext.Enabled = False
                             Else
                                 If udtCount.LStyle Then
                                     gsCurrentNav = "Skirt Style"
@@ -1432,6 +1453,20 @@ Module modBLBSetNavigationItems
                         gsCurrentNav = "Skirt Length"
                         navNext.Enabled = False 'Skirt Length
                     End If
+                Case "Wrap Shape"
+                    If udtCount.HemlineTreatment Then
+                        gsCurrentNav = "Hemline Treatment"
+                    Else
+                        If udtCount.LPocket Then
+                            gsCurrentNav = "Integrated Pocket"
+                        Else
+                            gsCurrentNav = "Skirt Length"
+                            navNext.Enabled = False 'Skirt Length
+                        End If
+                    End If
+                Case "Pleats"
+                    gsCurrentNav = "Skirt Length"
+                    navNext.Enabled = False 'Skirt Length
                 ' Calling again on Skirt Length keeps it there with Next off.
                 Case "Skirt Length"
                     gsCurrentNav = "Skirt Length"
