@@ -631,7 +631,7 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Integrated Pocket"
                     navNext.Enabled = False
                 End If
-            Case "Facing and Linings"
+            Case "Facings and Lining"
                 If udtCount.HemlineSweep = True Then
                     gsCurrentNav = "Hemline Sweep"
                 ElseIf udtCount.HemShape = True Then
@@ -1203,7 +1203,7 @@ Module modCYVERASetNavigationItems
             Case "Leotard Leg Style"
                 gsCurrentNav = "Leotard Leg Style"
                 navNext.Enabled = False
-            Case "Hemline Treatment"
+            Case "Hemline"
                 If udtCount.PantLenOption = True Then
                     gsCurrentNav = "Pant Length"
                 Else
@@ -1212,6 +1212,7 @@ Module modCYVERASetNavigationItems
                 End If
             Case "Pant Length"
                 gsCurrentNav = "Integrated Pocket"
+                navNext.Enabled = False
             Case Else
                 gsCurrentNav = "Integrated Pocket"
                 navNext.Enabled = False
@@ -1244,7 +1245,7 @@ Module modCYVERASetNavigationItems
                         gsCurrentNav = "Pant Leg Style"
                     ElseIf udtCount.NumFWaistDarts = True And udtStyle.LWaist <> 3 And udtStyle.LWaist <> 7 Then
                         gsCurrentNav = "Number Front Waist Darts"
-                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.LWaist <> 3 And udtStyle.LWaist <> 7 Then
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.LWaist <> 3 And udtStyle.LWaist <> 4 Then
                         gsCurrentNav = "Number Back Waist Darts"
                     ElseIf udtCount.PantsHemline = True Then
                         gsCurrentNav = "Hemline"
@@ -1261,6 +1262,10 @@ Module modCYVERASetNavigationItems
                         gsCurrentNav = "Closure"
                     ElseIf udtCount.PantLegStyle = True Then
                         gsCurrentNav = "Pant Leg Style"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.LWaist <> 3 And udtStyle.LWaist <> 7 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.LWaist <> 3 And udtStyle.LWaist <> 4 Then
+                        gsCurrentNav = "Number Back Waist Darts"
                     ElseIf udtCount.PantsHemline = True Then
                         gsCurrentNav = "Hemline"
                     ElseIf udtCount.PantLenOption = True Then
