@@ -133,7 +133,7 @@ Module modEditorCommands
             Select Case glCurrUserTool
                 Case 1089
                     If CheckForSelected() Then
-                        ChangePropertiesEvent(Obj.Width - 1, Obj.Style, Obj.Color, True, True, True)
+                        ChangePropertiesEvent(Obj.Width, Obj.Style, Obj.Color, True, True, True)
                     End If
 
                 Case 2005
@@ -751,7 +751,7 @@ Module modEditorCommands
 
         ' Set current values to the selected object's values
         Obj.Color = System.Drawing.Color.FromArgb(CInt(lRData), CInt(lGData), CInt(lBData))
-        Obj.Width = CInt(lWidth)
+        Obj.Width = CInt(lWidth) - 1
         Obj.Style = CInt(lStyle)
         Obj.Layer = CInt(dLayer)
 
@@ -1210,9 +1210,9 @@ Module modEditorCommands
                 kind = gActiveCAD.GetKind(lEHandle)
                 If kind = 14 Then
                     gActiveCAD.GetEntityExtents(lEHandle, ptBottomLeft.X, ptBottomLeft.Y, ptTopRight.X, ptTopRight.Y)
-                    ' A symbol is flagged when its extents have equal absolute X and equal
-                    ' absolute Y. Extents (0,0) to (0,0) match, and so do (-2,-3) to (2,3).
-                    If (Math.Abs(ptBottomLeft.X) = Math.Abs(ptTopRight.X)) And (Math.Abs(ptBottomLeft.Y) = Math.Abs(ptTopRight.Y)) Then
+                    ' A symbol is flagged when its extents have equal X and equal Y. Extents
+                    ' (0,0) to (0,0) match, while (-2,-3) to (2,3) do not.
+                    If (ptBottomLeft.X = ptTopRight.X) And (ptBottomLeft.Y = ptTopRight.Y) Then
                         bReturnValue = gActiveCAD.SetSelected(lEHandle, True)
                         i += 1
                     End If

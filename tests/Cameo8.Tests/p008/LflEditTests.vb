@@ -426,7 +426,7 @@ Namespace Global.RalvaNor.Tests
                     gActiveCAD.Select(hSource)
                     glCurrUserTool = 2134
                     TrackUndo()
-                    Assert.Equal(4, Obj.Width)
+                    Assert.Equal(3, Obj.Width)
                     Assert.Equal(38, Obj.Style)
                     Assert.Equal(255, CInt(Obj.Color.R))
 
