@@ -115,8 +115,8 @@ Module modEditorDockerEvents
             sSymbolName = gActiveCAD.GetSymbolName(lESearchHandle)
             ' Switches into the symbol's definition, so First and Next walk the entities inside
             ' the symbol instead of the drawing.
-            bOK = gActiveCAD.SetDefSection(sSymbolName)
-            bOK3 = gActiveCAD.First(lEntityHandle)
+            bOK = (gActiveCAD.GetKind(lESearchHandle) = gp.EntityKindNestedSymbol) AndAlso gActiveCAD.SetDefSection(sSymbolName)
+            bOK3 = bOK AndAlso gActiveCAD.First(lEntityHandle)
 
             Do While bOK3
                 If (bChangeColor = True) Then gActiveCAD.SetColor(lEntityHandle, iCHColor)
@@ -143,9 +143,15 @@ Module modEditorDockerEvents
             Exit Sub
         End If
 
-        ' The text converts implicitly, so non-numeric input throws here, and there is no Try in
-        ' this routine.
-        iNumCopies = frmDocker.txtCO.Text
+        ' The text converts implicitly, so non-numeric input throws here and the user is asked
+        ' again.
+        Try
+            iNumCopies = frmDocker.txtCO.Text
+        Catch ex As Exception
+            sMsg = My.Resources.str323
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End Try
 
         ' The tool is started before its dialogs are turned off and its copy count is set.
         gActiveCAD.CopyTool()
@@ -277,8 +283,20 @@ Module modEditorDockerEvents
             Exit Sub
         End If
 
-        dDeg = frmDocker.txtRCDeg.Text
-        iNumCopies = frmDocker.txtRCCopies.Text
+        Try
+            dDeg = frmDocker.txtRCDeg.Text
+        Catch ex As Exception
+            sMsg = My.Resources.str952
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End Try
+        Try
+            iNumCopies = frmDocker.txtRCCopies.Text
+        Catch ex As Exception
+            sMsg = My.Resources.str953
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End Try
 
         ' The tool is started before its dialogs are turned off and its span and count are set.
         gActiveCAD.RadialCopyTool()
@@ -473,9 +491,14 @@ Module modEditorDockerEvents
             Exit Sub
         End If
 
-        ' The text converts implicitly, so non-numeric input throws, and there is no Try in this
-        ' routine.
-        iNumSegments = frmDocker.txtSG.Text
+        ' The text converts implicitly, so non-numeric input throws and the user is asked again.
+        Try
+            iNumSegments = frmDocker.txtSG.Text
+        Catch ex As Exception
+            sMsg = "Please enter the number of segments."
+            iResponse = CustomBox(sMsg, 1)
+            Exit Sub
+        End Try
 
         'Call tool in module to segment line
         SegmentObjects(iNumSegments)
@@ -610,11 +633,11 @@ Module modEditorDockerEvents
             'Save to configuration file
             UpdateSettings()
 
-        End If
+            'Display message
+            sMsg = "Settings have been saved."
+            iResponse = CustomBox(sMsg, 1)
 
-        'Display message
-        sMsg = "Settings have been saved for " & sTemp & "."
-        iResponse = CustomBox(sMsg, 1)
+        End If
 
     End Sub
     Friend Sub ScaleEvent(ByVal iScaleDirection As Integer)
@@ -826,7 +849,14 @@ Module modEditorDockerEvents
 
         'Set text height
         'Converted from global units for metric
-        udtText.DimTextHeight = frmDocker.txtSKTextHeight.Text / udtGlobal.dUnits
+        Try
+            udtText.DimTextHeight = frmDocker.txtSKTextHeight.Text / udtGlobal.dUnits
+        Catch ex As Exception
+            sMsg = "Please enter text height."
+            iResponse = CustomBox(sMsg, 1)
+            frmDocker.txtSKTextHeight.Focus()
+            Exit Sub
+        End Try
         gActiveCAD.SetDimTextHeight(-1, udtText.DimTextHeight)
 
         'Specify text to add to file
