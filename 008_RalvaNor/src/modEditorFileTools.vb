@@ -132,10 +132,10 @@ Module modEditorFileTools
                 Select Case iResponse
                     Case 2
                         sFN = gsDrawingName
-                        ' When no extension is set, ".tdr" with its dot is used for the temporary
-                        ' copy.
+                        ' When no extension is set, FileExt defaults to ".tdr". The temporary copy
+                        ' always takes ".tdr" with its dot.
                         If udtGlobal.FileExt = "" Then udtGlobal.FileExt = ".tdr"
-                        sFN = gsSystemPath & "\Contents\" & sFN & udtGlobal.FileExt
+                        sFN = gsSystemPath & "\Contents\" & sFN & ".tdr"
                         gActiveCAD.SaveLAS((sFN))
                         giUndoLevel = 0
                         gActiveCAD.SetPrintScale(udtPrint.PrintScale)
@@ -156,13 +156,16 @@ Module modEditorFileTools
                     Case 1
                         glCurrUserTool = 0
                         Exit Sub
+                    Case Else
+                        glCurrUserTool = 0
+                        Exit Sub
                 End Select
             Else
                 ' The drawing is printed from a temporary copy under Contents. For Shirt.tdr with
                 ' FileExt ".tdr" this is gsSystemPath\Contents\Shirt.tdr.
                 sFN = GetFileNameWithoutExtension(gsDrawingName)
                 If udtGlobal.FileExt = "" Then udtGlobal.FileExt = ".tdr"
-                sFN = gsSystemPath & "\Contents\" & sFN & udtGlobal.FileExt
+                sFN = gsSystemPath & "\Contents\" & sFN & ".tdr"
                 gActiveCAD.SaveLAS((sFN))
                 giUndoLevel = 0
                 gActiveCAD.SetPrintScale(udtPrint.PrintScale)
@@ -209,6 +212,7 @@ Module modEditorFileTools
                     Process.Start(gsSystemPath & "\Cameo8.exe")
                 End If
                 Application.Exit()
+                Exit Sub
             End If
 
             sMsg = My.Resources.str11083
@@ -230,6 +234,12 @@ Module modEditorFileTools
                         If bDidItSave Then
                             gbDrawingHasChanged = False
                         End If
+                    End If
+                    If gbDrawingHasChanged Then
+                        gbCancelExit = True
+                        gbProgramClosing = False
+                        glCurrUserTool = 0
+                        Exit Sub
                     End If
                     If glCurrUserTool = 1092 And Not CheckIfRunning("Cameo8.exe") And File.Exists(gsSystemPath & "\Cameo8.exe") Then
                         Process.Start(gsSystemPath & "\Cameo8.exe")
@@ -597,8 +607,8 @@ Module modEditorFileTools
             UpdateSettings()
             glCurrUserTool = 0
             lblCmd.Text = ""
-            ' The changed flag is cleared whatever the save call returned.
-            gbDrawingHasChanged = False
+            ' The changed flag is cleared only when a native save reports success.
+            If bSaveResult And udtGlobal.FileExt <> "dxf" Then gbDrawingHasChanged = False
 
         Catch ex As Exception
             GeneralError(sCurrentProcedure, ex)
