@@ -25,7 +25,7 @@ Module modEditorLocateTools
                     ElseIf iCount > 1 Then
                         Call LocatePointOnMultipleObjects(iCount, dDistance, dpPtA)
                     End If
-                    Call AddPointBP(dpPtA)
+                    If iCount > 0 Then Call AddPointBP(dpPtA)
                     gActiveCAD.DeSelectAll()
 
                 Case 1
@@ -361,6 +361,16 @@ Module modEditorLocateTools
 
             ' If the distance exceeds the whole chain, the loop ends without Exit For. iPointCount
             ' is then one past the last entity walked: iCount going forward, -1 going backward.
+            ' In that case the last entity is used again, measured from its near end.
+            If iPointCount < 0 Or iPointCount > iCount - 1 Then
+                iPointCount = If(iPointCount < 0, 0, iCount - 1)
+                dDistanceLeft = dDistanceLeft + dTotalDist
+                If Math.Round(dpStartPt.X, 3) = Math.Round(dfDistance.X, 3) And Math.Round(dpStartPt.Y, 3) = Math.Round(dfDistance.Y, 3) Then
+                    dfDistance = dpEndPt
+                Else
+                    dfDistance = dpStartPt
+                End If
+            End If
             Call LocatePt(gTempEHandles(iPointCount), dfDistance, dDistanceLeft, dpReturn)
 
         Catch ex As Exception
