@@ -26,12 +26,12 @@ Module modEditorSymbolTools
                 lKind = gActiveCAD.GetKind(lEh)
                 If lKind = EntityType.egSYMBOL Then
                     bReturn = gActiveCAD.GetSymScale(lEh, dScale.X, dScale.Y)
-                    ' Only a scale of exactly -1 returns to 1. Any other value, such as 2 or -2,
-                    ' becomes -1, so the size of the scale is not kept.
+                    ' A scale of exactly -1 returns to 1. Any other value, such as 2 or -2,
+                    ' is negated, so the size of the scale is kept.
                     If dScale.X = -1 Then
                         dScale.X = 1
                     Else
-                        dScale.X = -1
+                        dScale.X = -dScale.X
                     End If
                     Call SetSymbolScaleBP(lEh, dScale)
                 End If
@@ -72,7 +72,7 @@ Module modEditorSymbolTools
                     If dScale.Y = -1 Then
                         dScale.Y = 1
                     Else
-                        dScale.Y = -1
+                        dScale.Y = -dScale.Y
                     End If
                     Call SetSymbolScaleBP(lEh, dScale)
                 End If
