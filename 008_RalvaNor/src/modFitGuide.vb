@@ -889,7 +889,7 @@ Module modFitGuide
       modHTML.InsertHelpImageDivider(sBodyText)
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting top and fitting leotard, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting top, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the sleeve seams.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting pants, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center front or back seam and you <span class=""txt-dkredbold"">MUST</span> attach a waistband.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the pants crotch seam.", sBodyText)
@@ -1147,7 +1147,7 @@ Module modFitGuide
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "<span class=""txt-dkbluebold"">DO NOT</span> make any alterations to the patterns before sewing them.", sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The dress patterns DO NOT draft with seam allowances at the neck edge, skirt or sleeve hem. Leave as a cut edge.", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The top patterns DO NOT draft with seam allowances at the neck edge, top hem, or sleeve hem. Leave as a cut edge.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The pants patterns DO NOT draft with seam allowances at the pants hem. Leave as a cut edge.", sBodyText)
       modHTML.EndBulletListRowHTML(sBodyText)
 
@@ -1157,7 +1157,7 @@ Module modFitGuide
       modHTML.InsertHelpImageDivider(sBodyText)
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting dress, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting top, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the sleeve seams.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting pants, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center front or back seam and you <span class=""txt-dkredbold"">MUST</span> attach a waistband.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the crotch seam.", sBodyText)
@@ -1348,7 +1348,7 @@ Module modFitGuide
       modHTML.EndBulletListRowHTML(sBodyText)
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "hip ease - 2 (6.4 cm)", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "hip ease - 2.5 (6.4 cm)", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "crotch ease - 0.5 (1.3 cm)", sBodyText)
       modHTML.EndBulletListRowHTML(sBodyText)
 
@@ -1512,7 +1512,7 @@ Module modFitGuide
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "<span class=""txt-dkbluebold"">DO NOT</span> make any alterations to the patterns before sewing them.", sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The dress patterns DO NOT draft with seam allowances at the neck edge, skirt or sleeve hem. Leave as a cut edge.", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The top patterns DO NOT draft with seam allowances at the neck edge, top hem, or sleeve hem. Leave as a cut edge.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "The pants patterns DO NOT draft with seam allowances at the pants hem. Leave as a cut edge.", sBodyText)
       modHTML.EndBulletListRowHTML(sBodyText)
 
@@ -1521,7 +1521,7 @@ Module modFitGuide
       modHTML.InsertHelpImageDivider(sBodyText)
 
       modHTML.CreateBulletListRowHTML(sColSpan, sBodyText)
-      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting dress, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
+      modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting top and fitting leotard, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center back seam and you <span class=""txt-dkredbold"">MUST</span> sew in both sleeves.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the sleeve seams.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "For the fitting pants, you <span class=""txt-dkredbold"">MUST</span> insert a zipper in the center front or back seam and you <span class=""txt-dkredbold"">MUST</span> attach a waistband.", sBodyText)
       modHTML.AppendBulletItemHTMLArrow(modHTML.GetArrowColor, "Trim and clip the crotch seam.", sBodyText)
