@@ -130,7 +130,7 @@ Module modGRD
         AppendBulletItemHTMLArrow(GetArrowColor(), "To delete a table, highlight the table name in the list box and press Delete.  This command CANNOT be undone.", sBodyText)
         ' The doubled quotes are VB string escapes. They emit class="txt-dkred" as a normal quoted
         ' attribute in the HTML.
-        AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkred""><strong>NOTE:  </span> Measurements can be changed in the size table at any time.", sBodyText)
+        AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkred""><strong>NOTE:  </strong></span> Measurements can be changed in the size table at any time.", sBodyText)
 
         EndBulletListRowHTML(sBodyText)
 
@@ -642,7 +642,7 @@ Module modGRD
         AppendNumberedListItemHTML("Choose Measurement for the grading method.", sBodyText)
         ' Lesson 6 selects the size table by this exact name.
         AppendNumberedListItemHTML("Enter Misses Measurement Size Table for the Table Name.", sBodyText)
-        AppendNumberedListItemHTML("Select Misses 6 to 14 for the Size Range.", sBodyText)
+        AppendNumberedListItemHTML("Select Misses Skirt 6 to 14 for the Size Range.", sBodyText)
         AppendNumberedListItemHTML("Select Base 10 for the Base Measurement Chart.", sBodyText)
         ' The increments are not listed inline. They follow in the separate Grade Increments
         ' bullet list after the numbered list ends, so "as follows" refers to that later list.
