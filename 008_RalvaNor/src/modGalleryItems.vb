@@ -130,7 +130,7 @@ Module modGalleryItems
         Dim iCount As Integer = GalleryGrp.Items.Count
         For i = 0 To iCount - 1
             If CInt(GalleryGrp.Items(i).Tag) = iItemTag Then
-                GalleryGrp.Items(i).Visible = bSelected
+                GalleryGrp.Items(i).Checked = bSelected
                 Exit For
             End If
         Next
