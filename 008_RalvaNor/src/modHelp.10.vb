@@ -187,6 +187,7 @@ Partial Module modHelp
             ' CInt rounds to the nearest whole pixel, sending halves to the even number, so 450.5
             ' becomes 450.
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """" & "class=""center""" & "alt=""""" & " width=""" & CInt(bmImage.Width / dScale) & """ height=""" & CInt(bmImage.Height / dScale) & """ /></div>" & vbCrLf
+            bmImage.Dispose()
 
             sBodyText = sBodyText & "</td>" & vbCrLf
             sBodyText = sBodyText & "</tr>" & vbCrLf
@@ -234,6 +235,7 @@ Partial Module modHelp
             sBodyText = sBodyText & "<br />" & vbCrLf
             'Continue placing image and associated text into the table
             sBodyText = sBodyText & "<div><img src=""" & sImageName & """" & "class=""center""" & "alt=""""" & " width=""" & CInt(bmImage.Width / dScale) & """ height=""" & CInt(bmImage.Height / dScale) & """ /></div>"
+            bmImage.Dispose()
 
             'Add a border below the image - to separate the current image from the next
             sBodyText = sBodyText & gsGreenDivider & vbCrLf
