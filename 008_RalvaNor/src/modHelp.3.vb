@@ -88,7 +88,7 @@ Partial Module modHelp
                 sCaption = "Style Sheets Screen"
 
             Case "Sketches"
-                sImageName = sImagePath & "StyleMgr\StyleSheetSketch"
+                sImageName = sImagePath & "StyleMgr\StyleSheetSketch.png"
                 sCaption = "Fashion Sketch"
                 InsertHelpRow("Fashion sketches can be saved with the Style Sheet.", sBodyText)
                 CreateBulletListRowHTML(sColSpan, sBodyText)
@@ -152,7 +152,7 @@ Partial Module modHelp
                 AppendBulletItemHTMLArrow(GetArrowColor(), "The Overview can be edited using the built in Report Editor functions.", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "Save the Overview report to the desired file format.", sBodyText)
                 EndBulletListRowHTML(sBodyText)
-                sImageName = sImagePath & "StyleMgr\StyleSheetOverviewButton"
+                sImageName = sImagePath & "StyleMgr\StyleSheetOverviewButton.png"
                 sCaption = "Overview Button on Style Sheet Screen"
                 ' The button screenshot is placed here, under the Overview list. The full Styles
                 ' Overview image assigned next is left for the single placement after End Select.
