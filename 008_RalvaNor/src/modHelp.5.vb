@@ -129,6 +129,7 @@ Partial Module modHelp
 
                 sImageName = sImagePath & "MTF\ASymmPatterns.png"
                 sCaption = "Arranging Asymmetrical Patterns"
+                Call PlaceHelpImageBelow(sImageName, sCaption)
 
                 sImageName = sImagePath & "GRD\ArrangeArticle.png"
                 sCaption = "Determining Body Side Article"
