@@ -235,7 +235,7 @@ Partial Module modHelp
                 AppendBulletItemHTMLArrow(GetArrowColor(), "You can set as many guides as desired.", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "To hide/show marker guides, choose Hide/Show Marker Guides from the Layout menu.  If the marker guides are visible, they will be hidden but not deleted.", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor(), "To delete a marker guide, select the guide on the fabric rectangle and press the DELETE key on your keyboard or choose Delete Marker Guide from the layout menu.", sBodyText)
-                AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkred""><strong>NOTE:  </span>  If a vertical guide is desired to mark the current end of the marker, place the vertical guide using the Length on the status bar.", sBodyText)
+                AppendBulletItemHTMLArrow(GetArrowColor(), "<span class=""txt-dkred""><strong>NOTE:  </strong></span>  If a vertical guide is desired to mark the current end of the marker, place the vertical guide using the Length on the status bar.", sBodyText)
                 EndBulletListRowHTML(sBodyText)
                 sImageName = sImagePath & "LYT\LYT6.png"
                 sCaption = "Marker Guides Setup"
