@@ -143,6 +143,7 @@ Partial Module modHelp
 
                 sImageName = sImagePath & "Charts\ChartPrintPreview.png"
                 sCaption = "Measurement Chart Print Preview"
+                PlaceHelpImageBelow(sImageName, sCaption)
 
                 sImageName = sImagePath & "Charts\MeasChartReport.png"
                 sCaption = "Measurement Chart Report"
