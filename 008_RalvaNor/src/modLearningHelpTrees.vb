@@ -300,7 +300,9 @@ Module modLearningHelpTrees
         FillChildNode2(2, "PDS", "10: Remove Sew Lines")
         FillChildNode2(2, "PDS", "11: Add Drill Holes")
         FillChildNode2(2, "PDS", "12: Add Grainlines")
-        FillChildNode2(2, "PDS", "13: Print Patterns")
+        FillChildNode2(2, "PDS", "13: Pattern Labels")
+        FillChildNode2(2, "PDS", "14: Group Patterns")
+        FillChildNode2(2, "PDS", "15: Print Patterns")
         '------ MTF PROJECT
         FillRootNode(modControlArrays.tvLearning, 0, "", "Made to Fit")
         FillChildNode1(1, "MTF", "Made to Fit Project")
