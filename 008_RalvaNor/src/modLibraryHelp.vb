@@ -1874,8 +1874,6 @@ Module modLibraryHelp
 
             Case "Flip Vertical (FV)"
 
-                CreateBulletListRowHTML(sColSpan, sBodyText)
-
                 InsertHelpRow("Flip Vertical (FV) changes the orientation of objects " &
                               "from left to right or right to left around a vertical axis.", sBodyText)
 
