@@ -590,6 +590,8 @@ Module modLibs
         InsertHelpImageDivider(sBodyText)
 
         'STEP 3
+        InsertHelpH3("Step 3", sBodyText)
+
         '#### Bullets
         CreateBulletListRowHTML(sColSpan, sBodyText)
 
