@@ -271,7 +271,7 @@ Module modMTF
         InsertHelpImageDivider(sBodyText)
 
         sImageName = sImagePath & "learning\fitmodels\fgwomen.png"
-        PlaceArticleImageBelow(sBodyText, sImageName, "Women's Measurements")
+        PlaceArticleImageBelow(sBodyText, sImageName, "Women's Fit Garments")
         InsertHelpImageDivider(sBodyText)
 
         sImageName = sImagePath & "Measurements\measmen.png"
