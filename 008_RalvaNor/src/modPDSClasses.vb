@@ -253,7 +253,7 @@ Module modPDSClasses
         EndNumberedListRowHTML(sBodyText)
 
         sImageName = sImagePath & "designdarts\sidewaist2.png"
-        PlaceArticleImageBelow(sBodyText, sImageName, "Figure Trim line to sideseam.")
+        PlaceArticleImageBelow(sBodyText, sImageName, "Figure 2. Trim line to sideseam.")
         InsertHelpImageDivider(sBodyText)
 
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
@@ -934,7 +934,7 @@ Module modPDSClasses
         EndNumberedListRowHTML(sBodyText)
 
         sImageName = sImagePath & "circles\circles8.png"
-        PlaceArticleImageBelow(sBodyText, sImageName, "Figure Draw lines for length of pattern")
+        PlaceArticleImageBelow(sBodyText, sImageName, "Figure 8. Draw lines for length of pattern")
         InsertHelpImageDivider(sBodyText)
 
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
@@ -1365,7 +1365,7 @@ Module modPDSClasses
         ' The foldline is offset 4 in from the same center front line. It therefore lies halfway
         ' between center front and the 8 in outer edge, splitting the extension into the wrap and
         ' its facing.
-        AppendNumberedListItemHTML("Choose Offset (Of) And enter 4 (20 cm) For the offset distance (Fig. 1).", sBodyText)
+        AppendNumberedListItemHTML("Choose Offset (Of) And enter 4 (10 cm) For the offset distance (Fig. 1).", sBodyText)
         AppendNumberedListItemHTML("CLICK On line 1, the center front line.", sBodyText)
         AppendNumberedListItemHTML("Drag the mouse To the right And CLICK To offset the line.", sBodyText)
         EndNumberedListRowHTML(sBodyText)
