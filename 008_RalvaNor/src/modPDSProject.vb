@@ -630,7 +630,7 @@ Module modPDSProject
         Call AppendNumberedListItemHTML("<span class=""txt-dkbluebold"">SNAP</span> to the end point of one dart leg and then <span class=""txt-dkbluebold"">SNAP</span> to the point on the waistline directly above it to connect the dart leg to the cut line.", sBodyText)
         ' This item names other steps by number. Its meaning depends on how the list numbers
         ' items, so recheck it whenever items are added or moved.
-        Call AppendNumberedListItemHTML("Repeat Steps 6 and 7 to connect each dart leg and dart center to the waistline on the front and back patterns.  Use Zoom All and Zoom Window to aid in moving around the screen.", sBodyText)
+        Call AppendNumberedListItemHTML("Repeat Steps 3 and 4 to connect each dart leg and dart center to the waistline on the front and back patterns.  Use Zoom All and Zoom Window to aid in moving around the screen.", sBodyText)
         Call AppendNumberedListItemHTML("Choose Save (FS) from the File menu.", sBodyText)
         Call EndNumberedListRowHTML(sBodyText)
 
