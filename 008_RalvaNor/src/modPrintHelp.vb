@@ -32,7 +32,7 @@ Module modPrintHelp
   ''' </summary>
   Friend Sub GeneratePrintHelpHTML()
 
-    sBodyText = sBodyText & "<!doctype html>" & vbCrLf
+    sBodyText = "<!doctype html>" & vbCrLf
     sBodyText = sBodyText & "<html>" & vbCrLf
     sBodyText = sBodyText & "<head>" & vbCrLf
     sBodyText = sBodyText & "<title>Cameo Print Help</title>" & vbCrLf
