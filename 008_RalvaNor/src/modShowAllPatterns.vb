@@ -59,6 +59,7 @@ Module modShowAllPatterns
                     ' If a load throws, the remaining loads and the drawing routine of this case
                     ' are skipped, and control goes to the Catch.
                     RetVal = CAD2.LoadDXFDefs(sSymbolFile)
+                    RetVal = CAD3.LoadDXFDefs(sSymbolFile)
 
                     ' Get the Accessories drawing
                     VELROVEXGetAccessoriesDrawing()
