@@ -90,10 +90,8 @@ Partial Module modVELROVEXSetNavigationItems
                     End Select
 
                 Case "Yokes"
-                    ' This chain has no Else. When neither yoke applies and no listed flag is set,
-                    ' gsCurrentNav stays "Yokes" and the step does not change. The chain also
-                    ' stops at Dress Skirt Style, so the skirt, hem and pocket steps are reached
-                    ' only through later steps.
+                    ' After Dress Skirt Style the chain runs on through the skirt and hem steps to
+                    ' the pocket step.
                     If udtStyle.FYoke Or udtStyle.BYoke Then
                         gsCurrentNav = "Yoke Seam"
                     ElseIf udtCount.ULength = True Then
@@ -122,10 +120,28 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
-                ' Yoke Seam continues in the Yokes order from Bodice Length onward. It uses the
-                ' same shortened chain, also with no Else.
+                ' Yoke Seam continues in the Yokes order from Bodice Length onward.
                 Case "Yoke Seam"
                     If udtCount.ULength = True Then
                         gsCurrentNav = "Bodice Length"
@@ -153,11 +169,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Dolman and Kimono bodices arrive here from Style. Like Yokes and Yoke Seam, this
-                ' chain leaves out the waist style steps and the Sleeve Length shortcut. It stops
-                ' at Dress Skirt Style with no Else, so with no flag set the step does not change.
+                ' chain leaves out the waist style steps.
                 Case "Kimono/Dolman Underarm Style"
                     If udtCount.ULength = True Then
                         gsCurrentNav = "Bodice Length"
@@ -179,12 +213,33 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Bodice Length"
@@ -215,17 +270,37 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Nothing in this method sets "Belt Style". It shares Midriff Style's successors,
-                ' which start after Bodice Length. The chain ends at Dress Skirt Style with no
-                ' Else.
+                ' which start after Bodice Length.
                 Case "Midriff Style", "Belt Style"
                     If udtCount.FDarts = True Then
                         gsCurrentNav = "Front Darts"
@@ -249,17 +324,38 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Strapless skips the dart, neckline, sleeve and collar steps. When
                 ' udtCount.ULength is False but udtStyle.ULength is 2, Midriff Style is reached
-                ' without showing Bodice Length. The chain ends at Dress Skirt Style with no Else.
+                ' without showing Bodice Length.
                 Case "Strapless Styleline"
                     If udtCount.ULength = True Then
                         gsCurrentNav = "Bodice Length"
@@ -277,10 +373,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Waist Fit"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
-                ' From here on, the chains run all the way to the pocket step, so the final Else
-                ' always ends the sequence. Unlike the Style chain, the Front Darts and Back Darts
+                ' Every chain runs all the way to the pocket step, so the final Else always ends
+                ' the sequence. Unlike the Style chain, the Front Darts and Back Darts
                 ' chains include Front and Back Waist Style.
                 Case "Front Darts"
                     If udtCount.BDarts = True Then
@@ -471,8 +586,7 @@ Partial Module modVELROVEXSetNavigationItems
                     End If
 
                 ' Front Waist Style and Back Waist Style share the same successors: neckline,
-                ' closure, fit, sleeve, collar, then skirt style. Neither offers the Sleeve Length
-                ' shortcut. Both have no Else, so with no flag set the step does not change.
+                ' closure, fit, sleeve, collar, then the skirt steps.
                 Case "Front Waist Style"
                     If udtCount.FNeck = True Then
                         gsCurrentNav = "Front Neckline"
@@ -484,12 +598,33 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Back Waist Style"
@@ -503,12 +638,33 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle = True Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle = True Then
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle = True Then
                         gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Front Neckline"
@@ -870,7 +1026,7 @@ Partial Module modVELROVEXSetNavigationItems
 
                 Case "Collar Style"
                     ' After Collar Style, the roll, shawl and lapel steps are offered by their own
-                    ' flags. Collar Roll Type then leads only to shawl or lapel.
+                    ' flags. Collar Roll Type then leads to shawl or lapel before the skirt steps.
                     If udtCount.CollarRollType = True Then
                         gsCurrentNav = "Collar Roll Type"
                     ElseIf udtCount.CollarShawlType = True Then
@@ -901,13 +1057,33 @@ Partial Module modVELROVEXSetNavigationItems
                     End If
 
                 Case "Collar Roll Type"
-                    ' This Case has only two successors and no Else. If neither shawl nor lapel
-                    ' applies, the step stays "Collar Roll Type", whereas Collar Style falls
-                    ' through to the skirt steps.
+                    ' If neither shawl nor lapel applies, this Case continues to the skirt steps,
+                    ' as Collar Style does.
                     If udtCount.CollarShawlType = True Then
                         gsCurrentNav = "Shawl Collar Style"
                     ElseIf udtCount.CollarLapelStyle = True Then
                         gsCurrentNav = "Lapel Style"
+                    ElseIf udtCount.LStyle = True Then
+                        gsCurrentNav = "Dress Skirt Style"
+                    ElseIf udtCount.HemlineSweep = True Then
+                        gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.NumFWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts = True And udtStyle.HemlineSweep <> 2 And udtStyle.InsetPleats <> 2 Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf udtCount.SkirtLenOption = True Then
+                        gsCurrentNav = "Skirt Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Shawl Collar Style and Lapel Style share successors, so no lapel step is offered
