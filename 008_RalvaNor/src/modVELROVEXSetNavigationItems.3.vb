@@ -180,8 +180,8 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
                     End If
-                ' The underarm step resumes at Bodice Length. Like the Yokes and Yoke Seam chains,
-                ' it goes from Back Closure to Sleeve Style with no style-name Sleeve Length test.
+                ' The underarm step resumes at Bodice Length. Unlike the Yokes and Yoke Seam chains,
+                ' it keeps the style-name Sleeve Length test between Back Closure and Sleeve Style.
                 Case "Kimono/Dolman Underarm Style"
                     If udtCount.ULength Then
                         gsCurrentNav = "Bodice Length"
@@ -201,6 +201,8 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Front Closure"
                     ElseIf udtCount.BClosure Then
                         gsCurrentNav = "Back Closure"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle Then
@@ -244,6 +246,8 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Front Closure"
                     ElseIf udtCount.BClosure Then
                         gsCurrentNav = "Back Closure"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle Then
@@ -283,6 +287,8 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Front Closure"
                     ElseIf udtCount.BClosure Then
                         gsCurrentNav = "Back Closure"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
                     ElseIf udtCount.SleeveStyle Then
                         gsCurrentNav = "Sleeve Style"
                     ElseIf udtCount.CollarStyle Then
@@ -505,8 +511,7 @@ Partial Module modVELROVEXSetNavigationItems
                         navNext.Enabled = False
                     End If
                 Case "Back Neckline"
-                    ' This case starts the shared sequence at Front Closure and runs only as far
-                    ' as Jumpsuit Pant Style.
+                    ' This case starts the shared sequence at Front Closure.
                     If udtCount.UClosure Then
                         gsCurrentNav = "Front Closure"
                     ElseIf udtCount.BClosure Then
@@ -519,6 +524,19 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Collar Style"
                     ElseIf udtCount.LStyle Then
                         gsCurrentNav = "Jumpsuit Pant Style"
+                    ElseIf udtCount.PantLegStyle And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Jumpsuit Pant Leg Style"
+                    ElseIf udtCount.NumFWaistDarts And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Front Waist Darts"
+                    ElseIf udtCount.NumBWaistDarts And udtStyleText.LStyle <> "Culottes" Then
+                        gsCurrentNav = "Number Back Waist Darts"
+                    ElseIf udtCount.PantsHemline Then
+                        gsCurrentNav = "Hemline"
+                    ElseIf udtCount.PantLenOption Then
+                        gsCurrentNav = "Pant Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
                 Case "Front Closure"
                     If udtCount.BClosure Then
