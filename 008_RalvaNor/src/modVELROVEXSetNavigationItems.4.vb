@@ -244,8 +244,8 @@ Partial Module modVELROVEXSetNavigationItems
                     gsCurrentNav = "Skirt Length"
                     navNext.Enabled = False
                 ' Any label not listed above, including the style-specific ones such as "Number of
-                ' Gores", lands here. This chain stops at Integrated Pocket, so Train Style and
-                ' Pleats are never offered from these steps.
+                ' Gores", lands here. This chain runs on through Train Style and Pleats before
+                ' Skirt Length.
                 Case Else
                     ' GoTo WayOut keeps the first match. Without it, each later If would overwrite
                     ' gsCurrentNav with a later step.
@@ -257,6 +257,8 @@ Partial Module modVELROVEXSetNavigationItems
                     If udtCount.HemShape Then gsCurrentNav = "Hem Shape" : GoTo WayOut
                     If udtCount.HemlineTreatment Then gsCurrentNav = "Hemline Treatment" : GoTo WayOut
                     If udtCount.LPocket Then gsCurrentNav = "Integrated Pocket" : GoTo WayOut
+                    If udtCount.TrainStyle Then gsCurrentNav = "Train Style" : GoTo WayOut
+                    If udtCount.Pleats Then gsCurrentNav = "Pleats" : GoTo WayOut
                     gsCurrentNav = "Skirt Length"
                     navNext.Enabled = False
             End Select
