@@ -218,8 +218,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Yoke Seam"
@@ -241,12 +262,33 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
-                ' From the underarm step the list starts at Front Darts and ends at Hemline Sweep,
-                ' the same as in the Yoke Seam and Belt Style Cases.
+                ' From the underarm step the list starts at Front Darts and runs on to the pocket
+                ' step, as in the Belt Style Case.
                 Case "Kimono/Dolman Underarm Style"
 
                     If udtCount.FDarts = True Then
@@ -267,8 +309,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Peplum Style"
@@ -294,8 +357,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Belt Style and Midriff Style share one successor list. A change to one route
@@ -319,8 +403,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Strapless Styleline"
@@ -339,8 +444,29 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Back Closure"
                     ElseIf udtCount.WaistFit = True Then
                         gsCurrentNav = "Waist Fit"
+                    ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
+                        gsCurrentNav = "Sleeve Length"
+                    ElseIf udtCount.SleeveStyle = True Then
+                        gsCurrentNav = "Sleeve Style"
+                    ElseIf udtCount.CollarStyle = True Then
+                        gsCurrentNav = "Collar Style"
                     ElseIf udtCount.HemlineSweep = True Then
                         gsCurrentNav = "Hemline Sweep"
+                    ElseIf udtCount.HemShape = True Then
+                        gsCurrentNav = "Hem Shape"
+                    ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                        gsCurrentNav = "Hemline Treatment"
+                    ElseIf udtCount.TrainStyle = True Then
+                        gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' Each Case in this run starts its list just after its own step. This keeps the
@@ -377,6 +503,15 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Back Darts"
@@ -408,6 +543,15 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Number Front Torso Darts"
@@ -437,9 +581,18 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
-                ' From here on the dart and neckline Cases also test Pleats after Train Style.
+                ' The dart and neckline Cases also test Pleats after Train Style.
                 Case "Number Back Torso Darts"
                     If udtCount.FNeck = True Then
                         gsCurrentNav = "Front Neckline"
@@ -467,6 +620,13 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Front Neckline"
@@ -494,6 +654,13 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 Case "Back Neckline"
@@ -519,6 +686,13 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
+                    Else
+                        gsCurrentNav = "Integrated Pocket"
+                        navNext.Enabled = False
                     End If
 
                 ' After Front Closure, Back Closure is tried before Waist Fit and the rest. This
@@ -585,8 +759,8 @@ Partial Module modVELROVEXSetNavigationItems
                         navNext.Enabled = False
                     End If
 
-                ' Here Pleats is tested before Train Style. In the other Cases that test both,
-                ' Train Style comes first.
+                ' Here, as in the other Cases that test both, Train Style is tested before
+                ' Pleats.
                 Case "Waist Fit"
                     If udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Or udtStyleText.UStyle = "Warm Up" Then
                         gsCurrentNav = "Sleeve Length"
@@ -600,10 +774,10 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hem Shape"
                     ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                         gsCurrentNav = "Hemline Treatment"
-                    ElseIf udtCount.Pleats = True Then
-                        gsCurrentNav = "Pleats"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
                     ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
                         gsCurrentNav = "Jacket Length"
                     ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
@@ -644,6 +818,10 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -676,12 +854,16 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Train Style"
                     ElseIf udtCount.Pleats = True Then
                         gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
                     End If
-                ' Pleats and the length steps are not tested from this Case. After Train Style the
-                ' next step is the pocket step.
+                ' After Train Style this Case tests Pleats and the length steps, then the next
+                ' step is the pocket step.
                 Case "Sleeve Hemline Shape"
                     If udtCount.SleeveCuff = True Then
                         gsCurrentNav = "Sleeve Cuff"
@@ -705,6 +887,12 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -730,6 +918,12 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -753,6 +947,12 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -814,9 +1014,8 @@ Partial Module modVELROVEXSetNavigationItems
                         navNext.Enabled = False
                     End If
 
-                ' From here the order is Linings, Hemline Sweep, Hem Shape, Hemline Treatment and
-                ' Train Style, then the pocket step. Pleats and the length steps are not tested in
-                ' this Case.
+                ' From here the order is Linings, Hemline Sweep, Hem Shape, Hemline Treatment,
+                ' Train Style, Pleats and the length steps, then the pocket step.
                 Case "Shawl Collar Style"
                     If udtCount.Linings = True Then
                         gsCurrentNav = "Facings and Lining"
@@ -828,6 +1027,12 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
@@ -843,6 +1048,12 @@ Partial Module modVELROVEXSetNavigationItems
                         gsCurrentNav = "Hemline Treatment"
                     ElseIf udtCount.TrainStyle = True Then
                         gsCurrentNav = "Train Style"
+                    ElseIf udtCount.Pleats = True Then
+                        gsCurrentNav = "Pleats"
+                    ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Jacket Length"
+                    ElseIf giGarmentType = 7 And udtCount.SheathLenOption = True Then
+                        gsCurrentNav = "Sheath Length"
                     Else
                         gsCurrentNav = "Integrated Pocket"
                         navNext.Enabled = False
