@@ -87,6 +87,7 @@ Module modVELSANIADesignerDB
                 ' Rows with a null option name are skipped entirely; no item is added for them.
                 If Not System.DBNull.Value.Equals(DataRow.Item(sColumn)) Then
 
+                    sImageName = ""
                     If Not System.DBNull.Value.Equals(DataRow.Item(sColumn & "Image")) Then
                         sImageName = DataRow.Item(sColumn & "Image")
                     End If
@@ -569,9 +570,9 @@ Module modVELSANIADesignerDB
                 iInitialValue = udtStyle.NumFWaistDarts
             Case "NumBWaistDarts"
                 iInitialValue = udtStyle.NumBWaistDarts
-            Case "NumFTorsoDarts"
+            Case "NumFTorsoDarts", "FWaistDarts"
                 iInitialValue = udtStyle.NumFTorsoDarts
-            Case "NumBTorsoDarts"
+            Case "NumBTorsoDarts", "BWaistDarts"
                 iInitialValue = udtStyle.NumBTorsoDarts
             Case "BodiceStyle"
                 iInitialValue = udtStyle.BodiceStyle
@@ -723,7 +724,11 @@ Module modVELSANIADesignerDB
             ' cannot be replaced while it is shown.
             imgProcess = Image.FromFile(Path.GetFullPath(sImagePath & sImageName))
             If File.Exists(sImagePath & sImageName) Then
+                Dim imgOld As System.Drawing.Image = GalleryGrp.Items(iGalleryItemIndex).ImageOptions.Image
                 GalleryGrp.Items(iGalleryItemIndex).ImageOptions.Image = imgProcess
+                If imgOld IsNot Nothing AndAlso imgOld IsNot imgProcess Then imgOld.Dispose()
+            Else
+                imgProcess.Dispose()
             End If
         End If
 
