@@ -276,7 +276,7 @@ Module modVideosHelpTrees
         FillChildNode1(1, "GRD", "Rotate Patterns")
         If udtGlobal.HelpExpand Then RootNode.ExpandAll()
         If udtGlobal.HelpExpand Then RootNode.EnsureVisible()
-        FillRootNode(tvVideos, 0, "LTT", "Marker Layout Project   ")
+        FillRootNode(tvVideos, 0, "LYT", "Marker Layout Project   ")
         FillChildNode1(1, "LYT", "Create Marker Layout")
         If udtGlobal.HelpExpand Then RootNode.ExpandAll()
         If udtGlobal.HelpExpand Then RootNode.EnsureVisible()
