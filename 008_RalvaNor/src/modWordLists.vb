@@ -39,15 +39,18 @@ Module modWordLists
             doc.EndUpdate()
 
             doc.BeginUpdate()
-            With doc.Paragraphs
-                ' Example: 4 paragraphs at SetListCounter give start 5, and three items give end
-                ' 8, so i runs from 3 to 5. With no items the loop is empty, but a list definition
-                ' is still added.
-                For i = giListStepStart - 2 To giListStepEnd - 3
-                    .AddParagraphsToList(doc.Paragraphs(i).Range, NumberedList, 0)
-                Next
-            End With
-            doc.EndUpdate()
+            Try
+                With doc.Paragraphs
+                    ' Example: 4 paragraphs at SetListCounter give start 5, and three items give end
+                    ' 8, so i runs from 3 to 5. With no items the loop is empty, but a list definition
+                    ' is still added.
+                    For i = giListStepStart - 2 To giListStepEnd - 3
+                        .AddParagraphsToList(doc.Paragraphs(i).Range, NumberedList, 0)
+                    Next
+                End With
+            Finally
+                doc.EndUpdate()
+            End Try
             ' The next list needs SetListCounter again. On an exception this line is skipped and
             ' the counters keep their values.
             giListStepCounter = 0 : giListStepStart = 0 : giListStepEnd = 0
@@ -86,12 +89,15 @@ Module modWordLists
             doc.EndUpdate()
 
             doc.BeginUpdate()
-            With doc.Paragraphs
-                For i = giListStepStart - 2 To giListStepEnd - 3
-                    .AddParagraphsToList(doc.Paragraphs(i).Range, NumberedList, 0)
-                Next
-            End With
-            doc.EndUpdate()
+            Try
+                With doc.Paragraphs
+                    For i = giListStepStart - 2 To giListStepEnd - 3
+                        .AddParagraphsToList(doc.Paragraphs(i).Range, NumberedList, 0)
+                    Next
+                End With
+            Finally
+                doc.EndUpdate()
+            End Try
             giListStepCounter = 0 : giListStepStart = 0 : giListStepEnd = 0
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
