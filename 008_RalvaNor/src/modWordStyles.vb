@@ -263,6 +263,16 @@ Module modWordStyles
                 cCharTableDivider.Bold = True
                 doc.CharacterStyles.Add(cCharTableDivider)
             End If
+            If cCharStyleImageDivider Is Nothing Then
+                cCharStyleImageDivider = doc.CharacterStyles.CreateNew
+                cCharStyleImageDivider.Name = "ImageDividerStyle"
+                cCharStyleImageDivider.Parent = doc.CharacterStyles.Item("Default Paragraph Font")
+                cCharStyleImageDivider.ForeColor = udtGuideText.cSectionDividerColor
+                cCharStyleImageDivider.FontName = udtGuideText.sBodyFont
+                cCharStyleImageDivider.FontSize = udtGuideText.SectionDividerFontSize
+                cCharStyleImageDivider.Bold = True
+                doc.CharacterStyles.Add(cCharStyleImageDivider)
+            End If
 
 
         Catch ex As Exception
