@@ -1346,6 +1346,8 @@ Module Settings
 
         Catch ex As Exception
 
+            frmMain.Cursor = Cursors.Default
+
             '*** Generate Error Msg
             GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
 
