@@ -349,6 +349,8 @@ ExitProc:
         'may not have a notes yet in a new Layout
         If Me.txtNotes.Text <> "" Then
             udtLayout.Notes = Me.txtNotes.Text
+        Else
+            udtLayout.Notes = ""
         End If
 
         UpdateLayoutActiveRecord()
