@@ -54,18 +54,18 @@ Public Class frmLayoutGuides
     End Sub
 
     Private Sub btnDone_Click(sender As Object, e As EventArgs) Handles btnDone.Click
-        Me.Dispose()
+        CloseDocker()
     End Sub
 
     Private Sub btnApplyGuide_Click(sender As Object, e As EventArgs) Handles btnApplyGuide.Click
-        ' Exactly "0" skips CDbl; empty or non-numeric text makes CDbl throw.
+        ' Exactly "0" skips parsing; empty or non-numeric text counts as 0.
         If txtXGuide.Text <> "0" Then
-            gdXGuide = CDbl(txtXGuide.Text)
+            If Not Double.TryParse(txtXGuide.Text, gdXGuide) Then gdXGuide = 0.0
         Else
             gdXGuide = 0.0
         End If
         If txtYGuide.Text <> "0" Then
-            gdYGuide = CDbl(txtYGuide.Text)
+            If Not Double.TryParse(txtYGuide.Text, gdYGuide) Then gdYGuide = 0.0
         Else
             gdYGuide = 0.0
         End If
