@@ -55,6 +55,7 @@ Public Class frmLayoutSetup
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.StylesList(100)
             ReDim udtLayout.SizesList(100)
+            udtLayout.StyleCount = 0
 
             chkExpand.Checked = udtShow.StylesExpand
 
@@ -261,9 +262,9 @@ Public Class frmLayoutSetup
                         btnSetQty.Enabled = True
                     End If
 
-                    ' Unchecking raises CheckedChanged, and that handler selects every pattern
-                    ' whenever the form is not loading. The loop below must run after it so the
-                    ' new style starts with no pattern selected.
+                    ' Unchecking raises CheckedChanged, and that handler clears every pattern
+                    ' selection whenever the form is not loading. The loop below also clears them
+                    ' so the new style starts with no pattern selected.
                     chkSelectAll.Checked = False
 
                     For i As Integer = 0 To lstPatterns.Items.Count - 1 Step 1
@@ -346,10 +347,10 @@ Public Class frmLayoutSetup
     Private Sub btnAdd_ItemClick(sender As Object, e As EventArgs) Handles btnAdd.ItemClick
 
         Dim bValueFound As Boolean = False
-        ' The number of styles already listed is also the slot this style takes in every per-style
-        ' array. For example, with 2 listed styles the rows at index 2 are written and StyleCount
-        ' becomes 3.
-        Dim iLayoutCounter As Integer = lstSelectedStyles.Items.Count
+        ' The number of slots used so far, deleted ones included, is also the slot this style takes
+        ' in every per-style array. For example, with 2 slots used the rows at index 2 are written
+        ' and StyleCount becomes 3.
+        Dim iLayoutCounter As Integer = udtLayout.StyleCount
         Dim iModule As Integer = 0
         Dim iClientCount As Integer = lstClients.SelectedItems.Count
         Dim iPatternCount As Integer = lstPatterns.SelectedItems.Count
@@ -478,7 +479,7 @@ Public Class frmLayoutSetup
                 End If
 
                 ' Set from the count taken before this add.
-                udtLayout.StyleCount = iLayoutCounter + 1
+                If bValueFound = False Then udtLayout.StyleCount = iLayoutCounter + 1
 
                 udtStyle.StyleNum = ""
                 lstSelectedStyles.SelectedIndex = -1
@@ -523,7 +524,7 @@ Public Class frmLayoutSetup
 
                     ' The slot is marked rather than removed, so the other slots keep their
                     ' positions.
-                    udtLayout.StylesList(lstSelectedStyles.SelectedIndex) = "Deleted"
+                    udtLayout.StylesList(Array.IndexOf(udtLayout.StylesList, lstSelectedStyles.SelectedItem.ToString)) = "Deleted"
                     lstSelectedStyles.Items.Remove(lstSelectedStyles.SelectedItem)
 
                 End If
@@ -702,7 +703,7 @@ Public Class frmLayoutSetup
 
         If bIsLoading = False Then
             For i As Integer = 0 To lstPatterns.Items.Count - 1 Step 1
-                lstPatterns.SetSelected(i, True)
+                lstPatterns.SetSelected(i, chkSelectAll.Checked)
             Next
         End If
 
