@@ -168,6 +168,8 @@ Public Class frmOpenReport
                 CustomBox(sMsg, vbOK)
                 Exit Sub
             End If
+            sFileName = udtFilePaths.ReportCurrPath & lvwFiles.SelectedItems(0).Text
+            gsReportName = GetFileNameWithoutExtension(lvwFiles.SelectedItems(0).Text)
 
             'HIDE OPEN FORM 
             Me.Hide()
