@@ -9,10 +9,12 @@ Public Class frmSaveReport
     Dim iFileListClickedFlag As Integer
     Dim bIsLoading As Boolean = True
     Dim iFileType As Integer
+    Dim sPrevReportName As String
 
     Private Sub frmSave_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             bIsLoading = True
+            sPrevReportName = gsReportName
 
             Me.LookAndFeel.SetSkinStyle(udtGlobal.SkinName)
 
@@ -71,8 +73,8 @@ Public Class frmSaveReport
 
                 sFileName = udtFilePaths.ReportCurrPath & lvwFiles.SelectedItems(0).Text
                 txtName.Text = lvwFiles.SelectedItems(0).Text
-                ' The report name changes as soon as a file is clicked, even if the save is later
-                ' cancelled.
+                ' The report name changes as soon as a file is clicked; cancel restores the
+                ' previous name.
                 gsReportName = GetFileNameWithoutExtension(lvwFiles.SelectedItems(0).Text)
 
             End If
@@ -219,13 +221,14 @@ Public Class frmSaveReport
         Catch ex As Exception
             'Get the current method name then call the error routine.
             Dim sMethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralErrorNoDialog(Me.Name & " " & sMethodName, ex)
+            GeneralError(Me.Name & " " & sMethodName, ex)
         End Try
     End Sub
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.ItemClick
         Me.Dispose()    'Cancel and exit
         ' Still runs after Dispose, so the save path is always cleared on cancel.
         gsReportDocSave = ""    'Clear out this flag in case something got set.
+        gsReportName = sPrevReportName
 
     End Sub
     Private Sub btnHelp_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnHelp.ItemClick
