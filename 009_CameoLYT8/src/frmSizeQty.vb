@@ -84,6 +84,11 @@ Public Class frmSizeQty
     Dim iCount As Integer    'Loop counter
     Dim itmX As ListViewItem   'Selected items in list view
 
+    'Treat the sizes as unsaved if any box differs from the saved quantity
+    For iCount = 0 To udtSizeRange.SizeCount - 1
+      If txtQty(iCount).Text <> giSizesQty(iStyleCount, iCount).ToString Then bSaved = False
+    Next iCount
+
     'Make sure the user has clicked the save button
     If Not bSaved Then
       Dim sMsg As String = "Size quantities have not been saved.  Continue without saving?"
@@ -111,18 +116,24 @@ Public Class frmSizeQty
 
     Dim iCount As Integer    'Loop counter
     Dim iSizeCount As Integer = udtSizeRange.SizeCount  'Count of sizes
-    ' CInt throws on blank or non-numeric text. Sizes before the failing box are already stored,
-    ' while the count and bSaved keep their old values.
+    ' CInt throws on blank or non-numeric text. Quantities are stored only once every box converts,
+    ' so on failure the quantity array, the count and bSaved keep their old values.
+    Dim iQty(iSizeCount - 1) As Integer 'Quantities read from the text boxes
     Try
-      'Loop through the sizes of the selected style and populate the quantity array
+      'Loop through the sizes of the selected style and read the quantities
       For iCount = 0 To udtSizeRange.SizeCount - 1
         'Getting the qty entered in textbox.
-        giSizesQty(iStyleCount, iCount) = CInt(txtQty(iCount).Text)
+        iQty(iCount) = CInt(txtQty(iCount).Text)
+      Next iCount
+
+      'Populate the quantity array
+      For iCount = 0 To iSizeCount - 1
+        giSizesQty(iStyleCount, iCount) = iQty(iCount)
       Next iCount
 
       'Save the sizes for the selected style
       giSizesCount(iStyleCount) = iSizeCount
-      ' This is never reset, so Done after later edits closes without asking.
+      ' Done compares the boxes with the saved array and asks again after later edits.
       bSaved = True
 
     Catch excError As Exception
