@@ -413,14 +413,18 @@ Partial Public Class frmYardage
 			Dim bRtnVal As Boolean
 			Dim lIndex As Long = -1
 			Dim lLayer As Long
+			Dim lOthers As New System.Collections.Generic.List(Of Long)
 			bRtnVal = gActiveCAD.FirstSelected(lIndex)
-			' Every selected entity is visited, and erasing happens only when one lies on guide
-			' layer 22.
+			' Every selected entity is visited, and only those on guide layer 22 are erased.
 			While bRtnVal
 				lLayer = gActiveCAD.GetLayer(lIndex)
-				If lLayer = 22 Then gActiveCAD.EraseSelected()
+				If lLayer <> 22 Then lOthers.Add(lIndex)
 				bRtnVal = gActiveCAD.NextSelected(lIndex)
 			End While
+			For Each lOther As Long In lOthers
+				gActiveCAD.SetSelected(lOther, False)
+			Next
+			If gActiveCAD.IsAnythingSelected Then gActiveCAD.EraseSelected()
 			gActiveCAD.RedrawTool()
 		Else
 			lblCmd.Caption = "CLICK to select the guideline to delete."
