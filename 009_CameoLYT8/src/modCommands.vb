@@ -393,7 +393,7 @@ Module modCommands
                             udtText.TextAngle = gActiveCAD.GetTextAngle(lPrevEHandle)
 
                             gActiveCAD.GetColorRGB(lPrevEHandle, lRed, lGreen, lBlue)
-                            udtText.TextColor = Color.FromArgb(lRed + lGreen + lBlue)
+                            udtText.TextColor = Color.FromArgb(CInt(lRed), CInt(lGreen), CInt(lBlue))
                             Call GetPointBP(lPrevEHandle, lOPT_AVERAGE, gdpP0)
                             glEHandle0 = lPrevEHandle
                             Exit Do
@@ -560,6 +560,7 @@ Module modCommands
                         sText = "Object: " & sName & ", Type: " & sType & ", "
                         sTotal = "Length: " & Math.Abs(Math.Round(dLength, udtGlobal.RoundUnits))
                         sTotal = sText & sTotal
+                        frmYardage.lblCmd.Caption = sTotal
 
                     Case Is = ARCTEXT
                         sName = "Arc"
@@ -623,6 +624,7 @@ Module modCommands
 
                 ' Only lines, arcs and kind 102 contribute lengths to the total.
                 For i As Integer = 0 To lNumSelected - 1
+                    d0 = 0 : d1 = 0 : d2 = 0
                     lType = gActiveCAD.GetKind(lCurr)
                     If lType = LINETEXT Then
                         gActiveCAD.EntityLength(lCurr, d0)
