@@ -36,6 +36,11 @@ Module modFileTools
             'save lay in the pattern folder
             sFileName = gsFilePath & udtLayout.Name & gsFileExt
             Dim blnTest As Boolean = gActiveCAD.SaveLAS(sFileName)
+            If Not blnTest Then
+                sMsg = "Layout " & udtLayout.Name & " could not be saved."
+                CustomBox(sMsg, 1)
+                Exit Sub
+            End If
 
             'pic view
             GetReportsFilePath("Layout", sPath, sFileName)
@@ -287,17 +292,31 @@ Module modFileTools
 
                 ' An unnamed drawing goes through SaveLayout. glCurrUserTool is set to 2088 just
                 ' before the call, and SaveLayout sets it back to 0 only when it reaches the end.
+                Dim blnSaved As Boolean
                 If gsDrawingName = "Drawing 1" Or gsDrawingName = Nothing Or gsDrawingName = String.Empty Then
                     glCurrUserTool = 2088
                     SaveLayout()
+                    blnSaved = (glCurrUserTool = 0)
                 Else
                     Dim blnTest As Boolean = gActiveCAD.SaveLAS(udtFilePaths.CurrPath & gsDrawingName)
                     If blnTest Then
                         gbDrawingHasChanged = False
+                    Else
+                        sMsg = "Drawing " & gsDrawingName & " could not be saved."
+                        CustomBox(sMsg, 1)
                     End If
+                    blnSaved = blnTest
                 End If
 
-                ' The form is closed whether or not the save above returned True.
+                If Not blnSaved Then
+                    'not saved then show layout window
+                    gbCancelExit = True
+                    gbProgramClosing = False
+                    glCurrUserTool = 0
+                    Exit Sub
+                End If
+
+                ' The form is closed only when the save above succeeded.
                 frmYardage.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
