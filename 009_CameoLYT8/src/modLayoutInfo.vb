@@ -13,7 +13,7 @@ Module modLayoutInfo
 		
 		Try
 			
-			Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+			Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
 			' Everything later in this report goes through doc, so it must point at this server's
 			' document before styles and text are added.
 			doc = server.Document
@@ -37,6 +37,7 @@ Module modLayoutInfo
 				' OpenXml writes a Word .docx file.
 				server.SaveDocument(sFileName, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 			End If
+			End Using
 
 		Catch ex As Exception
 			
@@ -379,7 +380,7 @@ Module modLayoutInfo
 		
 		Try
 			
-			Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+			Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
 			doc = server.Document
 			doc.Unit = DevExpress.Office.DocumentUnit.Inch
 			
@@ -450,6 +451,7 @@ Module modLayoutInfo
 				server.SaveDocument(sFileName, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 				
 			End If
+			End Using
 
 
 		Catch ex As Exception
@@ -485,7 +487,7 @@ Module modLayoutInfo
 					
 			End Select
 			
-			Dim server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
+			Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
 			doc = server.Document
 			doc.Unit = DevExpress.Office.DocumentUnit.Inch
 			
@@ -595,6 +597,7 @@ Module modLayoutInfo
 				server.SaveDocument(sFileName, DevExpress.XtraRichEdit.DocumentFormat.OpenXml)
 				
 			End If
+			End Using
 
 		Catch ex As Exception
 			
