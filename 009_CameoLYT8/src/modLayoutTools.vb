@@ -216,23 +216,30 @@ Module modLayoutTools
             bFound = gActiveCAD.First(lEHandlePrev)
             bFound = gActiveCAD.FirstSelected(lEHandlePrev)
 
+            Dim lHandles As New System.Collections.Generic.List(Of Long)
+
             Do While bFound
                 lType = gActiveCAD.GetKind(lEHandlePrev)
 
                 If lType = 14 Then
-                    gActiveCAD.SetSelected(lEHandlePrev, True)
-
-                    bFound = gActiveCAD.ComputeCenter(lEHandlePrev, udtPtCenter.X, udtPtCenter.Y)
-
-                    Dim udtPtStart As Point2d
-                    udtPtStart.X = udtPtCenter.X + 5
-                    udtPtStart.Y = udtPtCenter.Y
-
-                    CopySelectedBP(udtPtCenter, udtPtStart, 1)
+                    lHandles.Add(lEHandlePrev)
                 End If
 
                 bFound = gActiveCAD.NextSelected(lEHandlePrev)
             Loop
+
+            For Each lEHandle As Long In lHandles
+                Call gActiveCAD.DeSelectAll()
+                gActiveCAD.SetSelected(lEHandle, True)
+
+                gActiveCAD.ComputeCenter(lEHandle, udtPtCenter.X, udtPtCenter.Y)
+
+                Dim udtPtStart As Point2d
+                udtPtStart.X = udtPtCenter.X + 5
+                udtPtStart.Y = udtPtCenter.Y
+
+                CopySelectedBP(udtPtCenter, udtPtStart, 1)
+            Next
 
             Call gActiveCAD.RedrawTool()
             glCurrUserTool = 0
@@ -327,6 +334,7 @@ Module modLayoutTools
                 lType = gActiveCAD.GetKind(lEHandlePrev)
 
                 If lType = 14 Then
+                    dUserTilt = 0
                     Dim lXData1 As Long = gActiveCAD.GetXData(lEHandlePrev, 0)
                     If lXData1 = -1 Then
                         dUserTilt = gActiveCAD.GetXData(lEHandlePrev, 1)
@@ -381,6 +389,7 @@ Module modLayoutTools
                 lType = gActiveCAD.GetKind(lEHandlePrev)
 
                 If lType = 14 Then
+                    dUserTilt = 0
                     Dim lXData1 As Long = gActiveCAD.GetXData(lEHandlePrev, 0)
                     If lXData1 = -1 Then
                         dUserTilt = gActiveCAD.GetXData(lEHandlePrev, 1)
