@@ -108,12 +108,14 @@ Module modLoadMarkers
                                 'offset
                                 dpP0.X = dpP0.X + 0.5
                                 dpP0.Y = dpP0.Y + 0.5
-                                If gbLayAllPatterns Then Call SymbolPlaceBP(sPieceName, dpP0)
-                                'add xdata to symbolinsert for sizenum
-                                gActiveCAD.Last(lEntID)
-                                gActiveCAD.SetCurrentEntity(lEntID)
-                                lVal = CLng(iSizeNum)
-                                gActiveCAD.SetXData(lEntID, 4, lVal)
+                                If gbLayAllPatterns Then
+                                    Call SymbolPlaceBP(sPieceName, dpP0)
+                                    'add xdata to symbolinsert for sizenum
+                                    gActiveCAD.Last(lEntID)
+                                    gActiveCAD.SetCurrentEntity(lEntID)
+                                    lVal = CLng(iSizeNum)
+                                    gActiveCAD.SetXData(lEntID, 4, lVal)
+                                End If
                             Next i
                             'store arrays
                             gsPieceArray(iStyleNum, iPiece) = sPieceName
@@ -139,9 +141,10 @@ Module modLoadMarkers
                 'get all pieces from file if upgraded
                 Dim iTotalCount As Long
                 iTotalCount = gPatternsCAD.GetSymbolDefinitionCount
+                If iTotalCount > UBound(gsPieceArray, 2) Then ReDim Preserve gsPieceArray(UBound(gsPieceArray, 1), CInt(iTotalCount))
                 For i As Integer = 0 To iTotalCount - 1
                     Dim sName As String = gPatternsCAD.GetSymbolDefName(i)
-                    gsPieceArray(iStyleNum, iPiece) = sName
+                    gsPieceArray(iStyleNum, i) = sName
                     gPatternsCAD.SetDoNotExplodeDef(sName, False)
                 Next
             Else
@@ -175,10 +178,11 @@ Module modLoadMarkers
                     sPatternFile = gsFilePath & udtLayout.Name & gsFileExt
                     gPatternsCAD.LoadDXFDefs(sPatternFile)
                     iTotalCount = gPatternsCAD.GetSymbolDefinitionCount
+                    If iTotalCount > UBound(gsPieceArray, 2) Then ReDim Preserve gsPieceArray(UBound(gsPieceArray, 1), CInt(iTotalCount))
                     For i As Integer = 0 To iTotalCount - 1
                         'load piece names
                         Dim sName As String = gPatternsCAD.GetSymbolDefName(i)
-                        gsPieceArray(iStyleNum, iPiece) = sName
+                        gsPieceArray(iStyleNum, i) = sName
                         gPatternsCAD.SetDoNotExplodeDef(sName, False)
                     Next
                 Else
@@ -214,10 +218,11 @@ Module modLoadMarkers
                 sPatternFile = gsFilePath & udtLayout.Name & gsFileExt
                 gPatternsCAD.LoadDXFDefs(sPatternFile)
                 iTotalCount = gPatternsCAD.GetSymbolDefinitionCount
+                If iTotalCount > UBound(gsPieceArray, 2) Then ReDim Preserve gsPieceArray(UBound(gsPieceArray, 1), CInt(iTotalCount))
                 For i As Integer = 0 To iTotalCount - 1
                     'load piece names
                     Dim sName As String = gPatternsCAD.GetSymbolDefName(i)
-                    gsPieceArray(iStyleNum, iPiece) = sName
+                    gsPieceArray(iStyleNum, i) = sName
                     gPatternsCAD.SetDoNotExplodeDef(sName, False)
                 Next
                 ' Upgraded layouts return here and never load the style file into either drawing.
