@@ -98,7 +98,7 @@ Module modReportsControlArrays
         FillChildNode2(sTag, "Tops")
 
 
-        FillChildNode1(sTag, "Men")
+        FillChildNode1(RootNode.Tag.ToString, "Men")
         sTag = "Men"
         FillChildNode2(sTag, "Accessories")
         FillChildNode2(sTag, "FitGarments")
@@ -108,7 +108,7 @@ Module modReportsControlArrays
         FillChildNode2(sTag, "Shirts")
 
 
-        FillChildNode1(sTag, "Children")
+        FillChildNode1(RootNode.Tag.ToString, "Children")
         sTag = "Children"
         FillChildNode2(sTag, "Accessories")
         FillChildNode2(sTag, "Dresses")
