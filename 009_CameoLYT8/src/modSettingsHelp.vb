@@ -710,7 +710,7 @@ Module modSettingsHelp
       ' The Bitmap is opened only to read the pixel size for the width and height attributes. If
       ' the file exists but is not a readable image, the constructor throws and the exception
       ' leaves this method with no row added.
-      Dim bmp As Bitmap = New Bitmap(sImageName)
+      Using bmp As Bitmap = New Bitmap(sImageName)
       sBodyText = sBodyText & "<tr>" & vbCrLf
       ' ((w - 900) / 900) + 1 equals w / 900, and VB's / always divides as Double. Example: an
       ' 1800 by 1200 picture gives a ratio of 2 and is shown at 900 by 600. A 1350 wide picture
@@ -727,6 +727,7 @@ Module modSettingsHelp
       sBodyText = sBodyText & """ />" & "</div>" & vbCrLf
       sBodyText = sBodyText & "</td>" & vbCrLf
       sBodyText = sBodyText & "</tr>" & vbCrLf
+      End Using
     End If
   End Sub
 End Module
