@@ -280,7 +280,7 @@ Module modYardage
     Friend Sub RedrawGuides()
         ' Replaces every guide on layer 22 with one stretched to the current fabric. A vertical
         ' guide keeps its X and runs from Y = 0 to -FWidth. A horizontal guide keeps its Y and
-        ' runs from X = 0 to DisplayLength. A guide that is neither is erased and not redrawn.
+        ' runs from X = 0 to FLength. A guide that is neither is erased and not redrawn.
         Dim point1 As Point2d
         Dim point2 As Point2d
         Dim bFound As Boolean
@@ -312,7 +312,7 @@ Module modYardage
                         modFunctionCalls.AddGuideLineBP(point1, point2)
                     ElseIf point1.Y = point2.Y Then
                         point1.X = 0
-                        point2.X = udtLayout.DisplayLength
+                        point2.X = udtLayout.FLength
                         modFunctionCalls.AddGuideLineBP(point1, point2)
                     End If
                     bFound = gActiveCAD.NextSelected(lHandle)
@@ -403,8 +403,8 @@ Module modYardage
             Dim sFtLength As String = Math.Round(udtLayout.FLength * udtGlobal.dUnits, 2) & " " & udtGlobal.sUnits
             ' English divides inches by 36 to get yards, so FLength 90 shows 2.5. Metric scales by
             ' dUnits and then by 0.01, so with a factor of 2.54, FLength 100 shows 2.54. Any other
-            ' iUnits value leaves the yardage text empty. DisplayLength, set below, must be in
-            ' place before DrawRectangle runs, because the guide redraw uses it.
+            ' iUnits value leaves the yardage text empty. DisplayLength is set below, before
+            ' DrawRectangle runs.
             Select Case udtGlobal.iUnits
                 'ENGLISH
                 Case 0
@@ -816,9 +816,9 @@ Module modYardage
             End If
             If udtPrintInfo.SizeRanges = True Then
                 For i As Integer = 0 To udtLayout.StyleCount - 1
-                    ptLocation.Y = ptLocation.Y - (udtText.TextHeight + 0.15)
                     ' Only styles from the size-range module print a size line.
                     If udtLayout.ModuleList(i) = enumModules.gModSizeRange Then
+                        ptLocation.Y = ptLocation.Y - (udtText.TextHeight + 0.15)
                         sText = "Size Ranges: " & udtLayout.SizesList(i)
                         modFunctionCalls.AddTextBP(ptLocation, sText)
                     End If
