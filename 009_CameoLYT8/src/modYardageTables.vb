@@ -63,7 +63,7 @@ Module modYardageTables
                     sBodyType = "Women"
             End Select
 
-            Dim rtfServerWord As New DevExpress.XtraRichEdit.RichEditDocumentServer
+            Using rtfServerWord As New DevExpress.XtraRichEdit.RichEditDocumentServer
             doc = rtfServerWord.Document
             ' Inch is set only here. After LayoutsHeaderTable returns, this module leaves the unit
             ' at Document for the rest of the report.
@@ -141,6 +141,7 @@ Module modYardageTables
             If sFileName <> "" Then
                 rtfServerWord.SaveDocument(sFileName, DocumentFormat.OpenXml)
             End If
+            End Using
 
         Catch excError As Exception
             ' Errors are reported through GeneralError and not rethrown, so the caller cannot tell
@@ -443,7 +444,7 @@ Module modYardageTables
 
             ' Create 1st Row.
             sLabel = "Layout Width:"
-            sData = Round(dLayoutWidth, udtGlobal.RoundUnits).ToString
+            sData = Round(dLayoutWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             Call AddTableCells(tblTemp, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             rRow = tblTemp.Rows.InsertAfter(iRow)
@@ -509,13 +510,6 @@ Module modYardageTables
             ' positive. Otherwise row 0 stays empty, and any Stripe/Plaid row is inserted after
             ' it.
             If udtLayout.FLength > 0.0 And udtLayout.FWidth > 0.0 Then
-                If udtLayout.SpreadType = "Folded" Then
-                    ' This doubles the shared udtLayout.FWidth in place, not a local copy.
-                    ' Anything that reads FWidth after this call sees the doubled width, and a
-                    ' second call doubles it again. CreateMarkerCriteriaTable runs before this in
-                    ' YardageTable, so it still reads the undoubled width.
-                    udtLayout.FWidth = udtLayout.FWidth * 2.0
-                End If
 
                 Select Case udtGlobal.iUnits
                     Case 1
