@@ -134,7 +134,7 @@ Module modArmholeCalculations
 
             ' LArmMid is turned by the same angle, so the lower curve follows the moved depth
             ' point.
-            LinePt(ArmscyeTop, LArmMid, -1 / 4, -gdTummyAdjAngle, LArmMid)
+            LinePt(ArmscyeTop, LArmMid, 1 / 4, -gdTummyAdjAngle, LArmMid)
         Else
             ' For chests over 45 the curve's middle point is 1/4 in from the depth point.
             ' Otherwise it is 1/4 below ArmscyeTop. The back uses the same rule, mirrored.
@@ -223,7 +223,7 @@ Module modArmholeCalculations
         'Calculate armhole points
         UArmMid.X = ShoulderPt.X + (1 / 8)
         UArmMid.Y = ShoulderPt.Y - (3 / 4)
-        ArmscyeTop.X = UArmMid.X + (1 / 4) - udtSetting.FChestWidth
+        ArmscyeTop.X = ShoulderPt.X + (1 / 4) - udtSetting.FChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - ((ShoulderPt.Y - FArmDepth.Y) / 2) + udtSetting.FChestLevel
         LArmMid.X = ArmscyeTop.X
         LArmMid.Y = ArmscyeTop.Y - (1 / 4)
