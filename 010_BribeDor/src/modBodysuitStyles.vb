@@ -362,7 +362,7 @@ Module modBodysuitStyles
         ShoulderPt.Y = gdpBShldPt.Y
 
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
-        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
+        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth)
 
 
         'ADD BACK ARMHOLE LINE
@@ -641,7 +641,7 @@ Module modBodysuitStyles
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        DrawBackShoulderLine(BNeckPt, ShoulderPt)
+        DrawBackShoulderLine(NeckPt, ShoulderPt)
         DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth)
 
         'ADD BACK ARMHOLE LINE
