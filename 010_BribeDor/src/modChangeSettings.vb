@@ -128,6 +128,8 @@ Module modChangeSettings
             Select Case modStructures.udtStyle.FNeckline
                 ' Front neckline 3 always gets the fixed list 1 to 2, whatever the collar style.
                 Case 3
+                    modStructures.udtSetting.CollarWidth = 1
+
                     Select Case modStructures.udtGlobal.iUnits
                         Case 0
                             Dim dCollarWidth As Double = 1
@@ -148,8 +150,6 @@ Module modChangeSettings
                                            modStructures.udtGlobal.dUnits,
                                            modStructures.udtGlobal.RoundUnits).ToString
                     End Select
-
-                    modStructures.udtSetting.CollarWidth = 1
 
                 Case Else
                     Select Case modStructures.udtStyle.CollarStyle
@@ -439,6 +439,7 @@ Module modChangeSettings
                             For iFinLength = CInt((modStructures.udtMeas.Cb + (modStructures.udtSetting.HipDepth / 3)) * modStructures.udtGlobal.dUnits) To CInt((modStructures.udtMeas.Cb + gdSideseam) * modStructures.udtGlobal.dUnits) Step 3
                                 modGlobalControls.cmbLength.Properties.Items.Add(iFinLength)
                             Next iFinLength
+                            modGlobalControls.cmbLength.Text = CInt((modStructures.udtMeas.Cb + modStructures.udtSetting.FinLength) * modStructures.udtGlobal.dUnits).ToString
                     End Select
                     gbLengthChanged = False
 
