@@ -56,6 +56,7 @@ Module modClassicGoredStyles
 			' get variables
 			Call GetShirtFinLength(FinLength, HemAllowance)
 			Call GetChest(FChest, BChest)
+			Call GetWaist(FWaist, BWaist)
 			Call GetHip(FHip, BHip)
 			
 			' establish waist points
@@ -611,6 +612,9 @@ Module modClassicGoredStyles
 			Locate(ShoulderPt, NeckPt, - udtSetting.ShoulderLength, ShoulderPt)
 			gdFShLth = LINELENGTH(NeckPt, ShoulderPt)
 			
+			ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
+			ArmscyeTop.Y = (udtMeas.Cf - Depth) / 2 + Depth + udtSetting.FChestLevel
+			
 			' add line from center front waist to neckline
 			Select Case udtStyle.NumFTorsoDarts
 				Case 0
@@ -745,6 +749,9 @@ Module modClassicGoredStyles
 			
 			' draw armhole
 			Call DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth)
+			
+			ArmscyeTop.X = ShoulderPt.X + 0.25 - udtSetting.FChestWidth
+			ArmscyeTop.Y = (udtMeas.Cf - Depth) / 2 + Depth + udtSetting.FChestLevel
 			
 			''draw dart to waist
 			AddLineBP(gdpMidFCenterPt, P0)
