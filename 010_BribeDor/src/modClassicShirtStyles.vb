@@ -409,7 +409,7 @@ Module modClassicShirtStyles
 
     Friend Sub ShirtVentBack()
 
-        GetShirtFinLength(FrontFinLength, HemAllowance)
+        GetShirtFinLength(BackFinLength, HemAllowance)
         GetChest(fChest, bChest)
         GetWaist(fWaist, bWaist)
         GetHip(fHip, bHip)
