@@ -172,8 +172,8 @@ Module modComboSettings
                                 ' Relies on implicit string-to-Double conversion. Non-numeric
                                 ' combo text throws here.
                                 udtSetting.SsDrop = cmbSsDrop.Text / udtGlobal.dUnits
-                                cmbCfDrop.Text = udtSetting.SsDrop.ToString
-                                cmbCbDrop.Text = udtSetting.SsDrop.ToString
+                                cmbCfDrop.Text = RoundNum(udtSetting.SsDrop * udtGlobal.dUnits).ToString
+                                cmbCbDrop.Text = RoundNum(udtSetting.SsDrop * udtGlobal.dUnits).ToString
                                 udtSetting.CfDrop = udtSetting.SsDrop
                                 udtSetting.CbDrop = udtSetting.SsDrop
                             Case Else
