@@ -40,7 +40,7 @@ Module modConstants
     Friend Const remSeams As Integer = 4
     Friend Const remPrintMarks As Integer = 5
     Friend Const remPrintPDF As Integer = 6
-    Friend Const remSetFitDefaults As Integer = 6                                   'End Reminder Index
+    Friend Const remSetFitDefaults As Integer = 7                                   'End Reminder Index
     Friend Const msgFullScreen As Integer = 1                                       'Begin Messages Index
     Friend Const msgTouchMode As Integer = 2
     Friend Const msgSketches As Integer = 3
