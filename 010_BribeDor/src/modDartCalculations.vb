@@ -638,7 +638,7 @@ Module modDartCalculations
         BWaist = ((udtMeas.WaistCir + udtSetting.WaistEase) / 4) * udtSetting.StretchReduction
 
         ' With WaistFit 3, the waist takes the larger of chest and hip. When they are equal, the
-        ' waist keeps its own computed value.
+        ' waist takes that shared width.
         If udtStyle.WaistFit = 3 Then
 
             If FHip > FChest Then
@@ -646,7 +646,7 @@ Module modDartCalculations
                 FWaist = FHip
                 BWaist = BHip
 
-            ElseIf FChest > FHip Then
+            ElseIf FChest >= FHip Then
 
                 FWaist = FChest
                 BWaist = BChest
