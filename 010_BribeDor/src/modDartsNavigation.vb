@@ -11,10 +11,10 @@ Module modDartsNavigation
             If gbSetFrontClosure = False Then Call EnableFrontClosuresByStyle()
             Call EnableFrontTorsoDartsByStyle()
             ' The third torso dart button starts off for every dart style, and only dart style 0
-            ' turns it back on below. A saved count of 2 is dropped to 1 before the Select, so
-            ' even style 0 loses it.
+            ' turns it back on below. A saved count of 2 is dropped to 1 before the Select for
+            ' every dart style except 0.
             FTorsoDartBtns(2).Enabled = False
-            If udtStyle.NumFTorsoDarts = 2 Then
+            If udtStyle.NumFTorsoDarts = 2 And udtStyle.FDarts <> 0 Then
                 udtStyle.NumFTorsoDarts = 1
                 FTorsoDartBtns(udtStyle.NumFTorsoDarts).Checked = True
             End If
@@ -464,7 +464,7 @@ Module modDartsNavigation
             If udtMeas.WaistCir + udtSetting.WaistEase > udtMeas.HipCir + udtSetting.HipEase Then
                 bEnabled = False
                 udtStyle.NumFWaistDarts = 0
-                FWaistDartBtns(udtStyle.NumFWaistDarts).Checked = True
+                If FWaistDartBtns(udtStyle.NumFWaistDarts) IsNot Nothing Then FWaistDartBtns(udtStyle.NumFWaistDarts).Checked = True
             End If
             ' A button that has not been created is skipped rather than raising an error.
             If FWaistDartBtns(0) IsNot Nothing Then FWaistDartBtns(0).Enabled = bEnabled
