@@ -61,7 +61,7 @@ Module modDesignDefaultSaveGlobals
             ' Rounded to a whole number, unlike PantAnkleHem, which keeps RoundUnits decimals.
             udtDefault.PantHemCir = CInt(CInt(frmDefaults.cmbPantAnkleHem.Text) / udtGlobal.dUnits)
 
-            udtDefault.SleeveElbowLen = Math.Round(CDbl(cmbSleeveElbowCir.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
+            udtDefault.SleeveElbowLen = Math.Round(CDbl(frmDefaults.cmbSleeveElbowLen.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.SleeveElbowHem = Math.Round(CDbl(frmDefaults.cmbSleeveElbowHem.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.SleeveShortLen = Math.Round(CDbl(frmDefaults.cmbSleeveShort.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.SleeveShortHem = Math.Round(CDbl(frmDefaults.cmbSleeveShortHem.Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
