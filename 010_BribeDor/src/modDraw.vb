@@ -472,10 +472,10 @@ Module modDraw
                         sReverseString = StrReverse(sString)
                         ' This keeps what follows the last colon, minus one character. Example:
                         ' "Size: M" reverses to "M :eziS", the colon is at 3, 3 - 2 = 1, and the
-                        ' result is "M". A text with no colon gives -2 here, Left then throws, and
-                        ' the handler below ends the walk.
+                        ' result is "M". A text ending in its colon gives -1 here, which is taken as 0,
+                        ' so the result is empty and the walk goes on.
                         iPosR = (InStr(1, sReverseString, ":") - 2)
-                        sString = StrReverse(Microsoft.VisualBasic.Left(sReverseString, iPosR))
+                        sString = StrReverse(Microsoft.VisualBasic.Left(sReverseString, Math.Max(iPosR, 0)))
 
                         iCount = iCount + 1
                         sText = ""
