@@ -219,13 +219,12 @@ Friend Module modDrawShoulderlines
                 End Select
                 ' This is to account for shorter original shoulder lines
                 ' In DrawShapeB
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
 
                 ' July 6, 2001
                 If LegLength > gdFShLth And _
                 udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 5 Then
-                    ' gdFShLth above is rounded to a whole unit, while LegLength keeps 3 places.
-                    ' Pieces of 2.4 + 2.2 = 4.6 round to 5, so a LegLength of 4.8 gets no mark.
+                    ' gdFShLth above keeps 3 places, like LegLength.
                     ' Marks also need no fixed shoulder length and a BDarts other than 5.
                     Locate(NeckPt, ShoulderRight, 0.5, P1)   ' Increase Shoulder Pt 1/2" in DrawBShld
                     FilledEaseCircleMarking(P1)   ' 1/2" Eased Shoulder - FSH3
@@ -281,7 +280,7 @@ Friend Module modDrawShoulderlines
                     Case Else
                         AddLineBP(NeckPt, ShoulderPt)
                 End Select
-                ' Only this branch keeps 3 decimal places in gdFShLth.
+                ' This branch also keeps 3 decimal places in gdFShLth.
                 gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderPt), 3)
 
                 ' July 6, 2001
@@ -329,9 +328,9 @@ Friend Module modDrawShoulderlines
         End If
         Select Case udtStyle.BDarts
             Case 5      ' Front Waist/Shoulder darts = Wide back Neb/Back Waist Darts
-                ' Total of both back pieces, rounded to a whole unit. It is compared with the
-                ' 3-place gdFShLth below.
-                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt))
+                ' Total of both back pieces, to 3 places like the gdFShLth it is compared with
+                ' below.
+                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt), 3)
                 gActiveCAD.SetLayer(-1, 104)     ' BACK-Outer
                 gActiveCAD.SetColor(-1, colUBack)
                 Select Case udtStyle.ShoulderPlacket
