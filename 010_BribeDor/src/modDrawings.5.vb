@@ -207,7 +207,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 4
-                                        SymbolName = "FlaredMed"
+                                        SymbolName = "FlaredSleeveMed"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMed"
@@ -255,7 +255,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 4
-                                        SymbolName = "FlaredMed"
+                                        SymbolName = "FlaredSleeveMed"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMed"
