@@ -123,6 +123,7 @@ SkipArmhole:
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 2
                                 'SngFormalVestDbl
+                                SymbolName = "SngFormalVestDbl"
                                 PlaceDrawingSymbolBP(SymbolName, dpP0)
                             Case 3
                                 SymbolName = "ZipFormalVestShawl"
