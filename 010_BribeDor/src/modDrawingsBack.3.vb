@@ -421,6 +421,7 @@ Partial Module modDrawingsBack
         'Pants Gusset
         If udtStyle.PantGusset Then
             SymbolName = "PantGusset"
+            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
         End If
 
         'Pockets
