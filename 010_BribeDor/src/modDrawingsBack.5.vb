@@ -53,7 +53,8 @@ Partial Module modDrawingsBack
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End If
             ' Every cuff other than 12 is built in stages. First the left placket, then the
-            ' straight hem for both sides, then the left hem shape and the left cuff. The
+            ' straight hem for both sides (the right one only for a sleeve that is not
+            ' detachable), then the left hem shape and the left cuff. The
             ' right-side placket, hem shape and cuff follow, but only for a sleeve that is not
             ' detachable.
             Case Else
@@ -131,14 +132,11 @@ Partial Module modDrawingsBack
                                 SymbolName = "NoCuff" & sSleeveLength & "L"
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                             End If
-                            ' In this branch the right-side straight hem is placed here whatever
-                            ' SleeveDetachable holds. So is the right-side no-cuff symbol when
-                            ' SleeveCuff is 0. The right-side placket, hem shape and cuff symbols,
-                            ' by contrast, sit inside the detachable test below.
-                            SymbolName = "StraightHem" & sSleeveLength & "R"
-                            PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                            If udtStyle.SleeveCuff = 0 Then
-                                SymbolName = "NoCuff" & sSleeveLength & "R"
+                            ' The right-side straight hem is placed here only when the sleeve is
+                            ' not detachable. The right-side no-cuff, placket, hem shape and cuff
+                            ' symbols sit inside the detachable test below.
+                            If Not udtStyle.SleeveDetachable Then
+                                SymbolName = "StraightHem" & sSleeveLength & "R"
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                             End If
                         End If
@@ -386,9 +384,8 @@ Partial Module modDrawingsBack
                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         End Select
                 End Select
-                ' Every right-side placket, hem shape and cuff symbol below is skipped for a
-                ' detachable sleeve. The right-side straight hem and no-cuff symbols placed
-                ' earlier are not affected by this test.
+                ' Every right-side placket, no-cuff, hem shape and cuff symbol below is skipped
+                ' for a detachable sleeve, as is the right-side straight hem placed earlier.
                 If Not udtStyle.SleeveDetachable Then
                     Select Case udtStyleText.SleevePlacket
                         Case "Tailored"
@@ -445,8 +442,8 @@ Partial Module modDrawingsBack
                             If udtStyle.SleeveSeam <> 4 And udtStyle.SleeveCuff <> 5 And udtStyle.SleeveCuff <> 17 Then
                                 ' This repeats the left-side no-cuff test for the right side, but
                                 ' the name comes from literal text. Option 4 therefore gives
-                                ' "NoCuffLongR", not the "NoCuffWristR" built from sSleeveLength
-                                ' above.
+                                ' "NoCuffLongR", not the "NoCuffWristR" that sSleeveLength would
+                                ' give.
                                 If udtStyle.SleeveCuff = 0 Then
                                     Select Case iLength
                                         Case 1
