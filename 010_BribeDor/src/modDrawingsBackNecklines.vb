@@ -265,7 +265,7 @@ Module modDrawingsBackNecklines
                     sClosure = String.Empty
                     sOpenExt = String.Empty
                 Case 8, 10, 11, 24
-                    sCollar = "BRibbing"
+                    If udtStyle.BClosure <> 2 Or udtStyle.CollarStyle <> 11 Then sCollar = "BRibbing"
                     sOpenExt = "FOpenBRibbing"
                 Case 17
                     sCollar = "BScoop"
@@ -349,10 +349,11 @@ Module modDrawingsBackNecklines
             Case 2
                 If udtStyle.CollarStyle = 11 Then
                     SymbolName = "CrewBackGusset"
+                    Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 ElseIf udtStyle.CollarStyle = 0 Or udtStyle.CollarStyle = 23 Then
                     SymbolName = "BackGusset"
+                    Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End If
-                Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
         End Select
         ' OPENED BACK POCKET LINE SYMBOLS
         If udtStyle.BKickPleat Or udtStyle.CbBackStyle = 2 Or udtStyle.BClosure = 2 Or udtStyle.BDarts = 4 Then
