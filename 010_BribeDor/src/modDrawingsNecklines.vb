@@ -738,9 +738,9 @@ Module modDrawingsNecklines
 				Case 17 : SymbolName = "RaglanMockCowl"
 				Case 28
 					Select Case modStructures.udtStyle.FNeckline
-						' Only necklines 1, 4, 5 and 6 set a name here, so any other neckline
+						' Only necklines 1, 3, 4, 5 and 6 set a name here, so any other neckline
 						' leaves SymbolName from the previous placement.
-						Case 1 : SymbolName = "RaglanJewelHenley"
+						Case 1, 3 : SymbolName = "RaglanJewelHenley"
 						Case 4 : SymbolName = "RaglanScoopHenley"
 						Case 5, 6 : SymbolName = "RaglanVeeHenley"
 					End Select
