@@ -1056,7 +1056,7 @@ Module modEnableGarmentTypes
                 udtStyle.BClosure = enumClosures.NoClosure
                 udtStyleText.BClosure = "No Closure"
                 udtStyle.LClosure = enumClosures.FrontZipper
-                udtStyleText.LClosure = "Back Zipper"
+                udtStyleText.LClosure = "Front Zipper"
 
                 udtStyleText.BDarts = "Shoulder"
                 udtStyleText.FDarts = "Waist Darts"
