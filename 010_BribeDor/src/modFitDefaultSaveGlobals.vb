@@ -67,9 +67,9 @@ Module modFitDefaultSaveGlobals
 				.BCrotchWidth = CDbl(seBPantLeftRight.Text)
 
 				'temp fin length is total length - CB
-				.ShellFinLength = ((CDbl(CType(cmbShellLength, TextEdit).Text) / udtGlobal.dUnits) - CInt(udtMeas.Cb))
-				' The fin length above is stored unrounded, minus CInt(udtMeas.Cb), so Cb is
-				' rounded to a whole number first. The reset adds udtMeas.Cb back. Both need
+				.ShellFinLength = ((CDbl(CType(cmbShellLength, TextEdit).Text) / udtGlobal.dUnits) - udtMeas.Cb)
+				' The fin length above is stored unrounded, minus udtMeas.Cb as it is.
+				' The reset adds udtMeas.Cb back. Both need
 				' udtMeas loaded, and the round trip only holds while Cb is unchanged.
 				.ShellSleeveLength = Math.Round(CDbl(CType(cmbShellSleeveLength, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
 				.ShellSleeveHemCir = Math.Round(CDbl(CType(cmbShellSleeveHemCir, TextEdit).Text) / udtGlobal.dUnits, udtGlobal.RoundUnits)
@@ -409,6 +409,7 @@ Module modFitDefaultSaveGlobals
 			CType(cmbBShoulderDartLen, TextEdit).Text = Math.Round(udtDefault.BShoulderDartLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 			CType(cmbFDartPosition, TextEdit).Text = Math.Round(udtDefault.FDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
 			CType(cmbBDartPosition, TextEdit).Text = Math.Round(udtDefault.BDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
+			CType(cmbFTorsoDartPosition, TextEdit).Text = Math.Round(udtDefault.FTorsoDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 			CType(cmbBTorsoDartPosition, TextEdit).Text = Math.Round(udtDefault.BTorsoDartPosition * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 
 			CType(cmbSsMove, TextEdit).Text = Math.Round(udtDefault.SSMove * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
