@@ -345,9 +345,8 @@ Module modGarmentLengths
 
             CbHem.X = -gdBodyWidth
             CbHem.Y = BackFinLength - udtSetting.CbExtension
-            ' BSideHip is only assigned further down, so this X is whatever the previous call left
-            ' in the module field. On the first call it is zero.
-            BSideHem.X = BSideHip.X
+            ' The side hem X matches the side hip X assigned further down.
+            BSideHem.X = -(gdBodyWidth - BHip)
             BSideHem.Y = BackFinLength
             ' From here on BackFinLength no longer includes the casing offset from
             ' GetShirtFinLength. CbHem above used the offset value; the hem control point below
@@ -382,7 +381,7 @@ Module modGarmentLengths
                 DrawHemlineCurve(BSideHem, dPP1, BCenterHem)
             End If
             ' LegLength is reused here for the hem arc length that feeds gdBHemline below.
-            LegLength = LENGTHOFARC(CbHem, dPP1, BCenterHem)
+            LegLength = LENGTHOFARC(BSideHem, dPP1, BCenterHem)
             gActiveCAD.SetLayer(-1, 104)
             gActiveCAD.SetColor(-1, colUBack)
             AddLineBP(MidBSideWaist, BCenterHem)
