@@ -266,12 +266,12 @@ Module modHemlines
 				gdBHemline = LINELENGTH(CbHem, BSideHem)
 
 				If udtSetting.SeamAll > 0 Then
-					dpP0.X = BArmDepth.X + udtSetting.SeamAll
+					dpP0.X = BSideHem.X + udtSetting.SeamAll
 					dpP0.Y = FinLength - HemAllowance
-					dpP1.X = BArmDepth.X + udtSetting.SeamAll
+					dpP1.X = BSideHem.X + udtSetting.SeamAll
 					dpP1.Y = FinLength
 					DrawHemlineSeam(dpP0, dpP1)
-					dpP0.X = BArmDepth.X + udtSetting.SeamAll
+					dpP0.X = BSideHem.X + udtSetting.SeamAll
 					dpP0.Y = FinLength - HemAllowance
 					dpP1.X = -gdBodyWidth
 					dpP1.Y = FinLength - HemAllowance
@@ -413,7 +413,7 @@ Module modHemlines
 					dpP1.X = 0.0#
 					dpP1.Y = FinLength
 					DrawHemline(FSideHem, dpP1)
-					gdFHemline = LINELENGTH(FSideHem, dpP1)
+					gdFHemline = LINELENGTH(FSideHem, dpP1) + gdFHemlineExt
 				End If
 
 				If udtSetting.SeamAll > 0 Then
@@ -1366,7 +1366,7 @@ Module modHemlines
 		FinLength = FinLength - udtSetting.CbExtension
 		BSideHem.X = -(gdBodyWidth - BHip)
 		BSideHem.Y = FinLength - udtSetting.FrontHemDepth
-		dpP1.X = BArmDepth.X
+		dpP1.X = BSideHem.X
 		dpP1.Y = FinLength + 2
 
 		Select Case udtStyle.WaistFit
@@ -1409,7 +1409,7 @@ Module modHemlines
 		BSideHem.Y = FinLength + 2
 
 		If udtStyleText.UStyle = "Side Placket" Then
-			DrawBackSideVent(FinLength, BArmDepth, BSideHip, BSideHem, 104, colUBack)
+			DrawBackSideVent(BSideHem.Y, BArmDepth, BSideHip, BSideHem, 104, colUBack)
 		End If
 	End Sub
 	''' <summary>
@@ -1475,8 +1475,8 @@ Module modHemlines
 		WaistLeftDart.X = -(gdBodyWidth - (udtSetting.BTorsoDartPosition - dDartWidth))
 		WaistLeftDart.Y = 0.0#
 		LDartPoint.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
-		' The dart point sits a fixed 3 below FinLength, independent of FrontHemDepth.
-		LDartPoint.Y = FinLength - 3.0#
+		' The dart point sits FrontHemDepth below FinLength, where the hem curves end.
+		LDartPoint.Y = FinLength - udtSetting.FrontHemDepth
 		gActiveCAD.SetLayer(-1, 104)
 		gActiveCAD.SetColor(-1, colUBack)
 		AddLineBP(WaistLeftDart, LDartPoint)
