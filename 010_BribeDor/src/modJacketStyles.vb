@@ -316,7 +316,7 @@ Module modJacketStyles
                         dpP0.Y = FinLength - udtSetting.CfExtension
                         dpP1.X = -3.25
                         dpP1.Y = FinLength - udtSetting.CfExtension
-                        dpP2.X = FArmDepth.X - 0.75
+                        dpP2.X = FArmDepth.X - 0.5
                         dpP2.Y = FinLength
                         AddArcBP(dpP0, dpP1, dpP2)
                         gdFHemline = LENGTHOFARC(dpP0, dpP1, dpP2)
@@ -403,7 +403,7 @@ Module modJacketStyles
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
         DrawBackShoulderLine(BackNeck, ShoulderPt) 'draw back shoulder
-        DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth) 'draw back armhole
+        DrawBackArmhole(BackNeck, ShoulderPt, BArmDepth) 'draw back armhole
         dpP1.X = BArmDepth.X - 0.5
         dpP1.Y = 0
         ' The back side seam ends 0.25 toward the side at the hem.
@@ -495,7 +495,7 @@ Module modJacketStyles
             DrawStyleText(dpP0, 100)
             gActiveCAD.SetLayer(-1, 104) 'Set the current layer 104.
             gActiveCAD.SetColor(-1, colUBack) 'Set the current color colUBack.
-            DrawNecklineBack(FinLength, HemAllowance, 104, colUBack) 'Draw neckline for back.
+            DrawNecklineBack(FinLength, udtSetting.HemWidth, 104, colUBack) 'Draw neckline for back.
 
             gActiveCAD.SetLayer(-1, 104) 'Set the current layer 104.
             gActiveCAD.SetColor(-1, colUBack) 'Set the current color colUBack.
@@ -602,7 +602,7 @@ Module modJacketStyles
         End Try
     End Sub
     ''' <summary>
-    ''' Draws the bolero back. CbWaist here is the module field, not set in this routine.
+    ''' Draws the bolero back. The centre back neck height is Cb, set in this routine.
     ''' </summary>
     Friend Sub BoleroBack() 'Draws Bolero Back
         gActiveCAD.SetLayer(-1, 104) 'set needed constants and variables
@@ -625,14 +625,14 @@ Module modJacketStyles
         DrawBackShoulderLine(NeckPt, ShoulderPt) 'draws back shoulder
         DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth) 'draws back armhole
         dpP0.X = -gdBodyWidth
-        dpP0.Y = Cb - CbWaist - udtSetting.BNeckDepth
+        dpP0.Y = Cb
         dpP1.X = -gdBodyWidth
         dpP1.Y = FinLength
         AddLineBP(dpP0, dpP1)
         dpP0.X = -gdBodyWidth
-        dpP0.Y = Cb - CbWaist - udtSetting.BNeckDepth
+        dpP0.Y = Cb
         dpP1.X = -gdBodyWidth + 0.5 + udtSetting.BNeckWidth
-        dpP1.Y = Cb - CbWaist - udtSetting.BNeckDepth + udtSetting.BNeckHeight
+        dpP1.Y = Cb + udtSetting.BNeckHeight
         AddArcBP(dpP0, dpP1, gdpBNeckPt)
         ' Moving 1 toward the centre back narrows the back at the waist, matching the 1 taken in
         ' on the front.
@@ -794,6 +794,7 @@ Module modJacketStyles
             FrontFinLength = -udtSetting.FinLength
             HemAllowance = udtSetting.HemWidth
             GetChest(FChest, BChest)
+            GetHip(FHip, BHip)
             CalcNeckline()
             CalcNeckShoulderPoints()
 
@@ -1249,6 +1250,7 @@ Module modJacketStyles
             gActiveCAD.SetLayer(-1, 100) 'Set the current layer.
             gActiveCAD.SetColor(-1, colUFront) 'Set the current color.
             GetHip(FHip, BHip) 'determine hip
+            Depth = udtMeas.Cf - udtMeas.Cb / 3 - 1
             FrontFinLength = -udtSetting.FinLength 'set needed constants and variables
             ' The back uses the same hem height as the front.
             BackFinLength = FrontFinLength
@@ -1576,7 +1578,7 @@ Module modJacketStyles
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
         YokeDepth = ArmscyeTop.Y
         GetExtensions(FExtension, BExtension)
-        ArmscyeYokeBack(BNeckPt, ShoulderPt, UArmMid, ArmscyeTop, YokeDepth)
+        ArmscyeYokeBack(NeckPt, ShoulderPt, UArmMid, ArmscyeTop, YokeDepth)
         Dim CbLeg, CbHemLeg As Point2d
         CbLeg.X = -gdBodyWidth
         CbLeg.Y = YokeDepth
