@@ -425,10 +425,9 @@ Module modKnitShirtStyle
         gActiveCAD.SetLayer(-1, 104) : gActiveCAD.SetColor(-1, COLUBACK)
         NeckPt.X = gdpBNeckPt.X : NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
-        ' The back shoulder is raised by the full ShoulderLength, not the front's 0.25, and
-        ' gdBShldDiff is cleared.
+        ' The back shoulder is raised by 0.25, like the front, and gdBShldDiff is cleared.
         If udtSetting.ShoulderLength > 0.0 Then
-            ShoulderPt.Y = ShoulderPt.Y + udtSetting.ShoulderLength
+            ShoulderPt.Y = ShoulderPt.Y + 0.25
             gdBShldDiff = 0
         End If
 
