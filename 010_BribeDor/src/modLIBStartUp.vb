@@ -24,6 +24,7 @@ Module modLIBStartUp
         ' default, False. Keep this list the same as the one in GetPreviousStyleScreenFlag.
         Select Case gsFormFlag
             Case "frmBlouses",
+                    "frmShirts",
                     "frmDresses",
                     "frmJackets",
                     "frmJumpsuits",
@@ -53,6 +54,7 @@ Module modLIBStartUp
         ' Any other name, including an empty one, returns False.
         Select Case gsPrevFormLoadedFlag
             Case "frmBlouses",
+                    "frmShirts",
                     "frmDresses",
                     "frmJackets",
                     "frmJumpsuits",
@@ -92,6 +94,8 @@ Module modLIBStartUp
                 Return 3
             Case "Jackets"
                 Return 4
+            Case "Jumpsuits"
+                Return 5
             Case "Pants"
                 Return 6
             Case "Sheaths"
