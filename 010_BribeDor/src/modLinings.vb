@@ -439,6 +439,7 @@ Module modLinings
             GetShirtFinLength(FinLength, HemAllowance)             ' returns completed value for FinLength and 1/2 HemAllowance
             GetShirtFinLength(FinLength, HemAllowance)             ' returns completed value for FinLength and 1/2 HemAllowance
             GetChest(FChest, BChest)
+            GetHip(FHip, BHip)
 
             Depth = udtMeas.Cf - (udtMeas.Cb / 3) - 1
             FArmDepth.X = -FChest
@@ -957,6 +958,7 @@ Module modLinings
             ' The side-front half of the panel seam runs from the armscye notch to the waist,
             ' moved dDartWidth toward centre front. It then runs to the hem, 0.25 beyond
             ' ArmscyeTop.X. The under-arm panel draws the matching half with the opposite offsets.
+            dDartWidth = (udtSetting.DartWidth / 2)
             dpP1.X = ArmscyeTop.X + dDartWidth
             dpP1.Y = 0
             AddLineBP(ArmscyeTop, dpP1)
@@ -1269,7 +1271,7 @@ Module modLinings
 
         dpP0.X = FArmDepth.X
         dpP0.Y = Depth - 2
-        gsPieceName = "Side Front"
+        gsPieceName = "Side Panel"
         DrawText(dpP0, 103)
 
         If (udtSetting.SeamAll > 0) Then
