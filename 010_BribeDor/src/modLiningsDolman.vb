@@ -344,7 +344,7 @@ Module modLiningsDolman
 
         ' Define the shoulder point
         ShoulderPt.X = gdpBShldPt.X
-        ShoulderPt.Y = gdpBNeckPt.Y
+        ShoulderPt.Y = gdpBShldPt.Y
 
         ' Find top of sleeve
         Locate(NeckPt, ShoulderPt, udtSetting.SleeveLength + 6 + gdFShLth, TopWristPt)
