@@ -284,13 +284,15 @@ Module modLiningsPeplum
         gActiveCAD.SetLayer(-1, LayerList.FacingBackLayer)
         gActiveCAD.SetColor(-1, colFacingBack)
 
-        LegLength = LINELENGTH(NeckPt, FacingTopPt) '1.22.24
+        LegLength = LINELENGTH(gdpBNeckPt, FacingTopPt) '1.22.24
         LegLength = LegLength + LINELENGTH(FacingTopPt, ShoulderPt) '1.22.24
 
         'R3343
         If LegLength > gdFShLth Then
             'R3178 5/1/2013
             Locate(FacingTopPt, ShoulderPt, LegLength - gdFShLth, dpP0) '1.22.24
+            EaseCircleMarking(dpP0)
+            EaseCircleMarking(FacingTopPt)
             'R3178
         End If
         'R3343
