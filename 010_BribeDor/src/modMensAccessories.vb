@@ -635,7 +635,7 @@ Module modMensAccessories
         dpP1.X = -4
         dpP1.Y = 0.25
 
-        LinePt(dpP0, dpP1, udtAccess.Width - 0.5, DEG2RAD(-gd45Angle), dpP1)
+        LinePt(dpP0, dpP1, udtAccess.Width - 0.5, -gd45Angle, dpP1)
         DrawGrainline(dpP0, dpP1)
 
         ' The circles at x = -8.5 and -12.5 bound a 4-unit opening in the lower band edge.
@@ -687,9 +687,9 @@ Module modMensAccessories
         ' gives 2 pleats and 3.5 gives 4.
         Dim NumPleat As Integer = CInt(udtAccess.Width)
         Dim PleatW As Double = 1
-        Dim FTw As Double = 1
+        Dim FTw As Double = 2
         Dim PFx As Double = 1
-        ' W2 = 3 + (N - 1) + N = 2N + 2, so 3 pleats give a section 8 high.
+        ' W2 = 3 + (N - 1) + 2N = 3N + 2, so 3 pleats give a section 11 high.
         Dim W2 As Double = 3 + PleatW * (NumPleat - 1) + FTw * NumPleat
         ' Only half the pleated section is drawn, from x = 0 to L / 2, and it is cut on the fold.
         ' A Length of 30 gives L = 12 and a half width of 6.
