@@ -669,15 +669,17 @@ Module modNecklineFacingHemlines
 					' measured from udtMeas.Cf.
 					Call AddLineBP(dpP0, dpP1)
 				End If
-				' Hem shapes other than 3, 100 and 4 draw only the neck-end lines above. They get
-				' no hem facing, label, seam allowance or separation.
+				' Hem shapes other than 3, 100 and 4 get the straight hem facing after the
+				' neck-end lines above.
 				Select Case udtStyle.HemShape
 					Case 3
                         Call DrawWeskitHemShapeForZipper(FacingFinLength)
 					Case 100
-						Call DrawStraightFrontHemShapeForZipper(FacingFinLength)
+						Call DrawVFrontHemShapeForZipper(FacingFinLength)
 					Case 4
 						Call DrawRoundFrontHemShapeForZipper(FacingFinLength)
+					Case Else
+						Call DrawStraightFrontHemShapeForZipper(FacingFinLength)
 				End Select
 				
 		End Select
