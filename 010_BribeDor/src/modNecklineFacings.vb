@@ -27,9 +27,9 @@ Module modNecklineFacings
                 FrontFinLength = -(udtSetting.HipDepth / 2)
                 BackFinLength = -(udtSetting.HipDepth / 2)
             Case Else
-                ' Only FrontFinLength is set on this path; BackFinLength keeps its current module
-                ' value.
+                ' The back facing takes the same fin length as the front on this path.
                 GetShirtFinLength(FrontFinLength, HemAllowance)
+                BackFinLength = FrontFinLength
         End Select
 
         Call GetFacingExtensions(FExtension, BExtension)
