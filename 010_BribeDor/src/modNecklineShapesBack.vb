@@ -311,6 +311,7 @@ Module modNecklineShapesBack
         ' Calculate the raglan neck point
         dpP1.X = -(gdBodyWidth - 0.5)
         Dim RaglanPt As Point2d
+        GetCbNeckPoint(RaglanPt)
         dpP1.Y = RaglanPt.Y
         ' The raglan mid-neck point is taken 1.25 along the arc and is also kept in
         ' gdpRaglanBMidNeck for later pieces.
