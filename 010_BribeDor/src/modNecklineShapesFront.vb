@@ -132,16 +132,16 @@ Module modNecklineShapesFront
 
                 ' For example, with zero width and height settings, FNeckPt.X = 3 and CfNeckPt.Y =
                 ' 10, the mid point is (3.6875, 10.8125).
-                gdpMidFNeckPt.X = gdpFNeckPt.X + 0.6875 + udtSetting.FNeckWidth
+                gdpMidFNeckPt.X = FNeckPt.X + 0.6875 + udtSetting.FNeckWidth
                 gdpMidFNeckPt.Y = CfNeckPt.Y + 0.8125 + udtSetting.FNeckHeight
 
-                dpP1.X = gdpFNeckPt.X + 1 / 4
+                dpP1.X = FNeckPt.X + 1 / 4
                 dpP1.Y = CfNeckPt.Y + 7 / 4
 
                 ' The outer leg and the inner arc go on different layers. The total neckline
                 ' length is the inner arc plus LegLength.
-                Call AddArcBP(gdpMidFNeckPt, dpP1, gdpFNeckPt)
-                LegLength = LENGTHOFARC(gdpMidFNeckPt, dpP1, gdpFNeckPt)
+                Call AddArcBP(gdpMidFNeckPt, dpP1, FNeckPt)
+                LegLength = LENGTHOFARC(gdpMidFNeckPt, dpP1, FNeckPt)
 
                 Select Case giComponentFlag
                     Case 2
@@ -344,9 +344,10 @@ Module modNecklineShapesFront
                 dpP1.X = dpP0.X - 1 / 4 + udtSetting.FNeckWidth
                 dpP1.Y = dpP0.Y + 1 / 4 + udtSetting.FNeckHeight
 
-                ' This branch draws a plain arc without markings and does not set gdFNeckLength.
+                ' This branch draws a plain arc without markings.
                 If udtStyle.FDarts = 4 Or giGarmentType = 5 Then
                     Call AddArcBP(dpP0, dpP1, FNeckPt)
+                    gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
                 Else
                     Call DrawArcMarkings(dpP0, dpP1, FNeckPt)
                     gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
@@ -407,7 +408,7 @@ Module modNecklineShapesFront
         dpP1.X = gdpFNeckPt.X + 1 + udtSetting.FNeckWidth
         dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
         Call AddLineBP(FNeckPt, dpP1)
-        ' The recorded length covers only the neck point to the corner, not the
+        ' The recorded length covers the neck point to the corner, plus the
         ' corner-to-centre-front line drawn below.
         gdFNeckLength = LINELENGTH(FNeckPt, dpP1)
 
@@ -416,6 +417,7 @@ Module modNecklineShapesFront
         dpP1.X = gdpFNeckPt.X + 1 + udtSetting.FNeckWidth
         dpP1.Y = CfNeckPt.Y + udtSetting.FNeckHeight
         Call AddLineBP(dpP0, dpP1)
+        gdFNeckLength += LINELENGTH(dpP0, dpP1)
     End Sub
 
     Friend Sub DrawVeeBoatNeckline()
@@ -521,7 +523,6 @@ Module modNecklineShapesFront
 
             Case 4
                 Call DrawScoopNeckline(gdpRaglanFMidNeck)
-                gdFNeckLength = LegLength + LINELENGTH(dpP2, gdpRaglanFMidNeck)
 
             Case 9
                 Call DrawSquareNeckline(gdpRaglanFMidNeck)
