@@ -80,7 +80,7 @@ Module modNecklines
         GetExtensions(FExtension, BExtension)
 
         'Print the front neckline
-        DrawFrontNeckline(FrontFinLength, 100, colUFront)
+        DrawFrontNeckline(FrontFinLength - udtSetting.CfExtension, 100, colUFront)
 
         'Print the front center line
         DrawCenterFront(FrontFinLength - udtSetting.CfExtension, FExtension, udtSetting.SeamAll, iLayerNum, LayerColor)
