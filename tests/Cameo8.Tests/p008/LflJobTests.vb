@@ -147,6 +147,31 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Job 5: a swimsuit with a waistline and a panty style goes on from Waistline to Panty Style.</summary>
+        <Fact>
+        Public Sub DesignerSwimwearWaistlineGoesOnToPantyStyle()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmWDesigner"
+                    GarmentToolbars("tbHome")
+                    LflStart.Forms.frmWelcome.btnWomen.PerformClick()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmWDesigner
+                    frm.mnuGarment.LinksPersistInfo.Select(Function(l) l.Item).First(Function(i) CInt(i.Tag) = gnSWIMWEAR).PerformClick()
+                    udtCount.ULength = True
+                    udtCount.PantyStyle = True
+                    LflHelpTests.RunAnsweringDialogs(
+                        Sub()
+                            For i As Integer = 1 To 20
+                                If Not frm.btnNext.Enabled Then Exit For
+                                frm.btnNext.PerformClick()
+                            Next
+                        End Sub)
+
+                    Assert.Equal({"Style", "Bodice Style", "Front Neckline", "Waistline", "Panty Style"}, giNavigation.Take(giNavFlag + 1).ToList())
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
