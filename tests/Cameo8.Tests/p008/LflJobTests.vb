@@ -172,6 +172,34 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Job 5: a men's shirt with facings and a hem shape shows Hem Shape after Facings and Lining.</summary>
+        <Fact>
+        Public Sub DesignerShirtFacingsGoOnToHemShape()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmMDesigner"
+                    GarmentToolbars("tbHome")
+                    LflStart.Forms.frmWelcome.btnMen.PerformClick()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmMDesigner
+                    frm.mnuGarment.LinksPersistInfo.Select(Function(l) l.Item).First(Function(i) CInt(i.Tag) = gnSHIRT).PerformClick()
+                    udtCount.Linings = True
+                    udtCount.HemShape = True
+                    LflHelpTests.RunAnsweringDialogs(
+                        Sub()
+                            For i As Integer = 1 To 20
+                                If gsCurrentNav = "Hem Shape" Or gsCurrentNav = "Integrated Pocket" Then Exit For
+                                frm.btnNext.PerformClick()
+                            Next
+                        End Sub)
+
+                    Assert.Equal("Hem Shape", gsCurrentNav)
+                    Assert.Equal("Facings and Lining", giNavigation(giNavFlag - 1))
+                    Dim items = frm.galleryOptions1.Gallery.Groups(0).Items.Cast(Of DevExpress.XtraBars.Ribbon.GalleryItem)().ToList()
+                    Assert.Equal({"Straight", "Curved"}, items.Select(Function(i) i.Caption).ToList())
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
