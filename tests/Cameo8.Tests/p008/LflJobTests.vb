@@ -201,6 +201,34 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
+        ''' Job 5: a jumpsuit whose only design step is the back neckline goes on from Back
+        ''' Neckline to Integrated Pocket.
+        ''' </summary>
+        <Fact>
+        Public Sub DesignerJumpsuitBackNecklineWalksOnToThePocket()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmWDesigner"
+                    GarmentToolbars("tbHome")
+                    LflStart.Forms.frmWelcome.btnWomen.PerformClick()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmWDesigner
+                    frm.mnuGarment.LinksPersistInfo.Select(Function(l) l.Item).First(Function(i) CInt(i.Tag) = gnJUMPSUIT).PerformClick()
+                    udtCount = New NewStyleCount
+                    udtCount.BNeck = True
+
+                    Dim lSteps As New List(Of String)
+                    For i As Integer = 1 To 20
+                        If gsCurrentNav = "Integrated Pocket" Then Exit For
+                        frm.btnNext.PerformClick()
+                        lSteps.Add(gsCurrentNav)
+                    Next
+
+                    Assert.Equal({"Back Neckline", "Integrated Pocket"}, lSteps)
+                End Sub)
+        End Sub
+
+        ''' <summary>
         ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
         ''' </summary>
