@@ -225,6 +225,7 @@ Module modSettings
 			Call GeneralError(sProcName, ex)
 		Finally
 			dt.Dispose()
+			oConnection.Dispose()
 		End Try
 	End Sub
 	
@@ -328,6 +329,7 @@ Module modSettings
 			Call GeneralError(sProcName, ex)
 		Finally
 			dt.Dispose()
+			oConnection.Dispose()
 		End Try
 	End Sub
 	
@@ -461,7 +463,7 @@ Module modSettings
 				"formTextY = " & CStr(udtFormSettings.formTextPt.Y) & ", " & _
 				"formTapeMeasX = " & CStr(udtFormSettings.formTapeMeasPt.X) & ", " & _
 				"formTapeMeasY = " & CStr(udtFormSettings.formTapeMeasPt.Y) & _
-				"WHERE ID = " & CStr(0)
+				" WHERE ID = " & CStr(0)
 			oCommand.CommandText = strCommand
 			oCommand.ExecuteNonQuery()
 			
@@ -487,6 +489,7 @@ Module modSettings
 			'save to table
 			Dim strCommand As String = "UPDATE TDRSettings SET " & _
 				"OpenFileName = @OpenFileName, " & _
+				"FontName = @FontName, " & _
 				"ShowSuperTips = '" & CStr(udtGlobal.ShowSuperTips) & "', " & _
 				"TextHeight = " & udtText.TextHeight.ToString(CultureInfo.InvariantCulture) & ", " & _
 				"TextAngle = " & udtText.TextAngle.ToString(CultureInfo.InvariantCulture) & ", " & _
@@ -499,6 +502,7 @@ Module modSettings
 			
 			oCommand.CommandText = strCommand
 			oCommand.Parameters.AddWithValue("@OpenFileName", If(udtGlobal.OpenTDRName, ""))
+			oCommand.Parameters.AddWithValue("@FontName", If(udtText.FontName, ""))
 			oCommand.ExecuteNonQuery()
 			
 		Catch ex As Exception
@@ -723,6 +727,7 @@ Module modSettings
 			Call GeneralError(sProcName, ex)
 		Finally
 			dt.Dispose()
+			oConnection.Dispose()
 		End Try
 		
 	End Sub
