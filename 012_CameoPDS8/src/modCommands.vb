@@ -123,7 +123,7 @@ Module modCommands
 
                 Case 1089
                     If CheckForSelected() = True Then
-                        ChangePropertiesEvent(Obj.Width - 1, Obj.Style, Obj.Layer, Obj.Color, True, True, True, True)
+                        ChangePropertiesEvent(Obj.Width, Obj.Style, Obj.Layer, Obj.Color, True, True, True, True)
                     End If
 
                 Case 2005
@@ -1205,7 +1205,7 @@ Module modCommands
             ' FromArgb gives an opaque color and raises ArgumentException if a component lies
             ' outside 0 to 255.
             Obj.Color = System.Drawing.Color.FromArgb(CInt(lR), CInt(lG), CInt(lB))
-            Obj.Width = CInt(lWidth)
+            Obj.Width = CInt(lWidth) - 1
             Obj.Style = CInt(lStyle)
             Obj.Layer = CInt(lLayer)
 
