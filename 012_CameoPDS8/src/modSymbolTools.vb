@@ -1210,12 +1210,12 @@ Module modSymbolTools
                 If lEntityKind = 14 Then
                     ' The scale read here is the only source for the axis that is left unchanged.
                     bReturn = gActiveCAD.GetSymScale(lLastEntity, dpScale.X, dpScale.Y)
-                    ' Only an exact -1.0 turns back to 1. Any other X scale, such as 1.1 after
-                    ' ScaleSymbols, becomes -1, so the size along X is reset as well as mirrored.
+                    ' An exact -1.0 turns back to 1. Any other X scale, such as 1.1 after
+                    ' ScaleSymbols, is negated, so the size along X is kept as well as mirrored.
                     If dpScale.X = -1.0 Then
                         dpScale.X = 1
                     Else
-                        dpScale.X = -1.0
+                        dpScale.X = -dpScale.X
                     End If
                     Call SetSymbolScaleBP(lLastEntity, dpScale)
                 End If
@@ -1261,7 +1261,7 @@ Module modSymbolTools
                     If dpScale.Y = -1.0 Then
                         dpScale.Y = 1
                     Else
-                        dpScale.Y = -1.0
+                        dpScale.Y = -dpScale.Y
                     End If
                     Call SetSymbolScaleBP(lLastEntity, dpScale)
                 End If
