@@ -1053,13 +1053,13 @@ Module modSymbolTools
                 If lKind = CCADEntityTypes.eSymbol Then
                     bResult = gActiveCAD.GetSymScale(EHandle, sResult.X, sResult.Y)
 
-                    ' Only an X scale of exactly -1 goes back to 1. Any other value, 1.5 included,
-                    ' becomes -1, so a scaled symbol loses its size. The Y scale is written back
+                    ' An X scale of exactly -1 goes back to 1. Any other value, 1.5 included,
+                    ' is negated, so a scaled symbol keeps its size. The Y scale is written back
                     ' as it was read.
                     If sResult.X = -1 Then
                         sResult.X = 1
                     Else
-                        sResult.X = -1
+                        sResult.X = -sResult.X
                     End If
                     SetSymbolScaleBP(EHandle, sResult)
                 End If
@@ -1103,12 +1103,12 @@ Module modSymbolTools
                 If lKind = CCADEntityTypes.eSymbol Then
                     bResult = gActiveCAD.GetSymScale(EHandle, sResult.X, sResult.Y)
 
-                    ' Only a Y scale of exactly -1 goes back to 1. Any other value, 0.8 included,
-                    ' becomes -1. The X scale is written back as it was read.
+                    ' A Y scale of exactly -1 goes back to 1. Any other value, 0.8 included,
+                    ' is negated. The X scale is written back as it was read.
                     If sResult.Y = -1 Then
                         sResult.Y = 1
                     Else
-                        sResult.Y = -1
+                        sResult.Y = -sResult.Y
                     End If
                     SetSymbolScaleBP(EHandle, sResult)
                 End If
