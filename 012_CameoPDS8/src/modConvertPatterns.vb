@@ -364,10 +364,10 @@ Module modConvertPatterns
                 If lEKind = 14 Then
                     gActiveCAD.GetEntityExtents(lEHandle, dpFirst.X, dpFirst.Y, _
                         dpLast.X, dpLast.Y)
-                    ' Absolute values are compared, so extents (2,3) to (2,3) count as empty, and
-                    ' so do (-2,-3) to (2,3).
-                    If Math.Abs(dpFirst.X) = Math.Abs(dpLast.X) And _
-                        Math.Abs(dpFirst.Y) = Math.Abs(dpLast.Y) Then
+                    ' The corners are compared as they are, so extents (2,3) to (2,3) count as
+                    ' empty, while (-2,-3) to (2,3) do not.
+                    If dpFirst.X = dpLast.X And _
+                        dpFirst.Y = dpLast.Y Then
                         'This symbol is empty.
                         bRetVal = gActiveCAD.SetSelected(lEHandle, True)
                         iSelCount += 1
