@@ -703,9 +703,9 @@ Module modCameoCommands
                 Select Case eLayer
                     Case 14
                         gActiveCAD.GetEntityExtents(eHandle, ptExt1.X, ptExt1.Y, ptExt2.X, ptExt2.Y)
-                        ' The corner coordinates are compared by absolute value. For example,
-                        ' extents (2,5)-(2,5) count as empty.
-                        If Abs(ptExt1.X) = Abs(ptExt2.X) And Abs(ptExt1.Y) = Abs(ptExt2.Y) Then
+                        ' The corner coordinates are compared as they are. For example,
+                        ' extents (2,5)-(2,5) count as empty, (-2,-5)-(2,5) do not.
+                        If ptExt1.X = ptExt2.X And ptExt1.Y = ptExt2.Y Then
                             bReturnVal = gActiveCAD.SetSelected(eHandle, True)
                             i = i + 1
                         End If
