@@ -361,7 +361,7 @@ Module modConvertPatterns
 
                 If lEKind = geKind.kSymbol Then
                     Call gActiveCAD.GetEntityExtents(lCurrentEntHandle, dpPnt0.X, dpPnt0.Y, dpPnt1.X, dpPnt1.Y)
-                    If (Math.Abs(dpPnt0.X) = Math.Abs(dpPnt1.X)) And (Math.Abs(dpPnt0.Y) = Math.Abs(dpPnt1.Y)) Then
+                    If (dpPnt0.X = dpPnt1.X) And (dpPnt0.Y = dpPnt1.Y) Then
                         bSuccess = gActiveCAD.SetSelected(lCurrentEntHandle, True)      'This one will delete it even if not erased as a block
                         iNumEmptySymbols = iNumEmptySymbols + 1
                     End If
