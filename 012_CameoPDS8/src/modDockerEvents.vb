@@ -626,10 +626,10 @@ NextChangeSymbolObject:
                 sSymbolName = gActiveCAD.GetSymbolName(lSelectHandle)
                 'sets the symbol block as current entity section. only works until block is close,
                 'printed to screen or another section is set
-                bSectionSet = gActiveCAD.SetDefSection(sSymbolName)
+                bSectionSet = (gActiveCAD.GetKind(lSelectHandle) = 14) AndAlso gActiveCAD.SetDefSection(sSymbolName)
 
                 'begin processing block
-                bRetVal = gActiveCAD.First(lEntHandle)
+                bRetVal = bSectionSet AndAlso gActiveCAD.First(lEntHandle)
                 Do While (bRetVal)
                     'change  (do one at a time)
                     If (bChangeColor) Then gActiveCAD.SetColor(lEntHandle, iCHColor)
