@@ -551,9 +551,9 @@ Module modDockerEvents
                 sSymName = gActiveCAD.GetSymbolName(glEHandle2)
                 ' Switches editing into the named definition, so First and Next walk the entities
                 ' of that definition.
-                bResult = gActiveCAD.SetDefSection(sSymName)
+                bResult = (gActiveCAD.GetKind(glEHandle2) = eKind.SYMBOL_CAMEO) AndAlso gActiveCAD.SetDefSection(sSymName)
 
-                bNext = gActiveCAD.First(glEHandle)
+                bNext = bResult AndAlso gActiveCAD.First(glEHandle)
 
                 While bNext
 
