@@ -33,7 +33,7 @@ Module modLocateTools
                     ElseIf iCount > 1 Then
                         LocatePointOnMultipleObjects(iCount, dDistance, udtReturnPoint)
                     End If
-                    AddPointBP(udtReturnPoint)
+                    If iCount > 0 Then AddPointBP(udtReturnPoint)
                     gActiveCAD.DeSelectAll()
 
                 Case 1
@@ -441,8 +441,17 @@ Module modLocateTools
 
             End Select
 
-            ' dDistance must not exceed the chain's total length. Otherwise i ends one step
-            ' outside gTempEHandles, and that exception goes to GeneralError.
+            ' When dDistance exceeds the chain's total length, i ends one step outside
+            ' gTempEHandles. The last entity is then used again, measured from its near end.
+            If i < 0 Or i > iCount - 1 Then
+                i = If(i < 0, 0, iCount - 1)
+                dDistRemaining = dDistRemaining + dDist
+                If Math.Round(dpT0.X, 3) = Math.Round(dpP0.X, 3) And Math.Round(dpT0.Y, 3) = Math.Round(dpP0.Y, 3) Then
+                    dpP0 = dpT1
+                Else
+                    dpP0 = dpT0
+                End If
+            End If
             LocatePt(gTempEHandles(i), dpP0, dDistRemaining, dpReturn)
 
             If glCurrUserTool = 2150 Then 'move 2 pts
