@@ -993,7 +993,17 @@ Module modDockerEvents
         End Select
 
         ' After an Exit For, i is the index of the entity that holds the point. dRemainingDistance
-        ' is measured along it from dpStart.
+        ' is measured along it from dpStart. When the distance exceeds the whole chain, i is one
+        ' past the last entity walked, and the last entity is used again from its near end.
+        If i < 0 Or i > iCount - 1 Then
+            i = If(i < 0, 0, iCount - 1)
+            dRemainingDistance += dLength
+            If Math.Round(dpPreviousStart.X, 3) = Math.Round(dpStart.X, 3) And Math.Round(dpPreviousStart.Y, 3) = Math.Round(dpStart.Y, 3) Then
+                dpStart = dpPreviousEnd
+            Else
+                dpStart = dpPreviousStart
+            End If
+        End If
         LocatePt(gTempEHandles(i), dpStart, dRemainingDistance, dpReturn)
 
         ' This must run before glCurrUserTool is reset below. NotchesEvent reads gdNTDist right
