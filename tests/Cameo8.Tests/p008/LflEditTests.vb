@@ -407,6 +407,30 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Delete Invalid Objects (1071) keeps a group whose lines lie around the origin.</summary>
+        <Fact>
+        Public Sub DeleteInvalidKeepsGroupAroundOrigin()
+            LflStart.Ui(
+                Sub()
+                    OpenEditor()
+                    gActiveCAD.AddLine(-2, -3, 2, 3)
+                    gActiveCAD.AddLine(-2, 3, 2, -3)
+                    gActiveCAD.SelectAll()
+                    glCurrUserTool = 2100
+                    TrackUndo()
+                    gActiveCAD.PurgeErased()
+                    Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
+
+                    glCurrUserTool = 1071
+                    Dim lShown = LflHelpTests.RunAnsweringDialogs(Sub() TrackUndo())
+                    Assert.DoesNotContain("1 empty symbols were erased.", lShown)
+                    Dim lHandle As Long
+                    Assert.Equal(1, LflStart.EntityCount(gActiveCAD))
+                    gActiveCAD.First(lHandle)
+                    Assert.Equal(14L, CLng(gActiveCAD.GetKind(lHandle)))
+                End Sub)
+        End Sub
+
         ''' <summary>Match (2134) takes a line's width/style/colour as defaults; Quick Change (1089) puts them on another.</summary>
         <Fact>
         Public Sub MatchThenQuickChangeCopiesProperties()

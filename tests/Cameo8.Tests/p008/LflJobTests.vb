@@ -270,6 +270,36 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Job 6: the font chosen on the Settings screen is saved and read back at the next start.</summary>
+        <Fact>
+        Public Sub SettingsScreenSavesFont()
+            LflStart.Ui(
+                Sub()
+                    ' Save also writes the shared FilePaths row: keep the stored paths as they are.
+                    Dim udtPaths As NewFilePath = udtFilePaths
+                    udtFilePaths = New NewFilePath
+                    LoadFilePaths()
+                    ' A font other than the one stored.
+                    LoadTDRSettings()
+                    Dim sFont As String = If(udtText.FontName = "Arial", "Tahoma", "Arial")
+                    Dim f = LflStart.Forms.frmSettings
+                    f.MdiParent = LflStart.Forms.frmMain
+                    f.Show()
+                    Application.DoEvents()
+                    f.cboFont.Text = sFont
+                    Dim lShown = LflHelpTests.RunAnsweringDialogs(Sub() f.btnSave.PerformClick())
+                    f.Close()
+                    Assert.Equal({"Settings have been saved."}, lShown)
+
+                    udtText.FontName = ""
+                    LoadTDRSettings()
+                    Assert.Equal(sFont, udtText.FontName)
+                    udtText.FontName = "Verdana"
+                    UpdateTDRSettings()
+                    udtFilePaths = udtPaths
+                End Sub)
+        End Sub
+
         ''' <summary>Job 7: a style-settings help page is built as HTML.</summary>
         <Fact>
         Public Sub SettingsHelpPageIsBuilt()
