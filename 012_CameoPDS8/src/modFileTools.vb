@@ -299,6 +299,13 @@ Module modFileTools
 
             End If
 
+            ' A cancelled Save As or a failed save keeps the program open, as Cancel does.
+            If gbDrawingHasChanged = True Then
+              gbCancelExit = True
+              gbProgramClosing = False
+              glCurrUserTool = gFunctionValue.KEY_NULL
+              Exit Sub
+            End If
 
             If glCurrUserTool = gFunctionValue.KEY_SWITCH_PROGRAM And Not CheckIfRunning("Cameo8.exe") Then  'related to Switch Program CAD command
               If File.Exists(gsSystemPath & "\Cameo8.exe") Then Process.Start(gsSystemPath & "\Cameo8.exe")
@@ -724,6 +731,8 @@ Module modFileTools
                     bFileSaved = gActiveCAD.SaveLAS(sPathName & sFileName)
                     giUndoLevel = 0
                     KillTempFiles()
+                    ' Only a native save that succeeded clears the changed flag.
+                    If bFileSaved Then gbDrawingHasChanged = False
             End Select
 
             ' Path, name and caption change only after a successful save; the undo level and temp
@@ -749,7 +758,6 @@ Module modFileTools
 
             glCurrUserTool = gFunctionValue.KEY_NULL
             lblCmd.Text = String.Empty
-            gbDrawingHasChanged = False
 
         Catch ex As Exception
             Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
