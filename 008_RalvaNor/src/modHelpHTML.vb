@@ -8,7 +8,7 @@ Module modHelpHTML
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textHelpHeading"">" & sLabel & vbNewLine
+        sBodyText = sBodyText & "<div class=""textHelpHeading"">" & sLabel & "</div>" & vbNewLine
         sBodyText = sBodyText & "<div>" & "&nbsp;" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
@@ -19,7 +19,7 @@ Module modHelpHTML
 
         sBodyText = sBodyText & "<tr>" & vbNewLine
         sBodyText = sBodyText & "<td>" & vbNewLine
-        sBodyText = sBodyText & "<div class=""textHelpSubHeading"">" & sLabel & vbNewLine
+        sBodyText = sBodyText & "<div class=""textHelpSubHeading"">" & sLabel & "</div>" & vbNewLine
         sBodyText = sBodyText & "<div>" & "&nbsp;" & "</div>" & vbNewLine
         sBodyText = sBodyText & "</td>" & vbNewLine
         sBodyText = sBodyText & "</tr>" & vbNewLine
