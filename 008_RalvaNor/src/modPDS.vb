@@ -45,7 +45,7 @@ Module modPDS
 
         InsertHelpNoteHTML("If you are new to computerized pattern making, we recommend our textbook - <i>Digital Flat Pattern: The Apparel</i>" &
         " <i>Designer's Handbook</i>.  <i>Digital Flat Pattern</i> was created to work directly" & vbTab &
-        "with the tools in Cameo to teach you how to make patterns on the computer.  You can get information about <i>Digital Flat Pattern</i> on our website patternbooks.example.</a>", sBodyText)
+        "with the tools in Cameo to teach you how to make patterns on the computer.  You can get information about <i>Digital Flat Pattern</i> on our website patternbooks.example.", sBodyText)
 
         ' The step numbers are typed into each H4 heading below, so adding, removing or reordering
         ' a step means renumbering the later headings by hand.
