@@ -173,7 +173,7 @@ Partial Module modHelp
                 AppendBulletItemHTMLArrow(GetArrowColor, "To copy a size table to a new size table, open the table to copy and press Copy.", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor, "Enter a new table name and press OK.  The new table will be created and the data copies from the original table.  ", sBodyText)
                 AppendBulletItemHTMLArrow(GetArrowColor, "To delete a table, highlight the table name in the list box and press Delete.  This command CANNOT be undone.", sBodyText)
-                AppendBulletItemHTMLArrow(GetArrowColor, "<span class=""txt-dkred""><strong>NOTE:  </span> Measurements can be changed in the size table at any time.", sBodyText)
+                AppendBulletItemHTMLArrow(GetArrowColor, "<span class=""txt-dkred""><strong>NOTE:  </strong></span> Measurements can be changed in the size table at any time.", sBodyText)
                 EndBulletListRowHTML(sBodyText)
                 sImageName = sImagePath & "GRD\GRD3.png"
                 sCaption = "Create Measurements Size Tables"
