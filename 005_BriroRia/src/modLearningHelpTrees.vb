@@ -290,7 +290,9 @@ Module modLearningHelpTrees
         FillChildNode2(2, "PDS", "10: Remove Sew Lines")
         FillChildNode2(2, "PDS", "11: Add Drill Holes")
         FillChildNode2(2, "PDS", "12: Add Grainlines")
-        FillChildNode2(2, "PDS", "13: Print Patterns")
+        FillChildNode2(2, "PDS", "13: Pattern Labels")
+        FillChildNode2(2, "PDS", "14: Group Patterns")
+        FillChildNode2(2, "PDS", "15: Print Patterns")
 
         ' From here on the roots carry an empty Tag; the topic is only on the child nodes.
         FillRootNode(tvLearning, 0, "", "Made to Fit")
