@@ -458,10 +458,9 @@ Module modPDSTutorials
         sImageName = sImagePath & "introcad\movepoint1.png"
         PlaceArticleImageBelow(sBodyText, sImageName, "Figure 22.  Move Shared Points")
         InsertHelpImageDivider(sBodyText)
-        ' This section has no open-file step and no clear step between it and the section above.
-        ' It continues on the same drawing, so the two sections must stay in this order.
         InsertHelpH4("To move one point on one object:", sBodyText)
         CreateNumberedListRowHTML(True, sColSpan, sBodyText)
+        AppendNumberedListItemHTML("Choose <span class=""txt-dkgraybold"">FILE/OPEN (FO)</span> and open <span class=""txt-dkgraybold"">PDSTUTORIAL.PAT</span> in the <span class=""txt-dkgraybold"">EXAMPLES</span> folder.", sBodyText)
         AppendNumberedListItemHTML("Choose the <span class=""txt-dkgraybold"">Move Point (MP)</span> tool from the Tools menu or top toolbar.", sBodyText)
         AppendNumberedListItemHTML("<span class=""txt-dkbluebold"">CLICK</span> on the <span class=""txt-dkgreenbold"">RIGHT</span> vertical line on Box 1 (Fig. 23).", sBodyText)
         AppendNumberedListItemHTML("<span class=""txt-dkgreenbold"">SNAP</span> to the lower <span class=""txt-dkgreenbold"">RIGHT</span> corner of Box 1.", sBodyText)
