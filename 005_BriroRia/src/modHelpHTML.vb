@@ -7,7 +7,7 @@ Module modHelpHTML
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textHelpHeading"">" & sLabel & vbCrLf
+        sBodyText = sBodyText & "<div class=""textHelpHeading"">" & sLabel & "</div>" & vbCrLf
         ' The empty div gives a blank line under the heading text.
         sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
@@ -18,7 +18,7 @@ Module modHelpHTML
 
         sBodyText = sBodyText & "<tr>" & vbCrLf
         sBodyText = sBodyText & "<td>" & vbCrLf
-        sBodyText = sBodyText & "<div class=""textHelpSubHeading"">" & sLabel & vbCrLf
+        sBodyText = sBodyText & "<div class=""textHelpSubHeading"">" & sLabel & "</div>" & vbCrLf
         sBodyText = sBodyText & "<div>&nbsp;</div>" & vbCrLf
         sBodyText = sBodyText & "</td>" & vbCrLf
         sBodyText = sBodyText & "</tr>" & vbCrLf
