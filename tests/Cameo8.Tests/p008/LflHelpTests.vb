@@ -102,6 +102,34 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
+        ''' Issue 90: in the Learning tab's Projects view the Pattern Design project lists its 15
+        ''' lessons, and each step opens its own lesson (13 labels, 15 prints).
+        ''' </summary>
+        <Fact>
+        Public Sub LearningProjectsOpenEveryPatternDesignLesson()
+            LflStart.Ui(
+                Sub()
+                    LflStart.Forms.frmHelp = Nothing
+                    Dim frm = LflStart.Forms.frmHelp
+                    frm.Show()
+                    frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(3)
+                    frm.cmbLearning.SelectedIndex = frm.cmbLearning.Properties.Items.IndexOf("View Projects")
+                    Application.DoEvents()
+                    Dim project As TreeNode = frm.tvLearning.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text.Trim() = "Pattern Design").Nodes(0)
+                    Assert.Equal(15, project.Nodes.Count)
+
+                    frm.tvLearning.SelectedNode = project.Nodes(12)
+                    Assert.Contains("Lesson 13: Add Text", IO.File.ReadAllText(gsArticleHTML))
+                    frm.tvLearning.SelectedNode = project.Nodes(14)
+                    Assert.Contains("Lesson 15: Print Patterns", IO.File.ReadAllText(gsArticleHTML))
+
+                    frm.cmbLearning.SelectedIndex = frm.cmbLearning.Properties.Items.IndexOf("View All Lessons")
+                    frm.Close()
+                    LflStart.Forms.frmHelp = Nothing
+                End Sub)
+        End Sub
+
+        ''' <summary>
         ''' Job 7: tech support; the ticket can't be mailed here (no connection, or the SMTP
         ''' server can't be reached), so it is written to TechSupport.txt.
         ''' </summary>
