@@ -84,11 +84,11 @@ Public Class frmLayoutGuides
         gActiveCAD.SetLineWidth(-1, glGuideWidth)
 
         ' Zero means "no guide", so a guide cannot be placed at position 0. The horizontal entry
-        ' sets Y, negated: entering 12 draws from (0,-12) to (DisplayLength,-12).
+        ' sets Y, negated: entering 12 draws from (0,-12) to (FLength,-12).
         If gdXGuide <> 0 Then
             pt1.X = 0
             pt1.Y = -gdXGuide
-            pt2.X = udtLayout.DisplayLength
+            pt2.X = udtLayout.FLength
             pt2.Y = -gdXGuide
 
             AddGuideLineBP(pt1, pt2)
