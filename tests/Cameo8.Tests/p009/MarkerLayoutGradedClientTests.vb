@@ -98,6 +98,30 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(0, iListed)
         End Sub
 
+        ' Job 1 rule: a style added after another was deleted takes a slot of its own, so the
+        ' style still listed stays in the layout
+        <Fact>
+        Public Sub StyleAddedAfterDeleteKeepsListedStyle()
+            Dim frm = OpenSetup(BASE_OPTION)
+            For Each sStyle As String In {"MTF100", "LYT100"}
+                MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes(sStyle))
+                frm.lstPatterns.SetSelected(0, True)
+                frm.btnAdd.PerformClick()
+            Next
+            frm.lstSelectedStyles.SelectedIndex = 0
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmDialog, Sub(f) DirectCast(f, frmDialog).btn2.PerformClick())
+            frm.btnDelete.PerformClick()
+            MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes("MTF100"))
+            frm.lstPatterns.SetSelected(0, True)
+            frm.btnAdd.PerformClick()
+            Dim styles As New List(Of String)
+            For i As Integer = 0 To udtLayout.StyleCount - 1
+                If udtLayout.StylesList(i) <> "Deleted" Then styles.Add(udtLayout.StylesList(i))
+            Next
+            frm.Dispose()
+            Assert.Equal(New String() {"LYT100", "MTF100"}, styles.ToArray())
+        End Sub
+
         ' Job 1: a client layout lists the made-to-fit style and its client files; Add keeps the
         ' client chosen
         <Fact>
