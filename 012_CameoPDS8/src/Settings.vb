@@ -916,6 +916,7 @@ Friend Module Settings
             End If
 
         Catch ex As Exception
+            frmMain.Cursor = Cursors.Default
             Call GeneralErrorNoDialog(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         End Try
 
