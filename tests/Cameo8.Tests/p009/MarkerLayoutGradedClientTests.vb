@@ -83,6 +83,35 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(gbPatternList(0, 1))
         End Sub
 
+        ' Job 1 rule: a quantity changed after Save is not dropped by Done: Done asks first, and
+        ' after a second Save the list shows the new quantity
+        <Fact>
+        Public Sub SizeQtyChangedAfterSaveAskedBeforeDone()
+            Dim frm = OpenSetup(GRADED_OPTION)
+            MarkerLayoutStart.ClickNode(frm.tvStyles, frm.tvStyles.Nodes("Blouses").Nodes("LYT100"))
+            Dim sAsked As String = ""
+            MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmSizeQty,
+                                              Sub(f)
+                                                  Dim q = DirectCast(f, frmSizeQty)
+                                                  q.txtQty1.Text = "2"
+                                                  q.btnSave.PerformClick()
+                                                  q.txtQty1.Text = "3"
+                                                  MarkerLayoutStart.AnswerModalSoon(Function() My.Forms.frmDialog,
+                                                                                    Sub(d)
+                                                                                        sAsked = DirectCast(d, frmDialog).lblInfo.Text
+                                                                                        DirectCast(d, frmDialog).btn1.PerformClick()
+                                                                                    End Sub)
+                                                  q.btnDone.PerformClick()
+                                                  q.btnSave.PerformClick()
+                                                  q.btnDone.PerformClick()
+                                              End Sub)
+            frm.btnSetQty.PerformClick()
+            Dim sQty As String = frm.lvwSizes.Items(1).SubItems(1).Text
+            frm.Dispose()
+            Assert.Contains("not been saved", sAsked)
+            Assert.Equal("3", sQty)
+        End Sub
+
         ' Job 1 rule: a graded style with no size quantity is not added
         <Fact>
         Public Sub GradedStyleWithoutQuantitiesRefused()
