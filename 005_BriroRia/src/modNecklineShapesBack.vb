@@ -361,8 +361,7 @@ Module modNecklineShapesBack
         gActiveCAD.SetLayer(-1, 104)
         gActiveCAD.SetColor(-1, modLayerConstants.colUBack)
         dpP1.X = -(gdBodyWidth - 0.5)
-        ' CBNeckPt is a module field this sub never resets, so it holds the point left by
-        ' whichever neckline sub last ran, and that point steers where the mid-neck point lands.
+        GetCbNeckPoint(CBNeckPt)
         dpP1.Y = CBNeckPt.Y
         ' The mid-neck point is 1.25 along the back neck arc from the neck point. It is stored in
         ' gdpBMidNeck and ends the neckline. Styles 4 and 5 draw nothing.
