@@ -295,7 +295,8 @@ Partial Module modNecklineShapesFront
       modNecklineCalculations.GetCfNeckPoint(CfNeckPt)
 
       ' Corner is 1 to the right of the neck point, moved by FNeckWidth, at CF neck height plus
-      ' FNeckHeight. gdFNeckLength covers only the side from the neck point to this corner.
+      ' FNeckHeight. gdFNeckLength covers the side from the neck point to this corner and the
+      ' line from the corner to centre front.
       dpP1.X = modLIBGlobals.gdpFNeckPt.X + 1 + modStructures.udtSetting.FNeckWidth
       dpP1.Y = CfNeckPt.Y + modStructures.udtSetting.FNeckHeight
       Call modFunctionCalls.AddLineBP(FNeckPt, dpP1)
@@ -306,6 +307,7 @@ Partial Module modNecklineShapesFront
       dpP1.x = modLIBGlobals.gdpFNeckPt.X + 1 + modStructures.udtSetting.FNeckWidth
       dpP1.y = CfNeckPt.Y + modStructures.udtSetting.FNeckHeight
       Call modFunctionCalls.AddLineBP(dpP0, dpP1)
+      gdFNeckLength = gdFNeckLength + modCalculations.LINELENGTH(dpP0, dpP1)
    End Sub
 
    Friend Sub DrawVeeBoatNeckline()
