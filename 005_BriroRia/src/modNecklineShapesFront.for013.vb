@@ -191,6 +191,7 @@ Partial Module modNecklineShapesFront
                dpP1.Y = dpP0.Y + 0.25F + modStructures.udtSetting.FNeckHeight
                If udtStyle.FDarts = 4 Or giGarmentType = 5 Then
                   Call modFunctionCalls.AddArcBP(dpP0, dpP1, FNeckPt)
+                  modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpP0, dpP1, FNeckPt)
                Else
                   Call modMarkings.DrawArcMarkings(dpP0, dpP1, FNeckPt)
                   modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpP0, dpP1, FNeckPt)
