@@ -112,6 +112,36 @@ Namespace Global.BribeDor.Tests
             Assert.True(MensStart.EntityCount(frm.CAD1) > 0)
         End Sub
 
+        ''' <summary>
+        ''' The Bow Tie's grainline is on the bias: its shaft (the marking-coloured line as long as the width less 1/2)
+        ''' runs at 45 degrees.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheBowTiesGrainlineRunsOnTheBias()
+            MensStart.OpenGarmentForm("frmAccessories")
+            Dim frm = My.MyProject.Forms.frmAccessories
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Bow Tie")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Bow Tie", udtStyleText.UStyle)
+            Dim iShafts As Integer = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                Dim r, g, b As Long
+                frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                If frm.CAD1.GetKind(lHandle) = 1 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colMarking.ToArgb() AndAlso
+                   frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso frm.CAD1.GetPoint(lHandle, 1, x1, y1) AndAlso
+                   Math.Abs(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) - (udtAccess.Width - 0.5)) < 0.001 Then
+                    iShafts += 1
+                    Assert.True(Math.Abs(Math.Abs(x1 - x0) - Math.Abs(y1 - y0)) < 0.01,
+                                String.Format("({0:F2}, {1:F2}) to ({2:F2}, {3:F2}) is not at 45 degrees", x0, y0, x1, y1))
+                End If
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.Equal(1, iShafts)
+        End Sub
+
         <Fact>
         Public Sub Summaries_StyleSummaryTabShowsTheDraftedStyle()
             MensStart.OpenGarmentForm("frmShirts")
