@@ -142,6 +142,46 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(1, iShafts)
         End Sub
 
+        ''' <summary>
+        ''' The Cummerbund's pleated section holds its pleats: every foldline (x = 0 to L / 2) and pleat tick (L / 2 less
+        ''' 1/2 to L / 2) lies no higher than the top of its x = L / 2 edge.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheCummerbundsPleatMarksLieWithinItsPleatedSection()
+            MensStart.OpenGarmentForm("frmAccessories")
+            Dim frm = My.MyProject.Forms.frmAccessories
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Cummerbund")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Cummerbund", udtStyleText.UStyle)
+            Dim dEdgeX As Double = udtAccess.Length * 0.4 / 2
+            Dim dTop As Double = 0
+            Dim lstMarks As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                Dim r, g, b As Long
+                frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                ' the seam allowance (colSeams) runs SeamAll outside the piece
+                If frm.CAD1.GetLayer(lHandle) = 100 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso
+                   Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() <> colSeams.ToArgb() AndAlso
+                   frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso frm.CAD1.GetPoint(lHandle, 1, x1, y1) Then
+                    If Math.Abs(x0 - dEdgeX) < 0.001 AndAlso Math.Abs(x1 - dEdgeX) < 0.001 AndAlso Math.Abs(Math.Min(y0, y1)) < 0.001 Then
+                        dTop = Math.Max(dTop, Math.Max(y0, y1))
+                    ElseIf Math.Abs(y0 - y1) < 0.001 AndAlso Math.Abs(Math.Max(x0, x1) - dEdgeX) < 0.001 AndAlso
+                           (Math.Abs(Math.Min(x0, x1)) < 0.001 OrElse Math.Abs(Math.Min(x0, x1) - (dEdgeX - 0.5)) < 0.001) Then
+                        lstMarks.Add(y0)
+                    End If
+                End If
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.True(dTop > 0)
+            Assert.True(lstMarks.Count >= 2 * CInt(udtAccess.Width))
+            For Each y In lstMarks
+                Assert.True(y <= dTop + 0.001, String.Format("a mark at {0:F2} lies above the top at {1:F2}", y, dTop))
+            Next
+        End Sub
+
         <Fact>
         Public Sub Summaries_StyleSummaryTabShowsTheDraftedStyle()
             MensStart.OpenGarmentForm("frmShirts")
