@@ -71,7 +71,7 @@ Module modDesignDefaultSaveGlobals
 			udtDefault.PantsFinLength = frmDefaults.cmbPantAnkle.Text / udtGlobal.dUnits
 
 			udtDefault.PantHemCir = frmDefaults.cmbPantAnkleHem.Text / udtGlobal.dUnits
-			udtDefault.SleeveElbowLen = Math.Round(frmDefaults.cmbSleeveElbowCir.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
+			udtDefault.SleeveElbowLen = Math.Round(frmDefaults.cmbSleeveElbowLen.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
 			udtDefault.SleeveElbowHem = Math.Round(frmDefaults.cmbSleeveElbowHem.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
 			udtDefault.SleeveShortLen = Math.Round(frmDefaults.cmbSleeveShortLen.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
 			udtDefault.SleeveShortHem = Math.Round(frmDefaults.cmbSleeveShortHem.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
