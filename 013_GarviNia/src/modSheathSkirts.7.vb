@@ -784,9 +784,9 @@ Partial Module modSheathSkirts
             Else
                 modMarkings.DrawHemlineCurve(BSideHem, dpP1, BCenterHem)
             End If
-            ' LegLength now holds the arc length from CbHem through dpP1 to BCenterHem, and it
+            ' LegLength now holds the arc length from BSideHem through dpP1 to BCenterHem, and it
             ' feeds gdBHemline.
-            LegLength = modCalc.LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            LegLength = modCalc.LENGTHOFARC(BSideHem, dpP1, BCenterHem)
 
             modMarkings.GetLayer(iLayerNum, colLayerColor, 2)
             ' The centre line is drawn again so it also appears on this layer.
