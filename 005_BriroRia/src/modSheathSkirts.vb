@@ -472,7 +472,7 @@ Module modSheathSkirts
             Else
                 DrawHemlineCurve(BSideHem, dpP1, BCenterHem)
             End If
-            LegLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+            LegLength = LENGTHOFARC(BSideHem, dpP1, BCenterHem)
 
             '//Draw Back Skirt Hem
             gActiveCAD.SetLayer(-1, 104)
