@@ -31,11 +31,10 @@ Module modLIBStartUp
         '   measurements as in Slopers screen.
 
         Select Case gsFormFlag
-            ' Keep this list identical to the one in GetPreviousStyleScreenFlag. frmShirts and
-            ' frmAccessories, which GetFormNameForCreateStyle can return, are not listed, so those
-            ' screens report False. Any form not listed leaves the function at its default of
-            ' False.
-            Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", "frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
+            ' Keep this list identical to the one in GetPreviousStyleScreenFlag. frmAccessories,
+            ' which GetFormNameForCreateStyle can return, is not listed, so that screen reports
+            ' False. Any form not listed leaves the function at its default of False.
+            Case "frmBlouses", "frmShirts", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", "frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
                 GetStyleScreenFlag = True
         End Select
 
@@ -51,7 +50,7 @@ Module modLIBStartUp
         Select Case gsPrevFormLoadedFlag
             ' This list must match the one in GetStyleScreenFlag. Here it is applied to the
             ' previously loaded form, so change both lists together.
-            Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", "frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
+            Case "frmBlouses", "frmShirts", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", "frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
                 GetPreviousStyleScreenFlag = True
         End Select
 
@@ -77,6 +76,8 @@ Module modLIBStartUp
                 GetGarmentTypeFromName = 3
             Case "Jackets"
                 GetGarmentTypeFromName = 4
+            Case "Jumpsuits"
+                GetGarmentTypeFromName = 5
             Case "Pants"
                 GetGarmentTypeFromName = 6
             Case "Sheaths"
@@ -104,7 +105,6 @@ Module modLIBStartUp
             Case "Collections"
                 GetGarmentTypeFromName = 100
 
-            ' "Jumpsuits" is not listed, so it gives 0 rather than 5.
             Case Else
                 GetGarmentTypeFromName = 0
 
