@@ -17,14 +17,14 @@ Friend Module modLIBStartUp
 	End Sub
 	''' <summary>
 	''' True only when gsFormFlag names one of the listed style screens; any other value, including
-	''' an empty string, falls through and returns the Boolean default False. "frmShirts" and
-	''' "frmAccessories", which GetFormNameForCreateStyle can return, are not in this list.
+	''' an empty string, falls through and returns the Boolean default False. "frmAccessories",
+	''' which GetFormNameForCreateStyle can return, is not in this list.
 	''' </summary>
 	Friend Function GetStyleScreenFlag() As Boolean
 
 		Select Case gsFormFlag
 
-			Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", _
+			Case "frmBlouses", "frmShirts", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", _
 					"frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
 				GetStyleScreenFlag = True
 
@@ -37,7 +37,7 @@ Friend Module modLIBStartUp
 
 			' This list is the same as the one in GetStyleScreenFlag, so both must be edited
 			' together to keep the current and previous checks in agreement.
-			Case "frmBlouses", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", _
+			Case "frmBlouses", "frmShirts", "frmDresses", "frmJackets", "frmJumpsuits", "frmPants", "frmSheaths", "frmSkirts", "frmSlopers", "frmHistoric", _
 					"frmFoundation", "frmActivewear", "frmSwimwear", "frmInfants", "frmToddlers", "frmESkirts", "frmETops", "frmEDresses", "frmEthnic", "frmEPants"
 				GetPreviousStyleScreenFlag = True
 
@@ -46,8 +46,7 @@ Friend Module modLIBStartUp
 	End Function
 	''' <summary>
 	''' A name with no case here returns 0, because the function ends without a Return. Names from
-	''' GetGarmentTypeName do not all map back: "FitGarments" (no space) and "Jumpsuits" both give
-	''' 0.
+	''' GetGarmentTypeName do not all map back: "FitGarments" (no space) gives 0.
 	''' </summary>
 	Friend Function GetGarmentTypeFromName(ByVal sGarmentType As String) As Integer
 		'**********************************************************************************************
@@ -62,6 +61,7 @@ Friend Module modLIBStartUp
 			Case "Blouses", "Shirts", "Tops" : Return GARMENT_TYPE_BLOUSE
 			Case "Dresses" : Return GARMENT_TYPE_DRESS
 			Case "Jackets" : Return GARMENT_TYPE_JACKET
+			Case "Jumpsuits" : Return GARMENT_TYPE_JUMPSUIT
 			Case "Pants" : Return GARMENT_TYPE_PANT
 			Case "Sheaths" : Return GARMENT_TYPE_SHEATH
 			Case "Skirts" : Return GARMENT_TYPE_SKIRT
