@@ -117,6 +117,10 @@ Module modChangeSettings
 			modGlobalControls.cmbCollar.Properties.Items.Clear()
 			Select Case udtStyle.FNeckline
 				Case 31
+					' For front neckline 31 the stored width is always 1, whatever it was before,
+					' and the combo shows it.
+					udtSetting.CollarWidth = 1
+
 					Select Case udtGlobal.iUnits
 						Case 0
 							For d = 1 To 2 Step 0.5
@@ -132,10 +136,6 @@ Module modChangeSettings
 
 							modGlobalControls.cmbCollar.Text = System.Math.Round(udtSetting.CollarWidth * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
 					End Select
-
-					' For front neckline 31 the stored width is always 1 after this, whatever it
-					' was before.
-					udtSetting.CollarWidth = 1
 
 				Case Else
 					Select Case udtStyle.CollarStyle
