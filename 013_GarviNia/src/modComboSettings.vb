@@ -178,8 +178,8 @@ Module modComboSettings
                     If udtStyle.LWaist = 3 Then
                         udtSetting.CfDrop = udtSetting.SsDrop
                         udtSetting.CbDrop = udtSetting.SsDrop
-                        cmbCfDrop.Text = udtSetting.SsDrop.ToString()
-                        cmbCbDrop.Text = udtSetting.SsDrop.ToString()
+                        cmbCfDrop.Text = Math.Round((udtSetting.SsDrop * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString()
+                        cmbCbDrop.Text = Math.Round((udtSetting.SsDrop * udtGlobal.dUnits), udtGlobal.RoundUnits).ToString()
                     End If
             End Select
         End If
