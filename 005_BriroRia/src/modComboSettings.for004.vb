@@ -145,8 +145,8 @@ Partial Module modComboSettings
                     Select Case udtStyle.LWaist
                         Case Is = 3
                             udtSetting.SsDrop = CDbl(cmbSsDrop.Text) / udtGlobal.dUnits
-                            cmbCfDrop.Text = udtSetting.SsDrop.ToString
-                            cmbCbDrop.Text = udtSetting.SsDrop.ToString
+                            cmbCfDrop.Text = RoundNum(udtSetting.SsDrop * udtGlobal.dUnits).ToString
+                            cmbCbDrop.Text = RoundNum(udtSetting.SsDrop * udtGlobal.dUnits).ToString
                             udtSetting.CfDrop = udtSetting.SsDrop
                             udtSetting.CbDrop = udtSetting.SsDrop
                         Case Else
