@@ -72,7 +72,7 @@ Module modFitDefaultSaveGlobals
             udtDefault.BCrotchWidth = CDbl(seBPantLeftRight.Text)
 
             'SHELL DEFAULTS
-            udtDefault.ShellFinLength = (cmbShellLength.Text / udtGlobal.dUnits) - CInt(udtMeas.Cb)
+            udtDefault.ShellFinLength = (cmbShellLength.Text / udtGlobal.dUnits) - udtMeas.Cb
             udtDefault.ShellSleeveLength = Math.Round(cmbShellSleeveLength.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellSleeveHemCir = Math.Round(cmbShellSleeveHemCir.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
             udtDefault.ShellKneeWidth = Math.Round(cmbShellKneeWidth.Text / udtGlobal.dUnits, udtGlobal.RoundUnits)
