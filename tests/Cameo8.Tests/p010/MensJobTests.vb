@@ -223,6 +223,35 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(Math.Round(0.625, udtGlobal.RoundUnits), udtSetting.SeamAll)
         End Sub
 
+        <Fact>
+        Public Sub Defaults_TheElbowSleeveLengthIsSavedAsEntered()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmDefaults
+            Try
+                GarmentToolbars("tbDefaults")
+                Application.DoEvents()
+                frm.cmbSleeveElbowLen.Text = "9"
+                Assert.NotEqual("9", frm.cmbSleeveElbowCirc.Text)
+                frm.btnSave.PerformClick()
+                Application.DoEvents()
+                Assert.Equal(9.0, udtDefault.SleeveElbowLen)
+                Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
+                    cn.Open()
+                    Using cmd As New SqlServerCe.SqlCeCommand("SELECT SleeveElbowLen FROM Defaults WHERE ChartName = @c AND GarmentType = @g AND ProgramFlag = @f", cn)
+                        cmd.Parameters.AddWithValue("@c", udtMeas.ChartName)
+                        cmd.Parameters.AddWithValue("@g", udtDefault.GarmentType)
+                        cmd.Parameters.AddWithValue("@f", udtGlobal.ProgramFlag)
+                        Assert.Equal(9.0, CDbl(cmd.ExecuteScalar()))
+                    End Using
+                End Using
+            Finally
+                If gsFormFlag = "frmDefaults" Then frm.btnDone.PerformClick()
+                Application.DoEvents()
+                DeleteDefaultsRecord()
+                DeleteFitDefaultsRecord()
+            End Try
+        End Sub
+
         ''' <summary>
         ''' A centimetre user (Settings.Units 1, as 002's Settings -> Units stores it) saves 2 cm as the shirt's seam
         ''' allowance: the design row stores its 0.75 in (rounded to the centimetres' one decimal, as Save rounds every
