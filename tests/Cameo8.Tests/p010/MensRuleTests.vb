@@ -436,6 +436,21 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
+        Public Sub Pleats_APeplumJacketHasNoKickPleat()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.Equal("Peplum", udtStyleText.UStyle)
+                Assert.False(frm.chkBKickPleat.Enabled)
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub Sleeve_ADetachableSleeveIsKeptInTheStyle()
             MensStart.OpenGarmentForm("frmJackets")
             Dim frm = My.MyProject.Forms.frmJackets
