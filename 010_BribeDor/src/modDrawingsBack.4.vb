@@ -496,7 +496,7 @@ Partial Module modDrawingsBack
                             Case 3 ' medium
                                 Select Case modStructures.udtStyle.SleeveSeam
                                     Case 4
-                                        SymbolName = "FlaredMed"
+                                        SymbolName = "FlaredSleeveMed"
                                         modFunctionCalls.PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMed"
@@ -552,7 +552,7 @@ Partial Module modDrawingsBack
                             Case 3 ' medium
                                 Select Case modStructures.udtStyle.SleeveSeam
                                     Case 4
-                                        SymbolName = "FlaredMed"
+                                        SymbolName = "FlaredSleeveMed"
                                         modFunctionCalls.PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMed"
