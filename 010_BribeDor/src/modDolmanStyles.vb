@@ -194,7 +194,7 @@ Module modDolmanStyles
             Call DrawBackShoulderLinePlacket(NeckPt, TopWristPt, ShoulderRight, ShoulderLeft)
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(TopWristPt, BottomWristPt)
-                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, MidSidePt)
+                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, BArmDepth)
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
@@ -433,7 +433,7 @@ Module modDolmanStyles
             gActiveCAD.SetColor(-1, colUSBack)
             If udtStyle.SleeveCuff = 0 Then
                 Call DrawHemline(TopWristPt, BottomWristPt)
-                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, MidSidePt)
+                Call DrawDolmanSleeveHemAllowance(TopWristPt, BottomWristPt, BArmDepth)
             Else
                 Call AddLineBP(TopWristPt, BottomWristPt)
             End If
@@ -685,6 +685,8 @@ Module modDolmanStyles
                 udtYokeTopPt.Y = udtShldPt.Y + 1.5
             Case 2, 3
                 udtYokeTopPt.Y = udtShldPt.Y + 1.5 - udtSetting.BYokeDepth
+            Case Else
+                udtYokeTopPt.Y = udtShldPt.Y + 1.5
         End Select
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
@@ -1132,7 +1134,7 @@ Module modDolmanStyles
         dpP0.X = BUDartPoint.X + 2
         dpP0.Y = ShoulderRight.Y - 2
         dpP1.X = dpP0.X
-        dpP1.Y = BackFinLength + 2.0
+        dpP1.Y = FrontFinLength + 2.0
         Call DrawGrainline(dpP0, dpP1)
 
         Select Case udtStyle.KimonoStyle
