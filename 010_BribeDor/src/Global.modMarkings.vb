@@ -1576,6 +1576,7 @@ Module modMarkings
         'get the first selection
         gActiveCAD.FirstSelected(lselect)
         For iL5 = 0 To il4 - 1
+            dLength = 0 : dArclength = 0 : dPolyLine = 0
             ltype = gActiveCAD.GetKind(lselect)
             If ltype = 1 Then
                 gActiveCAD.EntityLength(lselect, dLength)
@@ -2290,22 +2291,18 @@ Module modMarkings
 
         'Since TreatHems draws the straight lines W/out the hem Return is NOT showing up from CS rectangle tool as vent
         'Solution = Draw lines if TreatHems = no (0) AND HemShape = Straight Allow Circular but don't extend line out
-        If udtStyle.HemlineTreatment = 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 3 And udtSetting.TummyAdj = 0 And udtSetting.CbExtension = 0 Then
-            ' And binds tighter than Or, so this branch runs when (HemlineTreatment = 0 And
-            ' HemShape = 1) Or (HemShape = 3 And TummyAdj = 0 And CbExtension = 0). A HemShape 3
-            ' hem therefore takes DrawHemline whatever its hem treatment. The front vent joins all
-            ' four terms with And.
+        If udtStyle.HemlineTreatment = 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 3) And udtSetting.TummyAdj = 0 And udtSetting.CbExtension = 0 Then
+            ' This branch runs when HemlineTreatment = 0, HemShape is 1 or 3, TummyAdj = 0 and
+            ' CbExtension = 0. The front vent accepts HemShape 1 only.
             Call DrawHemline(dpP3, BSideHem)
         Else
             Call AddLineBP(dpP3, BSideHem)
         End If
         If udtStyle.HemlineTreatment = 0 Then
             'Only draw inner side vent sewing lines if style is not circular
-            If udtSetting.SeamAll > 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 3 Then
-                ' This reads (SeamAll > 0 And HemShape = 1) Or HemShape = 3. A HemShape 3 hem gets
-                ' these sewing lines even when SeamAll is 0 and the hem treatment is nonzero is
-                ' excluded only by the outer test. The front vent requires SeamAll > 0 and
-                ' HemShape 1.
+            If udtSetting.SeamAll > 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 3) Then
+                ' No sewing lines are drawn when SeamAll is 0. The front vent requires SeamAll > 0
+                ' and HemShape 1.
                 dpP0.X = dpP3.X + udtSetting.SeamAll
                 dpP0.Y = dpP3.Y
                 dpP1.X = dpP0.X
