@@ -574,11 +574,8 @@ Module modDrawShoulderlines
                         AddLineBP(NeckPt, ShoulderRight)
                 End Select
 
-                ' Math.Round with no digit count rounds to a whole unit with banker's rounding
-                ' (4.5 becomes 4, 5.5 becomes 6), while LegLength keeps three places. A front of
-                ' 4.4 is recorded as 4, so a back of 4.2 still counts as longer and gets ease
-                ' marks.
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                ' Kept to three places, like LegLength.
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                 If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 5 Then
                     Locate(NeckPt, ShoulderRight, 1 / 2, P1)
                     FilledEaseCircleMarking(P1)
@@ -639,9 +636,8 @@ Module modDrawShoulderlines
                 Else
                     AddLineBP(NeckPt, ShoulderRight)
                     AddLineBP(ShoulderLeft, ShoulderPt)
-                    ' Rounded to a whole unit, as in the dart-type 8 case; the arc branch above
-                    ' keeps three places.
-                    gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                    ' Kept to three places, as in the dart-type 8 case and the arc branch above.
+                    gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
 
                     If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> 5 Then
                         Locate(ShoulderPt, ShoulderLeft, 1 / 2, P0)
@@ -728,9 +724,8 @@ Module modDrawShoulderlines
         Select Case udtStyle.BDarts
 
             Case 5
-                ' Rounded to a whole unit, while gdFShLth was kept to three places above. For
-                ' example, 4.6 becomes 5 and counts as longer than a front of 4.75.
-                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt))
+                ' Kept to three places, like gdFShLth above.
+                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt), 3)
                 gActiveCAD.SetLayer(-1, 104)
                 gActiveCAD.SetColor(-1, colUBack)
 
