@@ -52,7 +52,7 @@ Partial Module modDrawShoulderlines
                     Case Else
                         AddLineBP(NeckPt, ShoulderRight)
                 End Select
-                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt))
+                gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderRight) + LINELENGTH(ShoulderLeft, ShoulderPt), 3)
                 ' Ease circles go 0.5 in from the neck end only when no shoulder length is set and
                 ' the back has no darts. Back darts take up the extra length instead.
                 If LegLength > gdFShLth And udtSetting.ShoulderLength = 0 And udtStyle.BDarts <> StyleConstants.YesNo.Yes Then
@@ -116,8 +116,8 @@ Partial Module modDrawShoulderlines
                     Case Else
                         AddLineBP(NeckPt, ShoulderPt)
                 End Select
-                ' The stored front length is rounded to 3 places here. The dart branch above
-                ' rounds it to a whole unit.
+                ' The stored front length is rounded to 3 places here, as in the dart branch
+                ' above.
                 gdFShLth = Math.Round(LINELENGTH(NeckPt, ShoulderPt), 3)
                 If udtStyleText.UStyle <> "Dolman" Then
                     ' The ease marks are skipped when a placket is present, as well as for dolman
@@ -161,9 +161,9 @@ Partial Module modDrawShoulderlines
         End If
         Select Case udtStyle.BDarts
             Case StyleConstants.YesNo.Yes
-                ' This rounds to a whole unit as well, so the combined back length compared with
-                ' gdFShLth below has no fraction. For example, 2.4 + 2.3 = 4.7 becomes 5.
-                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt))
+                ' The combined back length keeps three places, like the gdFShLth it is compared
+                ' with below.
+                LegLength = Math.Round(LINELENGTH(NeckPt, ShoulderLeft) + LINELENGTH(ShoulderRight, ShoulderPt), 3)
                 gActiveCAD.SetLayer(-1, 104)
                 gActiveCAD.SetColor(-1, colUBack)
                 Select Case udtStyle.ShoulderPlacket
