@@ -2563,11 +2563,9 @@ Module modMarkings
             dpVent0.Y = BSideHem.Y + udtSetting.KickPleatHeight
             Call DrawMarkings(dpVent0, BSideHem)
         End If
-        ' VB gives And priority over Or, so this reads as (no treatment And HemShape 1) Or
-        ' (HemShape 4 And no tummy adjustment And no CB extension). A shape-4 hem takes the
-        ' hemline colour even when a treatment is set, and a shape-1 hem with no treatment takes
-        ' it even with a tummy adjustment or CB extension.
-        If udtStyle.HemlineTreatment = NONE And udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 _
+        ' No treatment, HemShape 1 or 4, no tummy adjustment and no CB extension take the
+        ' hemline colour.
+        If udtStyle.HemlineTreatment = NONE And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 4) _
                                                    And udtSetting.TummyAdj = 0 And udtSetting.CbExtension = 0 Then
             DrawHemline(dpVent1, BSideHem)
         Else
@@ -2575,9 +2573,8 @@ Module modMarkings
         End If
         Select Case udtStyle.HemlineTreatment
             Case NONE
-                ' This groups as (SeamAll > 0 And HemShape 1) Or HemShape 4, so a shape-4 hem gets
-                ' the allowance corner even with a zero seam allowance.
-                If udtSetting.SeamAll > 0 And udtStyle.HemShape = 1 Or udtStyle.HemShape = 4 Then
+                ' Only a seam allowance above zero gets the allowance corner.
+                If udtSetting.SeamAll > 0 And (udtStyle.HemShape = 1 Or udtStyle.HemShape = 4) Then
                     dpVent0.X = dpVent1.X + udtSetting.SeamAll
                     dpVent0.Y = dpVent1.Y
                     dpVent2.X = dpVent0.X
