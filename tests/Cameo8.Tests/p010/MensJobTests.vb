@@ -1200,6 +1200,41 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>
+        ''' The Bolero's back (104): its centre back runs from the waist up to the chart's centre back length less the back
+        ''' neck depth, where the other backs' necklines meet centre back, the depth taken off once.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_TheBolerosBackNecklineMeetsCentreBackOneNeckDepthDown()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Bolero")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                Assert.Equal("Bolero", udtStyleText.UStyle)
+                Assert.NotEqual(0.0, udtSetting.BNeckDepth)
+                ' the centre back: the leftmost upright line of the back's own colour
+                Dim dX As Double = Double.MaxValue, dLength As Double = 0
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    Dim r, g, b As Long
+                    frm.CAD1.GetColorRGB(lHandle, r, g, b)
+                    If frm.CAD1.GetLayer(lHandle) = 104 AndAlso frm.CAD1.GetKind(lHandle) = 1 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colUBack.ToArgb() AndAlso
+                       frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) AndAlso x1 - x0 < 0.001 AndAlso y1 - y0 > 1 AndAlso x0 < dX - 0.001 Then
+                        dX = x0
+                        dLength = y1 - y0
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.Equal(udtMeas.Cb - udtSetting.BNeckDepth, dLength, 3)
+            Finally
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        ''' <summary>
         ''' The Shoulder Gore jumpsuit's side front (102) and side back (105) go on from the top to the pants at the waist (0),
         ''' the Classic's and the Dolman's: each end there of a piece or allowance line meets another line of its colour, as the
         ''' No Darts jumpsuit's do.
