@@ -775,8 +775,8 @@ Module modNecklineShapesFront
     End Sub
 
     ''' <summary>
-    ''' Draws the side leg from the neck point to a corner, then a level leg to CF. Only the side
-    ''' leg counts in gdFNeckLength, and gdpFNeckPt is not updated.
+    ''' Draws the side leg from the neck point to a corner, then a level leg to CF. Both legs
+    ''' count in gdFNeckLength, and gdpFNeckPt is not updated.
     ''' </summary>
     Friend Sub DrawSquareNeckline(ByVal FUDartPoint As Point2d, _
                                   ByVal FNeckPt As Point2d, _
@@ -815,6 +815,7 @@ Module modNecklineShapesFront
                 LinePt(FUDartPoint, dpP1, LegLength, SideDartAngle, dpP1)
         End Select
         AddLineBP(dpP0, dpP1)
+        gdFNeckLength = gdFNeckLength + LINELENGTH(dpP0, dpP1)
 
         If udtStyle.CFBoxPleat Then
             If giComponentFlag <> 2 Then
