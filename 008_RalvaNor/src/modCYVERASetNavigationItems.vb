@@ -147,8 +147,23 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Back Closure"
                 ElseIf udtCount.WaistFit = True Then
                     gsCurrentNav = "Waist Fit"
+                ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Then
+                    gsCurrentNav = "Sleeve Length"
+                ElseIf udtCount.SleeveStyle = True Then
+                    gsCurrentNav = "Sleeve Style"
+                ElseIf udtCount.CollarStyle = True Then
+                    gsCurrentNav = "Collar Style"
                 ElseIf udtCount.HemlineSweep = True Then
                     gsCurrentNav = "Hemline Sweep"
+                ElseIf udtCount.HemShape = True Then
+                    gsCurrentNav = "Hem Shape"
+                ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                    gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             ' From the yoke seam page the chain picks up at the darts. This is the same order as
             ' after "Style", minus the center back and yoke pages.
@@ -171,8 +186,23 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Back Closure"
                 ElseIf udtCount.WaistFit = True Then
                     gsCurrentNav = "Waist Fit"
+                ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Then
+                    gsCurrentNav = "Sleeve Length"
+                ElseIf udtCount.SleeveStyle = True Then
+                    gsCurrentNav = "Sleeve Style"
+                ElseIf udtCount.CollarStyle = True Then
+                    gsCurrentNav = "Collar Style"
                 ElseIf udtCount.HemlineSweep = True Then
                     gsCurrentNav = "Hemline Sweep"
+                ElseIf udtCount.HemShape = True Then
+                    gsCurrentNav = "Hem Shape"
+                ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                    gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             ' Reached only by Dolman and Kimono styles coming from "Style". The chain continues at
             ' the darts.
@@ -195,8 +225,23 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Back Closure"
                 ElseIf udtCount.WaistFit = True Then
                     gsCurrentNav = "Waist Fit"
+                ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Then
+                    gsCurrentNav = "Sleeve Length"
+                ElseIf udtCount.SleeveStyle = True Then
+                    gsCurrentNav = "Sleeve Style"
+                ElseIf udtCount.CollarStyle = True Then
+                    gsCurrentNav = "Collar Style"
                 ElseIf udtCount.HemlineSweep = True Then
                     gsCurrentNav = "Hemline Sweep"
+                ElseIf udtCount.HemShape = True Then
+                    gsCurrentNav = "Hem Shape"
+                ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                    gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             ' Reached only by the Peplum style coming from "Style". From here the order continues
             ' at the darts as for other tops.
@@ -219,8 +264,23 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Back Closure"
                 ElseIf udtCount.WaistFit = True Then
                     gsCurrentNav = "Waist Fit"
+                ElseIf udtStyleText.UStyle = "Dolman" Or udtStyleText.UStyle = "Kimono" Or udtStyleText.UStyle = "Peasant" Then
+                    gsCurrentNav = "Sleeve Length"
+                ElseIf udtCount.SleeveStyle = True Then
+                    gsCurrentNav = "Sleeve Style"
+                ElseIf udtCount.CollarStyle = True Then
+                    gsCurrentNav = "Collar Style"
                 ElseIf udtCount.HemlineSweep = True Then
                     gsCurrentNav = "Hemline Sweep"
+                ElseIf udtCount.HemShape = True Then
+                    gsCurrentNav = "Hem Shape"
+                ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
+                    gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             ' From here on, each Case repeats the tail of the main order, starting just after its
             ' own page. A page is never followed by one that comes earlier in the order.
@@ -253,6 +313,11 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Hem Shape"
                 ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                     gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             Case "Back Darts"
                 If udtCount.NumFTorsoDarts = True Then
@@ -281,6 +346,11 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Hem Shape"
                 ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                     gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             Case "Number Front Torso Darts"
                 If udtCount.NumBTorsoDarts = True Then
@@ -307,6 +377,11 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Hem Shape"
                 ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                     gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             Case "Number Back Torso Darts"
                 If udtCount.FNeck = True Then
@@ -331,6 +406,11 @@ Module modCYVERASetNavigationItems
                     gsCurrentNav = "Hem Shape"
                 ElseIf udtCount.HemlineTreatment = True And udtStyle.HemShape = 1 Then
                     gsCurrentNav = "Hemline Treatment"
+                ElseIf giGarmentType = 4 And udtCount.SheathLenOption = True Then
+                    gsCurrentNav = "Jacket Length"
+                Else
+                    gsCurrentNav = "Integrated Pocket"
+                    navNext.Enabled = False
                 End If
             Case "Front Neckline"
                 If udtCount.BNeck = True Then
