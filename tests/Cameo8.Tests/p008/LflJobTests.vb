@@ -200,6 +200,35 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Job 5: a men's yoked shirt with no yoke picked goes on from Yokes to Sleeve Style.</summary>
+        <Fact>
+        Public Sub DesignerMensYokedShirtGoesOnToSleeveStyle()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmMDesigner"
+                    GarmentToolbars("tbHome")
+                    LflStart.Forms.frmWelcome.btnMen.PerformClick()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmMDesigner
+                    frm.mnuGarment.LinksPersistInfo.Select(Function(l) l.Item).First(Function(i) CInt(i.Tag) = gnSHIRT).PerformClick()
+                    udtCount = New NewStyleCount
+                    udtCount.Yoke = True
+                    udtCount.SleeveStyle = True
+
+                    Dim lSteps As New List(Of String)
+                    LflHelpTests.RunAnsweringDialogs(
+                        Sub()
+                            For i As Integer = 1 To 3
+                                If gsCurrentNav = "Sleeve Style" Then Exit For
+                                frm.btnNext.PerformClick()
+                                lSteps.Add(gsCurrentNav)
+                            Next
+                        End Sub)
+
+                    Assert.Equal({"Yokes", "Sleeve Style"}, lSteps)
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Job 5: a jumpsuit whose only design step is the back neckline goes on from Back
         ''' Neckline to Integrated Pocket.
