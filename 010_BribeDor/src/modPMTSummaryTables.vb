@@ -752,6 +752,16 @@ Module modPMTSummaryTables
                 AddTableCells(NewTable, x, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
+            ' Styles without a Closure row leave row 0 unfilled, so it is removed when later rows
+            ' were added.
+            Select Case udtStyleText.LStyle
+                Case "Tights", "Bikini Briefs", "Running Shorts", "Boxers"
+                    If x > 0 Then
+                        NewTable.Rows(0).Delete()
+                        x -= 1
+                    End If
+            End Select
+
             NewTable.BeginUpdate()
             For y = 0 To x
                 For z = 0 To iColCount
