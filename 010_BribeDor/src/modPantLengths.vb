@@ -1639,7 +1639,7 @@ Module modPantLengths
             CuffWidth = udtSetting.SleeveCuffWidth
         End If
         Call modCalculations.Locate(LeftBot, LeftTop, CuffWidth, P0)
-        dpP1.X = dpP0.X - CuffWidth
+        dpP1.X = LeftBot.X - CuffWidth
         dpP1.Y = LeftBot.Y
         dAngle = modCalculations.CalcAngle(LeftBot, P0, dpP1)
         ' The angle between the seam direction and the level reference is doubled, which puts the
@@ -2393,7 +2393,7 @@ Module modPantLengths
                 gActiveCAD.SetColor(-1, colLSBack)
                 dpP0.X = DartPt1.X
                 dpP0.Y = Ss.Y
-                If udtStyle.PantsHemline > 0 Then
+                If udtStyle.PantsHemline = 2 Then
                     Call modFunctionCalls.AddLineBP(Ss, dpP0)
                 Else
                     Call modMarkings.DrawHemline(Ss, dpP0)
@@ -2744,7 +2744,7 @@ Module modPantLengths
             Inseam.Y = P0.Y
             Ss.X = Inseam.X - FHem
             Ss.Y = Inseam.Y
-            dpP0.X = -(FHip - FGrain - (FHem / 2) - udtSetting.KneeCir)
+            dpP0.X = -(FHip - FGrain + (FHem / 2) + udtSetting.KneeCir)
             dpP0.Y = -udtSetting.KneeDepth
             ' gdPantSsLength is set only on this branch; the short branch below leaves it
             ' unchanged.
