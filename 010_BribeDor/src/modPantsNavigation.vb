@@ -414,9 +414,9 @@ Module modPantsNavigation
                 Select Case udtStyle.LClosure
                     Case 0, 11
 
-                        udtStyle.LClosure = 0
+                        udtStyle.LClosure = 3
 
-                        udtStyleText.LClosure = "No Closure"
+                        udtStyleText.LClosure = "Front Zipper"
                         LClosureBtns(udtStyle.LClosure).Checked = True
 
                 End Select
@@ -438,9 +438,9 @@ Module modPantsNavigation
                 Select Case udtStyle.LClosure
                     Case 0, 11
 
-                        udtStyle.LClosure = 0
+                        udtStyle.LClosure = 3
 
-                        udtStyleText.LClosure = "No Closure"
+                        udtStyleText.LClosure = "Front Zipper"
                         LClosureBtns(udtStyle.LClosure).Checked = True
 
                 End Select
