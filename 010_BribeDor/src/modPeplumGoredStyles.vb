@@ -660,10 +660,10 @@ Module modPeplumGoredStyles
 
         'Get the Leg Length of the Right Dart
         LegLength = gdFShLth / 2 + udtSetting.ShoulderDartPos
-        ' The dart leg is measured along the back neck to shoulder line from the global points,
-        ' not the adjusted ShoulderPt. For example, with gdFShLth 5 and ShoulderDartPos 0.5, the
+        ' The dart leg is measured along the back neck to shoulder line toward the adjusted
+        ' ShoulderPt. For example, with gdFShLth 5 and ShoulderDartPos 0.5, the
         ' point lies 3 from the neck.
-        Locate(gdpBNeckPt, gdpBShldPt, LegLength, ShoulderLeft)
+        Locate(NeckPt, ShoulderPt, LegLength, ShoulderLeft)
         '****************************************************************************
         'Add the Back Shoulder Line and Form the Shoulder Dart
         AddLineBP(NeckPt, ShoulderLeft)
