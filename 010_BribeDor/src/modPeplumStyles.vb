@@ -353,9 +353,9 @@ Module modPeplumStyles
     Friend Sub StraightPeplumBack(ByVal BSideWaist As Point2d, ByVal BHip As Double)
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
-        ' This local Integer shadows the module's BackFinLength, so it holds a whole number. The
+        ' This local Double shadows the module's BackFinLength. The
         ' module value set in PeplumBack, which BeltBack uses, is not changed.
-        Dim BackFinLength As Integer = -(udtSetting.FinLength)
+        Dim BackFinLength As Double = -(udtSetting.FinLength)
         HemAllowance = udtSetting.SeamAll
         If udtStyleText.PeplumStyle = "Split" Then
             BackFinLength += 2
@@ -735,8 +735,8 @@ Module modPeplumStyles
     End Sub
 
     ''' <summary>
-    ''' Draws the back belt on layer 145. It reads BackFinLength and gdBackXOffset as set by
-    ''' PeplumBack, which calls it after both are set.
+    ''' Draws the back belt on layer 145. It reads gdBackXOffset as set by PeplumBack, which calls
+    ''' it after that is set.
     ''' </summary>
     Friend Sub BeltBack()
         gActiveCAD.SetLayer(-1, 145)
@@ -776,30 +776,30 @@ Module modPeplumStyles
             Select Case udtStyle.BClosure
                 Case 3, 4
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = BackFinLength
+                    dpP0.Y = BeltWidth
                     dpP1.X = -gdBodyWidth
-                    dpP1.Y = udtSetting.RaiseWaist
+                    dpP1.Y = 0
                     DrawCB(dpP0, dpP1)
                     dpP0.X = -(gdBodyWidth + BExtension)
-                    dpP0.Y = udtSetting.RaiseWaist
+                    dpP0.Y = 0
                     dpP1.X = -(gdBodyWidth + BExtension)
-                    dpP1.Y = BackFinLength
+                    dpP1.Y = BeltWidth
                     AddLineBP(dpP0, dpP1)
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = udtSetting.RaiseWaist
+                    dpP0.Y = 0
                     dpP1.X = -(gdBodyWidth + BExtension)
-                    dpP1.Y = udtSetting.RaiseWaist
+                    dpP1.Y = 0
                     AddLineBP(dpP0, dpP1)
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = BackFinLength
+                    dpP0.Y = BeltWidth
                     dpP1.X = -(gdBodyWidth + BExtension)
-                    dpP1.Y = BackFinLength
+                    dpP1.Y = BeltWidth
                     AddLineBP(dpP0, dpP1)
                 Case 1, 2
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = BackFinLength
+                    dpP0.Y = BeltWidth
                     dpP1.X = -gdBodyWidth
-                    dpP1.Y = udtSetting.RaiseWaist
+                    dpP1.Y = 0
                     AddLineBP(dpP0, dpP1)
                 Case 0
                     dpP0.X = -gdBodyWidth
