@@ -331,10 +331,9 @@ Module modRaglanStyles
         'Added so that if the arc is larger than length of the body width back,
         'then we wrap the control point in the opposite direction.
         If MidBNeck.X < dpNeckDepth.X Then
-            ' LegLength here still holds the connecting-arc length from RaglanFront, because this
-            ' method only reassigns it further down. Moving this block below that assignment, or
-            ' calling RaglanBack on its own, changes the wrapped midpoint.
-            Call LocatePtArc(dpNeckDepth, dpP1, gdpBNeckPt, -(LegLength / 2), MidBNeck)
+            ' The wrapped midpoint is found with half the back neck arc length, measured in the
+            ' opposite direction along the arc.
+            Call LocatePtArc(dpNeckDepth, dpP1, gdpBNeckPt, -(gdBNeckLength / 2), MidBNeck)
             Call LocatePtArc(gdpBNeckPt, dpP1, dpNeckDepth, -1 / 4, dpP1)
         End If
 
@@ -717,7 +716,7 @@ Module modRaglanStyles
                 dpP1.X = gdpBNeckPt.X + (FChest - 2.5 - udtSetting.NeckWidth)
                 dpP1.Y = FinLength
                 Call AddLineBP(dpP0, dpP1)
-                gdFHemline = LINELENGTH(dpP0, dpP1)
+                gdBHemline = LINELENGTH(dpP0, dpP1)
 
                 dpP0.X = gdpBNeckPt.X + (FChest - 2.5 - udtSetting.NeckWidth)
                 dpP0.Y = gdpBNeckPt.Y - gdpFNeckPt.Y / 2
