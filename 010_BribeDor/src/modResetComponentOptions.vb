@@ -94,7 +94,9 @@ Module modResetComponentOptions
                         Case 10, 12, 16
                             udtStyle.UClosure = eBodice.SingleBreasted
                             udtStyleText.UClosure = "Single Breasted"
-                            UClosureBtns(udtStyle.UClosure).Checked = True
+                            If udtGlobal.InterfaceStyle = 0 Then
+                                UClosureBtns(udtStyle.UClosure).Checked = True
+                            End If
                     End Select
                     udtStyle.FNeckline = 1
                     udtStyleText.FNeckline = "Jewel"
