@@ -62,7 +62,7 @@ Module modSetComponentOptions
 			Case "Gathered"
 				EnableHemTreatment(False)
 				HemBtns(0).Enabled = True
-				HemBtns(100).Enabled = True
+				HemBtns(1).Enabled = True
 				' Only treatments 0 and 1 survive a Gathered peplum; anything higher reverts to 0,
 				' "None".
 				If udtStyle.HemlineTreatment > 1 Then
