@@ -7,10 +7,10 @@ Module modShawlCollars
     'called from Bodice
     Private FHip, BHip As Double
     ''' <summary>
-    ''' CfNeckPt is assigned only in ShawlCollar, ShawlFacing, ShelleyNeckline,
-    ''' ShelleyNecklineFacing and ShawlVestCollar. NotchedShawlCollar, NotchedShawlFacing,
-    ''' WingShawlCollar, WingShawlFacing and BandNeckFacing read it without setting it. One of the
-    ''' setters must therefore have run first, or those pieces start from a stale or zero point.
+    ''' CfNeckPt is assigned only in ShawlCollar, ShawlFacing, NotchedShawlCollar,
+    ''' NotchedShawlFacing, WingShawlCollar, WingShawlFacing, ShelleyNeckline, ShelleyNecklineFacing
+    ''' and ShawlVestCollar. BandNeckFacing reads it without setting it. One of the
+    ''' setters must therefore have run first, or that piece starts from a stale or zero point.
     ''' </summary>
     Private CfNeckPt, CbNeckPt, CbStylePt As Point2d
 
@@ -403,6 +403,8 @@ Module modShawlCollars
 
 
 
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
 
@@ -617,6 +619,8 @@ Module modShawlCollars
         dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth
 
         DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -816,6 +820,8 @@ Module modShawlCollars
         dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth
 
         DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -948,6 +954,8 @@ Module modShawlCollars
         dpP1.X = FExtension
         dpP1.Y = udtMeas.Cf - udtSetting.FNeckDepth
         DrawMarkings(gdpFNeckPt, dpP1)
+        CfNeckPt.X = FExtension
+        CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth
 
         LegLength = LINELENGTH(CfNeckPt, gdpFNeckPt)
         Locate(CfNeckPt, gdpFNeckPt, LegLength + gdBNeckLength, P6)
@@ -1665,11 +1673,6 @@ Module modShawlCollars
                             dpP1.Y = CfNeckPt.Y - FacingFinLength - HemAllowance
                             DrawHemline(dpP0, dpP1)
                         End If
-
-                        dpP1.X = -udtSetting.FacingWidth
-                        dpP1.Y = CfNeckPt.Y
-
-                        AddLineBP(dpP1, P0)
                     Case Else
 
                         AddLineBP(CbStylePt, CfNeckPt)
