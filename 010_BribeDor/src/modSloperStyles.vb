@@ -590,7 +590,7 @@ Module modSloperStyles
 
                         Case "Sweat Pants", "Work Out", "Dojo Pants"
 
-                            SideLength = (udtSetting.PantsFinLength + gdCrotchDepth + udtDefault.CrotchEase) + (udtSetting.WaistbandWidth * 2)
+                            SideLength = (udtSetting.PantsFinLength + gdCrotchDepth + udtSetting.CrotchEase) + (udtSetting.WaistbandWidth * 2)
                             dpP0.X = 0
                             dpP0.Y = -(CFront - SideLength)
                             Call SeparatePieces(197, dpP0)
@@ -907,6 +907,7 @@ Module modSloperStyles
             SloperFShoulderPt.X = -FSw
             SloperFShoulderPt.Y = FShHt
 
+            FinLength = 0
             dpP0.X = 0
             dpP0.Y = FinLength
             dpP1.X = 0
@@ -941,7 +942,7 @@ Module modSloperStyles
             ' shoulder point, and the point serves as the armhole control.
             Call Locate(SloperFShoulderPt, dpP2, (SloperFShoulderPt.Y - FArmDepth.Y) / 2, ArmscyeTop)
             Call LinePt(SloperFShoulderPt, ArmscyeTop, (SloperFShoulderPt.Y - FArmDepth.Y) / 2, -gdRAngle, ArmscyeTop)
-            ArmscyeTop.X = SloperFShoulderPt.X - 0.125
+            ArmscyeTop.X = SloperFShoulderPt.X + 0.125
             dpP0.X = -FShRise
             dpP0.Y = Ff
             AddLineBP(dpP0, SloperFShoulderPt)
@@ -1590,7 +1591,7 @@ Module modSloperStyles
         Call GetPantSloperDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCrotchPt,
         BCrotchPt, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
-        CenterWaist.X = -(udtDefault.FDartPosition + FDart)
+        CenterWaist.X = CfWaistPt.X - (udtDefault.FDartPosition + FDart)
         CenterWaist.Y = CfWaistPt.Y
         LegLength = (LINELENGTH(CenterWaist, FSideWaist) / 3)
 
@@ -1630,7 +1631,7 @@ Module modSloperStyles
         Call GetPantSloperDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCrotchPt,
         BCrotchPt, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
 
-        CenterWaist.X = -(udtDefault.FDartPosition + FDart)
+        CenterWaist.X = CfWaistPt.X - (udtDefault.FDartPosition + FDart)
         CenterWaist.Y = CfWaistPt.Y
         LegLength = (LINELENGTH(CenterWaist, FSideWaist) / 3)
 
