@@ -414,8 +414,7 @@ Module modUnderwear
             dpP2.X = -(gdBodyWidth - (udtSetting.CrotchWidth / 2 + 2.5))
             dpP2.Y = CBack - (BCrotch - 3.625)
             AddArcBP(dpP0, dpP1, dpP2)
-            ' The back leg arc length is stored here, but gdBLegLength is assigned again further
-            ' down.
+            ' The back leg arc length is stored here.
             gdBLegLength = LENGTHOFARC(dpP0, dpP1, dpP2)
 
             gActiveCAD.SetLayer(-1, 132)
@@ -467,9 +466,8 @@ Module modUnderwear
             dpP2.X = -(udtSetting.CrotchWidth / 2 + 2.5)
             dpP2.Y = CFront - (Crotch + 3.625)
             AddArcBP(dpP0, dpP1, dpP2)
-            ' Assigning this replaces the back arc length stored above with the sum of the front
-            ' leg arc and both crotch panel side arcs.
-            gdBLegLength = LENGTHOFARC(dpP0, dpP1, dpP2) + LegLength + TempLegLength
+            ' Front leg total is the sum of the front leg arc and both crotch panel side arcs.
+            gdFLegLength = LENGTHOFARC(dpP0, dpP1, dpP2) + LegLength + TempLegLength
 
             dpP0.X = -6
             dpP0.Y = CFront - 2
