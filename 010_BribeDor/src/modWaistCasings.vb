@@ -382,6 +382,8 @@ Module modWaistCasings
                 'New waist tops
                 Locate(RDart1, CfWaistPt, dWaistHeight, RDartMidPt)
                 LinePt(RDart1, RDartMidPt, dWaistHeight, gdRAngle, RDartMidPt)
+                Locate(LDart1, CfWaistPt, dWaistHeight, LDartMidPt)
+                LinePt(LDart1, LDartMidPt, dWaistHeight, gdRAngle, LDartMidPt)
                 Select Case udtStyle.LWaist
                     Case 3 'Waistband
                         LocateMid(FSideWaist, SsTopPt, SsMidPt)
@@ -519,6 +521,8 @@ Module modWaistCasings
                 Locate(LDart1, CbWaistPt, dWaistHeight, LDartMidPt)
                 ' The left dart top is swung with -gdRAngle, matching the CB end of the back.
                 LinePt(LDart1, LDartMidPt, dWaistHeight, -gdRAngle, LDartMidPt)
+                Locate(RDart1, CbWaistPt, dWaistHeight, RDartMidPt)
+                LinePt(RDart1, RDartMidPt, dWaistHeight, -gdRAngle, RDartMidPt)
                 Select Case udtStyle.LWaist
                     Case 3 'Waistband
                         LocateMid(BSideWaist, SsTopPt, SsMidPt)
@@ -1056,7 +1060,6 @@ Module modWaistCasings
                 ' of 2.
                 If udtSetting.CfExtension <> 0 Or udtStyle.HemlineTreatment > 0 Or udtStyle.HemlineSweep = 2 Then AddLineBP(FSideHem, FPlacketHem)
                 If udtSetting.CfExtension = 0 And udtStyle.HemlineSweep = 1 And udtSetting.SeamAll > 0 Then
-                    If udtSetting.CfExtension <> 0 Or udtStyle.HemlineTreatment > 0 Or udtStyle.HemlineSweep = 2 Then AddLineBP(FSideHem, FPlacketHem)
                     'Straight Sweep sideseam curve on hemline
                     If udtSetting.CfExtension = 0 And udtStyle.HemlineSweep = 1 And udtSetting.SeamAll > 0 Then
                         ' The seam corner is drawn PlacketWidth + SeamAll beyond the side hem and
