@@ -391,7 +391,7 @@ Module modWaistDarts
         dpP0.X = -(FChest - dDartWidth)
         dpP0.Y = FinLength
         dpP1.X = -FChest
-        dpP1.Y = -udtSetting.LBDartLength
+        dpP1.Y = -udtSetting.LFDartLength
         DrawDartLeg(dpP0, dpP1)
 
         gActiveCAD.SetLayer(-1, 100)
@@ -548,8 +548,8 @@ Module modWaistDarts
             BUDartPoint.Y = BUDartPoint.Y - udtSetting.UBDartLength
             BLDartPoint.Y = FinLength
 
-            WaistRightDart.X = BUDartPoint.X - Delta / 2
-            WaistLeftDart.X = BUDartPoint.X + Delta / 2
+            WaistRightDart.X = BUDartPoint.X - BWDart / 2
+            WaistLeftDart.X = BUDartPoint.X + BWDart / 2
             WaistLeftDart.Y = FinLength
             WaistRightDart.Y = FinLength
 
@@ -651,8 +651,8 @@ Module modWaistDarts
             Case 2
                 dDartWidth = udtSetting.DartWidth / 2
         End Select
-        gActiveCAD.SetLayer(-1, 100)
-        gActiveCAD.SetColor(-1, colUFront)
+        gActiveCAD.SetLayer(-1, 102)
+        gActiveCAD.SetColor(-1, colUSFront)
 
         dpP0.X = -FChest
         dpP0.Y = ArmDepth.Y
@@ -668,7 +668,7 @@ Module modWaistDarts
         dpP0.X = -(FChest - dDartWidth)
         dpP0.Y = FinLength
         dpP1.X = -FChest
-        dpP1.Y = -udtSetting.LBDartLength
+        dpP1.Y = -udtSetting.LFDartLength
         DrawDartLeg(dpP0, dpP1)
 
         gActiveCAD.SetLayer(-1, 100)
