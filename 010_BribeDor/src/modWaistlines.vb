@@ -394,10 +394,10 @@ Module modWaistlines
                             dpP0.Y = udtSetting.WaistbandWidth
                             DrawDiamondMarking(dpP0)
                             'Second Belt Loop
-                            dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdFWaistLength / 2) : dpP0.Y = udtSetting.WaistbandWidth
+                            dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - gdBWaistLength / 2) : dpP0.Y = udtSetting.WaistbandWidth
                             DrawDiamondMarking(dpP0)
                             'Third Belt Loop
-                            dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - (gdFWaistLength + gdFWaistLength / 2)) : dpP0.Y = udtSetting.WaistbandWidth
+                            dpP0.X = -((gdFWaistLength + gdBWaistLength) * 2 - (gdBWaistLength + gdBWaistLength / 2)) : dpP0.Y = udtSetting.WaistbandWidth
                             DrawDiamondMarking(dpP0)
                         End If
 
@@ -1521,9 +1521,9 @@ Module modWaistlines
                 dpP0.X = ptBack.X : dpP0.Y = ptBack.Y + 0.5 : DrawCBText(dpP0)
             Case "Side Zipper"
                 'Draw notches at sideseam lines and bottom line
-                LocatePtArc(ptFront, ptSide, ptBack, gdBWaistLength + FExtension, dpP0)
+                LocatePtArc(ptFront, ptSide, ptBack, gdFWaistLength + FExtension, dpP0)
                 dpP1.X = dpP0.X : dpP1.Y = dpP0.Y + 0.25 : DrawNotch(dpP0, dpP1)
-                LocatePtArc(ptBack, ptSide, ptFront, gdFWaistLength, dpP0)
+                LocatePtArc(ptBack, ptSide, ptFront, gdBWaistLength, dpP0)
                 dpP1.X = dpP0.X : dpP1.Y = dpP0.Y + 0.25 : DrawNotch(dpP0, dpP1)
                 'Draw notches at side
                 dpP1.X = ptSide.X : dpP1.Y = udtSetting.WaistbandWidth : DrawNotch(ptSide, dpP1)
