@@ -440,7 +440,7 @@ Module modsetGarmentLengths
                 udtSetting.FinLength = udtDefault.ShirtKneeLen
                 udtStyleText.SkirtLenOption = "Knee"
             Case 3
-                udtSetting.FinLength = udtDefault.ShirtThighLen
+                udtSetting.FinLength = udtDefault.ShirtCalfLen
                 udtStyleText.SkirtLenOption = "Midi"
             Case 4
                 udtSetting.FinLength = udtDefault.ShirtCalfLen
