@@ -267,14 +267,12 @@ Partial Public Class frmAlter
                 ' name: style 1234 with client ClientA gives 1234_ClientA followed by gsFileExt.
                 ' The picture uses the same base name with .png in the MTF reports folder.
                 gsSaveFile = gsFilePath & udtStyle.StyleNum & "_" & gsClientNames(giClientCounter) & gsFileExt
+                ' A successful save stops the Done button from asking about unsaved patterns.
                 bSavePatternFlag = CAD1.SaveLAS(gsSaveFile)
 
                 GetReportsFilePath("MTF", sReportsFilePath, sReportsFileName)
                 sFileName = sReportsFileName & udtStyle.StyleNum & "_" & gsClientNames(giClientCounter) & ".png"
                 gActiveCAD.SaveBitmap(sFileName, lXPixelsPerInch, lYPixelsPerInch)
-
-                ' Setting this stops the Done button from asking about unsaved patterns.
-                bSavePatternFlag = True
 
                 gbGrade = False
                 gbSave = False
@@ -592,7 +590,7 @@ Partial Public Class frmAlter
             'This button is disabled in batch mode.  Just exit is it is pressed.
             '----------------------------------------------------------------------
 
-            If giClientCount <= 1 Then Exit Sub
+            If giClientCount <= 1 Or giClientCounter >= giClientCount - 1 Then Exit Sub
 
             udtGlobal.PatternType = enumPatternTypes.ptChange
             GetPatternFilePath()
