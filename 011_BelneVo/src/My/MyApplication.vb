@@ -66,9 +66,10 @@ Partial Class MyApplication
 
         Catch ex As Exception
             Dim myName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralErrorNoDialog(myName, ex)
-            ' Startup is not cancelled, so the main form still opens after a startup failure and
-            ' the program keeps running.
+            GeneralError(myName, ex)
+            ' Startup is cancelled, so the main form does not open after a startup failure and
+            ' the program closes.
+            e.Cancel = True
             Exit Sub
         End Try
 
