@@ -400,6 +400,7 @@ Public Class frmChangeTags
             ' by index. For 2 (Both), neither option is preset and the user must pick a side.
             optBodySide0.Checked = False
             optBodySide1.Checked = False
+            bSideClickedFlag = False
             optBodySide0.Enabled = True
             optBodySide1.Enabled = True
             sbPatternName.Caption = "Pattern Name: " & udtPatterns.PieceNames(giPieceCounter)
@@ -446,7 +447,8 @@ Public Class frmChangeTags
     ''' becomes 0.5. Typed values not in the list are passed on unchanged.
     ''' </summary>
     Private Sub cboTextHeight_ItemClick(sender As Object, e As EventArgs) Handles cboTextHeight.EditValueChanged
-        Dim dTempHeight As Double = CType(cboTextHeight.EditValue, Double)
+        Dim dTempHeight As Double
+        If Not Double.TryParse(Convert.ToString(cboTextHeight.EditValue), dTempHeight) Then Exit Sub
         Select Case udtGlobal.iUnits
             Case 1
                 Select Case dTempHeight
