@@ -203,8 +203,8 @@ Partial Public Class frmDockerOB
             gActiveCAD.SelectionTool()
 
             lblCmd.Text = ""
-            ' The panel is disposed, not hidden, so it is built again next time it opens.
-            Me.Dispose()
+            ' The panel is closed, not hidden, so it is built again next time it opens.
+            Me.Close()
         End If
     End Sub
 
