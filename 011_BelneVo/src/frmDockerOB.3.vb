@@ -526,7 +526,7 @@ Partial Public Class frmDockerOB
 
             Case "Grade Ref Lines"
 
-                TempColor = objCameo.GEColor
+                TempColor = objCameo.GRColor
                 TempWidth = objCameo.GRWidth
                 TempStyle = objCameo.GRStyle
 
@@ -796,12 +796,12 @@ Partial Public Class frmDockerOB
             ' everything unchanged.
             If iResponse = 2 Then
 
+                ' Setting the type fires cboType_SelectedIndexChanged unless loading, which
+                ' reloads the colour, style and width controls from objCameo for that kind before
+                ' the two lines below.
+                cboType.SelectedIndex = Obj.Type
                 cboColorEdit.Color = Obj.Color
                 cboStyle.SelectedIndex = GetLineStyle()
-                ' Setting the type fires cboType_SelectedIndexChanged unless loading, which
-                ' reloads the colour, style and width controls from objCameo for that kind after
-                ' the two lines above.
-                cboType.SelectedIndex = Obj.Type
 
                 Select Case Obj.Width
 
