@@ -139,7 +139,14 @@ Partial Public Class frmDockerOB
 
             ' An offset is required only when more than one copy is placed; a single copy places
             ' no offset.
-            If CInt(txtYPCopies.Text) > 1 Then
+            Dim iCopies As Integer
+            If Not Integer.TryParse(txtYPCopies.Text, iCopies) AndAlso txtYPCopies.Enabled Then
+                sMsg = "Please enter the number of copies."
+                iResponse = CustomBox(sMsg, 1)
+                txtYPCopies.Select()
+                Exit Sub
+            End If
+            If iCopies > 1 Then
                 If txtYPOffset.Text = "" Then
                     sMsg = "Please enter an offset distance."
                     iResponse = CustomBox(sMsg, 1)
@@ -315,6 +322,7 @@ Partial Public Class frmDockerOB
 
     Private Sub cmdSizeSelect_Click(sender As Object, e As EventArgs) Handles cmdSizeSelect.Click
         If bIsLoading Then Return
+        If lstSizes.SelectedIndex < 0 Then Return
 
         ' Filters on the size layer alone; every other filter field is -1.
         gActiveCAD.SetSelectionFilter(-1, lstSizes.SelectedIndex + 50, -1, -1, -1)
@@ -334,6 +342,7 @@ Partial Public Class frmDockerOB
 
     Private Sub cmdSizeHide_Click(sender As Object, e As EventArgs) Handles cmdSizeHide.Click
         If bIsLoading Then Return
+        If lstSizes.SelectedIndex < 0 Then Return
 
         gActiveCAD.SetLayerDisplay(lstSizes.SelectedIndex + 50, False)
         LoadSizeManager()
@@ -552,7 +561,7 @@ Partial Public Class frmDockerOB
     ''' Any checkbox change sets all layers again from the current check states, so the handler does
     ''' not need to know which box fired.
     ''' </summary>
-    Private Sub chkOM0_CheckedChanged(sender As Object, e As EventArgs) Handles chkOM0.CheckedChanged, chkOM14.CheckedChanged, chkOM1.CheckedChanged, chkOM2.CheckedChanged, chkOM3.CheckedChanged, chkOM4.CheckedChanged, chkOM5.CheckedChanged, chkOM6.CheckedChanged, chkOM7.CheckedChanged, chkOM8.CheckedChanged, chkOM9.CheckedChanged, chkOM10.CheckedChanged
+    Private Sub chkOM0_CheckedChanged(sender As Object, e As EventArgs) Handles chkOM0.CheckedChanged, chkOM14.CheckedChanged, chkOM1.CheckedChanged, chkOM2.CheckedChanged, chkOM3.CheckedChanged, chkOM4.CheckedChanged, chkOM5.CheckedChanged, chkOM6.CheckedChanged, chkOM7.CheckedChanged, chkOM8.CheckedChanged, chkOM9.CheckedChanged, chkOM10.CheckedChanged, chkOM15.CheckedChanged
         gActiveCAD.SetLayerDisplay(1, chkOM0.Checked)    'foldline
         gActiveCAD.SetLayerDisplay(14, chkOM1.Checked)   'sewline
         gActiveCAD.SetLayerDisplay(8, chkOM2.Checked)    'cutline
