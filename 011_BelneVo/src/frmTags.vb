@@ -83,6 +83,7 @@ Public Class frmTags
                 iResponse = CustomBox(sMsg, 1)
                 Me.Dispose()
                 frmTagsSetup.Show()
+                Exit Sub
             End If
 
             ' Purging runs after the deletes above so the erased objects and unused symbols are
@@ -389,7 +390,6 @@ Public Class frmTags
     End Sub
 
     Private Sub btnDone_ItemClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDone.ItemClick
-        giPieceCounter = 0
         Try
 
             ' Outside retail mode the form closes without asking. A CustomBox result of 2 is the
@@ -406,9 +406,11 @@ Public Class frmTags
                 gbLabels = False
                 gbSkip = False
 
+                giPieceCounter = 0
                 Me.Dispose()
                 gsFormFlag = "frmWelcome"
                 ShowForm()
+                Exit Sub
             End If
 
             Select Case iResponse
@@ -421,6 +423,7 @@ Public Class frmTags
                     gbLabels = False
                     gbSkip = False
 
+                    giPieceCounter = 0
                     Me.Dispose()
                     gsFormFlag = "frmWelcome"
                     ShowForm()
