@@ -48,6 +48,8 @@ Module modGradeCGRStyles
 
         Dim dr As DataRow
         Dim bEof As Boolean = False
+        Array.Clear(XCoor1, 0, XCoor1.Length)
+        Array.Clear(YCoor1, 0, YCoor1.Length)
         RuleNo = gActiveCAD.GetXData(EHandle, 1)
         Try
             'Building the query to get the grade rule coordinates for the chart
@@ -58,7 +60,7 @@ Module modGradeCGRStyles
             'Fill the DataAdapter and run the query
             da.Fill(dt)
 
-            ' With no matching rows the arrays keep the previous entity's offsets. With several X
+            ' With no matching rows the offsets stay 0. With several X
             ' or Y rows each writes the same element and the last one wins.
             For Each dr In dt.Rows
                 'Determining if the value is an X or a Y coordinate
@@ -91,6 +93,8 @@ Module modGradeCGRStyles
         Dim RuleNo As Integer
         Dim sSQL As String
         Dim dt As New DataTable
+        Array.Clear(XCoor2, 0, XCoor2.Length)
+        Array.Clear(YCoor2, 0, YCoor2.Length)
         RuleNo = gActiveCAD.GetXData(EHandle, 2)
         Try
             'Building the query to get the grade rule coordinates for the chart
@@ -131,6 +135,8 @@ Module modGradeCGRStyles
         Dim RuleNo As Integer
         Dim sSQL As String
         Dim dt As New DataTable
+        Array.Clear(XCoor3, 0, XCoor3.Length)
+        Array.Clear(YCoor3, 0, YCoor3.Length)
         RuleNo = gActiveCAD.GetXData(EHandle, 3)
         Try
             'Building the query to get the grade rule coordinates for the chart
