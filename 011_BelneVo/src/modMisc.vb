@@ -111,7 +111,6 @@ Module modMisc
                         End If
                     End If
 
-                    glEHandle = I
                     bRet = gActiveCAD.Next(glEHandle)
                 Loop
 
