@@ -623,13 +623,18 @@ Module modSYSCADMouseEvents
 
         Select Case glCurrUserTool
             ' Notches, Symbols, Rotate and tool 2229 keep their panel open when a tool completes.
-            ' Every other tool closes frmDocker once the completed command matches glToolID.
+            ' Every other tool closes its docker form once the completed command matches glToolID.
             Case 2150, 2182, 2190, 2229
 
             Case Else
                 If CmdID = glToolID Then
-                    frmDocker.Dispose()
-                    frmDocker = Nothing
+                    Select Case glCurrUserTool
+                        Case 1056, 1067, 1073, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228
+                            frmDockerOB.Dispose()
+                        Case Else
+                            frmDocker.Dispose()
+                            frmDocker = Nothing
+                    End Select
                     lblCmd.Text = ""
                     gActiveCAD.RedrawTool()
                     ' The finished tool moves to glPrevUserTool and 0 becomes the current tool.
