@@ -360,7 +360,7 @@ Module modSYSMeasuresForm
             Try
 
                 ' Check that chart name entered
-                If frmMeasure.txtChartName.Text = String.Empty Then
+                If Trim(frmMeasure.txtChartName.Text) = String.Empty Then
                     sMsg = "Please enter a chart name."
                     CustomBox(sMsg, 1)
                     Exit Sub
@@ -992,9 +992,9 @@ Module modSYSMeasuresForm
         txtMeasure(8).Text = Math.Round(CDbl(txtMeasure(8).Text) / 2.54, 2).ToString
         txtMeasure(10).Text = Math.Round(CDbl(txtMeasure(10).Text) / 2.54, 2).ToString
         txtMeasure(11).Text = Math.Round(CDbl(txtMeasure(11).Text) / 2.54, 2).ToString
-        ' The text is first read with CInt, which rounds any decimals away, so 68.5 is read as 68.
+        ' The text is read with CDbl, so any decimals are kept.
         ' It is then multiplied by 2.2 and kept whole: 68 becomes 150 (149.6 rounded).
-        txtMeasure(23).Text = CInt(CInt(txtMeasure(23).Text) * 2.2).ToString
+        txtMeasure(23).Text = CInt(CDbl(txtMeasure(23).Text) * 2.2).ToString
 
     End Sub
 
