@@ -588,6 +588,13 @@ MEAS3D: 'Add modules which deal with bust measurements
                 AddTableCells(tbl, lRow, "StepLabel", "TableBodyStyle", sLabel, BodyData)
             End If
 
+            ' Row 0 is filled only by the top length row. When it was skipped and later rows exist,
+            ' remove the unused first row.
+            If Not (udtOptionalChart.ShortLength <> Nothing Or bBlankTable = True) And lRow > 0 Then
+                tbl.Rows(0).Delete()
+                lRow -= 1
+            End If
+
             'Format the table
             tbl.BeginUpdate()
             ' iTotalRows becomes the last row index and iNumCells (1) the last column index. Here
