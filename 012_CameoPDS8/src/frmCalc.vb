@@ -59,6 +59,10 @@ Public Class frmCalc
     End Sub
 
     Private Sub btnPeriod_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPeriod.Click
+        If clearDisplay Then
+            lblDisplay.Text = String.Empty
+            clearDisplay = False
+        End If
         ' Only one decimal point is allowed in the display.
         If lblDisplay.Text.IndexOf(".") >= 0 Then
             btnEquals.Focus()
@@ -78,8 +82,8 @@ Public Class frmCalc
     Private Sub btnEquals_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEquals.Click
         Dim result As Double
 
-        Operand2 = Convert.ToDouble(lblDisplay.Text)
         Try
+            Operand2 = Convert.ToDouble(lblDisplay.Text)
             ' If no operator has been chosen, no case matches and the result shows 0.
             Select Case MathOperator
                 Case "+"
