@@ -25,6 +25,7 @@ Public Class frmCalcScale
                     Me.Location = New Point(500, 500)
                 Else
                     'set to the last saved location
+                    Me.StartPosition = FormStartPosition.Manual
                     Me.Location = udtFormSettings.formDockerPt
                 End If
             End If
@@ -52,6 +53,11 @@ Public Class frmCalcScale
                 ' Dividing both lengths by dUnits cancels in the ratio.
                 dTo = (CDbl(txtScaleTo.Text) / udtGlobal.dUnits)
                 d = (CDbl(txtScaleFrom.Text) / udtGlobal.dUnits)
+                If d = 0 Then
+                    sMsg = "Please enter a non-zero length to scale from."
+                    CustomBox(sMsg, vbOK)
+                    Exit Sub
+                End If
                 ' Equal lengths stay in case 1 with dCalcScale 0, giving factor 1.
                 If d < dTo Then
                     iCase = 2
