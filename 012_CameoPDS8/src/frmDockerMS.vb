@@ -71,11 +71,11 @@ Public Class frmDockerMS
                 End Select
 
             ' Esc returns the main window to the selection tool, clears the command text and
-            ' disposes this form.
+            ' closes this form.
             Case ChrW(27) 'ESC
                 gActiveCAD.SelectionTool()
                 lblCmd.Text = String.Empty
-                Me.Dispose()
+                Me.Close()
         End Select
     End Sub
 
