@@ -130,7 +130,7 @@ Partial Public Class frmDockerOB
         TempColor = cboColorEdit.EditValue
 
         ' White is refused and both the held colour and the colour box are reset to black.
-        If TempColor = Color.White Or (Obj.Color.R = 255 And Obj.Color.G = 255 And Obj.Color.B = 255) Then
+        If TempColor = Color.White Or (TempColor.R = 255 And TempColor.G = 255 And TempColor.B = 255) Then
             iResponse = CustomBox("Please choose a color other than white.", 1)
             TempColor = Color.Black
             cboColorEdit.EditValue = Color.Black
