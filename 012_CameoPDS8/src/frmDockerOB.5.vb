@@ -386,7 +386,7 @@ Partial Public Class frmDockerOB
         End If
     End Sub
 
-    Private Sub chkOM0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOM14.CheckedChanged, chkOM0.CheckedChanged, chkOM1.CheckedChanged, chkOM2.CheckedChanged, chkOM3.CheckedChanged, chkOM4.CheckedChanged, chkOM5.CheckedChanged, chkOM6.CheckedChanged, chkOM7.CheckedChanged, chkOM8.CheckedChanged, chkOM9.CheckedChanged, chkOM10.CheckedChanged
+    Private Sub chkOM0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOM15.CheckedChanged, chkOM14.CheckedChanged, chkOM0.CheckedChanged, chkOM1.CheckedChanged, chkOM2.CheckedChanged, chkOM3.CheckedChanged, chkOM4.CheckedChanged, chkOM5.CheckedChanged, chkOM6.CheckedChanged, chkOM7.CheckedChanged, chkOM8.CheckedChanged, chkOM9.CheckedChanged, chkOM10.CheckedChanged
         ' Every layer is set again from its box on any change, so one shared handler keeps the
         ' display in step with all the boxes.
         gActiveCAD.SetLayerDisplay(1, chkOM0.Checked)
