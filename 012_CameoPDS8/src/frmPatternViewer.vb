@@ -90,6 +90,7 @@ Public Class frmPatternViewer
         Dim IpI As Point2d
 
         Try
+            Dim sClient As String = lstClients.Text
             ' The viewer is disposed before the main drawing is loaded.
             Me.Dispose()
 
@@ -113,7 +114,7 @@ Public Class frmPatternViewer
                         Case ePType.bClients
                             udtGlobal.PatternType = 5
                             GetPatternFilePath()
-                            sFile = gsFilePath & lstClients.Text & gsFileExt
+                            sFile = gsFilePath & sClient & gsFileExt
                             If System.IO.File.Exists(sFile) = True Then
                                 bSuccess = gActiveCAD.LoadLAS(sFile)
                             End If
@@ -158,6 +159,20 @@ Public Class frmPatternViewer
 
                 Else
                     'has changed existing drawing
+                    Select Case iPatternType
+                        Case ePType.bPatterns
+                            udtGlobal.PatternType = 1
+                            GetPatternFilePath()
+                            sFile = gsFilePath & udtStyle.StyleNum & gsFileExt
+                        Case ePType.bClients
+                            udtGlobal.PatternType = 5
+                            GetPatternFilePath()
+                            sFile = gsFilePath & sClient & gsFileExt
+                        Case ePType.bGraded
+                            udtGlobal.PatternType = 4
+                            GetPatternFilePath()
+                            sFile = gsFilePath & udtStyle.StyleNum & gsFileExt
+                    End Select
                     bSuccess = gActiveCAD.SelectAll
                     gActiveCAD.ZoomSelectedTool()
                     GetCurrentZoomBP(LowerLeft, UpperRight)
@@ -177,7 +192,7 @@ Public Class frmPatternViewer
                     Case ePType.bClients
                         udtGlobal.PatternType = 5
                         GetPatternFilePath()
-                        sFile = gsFilePath & lstClients.Text & gsFileExt
+                        sFile = gsFilePath & sClient & gsFileExt
                         bSuccess = gActiveCAD.LoadLAS(sFile)
                     Case ePType.bGraded
                         udtGlobal.PatternType = 4
@@ -290,7 +305,7 @@ Public Class frmPatternViewer
                     For i = 0 To udtPatterns.NumPieces - 1
                         SetPatternTree(i)
                     Next
-                    tvPatterns.SelectedNode = tvPatterns.Nodes(0)
+                    If tvPatterns.Nodes.Count > 0 Then tvPatterns.SelectedNode = tvPatterns.Nodes(0)
                 End If
 
                 Dim sFile As String
