@@ -156,15 +156,18 @@ Module modCommands
                         ' 2 is the confirming answer of the two-button box. Any other answer
                         ' leaves the drawing unchanged, and the status text is still cleared.
                         If iResponse = 2 Then
-                            ' Only the first selected object's symbol definition has its
+                            ' Each selected object's symbol definition has its
                             ' no-explode flag cleared before ExplodeTool runs on the whole
                             ' selection.
                             bReturnVal = gActiveCAD.FirstSelected(lEHandle0)
                             If bReturnVal Then
-                                Dim sSymName As String = gActiveCAD.GetSymbolName(lEHandle0)
-                                If Not sSymName = String.Empty Then
-                                    gActiveCAD.SetDoNotExplodeDef(sSymName, False) 'Make sure symbols are allowed to be exploded for ungroup command
-                                End If
+                                Do While bReturnVal
+                                    Dim sSymName As String = gActiveCAD.GetSymbolName(lEHandle0)
+                                    If Not sSymName = String.Empty Then
+                                        gActiveCAD.SetDoNotExplodeDef(sSymName, False) 'Make sure symbols are allowed to be exploded for ungroup command
+                                    End If
+                                    bReturnVal = gActiveCAD.NextSelected(lEHandle0)
+                                Loop
                                 gActiveCAD.ExplodeTool()
                                 gActiveCAD.UnloadUnusedSymbolDefinitions()
                             End If
