@@ -754,10 +754,10 @@ NextChangeSymbolObject:
 
             bRetVal = gActiveCAD.FirstSelected(lEntHandle)
             Dim iSection As Integer = 46
-            bRetVal = gActiveCAD.SetXData(lEntHandle, 5, iSection)
             'need to set the layer and color of all objects to what they were before.
             Do While (bRetVal)
 
+                gActiveCAD.SetXData(lEntHandle, 5, iSection)
                 gActiveCAD.SetLayer(lEntHandle, 8)
 
                 gActiveCAD.SetColor(lEntHandle, colInternalLine)
@@ -1039,6 +1039,12 @@ NextChangeSymbolObject:
         Dim bRetVal As Boolean
 
         Try
+
+            If Not IsNumeric(CType(frmDocker.txtSL, TextBox).Text) Then
+                sMsg = "Please enter the seam allowance."
+                CustomBox(sMsg, 1)
+                Exit Sub
+            End If
 
             Dim dSLDist As Double = CType(CType(frmDocker.txtSL, TextBox).Text, Double) / udtGlobal.dUnits
 
@@ -1575,7 +1581,7 @@ NextChangeSymbolObject:
             'set the current object properties back
             gActiveCAD.SetLayer(-1, Obj.Layer)
             gActiveCAD.SetColor(-1, Obj.Color)
-            gActiveCAD.SetLineWidth(-1, Obj.Width)
+            gActiveCAD.SetLineWidth(-1, Obj.Width + 1)
             gActiveCAD.SetLineType(-1, Obj.Style)
             frmDockerOB.cmdNTApply.Enabled = False
             lblCmd.Text = String.Empty
