@@ -49,7 +49,7 @@ Module modLocateTools
             ' current tool is set to 0 and the command prompt is emptied.
             Dim bRet As Boolean = gActiveCAD.DeSelectAll()
             gActiveCAD.RedrawTool()
-            glPrevUserTool = glCurrUserTool
+            If glCurrUserTool <> 0 Then glPrevUserTool = glCurrUserTool
             glCurrUserTool = 0
             lblCmd.Text = String.Empty
 
