@@ -202,7 +202,7 @@ Module modNotchTools
                 sNotchName = gActiveCAD.GetFirstSymbolDefName()
 
                 k = 0
-                Do While k <= 100
+                Do While k <= (SymListCount - 1)
                     SymPos = InStr(1, sNotchName, "VNotch", CompareMethod.Text)
                     If (SymPos > 0) Then SymCount = SymCount + 1
                     sTempSymName = "VNotch" & CStr(SymCount)
@@ -437,6 +437,7 @@ Module modNotchTools
                 If bReturnVal = True Then gActiveCAD.SetDoNotExplodeDef(SymName, True)
 
                 gActiveCAD.RedrawTool()
+                NtDist = NtDist + dNtOffset + NDepth
             Next
             gActiveCAD.SetLayer(-1, Obj.Layer)
             gActiveCAD.SetColor(-1, Obj.Color)
@@ -504,6 +505,7 @@ Module modNotchTools
                 If bReturnVal = True Then gActiveCAD.SetDoNotExplodeDef(SymName, True)
 
                 gActiveCAD.RedrawTool()
+                NtDist = NtDist + dNtOffset + NDepth
             Next
             gActiveCAD.SetLayer(-1, Obj.Layer)
             gActiveCAD.SetColor(-1, Obj.Color)
