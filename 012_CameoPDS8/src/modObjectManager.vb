@@ -89,10 +89,10 @@ Module modObjectManager
                 gActiveCAD.FirstSelected(vTempHand)
 
                 'Get the current color of the selected entity
-                lColor = gActiveCAD.GetKind(vTempHand)
+                lColor = gActiveCAD.GetColor(vTempHand)
 
                 'Set Filter
-                bX = gActiveCAD.SetSelectionFilter(lColor, -1, -1, -1, -1)
+                bX = gActiveCAD.SetSelectionFilter(-1, -1, lColor, -1, -1)
 
                 'Make sure it is filtering
                 If bX = True Then gActiveCAD.SetSelectionFilterActive(True)
