@@ -177,9 +177,8 @@ Module modSymbolTools
                 '   Set layer to ensure drawing on Artwork layer
                 '
                 gActiveCAD.SetLayer(-1, CAMLayerType.ArtworkLayer)
-                ' Every Exit Sub below returns before the restore at the end. After a validation
-                ' message, the artwork layer and SymColor therefore stay as the current pen
-                ' settings.
+                ' Every Exit Sub below still passes through the Finally, which restores the pen
+                ' settings from Obj.
                 gActiveCAD.SetColor(-1, SymColor)
                 gActiveCAD.SetLineWidth(-1, Obj.Width)
                 gActiveCAD.SetLineType(-1, 0)
@@ -551,13 +550,14 @@ Module modSymbolTools
             gActiveCAD.DeSelectAll()
             gActiveCAD.RedrawTool()
             '
+        Catch ex As Exception
+            Dim cMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
+            Call GeneralError(cMethodName, ex)
+        Finally
             gActiveCAD.SetLayer(-1, Obj.Layer)
             gActiveCAD.SetColor(-1, Obj.Color)
             gActiveCAD.SetLineWidth(-1, Obj.Width)
             gActiveCAD.SetLineType(-1, Obj.Style)
-        Catch ex As Exception
-            Dim cMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-            Call GeneralError(cMethodName, ex)
         End Try
     End Sub
     ''' <summary>
@@ -825,7 +825,7 @@ Module modSymbolTools
                                 bReturnVal = gActiveCAD.Last(lLastEntity)
                                 bReturnVal = gActiveCAD.SetCurrentEntity(lLastEntity)
                                 bReturnVal = gActiveCAD.SetSelected(lLastEntity, True)
-                                dpP0.X = dpP1.X + dSymOffset
+                                dpP0.X = dpP0.X + (dSymLength + dSymOffset)
                                 dpP1.X = dpP1.X + (dSymLength + dSymOffset)
                         End Select
                 End Select
@@ -1693,6 +1693,11 @@ Module modSymbolTools
                     SymName = gActiveCAD.GetNextSymbolDefName()
                 Next lInStr
 
+                SymName = sSymbolPicked & SymCount
+                bReturnVal = gActiveCAD.SymbolCreateAutoRefPoint(SymName)
+                If bReturnVal Then bReturnVal = gActiveCAD.SetDoNotExplodeDef(SymName, True)
+                gActiveCAD.DeSelectAll()
+                gActiveCAD.RedrawTool()
             Next lTextPos
         Catch ex As Exception
             Dim cMethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
