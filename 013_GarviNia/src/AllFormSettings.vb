@@ -1097,10 +1097,10 @@ Module AllFormSettings
             YokeSeamBtns.Item(5).Enabled = udtStyle.FYoke             '3-20-2020 in or out seam for pants
 
             ' All back closures are enabled first, then closure 4 is disabled when there is a back
-            ' yoke. A stored closure 4 falls back to 0.
+            ' yoke, where a stored closure 4 falls back to 0.
             EnableBackClosures(True)        '8-9-05
             BClosureBtns.Item(4).Enabled = Not udtStyle.BYoke
-            If udtStyle.BClosure = 4 Then           '8-30-07
+            If udtStyle.BClosure = 4 And udtStyle.BYoke = True Then           '8-30-07
                 udtStyle.BClosure = 0
                 udtStyleText.BClosure = "No Closure"
                 BClosureBtns(0).Checked = True      '8-9-05
