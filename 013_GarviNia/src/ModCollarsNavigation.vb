@@ -285,7 +285,7 @@ Module modCollarsNavigation
                     UClosureBtns(FrontClosures.ufNone).Enabled = True
                     UClosureBtns(FrontClosures.ufSide).Enabled = True
                     Select Case udtStyle.UClosure
-                        Case FrontClosures.ufFasteners, FrontClosures.ufCenterHalf, FrontClosures.ufOffCenter, FrontClosures.ufTripleButtons, FrontClosures.ufShoulder
+                        Case FrontClosures.ufFasteners, FrontClosures.ufCenterHalf, FrontClosures.ufOffCenter, FrontClosures.ufTripleButtons, FrontClosures.ufDoubleButtons, FrontClosures.ufShoulder
                             ResetFrontClosureOption()
                     End Select
                     cmbCollar.Enabled = True
@@ -909,10 +909,8 @@ Module modCollarsNavigation
                     lstCollarStyles.Items.Add("No Collar", iCollarIndex)
                     Select Case udtStyle.UClosure
                         Case FrontClosures.ufNone, FrontClosures.ufOffCenter, FrontClosures.ufSide
-                            ' The second term needs BClosure to be bcBack and bcNone at once,
-                            ' which cannot hold, so Binding is added here only when BClosure is
-                            ' bcNone.
-                            If udtStyle.BClosure = BackClosures.bcNone Or udtStyle.BClosure = BackClosures.bcBack And udtStyle.BClosure = BackClosures.bcNone Then lstCollarStyles.Items.Add("Binding", iCollarIndex)
+                            ' Binding is added here when BClosure is bcNone or bcBack.
+                            If udtStyle.BClosure = BackClosures.bcNone Or udtStyle.BClosure = BackClosures.bcBack Then lstCollarStyles.Items.Add("Binding", iCollarIndex)
                     End Select
                     lstCollarStyles.Items.Add("Boat Neck", iCollarIndex)
 
