@@ -219,7 +219,7 @@ Friend Module modSixteenStyles
             CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
             ' This keeps the neck point at least 2 above the bust point, so the neckline never
             ' drops past the dart apex.
-            If (CfNeckPt.Y < FUDartPoint.Y) Then
+            If (CfNeckPt.Y < FUDartPoint.Y + 2) Then
                 CfNeckPt.Y = FUDartPoint.Y + 2
             End If
             CalcNeckline()
@@ -372,8 +372,8 @@ Friend Module modSixteenStyles
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
 
         'Move underarm
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.Y -= udtSetting.Blousing
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
@@ -381,7 +381,7 @@ Friend Module modSixteenStyles
         NeckPt.Y = gdpBNeckPt.Y
         ' This uses gdFShLth from the front routine; it is undefined if the front has not been
         ' drafted.
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
