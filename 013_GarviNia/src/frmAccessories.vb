@@ -99,8 +99,8 @@ Public Class frmAccessories
     End Sub
     Private Sub cmbSeams_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSeams.SelectedIndexChanged
         If bIsLoading Then Exit Sub
-        ' CDbl throws on empty or non-numeric text. SeamAll takes the shown number without
-        ' dividing by dUnits.
+        ' CDbl throws on empty or non-numeric text. SeamAll takes the shown number; for metric
+        ' units SetComboSeamAllowance, run by EnableSettingsByStyle, turns it into inches.
         udtSetting.SeamAll = CDbl(cmbSeams.Text)
         Call EnableSettingsByStyle("Seams")
     End Sub
@@ -275,9 +275,9 @@ Public Class frmAccessories
         Call GarmentToolbars(CStr(e.Item.Tag))
     End Sub
     ''' <summary>
-    ''' This is wired to Click, so a selection changed only by the keyboard does not run it.
+    ''' This is wired to SelectedIndexChanged, so a selection changed by the mouse or the keyboard runs it.
     ''' </summary>
-    Private Sub lstMainStyles_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMainStyles.Click
+    Private Sub lstMainStyles_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMainStyles.SelectedIndexChanged
         If bIsLoading Then Exit Sub
         ' Stop the event from generating too many times
         System.Windows.Forms.Application.DoEvents()
