@@ -8,7 +8,7 @@ Partial Public Class frmEDresses
     Private Sub cmbSleeveFlare_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSleeveFlare.SelectedIndexChanged
 
         If Not bIsLoading Then
-            udtSetting.SleeveFlare = CInt(cmbSleeveFlare.Text) / udtGlobal.dUnits
+            udtSetting.SleeveFlare = CDbl(cmbSleeveFlare.Text) / udtGlobal.dUnits
             EnableCollectionsSettingsByStyle(String.Empty)
         End If
 
