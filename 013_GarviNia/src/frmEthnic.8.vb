@@ -477,7 +477,7 @@ Partial Public Class frmEthnic
         Handles lstSkirtStyle.Click
         If bIsLoading Then Exit Sub
 
-        udtStyleText.LStyle = lstSkirtStyles.Text
+        udtStyleText.LStyle = lstSkirtStyle.Text
         GetEthnicSkirtTag()
         SetCollectionStyleOptions("DressSkirt")
     End Sub
