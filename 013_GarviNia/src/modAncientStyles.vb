@@ -1165,6 +1165,8 @@ Module modAncientStyles
                             DolmanSleeve3(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
                         Case 4
                             DolmanSleeve4(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
+                        Case 5
+                            DolmanSleeve5(FShldArmPt, TopWristPt, BArmDepth, 104, colUBack)
                     End Select
             End Select
             If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, True)
