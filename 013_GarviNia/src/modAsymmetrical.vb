@@ -398,7 +398,8 @@ Module modAsymmetrical
 
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
-            ' FUDartPoint is likewise only filled by Crossover1Front.
+            ' FUDartPoint is filled here for this piece before it is marked.
+            GetFrontDartPoint(FUDartPoint, FLDartPoint)
             CircleMarking(FUDartPoint)
 
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
@@ -455,9 +456,9 @@ Module modAsymmetrical
             dpP0.X = P3R.X + 2
             dpP0.Y = P3R.Y - 1
             dpP1.X = dpP0.X
-            ' FSideHem is not set here either; the grainline end depends on the value left by
-            ' Crossover1Front, or 0 if that never ran.
-            dpP1.Y = FSideHem.Y + 2
+            ' The grainline end sits 2 past the front finished length, the same side hem level
+            ' that Crossover1Front uses.
+            dpP1.Y = FrontFinLength + 2
             DrawGrainline(dpP0, dpP1)
 
             GetLayer(iLayerNum, colLayerColor, 3)
