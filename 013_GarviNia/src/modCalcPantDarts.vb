@@ -652,8 +652,8 @@ Module modCalcPantDarts
         ' scaling, not after it.
         BCrotchExt = BCrotchExt * udtSetting.StretchReduction
 
-        FGrain = ((FHip + FCrotchExt) / 2) * udtSetting.StretchReduction
-        BGrain = (((gdBodyWidth + BCrotchExt) - (gdBodyWidth - BHip)) / 2) * udtSetting.StretchReduction
+        FGrain = (FHip + FCrotchExt) / 2
+        BGrain = ((gdBodyWidth + BCrotchExt) - (gdBodyWidth - BHip)) / 2
 
         FHem = ((udtSetting.PantHemCir / 2) - 0.25) * udtSetting.StretchReduction
         BHem = ((udtSetting.PantHemCir / 2) + 0.25) * udtSetting.StretchReduction
