@@ -47,21 +47,21 @@ Module modCalcRightSideSkirtDarts
 
         GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
 
-        LocateMid(RDart1, LDart1, MidDart1)
-
         RDart1.X = FCwd
         RDart1.Y = CfWaistPt.Y
         DartPt1.X = FCwd + (FDart / 2)
         DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
         LDart1.X = FCwd + FDart
         LDart1.Y = CfWaistPt.Y
+
+        LocateMid(RDart1, LDart1, MidDart1)
         ' FSideWaist comes back with the opposite sign and is flipped to lie on the same side as
         ' the dart.
         FSideWaist.X = -FSideWaist.X
 
         ' LWaist 5 is the high waist and 11 the faced waist. In those styles the waist seam is
         ' drawn as markings, not as a cut line.
-        If udtStyle.LWaist = 5 Then
+        If udtStyle.LWaist = 5 Or udtStyle.LWaist = 11 Then
             DrawMarkings(CfWaistPt, RDart1)
         Else
             AddLineBP(CfWaistPt, RDart1)
@@ -198,7 +198,7 @@ Module modCalcRightSideSkirtDarts
         ' The third dart leg is 0.5 shorter than the first.
         Locate(MidDart3, LDart2, udtSetting.LFDartLength - 0.5, DartPt3)
         LinePt(MidDart3, DartPt3, udtSetting.LFDartLength - 0.5, -gdRAngle, DartPt3)
-        DartPt3.Y = CfWaistPt.Y - (udtSetting.LFDartLength - 0.25)
+        DartPt3.Y = CfWaistPt.Y - (udtSetting.LFDartLength - 0.5)
         ' First Dart '
         If udtStyle.LWaist = 11 Then
             DrawMarkings(CfWaistPt, RDart1)
@@ -307,6 +307,7 @@ Module modCalcRightSideSkirtDarts
     Friend Sub DrawRightTwoBackSkirtDarts()
 
         GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        CalcSkirtDartUptake((FDart), (BDart), SDart)
 
         BSideWaist.X = -(gdBodyWidth + BWaist + SDart)
         LDart1.X = CbWaistPt.X - BCwd
@@ -372,6 +373,7 @@ Module modCalcRightSideSkirtDarts
     End Sub
     Friend Sub DrawRightThreeBackSkirtDarts()
         GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
+        CalcSkirtDartUptake((FDart), (BDart), SDart)
 
         BSideWaist.X = -(gdBodyWidth + BWaist + SDart)
         LDart1.X = CbWaistPt.X - BCwd
