@@ -393,7 +393,6 @@ Continue_Renamed:
     'draw one dart in the middle of the front skirt
     Friend Sub DrawOneFrontSkirtDart()
         GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
-        LocateMid(RDart1, LDart1, MidDart1)
 
         ' The front dart is measured leftward from center front. FCwd 3 and FDart 1 put the legs
         ' at X = -3 and -4 and the apex at -3.5, LFDartLength below the center waist.
@@ -403,6 +402,7 @@ Continue_Renamed:
         DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
         LDart1.X = -(FCwd + FDart)
         LDart1.Y = CfWaistPt.Y
+        LocateMid(RDart1, LDart1, MidDart1)
 
         dpP0.X = 0
         dpP0.Y = CfWaistPt.Y
@@ -459,7 +459,6 @@ Continue_Renamed:
 
     Friend Sub DrawOneFrontSkirtXDart()
         GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
-        LocateMid(RDart1, LDart1, MidDart1)
 
         RDart1.X = -FCwd
         RDart1.Y = CfWaistPt.Y
@@ -474,6 +473,7 @@ Continue_Renamed:
         ' length, so both legs are equal. Center front then becomes the other leg.
         LegLength = LINELENGTH(CfWaistPt, DartPt1)
         LinePt(DartPt1, CfWaistPt, LegLength, dAngle, RDart1)
+        LocateMid(CfWaistPt, RDart1, MidDart1)
 
         DrawDartLeg(CfWaistPt, DartPt1)
         DrawDartLeg(DartPt1, RDart1)
@@ -977,8 +977,8 @@ Continue_Renamed:
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, (BDart / 2), LDart2)
         ' Here the second apex is straight below its center, not turned as in the draw routines.
