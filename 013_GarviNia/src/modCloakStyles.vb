@@ -57,7 +57,7 @@ Module modCloakStyles
 					dpP0.Y = CbHem.Y
 					modMarkings.DrawMarkings(CbHem, dpP0)
 					' Centres the fold label along the back edge, 0.5 below the neck.
-					dpP0.x = CbHem.X / 2
+					dpP0.x = (CbNeckPt.X + CbHem.X) / 2
 					dpP0.Y = CbNeckPt.Y - 0.5
 					modLIBGlobals.gsPieceName = "Place on Fold"
 					modFunctionCalls.AddTextBP(dpP0, modLIBGlobals.gsPieceName)
