@@ -351,7 +351,7 @@ Module modClosuresNavigation
                     UClosureBtns(eUClosure.Button).Enabled = False
                     UClosureBtns(eUClosure.ButtonPlacket).Enabled = False
                     Select Case udtStyle.UClosure
-                        Case eUClosure.None, eUClosure.Button, eUClosure.ButtonPlacket
+                        Case eUClosure.None, eUClosure.CenterZipper, eUClosure.Button, eUClosure.ButtonPlacket
                             'can not be zipper
                             udtStyle.UClosure = eUClosure.SingleBreasted
                             udtStyleText.UClosure = "Single Breasted"
