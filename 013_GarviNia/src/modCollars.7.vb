@@ -100,7 +100,7 @@ Partial Module modCollars
         dpP0.Y = 0
         dpP1.X = 0
         dpP1.Y = dCollarWidth
-        LinePt(dpP0, dpP1, dCollarWidth, -45, dpP1)
+        LinePt(dpP0, dpP1, dCollarWidth, DEG2RAD(-45), dpP1)
         Dim dpPtInt As Point2d
         FindInt(dpP0, dpP1, P0, P1, dpPtInt)
         AddLineBP(dpP0, dpPtInt) ' 1
@@ -113,7 +113,7 @@ Partial Module modCollars
         dpP0.Y = 0
         dpP1.X = dWidth
         dpP1.Y = dCollarWidth
-        LinePt(dpP0, dpP1, dCollarWidth, 45, dpP1)
+        LinePt(dpP0, dpP1, dCollarWidth, DEG2RAD(45), dpP1)
         Dim d2PtInt As Point2d
         FindInt(dpP0, dpP1, P0, P1, d2PtInt)
         dpP0.X = dWidth
