@@ -510,8 +510,8 @@ Module modCollarsBackNecklines
 		dCollarHeight = udtSetting.CollarWidth
 
 		'********************draw the collar using given height and length*****************
-		DrawCollarCF(dCollarHeight, dCollarLength, 0, "CB")
-		DrawCollarCB(dCollarHeight, "CF")
+		DrawCollarCF(dCollarHeight, dCollarLength, 0, "CF")
+		DrawCollarCB(dCollarHeight, "CB")
 
 		dpP0.X = 0 'X direction
 		dpP0.Y = 0 'Y direction
