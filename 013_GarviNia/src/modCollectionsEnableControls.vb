@@ -389,8 +389,8 @@ Module modCollectionsEnableControls
                             End Select
 
                     End Select
-                ' The zipper-type check above read BClosure before this reset, so moving the reset
-                ' earlier would change when cmbZipperType is enabled.
+                ' The zipper-type check above read BClosure before this reset, so it is made again
+                ' after the reset below.
                 Case 19
 
                     'Reset Both Front and Back Closure to No Zipper/No Closure
@@ -411,6 +411,8 @@ Module modCollectionsEnableControls
 
 
                     End Select
+
+                    cmbZipperType.Enabled = (udtStyle.UClosure = 3 Or udtStyle.UClosure = 5 Or udtStyle.BClosure = 1)
 
 
             End Select
