@@ -14,12 +14,6 @@ Module modCollectionsEnableFormSettings
             Next intIndex
             modGlobalControls.UClosureBtns(5).Enabled = bEnabled
             modGlobalControls.UClosureBtns(15).Enabled = bEnabled
-            Select Case udtStyle.UClosure
-                Case 1, 2
-                    modGlobalControls.cmbButton.Enabled = True
-                Case Else
-                    modGlobalControls.cmbButton.Enabled = False
-            End Select
             ' Necklines that are not listed also leave the closures as set above.
             Select Case udtStyle.FNeckline
                 Case 1, 2, 4, 6, 22, 23, 33, 35 'No change
@@ -51,6 +45,12 @@ Module modCollectionsEnableFormSettings
                             modGlobalControls.UClosureBtns(udtStyle.UClosure).Checked = True
                         Case Else 'No change
                     End Select
+            End Select
+            Select Case udtStyle.UClosure
+                Case 1, 2
+                    modGlobalControls.cmbButton.Enabled = True
+                Case Else
+                    modGlobalControls.cmbButton.Enabled = False
             End Select
         Catch excError As Exception
             Dim strSource As String
