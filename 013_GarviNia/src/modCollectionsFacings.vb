@@ -20,6 +20,8 @@ Module modCollectionsFacings
 			FExtension = udtSetting.DartPtHorz - 1 + (udtSetting.ButtonWidth / 2 + 0.5)
 			dpP0.X = FExtension
 			dpP0.Y = -(udtSetting.LYokeDepth / 2)
+			CfHem.X = CfNeckPt.X
+			CfHem.Y = -udtSetting.FinLength
 			FindInt(gdpFNeckPt, dpP0, CfNeckPt, CfHem, P0)
 			' CfHem shares P0's X, so the centre front line drops straight down from P0. Hem Y is
 			' negative because it lies below Y = 0.
