@@ -133,8 +133,10 @@ Module modCollectionsHemTreatments
 			giFBodySide = 0
 			GetLayer(iLayerNum, colLayerColor, miFFInsert)
 			Dim tPt As Point2d
-			' CfNeckPt is not recomputed here. It holds whatever DiamondInsetFront last set, so
-			' the tip depends on call order.
+			' CfNeckPt is recomputed here and forced onto X = 0, so the tip does not depend on
+			' call order.
+			GetCfNeckPoint(CfNeckPt)
+			CfNeckPt.X = 0
 			tPt.X = CfNeckPt.X
 			tPt.Y = CfNeckPt.Y - 1
 			' Straight sides run from the tip, 1 below the neck, out to X ±2 at 4 below the neck.
@@ -311,7 +313,7 @@ Module modCollectionsHemTreatments
 		End Select
 		dAngle = INCHtoRAD(CenterPt1, CenterHemPt0, udtSetting.HemFlare)
 		LegLength = LINELENGTH(CenterPt1, CenterHemPt0)
-		LinePt(CenterPt0, CenterHemPt0, LegLength, -dAngle, P0)
+		LinePt(CenterPt1, CenterHemPt0, LegLength, -dAngle, P0)
 		AddLineBP(CenterPt1, P0)
 		dpP0.X = CfHem.X - 0.25
 		dpP0.Y = CfHem.Y
