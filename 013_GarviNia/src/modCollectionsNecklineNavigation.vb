@@ -750,7 +750,7 @@ Module modCollectionsNecklineNavigation
                                         dNDepth = dNDepth + 0.25
                                     Loop Until dNDepth > 5
                             End Select
-                            If gbLoadStyle = False And udtSetting.FNeckDepth < 3 Then
+                            If gbLoadStyle = False And udtSetting.FNeckDepth > 2 Then
                                 udtSetting.FNeckDepth = 2
                             End If
                         Case 11, 12  'V-neck, Mandarin Collar
