@@ -1413,6 +1413,7 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                 FCenterHem.Y = FrontFinLength
                 LegLength = LINELENGTH(FLDartPoint, FCenterHem)
                 LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
+                FCenterHem.Y = CfHem.Y
                 AddLineBP(FLDartPoint, FCenterHem)
             Else
                 Select Case giGarmentType
@@ -1535,6 +1536,8 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                 End If
 
             ElseIf udtSetting.FlareDepth = udtSetting.HipDepth Then 'Flare Depth is at the Hip Point
+                SidePoint.X = BSideHip.X
+                SidePoint.Y = BSideHip.Y
                 dpP1.X = BSideHip.X
                 dpP1.Y = BSideHip.Y + 0.25
                 AddArcBP(BSideWaist, dpP1, BSideHip)
@@ -1596,13 +1599,12 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                 dpP0.X = SideBackHem.X + 0.25
                 dpP0.Y = SideBackHem.Y
                 AddArcBP(BSideHem, dpP0, SideBackHem)
-                ' gdHemLength here is the value stored by the previous run of this method. This
-                ' run stores its own only at the end, from the centre panel hem, so the back hem
-                ' total lags one call behind.
-                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdHemLength + gdBHemlineExt
+                ' The centre panel hem length is added to this total at the end, once the centre
+                ' hem is drawn.
+                gdBHemline = LENGTHOFARC(SideBackHem, dpP0, BSideHem) + gdBHemlineExt
             Else
                 DrawHemline(BSideHem, SideBackHem)
-                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdHemLength + gdBHemlineExt
+                gdBHemline = LINELENGTH(SideBackHem, BSideHem) + gdBHemlineExt
             End If
             GetLayer(iLayerNum, colLayerColor, LAYER2)
             If udtSetting.FlareDepth = HEMLINE Then
@@ -1618,7 +1620,7 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 BCenterHem.Y = CbHem.Y
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then  'Either One
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then  'Either One
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
                 BCenterHem.X = BLDartPoint.X
@@ -1649,7 +1651,8 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                     CbHem.X = -gdBodyWidth
                     CbHem.Y = BackFinLength
                     DrawHemline(CbHem, BCenterHem)
-                    gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+                    gdHemLength = LINELENGTH(CbHem, BCenterHem)
+                    gdBHemline = gdBHemline + gdHemLength
                     If udtSetting.SeamAll > 0 Then DrawFlaredGoredBackHemline(CbHem, WaistLeftDart, WaistRightDart, SidePoint,
                  BCenterHem, SideBackHem, BSideHem)
             End Select
