@@ -47,6 +47,7 @@ Module modCollectionsShowAllPatterns
                If Not (gActiveCAD.IsDrawingEmpty()) Then
                   modConvertPatterns.CreateBlocks(gActiveCAD)
                End If
+               bReturnVal = False
                If Not (CADTorso.IsDrawingEmpty()) Then
                   ' gsSystemPath gets its separator added here, while gsDrawingsPath further down
                   ' is joined to file names without one.
