@@ -56,6 +56,8 @@ Module modCollectionsSleeves
                 SleevePointedTreatment(SlvLength, FUArmPt, BUArmPt)
             Case "Stepped"
                 SleeveSteppedTreatment(FUArmPt, BUArmPt)
+                gActiveCAD.SetLayer(-1, 119)
+                gActiveCAD.SetColor(-1, colSleeve)
                 DrawSleeveTreatmentGrainlines(SlvLength)
             Case "Teardrop Inset"
                 SleeveTeardropInsetTreatment(SlvLength, FUArmPt, BUArmPt)
@@ -1189,6 +1191,7 @@ Module modCollectionsSleeves
                 dpP0.X = 18 : dpP0.Y = 0
                 SeparatePieces(142, dpP0)
             Case Else
+                gdRuffleLength = dDartLength
                 TaperedRuffles()
         End Select
 
