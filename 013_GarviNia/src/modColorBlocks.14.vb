@@ -309,8 +309,8 @@ Partial Module modColorBlocks
         RShoulderLeft.X = -ShoulderLeft.X : RShoulderLeft.Y = ShoulderLeft.Y
         RShoulderRight.X = -ShoulderRight.X : RShoulderRight.Y = ShoulderRight.Y
         Select Case udtStyle.ArmholeType
-            ' This runs after RLArmMid was copied, so only the left half takes this change.
-            Case 10 : LArmMid.X = -ShoulderPt.X + 1 : LArmMid.Y = LArmMid.Y
+            ' This runs after RLArmMid was copied, so only the right half takes this change.
+            Case 10 : RLArmMid.X = -ShoulderPt.X + 1 : RLArmMid.Y = LArmMid.Y
         End Select
 
         Select Case udtStyle.WaistFit
