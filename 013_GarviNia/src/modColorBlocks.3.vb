@@ -621,7 +621,7 @@ Partial Module modColorBlocks
 
             CalculateFrontRightSidePoints()
             '-------------------------------------------------------------------------------
-            AddLineBP(NeckPt, RShoulderPt)
+            AddLineBP(RNeckPt, RShoulderPt)
 
             DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
