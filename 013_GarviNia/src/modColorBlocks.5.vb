@@ -604,7 +604,8 @@ Partial Module modColorBlocks
                 Case Else
                     Select Case udtStyle.WaistFit
                         Case 2
-                            Call AddLineBP(RBArmDepth, RBSideHem)
+                            Call AddLineBP(RBArmDepth, RBSideWaist)
+                            Call AddLineBP(RBSideWaist, RBSideHem)
                         Case Else
                             Call AddLineBP(RBArmDepth, RBSideWaist)
                             Call AddArcBP(RBSideWaist, RBMidHip, RBSideHip)
