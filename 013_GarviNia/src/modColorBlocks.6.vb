@@ -765,8 +765,6 @@ Partial Module modColorBlocks
                 'Draw straight with no hem drop waist
                 AddArcBP(FSideWaist, FMidHip, FSideHip)
                 AddLineBP(FSideHip, FSideHem)
-
-                DrawMarkings(CfHem, FSideHem)
             End If
 
             'Draw petal sideseams to fold
