@@ -420,6 +420,7 @@ Partial Module modColorBlocks
             Call AddArcBP(P2RT, P5Center, P3Center)
             dpP0.X = -3 : dpP0.Y = FArmDepth.Y
             gsPieceName = "Front"
+            Call DrawText(dpP0, 200)
 
         Catch ex As Exception
             Dim MethodName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
