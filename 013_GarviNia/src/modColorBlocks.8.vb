@@ -197,7 +197,7 @@ Partial Module modColorBlocks
             AddArcBP(P0RT, dpP1, RNeckPt)
 
             DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
-            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X
