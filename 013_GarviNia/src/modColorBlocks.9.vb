@@ -191,7 +191,7 @@ Partial Module modColorBlocks
 
 			Call modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
 
-			Call modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+			Call modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
 			Call modFunctionCalls.AddLineBP(RFArmDepth, P1RT)
 
