@@ -175,7 +175,7 @@ Partial Module modColorBlocks
             'Right shoulderline
             DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
             'Draw the right armhole
-            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             'Draw grainline
             dpP0.X = CfNeckPt.X
             dpP0.Y = CfNeckPt.Y - 1.0
@@ -224,7 +224,7 @@ Partial Module modColorBlocks
                     End Select
             End Select
 
-            DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeTop, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
+            DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
 
             DrawSheathFrontSideseam(RFArmDepth, RSideTop, RSideBottom, RFSideWaist)
 
@@ -436,8 +436,10 @@ Partial Module modColorBlocks
             Locate(BNeckPt, ShoulderPt, gdFShLth, ShoulderPt)
             LocateMid(BNeckPt, ShoulderPt, dpLeftBDart)
             LocateMid(BNeckPt, ShoulderPt, dpRightBDart)
-            ' The result goes to the global gdpBShoulderDtPt, not to dpBShoulderDtPt.
+            ' The result goes to the global gdpBShoulderDtPt and is then copied to dpBShoulderDtPt.
             Locate(dpLeftBDart, dpCbWaist, 3.0, gdpBShoulderDtPt)
+            dpBShoulderDtPt.X = gdpBShoulderDtPt.X
+            dpBShoulderDtPt.Y = gdpBShoulderDtPt.Y
         End If
 
 
