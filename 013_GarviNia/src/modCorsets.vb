@@ -67,8 +67,8 @@ Module modCorsets
     Dim dpP2 As Point2d
     Dim FChest As Double
     ''' <summary>
-    ''' Only Corset4Front assigns Cwd. Corset1Front and Corset2Front read whatever it last left
-    ''' here, or zero if it has never run.
+    ''' Corset4Front sets Cwd from its widths. Corset1Front and Corset2Front set it to zero
+    ''' before reading it.
     ''' </summary>
     Dim Cwd As Double
     Dim Depth As Double
@@ -132,6 +132,7 @@ Module modCorsets
 
         dpP0.X = (FSideWaist.X + (1 / 4))
         dpP0.Y = FSideWaist.Y
+        Cwd = 0
         ' With Cwd at zero, this length is just CfWaistDepth. FWaistRightDt then sits that far
         ' along the hem curve from CfHem.
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
@@ -403,6 +404,7 @@ Module modCorsets
 
         dpP0.X = FSideWaist.X + (1 / 4)
         dpP0.Y = FSideWaist.Y
+        Cwd = 0
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
 
 
@@ -2688,7 +2690,7 @@ Module modCorsets
             Case 16
                 AddLineBP(CbHem, P1)
 
-            Case 17
+            Case Else
                 Locate(P1, CbHem, -udtSetting.SeamAll, dpP1)
                 'Create a Marking line
                 DrawMarkings(CbHem, P1)
