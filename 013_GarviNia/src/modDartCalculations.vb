@@ -1073,7 +1073,7 @@ Module modDartCalculations
 		pt1.X = - udtSetting.DartPtHorz
         pt1.Y = udtMeas.Cf + 2.75 - udtSetting.DartPtVert + BustAdj
 		
-		FSideWaist.X = - (FHip - 0.75)
+		FSideWaist.X = FHip - 0.75
         FSideWaist.Y = Depth + 1 - (udtMeas.Cb / 2)
 		
 		Dim BustPt As New modStructures.Point2d
@@ -1429,8 +1429,8 @@ Module modDartCalculations
         DartPoint.X = - udtSetting.DartPtHorz
         DartPoint.Y = udtMeas.Cf + 2.75 - udtSetting.DartPtVert + BustAdj
         Cwd = CWDart((udtMeas.WaistCir + udtSetting.WaistEase))
-        If Cwd >= DartPoint.X Then
-            Cwd = DartPoint.X - 0.125
+        If Cwd >= - DartPoint.X Then
+            Cwd = - DartPoint.X - 0.125
         End If
         BWDart = GetSheathBackDartWidth()
         FSideWaist.X = gdBodyWidth - BWaist - BWDart
@@ -1853,7 +1853,7 @@ Module modDartCalculations
                     Case 2, 7
                         BSideWaist.X = - (gdBodyWidth - (BHip - 0.75))
                     Case Else
-                        If udtStyle.FDarts > 0 Then
+                        If udtStyle.NumBTorsoDarts > 0 Then
                             BSideWaist.X = - (gdBodyWidth - (BHip - 0.75))
                         Else
                             BSideWaist.X = - (gdBodyWidth - BWaist)
