@@ -107,7 +107,7 @@ Partial Module modDartsNavigation
 					' Here the pattern is inverted: all buttons are on except a few. The choice is
 					' reset only when it is one of the disabled darts.
 					Select Case udtStyle.FDarts
-						Case 1, 2, 3, 10, 13, 16
+						Case 2, 3, 10, 13, 16
 							ResetFrontDartOption()
 					End Select
 				Case "Scarf Wrap" '                        MAIN BODICE
@@ -265,7 +265,7 @@ Partial Module modDartsNavigation
 					UFDartBtns(11).Enabled = True
 					UFDartBtns(3).Enabled = True
 					Select Case udtStyle.FDarts
-						Case 1, 2, 16
+						Case 1, 2, 3, 11
 						Case Else
 							ResetFrontDartOption()
 					End Select
@@ -305,11 +305,13 @@ Partial Module modDartsNavigation
 						Case 5
 							UFDartBtns(3).Enabled = False
 						Case 3
-							If udtStyle.ULength <> 4 Then UFDartBtns(3).Enabled = True
+							If udtStyle.ULength = 4 Then UFDartBtns(3).Enabled = False
 					End Select
 					
 					Select Case udtStyle.FDarts
 						Case 0 To 2
+						Case 3
+							If Not UFDartBtns(3).Enabled Then ResetFrontDartOption()
 						Case Else
 							ResetFrontDartOption()
 					End Select
