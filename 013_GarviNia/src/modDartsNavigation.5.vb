@@ -362,7 +362,7 @@ Partial Module modDartsNavigation
                     UBDartBtns(0).Enabled = bEnabled
                     UBDartBtns(5).Enabled = bEnabled
                     UBDartBtns(6).Enabled = bEnabled
-                    UBDartBtns(7).Enabled = bEnabled
+                    UBDartBtns(7).Enabled = False
                     UBDartBtns(8).Enabled = bEnabled
                     Select Case udtStyle.BDarts
                         Case 1, 2, 3, 4, 7 'bug 3427
