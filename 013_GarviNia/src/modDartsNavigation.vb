@@ -415,8 +415,8 @@ Partial Module modDartsNavigation
             End Select
 
             ' This second pass runs after every case above, so it decides the final enabled state
-            ' of cmbShoulderDartPos. Any style other than 0, 14, 15 or 18 re-enables it, even
-            ' where the check near the top disabled it.
+            ' of cmbShoulderDartPos. Any style other than 0, 14, 15 or 18 enables it only when a
+            ' front or back dart style has a shoulder dart, as in the check near the top.
             Select Case udtStyle.FDarts
                 Case 0
                     cmbDartOverride.Enabled = False
@@ -437,7 +437,7 @@ Partial Module modDartsNavigation
                     cmbBustCupAdj.Enabled = True
                     cmbDartPtHorz.Enabled = True
                     cmbDartPtVert.Enabled = True
-                    cmbShoulderDartPos.Enabled = True
+                    cmbShoulderDartPos.Enabled = (udtStyle.FDarts = 4 Or udtStyle.FDarts = 8 Or udtStyle.FDarts = 13 Or udtStyle.BDarts = 1 Or udtStyle.BDarts = 5 Or udtStyle.BDarts = 8)
             End Select
 
             ' Lists are reselected from the text values after all resets above, so they show the
