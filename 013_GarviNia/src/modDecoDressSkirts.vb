@@ -114,8 +114,9 @@ Module modDecoDressSkirts
             ' The panel extends 1.5 × half the front hip from CF. Example: FHip 10 gives 7.5.
             Dim dHipDepth = (FHip / 2) * 1.5
 
-            ' CfWaistPt is not set in this routine. It holds the value the last routine in this
-            ' module stored.
+            ' The CF waist is placed at the origin before the yoke is measured from it.
+            CfWaistPt.X = 0
+            CfWaistPt.Y = 0
             CfYokePt.X = CfWaistPt.X
             CfYokePt.Y = CfWaistPt.Y - udtSetting.LYokeDepth
             modMarkings.DrawCF(CfWaistPt, CfYokePt)
@@ -145,10 +146,6 @@ Module modDecoDressSkirts
 
             modFunctionCalls.AddLineBP(CfYokePt, SsYokePt)
             modFunctionCalls.AddLineBP(SsYokePt, FCenterHem)
-
-            FMidHip.X = FSideHip.X
-            FMidHip.Y = FSideHip.Y + 1 / 4
-            modFunctionCalls.AddArcBP(FSideWaist, FMidHip, FSideHip)
 
             modMarkings.FilledRectangleMarking(FSideHip)
             modFunctionCalls.AddLineBP(FSideHip, FSideHem)
@@ -414,7 +411,7 @@ Module modDecoDressSkirts
             dpP0.X = -4.0
             dpP0.Y = Y2.Y - 2.0
             gsPieceName = "Yoke Front"
-            modText.DrawText(dpP0, 102)
+            modText.DrawText(dpP0, 101)
 
             dpP0.X = -4.0
             dpP0.Y = P0R.Y - 2.0
@@ -1102,6 +1099,8 @@ Module modDecoDressSkirts
         dYokeDepth = udtSetting.LYokeDepth
 
         ' Center Back
+        CbWaistPt.X = -gdBodyWidth
+        CbWaistPt.Y = 0
         CenterPt0.X = CbWaistPt.X
         ' The back mirrors the front: the godet opens toward +X from CB at CbWaistPt.
         CenterPt0.Y = CbWaistPt.Y - (dYokeDepth / 2) - 1
@@ -1432,14 +1431,14 @@ Module modDecoDressSkirts
         SsBAt.Y = BSideHem.Y
 
         BL1.X = SsBAt.X
-        BL1.Y = FSideHip.Y
+        BL1.Y = BSideHip.Y
 
         'draw from waist
         modMarkings.GetLayer(iLayerNum, colLayerColor, 2)
 
         dpP0.X = CbWaistPt.X
         dpP0.Y = CbWaistPt.Y - dYokeDepth
-        modMarkings.DrawCF(CbWaistPt, dpP0)
+        modMarkings.DrawCB(CbWaistPt, dpP0)
 
         modFunctionCalls.AddLineBP(gdpBSideWaist, BSideWaist)
         dpP0.X = CbWaistPt.X
@@ -1794,7 +1793,7 @@ Module modDecoDressSkirts
                 BMidHip.Y = SsYokePt.Y + 1 / 4
         End Select
 
-        DAngle = modCalc.INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
+        DAngle = modCalc.INCHtoRAD(BSideHip, BSideHem, udtSetting.HemFlare)
 
         ' Length from SSAt to BSideHem
         LegLength = modCalc.LINELENGTH(BSideHip, BSideHem)
@@ -2264,7 +2263,7 @@ Module modDecoDressSkirts
         End If
 
         dpP0.X = CfWaistPt.X - 2.0
-        dpP0.Y = CbYokePt.Y - 4.0
+        dpP0.Y = CfYokePt.Y - 4.0
         gsPieceName = "Skirt Train Front"
         modText.DrawText(dpP0, 102)
 
