@@ -168,18 +168,18 @@ Module modDecoSheathSkirts
 		GatherOffset = udtSetting.SkirtGathers / 1.5
         Try
             GetLayer(iLayerNum, colLayerColor, 1)
-            ' Called before FSideHip is set below, so the hemline is computed from the FSideHip
-            ' left by an earlier sub.
-            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
 
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             FSideHip.X = FSideWaist.X
             FSideHip.Y = -udtSetting.HipDepth
+            ' Called after FSideHip is set above, so the hemline is computed from this sub's hip.
+            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
 
             gdBeltLength = LINELENGTH(FLDartPoint, FSideHip)
+            LegLength = LINELENGTH(FLDartPoint, FSideHip)
 
-            ' LegLength is not assigned in this sub; it holds the value from the last sub that set
-            ' it. With SkirtGathers = 3 the offset is 2, so P0 sits 2 × LegLength left of the
+            ' LegLength is measured from the lower dart point to the hip.
+            ' With SkirtGathers = 3 the offset is 2, so P0 sits 2 × LegLength left of the
             ' lower dart point.
             P0.X = FLDartPoint.X - (LegLength * GatherOffset)
             P0.Y = FSideHip.Y
@@ -210,11 +210,11 @@ Module modDecoSheathSkirts
 		GatherOffset = udtSetting.SkirtGathers / 1.5
 
         GetLayer(iLayerNum, colLayerColor, 2)
-        CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
         GetBackDartPoint(BUDartPoint, BLDartPoint)
 
         BSideHip.X = BSideWaist.X
         BSideHip.Y = -udtSetting.HipDepth
+        CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 
         LegLength = LINELENGTH(BLDartPoint, BSideHip)
         ' Adds to gdFacingLength rather than setting it, so the total grows each time this sub
@@ -245,13 +245,13 @@ Module modDecoSheathSkirts
 		Dim GatherOffset As Double
 		GatherOffset = udtSetting.SkirtGathers / 1.5
         Try
-            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
-
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             FSideHip.X = FSideWaist.X
             FSideHip.Y = - udtSetting.HipDepth
+            CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
 
             gdBeltLength = LINELENGTH(FLDartPoint, FSideHip)
+            LegLength = LINELENGTH(FLDartPoint, FSideHip)
 
             P0.X = FLDartPoint.X - (LegLength * GatherOffset)
 
@@ -294,11 +294,10 @@ Module modDecoSheathSkirts
 		Dim GatherOffset As Double
 		GatherOffset = udtSetting.SkirtGathers / 1.5
 		
-		CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
-		
 		GetBackDartPoint(BUDartPoint, BLDartPoint)
 		BSideHip.X = BSideWaist.X
 		BSideHip.Y = -udtSetting.HipDepth
+		CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 		
 		
 		LegLength = LINELENGTH(BLDartPoint, BSideHip)
@@ -371,8 +370,7 @@ Module modDecoSheathSkirts
                 .X = FSideHip.X,
                 .Y = Point3.Y
             }
-            ' Saved for SheathDecoDoubleYokeFront and SheathDecoDoubleYokeBack, which space their
-            ' scallops with it.
+            ' Saved for SheathDecoDoubleYokeFront, which spaces its scallops with it.
             gdFYokeLength = LINELENGTH(Point3, Point4)
 
             DrawCF(Point3, CfHem)
@@ -558,16 +556,15 @@ Module modDecoSheathSkirts
             .Y = Point3.Y
         }
 
-        gdBYokeLength = LINELENGTH(Point3, BSideHip)
+        gdBYokeLength = LINELENGTH(Point3, Point4)
         dPleatBase = gdBYokeLength * 0.33
 
-        ' Unlike the front, a PanelStyle other than 1 or 2 leaves Pleat at 0, so the scallop
-        ' centers stay on the seam line.
+        ' As on the front, any PanelStyle other than 2 raises the scallop centers by 2.
         Select Case udtStyle.PanelStyle
-            Case 1
-                Pleat = 2
             Case 2
                 Pleat = 1
+            Case Else
+                Pleat = 2
         End Select
 
         Locate(Point3, Point4, dPleatBase, P0)
@@ -922,9 +919,9 @@ Module modDecoSheathSkirts
         End Select
 
         RectangleMarking(BSideHip)
-        ' The back yoke spaces its scallops by gdFYokeLength, the front yoke length, not
-        ' gdBYokeLength, so it relies on the front skirt having been drafted first.
-        dPleatBase = gdFYokeLength * 0.33
+        ' The back yoke spaces its scallops by gdBYokeLength, set by the back skirt before it
+        ' calls this sub.
+        dPleatBase = gdBYokeLength * 0.33
 
         Select Case udtStyle.PanelStyle
             Case 2
