@@ -1063,10 +1063,10 @@ Module modDecoSheaths
 
         BNeckPt.X = gdpBNeckPt.X : BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
+        Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
+
         Call DrawBackShoulderLine(BNeckPt, ShoulderPt)
         Call CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
-
-        Call CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
         Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
 
@@ -2083,6 +2083,9 @@ Module modDecoSheaths
 
             Depth = udtMeas.Cf / 3 * 2
 
+            FArmDepth.X = -FChest
+            FArmDepth.Y = Depth - udtSetting.Armdrop + BustAdj * 2
+
             Call DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, iLayerNum, colLayerColor)
             Call GetLayer(iLayerNum, colLayerColor, 1)
             Call CalcFrontShoulderPt(NeckPt, ShoulderPt)
@@ -2650,6 +2653,7 @@ Module modDecoSheaths
             Call GetChest(FChest, BChest)
             Call GetWaist(FWaist, BWaist)
             Call GetHip(FHip, BHip)
+            Call GetFrontSideWaist(FChest, FWaist, FHip, FSideWaist)
 
             Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
