@@ -399,7 +399,7 @@ Partial Module modDecoSkirts
 		dAngle = INCHtoRAD(CenterPt1, CenterHemPt0, udtSetting.HemFlare)
 		LegLength = LINELENGTH(CenterPt1, CenterHemPt0)
 		'Get CenterHem End Point
-		LinePt(CenterPt0, CenterHemPt0, LegLength, -dAngle, P0)
+		LinePt(CenterPt1, CenterHemPt0, LegLength, -dAngle, P0)
 		AddLineBP(CenterPt1, P0)
 		' The hem curve passes 0.25 outside the center hem point.
 		dpP0.X = CfHem.X - 0.25
