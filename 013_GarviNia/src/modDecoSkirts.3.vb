@@ -245,9 +245,8 @@ Partial Module modDecoSkirts
 
         Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 
-        ' The length is measured to BSideHip rather than to SsYokePt, so it includes the
-        ' half-depth drop to hip level.
-        gdBYokeLength = LINELENGTH(yoke_pt, BSideHip) 'measure length from key pt to back side hip
+        ' The length is measured along the top edge to SsYokePt, as on the front.
+        gdBYokeLength = LINELENGTH(yoke_pt, SsYokePt) 'measure length from key pt to side yoke pt
 
         dPointWidth = gdBYokeLength * 0.33
 
@@ -685,7 +684,7 @@ Partial Module modDecoSkirts
         Call RectangleMarking(BSideHip)
 
         'draw two pleats
-        dPointWidth = gdFYokeLength * 0.33
+        dPointWidth = gdBYokeLength * 0.33
 
         Select Case udtStyle.PanelStyle
             Case 2
