@@ -215,7 +215,7 @@ Partial Module modDecoSkirts
         ' The dart point is set to hip depth below the back waist before the flared side seam is
         ' worked out.
         DartPt1.Y = CbWaistPt.Y - udtSetting.HipDepth
-        dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)                                       'Find back flare angle
+        dAngle = INCHtoRAD(BSideHip, BSideHem, udtSetting.HemFlare)                                       'Find back flare angle
         Call CalcBackFlaredSideseam(CbWaistPt, BSideWaist, BSideHip, BMidHip, BSideHem, BWaist, DartPt1, RDart1, LDart1)             'Find back side waist flare
         ' The back through point sits 0.25 to the right of center back, opposite to the front's.
         dpP1.X = CbWaistPt.X + 0.25                   'Find back Waistline
