@@ -204,6 +204,7 @@ Partial Module modDecoSkirts
 
             GetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
             CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
+            GetHip(FHip, BHip)
             Dim CfWaistSH As Point2d, CfLegWidth As Point2d
             Dim CfWaistDart As Point2d, CfSSWaist As Point2d
             Dim CfSSHip As Point2d, CfHemDart As Point2d
@@ -232,9 +233,8 @@ Partial Module modDecoSkirts
             CfSSHip.Y = FSideHip.Y
             CfLegWidth.X = -FSideHem.X
             CfLegWidth.Y = FSideHem.Y
-            ' FHip is not refreshed in this procedure, so it holds whatever the last GetHip call
-            ' in this module left. A quarter of it sets the hem dart offset, e.g. FHip 10 gives
-            ' 2.5.
+            ' FHip is refreshed by the GetHip call above. A quarter of it sets the hem dart
+            ' offset, e.g. FHip 10 gives 2.5.
             CfHemDart.X = CfLegWidth.X - FHip / 4
             CfHemDart.Y = FSideHem.Y
             CfSSWaist.X = CfHemDart.X
