@@ -326,7 +326,7 @@ Partial Module modDecoSkirts
             gsPieceName = "Section 4"
             Call DrawText(dpP0, 110)
             dpP0.X = P7.X : dpP0.Y = P7.Y - 3
-            gsPieceName = "Section 6"
+            gsPieceName = "Section 5"
             Call DrawText(dpP0, 113)
             dpP0.X = P6.X + 1 : dpP0.Y = P6.Y + 1
             gsPieceName = "Section 6"
