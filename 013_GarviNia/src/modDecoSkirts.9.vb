@@ -172,6 +172,7 @@ Partial Module modDecoSkirts
                     ' facing placed after this all use the lowered waist.
                     CfWaistPt.Y = CfWaistPt.Y - udtSetting.WaistbandWidth
                     FSideWaist.Y = CfWaistPt.Y
+                    dpP1.Y = CfWaistPt.Y
                     DrawMarkings(CfWaistPt, FSideWaist)
                 Else
                     AddArcBP(CfWaistPt, dpP1, FSideWaist)
@@ -362,7 +363,7 @@ Partial Module modDecoSkirts
             LegLength = LINELENGTH(BSideHip, dpP1)
             LinePt(BSideHip, dpP1, LegLength, dAngle, BSideHem)
             LegLength = LINELENGTH(BSideWaist, BSideHip)
-            Locate(BSidePivot, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
+            Locate(BSideHip, BSideHem, udtSetting.FinLength - udtSetting.SsDrop - LegLength, BSideHem)
             AddLineBP(BSideHip, BSideHem)
             FilledRectangleMarking(BSideHip)
 
@@ -374,7 +375,7 @@ Partial Module modDecoSkirts
             Locate(BSideHip, BSideHem, udtSetting.FlareDepth - udtSetting.HipDepth, BSidePivot)
             AddLineBP(BSideHip, BSidePivot)
             dpP1.X = BSidePivot.X
-            dpP1.Y = SideBackHem.Y
+            dpP1.Y = BSideHem.Y
             dAngle = INCHtoRAD(BSidePivot, dpP1, udtSetting.HemFlare)
             LegLength = LINELENGTH(BSidePivot, dpP1)
             LinePt(BSidePivot, dpP1, LegLength, dAngle, BSideHem)
