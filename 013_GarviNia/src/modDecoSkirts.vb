@@ -280,7 +280,6 @@ Partial Module modDecoSkirts
             AddArcBP(CfWaistPt, dpP0, FSideWaist)
 
 
-            AddArcBP(FSideWaist, FMidHip, FSideHip)
             AddLineBP(P0, FSideHip)
             AddLineBP(P0, FSideHem)
             dpP0.X = FSideHip.X
