@@ -403,13 +403,14 @@ Partial Module modDrawings
         End Select
 
         ' This runs for every skirt length. EmpireWrapExt is added only at mini length and never
-        ' for a "Petal" wrap shape, but the wrap shape itself is drawn whenever LStyle is 18.
+        ' for a "Petal" wrap shape, but the wrap shape itself is drawn whenever LStyle is 18
+        ' (at hip length it is already drawn in the hip branch above).
         If udtStyle.LStyle = 18 Then
             If udtStyle.ULength = 3 And udtStyleText.SkirtWrapShape <> "Petal" Then
                 SymbolName = "EmpireWrapExt"         '//  does not work with most wraps
                 PlaceDrawingSymbolBP(SymbolName, dpP0)
             End If
-            GetSkirtWrapShapeDrawing()
+            If udtStyle.ULength <> 4 Then GetSkirtWrapShapeDrawing()
         End If
 
         ' Box pleats apply at every length. The style is compared as the text "Straight Gored",
