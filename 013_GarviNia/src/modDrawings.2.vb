@@ -230,7 +230,7 @@ Partial Module modDrawings
                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                 End Select
 
-                GetDressFrontDartsDrawing()
+                If udtStyle.ULength <> 3 Then GetDressFrontDartsDrawing()
 
             Case Else
 
