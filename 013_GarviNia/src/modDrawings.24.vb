@@ -56,14 +56,17 @@ Partial Module modDrawings
             Select Case modStructures.udtStyle.SleeveLenOption
               Case 4 'Long Sleeve
                 SymbolName = "Kaftan2Long" & sLength
+                Call PlaceDrawingSymbolBP(SymbolName, dpP0)
               Case 3
                 SymbolName = "Kaftan2Med" & sLength
+                Call PlaceDrawingSymbolBP(SymbolName, dpP0)
               Case 2 'Elbow Sleeve
                 SymbolName = "Kaftan2Elbow" & sLength
+                Call PlaceDrawingSymbolBP(SymbolName, dpP0)
               Case 1 'Short Sleeve
                 SymbolName = "Kaftan2Short" & sLength
+                Call PlaceDrawingSymbolBP(SymbolName, dpP0)
             End Select
-            Call PlaceDrawingSymbolBP(SymbolName, dpP0)
           Case "Kaftan One Shoulder"
             SymbolName = "OneShoulderBack"
             Call PlaceDrawingSymbolBP(SymbolName, dpP0)
