@@ -221,8 +221,6 @@ Select Case udtStyle.ULength
     Case 3
       Select Case udtStyle.FDarts
         Case 11
-          SymbolName = "EmpireBlouson"
-          PlaceDrawingSymbolBP( SymbolName, dpP0)
 
            Case Else
           SymbolName = "EmpireFittedWaistline"
@@ -313,11 +311,11 @@ End Sub
                 SymbolName = "Culottes" & sLength
                 PlaceDrawingSymbolBP( SymbolName, dpP0)
 
-            ' "Coveralls" and "Straight Arm" already placed a LowerSide symbol in the body
+            ' "Coveralls", "Oversized" and "Straight Arm" already placed a LowerSide symbol in the body
             ' outline, and "Overalls" its own outline, so only the crotch is added for them.
             Case "Classic", "Princess"
                 Select Case udtStyleText.UStyle
-                    Case "Overalls", "Coveralls", "Straight Arm"
+                    Case "Overalls", "Coveralls", "Oversized", "Straight Arm"
                         SymbolName = "FrontCrotch"
                         PlaceDrawingSymbolBP( SymbolName, dpP0)
 
