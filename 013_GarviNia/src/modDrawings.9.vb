@@ -426,7 +426,7 @@ Partial Module modDrawings
                                         SymbolName = "CapeStStraightMed"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case 4
-                                        SymbolName = "CapeSlvStraighLong"
+                                        SymbolName = "CapeSlvStraightLong"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                 End Select
                         End Select
@@ -559,7 +559,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6 'Narrow seam; flared
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
@@ -608,7 +608,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6 'Narrow seam; flared
-                                        SymbolName = "FlaredMedR"
+                                        SymbolName = "FlaredSleeveMedR"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedR"
