@@ -27,7 +27,7 @@ Partial Module modDrawings
         ' STYLES NOT LISTED HERE, SUCH AS CLASSIC OR TEE SHIRT, GET NO BASE SYMBOL AND ARE BUILT
         ' ONLY BY THE LATER ROUTINES.
         Select Case udtStyleText.UStyle
-            Case "Tie Front"
+            Case "Tie Top", "Tie Front"
                 SymbolName = "TieBlouse"
                 PlaceDrawingSymbolBP(SymbolName, dpP0)
 
