@@ -636,7 +636,7 @@ Partial Module modDrawingsBack
                                     SymbolName = "SetInMedR"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 Else
-                                    SymbolName = "FlaredMedR"
+                                    SymbolName = "FlaredSleeveMedR"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End If
                                 SymbolName = "ClassicPleatedMedR"
@@ -679,7 +679,7 @@ Partial Module modDrawingsBack
                                     SymbolName = "SetInMedR"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 Else
-                                    SymbolName = "FlaredMedR"
+                                    SymbolName = "FlaredSleeveMedR"
                                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                 End If
                                 SymbolName = "CasualPleatedMedR"
