@@ -13,7 +13,7 @@ Partial Module modDrawingsBack
     Private Sub GetSleeveCuffBackDrawing()
         ' Every length-dependent select below matches 1 to 4 on iLength. Any other SleeveLenOption
         ' places none of the length-specific symbols. Only the names without a length word are
-        ' still drawn: the left wrist and elbow darts, and the wing-tip hems.
+        ' still drawn: the wing-tip hems.
         iLength = udtStyle.SleeveLenOption
         ' sSleeveLength is set only for 1 to 4. For any other value it keeps whatever it held
         ' before this call. Only the cuff 24 branch reads it. The words must match the length part
@@ -139,25 +139,36 @@ Partial Module modDrawingsBack
                     ' single-side test. A change to one side usually needs the mirror change on
                     ' the other, and the two halves already differ in their darts.
                     Case Else
-                        ' Left darts do not check iLength. Seam 4 always places WristDartLongL,
-                        ' and seam 5 always places an elbow dart, for any length value. Any other
-                        ' seam value places no dart. On the right side, the matching darts are
-                        ' placed only for lengths 3 and 4.
+                        ' Left darts depend on the length, as on the right. Seam 4 gives
+                        ' WristDartThreeQtrL at length 3 and WristDartLongL at length 4. Seam 5
+                        ' gives ElbowDartThreeQtrL at length 3 and an elbow dart at length 4. Any
+                        ' other seam value or length places no dart.
                         Select Case udtStyle.SleeveSeam
                             Case Is = 4
-                                SymbolName = "WristDartLongL"
-                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                Select Case iLength
+                                    Case 3
+                                        SymbolName = "WristDartThreeQtrL"
+                                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                    Case 4
+                                        SymbolName = "WristDartLongL"
+                                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                End Select
                             Case Is = 5
-                                ' Sleeve styles 38 and 42 switch the left elbow dart to the
-                                ' off-shoulder symbol at any length. On the right side, this
-                                ' switch happens only at length 4.
-                                Select Case udtStyle.SleeveStyle
-                                    Case 38, 42 'Off-shoulder
-                                        SymbolName = "OffShoulderElbowDartL"
+                                Select Case iLength
+                                    Case 3
+                                        SymbolName = "ElbowDartThreeQtrL"
                                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                                    Case Else
-                                        SymbolName = "ElbowDartLongL"
-                                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                    ' Sleeve styles 38 and 42 switch the left elbow dart to the
+                                    ' off-shoulder symbol at length 4, as on the right side.
+                                    Case 4
+                                        Select Case udtStyle.SleeveStyle
+                                            Case 38, 42 'Off-shoulder
+                                                SymbolName = "OffShoulderElbowDartL"
+                                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                            Case Else
+                                                SymbolName = "ElbowDartLongL"
+                                                PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                                        End Select
                                 End Select
                         End Select
 
@@ -709,12 +720,11 @@ Partial Module modDrawingsBack
                         ' keeps only the left darts, placket, hem and cuff.
                         If udtStyleText.UStyle <> "One Shoulder" And udtStyleText.UStyle <> "Kaftan Asymmetrical" Then
                             If udtStyle.SleeveDetachable = False Then
-                                ' Right-side darts depend on the length, unlike the left side.
+                                ' Right-side darts depend on the length, as on the left side.
                                 ' Seam 4 gives WristDartThreeQtrR at length 3 and WristDartLongR
                                 ' at length 4. Seam 5 gives ElbowDartThreeQtrR at length 3 and an
-                                ' elbow dart at length 4. Lengths 1 and 2 get no right dart, so a
-                                ' sleeve at those lengths with seam 4 or 5 shows a dart on the
-                                ' left only.
+                                ' elbow dart at length 4. Lengths 1 and 2 get no dart on either
+                                ' side.
                                 Select Case udtStyle.SleeveSeam
                                     Case Is = 4
                                         Select Case iLength
@@ -733,7 +743,7 @@ Partial Module modDrawingsBack
                                                 SymbolName = "ElbowDartThreeQtrR"
                                                 PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                                             ' The off-shoulder choice for styles 38 and 42 applies
-                                            ' on the right only here, at length 4.
+                                            ' only at length 4, as on the left.
                                             Case 4
                                                 Select Case udtStyle.SleeveStyle
                                                     Case 38, 42 'Off-shoulder
