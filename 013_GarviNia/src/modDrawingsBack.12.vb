@@ -106,8 +106,8 @@ Partial Module modDrawingsBack
         ' same description for a style.
         If udtStyle.Pocket1 > 0 Then PocketDescription = udtStyleText.Pocket1 Else If udtStyle.Pocket2 > 0 Then PocketDescription = udtStyleText.Pocket2 Else If udtStyle.Pocket3 > 0 Then PocketDescription = udtStyleText.Pocket3 Else If udtStyle.Pocket4 > 0 Then PocketDescription = udtStyleText.Pocket4 Else If udtStyle.Pocket5 > 0 Then PocketDescription = udtStyleText.Pocket5 Else If udtStyle.Pocket6 > 0 Then PocketDescription = udtStyleText.Pocket6 Else If udtStyle.Pocket7 > 0 Then PocketDescription = udtStyleText.Pocket7 Else If udtStyle.Pocket8 > 0 Then PocketDescription = udtStyleText.Pocket8
         If udtStyle.Pocket1 > 0 Or udtStyle.Pocket2 > 0 Or udtStyle.Pocket3 > 0 Or udtStyle.Pocket4 > 0 Then
-            ' Unlike GetPantsPocketBackDrawing, this list has no "Cargo" case, so a Cargo
-            ' description places no upper symbol from this routine.
+            ' Same labels as in GetPantsPocketBackDrawing, so a Cargo description places the
+            ' same upper symbol from this routine.
             Select Case PocketDescription
                 Case "Accordion"
                     SymbolName = "LAccordion"
@@ -126,6 +126,9 @@ Partial Module modDrawingsBack
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case "Box"
                     SymbolName = "LBox"
+                    PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                Case "Cargo"
+                    SymbolName = "LCargo"
                     PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 Case "Chevron"
                     SymbolName = "LChevron"
