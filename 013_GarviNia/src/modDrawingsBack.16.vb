@@ -178,7 +178,7 @@ Partial Module modDrawingsBack
         ' side or sweep symbol is drawn.
         If udtStyle.TrainStyle > 0 Then
             If udtStyle.SleeveStyle = 22 Or udtStyle.SleeveStyle = 23 Then
-                SymbolName = "Kimono" & udtStyleText.WaistFit & "FittedUpperSide"
+                SymbolName = "Kimono" & udtStyleText.WaistFit & "UpperSide"
             Else
                 SymbolName = "FittedUpperSide"
             End If
