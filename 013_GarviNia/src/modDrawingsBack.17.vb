@@ -231,7 +231,7 @@ Partial Module modDrawingsBack
                                             ' Symbol names are looked up exactly as written here,
                                             ' so each string must match the symbol library
                                             ' character for character.
-                                            SymbolName = "SemiFittedOvalTrail"
+                                            SymbolName = "SemiFittedOvalTrain"
                                             PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
                                     End Select
