@@ -252,9 +252,6 @@ Partial Module modDrawingsBack
                         Case 1
                             SymbolName = "Empire" & udtStyleText.WaistFit & "Waistline"
                             Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                        Case 2
-                            SymbolName = udtStyleText.WaistFit & "Waistline"
-                            Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                     End Select
                 End If
                 SymbolName = udtStyleText.WaistFit & "Waistline"
