@@ -44,17 +44,14 @@ Partial Module modDrawingsBack
 
                 SymbolName = "Kaftan2" & udtStyleText.HemlineSweep & sLength : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
-                ' A SleeveLenOption outside 1 to 4 leaves SymbolName as the body symbol name from
-                ' above, and the call below places that name again.
+                ' A SleeveLenOption outside 1 to 4 places no sleeve symbol.
                 Select Case udtStyle.SleeveLenOption
 
-                    Case 4 : SymbolName = "Kaftan2Long" & sLength
-                    Case 3 : SymbolName = "Kaftan2Med" & sLength
-                    Case 2 : SymbolName = "Kaftan2Elbow" & sLength
-                    Case 1 : SymbolName = "Kaftan2Short" & sLength
+                    Case 4 : SymbolName = "Kaftan2Long" & sLength : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 3 : SymbolName = "Kaftan2Med" & sLength : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 2 : SymbolName = "Kaftan2Elbow" & sLength : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 1 : SymbolName = "Kaftan2Short" & sLength : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End Select
-
-                Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
             Case "Kaftan One Shoulder"
 
