@@ -286,7 +286,7 @@ Partial Module modDrawingsBack
             ' Every style not listed here gets the generic back neckline, including those whose
             ' pieces were placed in the first pass.
             Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Layered Cape", _
-                 "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap"
+                 "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap", "Warm Up"
                 'created as set piece with neckline
             Case Else
                 Call GetNecklineBackDrawing()
@@ -300,7 +300,8 @@ Partial Module modDrawingsBack
         If udtStyle.HemlineTreatment > 0 Then Call GetHemlineTreatmentBackDrawing()
 
         'draw sleeve on poncho separately because of overlay for waist band, etc.
-        If udtStyle.SleeveStyle > 0 And udtStyleText.UStyle <> "Poncho" Then Call GetSleeveBackDrawing()
+        If udtStyle.SleeveStyle > 0 And udtStyleText.UStyle <> "Poncho" And udtStyleText.UStyle <> "Warm Up" _
+           And udtStyleText.UStyle <> "Hooded Wrap" Then Call GetSleeveBackDrawing()
 
         ' The view is made visible and zoomed only after every symbol has been placed, so the zoom
         ' takes in the finished drawing.
