@@ -173,15 +173,13 @@ Partial Module modDrawingsBack
                     Case 2
                         SymbolName = udtStyleText.HemlineSweep & sLength
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                        SymbolName = udtStyleText.HemlineSweep & sLength
+                        SymbolName = udtStyleText.HemlineSweep & "Hem" & sLength
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
                     Case 3
                         SymbolName = udtStyleText.HemlineSweep & sLength
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                        SymbolName = udtStyleText.HemlineSweep & sLength
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                        SymbolName = udtStyleText.HemlineSweep & sLength
+                        SymbolName = udtStyleText.HemlineSweep & "Hem" & sLength
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 
                 End Select
