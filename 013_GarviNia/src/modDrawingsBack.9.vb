@@ -457,7 +457,7 @@ Partial Module modDrawingsBack
 									PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 								Case 3
 									Select Case iLength
-										Case 1
+										Case 3
 											SymbolName = "CapeBackTaperedMed"
 										Case Else
 											SymbolName = "CapeBackStraightMed"
@@ -465,7 +465,7 @@ Partial Module modDrawingsBack
 									PlaceBackDrawingSymbolBP(SymbolName, dpP0)
 								Case 4
 									Select Case iLength
-										Case 1
+										Case 4
 											SymbolName = "CapeBackTaperedLong"
 										Case Else
 											SymbolName = "CapeBackStraightLong"
