@@ -512,8 +512,9 @@ Module modPMTSummaries
             End Using
         Catch ex As Exception
             ' Any exception skips the save, so no new file is written. A file left at gsSummaryRTF
-            ' by an earlier run still exists, and DisplaySummaries will load that older summary.
+            ' by an earlier run is removed, so DisplaySummaries does not load that older summary.
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
+            If IO.File.Exists(gsSummaryRTF) Then IO.File.Delete(gsSummaryRTF)
         End Try
     End Sub
 
