@@ -1024,6 +1024,7 @@ Module modSleevesNavigation
                         udtStyleText.SleeveLenOption = "Wrist"
                         SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                         udtSetting.SleeveLength = udtDefault.SleeveWristLen
+                        cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString()
                         chkDetachableSleeve.Enabled = False
                         chkDetachableSleeve.Checked = False
                         udtStyle.SleeveDetachable = False
@@ -1331,7 +1332,7 @@ Module modSleevesNavigation
 
                 EnableSleeveHemShape(True)
 
-                SleeveSeamBtns(4).Enabled = True
+                SleeveSeamBtns(4).Enabled = False
 
                 If udtStyle.SleeveSeam = 4 Then
 
