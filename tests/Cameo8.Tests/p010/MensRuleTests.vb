@@ -359,6 +359,31 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         <Fact>
+        Public Sub WaistFit_AFittedPantsWaistTakesAwayNoClosureAndGivesTheFrontZipper()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            Dim iFit As Integer = udtStyle.WaistFit
+            Dim iClosure As Integer = udtStyle.LClosure
+            Try
+                MensStart.ClickOption(frm.optWaistFit3)
+                MensStart.ClickOption(frm.optClosure0)
+                Assert.Equal(0, udtStyle.LClosure)
+                MensStart.ClickOption(frm.optWaistFit1)
+                Assert.False(frm.optClosure0.Enabled)
+                ' the closure moves to a button the fitted waist leaves enabled, and that one is checked
+                Assert.Equal(3, udtStyle.LClosure)
+                Assert.Equal("Front Zipper", udtStyleText.LClosure)
+                Assert.True(frm.optClosure3.Enabled AndAlso frm.optClosure3.Checked)
+            Finally
+                For Each sName In {"optWaistFit" & iFit, "optClosure" & iClosure}
+                    For Each c In frm.Controls.Find(sName, True)
+                        MensStart.ClickOption(c)
+                    Next
+                Next
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub TorsoDarts_NoFrontDartsTakeAwayTheDartPositionAndLengths()
             MensStart.OpenGarmentForm("frmShirts")
             Dim frm = My.MyProject.Forms.frmShirts
