@@ -959,6 +959,27 @@ Namespace Global.BribeDor.Tests
             frm.tabPatterns.SelectedTabPage = frm.tabPatt
         End Sub
 
+        <Fact>
+        Public Sub Summaries_ThePantsTableOfAStyleWithoutAClosureBeginsWithItsFirstRow()
+            MensStart.OpenGarmentForm("frmPants")
+            Dim frm = My.MyProject.Forms.frmPants
+            Dim sStyle As String = udtStyleText.LStyle
+            Try
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Tights")
+                MensStart.ClickOption(frm.lstMainStyles)
+                Assert.Equal("Tights", udtStyleText.LStyle)
+                frm.tabPatterns.SelectedTabPage = frm.tabSummary
+                Application.DoEvents()
+                Dim doc = frm.rtfSummary.Document
+                Dim tbl = Enumerable.First(doc.Tables, Function(t) doc.GetText(t.Range).Contains("Pant Length:"))
+                Assert.Equal("Pant Length:", doc.GetText(tbl(0, 0).ContentRange).Trim())
+            Finally
+                frm.tabPatterns.SelectedTabPage = frm.tabPatt
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact(sStyle)
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
         ''' <summary>Entities of a layer crossing the level a quarter up from its lowest line: a drawn leg's side seam
         ''' and inseam cross it besides the grainline.</summary>
         Private Shared Function LegSeams(cad As CADEngine.NET.CADControl, lLayer As Long) As Integer
