@@ -236,9 +236,9 @@ Module modClassicGoredStyles
 		
 		Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 		' Uses the front shoulder length so the back seam starts at the same distance as the front
-		' one. The point is located along the unadjusted global neck-to-shoulder line.
+		' one. The point is located along the neck to adjusted ShoulderPt line.
 		LegLength = (gdFShLth / 2) + udtSetting.ShoulderDartPos
-		Locate(gdpBNeckPt, gdpBShldPt, LegLength, MidShlth)
+		Locate(NeckPt, ShoulderPt, LegLength, MidShlth)
 		AddLineBP(NeckPt, MidShlth)
 		
 		P0.X = WaistLeftDart.X
