@@ -467,6 +467,55 @@ Namespace Global.BribeDor.Tests
             Assert.Equal("frmShirts", gsFormFlag)
         End Sub
 
+        ''' <summary>Angle of the highest line longer than 1 of a layer (a back piece's shoulder seam or its allowance), run
+        ''' left to right.</summary>
+        Private Shared Function TopLineAngle(cad As CADEngine.NET.CADControl, lLayer As Long) As Double
+            Dim dTop As Double = Double.MinValue, dAngle As Double = Double.NaN
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = lLayer AndAlso cad.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    cad.GetPoint(lHandle, 0, x0, y0)
+                    cad.GetPoint(lHandle, 1, x1, y1)
+                    If Math.Max(y0, y1) > dTop + 0.001 AndAlso Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) > 1 Then
+                        dTop = Math.Max(y0, y1)
+                        dAngle = If(x1 >= x0, Math.Atan2(y1 - y0, x1 - x0), Math.Atan2(y0 - y1, x0 - x1))
+                    End If
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return dAngle
+        End Function
+
+        <Fact>
+        Public Sub Draft_AShoulderGoredBackWithAShoulderLengthKeepsAStraightShoulderSeam()
+            ' the back (104) and side back (105) halves of the shoulder seam lie on one line, for the
+            ' classic shirt and the peplum jacket, once a shoulder length raises the shoulder point
+            For Each sDraft In {"frmShirts Classic", "frmJackets Peplum"}
+                MensStart.OpenGarmentForm(sDraft.Split(" "c)(0))
+                Dim frm As Form = If(sDraft.StartsWith("frmShirts"), CType(My.MyProject.Forms.frmShirts, Form), My.MyProject.Forms.frmJackets)
+                Dim cmb = CType(frm.Controls.Find("cmbShoulderLength", True)(0), DevExpress.XtraEditors.ComboBoxEdit)
+                Dim lst = CType(frm.Controls.Find("lstMainStyles", True)(0), DevExpress.XtraEditors.ImageListBoxControl)
+                Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
+                Try
+                    lst.SelectedIndex = lst.FindStringExact(sDraft.Split(" "c)(1))
+                    MensStart.ClickOption(lst)
+                    cmb.SelectedIndex = cmb.Properties.Items.IndexOf(cmb.Properties.Items.Cast(Of Object)().First(Function(o) CDbl(o) > 0))
+                    Application.DoEvents()
+                    MensStart.ClickOption(frm.Controls.Find("optBDarts5", True)(0))
+                    Assert.Equal(5, udtStyle.BDarts)
+                    Assert.NotEqual(0.0, udtSetting.ShoulderLength)
+                    Dim dBack As Double = TopLineAngle(cad, 104), dSideBack As Double = TopLineAngle(cad, 105)
+                    Assert.True(Math.Abs(dBack - dSideBack) < 0.005, String.Format("{0}: back shoulder at {1:F4} rad, side back at {2:F4}", sDraft, dBack, dSideBack))
+                Finally
+                    cmb.SelectedIndex = cmb.Properties.Items.IndexOf(cmb.Properties.Items.Cast(Of Object)().First(Function(o) CDbl(o) = 0))
+                    lst.SelectedIndex = lst.FindStringExact("Classic")
+                    MensStart.ClickOption(lst)
+                End Try
+            Next
+        End Sub
+
         <Fact>
         Public Sub Draft_AClassicJacketTakesItsSleeveFromTheSleeveTab()
             MensStart.OpenGarmentForm("frmJackets")
