@@ -205,8 +205,9 @@ Partial Public Class frmDocker
                 gActiveCAD.RedrawTool()
                 gActiveCAD.SelectionTool()
                 lblCmd.Text = ""
-                ' Dispose closes the panel, so nothing after it may touch its controls.
-                Me.Dispose()
+                ' Close runs the panel's FormClosing cleanup (CloseDocker), so nothing after it may
+                ' touch its controls.
+                Me.Close()
         End Select
     End Sub
 
