@@ -128,8 +128,8 @@ Module modAlterStyles
             If gbDeleteCharts Then
 
                 ' This runs in both modes, for every client, after all charts have been read.
-                ' The delete filters on udtMeas.ChartType, which is 2 here after either
-                ' branch.
+                ' The delete filters on udtMeas.ChartType, so it is set to the client chart type.
+                udtMeas.ChartType = 1
                 For i = 0 To giClientCount - 1
                     giClientCounter = i
                     DeleteClientCharts()
