@@ -474,7 +474,7 @@ Module modCameoCommands
                     ' started.
                     For i = 0 To CInt(eSelCount - 1)
                         eLayer = gActiveCAD.GetKind(eHandle)
-                        If eLayer = 1 Then
+                        If eLayer = 1 Or eLayer = 102 Then
                             bReturnVal = gActiveCAD.EntityLength(eHandle, dLineLong)
                             dLineLat = 0
                         ElseIf eLayer = 8 Then
