@@ -48,9 +48,9 @@ Module modSymbolTools
                 ' item.
                 frmDockerOB.lstSymbolFiles.SelectedIndex = iStep
                 Dim sMyString As String = frmDockerOB.lstSymbolFiles.SelectedItem.ToString
-                ' The name is cut at its first ".": "Arrow.gsy" gives "Arrow", and
-                ' "Left.Arrow.gsy" gives "Left".
-                Dim iExt As Integer = InStr(1, sMyString, ".")
+                ' The name is cut at its last ".": "Arrow.gsy" gives "Arrow", and
+                ' "Left.Arrow.gsy" gives "Left.Arrow".
+                Dim iExt As Integer = InStrRev(sMyString, ".")
                 Dim iLen As Integer = iExt - 1
                 sMyString = Mid(sMyString, 1, iLen)
 
@@ -171,7 +171,7 @@ Module modSymbolTools
                         CustomBox(sMsg, 1)
                         Exit Sub
                     End If
-                    If iSymCopies > 1 And frmDockerOB.txtYPOffset.Text = "" Then
+                    If frmDockerOB.txtYPCopies.Text <> "" AndAlso CInt(frmDockerOB.txtYPCopies.Text) > 1 AndAlso frmDockerOB.txtYPOffset.Text = "" Then
                         sMsg = "Please enter an offset distance."
                         CustomBox(sMsg, 1)
                         Exit Sub
@@ -181,6 +181,9 @@ Module modSymbolTools
                         End If
                         If frmDockerOB.txtYPCopies.Text <> "" Then
                             iSymCopies = CInt(frmDockerOB.txtYPCopies.Text)
+                        End If
+                        If frmDockerOB.txtYPOffset.Text <> "" Then
+                            dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                         End If
 
                     End If
@@ -200,7 +203,7 @@ Module modSymbolTools
                         CustomBox(sMsg, 1)
                         Exit Sub
                     End If
-                    If iSymCopies > 1 And frmDockerOB.txtYPOffset.Text = "" Then
+                    If frmDockerOB.txtYPCopies.Text <> "" AndAlso CInt(frmDockerOB.txtYPCopies.Text) > 1 AndAlso frmDockerOB.txtYPOffset.Text = "" Then
                         sMsg = "Please enter an offset distance."
                         CustomBox(sMsg, 1)
                         Exit Sub
@@ -213,6 +216,9 @@ Module modSymbolTools
                         End If
                         If frmDockerOB.txtYPCopies.Text <> "" Then
                             iSymCopies = CInt(frmDockerOB.txtYPCopies.Text)
+                        End If
+                        If frmDockerOB.txtYPOffset.Text <> "" Then
+                            dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                         End If
                     End If
                     If frmDockerOB.optYPDirection0.Checked Then
@@ -225,7 +231,7 @@ Module modSymbolTools
 
                 ' Circles need no length; the drawing uses only the diameter.
                 Case "Circle"
-                    If iSymCopies > 1 And frmDockerOB.txtYPOffset.Text = "" Then
+                    If frmDockerOB.txtYPCopies.Text <> "" AndAlso CInt(frmDockerOB.txtYPCopies.Text) > 1 AndAlso frmDockerOB.txtYPOffset.Text = "" Then
                         sMsg = "Please enter an offset distance."
                         CustomBox(sMsg, 1)
                         Exit Sub
@@ -238,6 +244,9 @@ Module modSymbolTools
                         End If
                         If frmDockerOB.txtYPCopies.Text <> "" Then
                             iSymCopies = CInt(frmDockerOB.txtYPCopies.Text)
+                        End If
+                        If frmDockerOB.txtYPOffset.Text <> "" Then
+                            dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                         End If
                     End If
                     If frmDockerOB.optYPDirection0.Checked Then
@@ -253,7 +262,7 @@ Module modSymbolTools
                 ' as "Drill Holes", the name DrawCircleSymbols checks to choose its layer.
                 Case "Drill Holes", "Drill Hole"
 
-                    If iSymCopies > 1 And frmDockerOB.txtYPOffset.Text = "" Then
+                    If frmDockerOB.txtYPCopies.Text <> "" AndAlso CInt(frmDockerOB.txtYPCopies.Text) > 1 AndAlso frmDockerOB.txtYPOffset.Text = "" Then
                         sMsg = "Please enter an offset distance."
                         CustomBox(sMsg, 1)
                         Exit Sub
@@ -272,6 +281,9 @@ Module modSymbolTools
                     End If
                     If frmDockerOB.txtYPCopies.Text <> "" Then
                         iSymCopies = CInt(frmDockerOB.txtYPCopies.Text)
+                    End If
+                    If frmDockerOB.txtYPOffset.Text <> "" Then
+                        dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                     End If
 
                     sSymbolPicked = "Drill Holes"
@@ -303,6 +315,9 @@ Module modSymbolTools
                     ' With Copies empty, iSymCopies stays 0 and the loop below places nothing.
                     If frmDockerOB.txtYPCopies.Text <> "" Then
                         iSymCopies = CInt(frmDockerOB.txtYPCopies.Text)
+                    End If
+                    If frmDockerOB.txtYPOffset.Text <> "" Then
+                        dSymOffset = CDbl(frmDockerOB.txtYPOffset.Text) / udtGlobal.dUnits
                     End If
 
                     If frmDockerOB.txtYPLength.Text <> "" Then
@@ -647,8 +662,8 @@ Module modSymbolTools
                                 gActiveCAD.SetCurrentEntity(EHandle)
                                 bResult = gActiveCAD.SetSelected(EHandle, True)
 
-                                SPickPoint.X = SDrawTo.X + dSymOffset
-                                SDrawTo.X += dSymLength + dSymOffset
+                                SDrawTo.X = SPickPoint.X + dSymOffset
+                                SPickPoint.X = SDrawTo.X + dSymLength
                         End Select
 
                 End Select
@@ -1202,17 +1217,18 @@ Module modSymbolTools
                     ' Both text boxes are read again for every symbol. Non-numeric text throws on
                     ' the symbol being handled, and symbols handled before it keep their new
                     ' scale.
+                    bResult = gActiveCAD.GetSymScale(EHandle, sResult.X, sResult.Y)
                     Select Case iScaleDirection
 
                         Case 1
                             ' An entry of 10 gives a factor of 0.9 here and 1.1 below. The factor
-                            ' comes from the text alone, not from the symbol's present scale.
+                            ' multiplies the symbol's present scale, so flips and earlier scaling stay.
                             ' Shrinking by 100 gives 0, and by 150 gives -0.5.
-                            sResult.X = (100 - CDbl(frmDockerOB.txtYP0.Text)) / 100
-                            sResult.Y = (100 - CDbl(frmDockerOB.txtYP1.Text)) / 100
+                            sResult.X = sResult.X * (100 - CDbl(frmDockerOB.txtYP0.Text)) / 100
+                            sResult.Y = sResult.Y * (100 - CDbl(frmDockerOB.txtYP1.Text)) / 100
                         Case 2
-                            sResult.X = (100 + CDbl(frmDockerOB.txtYP0.Text)) / 100
-                            sResult.Y = (100 + CDbl(frmDockerOB.txtYP1.Text)) / 100
+                            sResult.X = sResult.X * (100 + CDbl(frmDockerOB.txtYP0.Text)) / 100
+                            sResult.Y = sResult.Y * (100 + CDbl(frmDockerOB.txtYP1.Text)) / 100
                     End Select
 
                     SetSymbolScaleBP(EHandle, sResult)
