@@ -257,6 +257,29 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
+    ' Job 2: with two clients picked, Client (Next) moves to the second and stays on the last
+    <Fact>
+    Public Sub AlterNextStopsAtTheLastClient()
+        BelneVo.My.MyProject.Forms.frmMain.Show()
+        Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
+        setup.Show()
+        PickStyle(setup.tvStyles, "MTF100")
+        setup.cboBaseSize.SelectedItem = "Size 10"
+        For Each sClient As String In {"Cameo_Sample_Client_Women", "Jane Doe"}
+            setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf(sClient), True)
+        Next
+        setup.btnAlter.PerformClick()
+        Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+        Dim sLast As String = BelneVo.modGlobals.gsClientNames(1)
+        frm.btnNext.PerformClick()
+        frm.btnNext.PerformClick()
+        Dim iCounter As Integer = BelneVo.modGlobals.giClientCounter
+        Dim sCaption As String = frm.sbClientName.Caption
+        frm.Dispose()
+        Assert.Equal(1, iCounter)
+        Assert.Equal("Client: " & sLast, sCaption)
+    End Sub
+
     ' Job 2: Alter Patterns starts from the base size chosen under Settings
     <Fact>
     Public Sub AlterSetupStartsFromTheSettingsBaseSize()
