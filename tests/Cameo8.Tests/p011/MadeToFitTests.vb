@@ -569,6 +569,36 @@ Public Class MadeToFitTests
         frm.Hide()
     End Sub
 
+    ' Job 5: the Symbols panel places the copies asked for the offset apart: three circle symbols of
+    ' diameter 1 stepping down by 2
+    <Fact>
+    Public Sub SymbolCopiesAreTheOffsetApart()
+        Dim cad = NewCAD()
+        Dim frm = BelneVo.My.MyProject.Forms.frmDockerOB
+        BelneVo.modControlArrays.lblCmd = New Label()
+        BelneVo.modGlobals.glCurrUserTool = 2182
+        BelneVo.modSYSCADMouseEvents.ShowDocker()
+        frm.cboYP.Text = "Circle"
+        frm.txtYPDiam.Text = "1"
+        frm.txtYPCopies.Text = "3"
+        frm.txtYPOffset.Text = "2"
+        frm.optYPDirection0.Checked = True
+        BelneVo.modGlobals.giClickCount = 0
+        BelneVo.modSYSCADMouseEvents.CADMouseDown(0, 0)
+        frm.Hide()
+        Dim ys As New List(Of Double)
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            Dim dX0, dY0, dX1, dY1 As Double
+            If cad.GetKind(lHandle) = 14 AndAlso cad.GetEntityExtents(lHandle, dX0, dY0, dX1, dY1) Then ys.Add(Math.Round(dY0, 3))
+            bRet = cad.Next(lHandle)
+        Loop
+        ys.Sort()
+        Assert.Equal(3, ys.Count)
+        Assert.Equal({2.0, 2.0}, {Math.Round(ys(1) - ys(0), 3), Math.Round(ys(2) - ys(1), 3)})
+    End Sub
+
     ' Job 6: the tape measure reads the selected lines' lengths and adds and subtracts them
     <Fact>
     Public Sub TapeMeasureAddsAndSubtractsLengths()
