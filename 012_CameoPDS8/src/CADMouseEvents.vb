@@ -669,10 +669,11 @@ Module CADMouseEvents
                     '   This order should be the same as the order
                     '   specified in the Sub   PromptForMouseInput()
 
-                    If lCount = 1 Then
+                    lCount = gActiveCAD.GetCurrentToolState()
+                    If lCount = TOOL_STATE_1 Then
                         lblCmd.Text = My.Resources.str1236
 
-                    ElseIf lCount = 2 Then
+                    ElseIf lCount = TOOL_STATE_2 Then
                         lblCmd.Text = My.Resources.str1237
                     End If
 
@@ -996,7 +997,7 @@ Module CADMouseEvents
                 frmDockerOB.fraSymSelect.Visible = False
                 frmDockerOB.fraSizeMgr.Visible = False
                 frmDockerOB.fraTF.Visible = False
-            Case 2130, 2136, 2138, 2260
+            Case 2050, 2130, 2136, 2138, 2260
                 frmDockerMS.fraMA.Visible = False
                 frmDockerMS.fraMS.Visible = False
                 frmDockerMS.fraMX.Visible = False
