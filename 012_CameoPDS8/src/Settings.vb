@@ -89,6 +89,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
         udtImagePath.Settings = gsSystemPath & "\Help\Images\StyleSettings\"
@@ -186,6 +187,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
     End Sub
@@ -259,6 +261,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
     End Sub
@@ -353,6 +356,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
         ' These run after the Try, so they apply even when the table is empty or the read failed:
@@ -637,6 +641,7 @@ Friend Module Settings
         colInternalCutOut = objCameo.COColor
         colDartLeg = objCameo.DEColor
         colGrainline = objCameo.GEColor
+        colBiasGrainline = objCameo.GEColor
         colGradeLine = objCameo.GRColor
         colStripeLine = objCameo.STColor
         colPlaidLine = objCameo.PLColor
@@ -794,6 +799,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
     End Sub
@@ -828,6 +834,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
     End Sub
@@ -864,6 +871,7 @@ Friend Module Settings
             Call GeneralError(System.Reflection.MethodInfo.GetCurrentMethod().Name, ex)
         Finally
             theTable.Dispose()
+            theConnection.Dispose()
         End Try
 
     End Sub
@@ -935,9 +943,9 @@ Friend Module Settings
         Try
             'retail mode only
             If gbRetailMode Then
-                sFileName = GetFileNameWithoutExtension(gsDrawingName)
-
                 If gsDrawingName = String.Empty Or gsDrawingName Is Nothing Then gsDrawingName = "Drawing 1"
+
+                sFileName = GetFileNameWithoutExtension(gsDrawingName)
 
                 ' gsBackUpPath is joined without a separator, so it must end with a backslash.
                 sFile = gsBackUpPath & sFileName & ".pat"
