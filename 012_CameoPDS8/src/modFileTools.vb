@@ -176,7 +176,7 @@ Module modFileTools
               End Select
             End If
 
-            sLASFilePath = gsDrawingName
+            sLASFilePath = GetFileNameWithoutExtension(gsDrawingName)
             ' An empty FileExt becomes ".pat" and stays set in udtGlobal after this call.
             If udtGlobal.FileExt = String.Empty Then udtGlobal.FileExt = ".pat"
             sLASFilePath = gsSystemPath & "\Contents\" & sLASFilePath & udtGlobal.FileExt
