@@ -32,6 +32,7 @@ Public Class frmCalc
                 Me.StartPosition = FormStartPosition.Manual
                 Me.Location = New Point(500, 500)
             Else
+                Me.StartPosition = FormStartPosition.Manual
                 Me.Location = udtFormSettings.formDockerPt
             End If
         End If
