@@ -48,8 +48,7 @@ Public Class frmObjectInfo
                 Me.StartPosition = FormStartPosition.Manual
                 Me.Location = New Point(500, 500)
             Else
-                ' This branch sets only Location and keeps the StartPosition set in the designer.
-                ' The two fallback branches switch it to Manual first.
+                Me.StartPosition = FormStartPosition.Manual
                 Me.Location = udtFormSettings.formDockerPt
             End If
 
