@@ -154,7 +154,7 @@ Partial Public Class frmDockerOB
 
     ''' <summary>
     ''' Escape aborts the running command, clears the selection, returns to the selection tool and
-    ''' disposes the panel. The notch tool gets AbortOperation first.
+    ''' closes the panel. The notch tool gets AbortOperation first.
     ''' </summary>
     Private Sub frmDocker_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyData = Keys.Escape Then
@@ -169,7 +169,7 @@ Partial Public Class frmDockerOB
             ' RESTORE SELECTION TOOL
             gActiveCAD.SelectionTool()
             lblCmd.Text = "" ' this should refresh the command as well
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 
@@ -204,12 +204,12 @@ Partial Public Class frmDockerOB
                     End Select
                 End If
 
-            ' This path only restores the selection tool and disposes. It does not do the abort
+            ' This path only restores the selection tool and closes. It does not do the abort
             ' and deselect that KeyDown does.
             Case ChrW(Keys.Escape)
                 gActiveCAD.SelectionTool()
                 lblCmd.Text = "" ' this should refresh the command as well
-                Me.Dispose()
+                Me.Close()
             Case Else
                 ' Nothing
         End Select
