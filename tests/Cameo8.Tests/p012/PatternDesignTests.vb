@@ -214,6 +214,20 @@ Public Class PatternDesignTests
         frm.Hide()
     End Sub
 
+    ' Job 6: a number the point begins after an operator keeps it (3 + .5 = 3.5)
+    <Fact>
+    Public Sub CalculatorTakesPointAfterOperator()
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmCalc
+        frm.Show()
+        frm.btnClear.PerformClick()
+        frm.btn3.PerformClick()
+        frm.btnPlus.PerformClick()
+        frm.btnPeriod.PerformClick() : frm.btn5.PerformClick()
+        frm.btnEquals.PerformClick()
+        Assert.Equal(3.5, CDbl(frm.lblDisplay.Text))
+        frm.Hide()
+    End Sub
+
     ' Job 3 (recent files, 005's frmOpen): a folder path splits into its nodes
     <Fact>
     Public Sub FolderPathSplitsIntoNodes()
