@@ -90,6 +90,35 @@ Public Class PatternDesignEditToolTests
         Assert.Equal(2.0, Length(lHandle), 6)
     End Sub
 
+    ' Calculated scale: a length of 0 to scale from is refused with a message, and the selection
+    ' keeps its size
+    <Fact>
+    Public Sub CalcScaleRefusesZeroFromLength()
+        Dim lHandle = SelectedLine(0, 0, 4, 0)
+        Tool(1072)
+        Dim calc = CameoPDS8.My.MyProject.Forms.frmCalcScale
+        calc.txtScaleFrom.Text = "0" : calc.txtScaleTo.Text = "5"
+        Assert.Equal({"Please enter a non-zero length to scale from."}, PatternDesignJobTests.Boxes(Sub() calc.cmdCalcScaleApply.PerformClick()))
+        Assert.Equal(4.0, Length(lHandle), 6)
+        calc.Close()
+    End Sub
+
+    ' Ungroup Override: after Yes every selected protected symbol (a notch) is exploded, not only
+    ' the first
+    <Fact>
+    Public Sub UngroupOverrideExplodesEverySelectedSymbol()
+        For Each sName In {"Slit1", "Slit2"}
+            SelectedLine(CDbl(sName.Substring(4)), 0, CDbl(sName.Substring(4)), 0.25)
+            cad.SymbolCreate(sName, CDbl(sName.Substring(4)), 0)
+            cad.SetDoNotExplodeDef(sName, True)
+        Next
+        cad.SelectAll()
+        PatternDesignJobTests.Scripted(Sub() Tool(1075), Sub(f As Form) DirectCast(f, CameoPDS8.frmDialog).btn2.PerformClick())
+        Assert.Equal(0, cad.GetSymbolPlacementCount("Slit1"))
+        Assert.Equal(0, cad.GetSymbolPlacementCount("Slit2"))
+        Assert.Equal(2, PatternDesignJobTests.Count(cad))
+    End Sub
+
     ' Offset: the offset panel's distance; the object picked is copied to the side clicked
     <Fact>
     Public Sub OffsetCopiesAtPanelDistance()
