@@ -29,8 +29,8 @@ Public Class PatternDesignViewerTests
     End Sub
 
     ' The drafting screen's Pattern Viewer button; pick runs in the viewer, every question is
-    ' answered Yes. Returns the questions asked.
-    Private Shared Function OpenInViewer(ByVal frm As CameoPDS8.frmPatterns, ByVal pick As Action(Of CameoPDS8.frmPatternViewer)) As List(Of String)
+    ' answered Yes (or No). Returns the questions asked.
+    Private Shared Function OpenInViewer(ByVal frm As CameoPDS8.frmPatterns, ByVal pick As Action(Of CameoPDS8.frmPatternViewer), Optional ByVal bYes As Boolean = True) As List(Of String)
         Dim asked As New List(Of String)
         Dim shown As CameoPDS8.frmPatternViewer = Nothing
         PatternDesignJobTests.Scripted(Sub() frm.btnViewer.PerformClick(),
@@ -43,7 +43,7 @@ Public Class PatternDesignViewerTests
                                            ElseIf TypeOf dlg Is CameoPDS8.frmDialog Then
                                                Dim box = DirectCast(dlg, CameoPDS8.frmDialog)
                                                asked.Add(box.lblInfo.Text)
-                                               box.btn2.PerformClick()
+                                               If bYes Then box.btn2.PerformClick() Else box.btn1.PerformClick()
                                            Else
                                                asked.Add(dlg.Name)
                                                dlg.Close()
@@ -68,6 +68,20 @@ Public Class PatternDesignViewerTests
         Assert.True(cad.IsAnythingSelected())
         cad.DeSelectAll()
         Assert.Equal(0, CameoPDS8.modGlobals.giUndoLevel)
+    End Sub
+
+    ' Job 5 (add a pattern): No to clearing keeps the drawing and merges the style's base pattern
+    ' beside it
+    <Fact>
+    Public Sub ViewerMergesStylePatternIntoDrawing()
+        Dim frm = PatternDesignJobTests.Drafting()
+        Dim cad = CameoPDS8.modGlobals.gActiveCAD
+        Dim n As Integer = PatternDesignJobTests.Count(cad)
+        Dim asked = OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"), False)
+        Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
+        ' the sample bodice and MTF100's two pieces
+        Assert.Equal(n + 2, PatternDesignJobTests.Count(cad))
+        Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
     End Sub
 
     ' Job 5 (graded): the graded list holds the graded style; its nest opens, one symbol a piece
