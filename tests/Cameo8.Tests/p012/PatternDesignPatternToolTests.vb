@@ -133,6 +133,21 @@ Public Class PatternDesignPatternToolTests
         Assert.True(PatternDesignJobTests.Count(cad) > 0)
     End Sub
 
+    ' Symbols: crosses placed as several copies are a symbol each, not one symbol of all
+    <Fact>
+    Public Sub SymbolCrossCopiesAreOneSymbolEach()
+        Tool(2182)
+        Dim ob = CameoPDS8.My.MyProject.Forms.frmDockerOB
+        ob.cboYP.SelectedIndex = ob.cboYP.Properties.Items.IndexOf("Cross")
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ob.optYPDirection1, New Object() {EventArgs.Empty})
+        ob.txtYPCopies.Text = "2"
+        ob.txtYPLength.Text = "0.5"
+        ob.txtYPOffset.Text = "1"
+        Assert.Empty(PatternDesignJobTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
+        Clicks(3, 3)
+        Assert.Equal(2, PatternDesignJobTests.Count(cad))
+    End Sub
+
     ' Tape measure (job 6): its button opens the tape measure; the selected seams' lengths taken
     ' into it are added
     <Fact>
