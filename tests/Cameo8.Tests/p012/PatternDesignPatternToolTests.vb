@@ -148,6 +148,29 @@ Public Class PatternDesignPatternToolTests
         Assert.Equal(2, PatternDesignJobTests.Count(cad))
     End Sub
 
+    ' Escape on a panel closes it as its close button does, so the next panel's tool opens its
+    ' panel at once: the decimal chart, then Measure Angle; the symbol panel, then the decimal chart
+    <Fact>
+    Public Sub EscapeClosesPanelForNextTool()
+        Dim press = Sub(f As Form, k As Keys)
+                        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New KeyEventArgs(k)})
+                        If Not f.IsDisposed Then GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {New KeyPressEventArgs(ChrW(k))})
+                    End Sub
+        Tool(2050)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmDockerMS.fraDC.Visible)
+        press(CameoPDS8.My.MyProject.Forms.frmDockerMS, Keys.Escape)
+        Assert.False(CameoPDS8.modGlobals.gbShowDocker)
+        Tool(2130)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmDockerMS.fraMA.Visible)
+        CameoPDS8.CADMouseEvents.CloseDocker()
+        Tool(2182)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmDockerOB.Visible)
+        press(CameoPDS8.My.MyProject.Forms.frmDockerOB, Keys.Escape)
+        Assert.False(CameoPDS8.modGlobals.gbShowDocker)
+        Tool(2050)
+        Assert.True(CameoPDS8.My.MyProject.Forms.frmDockerMS.fraDC.Visible)
+    End Sub
+
     ' Tape measure (job 6): its button opens the tape measure; the selected seams' lengths taken
     ' into it are added
     <Fact>
