@@ -260,8 +260,8 @@ Partial Module modColorBlocks
             dpP1.Y = CfNeckPt.Y
             LocatePtArc(CfNeckPt, dpP1, RNeckPt, dBandWidth / 2 + 0.25, dpP1)
             AddArcBP(P0RT, dpP1, RNeckPt)
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
-            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
+            DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
             AddLineBP(RFArmDepth, P1RT)
             dpP1.X = P0RT.X
