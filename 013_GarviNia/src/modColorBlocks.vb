@@ -173,7 +173,7 @@ Partial Module modColorBlocks
             ' dpP0, a quarter below P0LT, is passed as the second point of this arc.
             AddArcBP(P0LT, dpP0, RFArmDepth)
             'Right shoulderline
-            DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+            DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
             'Draw the right armhole
             DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
             'Draw grainline
@@ -224,7 +224,7 @@ Partial Module modColorBlocks
                     End Select
             End Select
 
-            DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, ShoulderLeft, ShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
+            DrawFrontUpperDarts(RNeckPt, RFUDartPoint, RSideTop, RSideBottom, RShoulderLeft, RShoulderRight, RArmscyeTop, RArmscyeBottom, RSideDartCenter, RSideDartPt, RFArmDepth, RFSideWaist)
 
             DrawSheathFrontSideseam(RFArmDepth, RSideTop, RSideBottom, RFSideWaist)
 
