@@ -189,7 +189,7 @@ Partial Module modColorBlocks
 			Call modFunctionCalls.LocatePtArc(CfNeckPt, dpP1, RNeckPt, (dBandWidth / 2) + 0.25, dpP1)
 			Call modFunctionCalls.AddArcBP(P0RT, dpP1, RNeckPt)
 
-			Call modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
+			Call modDrawShoulderlines.DrawFrontShoulderLine(RNeckPt, RShoulderPt, RShoulderRight, RShoulderLeft)
 
 			Call modArmholeCalculations.DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
