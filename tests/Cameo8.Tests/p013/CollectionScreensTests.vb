@@ -84,6 +84,33 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The lines and arcs on a layer of the draft, by their extents.</summary>
+        Private Shared Function Outline(iLayer As Integer) As List(Of String)
+            Return DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = iLayer AndAlso (e.Kind = KIND_LINE Or e.Kind = KIND_ARC)).
+                Select(Function(e) String.Format("{0:F2} {1:F2} {2:F2} {3:F2}", e.XLL, e.YLL, e.XUR, e.YUR)).ToList()
+        End Function
+
+        ''' <summary>
+        ''' Deco Skirts' Flared Hip Yoke: a Hip Ease picked and taken back drafts the first front again (its hem dart
+        ''' follows the hip of the ease shown, not that of the draft before).
+        ''' </summary>
+        <Fact>
+        Public Sub DecoSkirts_FlaredHipYokeFrontFollowsTheHipEaseShown()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB06", 18)
+            Application.DoEvents()
+            SelectStyle("Flared Hip Yoke")
+            Dim frm = My.MyProject.Forms.frmESkirts
+            Dim lstFirst = Outline(SkirtSideFront)
+            Dim iEase As Integer = frm.cmbHipEase.SelectedIndex
+            Pick(frm.cmbHipEase, 8)
+            Assert.NotEqual(lstFirst, Outline(SkirtSideFront))
+            frm.cmbHipEase.SelectedIndex = iEase
+            Application.DoEvents()
+            Assert.Equal(lstFirst, Outline(SkirtSideFront))
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         Private Shared Sub SelectStyle(sStyle As String)
             Dim lst = CType(lstMainStyles, ListBox)
             lst.SelectedIndex = lst.FindStringExact(sStyle)
