@@ -111,6 +111,23 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' Deco Skirts' Godet Insert: the centre godet's leg (layer 111) is as long as the front's slot edge it is sewn to.
+        ''' </summary>
+        <Fact>
+        Public Sub DecoSkirts_GodetInsertCentreGodetLegMatchesItsSlot()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB06", 18)
+            Application.DoEvents()
+            SelectStyle("Godet Insert")
+            Dim lstLines = DaywearStart.Entities(CAD1).Where(Function(e) e.Kind = KIND_LINE).ToList()
+            Dim dSlot As Double = lstLines.Where(Function(e) e.Layer = SkirtFront AndAlso e.XUR - e.XLL < 0.001 AndAlso e.XLL < -0.01).
+                Max(Function(e) e.YUR - e.YLL)
+            Dim dLeg As Double = lstLines.Where(Function(e) e.Layer = 111).Max(Function(e) Math.Sqrt((e.XUR - e.XLL) ^ 2 + (e.YUR - e.YLL) ^ 2))
+            Assert.InRange(dLeg, dSlot - 0.05, dSlot + 0.05)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         Private Shared Sub SelectStyle(sStyle As String)
             Dim lst = CType(lstMainStyles, ListBox)
             lst.SelectedIndex = lst.FindStringExact(sStyle)
