@@ -408,9 +408,8 @@ Continue_Renamed:
         dpP0.Y = CfWaistPt.Y
         dpP1.X = -FCwd
         dpP1.Y = CfWaistPt.Y
-        ' High-waist style 5 draws the center segment as markings; faced style 11 still draws it
-        ' as a boundary line in this routine.
-        If udtStyle.LWaist = 5 Then
+        ' High-waist style 5 and faced style 11 draw the center segment as markings.
+        If udtStyle.LWaist = 5 Or udtStyle.LWaist = 11 Then
             DrawMarkings(dpP0, dpP1)
         Else
             AddLineBP(dpP0, dpP1)
