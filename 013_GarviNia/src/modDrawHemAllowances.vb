@@ -973,8 +973,8 @@ Module modDrawHemAllowances
                     ' Sides 0 and 1 mirror each other: the direction point's X and every gdRAngle
                     ' sign flip.
                     Case 0
-                        ' In this case the curve ends at P1, the side seam corner, and no separate
-                        ' hemline is drawn afterwards.
+                        ' In this case the curve ends at P0, and a hemline then joins P0 to the
+                        ' side seam corner P1.
                         dpP0.X = 0
                         dpP0.Y = FinLength - udtSetting.CfExtension
                         dpP1.X = -3
@@ -999,7 +999,11 @@ Module modDrawHemAllowances
                         dpP1.X = -3
                         dpP1.Y = FinLength - HemAllowance - udtSetting.CfExtension
                         'dpP1 is  a decreasing radius from dpP0 to P1
-                        DrawHemlineSeamCurve(dpP0, dpP1, P1)
+                        DrawHemlineSeamCurve(dpP0, dpP1, P0)
+                        '   Draw a hemline from the hem allowance on side skirt to point along the seam ac. on side skirt.
+                        '   This hemline must be parallel to the actual hemline.
+                        '   Draw true up to actual hemline.
+                        DrawHemline(P0, P1)
 
                     Case 1
                         dpP0.X = 0
@@ -1373,6 +1377,8 @@ Module modDrawHemAllowances
         Locate(PanelHip, PanelHem, udtSetting.SeamAll, P1)
         LinePt(PanelHip, P1, udtSetting.SeamAll, -gdRAngle, P1)
         Locate(P0, P1, (-CDbl(HemAllowance)), Int2)
+        'Int1 and Int2 must be in line at hems
+        Int2.Y = Int1.Y
         DrawHemlineSeam(P0, Int2)
         ' This allowance line crosses the gore between the two slanted seam-allowance edges.
         DrawHemlineSeam(Int1, Int2)
