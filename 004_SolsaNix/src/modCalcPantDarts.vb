@@ -155,9 +155,9 @@ Module modCalcPantDarts
 
         ' Grain at Hip Level
 
-        FGrain = ((FHip + FCrotchExt) / 2) * udtSetting.StretchReduction
-        ' The gdBodyWidth terms cancel, so this is half of back hip plus back extension, scaled.
-        BGrain = ((gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2) * udtSetting.StretchReduction
+        FGrain = (FHip + FCrotchExt) / 2
+        ' The gdBodyWidth terms cancel, so this is half of back hip plus back extension.
+        BGrain = (gdBodyWidth + BCrotchExt - (gdBodyWidth - BHip)) / 2
 
         ' The half hem moves 0.25 from front to back. For example, a hem of 16 gives front 7.75
         ' and back 8.25 before reduction.
