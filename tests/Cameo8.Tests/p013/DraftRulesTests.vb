@@ -1,0 +1,52 @@
+Imports Xunit
+
+Namespace Global.GarviNia.Tests
+
+    ''' <summary>Rules the drafts rest on: where the knit pants' grain lines and the back side waist fall.</summary>
+    <Collection("p013")>
+    Public Class DraftRulesTests
+
+        <Fact>
+        Public Sub KnitPants_WithStretchTheGrainLinesRunDownTheMiddleOfTheLegs()
+            DaywearStart.Start()
+            Dim dReduction As Double = udtSetting.StretchReduction
+            Try
+                udtSetting.StretchReduction = 0.9
+                Dim CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, CrotchPt, BCrotchPt, FMidCrotch, BMidCrotch As Point2d
+                Dim FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt As Double
+                GetKnitPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, CrotchPt, BCrotchPt,
+                                      FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt)
+                ' The grain lines are drawn at FSideHip.X + FGrain and BSideHip.X - BGrain.
+                Assert.Equal((FSideHip.X + CrotchPt.X) / 2, FSideHip.X + FGrain, 6)
+                Assert.Equal((BSideHip.X + BCrotchPt.X) / 2, BSideHip.X - BGrain, 6)
+            Finally
+                udtSetting.StretchReduction = dReduction
+            End Try
+        End Sub
+
+        <Fact>
+        Public Sub FittedWaist_TheBackSideWaistFollowsTheBackTorsoDarts()
+            DaywearStart.Start()
+            Dim iType As Integer = giGarmentType, iFit As Integer = udtStyle.WaistFit
+            Dim iFDarts As Integer = udtStyle.FDarts, iBDarts As Integer = udtStyle.NumBTorsoDarts
+            Try
+                giGarmentType = 14
+                udtStyle.WaistFit = 1
+                Dim BSideWaist As Point2d
+                ' Front darts but no back torso darts: the back side waist is at the waist.
+                udtStyle.FDarts = 1 : udtStyle.NumBTorsoDarts = 0
+                GetBackSideWaist(9, 7, 10, BSideWaist)
+                Assert.Equal(-(gdBodyWidth - 7), BSideWaist.X, 6)
+                ' Back torso darts and no front darts: it is at the hip.
+                udtStyle.FDarts = 0 : udtStyle.NumBTorsoDarts = 1
+                GetBackSideWaist(9, 7, 10, BSideWaist)
+                Assert.Equal(-(gdBodyWidth - (10 - 0.75)), BSideWaist.X, 6)
+            Finally
+                giGarmentType = iType : udtStyle.WaistFit = iFit
+                udtStyle.FDarts = iFDarts : udtStyle.NumBTorsoDarts = iBDarts
+            End Try
+        End Sub
+
+    End Class
+
+End Namespace
