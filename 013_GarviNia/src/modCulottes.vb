@@ -397,7 +397,6 @@ Module modCulottes
 			dpP0.Y = CfWaistPt.Y
 			dpP1.X = CfWaistPt.X + 5 + udtSetting.FCrotchWidth
 			dpP1.Y = CfWaistPt.Y - (Crotch / 2) + udtSetting.FCrotchHeight
-			AddLineBP(dpP0, dpP1)
 			Select Case udtStyle.LClosure
 				Case LSS.ZipflyClosure
 					DrawMarkings(dpP0, dpP1)
@@ -461,6 +460,13 @@ Module modCulottes
 		dpP1.X = 0
 		dpP1.Y = 0
 		dAngle = INCHtoRAD(dpP0, dpP1, udtSetting.PantFlare)
+		CenterHem.X = CbWaistPt.X - BCrotchExt
+		CenterHem.Y = 0
+		CenterHem.X = CenterHem.X - 5
+		BCrotchPt.X = BCrotchPt.X - 5
+
+		InseamDiff = LINELENGTH(CenterHem, BCrotchPt)
+		Locate(CenterHem, BCrotchPt, InseamDiff - udtSetting.PantsFinLength, CenterHem)
 		' draw the CB marking line
 		dpP0.X = CbWaistPt.X
 		dpP0.Y = CbWaistPt.Y - 4.5
@@ -485,14 +491,7 @@ Module modCulottes
 		DrawMarkings(dpP0, dpP1)
 		bReturnVal = gActiveCAD.Last(gLEHandle0)
 		If bReturnVal Then SetLineType(9)
-		CenterHem.X = CbWaistPt.X - BCrotchExt
-		CenterHem.Y = 0
 		CbWaistPt.X = CbWaistPt.X - 5
-		CenterHem.X = CenterHem.X - 5
-		BCrotchPt.X = BCrotchPt.X - 5
-
-		InseamDiff = LINELENGTH(CenterHem, BCrotchPt)
-		Locate(CenterHem, BCrotchPt, InseamDiff - udtSetting.PantsFinLength, CenterHem)
 		dpP0.X = CbWaistPt.X
 		dpP0.Y = CbWaistPt.Y
 		AddLineBP(CbWaistPt, LDart1)
