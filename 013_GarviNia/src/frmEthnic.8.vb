@@ -19,9 +19,7 @@ Partial Public Class frmEthnic
         Handles cmbSleeveFlare.SelectedIndexChanged
         If bIsLoading = True Then Exit Sub
 
-        ' Both conversions are to Integer, so the stored flare is rounded twice; with dUnits = 2,
-        ' a shown 5 gives 2.5, which CInt rounds to even, storing 2.
-        udtSetting.SleeveFlare = CInt(CInt(cmbSleeveFlare.Text) / udtGlobal.dUnits)
+        udtSetting.SleeveFlare = CDbl(cmbSleeveFlare.Text) / udtGlobal.dUnits
         EnableCollectionsSettingsByStyle("")
     End Sub
 
