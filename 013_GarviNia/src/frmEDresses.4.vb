@@ -513,7 +513,7 @@ Partial Public Class frmEDresses
     Private Sub lstSkirtStyle_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstSkirtStyle.Click
 
         If Not bIsLoading Then
-            udtStyleText.LStyle = lstSkirtStyles.Text
+            udtStyleText.LStyle = lstSkirtStyle.Text
             ' The tag lookup runs after the chosen text is stored and before the options are
             ' rebuilt.
             GetDropSkirtTag()
