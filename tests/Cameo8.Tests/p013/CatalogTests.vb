@@ -97,6 +97,21 @@ Namespace Global.GarviNia.Tests
             Assert.DoesNotContain(CLng(0), lstLayers)
         End Sub
 
+        ''' <summary>
+        ''' The 11th Gown's cut-on sleeves (sleeve seam 7, as the style starts): the fifth dolman sleeve is
+        ''' drawn on the back as on the front, so both pieces close. The list's "Sleeve n" texts set no
+        ''' number (GetSleeveTag), so the style is drafted with that number set.
+        ''' </summary>
+        <Fact>
+        Public Sub HistoricGowns_The11thGownBackTakesTheFifthCutOnSleeve()
+            PickHistoricStyle("PMB01", "11th Gown")
+            Assert.Equal(7, udtStyle.SleeveSeam)
+            udtStyle.DolmanSleeveStyle = 5
+            DrawPMB01()
+            AssertClosedPieces(CAD1, "11th Gown, dolman sleeve 5", LAYER_UFRONT, LAYER_UBACK)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
