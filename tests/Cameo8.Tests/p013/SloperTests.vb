@@ -66,6 +66,23 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' A style picked in the accessories list with the arrow keys (the selection changes, no click) is the
+        ''' style drafted; reloading the list, as its sort button does, keeps the style.
+        ''' </summary>
+        <Fact>
+        Public Sub Accessories_AStylePickedWithTheKeyboardIsDrafted()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnAccessories, "frmAccessories")
+            Dim lstStyles As Object = frm.Controls.Find("lstMainStyles", True)(0)
+            lstStyles.SelectedIndex = lstStyles.FindStringExact("Rain Hat")
+            Application.DoEvents()
+            Assert.Equal("Rain Hat", udtStyleText.UStyle)
+            Assert.True(DispatcherTests.PieceLabels().Any(Function(s) s.Contains("Rain Hat")), String.Join(", ", DispatcherTests.PieceLabels()))
+            LoadMainStylesListBox(udtStyle.sGarmentType)
+            Assert.Equal("Rain Hat", udtStyleText.UStyle)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
