@@ -363,9 +363,6 @@ Partial Module modDrawings
                         Case 1 'fitted
                             SymbolName = "Empire" & udtStyleText.WaistFit & "Waistline"
                             PlaceDrawingSymbolBP(SymbolName, dpP0)
-                        Case 2 'unfitted
-                            SymbolName = udtStyleText.WaistFit & "Waistline"
-                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                     End Select
                 End If
 
