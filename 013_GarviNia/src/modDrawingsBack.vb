@@ -28,7 +28,7 @@ Partial Module modDrawingsBack
         ' This switch picks the base body symbols. Styles not listed, such as "Classic", place
         ' nothing here and get their pieces from the switches further down.
         Select Case udtStyleText.UStyle
-            Case "Tie Front"
+            Case "Tie Top", "Tie Front"
 
                 SymbolName = "TieBlouseBack" 'Make, place the symbol
                 ' Every symbol in this routine is placed at the same point, dpP0.
