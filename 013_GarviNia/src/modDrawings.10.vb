@@ -606,7 +606,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6 'flared sev
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"
@@ -654,7 +654,7 @@ Partial Module modDrawings
                             Case 3
                                 Select Case udtStyle.SleeveSeam
                                     Case 6 'flared sev
-                                        SymbolName = "FlaredMedL"
+                                        SymbolName = "FlaredSleeveMedL"
                                         PlaceDrawingSymbolBP(SymbolName, dpP0)
                                     Case Else
                                         SymbolName = "SetInMedL"
