@@ -631,7 +631,7 @@ Partial Module modDrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case 6
-										SymbolName = "FlaredMedL"
+										SymbolName = "FlaredSleeveMedL"
 									Case Else
 										SymbolName = "SetInMedL"
 								End Select
@@ -674,7 +674,7 @@ Partial Module modDrawingsBack
 							Case 3
 								Select Case udtStyle.SleeveSeam
 									Case 6
-										SymbolName = "FlaredMedL"
+										SymbolName = "FlaredSleeveMedL"
 									Case Else
 										SymbolName = "SetInMedL"
 								End Select
