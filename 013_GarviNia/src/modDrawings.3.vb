@@ -343,7 +343,7 @@ Partial Module modDrawings
         ' The listed styles are matched only to skip the neckline step. Every other style gets
         ' GetNecklineDrawing.
         Select Case udtStyleText.UStyle
-            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Scarf Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap"
+            Case "Bolero", "Shrug", "Hoodie", "Asymmetrical", "Hooded Wrap", "Scarf Wrap", "Layered Cape", "Pleated Capelet", "Petal Capelet", "Deco Cape", "Crossover Wrap", "Warm Up"
             Case Else
                 GetNecklineDrawing()
         End Select
@@ -364,8 +364,9 @@ Partial Module modDrawings
         End If
 
         ' A SleeveStyle of 0 means sleeveless. Poncho is excluded from the sleeve step whatever
-        ' SleeveStyle holds.
-        If udtStyle.SleeveStyle > 0 And Not udtStyleText.UStyle = "Poncho" Then
+        ' SleeveStyle holds; Warm Up and Hooded Wrap drew their sleeves above.
+        If udtStyle.SleeveStyle > 0 And Not udtStyleText.UStyle = "Poncho" And udtStyleText.UStyle <> "Warm Up" _
+           And udtStyleText.UStyle <> "Hooded Wrap" Then
             GetSleeveDrawing()
         End If
 
