@@ -119,7 +119,7 @@ Partial Module modDrawingsBack
                 End Select
             Case 3
                 Select Case udtStyle.FDarts
-                    Case 11 : SymbolName = "EmpireBlouson" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
+                    Case 11
                     Case Else : SymbolName = "EmpireFittedWaistline" : Call PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                 End Select
         End Select
