@@ -636,7 +636,7 @@ Partial Module modCollars
                 AddLineBP(dpP0, dpP1)
         End Select
 
-        If udtStyle.UClosure = 0 Then 'No CB
+        If udtStyle.BClosure = 0 Then 'No CB
             If udtSetting.SeamAll > 0 Then
                 dpP0.X = 0
                 dpP0.Y = -udtSetting.SeamAll
@@ -702,7 +702,7 @@ Partial Module modCollars
 
         gsPieceName = udtStyleText.CollarStyle & " Collar"
 
-        If udtStyle.UClosure = 0 Then
+        If udtStyle.BClosure = 0 Then
             giBodySideXData = 209
         End If
 
