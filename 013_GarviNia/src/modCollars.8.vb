@@ -156,8 +156,8 @@ Partial Module modCollars
         Else
             AddArcBP(dpP0, dpP1, CfStylePt)
             dStyleLineLength = LENGTHOFARC(dpP0, dpP1, CfStylePt)
-            AddArcBP(CfStylePt, CbStylePt2, CfExtPt2)
         End If
+        AddArcBP(CfStylePt, CbStylePt2, CfExtPt2)
 
         Locate(CfNeckPt, CfStylePt, FExtension, P0)
         LinePt(CfNeckPt, P0, FExtension, -gdRAngle, P0)
