@@ -988,7 +988,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             modGlobalControls.SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            modGlobalControls.cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             modGlobalControls.SleeveLengthBtns(1).Enabled = False
                             modGlobalControls.SleeveLengthBtns(2).Enabled = False
                             modGlobalControls.SleeveLengthBtns(3).Enabled = False
@@ -1005,7 +1005,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             modGlobalControls.SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            modGlobalControls.cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             modGlobalControls.SleeveLengthBtns(1).Enabled = False
                             modGlobalControls.SleeveLengthBtns(2).Enabled = False
                             modGlobalControls.SleeveLengthBtns(3).Enabled = False
@@ -1028,7 +1028,7 @@ Module modCollectionsSleevesNavigation
                             udtStyleText.SleeveLenOption = "Wrist"
                             modGlobalControls.SleeveLengthBtns(udtStyle.SleeveLenOption).Checked = True
                             udtSetting.SleeveLength = udtDefault.SleeveWristLen
-                            Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                            modGlobalControls.cmbSleeveLength.Text = Math.Round(udtSetting.SleeveLength * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
                             modGlobalControls.SleeveLengthBtns(1).Enabled = False
                             modGlobalControls.SleeveLengthBtns(2).Enabled = False
                             modGlobalControls.SleeveLengthBtns(3).Enabled = False
