@@ -1126,12 +1126,16 @@ Module modDrawingsNecklines
                                 Select Case udtStyle.UClosure
                                     Case Is = 1 'Single Breast
                                         sCollar = "Extension"
+                                        PlaceDrawingSymbolBP(sCollar, dpP0)
                                     Case Is = 2 'Double Breast
                                         sCollar = "DblExtension"
+                                        PlaceDrawingSymbolBP(sCollar, dpP0)
                                     Case Is = 3 'Zipper
                                         sCollar = "ZipperExtension"
+                                        PlaceDrawingSymbolBP(sCollar, dpP0)
                                     Case Is = 7 'Hidden
                                         sCollar = "HidExtension"
+                                        PlaceDrawingSymbolBP(sCollar, dpP0)
                                     Case Else
                                 End Select
                             Case Else
@@ -1479,8 +1483,8 @@ Module modDrawingsNecklines
                         'Add the Back Line
                         If Not sClosure = "Back" Then
                             SymbolName = sClosure & "Short"
+                            PlaceDrawingSymbolBP(SymbolName, dpP0)
                         End If
-                        PlaceDrawingSymbolBP(SymbolName, dpP0)
 
                     Case Else
                         Select Case giGarmentType
