@@ -39,6 +39,7 @@ Module modComboSettings
         Else
             If Not gbLoadStyle Then
                 udtSetting.NeckPoint = udtDefault.NeckPoint
+                cmbNeckPoint.Enabled = True
             End If
         End If
 
