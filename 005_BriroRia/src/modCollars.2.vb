@@ -573,8 +573,7 @@ Partial Module modCollars
                 AddLineBP(dpP0, dpP1)
         End Select
 
-        ' Here it is UClosure = 0 that decides whether center back is a mirror line.
-        If udtStyle.UClosure = 0 Then
+        If udtStyle.BClosure = 0 Then
             If udtSetting.SeamAll > 0 Then
                 dpP0.X = 0
                 dpP0.Y = -udtSetting.SeamAll
@@ -634,7 +633,7 @@ Partial Module modCollars
         dpP0.Y = udtSetting.CollarWidth
         gsPieceName = udtStyleText.CollarStyle & " " & "Collar"
 
-        If udtStyle.UClosure = 0 Then
+        If udtStyle.BClosure = 0 Then
             giBodySideXData = 209
         End If
 
