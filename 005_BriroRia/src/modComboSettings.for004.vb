@@ -201,6 +201,7 @@ Partial Module modComboSettings
             cmbNeckPoint.Enabled = False
         Else
             udtSetting.NeckPoint = udtDefault.NeckPoint
+            If bEnabled Then cmbNeckPoint.Enabled = True
         End If
 
         cmbNeckPoint.Text = RoundNum(udtSetting.NeckPoint * udtGlobal.dUnits).ToString
