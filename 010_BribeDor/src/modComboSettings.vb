@@ -209,6 +209,7 @@ Module modComboSettings
             cmbNeckPoint.Enabled = False
         Else
             udtSetting.NeckPoint = udtDefault.NeckPoint
+            If bEnabled Then cmbNeckPoint.Enabled = True
         End If
 
         cmbNeckPoint.Text = RoundNum(udtSetting.NeckPoint * udtGlobal.dUnits).ToString
