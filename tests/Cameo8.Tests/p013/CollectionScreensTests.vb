@@ -217,5 +217,30 @@ Namespace Global.GarviNia.Tests
             Next
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>Deco Tops' Set In sleeve with the wrist underarm seam (4): the locked length box shows the wrist length the sleeve now takes.</summary>
+        <Fact>
+        Public Sub DecoTops_TheWristUnderarmSeamShowsTheWristLength()
+            DaywearStart.OpenForm("frmCollections")
+            DaywearStart.WatchDialogs()
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Try
+                frm.lstSleeveStyles.SelectedIndex = frm.lstSleeveStyles.FindStringExact("Set In")
+                DispatcherTests.ClickOn(frm.lstSleeveStyles)
+                DispatcherTests.ClickOn(frm.optSlvLength1)
+                Assert.NotEqual(udtDefault.SleeveWristLen, udtSetting.SleeveLength)
+                DispatcherTests.ClickOn(frm.optUnderarmSeam4)
+                Assert.Equal(udtDefault.SleeveWristLen, udtSetting.SleeveLength)
+                Assert.Equal(Math.Round(udtDefault.SleeveWristLen * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString, frm.cmbSleeveLength.Text)
+            Finally
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                Application.DoEvents()
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
     End Class
 End Namespace
