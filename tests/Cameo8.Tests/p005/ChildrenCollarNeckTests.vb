@@ -100,6 +100,35 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>The Sport collar of a Hidden Placket front with no back closure is cut on the fold at centre back: its CB edge is a mirror line.</summary>
+        <Fact>
+        Public Sub Tops_TheSportCollarOfAnOpenFrontIsCutOnTheFoldAtCentreBack()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.tabAll.SelectedTabPage = frm.tabCollar
+            Application.DoEvents()
+            OnClick(frm.optClosure7)
+            Assert.Equal(7, udtStyle.UClosure)
+            Assert.Equal(0, udtStyle.BClosure)
+            frm.CAD1.ClearDrawing()
+            ClickItem(frm.lstCollarStyles, "Sport")
+            Dim bMirror As Boolean
+            Dim lHandle As Long
+            Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                    frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                    frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                    If x0 = 0 AndAlso x1 = 0 AndAlso frm.CAD1.GetXData(lHandle, XDataGradeRefLine) = XDataMirrorLine Then bMirror = True
+                End If
+                bOK = frm.CAD1.NextValid(lHandle)
+            End While
+            Assert.True(bMirror, "Sport collar: its centre back is no mirror line")
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
