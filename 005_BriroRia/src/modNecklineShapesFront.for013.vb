@@ -189,12 +189,11 @@ Partial Module modNecklineShapesFront
             Else
                dpP1.X = dpP0.X - 0.25F + modStructures.udtSetting.FNeckWidth
                dpP1.Y = dpP0.Y + 0.25F + modStructures.udtSetting.FNeckHeight
+               modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpP0, dpP1, FNeckPt)
                If udtStyle.FDarts = 4 Or giGarmentType = 5 Then
                   Call modFunctionCalls.AddArcBP(dpP0, dpP1, FNeckPt)
-                  modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpP0, dpP1, FNeckPt)
                Else
                   Call modMarkings.DrawArcMarkings(dpP0, dpP1, FNeckPt)
-                  modLIBGlobals.gdFNeckLength = modCalculations.LENGTHOFARC(dpP0, dpP1, FNeckPt)
                   If udtSetting.SeamAll > 0 And udtStyle.FDarts <> 4 And giGarmentType <> 5 Then
                      dpP1.X = dpP0.X - 0.25F + modStructures.udtSetting.FNeckWidth
                      dpP1.Y = dpP0.Y + 0.25F + modStructures.udtSetting.FNeckHeight

@@ -1464,11 +1464,8 @@ Module modBLBSetNavigationItems
                             navNext.Enabled = False 'Skirt Length
                         End If
                     End If
-                Case "Pleats"
-                    gsCurrentNav = "Skirt Length"
-                    navNext.Enabled = False 'Skirt Length
-                ' Calling again on Skirt Length keeps it there with Next off.
-                Case "Skirt Length"
+                ' Pleats, and calling again on Skirt Length, go to Skirt Length with Next off.
+                Case "Pleats", "Skirt Length"
                     gsCurrentNav = "Skirt Length"
                     navNext.Enabled = False 'Skirt Length
                 ' Unlisted screens restart the same flag chain as Style, starting at Waist Fit.

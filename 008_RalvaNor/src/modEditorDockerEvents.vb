@@ -605,8 +605,6 @@ Module modEditorDockerEvents
     End Sub
     Friend Sub PropertiesEvent(ByVal TempType As Integer, ByVal TempColor As System.Drawing.Color, ByVal TempWidth As Integer, ByVal TempStyle As Integer)
 
-        Dim sTemp As String = ""
-
         'Ask user if they want to save values for the displayed presets
         If frmDocker.chkPRDefaults.Checked = True Then
 

@@ -592,7 +592,6 @@ Partial Module modVELROVEXSetNavigationItems
                         navNext.Enabled = False
                     End If
 
-                ' The dart and neckline Cases also test Pleats after Train Style.
                 Case "Number Back Torso Darts"
                     If udtCount.FNeck = True Then
                         gsCurrentNav = "Front Neckline"
@@ -695,9 +694,7 @@ Partial Module modVELROVEXSetNavigationItems
                         navNext.Enabled = False
                     End If
 
-                ' After Front Closure, Back Closure is tried before Waist Fit and the rest. This
-                ' Case and Back Closure also test the length steps before falling back to the
-                ' pocket step.
+                ' After Front Closure, Back Closure is tried before Waist Fit and the rest.
                 Case "Front Closure"
                     If udtCount.BClosure = True Then
                         gsCurrentNav = "Back Closure"

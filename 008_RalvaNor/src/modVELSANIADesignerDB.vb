@@ -726,9 +726,7 @@ Module modVELSANIADesignerDB
             If File.Exists(sImagePath & sImageName) Then
                 Dim imgOld As System.Drawing.Image = GalleryGrp.Items(iGalleryItemIndex).ImageOptions.Image
                 GalleryGrp.Items(iGalleryItemIndex).ImageOptions.Image = imgProcess
-                If imgOld IsNot Nothing AndAlso imgOld IsNot imgProcess Then imgOld.Dispose()
-            Else
-                imgProcess.Dispose()
+                If imgOld IsNot Nothing Then imgOld.Dispose()
             End If
         End If
 

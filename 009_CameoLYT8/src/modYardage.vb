@@ -403,8 +403,7 @@ Module modYardage
             Dim sFtLength As String = Math.Round(udtLayout.FLength * udtGlobal.dUnits, 2) & " " & udtGlobal.sUnits
             ' English divides inches by 36 to get yards, so FLength 90 shows 2.5. Metric scales by
             ' dUnits and then by 0.01, so with a factor of 2.54, FLength 100 shows 2.54. Any other
-            ' iUnits value leaves the yardage text empty. DisplayLength is set below, before
-            ' DrawRectangle runs.
+            ' iUnits value leaves the yardage text empty.
             Select Case udtGlobal.iUnits
                 'ENGLISH
                 Case 0

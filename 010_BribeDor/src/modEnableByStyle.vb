@@ -600,9 +600,9 @@ Module modEnableByStyle
             ' This block runs after the closure check. For the listed styles with garment type 4
             ' it enables the kick pleat, except for Peplum and for BClosure 2, 3 or 4, which
             ' disabled it above.
-            If giGarmentType = 4 AndAlso udtStyleText.UStyle <> "Peplum" AndAlso Not (udtStyle.BClosure >= 2 AndAlso udtStyle.BClosure <= 4) Then
+            If giGarmentType = 4 AndAlso Not (udtStyle.BClosure >= 2 AndAlso udtStyle.BClosure <= 4) Then
                 Select Case udtStyleText.UStyle
-                    Case "Classic", "Box", "Blazer", "Weskit", "Panel", "Peplum", "Dolman", "Kimono", "Raglan", "Side Placket", "Cape", "Trench Coat"
+                    Case "Classic", "Box", "Blazer", "Weskit", "Panel", "Dolman", "Kimono", "Raglan", "Side Placket", "Cape", "Trench Coat"
                         chkBKickPleat.Enabled = True
                     Case Else
 

@@ -343,14 +343,13 @@ Module modNecklineShapesFront
                 dpP0.Y = CfNeckPt.Y
                 dpP1.X = dpP0.X - 1 / 4 + udtSetting.FNeckWidth
                 dpP1.Y = dpP0.Y + 1 / 4 + udtSetting.FNeckHeight
+                gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
 
                 ' This branch draws a plain arc without markings.
                 If udtStyle.FDarts = 4 Or giGarmentType = 5 Then
                     Call AddArcBP(dpP0, dpP1, FNeckPt)
-                    gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
                 Else
                     Call DrawArcMarkings(dpP0, dpP1, FNeckPt)
-                    gdFNeckLength = LENGTHOFARC(dpP0, dpP1, FNeckPt)
 
                     If udtSetting.SeamAll > 0 And giGarmentType <> 5 Then
                         dpP1.X = dpP0.X - 1 / 4 + udtSetting.FNeckWidth

@@ -353,8 +353,7 @@ Module modPeplumStyles
     Friend Sub StraightPeplumBack(ByVal BSideWaist As Point2d, ByVal BHip As Double)
         gActiveCAD.SetLayer(-1, 132)
         gActiveCAD.SetColor(-1, colYBack)
-        ' This local Double shadows the module's BackFinLength. The
-        ' module value set in PeplumBack, which BeltBack uses, is not changed.
+        ' This local Double shadows the module's BackFinLength, which is not changed.
         Dim BackFinLength As Double = -(udtSetting.FinLength)
         HemAllowance = udtSetting.SeamAll
         If udtStyleText.PeplumStyle = "Split" Then

@@ -163,8 +163,8 @@ Module modSYSCADMouseEvents
 
         Select Case glCurrUserTool
             ' These eleven IDs are the tools whose frames live on frmDockerOB. The same list
-            ' appears in the show step below and twice in CloseDocker, and all four must stay
-            ' identical or a panel will be shown on one form and saved or disposed on the other.
+            ' appears in the show step below, twice in CloseDocker and in the tool-completion
+            ' close, and all five must stay identical or a panel will be shown on one form and saved or disposed on the other.
             Case 1056, 1067, 1073, 2032, 2150, 2162, 2164, 2182, 2193, 2214, 2228
                 frmDockerOB.fraCH.Visible = False
                 frmDockerOB.fraNT.Visible = False

@@ -357,15 +357,6 @@ Module modCollectionsEnableControls
 
             End Select
 
-            'Change Zipper Type Options
-
-            If (udtStyle.UClosure = 3 Or udtStyle.UClosure = 5 Or udtStyle.BClosure = 1) Then
-                cmbZipperType.Enabled = True
-
-            Else
-                cmbZipperType.Enabled = False
-            End If
-
             Select Case udtStyleText.UStyle
 
                 ' black belt, belt sashes and wrapover sashes not called for strapless sari
@@ -389,8 +380,6 @@ Module modCollectionsEnableControls
                             End Select
 
                     End Select
-                ' The zipper-type check above read BClosure before this reset, so it is made again
-                ' after the reset below.
                 Case 19
 
                     'Reset Both Front and Back Closure to No Zipper/No Closure
@@ -412,10 +401,17 @@ Module modCollectionsEnableControls
 
                     End Select
 
-                    cmbZipperType.Enabled = (udtStyle.UClosure = 3 Or udtStyle.UClosure = 5 Or udtStyle.BClosure = 1)
-
 
             End Select
+
+            'Change Zipper Type Options
+
+            If (udtStyle.UClosure = 3 Or udtStyle.UClosure = 5 Or udtStyle.BClosure = 1) Then
+                cmbZipperType.Enabled = True
+
+            Else
+                cmbZipperType.Enabled = False
+            End If
 
             'Reset flag to allow execution from this proc
             gbSetFrontClosure = False

@@ -137,7 +137,7 @@ Partial Module modDrawingsBack
                     ' darts, placket, hem shape, and then gathers or pleats and the cuff inside
                     ' the default hem case. The right side then repeats the same groups behind the
                     ' single-side test. A change to one side usually needs the mirror change on
-                    ' the other, and the two halves already differ in their darts.
+                    ' the other.
                     Case Else
                         ' Left darts depend on the length, as on the right. Seam 4 gives
                         ' WristDartThreeQtrL at length 3 and WristDartLongL at length 4. Seam 5

@@ -170,13 +170,7 @@ Partial Module modDrawingsBack
 
                 ' Only lengths 2 and 3 add hemline symbols here. Other lengths add none.
                 Select Case iLength
-                    Case 2
-                        SymbolName = udtStyleText.HemlineSweep & sLength
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-                        SymbolName = udtStyleText.HemlineSweep & "Hem" & sLength
-                        PlaceBackDrawingSymbolBP(SymbolName, dpP0)
-
-                    Case 3
+                    Case 2, 3
                         SymbolName = udtStyleText.HemlineSweep & sLength
                         PlaceBackDrawingSymbolBP(SymbolName, dpP0)
                         SymbolName = udtStyleText.HemlineSweep & "Hem" & sLength

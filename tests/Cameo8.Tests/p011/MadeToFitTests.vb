@@ -69,7 +69,7 @@ Public Class MadeToFitTests
     End Sub
 
     ''' <summary>Alter Patterns: MTF100 from base Size 10 for the clients picked, and Alter pressed.</summary>
-    Private Shared Function AlterMTF100(ByVal ParamArray sClients() As String) As BelneVo.frmAlter
+    Private Shared Function OpenAlterMTF100(ByVal ParamArray sClients() As String) As BelneVo.frmAlter
         BelneVo.My.MyProject.Forms.frmMain.Show()
         Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
         setup.Show()
@@ -79,7 +79,12 @@ Public Class MadeToFitTests
             setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf(sClient), True)
         Next
         setup.btnAlter.PerformClick()
-        Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+        Return BelneVo.My.MyProject.Forms.frmAlter
+    End Function
+
+    ''' <summary>The same, and Grade pressed.</summary>
+    Private Shared Function AlterMTF100(ByVal ParamArray sClients() As String) As BelneVo.frmAlter
+        Dim frm = OpenAlterMTF100(sClients)
         frm.btnGrade.PerformClick()
         Return frm
     End Function
@@ -260,16 +265,7 @@ Public Class MadeToFitTests
     ' Job 2: with two clients picked, Client (Next) moves to the second and stays on the last
     <Fact>
     Public Sub AlterNextStopsAtTheLastClient()
-        BelneVo.My.MyProject.Forms.frmMain.Show()
-        Dim setup = BelneVo.My.MyProject.Forms.frmAlterSetup
-        setup.Show()
-        PickStyle(setup.tvStyles, "MTF100")
-        setup.cboBaseSize.SelectedItem = "Size 10"
-        For Each sClient As String In {"Cameo_Sample_Client_Women", "Jane Doe"}
-            setup.lstCharts.SetSelected(setup.lstCharts.Items.IndexOf(sClient), True)
-        Next
-        setup.btnAlter.PerformClick()
-        Dim frm = BelneVo.My.MyProject.Forms.frmAlter
+        Dim frm = OpenAlterMTF100("Cameo_Sample_Client_Women", "Jane Doe")
         Dim sLast As String = BelneVo.modGlobals.gsClientNames(1)
         frm.btnNext.PerformClick()
         frm.btnNext.PerformClick()

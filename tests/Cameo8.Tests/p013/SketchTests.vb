@@ -10,33 +10,14 @@ Namespace Global.GarviNia.Tests
     <Collection("p013")>
     Public Class SketchTests
 
-        ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>
-        Private Shared Sub ClickOn(c As Control)
-            c.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing,
-                New Type() {GetType(EventArgs)}, Nothing).Invoke(c, New Object() {EventArgs.Empty})
-            Application.DoEvents()
-        End Sub
-
-        ''' <summary>How many symbols of that name a sketch holds.</summary>
-        Private Shared Function Placed(cad As CADEngine.NET.CADControl, sName As String) As Integer
-            Dim iCount As Integer = 0
-            Dim lHandle As Long
-            Dim bOK As Boolean = cad.FirstValid(lHandle)
-            While bOK
-                If cad.GetSymbolName(lHandle) = sName Then iCount += 1
-                bOK = cad.NextValid(lHandle)
-            End While
-            Return iCount
-        End Function
-
         <Fact>
         Public Sub Blouses_TheTieTopIsSketchedAsTheTieBlouseFrontAndBack()
             DaywearStart.OpenForm("frmBlouses")
             lstMainStyles.SelectedIndex = lstMainStyles.FindStringExact("Tie Top")
-            ClickOn(lstMainStyles)
+            DispatcherTests.ClickOn(lstMainStyles)
             Assert.Equal("Tie Top", udtStyleText.UStyle)
-            Assert.Equal(1, Placed(gsDrawFrontCAD, "TieBlouse"))
-            Assert.Equal(1, Placed(gsDrawBackCAD, "TieBlouseBack"))
+            Assert.Equal(1, gsDrawFrontCAD.GetSymbolPlacementCount("TieBlouse"))
+            Assert.Equal(1, gsDrawBackCAD.GetSymbolPlacementCount("TieBlouseBack"))
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
@@ -45,28 +26,28 @@ Namespace Global.GarviNia.Tests
         Public Sub EmpireBlouson_IsSketchedOnceWithOneSetOfDarts()
             DaywearStart.OpenForm("frmDresses")
             Dim frmD = My.MyProject.Forms.frmDresses
-            ClickOn(frmD.optBodLength3)
-            ClickOn(frmD.optFDarts11)
+            DispatcherTests.ClickOn(frmD.optBodLength3)
+            DispatcherTests.ClickOn(frmD.optFDarts11)
             Try
                 Assert.True(udtStyle.ULength = 3 AndAlso udtStyle.FDarts = 11, udtStyle.ULength & "/" & udtStyle.FDarts)
-                Assert.Equal(1, Placed(gsDrawFrontCAD, "EmpireBlouson"))
-                Assert.Equal(1, Placed(gsDrawFrontCAD, "FrontDarts"))
+                Assert.Equal(1, gsDrawFrontCAD.GetSymbolPlacementCount("EmpireBlouson"))
+                Assert.Equal(1, gsDrawFrontCAD.GetSymbolPlacementCount("FrontDarts"))
             Finally
-                ClickOn(frmD.optFDarts0)
-                ClickOn(frmD.optBodLength1)
+                DispatcherTests.ClickOn(frmD.optFDarts0)
+                DispatcherTests.ClickOn(frmD.optBodLength1)
             End Try
 
             DaywearStart.OpenForm("frmJumpsuits")
             Dim frmJ = My.MyProject.Forms.frmJumpsuits
-            ClickOn(frmJ.optBodLength3)
-            ClickOn(frmJ.optFDarts11)
+            DispatcherTests.ClickOn(frmJ.optBodLength3)
+            DispatcherTests.ClickOn(frmJ.optFDarts11)
             Try
                 Assert.True(udtStyle.ULength = 3 AndAlso udtStyle.FDarts = 11, udtStyle.ULength & "/" & udtStyle.FDarts)
-                Assert.Equal(1, Placed(gsDrawFrontCAD, "EmpireBlouson"))
-                Assert.Equal(1, Placed(gsDrawBackCAD, "EmpireBlouson"))
+                Assert.Equal(1, gsDrawFrontCAD.GetSymbolPlacementCount("EmpireBlouson"))
+                Assert.Equal(1, gsDrawBackCAD.GetSymbolPlacementCount("EmpireBlouson"))
             Finally
-                ClickOn(frmJ.optFDarts0)
-                ClickOn(frmJ.optBodLength1)
+                DispatcherTests.ClickOn(frmJ.optFDarts0)
+                DispatcherTests.ClickOn(frmJ.optBodLength1)
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
@@ -79,22 +60,22 @@ Namespace Global.GarviNia.Tests
         Public Sub MidriffBodice_IsSketchedWithItsWaistlinesOnce()
             DaywearStart.OpenForm("frmDresses")
             Dim frm = My.MyProject.Forms.frmDresses
-            ClickOn(frm.optBodLength2)
+            DispatcherTests.ClickOn(frm.optBodLength2)
             Try
-                ClickOn(frm.optWaistFit2)
+                DispatcherTests.ClickOn(frm.optWaistFit2)
                 Assert.True(udtStyle.ULength = 2 AndAlso udtStyle.WaistFit = 2, udtStyle.ULength & "/" & udtStyle.WaistFit)
                 For Each cad In {gsDrawFrontCAD, gsDrawBackCAD}
-                    Assert.Equal(1, Placed(cad, "UnfittedWaistline"))
+                    Assert.Equal(1, cad.GetSymbolPlacementCount("UnfittedWaistline"))
                 Next
-                ClickOn(frm.optWaistFit1)
+                DispatcherTests.ClickOn(frm.optWaistFit1)
                 Assert.Equal(1, udtStyle.WaistFit)
                 For Each cad In {gsDrawFrontCAD, gsDrawBackCAD}
-                    Assert.Equal(1, Placed(cad, "EmpireFittedWaistline"))
-                    Assert.Equal(1, Placed(cad, "FittedWaistline"))
+                    Assert.Equal(1, cad.GetSymbolPlacementCount("EmpireFittedWaistline"))
+                    Assert.Equal(1, cad.GetSymbolPlacementCount("FittedWaistline"))
                 Next
             Finally
-                ClickOn(frm.optWaistFit1)
-                ClickOn(frm.optBodLength1)
+                DispatcherTests.ClickOn(frm.optWaistFit1)
+                DispatcherTests.ClickOn(frm.optBodLength1)
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
