@@ -240,11 +240,6 @@ Module modDressBodicesYoked
       Dim CbWaist As Double = (Depth + 1) - (udtMeas.Cb / 2)
       YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - udtSetting.BYokeDepth
 
-      ' Keeps YokeDepth at least 0.25 beyond the arm depth level. Example: Cb 16, BNeckDepth 1 and
-      ' BYokeDepth 8 give 7; with BArmDepth.Y at 12 it becomes 12.25. BArmDepth is only assigned
-      ' further down, so this test sees the value left by an earlier draft.
-      If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
-
       Dim dpTopPt As New Point2d
       Select Case udtStyle.ULength
          Case 2
@@ -286,6 +281,11 @@ Module modDressBodicesYoked
             CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
       End Select
+
+      ' Keeps YokeDepth at least 0.25 beyond the arm depth level. Example: Cb 16, BNeckDepth 1 and
+      ' BYokeDepth 8 give 7; with BArmDepth.Y at 12 it becomes 12.25. BArmDepth is assigned
+      ' above, so this test sees this draft's value.
+      If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
 
       '*  Now add the back darts at the top
       Select Case udtStyle.BDarts
@@ -1206,7 +1206,7 @@ Module modDressBodicesYoked
 
       Select Case udtStyle.YokeStyle
          Case 2, 3
-            c.Y = dBSideWaist.Y - udtSetting.FYokeDepth
+            c.Y = dBSideWaist.Y - udtSetting.BYokeDepth
          Case Else
       End Select
 
