@@ -343,7 +343,7 @@ Module modDressFormal
 
         dpP0.X = -gdBodyWidth
         dpP0.Y = WorkingNeckPt.Y
-        DrawMarkings(NeckPt, dpP0)
+        DrawMarkings(WorkingNeckPt, dpP0)
         dpP0.X = -(gdBodyWidth + 0.25)
         dpP0.Y = WorkingNeckPt.Y + (udtSetting.FacingWidth * 2)
         dpP1.X = -gdBodyWidth
