@@ -86,6 +86,7 @@ Module modDressHalters
             ' FArmDepth is raised by twice BustAdj only after this call. For example, BustAdj 0.25
             ' lifts it 0.5, so the adjustment must stay below this call.
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
 
             ' Increase Front ArmDepth
@@ -1010,6 +1011,8 @@ Module modDressHalters
         CbNeckPt.X = -gdBodyWidth
         CbNeckPt.Y = BArmDepth.Y
 
+
+        GetExtensions(FExtension, BExtension)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
 
