@@ -160,12 +160,12 @@ Module modDressRaglan
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
 
-        Locate(BArmDepth, BSideWaist, udtSetting.Armdrop, BArmDepth)
-
         'Since the gBuildPant () routine only calculates the waist, the value is used in
         'building also the back panel
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75#))
         BSideWaist.Y = 0
+
+        Locate(BArmDepth, BSideWaist, udtSetting.Armdrop, BArmDepth)
         ' Places the back arm depth at gdFSideseamLength from the side waist, so the back side
         ' seam takes that length. X is then reset, so only Y is kept.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
@@ -371,9 +371,8 @@ Module modDressRaglan
         gdpBArmDepth.X = BArmDepth.X
         gdpBArmDepth.Y = BArmDepth.Y
 
-        ' This runs after gdpBArmDepth is stored, so the global keeps the unaligned X while the
-        ' arcs and side seam use the aligned one.
-        If udtStyle.WaistFit = 2 Then BArmDepth.X = BSideWaist.X
+        ' With WaistFit 2 the side seam runs straight down from the arm depth.
+        If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
 
         gdBArmLength = LENGTHOFARC(gdpBShldPt, UarmMid, BArmDepth)
         LocatePtArc(BArmDepth, UarmMid, gdpBShldPt, gdBArmLength / 2 - 1, gdpBMidArm)
