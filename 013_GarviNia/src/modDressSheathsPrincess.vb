@@ -236,9 +236,9 @@ Module modDressSheathsPrincess
         ' VB gives And precedence over Or. This reads as (FDartShape = 2 And FDarts = 4) Or
         ' giGarmentType = 4.
         If (udtStyle.FDartShape = 2) And (udtStyle.FDarts = 4) Or (giGarmentType = 4) Then
-            Locate(BNeckPt, ShoulderPt, 0.5, P1)
+            Locate(NeckPt, ShoulderPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
-            Locate(ShoulderPt, BNeckPt, 0.5, P1)
+            Locate(ShoulderPt, NeckPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
         End If
 
@@ -471,7 +471,7 @@ Module modDressSheathsPrincess
         ' Same precedence as the other ease tests: (FDartShape = 2 And FDarts = 4) Or
         ' giGarmentType = 4.
         If (udtStyle.FDartShape = 2) And (udtStyle.FDarts = 4) Or (giGarmentType = 4) Then
-            Locate(BNeckPt, gdpLeftBackDt, 0.5, P1)
+            Locate(NeckPt, gdpLeftBackDt, 0.5, P1)
             FilledEaseCircleMarking(P1)
         End If
 
@@ -748,6 +748,7 @@ Module modDressSheathsPrincess
             FSideHip.Y = FrontFinLength
 
             Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
 
             FArmDepth.Y += BustAdj * 2
@@ -918,7 +919,7 @@ Module modDressSheathsPrincess
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             Call FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -1092,7 +1093,7 @@ Module modDressSheathsPrincess
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             Call FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
