@@ -273,6 +273,7 @@ Module modDressSundresses
       GetFrontDartPoint(FUDartPoint, FLDartPoint)
       GetChest(FChest, BChest)
       GetWaist(FWaist, BWaist)
+      GetHip(FHip, BHip)
       FUDartPoint.x = -udtSetting.DartPtHorz
       ' Replaces the dart point from GetFrontDartPoint. With Cf 15, DartPtVert 3 and BustAdj 0.5,
       ' y is 15 + 2.75 - 3 + 0.5 = 15.25.
@@ -375,6 +376,7 @@ Module modDressSundresses
       GetWaist(FWaist, BWaist)
       GetBackDartPoint(BUDartPoint, BLDartPoint)
       Depth = (udtMeas.Cf / 3) * 2
+      GetHip(FHip, BHip)
       BSideWaist.x = -(gdBodyWidth - (BHip - 0.75))
       BSideWaist.y = 0
       BArmDepth.x = -(gdBodyWidth - BChest)
