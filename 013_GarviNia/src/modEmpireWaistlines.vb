@@ -878,11 +878,12 @@ Module modEmpireWaistlines
                     gdFWaistLength = modCalc.LINELENGTH(CfWaistPt, FMidSideWaist)
                 Else
                     AddLineBP(CfWaistPt, RightDartPt)
-                    ' The darted branches record the length only in gdEmpireFWaistLength. The
-                    ' no-dart branches set gdFWaistLength instead.
+                    ' The darted branches sum the length in gdEmpireFWaistLength and copy it to
+                    ' gdFWaistLength. The no-dart branches set gdFWaistLength only.
                     gdEmpireFWaistLength = modCalc.LINELENGTH(CfWaistPt, RightDartPt)
                     AddLineBP(LeftDartPt, FMidSideWaist)
                     gdEmpireFWaistLength = gdEmpireFWaistLength + modCalc.LINELENGTH(LeftDartPt, FMidSideWaist)
+                    gdFWaistLength = gdEmpireFWaistLength
                     AddLineBP(LeftDartPt, RightDartPt)
                 End If
             Case 2
@@ -909,6 +910,7 @@ Module modEmpireWaistlines
 
                     ' The center front segment counts the arc length, not the chord.
                     gdEmpireFWaistLength = modCalc.LINELENGTH(FMidSideWaist, LeftDartPt) + modCalc.LENGTHOFARC(RightDartPt, dpP0, CfWaistPt)
+                    gdFWaistLength = gdEmpireFWaistLength
                 End If
         End Select
         gdFStWaistLen = gdFWaistLength
@@ -1006,7 +1008,7 @@ Module modEmpireWaistlines
                 End If
 
         End Select
-        gdBStWaistLen = gdBWaistLength
+        gdBStWaistLen = gdEmpireBWaistLength
 
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then
             EmpireBackWaistDarts(BUDartPoint, RightDartPt, LeftDartPt)
@@ -1106,7 +1108,7 @@ Module modEmpireWaistlines
                 gdEmpireFWaistLength = modCalc.LINELENGTH(FMidSideWaist, LeftDartPt) + modCalc.LENGTHOFARC(RightDartPt, dpP0, CfWaistPt)
         End Select
 
-        gdFStWaistLen = gdFWaistLength
+        gdFStWaistLen = gdEmpireFWaistLength
 
         gdpEmpireFRDart.X = RightDartPt.X
         gdpEmpireFRDart.Y = RightDartPt.Y
@@ -1214,7 +1216,7 @@ Module modEmpireWaistlines
                 gdEmpireBWaistLength = modCalc.LINELENGTH(BMidSideWaist, RightDartPt) + LegLength
         End Select
 
-        gdBStWaistLen = gdBWaistLength
+        gdBStWaistLen = gdEmpireBWaistLength
 
         gdpEmpireBRDart.X = RightDartPt.X
         gdpEmpireBRDart.Y = RightDartPt.Y
@@ -1276,7 +1278,7 @@ Module modEmpireWaistlines
                 AddLineBP(FMidSideWaist, CenterWaistPt)
                 gdEmpireFWaistLength = modCalc.LINELENGTH(FMidSideWaist, WaistLeftDart) + modCalc.LENGTHOFARC(SideDartPt, dpP0, CfWaistPt)
         End Select
-        gdFStWaistLen = gdFWaistLength
+        gdFStWaistLen = gdEmpireFWaistLength
         ' This resets to the front layer so the darts land there. Darts are drawn whatever
         ' NumFTorsoDarts is.
         gActiveCAD.SetLayer(-1, modLayerConstants.LAY_FRONTWAIST)
