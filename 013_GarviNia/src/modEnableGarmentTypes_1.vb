@@ -730,11 +730,11 @@ Partial Module modEnableGarmentTypes
                 udtAccess.Length = 60
                 udtAccess.Width = 16
             Case "Brimmed Hat"
-                udtAccess.Circum = 22
+                udtAccess.Length = 22
                 udtAccess.Depth = 4
                 udtAccess.Height = 2
             Case "Shaped Hat"
-                udtAccess.Circum = 22
+                udtAccess.Length = 22
                 udtAccess.Depth = 4
                 udtAccess.Height = 6
             Case "Winter Hat"
