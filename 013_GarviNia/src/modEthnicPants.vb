@@ -567,12 +567,13 @@ Module modEthnicPants
             dpP0.X = FSideHip.X + 3
             dpP0.Y = CfWaistPt.Y - 2
             dpP1.X = dpP0.X
-            dpP1.Y = Ss.Y + 2
+            dpP1.Y = FSideHem.Y + 2
             DrawGrainline(dpP0, dpP1)
             Locate(FMidCrotch, BCrotchPt, -0.25, dpP0)
             AddArcBP(FMidCrotch, dpP0, FCrotchPt)
             gdFCrotchLength = LENGTHOFARC(FMidCrotch, dpP0, FCrotchPt)
             AddLineBP(FMidCrotch, BCrotchPt)
+            AddLineBP(FSideHem, BCrotchPt)
             ' End of left half drawing.
 
             gActiveCAD.SetLayer(-1, 109)
@@ -588,6 +589,7 @@ Module modEthnicPants
             dpP0.X = FSideHip.X / 2
             dpP0.Y = CfWaistPt.Y - 6
             gsPieceName = "Front/Back"
+            DrawStyleText(dpP0, 108)
         Catch objException As System.Exception
             'Call the standard error message
             GeneralError(System.Reflection.MethodInfo.GetCurrentMethod.Name, objException)
