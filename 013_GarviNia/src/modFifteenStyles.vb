@@ -91,7 +91,7 @@ Module modFifteenStyles
 
             CalcNeckline()
 
-            CalcNeckShoulderPoints(BustAdj)
+            CalcNeckShoulderPoints(0)
 
 
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
@@ -751,6 +751,8 @@ Module modFifteenStyles
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
 
