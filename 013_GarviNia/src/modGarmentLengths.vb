@@ -122,7 +122,8 @@ Module modGarmentLengths
                             ' is rewritten to show it.
                             If udtSetting.FinLength - 3 < udtSetting.FlareDepth Then
                                 udtSetting.FinLength = udtSetting.FlareDepth + 3
-                                cmbLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString
+                                udtSetting.SkirtFinLength = udtSetting.FinLength
+                                cmbSkirtLength.Text = CInt(udtSetting.FinLength * udtGlobal.dUnits).ToString
                             End If
                         End If
                     Case Else
@@ -346,7 +347,7 @@ Module modGarmentLengths
                             Case 1, 5
                                 udtStyle.PantsHemline = 0
                                 udtStyleText.PantsHemline = "None"
-                                HemBtns(udtStyle.PantsHemline).Checked = True
+                                PantHemBtns(udtStyle.PantsHemline).Checked = True
                         End Select
                     Else
                         Select Case udtStyle.PantLegStyle
@@ -683,7 +684,7 @@ Module modGarmentLengths
                     udtSetting.PantsFinLength = udtDefault.PantAnkleLen
                     udtSetting.PantHemCir = CInt(udtDefault.PantAnkleHem)
                     udtStyle.PantLenOption = 5
-                    udtDefault.PantLengthName = "Pant"
+                    udtStyleText.PantLenOption = "Pant"
             End Select
         End If
 
