@@ -192,7 +192,7 @@ Module modHistoricAccessories
             dpP0.Y = dp2SWidth.Y - udtSetting.SeamAll
             Call DrawMarkings(dp2SWidth, dpP0)
             dpP0.X = -0.25
-            dpP0.Y = dpCenter.Y - udtSetting.CollarWidth / 2
+            dpP0.Y = dpCenter.Y - udtAccess.Width / 2
             Call DrawPlaceOnFoldText(dpP0, gdRAngle)
             Call AddSeams(Layers.Lining, colUBack, True)
         End If
@@ -243,7 +243,7 @@ Module modHistoricAccessories
             dpP0.Y = dp2SWidth.Y - udtSetting.SeamAll
             Call DrawMarkings(dp2SWidth, dpP0)
             dpP0.X = -0.25
-            dpP0.Y = dpCenter.Y - udtSetting.CollarWidth / 2
+            dpP0.Y = dpCenter.Y - udtAccess.Width / 2
             Call DrawPlaceOnFoldText(dpP0, gdRAngle)
             Call AddSeams(Layers.UBack, colUFront, True)
 
