@@ -265,10 +265,11 @@ Module modHistoricCalcPantDarts
                     '
                     ' back mid crotch point
                     '
-                    BMidCrotch.X = (BCrotchPt.X + 1 / 4) + udtSetting.BCrotchWidth
-                    ' The back mid crotch sits 1/4 inside the back crotch point, plus the back
-                    ' width and height settings.
-                    BMidCrotch.Y = BCrotchPt.Y + udtSetting.BCrotchHeight
+                    Call Locate(BMidHip, CbWaistPt, -1 / 4, BMidCrotch)
+                    BMidCrotch.X = BMidCrotch.X + udtSetting.BCrotchWidth
+                    ' The back mid crotch sits 1/4 beyond the back mid hip along the centre back
+                    ' line, plus the back width and height settings.
+                    BMidCrotch.Y = BMidCrotch.Y + udtSetting.BCrotchHeight
 
 
             End Select
