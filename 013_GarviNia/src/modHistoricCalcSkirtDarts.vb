@@ -420,8 +420,6 @@ Module modHistoricCalcSkirtDarts
    Friend Sub HistoricDrawOneFrontSkirtDart()
       HistoricGetSkirtDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCwd, BCwd, FWaist, BWaist, FDart, BDart)
 
-      Call LocateMid(RDart1, LDart1, MidDart1)
-
       RDart1.X = -FCwd
       RDart1.Y = CfWaistPt.Y
 
@@ -430,6 +428,8 @@ Module modHistoricCalcSkirtDarts
 
       LDart1.X = -(FCwd + FDart)
       LDart1.Y = CfWaistPt.Y
+
+      Call LocateMid(RDart1, LDart1, MidDart1)
 
       dpP0.X = 0.0#
       dpP0.Y = CfWaistPt.Y
@@ -880,10 +880,10 @@ Module modHistoricCalcSkirtDarts
       CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
       CenterWaist.Y = CbWaistPt.Y
 
-      LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+      LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
       'DART 2
-      Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+      Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
       Call Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
       Call Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
 
@@ -914,11 +914,11 @@ Module modHistoricCalcSkirtDarts
       CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
       CenterWaist.Y = CbWaistPt.Y
 
-      LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
+      LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
 
-      Call Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
+      Call Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
 
-      Call Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+      Call Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
 
 
       'DART 2
@@ -926,8 +926,8 @@ Module modHistoricCalcSkirtDarts
       Call Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
 
       'DART 3
-      Call Locate(MidDart3, FSideWaist, -(BDart / 2), LDart3)
-      Call Locate(MidDart3, FSideWaist, BDart / 2, RDart3)
+      Call Locate(MidDart3, BSideWaist, -(BDart / 2), LDart3)
+      Call Locate(MidDart3, BSideWaist, BDart / 2, RDart3)
 
       'DART 1
       LDart1.X = CbWaistPt.X + BCwd
