@@ -320,10 +320,10 @@ Module modHistoricChangeSettings
                                 If gbLoadStyle = True Then
                                     cmbFNeckDepth.Text = (udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
                                 Else
-                                    ' The shown text and the stored depth are set separately here,
-                                    ' so keep them in step when either changes.
+                                    ' The shown text is worked out from the stored depth, scaled
+                                    ' to the display units.
                                     udtSetting.FNeckDepth = 5
-                                    cmbFNeckDepth.Text = "10"
+                                    cmbFNeckDepth.Text = (udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
                                 End If
                             End If
                     End Select
