@@ -165,11 +165,11 @@ Module modHistoricCollars
         'locate point where foldline intersects with cf
         Select Case udtStyle.FNeckline
             ' With an octagon button neckline, only half the front neck length adds to the back
-            ' neck. Other necklines add the full centre front measure.
+            ' neck. Other necklines add the full front neck length.
             Case neckline.octagon_button
                 Sa = gdBNeckLength + gdFNeckLength / 2
             Case Else
-                Sa = gdBNeckLength + udtMeas.Cf
+                Sa = gdBNeckLength + gdFNeckLength
         End Select
 
         CfNeckPt.X = Sa
