@@ -80,7 +80,7 @@ Partial Module modHistoricInitialOptions
                     udtStyle.UClosure = 1
                     udtStyleText.UClosure = "Front Buttons"
                     UClosureBtns(udtStyle.UClosure).Checked = True
-                    udtStyle.BClosure = 5
+                    udtStyle.BClosure = 0
                     udtStyleText.BClosure = "No Closure"
                     BClosureBtns(0).Checked = True
                     udtStyle.PantLegStyle = 2
