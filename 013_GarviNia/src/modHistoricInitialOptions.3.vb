@@ -75,8 +75,6 @@ Partial Module modHistoricInitialOptions
                     txtSleeveHemCir.Text = RoundNum(udtSetting.SleeveHemCir * udtGlobal.dUnits).ToString
                     udtSetting.TrainLength = 0
                     txtTrainLength.Text = CInt(udtSetting.TrainLength * udtGlobal.dUnits).ToString
-                    udtSetting.FinLength = udtDefault.SheathMaxiLen
-                    cmbBodiceLength.Text = CInt((udtMeas.Cb + udtSetting.FinLength) * udtGlobal.dUnits).ToString
 
                 Case "11th Gown"
                     udtSetting.HemFlare = 7
