@@ -121,11 +121,10 @@ Partial Module modHistoricInitialOptions
                 Case "17th Early Gown 1"
                     udtSetting.SleeveGathers = 2
                     cmbSleeveGathers.Text = CInt(udtSetting.SleeveGathers * udtGlobal.dUnits).ToString
-                    ' SleeveLength is read here before this branch sets it a few lines below, so
-                    ' the elbow depth comes from whatever length was held on entry. A held length
-                    ' of 23 gives 23 / 2 + 1 = 12.5, which CInt rounds to the even 12. A held
-                    ' length of 0 gives 1.
-                    udtSetting.SleeveElbowDepth = CInt(udtSetting.SleeveLength / 2 + 1)
+                    ' The elbow depth comes from the default wrist length that this branch stores
+                    ' in SleeveLength a few lines below. A length of 23 gives 23 / 2 + 1 = 12.5,
+                    ' which CInt rounds to the even 12.
+                    udtSetting.SleeveElbowDepth = CInt(udtDefault.SleeveWristLen / 2 + 1)
                     cmbSleeveElbowDepth.Text = CInt(udtSetting.SleeveElbowDepth * udtGlobal.dUnits).ToString
                     udtSetting.SleeveHemCir = udtDefault.SleeveWristHem
                     txtSleeveHemCir.Text = RoundNum(udtSetting.SleeveHemCir * udtGlobal.dUnits).ToString
@@ -298,9 +297,9 @@ Partial Module modHistoricInitialOptions
                     udtSetting.SkirtGathers = 2
                     cmbSkirtGathers.Text = RoundNum(udtSetting.SkirtGathers * udtGlobal.dUnits).ToString
                     udtSetting.SkirtFinLength = udtDefault.SheathMaxiLen
-                    ' This branch fills cmbBodiceLength from SkirtFinLength alone, with no
-                    ' udtMeas.Cb added. It does not touch cmbSkirtLength or FinLength.
-                    cmbBodiceLength.Text = CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString
+                    ' This branch fills cmbSkirtLength from SkirtFinLength. It does not touch
+                    ' cmbBodiceLength or FinLength.
+                    cmbSkirtLength.Text = CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString
                     udtSetting.FNeckDepth = 0.5
                     udtSetting.BNeckDepth = 0.5
                     udtSetting.NeckWidth = 0.5
