@@ -207,7 +207,7 @@ Partial Module modHistoricInitialOptions
                     udtAccess.Circum = udtMeas.WaistCir * 2.5
                     cmbACircum.Text = RoundNum(CDbl(udtAccess.Circum * udtGlobal.dUnits)).ToString
                     udtAccess.Width = 8
-                    cmbWaistEase.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
+                    cmbAWidth.Text = CInt(udtAccess.Width * udtGlobal.dUnits).ToString
 
                 Case "Panier"
                     ' The panier takes the full default finished length, with no Cb added, unlike
