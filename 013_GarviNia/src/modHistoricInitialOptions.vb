@@ -118,7 +118,7 @@ Partial Module modHistoricInitialOptions
                     'enable back closure button
                     BClosureBtns(udtStyle.BClosure).Checked = True
 
-                    udtStyle.SleeveStyle = 6 'Gown
+                    udtStyle.SleeveStyle = 2 'Set In
                     udtStyleText.SleeveStyle = "Set In"
 
                     'enable sleeve style button
