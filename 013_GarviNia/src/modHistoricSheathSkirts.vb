@@ -829,9 +829,9 @@ Module modHistoricSheathSkirts
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = WAIST_FIT_FITTED Then
                 If BSideWaist.x > BSideHem.x Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -843,8 +843,8 @@ Module modHistoricSheathSkirts
             If udtStyle.WaistFit = WAIST_FIT_FITTED Then
                 If BSideWaist.x > BSideHem.x Then
                     AddLineBP(BSideWaist, BSideHip)
-                ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHip)
                 Else
                     dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -856,9 +856,9 @@ Module modHistoricSheathSkirts
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If udtStyle.WaistFit = WAIST_FIT_FITTED Then
                 If BSideWaist.x > BSideHem.x Then
-                    AddLineBP(BSideWaist, BSideHip)
-                ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                    AddLineBP(FSideWaist, BSideHip)
+                    AddLineBP(BSideWaist, BSideHem)
+                ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                    AddLineBP(BSideWaist, BSideHem)
                 Else
                     dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                     AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -1029,7 +1029,7 @@ Module modHistoricSheathSkirts
             ' The side-panel hem curve is shaped 3 units to the left of the dart-line hem.
             dpP1.x = SideFrontHem.x - 3 : dpP1.y = FrontFinLength
             AddArcBP(FSideHem, dpP1, SideFrontHem)
-            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem) + gdHemLength + gdBHemlineExt
+            gdFHemline = LENGTHOFARC(SideFrontHem, dpP1, FSideHem)
 
             Select Case giGarmentType
                 Case UNDERGARMENT
@@ -1076,10 +1076,10 @@ Module modHistoricSheathSkirts
                 AddLineBP(TopDartMidHip, FCenterHem)
             End If
             ' The centre-panel hem curve is shaped a quarter unit left of the centre-front hem.
-            ' gdFHemline is set to this arc plus gdFHemlineExt.
+            ' This arc is added to the side-panel total already held in gdFHemline.
             dpP1.x = CfHem.x - 1 / 4 : dpP1.y = CfHem.y
             AddArcBP(CfHem, dpP1, FCenterHem)
-            gdFHemline = LENGTHOFARC(CfHem, dpP1, FCenterHem) + gdFHemlineExt
+            gdFHemline = gdFHemline + LENGTHOFARC(CfHem, dpP1, FCenterHem) + gdFHemlineExt
 
         Catch ex As Exception
             ' The method name is passed with the exception. Entities added before the failure are
@@ -1257,7 +1257,7 @@ Module modHistoricSheathSkirts
                 LegLength = LINELENGTH(BLDartPoint, BCenterHem)
                 LinePt(BLDartPoint, BCenterHem, LegLength, dAngle, BCenterHem)
                 AddLineBP(BLDartPoint, BCenterHem)
-            ElseIf udtSetting.FlareDepth <= udtSetting.LFDartLength Then
+            ElseIf udtSetting.FlareDepth <= udtSetting.LBDartLength Then
                 AddLineBP(WaistLeftDart, BLDartPoint)
                 FilledCircleMarking(BLDartPoint)
                 BCenterHem.x = BLDartPoint.x : BCenterHem.y = BackFinLength
@@ -1436,7 +1436,7 @@ Module modHistoricSheathSkirts
             LocatePtArc(FSideWaist, dpP1, SideHip, Abs(FrontFinLength), SideHem)
             If FSideWaist.x > SideHip.x Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Abs(SideHip.x - FSideWaist.x) > 0.1 Then
+            ElseIf Abs(SideHip.x - FSideWaist.x) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHem)
@@ -1451,7 +1451,7 @@ Module modHistoricSheathSkirts
             LocatePtArc(FSideWaist, dpP1, SideHip, Abs(FrontFinLength), SideHem)
             If FSideWaist.x > SideHip.x Then
                 AddLineBP(FSideWaist, SideHem)
-            ElseIf Abs(SideHip.x - FSideWaist.x) > 0.1 Then
+            ElseIf Abs(SideHip.x - FSideWaist.x) < 0.1 Then
                 AddLineBP(FSideWaist, SideHem)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHem)
@@ -1464,7 +1464,7 @@ Module modHistoricSheathSkirts
             LinePt(DartPoint, SideHip, LegLength, dAngle, SideHip)
             If FSideWaist.x > dpP1.x Then
                 AddLineBP(FSideWaist, SideHip)
-            ElseIf Abs(dpP1.x - FSideWaist.x) > 0.1 Then
+            ElseIf Abs(dpP1.x - FSideWaist.x) < 0.1 Then
                 AddLineBP(FSideWaist, SideHip)
             Else
                 AddArcBP(FSideWaist, dpP1, SideHip)
@@ -1482,7 +1482,7 @@ Module modHistoricSheathSkirts
                 ' side of the dart.
                 DrawHemline(gdpRightDartInt1, CenterHem)
                 DrawHemline(gdpLeftDartInt1, SideHem)
-                gdFHemline = LINELENGTH(gdpLeftDartInt1, SideHem) + -DartPoint.x + gdFHemlineExt
+                gdFHemline = LINELENGTH(gdpLeftDartInt1, SideHem) + DartPoint.x + gdFHemlineExt
             Case 2
                 CenterHem.x = 0 : CenterHem.y = FrontFinLength
                 AddLineBP(gdpLeftDartInt1, SideHem)
@@ -1516,8 +1516,8 @@ Module modHistoricSheathSkirts
                     Locate(SideHem, gdpLeftDartInt1, -udtSetting.SeamAll, SideHem)
                     Locate(gdpLeftDartInt1, SideHem, HemAllowance, P0)
                     Locate(SideHem, gdpLeftDartInt1, HemAllowance, P1)
-                    LinePt(gdpLeftDartInt1, P0, -gdRAngle, HemAllowance, P0)
-                    LinePt(SideHem, P1, gdRAngle, HemAllowance, P1)
+                    LinePt(gdpLeftDartInt1, P0, HemAllowance, -gdRAngle, P0)
+                    LinePt(SideHem, P1, HemAllowance, gdRAngle, P1)
                     DrawHemlineSeam(P0, P1)
                     DrawHemlineSeam(gdpLeftDartInt1, P0)
                     DrawHemlineSeam(SideHem, P1)
@@ -1553,18 +1553,18 @@ Module modHistoricSheathSkirts
         If BSideHem.y >= -udtSetting.LBDartLength Then
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If BSideWaist.x > BSideHem.x Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                 AddArcBP(BSideWaist, dpP1, BSideHem)
             End If
         ElseIf BSideHem.y = -udtSetting.HipDepth Then
             If BSideWaist.x > BSideHem.x Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                AddLineBP(BSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                 AddArcBP(BSideWaist, dpP1, BSideHem)
@@ -1572,9 +1572,9 @@ Module modHistoricSheathSkirts
         ElseIf BSideHem.y > -udtSetting.HipDepth Then
             CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
             If BSideWaist.x > BSideHem.x Then
-                AddLineBP(BSideWaist, BSideHip)
-            ElseIf Abs(BSideHem.x - FSideWaist.x) < 0.1 Then
-                AddLineBP(FSideWaist, BSideHip)
+                AddLineBP(BSideWaist, BSideHem)
+            ElseIf Abs(BSideHem.x - BSideWaist.x) < 0.1 Then
+                AddLineBP(BSideWaist, BSideHem)
             Else
                 dpP1.x = BSideHem.x : dpP1.y = BSideHem.y + 1 / 4
                 AddArcBP(BSideWaist, dpP1, BSideHem)
