@@ -333,7 +333,11 @@ Module modHistoricSkirtStyles
         dpP0.Y = LengthRadius
         dpP1.X = -(WaistRadius + LengthRadius + udtSetting.TrainLength)
         dpP1.Y = LengthRadius
-        Call AddLineBP(dpP0, dpP1)
+        If BExtension <> 0 Then
+            Call DrawCB(dpP0, dpP1)
+        Else
+            Call AddLineBP(dpP0, dpP1)
+        End If
 
         Call Locate(dpP0, dpP1, udtSetting.HipDepth, dpP0)
         Call FilledCircleMarking(dpP0)
@@ -364,6 +368,14 @@ Module modHistoricSkirtStyles
         dpP2.X = LengthRadius + WaistRadius
         dpP2.Y = LengthRadius
         Call AddArcBP(dpP0, dpP1, dpP2)
+
+        If BExtension <> 0 Then
+            dpP0.X = -WaistRadius
+            dpP0.Y = LengthRadius + BExtension
+            dpP1.X = -(WaistRadius + LengthRadius + udtSetting.TrainLength)
+            dpP1.Y = LengthRadius + BExtension
+            Call AddLineBP(dpP0, dpP1)
+        End If
 
         dpP0.X = 5
         dpP0.Y = LengthRadius - 10
@@ -1680,25 +1692,25 @@ Module modHistoricSkirtStyles
         Select Case udtStyle.UClosure
             Case 20
                 dpP0.X = Length + WaistRadius
-                dpP0.Y = LengthRadius + BExtension
+                dpP0.Y = Length + BExtension
                 dpP1.X = Length + WaistRadius + LengthRadius + udtSetting.TrainLength
-                dpP1.Y = LengthRadius + BExtension
+                dpP1.Y = Length + BExtension
                 Call AddLineBP(dpP0, dpP1)
             Case 3
                 dpP0.X = Length + WaistRadius
-                dpP0.Y = LengthRadius + BExtension
+                dpP0.Y = Length + BExtension
                 dpP1.X = Length + WaistRadius + LengthRadius + udtSetting.TrainLength
-                dpP1.Y = LengthRadius + BExtension
+                dpP1.Y = Length + BExtension
                 Call AddLineBP(dpP0, dpP1)
                 dpP0.X = Length + WaistRadius
-                dpP0.Y = LengthRadius
+                dpP0.Y = Length
                 dpP1.X = Length + WaistRadius
-                dpP1.Y = LengthRadius + BExtension
+                dpP1.Y = Length + BExtension
                 Call AddLineBP(dpP0, dpP1)
                 dpP0.X = Length + WaistRadius + LengthRadius + udtSetting.TrainLength
-                dpP0.Y = LengthRadius
+                dpP0.Y = Length
                 dpP1.X = Length + WaistRadius + LengthRadius + udtSetting.TrainLength
-                dpP1.Y = LengthRadius + BExtension
+                dpP1.Y = Length + BExtension
                 Call AddLineBP(dpP0, dpP1)
         End Select
 
