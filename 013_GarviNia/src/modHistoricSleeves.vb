@@ -349,7 +349,7 @@ Module modHistoricSleeves
             AddLineBP(BUArmPt, BWristPt)
             AddLineBP(FUarmPt, FWristPt)
             AddLineBP(FWristPt, BWristPt)
-            gdFinWrist = LENGTHOFARC(BWristPt, P0, FWristPt)
+            gdFinWrist = LINELENGTH(BWristPt, FWristPt)
             LegLength = LINELENGTH(BUArmPt, BWristPt)
             ' Option n draws n marking lines that divide the underarm seam into n + 1 equal parts,
             ' at halves, thirds, quarters or fifths.
@@ -407,8 +407,8 @@ Module modHistoricSleeves
             ' Cuff style 1 marks a 1-wide opening on the hem that starts 0.5 short of a quarter of
             ' gdFinWrist.
             If udtStyle.SleeveCuff = 1 Then  'if 0.5 curve is to be cut for wrist
-                LocatePtArc(BWristPt, P0, FWristPt, gdFinWrist / 4 - 0.5, CuffPt1)
-                LocatePtArc(CuffPt1, P0, FWristPt, 1, CuffPt2)
+                Locate(BWristPt, FWristPt, gdFinWrist / 4 - 0.5, CuffPt1)
+                Locate(CuffPt1, FWristPt, 1, CuffPt2)
                 CircleMarking(CuffPt1)
                 CircleMarking(CuffPt2)
             End If
@@ -791,6 +791,11 @@ Module modHistoricSleeves
 
             FBicep = Math.Sqrt(Math.Pow(FCapline, 2) - Math.Pow(Cap, 2))
             Bicep = BBicep + FBicep
+            If Bicep > udtMeas.Bicep Then
+                Elbow = udtMeas.Bicep - 0.125
+            Else
+                Elbow = Bicep - 0.25
+            End If
 
             FElbow = udtSetting.SleeveElbowCir / 2
             BElbow = FElbow
@@ -811,8 +816,7 @@ Module modHistoricSleeves
 
             PtA.X = -(BBicep - BBicep / 2)
             PtA.Y = UArmLength
-            ' Elbow is not set in this procedure, so PtB takes the Elbow value left by the last
-            ' draft that computed it.
+            ' PtB takes the Elbow value computed above from the bicep.
             PtB.X = -(Elbow / 4)
             PtB.Y = ShldElbow
             PtC.X = -(Bicep / 8)
@@ -1533,11 +1537,10 @@ Module modHistoricSleeves
             dpP1.X = -0.25
             dpP1.Y = SlvLength
             AddArcBP(dpP0, dpP1, NewMidBCap)
-            BCap3 = LENGTHOFARC(dpP0, dpP1, Cap3)
+            BCap3 = LENGTHOFARC(dpP0, dpP1, NewMidBCap)
 
-            ' BCap1 and BCap2 are not assigned in this procedure, so the back cap total includes
-            ' whatever the previous draft left in those fields.
-            gdBCapLength = BCap1 + BCap2 + BCap3
+            ' The back cap total is the arc from the cap top to the back cap midpoint.
+            gdBCapLength = BCap3
             EaseCircleMarking(NewMidBCap)
 
             P0.X = 0
@@ -1557,8 +1560,8 @@ Module modHistoricSleeves
 
             Dim MidBWrist As Point2d
             MidBWrist.X = NewMidBCap.X
-            ' BWristPt is not assigned in this procedure, so the back wrist height comes from the
-            ' previous draft.
+            ' The back wrist sits on the hem line, SleeveLength below the underarm.
+            BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
             MidBWrist.Y = BWristPt.Y
             AddLineBP(NewMidBCap, MidBWrist)
 
@@ -1621,9 +1624,9 @@ Module modHistoricSleeves
             gActiveCAD.SetLayer(-1, LMC.FIRST_SLEEVE)
             gActiveCAD.SetColor(-1, colSleeve)
             Cap1.X = 0
-            ' SlvLength here is the value left by the previous draft. Cap1 only serves as the
+            ' Cap1 is the top of the centre line, 4 above the underarm line. It serves as the
             ' origin for placing the underarm points at the armhole lengths.
-            Cap1.Y = SlvLength
+            Cap1.Y = udtSetting.SleeveLength + 4
             UArmLength = udtSetting.SleeveLength
             Wrist = udtSetting.SleeveHemCir / 2
             BUArmPt.X = -(udtMeas.Bicep / 2)
@@ -1842,6 +1845,7 @@ Module modHistoricSleeves
         DrawText(dpP0, LMC.SLEEVE_CUFF_FACING)
         dpP0.X = udtSetting.SleeveHemCir * 2
         dpP0.Y = 0
+        SeparatePieces(LMC.SLEEVE_CUFF_FACING, dpP0)
 
     End Sub
 
