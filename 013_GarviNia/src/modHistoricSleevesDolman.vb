@@ -1287,6 +1287,7 @@ Module modHistoricSleevesDolman
             FUarmPt.y = UArmLength
             FElbowPt.x = FElbow
             FElbowPt.y = ShldElbow
+            Wrist = udtSetting.SleeveHemCir / 2
             BWristPt.x = CenterBicep - Wrist
             BWristPt.y = BUArmPt.y - udtSetting.SleeveLength
             FWristPt.x = CenterBicep + Wrist
@@ -1465,6 +1466,7 @@ Module modHistoricSleevesDolman
             FUarmPt.y = UArmLength
             FElbowPt.x = FElbow
             FElbowPt.y = ShldElbow
+            Wrist = udtSetting.SleeveHemCir / 2
             BWristPt.x = CenterBicep - Wrist
             BWristPt.y = BUArmPt.y - udtSetting.SleeveLength
             FWristPt.x = CenterBicep + Wrist
@@ -1780,6 +1782,7 @@ Module modHistoricSleevesDolman
             dpP1.x = BUArmPt.x + 0.25
             dpP1.y = BUArmPt.y + 0.1
             AddArcBP(BUArmPt, dpP1, Cap1)
+            BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
             ' The ease mark sits gdBArmBot along the back cap curve from the underarm.
             LocatePtArc(BUArmPt, dpP1, Cap1, gdBArmBot, dpEasePt)
             EaseCircleMarking(dpEasePt)
@@ -1788,6 +1791,8 @@ Module modHistoricSleevesDolman
             dpP1.x = -0.25
             dpP1.y = SlvLength
             AddArcBP(dpP0, dpP1, Cap1)
+            BCap2 = LENGTHOFARC(dpP0, dpP1, Cap1)
+            gdBCapLength = BCap1 + BCap2
             ' A negative distance moves BWristPt 1 away from BUArmPt, lengthening the back leg by
             ' 1.
             Locate(BWristPt, BUArmPt, -1, BWristPt)
@@ -1825,10 +1830,13 @@ Module modHistoricSleevesDolman
             dpP1.x = 0.25
             dpP1.y = SlvLength
             AddArcBP(dpP0, dpP1, Cap2)
+            FCap1 = LENGTHOFARC(dpP0, dpP1, Cap2)
             Locate(FUarmPt, FWristPt, 1, FUarmPt)
             dpP1.x = FUarmPt.x - 0.25
             dpP1.y = FUarmPt.y + 0.1
             AddArcBP(FUarmPt, dpP1, Cap2)
+            FCap2 = LENGTHOFARC(FUarmPt, dpP1, Cap2)
+            gdFCapLength = FCap1 + FCap2
             LocatePtArc(FUarmPt, dpP1, Cap2, gdFArmBot, dpEasePt)
             EaseCircleMarking(dpEasePt)
             LegLength = LINELENGTH(BUArmPt, BWristPt)
@@ -2472,6 +2480,18 @@ Module modHistoricSleevesDolman
             gdFCapLength = FCap1 + FCap2 + FCap3
             Locate(Cap4, Cap5, gdFArmBot - FCap3, dpP1)
             FilledRectangleMarking(dpP1)
+            Select Case udtGlobal.iUnits
+                Case 0
+                    gdCapDiff = Math.Round(gdFCapLength - gdFArmLength, 2)
+                    gdBCapDiff = Math.Round(gdBCapLength - gdBArmLength, 2)
+                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    gdCapDiff = gdCapDiff + gdBCapDiff
+                Case 1
+                    gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
+                    gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
+                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
+                    gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
+            End Select
             dpP0.x = -CapDiff
             dpP0.y = SlvLength
             dpP1.x = -CapDiff
@@ -2540,18 +2560,6 @@ Module modHistoricSleevesDolman
             dpP1.x = 0
             dpP1.y = BUArmPt.y - udtSetting.SleeveHemCir + 2
             DrawGrainline(dpP0, dpP1)
-            Select Case udtGlobal.iUnits
-                Case 0
-                    gdCapDiff = Math.Round(gdFCapLength - gdFArmLength, 2)
-                    gdBCapDiff = Math.Round(gdBCapLength - gdBArmLength, 2)
-                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
-                    gdCapDiff = gdCapDiff + gdBCapDiff
-                Case 1
-                    gdCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
-                    gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
-                    CapDiff = Math.Round((gdCapDiff - gdBCapDiff) / 2, 3)
-                    gdCapDiff = Math.Round(gdCapDiff + gdBCapDiff, 2)
-            End Select
             gdSleeveSloperYOffset = SlvLength
             gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
             dpP0.x = -1
@@ -2678,6 +2686,7 @@ Module modHistoricSleevesDolman
             BWristPt.y = SlvLength / 3
             dpP0.x = BWristPt.x + 0.25
             dpP0.y = BWristPt.y
+            LocatePtArc(BUArmPt, dpP0, BWristPt, udtSetting.SleeveLength, BWristPt)
             dpP0.x = BWristPt.x + 0.25
             dpP0.y = BWristPt.y
             FWristPt.x = SlvLength
