@@ -323,86 +323,98 @@ Module modHistoricTables
             'Set the width of Column 1 relative to page width
             SetColumnWidth(stableSET, 4)
 
-            AddTableCells(stableSET, nRow, "StepLabel", "TableBodyStyle", sLabel, sData)
-
-            Dim r1 As TableRow
-            r1 = stableSET.Rows.InsertAfter(nRow)
-
-            ' nRow is advanced only here in this sub, so the formatting loop below covers rows 0
-            ' and 1.
-            nRow += 1
+            ' nRow is advanced by AddSettingRow for each selected setting, so the formatting loop
+            ' below covers every filled row.
             sLabel = "Seam Allowance:" : sData = modUtilties.GetSeamsByUnits()
+            AddTableCells(stableSET, nRow, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             ' Each setting is picked only when its udtSumDetails flag is True, and its stored
             ' value is scaled by dUnits before RoundNum.
             If udtSumDetails.ChestEase = True Then
                 sLabel = "Chest Ease:" : sData = modUtilties.RoundNum(udtSetting.ChestEase * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.WaistEase = True Then
                 sLabel = "Waist Ease:" : sData = modUtilties.RoundNum(udtSetting.WaistEase * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.HipEase = True Then
                 sLabel = "Hip Ease:" : sData = modUtilties.RoundNum(udtSetting.HipEase * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.CrotchEase = True Then
                 sLabel = "Crotch Ease:" : sData = modUtilties.RoundNum(udtSetting.CrotchEase * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.FNeckDepth = True Then
                 sLabel = "Front Neckline Depth:" : sData = modUtilties.RoundNum(udtSetting.FNeckDepth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.BNeckDepth = True Then
                 sLabel = "Back Neckline Depth:" : sData = modUtilties.RoundNum(udtSetting.BNeckDepth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.NeckWidth = True Then
                 sLabel = "Neckline Width:" : sData = modUtilties.RoundNum(udtSetting.NeckWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.CollarWidth = True Then
                 sLabel = "Collar Width:" : sData = modUtilties.RoundNum(udtSetting.CollarWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.ShoulderHeight = True Then
                 sLabel = "Shoulder Height:" : sData = modUtilties.RoundNum(udtSetting.ShoulderHeight * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.ShoulderLength = True Then
                 sLabel = "Shoulder Length:" : sData = modUtilties.RoundNum(udtSetting.ShoulderLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.ShoulderPoint = True Then
                 sLabel = "Shoulder Point:" : sData = modUtilties.RoundNum(udtSetting.ShoulderPoint * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.Armhole = True Then
                 sLabel = "Armhole Depth:" : sData = modUtilties.RoundNum(udtSetting.ArmDropSetting * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.RaiseWaistline = True Then
                 sLabel = "Raise Waistline:" : sData = modUtilties.RoundNum(udtSetting.RaiseWaist * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.Button = True Then
                 sLabel = "Button Size:" : sData = modUtilties.RoundNum(udtSetting.ButtonWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             ' The zipper entry depends on the numeric closure codes in udtStyle rather than on a
             ' udtSumDetails flag.
             If udtStyle.UClosure = 3 Or udtStyle.UClosure = 5 Or udtStyle.BClosure = 1 Then
                 sLabel = "Zipper Type:" : sData = modUtilties.GetZipperType()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.BodiceGathers = True Then
                 sLabel = "Bodice Gathers:" : sData = modUtilties.RoundNum(udtSetting.BodiceGathers * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SkirtGathers = True Then
                 sLabel = "Skirt Gathers:" : sData = modUtilties.RoundNum(udtSetting.SkirtGathers * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.BodiceLength = True Then
@@ -410,10 +422,12 @@ Module modHistoricTables
                 ' nearest whole number with ties going to the even neighbour, so 20.5 gives 20 and
                 ' 21.5 gives 22.
                 sLabel = "Length:" : sData = CInt((udtSetting.FinLength + udtMeas.Cb) * udtGlobal.dUnits).ToString
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.CfLength = True Then
                 sLabel = "Center Front Length:" : sData = CInt(udtSetting.CfLength * udtGlobal.dUnits).ToString
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SkirtLength = True Then
@@ -434,100 +448,124 @@ Module modHistoricTables
                     Case Else
                         sLabel = "Skirt Length:" : sData = CInt(ndartlen * udtGlobal.dUnits).ToString
                 End Select
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.TrainLength = True Then
                 sLabel = "Train Length:" : sData = CInt(udtSetting.TrainLength * udtGlobal.dUnits).ToString
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.Flare = True Then
                 ' Train length and hemline flare go through CInt, not RoundNum, so they are always
                 ' whole numbers after scaling.
                 sLabel = "Hemline Flare:" : sData = CInt(udtSetting.HemFlare * udtGlobal.dUnits).ToString
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.GodetHeight = True Then
                 sLabel = "Godet Height:" : sData = modUtilties.RoundNum(udtSetting.GodetHeight * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.GodetWidth = True Then
                 sLabel = "Godet Width:" : sData = modUtilties.RoundNum(udtSetting.GodetWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.CfWaistDepth = True Then
                 sLabel = "Cf/Waist Depth:" : sData = modUtilties.RoundNum(udtSetting.CfWaistDepth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.CbWaistDepth = True Then
                 sLabel = "Cb/Waist Depth:" : sData = modUtilties.RoundNum(udtSetting.CbWaistDepth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.FUDartLength = True Then
                 sLabel = "Upper Front Dart Length:" : sData = modUtilties.RoundNum(udtSetting.UFDartLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.FLDartLength = True Then
                 sLabel = "Lower Front Dart Length:" : sData = modUtilties.RoundNum(udtSetting.LFDartLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.BUDartLength = True Then
                 sLabel = "Upper Back Dart Length:" : sData = modUtilties.RoundNum(udtSetting.UBDartLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.BLDartLength = True Then
                 sLabel = "Lower Back Dart Length:" : sData = modUtilties.RoundNum(udtSetting.LBDartLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.DartPtVert = True Then
                 sLabel = "Dart Point Vertical:" : sData = modUtilties.RoundNum(udtSetting.DartPtVert * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.DartPtHorz = True Then
                 sLabel = "Dart Point Horizontal:" : sData = modUtilties.RoundNum(udtSetting.DartPtHorz * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveHemCir = True Then
                 sLabel = "Sleeve Hem Circumference:" : sData = modUtilties.RoundNum(udtSetting.SleeveHemCir * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveLength = True Then
                 sLabel = "Sleeve Length:" : sData = modUtilties.RoundNum(udtSetting.SleeveLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveCuffWidth = True Then
                 sLabel = "Sleeve Cuff Width:" : sData = modUtilties.RoundNum(udtSetting.SleeveCuffWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveCuffLength = True Then
                 sLabel = "Sleeve Cuff Length:" : sData = modUtilties.RoundNum(udtSetting.SleeveCuffLength * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveCapHeight = True Then
                 sLabel = "Sleeve Cap Height Adj:" : sData = modUtilties.RoundNum(udtSetting.SleeveCapHeight * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveGathers = True Then
                 sLabel = "Sleeve Gathers:" : sData = modUtilties.RoundNum(udtSetting.SleeveGathers * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveFlare = True Then
                 sLabel = "Sleeve Flare:" : sData = modUtilties.RoundNum(udtSetting.SleeveFlare * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveElbowCir = True Then
                 sLabel = "Sleeve Elbow Circum.:" : sData = modUtilties.RoundNum(udtSetting.SleeveElbowCir * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.SleeveElbowDepth = True Then
                 sLabel = "Sleeve Elbow Depth:" : sData = modUtilties.RoundNum(udtSetting.SleeveElbowDepth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.RuffleGathers = True Then
                 sLabel = "Ruffle Gathers:" : sData = modUtilties.RoundNum(udtSetting.RuffleGathers * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             If udtSumDetails.RuffleWidth = True Then
                 sLabel = "Ruffle Width:" : sData = modUtilties.RoundNum(udtSetting.RuffleWidth * udtGlobal.dUnits).ToString()
+                AddSettingRow(stableSET, nRow)
             End If
 
             ' Only these accessory styles select the accessory measurements, and each name must
@@ -538,22 +576,27 @@ Module modHistoricTables
 
                     If udtAccess.bLength = True Then
                         sLabel = "Length:" : sData = modUtilties.RoundNum(udtAccess.Length * udtGlobal.dUnits).ToString()
+                        AddSettingRow(stableSET, nRow)
                     End If
 
                     If udtAccess.bWidth = True Then
                         sLabel = "Width:" : sData = modUtilties.RoundNum(udtAccess.Width * udtGlobal.dUnits).ToString()
+                        AddSettingRow(stableSET, nRow)
                     End If
 
                     If udtAccess.bDepth = True Then
                         sLabel = "Depth:" : sData = modUtilties.RoundNum(udtAccess.Depth * udtGlobal.dUnits).ToString()
+                        AddSettingRow(stableSET, nRow)
                     End If
 
                     If udtAccess.bHeight = True Then
                         sLabel = "Height:" : sData = modUtilties.RoundNum(udtAccess.Height * udtGlobal.dUnits).ToString()
+                        AddSettingRow(stableSET, nRow)
                     End If
 
                     If udtAccess.bCircum = True Then
                         sLabel = "Circumference:" : sData = modUtilties.RoundNum(udtAccess.Circum * udtGlobal.dUnits).ToString()
+                        AddSettingRow(stableSET, nRow)
                     End If
 
             End Select
@@ -574,6 +617,14 @@ Module modHistoricTables
             Dim StrProc As String = Reflection.MethodBase.GetCurrentMethod().Name
             modErrorCodes.GeneralError(StrProc, ex)
         End Try
+    End Sub
+
+    'Inserts a row after nRow in tbl, advances nRow to it and fills it
+    'with the current sLabel and sData.
+    Private Sub AddSettingRow(tbl As Table, ByRef nRow As Integer)
+        tbl.Rows.InsertAfter(nRow)
+        nRow += 1
+        AddTableCells(tbl, nRow, "StepLabel", "TableBodyStyle", sLabel, sData)
     End Sub
 
     'Adds the Neck table at the end of the document and populates it
