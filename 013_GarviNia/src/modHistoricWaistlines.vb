@@ -162,21 +162,24 @@ Module modHistoricWaistlines
                 FExtension = 0
                 BExtension = 0
 
-            ' Uses measured waist plus ease instead of the drafted waist lengths. The extensions
-            ' are not assigned, so earlier values stand.
+            ' Uses measured waist plus ease instead of the drafted waist lengths, with no
+            ' extensions.
             Case "17th Early Gown 2"
                 dWLen = udtMeas.WaistCir + udtSetting.WaistEase
+                FExtension = 0
+                BExtension = 0
 
             Case "Ruffled Bustle", "Half Bustle", "Ruffled Petticoat", "DartedPetticoat", "Petticoat Bustle"
                 dWLen = (gdFWaistLength + gdBWaistLength) * 2
                 FExtension = 3
                 BExtension = 0
 
-            ' Only BExtension is assigned here.
+            ' Only the back is extended here.
             Case Else
                 ' For example, FWaistLength 7 and BWaistLength 6 give dWLen 26, with the mid-point
                 ' at -13.
                 dWLen = (gdFWaistLength + gdBWaistLength) * 2
+                FExtension = 0
                 BExtension = 3
         End Select
 
@@ -278,7 +281,7 @@ Module modHistoricWaistlines
                 dpP0.Y = dWWid
                 DrawCBText(dpP0)
 
-                dpP0.X = -dWLen
+                dpP0.X = -(dWLen + BExtension)
                 dpP0.Y = 0
                 dpP1.X = dpP0.X
                 dpP1.Y = dWWid * 2
@@ -411,9 +414,9 @@ Module modHistoricWaistlines
                         dpP1.Y = 0
                         AddLineBP(dpP0, dpP1)
 
-                        dpP0.X = -dWLen
+                        dpP0.X = -(dWLen + BExtension)
                         dpP0.Y = 0
-                        dpP1.X = -dWLen
+                        dpP1.X = -(dWLen + BExtension)
                         dpP1.Y = dWWid * 2
                         AddLineBP(dpP0, dpP1)
                 End Select
