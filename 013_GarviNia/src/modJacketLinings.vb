@@ -523,6 +523,7 @@ Module modJacketLinings
             gActiveCAD.SetColor(-1, colFacingFront)
             Call GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
             Call BustCupAdjustment(BustAdj)
+            Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
             Call GetHip(FHip, BHip)
             Call GetWaist(FWaist, BWaist)
@@ -1134,6 +1135,8 @@ Module modJacketLinings
                                 dpP0.X = FExtension : dpP0.Y = 0 'Start point for line beyond waistline
                                 dpP1.X = -udtSetting.DartPtHorz : dpP1.Y = FrontFinLength - udtSetting.FrontHemDepth 'End Point for line - on waistline
                                 AddLineBP(dpP0, dpP1) 'dpP0,dpP1 - straight line for upleat
+                                FSideWaist.X = FArmDepth.X
+                                FSideWaist.Y = FrontFinLength
                                 AddLineBP(FSideWaist, dpP1) 'FSideWaist
                             Case Else
                                 dpP0.X = 0 : dpP0.Y = FrontFinLength
@@ -1253,12 +1256,11 @@ Module modJacketLinings
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
-        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
-
         'Calc Back Armdepth 
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth - udtSetting.Armdrop
         BArmDepth.Y = BArmDepth.Y + 1 / 2
+        CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
 
         'draw Turnback for necks
         gActiveCAD.SetLayer(-1, 178)
@@ -1338,6 +1340,7 @@ Module modJacketLinings
             Depth = udtMeas.Cf / 3 * 2 - 2
             FChest = (udtMeas.ChestCir + udtSetting.ChestEase) / 4 + 0.5
             Dim FShoulder As Double : FShoulder = FChest + FChest / 4
+            Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             FArmDepth.X = -FShoulder
             FArmDepth.Y = Depth
             HemAllowance = udtSetting.SeamAll
@@ -1498,6 +1501,8 @@ Module modJacketLinings
             giComponentFlag = 2
             gActiveCAD.SetLayer(-1, 129)
             gActiveCAD.SetColor(-1, colFacingFront)
+            Call BustCupAdjustment(BustAdj)
+            Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             ' Depth here is Cf - Cb/3 - 1.75, not the Cf*2/3 used by the other jackets. For
             ' example, Cf 15 and Cb 16.5 give 15 - 5.5 - 1.75 = 7.75.
             Depth = udtMeas.Cf - udtMeas.Cb / 3 - 1.75
@@ -1524,6 +1529,7 @@ Module modJacketLinings
                 Locate(gdpFShldPt, gdpFNeckPt, -udtSetting.ShoulderLength, gdpFShldPt)
                 gdpFShldPt.Y = gdpFShldPt.Y + udtSetting.ShoulderLength / 2
             End If
+            gdFShLth = LINELENGTH(gdpFNeckPt, gdpFShldPt)
 
             'draw Facing Front outline
             NeckPt.X = gdpFNeckPt.X
@@ -1608,6 +1614,7 @@ Module modJacketLinings
                     'Draw 45 deg curve from lower corner with no seam allowance
                     dpP1.X = ArmScyeVert.X - 0.5 : dpP1.Y = FrontFinLength
                     DrawHemline(FacingBotPt, dpP1)
+                    dpP0.X = FacingBotPt.X : dpP0.Y = FacingBotPt.Y
             End Select
             gdFHemline = LINELENGTH(dpP0, dpP1)
             'Draw hemline to lower corner with Seam Allowance
@@ -1924,6 +1931,7 @@ Module modJacketLinings
             FSideHip.X = -FHip
             FSideHip.Y = FrontFinLength
             Call CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             FArmDepth.Y += BustAdj * 2
             Depth = udtMeas.Cf / 3 * 2
             ' The side-seam length is the two dart-leg sections added together.
@@ -2064,7 +2072,7 @@ Module modJacketLinings
                     dpP1.Y = FrontFinLength
                     DrawHemline(FacingBotPt, dpP1) '(Sp1, Ep1) sideseam has already been set and shifted
                     ' gdHemLength is added into the front hem total in LiningUnderarmPanel.
-                    gdHemLength = LINELENGTH(dpP0, dpP1)
+                    gdHemLength = LINELENGTH(FacingBotPt, dpP1)
                     If udtSetting.SeamAll > 0 Then
                         dpP0.X = MidFStyleline.X - udtSetting.SeamAll : dpP0.Y = FrontFinLength
                         dpP1.X = MidFStyleline.X - udtSetting.SeamAll : dpP1.Y = FrontFinLength - HemAllowance
@@ -2186,7 +2194,7 @@ Module modJacketLinings
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -2317,6 +2325,7 @@ Module modJacketLinings
             dpP1.X = MidFStyleline.X
             dpP1.Y = -udtSetting.LFDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
+            AddLineBP(WaistLeftDart, Int1)
             MidFStyleline.X = Int1.X
         Else
             dpP1.X = MidFStyleline.X
@@ -2370,7 +2379,7 @@ Module modJacketLinings
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
