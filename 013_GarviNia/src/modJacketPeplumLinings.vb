@@ -304,6 +304,7 @@ Module modJacketPeplumLinings
 
             Call BustCupAdjustment(BustAdj)
             Call GetDressWaistLength(FrontFinLength, BackFinLength)
+            Call GetFrontDartPoint(FUDartPoint, FLDartPoint)
             Call GetChest(FChest, BChest)
             Call GetHip(FHip, BHip)
             Call GetWaist(FWaist, BWaist)
@@ -380,7 +381,7 @@ Module modJacketPeplumLinings
             MidCfWaist.Y = FrontFinLength
             dpP0.X = -20
             dpP0.Y = FrontFinLength
-            Call FindInt(SideBottom, FSideWaist, MidCfWaist, dpP0, FSideWaist)
+            Call FindInt(FArmDepth, FSideWaist, MidCfWaist, dpP0, FSideWaist)
             Select Case udtStyleText.UStyle
                 Case Is = "Fitted", "Slim"
                 Case "Crop Top", "Cropped"
@@ -493,7 +494,7 @@ Module modJacketPeplumLinings
 
         Call AddLineBP(FacingTopPt, ShoulderPt)
         Call AddArcBP(FacingTopPt, FacingMidPt, FacingBotPt)
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
         Select Case udtStyleText.UStyle
             Case Is = "Fitted", "Slim"
 
@@ -786,7 +787,7 @@ Module modJacketPeplumLinings
 
         Call AddLineBP(FacingTopPt, ShoulderPt)
         Call AddArcBP(FacingTopPt, FacingMidPt, FacingBotPt)
-        Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+        Call DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
         Call AddLineBP(BArmDepth, BSideHem)
         dpP0.X = -gdBodyWidth
         dpP0.Y = BackFinLength
