@@ -69,6 +69,7 @@ Module modJacketStyles
             ' Arm depth sits Armdrop below Depth, plus 0.5; Depth 7.375 with Armdrop 1 gives
             ' 6.875.
             FArmDepth.Y = Depth - udtSetting.Armdrop + 0.5
+            SideDartAngle = 0.0#
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
 
             NeckPt.X = gdpFNeckPt.X
@@ -850,7 +851,7 @@ Module modJacketStyles
 
             SleeveLength = udtSetting.SleeveLength
 
-            Length = NeckPt.Y / 4.0#
+            Length = gdpFNeckPt.Y / 4.0#
 
             Dim Offset As Double
             ' Closure 1 extends the front 2 past center front and closure 2 extends it 4. Any
@@ -1232,6 +1233,8 @@ Module modJacketStyles
 
             gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)
 
+            NeckPt.X = gdpFNeckPt.X
+            NeckPt.Y = gdpFNeckPt.Y
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
             ' The side seam comes in 1 at the waist, and the front edge curves to it.
             FSideWaist.X = FArmDepth.X + 1.0
@@ -1346,7 +1349,7 @@ Module modJacketStyles
 
             Dim vertical, horizontal As Double
 
-            vertical = NeckPt.Y / 2.0#
+            vertical = gdpFNeckPt.Y / 2.0#
             ' The shoulder runs level from the neck point; FChest 13 with NeckWidth 0.5 makes it
             ' 10 long.
             horizontal = FChest - 2.5 - udtSetting.NeckWidth
@@ -1476,7 +1479,7 @@ Module modJacketStyles
         dpP1.X = NeckPt.X + horizontal
         dpP1.Y = BackFinLength
         AddLineBP(dpP0, dpP1)
-        gdFHemline = LINELENGTH(dpP0, dpP1)
+        gdBHemline = LINELENGTH(dpP0, dpP1)
 
         dpP0.X = NeckPt.X + horizontal
         dpP0.Y = NeckPt.Y - BArmDepth.Y
@@ -2428,8 +2431,9 @@ Module modJacketStyles
             Point4.Y = gdpBShldPt.Y + 0.5
 
             Locate(BNeckPt, Point4, gdFShLth, Point4)
+            Dim FrontTopWrist As modStructures.Point2d = TopWristPt
             Locate(BNeckPt, Point4, SleeveLength + gdFShLth, TopWristPt)
-            P1.Y = P0.Y
+            TopWristPt.Y = FrontTopWrist.Y
 
             Locate(BNeckPt, TopWristPt, SleeveLength + gdFShLth, TopWristPt)
             AddLineBP(BNeckPt, TopWristPt)
@@ -3020,7 +3024,7 @@ Module modJacketStyles
             ' back armhole.
             Point4.X = gdpBShldPt.X - 0.125 + udtSetting.BChestWidth
             Point4.Y = gdpBShldPt.Y - 0.75 + udtSetting.BChestLevel - udtSetting.Armdrop       'armscye chest
-            Point5.X = Point4.X - 0.25 + udtSetting.BChestWidth
+            Point5.X = Point4.X - 0.25
             Point5.Y = gdpBShldPt.Y - (gdpBShldPt.Y - BArmDepth.Y) / 2.0# + udtSetting.BChestLevel - udtSetting.Armdrop
 
             'Draw Shoulder
@@ -3169,6 +3173,7 @@ Module modJacketStyles
 
         ' FChest 10, BChest 10 and a front hem of 13 leave 7, measured from the back center.
         BUnderarmHole = FChest + BChest - gdFHemline
+        HemAllowance = udtSetting.HemWidth
         Depth = udtMeas.Cf - udtMeas.Cb / 3 - 1
 
         BArmDepth.X = -(gdBodyWidth - BChest)
