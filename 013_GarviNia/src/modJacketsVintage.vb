@@ -1509,7 +1509,7 @@ Module modJacketsVintage
         dpP0.X = 0
         dpP0.Y = -udtSetting.SeamAll
         dpP1.X = 0
-        dpP1.Y = 4
+        dpP1.Y = 4 + udtSetting.SeamAll
         DrawCB(dpP0, dpP1)
         bReturnVal = gActiveCAD.Last(glEHandle0)
         If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
