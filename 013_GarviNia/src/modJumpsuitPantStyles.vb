@@ -335,7 +335,7 @@ Module modJumpsuitPantStyles
 
             'DRAW CROTCH ARC
             AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
-            gdFCrotchLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
+            gdFCrotchLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt) + LINELENGTH(CfWaistPt, FMidHip)
 
             'add legs
             DrawPantsFrontSSInseam(FSideHip, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee.Y)
@@ -466,7 +466,7 @@ Module modJumpsuitPantStyles
 
         'DRAW CROTCH ARC
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
-        gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
+        gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt) + LINELENGTH(CbWaistPt, BMidHip)
 
         'add back legs
         DrawPantsBackSSInseam(BSideHip, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee.Y)
@@ -716,7 +716,7 @@ Module modJumpsuitPantStyles
             If udtSetting.PantsFinLength > udtSetting.KneeDepth - gdCrotchDepth Then
                 dpP0.X = ptDartPt.X : dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 DrawKneeline(InseamAtKnee, dpP0)
-                gdFKneeWidth = LINELENGTH(dpP0, dpP1)
+                gdFKneeWidth = LINELENGTH(InseamAtKnee, dpP0)
             End If
 
             'SSFront
@@ -1295,7 +1295,7 @@ Module modJumpsuitPantStyles
             Case Else
                 AddLineBP(dpP0, ptCBseam)
         End Select
-        LegLength = LINELENGTH(dpP0, ptCBseam)
+        LegLength = Math.Abs(ptCBseam.Y - BMidHip.Y)
         'add back crotch seam
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt) + LegLength
@@ -1770,12 +1770,12 @@ Module modJumpsuitPantStyles
 
             'Get Dart and Waist Points
             FSideWaist.X = FSideHip.X + 0.75
-            ' Expects NumFTorsoDarts above zero. Double division by zero raises no exception in
-            ' VB; it yields Infinity or NaN, so the Catch below does not see it. The width is
+            ' With NumFTorsoDarts at 0, the width from GetFrontDartWidth is kept. The width is
             ' taken after FSideWaist moved 0.75 from the hip and before a Contoured fit resets it,
             ' so both fits get the same dart width. E.g. FSideHip.X -9 makes FSideWaist.X -8.25,
             ' and FWaist 6.25 with two darts gives (8.25 - 6.25) / 2 = 1.
-            Dim dDartWidth As Double = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            Dim dDartWidth As Double = GetFrontDartWidth(FWaist, FHip)
+            If udtStyle.NumFTorsoDarts > 0 Then dDartWidth = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
             DartPt1.X = -udtSetting.DartPtHorz : DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
             WaistRightDart.X = DartPt1.X + 0.5 * dDartWidth : WaistRightDart.Y = CfWaistPt.Y
             WaistLeftDart.X = DartPt1.X - 0.5 * dDartWidth : WaistLeftDart.Y = CfWaistPt.Y
@@ -1821,7 +1821,7 @@ Module modJumpsuitPantStyles
             If udtSetting.PantsFinLength > udtSetting.KneeDepth - gdCrotchDepth Then
                 dpP0.X = DartPt1.X : dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 DrawKneeline(InseamAtKnee, dpP0)
-                gdFKneeWidth = LINELENGTH(dpP0, dpP1)
+                gdFKneeWidth = LINELENGTH(InseamAtKnee, dpP0)
             End If
 
             dpP0.X = DartPt1.X : dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
