@@ -211,7 +211,7 @@ Module modJumpsuitStyles
             dpP0.X = -(FSideWaistXPosition - 0.5)
             dpP0.Y = BustControlLine.Y
             dpP1.X = -(FSideWaistXPosition - 0.5)
-            dpP1.Y = BustControlLine.Y - 3.25
+            dpP1.Y = BustControlLine.Y - 0.25
             dpP2.X = -(FChest)
             dpP2.Y = 0.5
             AddArcBP(dpP2, dpP1, dpP0)
@@ -350,11 +350,13 @@ Module modJumpsuitStyles
             'cache Front & back waist lines
             BustCupAdjustment(BustAdj)
 
-            ' Only the full jumpsuit ends at half hip depth; other types use the finish length
-            ' setting.
+            ' Only the full jumpsuit ends at half hip depth and the overshirt RaiseWaist above hip
+            ' depth; other types use the finish length setting.
             Select Case giGarmentType
                 Case GarmentTypes.U_FullJumpsuit
                     FinLength = -udtSetting.HipDepth / 2
+                Case GarmentTypes.U_Overshirt
+                    FinLength = -(udtSetting.HipDepth - udtSetting.RaiseWaist)
                 Case Else
                     FinLength = -udtSetting.FinLength
             End Select
