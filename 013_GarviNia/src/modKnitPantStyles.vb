@@ -705,7 +705,7 @@ Module modKnitPantStyles
             Case 2, 3, 5, 12 'Waistband, CasingE, CasingI, CasingITape
                 DrawPantsGoredBackCasing(CbWaistPt, BSideWaist, LDart1, BSideHip)
             Case 1, 9, 13 'Elastic 1/4, Elastic 1/2, Baby Eyelet
-                AddLineBP(CbWaistPt, RDart1)
+                AddLineBP(CbWaistPt, LDart1)
                 gdBWaistLength = LINELENGTH(CbWaistPt, BSideWaist)
         End Select
 
@@ -1057,7 +1057,6 @@ Module modKnitPantStyles
                     dpP0.Y = -(CfWaistPt.Y + 7)
                 Case Else
                     dpP0.Y = -CfWaistPt.Y
-                    ChangeJumpsuitLayers(LFrontLayer, UFrontLayer)
             End Select
             ' Only Y depends on ULength; X is always gdBackXOffset for type 5.
             dpP0.X = gdBackXOffset
@@ -1067,6 +1066,10 @@ Module modKnitPantStyles
         End If
 
         SeparatePieces(LBackLayer, dpP0)
+
+        If giGarmentType = 5 AndAlso udtStyle.ULength <> 1 AndAlso udtStyle.ULength <> 2 AndAlso udtStyle.ULength <> 3 Then
+            ChangeJumpsuitLayers(LBackLayer, UBackLayer)
+        End If
 
         ' gdSloperXOffset takes gdBackXOffset on both branches, not the X handed to
         ' SeparatePieces.
