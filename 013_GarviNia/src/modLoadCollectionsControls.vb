@@ -263,11 +263,13 @@ Module modLoadCollectionsControls
             'Unblock "Recalc" code
             SetCollectionStyleOptions("Style")
 
-            ' The flag is cleared only after SetCollectionStyleOptions has run. Every control
+            ' On a normal load the flag is cleared only after SetCollectionStyleOptions has run. Every control
             ' change above, and the option refresh itself, therefore see gbLoadStyle as True.
             gbLoadStyle = False
 
         Catch ex As Exception
+
+            gbLoadStyle = False
 
             ' The procedure name is taken by reflection and passed with the exception to
             ' GeneralError. The error is not rethrown, so the caller sees no exception.
@@ -398,11 +400,13 @@ Module modLoadCollectionsControls
             'Unblock recalc code
             SetCollectionStyleOptions("Style")
 
-            ' Cleared only after SetCollectionStyleOptions, so the option refresh still runs with
+            ' On a normal load, cleared only after SetCollectionStyleOptions, so the option refresh still runs with
             ' gbLoadStyle True.
             gbLoadStyle = False
 
         Catch ex As Exception
+
+            gbLoadStyle = False
 
             ' The error is reported under this procedure's name and not rethrown.
             Dim sProc As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
