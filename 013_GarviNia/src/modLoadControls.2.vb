@@ -7,8 +7,8 @@ Partial Module modLoadControls
         Try
 
             ' The flag stays True for the whole fill, including the SetCombo calls and
-            ' SetStyleOptions at the end. It is cleared only on the normal path, after everything
-            ' has been loaded.
+            ' SetStyleOptions at the end. It is cleared after everything has been loaded, or when
+            ' the fill fails.
             gbLoadStyle = True
 
             'front bodice settings
