@@ -7,8 +7,8 @@ Partial Module modLoadControls
     ''' </summary>
     Friend Sub LoadJacketControls()
         Try
-            ' Set before any control is written, and cleared only after the dependent refreshes at
-            ' the end have run.
+            ' Set before any control is written, and cleared after the dependent refreshes at
+            ' the end have run, or in the Catch block if the fill stops early.
             gbLoadStyle = True
             ' The eight neck and chest offsets are shown as stored, without the dUnits scaling
             ' applied to the sizes below.
@@ -71,7 +71,7 @@ Partial Module modLoadControls
             cmbSleeveElbowCir.Text = RoundNum(udtSetting.SleeveElbowCir * udtGlobal.dUnits).ToString
             cmbSleeveElbowDepth.Text = RoundNum(udtSetting.SleeveElbowDepth * udtGlobal.dUnits).ToString
             cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
-            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
             cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
             cmbChestEase.Text = RoundNum(udtSetting.ChestEase * udtGlobal.dUnits).ToString
             cmbWaistEase.Text = RoundNum(udtSetting.WaistEase * udtGlobal.dUnits).ToString
@@ -195,6 +195,7 @@ Partial Module modLoadControls
             SetStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The current method's name is passed so the error report identifies where the load
             ' failed.
             Dim stMethod As String = System.Reflection.MethodBase.GetCurrentMethod.Name
