@@ -16,7 +16,7 @@ Partial Module modLoadControls
         ' showing their earlier values.
         Try
             ' This stays True while the controls are written and while the refresh calls below
-            ' run. It is cleared only on the normal path.
+            ' run. It is cleared on both the normal path and the error path.
             gbLoadStyle = True
             ' The four crotch spinner values are shown exactly as stored, with no unit conversion
             ' or rounding.
@@ -121,6 +121,7 @@ Partial Module modLoadControls
             Call SetStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The error is reported under this method's own name.
             Dim sProcName As String = MethodBase.GetCurrentMethod().Name
             GeneralError(sProcName, ex)
