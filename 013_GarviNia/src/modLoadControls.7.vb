@@ -10,8 +10,8 @@ Partial Module modLoadControls
     Friend Sub LoadSheathControls()
 
         Try
-            ' The flag is raised before any control changes and lowered only as the last step,
-            ' after SetStyleOptions, so it stays True for the whole fill.
+            ' The flag is raised before any control changes and lowered as the last step,
+            ' after SetStyleOptions, or in the Catch, so it stays True for the whole fill.
             gbLoadStyle = True
 
             ' These neck and arm spinner values are written as stored, with no dUnits conversion
@@ -263,9 +263,10 @@ Partial Module modLoadControls
             SetComboNeckSplit()
             modPocketNavigation.EnablePocketSettings()
             SetStyleOptions("Style")
-            ' Cleared only on the success path, after the style options are applied.
+            ' Cleared on the success path after the style options are applied; the Catch clears it too.
             gbLoadStyle = False
         Catch ee As Exception
+            gbLoadStyle = False
             ' The method name is taken by reflection so the error handler can report where the
             ' failure happened.
             Call GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ee)
