@@ -172,11 +172,7 @@ Partial Module modLoadControls
             '================Pocket controls======================
             cmbPocket(1).SelectedIndex = udtStyle.Pocket1
             cmbPocket(5).SelectedIndex = udtStyle.Pocket5
-            ' These lines overwrite the height and width of slot 1 that were set from
-            ' UPocketHeight and UPocketWidth just above.
-            cmbPocketHeight(1).Text = RoundNum(udtSetting.PktHeight1 * udtGlobal.dUnits).ToString
             cmbPocketHeight(5).Text = RoundNum(udtSetting.PktHeight5 * udtGlobal.dUnits).ToString
-            cmbPocketWidth(1).Text = RoundNum(udtSetting.PktWidth1 * udtGlobal.dUnits).ToString
             cmbPocketWidth(5).Text = RoundNum(udtSetting.PktWidth5 * udtGlobal.dUnits).ToString
 
             'Enable Pockets
