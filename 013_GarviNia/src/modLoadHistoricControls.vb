@@ -3,7 +3,7 @@ Module modLoadHistoricControls
     Friend Sub LoadHistoricStyleControls()
         'Load Historic Style Controls with Style from Library
         Try
-            ' Raised before any control is written and lowered only after SetHistoricStyleOptions,
+            ' Raised before any control is written and lowered after SetHistoricStyleOptions or on error,
             ' so code reading gbLoadStyle during these assignments sees a style load rather than a
             ' user edit.
             gbLoadStyle = True
@@ -87,6 +87,7 @@ Module modLoadHistoricControls
             SetHistoricStyleOptions("Style")
             gbLoadStyle = False
         Catch ex As Exception
+            gbLoadStyle = False
             ' The current method's name goes to the shared handler so the report shows where the
             ' load failed.
             Dim strCurrentProcedureName As String = Reflection.MethodBase.GetCurrentMethod.Name
