@@ -352,6 +352,7 @@ Partial Module modLoadListBoxes
                     bEnabled = False
                     udtStyle.SleeveStyle = 0
                     udtStyleText.SleeveStyle = "No Sleeve"
+                    gdCapDiff = 0
                 Case 23
                     If udtStyle.SleeveStyle = 27 Then  ' 27 offers a dangling sleeve and means when you add shoulder pieces, use more fabric
                         udtStyle.SleeveStyle = 0
