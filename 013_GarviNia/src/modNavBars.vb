@@ -28,6 +28,7 @@ Module modNavBars
         Dim GroupCollections As NavBarGroup
         Try
             navbarGarments.Items.Clear()
+            navbarGarments.Groups.Clear()
             '*******************************************************************
             GroupHeader = navbarGarments.Groups.Add
             GroupBlouses = navbarGarments.Groups.Add
@@ -92,6 +93,7 @@ Module modNavBars
                 If udtShow.ShowAllStyles = True Or bActive = True Then
                     ' Each BeginUpdate must be matched by the EndUpdate at the end of this block.
                     navbarGarments.BeginUpdate()
+                    Try
                     Dim navItem As New DevExpress.XtraNavBar.NavBarItem(CStr(StyleRow("StyleName")))
                     iGarmentType = CInt(StyleRow("GarmentType"))
                     navItem.Tag = iGarmentType
@@ -164,7 +166,9 @@ Module modNavBars
                             GroupCollections.LargeImageIndex = 10
                             GroupCollections.Visible = True
                     End Select
+                    Finally
                     navbarGarments.EndUpdate()
+                    End Try
                 End If
                 i += 1
             Next
