@@ -155,8 +155,13 @@ Module modNeckineBackFacings
             gActiveCAD.SetColor(-1&, colFacingBack)
             Select Case udtStyle.FNeckline
                 Case 20
-                    ' Uses the module-level BNeckPt and BShoulderPt as DrawFacingBackShoulderLine
-                    ' last left them, with gdBLegLength as the distance.
+                    ' Sets the module-level BNeckPt and BShoulderPt as DrawFacingBackShoulderLine
+                    ' does, with gdBLegLength as the distance.
+                    BNeckPt.X = gdpBNeckPt.X
+                    BNeckPt.Y = gdpBNeckPt.Y
+                    BShoulderPt.X = gdpBShldPt.X
+                    BShoulderPt.Y = gdpBShldPt.Y
+                    If gdBLegLength = 0 Then gdBLegLength = udtSetting.FacingWidth
                     Locate(BNeckPt, BShoulderPt, gdBLegLength, BShoulderPt)
                 Case Else
                     BShoulderPt.X = gdpBShldPt.X
