@@ -1405,13 +1405,13 @@ Module modNecklineFacingsStyles
         'Adjust the Armscye position ***
         BArmDepth.X = -(gdBodyWidth - BChest)
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
-        BSideWaist.Y = BackFinLength
         Select Case udtStyle.BClosure
             Case eBClosure.CenterBackButtoned
                 BackFinLength = -udtSetting.FinLength
             Case Else
                 BackFinLength = BArmDepth.Y - udtSetting.FacingWidth
         End Select
+        BSideWaist.Y = BackFinLength
 
         HemAllowance = udtSetting.SeamAll
         BackOffShoulderNeckline(NeckPt, ShoulderPt, BackFinLength, LayerConstants.BackNeckFacingLayer, modLayerConstants.colFacingBack)
@@ -1517,7 +1517,7 @@ Module modNecklineFacingsStyles
             ' apart.
             Select Case udtStyle.NumFTorsoDarts
                 Case 2
-                    FWDart = FHip - 0.75 - (FWaist / 2)
+                    FWDart = (FHip - 0.75 - FWaist) / 2
                     If FWDart < 0.25 Then FWDart = 0.25
 
                 Case Else
@@ -2240,9 +2240,9 @@ Module modNecklineFacingsStyles
                     dpP1.Y = BackFinLength - HemAllowance
                     DrawHemlineSeam(dpP0, dpP1)
                     dpP0.X = -gdBodyWidth
-                    dpP0.Y = FrontFinLength - HemAllowance
+                    dpP0.Y = BackFinLength - HemAllowance
                     dpP1.X = -(gdBodyWidth + BExtension) - udtSetting.SeamAll
-                    dpP1.Y = FrontFinLength - HemAllowance
+                    dpP1.Y = BackFinLength - HemAllowance
                     DrawHemlineSeam(dpP0, dpP1)
                 End If
 
@@ -2261,9 +2261,9 @@ Module modNecklineFacingsStyles
                         dpP1.Y = BackFinLength - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
                         dpP0.X = -gdBodyWidth
-                        dpP0.Y = FrontFinLength - HemAllowance
+                        dpP0.Y = BackFinLength - HemAllowance
                         dpP1.X = -gdBodyWidth - udtSetting.SeamAll
-                        dpP1.Y = FrontFinLength - HemAllowance
+                        dpP1.Y = BackFinLength - HemAllowance
                         DrawHemlineSeam(dpP0, dpP1)
                     End If
                 End If
