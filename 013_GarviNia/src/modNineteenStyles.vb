@@ -457,9 +457,9 @@ Module modNineteenStyles
         NeckPt.Y = gdpBNeckPt.Y
 
 
-        CalcBackArmscyePrincessDarts(ArmscyeTop)
         DrawBackShoulderLine(NeckPt, ShoulderPt)
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
+        CalcBackArmscyePrincessDarts(ArmscyeTop)
 
         dpP1.X = BUDartPoint.X + 0.1
         dpP1.Y = BUDartPoint.Y + 0.25
@@ -576,7 +576,7 @@ Module modNineteenStyles
             FSideWaist.Y = FrontFinLength
 
 
-            DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
+            DrawNecklineFront(0, FrontFinLength, BustAdj, 100, colUFront)
             gActiveCAD.SetLayer(-1, 100)
             gActiveCAD.SetColor(-1, colUFront)
 
@@ -662,10 +662,10 @@ Module modNineteenStyles
         CbWaistPt.Y = BackFinLength
 
 
-        ' Matches the back side seam to the front length in gdFSideseamLength.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.X = BArmDepth.X
         BSideWaist.Y = BackFinLength
+        ' Matches the back side seam to the front length in gdFSideseamLength.
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         DrawNecklineBack(BackFinLength, 104, colUBack)
 
@@ -808,7 +808,7 @@ Module modNineteenStyles
             FSideWaist.Y = FrontFinLength
 
 
-            DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 102, colUSFront)
+            DrawNecklineFront(0, FrontFinLength, BustAdj, 102, colUSFront)
             gActiveCAD.SetLayer(-1, 102)
             gActiveCAD.SetColor(-1, colUSFront)
 
@@ -860,10 +860,10 @@ Module modNineteenStyles
         CbWaistPt.Y = BackFinLength
 
 
-        ' Matches the back side seam to the front length in gdFSideseamLength.
-        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
         BSideWaist.X = BArmDepth.X
         BSideWaist.Y = BackFinLength
+        ' Matches the back side seam to the front length in gdFSideseamLength.
+        Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
         DrawNecklineBack(BackFinLength, 106, colUSSBack)
         gActiveCAD.SetLayer(-1, 106)
@@ -1047,7 +1047,7 @@ Module modNineteenStyles
 
             dpP0.X = FArmDepth.X + 1
             dpP0.Y = FArmDepth.Y - 1
-            gsPieceName = "Front"
+            gsPieceName = "Side Front"
             DrawText(dpP0, 102)
 
 
