@@ -391,6 +391,9 @@ Module modNotchedCollars
 		
 		Call AddLineBP(dpRollBot, dpP0)
 		
+		CfNeckPt.X = dpRollBot.X
+		CfNeckPt.Y = dpRollBot.Y
+		
 		Call Locate(gdpRollLineTop, LapelPt, udtSetting.NotchWidth, NotchPt)
 		
 		Call DrawTriangleMarking(NotchPt)
@@ -1456,8 +1459,8 @@ Module modNotchedCollars
 	End Sub
 	''' <summary>
 	''' Draws the facing for the square lapel. It repeats SquareLapelNeckline's geometry with
-	''' CfNeckPt in place of dpRollBot, so the two must change together. CfNeckPt is assigned only
-	''' here in this module, and the other facing routines read it for the inner edge and hem.
+	''' CfNeckPt in place of dpRollBot, so the two must change together. CfNeckPt is the roll-line
+	''' bottom here, as in the other facing routines, which read it for the inner edge and hem.
 	''' </summary>
 	Friend Sub SquareLapelNecklineFacing()
 		
@@ -1688,6 +1691,8 @@ Module modNotchedCollars
 		
 		Call DrawMarkings(FNeckPt, dpRollBot)
 		
+		Call Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+		
 		Select Case udtStyle.LapelShape
 			Case 2 'Small Shawl collar
 				Select Case udtStyle.LapelStyle
@@ -1833,6 +1838,11 @@ Module modNotchedCollars
 		Call LinePt(FNeckPt, LapelPt, LegLength, dAngle, LapelPt)
 		
 		Call DrawMarkings(FNeckPt, dpRollBot)
+		
+		Call Locate(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+		
+		CfNeckPt.X = dpRollBot.X
+		CfNeckPt.Y = dpRollBot.Y
 		
 		Select Case udtStyle.LapelShape
 			Case 2 'Small Shawl collar
