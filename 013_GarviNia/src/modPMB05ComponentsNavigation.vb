@@ -50,6 +50,7 @@ Module modPMB05ComponentsNavigation
                     bIsEnable = True
 
                     udtSetting.NeckWidth = 2
+                    cmbNeckWidth.Text = RoundNum(udtSetting.NeckWidth * udtGlobal.dUnits).ToString()
 
                     udtStyle.FNeckline = 16
                     udtStyleText.FNeckline = "Curved Vee"
