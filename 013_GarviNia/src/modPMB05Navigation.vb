@@ -76,7 +76,7 @@ Module modPMB05Navigation
                     End If
                 Case "Diamond Chemise"
                     cmbHemWidth.Enabled = False
-                Case "Diamond Inset"
+                Case "Diamond Insets"
                     udtSetting.GodetHeight = 6
                 Case "Flapper"
                     ' Changes the lower style as well as the upper one and selects it in the skirt
