@@ -145,7 +145,7 @@ Module modPads
         dpP0.Y = iHt - 1
 
         gsPieceName = "Hip Roll"
-        DrawStyleText(dpP0, 108)
+        DrawStyleText(dpP0, 113)
 
         If udtSetting.SeamAll > 0 Then Call AddSeams(113, colLSBack, True)
         'Separates the two pieces from each other when multiplied out. Helps with layout in CAD if you check, can place all pieces with relativity to each other.
@@ -369,7 +369,7 @@ Module modPads
         End If
         dpP0.X = -3 'Place the text where you want it to be.
         dpP0.Y = pTR.Y - 1 / 2
-        gsPieceName = "Pad 3"
+        gsPieceName = "Pad 4"
         DrawStyleText(dpP0, 108)
         If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
     End Sub
@@ -500,7 +500,7 @@ Module modPads
         End If
         dpP0.X = -3 'Place the text where you want it to be.
         dpP0.Y = pTR.Y - 1 / 2
-        gsPieceName = "Pad 2"
+        gsPieceName = "Pad 6"
         DrawStyleText(dpP0, 108)
         If udtSetting.SeamAll > 0 Then Call AddSeams(108, colLFront, True)
     End Sub
