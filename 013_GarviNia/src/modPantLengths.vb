@@ -1638,7 +1638,7 @@ Module modPantLengths
                         dpP0.Y = Ss.Y
                         dpP1.X = DartPt1.X + udtSetting.SeamAll
                         dpP1.Y = Ss.Y - HemAllowance
-                        Call DrawHemline(dpP0, dpP1)
+                        Call DrawHemlineSeam(dpP0, dpP1)
                         If udtStyleText.LStyle <> "Side Placket" Then
                             dpP0.X = Ss.X - SeamWidth
                             dpP0.Y = Ss.Y
@@ -1650,7 +1650,7 @@ Module modPantLengths
                         dpP0.Y = Ss.Y - HemAllowance
                         dpP1.X = Ss.X - SeamWidth
                         dpP1.Y = Ss.Y - HemAllowance
-                        Call DrawHemline(dpP0, dpP1)
+                        Call DrawHemlineSeam(dpP0, dpP1)
                     End If
                 End If
                 gActiveCAD.SetLayer(-1, 108)
@@ -2277,7 +2277,7 @@ Module modPantLengths
             End Select
         Else
             dpP0.X = FSideHipNew.X
-            dpP0.Y = FSideHipNew.Y - 1
+            dpP0.Y = FSideHipNew.Y - (1 + udtSetting.HipShape)
             Call AddLineBP(dpP0, Ss)
             dpP1.X = Inseam.X
             dpP1.Y = Inseam.Y + 0.25
@@ -2757,7 +2757,7 @@ Module modPantLengths
             dpP0.Y = CbWaistPt.Y + NewWaistbandWidth
             DrawDartLeg(LDart2, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + NewWaistbandWidth
             DrawDartLeg(dpP0, dpP1)
@@ -2778,7 +2778,7 @@ Module modPantLengths
             dpP0.Y = CbWaistPt.Y + NewWaistbandWidth
             DrawDartLeg(LDart3, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + NewWaistbandWidth
             DrawDartLeg(dpP0, dpP1)
@@ -2790,7 +2790,7 @@ Module modPantLengths
     ''' always be above the front waistline, because the hipline is at the fullest part of the pant.
     ''' </summary>
     ''' <remarks></remarks>
-    Friend Sub BodysuitFrontPantLength(ByVal Ss As Point2d, ByVal Inseam As Point2d)
+    Friend Sub BodysuitFrontPantLength(ByRef Ss As Point2d, ByRef Inseam As Point2d)
         ' Bodysuit front: rebuilds the front dimensions from the hip measurement alone, writing
         ' into the module fields FHip, FCrotchExt, FGrain, Crotch and FHem and replacing what was
         ' there. Example: HipCir 40 gives FHip 10, FCrotchExt 3.33 and FGrain 6.67.
@@ -2843,7 +2843,7 @@ Module modPantLengths
     ''' If it's a body suit, then make the body suit back sideseam  longer than the front sideseam.
     ''' </summary>
     ''' <remarks></remarks>
-    Friend Sub BodysuitBackPantLength(ByVal Ss As Point2d, ByVal Inseam As Point2d)
+    Friend Sub BodysuitBackPantLength(ByRef Ss As Point2d, ByRef Inseam As Point2d)
         ' Bodysuit back: BGrain reduces to two thirds of BHip, since (gdBodyWidth + BHip/3 -
         ' (gdBodyWidth - BHip)) / 2 = 2·BHip/3. Example: HipCir 40 gives BHip 10, BCrotchExt 4.08
         ' and BGrain 6.67. Unlike the front, gdPantSsLength is not set here.
