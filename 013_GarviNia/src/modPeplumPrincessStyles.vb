@@ -409,7 +409,6 @@ Module modPeplumPrincessStyles
 
         AddLineBP(BArmDepth, BSideWaist)
         AddLineBP(WaistRightDart, BSideWaist)
-        AddLineBP(WaistRightDart, BSideWaist)
 
         If udtStyle.BeltedBack Then
             dpP0.X = -gdBodyWidth
@@ -494,6 +493,7 @@ Module modPeplumPrincessStyles
             '** calculate Side Bust Point
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
+            FArmDepth.Y += BustAdj * 2
 
             FSideWaist.X = -(FHip - 0.75)
             FSideWaist.Y = 0
@@ -1154,6 +1154,8 @@ Module modPeplumPrincessStyles
 
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
 
         AddLineBP(BUDartPoint, gdpRightBackDt)
 
@@ -1555,7 +1557,7 @@ Module modPeplumPrincessStyles
         BArmDepth.Y = Depth
 
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
-        BSideWaist.Y = 0
+        BSideWaist.Y = BackFinLength
 
         DrawNecklineBack(BackFinLength, UBACK_LAYER, colUBack)
 
