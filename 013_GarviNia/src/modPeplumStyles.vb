@@ -154,7 +154,7 @@ Module modPeplumStyles
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
 
             'Draw the Armhole
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             'Draw the Dress Side Seams
             DrawDressFrontSideseam(FArmDepth, SideTop, SideBottom, FSideWaist)
@@ -816,6 +816,7 @@ Module modPeplumStyles
 
             BustCupAdjustment(BustAdj)
             GetDressWaistLength(FrontFinLength, BackFinLength)
+            GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetChest(FChest, BChest)
             GetHip(FHip, BHip)
             GetWaist(FWaist, BWaist)
@@ -1418,6 +1419,8 @@ Module modPeplumStyles
         Locate(BArmDepth, BSideWaist, 1.5, BArmDepth)
         Locate(BArmDepth, BSideWaist, gdFSideseamLength, BSideHem)
 
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
 
@@ -1466,7 +1469,7 @@ Module modPeplumStyles
 
         gdEmpireBWaistLength = LINELENGTH(dpP0, BSideWaist)
 
-        If udtStyle.BeltedFront Then
+        If udtStyle.BeltedBack Then
 
             dpP0.X = -gdBodyWidth
             dpP0.Y = BackFinLength
@@ -1686,9 +1689,8 @@ Module modPeplumStyles
         gActiveCAD.SetLayer(-1, lU132)
         gActiveCAD.SetColor(-1, colYBack)
 
-        ' This is an Integer, so a fractional FinLength is rounded to the nearest whole number,
-        ' halves to even, and then negated. Example: 8.5 becomes -8.
-        Dim _backlegth As Integer = -udtSetting.FinLength
+        ' This is the negated FinLength. Example: 8.5 becomes -8.5.
+        Dim _backlegth As Double = -udtSetting.FinLength
 
         HemAllowance = udtSetting.SeamAll
 
@@ -2137,7 +2139,7 @@ Module modPeplumStyles
         dpP0.X = _finlength - dRadius - udtSetting.FinLength - udtSetting.RaiseWaist
         dpP0.Y = _finlength
         dpP1.X = _finlength
-        dpP1.Y = _finlength - dRadius - udtSetting.FinLength + udtSetting.RaiseWaist
+        dpP1.Y = _finlength - dRadius - udtSetting.FinLength - udtSetting.RaiseWaist
         dpP2.X = _finlength + dRadius + udtSetting.FinLength + udtSetting.RaiseWaist
         dpP2.Y = _finlength
 
@@ -2654,12 +2656,13 @@ Module modPeplumStyles
         dpP0.Y = dHemlen
         dpP1.X = pleatxlen - (udtSetting.PleatWidth / 2)
         dpP1.Y = 0
-        ' The first inner pleat centre sits at pleatxlen / increment. pleatstart starts at 0 and
-        ' then moves each further pleat on by pleatxlen / (increment + 1). With the 37 example the
-        ' first centre is at 12.33 and the next ones follow 9.25 apart. When the increment is 0
-        ' this Double division yields an infinite value rather than an error, and the loop does
-        ' not run.
-        vPleatStart.X = pleatxlen / pleatincrement
+
+        DrawDartLeg(dpP0, dpP1)
+
+        ' The first inner pleat centre sits at pleatxlen / (increment + 1). pleatstart starts at 0
+        ' and then moves each further pleat on by the same step. With the 37 example the centres
+        ' are 9.25 apart. When the increment is 0 or less the loop does not run.
+        vPleatStart.X = pleatxlen / (pleatincrement + 1)
         vPleatStart.Y = dHemlen
 
         For i = 1 To pleatincrement
@@ -3200,11 +3203,8 @@ Module modPeplumStyles
         Select Case giGarmentType
 
             Case 3, 5
-                ' For garment types 3 and 5 the height is set only when ULength is 2. Otherwise
-                ' dHeight keeps its default of 0, and a cummerbund then gets no pleats.
-                If udtStyle.ULength = 2 Then
-                    dHeight = udtSetting.RaiseWaist
-                End If
+                ' For garment types 3 and 5 the height is the raised waist, as on the front.
+                dHeight = udtSetting.RaiseWaist
 
             Case Else
                 dHeight = udtSetting.BeltWidth
