@@ -31,7 +31,7 @@ Module modResetCollections
                 udtStyleText.BNeckline = "Jewel"
                 lstBNeckStyles.SelectedItem = udtStyleText.BNeckline
                 udtStyle.FDarts = modMuslinConstants.eDarts.eNoDart
-                udtStyleText.FDarts = "No Dart"
+                udtStyleText.FDarts = "No Darts"
                 lstFrontDarts.SelectedItem = udtStyleText.FDarts
                 udtStyle.BDarts = modMuslinConstants.eDarts.eNoDart
                 ' The display text and the enum value are kept in step by hand, so a change to one
@@ -415,10 +415,10 @@ Module modResetCollections
                 ' FinLength the garment already holds.
                 udtSetting.TrainLength = CInt(udtSetting.FinLength + udtSetting.FinLength / 4)
                 cmbTrainLength.Text = CInt(udtSetting.TrainLength * udtGlobal.dUnits).ToString
-                ' GodetHeight is half of gdSideseam, scaled by dUnits and rounded to
-                ' udtGlobal.RoundUnits places. For example, gdSideseam 14 with dUnits 1 gives 7.
+                ' GodetHeight is half of gdSideseam, rounded to
+                ' udtGlobal.RoundUnits places. For example, gdSideseam 14 gives 7.
                 ' If gdSideseam is 0, the height is 0.
-                udtSetting.GodetHeight = Math.Round((gdSideseam / 2) * udtGlobal.dUnits, udtGlobal.RoundUnits)
+                udtSetting.GodetHeight = Math.Round((gdSideseam / 2), udtGlobal.RoundUnits)
                 udtSetting.GodetWidth = 3
                 ' ResetCollectionsStructures also zeroes these drop and move offsets. This method
                 ' zeroes them too and refreshes their combos.
@@ -505,7 +505,7 @@ Module modResetCollections
                 udtSetting.FlareDepth = 0
                 cmbFlareDepth.Text = udtSetting.FlareDepth.ToString
                 udtSetting.RaiseWaist = 3.0#
-                cmbRaiseWaist.Text = udtSetting.RaiseWaist.ToString
+                cmbRaiseWaist.Text = RoundNum(udtSetting.RaiseWaist * udtGlobal.dUnits).ToString
                 udtSetting.HipDepth = udtDefault.HipDepth
                 cmbHipDepth.Text = CInt(udtSetting.HipDepth * udtGlobal.dUnits).ToString
                 udtSetting.SsDrop = 0
