@@ -521,7 +521,7 @@ Module modSariPrincess
 
         Select Case udtStyle.ArmholeType
             Case 3
-                Call DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                Call DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
             Case Else
                 Call DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 Call DrawLowerBackArmhole(ArmscyeTop, BArmDepth, LArmMid)
