@@ -1148,6 +1148,7 @@ Module modSaris
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
             FArmDepth.Y = FArmDepth.Y + (BustAdj * 2)
             CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             If udtStyle.FWaistStyle = 2 Then FrontFinLength = FrontFinLength + 1
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
@@ -1223,12 +1224,12 @@ Module modSaris
 
         'Waist darts
         'New March 2020
+        BArmDepth.X = -(gdBodyWidth - (BChest - 0.5))
+        BArmDepth.Y = Depth
+
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
 
         GetEmpireFinLength(FrontFinLength, BackFinLength)
-
-        BArmDepth.X = -(gdBodyWidth - (BChest - 0.5))
-        BArmDepth.Y = Depth
 
         CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 
@@ -1428,7 +1429,7 @@ Module modSaris
         BNeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-        NeckPt.Y = NeckPt.Y - 0.25
+        BNeckPt.Y = BNeckPt.Y - 0.25
         DrawBackShoulderLine(BNeckPt, ShoulderPt)
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
@@ -2075,8 +2076,7 @@ Module modSaris
         Select Case udtStyle.WaistFit
             ' When WaistFit is 2 the side waist is squared below the side dart bottom for dart
             ' styles 1 and 2, and below the arm depth for all others. RFSideWaist mirrors that
-            ' choice. The test at the end of this routine then sets FSideWaist.X to SideBottom.X
-            ' whatever the dart style, so the left and right side waists can differ.
+            ' choice, so the left and right side waists match.
             Case 2
                 Select Case udtStyle.FDarts
                     Case 1, 2
@@ -2134,9 +2134,6 @@ Module modSaris
 
         RShoulderRight.X = -ShoulderRight.X
         RShoulderRight.Y = ShoulderRight.Y
-        If udtStyle.WaistFit = 2 Then
-            FSideWaist.X = SideBottom.X
-        End If
 
         RFSideHem.X = System.Math.Abs(FSideHem.X)
         RFSideHem.Y = FrontFinLength
