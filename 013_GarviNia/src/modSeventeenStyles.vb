@@ -214,7 +214,7 @@ Module modSeventeenStyles
         ' Draw Back Shoulderline
         ShoulderPt.X = gdpBShldPt.X : ShoulderPt.Y = gdpBShldPt.Y
         NeckPt.X = gdpBNeckPt.X : NeckPt.Y = gdpBNeckPt.Y
-        Call Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Call Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 
@@ -1541,7 +1541,7 @@ Module modSeventeenStyles
 
         'code does not use place on fold approach but instead is lined up good for printing so you just have to fold the fabric in half and line up the CF lines. 8 bring the back piece around so cb is on the cf line same as the front.
         BArmDepth.X = -(gdBodyWidth - BChest) : BArmDepth.Y = Depth
-        BSideWaist.X = -(gdBodyWidth - BWaist)
+        BSideWaist.X = -(gdBodyWidth - BWaist) : BSideWaist.Y = 0
 
         CbNeckPt.X = -gdBodyWidth : CbNeckPt.Y = udtMeas.Cb - udtSetting.BNeckDepth
         CbWaistPt.X = -gdBodyWidth : CbWaistPt.Y = 0
