@@ -856,8 +856,13 @@ Module modShawlCollars
             Case 4
                 dRollAmount = 3
         End Select
-        ' BustAdj is not computed in this routine. CfNeckPt and every shifted point therefore use
-        ' the module BustAdj as it was last assigned.
+        ' Without front darts there is no bust shift. Otherwise BustCupAdjustment fills the module
+        ' BustAdj that CfNeckPt and every shifted point use.
+        If udtStyle.FDarts = 0 Then
+            BustAdj = 0
+        Else
+            BustCupAdjustment(BustAdj)
+        End If
         CfNeckPt.X = 0
         CfNeckPt.Y = udtMeas.Cf - udtSetting.FNeckDepth + (BustAdj * 2)
         Select Case giGarmentType
