@@ -75,6 +75,7 @@ Module modSheathHalters
 			modDartCalculations.GetHip(FHip, BHip)
 
 			modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+			SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
 			FArmDepth.Y = FArmDepth.Y + (BustAdj * 2) - modStructures.udtSetting.Armdrop
 
 			' This is two thirds of Cf, so Cf 15 gives a Depth of 10.
@@ -728,7 +729,7 @@ Module modSheathHalters
 				gdBHemline = LENGTHOFARC(dpP0, dpP1, BSideHem) + gdBHemlineExt
 
 				If modStructures.udtSetting.SeamAll > 0 Then
-					modDrawHemAllowances.DrawSheathFlaredBackHemline(BArmDepth, BSideHem, BackFinLength)
+					modDrawHemAllowances.DrawSheathFlaredBackHemline(gdpBArmDepth, BSideHem, BackFinLength)
 				End If
 		End Select
 		If giGarmentType <> 5 And modStructures.udtSetting.SeamAll > 0 Then
@@ -757,10 +758,14 @@ Module modSheathHalters
 			modDartCalculations.GetHip(FHip, BHip)
 
 			Depth = (udtMeas.Cf / 3) * 2
-			' This spreads the front waist excess over the darts, so NumFTorsoDarts must be above
-			' zero. Example: FHip 10, FWaist 7.25 and 2 darts give (10 - 0.75 - 7.25) / 2 = 1.0,
+			' This spreads the front waist excess over the darts; with no torso darts the width is
+			' 0, as in GetFrontDartWidth. Example: FHip 10, FWaist 7.25 and 2 darts give (10 - 0.75 - 7.25) / 2 = 1.0,
 			' placed 0.5 either side of FUDartPoint below.
-			FWDart = (FHip - 0.75 - FWaist) / udtStyle.NumFTorsoDarts
+			If udtStyle.NumFTorsoDarts > 0 Then
+				FWDart = (FHip - 0.75 - FWaist) / udtStyle.NumFTorsoDarts
+			Else
+				FWDart = 0
+			End If
 
 			modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 			SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
@@ -951,6 +956,9 @@ Module modSheathHalters
 		' depth, so the princess line runs straight down from there. The waist dart ends above
 		' used only the X, so this order does not change them.
 		BUDartPoint.Y = BArmDepth.Y
+
+		CbNeckPt.X = -gdBodyWidth
+		CbNeckPt.Y = BArmDepth.Y
 
 
 		modNecklineClosuresBack.DrawAlternateCenterBack(CbNeckPt, BackFinLength, BExtension, _
