@@ -718,7 +718,7 @@ Module modSheathKimonoStyles
 			Call AddLineBP(ShoulderLeft, P0)
 			Call AddArcBP(P0, P2, LeftDartPt)
 			Call FilledRectangleMarking(P0)
-			Call FilledRectangleMarking(P1)
+			Call FilledRectangleMarking(LeftDartPt)
 
 			Call AddLineBP(ShoulderLeft, ShoulderPt)
 			Call AddLineBP(ShoulderPt, TopWristPt)
@@ -1248,7 +1248,7 @@ Module modSheathKimonoStyles
 		dpP1.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
 		dpP1.Y = Cb + udtSetting.BNeckHeight
 		Call AddLineBP(BSideCenter, dpP1)
-		LegLength = LINELENGTH(dpP0, dpP1)
+		LegLength = LINELENGTH(BSideCenter, dpP1)
 
 		dpP0.X = -(gdBodyWidth - 0.5) + udtSetting.BNeckWidth
 		dpP0.Y = Cb + udtSetting.BNeckHeight
@@ -1437,7 +1437,7 @@ Module modSheathKimonoStyles
 		Dim FNeckCenter As Double = udtMeas.Cf + 2.75							   'A1 on Front Worksheet
 		' E.g. NeckCir 15 gives ((16 / 2) - 1) / 2 + 3/8 = 3.875.
 		Dim FNeckDepth As Double = ((udtMeas.NeckCir + 1) / 2 - 1) / 2 + 3 / 8   'A2 on Front worksheet
-		Dim FNeckLock As Double = gdpFNeckPt.Y * 0.67							   'A3 on Front Worksheet
+		Dim FNeckLock As Double = FNeckCenter * 0.67							   'A3 on Front Worksheet
 		' Robe quarters carry 3 extra ease on top of the hip and chest ease.
 		FHip = (udtMeas.HipCir + udtSetting.HipEase) / 4 + 3
 
@@ -1709,7 +1709,7 @@ Module modSheathKimonoStyles
 		' The back shoulder extends by the quarter hip plus 3, matching the front's width.
 		Dim ShldX As Double = BHip
 
-		Cb = udtMeas.Cb - udtSetting.BNeckDepth		   'Back Waist on Back Worksheet
+		Cb = gdpBNeckPt.Y - 1 - 5 / 8		   'Center back neck, as used for the collar
 		gdpBShldPt.X = gdpBNeckPt.X + ShldX
 		gdpBShldPt.Y = gdpBNeckPt.Y
 
