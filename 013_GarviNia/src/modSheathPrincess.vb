@@ -268,9 +268,9 @@ Module modSheathPrincess
         ' And binds tighter than Or, so ease marks appear for FDartShape 2 with FDarts 4, or for
         ' garment type 4 on its own.
         If modStructures.udtStyle.FDartShape = 2 And modStructures.udtStyle.FDarts = 4 Or modLIBGlobals.giGarmentType = 4 Then
-            Locate(BNeckPt, ShoulderPt, 0.5, P1)
+            Locate(NeckPt, ShoulderPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
-            Locate(ShoulderPt, BNeckPt, 0.5, P1)
+            Locate(ShoulderPt, NeckPt, 0.5, P1)
             FilledEaseCircleMarking(P1)
         End If
 
@@ -565,7 +565,7 @@ Module modSheathPrincess
 
         If modStructures.udtStyle.NumBTorsoDarts > 0 Then SheathBackWaistDarts()
 
-        If modLIBGlobals.giGarmentType <> 5 Then DrawSheathPrincessBackSkirt(BLDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
+        If modLIBGlobals.giGarmentType <> 5 Then DrawSheathPrincessBackSkirt(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 
         dpP0.X = -(gdBodyWidth - 1)
         dpP0.Y = Depth
@@ -747,7 +747,7 @@ Module modSheathPrincess
         CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
         Select Case udtStyle.ArmholeType
             Case 3
-                DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
+                DrawBackArmhole(gdpBNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
             Case Else
                 DrawUpperBackArmhole(ShoulderPt, UarmMid, ArmscyeTop)
                 DrawLowerBackArmhole(ArmscyeTop, BArmDepth, LArmMid)
@@ -819,6 +819,7 @@ Module modSheathPrincess
             modDartCalculations.CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2
+            SideDartAngle = modCalc.CalcAngle(FUDartPoint, SideTop, SideBottom)
 
             SideTopLength = LINELENGTH(FArmDepth, SideTop)
             SideBottomLength = LINELENGTH(SideBottom, FSideWaist)
@@ -1001,7 +1002,7 @@ Module modSheathPrincess
             P1.X = -BHip
             P1.Y = BackFinLength
             dpP1.X = BUDartPoint.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistLeftDart, Int1)
             MidBStyleline.X = Int1.X
@@ -1125,6 +1126,7 @@ Module modSheathPrincess
             dpP1.X = MidFStyleline.X
             dpP1.Y = -udtSetting.LFDartLength
             FindInt(WaistLeftDart, dpP1, P0, P1, Int1)
+            AddLineBP(WaistLeftDart, Int1)
             MidFStyleline.X = Int1.X
         Else
             dpP1.X = MidFStyleline.X
@@ -1181,7 +1183,7 @@ Module modSheathPrincess
             P1.X = -BHip
             P1.Y = FrontFinLength
             dpP1.X = MidBStyleline.X
-            dpP1.Y = -udtSetting.LFDartLength
+            dpP1.Y = -udtSetting.LBDartLength
             FindInt(WaistRightDart, dpP1, P0, P1, Int1)
             AddLineBP(WaistRightDart, Int1)
             MidBStyleline.X = Int1.X
