@@ -120,12 +120,14 @@ Module modSheathScrubs
             ' Called again with giFBodySide = 1 so the waist darts are also drafted for the
             ' mirrored half.
             If udtStyle.NumFTorsoDarts > 0 Then SheathFrontWaistDarts()
+            If giGarmentType <> 5 Then
             Select Case udtStyle.WaistFit
                 Case 2
                     DrawSheathFrontSkirt(RMidSidePt, FHip, iLayerNum, colLayerColor)
                 Case Else
                     DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
             End Select
+            End If
 
             ' Add the seam allowance
             If udtSetting.SeamAll > cZERO Then AddSeams(100, colUFront, True)
@@ -1059,9 +1061,12 @@ Module modSheathScrubs
 		giBBodySide = 0
 		GetChest(FChest, BChest)
 		GetWaist(FWaist, BWaist)
+		GetHip(FHip, BHip)
 		Depth = (udtMeas.Cf / 3) * 2
 		BArmDepth.x = -(gdBodyWidth - BChest)
 		BArmDepth.y = Depth
+		BSideWaist.x = -(gdBodyWidth - (BHip - cTHREE_QUARTERS))
+		BSideWaist.y = cZERO
 		CalcBackArmDepth(gdFSideseamLength, BSideWaist, BArmDepth)
 		' Locate the bottom of the vent
 		BSideWaist.x = BArmDepth.x + cHALF
