@@ -428,6 +428,7 @@ Partial Module modSheathSkirts
                                 Else
                                     DrawHemlineCurve(CfHem, dpP1, FSideHem)
                                 End If
+                                gdFHemline = LENGTHOFARC(CfHem, dpP1, FSideHem) + gdFHemlineExt
                         End Select
                 End Select
         End Select
