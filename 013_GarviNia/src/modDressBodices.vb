@@ -568,9 +568,9 @@ Module modDressBodices
 
         ' *** draw hem curve ***
         dpP0.X = -gdBodyWidth
-        dpP0.Y = FrontFinLength - udtSetting.CbExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -gdBodyWidth + 0.25
-        dpP1.Y = FrontFinLength - udtSetting.CbExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         AddArcbp(dpP0, dpP1, BSideWaist)
 
         ' *** add text ***
@@ -1071,7 +1071,7 @@ Module modDressBodices
                 ' For garment type 2, circle marks go 1 and half the seam length plus 1.25 up from
                 ' the side waist.
                 Locate(FSideWaist, FArmDepth, 1, P0)
-                Locate(FSideWaist, FArmDepth, (gdFSideseamLength / 2) + 1.25, P1)
+                Locate(FSideWaist, FArmDepth, (LINELENGTH(FArmDepth, FSideWaist) / 2) + 1.25, P1)
                 CircleMarking(P0)
                 CircleMarking(P1)
             End If
@@ -1486,7 +1486,6 @@ Module modDressBodices
             gsPieceName = "Yoke"
             DrawText(dpP0, 131)
 
-            If udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
             If udtSetting.SeamAll > 0 Then Call AddSeams(131, colYFront, True)
 
             dpP0.X = 5
