@@ -378,7 +378,7 @@ Module modDressDropSkirts
                                         If udtStyle.HemlineTreatment > 0 And udtStyleText.HemlineTreatment <> "Godets" Then
                                             'hemline seam
                                             dpP1.X = 0
-                                            dpP1.Y = -(udtSetting.CfExtension + udtSetting.SeamAll)    'Jul2016
+                                            dpP1.Y = CfHem.Y - (udtSetting.CfExtension + udtSetting.SeamAll)    'Jul2016
                                             DrawHemlineSeam(CfHem, dpP1)
                                         Else
                                             'seam allowance
@@ -1429,7 +1429,6 @@ Module modDressDropSkirts
         BSideWaist.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
         BSideHem.X = -(gdBodyWidth - (udtSetting.SkirtGathers * BHip))
         BSideHem.Y = CbHem.Y
-        DropSkirtBackSeams(CbWaistPt, CbHem, iLayerNum, colLayerColor)
         AddLineBP(BSideWaist, CbWaistPt)
         FilledRectangleMarking(BSideWaist)
         AddLineBP(BSideWaist, BSideHem)  'Back Skirt Side Gathered Cloth.
@@ -3060,6 +3059,7 @@ Module modDressDropSkirts
     End Sub
 
     Friend Sub DropSkirtFlaredTenGoredBack()
+        GetLayer(iLayerNum, colLayerColor, 2)
         GetHip(FHip, BHip)
 
         GetDropBackWaistHip(BSideWaist, BSideHip)
