@@ -573,9 +573,9 @@ Module modDressWaistSkirts
     Friend Sub WaistLengthSkirtFlaredGoredFront()
         Try
             GetLayer(iLayerNum, colLayerColor, 1)
-            ' FSideWaist.X is not assigned in this routine. It must already hold the front side
-            ' waist position in the module field, because the side seam and the gore seam are
-            ' built from it.
+            ' The side seam and the gore seam are built from the front side waist position.
+            FSideWaist.X = -gdFStWaistLen
+            BSideWaist.X = -(gdBodyWidth - gdBStWaistLen)
             FinLength = udtSetting.FinLength
             CfWaistPt.X = 0
             CfWaistPt.Y = FinLength
@@ -847,6 +847,8 @@ Module modDressWaistSkirts
     Friend Sub WaistLengthSkirtFlaredTenGoredFront()
         Try
             GetLayer(iLayerNum, colLayerColor, 1)
+            FSideWaist.X = -gdFStWaistLen
+            BSideWaist.X = -(gdBodyWidth - gdBStWaistLen)
             FinLength = udtSetting.FinLength
             CfWaistPt.X = 0
             CfWaistPt.Y = FinLength
@@ -1229,6 +1231,8 @@ Module modDressWaistSkirts
     ''' SkirtFrontPrincessPanelHemShapes shapes their hems.
     ''' </summary>
     Friend Sub WaistLengthSkirtTenGoredFront()
+        FSideWaist.X = -gdFStWaistLen
+        BSideWaist.X = -(gdBodyWidth - gdBStWaistLen)
         FinLength = udtSetting.FinLength
         CfWaistPt.X = 0
         CfWaistPt.Y = FinLength
@@ -1289,6 +1293,7 @@ Module modDressWaistSkirts
         GetLayer(iLayerNum, colLayerColor, 5)
         AddLineBP(WaistLeftDart, FSideWaist)
         If udtStyle.SsBoxPleat Then
+            AddLineBP(FSideWaist, FSideHip)
             DrawSkirtFrontSideBoxPleat(FSideWaist, FSideHem)
         Else
             AddLineBP(FSideWaist, FSideHem)
@@ -1378,6 +1383,7 @@ Module modDressWaistSkirts
         GetLayer(iLayerNum, colLayerColor, 6)
         AddLineBP(WaistRightDart, BSideWaist)
         If udtStyle.SsBoxPleat Then
+            AddLineBP(BSideWaist, BSideHip)
             DrawSkirtBackSideBoxPleat(BSideWaist, BSideHem)
         Else
             AddLineBP(BSideWaist, BSideHem)
