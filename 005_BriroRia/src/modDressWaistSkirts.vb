@@ -569,15 +569,16 @@ Module modDressWaistSkirts
 		
 	End Sub
 	''' <summary>
-	''' FSideWaist.X is not assigned in this routine, so the front side seam sits wherever an
-	''' earlier routine in this module left it. The back routine runs inside this Try, so its
-	''' exceptions are also reported under this routine's name.
+	''' The back routine runs inside this Try, so its exceptions are also reported under this
+	''' routine's name.
 	''' </summary>
 	Friend Sub WaistLengthSkirtFlaredGoredFront()
 		
 		Try
 			gActiveCAD.SetLayer((-1), 108)
 			gActiveCAD.SetColor((-1), colLFront)
+			FSideWaist.X = - gdFStWaistLen
+			BSideWaist.X = - (gdBodyWidth - gdBStWaistLen)
 			
 			FinLength = modStructures.udtSetting.SkirtFinLength
 			CfWaistPt.X = 0#
@@ -735,9 +736,8 @@ Module modDressWaistSkirts
 		
 	End Sub
 	''' <summary>
-	''' Uses FinLength as set by WaistLengthSkirtFlaredGoredFront, which calls this routine last.
-	''' BSideWaist.X is never assigned here, so the back side seam sits wherever an earlier routine
-	''' in this module left it.
+	''' Uses FinLength and BSideWaist.X as set by WaistLengthSkirtFlaredGoredFront, which calls this
+	''' routine last.
 	''' </summary>
 	Friend Sub WaistLengthSkirtFlaredGoredBack()
 		
@@ -891,14 +891,15 @@ Module modDressWaistSkirts
 		
 	End Sub
 	''' <summary>
-	''' FSideWaist.X is taken from module state as an earlier routine left it. The back routine runs
-	''' inside this Try, so an exception there is reported under this routine's name.
+	''' The back routine runs inside this Try, so an exception there is reported under this routine's name.
 	''' </summary>
 	Friend Sub WaistLengthSkirtFlaredTenGoredFront()
 		
 		Try
 			gActiveCAD.SetLayer((-1), 108)
 			gActiveCAD.SetColor((-1), colLFront)
+			FSideWaist.X = - gdFStWaistLen
+			BSideWaist.X = - (gdBodyWidth - gdBStWaistLen)
 			
 			FinLength = modStructures.udtSetting.SkirtFinLength
 			CfWaistPt.X = 0#
@@ -1295,11 +1296,12 @@ Module modDressWaistSkirts
 		
 	End Sub
 	''' <summary>
-	''' FSideWaist.X is not assigned here and keeps the value an earlier routine in this module
-	''' left. FinLength is set here for WaistLengthSkirtTenGoredBack, which is called last.
+	''' FinLength is set here for WaistLengthSkirtTenGoredBack, which is called last.
 	''' </summary>
 	Friend Sub WaistLengthSkirtTenGoredFront()
 		
+		FSideWaist.X = - gdFStWaistLen
+		BSideWaist.X = - (gdBodyWidth - gdBStWaistLen)
 		FinLength = modStructures.udtSetting.SkirtFinLength
 		CfWaistPt.X = 0#
 		CfWaistPt.Y = FinLength
