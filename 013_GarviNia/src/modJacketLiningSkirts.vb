@@ -69,7 +69,7 @@ Module modJacketLiningSkirts
 
 		Select Case udtStyle.HemlineSweep
 			Case 1, 3
-				SheathPrincessStraightSkirtFront(WaistRightDart, WaistLeftDart, FUDartPoint, FSideWaist, FHip)
+				LiningPrincessStraightSkirtFront(WaistRightDart, WaistLeftDart, FUDartPoint, FSideWaist, FHip)
 			Case Else
 				SheathPrincessFlaredSkirtFront(FUDartPoint, WaistRightDart, WaistLeftDart, FSideWaist, FHip)
 		End Select
@@ -82,7 +82,7 @@ Module modJacketLiningSkirts
 
 		Select Case udtStyle.HemlineSweep
 			Case 1, 3
-				SheathPrincessStraightSkirtBack(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
+				LiningPrincessStraightSkirtBack(BUDartPoint, WaistRightDart, WaistLeftDart, BSideWaist, BHip)
 			Case Else
 				SheathPrincessFlaredSkirtBack(BUDartPoint, WaistLeftDart, WaistRightDart, BSideWaist, BHip)
 		End Select
@@ -780,9 +780,9 @@ Module modJacketLiningSkirts
 			modCalcSheathHemlineInt.CalcBackSideHemInt(BSideWaist, BSideHip, BSideHem)
 
 			If BSideWaist.X > BSideHem.X Then
-				modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
-			ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-				modFunctionCalls.AddLineBP(FSideWaist, BSideHip)
+				modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
+			ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+				modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
 			Else
 				dpP1.X = BSideHem.X
 				dpP1.Y = BSideHem.Y + 0.25
@@ -792,9 +792,9 @@ Module modJacketLiningSkirts
 		ElseIf BSideHem.Y = -udtSetting.HipDepth Then
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
 				If BSideWaist.X > BSideHem.X Then
-					modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
-				ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-					modFunctionCalls.AddLineBP(FSideWaist, BSideHip)
+					modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
+				ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+					modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
@@ -810,9 +810,9 @@ Module modJacketLiningSkirts
 
 			If udtStyle.WaistFit = 1 Or udtStyle.WaistFit = 3 Then
 				If BSideWaist.X > BSideHem.X Then
-					modFunctionCalls.AddLineBP(BSideWaist, BSideHip)
-				ElseIf Math.Abs(BSideHem.X - FSideWaist.X) < 0.1 Then
-					modFunctionCalls.AddLineBP(FSideWaist, BSideHip)
+					modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
+				ElseIf Math.Abs(BSideHem.X - BSideWaist.X) < 0.1 Then
+					modFunctionCalls.AddLineBP(BSideWaist, BSideHem)
 				Else
 					dpP1.X = BSideHem.X
 					dpP1.Y = BSideHem.Y + 0.25
