@@ -1454,7 +1454,7 @@ Module modJacketGoredStyles
             ' front carries the back armhole bottom.
             MidBlade.X = gdpBShldPt.X - 0.125 + udtSetting.BChestWidth
             MidBlade.Y = gdpBShldPt.Y - 0.75 + udtSetting.BChestLevel - udtSetting.Armdrop
-            MidBlade2.X = MidBlade.X - 0.25 + udtSetting.BChestWidth
+            MidBlade2.X = MidBlade.X - 0.25
             MidBlade2.Y = gdpBShldPt.Y - (gdpBShldPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel - udtSetting.Armdrop
 
             DrawFrontShoulderLine(NeckPt, ShoulderPt, MidShlth, MidShlth)
