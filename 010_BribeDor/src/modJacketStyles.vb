@@ -1308,8 +1308,9 @@ Module modJacketStyles
             LowFrontNeck.X = gdpBShldPt.X
             LowFrontNeck.Y = gdpBShldPt.Y + 0.5
             Locate(BNeckPt, LowFrontNeck, gdFShLth, LowFrontNeck)
+            Dim FrontGusset As Point2d = Gusset
             Locate(BNeckPt, LowFrontNeck, EpauletteLength + gdFShLth, Gusset)
-            P1.Y = P0.Y
+            Gusset.Y = FrontGusset.Y
             Locate(BNeckPt, Gusset, EpauletteLength + gdFShLth, Gusset) 'define neckline center line
             AddLineBP(BNeckPt, Gusset)
             Locate(Gusset, LowFrontNeck, Fabric, Gusset2)
