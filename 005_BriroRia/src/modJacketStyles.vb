@@ -976,6 +976,8 @@ Module modJacketStyles
 
             gdFShLth = LINELENGTH(gdpFNeckPt, ShoulderPt)
 
+            NeckPt.X = gdpFNeckPt.X
+            NeckPt.Y = gdpFNeckPt.Y
             DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop)
 
             ' The side seam moves 1 in toward center between arm depth and hem.
@@ -1342,8 +1344,7 @@ Module modJacketStyles
 
         AddLineBP(dpP0, dpP1)
 
-        ' This overwrites the gdFHemline value the front stored with the back hem length.
-        gdFHemline = LINELENGTH(dpP0, dpP1)
+        gdBHemline = LINELENGTH(dpP0, dpP1)
 
 
         dpP0.X = gdpBNeckPt.X + ShldLen
