@@ -585,8 +585,8 @@ Partial Module modCalcSkirtDarts
 
 		CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
 		CenterWaist.Y = CbWaistPt.Y
-		LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
-		Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+		LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
+		Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
 		Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
 		Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
 
