@@ -112,6 +112,16 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The summary a picked style writes lists the style's settings (its chest ease, its train) in its Settings table.</summary>
+        <Fact>
+        Public Sub HistoricSummary_ItsSettingsTableListsTheStylesSettings()
+            My.MyProject.Forms.frmHistoric.rtfSummary.Text = String.Empty
+            PickHistoricStyle("PMB01", "15th Kirtle")
+            Dim sSummary As String = My.MyProject.Forms.frmHistoric.rtfSummary.Text
+            Assert.Contains("Chest Ease:", sSummary)
+            Assert.Contains("Train Length:", sSummary)
+        End Sub
+
     End Class
 
 End Namespace
