@@ -122,6 +122,14 @@ Namespace Global.GarviNia.Tests
             Assert.Contains("Train Length:", sSummary)
         End Sub
 
+        ''' <summary>The 19th Mid Gown 1 shows the skirt length it sets in the skirt length box.</summary>
+        <Fact>
+        Public Sub HistoricGowns_The19thMidGown1ShowsItsSkirtLength()
+            PickHistoricStyle("PMB02", "19th Mid Gown 1")
+            Dim frm = My.MyProject.Forms.frmHistoric
+            Assert.Equal(CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString, frm.cmbSkirtLength.Text)
+        End Sub
+
     End Class
 
 End Namespace
