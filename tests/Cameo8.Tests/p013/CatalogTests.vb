@@ -130,6 +130,15 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString, frm.cmbSkirtLength.Text)
         End Sub
 
+        ''' <summary>The Wheel Farthingale shows its width in the accessory width box and leaves the waist ease box to the waist ease.</summary>
+        <Fact>
+        Public Sub HistoricAccessories_TheWheelFarthingaleShowsItsWidth()
+            PickHistoricStyle("PMB03", "Wheel Farthingale")
+            Dim frm = My.MyProject.Forms.frmHistoric
+            Assert.Equal(CInt(udtAccess.Width * udtGlobal.dUnits).ToString, frm.cmbMiscWidth.Text)
+            Assert.Equal(udtSetting.WaistEase * udtGlobal.dUnits, CDbl(frm.cmbWaistEase.Text))
+        End Sub
+
     End Class
 
 End Namespace
