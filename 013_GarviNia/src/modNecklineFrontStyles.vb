@@ -16,8 +16,8 @@ Friend Module modNecklineFrontStyles
     Private CfNeckPt As Point2d
     Private CfWaistPt As Point2d
     ''' <summary>
-    ''' BustAdj is only filled by BustCupAdjustment in the Heart routine. The other routines
-    ''' that add BustAdj * 2 read the value last stored in this field.
+    ''' BustAdj is filled by BustCupAdjustment in the heart, inverted triangle, open square,
+    ''' rounded square and teardrop routines. The oval routine passes on the value last stored.
     ''' </summary>
     Private BustAdj As Double
 
@@ -202,6 +202,7 @@ Friend Module modNecklineFrontStyles
 
         GetCfNeckPoint(CfNeckPt)
         GetExtensions(FExtension, BExtension)
+        BustCupAdjustment(BustAdj)
 
         CenterTop.X = CfNeckPt.X
         ' CenterTop is measured from udtMeas.Cf rather than from CfNeckPt.Y. With Cf 14,
@@ -411,6 +412,7 @@ Friend Module modNecklineFrontStyles
         'Calculate Extensions
         GetExtensions(FExtension, BExtension)
 
+        BustCupAdjustment(BustAdj)
         CenterTop.X = CfNeckPt.X
         ' CenterTop rises by twice BustAdj and drops by ButtonWidth + 1. With BustAdj 0.25 and
         ' ButtonWidth 0.5, it sits 1 below CfNeckPt.
@@ -730,6 +732,7 @@ Friend Module modNecklineFrontStyles
 
         GetExtensions(FExtension, BExtension)
 
+        BustCupAdjustment(BustAdj)
         CenterTop.X = CfNeckPt.X
         ' Same CenterTop rule as the open square. Twice BustAdj is added, then ButtonWidth + 1
         ' is taken off.
@@ -901,6 +904,7 @@ Friend Module modNecklineFrontStyles
         'Calculate Extensions
         GetExtensions(FExtension, BExtension)
 
+        BustCupAdjustment(BustAdj)
         CenterTop.X = CfNeckPt.X
         CenterTop.Y = CfNeckPt.Y + BustAdj * 2 - (udtSetting.ButtonWidth + 1)
         CfWaistPt.X = CfNeckPt.X
@@ -979,6 +983,8 @@ Friend Module modNecklineFrontStyles
         Select Case giFBodySide
             Case 1
                 FNeckPt.X = -FNeckPt.X
+                dpTop.X = -dpTop.X
+                dpP2.X = -dpP2.X
                 Select Case udtStyleText.UStyle
                     Case "Raglan"
                         dpP1.X = dpTop.X + 0.25
@@ -987,21 +993,21 @@ Friend Module modNecklineFrontStyles
                         dpP1.X = FNeckPt.X
                         dpP1.Y = FNeckPt.Y - 0.25
                 End Select
-                dpTop.X = -dpTop.X
-                dpP2.X = -dpP2.X
             Case Else
         End Select
 
         ' Raglan styles bend the arc from a control point beside dpTop. Other styles bend it
         ' from a point 0.25 below the neck point.
-        Select Case udtStyleText.UStyle
-            Case "Raglan"
-                dpP1.X = dpTop.X - 0.25
-                dpP1.Y = dpTop.Y
-            Case Else
-                dpP1.X = FNeckPt.X
-                dpP1.Y = FNeckPt.Y - 0.25
-        End Select
+        If giFBodySide <> 1 Then
+            Select Case udtStyleText.UStyle
+                Case "Raglan"
+                    dpP1.X = dpTop.X - 0.25
+                    dpP1.Y = dpTop.Y
+                Case Else
+                    dpP1.X = FNeckPt.X
+                    dpP1.Y = FNeckPt.Y - 0.25
+            End Select
+        End If
 
         AddArcBP(dpTop, dpP1, FNeckPt)
 
