@@ -767,6 +767,8 @@ Friend Module modNecklineFrontStyles
 
         If giFBodySide = 1 Then
             FNeckPt.X = -FNeckPt.X
+            PtBreakLine.X = -PtBreakLine.X
+            PtNotch.X = -PtNotch.X
             Select Case udtStyleText.BodiceStyle
                 Case "Raglan"
                     dpP1.X = PtBreakLine.X + 0.25
@@ -775,20 +777,20 @@ Friend Module modNecklineFrontStyles
                     dpP1.X = FNeckPt.X
                     dpP1.Y = FNeckPt.Y - 0.25
             End Select
-            PtBreakLine.X = -PtBreakLine.X
-            PtNotch.X = -PtNotch.X
         End If
 
         ' For a raglan bodice, the arc guide sits 0.25 beside the break point. Otherwise it sits
         ' 0.25 below the neck point.
-        Select Case udtStyleText.BodiceStyle
-            Case "Raglan"
-                dpP1.X = PtBreakLine.X - 0.25
-                dpP1.Y = PtBreakLine.Y
-            Case Else
-                dpP1.X = FNeckPt.X
-                dpP1.Y = FNeckPt.Y - 0.25
-        End Select
+        If giFBodySide <> 1 Then
+            Select Case udtStyleText.BodiceStyle
+                Case "Raglan"
+                    dpP1.X = PtBreakLine.X - 0.25
+                    dpP1.Y = PtBreakLine.Y
+                Case Else
+                    dpP1.X = FNeckPt.X
+                    dpP1.Y = FNeckPt.Y - 0.25
+            End Select
+        End If
 
         AddArcBP(PtBreakLine, dpP1, FNeckPt)
         gdFNeckLength = LENGTHOFARC(PtBreakLine, dpP1, FNeckPt)
