@@ -100,8 +100,9 @@ Module modNecklineClosuresFront
                 ' a neck at Y 16 and a dart point at Y 8 split at Y 12. The lower piece goes on
                 ' layer 100 and the upper on layer 102.
                 LocateMid(FinCfNeckPt, dpP0, P0)
-                DrawAlternateCenterFront(P0, CfWaistPt.Y, FExtension, 100, colUFront)
-                DrawAlternateCenterFront(FinCfNeckPt, P0.Y, FExtension, 102, colUSFront)
+                Dim SplitPt As Point2d = P0
+                DrawAlternateCenterFront(SplitPt, CfWaistPt.Y, FExtension, 100, colUFront)
+                DrawAlternateCenterFront(FinCfNeckPt, SplitPt.Y, FExtension, 102, colUSFront)
                 Exit Sub
 
             ' For sari styles the CF runs only from the neck down to dart-point level, with no
