@@ -93,8 +93,9 @@ Module modNecklineClosuresFront
                 dpP0.X = CfNeckPt.X
                 dpP0.Y = FUDartPoint.Y
                 modCalculations.LocateMid(CfNeckPt, dpP0, P0)
-                DrawAlternateCenterFront(P0, CfhemPt.Y, FExtension, 100, colUFront)
-                DrawAlternateCenterFront(CfNeckPt, P0.Y, FExtension, 102, colUSFront)
+                Dim SplitPt As modStructures.Point2d = P0
+                DrawAlternateCenterFront(SplitPt, CfhemPt.Y, FExtension, 100, colUFront)
+                DrawAlternateCenterFront(CfNeckPt, SplitPt.Y, FExtension, 102, colUSFront)
                 Exit Sub
             ' Only a CF marking is drawn, running from the neck down to the height of the first
             ' front dart point.
