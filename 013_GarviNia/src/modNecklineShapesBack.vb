@@ -192,7 +192,6 @@ Module modNecklineShapesBack
                         dpP0.Y = BNeckPt.Y
                         dpP1.X = CBNeckPt.X - 0.5 : dpP1.Y = CBNeckPt.Y
                         AddArcBP(CBNeckPt, dpP1, dpP0)
-                        Exit Sub
                     Case Else
                         dpP1.X = CBNeckPt.X + 0.5 : dpP1.Y = CBNeckPt.Y
                         AddArcBP(CBNeckPt, dpP1, BNeckPt)
