@@ -134,10 +134,6 @@ Module modNecklineShapesBack
                         dpP1.X = CBNeckPt.X - 0.5
                         dpP1.Y = CBNeckPt.Y
                         AddArcBP(CBNeckPt, dpP1, dpP0)
-                        ' Exit Sub leaves before the end of DrawBackNeckline, so on this path the
-                        ' layer and colour stay at iLayerNum and LayerColor instead of going back
-                        ' to 100 and colUFront.
-                        Exit Sub
                     Case Else 'if giBBodySide returns right side or 0.
                         dpP1.X = CBNeckPt.X + 0.5
                         dpP1.Y = CBNeckPt.Y
