@@ -745,7 +745,7 @@ Module modNecklineShapesFront
 
                         ' Code 58 adds one more corner, placed 1 further from CF than FShldPt0 and
                         ' raised by FNeckHeight. The side is drawn as two lines through it.
-                        udtUDartEnd.X = FShldPt0.X + 1 + udtSetting.FNeckWidth
+                        udtUDartEnd.X = FShldPt0.X + 1 - udtSetting.FNeckWidth
                         udtUDartEnd.Y = FShldPt0.Y + udtSetting.FNeckHeight
                         Call AddLineBP(dpP0, udtUDartEnd)
                         Call AddLineBP(udtUDartEnd, FShldPt0)
@@ -913,7 +913,7 @@ DrawScoopNeck:
                     End Select
                     gdpFNeckPt.X = FNeckPt.X
                     gdpFNeckPt.Y = FNeckPt.Y
-                    gdFNeckLength = gdFNeckLength + LINELENGTH(FNeckPt, FShldPt0)
+                    gdFNeckLength = gdFNeckLength + LINELENGTH(FNeckPt, If(udtStyle.FDarts = 6, udtDartTop, FShldPt0))
 DrawScoopNeckExit:
                 End If
 
@@ -1024,9 +1024,6 @@ DrawScoopNeckExit:
                                 LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                                 LegLength = LINELENGTH(FUDartPoint, FNeckPt)
                                 LinePt(FUDartPoint, FNeckPt, LegLength, SideDartAngle, FNeckPt)
-
-                                LegLength = LINELENGTH(FUDartPoint, CfNeckPt)
-                                LinePt(FUDartPoint, CfNeckPt, LegLength, SideDartAngle, CfNeckPt)
                         End Select
 
                         Call AddLineBP(CfNeckPt, FNeckPt)
@@ -1744,8 +1741,10 @@ DrawSquareNeck:
                         LinePt(FUDartPoint, gdpFNeckPt, LegLength, SideDartAngle, gdpFNeckPt)
 
                         ' The arc ends at the shared gdpFNeckPt, not at FNeckPt. With FDarts 7
-                        ' that shared point is turned in place first.
+                        ' that shared point is turned in place first, and FNeckPt takes it.
                         Call AddArcBP(CfNeckPt, dpP1, gdpFNeckPt)
+                        FNeckPt.X = gdpFNeckPt.X
+                        FNeckPt.Y = gdpFNeckPt.Y
                     Case Else
                         Call AddArcBP(CfNeckPt, dpP1, gdpFNeckPt)
                 End Select
@@ -2836,7 +2835,7 @@ DefineDiamondNeckline:
                 dpP0.X = 2 - udtSetting.FNeckWidth
                 dpP0.Y = udtMeas.Cf + 0.5 + (BustAdj * 2) + udtSetting.FNeckHeight
 
-                dpP1.X = -0.25
+                dpP1.X = 0.25
                 dpP1.Y = CfNeckPt.Y
                 Call AddArcBP(dpP0, dpP1, CfNeckPt)
 
@@ -2867,7 +2866,9 @@ DefineDiamondNeckline:
                 gdFNeckLength = LINELENGTH(CfNeckPt, udtFNeckPt)
 
             Case 58
-                FShldPt1.X = udtNeckBottom.X + 1 + udtSetting.FNeckWidth
+                udtNeckBottom.X = udtFNeckPt.X - 0.6875 - udtSetting.FNeckWidth
+                udtNeckBottom.Y = CfNeckPt.Y + 1.8125 + udtSetting.FNeckHeight
+                FShldPt1.X = udtNeckBottom.X + 1 - udtSetting.FNeckWidth
                 FShldPt1.Y = udtNeckBottom.Y + udtSetting.FNeckHeight
                 Call AddLineBP(udtFNeckPt, FShldPt1)
                 Call AddLineBP(FShldPt1, udtNeckBottom)
@@ -2875,7 +2876,7 @@ DefineDiamondNeckline:
                 gdpFNeckPt.X = udtFNeckPt.X
                 gdpFNeckPt.Y = udtFNeckPt.Y
 
-                gdFNeckLength = gdFNeckLength + LINELENGTH(udtFNeckPt, FShldPt1) + _
+                gdFNeckLength = LINELENGTH(udtFNeckPt, FShldPt1) + _
                               LINELENGTH(FShldPt1, udtNeckBottom)
 
                 dpP1.X = 0.25
@@ -2883,6 +2884,7 @@ DefineDiamondNeckline:
                 dpP2.X = udtFNeckPt.X - 0.6875 - udtSetting.FNeckWidth
                 dpP2.Y = CfNeckPt.Y + 1.8125 + udtSetting.FNeckHeight
                 Call AddArcBP(CfNeckPt, dpP1, dpP2)
+                gdFNeckLength = gdFNeckLength + LENGTHOFARC(CfNeckPt, dpP1, dpP2)
 
             Case 2
                 dpP1.X = 0.25
