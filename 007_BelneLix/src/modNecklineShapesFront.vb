@@ -1603,11 +1603,11 @@ Module modNecklineShapesFront
 					LegLength = LINELENGTH(FUDartPoint, gdpFNeckPt)
 					LinePt(FUDartPoint, gdpFNeckPt, LegLength, SideDartAngle, gdpFNeckPt)
 					AddArcBP(CfNeckPt, dpP1, gdpFNeckPt)
+					FNeckPt.X = gdpFNeckPt.X
+					FNeckPt.Y = gdpFNeckPt.Y
 				Case Else
 					AddArcBP(CfNeckPt, dpP1, gdpFNeckPt)
 			End Select
-			' gdpFNeckPt is reset to the FNeckPt argument after drawing, so the rotated value used
-			' for the arc is not kept.
 			gdpFNeckPt.X = FNeckPt.X
 			gdpFNeckPt.Y = FNeckPt.Y
 		End If
