@@ -719,12 +719,12 @@ Partial Module modNotchedCollars
 
         DrawMarkings(FNeckPt, dpRollBot)
 
+        LOCATE(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+
         Select Case udtStyle.LapelShape
             Case 2
                 Select Case udtStyle.LapelStyle
                     Case 2
-                        ' NotchPt is never computed in this sub. The peak branch uses whatever
-                        ' NotchPt a previous sub left in the module field.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         AddLineBP(FNeckPt, NotchPt)
                         If udtStyle.UClosure = 2 Then
