@@ -6,9 +6,7 @@
 Module modNotchedCollars
     Dim FHip, BHip As Double
     ''' <summary>
-    ''' CfNeckPt is assigned only in SquareLapelNecklineFacing. LapelNecklineFacing and
-    ''' RevereNecklineFacing read it for the facing inner edge and the hemline, so they use the
-    ''' value left by the last call that set it.
+    ''' CfNeckPt is the roll-line bottom; each facing routine sets it before drawing the facing edge.
     ''' </summary>
     Dim CfNeckPt, CbNeckPt, CbStylePt As modStructures.Point2d
     Dim dRollAmount As Double
@@ -72,6 +70,7 @@ Module modNotchedCollars
         Call GetExtensions(FExtension, BExtension)
         Call modDartCalculations.GetHip(FHip, BHip)
         dpRollBot.X = FExtension : dpRollBot.Y = udtMeas.Cf - udtSetting.FNeckDepth
+        CfNeckPt.X = dpRollBot.X : CfNeckPt.Y = dpRollBot.Y
 
         'Find the Beginning of the Front Neckline
         FNeckPt.X = gdpFNeckPt.X : FNeckPt.Y = gdpFNeckPt.Y
@@ -541,6 +540,7 @@ Module modNotchedCollars
         Call GetExtensions(FExtension, BExtension)
         Call modDartCalculations.GetHip(FHip, BHip)
         dpRollBot.X = FExtension : dpRollBot.Y = udtMeas.Cf - udtSetting.FNeckDepth
+        CfNeckPt.X = dpRollBot.X : CfNeckPt.Y = dpRollBot.Y
 
         'Find the Beginning of the Front Neckline
         FNeckPt.X = FNeckPt.X : FNeckPt.Y = FNeckPt.Y
@@ -554,12 +554,12 @@ Module modNotchedCollars
 
         DrawMarkings(FNeckPt, dpRollBot)
 
+        LOCATE(FNeckPt, LapelPt, udtSetting.NotchWidth, NotchPt)
+
         Select Case udtStyle.LapelShape
             Case 2
                 Select Case udtStyle.LapelStyle
                     Case 2
-                        ' NotchPt is not computed in this sub either. The peak branch reads the
-                        ' module value left by an earlier call.
                         LapelPt.Y = NotchPt.Y + udtSetting.PeakDepth
                         AddLineBP(FNeckPt, NotchPt)
                         If udtStyle.UClosure = 2 Then
