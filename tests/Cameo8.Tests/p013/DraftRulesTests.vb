@@ -47,6 +47,25 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub OpenSquareNeckline_TheCentreFrontPointsRiseByTheBustCupAdjustment()
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Dim iNeck As Integer = udtStyle.FNeckline, iClosure As Integer = udtStyle.UClosure
+            Dim dCup As Double = udtSetting.BustCupAdj
+            Try
+                udtStyle.FNeckline = 47 : udtStyle.UClosure = 0
+                udtSetting.BustCupAdj = 0.375
+                modNecklineFrontStyles.DrawFrontOpenSquareNeckline(gdpFNeckPt, 100, colUFront)
+                ' The centre-front neck point of neckline 47 is at Cf - 0.5, without the cup.
+                Assert.Equal(udtMeas.Cf - 0.5 + 0.375 * 2 - (udtSetting.ButtonWidth + 1) - udtSetting.FNeckDepth, gdpCfWaistPt.Y, 6)
+            Finally
+                udtStyle.FNeckline = iNeck : udtStyle.UClosure = iClosure
+                udtSetting.BustCupAdj = dCup
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
