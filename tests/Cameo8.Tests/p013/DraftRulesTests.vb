@@ -66,6 +66,33 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        <Fact>
+        Public Sub RightFrontScoopCorner_TheNeckLengthIsTheDrawnLengthWhateverWasStoredBefore()
+            DaywearStart.OpenForm("frmWelcome")
+            My.MyProject.Forms.frmWelcome.btnToddlers.PerformClick()
+            Application.DoEvents()
+            Dim iNeck As Integer = udtStyle.FNeckline, dLength As Double = gdFNeckLength
+            Dim FNeckPt As Point2d = gdpFNeckPt
+            Try
+                udtStyle.FNeckline = 58
+                gdFNeckLength = 0
+                Dim iCount As Integer = DaywearStart.EntityCount(CAD1)
+                modNecklineShapesFront.DrawRightFrontNeckline(0, 0)
+                Dim dFirst As Double = gdFNeckLength
+                ' The scoop and the two lines through the corner stay up at the neck, none runs
+                ' down below the centre-front neck point.
+                Dim CfNeckPt As Point2d
+                GetCfNeckPoint(CfNeckPt)
+                Assert.True(DaywearStart.Entities(CAD1).Skip(iCount).All(Function(e) e.YLL > CfNeckPt.Y - 0.1))
+                gdpFNeckPt = FNeckPt
+                gdFNeckLength = 50
+                modNecklineShapesFront.DrawRightFrontNeckline(0, 0)
+                Assert.Equal(dFirst, gdFNeckLength, 6)
+            Finally
+                udtStyle.FNeckline = iNeck : gdFNeckLength = dLength : gdpFNeckPt = FNeckPt
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
