@@ -199,12 +199,10 @@ Partial Module modLoadControls
                 UBDartBtns(udtStyle.BDarts).Checked = True
             End If
             If Not FDartStyleBtns(udtStyle.FDartShape) Is Nothing Then
-                ' The Nothing test looks up one array entry and the Checked assignment uses
-                ' another, so passing the test does not guarantee the checked entry exists.
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                FDartStyleBtns(udtStyle.FDartShape).Checked = True
             End If
             If Not BDartStyleBtns(udtStyle.BDartShape) Is Nothing Then
-                FDartStyleBtns(udtStyle.PantDartStyle).Checked = True
+                BDartStyleBtns(udtStyle.BDartShape).Checked = True
             End If
             If Not GodetStyleBtns(udtStyle.GodetStyle) Is Nothing Then
                 GodetStyleBtns(udtStyle.GodetStyle).Checked = True
