@@ -1417,32 +1417,31 @@ Module modPMBDefaultsTables
             lCell += 1
 
             sLabel = "Short Sheath Length:"
-            ' The inner CInt rounds the sum to a whole number before scaling, and the outer CInt
-            ' rounds again afterwards. For example, 10.4 + 16.3 = 26.7 becomes 27, and with dUnits
-            ' 2 the row shows 54. The form used for the finished and maxi rows gives CInt(53.4) =
-            ' 53 for the same inputs.
-            sData = CInt((CInt(udtDefault.SheathShortLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
+            ' The sum is scaled first and then rounded to a whole number by CInt, the same form
+            ' used for the finished and maxi rows. For example, 10.4 + 16.3 = 26.7 with dUnits 2
+            ' gives CInt(53.4) = 53.
+            sData = CInt(((udtDefault.SheathShortLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
             Call AddTableCells(table, lCell, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             Row = table.Rows.InsertAfter(lCell)
             lCell += 1
 
             sLabel = "Mini Sheath Length:"
-            sData = CInt((CInt(udtDefault.SheathMiniLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
+            sData = CInt(((udtDefault.SheathMiniLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
             Call AddTableCells(table, lCell, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             Row = table.Rows.InsertAfter(lCell)
             lCell += 1
 
             sLabel = "Knee Sheath Length:"
-            sData = CInt((CInt(udtDefault.SheathKneeLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
+            sData = CInt(((udtDefault.SheathKneeLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
             Call AddTableCells(table, lCell, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             Row = table.Rows.InsertAfter(lCell)
             lCell += 1
 
             sLabel = "Midi Sheath Length:"
-            sData = CInt((CInt(udtDefault.SheathMidiLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
+            sData = CInt(((udtDefault.SheathMidiLen + udtMeas.Cb) * udtGlobal.dUnits)).ToString
             Call AddTableCells(table, lCell, "StepLabel", "TableBodyStyle", sLabel, sData)
 
             Row = table.Rows.InsertAfter(lCell)
