@@ -1317,10 +1317,10 @@ Module modPMCDefaultsTables
             row = tHdr.Rows.InsertAfter(iCurRow)
             iCurRow = iCurRow + 1
             sLabel = "Short Sheath Length:"
-            ' The sum is rounded to a whole number before the unit multiplier is applied, and
-            ' again after it. For example, 20.4 becomes 20, times 2.54 gives 50.8, shown as 51.
-            ' The Mini, Knee and Midi rows do the same.
-            sData = CStr(CInt((CInt(udtDefault.SheathShortLen + udtMeas.Cb)) * udtGlobal.dUnits))
+            ' The sum is scaled by the unit multiplier and then rounded to a whole number. For
+            ' example, 20.4 times 2.54 gives 51.816, shown as 52. The Mini, Knee and Midi rows do
+            ' the same.
+            sData = CStr(CInt((udtDefault.SheathShortLen + udtMeas.Cb) * udtGlobal.dUnits))
 
             modWordTables.AddTableCells(tHdr, iCurRow, "StepLabel", "TableBodyStyle", sLabel,
                                        sData)
@@ -1328,7 +1328,7 @@ Module modPMCDefaultsTables
             row = tHdr.Rows.InsertAfter(iCurRow)
             iCurRow = iCurRow + 1
             sLabel = "Mini Sheath Length:"
-            sData = CStr(CInt((CInt(udtDefault.SheathMiniLen + udtMeas.Cb)) * udtGlobal.dUnits))
+            sData = CStr(CInt((udtDefault.SheathMiniLen + udtMeas.Cb) * udtGlobal.dUnits))
 
             modWordTables.AddTableCells(tHdr, iCurRow, "StepLabel", "TableBodyStyle", sLabel,
                                        sData)
@@ -1336,7 +1336,7 @@ Module modPMCDefaultsTables
             row = tHdr.Rows.InsertAfter(iCurRow)
             iCurRow = iCurRow + 1
             sLabel = "Knee Sheath Length:"
-            sData = CStr(CInt((CInt(udtDefault.SheathKneeLen + udtMeas.Cb)) * udtGlobal.dUnits))
+            sData = CStr(CInt((udtDefault.SheathKneeLen + udtMeas.Cb) * udtGlobal.dUnits))
 
             modWordTables.AddTableCells(tHdr, iCurRow, "StepLabel", "TableBodyStyle", sLabel,
                                        sData)
@@ -1344,7 +1344,7 @@ Module modPMCDefaultsTables
             row = tHdr.Rows.InsertAfter(iCurRow)
             iCurRow = iCurRow + 1
             sLabel = "Midi Sheath Length:"
-            sData = CStr(CInt((CInt(udtDefault.SheathMidiLen + udtMeas.Cb) * udtGlobal.dUnits)))
+            sData = CStr(CInt((udtDefault.SheathMidiLen + udtMeas.Cb) * udtGlobal.dUnits))
 
             modWordTables.AddTableCells(tHdr, iCurRow, "StepLabel", "TableBodyStyle", sLabel,
                                        sData)
