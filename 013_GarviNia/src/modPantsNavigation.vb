@@ -819,9 +819,9 @@ Module modPantsNavigation
       End Select
 
       '***** Set/reset belt loop check box *****
-      If udtStyle.LWaist = 1 Then
-        ' Belt loops are allowed here only with Waistband. SetPantWaistlineOptions also allows
-        ' them with waistline 6.
+      If udtStyle.LWaist = 1 Or udtStyle.LWaist = 6 Then
+        ' Belt loops are allowed here with Waistband and waistline 6, as in
+        ' SetPantWaistlineOptions.
         chkBeltLoops.Enabled = True
       Else
         chkBeltLoops.Enabled = False
@@ -1504,7 +1504,7 @@ Module modPantsNavigation
         Select Case udtStyle.PantsHemline
           Case 1, 5
             udtStyle.PantsHemline = 0
-            udtStyleText.PantsHemline = HemBtns(udtStyle.PantsHemline).Text
+            udtStyleText.PantsHemline = PantHemBtns(udtStyle.PantsHemline).Text
             PantHemBtns(udtStyle.PantsHemline).Checked = True
         End Select
       End If
