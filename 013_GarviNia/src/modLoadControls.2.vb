@@ -38,7 +38,7 @@ Partial Module modLoadControls
             chkCbBoxPleat.Checked = udtStyle.CbBoxPleat
             chkSfBoxPleat.Checked = udtStyle.SsBoxPleat
             cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
-            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
             cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
             cmbButton.Text = RoundNum(udtSetting.ButtonWidth * udtGlobal.dUnits).ToString
             ' The zipper list may not exist, so it is filled only when present.
