@@ -43,7 +43,7 @@ Partial Module modLoadControls
 
             cmbLYokeDepth.Text = RoundNum(udtSetting.LYokeDepth * udtGlobal.dUnits).ToString
             cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
-            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
             cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
 
             cmbFNeckDepth.Text = RoundNum(udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
