@@ -34,7 +34,7 @@ Partial Module modLoadControls
             If Not IsNothing(chkCfBoxPleat) Then chkCfBoxPleat.Checked = udtStyle.CFBoxPleat
             If Not IsNothing(chkCbBoxPleat) Then chkCbBoxPleat.Checked = udtStyle.CbBoxPleat
             cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
-            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+            cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
             cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
             cmbButton.Text = RoundNum(udtSetting.ButtonWidth * udtGlobal.dUnits).ToString
             cmbFNeckDepth.Text = RoundNum(udtSetting.FNeckDepth * udtGlobal.dUnits).ToString
