@@ -75,7 +75,7 @@ Partial Module modLoadControls
 			cmbSleeveElbowDepth.Text = RoundNum(udtSetting.SleeveElbowDepth * udtGlobal.dUnits).ToString
 
 			cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
-			cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+			cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
 			cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
 			cmbChestEase.Text = RoundNum(udtSetting.ChestEase * udtGlobal.dUnits).ToString
 			cmbWaistEase.Text = RoundNum(udtSetting.WaistEase * udtGlobal.dUnits).ToString
