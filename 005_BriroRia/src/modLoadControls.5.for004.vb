@@ -72,7 +72,7 @@ Partial Module modLoadControls
 
       cmbLapelWidth.Text = RoundNum(udtSetting.LapelWidth * udtGlobal.dUnits).ToString
 
-      cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle * udtGlobal.dUnits).ToString
+      cmbLapelAngle.Text = RoundNum(udtSetting.LapelAngle).ToString
 
       cmbNotchPoint.Text = RoundNum(udtSetting.NotchPoint * udtGlobal.dUnits).ToString
 
