@@ -259,6 +259,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' An exception ends the fill at the failing line, so later controls keep whatever they
             ' held before. The error is reported under this sub's name, LoadDressControls.
             Dim sFuncName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
