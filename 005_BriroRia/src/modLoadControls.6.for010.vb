@@ -7,8 +7,8 @@ Partial Module modLoadControls
 
     Friend Sub LoadPantControls()
         Try
-            ' Set before the first control is touched and cleared only after the last step, so
-            ' everything between runs with the flag on.
+            ' Set before the first control is touched and cleared after the last step, or in the
+            ' Catch block if the fill stops early, so everything between runs with the flag on.
             gbLoadStyle = True
             cmbStretch.SelectedIndex = udtSetting.StretchType
 
@@ -139,6 +139,7 @@ Partial Module modLoadControls
             gbLoadStyle = False
 
         Catch ex As Exception
+            gbLoadStyle = False
             ' The current method's name is passed with the exception so the log shows which loader
             ' failed.
             Dim ProcName As String = System.Reflection.MethodInfo.GetCurrentMethod.Name
