@@ -149,6 +149,21 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub ClassicDesign_LoadingADressChecksItsFrontAndBackDartStyles()
+            DaywearStart.OpenForm("frmDresses")
+            Dim frm = My.MyProject.Forms.frmDresses
+            frm.optFDartStyle0.Checked = True
+            frm.optBDartStyle0.Checked = True
+            udtStyle.FDartShape = 1
+            udtStyle.BDartShape = 2
+            udtStyle.PantDartStyle = 0
+            LoadDressControls()
+            Assert.True(frm.optFDartStyle1.Checked)
+            Assert.True(frm.optBDartStyle2.Checked)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub ClassicDesign_SheathStylesAreDraftedByUpdateStyle()
             DaywearStart.OpenForm("frmSheaths")
             Assert.Equal(7, giGarmentType)
