@@ -164,6 +164,25 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub ClassicDesign_InCentimetresTheLapelAngleIsShownAndPickedInDegrees()
+            DaywearStart.OpenForm("frmJackets")
+            Dim dUnits As Double = udtGlobal.dUnits
+            Try
+                udtGlobal.dUnits = 2.54
+                udtSetting.LapelAngle = -15
+                LoadJacketControls()
+                Dim cmb = My.MyProject.Forms.frmJackets.cmbLapelAngle
+                Assert.Equal("-15", cmb.Text)
+                cmb.SelectedIndex = cmb.Properties.Items.Count - 1
+                Application.DoEvents()
+                Assert.Equal(CDbl(cmb.Text), udtSetting.LapelAngle)
+            Finally
+                udtGlobal.dUnits = dUnits
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        <Fact>
         Public Sub ClassicDesign_SheathStylesAreDraftedByUpdateStyle()
             DaywearStart.OpenForm("frmSheaths")
             Assert.Equal(7, giGarmentType)
