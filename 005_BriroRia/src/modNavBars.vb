@@ -32,6 +32,7 @@ Module modNavBars
       With modGlobalControls.navbarGarments
 
         .Items.Clear()
+        .Groups.Clear()
 
         ' create the style category groups
         Dim grpFitGarments As NavBarGroup = .Groups.Add
@@ -110,6 +111,7 @@ Module modNavBars
             If udtShow.ShowAllStyles Or bActive = True Then
 
               .BeginUpdate()
+              Try
               Dim liStyle As New NavBarItem(dtrStyle("StyleName"))
 
               ' set if style inactive
@@ -128,7 +130,9 @@ Module modNavBars
               ' set for ability to view group
               grpInfants.Visible = True
 
+              Finally
               .EndUpdate()
+              End Try
 
             End If
 
@@ -137,6 +141,7 @@ Module modNavBars
             If udtShow.ShowAllStyles Or bActive = True Then
 
               .BeginUpdate()
+              Try
               Dim liStyle As New NavBarItem(dtrStyle("StyleName"))
 
               ' set if style inactive
@@ -154,7 +159,9 @@ Module modNavBars
               ' set for ability to view group
               grpToddlers.Visible = True
 
+              Finally
               .EndUpdate()
+              End Try
 
             End If
 
@@ -163,6 +170,7 @@ Module modNavBars
             If udtShow.ShowAllStyles Or bActive = True Then
 
               .BeginUpdate()
+              Try
               Dim liStyle As New NavBarItem(dtrStyle("StyleName"))
 
               ' set if style inactive
@@ -244,7 +252,9 @@ Module modNavBars
 
               End Select
 
+              Finally
               .EndUpdate()
+              End Try
 
             End If
 
