@@ -26,6 +26,7 @@ Module modNavBars
 
         Try
             navbarGarments.Items.Clear()
+            navbarGarments.Groups.Clear()
 
             groupFitGarments = navbarGarments.Groups.Add
             groupTops = navbarGarments.Groups.Add
@@ -77,6 +78,7 @@ Module modNavBars
 
                 If udtShow.ShowAllStyles Or bActive Then
                     navbarGarments.BeginUpdate()
+                    Try
                     Dim navItem As New NavBarItem(dr("StyleName"))
                     Dim iGarmentType As Integer = dr("GarmentType")
                     ' Small image 0 marks inactive styles and 1 marks active ones.
@@ -118,7 +120,9 @@ Module modNavBars
                             groupAccessories.LargeImageIndex = 6
                             groupAccessories.Visible = True
                     End Select
+                    Finally
                     navbarGarments.EndUpdate()
+                    End Try
                 End If
                 iRow = iRow + 1
             Next
