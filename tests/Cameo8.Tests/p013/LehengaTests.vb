@@ -21,6 +21,24 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        <Fact>
+        Public Sub LehengaSkirt_ALengthAboveTheFlareShowsTheLengthItWasRaisedTo()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            udtStyleText.UStyle = "Lehenga Skirt"
+            SetCollectionStyleOptions("Style")
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEthnic
+            udtStyle.HemlineSweep = 2
+            udtSetting.FlareDepth = 20
+            frm.cmbSkirtLength.Text = CInt(10 * udtGlobal.dUnits).ToString
+            EnableCollectionsSettingsByStyle("ComboLength")
+            Assert.Equal(23.0, udtSetting.SkirtFinLength)
+            Assert.Equal(CInt(23 * udtGlobal.dUnits).ToString, frm.cmbSkirtLength.Text)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
