@@ -287,7 +287,7 @@ Module modJumpsuitPantStyles
             End If
             AddArcBP(FMidHip, FMidCrotch, FCrotchPt)
             'set gdCrotchLength for Markings
-            gdFCrotchLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt)
+            gdFCrotchLength = LENGTHOFARC(FMidHip, FMidCrotch, FCrotchPt) + LINELENGTH(CfWaistPt, FMidHip)
             'Pant SS and Inseam
             DrawPantsFrontSSInseam(FSideHip, FSideWaist, FCrotchExt, FCrotchPt, FGrain, FHem, Ss, Inseam)
             If udtStyle.PantsHemline = fPANTCUFF Then
@@ -383,7 +383,7 @@ Module modJumpsuitPantStyles
         End If
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         'set gdCrotchLength for Markings
-        gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt)
+        gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt) + LINELENGTH(CbWaistPt, BMidHip)
 
         DrawPantsBackSSInseam(BSideHip, BSideWaist, BCrotchExt, BCrotchPt, BGrain, BHem, Ss, Inseam)
         If udtStyle.PantsHemline = fPANTCUFF Then
@@ -597,7 +597,7 @@ Module modJumpsuitPantStyles
             If udtSetting.PantsFinLength > udtSetting.KneeDepth - gdCrotchDepth Then
                 dpP0.X = WaistDartCenter.X : dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 DrawKneeline(InseamAtKnee, dpP0)
-                gdFKneeWidth = LINELENGTH(dpP0, dpP1)
+                gdFKneeWidth = LINELENGTH(InseamAtKnee, dpP0)
             End If
 
             'draw side front
@@ -1088,7 +1088,7 @@ Module modJumpsuitPantStyles
             Case Else
                 AddLineBP(dpP0, ExtensionPt)
         End Select
-        LegLength = LINELENGTH(dpP0, ExtensionPt)
+        LegLength = Math.Abs(ExtensionPt.Y - BMidHip.Y)
         AddArcBP(BMidHip, BMidCrotch, BCrotchPt)
         gdBCrotchLength = LENGTHOFARC(BMidHip, BMidCrotch, BCrotchPt) + LegLength
         dpP1.X = BSideHip.X : dpP1.Y = BSideHip.Y + 0.25
@@ -1483,10 +1483,10 @@ Module modJumpsuitPantStyles
             GetFrontKneeLine(FSideWaist, FSideHip, FCrotchPt, FGrain, FHem, Ss, Inseam, SsAtKnee, InseamAtKnee)
 
             FSideWaist.X = FSideHip.X + 0.75
-            ' NumFTorsoDarts must be greater than zero. With zero, Double division gives infinity
-            ' or NaN instead of raising an error, and the dart points become unusable. Example: a
-            ' side waist at X -8.25 and FWaist 7.25 with one dart give (8.25 - 7.25) / 1 = 1.0.
-            Dim dWaistDifference As Double = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
+            ' With no torso darts, the GetFrontDartWidth result is kept. Example: a side waist at
+            ' X -8.25 and FWaist 7.25 with one dart give (8.25 - 7.25) / 1 = 1.0.
+            Dim dWaistDifference As Double = GetFrontDartWidth(FWaist, FHip)
+            If udtStyle.NumFTorsoDarts > 0 Then dWaistDifference = (Math.Abs(FSideWaist.X) - FWaist) / udtStyle.NumFTorsoDarts
             ' The dart apex sits half the bust-point span from CF: a BustPoint of 7 puts it at X
             ' -3.5.
             DartPt1.X = -(udtMeas.BustPoint / 2) : DartPt1.Y = CfWaistPt.Y - udtSetting.LFDartLength
@@ -1530,7 +1530,7 @@ Module modJumpsuitPantStyles
             If udtSetting.PantsFinLength > udtSetting.KneeDepth - gdCrotchDepth Then
                 dpP0.X = DartPt1.X : dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                 DrawKneeline(InseamAtKnee, dpP0)
-                gdFKneeWidth = LINELENGTH(dpP0, dpP1)
+                gdFKneeWidth = LINELENGTH(InseamAtKnee, dpP0)
             End If
             dpP0.X = DartPt1.X + 1 : dpP0.Y = CfWaistPt.Y - (udtSetting.LFDartLength + 1)
             gsPieceName = "Pants Front"
