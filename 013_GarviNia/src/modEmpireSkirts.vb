@@ -1215,6 +1215,7 @@ Module modEmpireSkirts
 		Call CalcBackSkirtHemline(CbHem, BSideHip, BSideHem)
 		
 		CbHem.Y = BSideHip.Y
+		BSideHem.Y = CbHem.Y
 		
 		Call EmpireBackSeams(CbWaistPt, CbHem, iLayerNum, colLayerColor)
 		
