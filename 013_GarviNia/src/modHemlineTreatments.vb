@@ -260,7 +260,7 @@ Module modHemlineTreatments
             Case 3, 8, 16, 18
                 Select Case udtStyleText.LStyle
                     Case "Flounced"
-                        gsPieceName = "Cut " & udtStyleText.NumTiers
+                        gsPieceName = "Cut " & (udtStyle.NumTiers + 2)
                         dpP0.Y = dpP0.Y - 0.375
                         DrawTextToAngle(dpP0, 0)                    ' Write the cut count text for a flounce hem
                 End Select
