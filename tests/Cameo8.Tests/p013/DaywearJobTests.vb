@@ -101,6 +101,18 @@ Namespace Global.GarviNia.Tests
         End Sub
 
         <Fact>
+        Public Sub CollectionDesign_SalwaarPantsFrontBackIsClosedAtTheHem()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEthnic
+            frm.CAD1.ClearDrawing()
+            udtStyleText.UStyle = "Salwaar Pants"
+            SetCollectionStyleOptions("Style")
+            AssertClosedPieces(frm.CAD1, "Salwaar Pants", 108)
+        End Sub
+
+        <Fact>
         Public Sub Welcome_SheathsAndCollectionsButtonsOpenTheirScreens()
             DaywearStart.OpenForm("frmWelcome")
             Dim welcome = My.MyProject.Forms.frmWelcome
