@@ -59,7 +59,7 @@ Partial Module modPantLengths
             dpP0.Y = CbWaistPt.Y + SeamB
             DrawDartLeg(LDart2, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + SeamB
             DrawDartLeg(dpP0, dpP1)
@@ -83,7 +83,7 @@ Partial Module modPantLengths
             dpP0.Y = CbWaistPt.Y + SeamB
             DrawDartLeg(LDart3, dpP0)
             dpP0.X = P0.X
-            dpP0.Y = CbWaistPt.Y - udtSetting.LFDartLength
+            dpP0.Y = CbWaistPt.Y - udtSetting.LBDartLength
             dpP1.X = P0.X
             dpP1.Y = CbWaistPt.Y + SeamB
             DrawDartLeg(dpP0, dpP1)
