@@ -1182,6 +1182,7 @@ Module modEmpireSkirts
         ' The centre-back hem is moved to the hip line before EmpireBackSeams, so the back closure
         ' lines stop at the yoke edge.
         CbHem.Y = BSideHip.Y
+        BSideHem.Y = CbHem.Y
         EmpireBackSeams(CbWaistPt, CbHem, 115, colLCBack)
         'add the net
         AddLineBP(CbWaistPt, gdpEmpireBLDart)
