@@ -206,12 +206,12 @@ Module modSheathDolmanStyles
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth - 2 - udtSetting.Armdrop
 
+        DrawNecklineBack(BackFinLength, giBACK_PC, colUBack)
+
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
         ShoulderPt.X = gdpBShldPt.X
         ShoulderPt.Y = gdpBShldPt.Y
-
-        DrawNecklineBack(BackFinLength, giBACK_PC, colUBack)
 
         GetLayer(iLayerNum, colLayerColor, 2)
         Locate(NeckPt, ShoulderPt, udtSetting.SleeveLength + 6 + gdFShLth, TopWristPt)
@@ -904,7 +904,7 @@ Module modSheathDolmanStyles
             AddLineBP(ShoulderLeft, P0)
             AddArcBP(P0, P2, P3)
             FilledRectangleMarking(P0)
-            FilledRectangleMarking(P1)
+            FilledRectangleMarking(P3)
 
             AddLineBP(ShoulderLeft, ShoulderPt)
             FilledRectangleMarking(ShoulderPt)
@@ -1727,7 +1727,7 @@ Module modSheathDolmanStyles
         DolmanRightUnderarmSeamFront(RFArmDepth, RFSideWaist, RBottomWristPt, RMidSidePt, iLayerNum, LayerColor)
 
         If udtStyle.SleeveDetachable Then
-            ConvertibleDolmanSleeveFront(RNeckPt, RShoulderPt, RTopWristPt, RBottomWristPt, RShoulderPt, RMidSidePt, FArmDepth)
+            ConvertibleDolmanSleeveFront(RNeckPt, RShoulderPt, RTopWristPt, RBottomWristPt, RShoulderPt, RMidSidePt, RFArmDepth)
         Else
 
             Select Case udtStyleText.UStyle
