@@ -334,7 +334,7 @@ Partial Module modSheathRaglan
         dpP1.Y = CbpNeckPt.Y
 
         Call AddLineBP(CbpNeckPt, dpP1)
-        LegLength = LINELENGTH(dpP0, dpP1)
+        LegLength = LINELENGTH(CbpNeckPt, dpP1)
 
         dpP0.X = -(gdBodyWidth - 1 / 2) + udtSetting.BNeckWidth
         dpP0.Y = CbpNeckPt.Y + udtSetting.BNeckHeight
