@@ -2758,12 +2758,14 @@ Module modSheathStyles
             If udtStyle.NumFTorsoDarts > 0 Then SheathFrontWaistDarts()
 
             ' With WaistFit 3 the skirt hangs from P0, because FSideWaist sits on the arm depth.
+            If giGarmentType <> 5 Then
             Select Case udtStyle.WaistFit
                 Case 3
                     DrawSheathFrontSkirt(P0, FHip)
                 Case Else
                     DrawSheathFrontSkirt(FSideWaist, FHip)
             End Select
+            End If
             ' Here seams are added for every garment type, including 5.
             If udtSetting.SeamAll > 0.0# Then
                 AddSeams(100, colUFront, True)
