@@ -108,6 +108,28 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The Halter's armscye princess front with no front torso darts drafts every line and curve at finite points.</summary>
+        <Fact>
+        Public Sub HalterArmscyePrincessWithNoTorsoDarts_DraftsAtFinitePoints()
+            DaywearStart.OpenForm("frmSheaths")
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Halter")
+            Dim iFDarts As Integer = udtStyle.FDarts, iTorso As Integer = udtStyle.NumFTorsoDarts
+            Try
+                ClickOn(frm.optFDarts9)
+                ClickOn(frm.optFTorsoDarts0)
+                Assert.Equal(9, udtStyle.FDarts)
+                Assert.Equal(0, udtStyle.NumFTorsoDarts)
+                Dim lst = DaywearStart.Entities(CAD1).Where(Function(x) x.Layer = LAYER_UFRONT).ToList()
+                Assert.True(lst.Count > 0)
+                Assert.DoesNotContain(lst, Function(x) {x.XLL, x.YLL, x.XUR, x.YUR}.Any(Function(d) Double.IsNaN(d) OrElse Double.IsInfinity(d)))
+                Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            Finally
+                ClickOn(frm.Controls.Find("optFTorsoDarts" & iTorso, True)(0))
+                ClickOn(frm.Controls.Find("optFDarts" & iFDarts, True)(0))
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
