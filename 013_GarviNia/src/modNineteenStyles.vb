@@ -679,7 +679,7 @@ Module modNineteenStyles
 
         ' Re-places the back shoulder point using the front shoulder length gdFShLth, so the back
         ' shoulder follows the front one.
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 
@@ -875,7 +875,7 @@ Module modNineteenStyles
         NeckPt.X = gdpBNeckPt.X
         NeckPt.Y = gdpBNeckPt.Y
 
-        Locate(ShoulderPt, NeckPt, gdFShLth, ShoulderPt)
+        Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
 
         DrawBackShoulderLine(NeckPt, ShoulderPt)
 
