@@ -84,6 +84,8 @@ Friend Module modSixteenStyles
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
+
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFRONT)
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
