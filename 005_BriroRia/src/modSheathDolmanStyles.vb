@@ -234,6 +234,8 @@ Friend Module modSheathDolmanStyles
         BArmDepth.X = -(modLIBGlobals.gdBodyWidth - BChest)
         BArmDepth.Y = Depth - 2 - modStructures.udtSetting.Armdrop
 
+        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, modLayerConstants.colUBack)
+
         'SheathDolmanBackNeck
         NeckPt.X = modLIBGlobals.gdpBNeckPt.X
         NeckPt.Y = modLIBGlobals.gdpBNeckPt.Y
@@ -241,8 +243,6 @@ Friend Module modSheathDolmanStyles
         'SheathDolmanBackShoulder
         ShoulderPt.X = modLIBGlobals.gdpBShldPt.X
         ShoulderPt.Y = modLIBGlobals.gdpBShldPt.Y
-
-        Call modNecklines.DrawNecklineBack(BackFinLength, HemAllowance, 104, modLayerConstants.colUBack)
 
         ' Layer 104 is selected again after the neckline call, so the lines below do not depend on
         ' whatever layer that call leaves active.
