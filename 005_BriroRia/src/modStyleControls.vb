@@ -9,7 +9,7 @@ Module modStyleControls
     Friend Sub SetSettingFromCombo(cmb As Control, Optional sField As String = Nothing)
         Dim o As ValueType = udtSetting
         Dim fi As Reflection.FieldInfo = GetType(NewStyleSetting).GetField(If(sField, cmb.Name.Substring(3)), FIELD_FLAGS)
-        fi.SetValue(o, Convert.ChangeType(CDbl(cmb.Text) / udtGlobal.dUnits, fi.FieldType))
+        fi.SetValue(o, Convert.ChangeType(CDbl(cmb.Text) / If(fi.Name.EndsWith("Angle"), 1, udtGlobal.dUnits), fi.FieldType))
         udtSetting = CType(o, NewStyleSetting)
     End Sub
 
