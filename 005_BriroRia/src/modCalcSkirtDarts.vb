@@ -196,13 +196,13 @@ Module modCalcSkirtDarts
 
         CenterWaist.X = -(gdBodyWidth - (BCwd + BDart))
         CenterWaist.Y = CbWaistPt.Y
-        LegLength = LINELENGTH(CenterWaist, FSideWaist) / 3
-        Locate(FSideWaist, CenterWaist, LegLength, MidDart3)
-        Locate(CenterWaist, FSideWaist, LegLength, MidDart2)
+        LegLength = LINELENGTH(CenterWaist, BSideWaist) / 3
+        Locate(BSideWaist, CenterWaist, LegLength, MidDart3)
+        Locate(CenterWaist, BSideWaist, LegLength, MidDart2)
         Locate(MidDart2, CenterWaist, -(BDart / 2), RDart2)
         Locate(MidDart2, CenterWaist, BDart / 2, LDart2)
-        Locate(MidDart3, FSideWaist, -(BDart / 2), LDart3)
-        Locate(MidDart3, FSideWaist, BDart / 2, RDart3)
+        Locate(MidDart3, BSideWaist, -(BDart / 2), LDart3)
+        Locate(MidDart3, BSideWaist, BDart / 2, RDart3)
         LDart1.X = CbWaistPt.X + BCwd
         LDart1.Y = CbWaistPt.Y
         DartPt1.X = -(gdBodyWidth - (BCwd + BDart / 2))
