@@ -777,11 +777,9 @@ Friend Module modNecklineFrontStyles
                     dpP1.X = FNeckPt.X
                     dpP1.Y = FNeckPt.Y - 0.25
             End Select
-        End If
-
-        ' For a raglan bodice, the arc guide sits 0.25 beside the break point. Otherwise it sits
-        ' 0.25 below the neck point.
-        If giFBodySide <> 1 Then
+        Else
+            ' For a raglan bodice, the arc guide sits 0.25 beside the break point. Otherwise it sits
+            ' 0.25 below the neck point.
             Select Case udtStyleText.BodiceStyle
                 Case "Raglan"
                     dpP1.X = PtBreakLine.X - 0.25

@@ -994,20 +994,17 @@ Friend Module modNecklineFrontStyles
                         dpP1.Y = FNeckPt.Y - 0.25
                 End Select
             Case Else
+                ' Raglan styles bend the arc from a control point beside dpTop. Other styles bend it
+                ' from a point 0.25 below the neck point.
+                Select Case udtStyleText.UStyle
+                    Case "Raglan"
+                        dpP1.X = dpTop.X - 0.25
+                        dpP1.Y = dpTop.Y
+                    Case Else
+                        dpP1.X = FNeckPt.X
+                        dpP1.Y = FNeckPt.Y - 0.25
+                End Select
         End Select
-
-        ' Raglan styles bend the arc from a control point beside dpTop. Other styles bend it
-        ' from a point 0.25 below the neck point.
-        If giFBodySide <> 1 Then
-            Select Case udtStyleText.UStyle
-                Case "Raglan"
-                    dpP1.X = dpTop.X - 0.25
-                    dpP1.Y = dpTop.Y
-                Case Else
-                    dpP1.X = FNeckPt.X
-                    dpP1.Y = FNeckPt.Y - 0.25
-            End Select
-        End If
 
         AddArcBP(dpTop, dpP1, FNeckPt)
 
