@@ -213,7 +213,7 @@ Partial Module modSheathSkirts
             If FSideWaist.X > FSideHip.X Then 'WaistFit  added in
                 If FSideWaist.Y <> FSideHem.Y Then AddLineBP(FSideWaist, FSideHem)
             Else
-                If System.Math.Abs(FSideHip.X - FSideWaist.X) > 0.1 Then
+                If System.Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                     If FSideWaist.Y <> FSideHem.Y Then AddLineBP(FSideWaist, FSideHem)
                 Else
                     AddArcBP(FSideWaist, dpP1, FSideHem)
@@ -234,7 +234,7 @@ Partial Module modSheathSkirts
             If FSideWaist.X > FSideHip.X Then
                 If FSideWaist.Y <> FSideHem.Y Then AddLineBP(FSideWaist, FSideHem)
             Else
-                If System.Math.Abs(FSideHip.X - FSideWaist.X) > 0.1 Then
+                If System.Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                     If FSideWaist.Y <> FSideHem.Y Then AddLineBP(FSideWaist, FSideHem)
                 Else
                     AddArcBP(FSideWaist, dpP1, FSideHem)
@@ -253,7 +253,7 @@ Partial Module modSheathSkirts
             If FSideWaist.X > dpP1.X Then
                 AddLineBP(FSideWaist, FSideHip)
             Else
-                If System.Math.Abs(dpP1.X - FSideWaist.X) > 0.1 Then
+                If System.Math.Abs(dpP1.X - FSideWaist.X) < 0.1 Then
                     AddLineBP(FSideWaist, FSideHip)
                 Else
                     AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -323,8 +323,8 @@ Partial Module modSheathSkirts
                     Call Locate(gdpLeftDartInt1, FSideHem, HemAllowance, P0)
                     Call Locate(FSideHem, gdpLeftDartInt1, HemAllowance, P1)
 
-                    Call LinePt(gdpLeftDartInt1, P0, -gdRAngle, HemAllowance, P0)
-                    Call LinePt(FSideHem, P1, gdRAngle, HemAllowance, P1)
+                    Call LinePt(gdpLeftDartInt1, P0, HemAllowance, -gdRAngle, P0)
+                    Call LinePt(FSideHem, P1, HemAllowance, gdRAngle, P1)
 
                     Call DrawHemlineSeam(P0, P1)
                     Call DrawHemlineSeam(gdpLeftDartInt1, P0)
@@ -464,7 +464,7 @@ Partial Module modSheathSkirts
 
             LocatePtArc(FCenterHem, P0, FSideHem, HemAllowance, P1)
 
-            Call LinePt(FCenterHem, P1, gdRAngle, HemAllowance, P1)
+            Call LinePt(FCenterHem, P1, HemAllowance, gdRAngle, P1)
 
             Call Locate(FCenterHem, P1, udtSetting.SeamAll, P2)
             Call LinePt(FCenterHem, P2, udtSetting.SeamAll, gdRAngle, P2)
