@@ -27,9 +27,8 @@ Partial Module modSheathSkirts
             ' finished-length points.
             modCalcSkirtLengths.CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
 
-            ' Subtracting CfExtension lowers the hem further. CInt rounds to a whole number, half
-            ' to even, so -24.5 becomes -24 and -24.6 becomes -25.
-            FrontFinLength = CInt(FrontFinLength - modStructures.udtSetting.CfExtension)
+            ' Subtracting CfExtension lowers the hem further.
+            FrontFinLength = FrontFinLength - modStructures.udtSetting.CfExtension
             SideFrontHem.X = FLDartPoint.X
             SideFrontHem.Y = FrontFinLength
 
@@ -225,8 +224,8 @@ Partial Module modSheathSkirts
 
             End If
 
-            ' The middle point of the hem curve sits 3 left of SideFrontHem at the rounded,
-            ' extended hem level.
+            ' The middle point of the hem curve sits 3 left of SideFrontHem at the extended hem
+            ' level.
             dpP1.X = SideFrontHem.X - 3
             dpP1.Y = FrontFinLength
 
