@@ -610,7 +610,7 @@ Partial Module modSheathSkirts
                             If FSideWaist.X < FSideHip.X Then
                                 AddLineBP(FSideWaist, FSideHip)
 
-                            ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
 
                             Else
@@ -625,7 +625,7 @@ Partial Module modSheathSkirts
                             If FSideWaist.X > FSideHip.X Then
                                 AddLineBP(FSideWaist, FSideHip)
 
-                            ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
 
                             Else
