@@ -432,7 +432,7 @@ Module modSheathStyles
 
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
 
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             ' For half-circle garments the fullness follows the side dart angle. Otherwise it
             ' comes from HemFlare over the center-front length.
@@ -543,9 +543,9 @@ Module modSheathStyles
         AddLineBP(BArmDepth, BSideHem)
 
         dpP0.X = -gdBodyWidth
-        dpP0.Y = FrontFinLength - udtSetting.CbExtension
+        dpP0.Y = BackFinLength - udtSetting.CbExtension
         dpP1.X = -gdBodyWidth + 0.25
-        dpP1.Y = FrontFinLength - udtSetting.CbExtension
+        dpP1.Y = BackFinLength - udtSetting.CbExtension
         DrawHemlineCurve(dpP0, dpP1, BSideHem)
         gdBHemline = LENGTHOFARC(dpP0, dpP1, BSideHem) + gdBHemlineExt
 
