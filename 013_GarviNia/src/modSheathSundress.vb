@@ -303,6 +303,7 @@ Module modSheathSundress
             GetFrontDartPoint(FUDartPoint, FLDartPoint)
             GetChest(FChest, BChest)
             GetWaist(FWaist, BWaist)
+            GetHip(FHip, BHip)
             Depth = udtMeas.Cf / 3 * 2
 
             ' This replaces the bust point from GetFrontDartPoint. Example: Cf 15, DartPtVert 6
@@ -432,7 +433,7 @@ Module modSheathSundress
         GetSkirtFinLength(FrontFinLength, BackFinLength, SideFrontFinLength, SideBackFinLength)
 
         Depth = udtMeas.Cf / 3 * 2
-        ' BHip is not set in this routine, so it holds the value left by an earlier GetHip call.
+        ' BHip is set by GetHip in SheathSundressGathersFront, the only caller of this routine.
         BWDart = GetBackDartWidth(BWaist, BHip)
 
         BSideWaist.X = -(gdBodyWidth - (BHip - 0.75))
@@ -643,7 +644,7 @@ Module modSheathSundress
             dpP0.X = -4
             dpP0.Y = -3
             gsPieceName = "Skirt Front"
-            DrawText(dpP0, 100)
+            DrawText(dpP0, 102)
 
             If giGarmentType <> 5 And udtSetting.SeamAll > 0 Then Call AddSeams(100, colUFront, True)
 
@@ -711,7 +712,7 @@ Module modSheathSundress
         dpP1.X = -gdBodyWidth
         ' The back skirt also uses FrontFinLength, so both skirts are the same length.
         dpP1.Y = FrontFinLength
-        DrawCF(dpP0, dpP1)
+        DrawCB(dpP0, dpP1)
 
 
         dpP0.X = -(gdBodyWidth - 0.125)
