@@ -107,7 +107,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.X = -FHip
                 FSideHip.Y = -udtSetting.HipDepth
             Case gcLeftSide
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
@@ -290,10 +290,10 @@ Partial Module modSheathWaistDarts
                             Select Case udtStyle.FDartShape
                                 Case gcCurveDart
                                     dpP2.X = WaistRightDart.X
-                                    dpP2.Y = WaistRightDart.Y + 1 / 4
+                                    dpP2.Y = WaistRightDart.Y - 1 / 4
                                     DrawCurvedUpperDartLeg(gdpRightDartInt1, dpP2, WaistRightDart)
                                     dpP2.X = WaistLeftDart.X
-                                    dpP2.Y = WaistLeftDart.Y + 1 / 4
+                                    dpP2.Y = WaistLeftDart.Y - 1 / 4
                                     DrawCurvedUpperDartLeg(gdpLeftDartInt1, dpP2, WaistLeftDart)
                                 Case Else
 
