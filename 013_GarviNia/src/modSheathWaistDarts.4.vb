@@ -73,13 +73,13 @@ Partial Module modSheathWaistDarts
 		Select Case giFBodySide
 			Case 0
 				' Side 0 builds the half at negative X and side 1 mirrors it at positive X. The
-				' waist point sits 0.75 outside the hip width.
+				' waist point sits 0.75 inside the hip width.
 				FSideWaist.X = -(FHip - 0.75)
 				FSideWaist.Y = FrontFinLength
 				FSideHip.X = -(FHip)
 				FSideHip.Y = -(udtSetting.HipDepth)
 			Case 1
-				FSideWaist.X = FHip + 0.75
+				FSideWaist.X = FHip - 0.75
 				FSideWaist.Y = FrontFinLength
 				FSideHip.X = FHip
 				FSideHip.Y = -(udtSetting.HipDepth)
@@ -353,8 +353,8 @@ Partial Module modSheathWaistDarts
 						WaistRightDart.X = WaistRightDart.X + tmpShift
 						FUDartPoint.X = FLDartPoint.X + tmpShift
 						FLDartPoint.X = FLDartPoint.X + tmpShift
-						gdpLeftDartInt2.X = gdpLeftDartInt1.X + tmpShift
-						gdpRightDartInt2.X = gdpRightDartInt1.X + tmpShift
+						gdpLeftDartInt2.X = gdpLeftDartInt2.X + tmpShift
+						gdpRightDartInt2.X = gdpRightDartInt2.X + tmpShift
 				End Select
 				
 				'right leg
@@ -431,8 +431,8 @@ Partial Module modSheathWaistDarts
 						WaistRightDart.X = WaistRightDart.X + tmpShift
 						FUDartPoint.X = FLDartPoint.X + tmpShift
 						FLDartPoint.X = FLDartPoint.X + tmpShift
-						gdpLeftDartInt2.X = gdpLeftDartInt1.X + tmpShift
-						gdpRightDartInt2.X = gdpRightDartInt1.X + tmpShift
+						gdpLeftDartInt2.X = gdpLeftDartInt2.X + tmpShift
+						gdpRightDartInt2.X = gdpRightDartInt2.X + tmpShift
 				End Select
 				'right leg
 				dpInt.X = FUDartPoint.X + dDist / 2
