@@ -554,7 +554,7 @@ Partial Module modSheathWaistDarts
 				FSideHip.X = -FHip
 				FSideHip.Y = -udtSetting.HipDepth
 			Case 1
-				FSideWaist.X = FHip + 0.75
+				FSideWaist.X = FHip - 0.75
 				FSideWaist.Y = 0
 				FSideHip.X = FHip
 				FSideHip.Y = -udtSetting.HipDepth
