@@ -21,7 +21,7 @@ Partial Module modSheathWaistDarts
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
         BustCupAdjustment(BustAdj)
-        FSideWaist.X = FHip + 0.75
+        FSideWaist.X = FHip - 0.75
         FSideWaist.Y = FrontFinLength
         FSideHip.X = FHip
         FSideHip.Y = -udtSetting.HipDepth
@@ -102,7 +102,7 @@ Partial Module modSheathWaistDarts
 
             FUDartPoint.X = FUDartPoint.X + 2.25
             FUDartPoint.Y = FUDartPoint.Y - udtSetting.UFDartLength - 1
-            FLDartPoint.X = FUDartPoint.X + 2.25
+            FLDartPoint.X = FUDartPoint.X
             FLDartPoint.Y = -udtSetting.LFDartLength
 
             LegLength = LINELENGTH(FUDartPoint, FUDartPoint)
@@ -206,7 +206,7 @@ Partial Module modSheathWaistDarts
 
                 Call FindInt(P0, P1, P4, P5, Int3)
                 Call FindInt(P2, P3, P6, P7, Int4)
-                Call DrawWaistDartLeg(P4, Int2)
+                Call DrawWaistDartLeg(Int3, Int2)
                 Call DrawWaistDartLeg(Int4, Int2)
             Else
                 Call Locate(WaistRightDart, FLDartPoint, udtSetting.SeamAll, P4)
