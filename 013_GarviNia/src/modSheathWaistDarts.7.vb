@@ -210,7 +210,7 @@ Partial Module modSheathWaistDarts
 
             Case 1
 
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
 
                 FSideHip.X = FHip
