@@ -175,7 +175,7 @@ Partial Module modSheathWaistDarts
         GetWaist(FWaist, BWaist)
         GetHip(FHip, BHip)
         BustCupAdjustment(BustAdj)
-        FSideWaist.X = -(FHip - 0.75) : FSideWaist.Y = udtSetting.FinLength : FSideHip.X = -FHip : FSideHip.Y = CfWaistPt.Y - udtSetting.HipDepth
+        FSideWaist.X = -(FHip - 0.75) : FSideWaist.Y = CfWaistPt.Y : FSideHip.X = -FHip : FSideHip.Y = CfWaistPt.Y - udtSetting.HipDepth
         Dim DWidth As Double = GetFrontDartWidth(FWaist, FHip)
         FWDart = GetFrontWaistDartWidth(FWaist, FHip)
         ' Below 1/8 no front darts are drawn. The pleat routine raises the width to 1/8 instead.
