@@ -139,7 +139,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.Y = -udtSetting.HipDepth
 
             Case 1 'will be Back of Dress
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = 0
                 FSideHip.X = FHip
                 FSideHip.Y = -udtSetting.HipDepth
