@@ -211,9 +211,6 @@ Module modSheathYoked
 
 		YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - udtSetting.BYokeDepth
 
-		' A yoke below the stored underarm height is lifted to 0.25 above it.
-		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
-
 		Dim centerBackNeckCenter As Point2d
 		centerBackNeckCenter.X = -gdBodyWidth
 		centerBackNeckCenter.Y = YokeDepth
@@ -254,6 +251,10 @@ Module modSheathYoked
 
 		' Only the Y from Locate is kept; X is reset to the chest line.
 		BArmDepth.X = -(gdBodyWidth - BChest)
+
+		' A yoke below the underarm height is lifted to 0.25 above it.
+		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
+		centerBackNeckCenter.Y = YokeDepth
 
 		GetExtensions(FExtension, BExtension)
 
