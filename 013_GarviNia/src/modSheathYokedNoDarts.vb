@@ -660,7 +660,7 @@ Module modSheathYokedNoDarts
 		
 		Select Case udtStyle.YokeStyle
 			Case modStructures.EYokeStyle.cnstYokeCurved, modStructures.EYokeStyle.cnstYokeCut
-				YokeCbPt.Y = YokeSsPt.Y - udtSetting.FYokeDepth
+				YokeCbPt.Y = YokeSsPt.Y - udtSetting.BYokeDepth
 		End Select
 		
 		GetLayer(iLayerNum, colLayerColor, 2)
