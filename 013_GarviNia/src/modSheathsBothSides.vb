@@ -515,7 +515,7 @@ Module modSheathsBothSides
         Call Locate(P0R, RNeckPt, -0.25, dpP0)
         Call AddArcBP(P0L, dpP0, P0R)
         ' Half of the back neckline, computed the same way as gdFNeckLength on the front.
-        gdBNeckLength = (LENGTHOFARC(P0R, dpP0, P0L) + LINELENGTH(NeckPt, P0L) * 2) / 2
+        gdBNeckLength = (LENGTHOFARC(P0R, dpP0, P0L) + LINELENGTH(BNeckPt, P0L) * 2) / 2
 
         ' Now draw in the front shoulder seam
         Call AddLineBP(RNeckPt, RShoulderPt)
@@ -1139,7 +1139,7 @@ Module modSheathsBothSides
         Call AddArcBP(CbNeckPt, dpP0, BNeckPt)
 
         ' Now add the back shoulder line
-        Call DrawBackShoulderLine(NeckPt, ShoulderPt)
+        Call DrawBackShoulderLine(BNeckPt, ShoulderPt)
 
         ' Determine the back armhole points
         Call CalcBackArmhole(ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
@@ -1319,7 +1319,7 @@ Module modSheathsBothSides
             Call DrawFrontShoulderLine(RNeckPt, RShoulderPt, ShoulderRight, ShoulderLeft)
 
             ' draw the front armhole by locating the midarmhole and Bust points
-            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeTop, RLArmMid)
+            Call DrawFrontArmhole(RNeckPt, RShoulderPt, FChest, RFArmDepth, RUarmMid, RArmscyeTop, RArmscyeBottom, RLArmMid)
 
             ' Draw the right side front sideseam of the front sheath
             Call DrawSheathFrontSideseam(RFArmDepth, RSideTop, RSideBottom, RFSideWaist)
@@ -1335,7 +1335,7 @@ Module modSheathsBothSides
             If giGarmentType = 5 Then
                 ' Do nothing
             Else
-                Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+                Call DrawSheathFrontSkirt(RFSideWaist, FHip, iLayerNum, colLayerColor)
             End If
 
             ' Draw the front right side of the sheath pattern as required
@@ -1472,11 +1472,22 @@ Module modSheathsBothSides
 
             ' Draw shoulder line 
             ' draw the front armhole by locating the midarmhole and Bust points
-            Call AddLineBP(NeckPt, TopWristPt)
-            Call AddLineBP(TopWristPt, BottomWristPt)
+            Dim dpRTopWrist, dpRBottomWrist As modStructures.Point2d
+            RNeckPt.X = -NeckPt.X
+            RNeckPt.Y = NeckPt.Y
+            dpRTopWrist.X = -TopWristPt.X
+            dpRTopWrist.Y = TopWristPt.Y
+            dpRBottomWrist.X = -BottomWristPt.X
+            dpRBottomWrist.Y = BottomWristPt.Y
+            RFArmDepth.X = -FArmDepth.X
+            RFArmDepth.Y = FArmDepth.Y
+            RFSideWaist.X = -FSideWaist.X
+            RFSideWaist.Y = FSideWaist.Y
+            Call AddLineBP(RNeckPt, dpRTopWrist)
+            Call AddLineBP(dpRTopWrist, dpRBottomWrist)
 
             ' The Dolman has only 1 Underarmseam so draw the underarm seam
-            Call DolmanUnderarmSeamFront(FArmDepth, FSideWaist, BottomWristPt, MidSidePt, FRONT, colUFront)
+            Call DolmanUnderarmSeamFront(RFArmDepth, RFSideWaist, dpRBottomWrist, MidSidePt, FRONT, colUFront)
 
             If udtStyle.NumFTorsoDarts > 0 Then
                 ' Call this routine to determine the waist darts to be used for modFrontBaseRight
@@ -1488,7 +1499,7 @@ Module modSheathsBothSides
             If giGarmentType = 5 Then
                 ' Do nothing
             Else
-                Call DrawSheathFrontSkirt(FSideWaist, FHip, iLayerNum, colLayerColor)
+                Call DrawSheathFrontSkirt(RFSideWaist, FHip, iLayerNum, colLayerColor)
             End If
 
             If udtSetting.SeamAll > 0 Then Call AddSeams(FRONT, colUFront, True)
@@ -1641,7 +1652,7 @@ Module modSheathsBothSides
         If giGarmentType = 5 Then
             ' Do nothing
         Else
-            Call DrawSheathBackSkirt(BSideWaist, BHip, iLayerNum, colLayerColor)
+            Call DrawSheathBackSkirt(RBSideWaist, BHip, iLayerNum, colLayerColor)
         End If
 
         'Now add the current all around seams added to the Trimmed pieces. 
@@ -2050,6 +2061,7 @@ Module modSheathsBothSides
             Call AddLineBP(FArmDepth, SideTop)
             Dim dpTmpLeftLen As Double = LINELENGTH(FArmDepth, SideTop)
 
+            dpSideWaist = FSideWaist
             Call AddLineBP(SideBottom, dpSideWaist)
             Dim dpTmpRightLen As Double = LINELENGTH(SideBottom, dpSideWaist)
 
@@ -2180,8 +2192,6 @@ Module modSheathsBothSides
 
         ' Determine the points needed for the right side skirt
         If udtStyle.WaistFit = gbFitClose Then
-            ' RFSideWaist was mirrored above, so this change to FSideWaist.X does not reach it.
-            FSideWaist.X = SideBottom.X
             RFSideHip.X = RFSideWaist.X
         Else
             ' The right hip X is +FHip, the mirror of -FHip on the left.
@@ -2282,6 +2292,11 @@ Module modSheathsBothSides
 
         ' Find the mid side pt
         MidSidePt.X = -(gdBodyWidth + dUnderOffset)
+
+        RBArmDepth.X = -(gdBodyWidth + BChest)
+        RBArmDepth.Y = BArmDepth.Y
+        RBSideWaist.X = -(gdBodyWidth + dSideWaistOffset)
+        RBSideWaist.Y = BSideWaist.Y
 
     End Sub
 
