@@ -635,7 +635,7 @@ Module modShirtStyles
         FilledRectangleMarking(BSideWaist)
 
         If udtStyle.BKickPleat Then
-            DrawBackKickPleat(FrontFinLength)
+            DrawBackKickPleat(BackFinLength)
         End If
 
         ' Add Garment Outline Title
@@ -1110,9 +1110,6 @@ Module modShirtStyles
             DrawShirtYokeFrontNeckline(FYokeNeck, FrontFinLength, iLayerNum, colLayerColor)
 
             LocatePtArc(ShoulderPt, UarmMid, ArmscyeTop, 1, FYokeArm)
-
-            UarmMid.X = FYokeArm.X + 1 / 20
-            UarmMid.Y = FYokeArm.Y - 1 / 4
 
             ' The princess seam starts halfway along the yoke seam.
             LocateMid(FYokeNeck, FYokeArm, ShoulderLeft)
@@ -1739,6 +1736,9 @@ Module modShirtStyles
 
         BSideHem.X = BArmDepth.X
         BSideHem.Y = BackFinLength + 2
+
+        BNeckPt.X = gdpBNeckPt.X
+        BNeckPt.Y = gdpBNeckPt.Y
 
         ' Get back shoulder Point
 
@@ -2452,6 +2452,8 @@ Module modShirtStyles
 
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
+            FSideWaist.X = FArmDepth.X
+            FSideWaist.Y = 0
             gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
@@ -2981,7 +2983,7 @@ Module modShirtStyles
             CalcFrontShoulderPt(NeckPt, ShoulderPt)
             CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
             AddLineBP(NeckPt, ShoulderPt)
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
             ' The side waist is placed at Y = 0 only to record the arm-depth-to-waist length. It
             ' is then moved down to the hem level for drawing.
             FSideWaist.X = FArmDepth.X
@@ -3135,7 +3137,7 @@ Module modShirtStyles
         LastDepth = Depth + 1 - udtMeas.Cb / 2
         ' Depth reduces to Cb / 2 - 5/8.
         Depth = Depth - (LastDepth - 3 / 8)
-        DrawNecklineBack(BackFinLength - 2, 104, colUBack)
+        DrawNecklineBack(BackFinLength, 104, colUBack)
         GetLayer(iLayerNum, colLayerColor, 2)
         BArmDepth.X = -(gdBodyWidth - BChest)
         BArmDepth.Y = Depth
