@@ -867,7 +867,7 @@ Module modSkirtNavigation
                 udtSetting.CbDrop = 1.5
                 ResetWaistDropCombos(udtSetting.CfDrop, udtSetting.CbDrop, udtSetting.SsDrop)
 
-            Case "Hip Huggers"
+            Case "Hip Hugger"
                 udtSetting.SsDrop = 3
                 udtSetting.CfDrop = 3
                 udtSetting.CbDrop = 3
