@@ -463,6 +463,9 @@ Partial Module modSkirtStyles
         CfHem.X = 0
         CfHem.Y = 0
 
+        FSideHem.X = -GatheredWidth / 2
+        FSideHem.Y = CfHem.Y
+
         ' The train extends centre back by TrainLength both outward and downward.
         CbHem.X = -(GatheredWidth + udtSetting.TrainLength)
         CbHem.Y = -udtSetting.TrainLength
