@@ -124,10 +124,10 @@ Partial Module modSkirtStyles
 
                 Case 3
                     ' smile hemline (scooped hemline)
-                    dpP1.X = FSideHip.X + 1 : dpP1.Y = 0
+                    FSideHem.X = FSideHip.X + 1 : FSideHem.Y = 0
                     ' The side line runs straight from the waist to hem level, ending at an X one
                     ' greater than the side hip. No separate hip point is drawn.
-                    Call AddLineBP(FSideWaist, dpP1)
+                    Call AddLineBP(FSideWaist, FSideHem)
                     ' get any train for the hemline shape
                     Select Case udtStyle.TrainStyle
                         Case 1
