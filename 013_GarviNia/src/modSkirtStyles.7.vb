@@ -230,7 +230,7 @@ Partial Module modSkirtStyles
       AddArcBP(dpP1, P0, CfWaist)
 
       If udtStyleText.LStyle = "Yoked" Then
-        LegLength = LENGTHOFARC(dpP1, P0, dpP2)
+        LegLength = LENGTHOFARC(dpP1, P0, CfWaist)
         LocatePtArc(dpP1, P0, CfWaist, LegLength / 2, dpP0)
       End If
 
