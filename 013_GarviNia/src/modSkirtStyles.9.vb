@@ -521,9 +521,9 @@ Partial Module modSkirtStyles
 		Call AddLineBP((dpP0), (dpP1))
 
 		dpP0.X = LDart1.X
-		dpP0.Y = CfWaistPt.Y
+		dpP0.Y = CbWaistPt.Y
 		dpP1.X = LDart1.X
-		dpP1.Y = CfWaistPt.Y + Casing
+		dpP1.Y = CbWaistPt.Y + Casing
 
 		Call AddLineBP((dpP0), (dpP1))
 
