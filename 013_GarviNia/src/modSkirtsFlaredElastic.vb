@@ -879,8 +879,6 @@ Module modSkirtsFlaredElastic
                 Case Else
                     AddLineBP(Hem, FCenterHem)
             End Select
-            ' The recorded front hem is the centre gore's straight hem plus gdFHemlineExt.
-            gdFHemline = LINELENGTH(Hem, FCenterHem) + gdFHemlineExt
             ' Draw HEMLINE ALLOWANCE
             If udtSetting.SeamAll > 0.0# Then
                 DrawFlaredGoredFrontHemline(Hem, DartPt1, DartPt1, FSideHip, FCenterHem, SideFrontHem, FSideHem)
@@ -1042,6 +1040,8 @@ Module modSkirtsFlaredElastic
             ' IF FLARE EQUAL HIPDEPTH
         ElseIf udtSetting.FlareDepth = udtSetting.HipDepth Then
             ' Get hip flare angle
+            lSideHip.X = BSideHip.X
+            lSideHip.Y = BSideHip.Y
             Select Case udtStyle.LWaist
                 Case 3
                     If udtStyle.LClosure = 21 Then
@@ -2041,6 +2041,7 @@ Module modSkirtsFlaredElastic
                 Else
                     DrawSkirtTenGoredBackCasing(CbWaistPt, BSideWaist, LDart1, LDart2, BSideHip)
                 End If
+                gdBWaistLength = gdBWaistLength + LINELENGTH(CbWaistPt, LDart1)
             Case 1, 2, 4, 6, 7, 13, 15
                 AddLineBP(CbWaistPt, LDart1)
                 ' For these waist styles, the back waist becomes the straight
