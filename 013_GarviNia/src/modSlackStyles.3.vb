@@ -206,7 +206,7 @@ Partial Module modSlackStyles
                         dpP1.Y = FCrotchPt.Y - FCrotchExt
                         RolledCuff(dpP0, Ss, dpP1, Inseam)
                     Case PantLegs.BootCut, PantLegs.TaperLeg
-                        dpP0.X = FSideHip.X + FGrain + FHem / 2 + udtSetting.KneeCir
+                        dpP0.X = FSideHip.X + FGrain + FHem / 2 - udtSetting.KneeCir
                         dpP0.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
                         dpP1.X = FSideHip.X + FGrain - FHem / 2 + udtSetting.KneeCir
                         dpP1.Y = FSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
