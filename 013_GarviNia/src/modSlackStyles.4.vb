@@ -34,6 +34,7 @@ Partial Module modSlackStyles
         ' routines read, so nothing from an earlier run is used.
         GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FMidCrotch, BMidCrotch, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
         SlackBackPantLength(Ss, Inseam)
+        Dim dBackKneeY As Double
 
         GetBackKneeLine(BSideWaist, BSideHip, BCrotchPt, BGrain, BHem, Ss, Inseam, SsAtKnee, InseamAtKnee)
 
@@ -99,7 +100,8 @@ Partial Module modSlackStyles
         ' KneeDepth 22 and crotch depth 10, PantsFinLength must exceed 12.
         If udtSetting.PantsFinLength > (udtSetting.KneeDepth - gdCrotchDepth) Then
             dpP1.X = DartPt1.X
-            dpP1.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
+            dBackKneeY = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
+            dpP1.Y = dBackKneeY
             DrawBackKneeline(InseamAtKnee, dpP1)
             gdBKneeWidth = LINELENGTH(InseamAtKnee, dpP1)
 
@@ -201,7 +203,7 @@ Partial Module modSlackStyles
 
         If udtSetting.PantsFinLength > (udtSetting.KneeDepth - gdCrotchDepth) Then
             dpP0.X = DartPt1.X
-            dpP0.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
+            dpP0.Y = dBackKneeY
             DrawBackKneeline(dpP0, SsAtKnee)
             gdBKneeWidth = gdBKneeWidth + LINELENGTH(dpP0, SsAtKnee)
         End If
@@ -243,21 +245,27 @@ Partial Module modSlackStyles
         Select Case giGarmentType
             Case 5
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X - 3
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = FSideHip.X - 3
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = FSideHip.X - 3
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
                 SeparatePieces(112, dpP0)
                 Select Case udtStyle.ULength
-                    Case 1
+                    Case 1, 3
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 3)
                     Case 2
                         dpP0.X = FSideHip.X
                         dpP0.Y = -(CfWaistPt.Y + 7)
+                    Case Else
+                        dpP0.X = FSideHip.X
+                        dpP0.Y = -(CfWaistPt.Y)
                 End Select
                 SeparatePieces(113, dpP0)
             Case Else
@@ -363,9 +371,9 @@ Partial Module modSlackStyles
                 Case 1, 9, 13
 
                     AddLineBP(CfWaistPt, RDart1)
-                    ' The front waist length is measured across the whole front waist, dart
-                    ' included.
-                    gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
+                    ' The front waist length leaves out the span between RDart1 and LDart1, so
+                    ' the dart intake is never counted.
+                    gdFWaistLength = LINELENGTH(CfWaistPt, RDart1) + LINELENGTH(LDart1, FSideWaist)
 
             End Select
 
