@@ -316,14 +316,14 @@ Partial Module modSleeves
 				FilledCircleMarking(P0)
 			End If
 
+			CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
+
 			'Cap Diff increases with the increase of the elbow ease.
 			dpP0.X = -CapDiff
 			dpP0.Y = BWristPt.Y + 1.0
 			dpP1.X = -CapDiff
 			dpP1.Y = SlvLength - 2
 			DrawGrainline(dpP0, dpP1)
-
-			CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
 
 			'Notch in the front cap.
 			dpP0.X = -CapDiff
