@@ -120,7 +120,7 @@ Partial Module modSleeves
 			P0.X = Cap3.X - 4								'Start of back 2nd cap line
 			P0.Y = Cap3.Y
 			AddLineBP(Cap1, P0)
-			BCap2 = LINELENGTH(Cap1, Cap3)
+			BCap2 = LINELENGTH(Cap1, P0)
 
 			' The mark is measured along the line from Cap1. The arc length already used is
 			' subtracted so that the mark sits gdBArmBot along the cap from the underarm.
@@ -160,7 +160,7 @@ Partial Module modSleeves
 			P1.Y = Cap5.Y
 
 			AddLineBP(Cap4, P1)
-			FCap2 = LINELENGTH(Cap4, Cap5)
+			FCap2 = LINELENGTH(Cap4, P1)
 			dpP1.X = FUarmPt.X - 0.25
 			dpP1.Y = FUarmPt.Y
 			AddArcBP(Cap4, dpP1, FUarmPt)						'Front Cap arc
