@@ -164,12 +164,6 @@ Partial Module modSleeves
             gActiveCAD.SetLayer(-1, 120)
             gActiveCAD.SetColor(-1, colUSleeve)
 
-            dpP0.X = -CapDiff
-            dpP0.Y = SlvLength
-            dpP1.X = -CapDiff
-            dpP1.Y = SlvLength - (1 / 4)
-            DrawNotch(dpP0, dpP1)
-
             dpP0.X = 0
             dpP0.Y = SlvLength
             dpP1.X = -1 / 4
@@ -250,6 +244,14 @@ Partial Module modSleeves
             gsPieceName = udtStyleText.SleeveStyle & " Front Sleeve"
             DrawText(dpP0, 101)
             '------End Front sleeve
+            ' The mid sleeve's notch needs the CapDiff worked out from both caps just above.
+            gActiveCAD.SetLayer(-1, 120)
+            gActiveCAD.SetColor(-1, colUSleeve)
+            dpP0.X = -CapDiff
+            dpP0.Y = SlvLength
+            dpP1.X = -CapDiff
+            dpP1.Y = SlvLength - (1 / 4)
+            DrawNotch(dpP0, dpP1)
             If udtSetting.SeamAll > 0 Then AddSeams(119, colSleeve, True)
             If udtSetting.SeamAll > 0 Then AddSeams(120, colUSleeve, True)
             If udtSetting.SeamAll > 0 Then AddSeams(101, colUCFront, True)
@@ -357,6 +359,7 @@ Partial Module modSleeves
             ShldElbow = UArmLength - udtSetting.SleeveElbowDepth
 
             'dhalfwrist - wrist circumference divided by 2
+            dHalfWrist = udtSetting.SleeveHemCir / 2
             dpP0.X = -(BBicep - (BBicep / 8))
             dpP0.Y = UArmLength
             dpP1.X = -(Bicep / 8)
