@@ -173,6 +173,7 @@ Partial Module modSleeves
 
                             'locate the dart end
                             Call Locate(BWristPt, FWristPt, 2, DartBottom)
+                            Call Locate(FWristPt, BWristPt, 2, dpTop)
                             DartPoint.X = BElbowPt.X + 2      'located with elbowPoints
                             DartPoint.Y = BElbowPt.Y          'located with elbowPoints
 
@@ -196,8 +197,9 @@ Partial Module modSleeves
 
                             'locate darts below elbow
                             LegLength = LINELENGTH(DartPoint, FWristPt)
-                            ' LegLength was just taken to the rotated FWristPt, so DartBottom ends
-                            ' at the same distance from DartPoint as the front wrist.
+                            ' LegLength was just taken to the rotated FWristPt, so dpTop and DartBottom
+                            ' end at the same distance from DartPoint as the front wrist.
+                            Call LinePt(DartPoint, dpTop, LegLength, dAngle, dpTop)
                             Call LinePt(DartPoint, DartBottom, LegLength, -dAngle, DartBottom)
 
                             Call Locate(dpTop, DartPoint, 2, P1)
