@@ -104,10 +104,10 @@ Partial Module modSleeves
 		Dim ANGLE As Double
 		
 		ANGLE = modCalc.DEG2RAD(180) - modCalc.CalcAngle(FShldPt, FNeck, BNeck)
-		' The armhole points are placed Line0 from the shoulder, turned by -ANGLE in radians.
-		Call modCalc.LinePt(FShldPt, Pt0, Line0, -ANGLE, Pt0) 'side 1
+		' The armhole points keep their own distance from the shoulder, turned by -ANGLE in radians.
+		Call modCalc.LinePt(FShldPt, Pt0, modCalc.LINELENGTH((FShldPt), (Pt0)), -ANGLE, Pt0) 'side 1
 		
-		Call modCalc.LinePt(FShldPt, Pt1, Line0, -ANGLE, Pt1) 'side 1
+		Call modCalc.LinePt(FShldPt, Pt1, modCalc.LINELENGTH((FShldPt), (Pt1)), -ANGLE, Pt1) 'side 1
 		
 		Call modFunctionCalls.AddArcBP(FShldPt, Pt0, Pt1)
 		Call modMarkings.CircleMarking(Pt1)
@@ -126,7 +126,7 @@ Partial Module modSleeves
 		dpP0.X = BNeckPt.X + 2
 		dpP0.Y = BNeckPt.Y - 4
 		gsPieceName = modStructures.udtStyleText.SleeveStyle
-		Call modText.DrawText((dpP0), 120)
+		Call modText.DrawText((dpP0), 119)
 		
 		' A SeamAll of zero or less adds no allowance.
 		If modStructures.udtSetting.SeamAll > 0 Then Call AddSeams(119, modLayerConstants.colSleeve, True)
