@@ -149,6 +149,7 @@ Partial Module modSleeves
                             AddLineBP(FWristPt, P1)
                         Case 8
                             Locate(BWristPt, FWristPt, 2, PC)
+                            Locate(FWristPt, BWristPt, 2, PD)
                             ' Pivot is 2 to the right of the back elbow. Both wrists swing about
                             ' it by the same angle in opposite directions.
                             PivotPt.X = BElbowPt.X + 2
@@ -169,6 +170,7 @@ Partial Module modSleeves
                             AddLineBP(PB, PA)
                             LegLength = LINELENGTH(PivotPt, FWristPt)
                             LinePt(PivotPt, PC, LegLength, -dAngle, PC)
+                            LinePt(PivotPt, PD, LegLength, dAngle, PD)
 
                             '----------Draw 2 dots on top-------------
                             Locate(PD, PivotPt, 2, P1)     '9-14-00 
@@ -338,12 +340,12 @@ Partial Module modSleeves
                     dpP1.X = BWristPt.X
                     dpP1.Y = BWristPt.Y + 0.25
                     LocatePtArc(BWristPt, dpP1, BUArmPt, udtSetting.FacingWidth, PA)
+                    AddArcBP(PA, dpP1, BWristPt)
 
                     dpP1.X = FWristPt.X
                     dpP1.Y = FWristPt.Y + 0.25
                     LocatePtArc(FWristPt, dpP1, FUarmPt, udtSetting.FacingWidth, PB)
 
-                    AddArcBP(PA, dpP1, BWristPt)
                     AddArcBP(PB, dpP1, FWristPt)
 
                     'Draw hem facing height line- straight
