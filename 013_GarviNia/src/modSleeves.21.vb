@@ -403,10 +403,10 @@ Partial Module modSleeves
                     Call AddArcBP(BWristPt, dpP1, dpP2)
                     Call LENGTHOFARC(BWristPt, dpP1, dpP2)
                     dpP0.X = BWristPt.X : dpP0.Y = BWristPt.Y
-                    Call LocatePtArc(dpP0, dpP1, dpP2, 2, P41)
-                    Call LocatePtArc(dpP0, dpP1, dpP2, 3, P42)
-                    Call LocatePtArc(dpP0, dpP1, dpP2, 1.5, P43)
-                    Call LocatePtArc(dpP0, dpP1, dpP2, 3.5, P44)
+                    Call LocatePtArc(BWristPt, dpP1, dpP2, 2, P41)
+                    Call LocatePtArc(BWristPt, dpP1, dpP2, 3, P42)
+                    Call LocatePtArc(BWristPt, dpP1, dpP2, 1.5, P43)
+                    Call LocatePtArc(BWristPt, dpP1, dpP2, 3.5, P44)
             End Select
 
             Select Case udtStyleText.SleevePlacket
