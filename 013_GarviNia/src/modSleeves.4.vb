@@ -376,7 +376,7 @@ Partial Module modSleeves
             LegLength = LINELENGTH(dpBackPivot, Cap2)
             LinePt(dpBackPivot, Cap2, LegLength, DartAngle, Cap2)
 
-            LegLength = LINELENGTH(dpBackPivot, Cap1)
+            LegLength = LINELENGTH(dpBackPivot, Cap3)
             LinePt(dpBackPivot, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
             BCap2 = LINELENGTH(Cap1, Cap3)
@@ -398,14 +398,14 @@ Partial Module modSleeves
             LegLength = LINELENGTH(dpFrontPivot, Cap5)
             LinePt(dpFrontPivot, Cap5, LegLength, -DartAngle, Cap5)
             AddArcBP(Cap0, dpP1, Cap5)
-            FCap1 = LENGTHOFARC(dpP0, dpP1, Cap5)
+            FCap1 = LENGTHOFARC(Cap0, dpP1, Cap5)
 
             LegLength = LINELENGTH(dpFrontPivot, Cap4)
             LinePt(dpFrontPivot, Cap4, LegLength, -DartAngle, Cap4)
             AddLineBP(Cap4, Cap5)
             FCap2 = LINELENGTH(Cap4, Cap5)
 
-            LegLength = LINELENGTH(dpBackPivot, FUarmPt)
+            LegLength = LINELENGTH(dpFrontPivot, FUarmPt)
             LinePt(dpFrontPivot, FUarmPt, LegLength, -DartAngle, FUarmPt)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
