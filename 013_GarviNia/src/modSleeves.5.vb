@@ -122,7 +122,7 @@ Partial Module modSleeves
             BCap1 = LENGTHOFARC(BUArmPt, dpP1, Cap1)
             LegLength = LINELENGTH(a, Cap2)
             LinePt(a, Cap2, LegLength, DartAngle, Cap2)
-            LegLength = LINELENGTH(a, Cap1)
+            LegLength = LINELENGTH(a, Cap3)
             LinePt(a, Cap3, LegLength, DartAngle, Cap3)
             AddLineBP(Cap1, Cap3)
             BCap2 = LINELENGTH(Cap1, Cap3)
@@ -430,7 +430,7 @@ Partial Module modSleeves
             LegLength = LINELENGTH(Pivot, Cap2)
             LinePt(Pivot, Cap2, LegLength, DartAngle, Cap2)
 
-            LegLength = LINELENGTH(Pivot, Cap1)
+            LegLength = LINELENGTH(Pivot, Cap3)
             LinePt(Pivot, Cap3, LegLength, DartAngle, Cap3)
 
             AddArcBP(Cap1, Cap2, Cap3)
