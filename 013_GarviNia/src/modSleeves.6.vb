@@ -242,6 +242,7 @@ Partial Module modSleeves
             Call FilledRectangleMarking(P1)
 
             'draw grainline
+            Call CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = BWristPt.Y + 1
 
@@ -251,7 +252,6 @@ Partial Module modSleeves
             Call DrawGrainline(dpP0, dpP1)
 
             'draw notch
-            Call CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
             dpP0.X = -CapDiff
             dpP0.Y = SlvLength
 
@@ -741,9 +741,9 @@ Partial Module modSleeves
             Call Locate(FUarmPt, FWristPt, 1.5, P2)
             P2.X = P2.X - 0.5
             ' This mirrors the back piece: P1 is 3.5 along the back cap from the apex. When the
-            ' apex arc BCap3 is shorter, P1 is taken on the Cap3, Cap2, Cap1 arc.
+            ' apex arc BCap3 is shorter, P1 is taken along the straight section from Cap3 toward Cap1.
             If BCap3 < 3.5 Then
-                Call LocatePtArc(Cap3, Cap2, Cap1, 3.5 - BCap3, P1)
+                Call Locate(Cap3, Cap1, 3.5 - BCap3, P1)
             Else
                 dpP0.X = 0
                 dpP0.Y = SlvLength
