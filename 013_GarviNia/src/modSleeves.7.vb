@@ -223,11 +223,11 @@ Partial Module modSleeves
             dAngle = CalcAngle(Cap2, dpP1, dpP2)
             BMidArm.X = gdpRaglanBMidNeck.X + dXDiff
             BMidArm.Y = gdpRaglanBMidNeck.Y + dYDiff
-            LegLength = LINELENGTH(DartPoint, BMidArm)
+            LegLength = LINELENGTH(Cap2, BMidArm)
             LinePt(Cap2, BMidArm, LegLength, dAngle, BMidArm)
             BMidChest.X = gdpBMidChest.X + dXDiff
             BMidChest.Y = gdpBMidChest.Y + dYDiff
-            LegLength = LINELENGTH(DartPoint, BMidChest)
+            LegLength = LINELENGTH(Cap2, BMidChest)
             LinePt(Cap2, BMidChest, LegLength, dAngle, BMidChest)
             ' The mid-arm point moves by the full bicep offset, but mid-chest moves by only half
             ' of it.
@@ -239,6 +239,7 @@ Partial Module modSleeves
             dpP1.Y = FUarmPt.Y
             FCap3 = LENGTHOFARC(Cap4, dpP1, FUarmPt)
             Locate(Cap4, Cap5, gdFLowerArmLength - FCap3, Cap6)
+            LocatePtArc(FUarmPt, dpP1, Cap6, gdFLowerArmLength, Cap6)
             'For f sleeve f shoulderline
             dXDiff = Cap6.X - gdpFMidArm.X
             dYDiff = Cap6.Y - gdpFMidArm.Y
@@ -249,11 +250,11 @@ Partial Module modSleeves
             dAngle = CalcAngle(Cap6, dpP1, dpP2)
             FMidArm.X = gdpRaglanFMidNeck.X + dXDiff
             FMidArm.Y = gdpRaglanFMidNeck.Y + dYDiff
-            LegLength = LINELENGTH(DartPoint, FMidArm)
+            LegLength = LINELENGTH(Cap6, FMidArm)
             LinePt(Cap6, FMidArm, LegLength, dAngle, FMidArm)
             FMidChest.X = gdpFMidChest.X + dXDiff
             FMidChest.Y = gdpFMidChest.Y + dYDiff
-            LegLength = LINELENGTH(DartPoint, FMidChest)
+            LegLength = LINELENGTH(Cap6, FMidChest)
             LinePt(Cap6, FMidChest, LegLength, dAngle, FMidChest)
             FMidArm.X = FMidArm.X + CenterBicep
             FMidChest.X = FMidChest.X + CenterBicep / 2
@@ -294,7 +295,7 @@ Partial Module modSleeves
             'draw little arc for front armpit corner rounding to smooth sleeve out around Cap #6
             FilledRectangleMarking(Cap6)       'represent the front shoulder cap corner
             ' This uses the same 0.25 inset as the FCap3 measurement, so the drawn rounding arc
-            ' matches the length subtracted earlier.
+            ' matches the arc fitted to the front lower arm length earlier.
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
             AddArcBP(FUarmPt, dpP1, Cap6)
