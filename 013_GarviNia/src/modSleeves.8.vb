@@ -289,7 +289,7 @@ Partial Module modSleeves
             Select Case udtStyleText.SleeveSeam
                 Case "Straight"
                     FWristPt.X = FUarmPt.X
-                    FWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
+                    FWristPt.Y = FUarmPt.Y - udtSetting.SleeveLength
                     AddLineBP(FUarmPt, FWristPt)
                     dpP0.X = FElbowTemp.X
                     dpP0.Y = FWristPt.Y
