@@ -293,6 +293,7 @@ Partial Module modSloperStyles
             Case Else
 
                 BSideWaist.X = BSideHip.X - 0.75
+                Call AddLineBP(CbWaistPt, BSideWaist)
 
         End Select
 
