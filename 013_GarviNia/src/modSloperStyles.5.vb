@@ -267,6 +267,10 @@ Partial Module modSloperStyles
         ' or draft.
         '************************************************************************************************************
 
+        ' Remove the drop correction added by the previous call so it is not applied twice.
+        Static dDropWaistAdj As Double, dDropWaistVal As Double
+        If dDropWaistAdj <> 0 And udtShell.LowWaist = dDropWaistVal Then udtShell.LowWaist = udtShell.LowWaist - dDropWaistAdj
+        dDropWaistAdj = 0
         If udtShell.LowWaist = 0 Then udtShell.LowWaist = udtMeas.WaistCir
         ' CInt rounds half to even, so a KneeDepth of 22.5 gives 22 and 23.5 gives 24.
         udtShell.FinLength = CInt(udtShell.KneeDepth)
@@ -361,7 +365,9 @@ Partial Module modSloperStyles
             ' do nothing
         Else
             ' recalculate waist dimension if using drops
-            udtShell.LowWaist = udtShell.LowWaist + (((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2)
+            dDropWaistAdj = ((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2
+            udtShell.LowWaist = udtShell.LowWaist + dDropWaistAdj
+            dDropWaistVal = udtShell.LowWaist
 
             ' recalc dart size with new waist
             Call CalcSloperSkirtDartUptake(FDart, BDart, SDart)
