@@ -482,11 +482,10 @@ Partial Module modSloperStyles
         End If
         FChest = ((udtMeas.ChestCir + (udtShell.ChestEase)) / 4) + ChestDiff
         FChest = FChest + (udtShell.SideArmPoint)
-        FHip = FHip + (udtShell.SideHipPoint)
         
         Dim FWaist As Double = (udtMeas.WaistCir + (udtShell.WaistEase)) / 4
         BWaist = (udtMeas.WaistCir + (udtShell.WaistEase)) / 4
-        FHip = (udtMeas.HipCir + (udtShell.HipEase)) / 4
+        FHip = (udtMeas.HipCir + (udtShell.HipEase)) / 4 + (udtShell.SideHipPoint)
         BHip = (udtMeas.HipCir + (udtShell.HipEase)) / 4
         FSw = SloperFWidth / 2
         Chest = FSw - 0.25 + (udtShell.FChestWidth)
