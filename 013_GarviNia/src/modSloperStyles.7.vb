@@ -34,7 +34,7 @@ Partial Module modSloperStyles
 		
 		'RULE - Set C.F.D4 to default by -0.125.
 		'Dart can never be within $bustpoint inches of Pt1.x
-		If Cwd >= udtShell.BustPoint / 1 Then Cwd = Pt1.X - 0.125
+		If Cwd >= udtShell.BustPoint / 1 Then Cwd = -Pt1.X - 0.125
 		
 		FSideWaist.X = -(HalfChest - BWaist - BWDart)
 		FSideWaist.Y = (Depth + 1) - (udtMeas.Cb / 2)
