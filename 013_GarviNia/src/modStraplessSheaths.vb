@@ -755,9 +755,9 @@ Module modStraplessSheaths
 
         'set seamallowance for patterns
         Select Case giGarmentType
-            ' Type 7 takes the hem depth from HemWidth; types 1 and all others use SeamAll.
+            ' Type 7 takes the hem depth from HemWidth; sloper type 1 has none; all others use SeamAll.
             Case 1
-                HemAllowance = udtSetting.SeamAll
+                HemAllowance = 0
             Case 7
                 HemAllowance = udtSetting.HemWidth
             Case Else
@@ -998,7 +998,7 @@ Module modStraplessSheaths
         AddArcBP(BRContour, dpP1, CBraBot)
 
         'add hem allowance
-        If udtSetting.SeamAll > 0 Then
+        If udtSetting.SeamAll > 0 And giGarmentType <> 1 Then
             ' Hem mark: a corner at x = SeamAll, HemAllowance back from FrontFinLength. It is
             ' drawn only when SeamAll > 0, even for type 7, whose depth comes from HemWidth.
             dpP0.X = udtSetting.SeamAll
