@@ -66,6 +66,7 @@ Module modStrappedDressBodices
             Depth = udtMeas.Cf / 3 * 2
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
             CalcEmpireFrontDarts(SideBottom, FUDartPoint, FrontFinLength, FWaist, FHip, FSideWaist)
             GetEmpireFinLength(FrontFinLength, BackFinLength)
             StrappedFrontNecklines(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
@@ -416,6 +417,7 @@ Module modStrappedDressBodices
         BSideWaist.Y = 0
         CalcEmpireBackDarts(BArmDepth, BUDartPoint, BackFinLength, BWaist, BHip, BSideWaist)
         GetEmpireFinLength(FrontFinLength, BackFinLength)
+        If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
         ' BArmDepth is moved onto the line from BSideWaist, gdFSideseamLength away, so the back
         ' side seam equals the front one. The front must be drawn before this runs.
         Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
@@ -443,7 +445,6 @@ Module modStrappedDressBodices
         dpP1.X = BUDartPoint.X + 0.1
         dpP1.Y = BUDartPoint.Y + 0.25
         AddArcBP(ArmscyeTop, dpP1, BUDartPoint)
-        If udtStyle.WaistFit = 2 Then BSideWaist.X = BArmDepth.X
         gdpBSideWaist.X = BSideWaist.X
         AddLineBP(BArmDepth, BSideWaist)
         dpP0.X = BArmDepth.X - 3
