@@ -49,6 +49,8 @@ Module modStrappedSheaths
 
             CalcSheathSideBustDart(SideTop, SideBottom, FSideWaist, FArmDepth, SideDartCenter, SideDartPt)
 
+            SideDartAngle = CalcAngle(FUDartPoint, SideTop, SideBottom)
+
             ' FArmdepth.y is adjusted for bust cup size, and forces the angle off center of the nipple.
             FArmDepth.y = FArmDepth.y + (BustAdj * 2)      'Bust adjustment for larger D and E cups
 
