@@ -884,8 +884,9 @@ Module modSurcotes
             Depth = modStructures.udtMeas.Cb / 2
             FArmDepth.X = -FChest
             FArmDepth.Y = Depth - modStructures.udtSetting.Armdrop
-            ' BustAdj is read before DrawNecklineFront below is called. It holds whatever an
-            ' earlier routine in this module left in it, and 0 if none set it.
+            ' BustAdj is set here, before DrawNecklineFront below is called, from the current
+            ' measurements.
+            modDartCalculations.BustCupAdjustment(BustAdj)
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
@@ -1120,8 +1121,9 @@ Module modSurcotes
             Depth = modStructures.udtMeas.Cb / 2
             FArmDepth.X = -FChest
             FArmDepth.Y = Depth - modStructures.udtSetting.Armdrop
-            ' BustAdj holds the value an earlier routine in this module left in it. It is read
-            ' before the neckline call below.
+            ' BustAdj is set here, before DrawNecklineFront below is called, from the current
+            ' measurements.
+            modDartCalculations.BustCupAdjustment(BustAdj)
             FArmDepth.Y = FArmDepth.Y + BustAdj * 2
             FSideHem.X = FArmDepth.X
             FSideHem.Y = FrontFinLength
