@@ -804,16 +804,22 @@ Module modTwelveStyles
         AddLineBP(BArmDepth, ShoulderPt)
         FilledrectangleMarking(ShoulderPt)
 
-        ' This back always flares the side hem, without checking HemlineSweep.
-        LegLength = LINELENGTH(BSideWaist, BSideHem)
-        dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
-        LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
+        'change BSideHem to figure for fullness at the bottom
+        If udtStyle.HemlineSweep = 2 Then
+            LegLength = LINELENGTH(BSideWaist, BSideHem)
+            dAngle = INCHtoRAD(BSideWaist, BSideHem, udtSetting.HemFlare)
+            LinePt(BSideWaist, BSideHem, LegLength, dAngle, BSideHem)
+        End If
 
         AddLineBP(BArmDepth, BSideHem)
 
         dpP1.X = CbHem.X + 0.25
         dpP1.Y = CbHem.Y
-        AddArcBP(CbHem, dpP1, BSideHem)
+        If udtStyle.HemlineSweep = 2 Then
+            AddArcBP(CbHem, dpP1, BSideHem)
+        Else
+            AddLineBP(CbHem, BSideHem)
+        End If
 
         dpP0.X = -(gdBodyWidth - 3)
         dpP0.Y = Depth + 2
