@@ -461,8 +461,8 @@ Module modUnderSkirts
 
         If udtSetting.SeamAll > 0 Then AddSeams(100, colUFront, False)
         If udtSetting.SeamAll > 0 Then AddSeams(102, colUSFront, False)
-        If udtSetting.SeamAll > 0 Then AddSeams(104, colLBack, False)
-        If udtSetting.SeamAll > 0 Then AddSeams(105, colLSBack, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(104, colUBack, False)
+        If udtSetting.SeamAll > 0 Then AddSeams(105, colUSBack, False)
 
         ' Fixed offsets; they do not scale with the measurements.
         dpP0.X = -25 : dpP0.Y = 0
