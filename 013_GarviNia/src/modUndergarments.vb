@@ -133,7 +133,7 @@ Module modUndergarments
             BackFinLength = -udtSetting.FinLength
             Depth = udtMeas.Cf / 3 * 2
             'Armhole
-            BArmDepth.X = -FChest
+            BArmDepth.X = -(gdBodyWidth - BChest)
             BArmDepth.Y = Depth - udtSetting.Armdrop
             'Side Waist
             BSideWaist.X = BArmDepth.X
@@ -1021,7 +1021,7 @@ Module modUndergarments
             'Draw front shoulderline
             DrawFrontShoulderLine(NeckPt, ShoulderPt, ShoulderRight, ShoulderLeft)
             'Draw Front Armhole
-            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeTop, LArmMid)
+            DrawFrontArmhole(NeckPt, ShoulderPt, FChest, FArmDepth, UarmMid, ArmscyeTop, ArmscyeBottom, LArmMid)
 
             If (udtStyle.HemlineSweep = 2) Then
                 'Get Degree Angle
@@ -1238,6 +1238,11 @@ Module modUndergarments
         ' way.
         ArmscyeTop.X = ShoulderPt.X + udtSetting.BChestWidth
         ArmscyeTop.Y = ShoulderPt.Y - (ShoulderPt.Y - BArmDepth.Y) / 2 + udtSetting.BChestLevel
+        UarmMid.X = ShoulderPt.X - 0.125
+        UarmMid.Y = ShoulderPt.Y - 0.75
+        gdpBArmDepth.X = BArmDepth.X : gdpBArmDepth.Y = BArmDepth.Y
+        GetBackLowerArmholePoint(ArmscyeTop, BArmDepth, LArmMid)
+        DrawBackArmhole(BNeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
         If (udtStyle.HemlineSweep = 2) Then
             'Get Degree Angle
             LegLength = LINELENGTH(BArmDepth, BSideHem)
