@@ -1973,10 +1973,10 @@ Module modWaistCasings
                         CbMidPt.Y = CbWaistPt.Y + 0.5
                     Case WaistStyleConstants.Flat
                         Select Case udtStyleText.LStyle
-                            ' On a level waist only Side Panel and Boyfriend keep the side top
-                            ' straight above BSideWaist. Every other style, Churidaar Pants
-                            ' included, moves it 1 in +X.
-                            Case "Side Panel", "Boyfriend"
+                            ' On a level waist Side Panel, Boyfriend and Churidaar Pants keep the
+                            ' side top straight above BSideWaist. Every other style moves it 1 in
+                            ' +X.
+                            Case "Side Panel", "Boyfriend", "Churidaar Pants"
                                 SsTopPt.X = BSideWaist.X
                                 SsTopPt.Y = BSideWaist.Y + dWaistHeight
                             Case Else
