@@ -373,7 +373,7 @@ Module modWaistlineFacings
         gsPieceName = "Facing Front"
         Call DrawText(dpP0, 129)
 
-        AddSeams(129, colFacingFront, True)
+        If udtSetting.SeamAll > 0.0 Then AddSeams(129, colFacingFront, True)
 
         ' Garment types 6, 8 and 18 move the front by (0, 8).
         Select Case giGarmentType
@@ -1552,7 +1552,7 @@ Module modWaistlineFacings
         'GET LOWER LEFT HEM PT. AND EXTEND 2.5" INCHES, THEN GET THE DART DEPTH.
         Locate(FSideWaist, LeftBot, FacingWidth, P0)
 
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = FSideWaist.X - FacingWidth
         dpP1.Y = FSideWaist.Y
 
         dAngle = CalcAngle(FSideWaist, P0, dpP1)                   'dAngle=90-ArcSin(5.6013/11.3)   'Use inverse trig.
@@ -1610,7 +1610,7 @@ Module modWaistlineFacings
         'GET LOWER LEFT HEM PT. AND EXTEND 2.5" INCHES, THEN GET THE DART DEPTH.
         Locate(BSideWaist, LeftBot, FacingWidth, P0)
 
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = BSideWaist.X - FacingWidth
         dpP1.Y = BSideWaist.Y
 
         dAngle = CalcAngle(BSideWaist, P0, dpP1)                   'dAngle=90-ArcSin(5.6013/11.3)   'Use inverse trig.
@@ -1692,7 +1692,7 @@ Module modWaistlineFacings
 
         'GET LOWER LEFT HEM PT. AND EXTEND 2.5" INCHES, THEN GET THE DART DEPTH.
         Locate(FSideWaist, LeftBot, FacingWidth, P0)
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = FSideWaist.X - FacingWidth
         dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
 
@@ -1798,7 +1798,7 @@ Module modWaistlineFacings
 
         'GET LOWER LEFT HEM PT. AND EXTEND 2.5" INCHES, THEN GET THE DART DEPTH.
         Locate(BSideWaist, LeftBot, FacingWidth, P0)
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = BSideWaist.X - FacingWidth
         dpP1.Y = BSideWaist.Y
         dAngle = CalcAngle(BSideWaist, P0, dpP1)
 
@@ -1891,7 +1891,7 @@ Module modWaistlineFacings
 
         'GET LOWER LEFT HEM PT. AND EXTEND, THEN GET THE DART DEPTH.
         Locate(FSideWaist, LeftBot, FacingWidth, P0)
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = FSideWaist.X - FacingWidth
         dpP1.Y = FSideWaist.Y
         dAngle = CalcAngle(FSideWaist, P0, dpP1)
 
@@ -2008,7 +2008,7 @@ Module modWaistlineFacings
 
         'GET LOWER LEFT HEM PT. AND EXTEND, THEN GET THE DART DEPTH.
         Locate(BSideWaist, LeftBot, FacingWidth, P0)
-        dpP1.X = dpP0.X - FacingWidth
+        dpP1.X = BSideWaist.X - FacingWidth
         dpP1.Y = BSideWaist.Y
         dAngle = CalcAngle(BSideWaist, P0, dpP1)
 
