@@ -48,8 +48,8 @@ Module modYokes
       AddSeams(131, colYFront, True)
     End If
 
-    ' Only the X of the back offset is kept; the Y is replaced per garment type.
-    GetSeparatePiecesBackOffset(dpP0)
+    ' The front is moved with X 0; the Y is set per garment type.
+    dpP0.X = 0.0
     ' Garment type 5 moves the piece 10 instead of 5.
     Select Case giGarmentType
       Case 5
