@@ -277,6 +277,7 @@ Partial Module modSheathSkirts
 				FCenterHem.Y = FrontFinLength
 				LegLength = LINELENGTH(FLDartPoint, FCenterHem)
 				LinePt(FLDartPoint, FCenterHem, LegLength, -dAngle, FCenterHem)
+				FCenterHem.Y = CfHem.Y
 				AddLineBP(FLDartPoint, FCenterHem)
 			Else
 				Select Case giGarmentType
@@ -432,6 +433,8 @@ Partial Module modSheathSkirts
 					FilledCircleMarking(BLDartPoint)
 				End If
 			ElseIf udtSetting.FlareDepth = udtSetting.HipDepth Then
+				SideWaist.X = BSideHip.X
+				SideWaist.Y = BSideHip.Y
 
 				dpP1.X = BSideHip.X
 				dpP1.Y = BSideHip.Y + 0.25
@@ -558,7 +561,7 @@ Partial Module modSheathSkirts
 					CbHem.X = -gdBodyWidth
 					CbHem.Y = BackFinLength
 					DrawHemline(CbHem, BCenterHem)
-					gdHemLength = LENGTHOFARC(CbHem, dpP1, BCenterHem)
+					gdHemLength = LINELENGTH(CbHem, BCenterHem)
 					gdBHemline = gdBHemline + gdHemLength
 
 					If udtSetting.SeamAll > 0 Then _
