@@ -432,7 +432,7 @@ Partial Module modSheathSkirts
             BSideFlareEnd.X = SideBLDartPoint.X
             BSideFlareEnd.Y = SideBLDartPoint.Y
 
-            modFunctionCalls.AddLineBP(SideWaistRightDart, SideBLDartPoint)
+            modFunctionCalls.AddLineBP(SideWaistLeftDart, SideBLDartPoint)
 
             LegLength = modCalc.LINELENGTH(SideBackTop, InnerBackBottom)
             ' The side-dart line swings by -dAngle and the centre-dart line below swings by
@@ -443,7 +443,7 @@ Partial Module modSheathSkirts
 
             SideBackTop.X = BLDartPoint.X
             SideBackTop.Y = BLDartPoint.Y
-            modFunctionCalls.AddLineBP(BLDartPoint, WaistLeftDart)
+            modFunctionCalls.AddLineBP(BLDartPoint, WaistRightDart)
             modFunctionCalls.AddLineBP(BLDartPoint, SideBackTop)
 
             LegLength = modCalc.LINELENGTH(SideBackTop, SideBackHem)
@@ -471,7 +471,7 @@ Partial Module modSheathSkirts
 
         modMarkings.GetLayer(iLayerNum, colLayerColor, 2)
 
-        ' The centre panel branches on LFDartLength. In every branch the centre hem is swung by
+        ' The centre panel branches on LBDartLength. In every branch the centre hem is swung by
         ' whatever dAngle the second panel left.
         If modStructures.udtSetting.FlareDepth = 0 Then
 
@@ -495,7 +495,7 @@ Partial Module modSheathSkirts
 
 
 
-        ElseIf modStructures.udtSetting.FlareDepth <= modStructures.udtSetting.LFDartLength Then
+        ElseIf modStructures.udtSetting.FlareDepth <= modStructures.udtSetting.LBDartLength Then
 
             modFunctionCalls.AddLineBP(WaistLeftDart, BLDartPoint)
             modMarkings.FilledCircleMarking(BLDartPoint)
