@@ -306,7 +306,7 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                             If udtStyle.WaistFit = PRINCESS Or udtStyle.WaistFit = CORSET Then
                                 If FSideWaist.X < FSideHip.X Then
                                     AddLineBP(FSideWaist, FSideHip)
-                                ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                                ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                     AddLineBP(FSideWaist, FSideHip)
                                 Else
                                     AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -321,7 +321,7 @@ ByVal WaistLeftDart As Point2d, ByVal BSideWaist As Point2d, ByVal BHip As Doubl
                     If udtStyle.WaistFit = PRINCESS Or udtStyle.WaistFit = CORSET Then
                         If FSideWaist.X > FSideHip.X Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
