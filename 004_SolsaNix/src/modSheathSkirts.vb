@@ -383,7 +383,7 @@ Module modSheathSkirts
 						If FSideWaist.X < FSideHip.X Then
 							AddLineBP(FSideWaist, FSideHip)
 						Else
-							If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+							If Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
 								AddLineBP(FSideWaist, FSideHip)
 							Else
 								AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -397,7 +397,7 @@ Module modSheathSkirts
 						If FSideWaist.X > FSideHip.X Then
 							AddLineBP(FSideWaist, FSideHip)
 						Else
-							If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+							If Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
 								AddLineBP(FSideWaist, FSideHip)
 							Else
 								AddArcBP(FSideWaist, dpP1, FSideHip)
