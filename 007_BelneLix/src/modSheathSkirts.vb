@@ -476,7 +476,7 @@ Friend Sub SheathStraightSkirtFront(ByRef FSideWaist As Point2d)
                             If .WaistFit = 1 Or .WaistFit = 2 Then
                                 If FSideWaist.X < FSideHip.X Then
                                     AddLineBP(FSideWaist, FSideHip)
-                                ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                                ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                     AddLineBP(FSideWaist, FSideHip)
                                 Else
                                     AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -490,7 +490,7 @@ Friend Sub SheathStraightSkirtFront(ByRef FSideWaist As Point2d)
                             If .WaistFit = 1 Or .WaistFit = 2 Then
                                 If FSideWaist.X > FSideHip.X Then
                                     AddLineBP(FSideWaist, FSideHip)
-                                ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                                ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                     AddLineBP(FSideWaist, FSideHip)
                                 Else
                                     AddArcBP(FSideWaist, dpP1, FSideHip)
