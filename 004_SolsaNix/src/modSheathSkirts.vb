@@ -1188,6 +1188,8 @@ Module modSheathSkirts
 					FilledCircleMarking(BLDartPoint)
 				End If
 			ElseIf udtSetting.FlareDepth = udtSetting.HipDepth Then
+				BaclWaistPt.X = BSideHip.X
+				BaclWaistPt.Y = BSideHip.Y
 				dpP1.X = BSideHip.X
 				dpP1.Y = BSideHip.Y + 0.25
 				AddArcBP(BSideWaist, dpP1, BSideHip)
