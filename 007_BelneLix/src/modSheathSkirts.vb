@@ -1987,6 +1987,9 @@ Friend Sub SheathPrincessFlaredSkirtBack(ByRef BUDartPoint As Point2d, ByRef Wai
                         FilledCircleMarking(BLDartPoint)
                     End If
                 Case .HipDepth
+                    SideBLDartPoint1.X = BSideHip.X
+                    SideBLDartPoint1.Y = BSideHip.Y
+
                     dpP1.X = BSideHip.X
                     dpP1.Y = BSideHip.Y + 0.25
                     AddArcBP(BSideWaist, dpP1, BSideHip)
