@@ -914,10 +914,7 @@ Module modHistoricSheathSkirts
 
             CalcFrontSkirtHemline(CfHem, FSideHip, FSideHem)
 
-            ' CInt rounds to a whole number, with halves going to the even neighbour. For example,
-            ' FinLength 38.6 and CfExtension 1.5 give -40.1, which becomes -40. A value of -40.5
-            ' also becomes -40. The centre hem depth therefore never keeps a fraction.
-            FrontFinLength = CInt(FrontFinLength - udtSetting.CfExtension)
+            FrontFinLength = FrontFinLength - udtSetting.CfExtension
             SideFrontHem.x = FLDartPoint.x : SideFrontHem.y = FrontFinLength
             ' When the dart-line hem reaches up to the dart point, the point is raised half a
             ' unit.
@@ -1122,9 +1119,7 @@ Module modHistoricSheathSkirts
             ' becomes -52.
             CbHem.y = CbHem.y - udtSetting.TrainLength
 
-            ' Same whole-number rounding as the front. A train of 12 on a FinLength of 38 with
-            ' CbExtension 0.5 gives -50.5, which rounds to -50.
-            BackFinLength = CInt(BackFinLength - udtSetting.CbExtension)
+            BackFinLength = BackFinLength - udtSetting.CbExtension
             SideBackHem.x = BLDartPoint.x : SideBackHem.y = BackFinLength
             If SideBackHem.y >= BLDartPoint.y Then
                 BLDartPoint.y = BLDartPoint.y + 1 / 2
