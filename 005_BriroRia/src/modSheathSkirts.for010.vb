@@ -812,6 +812,7 @@ Partial Module modSheathSkirts
                 End If
 
             ElseIf udtSetting.FlareDepth = udtSetting.HipDepth Then
+                CenterHemP.X = BSideHip.X : CenterHemP.Y = BSideHip.Y
                 dpP1.X = BSideHip.X : dpP1.Y = BSideHip.Y + 0.25
                 AddArcBP(BSideWaist, dpP1, BSideHip)
                 dpP1.X = BSideHip.X : dpP1.Y = SideBackHem.Y
