@@ -163,7 +163,7 @@ Module modSheathWaistDarts
                 FSideHip.Y = -udtSetting.HipDepth
 
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = 0
 
                 FSideHip.X = FHip
