@@ -1144,7 +1144,7 @@ Partial Module modSheathWaistDarts
                 FSideHip.Y = -udtSetting.HipDepth
 
             Case 1
-                FSideWaist.X = FHip + 0.75
+                FSideWaist.X = FHip - 0.75
                 FSideWaist.Y = FrontFinLength
 
                 FSideHip.X = FHip
