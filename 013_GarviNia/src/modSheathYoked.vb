@@ -524,8 +524,6 @@ Module modSheathYoked
 
 		YokeDepth = udtMeas.Cb - udtSetting.BNeckDepth - udtSetting.BYokeDepth
 
-		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
-
 		Dim centerBackNeckCenter As Point2d
 		centerBackNeckCenter.X = -gdBodyWidth
 		centerBackNeckCenter.Y = YokeDepth
@@ -557,6 +555,10 @@ Module modSheathYoked
 		Locate(BSideWaist, BArmDepth, gdFSideseamLength, BArmDepth)
 
 		BArmDepth.X = -(gdBodyWidth - BChest)
+
+		If YokeDepth < BArmDepth.Y Then YokeDepth = BArmDepth.Y + 0.25
+		centerBackNeckCenter.Y = YokeDepth
+		ShoulderLeft.Y = YokeDepth
 
 		GetExtensions(FExtension, BExtension)
 
