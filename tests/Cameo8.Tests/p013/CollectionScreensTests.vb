@@ -178,6 +178,45 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' Deco Tops' Scoop and Swoop stores as its back neck length (gdBNeckLength) half its back neckline as drawn: the
+        ''' neck curve across centre back (the first back curve with its ends level) and the lines from the neck points to it.
+        ''' </summary>
+        <Fact>
+        Public Sub DecoTops_ScoopAndSwoopStoresHalfItsBackNeckline()
+            DaywearStart.OpenForm("frmCollections")
+            DaywearStart.WatchDialogs()
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            SelectStyle("Scoop and Swoop")
+            Dim dCurve As Double = -1, dLine As Double = 0
+            Dim ptEnd As (X As Double, Y As Double)
+            For iPass = 1 To 2
+                Dim lHandle As Long
+                Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+                While bOK
+                    If CAD1.GetLayer(lHandle) = LAYER_UBACK AndAlso CAD1.GetKind(lHandle) = 8 AndAlso dCurve < 0 Then
+                        Dim cx, cy, r, s, sp As Double
+                        CAD1.GetArcData(lHandle, cx, cy, r, s, sp)
+                        Dim x1 As Double = cx + r * Math.Cos(s + sp), y1 As Double = cy + r * Math.Sin(s + sp)
+                        ptEnd = (cx + r * Math.Cos(s), cy + r * Math.Sin(s))
+                        If Math.Abs(ptEnd.Y - y1) < 0.01 AndAlso Math.Abs(ptEnd.X - x1) > 1 Then dCurve = r * Math.Abs(sp)
+                    ElseIf iPass = 2 AndAlso CAD1.GetLayer(lHandle) = LAYER_UBACK AndAlso CAD1.GetKind(lHandle) = 1 Then
+                        Dim x0, y0, x1, y1 As Double
+                        CAD1.GetPoint(lHandle, 0, x0, y0)
+                        CAD1.GetPoint(lHandle, 1, x1, y1)
+                        If Math.Min(Math.Abs(x0 - ptEnd.X) + Math.Abs(y0 - ptEnd.Y), Math.Abs(x1 - ptEnd.X) + Math.Abs(y1 - ptEnd.Y)) < 0.01 Then
+                            dLine = Math.Max(dLine, Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2))
+                        End If
+                    End If
+                    bOK = CAD1.NextValid(lHandle)
+                End While
+            Next
+            Assert.True(dCurve > 0 AndAlso dLine > 0, "no back neckline")
+            Assert.True(Math.Abs(gdBNeckLength - (dCurve + 2 * dLine) / 2) < 0.02, "back neck length " & gdBNeckLength & ", drawn " & (dCurve + 2 * dLine) / 2)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         ''' <summary>Deco Tops' Kimono Yoke with Pleats (a dolman cut on with the bodice): its Sleeve tab redrafts the garment, no Slit sleeve.</summary>
         <Fact>
         Public Sub DecoTops_TheKimonoYokeSleeveTabRedraftsTheGarmentWithNoSlitSleeve()
