@@ -130,6 +130,34 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The intersecting gathered front (dart style 18) runs its side seam from the side dart down the side, not
+        ''' across the front to the centre front waist (0, 0).
+        ''' </summary>
+        <Fact>
+        Public Sub IntersectingGatheredFront_ItsSideSeamStaysAtTheSide()
+            DaywearStart.OpenForm("frmSheaths")
+            Dim frm = My.MyProject.Forms.frmSheaths
+            Dim iFDarts As Integer = udtStyle.FDarts
+            Try
+                ClickOn(frm.optFDarts18)
+                Assert.Equal(18, udtStyle.FDarts)
+                Dim lHandle As Long
+                Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    CAD1.GetPoint(lHandle, 0, x0, y0)
+                    CAD1.GetPoint(lHandle, 1, x1, y1)
+                    Assert.False(CAD1.GetLayer(lHandle) = LAYER_UFRONT AndAlso CAD1.GetKind(lHandle) = 1 AndAlso Math.Min(x0, x1) < -1 AndAlso
+                        Math.Min(Math.Abs(x0) + Math.Abs(y0), Math.Abs(x1) + Math.Abs(y1)) < 0.01, String.Format("a front line runs ({0:F2}, {1:F2}) - ({2:F2}, {3:F2})", x0, y0, x1, y1))
+                    bOK = CAD1.NextValid(lHandle)
+                End While
+                Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+            Finally
+                ClickOn(frm.Controls.Find("optFDarts" & iFDarts, True)(0))
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
