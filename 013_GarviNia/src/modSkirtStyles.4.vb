@@ -388,9 +388,9 @@ Partial Module modSkirtStyles
             Case 3, 16
                 Select Case udtStyle.ULength
                     Case 3
-                        ' For empire length, FWaist is the sum of the two empire waist lengths,
-                        ' not a quarter of the waist circumference.
-                        FWaist = gdEmpireFWaistLength + gdEmpireBWaistLength
+                        ' For empire length, FWaist is half the sum of the two empire waist
+                        ' lengths, a quarter of the empire waist circumference.
+                        FWaist = (gdEmpireFWaistLength + gdEmpireBWaistLength) / 2
                         FinlengthAdjustment = udtSetting.FinLength + udtSetting.RaiseWaist
                     Case Else
                         FWaist = (udtMeas.WaistCir + udtSetting.WaistEase) / 4
