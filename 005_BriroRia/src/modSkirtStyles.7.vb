@@ -27,7 +27,7 @@ Partial Module modSkirtStyles
 				
 			Case 3
 				If modStructures.udtStyle.ULength = 3 Then
-					FWaist = gdEmpireFWaistLength + gdEmpireBWaistLength
+					FWaist = (gdEmpireFWaistLength + gdEmpireBWaistLength) / 2
 					dPleatLength = modStructures.udtSetting.SkirtFinLength + modStructures.udtSetting.RaiseWaist
 				Else
 					FWaist = (modStructures.udtMeas.WaistCir + modStructures.udtSetting.WaistEase) / 4
