@@ -371,9 +371,9 @@ Partial Module modSkirtStyles
         AddLineBP(dpP0, dpP1)
 
         dpP0.X = LDart1.X
-        dpP0.Y = CfWaistPt.Y
+        dpP0.Y = CbWaistPt.Y
         dpP1.X = LDart1.X 'Left folder
-        dpP1.Y = CfWaistPt.Y + Casing
+        dpP1.Y = CbWaistPt.Y + Casing
         AddLineBP(dpP0, dpP1)
 
         DrawMarkings(CbWaistPt, LDart1)
