@@ -339,7 +339,8 @@ Module modTrainStyles
         LinePt(ptCBFlare, CbHem, LegLength, DEG2RAD(-45), P0)
         Locate(ptCBFlare, P0, LegLength + udtSetting.TrainLength, P1)
 
-        Call AddLineBP(P1, ptCBTemp)
+        Call AddLineBP(ptCBTemp, ptCBFlare)
+        Call AddLineBP(ptCBFlare, P1)
 
         If udtStyle.BClosure = INVISIBLE And giGarmentType = FULLTIGHT Then
             dpP0.X = ptCBTemp.X
@@ -884,8 +885,7 @@ Module modTrainStyles
 
         Call AddArcBP(dpP0, dpP1, dpP2)
 
-        ' The filled marking sits on the base GodetHeight from the origin, below the arc's middle
-        ' point.
+        ' The filled marking sits on the base GodetHeight from the origin.
         dpP0.X = udtSetting.GodetHeight : dpP0.Y = ZERO
         Call FilledCircleMarking(dpP0)
 
