@@ -78,6 +78,14 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        <Fact>
+        Public Sub ClassicDesign_HipHuggerSkirtDropsItsWaistBy3()
+            DaywearStart.OpenForm("frmSkirts")
+            DraftLowerStyle("Hip Hugger")
+            Assert.Equal({3.0, 3.0, 3.0}, {udtSetting.CfDrop, udtSetting.CbDrop, udtSetting.SsDrop})
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         ''' <summary>The front skirt's (layer 108) lines longer than 5 up or down, 3 or more from centre front: the most any runs across.</summary>
         Private Shared Function SideSlant() As Double
             Dim dSlant As Double = 0
