@@ -118,7 +118,6 @@ Partial Module modSlackStyles
             dpP0.X = FSideHip.X
             dpP0.Y = FCrotchPt.Y
             gsPieceName = "Crotch Line"
-            If udtMeas.SeatedFigure = True Then Call modSlackStyles.DrawPantsCrotchTuck(FMidHip, FSideHip)
 
             'Draw Front Side Button Closure
             If udtStyle.LClosure = 21 Then
