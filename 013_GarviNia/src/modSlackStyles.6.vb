@@ -163,9 +163,9 @@ Partial Module modSlackStyles
         gdBWaistLength = BWaist
 
         'INPivot side seam at knee line
-        INPivotPt.X = BSideHip.X - BGrain - (BHem / 2) + udtSetting.KneeCir
+        INPivotPt.X = BSideHip.X - BGrain - (BHem / 2) - udtSetting.KneeCir
         INPivotPt.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
-        SsPivotPt.X = BSideHip.X - BGrain + (BHem / 2) - udtSetting.KneeCir
+        SsPivotPt.X = BSideHip.X - BGrain + (BHem / 2) + udtSetting.KneeCir
         SsPivotPt.Y = BSideWaist.Y - udtSetting.KneeDepth + udtSetting.SsDrop
 
         dpP1.X = BCrotchPt.X + 0.25
