@@ -83,6 +83,22 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The fitting pants' front for a seated figure carries its crotch tuck once: no curve of the front is drawn twice.</summary>
+        <Fact>
+        Public Sub FittingPants_ASeatedFigureGetsOneCrotchTuck()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnFitGarments, "frmSlopers")
+            Dim bSeated = udtMeas.SeatedFigure
+            Try
+                udtMeas.SeatedFigure = True
+                DispatcherTests.PickStyle(frm, "Fitting Pants")
+                Dim curves = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = 108 AndAlso e.Kind = 8).ToList()
+                Assert.True(curves.Count > 0 AndAlso curves.Distinct().Count() = curves.Count, "Fitting Pants front, seated figure: " & (curves.Count - curves.Distinct().Count()) & " curves drawn twice")
+            Finally
+                udtMeas.SeatedFigure = bSeated
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
