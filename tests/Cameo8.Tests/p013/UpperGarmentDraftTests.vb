@@ -95,6 +95,21 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The Yoked sheath's neckline yoke front lies in line with the front: within the front's width, its centre front where the front's is.</summary>
+        <Fact>
+        Public Sub YokedSheath_TheNecklineYokeFrontLiesInLineWithTheFront()
+            OpenFromHome(Function(w) w.btnToddlers)
+            Dim frm = My.MyProject.Forms.frmSheaths
+            DispatcherTests.PickStyle(frm, "Yoked")
+            DispatcherTests.ClickOn(frm.chkFYoke)
+            DispatcherTests.ClickOn(frm.optYokeSeam4)
+            Dim ents = DaywearStart.Entities(CAD1)
+            Dim span = Function(l As Integer) (ents.Where(Function(e) e.Layer = l).Min(Function(e) e.XLL), ents.Where(Function(e) e.Layer = l).Max(Function(e) e.XUR))
+            Dim f = span(LAYER_UFRONT), y = span(LAYER_YOKE_FRONT)
+            Assert.True(y.Item1 >= f.Item1 AndAlso Math.Abs(y.Item2 - f.Item2) < 1, "front yoke " & y.ToString() & ", front " & f.ToString())
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         <Fact>
         Public Sub PeasantSheath_TakesTheStraightHemAndDraftsAClosedFront()
             OpenFromHome(Function(w) w.btnToddlers)
