@@ -146,7 +146,7 @@ Partial Module modSleeves
             P0.Y = Cap3.Y
             Call modFunctionCalls.AddLineBP(Cap1, P0)
             ' Back Sleeve cap from Cap1 to center bicep at hem
-            BCap2 = modCalculations.LINELENGTH(Cap1, Cap3)
+            BCap2 = modCalculations.LINELENGTH(Cap1, P0)
             ' Back Sleeve Bottom Arm
             modCalculations.Locate(Cap1, P0, modLIBGlobals.gdBArmBot - BCap1, dpP0)
             modMarkings.FilledCircleMarking(dpP0)
@@ -190,7 +190,7 @@ Partial Module modSleeves
             P1.Y = Cap5.Y
             Call modFunctionCalls.AddLineBP(Cap4, P1)
             ' Front Sleeve cap from Cap4 to center wrist
-            FCap2 = modCalculations.LINELENGTH(Cap4, Cap5)
+            FCap2 = modCalculations.LINELENGTH(Cap4, P1)
             dpP1.X = FUarmPt.X - 0.25
             dpP1.Y = FUarmPt.Y
             ' Front Sleeve Bottom Arm
