@@ -639,13 +639,6 @@ Partial Module modSleeves
 			gActiveCAD.SetLayer(-1, 120)
 			gActiveCAD.SetColor(-1, colUSleeve)
 			
-			'Draw back sleeve notch
-			dpP0.X = -CapDiff
-			dpP0.Y = SlvLength
-			dpP1.X = -CapDiff
-			dpP1.Y = SlvLength - 0.25
-			DrawNotch(dpP0, dpP1)
-			
 			dpP0.X = 0
 			dpP0.Y = SlvLength
 			dpP1.X = -0.25
@@ -727,6 +720,15 @@ Partial Module modSleeves
 			
 			'Calc Cap Diff
 			CalcSleeveCapDiff(FUarmPt, BUArmPt, SlvLength, CapDiff)
+			
+			gActiveCAD.SetLayer(-1, 120)
+			gActiveCAD.SetColor(-1, colUSleeve)
+			'Draw back sleeve notch
+			dpP0.X = -CapDiff
+			dpP0.Y = SlvLength
+			dpP1.X = -CapDiff
+			dpP1.Y = SlvLength - 0.25
+			DrawNotch(dpP0, dpP1)
 			
 			gdSleeveSloperYOffset = SlvLength
 			gdBicepWidth = LINELENGTH(BUArmPt, FUarmPt)
