@@ -80,6 +80,40 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        <Fact>
+        Public Sub Sleeves_FlangeCapLengthsAreTheDrawnCap()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB08", 20)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEthnic
+            frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(2)
+            Application.DoEvents()
+            Pick(frm, "lstSleeveStyles", "Flange")
+            ' The cap of the outline (layer 119, sleeve colour): its four arcs and its two slanted lines.
+            Dim dCap As Double = 0
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                Dim r, g, b As Long
+                CAD1.GetColorRGB(lHandle, r, g, b)
+                If CAD1.GetLayer(lHandle) = 119 AndAlso Color.FromArgb(CInt(r), CInt(g), CInt(b)).ToArgb() = colSleeve.ToArgb() Then
+                    If CAD1.GetKind(lHandle) = KIND_ARC Then
+                        Dim cx, cy, dRadius, dStart, dSpan As Double
+                        CAD1.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                        dCap += dRadius * Math.Abs(dSpan)
+                    ElseIf CAD1.GetKind(lHandle) = KIND_LINE Then
+                        Dim x0, y0, x1, y1 As Double
+                        CAD1.GetPoint(lHandle, 0, x0, y0)
+                        CAD1.GetPoint(lHandle, 1, x1, y1)
+                        If Math.Abs(x1 - x0) > 0.01 AndAlso Math.Abs(y1 - y0) > 0.01 Then dCap += Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2)
+                    End If
+                End If
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Assert.InRange(gdBCapLength + gdFCapLength, dCap - 0.02, dCap + 0.02)
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
