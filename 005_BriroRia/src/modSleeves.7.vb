@@ -140,6 +140,7 @@ Partial Module modSleeves
             dpP1.Y = FUarmPt.Y
             FCap3 = LENGTHOFARC(Cap4, dpP1, FUarmPt)
             Locate(Cap4, Cap5, gdFLowerArmLength - FCap3, Cap6)
+            LocatePtArc(FUarmPt, dpP1, Cap6, gdFLowerArmLength, Cap6)
 
             a = Cap6.X - gdpFMidArm.X
             b = Cap6.Y - gdpFMidArm.Y
