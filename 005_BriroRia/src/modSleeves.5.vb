@@ -622,7 +622,7 @@ Partial Module modSleeves
 
             ' The same 3.5 rule applies on the back cap, measured from the cap top past Cap3.
             If BCap3 < 3.5 Then
-                Call LocatePtArc(cap3, cap2, cap1, 3.5 - BCap3, SeamPt1)
+                Call Locate(cap3, cap1, 3.5 - BCap3, SeamPt1)
             Else
                 dpP0.X = 0 : dpP0.Y = SlvLength
                 dpP1.X = -0.25 : dpP1.Y = SlvLength
