@@ -307,7 +307,7 @@ Module modDartCalculations
         Dim pt1 As New modStructures.Point2d
 		pt1.X = - udtSetting.DartPtHorz
 		pt1.Y = udtMeas.Cf + 2.75 - udtSetting.DartPtVert
-		If Cwd >= udtSetting.DartPtHorz Then Cwd = pt1.X - 0.125
+		If Cwd >= udtSetting.DartPtHorz Then Cwd = - pt1.X - 0.125
 		BWaistDart = GetSheathBackDartWidth()
 
 		FSideWaist.X = - (CClA - BWaist - BWaistDart)
