@@ -281,5 +281,15 @@ Namespace Global.GarviNia.Tests
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+
+        ''' <summary>Historic's Sleeveless Partlet: the back's armhole joins its shoulder to its arm depth.</summary>
+        <Fact>
+        Public Sub Historic_TheSleevelessPartletDraftsClosedPieces()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB03", 14)
+            Application.DoEvents()
+            SelectStyle("Sleeveless Partlet")
+            AssertClosedPieces(CAD1, "Sleeveless Partlet", LAYER_UBACK)
+        End Sub
     End Class
 End Namespace
