@@ -32,6 +32,24 @@ Namespace Global.GarviNia.Tests
             Next
         End Sub
 
+        ''' <summary>The Jumpsuits' pants sloper: the back has its waist line as the front has.</summary>
+        <Fact>
+        Public Sub ShowOverlay_TheJumpsuitsBackPantsSloperHasItsWaistLine()
+            DaywearStart.OpenForm("frmJumpsuits")
+            Dim tb = My.MyProject.Forms.frmJumpsuits.tbSloper
+            tb.PerformClick()
+            Application.DoEvents()
+            Try
+                Dim back = SheathOptionTests.Drawn(LAYER_SLOPER_BACK)
+                ' The waist line runs across from centre back to the side waist, level with the tops of its seams.
+                Dim dWaist As Single = back.Where(Function(e) e.Width < 1).Max(Function(e) e.Bottom)
+                Assert.True(back.Any(Function(e) e.Height < 0.01 AndAlso e.Width > 3 AndAlso e.Bottom > dWaist - 0.01), "the back sloper has no waist line")
+            Finally
+                If udtGlobal.ShowSloper Then tb.PerformClick()
+                Application.DoEvents()
+            End Try
+        End Sub
+
         <Fact>
         Public Sub Skirts_AfterTopsTheBacksHemAllowanceEndsAtCentreBack()
             For Each btn In {My.MyProject.Forms.frmWelcome.btnBlouses, My.MyProject.Forms.frmWelcome.btnSkirts}
