@@ -999,6 +999,9 @@ Module modSloperStyles
 			udtShell.FinLength = udtShell.KneeDepth
 		End If
 
+		Static dDropWaistAdj As Double, dDropWaistVal As Double
+		If dDropWaistAdj <> 0 And udtShell.LowWaist = dDropWaistVal Then udtShell.LowWaist = udtShell.LowWaist - dDropWaistAdj
+		dDropWaistAdj = 0
 		If udtShell.LowWaist = 0 Then
 			udtShell.LowWaist = udtMeas.WaistCir
 		End If
@@ -1086,10 +1089,12 @@ Module modSloperStyles
 		If FWaistLen = FWaistLenBefore And BWaistLen = BWaistLenBefore Then
 		Else
 			' Each call adds twice the change in front plus back waist seam length to
-			' udtShell.LowWaist, and the value is kept. For example, if the drops lengthen front
-			' from 7.25 to 7.35 and back from 7.25 to 7.40, LowWaist grows by (14.75 - 14.5) * 2 =
-			' 0.5. SkirtSloperBack calls this routine again and so starts from the grown value.
-			udtShell.LowWaist = udtShell.LowWaist + (FWaistLen + BWaistLen - (FWaistLenBefore + BWaistLenBefore)) * 2
+			' udtShell.LowWaist. For example, if the drops lengthen front from 7.25 to 7.35 and back
+			' from 7.25 to 7.40, LowWaist grows by (14.75 - 14.5) * 2 = 0.5. The next call takes
+			' that off first, so the front and SkirtSloperBack start from the same waist.
+			dDropWaistAdj = (FWaistLen + BWaistLen - (FWaistLenBefore + BWaistLenBefore)) * 2
+			udtShell.LowWaist = udtShell.LowWaist + dDropWaistAdj
+			dDropWaistVal = udtShell.LowWaist
 		End If
 
 	End Sub
