@@ -13,6 +13,9 @@ Partial Module modSloperStyles
         ' Fills the skirt points with the waist at y = FinLength and the hem at y = 0. Zero
         ' FinLength, LowWaist and dart positions are replaced with defaults written back into
         ' udtShell, so later routines see the defaults.
+        Static dDropWaistAdj As Double, dDropWaistVal As Double
+        If dDropWaistAdj <> 0.0# And udtShell.LowWaist = dDropWaistVal Then udtShell.LowWaist = udtShell.LowWaist - dDropWaistAdj
+        dDropWaistAdj = 0.0#
         If udtShell.LowWaist = 0.0# Then udtShell.LowWaist = udtMeas.WaistCir
         Sideseam = udtShell.FinLength
         FWaist = (udtShell.LowWaist + udtShell.WaistEase) / 4.0#
@@ -90,10 +93,13 @@ Partial Module modSloperStyles
         If FWaistLen = FWaistLenBefore And BWaistLen = BWaistLenBefore Then Exit Sub
 
         'Adjusting waist
-        udtShell.LowWaist = udtShell.LowWaist + ((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2.0#
+        dDropWaistAdj = ((FWaistLen + BWaistLen) - (FWaistLenBefore + BWaistLenBefore)) * 2.0#
+        udtShell.LowWaist = udtShell.LowWaist + dDropWaistAdj
+        dDropWaistVal = udtShell.LowWaist
         ' LowWaist was just grown by twice the change in the half waist, giving a
         ' full-circumference change. Example: front and back each 0.1 longer gives LowWaist + 0.4.
-        ' The darts are then recalculated from the new LowWaist.
+        ' The darts are then recalculated from the new LowWaist; the next call takes the growth
+        ' off first.
         CalcSloperSkirtDartUptake(FDart, BDart, SDart)
     End Sub
 
