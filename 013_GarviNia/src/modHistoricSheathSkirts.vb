@@ -273,7 +273,7 @@ Module modHistoricSheathSkirts
                     If udtStyle.WaistFit = WAIST_FIT_FITTED Then
                         If FSideWaist.x < FSideHip.x Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Abs(FSideHem.x - FSideWaist.x) < 0.1 Then
+                        ElseIf Abs(FSideHip.x - FSideWaist.x) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -285,7 +285,7 @@ Module modHistoricSheathSkirts
                     If udtStyle.WaistFit = WAIST_FIT_FITTED Then
                         If FSideWaist.x > FSideHip.x Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Abs(FSideHem.x - FSideWaist.x) < 0.1 Then
+                        ElseIf Abs(FSideHip.x - FSideWaist.x) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
