@@ -302,8 +302,8 @@ Partial Module modSheathSkirts
                             ''//Left Side
                             AddLineBP(FSideWaist, FSideHip)
                         Else
-                            ''//Check for very small interval of hemline and waist
-                            If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ''//Check for very small interval of hip and waist
+                            If Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
                             Else
                                 AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -319,8 +319,8 @@ Partial Module modSheathSkirts
                             ''//Right Side
                             AddLineBP(FSideWaist, FSideHip)
                         Else
-                            ''//Check for very small interval of hemline and waist
-                            If Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                            ''//Check for very small interval of hip and waist
+                            If Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                                 AddLineBP(FSideWaist, FSideHip)
                             Else
                                 AddArcBP(FSideWaist, dpP1, FSideHip)
