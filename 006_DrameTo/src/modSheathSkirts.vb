@@ -217,7 +217,7 @@ Module modSheathSkirts
 
                         If FSideWaist.X < FSideHip.X Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
@@ -230,7 +230,7 @@ Module modSheathSkirts
 
                         If FSideWaist.X > FSideHip.X Then
                             AddLineBP(FSideWaist, FSideHip)
-                        ElseIf Math.Abs(FSideHem.X - FSideWaist.X) < 0.1 Then
+                        ElseIf Math.Abs(FSideHip.X - FSideWaist.X) < 0.1 Then
                             AddLineBP(FSideWaist, FSideHip)
                         Else
                             AddArcBP(FSideWaist, dpP1, FSideHip)
