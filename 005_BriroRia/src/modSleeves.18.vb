@@ -108,6 +108,7 @@ Partial Module modSleeves
 			BElbowPt.X = -BElbow
 			BElbowPt.Y = ShldElbow
 
+			Wrist = udtSetting.SleeveHemCir / 2
 			BWristPt.X = -Wrist
 			BWristPt.Y = BUArmPt.Y - udtSetting.SleeveLength
 
