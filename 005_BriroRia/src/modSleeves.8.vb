@@ -142,6 +142,7 @@ Partial Module modSleeves
 			dpP1.Y = FUarmPt.Y
 			FCap3 = LENGTHOFARC(Cap4, dpP1, FUarmPt)
 			Locate(Cap4, Cap5, (gdFLowerArmLength - FCap3), Cap6)
+			LocatePtArc(FUarmPt, dpP1, Cap6, gdFLowerArmLength, Cap6)
 			
 			'find original dart angle and adjust new dart legs to match dart angle
 			dChangeX = Cap6.X - gdpFMidArm.X
