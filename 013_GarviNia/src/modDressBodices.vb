@@ -1067,16 +1067,16 @@ Module modDressBodices
             ' *** draw sideseam ***
             AddLinebp(FArmDepth, FSideWaist)
 
+            gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             If giGarmentType = 2 Then
                 ' For garment type 2, circle marks go 1 and half the seam length plus 1.25 up from
                 ' the side waist.
                 Locate(FSideWaist, FArmDepth, 1, P0)
-                Locate(FSideWaist, FArmDepth, (LINELENGTH(FArmDepth, FSideWaist) / 2) + 1.25, P1)
+                Locate(FSideWaist, FArmDepth, (gdFSideseamLength / 2) + 1.25, P1)
                 CircleMarking(P0)
                 CircleMarking(P1)
             End If
 
-            gdFSideseamLength = LINELENGTH(FArmDepth, FSideWaist)
             dpP0.X = 0
             dpP0.Y = FSideWaist.Y
             AddLinebp(dpP0, FSideWaist)

@@ -213,7 +213,6 @@ Module modSheathYoked
 
 		Dim centerBackNeckCenter As Point2d
 		centerBackNeckCenter.X = -gdBodyWidth
-		centerBackNeckCenter.Y = YokeDepth
 
 		' The back lies left of the origin with centre back at -gdBodyWidth, e.g. width 20 and
 		' BChest 9 give X -11.
@@ -526,7 +525,6 @@ Module modSheathYoked
 
 		Dim centerBackNeckCenter As Point2d
 		centerBackNeckCenter.X = -gdBodyWidth
-		centerBackNeckCenter.Y = YokeDepth
 
 		BArmDepth.X = -(gdBodyWidth - BChest)
 		BArmDepth.Y = Depth
@@ -544,7 +542,6 @@ Module modSheathYoked
 
 
 		ShoulderLeft.X = BUDartPoint.X
-		ShoulderLeft.Y = YokeDepth
 
 		WaistLeftDart.X = BUDartPoint.X - (BWDart / 2)
 		WaistLeftDart.Y = 0

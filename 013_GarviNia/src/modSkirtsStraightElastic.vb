@@ -560,7 +560,7 @@ Module modSkirtsStraightElastic
             FSideHem.Y = 0
             DrawHemline(FSideHem, CfHem)
             gdHemLength = LINELENGTH(FSideHem, CfHem)
-            gdFHemline = LINELENGTH(FSideHem, CfHem) + gdFHemlineExt
+            gdFHemline = gdHemLength + gdFHemlineExt
             If udtMeas.SeatedFigure Then
                 DrawSkirtCrotchTuck(CfWaistPt, FSideHip)
             End If

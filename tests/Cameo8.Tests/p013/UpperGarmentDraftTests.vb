@@ -148,25 +148,8 @@ Namespace Global.GarviNia.Tests
                     Assert.DoesNotContain(DaywearStart.Entities(CAD1), Function(e) e.Layer < 0)
                 Next
                 AssertClosedPieces(CAD1, "Dress skirt Gored", SkirtFront, SkirtBack)
-            Finally
-                frm.tabAll.SelectedTabPage = frm.tabStyle
-            End Try
-            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
-        End Sub
-
-        <Fact>
-        Public Sub DressSkirtTab_GoredAfterKnifePleats_CentreFrontGoreIsNarrowerThanTheFrontWaist()
-            OpenFromHome(Function(w) w.btnDresses)
-            Dim frm = My.MyProject.Forms.frmDresses
-            frm.tabAll.SelectedTabPage = frm.tabSkirt
-            Application.DoEvents()
-            Try
-                For Each sSkirt In {"Knife Pleats", "Gored"}
-                    frm.lstSkirtStyles.SelectedIndex = frm.lstSkirtStyles.FindStringExact(sSkirt)
-                    DispatcherTests.ClickOn(frm.lstSkirtStyles)
-                Next
-                ' Layer 109 is the Skirt Center Front gore, one of the three front gores across the front waist:
-                ' its level lines (waist, hem, allowance) are narrower than the whole front waist.
+                ' Gored after Knife Pleats: layer 109 is the Skirt Center Front gore, one of the three front gores
+                ' across the front waist, so its level lines (waist, hem, allowance) are narrower than the whole front waist.
                 Dim lstGore = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = 109 AndAlso e.Kind = KIND_LINE AndAlso e.YUR - e.YLL < 0.01).ToList()
                 Dim dWidth As Double = lstGore.Max(Function(e) e.XUR - e.XLL)
                 Assert.True(dWidth > 0 AndAlso dWidth < gdFStWaistLen, "centre front gore " & dWidth & " wide, front waist " & gdFStWaistLen)
