@@ -3,7 +3,7 @@ Namespace Global.Cameo8.P002Tests
     ''' <summary>
     ''' Sets Cameo8 up as its start does (My.MyApplication's Startup) from the install folder that
     ''' holds Cameo8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation mode and opens the
-    ''' evaluation notice (frmLicense1); its Continue button leads to the welcome screen. All p002
+    ''' evaluation notice (frmLicense1); its Continue button leads to the welcome screen. All Cameo8
     ''' tests run in one collection, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module Cameo8Start

@@ -127,7 +127,7 @@ Public Class UpgradeWizardTests
         Return frm
     End Function
 
-    ' Job: upgrade a v7 installation from the wizard's upgrade page
+    ' Upgrade a v7 installation from the wizard's upgrade page
     <Fact>
     Public Sub UpgradeCarriesOldInstallIntoV8()
         Dim frm = ShowUpgradePage()
@@ -168,7 +168,7 @@ Public Class UpgradeWizardTests
         Assert.True(CBool(Query(sStyles, "SELECT Upgraded FROM Settings WHERE ID = 0").Rows(0)(0)))
     End Sub
 
-    ' Job, v6: the old databases go through the format upgrade, and v6's style and chart photos move
+    ' From v6: the old databases go through the format upgrade, and v6's style and chart photos move
     <Fact>
     Public Sub UpgradeFromV6MovesPhotos()
         Dim frm = ShowUpgradePage()

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.RalvaNor.Tests
 
-    ''' <summary>Job 3's text, docker panels, grid, scale, object information, match and quick change, through the editor's tool ids.</summary>
+    ''' <summary>The editor's text, docker panels, grid, scale, object information, match and quick change, through the editor's tool ids.</summary>
     <Collection("p008")>
     Public Class LflEditTests
 
@@ -380,7 +380,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Issue 88: in converted units an arc's centre and radius are scaled like its points and length.</summary>
+        ''' <summary>In converted units an arc's centre and radius are scaled like its points and length.</summary>
         <Fact>
         Public Sub ObjectInfoScalesArcCentreAndRadius()
             LflStart.Ui(

@@ -31,7 +31,7 @@ Namespace Global.RalvaNor.Tests
             Return lShown
         End Function
 
-        ''' <summary>Issue 15: after a message box the main window can be used again.</summary>
+        ''' <summary>After a message box the main window can be used again.</summary>
         <Fact>
         Public Sub MessageBoxLeavesMainWindowEnabled()
             LflStart.Ui(
@@ -43,7 +43,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 7: in evaluation mode help printing is refused and writes nothing.</summary>
+        ''' <summary>In evaluation mode help printing is refused and writes nothing.</summary>
         <Fact>
         Public Sub HelpPrintRefusedInEvaluation()
             LflStart.Ui(
@@ -63,7 +63,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 7: a help article is saved as a .docx that reads back with its text (Save is
+        ''' A help article is saved as a .docx that reads back with its text (Save is
         ''' offered when gbReleaseMode is off).
         ''' </summary>
         <Fact>
@@ -102,7 +102,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Issue 90: in the Learning tab's Projects view the Pattern Design project lists its 15
+        ''' In the Learning tab's Projects view the Pattern Design project lists its 15
         ''' lessons, and each step opens its own lesson (13 labels, 15 prints).
         ''' </summary>
         <Fact>
@@ -130,7 +130,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 7: tech support; the ticket can't be mailed here (no connection, or the SMTP
+        ''' Tech support: the ticket can't be mailed here (no connection, or the SMTP
         ''' server can't be reached), so it is written to TechSupport.txt.
         ''' </summary>
         <Fact>
@@ -161,7 +161,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 2: in evaluation mode the editor refuses open, merge, save, save as, DXF, PNG and
+        ''' In evaluation mode the editor refuses open, merge, save, save as, DXF, PNG and
         ''' print, and the drawing is left as it was.
         ''' </summary>
         <Fact>
@@ -188,7 +188,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 2, behind the evaluation check: the merge tool's open dialog (frmOpenCAD) lists a
+        ''' Behind the evaluation check, the merge tool's open dialog (frmOpenCAD) lists a
         ''' folder's drawings; merging the demo skirt into itself doubles its objects, and the
         ''' editor is usable afterwards.
         ''' </summary>
@@ -229,7 +229,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 5: in evaluation mode the designer's Save is refused and the designer stays.</summary>
+        ''' <summary>In evaluation mode the designer's Save is refused and the designer stays.</summary>
         <Fact>
         Public Sub DesignerSaveRefusedInEvaluation()
             LflStart.Ui(
@@ -246,7 +246,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 3: Delete Invalid Objects erases a line too short to be real (under 0.15) and keeps
+        ''' Delete Invalid Objects erases a line too short to be real (under 0.15) and keeps
         ''' the drawing's own objects.
         ''' </summary>
         <Fact>
@@ -268,7 +268,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 3: trace mode stays off until a raster image is open to trace.</summary>
+        ''' <summary>Trace mode stays off until a raster image is open to trace.</summary>
         <Fact>
         Public Sub TraceModeNeedsAnImage()
             LflStart.Ui(
@@ -286,7 +286,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 6: the editor keeps its toolbar layout in Contents\Toolbars\TDRToolbarLayout.xml; a
+        ''' The editor keeps its toolbar layout in Contents\Toolbars\TDRToolbarLayout.xml; a
         ''' new editor restores it, and Settings' Reset (answered Yes) deletes it, so the next
         ''' editor has the factory toolbars.
         ''' </summary>
@@ -323,7 +323,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Issue 88: Save with an empty text height says so and changes nothing, instead of failing.</summary>
+        ''' <summary>Save with an empty text height says so and changes nothing, instead of failing.</summary>
         <Fact>
         Public Sub SettingsSaveAsksForNumericHeight()
             LflStart.Ui(
@@ -343,7 +343,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 3: a toolbar item joined to its tool id: Name and Group starts tool 1056 on the
+        ''' A toolbar item joined to its tool id: Name and Group starts tool 1056 on the
         ''' selection (ProcessCommands asks for the symbol's handle point).
         ''' </summary>
         <Fact>

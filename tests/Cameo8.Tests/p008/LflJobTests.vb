@@ -6,7 +6,7 @@ Namespace Global.RalvaNor.Tests
     <Collection("p008")>
     Public Class LflJobTests
 
-        ''' <summary>Job 1: the home screen's Women button opens the women's designer with its styles.</summary>
+        ''' <summary>The home screen's Women button opens the women's designer with its styles.</summary>
         <Fact>
         Public Sub HomeWomenButtonOpensWomensDesigner()
             LflStart.Ui(
@@ -24,7 +24,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 2: in evaluation mode the editor opens the demo skirt drawing.</summary>
+        ''' <summary>In evaluation mode the editor opens the demo skirt drawing.</summary>
         <Fact>
         Public Sub EditorOpensDemoSkirtInEvaluation()
             LflStart.Ui(
@@ -42,7 +42,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 3: erasing is undone from the undo file TrackUndo saved first.</summary>
+        ''' <summary>Erasing is undone from the undo file TrackUndo saved first.</summary>
         <Fact>
         Public Sub EraseIsUndone()
             LflStart.Ui(
@@ -68,7 +68,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 4: the docker's rotate-by-units input turns the selection about the first point by
+        ''' The docker's rotate-by-units input turns the selection about the first point by
         ''' the arc length typed, counter clockwise: 1 in at a 10 in radius is 0.1 rad.
         ''' </summary>
         <Fact>
@@ -99,7 +99,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 5: Next in the designer goes to the style's first design step, loads its choices,
+        ''' Next in the designer goes to the style's first design step, loads its choices,
         ''' and a choice is kept in the style.
         ''' </summary>
         <Fact>
@@ -123,7 +123,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 5: the men's pants walk ends at Integrated Pocket, which lists its pockets and keeps the pick.</summary>
+        ''' <summary>The men's pants walk ends at Integrated Pocket, which lists its pockets and keeps the pick.</summary>
         <Fact>
         Public Sub DesignerLastStepListsThePockets()
             LflStart.Ui(
@@ -147,7 +147,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 5: a swimsuit with a waistline and a panty style goes on from Waistline to Panty Style.</summary>
+        ''' <summary>A swimsuit with a waistline and a panty style goes on from Waistline to Panty Style.</summary>
         <Fact>
         Public Sub DesignerSwimwearWaistlineGoesOnToPantyStyle()
             LflStart.Ui(
@@ -172,7 +172,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 5: a men's shirt with facings and a hem shape shows Hem Shape after Facings and Lining.</summary>
+        ''' <summary>A men's shirt with facings and a hem shape shows Hem Shape after Facings and Lining.</summary>
         <Fact>
         Public Sub DesignerShirtFacingsGoOnToHemShape()
             LflStart.Ui(
@@ -200,7 +200,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 5: a men's yoked shirt with no yoke picked goes on from Yokes to Sleeve Style.</summary>
+        ''' <summary>A men's yoked shirt with no yoke picked goes on from Yokes to Sleeve Style.</summary>
         <Fact>
         Public Sub DesignerMensYokedShirtGoesOnToSleeveStyle()
             LflStart.Ui(
@@ -230,7 +230,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 5: a jumpsuit whose only design step is the back neckline goes on from Back
+        ''' A jumpsuit whose only design step is the back neckline goes on from Back
         ''' Neckline to Integrated Pocket.
         ''' </summary>
         <Fact>
@@ -258,7 +258,7 @@ Namespace Global.RalvaNor.Tests
         End Sub
 
         ''' <summary>
-        ''' Job 5: Print from the designer opens the print screen with the style's drawings; in
+        ''' Print from the designer opens the print screen with the style's drawings; in
         ''' evaluation mode printing the patterns prints nothing and leaves no temporary file.
         ''' </summary>
         <Fact>
@@ -283,7 +283,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 6: the text settings are saved to and read back from TDRSettings.</summary>
+        ''' <summary>The text settings are saved to and read back from TDRSettings.</summary>
         <Fact>
         Public Sub TextSettingsSavedAndLoaded()
             LflStart.Ui(
@@ -299,7 +299,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 6: the font chosen on the Settings screen is saved and read back at the next start.</summary>
+        ''' <summary>The font chosen on the Settings screen is saved and read back at the next start.</summary>
         <Fact>
         Public Sub SettingsScreenSavesFont()
             LflStart.Ui(
@@ -329,7 +329,7 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
-        ''' <summary>Job 7: a style-settings help page is built as HTML.</summary>
+        ''' <summary>A style-settings help page is built as HTML.</summary>
         <Fact>
         Public Sub SettingsHelpPageIsBuilt()
             LflStart.Ui(

@@ -3,7 +3,7 @@ Namespace Global.RalvaNor.Tests
     ''' <summary>
     ''' Sets Line for Line up as its start does (My.MyApplication's Startup), from the install folder
     ''' that holds RalvaNor.exe: no Cameo8.ini, so StartProgram leaves it in evaluation mode and
-    ''' shows frmMain with the welcome screen. Every p008 test runs in this one collection, on one
+    ''' shows frmMain with the welcome screen. Every Line for Line test runs in this one collection, on one
     ''' thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module LflStart
