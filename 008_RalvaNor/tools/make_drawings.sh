@@ -1,6 +1,6 @@
 #!/bin/sh
 # Builds MakeDrawings.exe against the engine and writes 008's drawing data into data/ (run from
-# this folder after the engine is built into $1/bin, e.g. /tmp/b_p008/).
+# this folder after the engine is built into $1/bin, e.g. /tmp/build/).
 set -e
 BIN=${1:-../../}bin
 mcs MakeDrawings.cs -r:$BIN/lorrira.dll -r:System.Windows.Forms -r:System.Drawing -out:/tmp/MakeDrawings.exe
