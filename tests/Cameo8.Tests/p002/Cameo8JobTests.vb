@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.Cameo8.P002Tests
 
     ''' <summary>One test per job of Cameo8, through the program's own code.</summary>
-    <Collection("p002")>
+    <Collection("Cameo8")>
     Public Class Cameo8JobTests
 
         <Fact>

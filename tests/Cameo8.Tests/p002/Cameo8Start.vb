@@ -71,7 +71,7 @@ Namespace Global.Cameo8.P002Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p002", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("Cameo8", DisableParallelization:=True)>
     Public Class Cameo8Collection
     End Class
 

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.RalvaNor.Tests
 
     ''' <summary>The editor's text, docker panels, grid, scale, object information, match and quick change, through the editor's tool ids.</summary>
-    <Collection("p008")>
+    <Collection("RalvaNor")>
     Public Class LflEditTests
 
         ''' <summary>Points clicked on the drawing, taken as absolute entry takes them.</summary>

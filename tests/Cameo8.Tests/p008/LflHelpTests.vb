@@ -7,7 +7,7 @@ Namespace Global.RalvaNor.Tests
     ''' print and save, tech support), each through the program's own code after its start;
     ''' message boxes are answered as a user would.
     ''' </summary>
-    <Collection("p008")>
+    <Collection("RalvaNor")>
     Public Class LflHelpTests
 
         ''' <summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.RalvaNor.Tests
 
     ''' <summary>One test per Line for Line job, each through the program's own code after its start.</summary>
-    <Collection("p008")>
+    <Collection("RalvaNor")>
     Public Class LflJobTests
 
         ''' <summary>The home screen's Women button opens the women's designer with its styles.</summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.RalvaNor.Tests
 
     ''' <summary>Rules the Line for Line jobs rest on.</summary>
-    <Collection("p008")>
+    <Collection("RalvaNor")>
     Public Class LflRuleTests
 
         ''' <summary>Rotate by units: the angle is the arc length over the radius (011's rule).</summary>

@@ -85,7 +85,7 @@ Namespace Global.RalvaNor.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p008", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("RalvaNor", DisableParallelization:=True)>
     Public Class LflCollection
     End Class
 
