@@ -101,7 +101,7 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmStyles")
             Dim frm = My.MyProject.Forms.frmStyles
             ' evaluation mode: the sheet's Save is refused
-            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick())))
             ' what Save does behind the check: the sheet into the schedule and style records
             udtGlobal.BodyType = eBodyType.Women
             frm.txtStyleNum.Text = "P002ST" : udtStyle.StyleNum = "P002ST"
@@ -112,9 +112,9 @@ Namespace Global.Cameo8.P002Tests
             SaveStyleSchedule()
             AddStyleSheet()
             ' opened again from the tree (as a double click does)
-            Cameo8Start.Answering(2, Sub() frm.btnNew.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnNew.PerformClick())
             udtStyle.StyleNum = "P002ST"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnOpen.PerformClick()))
             Assert.Equal("Wrap Dress", frm.txtStyleName.Text)
             Assert.Equal("Dresses", frm.cboGarmentType.Text)
             Assert.True(frm.chkUse3.Checked)
@@ -137,7 +137,7 @@ Namespace Global.Cameo8.P002Tests
                                      pv.Close()
                                  End Sub
             tmr.Start()
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnPrint.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnPrint.PerformClick()))
             tmr.Stop()
             Assert.True(iPages >= 1)
             DeleteStyleSheet()
@@ -177,7 +177,7 @@ Namespace Global.Cameo8.P002Tests
             Dim frm = My.MyProject.Forms.frmClients
             frm.txtFirstName.Text = "Maria" : frm.txtLastName.Text = "Santos" : frm.txtCompany.Text = "Atelier Porto"
             frm.txtCity.Text = "Porto" : frm.txtEmail.Text = "maria@atelier.pt" : frm.txtNotes.Text = "Prefers knits"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick()))
             ' each value follows its label
             Assert.Contains("Client Record:", frm.rtfEdit.Text)
             Assert.Contains("Company:" & vbTab & "Atelier Porto", frm.rtfEdit.Text)
@@ -224,17 +224,17 @@ Namespace Global.Cameo8.P002Tests
             Application.DoEvents()
             Assert.True(frm.btnApply.Enabled)
             frm.txtNumPieces.Text = "1"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSetQty.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSetQty.PerformClick()))
             frm.txtPieceName.Text = "front"
             frm.cboPiecetype.SelectedIndex = 0
             Cameo8Start.Click(frm.optBodySide2)
             frm.CAD1.SelectAll()
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnApply.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnApply.PerformClick()))
             Assert.True(frm.CAD1.FoundSymbolName("FRONT"))
             Assert.True(frm.btnSave.Enabled)
             ' evaluation mode refuses Save; what it does behind the check:
-            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternInfo).GetMethod("SavePatternSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick())))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmPatternInfo).GetMethod("SavePatternSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
             udtPatterns = New NewPattern
             LoadStyleRecord()
             LoadPatternRecord()
@@ -254,7 +254,7 @@ Namespace Global.Cameo8.P002Tests
             Dim setup = My.MyProject.Forms.frmPatternSetup
             setup.chkShowSheets0.Checked = True
             Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "P002PT")
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmPatternSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})))
             Assert.True(setup.CAD1.FoundSymbolName("FRONT"))
             Assert.Equal("FRONT", setup.tvPatterns.Nodes(0).Text)
             setup.Dispose()
@@ -273,9 +273,9 @@ Namespace Global.Cameo8.P002Tests
             IO.File.Delete(IO.Path.GetFullPath(sReports & "company_watermark.png"))
             ' what the Logo and Watermark buttons do with the picked file
             udtCompany.Logo = "company_logo.png"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() OpenPhoto(1, sReports, udtCompany.Logo, sPicked)))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() OpenPhoto(1, sReports, udtCompany.Logo, sPicked)))
             udtCompany.Watermark = "company_watermark.png"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() OpenImages(2, sReports, udtCompany.Watermark, sPicked, 50)))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() OpenImages(2, sReports, udtCompany.Watermark, sPicked, 50)))
             Using logo As Image = Image.FromFile(IO.Path.GetFullPath(sReports & "company_logo.png"))
                 Assert.Equal(240, logo.Width)
             End Using
@@ -286,7 +286,7 @@ Namespace Global.Cameo8.P002Tests
             frm.txtCompany.Text = "P002 Apparel"
             ' evaluation mode leaves Save disabled on this tab; behind it, Save stores the company record
             Assert.False(frm.btnSave.Enabled)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmSettings).GetMethod("btnSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnSave, EventArgs.Empty})))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmSettings).GetMethod("btnSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnSave, EventArgs.Empty})))
             frm.Dispose()
             udtCompany = New NewCompanyInfo
             Cameo8Start.OpenForm("frmSettings")
@@ -307,7 +307,7 @@ Namespace Global.Cameo8.P002Tests
             GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
             Assert.NotEmpty(setup.cboSizeRange.Properties.Items)
             setup.cboSizeRange.SelectedIndex = 0
-            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
             Dim frm = My.MyProject.Forms.frmSpecSheet
             Assert.True(frm.Visible)
             Assert.True(udtSpecSheet.SizeCount > 1)
@@ -339,14 +339,14 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmVendors")
             Dim fv = My.MyProject.Forms.frmVendors
             fv.lstVendors.SelectedItem = "P002 Mills"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() fv.btnOpen.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() fv.btnOpen.PerformClick()))
             Assert.Equal("Dallas", fv.txtCity.Text)
             fv.Dispose()
             ' material sheet: a double click in the tree opens the material with its stripe preview and summary
             Cameo8Start.OpenForm("frmMaterials")
             Dim fm = My.MyProject.Forms.frmMaterials
             Dim node As TreeNode = fm.tvMaterials.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "P002 GINGHAM")
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmMaterials).GetMethod("tvMaterials_NodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fm, {fm.tvMaterials, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmMaterials).GetMethod("tvMaterials_NodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fm, {fm.tvMaterials, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})))
             Assert.Equal("M9", fm.txtCode.Text)
             Assert.Equal("P002 Mills", fm.cboVendors.Text)
             Dim iLines As Integer = 0
@@ -372,7 +372,7 @@ Namespace Global.Cameo8.P002Tests
             frm.txtFirstName.Text = "Ann" : frm.txtLastName.Text = "Pzwei" : frm.txtCity.Text = "Austin"
             Dim sPdf As String = IO.Path.GetFullPath(gsSystemPath & "\Charts\Ann_Pzwei_Client.pdf")
             If IO.File.Exists(sPdf) Then IO.File.Delete(sPdf)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick()))
             Assert.StartsWith("%PDF", IO.File.ReadAllText(sPdf))
             ' a photo, as Open Picture leaves it in Charts\Photos
             Using bm As New Bitmap(60, 80)
@@ -384,7 +384,7 @@ Namespace Global.Cameo8.P002Tests
             LoadClientsListBox()
             frm.lstClients.SelectedIndex = frm.lstClients.FindString("Pzwei Ann")
             Assert.True(frm.lstClients.SelectedIndex >= 0)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnOpen.PerformClick()))
             Assert.Equal("Austin", frm.txtCity.Text)
             Assert.NotNull(frm.picPhoto.Image)
             frm.Dispose()
@@ -398,13 +398,13 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.Click(setup.optSpecSheet2)
             Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
             GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
-            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
             Dim frm = My.MyProject.Forms.frmCosting
             Assert.True(frm.Visible)
-            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick())))
+            Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick())))
             ' what Save does behind the check
             frm.txtIDLabor.Text = "10" : frm.txtIDCosts.Text = "20" : frm.txtMargin.Text = "35"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmCosting).GetMethod("SaveCostSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmCosting).GetMethod("SaveCostSheet", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)))
             Assert.True(CheckForCostSheetName())
             Dim sFile As String = ""
             GetDOCXPath("Costing", sFile)
@@ -440,7 +440,7 @@ Namespace Global.Cameo8.P002Tests
             ' its pattern sheet, tags, rules and nest
             Dim files = {"Base", "Tags", "Rules", "Nests"}.Zip({".gst", ".tag", ".rul", ".grd"}, Function(d, x) IO.Path.GetFullPath(gsSystemPath & "\Styles\Patterns\" & d & "\Women\P002DEL" & x)).ToList()
             files.ForEach(Sub(f) IO.File.WriteAllText(f, ""))
-            Cameo8Start.Answering(2, Sub() frm.btnDelete.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnDelete.PerformClick())
             Assert.All(files, Sub(f) Assert.False(IO.File.Exists(f)))
             frm.Close()
         End Sub
@@ -451,17 +451,17 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmSpecs")
             My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
-            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Chest", "Waist", "Hip"}
-            Assert.Empty(Cameo8Start.Answering(0, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
             ' Next on its name, Yes to edit it
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
-            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             Assert.Equal({"Chest", "Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
-            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick())
             My.MyProject.Forms.frmSpecTemplateSetup.Close()
         End Sub
 
@@ -471,16 +471,16 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmSpecs")
             My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
-            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Waist", "Hip"}
-            Assert.Empty(Cameo8Start.Answering(0, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
-            Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             Assert.Equal({"Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
             My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
-            Assert.Empty(Cameo8Start.Answering(2, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick()).Skip(1))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick()).Skip(1))
             My.MyProject.Forms.frmSpecTemplateSetup.Close()
         End Sub
 
@@ -515,7 +515,7 @@ Namespace Global.Cameo8.P002Tests
             ' evaluation mode leaves the button disabled; behind it no mail server is reachable, so
             ' the request is written to activation.txt instead
             Assert.False(frm.btnEmail.Enabled)
-            Dim said = Cameo8Start.Answering(0, Sub() GetType(frmModules).GetMethod("btnEmail_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnEmail, EventArgs.Empty}))
+            Dim said = Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmModules).GetMethod("btnEmail_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnEmail, EventArgs.Empty}))
             Assert.Contains("Activation via email may take up to 24 hours", said(0))
             Dim sText As String = IO.File.ReadAllText(sFile)
             Assert.Contains("Name:  Jane Doe", sText)
@@ -529,7 +529,7 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmClients")
             Dim frm = My.MyProject.Forms.frmClients
             frm.txtFirstName.Text = "Ida" : frm.txtLastName.Text = "Pvier"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick()))
             ' unticking the box writes the flag to the record at once
             frm.chkChartActive.Checked = False
             frm.Dispose()
@@ -539,9 +539,9 @@ Namespace Global.Cameo8.P002Tests
             frm.chkActive.Checked = False
             frm.lstClients.SelectedIndex = frm.lstClients.FindString("Pvier Ida")
             Assert.True(frm.lstClients.SelectedIndex >= 0)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnOpen.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnOpen.PerformClick()))
             Assert.False(frm.chkChartActive.Checked)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick()))
             udtClient.FirstName = "Ida" : udtClient.LastName = "Pvier"
             LoadClientRecord()
             Assert.False(udtClient.ChartActive)
@@ -555,7 +555,7 @@ Namespace Global.Cameo8.P002Tests
             udtVendor.VendorName = "P002 Weavers"
             If CheckForVendorRecord() Then DeleteVendorRecord()
             fv.txtVendorName.Text = "P002 Weavers" : fv.txtAccountNum.Text = "A-77" : fv.txtCity.Text = "Lyon"
-            Assert.Empty(Cameo8Start.Answering(0, Sub() fv.btnSave.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() fv.btnSave.PerformClick()))
             Assert.True(CheckForVendorRecord())
             ' the new vendor stays on the sheet and its summary is saved under its name
             Assert.Equal("Lyon", fv.txtCity.Text)
@@ -573,7 +573,7 @@ Namespace Global.Cameo8.P002Tests
             udtPatternSpecSheet.EditFlag = False
             Dim frm = My.MyProject.Forms.frmPatternSpecSheet
             frm.MdiParent = My.MyProject.Forms.frmMain
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.Show()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.Show()))
             frm.tabAll.SelectedTabPage = frm.tabTrims
             Application.DoEvents()
             ' two trims, each picked in the trims tree and added; the list shows them by name
@@ -581,12 +581,12 @@ Namespace Global.Cameo8.P002Tests
             For Each sTrim As String In {"ZIPPER", "BUTTON"}
                 fTrim.SetValue(frm, sTrim)
                 frm.txtTrimQty.Text = "2"
-                Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAddTrim.PerformClick()))
+                Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnAddTrim.PerformClick()))
             Next
             Assert.Equal("BUTTON", frm.lvwTrims.Items(0).Text)
             ' the zipper is deleted from the list, and from what Save writes
             frm.lvwTrims.Items(1).Selected = True
-            Cameo8Start.Answering(2, Sub() frm.btnDeleteTrim.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnDeleteTrim.PerformClick())
             Assert.Equal(1, udtPatternSpecSheet.TrimCount)
             Assert.Equal("BUTTON", udtPatternSpecSheet.TrimName(0))
             frm.Dispose()
@@ -601,21 +601,21 @@ Namespace Global.Cameo8.P002Tests
             Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
             GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
             setup.cboSizeRange.SelectedIndex = 0
-            Assert.Empty(Cameo8Start.Answering(0, Sub() setup.btnNext.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
             Dim frm = My.MyProject.Forms.frmSpecSheet
             Dim tbl = CType(frm.tblSpecs.DataSource, DataTable)
             Dim save As Action = Sub() GetType(frmSpecSheet).GetMethod("SaveGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
             ' two descriptions are added and saved (what Save does behind the evaluation check)
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
-            Assert.Empty(Cameo8Start.Answering(0, save))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnAdd.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnAdd.PerformClick()))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, save))
             ' the first description is deleted, then one is added
             frm.GridView1.FocusedRowHandle = 0
-            Cameo8Start.Answering(2, Sub() frm.btnDelete.PerformClick())
-            Assert.Empty(Cameo8Start.Answering(0, Sub() frm.btnAdd.PerformClick()))
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnDelete.PerformClick())
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnAdd.PerformClick()))
             Dim ids = tbl.Rows.Cast(Of DataRow).Where(Function(r) r.RowState <> DataRowState.Deleted).Select(Function(r) CInt(r("ID"))).ToList()
             Assert.Equal(ids.Count, ids.Distinct().Count())
-            Assert.Empty(Cameo8Start.Answering(0, save))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, save))
             frm.Dispose()
         End Sub
 
@@ -639,12 +639,12 @@ Namespace Global.Cameo8.P002Tests
             frm.Show()
             Application.DoEvents()
             frm.txtNumPieces.Text = "2"
-            Cameo8Start.Answering(0, Sub() frm.btnSetQty.PerformClick())
+            Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSetQty.PerformClick())
             ' Apply without a piece type stops at its question, after the name is written to the piece's slot
             frm.txtPieceName.Text = "back"
-            Assert.Contains("Please select a pattern type.", String.Join("", Cameo8Start.Answering(0, Sub() frm.btnApply.PerformClick())))
+            Assert.Contains("Please select a pattern type.", String.Join("", Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnApply.PerformClick())))
             ' leaving the name box to pick the type does not call the name used
-            Assert.Empty(Cameo8Start.Answering(0, Sub() GetType(frmPatternInfo).GetMethod("txtPieceName_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPieceName, EventArgs.Empty})))
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmPatternInfo).GetMethod("txtPieceName_Leave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtPieceName, EventArgs.Empty})))
             frm.Dispose()
         End Sub
 

@@ -390,8 +390,8 @@ Namespace Global.RalvaNor.Tests
                     gActiveCAD.SelectAll()
                     Dim iUnits As Integer = udtGlobal.iUnits
                     Dim dUnits As Double = udtGlobal.dUnits
-                    udtGlobal.iUnits = 1
-                    udtGlobal.dUnits = 2.54
+                    udtGlobal.iUnits = eUnits.SI
+                    udtGlobal.dUnits = IN_TO_CM
 
                     Dim f = LflStart.Forms.frmObjectInfo
                     f.Show()

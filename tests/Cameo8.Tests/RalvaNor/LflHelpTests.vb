@@ -37,7 +37,7 @@ Namespace Global.RalvaNor.Tests
             LflStart.Ui(
                 Sub()
                     LflStart.Forms.frmMain.Show()
-                    Dim lShown = RunAnsweringDialogs(Sub() CustomBox("p008 box", 1))
+                    Dim lShown = RunAnsweringDialogs(Sub() CustomBox("p008 box", CustomBoxStyle.ButtonsOK))
                     Assert.Equal({"p008 box"}, lShown)
                     Assert.True(LflStart.Forms.frmMain.Enabled)
                 End Sub)
