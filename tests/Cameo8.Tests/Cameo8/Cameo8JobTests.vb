@@ -104,7 +104,7 @@ Namespace Global.Cameo8.P002Tests
             Assert.Contains("evaluation mode", String.Join("", Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick())))
             ' what Save does behind the check: the sheet into the schedule and style records
             udtGlobal.BodyType = eBodyType.Women
-            frm.txtStyleNum.Text = "P002ST" : udtStyle.StyleNum = "P002ST"
+            frm.txtStyleNum.Text = "TESTST" : udtStyle.StyleNum = "TESTST"
             frm.txtStyleName.Text = "Wrap Dress" : frm.txtDescription.Text = "Test style"
             udtStyle.sGarmentType = "Dresses" : udtStyle.Season = "Fall"
             udtStyle.ColorPaletteName = "" : udtStyle.Schedule = True
@@ -113,18 +113,18 @@ Namespace Global.Cameo8.P002Tests
             AddStyleSheet()
             ' opened again from the tree (as a double click does)
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnNew.PerformClick())
-            udtStyle.StyleNum = "P002ST"
+            udtStyle.StyleNum = "TESTST"
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnOpen.PerformClick()))
             Assert.Equal("Wrap Dress", frm.txtStyleName.Text)
             Assert.Equal("Dresses", frm.cboGarmentType.Text)
             Assert.True(frm.chkUse3.Checked)
             Assert.Equal("Ann", frm.txtBy3.Text)
             ' the style summary document
-            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_Style.docx")
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "test_Style.docx")
             PrintStyleRecordRTF(sFile)
             Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
             Assert.True(srv.LoadDocument(sFile, DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
-            Assert.Contains("P002ST", srv.Text)
+            Assert.Contains("TESTST", srv.Text)
             Assert.Contains("Wrap Dress", srv.Text)
             ' Print (once saved; evaluation mode refuses the Save): the style document in the print preview
             GetType(frmStyles).GetField("bStyleSaved", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(frm, True)
@@ -149,9 +149,9 @@ Namespace Global.Cameo8.P002Tests
         <Fact>
         Public Sub Colors_PaletteIsSavedLoadedAndDeleted()
             Cameo8Start.Start()
-            udtColor.Name = "P002 Test Palette"
+            udtColor.Name = "Test Palette"
             If CheckForColorName() Then DeleteColorPalette()
-            udtColor.Name = "P002 Test Palette"
+            udtColor.Name = "Test Palette"
             udtColor.NumColors = 2
             ReDim udtColor.Color(10) : ReDim udtColor.ColorCode(10) : ReDim udtColor.ColorName(10)
             udtColor.Color(0) = Color.Red : udtColor.ColorCode(0) = "R9" : udtColor.ColorName(0) = "Cherry"
@@ -165,7 +165,7 @@ Namespace Global.Cameo8.P002Tests
             Assert.Equal(Color.Navy.ToArgb(), udtColor.Color(1).ToArgb())
             Assert.Equal("Cherry", udtColor.ColorName(0))
             DeleteColorPalette()
-            udtColor.Name = "P002 Test Palette"
+            udtColor.Name = "Test Palette"
             Assert.False(CheckForColorName())
         End Sub
 
@@ -194,24 +194,24 @@ Namespace Global.Cameo8.P002Tests
             udtGlobal.PatternType = PatternTypeNum.Base
             GetPatternFilePath()
             IO.Directory.CreateDirectory(IO.Path.GetFullPath(gsFilePath))
-            IO.File.WriteAllText(IO.Path.GetFullPath(gsFilePath & "P002Base" & gsFileExt), "LAS")
-            Assert.Contains("P002Base", frmPatternSelect.GetBasePatterns())
-            Assert.True(frmPatternSelect.CopyPatternToStyle("P002Base", "P002STYLE"))
-            Assert.True(IO.File.Exists(IO.Path.GetFullPath(gsFilePath & "P002STYLE" & gsFileExt)))
-            Assert.False(frmPatternSelect.CopyPatternToStyle("NoSuchPattern", "P002STYLE"))
-            IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "P002Base" & gsFileExt))
-            IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "P002STYLE" & gsFileExt))
+            IO.File.WriteAllText(IO.Path.GetFullPath(gsFilePath & "TESTBase" & gsFileExt), "LAS")
+            Assert.Contains("TESTBase", frmPatternSelect.GetBasePatterns())
+            Assert.True(frmPatternSelect.CopyPatternToStyle("TESTBase", "TESTSTYLE"))
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(gsFilePath & "TESTSTYLE" & gsFileExt)))
+            Assert.False(frmPatternSelect.CopyPatternToStyle("NoSuchPattern", "TESTSTYLE"))
+            IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "TESTBase" & gsFileExt))
+            IO.File.Delete(IO.Path.GetFullPath(gsFilePath & "TESTSTYLE" & gsFileExt))
         End Sub
 
         <Fact>
         Public Sub PatternInfo_PieceIsNamedAsSymbolAndSavedWithTheStyle()
             Cameo8Start.Start()
             udtGlobal.BodyType = eBodyType.Women
-            udtStyle = New NewStyle With {.StyleNum = "P002PT", .StyleName = "Pattern Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
+            udtStyle = New NewStyle With {.StyleNum = "TESTPT", .StyleName = "Pattern Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
             If Not CheckForStyleRecord() Then SaveStyleRecord()
             udtGlobal.PatternType = 1
             GetPatternFilePath()
-            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "P002PT" & gsFileExt)
+            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "TESTPT" & gsFileExt)
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sLas))
             ' the style's drawing as the base pattern copy leaves it: a notch symbol and the outline
             Dim cad As New CADControl With {.Size = New Size(400, 300)}
@@ -247,13 +247,13 @@ Namespace Global.Cameo8.P002Tests
             Assert.True(saved.FoundSymbolName("FRONT"))
             Dim sImagePath As String = ""
             GetReportsFilePath("Patterns", udtFilePaths.ReportCurrPath, sImagePath)
-            Assert.True(IO.File.Exists(IO.Path.GetFullPath(sImagePath & "P002PT_Pattern.png")))
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(sImagePath & "TESTPT_Pattern.png")))
             frm.Dispose()
             ' the pattern sheet set-up previews the saved pattern and its pieces
             Cameo8Start.OpenForm("frmPatterns")
             Dim setup = My.MyProject.Forms.frmPatternSetup
             setup.chkShowSheets0.Checked = True
-            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "P002PT")
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "TESTPT")
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmPatternSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})))
             Assert.True(setup.CAD1.FoundSymbolName("FRONT"))
             Assert.Equal("FRONT", setup.tvPatterns.Nodes(0).Text)
@@ -264,7 +264,7 @@ Namespace Global.Cameo8.P002Tests
         Public Sub Settings_CompanyLogoAndWatermarkAreCopiedSavedAndShownAgain()
             Cameo8Start.OpenForm("frmSettings")
             Dim frm = My.MyProject.Forms.frmSettings
-            Dim sPicked As String = IO.Path.Combine(IO.Path.GetTempPath(), "p002_logo.png")
+            Dim sPicked As String = IO.Path.Combine(IO.Path.GetTempPath(), "test_logo.png")
             Using bm As New Bitmap(480, 120)
                 bm.Save(sPicked, Imaging.ImageFormat.Png)
             End Using
@@ -283,7 +283,7 @@ Namespace Global.Cameo8.P002Tests
             ' Save on the company tab, then the screen opened again shows both
             frm.tabAll.SelectedTabPage = frm.tabCompany
             Assert.Same(frm.tabCompany, frm.tabAll.SelectedTabPage)
-            frm.txtCompany.Text = "P002 Apparel"
+            frm.txtCompany.Text = "Test Apparel"
             ' evaluation mode leaves Save disabled on this tab; behind it, Save stores the company record
             Assert.False(frm.btnSave.Enabled)
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmSettings).GetMethod("btnSave_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.btnSave, EventArgs.Empty})))
@@ -291,7 +291,7 @@ Namespace Global.Cameo8.P002Tests
             udtCompany = New NewCompanyInfo
             Cameo8Start.OpenForm("frmSettings")
             frm = My.MyProject.Forms.frmSettings
-            Assert.Equal("P002 Apparel", frm.txtCompany.Text)
+            Assert.Equal("Test Apparel", frm.txtCompany.Text)
             Assert.NotNull(frm.picLogo.Image)
             Assert.NotNull(frm.picWatermark.Image)
             frm.Dispose()
@@ -330,25 +330,25 @@ Namespace Global.Cameo8.P002Tests
         Public Sub Materials_VendorAndStripedMaterialOpenWithPreviewAndSummary()
             Cameo8Start.Start()
             ' the vendor and the material as the sheets' Save stores them (evaluation mode refuses Save itself)
-            udtVendor = New NewVendor With {.VendorName = "P002 Mills", .City = "Dallas", .Telephone = "555-0101", .VendorActive = True, .DateEntered = "03/01/2025"}
+            udtVendor = New NewVendor With {.VendorName = "Test Mills", .City = "Dallas", .Telephone = "555-0101", .VendorActive = True, .DateEntered = "03/01/2025"}
             If CheckForVendorRecord() Then UpdateVendorRecord() Else SaveVendorRecord()
-            udtMaterial = New NewMaterial With {.Active = True, .Type = "Material", .Code = "M9", .Name = "P002 Gingham", .Group = "Cottons",
-                                                .Width = 45, .VendorName = "P002 Mills", .StripePlaidName = "Gingham", .Price = 6.5, .Units = "Yards"}
+            udtMaterial = New NewMaterial With {.Active = True, .Type = "Material", .Code = "M9", .Name = "Test Gingham", .Group = "Cottons",
+                                                .Width = 45, .VendorName = "Test Mills", .StripePlaidName = "Gingham", .Price = 6.5, .Units = "Yards"}
             If CheckForMaterialsRecord() Then UpdateMaterialsRecord() Else SaveMaterialsRecord()
             ' vendor sheet: Open shows the record
             Cameo8Start.OpenForm("frmVendors")
             Dim fv = My.MyProject.Forms.frmVendors
-            fv.lstVendors.SelectedItem = "P002 Mills"
+            fv.lstVendors.SelectedItem = "Test Mills"
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() fv.btnOpen.PerformClick()))
             Assert.Equal("Dallas", fv.txtCity.Text)
             fv.Dispose()
             ' material sheet: a double click in the tree opens the material with its stripe preview and summary
             Cameo8Start.OpenForm("frmMaterials")
             Dim fm = My.MyProject.Forms.frmMaterials
-            Dim node As TreeNode = fm.tvMaterials.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "P002 GINGHAM")
+            Dim node As TreeNode = fm.tvMaterials.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = "TEST GINGHAM")
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() GetType(frmMaterials).GetMethod("tvMaterials_NodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fm, {fm.tvMaterials, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 2, 0, 0)})))
             Assert.Equal("M9", fm.txtCode.Text)
-            Assert.Equal("P002 Mills", fm.cboVendors.Text)
+            Assert.Equal("Test Mills", fm.cboVendors.Text)
             Dim iLines As Integer = 0
             Dim h As Long
             Dim bMore As Boolean = fm.CADStripes.First(h)
@@ -361,7 +361,7 @@ Namespace Global.Cameo8.P002Tests
             GetDOCXPath("Material", sFile)
             Dim srv As New DevExpress.XtraRichEdit.RichEditDocumentServer
             Assert.True(srv.LoadDocument(IO.Path.GetFullPath(sFile), DevExpress.XtraRichEdit.DocumentFormat.OpenXml))
-            Assert.Contains("P002 Gingham", srv.Text)
+            Assert.Contains("Test Gingham", srv.Text)
             fm.Dispose()
         End Sub
 
@@ -436,9 +436,9 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.OpenForm("frmStyles")
             Dim frm = My.MyProject.Forms.frmStyles
             udtGlobal.BodyType = eBodyType.Women
-            frm.txtStyleNum.Text = "P002DEL" : udtStyle.StyleNum = "P002DEL"
+            frm.txtStyleNum.Text = "TESTDEL" : udtStyle.StyleNum = "TESTDEL"
             ' its pattern sheet, tags, rules and nest
-            Dim files = {"Base", "Tags", "Rules", "Nests"}.Zip({".gst", ".tag", ".rul", ".grd"}, Function(d, x) IO.Path.GetFullPath(gsSystemPath & "\Styles\Patterns\" & d & "\Women\P002DEL" & x)).ToList()
+            Dim files = {"Base", "Tags", "Rules", "Nests"}.Zip({".gst", ".tag", ".rul", ".grd"}, Function(d, x) IO.Path.GetFullPath(gsSystemPath & "\Styles\Patterns\" & d & "\Women\TESTDEL" & x)).ToList()
             files.ForEach(Sub(f) IO.File.WriteAllText(f, ""))
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() frm.btnDelete.PerformClick())
             Assert.All(files, Sub(f) Assert.False(IO.File.Exists(f)))
@@ -450,17 +450,17 @@ Namespace Global.Cameo8.P002Tests
             ' Spec Sheets, Templates: a new template's lines, saved, are there when it is opened again
             Cameo8Start.OpenForm("frmSpecs")
             My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test_Blouse_Basic"
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Chest", "Waist", "Hip"}
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
             ' Next on its name, Yes to edit it
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test_Blouse_Basic"
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             Assert.Equal({"Chest", "Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002_Blouse_Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test_Blouse_Basic"
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick())
             My.MyProject.Forms.frmSpecTemplateSetup.Close()
         End Sub
@@ -470,16 +470,16 @@ Namespace Global.Cameo8.P002Tests
             ' a template name may hold a space (letters, digits, underscores and spaces pass the name check)
             Cameo8Start.OpenForm("frmSpecs")
             My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test Skirt Basic"
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Waist", "Hip"}
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test Skirt Basic"
             Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
             Assert.Equal({"Waist", "Hip"}, My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines)
             My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
-            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "P002 Skirt Basic"
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test Skirt Basic"
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick()).Skip(1))
             My.MyProject.Forms.frmSpecTemplateSetup.Close()
         End Sub
@@ -552,14 +552,14 @@ Namespace Global.Cameo8.P002Tests
         Public Sub Vendors_NewVendorIsSavedWithItsSummaryUnderItsName()
             Cameo8Start.OpenForm("frmVendors")
             Dim fv = My.MyProject.Forms.frmVendors
-            udtVendor.VendorName = "P002 Weavers"
+            udtVendor.VendorName = "Test Weavers"
             If CheckForVendorRecord() Then DeleteVendorRecord()
-            fv.txtVendorName.Text = "P002 Weavers" : fv.txtAccountNum.Text = "A-77" : fv.txtCity.Text = "Lyon"
+            fv.txtVendorName.Text = "Test Weavers" : fv.txtAccountNum.Text = "A-77" : fv.txtCity.Text = "Lyon"
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() fv.btnSave.PerformClick()))
             Assert.True(CheckForVendorRecord())
             ' the new vendor stays on the sheet and its summary is saved under its name
             Assert.Equal("Lyon", fv.txtCity.Text)
-            Assert.True(IO.File.Exists(IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & "P002 Weavers.docx")))
+            Assert.True(IO.File.Exists(IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & "Test Weavers.docx")))
             Assert.Contains("Lyon", fv.rtfEdit.Text)
             fv.Dispose()
         End Sub
@@ -624,11 +624,11 @@ Namespace Global.Cameo8.P002Tests
             Cameo8Start.Start()
             giPieceCounter = 0      ' as Done leaves it
             udtGlobal.BodyType = eBodyType.Women
-            udtStyle = New NewStyle With {.StyleNum = "P002PN", .StyleName = "Piece Name Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
+            udtStyle = New NewStyle With {.StyleNum = "TESTPN", .StyleName = "Piece Name Test", .sGarmentType = "Skirt", .Season = "Summer", .StyleActive = True}
             If Not CheckForStyleRecord() Then SaveStyleRecord()
             udtGlobal.PatternType = 1
             GetPatternFilePath()
-            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "P002PN" & gsFileExt)
+            Dim sLas As String = IO.Path.GetFullPath(gsFilePath & "TESTPN" & gsFileExt)
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(sLas))
             Dim cad As New CADControl With {.Size = New Size(400, 300)}
             cad.AddLine(5, 0, 5, 0.5) : cad.SelectAll() : cad.SymbolCreate("NOTCH", 5, 0) : cad.DeSelectAll()

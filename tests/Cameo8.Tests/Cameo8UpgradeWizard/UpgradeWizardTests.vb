@@ -12,7 +12,7 @@ Imports W = Cameo8UpgradeWizard
 Public Class UpgradeWizardTests
     Implements IDisposable
 
-    Private ReadOnly sRoot As String = Path.Combine(Path.GetTempPath(), "p003_" & Guid.NewGuid.ToString("N"))
+    Private ReadOnly sRoot As String = Path.Combine(Path.GetTempPath(), "UpgradeWizard_" & Guid.NewGuid.ToString("N"))
     Private ReadOnly sNew As String = Path.Combine(sRoot, "Cameo8")
     Private ReadOnly sOld As String = Path.Combine(sRoot, "Cameo7")
 

@@ -37,8 +37,8 @@ Namespace Global.RalvaNor.Tests
             LflStart.Ui(
                 Sub()
                     LflStart.Forms.frmMain.Show()
-                    Dim lShown = RunAnsweringDialogs(Sub() CustomBox("p008 box", CustomBoxStyle.ButtonsOK))
-                    Assert.Equal({"p008 box"}, lShown)
+                    Dim lShown = RunAnsweringDialogs(Sub() CustomBox("Test box", CustomBoxStyle.ButtonsOK))
+                    Assert.Equal({"Test box"}, lShown)
                     Assert.True(LflStart.Forms.frmMain.Enabled)
                 End Sub)
         End Sub

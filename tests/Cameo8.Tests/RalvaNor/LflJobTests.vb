@@ -334,7 +334,7 @@ Namespace Global.RalvaNor.Tests
         Public Sub SettingsHelpPageIsBuilt()
             LflStart.Ui(
                 Sub()
-                    gsSettingsHelpHTML = IO.Path.Combine(IO.Path.GetTempPath(), "p008_settings_help.html")
+                    gsSettingsHelpHTML = IO.Path.Combine(IO.Path.GetTempPath(), "lfl_settings_help.html")
                     GenerateSettingsHTML("Back Vent Height")
                     Dim sPage As String = IO.File.ReadAllText(gsSettingsHelpHTML)
                     Assert.Contains("Back vent height specifies the height of the jacket back vent.", sPage)
