@@ -18,8 +18,7 @@ Module modColorsDB
             End While
             rdr.Close()
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
         End Try
@@ -33,8 +32,7 @@ Module modColorsDB
             cmd.Parameters.AddWithValue("@Name", If(udtColor.Name, ""))
             Return CInt(cmd.ExecuteScalar()) > 0
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
             Return False
         Finally
             cn.Close()
@@ -62,8 +60,7 @@ Module modColorsDB
             End If
             rdr.Close()
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
         End Try
@@ -105,8 +102,7 @@ Module modColorsDB
             cmd.ExecuteNonQuery()
             Return True
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
             Return False
         Finally
             cn.Close()
@@ -123,8 +119,7 @@ Module modColorsDB
             udtColor.Name = ""
             udtColor.NumColors = 0
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
         End Try

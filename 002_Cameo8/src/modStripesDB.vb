@@ -27,8 +27,7 @@ Module modStripesDB
             End If
             rdr.Close()
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
         End Try
@@ -54,8 +53,7 @@ Module modStripesDB
             cmd.Parameters.AddWithValue("@LengthColors", JoinColors(udtStripe.LengthColor, udtStripe.NumHorzStripes))
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             cn.Close()
         End Try
@@ -85,8 +83,7 @@ Module modStripesDB
             gActiveCAD.ZoomAllTool()
             gActiveCAD.RedrawTool()
         Catch ex As Exception
-            Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(sProcedureName, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
         End Try
     End Sub
 

@@ -40,8 +40,7 @@ Partial Class MyApplication
 			StartProgram()
 
 		Catch ex As Exception
-			Dim sProcedureName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
-			GeneralError(sProcedureName, ex)
+			GeneralError(System.Reflection.MethodBase.GetCurrentMethod.Name, ex)
 			e.Cancel = True
 		End Try
 

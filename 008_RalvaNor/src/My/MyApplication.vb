@@ -32,8 +32,7 @@ Namespace My
 
                 StartProgram()
             Catch ex As Exception
-                Dim strProcName As String = System.Reflection.MethodBase.GetCurrentMethod().Name
-                GeneralErrorNoDialog(strProcName, ex)
+                GeneralErrorNoDialog(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
             End Try
         End Sub
 
