@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>
-    ''' The classic screens' component lists and style tabs (issue 26), each through the screen's own
+    ''' The classic screens' component lists and style tabs, each through the screen's own
     ''' handlers as a user picks it; the garment type numbers the screens set; toddler charts.
     ''' </summary>
     <Collection("p005")>

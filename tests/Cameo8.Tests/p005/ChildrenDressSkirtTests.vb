@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>
-    ''' The Dresses' Gored skirt (issue 86): past the centre back gore, the second back gore seam lies halfway
+    ''' The Dresses' Gored skirt: past the centre back gore, the second back gore seam lies halfway
     ''' between the first and the side seam, so the side back and side gores (layers 113, 114) are as wide as each
     ''' other, as the front's side front and side gores (109, 110) are.
     ''' </summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>
-    ''' Issue 61: the toddler and infant tabs and boxes through their screens' own routines, the jumpsuits' leg and the
+    ''' The toddler and infant tabs and boxes through their screens' own routines, the jumpsuits' leg and the
     ''' skirts' A-Line numbers, the skirts' hidden dart button 0, and Defaults → Done back to the style's buttons.
     ''' </summary>
     Partial Public Class ChildrenOptionNumberTests

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>
-    ''' The option numbers the screens' buttons and lists give (issue 51): the front closures the style resets set, the
+    ''' The option numbers the screens' buttons and lists give: the front closures the style resets set, the
     ''' dress skirt styles and circle types the skirt tab drafts, the sleeve cuffs the cuff list offers, the toddler raglan
     ''' sleeve; each through the screen's own handlers as a user picks it.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.BriroRia.Tests
 
-    ''' <summary>The summary's settings tables (issue 86): each starts on its first row and keeps every row it writes.</summary>
+    ''' <summary>The summary's settings tables: each starts on its first row and keeps every row it writes.</summary>
     <Collection("p005")>
     Public Class ChildrenSummaryTableTests
 

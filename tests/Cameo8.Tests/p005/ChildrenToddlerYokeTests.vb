@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.BriroRia.Tests
 
-    ''' <summary>The Toddlers' skirt yokes (issue 86), through the screen's own handlers as a user picks them.</summary>
+    ''' <summary>The Toddlers' skirt yokes, through the screen's own handlers as a user picks them.</summary>
     <Collection("p005")>
     Public Class ChildrenToddlerYokeTests
 

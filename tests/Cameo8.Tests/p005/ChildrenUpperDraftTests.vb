@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>
-    ''' The upper garments draft whole pieces (issue 27): the front (layer 100) and back (104) are closed
+    ''' The upper garments draft whole pieces: the front (layer 100) and back (104) are closed
     ''' outlines (shoulder, armhole, side seam, hem and neckline meet end to end, no curve a circle) and the
     ''' armhole lengths the drafts work out lie within the chart's plausible values and grow with a bigger chart.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.BriroRia.Tests
 
-    ''' <summary>Infant styles picked on the infants' screen draft what the screen shows (issue 86).</summary>
+    ''' <summary>Infant styles picked on the infants' screen draft what the screen shows.</summary>
     <Collection("p005")>
     Public Class InfantDraftTests
 
