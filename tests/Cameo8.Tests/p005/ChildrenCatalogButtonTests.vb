@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The catalogue's photo, print summary, reprint and report buttons, in evaluation mode (the
     ''' refusals the code gives), and the work behind each check called as the button calls it.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenCatalogButtonTests
 
         Private Shared Function OpenCatalog() As frmCatalog

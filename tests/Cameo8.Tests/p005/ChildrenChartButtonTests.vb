@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>The measurement chart screen's New, Open, Delete and photo buttons.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenChartButtonTests
 
         ''' <summary>

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The Overarm Seam sleeve (CoatSleeve) works its finished wrist (gdFinWrist, which the cuffs and the slash and
     ''' placket marks take) from its own wrist points: the same whichever sleeve the user drafted before it.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenCoatSleeveTests
 
         ''' <summary>Picks an item of a screen's list as the user clicks it.</summary>

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The neck edges of the Tops' collars, picked as the user picks them: each is as long as the
     ''' neckline it is sewn to, and its centre-front notch stands on it at centre front.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenCollarNeckTests
 
         Private Shared Sub OnClick(ByVal c As Control)

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The classic screens' component lists and style tabs, each through the screen's own
     ''' handlers as a user picks it; the garment type numbers the screens set; toddler charts.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenComponentTests
 
         ''' <summary>Picks an item of a screen's list as the user clicks it.</summary>

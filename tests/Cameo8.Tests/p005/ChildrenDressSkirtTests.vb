@@ -7,7 +7,7 @@ Namespace Global.BriroRia.Tests
     ''' between the first and the side seam, so the side back and side gores (layers 113, 114) are as wide as each
     ''' other, as the front's side front and side gores (109, 110) are.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenDressSkirtTests
 
         ''' <summary>How wide the lines of a layer reach across (a straight gore's width, at no seam allowance).</summary>

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The save, print, catalogue, full-screen and help jobs, walked as from the garment screen's
     ''' toolbar in evaluation mode (message boxes answered by ChildrenStart).
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenToolbarJobTests
 
         <Fact>

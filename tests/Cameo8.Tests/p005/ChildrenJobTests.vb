@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>One test per job of the Children's Library, through the program's own code.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenJobTests
 
         <Fact>

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The chart screen's measurement help: the page a measurement box writes as it is entered opens
     ''' its cells only inside rows, and the bust point box's page is headed with that measurement.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenMeasureHelpTests
 
         ''' <summary>Enters the box as the user tabs into it and gives the help page it writes.</summary>

@@ -7,7 +7,7 @@ Namespace Global.BriroRia.Tests
     ''' dress skirt styles and circle types the skirt tab drafts, the sleeve cuffs the cuff list offers, the toddler raglan
     ''' sleeve; each through the screen's own handlers as a user picks it.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenOptionNumberTests
 
         Private Shared Sub Click(c As Control)

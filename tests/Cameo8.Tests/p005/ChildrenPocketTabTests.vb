@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The lower pocket buttons of the pocket tab follow the style picked before it, through the screens' own handlers:
     ''' a button a style blocks is switched off and its pocket dropped, and switched on again by a style that allows it.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenPocketTabTests
 
         Private Shared Sub Click(c As Control)

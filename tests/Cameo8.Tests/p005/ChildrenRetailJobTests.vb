@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' The jobs that lie behind the licence check (save and save-next, printing the summary, deleting
     ''' a chart), begun behind it as the existing tests do, and the full screen's import dialog.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenRetailJobTests
 
         ''' <summary>Closes the modal print preview the action opens and gives its page count.</summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>Rules the jobs rest on: units, garment-type names, design defaults records.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenRuleTests
 
         <Fact>

@@ -6,7 +6,7 @@ Namespace Global.BriroRia.Tests
     ''' Each garment screen the welcome screen opens drafts its first style into CAD1, and the
     ''' measurement screen's toolbar (save refused in evaluation, chart report) as a user clicks it.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenScreenTests
 
         <Theory>

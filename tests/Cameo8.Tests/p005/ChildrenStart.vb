@@ -3,7 +3,7 @@ Namespace Global.BriroRia.Tests
     ''' <summary>
     ''' Sets the Children's Library up as its start does (My.MyApplication's Startup) from the install
     ''' folder that holds CameoVELSANIA8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation
-    ''' mode with the sample chart, frmMain and the welcome screen. All p005 tests run in one
+    ''' mode with the sample chart, frmMain and the welcome screen. All its tests run in one
     ''' collection on one thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module ChildrenStart

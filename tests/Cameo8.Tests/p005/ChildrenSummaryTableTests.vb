@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>The summary's settings tables: each starts on its first row and keeps every row it writes.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenSummaryTableTests
 
         ''' <summary>The label of each row of the document's last table.</summary>

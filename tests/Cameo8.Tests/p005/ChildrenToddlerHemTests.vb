@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>The Toddlers' hem treatment buttons, through the screen's own handlers as a user picks them.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenToddlerHemTests
 
         Private Shared Sub Click(c As Control)

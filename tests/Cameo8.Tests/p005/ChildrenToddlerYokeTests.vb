@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>The Toddlers' skirt yokes, through the screen's own handlers as a user picks them.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenToddlerYokeTests
 
         Private Shared Sub Click(c As Control)

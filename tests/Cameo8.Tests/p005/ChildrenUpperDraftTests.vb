@@ -7,7 +7,7 @@ Namespace Global.BriroRia.Tests
     ''' outlines (shoulder, armhole, side seam, hem and neckline meet end to end, no curve a circle) and the
     ''' armhole lengths the drafts work out lie within the chart's plausible values and grow with a bigger chart.
     ''' </summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class ChildrenUpperDraftTests
 
         ''' <summary>

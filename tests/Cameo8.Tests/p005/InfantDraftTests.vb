@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>Infant styles picked on the infants' screen draft what the screen shows.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class InfantDraftTests
 
         Private Shared Sub ClickItem(lst As DevExpress.XtraEditors.BaseListBoxControl, sItem As String)

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>A known piece drafted through the geometry module: the skirt sloper of the slopers screen.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class SkirtSloperDraftTests
 
         <Fact>

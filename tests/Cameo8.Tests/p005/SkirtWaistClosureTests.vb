@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BriroRia.Tests
 
     ''' <summary>The Skirts screen's waistline buttons move a closure whose button they disable to the back zipper.</summary>
-    <Collection("p005")>
+    <Collection("BriroRia")>
     Public Class SkirtWaistClosureTests
 
         <Fact>
