@@ -136,7 +136,7 @@ Namespace Global.BriroRia.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p005", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("BriroRia", DisableParallelization:=True)>
     Public Class ChildrenCollection
     End Class
 
