@@ -22,11 +22,11 @@ Namespace Global.BriroRia.Tests
         <Fact>
         Public Sub Catalog_PhotoIsOpenedResizedAndCleared()
             ChildrenStart.OpenGarmentForm("frmBlouses")
-            ChildrenStart.SaveTestStyle("p005_Photo_Top")
+            ChildrenStart.SaveTestStyle("Kids_Photo_Top")
             Dim frm = OpenCatalog()
-            frm.GetOpenStyleName("p005_Photo_Top", 2)
+            frm.GetOpenStyleName("Kids_Photo_Top", 2)
             Application.DoEvents()
-            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_photos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Kids_photos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
             IO.Directory.CreateDirectory(sDir)
             Dim sSource As String = sDir & "source.png"
             Using bm As New Drawing.Bitmap(480, 360)
@@ -34,14 +34,14 @@ Namespace Global.BriroRia.Tests
             End Using
             ' What btnOpen0 does once the file dialog returns a picture.
             ChildrenStart.Boxes.Clear()
-            OpenPhoto(1, sDir, "p005_Photo_Top_FrontView.png", sSource)
+            OpenPhoto(1, sDir, "Kids_Photo_Top_FrontView.png", sSource)
             Assert.True(frm.picFront.Image IsNot Nothing, String.Join(" | ", ChildrenStart.Boxes))
-            Assert.True(IO.File.Exists(sDir & "p005_Photo_Top_FrontView.png"))
-            Using bm As New Drawing.Bitmap(sDir & "p005_Photo_Top_FrontView.png")
+            Assert.True(IO.File.Exists(sDir & "Kids_Photo_Top_FrontView.png"))
+            Using bm As New Drawing.Bitmap(sDir & "Kids_Photo_Top_FrontView.png")
                 Assert.Equal(240, bm.Width)
                 Assert.Equal(180, bm.Height)
             End Using
-            udtStyle.FrontView = "p005_Photo_Top_FrontView.png"
+            udtStyle.FrontView = "Kids_Photo_Top_FrontView.png"
             gbUpdateStylePhoto(1) = True
             ' Update keeps the photo (file in the summaries' Photos folder and StylePhotos); the
             ' style reopened shows it again.
@@ -54,25 +54,25 @@ Namespace Global.BriroRia.Tests
                 ChildrenStart.Boxes.Clear()
                 CatalogUpdateBtn(False)
                 Application.DoEvents()
-                Assert.True(IO.File.Exists(sUpdated & "p005_Photo_Top_FrontView.png"), String.Join(" | ", ChildrenStart.Boxes))
-                frm.GetOpenStyleName("p005_Photo_Top", 2)
+                Assert.True(IO.File.Exists(sUpdated & "Kids_Photo_Top_FrontView.png"), String.Join(" | ", ChildrenStart.Boxes))
+                frm.GetOpenStyleName("Kids_Photo_Top", 2)
                 Application.DoEvents()
-                Assert.Equal("p005_Photo_Top_FrontView.png", udtStyle.FrontView)
+                Assert.Equal("Kids_Photo_Top_FrontView.png", udtStyle.FrontView)
                 Assert.True(frm.picFront.Image IsNot Nothing, String.Join(" | ", ChildrenStart.Boxes))
-                Assert.Equal({"Update p005_Photo_Top?", "This style has been updated."}, ChildrenStart.Boxes.ToArray())
+                Assert.Equal({"Update Kids_Photo_Top?", "This style has been updated."}, ChildrenStart.Boxes.ToArray())
                 Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsPhotosData)
                     cn.Open()
                     Using cmd As New System.Data.SqlServerCe.SqlCeCommand("SELECT Image1Data FROM StylePhotos WHERE StyleName = @StyleName", cn)
-                        cmd.Parameters.AddWithValue("@StyleName", "p005_Photo_Top")
+                        cmd.Parameters.AddWithValue("@StyleName", "Kids_Photo_Top")
                         Assert.IsType(Of Byte())(cmd.ExecuteScalar())
                     End Using
                 End Using
             Finally
-                IO.File.Delete(sUpdated & "p005_Photo_Top_FrontView.png")
+                IO.File.Delete(sUpdated & "Kids_Photo_Top_FrontView.png")
                 Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsPhotosData)
                     cn.Open()
                     Using cmd As New System.Data.SqlServerCe.SqlCeCommand("DELETE FROM StylePhotos WHERE StyleName = @StyleName", cn)
-                        cmd.Parameters.AddWithValue("@StyleName", "p005_Photo_Top")
+                        cmd.Parameters.AddWithValue("@StyleName", "Kids_Photo_Top")
                         cmd.ExecuteNonQuery()
                     End Using
                 End Using
@@ -84,7 +84,7 @@ Namespace Global.BriroRia.Tests
             Assert.Null(frm.picFront.Image)
             Assert.Equal(String.Empty, udtStyle.FrontView)
             IO.Directory.Delete(sDir, True)
-            udtStyle.StyleName = "p005_Photo_Top"
+            udtStyle.StyleName = "Kids_Photo_Top"
             DeleteStyleRecord()
         End Sub
 
@@ -99,7 +99,7 @@ Namespace Global.BriroRia.Tests
             Assert.Equal("frmCatalog", gsFormFlag)
             ' Past the licence check, reprint with no saved layout says so and stays.
             Dim sSaved As String = gsReprintsPath
-            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_reprints_" & Guid.NewGuid.ToString("N"))
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Kids_reprints_" & Guid.NewGuid.ToString("N"))
             IO.Directory.CreateDirectory(sDir)
             gsReprintsPath = sDir
             gbRetailMode = True
@@ -122,12 +122,12 @@ Namespace Global.BriroRia.Tests
             CatalogReportBtn()
             Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Please select a style summary to edit."))
             giGarmentType = 2
-            udtStyle.StyleName = "p005_Report_Top"
+            udtStyle.StyleName = "Kids_Report_Top"
             CatalogReportBtn()
             Application.DoEvents()
             Assert.Equal("frmReport", gsFormFlag)
-            Assert.Equal("p005_Report_Top", gsReportName)
-            Assert.EndsWith("\p005_Report_Top.docx", gsReportDocLoad)
+            Assert.Equal("Kids_Report_Top", gsReportName)
+            Assert.EndsWith("\Kids_Report_Top.docx", gsReportDocLoad)
             Assert.Equal(gsReportDocLoad, gsReportDocSave)
         End Sub
 

@@ -53,7 +53,7 @@ Namespace Global.BriroRia.Tests
         Public Sub Measurements_PhotoIsOpenedAndCleared()
             OpenCharts()
             Dim frm = My.MyProject.Forms.frmMeasure
-            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_measphotos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Kids_measphotos_" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
             IO.Directory.CreateDirectory(sDir)
             Dim sSource As String = sDir & "source.png"
             Using bm As New Drawing.Bitmap(120, 90)
@@ -61,17 +61,17 @@ Namespace Global.BriroRia.Tests
             End Using
             ' What btnOpen0 does once the file dialog returns a picture.
             ChildrenStart.Boxes.Clear()
-            OpenMeasPhoto(1, sDir, "p005_Chart_Photo1.png", sSource)
+            OpenMeasPhoto(1, sDir, "Kids_Chart_Photo1.png", sSource)
             Assert.True(frm.picPhoto1.Image IsNot Nothing, String.Join(" | ", ChildrenStart.Boxes))
-            Assert.True(IO.File.Exists(sDir & "p005_Chart_Photo1.png"))
+            Assert.True(IO.File.Exists(sDir & "Kids_Chart_Photo1.png"))
             ' The first photo button (Tag 1) clears the first photo's name and no other.
             Dim sPhoto2 As String = udtMeas.Photo2
-            udtMeas.Photo1 = "p005_Chart_Photo1.png"
-            udtMeas.Photo2 = "p005_Chart_Photo2.png"
+            udtMeas.Photo1 = "Kids_Chart_Photo1.png"
+            udtMeas.Photo2 = "Kids_Chart_Photo2.png"
             ChildrenStart.Boxes.Clear()
             MeasureClearPhotoBtns(frm.btnClear0)
             Assert.Equal(String.Empty, udtMeas.Photo1)
-            Assert.Equal("p005_Chart_Photo2.png", udtMeas.Photo2)
+            Assert.Equal("Kids_Chart_Photo2.png", udtMeas.Photo2)
             udtMeas.Photo2 = sPhoto2
             Application.DoEvents()
             Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Clear photo?"))

@@ -465,11 +465,11 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
             ClickItem(frm.lstCollarStyles, "Sport Hood")
             Assert.Equal(39, udtStyle.CollarStyle)
-            ChildrenStart.SaveTestStyle("p005_Print_Hood")
+            ChildrenStart.SaveTestStyle("Kids_Print_Hood")
             GarmentToolbars("tbPrint")
             Application.DoEvents()
             Dim lst = My.MyProject.Forms.frmStyleName
-            lst.lstStyles.SelectedItem = "p005_Print_Hood"
+            lst.lstStyles.SelectedItem = "Kids_Print_Hood"
             lst.btnOK.PerformClick()
             Application.DoEvents()
             Dim cad = My.MyProject.Forms.frmPrint.CADCollar
@@ -524,7 +524,7 @@ Namespace Global.BriroRia.Tests
         <InlineData("2 T", "btnToddlers", "frmToddlers")>
         <InlineData("12 mo", "btnInfants", "frmInfants")>
         Public Sub ToddlerAndInfantCharts_OpenTheirScreenFullSizeWithADraft(sAge As String, sButton As String, sForm As String)
-            ChildrenStart.SaveAndLoadChart("p005 Small", sAge, 21, 20, 21)
+            ChildrenStart.SaveAndLoadChart("Kids Small", sAge, 21, 20, 21)
             Try
                 Assert.True(gbToddlerChart Or gbInfantChart)
                 ChildrenStart.Boxes.Clear()
@@ -536,7 +536,7 @@ Namespace Global.BriroRia.Tests
                 Assert.Empty(ChildrenStart.Boxes)
                 frm.Close()
             Finally
-                ChildrenStart.DropChart("p005 Small")
+                ChildrenStart.DropChart("Kids Small")
             End Try
             Assert.False(gbToddlerChart Or gbInfantChart)
         End Sub

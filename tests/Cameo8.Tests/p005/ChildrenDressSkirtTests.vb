@@ -51,7 +51,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>The Toddlers' Two Piece Dress with a Gored skirt names its skirt front on the pattern, as its back.</summary>
         <Fact>
         Public Sub ToddlersGoredSkirt_TheFrontIsNamedAsTheBack()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 frm.lstMainStyles.SelectedItem = "Two Piece Dress"
@@ -73,7 +73,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 

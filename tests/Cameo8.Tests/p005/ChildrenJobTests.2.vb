@@ -23,7 +23,7 @@ Namespace Global.BriroRia.Tests
         <Fact>
         Public Sub Catalog_ASavedStyleShowsInItsGroupOpensAndDeletes()
             ChildrenStart.OpenGarmentForm("frmBlouses")
-            ChildrenStart.SaveTestStyle("p005_Test_Top")
+            ChildrenStart.SaveTestStyle("Kids_Test_Top")
             gsPrevFormLoadedFlag = gsFormFlag
             UnloadPrevFormLoaded()
             gsFormFlag = "frmCatalog"
@@ -32,14 +32,14 @@ Namespace Global.BriroRia.Tests
             Dim frm = My.MyProject.Forms.frmCatalog
             Dim grpTops = frm.navbarGarments.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).First(Function(g) g.Caption = "Tops")
             Assert.True(grpTops.Visible)
-            Assert.Contains(grpTops.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink), Function(l) l.Caption = "p005_Test_Top")
-            frm.GetOpenStyleName("p005_Test_Top", 2)
+            Assert.Contains(grpTops.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink), Function(l) l.Caption = "Kids_Test_Top")
+            frm.GetOpenStyleName("Kids_Test_Top", 2)
             Assert.Equal(2, giGarmentType)
             Assert.Same(frm.tabSummary, frm.tabAll.SelectedTabPage)
             ChildrenStart.Boxes.Clear()
             CatalogDeleteBtn()
-            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Delete style: p005_Test_Top"))
-            udtStyle.StyleName = "p005_Test_Top"
+            Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Delete style: Kids_Test_Top"))
+            udtStyle.StyleName = "Kids_Test_Top"
             Assert.False(CheckForStyleRecord())
         End Sub
 
@@ -63,13 +63,13 @@ Namespace Global.BriroRia.Tests
         <Fact>
         Public Sub Print_ListsTheSavedStylesOfTheGarmentType()
             ChildrenStart.OpenGarmentForm("frmBlouses")
-            ChildrenStart.SaveTestStyle("p005_Print_Top")
+            ChildrenStart.SaveTestStyle("Kids_Print_Top")
             GarmentToolbars("tbPrint")
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmStyleName
             Assert.True(frm.Visible)
             Assert.True(gbPrintStyle)
-            Assert.Contains("p005_Print_Top", frm.lstStyles.Items.Cast(Of Object).Select(Function(i) i.ToString))
+            Assert.Contains("Kids_Print_Top", frm.lstStyles.Items.Cast(Of Object).Select(Function(i) i.ToString))
             frm.btnCancel.PerformClick()
             Application.DoEvents()
             Assert.Equal("frmBlouses", gsFormFlag)
@@ -78,9 +78,9 @@ Namespace Global.BriroRia.Tests
             UnloadPrevFormLoaded()
             gsFormFlag = "frmCatalog"
             ShowForm()
-            My.MyProject.Forms.frmCatalog.GetOpenStyleName("p005_Print_Top", 2)
+            My.MyProject.Forms.frmCatalog.GetOpenStyleName("Kids_Print_Top", 2)
             CatalogDeleteBtn()
-            udtStyle.StyleName = "p005_Print_Top"
+            udtStyle.StyleName = "Kids_Print_Top"
             Assert.False(CheckForStyleRecord())
         End Sub
 
@@ -113,13 +113,13 @@ Namespace Global.BriroRia.Tests
             frm.Show()
             Application.DoEvents()
             Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("An internet connection was not found"))
-            frm.txtName.Text = "p005 Tester"
+            frm.txtName.Text = "Kids Tester"
             frm.txtComments.Text = "Children's Library ticket"
             frm.btnSend.PerformClick()
             Application.DoEvents()
             Assert.True(IO.File.Exists(sTicket))
             Dim sText As String = IO.File.ReadAllText(sTicket)
-            Assert.Contains("Registered Owner: p005 Tester", sText)
+            Assert.Contains("Registered Owner: Kids Tester", sText)
             Assert.Contains("Comments: Children's Library ticket", sText)
             frm.btnDone.PerformClick()
             My.MyProject.Forms.frmHelp.Close()

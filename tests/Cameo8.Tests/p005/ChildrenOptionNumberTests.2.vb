@@ -17,7 +17,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>The toddlers' Collar tab lists the toddler collars (no Nehru) and drafts the one picked; it and the Sleeve tab raise no box.</summary>
         <Fact>
         Public Sub Toddlers_TheCollarAndSleeveTabsTakeTheToddlerLists()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 ChildrenStart.Boxes.Clear()
@@ -36,14 +36,14 @@ Namespace Global.BriroRia.Tests
                 Assert.Empty(ChildrenStart.Boxes)
             Finally
                 CloseGarmentForms()
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 
         ''' <summary>The toddlers' Center Front Pleat and Shoulder Placket boxes set their fields and change the draft.</summary>
         <Fact>
         Public Sub Toddlers_TheDetailsBoxesChangeTheDraft()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 Dim iDraft As Integer = ChildrenStart.EntityCount(frm.CAD1)
@@ -58,14 +58,14 @@ Namespace Global.BriroRia.Tests
                 Assert.NotEqual(iDraft, ChildrenStart.EntityCount(frm.CAD1))
             Finally
                 CloseGarmentForms()
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 
         ''' <summary>The infants' Lapped Shoulder box sets its field and takes the placket off (SetInfantShoulderOptions).</summary>
         <Fact>
         Public Sub Infants_TheLappedShoulderBoxTakesTheShoulderOptions()
-            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            ChildrenStart.SaveAndLoadChart("Kids Baby", "12 mo", 19, 19, 19)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
                 ClickItem(frm.lstMainStyles, "Shirt")
@@ -77,7 +77,7 @@ Namespace Global.BriroRia.Tests
                 Assert.NotEqual(iDraft, ChildrenStart.EntityCount(frm.CAD1))
             Finally
                 CloseGarmentForms()
-                ChildrenStart.DropChart("p005 Baby")
+                ChildrenStart.DropChart("Kids Baby")
             End Try
         End Sub
 
@@ -161,7 +161,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>After Defaults → Done the toddler screen shows the style's Front Button, not the defaults' closure.</summary>
         <Fact>
         Public Sub Toddlers_DefaultsDoneShowsTheStylesClosure()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 Click(frm.optClosure1)
@@ -175,7 +175,7 @@ Namespace Global.BriroRia.Tests
                 Assert.True(My.MyProject.Forms.frmToddlers.optClosure1.Checked)
             Finally
                 CloseGarmentForms()
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 

@@ -120,7 +120,7 @@ Namespace Global.BriroRia.Tests
         ''' </summary>
         <Fact>
         Public Sub Toddlers_TheRaglanSleeveTabDraftsTheRaglanSleeve()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 ClickItem(frm.lstMainStyles, "Raglan")
@@ -134,7 +134,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 
@@ -144,7 +144,7 @@ Namespace Global.BriroRia.Tests
         ''' </summary>
         <Fact>
         Public Sub Toddlers_TheHemSweepAndFootiesButtonsDraftTheirPieces()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 ChildrenStart.Boxes.Clear()
@@ -166,14 +166,14 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 
         ''' <summary>The Infants' Two Piece Dress takes the Circle skirt button's skirt and the Ruffle hem button's ruffle.</summary>
         <Fact>
         Public Sub Infants_TheSkirtAndHemButtonsDraftTheirPieces()
-            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            ChildrenStart.SaveAndLoadChart("Kids Baby", "12 mo", 19, 19, 19)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
                 ChildrenStart.Boxes.Clear()
@@ -192,7 +192,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Baby")
+                ChildrenStart.DropChart("Kids Baby")
             End Try
         End Sub
 

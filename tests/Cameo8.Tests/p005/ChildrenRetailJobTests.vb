@@ -48,7 +48,7 @@ Namespace Global.BriroRia.Tests
             ChildrenStart.OpenGarmentForm("frmBlouses")
             Dim sReports As String = "", sImages As String = ""
             GetReportsFilePath("Summary", sReports, sImages)
-            Dim sPattern As String = GetFilePathForPatterns(2) & "\p005_Saved_Top.pat"
+            Dim sPattern As String = GetFilePathForPatterns(2) & "\Kids_Saved_Top.pat"
             ' The install folder of the summary's drawings (data/Styles/Summaries holds no garment folders yet).
             IO.Directory.CreateDirectory(sImages)
             gbRetailMode = True
@@ -60,18 +60,18 @@ Namespace Global.BriroRia.Tests
                 Assert.True(frm.Visible, String.Join(" | ", ChildrenStart.Boxes))
                 Assert.True(gbSaveStyle)
                 Assert.True(ChildrenStart.EntityCount(frm.CADAll) > 0)
-                frm.txtStyleName.Text = "p005 Saved Top"
-                frm.txtShortDesc.Text = "Saved by the p005 test"
+                frm.txtStyleName.Text = "Kids Saved Top"
+                frm.txtShortDesc.Text = "Saved by the test"
                 frm.btnSave.PerformClick()
                 Application.DoEvents()
                 Dim frmNext = My.MyProject.Forms.frmSaveNext
                 Assert.True(frmNext.Visible, String.Join(" | ", ChildrenStart.Boxes))
-                Assert.Equal("p005_Saved_Top", udtStyle.StyleName)
+                Assert.Equal("Kids_Saved_Top", udtStyle.StyleName)
                 Assert.True(CheckForStyleRecord())
                 Assert.True(IO.File.Exists(sPattern))
-                Assert.True(IO.File.Exists(sReports & "p005_Saved_Top.docx"))
-                Assert.True(IO.File.Exists(sReports & "p005_Saved_Top.pdf"))
-                Assert.True(IO.File.Exists(sImages & "p005_Saved_Top_Front.png"))
+                Assert.True(IO.File.Exists(sReports & "Kids_Saved_Top.docx"))
+                Assert.True(IO.File.Exists(sReports & "Kids_Saved_Top.pdf"))
+                Assert.True(IO.File.Exists(sImages & "Kids_Saved_Top_Front.png"))
                 ' Save and edit: back to the tops screen to keep designing.
                 frmNext.btnSE.PerformClick()
                 Application.DoEvents()
@@ -81,21 +81,21 @@ Namespace Global.BriroRia.Tests
             Finally
                 gbRetailMode = False
             End Try
-            DeleteInCatalog("p005_Saved_Top")
+            DeleteInCatalog("Kids_Saved_Top")
             Assert.False(IO.File.Exists(sPattern))
         End Sub
 
         <Fact>
         Public Sub Catalog_PrintSummaryShowsTheStylesSummaryInThePreview()
             ChildrenStart.OpenGarmentForm("frmBlouses")
-            ChildrenStart.SaveTestStyle("p005_Summary_Top")
+            ChildrenStart.SaveTestStyle("Kids_Summary_Top")
             gsPrevFormLoadedFlag = gsFormFlag
             UnloadPrevFormLoaded()
             gsFormFlag = "frmCatalog"
             ShowForm()
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmCatalog
-            frm.GetOpenStyleName("p005_Summary_Top", 2)
+            frm.GetOpenStyleName("Kids_Summary_Top", 2)
             Assert.True(frm.rtfSummary.Document.Range.Length > 0)
             Dim iPages As Integer
             gbRetailMode = True
@@ -106,7 +106,7 @@ Namespace Global.BriroRia.Tests
             End Try
             Assert.True(iPages >= 1)
             CatalogDeleteBtn()
-            udtStyle.StyleName = "p005_Summary_Top"
+            udtStyle.StyleName = "Kids_Summary_Top"
             Assert.False(CheckForStyleRecord())
         End Sub
 
@@ -120,13 +120,13 @@ Namespace Global.BriroRia.Tests
             Assert.Equal("Cameo_Sample_Client_Child", frm.txtChartName.Text)
             ' The sample's measurements written under a chart name of the test's own, as the chart
             ' screen's Save writes them behind the licence check.
-            udtMeas.ChartName = "p005_Delete_Chart"
+            udtMeas.ChartName = "Kids_Delete_Chart"
             If Not CheckforMeasurementRecord() Then SaveMeasurementChart()
             If Not CheckForOptionalMeasurementRecord() Then SaveOptionalMeasurementChart()
             LoadMeasurementChartListBox()
-            Assert.Contains("p005_Delete_Chart", frm.lstCharts.Items.Cast(Of Object).Select(Function(i) i.ToString))
+            Assert.Contains("Kids_Delete_Chart", frm.lstCharts.Items.Cast(Of Object).Select(Function(i) i.ToString))
             frm.lstCharts.ClearSelected()
-            frm.lstCharts.SelectedItem = "p005_Delete_Chart"
+            frm.lstCharts.SelectedItem = "Kids_Delete_Chart"
             ChildrenStart.Boxes.Clear()
             gbRetailMode = True
             Try
@@ -135,7 +135,7 @@ Namespace Global.BriroRia.Tests
                 gbRetailMode = False
             End Try
             Assert.Contains(ChildrenStart.Boxes, Function(s) s.Contains("Delete selected chart(s)?"))
-            udtMeas.ChartName = "p005_Delete_Chart"
+            udtMeas.ChartName = "Kids_Delete_Chart"
             Assert.False(CheckforMeasurementRecord())
             Assert.False(CheckForOptionalMeasurementRecord())
             Assert.Equal("", frm.txtChartName.Text)
@@ -155,10 +155,10 @@ Namespace Global.BriroRia.Tests
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmFullScreen
             Dim iBefore As Integer = ChildrenStart.EntityCount(frm.CADAll)
-            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p005_open_" & Guid.NewGuid.ToString("N"))
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Kids_open_" & Guid.NewGuid.ToString("N"))
             IO.Directory.CreateDirectory(sDir)
             Using bm As New Drawing.Bitmap(40, 30)
-                bm.Save(IO.Path.Combine(sDir, "p005_import.png"), Drawing.Imaging.ImageFormat.Png)
+                bm.Save(IO.Path.Combine(sDir, "Kids_import.png"), Drawing.Imaging.ImageFormat.Png)
             End Using
             Dim sListed As String = ""
             ' The user opens Computer, the root drive and each folder down to the file's (each
@@ -190,7 +190,7 @@ Namespace Global.BriroRia.Tests
                 tmr.Stop()
                 tmr.Dispose()
             End Try
-            Assert.Equal("p005_import.png", sListed)
+            Assert.Equal("Kids_import.png", sListed)
             Assert.Equal(sDir, udtFilePaths.LastCADOpenPath)
             Assert.True(ChildrenStart.EntityCount(frm.CADAll) > iBefore)
             IO.Directory.Delete(sDir, True)

@@ -14,7 +14,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>The Two Piece Dress keeps the Ruffle hem picked on its enabled button when its skirt style changes.</summary>
         <Fact>
         Public Sub Toddlers_TheDressKeepsItsRuffleHemAcrossASkirtChange()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 frm.lstMainStyles.SelectedItem = "Two Piece Dress"
@@ -31,7 +31,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 
@@ -41,7 +41,7 @@ Namespace Global.BriroRia.Tests
         ''' </summary>
         <Fact>
         Public Sub Toddlers_AStraightSkirtAfterAFlaredOneKeepsTheHemWidth()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 frm.lstMainStyles.SelectedItem = "Two Piece Dress"
@@ -70,7 +70,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 

@@ -14,7 +14,7 @@ Namespace Global.BriroRia.Tests
         ''' <summary>The Handkerchief yoke, like the Circle one, takes the back zipper and locks the closures.</summary>
         <Fact>
         Public Sub Toddlers_TheHandkerchiefYokeTakesTheBackZipper()
-            ChildrenStart.SaveAndLoadChart("p005 Little", "3 T", 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnToddlers"), frmToddlers)
                 frm.lstMainStyles.SelectedItem = "Skirt"
@@ -31,7 +31,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 

@@ -31,11 +31,11 @@ Namespace Global.BriroRia.Tests
         Public Sub UpperGarment_DraftsClosedBodicesWhoseArmholeFollowsTheChart(sButton As String)
             ChildrenStart.Boxes.Clear()
             Dim dSample As Double = DraftedArmhole(sButton)
-            ChildrenStart.SaveAndLoadChart("p005 Bigger", "10", 34, 30, 36)
+            ChildrenStart.SaveAndLoadChart("Kids Bigger", "10", 34, 30, 36)
             Try
                 Assert.True(DraftedArmhole(sButton) > dSample)
             Finally
-                ChildrenStart.DropChart("p005 Bigger")
+                ChildrenStart.DropChart("Kids Bigger")
             End Try
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
@@ -44,14 +44,14 @@ Namespace Global.BriroRia.Tests
         <InlineData("btnToddlers", "3 T")>
         <InlineData("btnInfants", "12 mo")>
         Public Sub ToddlerAndInfant_DraftClosedBodices(sButton As String, sAge As String)
-            ChildrenStart.SaveAndLoadChart("p005 Little", sAge, 22, 21, 22)
+            ChildrenStart.SaveAndLoadChart("Kids Little", sAge, 22, 21, 22)
             Try
                 DraftedArmhole(sButton)
             Finally
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Little")
+                ChildrenStart.DropChart("Kids Little")
             End Try
         End Sub
 

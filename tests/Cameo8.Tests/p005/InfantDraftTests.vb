@@ -32,7 +32,7 @@ Namespace Global.BriroRia.Tests
         ''' </summary>
         <Fact>
         Public Sub Infants_TheRaglanSleeveLabelGoesWithTheSleeve()
-            ChildrenStart.SaveAndLoadChart("p005 Baby", "12 mo", 19, 19, 19)
+            ChildrenStart.SaveAndLoadChart("Kids Baby", "12 mo", 19, 19, 19)
             Try
                 Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
                 ClickItem(frm.lstMainStyles, "Raglan")
@@ -42,7 +42,7 @@ Namespace Global.BriroRia.Tests
                 For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
                     If f.Name <> "frmWelcome" Then f.Close()
                 Next
-                ChildrenStart.DropChart("p005 Baby")
+                ChildrenStart.DropChart("Kids Baby")
             End Try
         End Sub
 
