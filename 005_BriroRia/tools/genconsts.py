@@ -14,7 +14,7 @@ def line(f, n):
         lines_cache[f] = open(f, encoding='utf-8-sig', errors='replace').read().split('\n')
     return lines_cache[f][n-1]
 try:
-    old = json.load(open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ''))
+    old = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json')))
 except Exception:
     old = {'roots': {}, 'bare': []}
 roots = collections.OrderedDict()   # root -> OrderedDict(member -> OrderedDict(sub))
@@ -50,7 +50,7 @@ for L in open(errfile):
         mods = roots.setdefault('#' + m.group(5), collections.OrderedDict())
         mods.setdefault(m.group(4), collections.OrderedDict())
 try:
-    old = json.load(open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ''))
+    old = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json')))
 except Exception:
     old = {'roots': {}, 'bare': []}
 import json
@@ -60,5 +60,5 @@ for k, v in old['roots'].items():
     for m, subs in v.items():
         cur[m] = list(dict.fromkeys(subs + cur.get(m, [])))
 json_out['bare'] = list(dict.fromkeys(old['bare'] + json_out['bare']))
-json.dump(json_out, open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + '', 'w'), indent=1)
+json.dump(json_out, open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json'), 'w'), indent=1)
 print(len(roots), len(bare))

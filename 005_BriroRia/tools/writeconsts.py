@@ -9,7 +9,7 @@ worked out from their use), so rerunning this would undo those mends."""
 import json, re, os, sys
 src = os.path.join(os.path.dirname(os.path.abspath(__file__)), '..', 'src')
 EV = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'enumvalues.json')))
-d = json.load(open('' + os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json') + ''))
+d = json.load(open(os.path.join(os.path.dirname(os.path.abspath(__file__)), 'consts.json')))
 RES = set('Long Short Integer String Double Single Date Object Boolean Byte Char Decimal End Next Set Get Let Loop Step Stop Error Erase Resume Return Select Case Else Each In Is Not Or And Xor Mod New Nothing Option Optional Property Module Class Enum Structure Sub Function Call Const Dim Do Exit For Friend Global GoTo Handles If Implements Imports Inherits Interface Lib Like Me Namespace Of On Operator Overloads Partial Private Protected Public ReadOnly ReDim REM Shadows Shared Static Then Throw To True False Try TypeOf Until Variant Wend When While With WithEvents Alias As ByRef ByVal Catch Declare Default Delegate Finally Using Event'.split())
 RESL = {r.lower() for r in RES}
 def esc(n): return '[%s]' % n if n.lower() in RESL else n
