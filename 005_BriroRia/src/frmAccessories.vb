@@ -59,7 +59,7 @@ Public Class frmAccessories
             LoadMainStylesListBox(udtStyle.sGarmentType)
             ' A fresh open takes the first style of this library's own list.
             If (gbLoadStyle = False) Then
-                udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                udtStyleText.UStyle = lstMainStyles.GetItemText(0)
                 GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
             End If
             AccessoriesFactorySettings()
