@@ -28,7 +28,7 @@ Namespace Global.BriroRia.Tests
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
-                If cad.GetLayer(lHandle) = 116 AndAlso cad.GetKind(lHandle) = 8 Then
+                If cad.GetLayer(lHandle) = 116 AndAlso cad.GetKind(lHandle) = KIND_ARC Then
                     Dim cx, cy, r, st, sp As Double
                     cad.GetArcData(lHandle, cx, cy, r, st, sp)
                     If Math.Abs(cx + r * Math.Cos(st) - dShoulderX) < 0.01 AndAlso Math.Abs(cy + r * Math.Sin(st)) < 0.01 Then Return (cx, cy, r, st, sp)
@@ -46,7 +46,7 @@ Namespace Global.BriroRia.Tests
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
-                If cad.GetLayer(lHandle) = 116 AndAlso cad.GetKind(lHandle) = 1 Then
+                If cad.GetLayer(lHandle) = 116 AndAlso cad.GetKind(lHandle) = KIND_LINE Then
                     Dim x0, y0, x1, y1 As Double
                     cad.GetPoint(lHandle, 0, x0, y0)
                     cad.GetPoint(lHandle, 1, x1, y1)
@@ -118,7 +118,7 @@ Namespace Global.BriroRia.Tests
             Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = KIND_LINE Then
                     frm.CAD1.GetPoint(lHandle, 0, x0, y0)
                     frm.CAD1.GetPoint(lHandle, 1, x1, y1)
                     If x0 = 0 AndAlso x1 = 0 AndAlso frm.CAD1.GetXData(lHandle, XDataGradeRefLine) = XDataMirrorLine Then bMirror = True

@@ -69,7 +69,7 @@ Namespace Global.BriroRia.Tests
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If cad.GetKind(lHandle) = 1 AndAlso (iLayer < 0 OrElse cad.GetLayer(lHandle) = iLayer) AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                If cad.GetKind(lHandle) = KIND_LINE AndAlso (iLayer < 0 OrElse cad.GetLayer(lHandle) = iLayer) AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
                     r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0) : r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
                 End If
                 bOK = cad.NextValid(lHandle)
@@ -360,7 +360,7 @@ Namespace Global.BriroRia.Tests
             Dim lHandle As Long
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
-                If cad.GetKind(lHandle) = 1 OrElse cad.GetKind(lHandle) = 8 Then lstLayers.Add(CInt(cad.GetLayer(lHandle)))
+                If cad.GetKind(lHandle) = KIND_LINE OrElse cad.GetKind(lHandle) = KIND_ARC Then lstLayers.Add(CInt(cad.GetLayer(lHandle)))
                 bOK = cad.NextValid(lHandle)
             End While
             Return lstLayers.ToArray()
@@ -443,7 +443,7 @@ Namespace Global.BriroRia.Tests
             Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                If frm.CAD1.GetLayer(lHandle) = 116 AndAlso frm.CAD1.GetKind(lHandle) = KIND_LINE Then
                     frm.CAD1.GetPoint(lHandle, 0, x0, y0)
                     frm.CAD1.GetPoint(lHandle, 1, x1, y1)
                     If Math.Abs(x0) < 0.01 AndAlso Math.Abs(x1) < 0.01 Then dCb.AddRange({y0, y1})
@@ -559,7 +559,7 @@ Namespace Global.BriroRia.Tests
                 Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
                 While bOK
                     Dim x0, y0, x1, y1 As Double
-                    If frm.CAD1.GetLayer(lHandle) = 129 AndAlso frm.CAD1.GetKind(lHandle) = 8 AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
+                    If frm.CAD1.GetLayer(lHandle) = 129 AndAlso frm.CAD1.GetKind(lHandle) = KIND_ARC AndAlso frm.CAD1.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
                         iArcs += 1
                         Assert.InRange(y0, -udtSetting.FinLength - 1, -udtSetting.FinLength + 0.5)
                         Assert.InRange(y1, -udtSetting.FinLength + 2, -udtSetting.FinLength + 4)

@@ -88,7 +88,7 @@ Namespace Global.BriroRia.Tests
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If cad.GetKind(lHandle) = 1 AndAlso cad.GetLayer(lHandle) = iLayer Then
+                If cad.GetKind(lHandle) = KIND_LINE AndAlso cad.GetLayer(lHandle) = iLayer Then
                     cad.GetPoint(lHandle, 0, x0, y0)
                     cad.GetPoint(lHandle, 1, x1, y1)
                     If Math.Abs(y1 - y0) < 0.01 AndAlso Math.Abs(x1 - x0) > 2 Then iCount += 1

@@ -47,7 +47,7 @@ Namespace Global.BriroRia.Tests
             Dim bOK As Boolean = cad.FirstValid(lHandle)
             While bOK
                 Dim x0, y0, x1, y1 As Double
-                If cad.GetKind(lHandle) = 1 OrElse cad.GetKind(lHandle) = 8 Then
+                If cad.GetKind(lHandle) = KIND_LINE OrElse cad.GetKind(lHandle) = KIND_ARC Then
                     lstLayers.Add(CInt(cad.GetLayer(lHandle)))
                     If cad.GetLayer(lHandle) = 108 AndAlso cad.GetEntityExtents(lHandle, x0, y0, x1, y1) Then
                         r(0) = Math.Min(r(0), x0) : r(1) = Math.Min(r(1), y0) : r(2) = Math.Max(r(2), x1) : r(3) = Math.Max(r(3), y1)
