@@ -307,19 +307,19 @@ Partial Module modDrawings
             ' neckline for these two styles.
             Select Case modStructures.udtStyle.CollarStyle
               Case 12
-                SymbolName = "OneShoulderBackRuffle" 'Issue 147 - Self Ruffles
+                SymbolName = "OneShoulderBackRuffle" 'Self Ruffles
                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
-              Case 22 'Issue 147 - Self Ruffles
+              Case 22 'Self Ruffles
                 SymbolName = "OneShoulderBackFlounce"
                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
             End Select
           Case "Sari Blouse One Shoulder"
             Select Case modStructures.udtStyle.CollarStyle
               Case 12
-                SymbolName = "OneShoulderRuffle" 'Issue 147 - Self Ruffles
+                SymbolName = "OneShoulderRuffle" 'Self Ruffles
                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
               Case 22
-                SymbolName = "OneShoulderFlounce" 'Issue 147 - Self Ruffles
+                SymbolName = "OneShoulderFlounce" 'Self Ruffles
                 Call PlaceDrawingSymbolBP(SymbolName, dpP0)
             End Select
           Case "Sari Blouse Strapless"
