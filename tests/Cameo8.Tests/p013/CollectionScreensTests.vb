@@ -4,7 +4,7 @@ Namespace Global.GarviNia.Tests
 
     ''' <summary>
     ''' The Deco Skirts, Historic and Ethnic designers' lists and option buttons, picked as a user does on the
-    ''' designer opened from the collections page (issue 57).
+    ''' designer opened from the collections page.
     ''' </summary>
     <Collection("p013")>
     Public Class CollectionScreensTests

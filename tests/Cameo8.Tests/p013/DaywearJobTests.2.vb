@@ -117,7 +117,7 @@ Namespace Global.GarviNia.Tests
             Return -dLeft
         End Function
 
-        ' Job: the Skirts' hem sweep buttons, clicked as the user clicks them, reach the straight skirt's draft:
+        ' The Skirts' hem sweep buttons, clicked as the user clicks them, reach the straight skirt's draft:
         ' Straight drafts its side seam straight down, Flared takes the side out, Tapered slants it in (they had no
         ' handler on 013's screen); its length buttons take the length (the women's length routine wrote to a box the
         ' screen did not bind)

@@ -3,7 +3,7 @@ Namespace Global.GarviNia.Tests
     ''' <summary>
     ''' Sets the Women's Daywear Library up as its start does (My.MyApplication's Startup) from the
     ''' install folder that holds CameoVELROVEX8.exe: no Cameo8.ini, so StartProgram leaves it in
-    ''' evaluation mode with the sample chart, frmMain and the welcome screen. All p013 tests run in
+    ''' evaluation mode with the sample chart, frmMain and the welcome screen. All GarviNia tests run in
     ''' one collection, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module DaywearStart

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.GarviNia.Tests
 
-    ''' <summary>The Defaults screen (job 7): fit and design defaults saved through the program's own toolbar and Save.</summary>
+    ''' <summary>The Defaults screen: fit and design defaults saved through the program's own toolbar and Save.</summary>
     <Collection("p013")>
     Public Class DefaultsTests
 

@@ -4,7 +4,7 @@ Namespace Global.GarviNia.Tests
 
     ''' <summary>
     ''' The Sheaths screen's dart-style, godet and train buttons and the Show Overlay button, clicked as a user
-    ''' does on the screen opened through its home button (issue 45), and the collections' and the Skirts'
+    ''' does on the screen opened through its home button, and the collections' and the Skirts'
     ''' opening drafts.
     ''' </summary>
     <Collection("p013")>

@@ -4,7 +4,7 @@ Namespace Global.GarviNia.Tests
 
     ''' <summary>
     ''' Show Overlay on the Jumpsuits and the Skirts (the slopers modSloperStyles.3 places by enumGarmentTypes), and
-    ''' the Skirts opened after another screen (issue 57).
+    ''' the Skirts opened after another screen.
     ''' </summary>
     <Collection("p013")>
     Public Class SkirtsOverlayTests

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>
-    ''' The upper-garment drafts as the screens draft them (issue 27): whole closed pieces, no
+    ''' The upper-garment drafts as the screens draft them: whole closed pieces, no
     ''' circle for an armhole, armhole lengths a body has and that follow the chart.
     ''' </summary>
     <Collection("p013")>
