@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' The historic designer (frmHistoric) as a user reaches it from the collections screen: each style of
     ''' its lists drafts its pieces, and none stops on the engine's own message box.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class CatalogTests
 
         ''' <summary>

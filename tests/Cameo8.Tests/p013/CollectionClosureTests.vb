@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The closure buttons and combos of a collection designer after a neckline rules a closure out.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class CollectionClosureTests
 
         <Fact>

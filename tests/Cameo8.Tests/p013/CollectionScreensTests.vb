@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' The Deco Skirts, Historic and Ethnic designers' lists and option buttons, picked as a user does on the
     ''' designer opened from the collections page.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class CollectionScreensTests
 
         ''' <summary>The lowest and highest Y of the draft.</summary>

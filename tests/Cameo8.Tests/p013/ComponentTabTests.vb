@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' The classic designers' component tabs (frmBlouses, frmDresses, frmJackets, frmJumpsuits, frmSheaths): a sleeve,
     ''' cuff, collar or pocket picked on its tab sets udtStyle/udtStyleText and drafts that piece into CAD1.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class ComponentTabTests
 
         ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>

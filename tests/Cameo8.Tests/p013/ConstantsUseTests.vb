@@ -7,7 +7,7 @@ Namespace Global.GarviNia.Tests
     ''' GetPatternCount (layers 0 to 200) take for them: the front on 100, the back on 104, the midriff
     ''' pieces on 144 and 145 (the layer and piece constants of modVELROVEXConstants).
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class ConstantsUseTests
 
         ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>

@@ -4,7 +4,7 @@ Namespace Global.GarviNia.Tests
 
     ''' <summary>The classic skirts, pants and accessories screens, the collections' summary, the strapless sheath's
     ''' dart point and the toolbar and catalogue walks, through the program's own code.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class DaywearJobTests2
 
         Private Shared Function Styles() As List(Of String)

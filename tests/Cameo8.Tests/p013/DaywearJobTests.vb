@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>One test per job of the Women's Daywear Library, through the program's own code.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class DaywearJobTests
 
         <Fact>

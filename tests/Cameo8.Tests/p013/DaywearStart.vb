@@ -109,7 +109,7 @@ Namespace Global.GarviNia.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p013", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("Daywear", DisableParallelization:=True)>
     Public Class DaywearCollection
     End Class
 

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The Defaults screen: fit and design defaults saved through the program's own toolbar and Save.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class DefaultsTests
 
         Private Shared Function ReadDefault(sTable As String, sColumn As String) As Double

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The classic screens' dispatchers 013 links (005's DrawBlouse ... DrawSkirt, 004's DrawSleeve and DrawCollar), drafted through 013's screens.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class DispatcherTests
 
         ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>

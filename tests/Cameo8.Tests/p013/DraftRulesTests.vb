@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>Rules the drafts rest on: where the knit pants' grain lines and the back side waist fall.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class DraftRulesTests
 
         <Fact>

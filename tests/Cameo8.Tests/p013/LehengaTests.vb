@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The Ethnic designer's Lehenga Skirt (garment type 20) hems its back where its length puts it: a closed piece.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class LehengaTests
 
         <Fact>

@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' BackNecklines and FrontNecklines take the numbers the neckline picks store (GetBackNeckTag, GetFrontNeckTag), so
     ''' LoadCollarsListBox finds the back and front the classic screens start with.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class NecklineEnumTests
 
         ''' <summary>The piece labels ("Pattern: name") in CAD1.</summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The sheath designer (frmSheaths) drafting through its own lists and option clicks; the dress designer's skirt tab.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class SheathDesignerTests
 
         ''' <summary>A click on a control, as Windows Forms raises it (OnClick).</summary>

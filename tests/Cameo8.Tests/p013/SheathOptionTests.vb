@@ -7,7 +7,7 @@ Namespace Global.GarviNia.Tests
     ''' does on the screen opened through its home button, and the collections' and the Skirts'
     ''' opening drafts.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class SheathOptionTests
 
         Private Const LAYER_GODET As Integer = 142

@@ -7,7 +7,7 @@ Namespace Global.GarviNia.Tests
     ''' beside the pattern: each part of the garment is one symbol of the drawing library, placed by its
     ''' name, once.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class SketchTests
 
         <Fact>

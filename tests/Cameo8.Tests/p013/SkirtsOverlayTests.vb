@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' Show Overlay on the Jumpsuits and the Skirts (the slopers modSloperStyles.3 places by enumGarmentTypes), and
     ''' the Skirts opened after another screen.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class SkirtsOverlayTests
 
         Private Const LAYER_SLOPER_FRONT As Integer = 197

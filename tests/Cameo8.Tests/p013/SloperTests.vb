@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.GarviNia.Tests
 
     ''' <summary>The classic screens that open on a style of their own: the fitting garments (frmSlopers) and the accessories.</summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class SloperTests
 
         ''' <summary>Opens a screen through its home-screen button, as the program does (ChangeGarmentType).</summary>

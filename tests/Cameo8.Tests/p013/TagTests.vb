@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' A sleeve, cuff or collar picked by name in a collection designer drafts that piece: the tag
     ''' tables give the numbers 004's dispatchers (DrawSleeve, DrawSleeveCuff, DrawCollar) read.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class TagTests
 
         ''' <summary>Picks an entry of a designer's list and clicks it, as the user does.</summary>

@@ -6,7 +6,7 @@ Namespace Global.GarviNia.Tests
     ''' The upper-garment drafts as the screens draft them: whole closed pieces, no
     ''' circle for an armhole, armhole lengths a body has and that follow the chart.
     ''' </summary>
-    <Collection("p013")>
+    <Collection("Daywear")>
     Public Class UpperGarmentDraftTests
 
         ''' <summary>Opens a garment screen through the home screen's button for it.</summary>
