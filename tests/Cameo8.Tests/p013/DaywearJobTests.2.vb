@@ -288,7 +288,7 @@ Namespace Global.GarviNia.Tests
             DaywearStart.Messages.Clear()
             ' Past the licence check, reprint with no saved layout says so and stays.
             Dim sSaved As String = gsReprintsPath
-            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p013_reprints_" & Guid.NewGuid.ToString("N"))
+            Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "Daywear_reprints_" & Guid.NewGuid.ToString("N"))
             IO.Directory.CreateDirectory(sDir)
             gsReprintsPath = sDir
             gbRetailMode = True

@@ -231,7 +231,7 @@ Namespace Global.GarviNia.Tests
             Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
                 cn.Open()
                 Using cmd As New SqlServerCe.SqlCeCommand("INSERT INTO StyleOptions (StyleName, GarmentType) VALUES (@n, @t)", cn)
-                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    cmd.Parameters.AddWithValue("@n", "Daywear fix test")
                     cmd.Parameters.AddWithValue("@t", 16)
                     cmd.ExecuteNonQuery()
                 End Using
@@ -240,11 +240,11 @@ Namespace Global.GarviNia.Tests
             Using cn As New SqlServerCe.SqlCeConnection(gsLibStylesData)
                 cn.Open()
                 Using cmd As New SqlServerCe.SqlCeCommand("SELECT GarmentType FROM StyleOptions WHERE StyleName = @n", cn)
-                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    cmd.Parameters.AddWithValue("@n", "Daywear fix test")
                     Assert.Equal(14, CInt(cmd.ExecuteScalar()))
                 End Using
                 Using cmd As New SqlServerCe.SqlCeCommand("DELETE FROM StyleOptions WHERE StyleName = @n", cn)
-                    cmd.Parameters.AddWithValue("@n", "p013 fix test")
+                    cmd.Parameters.AddWithValue("@n", "Daywear fix test")
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -292,7 +292,7 @@ Namespace Global.GarviNia.Tests
             Application.DoEvents()
             Assert.Equal("frmStyleName", gsFormFlag)
             ' As frmStyleName's OK does with the picked name.
-            udtStyle.StyleName = "p013 print test"
+            udtStyle.StyleName = "Daywear print test"
             My.MyProject.Forms.frmStyleName.Close()
             gsFormFlag = "frmPrint"
             ShowForm()
@@ -303,7 +303,7 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
             frm.btnPrintPatterns.PerformClick()
             Assert.Contains(DaywearStart.Messages, Function(m) m.Contains("Printing has been disabled"))
-            Assert.False(IO.File.Exists(gsSystemPath & "\Contents\p013 print test.pat"))
+            Assert.False(IO.File.Exists(gsSystemPath & "\Contents\Daywear print test.pat"))
         End Sub
 
         <Fact>
