@@ -5,7 +5,7 @@ Namespace Global.GarviNia.Tests
     ''' <summary>The classic skirts, pants and accessories screens, the collections' summary, the strapless sheath's
     ''' dart point and the toolbar and catalogue walks, through the program's own code.</summary>
     <Collection("Daywear")>
-    Public Class DaywearJobTests2
+    Public Class DaywearScreensAndToolbarTests
 
         Private Shared Function Styles() As List(Of String)
             Return lstMainStyles.Items.Cast(Of Object)().Select(Function(i) i.ToString()).ToList()
