@@ -3,7 +3,7 @@
 ' collections (frmCollections, whose page opens the collection designers). Their buttons take those.
 Partial Class frmWelcome
 
-    Private Sub frmWelcome_Load013(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmWelcome_WomenLoad(sender As Object, e As EventArgs) Handles Me.Load
         btnToddlers.Text = "Sheaths"
         btnToddlers.Tag = "7"
         btnInfants.Text = "Collections"
