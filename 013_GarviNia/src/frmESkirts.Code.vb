@@ -29,7 +29,7 @@ Partial Public Class frmESkirts
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
                     If lstMainStyles.ItemCount > 0 Then
-                        udtStyleText.LStyle = CStr(lstMainStyles.GetItemText(0))
+                        udtStyleText.LStyle = lstMainStyles.GetItemText(0)
                         udtStyleText.UStyle = udtStyleText.LStyle
                     End If
                 End If

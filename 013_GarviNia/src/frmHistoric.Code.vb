@@ -33,7 +33,7 @@ Partial Public Class frmHistoric
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadShellDefaultsRecord()
-                    If lstMainStyles.ItemCount > 0 Then udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                    If lstMainStyles.ItemCount > 0 Then udtStyleText.UStyle = lstMainStyles.GetItemText(0)
                 End If
                 LoadHistoricComboBoxes()
                 LoadCollectionsDrawingSymbols()
