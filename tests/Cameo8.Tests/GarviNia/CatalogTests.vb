@@ -126,8 +126,7 @@ Namespace Global.GarviNia.Tests
         <Fact>
         Public Sub HistoricGowns_The19thMidGown1ShowsItsSkirtLength()
             PickHistoricStyle("PMB02", "19th Mid Gown 1")
-            Dim frm = My.MyProject.Forms.frmHistoric
-            Assert.Equal(CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString, frm.cmbSkirtLength.Text)
+            Assert.Equal(CInt(udtSetting.SkirtFinLength * udtGlobal.dUnits).ToString, My.MyProject.Forms.frmHistoric.cmbSkirtLength.Text)
         End Sub
 
         ''' <summary>The Wheel Farthingale shows its width in the accessory width box and leaves the waist ease box to the waist ease.</summary>

@@ -100,8 +100,7 @@ Namespace Global.GarviNia.Tests
         <Fact>
         Public Sub SheathSleeveAndCollar_AreDrafted()
             DaywearStart.OpenForm("frmSheaths")
-            Dim frm = My.MyProject.Forms.frmSheaths
-            PickStyle(frm, "Classic")
+            PickStyle(My.MyProject.Forms.frmSheaths, "Classic")
             ' The sleeve tab (component 3): the sheath, then 004's DrawSleeve for the picked sleeve.
             giComponentFlag = 3
             udtStyleText.SleeveStyle = "Set In"
@@ -109,16 +108,14 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(2, udtStyle.SleeveStyle)
             UpdateStyle()
             Application.DoEvents()
-            Dim lstSleeve = PieceLabels()
-            Assert.Contains(lstSleeve, Function(s) s.Contains("Sleeve"))
+            Assert.Contains(PieceLabels(), Function(s) s.Contains("Sleeve"))
             ' The collar tab (component 2): 004's DrawCollar for the picked collar.
             giComponentFlag = 2
             udtStyleText.CollarStyle = "Peter Pan"
             GetCollarTag()
             UpdateStyle()
             Application.DoEvents()
-            Dim lstCollar = PieceLabels()
-            Assert.Contains(lstCollar, Function(s) s.Contains("Collar"))
+            Assert.Contains(PieceLabels(), Function(s) s.Contains("Collar"))
             giComponentFlag = 1
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
