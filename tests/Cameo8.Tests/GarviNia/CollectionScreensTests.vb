@@ -123,7 +123,7 @@ Namespace Global.GarviNia.Tests
             Dim lstLines = DaywearStart.Entities(CAD1).Where(Function(e) e.Kind = KIND_LINE).ToList()
             Dim dSlot As Double = lstLines.Where(Function(e) e.Layer = SkirtFront AndAlso e.XUR - e.XLL < 0.001 AndAlso e.XLL < -0.01).
                 Max(Function(e) e.YUR - e.YLL)
-            Dim dLeg As Double = lstLines.Where(Function(e) e.Layer = 111).Max(Function(e) Math.Sqrt((e.XUR - e.XLL) ^ 2 + (e.YUR - e.YLL) ^ 2))
+            Dim dLeg As Double = lstLines.Where(Function(e) e.Layer = LAYER_LCFRONT).Max(Function(e) Math.Sqrt((e.XUR - e.XLL) ^ 2 + (e.YUR - e.YLL) ^ 2))
             Assert.InRange(dLeg, dSlot - 0.05, dSlot + 0.05)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub

@@ -109,7 +109,7 @@ Namespace Global.GarviNia.Tests
             frm.CAD1.ClearDrawing()
             udtStyleText.UStyle = "Salwaar Pants"
             SetCollectionStyleOptions("Style")
-            AssertClosedPieces(frm.CAD1, "Salwaar Pants", 108)
+            AssertClosedPieces(frm.CAD1, "Salwaar Pants", LAYER_LFRONT)
         End Sub
 
         <Fact>

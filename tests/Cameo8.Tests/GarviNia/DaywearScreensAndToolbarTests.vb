@@ -92,7 +92,7 @@ Namespace Global.GarviNia.Tests
             Dim lHandle As Long
             Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
             While bOK
-                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                If gActiveCAD.GetLayer(lHandle) = SkirtFront AndAlso gActiveCAD.GetKind(lHandle) = KIND_LINE Then
                     Dim x0, y0, x1, y1 As Double
                     gActiveCAD.GetPoint(lHandle, 0, x0, y0)
                     gActiveCAD.GetPoint(lHandle, 1, x1, y1)
@@ -110,7 +110,7 @@ Namespace Global.GarviNia.Tests
             Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
             While bOK
                 Dim x1, y1, x2, y2 As Double
-                If gActiveCAD.GetLayer(lHandle) = 108 AndAlso (gActiveCAD.GetKind(lHandle) = 1 OrElse gActiveCAD.GetKind(lHandle) = 8) AndAlso
+                If gActiveCAD.GetLayer(lHandle) = SkirtFront AndAlso (gActiveCAD.GetKind(lHandle) = KIND_LINE OrElse gActiveCAD.GetKind(lHandle) = KIND_ARC) AndAlso
                     gActiveCAD.GetEntityExtents(lHandle, x1, y1, x2, y2) Then dLeft = Math.Min(dLeft, x1)
                 bOK = gActiveCAD.NextValid(lHandle)
             End While

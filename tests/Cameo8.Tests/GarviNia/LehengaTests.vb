@@ -15,7 +15,7 @@ Namespace Global.GarviNia.Tests
             SetCollectionStyleOptions("Style")
             Application.DoEvents()
             Assert.Equal(20, giGarmentType)
-            Dim lstLayers = DaywearStart.Entities(gActiveCAD).Where(Function(e) e.Kind = 1 OrElse e.Kind = 8).Select(Function(e) CInt(e.Layer)).Distinct().ToList()
+            Dim lstLayers = DaywearStart.Entities(gActiveCAD).Where(Function(e) e.Kind = KIND_LINE OrElse e.Kind = KIND_ARC).Select(Function(e) CInt(e.Layer)).Distinct().ToList()
             Assert.True(lstLayers.Contains(112), "layers " & String.Join(",", lstLayers))
             AssertSimplePieces(gActiveCAD, "Lehenga Skirt", 112)
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))

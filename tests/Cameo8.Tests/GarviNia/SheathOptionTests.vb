@@ -206,7 +206,7 @@ Namespace Global.GarviNia.Tests
             lst.SelectedIndex = lst.FindStringExact("Flared Hip Yoke")
             DispatcherTests.ClickOn(lst)
             Assert.Equal("Flared Hip Yoke", udtStyleText.LStyle)
-            AssertClosedPieces(CAD1, "Deco Skirts Flared Hip Yoke", SkirtFront, 109, SkirtBack, 113, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
+            AssertClosedPieces(CAD1, "Deco Skirts Flared Hip Yoke", SkirtFront, SkirtSideFront, SkirtBack, SkirtSideBack, LAYER_YOKE_FRONT, LAYER_YOKE_BACK)
             ' Skirts' opening straight skirt: the front's fold runs to its cut hem.
             DaywearStart.OpenForm("frmWelcome")
             My.MyProject.Forms.frmWelcome.btnSkirts.PerformClick()

@@ -91,7 +91,7 @@ Namespace Global.GarviNia.Tests
             Try
                 udtMeas.SeatedFigure = True
                 DispatcherTests.PickStyle(frm, "Fitting Pants")
-                Dim curves = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = 108 AndAlso e.Kind = 8).ToList()
+                Dim curves = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = LAYER_LFRONT AndAlso e.Kind = KIND_ARC).ToList()
                 Assert.True(curves.Count > 0 AndAlso curves.Distinct().Count() = curves.Count, "Fitting Pants front, seated figure: " & (curves.Count - curves.Distinct().Count()) & " curves drawn twice")
             Finally
                 udtMeas.SeatedFigure = bSeated
