@@ -213,7 +213,7 @@ Module modDesignDefaultSettings
 
         udtSetting.ButtonWidth = 0.5
         udtSetting.PleatWidth = 2
-        udtStyle.NumPleats = 20 ' Fix Bug 1158 - Substitiute the number of pleats for the masking line
+        udtStyle.NumPleats = 20 ' Substitiute the number of pleats for the masking line
         udtSetting.SkirtGathers = 2.5
         udtSetting.PantPanelWidth = 5
         udtSetting.SleevePleatWidth = 1

@@ -332,7 +332,7 @@ Partial Module modLoadControls
       'Update the PantsHemline Array of radio buttons
       If HemBtns(udtStyle.PantsHemline) IsNot Nothing Then HemBtns(udtStyle.PantsHemline).Checked = True
 
-      'Fix Issue #59 - Pants Hemline
+      ' Pants Hemline
       'Update the PantsLength Array of radio buttons
       If PantLengthBtns(udtStyle.PantLenOption) IsNot Nothing Then PantLengthBtns(udtStyle.PantLenOption).Checked = True
 

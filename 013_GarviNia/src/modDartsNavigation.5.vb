@@ -35,12 +35,12 @@ Partial Module modDartsNavigation
             ' survives. The resets further down are not guarded by this flag and still run during
             ' a load.
             If Not gbLoadStyle Then
-                Select Case udtStyle.FDarts               'bug 782
+                Select Case udtStyle.FDarts
                     Case 6
                         If gbSetFrontNeck Then
                             ' FDarts 6 stays selected only for front necklines 1 and 2, and it is
                             ' checked only when gbSetFrontNeck is set.
-                            If Not (udtStyle.FNeckline = 1) And Not (udtStyle.FNeckline = 2) Then    'bug 1756
+                            If Not (udtStyle.FNeckline = 1) And Not (udtStyle.FNeckline = 2) Then
                                 Call ResetFrontDartOption()
                             End If
                         End If
@@ -81,7 +81,7 @@ Partial Module modDartsNavigation
             ' Only garment types 3 and 5 are restricted by upper length, and only for lengths 0 to
             ' 3. Each length disables a set of buttons and resets the selection if it is one of
             ' them.
-            Select Case giGarmentType                      'bug 782
+            Select Case giGarmentType
                 Case 3, 5
                     Select Case udtStyle.ULength
                         Case 0
@@ -96,7 +96,7 @@ Partial Module modDartsNavigation
                                 Case 10, 11, 13,
                                     14, 15, _
                                     18
-                                    Call ResetFrontDartOption()    'bug 1802
+                                    Call ResetFrontDartOption()
                             End Select
                         Case 1
                             UFDartBtns(16).Enabled = False
@@ -113,7 +113,7 @@ Partial Module modDartsNavigation
                                 Case 0, 2, 3,
                                     10, 14,
                                     15, 18
-                                    Call ResetFrontDartOption()   'bug 1802
+                                    Call ResetFrontDartOption()
                             End Select
                         Case 3
                             UFDartBtns(0).Enabled = False
@@ -126,13 +126,13 @@ Partial Module modDartsNavigation
                             Select Case udtStyle.FDarts
                                 Case 0, 2, 10,
                                     14, 15, 18
-                                    Call ResetFrontDartOption()   'bug 1802
+                                    Call ResetFrontDartOption()
                             End Select
                     End Select
             End Select
             ' The neckline rules run last, so they override the garment and length rules above.
             Select Case udtStyle.FNeckline
-                Case 23 'bug 3742
+                Case 23
                     ' The bEnabled assignments in this block come after the shapes were set, so
                     ' the buttons are switched off explicitly.
                     bEnabled = False
@@ -164,8 +164,8 @@ Partial Module modDartsNavigation
                     UFDartBtns(4).Enabled = False
                     UFDartBtns(6).Enabled = False
                     UFDartBtns(8).Enabled = False
-                    Select Case udtStyleText.UStyle        'bug 779
-                        Case "Sundress", "Strapless"                        'bug 662
+                    Select Case udtStyleText.UStyle
+                        Case "Sundress", "Strapless"
                         Case Else
                             ' This is the only place in the restriction phase that switches a
                             ' button on. With neckline 22, button 9 becomes available even when
@@ -265,10 +265,10 @@ Partial Module modDartsNavigation
                     UFDartBtns(14).Enabled = bEnabled
                     UFDartBtns(15).Enabled = bEnabled
                     UFDartBtns(18).Enabled = bEnabled
-                Case 29                                        'bug 701
-                    Select Case giGarmentType                      'bug 1825
-                        Case 2, 4, 7                      'bug 3820 & 782
-                            UFDartBtns(3).Enabled = False        'bug 888
+                Case 29
+                    Select Case giGarmentType
+                        Case 2, 4, 7
+                            UFDartBtns(3).Enabled = False
                     End Select
                     UFDartBtns(7).Enabled = False
                     UFDartBtns(6).Enabled = False
@@ -280,13 +280,13 @@ Partial Module modDartsNavigation
                         Case 3, 6, 7,
                             10, 11, 12,
                             13
-                            Call ResetFrontDartOption()         'bug1025
+                            Call ResetFrontDartOption()
                     End Select
                 Case 7, 15, 30
                     UFDartBtns(7).Enabled = False
                     UFDartBtns(6).Enabled = False
                     UFDartBtns(12).Enabled = False
-                    Select Case udtStyle.FDarts         'bug 782
+                    Select Case udtStyle.FDarts
                         Case 6, 7, 12
                             Call ResetFrontDartOption()
                     End Select
@@ -306,7 +306,7 @@ Partial Module modDartsNavigation
         ' leaving the back state unchanged.
         If udtStyle.CollectionName = "PMB05" Then Exit Sub
         Try
-            Select Case udtStyle.FNeckline      'bug 3742
+            Select Case udtStyle.FNeckline
                 Case 22
                     UBDartBtns(1).Enabled = False
                     UBDartBtns(2).Enabled = False
@@ -320,8 +320,8 @@ Partial Module modDartsNavigation
                     ' reset below depends on the back neckline, not on BDarts: any back neckline
                     ' other than 0 or 6 resets.
                     UBDartBtns(0).Enabled = True
-                    Select Case udtStyleText.UStyle     'bug 779        'bug 668
-                        Case "Sundress"        'bug 668
+                    Select Case udtStyleText.UStyle
+                        Case "Sundress"
                         Case Else
                             UBDartBtns(6).Enabled = True
                     End Select
@@ -365,7 +365,7 @@ Partial Module modDartsNavigation
                     UBDartBtns(7).Enabled = False
                     UBDartBtns(8).Enabled = bEnabled
                     Select Case udtStyle.BDarts
-                        Case 1, 2, 3, 4, 7 'bug 3427
+                        Case 1, 2, 3, 4, 7
                             Call ResetBackDartOption()
                     End Select
                 Case Else
@@ -381,12 +381,12 @@ Partial Module modDartsNavigation
                     UBDartBtns(9).Enabled = bEnabled
                     ' During a style load the lists are always enabled. This toggle runs only in
                     ' the Else branch, so the other neckline groups leave these lists unchanged.
-                    If bEnabled = False And gbLoadStyle = False Then       'bug1025
+                    If bEnabled = False And gbLoadStyle = False Then
                         cmbBShoulderDartLen.Enabled = False
                         cmbBTorsoDartPosition.Enabled = False
-                    Else                                          'bug 288
+                    Else
                         cmbBShoulderDartLen.Enabled = True
-                        cmbBTorsoDartPosition.Enabled = True    'bug 348
+                        cmbBTorsoDartPosition.Enabled = True
                     End If
             End Select
 
@@ -397,15 +397,14 @@ Partial Module modDartsNavigation
                 Case Else
                     Call EnableBackDartShapes(bEnabled)
             End Select
-            'bug 1944 
-            If Not (udtStyle.BNeckline = 1) Then      'bug 1955
+            If Not (udtStyle.BNeckline = 1) Then
                 ' This runs after the neckline block and overrides it. Unless the back neckline is
                 ' 1, buttons 2, 4 and 7 end up disabled, including 7 after a group above enabled
                 ' it.
-                UBDartBtns(2).Enabled = False    'bug 3652
-                UBDartBtns(4).Enabled = False  'bug 3652
-                UBDartBtns(7).Enabled = False   'bug 3652
-                Select Case udtStyle.BDarts    'bug 3652
+                UBDartBtns(2).Enabled = False
+                UBDartBtns(4).Enabled = False
+                UBDartBtns(7).Enabled = False
+                Select Case udtStyle.BDarts
                     Case 2, 4, 7
                         Call ResetBackDartOption()
                 End Select
@@ -416,7 +415,7 @@ Partial Module modDartsNavigation
                 Case 5
                     Select Case udtStyle.ULength
                         Case 0
-                            UBDartBtns(8).Enabled = False    'bug 786
+                            UBDartBtns(8).Enabled = False
                             Select Case udtStyle.BDarts
                                 Case 8
                                     Call ResetBackDartOption()

@@ -1024,7 +1024,7 @@ Module modResetCollections
             udtStyle.SsBoxPleat = False
             udtStyle.FKickPleat = False
             udtStyle.BKickPleat = False
-            udtStyle.BeltLoops = False 'bug #8825
+            udtStyle.BeltLoops = False
             udtStyle.SkortPanel = False
             udtStyle.LPocket = eLPocket.eNoPocket
             udtStyle.Pocket1 = modMuslinConstants.eLPocket.eNoPocket

@@ -216,7 +216,7 @@ Module modShirtStyles
             BSideWaist.Y = 0
             BHip = -BChest
         End If
-        gdBackChest = FChest ' Bug#1695
+        gdBackChest = FChest
         gdBackWaist = BHip
         gdBackHip = BHip
 
@@ -2965,7 +2965,7 @@ Module modShirtStyles
 
             ' The blouse body stops 2 below the waist, and the tie tail hangs a further 15 below
             ' that.
-            FrontFinLength = -(2)       ' Bug#469
+            FrontFinLength = -(2)
 
             Depth = udtMeas.Cf / 3 * 2
             CbWaist = Depth + 1 - udtMeas.Cb / 2
@@ -2976,7 +2976,7 @@ Module modShirtStyles
             dpP0.Y = Depth
             dpP1.X = -FHip
             dpP1.Y = FrontFinLength
-            Locate(dpP0, dpP1, udtSetting.Armdrop, FArmDepth)      ' Bug#469
+            Locate(dpP0, dpP1, udtSetting.Armdrop, FArmDepth)
             FArmDepth.Y = FArmDepth.Y
 
             DrawNecklineFront(SideDartAngle, FrontFinLength, BustAdj, 100, colUFront)
@@ -3002,18 +3002,18 @@ Module modShirtStyles
             dpP2.X = 0
             dpP2.Y = FrontFinLength - 15
 
-            AddArcBP(dpP0, dpP1, dpP2)    'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
             ' The side edge of the tail curves 3 inward over the first 6 down. A second arc then
             ' meets the centre front edge at the tip.
             dpP0.X = FSideWaist.X
             dpP0.Y = FrontFinLength
-            dpP1.X = (FSideWaist.X) + (3 / 2)      ' Bug#469
+            dpP1.X = (FSideWaist.X) + (3 / 2)
             dpP1.Y = FrontFinLength - 2
-            dpP2.X = (FSideWaist.X) + 3      ' Bug#469
+            dpP2.X = (FSideWaist.X) + 3
             dpP2.Y = FrontFinLength - 6
 
-            AddArcBP(dpP0, dpP1, dpP2)  'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
             dpP0.X = (FSideWaist.X) + 3
             dpP0.Y = FrontFinLength - 6
@@ -3022,7 +3022,7 @@ Module modShirtStyles
             dpP2.X = 0
             dpP2.Y = FrontFinLength - 15
 
-            AddArcBP(dpP0, dpP1, dpP2)  'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
             dpP0.X = ArmscyeTop.X + 2
             dpP0.Y = Depth + 2
@@ -3050,15 +3050,15 @@ Module modShirtStyles
             GetWaist(FWaist, BWaist)
             ' The facing takes its hem level from BackFinLength, set to the same -2 the front
             ' uses.
-            BackFinLength = -(2)      ' Bug#469
+            BackFinLength = -(2)
             Depth = udtMeas.Cf / 3 * 2
             CbWaist = Depth + 1 - udtMeas.Cb / 2
             Depth = Depth - (CbWaist - 3 / 8)
             dpP0.X = -FChest
             dpP0.Y = Depth
             dpP1.X = -FHip
-            dpP1.Y = BackFinLength   'Bug#469
-            Locate(dpP0, dpP1, udtSetting.Armdrop, FArmDepth)     'Bug#469
+            dpP1.Y = BackFinLength
+            Locate(dpP0, dpP1, udtSetting.Armdrop, FArmDepth)
             ' Here the arm depth is raised 1/2, unlike in TieBlouseFront.
             FArmDepth.Y = FArmDepth.Y + 1 / 2
 
@@ -3087,16 +3087,16 @@ Module modShirtStyles
             dpP2.X = 0
             dpP2.Y = BackFinLength - 15
 
-            AddArcBP(dpP0, dpP1, dpP2)    'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
             dpP0.X = FSideWaist.X
             dpP0.Y = BackFinLength
-            dpP1.X = (FSideWaist.X) + (3 / 2)      ' Bug#469
+            dpP1.X = (FSideWaist.X) + (3 / 2)
             dpP1.Y = BackFinLength - 2
-            dpP2.X = (FSideWaist.X) + 3      ' Bug#469
+            dpP2.X = (FSideWaist.X) + 3
             dpP2.Y = BackFinLength - 6
 
-            AddArcBP(dpP0, dpP1, dpP2)  'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
             dpP0.X = (FSideWaist.X) + 3
             dpP0.Y = BackFinLength - 6
@@ -3105,9 +3105,9 @@ Module modShirtStyles
             dpP2.X = 0
             dpP2.Y = BackFinLength - 15
 
-            AddArcBP(dpP0, dpP1, dpP2)  'Bug#469
+            AddArcBP(dpP0, dpP1, dpP2)
 
-            If udtSetting.SeamAll > 0 Then  ' Bug#351 -Draw Plot Lines
+            If udtSetting.SeamAll > 0 Then  ' Draw Plot Lines
                 AddSeams(129, colFacingFront, True)
 
             End If
@@ -3124,7 +3124,7 @@ Module modShirtStyles
         Dim LastDepth As Double
 
         ' Matches the front's hem 2 below the waist.
-        BackFinLength = -(2)         ' Bug#469
+        BackFinLength = -(2)
 
         GetLayer(iLayerNum, colLayerColor, 2)
 
@@ -3153,7 +3153,7 @@ Module modShirtStyles
         DrawBackArmhole(NeckPt, ShoulderPt, BArmDepth, UarmMid, ArmscyeTop, LArmMid)
         BSideWaist.X = BArmDepth.X
         BSideWaist.Y = BackFinLength
-        AddLineBP(BArmDepth, BSideWaist)   'Bug#459
+        AddLineBP(BArmDepth, BSideWaist)
 
         dpP0.X = -gdBodyWidth
         dpP0.Y = BackFinLength
