@@ -18,8 +18,8 @@ Namespace Global.BelneLix.Tests
             Return frm
         End Function
 
-        ' Job: a dress saved on the Dresses screen opens from the catalogue: the catalogue lists it, Report shows its
-        ' summary in the editor (issue 47: Save writes <name>.docx, Report looked for <name>.DOCX), Patterns drafts it
+        ' A dress saved on the Dresses screen opens from the catalogue: the catalogue lists it, Report shows its
+        ' summary in the editor (Save writes <name>.docx, Report looked for <name>.DOCX), Patterns drafts it
         <Fact>
         Public Sub Catalogue_ReportShowsTheSavedStylesSummaryAndPatternsOpensItDrafted()
             KnitsStart.LoadWomensChart()
@@ -50,7 +50,7 @@ Namespace Global.BelneLix.Tests
                 End Try
                 Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
                 OpenInCatalogue("p007_Catalogue_Dress")
-                ' the catalogue lists the style with the drawing Save made of it (issue 47: loading it raised a GDI+ error box)
+                ' the catalogue lists the style with the drawing Save made of it (loading it raised a GDI+ error box)
                 Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
                 CatalogReportBtn()
                 Application.DoEvents()
@@ -75,7 +75,7 @@ Namespace Global.BelneLix.Tests
         End Sub
 
         ' Rule: the pocket lists filled while a style loads (the catalogue's Patterns) are not the user's pick of a
-        ' pocket (issue 47: the pick drew the pocket component, which the knits do not draft, in place of the style);
+        ' pocket (the pick drew the pocket component, which the knits do not draft, in place of the style);
         ' a pick on the screen is
         <Fact>
         Public Sub PocketLists_FilledWhileAStyleLoadsAreNotAPocketPick()
@@ -96,7 +96,7 @@ Namespace Global.BelneLix.Tests
             Application.DoEvents()
         End Sub
 
-        ' Job: the shipped knit samples open from the catalogue drafted as their names say (issue 47: the pocket lists'
+        ' The shipped knit samples open from the catalogue drafted as their names say (the pocket lists'
         ' fill during the load was taken for a pocket pick and the Cowl, with no text row, opened as the Classic)
         <Fact>
         Public Sub Catalogue_TheKnitSamplesOpenDraftedAsTheirNames()

@@ -12,8 +12,8 @@ Namespace Global.BelneLix.Tests
             KnitsStart.ClickOn(lst)
         End Sub
 
-        ' Job: a sleeve with a cuff, a collar and a pocket picked on the Tops screen's tabs draft their closed pieces (issue 69:
-        ' 007's DrawSleeve, DrawSleeveCuff, DrawCollar and DrawPocket drew nothing), a sleeve that takes no cuff none
+        ' A sleeve with a cuff, a collar and a pocket picked on the Tops screen's tabs draft their closed pieces
+        ' (007's DrawSleeve, DrawSleeveCuff, DrawCollar and DrawPocket drew nothing), a sleeve that takes no cuff none
         <Fact>
         Public Sub Tops_SleeveWithCuffCollarAndPocketDraftClosedPieces()
             KnitsStart.OpenGarment(2)
@@ -48,7 +48,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Tops screen's cuff list offers the cuffs the sleeve's seam and straight hem take (enmNaturals, written for
+        ' The Tops screen's cuff list offers the cuffs the sleeve's seam and straight hem take (enmNaturals, written for
         ' the build: StraightHem was 26, a hem no button gives, and the seams Tapered 1 and Straight 2 took the Paneled and
         ' Shoulder Seam rules): Facing and Roll Up on the Tapered seam, Casing too on the Straight one, which a Puff keeps
         <Fact>
@@ -70,7 +70,7 @@ Namespace Global.BelneLix.Tests
             Assert.Equal({"Facing", "Casing"}, Cuffs())
         End Sub
 
-        ' Job: the Sport Hood drafts its three closed pieces; it drafted a curled side and an hourglass center with a collar band's
+        ' The Sport Hood drafts its three closed pieces; it drafted a curled side and an hourglass center with a collar band's
         ' sizes: 007's ChangeCollarBand gave the hood sizes to its own number (10), not to the list's (39)
         <Fact>
         Public Sub Tops_SportHoodDraftsClosedPieces()
@@ -82,8 +82,8 @@ Namespace Global.BelneLix.Tests
             AssertSimplePieces(gActiveCAD, "Sport Hood", 116, 117, 177)
         End Sub
 
-        ' Job: the Raglan dress's Sleeve tab drafts its raglan sleeve, closed, as long as the sleeve below its cap and narrow at
-        ' its neck edge (issue 75: 007's raglan sleeve, 21, drafted 005's Short Cap crescent; 005's raglan sleeves aimed the neck
+        ' The Raglan dress's Sleeve tab drafts its raglan sleeve, closed, as long as the sleeve below its cap and narrow at
+        ' its neck edge (007's raglan sleeve, 21, drafted 005's Short Cap crescent; 005's raglan sleeves aimed the neck
         ' edge at neck points 007 never sets; 005's armhole check took 21 for its Short Cap and dropped the armhole 4 in, a sleeve
         ' twice the bicep round); the Dolman's (22), cut on with the bodice, no Slit sleeve
         <Fact>

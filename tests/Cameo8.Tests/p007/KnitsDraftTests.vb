@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BelneLix.Tests
 
     ''' <summary>
-    ''' The upper-garment drafts as the knit screens draft them (issue 27): whole closed front and
+    ''' The upper-garment drafts as the knit screens draft them: whole closed front and
     ''' back pieces, no circle for an armhole, armhole lengths a body has and that follow the chart.
     ''' </summary>
     <Collection("p007")>
@@ -29,7 +29,7 @@ Namespace Global.BelneLix.Tests
             Assert.True(gdBArmLength > 6 AndAlso gdBArmLength < 13, sDraft & ": back armhole " & gdBArmLength)
         End Sub
 
-        ' Job: the Tops screen opens on the Classic Top, a front with its centre-front line and a back,
+        ' The Tops screen opens on the Classic Top, a front with its centre-front line and a back,
         ' each with shoulder, armhole, side seam and neckline; a front closure button redrafts the front
         <Fact>
         Public Sub ClassicTop_DraftsClosedFrontAndBackWithTheirArmholes()
@@ -70,8 +70,8 @@ Namespace Global.BelneLix.Tests
             AssertClosedOutline(gActiveCAD, udtStyleText.UStyle & " front, " & sClosure, 100, colSeams)
         End Sub
 
-        ' Job: No Closure on the Tops screen drafts the front with a straight hem at centre front and its hem
-        ' allowance below it (issue 43: it took the lap-back hem, slanted to a point on a line down centre front)
+        ' No Closure on the Tops screen drafts the front with a straight hem at centre front and its hem
+        ' allowance below it (it took the lap-back hem, slanted to a point on a line down centre front)
         <Fact>
         Public Sub NoClosure_DraftsAStraightFrontHemWithItsHemAllowance()
             KnitsStart.LoadWomensChart()
@@ -99,7 +99,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Fit Garments screen opens on the Fitting Top, a bodice front and back
+        ' The Fit Garments screen opens on the Fitting Top, a bodice front and back
         <Fact>
         Public Sub FittingTop_DraftsClosedFrontAndBackWithTheirArmholes()
             KnitsStart.LoadWomensChart()
@@ -112,7 +112,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Cowl dress picked in the style list opens on the Cowl neckline and drafts the whole cowl front (both halves) and the back
+        ' The Cowl dress picked in the style list opens on the Cowl neckline and drafts the whole cowl front (both halves) and the back
         <Fact>
         Public Sub CowlDress_DraftsClosedFrontAndBackWithTheirArmholes()
             KnitsStart.LoadWomensChart()
@@ -129,7 +129,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: a top picked in the Tops screen's list drafts a closed front and back outline (issue 43: the
+        ' A top picked in the Tops screen's list drafts a closed front and back outline (the
         ' cut-on-sleeve fronts drew their shoulder, sleeve and side on the back's layer)
         <Theory>
         <InlineData("Oversized")>
@@ -147,8 +147,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: a dress style picked in the Dresses screen's list drafts a closed front and back, seam
-        ' allowances and all (issue 43: the Raglan's raglan lines ran to the origin, away from its necklines;
+        ' A dress style picked in the Dresses screen's list drafts a closed front and back, seam
+        ' allowances and all (the Raglan's raglan lines ran to the origin, away from its necklines;
         ' the Strapped back had no top edge and the Off Shoulder's front and back necks were open: they took the
         ' children's neckline resets, the Jewel neck their drafts do not draw), with the closure its checked button shows
         ' (the Peplum's reset, and the Tank after it, took the children's Single Breasted, 1: 007 hides its button and
@@ -191,8 +191,8 @@ Namespace Global.BelneLix.Tests
             Return lstLines
         End Function
 
-        ' Job: the Raglan, Ballerina and Asian dresses draft closed pieces with no stray lines on the sample chart and a
-        ' larger one (issue 53: the women's dart reset gave the Raglan and Ballerina a side dart, which the Raglan's raglan
+        ' The Raglan, Ballerina and Asian dresses draft closed pieces with no stray lines on the sample chart and a
+        ' larger one (the women's dart reset gave the Raglan and Ballerina a side dart, which the Raglan's raglan
         ' line crossed and the Ballerina's straight side ran through; the Asian's right half, drawn in the text's colour,
         ' took no allowance)
         <Theory>
@@ -222,8 +222,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Tops' and Dresses' dart buttons show the names of the darts their picks draw, which the summary takes
-        ' (issue 53: front 4-13 and back 3-4 had no caption, 0-2 the children's; 1 is the side bust dart, not "Shoulder
+        ' The Tops' and Dresses' dart buttons show the names of the darts their picks draw, which the summary takes
+        ' (front 4-13 and back 3-4 had no caption, 0-2 the children's; 1 is the side bust dart, not "Shoulder
         ' Princess")
         <Fact>
         Public Sub DartButtons_ShowTheDartTheirPicksDraw()
@@ -258,8 +258,8 @@ Namespace Global.BelneLix.Tests
             Next
         End Sub
 
-        ' Job: the Asian dress drafts a closed front, its halves on the front's layer, and a closed back (issue 43:
-        ' the front's shoulders, armholes and sides were drawn on the back's layer, across the back)
+        ' The Asian dress drafts a closed front, its halves on the front's layer, and a closed back
+        ' (the front's shoulders, armholes and sides were drawn on the back's layer, across the back)
         <Fact>
         Public Sub AsianDress_DraftsItsFrontOnItsOwnLayerAndAClosedBack()
             KnitsStart.LoadWomensChart()
@@ -285,7 +285,7 @@ Namespace Global.BelneLix.Tests
             Assert.True(iArcs >= 1, "no arc of the right front half on the front's layer")
         End Sub
 
-        ' Job: a larger chart picked on the Charts screen gives the Classic Top longer armholes
+        ' A larger chart picked on the Charts screen gives the Classic Top longer armholes
         <Fact>
         Public Sub ArmholeLengths_FollowTheChartPickedOnTheChartsScreen()
             KnitsStart.LoadWomensChart()
@@ -304,8 +304,8 @@ Namespace Global.BelneLix.Tests
             End Try
         End Sub
 
-        ' Job: the Dresses' Skirt tab drafts a closed front and back skirt at the length its Mini and Floor buttons give
-        ' (issue 63: the front skirt was a point at the hem, the back slanted, and the length did not change)
+        ' The Dresses' Skirt tab drafts a closed front and back skirt at the length its Mini and Floor buttons give
+        ' (the front skirt was a point at the hem, the back slanted, and the length did not change)
         <Fact>
         Public Sub DressSkirtTab_MiniAndFloorDraftClosedSkirtsOfTheirLengths()
             KnitsStart.LoadWomensChart()
@@ -332,8 +332,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Darts tab shows each front dart button's whole caption in its neighbours' letters, and not 005's own
-        ' Asymmetric and Intersecting buttons (issue 63: 8, 9 and 12 showed "Shoulder", "Armscye", "Neckline", the rest
+        ' The Darts tab shows each front dart button's whole caption in its neighbours' letters, and not 005's own
+        ' Asymmetric and Intersecting buttons (8, 9 and 12 showed "Shoulder", "Armscye", "Neckline", the rest
         ' wrapped out of sight; 15 lay over 13 and could be picked)
         <Fact>
         Public Sub DartButtons_ShowTheirWholeCaptionsAndNotThe14And15Of005()
@@ -350,8 +350,8 @@ Namespace Global.BelneLix.Tests
             Assert.False(frm.optFDarts14.Visible OrElse frm.optFDarts15.Visible)
         End Sub
 
-        ' Job: the Shoulder dart on the Classic dress drafts a closed front whose shoulder runs to the dart's legs, and a
-        ' back whose shoulder matches the front's seam (issue 63: the front's shoulder ran straight across the dart under
+        ' The Shoulder dart on the Classic dress drafts a closed front whose shoulder runs to the dart's legs, and a
+        ' back whose shoulder matches the front's seam (the front's shoulder ran straight across the dart under
         ' its cap, and the back took that longer shoulder, its armhole a small half circle)
         <Fact>
         Public Sub ShoulderDart_DraftsTheClassicDressFrontAndBackWithTheirArmholes()
@@ -365,7 +365,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the back Shoulder dart on the Classic Top drafts a closed back (its dart length, 3 in 007's fit defaults, never
+        ' The back Shoulder dart on the Classic Top drafts a closed back (its dart length, 3 in 007's fit defaults, never
         ' reached the settings: 005's SetNewFitDefaultsGlobals, which 007 links, copied no BShoulderDartLength, and the legs
         ' ran from the shoulder across the back)
         <Fact>
@@ -379,7 +379,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the back Armscye dart on the Classic Top opens the back armhole at its legs (the armhole ran on whole, a little
+        ' The back Armscye dart on the Classic Top opens the back armhole at its legs (the armhole ran on whole, a little
         ' outside the legs' ends: 007 took 005's DrawUpperBackArmhole, which draws no back dart, for 013's, which 007's
         ' back dart numbers and its dart drawing, 013's DrawBackShoulderLine, are made for)
         <Fact>
@@ -398,7 +398,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the front Armscye dart on the Classic dress opens the armhole between two legs (issue 69: one leg was drawn:
+        ' The front Armscye dart on the Classic dress opens the armhole between two legs (one leg was drawn:
         ' 007 took 005's children's DrawFrontArmhole, which sets ArmscyeBottom back to ArmscyeTop, for 013's women's)
         <Fact>
         Public Sub Dresses_FrontArmscyeDartOpensTheArmholeBetweenTwoLegs()
@@ -416,8 +416,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Classic Top's Single Breasted front takes its hem allowance's foot across under its extension (issue 63:
-        ' it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
+        ' The Classic Top's Single Breasted front takes its hem allowance's foot across under its extension
+        ' (it stopped at centre front, a gap below the extension: 005's FinishFrontSeamAllowances read 007's 3 in 005's numbers)
         <Fact>
         Public Sub SingleBreasted_HemAllowanceRunsUnderTheExtension()
             KnitsStart.LoadWomensChart()
@@ -434,7 +434,7 @@ Namespace Global.BelneLix.Tests
             Assert.True(dReach > lstLines.Max(Function(l) Math.Max(l.A.X, l.B.X)) - 0.01, "the foot stops at " & dReach)
         End Sub
 
-        ' Job: the Peplum dress drafts the princess seam its front dart button picks (the pattern dispatcher drew the
+        ' The Peplum dress drafts the princess seam its front dart button picks (the pattern dispatcher drew the
         ' Armscye Princess peplum whatever the pick): Shoulder Princess and Princess Panel draft other, closed fronts
         <Fact>
         Public Sub PeplumDress_DraftsThePrincessSeamItsDartButtonPicks()
@@ -450,7 +450,7 @@ Namespace Global.BelneLix.Tests
             Next
         End Sub
 
-        ' Job: the Peplum's Princess Panel lays the front's pieces apart from the back's (issue 69: its side front panels
+        ' The Peplum's Princess Panel lays the front's pieces apart from the back's (its side front panels
         ' lay on the back's: PeplumPrincessPanelFront placed them by the back's offset)
         <Fact>
         Public Sub PeplumDress_PrincessPanelFrontAndBackPiecesDoNotOverlap()

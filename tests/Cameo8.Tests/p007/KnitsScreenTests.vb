@@ -62,7 +62,7 @@ Namespace Global.BelneLix.Tests
         End Sub
 
         ' On the Tops screen a closed front with a panel style keeps the front box pleat off once a neckline that rules it
-        ' out is picked (issue 88: the panel check ran after the neckline rules and turned the pleat back on)
+        ' out is picked (the panel check ran after the neckline rules and turned the pleat back on)
         <Fact>
         Public Sub Tops_NecklineThatRulesOutTheFrontBoxPleatKeepsItOffWithAPanelStyle()
             KnitsStart.OpenGarment(2)
@@ -96,7 +96,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Tops' dart buttons take the dart with no error box (007's dart routines set the train buttons for
+        ' The Tops' dart buttons take the dart with no error box (007's dart routines set the train buttons for
         ' every garment type but 5, which this screen lacks: Error 91 in EnableTrainsByStyle). Tops opened as the
         ' first screen after the start, before any screen has filled the train arrays.
         <Fact>
@@ -115,7 +115,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Dresses' bodice-length and yoke-seam buttons take their pick with no error box (007's routines set
+        ' The Dresses' bodice-length and yoke-seam buttons take their pick with no error box (007's routines set
         ' the midriff buttons for dresses, which this screen lacks: Error 91 in EnableMidriffStyles). Dresses opened
         ' before any screen has filled the midriff array.
         <Fact>
@@ -134,7 +134,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Skirts' wrap-shape buttons take the shape and leave the waistband, facing and contoured waists
+        ' The Skirts' wrap-shape buttons take the shape and leave the waistband, facing and contoured waists
         ' (SetWrapShape indexed WaistBtns with PLAIN_WAIST 117: IndexOutOfRangeException).
         <Fact>
         Public Sub Skirts_WrapShapeButtonsTakeTheShapeAndKeepTheirWaists()
@@ -150,7 +150,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: a Dresses hem treatment picked while the length box is empty leaves the hem treatments to be set again
+        ' A Dresses hem treatment picked while the length box is empty leaves the hem treatments to be set again
         ' (SetHemTreatmentOptions' length read threw and left gbSetHemTreatment True: no hem shape or peplum pick
         ' rebuilt the treatment buttons for the rest of the session)
         <Fact>

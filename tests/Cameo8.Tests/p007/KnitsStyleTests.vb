@@ -4,7 +4,7 @@ Namespace Global.BelneLix.Tests
 
     ''' <summary>
     ''' The knit screens' option buttons and lists as the user clicks them: the skirts' hem sweep, the accessories' purses,
-    ''' the dresses' dart and train buttons and the toolbar's Show Overlay (issues 43, 45).
+    ''' the dresses' dart and train buttons and the toolbar's Show Overlay.
     ''' </summary>
     <Collection("p007")>
     Public Class KnitsStyleTests
@@ -35,8 +35,8 @@ Namespace Global.BelneLix.Tests
             Return lst
         End Function
 
-        ' Job: the Skirts' hem sweep buttons: Straight drafts the Classic skirt's side seams straight down to the hem,
-        ' Tapered takes them in toward the hem (issue 43: Straight drafted the taper, Tapered drafted straight)
+        ' The Skirts' hem sweep buttons: Straight drafts the Classic skirt's side seams straight down to the hem,
+        ' Tapered takes them in toward the hem (Straight drafted the taper, Tapered drafted straight)
         <Fact>
         Public Sub Skirts_StraightDraftsStraightSidesAndTaperedTapersThem()
             OpenFromHome(Function(w) w.btnSkirts)
@@ -55,7 +55,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: on the Classic skirt (unfitted: its waistband takes waist fit 3) a waist dart button and a hemline button
+        ' On the Classic skirt (unfitted: its waistband takes waist fit 3) a waist dart button and a hemline button
         ' redraft with no error, and the skirt keeps the length its Skirt Length box shows (the dart rule checks button 0,
         ' which the screen lacked; the hemline rule reads the length from cmbLength, the screen's cmbSkirtLength, and
         ' took off the centre back length as for a top)
@@ -81,7 +81,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Skirts' length buttons draft the Classic skirt at the length its box shows (Mini 10 ... Floor 40 on the
+        ' The Skirts' length buttons draft the Classic skirt at the length its box shows (Mini 10 ... Floor 40 on the
         ' sample: they set SkirtFinLength, the knit skirts drafted at FinLength, 20 whatever the button)
         <Fact>
         Public Sub Skirts_LengthButtonsDraftTheSkirtAtItsLength()
@@ -95,7 +95,7 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: each purse of the Accessories list drafts its closed pieces in the sizes its boxes show (issue 43: the
+        ' Each purse of the Accessories list drafts its closed pieces in the sizes its boxes show (the
         ' Barrel Purse, Muff Reticule, Tiered Scallops Purse and Scalloped Clutch took no sizes and drafted a dot or
         ' garbled scallops)
         <Fact>
@@ -126,8 +126,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Dresses' dart buttons redraft with no error box, and the skirt tab's train buttons add the train to
-        ' the dress skirt, each draft in place of the last (issue 43: every dart button raised "Error 91:
+        ' The Dresses' dart buttons redraft with no error box, and the skirt tab's train buttons add the train to
+        ' the dress skirt, each draft in place of the last (every dart button raised "Error 91:
         ' EnableTrainsByStyle", the screen had no train buttons)
         <Fact>
         Public Sub Dresses_DartButtonsRedraftAndTheSkirtTakesItsTrain()
@@ -152,8 +152,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: on the Wrap Dress the French dart, which it offers, stays picked and drafted when a neckline is picked after
-        ' it (issue 88: the dart rule reset the darts it offers, so Scoop took French back to Side)
+        ' On the Wrap Dress the French dart, which it offers, stays picked and drafted when a neckline is picked after
+        ' it (the dart rule reset the darts it offers, so Scoop took French back to Side)
         <Fact>
         Public Sub Dresses_WrapDressKeepsItsFrenchDartAcrossANecklinePick()
             OpenFromHome(Function(w) w.btnDresses)
@@ -170,8 +170,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: the Tops' Surplice and Band necklines keep the front closure each sets, Surplice and Band, and the Band's
-        ' front and back draft closed (issue 88: the closure rule reset it to Single Breasted as the neckline was picked)
+        ' The Tops' Surplice and Band necklines keep the front closure each sets, Surplice and Band, and the Band's
+        ' front and back draft closed (the closure rule reset it to Single Breasted as the neckline was picked)
         <Fact>
         Public Sub Tops_SurpliceAndBandNecklinesKeepTheirClosures()
             OpenFromHome(Function(w) w.btnBlouses)
@@ -185,8 +185,8 @@ Namespace Global.BelneLix.Tests
             Assert.Empty(KnitsStart.Boxes)
         End Sub
 
-        ' Job: Show Overlay on the Tops, Dresses and Skirts adds the sloper to the draft; Hide Overlay takes it off
-        ' (issue 45: the caption flipped and the draft was done again with nothing added)
+        ' Show Overlay on the Tops, Dresses and Skirts adds the sloper to the draft; Hide Overlay takes it off
+        ' (the caption flipped and the draft was done again with nothing added)
         <Fact>
         Public Sub ShowOverlay_AddsTheSloperToTheDraft()
             For Each btn As Func(Of frmWelcome, Control) In {Function(w As frmWelcome) CType(w.btnBlouses, Control), Function(w As frmWelcome) CType(w.btnDresses, Control), Function(w As frmWelcome) CType(w.btnSkirts, Control)}
