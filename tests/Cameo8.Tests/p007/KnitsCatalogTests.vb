@@ -6,7 +6,7 @@ Namespace Global.BelneLix.Tests
     ''' The style catalogue's buttons on a style saved on a garment screen (Save lies behind the licence check:
     ''' the test begins behind it as the existing tests do, then goes on in evaluation mode).
     ''' </summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsCatalogTests
 
         ''' <summary>The catalogue as the welcome screen's Style catalog button opens it, on a style picked.</summary>
@@ -42,14 +42,14 @@ Namespace Global.BelneLix.Tests
                     GarmentToolbars("tbSave")
                     Application.DoEvents()
                     Dim frmSave = My.MyProject.Forms.frmSave
-                    frmSave.txtStyleName.Text = "p007 Catalogue Dress"
+                    frmSave.txtStyleName.Text = "Knits Catalogue Dress"
                     frmSave.btnSave.PerformClick()
                     Application.DoEvents()
                 Finally
                     gbRetailMode = False
                 End Try
                 Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
-                OpenInCatalogue("p007_Catalogue_Dress")
+                OpenInCatalogue("Knits_Catalogue_Dress")
                 ' the catalogue lists the style with the drawing Save made of it (loading it raised a GDI+ error box)
                 Assert.True(KnitsStart.Boxes.Count = 0, String.Join(" | ", KnitsStart.Boxes))
                 CatalogReportBtn()
@@ -59,7 +59,7 @@ Namespace Global.BelneLix.Tests
                 Assert.Contains("Style Summary", sReport)
                 Assert.Contains("One Shoulder", sReport)
 
-                OpenInCatalogue("p007_Catalogue_Dress")
+                OpenInCatalogue("Knits_Catalogue_Dress")
                 CatalogOpenBtn()
                 Application.DoEvents()
                 Dim frmDresses = My.MyProject.Forms.frmDresses
@@ -69,7 +69,7 @@ Namespace Global.BelneLix.Tests
                 AssertClosedOutline(frmDresses.CAD1, "One Shoulder dress from the catalogue, back", 104, colSeams)
             Finally
                 giGarmentType = 3
-                udtStyle.StyleName = "p007_Catalogue_Dress"
+                udtStyle.StyleName = "Knits_Catalogue_Dress"
                 DeleteStyleRecord()
             End Try
         End Sub

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BelneLix.Tests
 
     ''' <summary>The Tops screen's component tabs: sleeve, cuff, collar and pocket, picked as the user picks them.</summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsComponentTests
 
         ''' <summary>Picks an entry of one of the screen's lists as the user does: selects it and clicks.</summary>

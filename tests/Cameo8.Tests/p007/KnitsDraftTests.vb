@@ -6,7 +6,7 @@ Namespace Global.BelneLix.Tests
     ''' The upper-garment drafts as the knit screens draft them: whole closed front and
     ''' back pieces, no circle for an armhole, armhole lengths a body has and that follow the chart.
     ''' </summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsDraftTests
 
         ''' <summary>A garment screen as the welcome screen's button for it opens it.</summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BelneLix.Tests
 
     ''' <summary>One test per job of the Knits Library, through the program's own code.</summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsJobTests
 
         <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BelneLix.Tests
 
     ''' <summary>Rules the jobs rest on: garment-type names, style tags, the dispatchers' fallbacks.</summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsRuleTests
 
         <Theory>

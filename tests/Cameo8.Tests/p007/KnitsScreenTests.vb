@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BelneLix.Tests
 
     ''' <summary>The garment screens as the welcome screen opens them, and the lists and picks on them.</summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsScreenTests
 
         <Theory>

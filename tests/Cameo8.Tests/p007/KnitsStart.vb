@@ -4,7 +4,7 @@ Namespace Global.BelneLix.Tests
     ''' Sets the Knits Library up as its start does (My.MyApplication's Startup) from the install
     ''' folder that holds CameoFENTEVEX8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation
     ''' mode with frmMain and the welcome screen. Message boxes the program raises (CustomBox ->
-    ''' frmDialog, modal) are answered with OK and their text kept in Boxes. All p007 tests run in
+    ''' frmDialog, modal) are answered with OK and their text kept in Boxes. All the Knits Library tests run in
     ''' one collection on one thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module KnitsStart
@@ -137,7 +137,7 @@ Namespace Global.BelneLix.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p007", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("KnitsLibrary", DisableParallelization:=True)>
     Public Class KnitsCollection
     End Class
 

@@ -6,7 +6,7 @@ Namespace Global.BelneLix.Tests
     ''' The knit screens' option buttons and lists as the user clicks them: the skirts' hem sweep, the accessories' purses,
     ''' the dresses' dart and train buttons and the toolbar's Show Overlay.
     ''' </summary>
-    <Collection("p007")>
+    <Collection("KnitsLibrary")>
     Public Class KnitsStyleTests
 
         ''' <summary>A garment screen as the welcome screen's button for it opens it, the women's sample chart loaded.</summary>
