@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BribeDor.Tests
 
     ''' <summary>Jobs of the Men's Library, through the program's own code.</summary>
-    <Collection("p010")>
+    <Collection("MensLibrary")>
     Public Class MensJobTests
 
         <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BribeDor.Tests
 
     ''' <summary>Rules the Men's Library's jobs rest on, through the program's own code.</summary>
-    <Collection("p010")>
+    <Collection("MensLibrary")>
     Public Class MensRuleTests
 
         <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.BribeDor.Tests
 
     ''' <summary>The home screen, print and piece-tool jobs of the Men's Library, through its own screens.</summary>
-    <Collection("p010")>
+    <Collection("MensLibrary")>
     Public Class MensScreenTests
 
         ''' <summary>Runs a step, answering each modal message box with OK; returns the boxes' texts.</summary>
@@ -119,7 +119,7 @@ Namespace Global.BribeDor.Tests
             MensStart.ClickOption(shirts.lstMainStyles)
             Assert.True(CheckForSleeve())
             ' a style saved as frmSave's Save does behind the licence check (the toolbar's Save is refused in evaluation)
-            udtStyle.StyleName = "p010_Print_Shirt"
+            udtStyle.StyleName = "Mens_Print_Shirt"
             udtStyle.DateEntered = Today.ToShortDateString
             udtStyle.StyleActive = True
             ' (kept for the next run: DeleteStyleRecord reloads the catalogue's navigation bar, which needs the catalogue open)
@@ -127,7 +127,7 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(New List(Of String), AnswerBoxes(Sub() GarmentToolbars("tbPrint")))
             Dim lst = My.MyProject.Forms.frmStyleName
             Assert.True(lst.Visible)
-            Dim i As Integer = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("p010_Print_Shirt")
+            Dim i As Integer = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("Mens_Print_Shirt")
             Assert.True(i >= 0)
             lst.lstStyles.SelectedIndex = i
             lst.btnOK.PerformClick()
@@ -199,7 +199,7 @@ Namespace Global.BribeDor.Tests
         <Fact>
         Public Sub Reprint_ASavedLayoutGoesFromTheCatalogToThePrintDialogBehindTheCheck()
             MensStart.OpenGarmentForm("frmShirts")
-            Dim sFile As String = gsReprintsPath & "p010_Reprint.pat"
+            Dim sFile As String = gsReprintsPath & "Mens_Reprint.pat"
             IO.Directory.CreateDirectory(gsReprintsPath)
             My.MyProject.Forms.frmShirts.CAD1.SaveLAS(sFile)
             Assert.True(IO.File.Exists(sFile))
@@ -219,7 +219,7 @@ Namespace Global.BribeDor.Tests
                 Application.DoEvents()
                 Assert.Equal("frmReprint", gsFormFlag)
                 Dim frm = My.MyProject.Forms.frmReprint
-                frm.lstReprints.SelectedItem = "p010_Reprint.pat"
+                frm.lstReprints.SelectedItem = "Mens_Reprint.pat"
                 boxes = AnswerBoxes(Sub() frm.btnPrint.PerformClick())
                 Assert.Contains("PrintDlg", boxes)
                 frm.btnDone.PerformClick()
@@ -274,13 +274,13 @@ Namespace Global.BribeDor.Tests
             MensStart.ClickOption(jackets.lstSleeveStyles)
             jackets.tabAll.SelectedTabPage = jackets.tabStyle
             Application.DoEvents()
-            udtStyle.StyleName = "p010_Print_Blazer"
+            udtStyle.StyleName = "Mens_Print_Blazer"
             udtStyle.DateEntered = Today.ToShortDateString
             udtStyle.StyleActive = True
             If CheckForStyleRecord() Then UpdateStyleRecord() Else SaveStyleRecord()
             Assert.Equal(New List(Of String), AnswerBoxes(Sub() GarmentToolbars("tbPrint")))
             Dim lst = My.MyProject.Forms.frmStyleName
-            lst.lstStyles.SelectedIndex = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("p010_Print_Blazer")
+            lst.lstStyles.SelectedIndex = lst.lstStyles.Items.Cast(Of Object).Select(Function(o) o.ToString).ToList.IndexOf("Mens_Print_Blazer")
             lst.btnOK.PerformClick()
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmPrint

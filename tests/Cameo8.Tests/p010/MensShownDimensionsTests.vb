@@ -7,7 +7,7 @@ Namespace Global.BribeDor.Tests
     ''' line as runs of one format (tags) and draws each run as one string where its first character
     ''' lies: a value split over two runs is drawn over itself ("9.75" as "957").
     ''' </summary>
-    <Collection("p010")>
+    <Collection("MensLibrary")>
     Public Class MensShownDimensionsTests
 
         ''' <summary>The runs the box draws on the line that begins with sLabel, without the line's end.</summary>

@@ -5,7 +5,7 @@ Namespace Global.BribeDor.Tests
     ''' <summary>
     ''' Sets the Men's Library up as its start does (My.MyApplication's Startup) from the install
     ''' folder that holds CameoCYVERA8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation
-    ''' mode with frmMain and the welcome screen. All p010 tests run in one collection on one
+    ''' mode with frmMain and the welcome screen. All the Men's Library tests run in one collection on one
     ''' thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module MensStart
@@ -84,7 +84,7 @@ Namespace Global.BribeDor.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p010", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("MensLibrary", DisableParallelization:=True)>
     Public Class MensCollection
     End Class
 
