@@ -2037,7 +2037,7 @@ Module modPMKSettingsTables
 
                 sLabel = "Number of Pleats:"
 
-                sData = CInt(udtStyle.NumPleats).ToString
+                sData = udtStyle.NumPleats.ToString
                 AddTableCells(tTable, iIndA, "StepLabel", "TableBodyStyle", sLabel, sData)
                 tRow = tTable.Rows.InsertAfter(iIndA)
                 iIndA += 1
