@@ -25,7 +25,7 @@ Partial Public Class frmPants
                     LoadFitDefaultsRecord(udtDefault.GarmentType)
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then
-                        udtStyleText.LStyle = CStr(lstMainStyles.GetItemText(0))
+                        udtStyleText.LStyle = lstMainStyles.GetItemText(0)
                         GetMainStyleTag(udtStyleText.LStyle, udtStyle.LStyle)
                     End If
                 End If

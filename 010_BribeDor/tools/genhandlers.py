@@ -90,7 +90,7 @@ for form, (title, gt, loader, col) in FORMS.items():
            '                    LoadFitDefaultsRecord(udtDefault.GarmentType)',
            '                    LoadDesignDefaultsRecord(udtDefault.GarmentType)',
            '                    If lstMainStyles.ItemCount > 0 Then',
-           '                        udtStyleText.%s = CStr(lstMainStyles.GetItemText(0))' % sf,
+           '                        udtStyleText.%s = lstMainStyles.GetItemText(0)' % sf,
            '                        GetMainStyleTag(udtStyleText.%s, udtStyle.%s)' % (sf, sf),
            '                    End If',
            '                End If',
