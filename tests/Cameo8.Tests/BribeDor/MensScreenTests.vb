@@ -166,8 +166,7 @@ Namespace Global.BribeDor.Tests
             GarmentToolbars("tbFullScreen")
             Application.DoEvents()
             Dim frm = My.MyProject.Forms.frmFullScreen
-            Dim iCount As Integer = MensStart.EntityCount(frm.CADAll)
-            Assert.True(iCount > 0)
+            Assert.True(MensStart.EntityCount(frm.CADAll) > 0)
             Dim lHandle As Long
             frm.CADAll.First(lHandle)
             While frm.CADAll.GetKind(lHandle) <> 1 AndAlso frm.CADAll.Next(lHandle)
