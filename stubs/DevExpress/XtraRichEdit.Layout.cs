@@ -152,13 +152,13 @@ namespace DevExpress.XtraRichEdit.Internal
         List<LItem> Fixed(Body b, float left, float width, int pageNo, int pages, out float height)
         {
             var saveP = page; var saveY = y; var saveB = bottom; var saveT = top;
-            var tmp = new LPage { W = saveP.W, H = saveP.H, Section = saveP.Section };
-            page = tmp; y = 0; top = 0; bottom = float.MaxValue;
+            var fixedPage = new LPage { W = saveP.W, H = saveP.H, Section = saveP.Section };
+            page = fixedPage; y = 0; top = 0; bottom = float.MaxValue;
             pageNumber = pageNo; pageCount = pages;
             FlowBody(b, left, width, false);
             height = y;
             page = saveP; y = saveY; bottom = saveB; top = saveT;
-            return tmp.Items;
+            return fixedPage.Items;
         }
         int pageNumber = 1, pageCount = 1;
 

@@ -760,26 +760,26 @@ namespace DevExpress.XtraRichEdit.API.Native
         public DocumentRange InsertDocumentContent(DocumentPosition pos, DocumentRange sourceRange, InsertOptions options)
         {
             var src = sourceRange.Owner;
-            var tmp = Serialization.CopyRange(src, sourceRange.S, sourceRange.L);
+            var content = Serialization.CopyRange(src, sourceRange.S, sourceRange.L);
             int before = B.Length; int p = Clamp(pos.Pos);
-            B.InsertBody(p, tmp.Main);
-            Model.MergeStyles(tmp);
+            B.InsertBody(p, content.Main);
+            Model.MergeStyles(content);
             return new DocumentRange(this, p, B.Length - before);
         }
         public DocumentRange InsertDocumentContent(DocumentPosition pos, string fileName, DocumentFormat format)
         {
-            var tmp = Serialization.Load(fileName, format);
+            var content = Serialization.Load(fileName, format);
             int before = B.Length; int p = Clamp(pos.Pos);
-            B.InsertBody(p, tmp.Main);
-            Model.MergeStyles(tmp);
+            B.InsertBody(p, content.Main);
+            Model.MergeStyles(content);
             return new DocumentRange(this, p, B.Length - before);
         }
         public DocumentRange InsertDocumentContent(DocumentPosition pos, Stream stream, DocumentFormat format)
         {
-            var tmp = Serialization.Load(stream, format);
+            var content = Serialization.Load(stream, format);
             int before = B.Length; int p = Clamp(pos.Pos);
-            B.InsertBody(p, tmp.Main);
-            Model.MergeStyles(tmp);
+            B.InsertBody(p, content.Main);
+            Model.MergeStyles(content);
             return new DocumentRange(this, p, B.Length - before);
         }
         public DocumentRange AppendDocumentContent(DocumentRange sourceRange) { return InsertDocumentContent(new DocumentPosition(this, B.Length - 1), sourceRange); }

@@ -95,8 +95,8 @@ namespace DevExpress.XtraRichEdit.API.Native
             m.Styles = src.Model.Styles.ToList(); m.AbstractLists = src.Model.AbstractLists.ToList(); m.Lists = src.Model.Lists.ToList();
             m.DefaultFont = src.Model.DefaultFont; m.DefaultSize = src.Model.DefaultSize;
             var b = src.B;
-            var tmp = new Body(null);
-            tmp.Paras.Clear();
+            var inRange = new Body(null);
+            inRange.Paras.Clear();
             int pos = 0;
             foreach (var p in b.Paras)
             {
@@ -105,14 +105,14 @@ namespace DevExpress.XtraRichEdit.API.Native
                 {
                     var np = new Para { P = p.P, Mark = p.Mark, Cell = p.Cell };
                     for (int i = 0; i < p.Chars.Count; i++) if (pos + i >= start && pos + i < start + len) np.Chars.Add(p.Chars[i]);
-                    tmp.Paras.Add(np);
+                    inRange.Paras.Add(np);
                 }
                 pos += plen;
             }
             // copies of the tables the range touches
             var body = new Body(m); body.Paras.Clear();
             var tables = new Dictionary<TableM, TableM>(); var rows = new Dictionary<RowM, RowM>(); var cmap = new Dictionary<CellM, CellM>();
-            foreach (var p in tmp.Paras)
+            foreach (var p in inRange.Paras)
             {
                 var np = new Para { P = p.P.Clone(), Mark = p.Mark };
                 np.Chars.AddRange(p.Chars.Select(c => c.Copy()));
