@@ -3,8 +3,8 @@ using System.Windows.Forms;
 
 namespace lorrira
 {
-	// ToolFixedFistOffsetIntersect
-	[Serializable()]public class ToolFixedFistOffsetIntersect : Tool
+	// ToolFixedDistOffsetIntersect
+	[Serializable()]public class ToolFixedDistOffsetIntersect : Tool
 	{
 		Entity          m_pE0;
 		Entity          m_pE1;
