@@ -1,5 +1,6 @@
 using System;
 using System.Collections.Generic;
+using lorrira;
 using Xunit;
 
 namespace Engine.Tests
@@ -16,7 +17,7 @@ namespace Engine.Tests
 
             var h = Handles(CAD);
             Assert.Equal(4, h.Count);
-            Assert.Equal(new long[] { 1, 8, 3, 7 }, new[] { CAD.GetKind(h[0]), CAD.GetKind(h[1]), CAD.GetKind(h[2]), CAD.GetKind(h[3]) });
+            Assert.Equal(new long[] { Entity.KIND_LINE, Entity.KIND_ARC, Entity.KIND_CIRCLE, Entity.KIND_TEXT }, new[] { CAD.GetKind(h[0]), CAD.GetKind(h[1]), CAD.GetKind(h[2]), CAD.GetKind(h[3]) });
             Assert.Equal(new[] { 4.0, 0.0 }, Point(CAD, h[0], 1));
 
             double cx, cy, r, start, span;
@@ -67,7 +68,7 @@ namespace Engine.Tests
             CAD.AddSymbol("NOTCH", 5, 5);
             Assert.Equal(2, CAD.GetSymbolPlacementCount("NOTCH"));
             long last = Handles(CAD)[Handles(CAD).Count - 1];
-            Assert.Equal(14, CAD.GetKind(last));
+            Assert.Equal(Entity.KIND_SYMBOL, CAD.GetKind(last));
             Assert.Equal("NOTCH", CAD.GetSymbolName(last));
         }
 
@@ -85,7 +86,7 @@ namespace Engine.Tests
             var xs = new List<double>();
             foreach (long h in Handles(CAD))
             {
-                Assert.Equal(14, CAD.GetKind(h));
+                Assert.Equal(Entity.KIND_SYMBOL, CAD.GetKind(h));
                 Assert.True(CAD.GetPoint(h, 0, out double x, out double y));
                 Assert.Equal(0.0, y, 6);
                 xs.Add(x);

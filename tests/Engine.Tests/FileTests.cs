@@ -2,6 +2,7 @@ using System;
 using System.Globalization;
 using System.IO;
 using System.Threading;
+using lorrira;
 using Xunit;
 
 namespace Engine.Tests
@@ -21,7 +22,7 @@ namespace Engine.Tests
         {
             var h = Handles(cad);
             Assert.Equal(4, h.Count);
-            Assert.Equal(new long[] { 1, 8, 3, 7 }, new[] { cad.GetKind(h[0]), cad.GetKind(h[1]), cad.GetKind(h[2]), cad.GetKind(h[3]) });
+            Assert.Equal(new long[] { Entity.KIND_LINE, Entity.KIND_ARC, Entity.KIND_CIRCLE, Entity.KIND_TEXT }, new[] { cad.GetKind(h[0]), cad.GetKind(h[1]), cad.GetKind(h[2]), cad.GetKind(h[3]) });
             Assert.Equal(4, cad.GetLayer(h[0]));
             Assert.Equal(new[] { 4.0, 0.0 }, Point(cad, h[0], 1));
             double cx, cy, r, start, span;
@@ -125,7 +126,7 @@ namespace Engine.Tests
             Assert.Equal("BUTTON", loaded.GetSymbolDefName(0));
             Assert.Equal(2, loaded.GetSymbolPlacementCount("BUTTON"));
             var h = Handles(loaded);
-            Assert.Equal(14, loaded.GetKind(h[1]));
+            Assert.Equal(Entity.KIND_SYMBOL, loaded.GetKind(h[1]));
             Assert.Equal(new[] { 5.0, 6.0 }, Point(loaded, h[1], 0));
         }
 
@@ -189,7 +190,7 @@ namespace Engine.Tests
             target.MergeDXFWithPoint(file, 10, 10);
             var merged = Handles(target);
             Assert.Equal(3, merged.Count);
-            Assert.Equal(14, target.GetKind(merged[1]));
+            Assert.Equal(Entity.KIND_SYMBOL, target.GetKind(merged[1]));
             Assert.Equal(new[] { 10.0, 10.0 }, Point(target, merged[1], 0));
             Assert.Equal(new[] { 12.0, 12.0 }, Point(target, merged[2], 0));
             Assert.Equal(new[] { 13.0, 13.0 }, Point(target, merged[2], 1));

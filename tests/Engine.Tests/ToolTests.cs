@@ -151,7 +151,7 @@ namespace Engine.Tests
             Type("GP");
             var h = Handles(CAD);
             Assert.Single(h);
-            Assert.Equal(14, CAD.GetKind(h[0]));
+            Assert.Equal(Entity.KIND_SYMBOL, CAD.GetKind(h[0]));
             Assert.Equal("GROUP", CAD.GetSymbolName(h[0]));
             AssertPoint(1, 1, Point(CAD, h[0], 0));
             Assert.Equal(new[] { 1.0, 1.0, 3.0, 4.0 }, Extents(h[0]));
@@ -277,7 +277,7 @@ namespace Engine.Tests
             CAD.SetXYPoint(4, 3);
             CAD.SetXYPoint(1, 1);
             long b = Handles(CAD)[1];
-            Assert.Equal(125, CAD.GetKind(b));
+            Assert.Equal(Entity.KIND_BITMAP, CAD.GetKind(b));
             Assert.Equal(new[] { 1.0, 1.0, 4.0, 3.0 }, Extents(b));
             CAD.UndoTool();
             Assert.Single(Handles(CAD));
