@@ -42,7 +42,7 @@ namespace lorrira
 				}
 				if (Guide != null && DB.m_Pipeline.WorldToScreen(MinDist) < DB.GetPixelSearchTolerance())
 				{
-					DB.InitUndo(1);
+					DB.InitUndo(DBase.OP_ERASE);
 					DB.MarkOriginalUndo(ref Guide, false);
 				}
 			}
