@@ -21,7 +21,7 @@ namespace Engine.Tests
         [Fact]
         public void SelectionIsMoved()
         {
-            long h = OneLineSelected();
+            OneLineSelected();
             Assert.True(CAD.IsAnythingSelected());
             Assert.True(CAD.MoveSelected(1, 1, 4, 5));
             long moved = Handles(CAD)[0];
