@@ -18,7 +18,7 @@ namespace Engine.Tests
             CAD.AddText(2, 3, "BACK");
         }
 
-        private static void AssertSameSample(Engine.Tests.CadTestBase t, global::CADEngine.NET.CADControl cad)
+        private static void AssertSameSample(global::CADEngine.NET.CADControl cad)
         {
             var h = Handles(cad);
             Assert.Equal(4, h.Count);
@@ -48,7 +48,7 @@ namespace Engine.Tests
             var loaded = NewControl();
             Assert.True(loaded.IsLAS(file));
             Assert.True(loaded.LoadLAS(file));
-            AssertSameSample(this, loaded);
+            AssertSameSample(loaded);
         }
 
         [Fact]
@@ -64,7 +64,7 @@ namespace Engine.Tests
                 var loaded = NewControl();
                 Assert.True(loaded.IsLAS(file));
                 Assert.True(loaded.LoadLAS(file));
-                AssertSameSample(this, loaded);
+                AssertSameSample(loaded);
             }
         }
 
@@ -106,7 +106,7 @@ namespace Engine.Tests
             var loaded = NewControl();
             Assert.False(loaded.IsLAS(file));
             Assert.True(loaded.LoadDXF(file));
-            AssertSameSample(this, loaded);
+            AssertSameSample(loaded);
         }
 
         [Fact]
