@@ -1075,8 +1075,7 @@ namespace CADEngine.NET
         }
         public int IsTool()
         {
-            int index = m_DB.m_ToolMgr.IsTool();
-            return (int)index;
+            return m_DB.m_ToolMgr.IsTool();
         }
         /// <summary>
         /// Both stubs only show a message and return failure values.
