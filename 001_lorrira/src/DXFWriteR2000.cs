@@ -188,14 +188,14 @@ namespace lorrira
             BRect2D br = db.GetBounds();
 
             string DXFSectionOneR2000 = m_dxfUtils.dxfR2000SectionOne;
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMIN_X", "" + br.Min().x.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMIN_Y", "" + br.Min().y.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMAX_X", "" + br.Max().x.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMAX_Y", "" + br.Max().y.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_CENTER_X", "" + br.Center().x.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_CENTER_Y", "" + br.Center().y.ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_HEIGHT", "" + br.DeltaY().ToString(CultureInfo.InvariantCulture));
-            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_ASPECT", "" + (br.DeltaX() / br.DeltaY()).ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMIN_X", br.Min().x.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMIN_Y", br.Min().y.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMAX_X", br.Max().x.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_EXTMAX_Y", br.Max().y.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_CENTER_X", br.Center().x.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_CENTER_Y", br.Center().y.ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_HEIGHT", br.DeltaY().ToString(CultureInfo.InvariantCulture));
+            DXFSectionOneR2000 = DXFSectionOneR2000.Replace("$CUSTOM_ASPECT", (br.DeltaX() / br.DeltaY()).ToString(CultureInfo.InvariantCulture));
 
             m_writer.WriteLine(DXFSectionOneR2000);
 
