@@ -24,7 +24,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         static readonly XNamespace a = "http://schemas.openxmlformats.org/drawingml/2006/main";
         static readonly XNamespace pic = "http://schemas.openxmlformats.org/drawingml/2006/picture";
 
-        public static string Path2(string f) { return f?.Replace('\\', Path.DirectorySeparatorChar); }
+        public static string LocalPath(string f) { return f?.Replace('\\', Path.DirectorySeparatorChar); }
 
         public static DocumentFormat FormatOf(string fileName)
         {
@@ -42,7 +42,7 @@ namespace DevExpress.XtraRichEdit.API.Native
         // ------------------------------------------------------------ entry points
         public static void Save(DocModel m, string fileName, DocumentFormat format)
         {
-            fileName = Path2(fileName);
+            fileName = LocalPath(fileName);
             if (format == DocumentFormat.Undefined) format = FormatOf(fileName);
             using (var fs = new FileStream(fileName, FileMode.Create, FileAccess.ReadWrite)) Save(m, fs, format);
         }
@@ -60,7 +60,7 @@ namespace DevExpress.XtraRichEdit.API.Native
 
         public static DocModel Load(string fileName, DocumentFormat format)
         {
-            fileName = Path2(fileName);
+            fileName = LocalPath(fileName);
             if (format == DocumentFormat.Undefined) format = FormatOf(fileName);
             using (var fs = new FileStream(fileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
             {

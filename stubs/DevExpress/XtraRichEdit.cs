@@ -60,13 +60,13 @@ namespace DevExpress.XtraRichEdit
 
         public bool Load(string fileName, DocumentFormat format)
         {
-            Model.Assign(Serialization.Load(fileName, format == DocumentFormat.Undefined ? Serialization.FormatOf(Serialization.Path2(fileName)) : format));
+            Model.Assign(Serialization.Load(fileName, format == DocumentFormat.Undefined ? Serialization.FormatOf(Serialization.LocalPath(fileName)) : format));
             FileName = fileName; Modified = false; return true;
         }
         public bool Load(Stream stream, DocumentFormat format) { Model.Assign(Serialization.Load(stream, format)); Modified = false; return true; }
         public void Save(string fileName, DocumentFormat format) { Serialization.Save(Model, fileName, format); FileName = fileName; Modified = false; }
         public void Save(Stream stream, DocumentFormat format) { Serialization.Save(Model, stream, format); Modified = false; }
-        public void Pdf(string fileName) { using (var fs = new FileStream(Serialization.Path2(fileName), FileMode.Create, FileAccess.Write)) Painter.ExportPdf(Model, fs); }
+        public void Pdf(string fileName) { using (var fs = new FileStream(Serialization.LocalPath(fileName), FileMode.Create, FileAccess.Write)) Painter.ExportPdf(Model, fs); }
         public void Pdf(Stream stream) { Painter.ExportPdf(Model, stream); }
     }
 
@@ -126,7 +126,7 @@ namespace DevExpress.XtraRichEdit
                 H.Modified = true;
                 ModifiedChanged?.Invoke(this, EventArgs.Empty);
                 ContentChanged?.Invoke(this, EventArgs.Empty);
-                TextChanged2();
+                RaiseTextChanged();
             };
             box.SelectionChanged += (s, e) => SelectionChanged?.Invoke(this, EventArgs.Empty);
             box.KeyDown += (s, e) => OnKeyDown(e);
@@ -169,7 +169,7 @@ namespace DevExpress.XtraRichEdit
         static int ToModel(int[] m, int boxIndex) { return m[Math.Max(0, Math.Min(boxIndex, m.Length - 1))]; }
         static int ToBox(int[] m, int pos) { for (int i = 0; i < m.Length; i++) if (m[i] >= pos) return i; return m.Length - 1; }
 
-        void TextChanged2() { base.OnTextChanged(EventArgs.Empty); }
+        void RaiseTextChanged() { base.OnTextChanged(EventArgs.Empty); }
 
         void ApplyScrollbars()
         {
