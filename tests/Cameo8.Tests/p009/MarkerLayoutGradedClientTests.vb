@@ -52,7 +52,7 @@ Namespace Global.CameoLYT8.Tests
             Return frm
         End Function
 
-        ' Job 1: a graded layout lists the graded style with its size range; frmSizeQty sets the
+        ' A graded layout lists the graded style with its size range; frmSizeQty sets the
         ' quantities and Add keeps them with the style
         <Fact>
         Public Sub GradedLayoutQuantitiesSetInSizeQty()
@@ -83,7 +83,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(gbPatternList(0, 1))
         End Sub
 
-        ' Job 1 rule: a quantity changed after Save is not dropped by Done: Done asks first, and
+        ' A quantity changed after Save is not dropped by Done: Done asks first, and
         ' after a second Save the list shows the new quantity
         <Fact>
         Public Sub SizeQtyChangedAfterSaveAskedBeforeDone()
@@ -112,7 +112,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal("3", sQty)
         End Sub
 
-        ' Job 1 rule: a graded style with no size quantity is not added
+        ' A graded style with no size quantity is not added
         <Fact>
         Public Sub GradedStyleWithoutQuantitiesRefused()
             Dim frm = OpenSetup(GRADED_OPTION)
@@ -127,7 +127,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(0, iListed)
         End Sub
 
-        ' Job 1 rule: a style added after another was deleted takes a slot of its own, so the
+        ' A style added after another was deleted takes a slot of its own, so the
         ' style still listed stays in the layout
         <Fact>
         Public Sub StyleAddedAfterDeleteKeepsListedStyle()
@@ -151,7 +151,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(New String() {"LYT100", "MTF100"}, styles.ToArray())
         End Sub
 
-        ' Job 1: a client layout lists the made-to-fit style and its client files; Add keeps the
+        ' A client layout lists the made-to-fit style and its client files; Add keeps the
         ' client chosen
         <Fact>
         Public Sub ClientLayoutListsClientFiles()
@@ -177,7 +177,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, giClientCount(0, 0))
         End Sub
 
-        ' Job 2: a graded layout lays each chosen size of each piece as often as its quantity,
+        ' A graded layout lays each chosen size of each piece as often as its quantity,
         ' and lists them in the pattern tree
         <Fact>
         Public Sub GradedEditorLaysSizesByQuantity()
@@ -199,7 +199,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(bSizeSelect)
         End Sub
 
-        ' Job 1: the review counts a graded style's pieces once for each size laid, and a client
+        ' The review counts a graded style's pieces once for each size laid, and a client
         ' style's once for each client
         <Fact>
         Public Sub ReviewCountsGradedAndClientPieces()
@@ -222,7 +222,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(2 * 3 + 2 * 1, iTotal)
         End Sub
 
-        ' Job 2: select by size lists the sizes laid of each graded style
+        ' Select by size lists the sizes laid of each graded style
         <Fact>
         Public Sub SelectBySizeListsLaidSizes()
             NewLayoutOfSample("P009 Sizes", GRADED_OPTION, PatternTypeNum.Nests)
@@ -247,7 +247,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal({"LYT100 Size 8", "LYT100 Size 10"}, items.ToArray)
         End Sub
 
-        ' Job 2: select by style selects the pieces of the style picked, and only those
+        ' Select by style selects the pieces of the style picked, and only those
         <Fact>
         Public Sub SelectByStyleSelectsItsPieces()
             udtLayout = New modStructures.NewLayout
@@ -291,7 +291,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(bFirstSelected)
         End Sub
 
-        ' Job 2: select by size selects the pieces of the style and size picked, and no others
+        ' Select by size selects the pieces of the style and size picked, and no others
         <Fact>
         Public Sub SelectBySizeSelectsThatSizesPieces()
             NewLayoutOfSample("P009 Size Pick", GRADED_OPTION, PatternTypeNum.Nests)
@@ -305,7 +305,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal({"BACK_10_1", "FRONT_10_1"}, selected)
         End Sub
 
-        ' Job 2: select by client selects the pieces of the client picked, and no others
+        ' Select by client selects the pieces of the client picked, and no others
         <Fact>
         Public Sub SelectByClientSelectsThatClientsPieces()
             NewLayoutOfSample("P009 Client Pick", CLIENT_OPTION, PatternTypeNum.MTf)
@@ -348,7 +348,7 @@ Namespace Global.CameoLYT8.Tests
             Return selected.ToArray
         End Function
 
-        ' Job 2: a client layout lays the client's altered pieces; select by client lists the client
+        ' A client layout lays the client's altered pieces; select by client lists the client
         <Fact>
         Public Sub ClientEditorLaysClientPieces()
             NewLayoutOfSample("P009 Client", CLIENT_OPTION, PatternTypeNum.MTf)
@@ -378,7 +378,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal({"LYT100_Jane Doe"}, items.ToArray)
         End Sub
 
-        ' Job 2: marry joins the selected pieces into one piece; unmarry parts them again
+        ' Marry joins the selected pieces into one piece; unmarry parts them again
         <Fact>
         Public Sub MarryThenUnmarryPieces()
             NewLayoutOfSample("P009 Marry", CLIENT_OPTION, PatternTypeNum.MTf)
@@ -407,7 +407,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1, iBack)
         End Sub
 
-        ' Job 2: explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out
+        ' Explode a graded nest (Layout menu, Explode Graded Next) sets the nested sizes out
         ' side by side on the fabric, none inside another: with MTF100's base pieces (laid left of
         ' the fabric) and on Folded spreads (their Foldline label below the fabric)
         <Fact>
@@ -449,7 +449,7 @@ Namespace Global.CameoLYT8.Tests
             Next
         End Sub
 
-        ' Job 3: Change Setup (Setup menu) takes a new fabric width, and the status bar shows it
+        ' Change Setup (Setup menu) takes a new fabric width, and the status bar shows it
         <Fact>
         Public Sub ChangeSetupWidthShownOnStatusBar()
             NewLayoutOfSample("P009 Change", GRADED_OPTION, PatternTypeNum.Nests)

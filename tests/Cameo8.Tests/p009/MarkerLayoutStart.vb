@@ -3,7 +3,7 @@ Namespace Global.CameoLYT8.Tests
     ''' <summary>
     ''' Sets Marker Layout up as its start does (My.MyApplication's Startup) from the install folder
     ''' that holds CameoLYT8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation mode with
-    ''' frmMain and the welcome screen. All p009 tests run in one collection on one thread.
+    ''' frmMain and the welcome screen. All Marker Layout tests run in one collection on one thread.
     ''' </summary>
     Friend Module MarkerLayoutStart
         Private bStarted As Boolean

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.CameoLYT8.Tests
 
-    ''' <summary>Marker Layout (009, CameoLYT8) jobs through its own code, behind the licence check.</summary>
+    ''' <summary>Marker Layout (CameoLYT8) through its own code, behind the licence check.</summary>
     <Collection("CameoLYT8")>
     Public Class MarkerLayoutTests
 
@@ -21,7 +21,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(My.Forms.frmWelcome.Visible)
         End Sub
 
-        ' Job 1: New Layout on the welcome screen opens the layout setup
+        ' New Layout on the welcome screen opens the layout setup
         <Fact>
         Public Sub WelcomeNewLayoutOpensSetup()
             gsFormFlag = "frmWelcome"
@@ -33,7 +33,7 @@ Namespace Global.CameoLYT8.Tests
             My.Forms.frmLayoutSetup.Dispose()
         End Sub
 
-        ' Jobs 1 and 3: a layout's record is saved, found, read back, listed in Edit Layouts and
+        ' A layout's record is saved, found, read back, listed in Edit Layouts and
         ' deleted
         <Fact>
         Public Sub LayoutRecordSavedListedAndDeleted()
@@ -69,7 +69,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(CheckForLayoutRecord())
         End Sub
 
-        ' Job 1: the style tree of a new layout lists the styles with pieces under their garment type
+        ' The style tree of a new layout lists the styles with pieces under their garment type
         <Fact>
         Public Sub NewLayoutStyleTreeListsStylesWithPieces()
             udtShow.ShowBodyType = 0
@@ -86,7 +86,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(found)
         End Sub
 
-        ' Job 1: a graded layout lists only graded styles (MTF100 is not graded)
+        ' A graded layout lists only graded styles (MTF100 is not graded)
         <Fact>
         Public Sub GradedLayoutTreeLeavesOutUngradedStyles()
             udtShow.ShowBodyType = 0
@@ -101,7 +101,7 @@ Namespace Global.CameoLYT8.Tests
             Next
         End Sub
 
-        ' Job 1: the style's pieces and size range come from its record
+        ' The style's pieces and size range come from its record
         <Fact>
         Public Sub StyleRecordGivesPieces()
             udtStyle.StyleNum = "MTF100"
@@ -112,7 +112,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal("BACK", udtPatterns.PieceNames(1))
         End Sub
 
-        ' Jobs 1 and 2: a base layout of MTF100 opens the marker editor with its pieces laid on the
+        ' A base layout of MTF100 opens the marker editor with its pieces laid on the
         ' marker and listed in the pattern preview
         <Fact>
         Public Sub MarkerEditorLaysBasePieces()
@@ -141,7 +141,7 @@ Namespace Global.CameoLYT8.Tests
             DeleteLayoutRecord()
         End Sub
 
-        ' Job 2: rotate turns the selected piece by the angle asked
+        ' Rotate turns the selected piece by the angle asked
         <Fact>
         Public Sub RotateTurnsSelectedPiece()
             Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
@@ -152,7 +152,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(Math.PI / 2, cad.GetSymAngle(lPiece), 6)
         End Sub
 
-        ' Job 2 rule: the rotate tool turns by the constraint's angle code (ninety = 90 degrees)
+        ' The rotate tool turns by the constraint's angle code (ninety = 90 degrees)
         <Fact>
         Public Sub RotateToolFollowsConstraintAngle()
             Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
@@ -172,7 +172,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(Math.PI * 1.5, cad.GetSymAngle(lPiece), 6)
         End Sub
 
-        ' Job 2 rule: without the constraint (and no override) the rotate tool leaves the piece
+        ' Without the constraint (and no override) the rotate tool leaves the piece
         <Fact>
         Public Sub RotateToolRefusedWithoutConstraint()
             Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
@@ -197,7 +197,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("evaluation mode", MarkerLayoutStart.sDialogText)
         End Sub
 
-        ' Job 2: flip horizontal mirrors the selected piece in X, twice restores it
+        ' Flip horizontal mirrors the selected piece in X, twice restores it
         <Fact>
         Public Sub FlipHorizontalTogglesScale()
             Dim cad = MarkerLayoutStart.NewMarkerWithPiece()
@@ -212,7 +212,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Equal(1.0, sx)
         End Sub
 
-        ' Job 2: the stripe/plaid is drawn on its layer over the fabric and cleared again
+        ' The stripe/plaid is drawn on its layer over the fabric and cleared again
         <Fact>
         Public Sub StripePlaidDrawnAndErased()
             Dim cad As New CADEngine.NET.CADControl()
@@ -241,7 +241,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(IO.File.Exists(gsFilePath & "EvalTest.lyt"))
         End Sub
 
-        ' Job 3: the layout summary is written as a .docx naming the layout and its material
+        ' The layout summary is written as a .docx naming the layout and its material
         <Fact>
         Public Sub LayoutSummaryDocxWritten()
             udtLayout = New modStructures.NewLayout
@@ -266,7 +266,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("Graded", sText)
         End Sub
 
-        ' Job 1: the material step carries the fabric into the review and on into the marker
+        ' The material step carries the fabric into the review and on into the marker
         ' editor, which lays the chosen pieces on a marker of that width
         <Fact>
         Public Sub NewLayoutMaterialReviewThenEditor()
@@ -312,7 +312,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.True(bDrawn)
         End Sub
 
-        ' Job 2: calculate takes the marker length from the pieces on the fabric, with its yardage
+        ' Calculate takes the marker length from the pieces on the fabric, with its yardage
         <Fact>
         Public Sub CalculateGivesLengthAndYardage()
             MarkerLayoutStart.NewMarkerWithPiece()
@@ -323,7 +323,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("/ 0.25 ", My.Forms.frmYardage.lblCurrLengthIns.Caption)
         End Sub
 
-        ' Job 3: Edit Layouts opens a layout picked in its tree and Update keeps the notes typed
+        ' Edit Layouts opens a layout picked in its tree and Update keeps the notes typed
         <Fact>
         Public Sub EditLayoutsUpdateKeepsNotes()
             udtLayout = New modStructures.NewLayout
@@ -357,7 +357,7 @@ Namespace Global.CameoLYT8.Tests
             DeleteLayoutRecord()
         End Sub
 
-        ' Job 3: in Edit Layouts a layout set inactive (Marker is Active unticked, Update) stays
+        ' In Edit Layouts a layout set inactive (Marker is Active unticked, Update) stays
         ' listed under Show All Layouts and is left out under Show Active Layouts
         <Fact>
         Public Sub EditLayoutsInactiveListedUnderAllNotActive()
@@ -399,7 +399,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.False(bListedUnderActive)
         End Sub
 
-        ' Job 3: Edit Layouts opens a layout the upgrade wizard brought over (its record marked
+        ' Edit Layouts opens a layout the upgrade wizard brought over (its record marked
         ' Upgraded) with the pieces of its own layout file listed in the Patterns tree
         <Fact>
         Public Sub EditLayoutsUpgradedLayoutListsItsPieces()
@@ -446,7 +446,7 @@ Namespace Global.CameoLYT8.Tests
             Return tv.Nodes.Cast(Of TreeNode).Any(Function(n) n.Nodes.ContainsKey(sName))
         End Function
 
-        ' Job 3 rule: Edit Layouts previews the layout file where the marker editor keeps it
+        ' Edit Layouts previews the layout file where the marker editor keeps it
         <Fact>
         Public Sub LayoutFileKeptInLayoutsFolder()
             udtGlobal.PatternType = EnumPatternType.Layout
@@ -458,7 +458,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.EndsWith("\Styles\Layouts\Women\.lyt", sPreview)
         End Sub
 
-        ' Job 4: Reports opens a report in the editor; saving it is refused in evaluation mode
+        ' Reports opens a report in the editor; saving it is refused in evaluation mode
         <Fact>
         Public Sub ReportOpensAndSaveRefusedInEvaluationMode()
             udtLayout = New modStructures.NewLayout
@@ -488,7 +488,7 @@ Namespace Global.CameoLYT8.Tests
             frm.Dispose()
         End Sub
 
-        ' Job 4: a report opened (Open) after the shipped summary (Contents\Summary\summary.docx, put
+        ' A report opened (Open) after the shipped summary (Contents\Summary\summary.docx, put
         ' where Open lists reports) in the same editor lays its lines apart, as the summary does
         <Fact>
         Public Sub ReportOpenedAfterSummaryKeepsItsLines()
@@ -540,7 +540,7 @@ Namespace Global.CameoLYT8.Tests
             Return Enumerable.Range(0, sText.Length).Where(Function(j) j = 0 OrElse sText(j - 1) = vbLf).Select(Function(j) box.GetPositionFromCharIndex(j).Y).ToArray
         End Function
 
-        ' Job 5: a reminder shows its message and returns the button the user pressed (Yes = 2)
+        ' A reminder shows its message and returns the button the user pressed (Yes = 2)
         <Fact>
         Public Sub ReminderReturnsPressedButton()
             udtReminders.Reminder = 5
@@ -559,7 +559,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("registration marks", sText)
         End Sub
 
-        ' Job 5: the settings help page for a setting is written as HTML
+        ' The settings help page for a setting is written as HTML
         <Fact>
         Public Sub SettingsHelpPageWritten()
             GenerateSettingsHTML("Allow Tilt")
@@ -567,7 +567,7 @@ Namespace Global.CameoLYT8.Tests
             Assert.Contains("Allow Tilt", sPage)
         End Sub
 
-        ' Job 5: Help on the welcome screen opens the help, whose style settings tree writes the
+        ' Help on the welcome screen opens the help, whose style settings tree writes the
         ' page of the setting picked
         <Fact>
         Public Sub HelpSettingsTreeWritesSettingPage()

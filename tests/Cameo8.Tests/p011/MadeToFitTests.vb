@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Made to Fit (011, BelneVo) through its own code, set up as its start does behind the licence
+''' Made to Fit (BelneVo) through its own code, set up as its start does behind the licence
 ''' check: data sources and settings from bin\Databases\CameoStyles.sdf, evaluation mode.
 ''' </summary>
 <Collection("BelneVo")>
@@ -132,7 +132,7 @@ Public Class MadeToFitTests
         Next
     End Sub
 
-    ' Job 1: a client's measurement chart is read from the Charts table
+    ' A client's measurement chart is read from the Charts table
     <Fact>
     Public Sub ClientChartLoadsFromChartsTable()
         BelneVo.modStructures.udtMeas = New BelneVo.modStructures.Measures
@@ -143,7 +143,7 @@ Public Class MadeToFitTests
         Assert.Equal(30.0, BelneVo.modStructures.udtMeas.WaistCir)
     End Sub
 
-    ' Job 1: the units button switches the chart between inches and centimetres and back
+    ' The units button switches the chart between inches and centimetres and back
     <Fact>
     Public Sub UnitsButtonTogglesInchesAndCentimetres()
         Dim frm = BelneVo.My.MyProject.Forms.frmMeasure
@@ -157,7 +157,7 @@ Public Class MadeToFitTests
         Assert.Equal("IN", frm.btnUnits.Text)
     End Sub
 
-    ' Job 1: an optional chart without values is not printed as a section
+    ' An optional chart without values is not printed as a section
     <Fact>
     Public Sub EmptyOptionalChartHasNoData()
         BelneVo.modStructures.udtOptionalChart = New BelneVo.modStructures.NewOptionalChart
@@ -166,7 +166,7 @@ Public Class MadeToFitTests
         Assert.True(BelneVo.modMeasureLibrary.CheckForOptionalData())
     End Sub
 
-    ' Job 2: the measurement page shows a chart in the current units and reads it back in inches
+    ' The measurement page shows a chart in the current units and reads it back in inches
     <Fact>
     Public Sub AlterMeasuresRoundTripInCentimeters()
         BelneVo.modControlArrays.txtMeasure = NewBoxes()
@@ -182,7 +182,7 @@ Public Class MadeToFitTests
         Assert.Equal(40.0, BelneVo.modStructures.udtMeas.ChestCir, 3)
     End Sub
 
-    ' Job 2: altering MTF100 from Size 10 follows the client's chart: each piece widens by a quarter
+    ' Altering MTF100 from Size 10 follows the client's chart: each piece widens by a quarter
     ' of the chest, waist and hip the client has over the base, a taller client's piece is longer
     ' below the waist, and a chart equal to the base gives the base
     <Fact>
@@ -213,7 +213,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 2: the measurement page shows the sample client's and base size's back shoulder slope in
+    ' The measurement page shows the sample client's and base size's back shoulder slope in
     ' the charts' unit (inches), within the Cb + 1/2 to Cb + 2 the drafts hold it to
     <Fact>
     Public Sub AlterPageShowsTheSampleBackShoulderSlopes()
@@ -228,7 +228,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 2: the lines typed on the Labels dialog are written on each altered piece
+    ' The lines typed on the Labels dialog are written on each altered piece
     <Fact>
     Public Sub AlterationWritesTheLabelsOnEachPiece()
         Dim labels = BelneVo.My.MyProject.Forms.frmLabels
@@ -262,7 +262,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 2: with two clients picked, Client (Next) moves to the second and stays on the last
+    ' With two clients picked, Client (Next) moves to the second and stays on the last
     <Fact>
     Public Sub AlterNextStopsAtTheLastClient()
         Dim frm = OpenAlterMTF100("Cameo_Sample_Client_Women", "Jane Doe")
@@ -276,7 +276,7 @@ Public Class MadeToFitTests
         Assert.Equal("Client: " & sLast, sCaption)
     End Sub
 
-    ' Job 2: Alter Patterns starts from the base size chosen under Settings
+    ' Alter Patterns starts from the base size chosen under Settings
     <Fact>
     Public Sub AlterSetupStartsFromTheSettingsBaseSize()
         Dim settings = BelneVo.My.MyProject.Forms.frmPrintSettings
@@ -309,7 +309,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 2: the Alter set-up's body-type list filters the styles by the body they are for
+    ' The Alter set-up's body-type list filters the styles by the body they are for
     <Fact>
     Public Sub AlterSetupBodyTypeListsThatBodysStyles()
         BelneVo.My.MyProject.Forms.frmMain.Show()
@@ -326,7 +326,7 @@ Public Class MadeToFitTests
         Assert.DoesNotContain("MTF100", men)
     End Sub
 
-    ' Job 2 (item 4): Edit opens the pattern a batch alteration saved for a client, and the tagged
+    ' Edit opens the pattern a batch alteration saved for a client, and the tagged
     ' base pattern without one
     <Fact>
     Public Sub EditOpensTheAlteredAndTheBasePattern()
@@ -353,7 +353,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 5: the Edit screen's copy length box (which the tape measure fills) carries its caption on the toolbar
+    ' The Edit screen's copy length box (which the tape measure fills) carries its caption on the toolbar
     <Fact>
     Public Sub EditToolbarLabelsTheCopyLength()
         BelneVo.My.MyProject.Forms.frmMain.Show()
@@ -379,7 +379,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 3: the tags offered are rule 0 (no change) and the body's places, odd rules for the right
+    ' The tags offered are rule 0 (no change) and the body's places, odd rules for the right
     ' side, even for the left
     <Fact>
     Public Sub TagTreeListsTheSidesTags()
@@ -393,7 +393,7 @@ Public Class MadeToFitTests
         Next
     End Sub
 
-    ' Job 3: the tag screen prompts for each point of the piece in turn
+    ' The tag screen prompts for each point of the piece in turn
     <Fact>
     Public Sub TagScreenPromptsEachPoint()
         Dim setup = FromWelcome(Function(w) w.btnTags)
@@ -410,7 +410,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 3: tagging a point keeps the rule in the entity's XData and writes it on layer 47; XData 5
+    ' Tagging a point keeps the rule in the entity's XData and writes it on layer 47; XData 5
     ' keeps the pattern's own data (here a grainline's), which AlterPattern carries over
     <Fact>
     Public Sub AddNewTagStoresRuleOnThePoint()
@@ -437,7 +437,7 @@ Public Class MadeToFitTests
         Assert.Equal("4", cad.GetTextString(lText))
     End Sub
 
-    ' Job 3: without a body side chosen nothing is tagged
+    ' Without a body side chosen nothing is tagged
     <Fact>
     Public Sub AddNewTagWaitsForABodySide()
         Dim cad = NewCAD()
@@ -451,7 +451,7 @@ Public Class MadeToFitTests
         Assert.Equal(0L, cad.GetXData(lLine, 1))
     End Sub
 
-    ' Job 7: CGR grading measures the entities that belong to a piece
+    ' CGR grading measures the entities that belong to a piece
     <Fact>
     Public Sub CGRCounterCountsPieceEntities()
         Dim cad = NewCAD()
@@ -464,7 +464,7 @@ Public Class MadeToFitTests
         Assert.Equal(2, BelneVo.modGlobals.glTempHandle.Length)
     End Sub
 
-    ' Job 4: changing a tag rewrites the tag text and the rule of the point it stands on
+    ' Changing a tag rewrites the tag text and the rule of the point it stands on
     <Fact>
     Public Sub ChangeTagRewritesTextAndRule()
         Dim cad = NewCAD()
@@ -481,7 +481,7 @@ Public Class MadeToFitTests
         Assert.Equal(3L, cad.GetXData(lLine, 2))
     End Sub
 
-    ' Job 5: the Locate Point panel divides the selected line into the parts asked for
+    ' The Locate Point panel divides the selected line into the parts asked for
     <Fact>
     Public Sub LocatePointPanelDividesTheLine()
         Dim cad = NewCAD()
@@ -500,7 +500,7 @@ Public Class MadeToFitTests
         Assert.Equal(New Double() {3, 6, 9}, xs.OrderBy(Function(x) x).ToArray())
     End Sub
 
-    ' Job 7: the moves an alteration works out for a client are MTFClients rows that CGR grading
+    ' The moves an alteration works out for a client are MTFClients rows that CGR grading
     ' (GetRule1) reads: graded for Jane Doe, the front's side hip moves out by a quarter of her 2 in
     ' of hip over Size 10
     <Fact>
@@ -524,7 +524,7 @@ Public Class MadeToFitTests
         Assert.Contains("12,-9", starts)
     End Sub
 
-    ' Job 4: Change Tags lists the tagged sample style and opens its tagged pattern, its pieces
+    ' Change Tags lists the tagged sample style and opens its tagged pattern, its pieces
     ' listed and its tags on layer 47
     <Fact>
     Public Sub ChangeTagsScreenOpensTheTaggedPattern()
@@ -550,7 +550,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 5: the Scale panel's down buttons lower the percentage by one
+    ' The Scale panel's down buttons lower the percentage by one
     <Fact>
     Public Sub ScalePanelDownButtonLowersThePercentage()
         Dim frm = BelneVo.My.MyProject.Forms.frmDocker
@@ -565,7 +565,7 @@ Public Class MadeToFitTests
         frm.Hide()
     End Sub
 
-    ' Job 5: the Symbols panel places the copies asked for the offset apart: three circle symbols of
+    ' The Symbols panel places the copies asked for the offset apart: three circle symbols of
     ' diameter 1 stepping down by 2
     <Fact>
     Public Sub SymbolCopiesAreTheOffsetApart()
@@ -595,7 +595,7 @@ Public Class MadeToFitTests
         Assert.Equal({2.0, 2.0}, {Math.Round(ys(1) - ys(0), 3), Math.Round(ys(2) - ys(1), 3)})
     End Sub
 
-    ' Job 6: the tape measure reads the selected lines' lengths and adds and subtracts them
+    ' The tape measure reads the selected lines' lengths and adds and subtracts them
     <Fact>
     Public Sub TapeMeasureAddsAndSubtractsLengths()
         Dim cad = NewCAD()
@@ -622,7 +622,7 @@ Public Class MadeToFitTests
         End Try
     End Sub
 
-    ' Job 7: the measurement summary is written as a .docx table of the chart's values
+    ' The measurement summary is written as a .docx table of the chart's values
     <Fact>
     Public Sub MeasurementSummaryTableIsWrittenAsDocx()
         BelneVo.modStructures.udtMeas = New BelneVo.modStructures.Measures
@@ -639,7 +639,7 @@ Public Class MadeToFitTests
         Assert.Contains("38", server.Text)
     End Sub
 
-    ' Rules the jobs rest on: CustomBox's answers and the docker options' tags
+    ' Rules the screens rest on: CustomBox's answers and the docker options' tags
     <Fact>
     Public Sub DialogAndDockerValuesFollowTheirCallers()
         Assert.Equal(2, CInt(BelneVo.modCameoEnumerations.CustomBoxResults.Yes))

@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) job 2, the Design menu's tools on the sample bodice (centre front x = 0,
+''' Pattern Design, the Design menu's tools on the sample bodice (centre front x = 0,
 ''' hem y = 0 with the waist dart's legs from (3,0) and (6,0) to its apex (4.5,3.5), side seam
 ''' (9.5,0) to (10,9), shoulder (10.5,16) to (4,17)): each tool's points taken as clicked, the
 ''' section picked through the selection panel, then its option panel filled and applied as a

@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) job 2, drawing tools: each toolbar button's tool id run as the button does,
+''' Pattern Design, drawing tools: each toolbar button's tool id run as the button does,
 ''' its points taken as clicked on the drafting screen (absolute entry).
 ''' </summary>
 <Collection("CameoPDS8")>

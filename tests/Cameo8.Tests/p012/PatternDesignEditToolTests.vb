@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) job 2, modify tools: each toolbar button's tool id run as the button does,
+''' Pattern Design, modify tools: each toolbar button's tool id run as the button does,
 ''' on a selection where the tool needs one; option panels (frmDocker) filled and applied as a user
 ''' does; points taken as clicked (absolute entry).
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) jobs from the home screen and the drafting screen's tool ids (what its
+''' Pattern Design from the home screen and the drafting screen's tool ids (what its
 ''' buttons store before TrackUndo), set up as the program's start does behind the licence check
 ''' (no Cameo8.ini: evaluation mode).
 ''' </summary>
@@ -126,7 +126,7 @@ Public Class PatternDesignJobTests
         Return shown
     End Function
 
-    ' Job 1: the home screen's Recent Files, Settings, and Design and Edit, which opens the
+    ' The home screen's Recent Files, Settings, and Design and Edit, which opens the
     ' drafting screen in the main window with the sample pattern
     <Fact>
     Public Sub HomeCreateOpensDraftingWithSample()
@@ -146,7 +146,7 @@ Public Class PatternDesignJobTests
         Assert.Equal("Cameo_Demo_Bodice", CameoPDS8.modGlobals.gsDrawingName)
     End Sub
 
-    ' Job 1, behind the evaluation check: Recent Files opens the drawing picked in frmOpen on the
+    ' Behind the evaluation check: Recent Files opens the drawing picked in frmOpen on the
     ' drafting screen (the user opens Computer, the root and each folder down to the file's, picks
     ' the file and presses Open)
     <Fact>
@@ -192,7 +192,7 @@ Public Class PatternDesignJobTests
         IO.Directory.Delete(sDir, True)
     End Sub
 
-    ' Job 2 (draw): Line and Rectangle take their points and add objects; Undo takes the last back
+    ' Draw: Line and Rectangle take their points and add objects; Undo takes the last back
     <Fact>
     Public Sub DrawToolsAddObjectsAndUndo()
         Dim frm = Drafting()
@@ -216,7 +216,7 @@ Public Class PatternDesignJobTests
         Assert.True(Count(cad) < nRect)
     End Sub
 
-    ' Job 2 (modify): Select All then Flip Horizontal mirrors the selection
+    ' Modify: Select All then Flip Horizontal mirrors the selection
     <Fact>
     Public Sub ModifyToolsFlipSelection()
         Dim frm = Drafting()
@@ -233,7 +233,7 @@ Public Class PatternDesignJobTests
         Assert.True(y1 < y0)
     End Sub
 
-    ' Job 2 (groups): Group makes one symbol of the selection on the layout layer; Ungroup explodes it
+    ' Groups: Group makes one symbol of the selection on the layout layer; Ungroup explodes it
     <Fact>
     Public Sub GroupAndUngroupSelection()
         Dim frm = Drafting()
@@ -252,7 +252,7 @@ Public Class PatternDesignJobTests
         Assert.Equal(2, Count(cad))
     End Sub
 
-    ' Job 2 (zoom): Zoom In narrows the view, Zoom All brings the whole pattern back
+    ' Zoom: Zoom In narrows the view, Zoom All brings the whole pattern back
     <Fact>
     Public Sub ZoomInAndAll()
         Dim frm = Drafting()
@@ -267,7 +267,7 @@ Public Class PatternDesignJobTests
         Assert.True(c1.X - c0.X > b1.X - b0.X)
     End Sub
 
-    ' Job 2 (measurement, its option panel): Measure Distance opens frmDockerMS and shows the
+    ' Measurement, its option panel: Measure Distance opens frmDockerMS and shows the
     ' length between the points taken, in the units the Units button sets
     <Fact>
     Public Sub MeasureDistanceShowsLength()
@@ -298,7 +298,7 @@ Public Class PatternDesignJobTests
         Assert.Equal("9.5 in", measure(9.5, 0))
     End Sub
 
-    ' Job 2 (tool option panels): Rounding opens frmDocker on its own frame only
+    ' Tool option panels: Rounding opens frmDocker on its own frame only
     <Fact>
     Public Sub RoundingOpensItsToolPanel()
         Dim frm = Drafting()
@@ -312,7 +312,7 @@ Public Class PatternDesignJobTests
         CameoPDS8.CADMouseEvents.CloseDocker()
     End Sub
 
-    ' Job 2 (pattern tools): Dart Transfer breaks the seam at the first point and draws the slash
+    ' Pattern tools: Dart Transfer breaks the seam at the first point and draws the slash
     ' line to the second
     <Fact>
     Public Sub DartTransferBreaksSeamAndDrawsSlash()
@@ -336,7 +336,7 @@ Public Class PatternDesignJobTests
         cad.SetRelativeMode(True)
     End Sub
 
-    ' Job 3 (file): New clears the drawing; in evaluation mode open, merge, save as, DXF and PNG
+    ' File: New clears the drawing; in evaluation mode open, merge, save as, DXF and PNG
     ' are refused and no backup is written
     <Fact>
     Public Sub FileNewClearsAndOpenIsRefused()
@@ -358,7 +358,7 @@ Public Class PatternDesignJobTests
         Assert.False(System.IO.File.Exists(CameoPDS8.modGlobals.gsBackUpPath & "p012backup.pat"))
     End Sub
 
-    ' Job 6 (utilities): Object Info opens on the selected object; the scale calculator opens
+    ' Utilities: Object Info opens on the selected object; the scale calculator opens
     <Fact>
     Public Sub ObjectInfoOpensOnSelection()
         Dim frm = Drafting()

@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) jobs 2 and 6: the pattern tools (true dart, true pleats, fold-out, seam
+''' Pattern Design, the pattern tools (true dart, true pleats, fold-out, seam
 ''' allowance, symbols, grid) and the tape measure and size manager, each from its toolbar button's
 ''' tool id, its points clicked (absolute entry) and its option panel applied as a user does.
 ''' </summary>
@@ -171,7 +171,7 @@ Public Class PatternDesignPatternToolTests
         Assert.True(CameoPDS8.My.MyProject.Forms.frmDockerMS.fraDC.Visible)
     End Sub
 
-    ' Tape measure (job 6): its button opens the tape measure; the selected seams' lengths taken
+    ' Tape measure: its button opens the tape measure; the selected seams' lengths taken
     ' into it are added
     <Fact>
     Public Sub TapeMeasureAddsSeamLengths()
@@ -196,7 +196,7 @@ Public Class PatternDesignPatternToolTests
         tm.Close()
     End Sub
 
-    ' Size manager (job 2, its panel): the range's sizes listed; Hide turns the chosen size's
+    ' Size manager (its panel): the range's sizes listed; Hide turns the chosen size's
     ' layer off and marks it in the list
     <Fact>
     Public Sub SizeManagerHidesSizeLayer()

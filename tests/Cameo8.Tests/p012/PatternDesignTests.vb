@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012, CameoPDS8) through its own code, set up as its start does behind the
+''' Pattern Design (CameoPDS8) through its own code, set up as its start does behind the
 ''' licence check: data sources and settings from bin\Databases, no Cameo8.ini (evaluation mode).
 ''' </summary>
 <Collection("CameoPDS8")>
@@ -74,7 +74,7 @@ Public Class PatternDesignTests
         Assert.False(CameoPDS8.My.MyProject.Forms.frmReprint.Visible)
     End Sub
 
-    ' Job 4: a library program's OpenPDS request opens the drafting screen instead of the home screen
+    ' A library program's OpenPDS request opens the drafting screen instead of the home screen
     <Fact>
     Public Sub OpenPDSStartsInDraftingScreen()
         CameoPDS8.modStructures.udtGlobal.OpenPDS = True
@@ -86,7 +86,7 @@ Public Class PatternDesignTests
         CameoPDS8.My.MyProject.Forms.frmPatterns.Hide()
     End Sub
 
-    ' Job 3: the evaluation sample shipped in Examples is a pattern the engine opens
+    ' The evaluation sample shipped in Examples is a pattern the engine opens
     <Fact>
     Public Sub DemoPatternOpens()
         Dim cad = NewCAD()
@@ -95,7 +95,7 @@ Public Class PatternDesignTests
         Assert.False(cad.IsDrawingEmpty())
     End Sub
 
-    ' Job 2: slash-pivot turns the selection about the pivot so the slash point moves by the amount
+    ' Slash-pivot turns the selection about the pivot so the slash point moves by the amount
     <Fact>
     Public Sub SlashPivotMovesSlashPointByChord()
         Dim cad = NewCAD()
@@ -113,7 +113,7 @@ Public Class PatternDesignTests
         Assert.Equal(10.0, Math.Sqrt(x ^ 2 + y ^ 2), 6)
     End Sub
 
-    ' Job 2 (filters): the type filter selects only the objects on the checked type's layer
+    ' Filters: the type filter selects only the objects on the checked type's layer
     <Fact>
     Public Sub TypeFilterSelectsCheckedLayerOnly()
         Dim cad = NewCAD()
@@ -135,7 +135,7 @@ Public Class PatternDesignTests
         frm.Hide()
     End Sub
 
-    ' Job 2: the rotation angle for a slash amount, and no turn without a radius
+    ' The rotation angle for a slash amount, and no turn without a radius
     <Fact>
     Public Sub RotationAngleFromChord()
         CameoPDS8.modGlobals.gdpP0.X = 0 : CameoPDS8.modGlobals.gdpP0.Y = 0
@@ -146,7 +146,7 @@ Public Class PatternDesignTests
         Assert.Equal(0.0, CameoPDS8.modPDSDefinitions.CalcRotationAngle(5))
     End Sub
 
-    ' Job 2 (size manager panel): the size ranges of the body type and the sizes of a range
+    ' Size manager panel: the size ranges of the body type and the sizes of a range
     <Fact>
     Public Sub SizeRangesAndSizesLoad()
         CameoPDS8.modPDSRecords.LoadSizeRangesComboBox()
@@ -162,7 +162,7 @@ Public Class PatternDesignTests
         Assert.Equal(0, CameoPDS8.modStructures.udtSizeRange.SizeCount)
     End Sub
 
-    ' Job 5: the pattern viewer lists the body type's styles and opens a style's pieces
+    ' The pattern viewer lists the body type's styles and opens a style's pieces
     <Fact>
     Public Sub PatternViewerListsStyleAndPieces()
         CameoPDS8.modStructures.udtShow.ShowView = CameoPDS8.modPDSDefinitions.StylesView.ActiveStyles
@@ -182,7 +182,7 @@ Public Class PatternDesignTests
         Assert.Equal("BACK", CameoPDS8.modStructures.udtPatterns.PieceNames(1))
     End Sub
 
-    ' Job 5: the season filter and the graded list leave out styles that do not match
+    ' The season filter and the graded list leave out styles that do not match
     <Fact>
     Public Sub PatternViewerFiltersStyles()
         CameoPDS8.modStructures.udtShow.ShowView = CameoPDS8.modPDSDefinitions.StylesView.ActiveStyles
@@ -200,7 +200,7 @@ Public Class PatternDesignTests
         Assert.Equal(0, CameoPDS8.My.MyProject.Forms.frmPatternViewer.tvStyles.Nodes.Count)
     End Sub
 
-    ' Job 6: the calculator adds what its keys enter (12.5 + 3 = 15.5)
+    ' The calculator adds what its keys enter (12.5 + 3 = 15.5)
     <Fact>
     Public Sub CalculatorAddsKeyedNumbers()
         Dim frm = CameoPDS8.My.MyProject.Forms.frmCalc
@@ -214,7 +214,7 @@ Public Class PatternDesignTests
         frm.Hide()
     End Sub
 
-    ' Job 6: a number the point begins after an operator keeps it (3 + .5 = 3.5)
+    ' A number the point begins after an operator keeps it (3 + .5 = 3.5)
     <Fact>
     Public Sub CalculatorTakesPointAfterOperator()
         Dim frm = CameoPDS8.My.MyProject.Forms.frmCalc
@@ -228,7 +228,7 @@ Public Class PatternDesignTests
         frm.Hide()
     End Sub
 
-    ' Job 3 (recent files, 005's frmOpen): a folder path splits into its nodes
+    ' Recent files (frmOpen): a folder path splits into its nodes
     <Fact>
     Public Sub FolderPathSplitsIntoNodes()
         Assert.Equal(3, CameoPDS8.modUtilities.GetSubNodes("C:\Patterns\Shirts"))

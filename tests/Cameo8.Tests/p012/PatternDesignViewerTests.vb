@@ -1,7 +1,7 @@
 Imports Xunit
 
 ''' <summary>
-''' Pattern Design (012) job 5 from the drafting screen's Pattern Viewer button: a style is picked
+''' Pattern Design from the drafting screen's Pattern Viewer button: a style is picked
 ''' in the viewer and opened into the drawing, as a base pattern, a graded nest or a client's file.
 ''' </summary>
 <Collection("CameoPDS8")>
@@ -54,7 +54,7 @@ Public Class PatternDesignViewerTests
         Return asked
     End Function
 
-    ' Job 5 (open a pattern): a style picked in the viewer replaces the drawing, after Yes to
+    ' Open a pattern: a style picked in the viewer replaces the drawing, after Yes to
     ' clearing it, with the style's base pattern
     <Fact>
     Public Sub ViewerOpensStylePattern()
@@ -70,7 +70,7 @@ Public Class PatternDesignViewerTests
         Assert.Equal(0, CameoPDS8.modGlobals.giUndoLevel)
     End Sub
 
-    ' Job 5 (add a pattern): No to clearing keeps the drawing and merges the style's base pattern
+    ' Add a pattern: No to clearing keeps the drawing and merges the style's base pattern
     ' beside it
     <Fact>
     Public Sub ViewerMergesStylePatternIntoDrawing()
@@ -84,7 +84,7 @@ Public Class PatternDesignViewerTests
         Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
     End Sub
 
-    ' Job 5 (graded): the graded list holds the graded style; its nest opens, one symbol a piece
+    ' Graded: the graded list holds the graded style; its nest opens, one symbol a piece
     ' and size
     <Fact>
     Public Sub ViewerOpensGradedNest()
@@ -100,7 +100,7 @@ Public Class PatternDesignViewerTests
         cad.DeSelectAll()
     End Sub
 
-    ' Job 5 (client): the client list holds the made-to-fit style; its client's file is listed
+    ' Client: the client list holds the made-to-fit style; its client's file is listed
     ' under it and opens
     <Fact>
     Public Sub ViewerOpensClientPattern()
