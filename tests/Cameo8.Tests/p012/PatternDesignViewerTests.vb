@@ -33,7 +33,7 @@ Public Class PatternDesignViewerTests
     Private Shared Function OpenInViewer(ByVal frm As CameoPDS8.frmPatterns, ByVal pick As Action(Of CameoPDS8.frmPatternViewer), Optional ByVal bYes As Boolean = True) As List(Of String)
         Dim asked As New List(Of String)
         Dim shown As CameoPDS8.frmPatternViewer = Nothing
-        PatternDesignJobTests.Scripted(Sub() frm.btnViewer.PerformClick(),
+        PatternDesignScreenTests.Scripted(Sub() frm.btnViewer.PerformClick(),
                                        Sub(dlg As Form)
                                            Dim viewer = TryCast(dlg, CameoPDS8.frmPatternViewer)
                                            If viewer IsNot Nothing Then
@@ -58,12 +58,12 @@ Public Class PatternDesignViewerTests
     ' clearing it, with the style's base pattern
     <Fact>
     Public Sub ViewerOpensStylePattern()
-        Dim frm = PatternDesignJobTests.Drafting()
+        Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim asked = OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"))
         Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
         ' MTF100's base pattern, its two pieces, in place of the sample bodice
-        Assert.Equal(2, PatternDesignJobTests.Count(cad))
+        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
         cad.SelectSymbolsByName("BACK")
         Assert.True(cad.IsAnythingSelected())
         cad.DeSelectAll()
@@ -74,13 +74,13 @@ Public Class PatternDesignViewerTests
     ' beside it
     <Fact>
     Public Sub ViewerMergesStylePatternIntoDrawing()
-        Dim frm = PatternDesignJobTests.Drafting()
+        Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
-        Dim n As Integer = PatternDesignJobTests.Count(cad)
+        Dim n As Integer = PatternDesignScreenTests.Count(cad)
         Dim asked = OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"), False)
         Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
         ' the sample bodice and MTF100's two pieces
-        Assert.Equal(n + 2, PatternDesignJobTests.Count(cad))
+        Assert.Equal(n + 2, PatternDesignScreenTests.Count(cad))
         Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
     End Sub
 
@@ -88,7 +88,7 @@ Public Class PatternDesignViewerTests
     ' and size
     <Fact>
     Public Sub ViewerOpensGradedNest()
-        Dim frm = PatternDesignJobTests.Drafting()
+        Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim asked = OpenInViewer(frm, Sub(viewer)
                                           ClickKind(viewer.optPatternType2)
@@ -104,7 +104,7 @@ Public Class PatternDesignViewerTests
     ' under it and opens
     <Fact>
     Public Sub ViewerOpensClientPattern()
-        Dim frm = PatternDesignJobTests.Drafting()
+        Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim sListed As String = Nothing
         Dim asked = OpenInViewer(frm, Sub(viewer)
@@ -115,7 +115,7 @@ Public Class PatternDesignViewerTests
                                       End Sub)
         Assert.Equal("LYT100_Jane Doe", sListed)
         Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
-        Assert.Equal(2, PatternDesignJobTests.Count(cad))
+        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
         cad.SelectSymbolsByName("FRONT")
         Assert.True(cad.IsAnythingSelected())
         cad.DeSelectAll()
