@@ -7,8 +7,6 @@ Imports System.Data.SqlServerCe
 ''' </summary>
 Module modStripesDBRecords
 
-    Private Const STRIPE_LAYER As Integer = 41
-
     ''' <summary>Loads udtStripe for udtStripe.StripePlaidName. Returns False when there is no such record.</summary>
     Friend Function LoadStripePlaidRecord() As Boolean
         Dim dt As New DataTable
@@ -41,12 +39,12 @@ Module modStripesDBRecords
     ''' <summary>Erases every entity of the stripe/plaid layer.</summary>
     Friend Sub EraseStripePlaid()
         Try
-            gActiveCAD.SetLayerLock(STRIPE_LAYER, False)
+            gActiveCAD.SetLayerLock(lyStripes, False)
             gActiveCAD.DeSelectAll()
             Dim lHandle As Long = -1
             Dim bFound As Boolean = gActiveCAD.First(lHandle)
             Do While bFound
-                If gActiveCAD.GetLayer(lHandle) = STRIPE_LAYER Then gActiveCAD.SetErased(lHandle, True)
+                If gActiveCAD.GetLayer(lHandle) = lyStripes Then gActiveCAD.SetErased(lHandle, True)
                 bFound = gActiveCAD.Next(lHandle)
             Loop
             gActiveCAD.PurgeErased()
@@ -68,8 +66,8 @@ Module modStripesDBRecords
             Dim dLength As Double = udtLayout.DisplayLength
             If dLength <= 0 Then dLength = udtLayout.FLength * udtGlobal.dUnits
             Dim dWidth As Double = udtLayout.FWidth
-            gActiveCAD.SetLayerLock(STRIPE_LAYER, False)
-            gActiveCAD.SetLayer(-1, STRIPE_LAYER)
+            gActiveCAD.SetLayerLock(lyStripes, False)
+            gActiveCAD.SetLayer(-1, lyStripes)
             If udtStripe.StripeRepeatWidth > 0 Then
                 Dim dBase As Double = 0
                 Do While dBase < dWidth
@@ -95,7 +93,7 @@ Module modStripesDBRecords
                 Loop
             End If
             gActiveCAD.SetLayer(-1, 0)
-            gActiveCAD.SetLayerLock(STRIPE_LAYER, True)
+            gActiveCAD.SetLayerLock(lyStripes, True)
             gActiveCAD.RedrawTool()
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)

@@ -8,8 +8,6 @@ Imports System.Data.SqlServerCe
 ''' </summary>
 Module modTagTools
 
-    Private Const TAG_LAYER As Integer = 47
-
     ' The points still to tag on the current piece: entity handle and point index
     Private lTagHandles As New List(Of Long)
     Private iTagPoints As New List(Of Integer)
@@ -57,7 +55,7 @@ Module modTagTools
                 Next
                 bRet = gActiveCAD.NextSelected(lHandle)
             Loop
-            gActiveCAD.SetLayer(-1, TAG_LAYER)
+            gActiveCAD.SetLayer(-1, lyRules)
             ShowTagPrompt()
         Catch ex As Exception
             GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
@@ -91,7 +89,7 @@ Module modTagTools
             gActiveCAD.SetXData(lHandle, iPoint + 1, giRuleNum)
 
             If gActiveCAD.GetPoint(lHandle, iPoint, dX, dY) Then
-                gActiveCAD.SetLayer(-1, TAG_LAYER)
+                gActiveCAD.SetLayer(-1, lyRules)
                 gActiveCAD.AddText(dX, dY, CStr(giRuleNum))
             End If
             gActiveCAD.RedrawTool()
@@ -150,12 +148,12 @@ Module modTagTools
         Try
             Dim bRet As Boolean = gActiveCAD.FirstSelected(lText)
             Do While bRet
-                If gActiveCAD.GetKind(lText) = EntityTypes.DTText AndAlso gActiveCAD.GetLayer(lText) = TAG_LAYER Then
+                If gActiveCAD.GetKind(lText) = EntityTypes.DTText AndAlso gActiveCAD.GetLayer(lText) = lyRules Then
                     gActiveCAD.SetTextString(lText, CStr(giRuleNum))
                     If gActiveCAD.GetPoint(lText, 0, dX, dY) Then
                         Dim bE As Boolean = gActiveCAD.First(lHandle)
                         Do While bE
-                            If lHandle <> lText AndAlso gActiveCAD.GetLayer(lHandle) <> TAG_LAYER Then
+                            If lHandle <> lText AndAlso gActiveCAD.GetLayer(lHandle) <> lyRules Then
                                 For i As Integer = 0 To 2
                                     If gActiveCAD.GetPoint(lHandle, i, dPX, dPY) AndAlso Math.Abs(dPX - dX) < Epsilon AndAlso Math.Abs(dPY - dY) < Epsilon Then
                                         gActiveCAD.SetXData(lHandle, i + 1, giRuleNum)
@@ -182,7 +180,7 @@ Module modTagTools
             dTextHeight = 0
             Dim bRet As Boolean = gActiveCAD.First(lHandle)
             Do While bRet
-                If gActiveCAD.GetKind(lHandle) = EntityTypes.DTText AndAlso gActiveCAD.GetLayer(lHandle) = TAG_LAYER Then
+                If gActiveCAD.GetKind(lHandle) = EntityTypes.DTText AndAlso gActiveCAD.GetLayer(lHandle) = lyRules Then
                     dTextHeight = gActiveCAD.GetTextHeight(lHandle)
                     Exit Do
                 End If
@@ -202,7 +200,7 @@ Module modTagTools
         ReDim glTempHandle(0)
         Dim bRet As Boolean = gActiveCAD.First(lHandle)
         Do While bRet
-            If gActiveCAD.GetLayer(lHandle) <> TAG_LAYER AndAlso gActiveCAD.GetXData(lHandle, 0) > 0 Then
+            If gActiveCAD.GetLayer(lHandle) <> lyRules AndAlso gActiveCAD.GetXData(lHandle, 0) > 0 Then
                 ReDim Preserve glTempHandle(iCount)
                 glTempHandle(iCount) = lHandle
                 iCount += 1
