@@ -223,10 +223,10 @@ Namespace Global.CameoLYT8.Tests
             udtLayout.DisplayLength = 4
             udtStripe.StripePlaidName = "Gingham"
             modStripesDBRecords.ShowStripePlaidOnLayout()
-            Assert.True(cad.GetLayerHasData(41))
+            Assert.True(cad.GetLayerHasData(lyStripes))
             Assert.Equal(2, udtStripe.NumHorzStripes)
             modStripesDBRecords.EraseStripePlaid()
-            Assert.False(cad.GetLayerHasData(41))
+            Assert.False(cad.GetLayerHasData(lyStripes))
         End Sub
 
         ' Evaluation mode: saving a layout is refused and nothing is written

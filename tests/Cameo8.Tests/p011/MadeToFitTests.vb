@@ -471,7 +471,7 @@ Public Class MadeToFitTests
         cad.AddLine(0, 0, 10, 0)
         Dim lLine As Long = LastHandle(cad)
         cad.SetXData(lLine, 2, 1)
-        cad.SetLayer(-1, 47)
+        cad.SetLayer(-1, BelneVo.modConstants.lyRules)
         cad.AddText(10, 0, "1")
         Dim lText As Long = LastHandle(cad)
         cad.SetSelected(lText, True)
@@ -540,7 +540,7 @@ Public Class MadeToFitTests
             Dim lHandle As Long
             Dim bRet As Boolean = frm.CAD1.First(lHandle)
             Do While bRet
-                If frm.CAD1.GetLayer(lHandle) = 47 Then iTags += 1
+                If frm.CAD1.GetLayer(lHandle) = BelneVo.modConstants.lyRules Then iTags += 1
                 bRet = frm.CAD1.Next(lHandle)
             Loop
             ' two pieces of seven lines, a tag at each end of each line
@@ -587,7 +587,7 @@ Public Class MadeToFitTests
         Dim bRet As Boolean = cad.First(lHandle)
         Do While bRet
             Dim dX0, dY0, dX1, dY1 As Double
-            If cad.GetKind(lHandle) = 14 AndAlso cad.GetEntityExtents(lHandle, dX0, dY0, dX1, dY1) Then ys.Add(Math.Round(dY0, 3))
+            If cad.GetKind(lHandle) = BelneVo.modCameoEnumerations.EntityTypes.DTSymbol AndAlso cad.GetEntityExtents(lHandle, dX0, dY0, dX1, dY1) Then ys.Add(Math.Round(dY0, 3))
             bRet = cad.Next(lHandle)
         Loop
         ys.Sort()

@@ -108,10 +108,10 @@ Public Class PatternDesignPatternToolTests
         Assert.True(dock.fraGR.Visible)
         dock.txtGRHeight.Text = "2" : dock.txtGRWidth.Text = "3" : dock.txtGRRows.Text = "2" : dock.txtGRSts.Text = "2"
         Assert.Empty(PatternDesignScreenTests.Boxes(Sub() dock.cmdGRApply.PerformClick()))
-        Assert.True(cad.GetLayerHasData(18))
-        Assert.True(cad.GetLayerDisplay(18))
+        Assert.True(cad.GetLayerHasData(CameoPDS8.modLayerConstants.lyGrid))
+        Assert.True(cad.GetLayerDisplay(CameoPDS8.modLayerConstants.lyGrid))
         Tool(1076)
-        Assert.False(cad.GetLayerDisplay(18))
+        Assert.False(cad.GetLayerDisplay(CameoPDS8.modLayerConstants.lyGrid))
     End Sub
 
     ' Symbols: the symbol panel's symbol placed where clicked, as the prompt asks

@@ -117,8 +117,8 @@ Public Class PatternDesignTests
     <Fact>
     Public Sub TypeFilterSelectsCheckedLayerOnly()
         Dim cad = NewCAD()
-        cad.SetLayer(-1, 1) : cad.AddLine(0, 0, 5, 0)
-        cad.SetLayer(-1, 14) : cad.AddLine(0, 1, 5, 1)
+        cad.SetLayer(-1, CameoPDS8.modLayerConstants.lyBoundary) : cad.AddLine(0, 0, 5, 0)
+        cad.SetLayer(-1, CameoPDS8.modLayerConstants.lySewLine) : cad.AddLine(0, 1, 5, 1)
         ' the Type Filter tool opens the tool panel on its frame
         CameoPDS8.modGlobals.glCurrUserTool = 4000
         CameoPDS8.CADMouseEvents.ShowDocker()
@@ -126,7 +126,7 @@ Public Class PatternDesignTests
         Assert.True(frm.fraTF.Visible)
         frm.btnTFReset.PerformClick()
         frm.chkTF1.Checked = True
-        Assert.Equal(14, CInt(frm.chkTF1.Tag))
+        Assert.Equal(CameoPDS8.modLayerConstants.lySewLine, CInt(frm.chkTF1.Tag))
         frm.btnTFApply.PerformClick()
         Dim lHandle As Long
         Assert.True(cad.FirstSelected(lHandle))
