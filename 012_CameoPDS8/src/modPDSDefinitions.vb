@@ -141,8 +141,7 @@ Module modPDSDefinitions
     Friend Function CalcRotationAngle(ByVal dDistance As Double) As Double
         Dim dRadius As Double = Math.Sqrt((gdpP1.X - gdpP0.X) ^ 2 + (gdpP1.Y - gdpP0.Y) ^ 2)
         If dRadius = 0 Then Return 0
-        Dim dHalf As Double = Math.Min(1.0, Math.Abs(dDistance) / (2 * dRadius))
-        Return Math.Sign(dDistance) * 2 * Math.Asin(dHalf)
+        Return Math.Sign(dDistance) * 2 * Math.Asin(Math.Min(1.0, Math.Abs(dDistance) / (2 * dRadius)))
     End Function
 
 End Module
