@@ -554,8 +554,7 @@ Namespace Global.CameoLYT8.Tests
                                    End If
                                End Sub
             t.Start()
-            Dim iAnswer As Integer = Reminders(2)
-            Assert.Equal(2, iAnswer)
+            Assert.Equal(2, Reminders(2))
             Assert.Contains("registration marks", sText)
         End Sub
 
@@ -563,8 +562,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub SettingsHelpPageWritten()
             GenerateSettingsHTML("Allow Tilt")
-            Dim sPage As String = IO.File.ReadAllText(IO.Path.GetFullPath(gsSettingsHelpHTML))
-            Assert.Contains("Allow Tilt", sPage)
+            Assert.Contains("Allow Tilt", IO.File.ReadAllText(IO.Path.GetFullPath(gsSettingsHelpHTML)))
         End Sub
 
         ' Help on the welcome screen opens the help, whose style settings tree writes the

@@ -331,8 +331,7 @@ Public Class MadeToFitTests
     <Fact>
     Public Sub EditOpensTheAlteredAndTheBasePattern()
         Try
-            Dim shown = Answering(Sub() AlterMTF100("Cameo_Sample_Client_Women", "Jane Doe"))
-            Assert.Equal({"Alterations complete for 2 clients.  View altered patterns in the Pattern Viewer."}, shown)
+            Assert.Equal({"Alterations complete for 2 clients.  View altered patterns in the Pattern Viewer."}, Answering(Sub() AlterMTF100("Cameo_Sample_Client_Women", "Jane Doe")))
             BelneVo.My.MyProject.Forms.frmAlter.Dispose()
             Dim sFiles As New List(Of String)
             For Each sClient As String In {"Jane Doe", ""}

@@ -69,8 +69,7 @@ Public Class PatternDesignTests
         CameoPDS8.modGlobals.gbRetailMode = False
         CameoPDS8.modControlArrays.lblCmd = New System.Windows.Forms.Label()
         CameoPDS8.modGlobals.glCurrUserTool = lTool
-        Dim sShown As String = RunAnsweringDialog(Sub() CameoPDS8.modCommands.ProcessCommands())
-        Assert.Contains("evaluation mode", sShown)
+        Assert.Contains("evaluation mode", RunAnsweringDialog(Sub() CameoPDS8.modCommands.ProcessCommands()))
         Assert.False(CameoPDS8.My.MyProject.Forms.frmReprint.Visible)
     End Sub
 
@@ -90,8 +89,7 @@ Public Class PatternDesignTests
     <Fact>
     Public Sub DemoPatternOpens()
         Dim cad = NewCAD()
-        Dim sFile As String = CameoPDS8.modGlobals.gsSystemPath & "\Examples\Cameo_Demo_Bodice.pat"
-        Assert.True(cad.LoadLAS(sFile))
+        Assert.True(cad.LoadLAS(CameoPDS8.modGlobals.gsSystemPath & "\Examples\Cameo_Demo_Bodice.pat"))
         Assert.False(cad.IsDrawingEmpty())
     End Sub
 

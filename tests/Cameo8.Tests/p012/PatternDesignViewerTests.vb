@@ -60,8 +60,7 @@ Public Class PatternDesignViewerTests
     Public Sub ViewerOpensStylePattern()
         Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
-        Dim asked = OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"))
-        Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
+        Assert.Equal({"Clear the drawing screen before opening file?"}, OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100")))
         ' MTF100's base pattern, its two pieces, in place of the sample bodice
         Assert.Equal(2, PatternDesignScreenTests.Count(cad))
         cad.SelectSymbolsByName("BACK")
@@ -77,8 +76,7 @@ Public Class PatternDesignViewerTests
         Dim frm = PatternDesignScreenTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim n As Integer = PatternDesignScreenTests.Count(cad)
-        Dim asked = OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"), False)
-        Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
+        Assert.Equal({"Clear the drawing screen before opening file?"}, OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"), False))
         ' the sample bodice and MTF100's two pieces
         Assert.Equal(n + 2, PatternDesignScreenTests.Count(cad))
         Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
