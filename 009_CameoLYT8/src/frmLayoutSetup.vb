@@ -566,7 +566,7 @@ Public Class frmLayoutSetup
             ' The combo index is stored as the layout type and then compared with BASE_OPTION,
             ' CLIENT_OPTION and GRADED_OPTION. The designer item order Base, Client, Graded must
             ' stay in step with those constants.
-            udtLayout.LayoutType = CInt(cboLayoutType.SelectedIndex)
+            udtLayout.LayoutType = cboLayoutType.SelectedIndex
             ' Raised while the tree and lists are rebuilt, so handlers that fire meanwhile
             ' (OpenStyle, the filter combos, select-all) do nothing.
             bIsLoading = True
@@ -642,7 +642,7 @@ Public Class frmLayoutSetup
 
             ' The index is the body type. The item order Women, Men, Children must match the
             ' values that the load step maps back to text.
-            udtShow.ShowBodyType = CInt(Me.cboShowBodyType.SelectedIndex)
+            udtShow.ShowBodyType = Me.cboShowBodyType.SelectedIndex
             udtGlobal.BodyType = udtShow.ShowBodyType
 
             Me.lstPatterns.Items.Clear()
@@ -685,7 +685,7 @@ Public Class frmLayoutSetup
 
             ' The index follows the order of the items added in LoadShowViewCombo, so SHOW_BY_DATE
             ' is the second entry.
-            udtShow.ShowView = CInt(Me.cboShowView.SelectedIndex)
+            udtShow.ShowView = Me.cboShowView.SelectedIndex
 
             Select Case udtShow.ShowView
                 Case Is = SHOW_BY_DATE
