@@ -12,7 +12,7 @@ Namespace Global.CameoLYT8.Tests
 
         Public Sub New()
             MarkerLayoutStart.Start()
-            udtGlobal.BodyType = 0
+            udtGlobal.BodyType = BodyTypeNum.Women
             MarkerLayoutStart.ClearSetupLists()
         End Sub
 

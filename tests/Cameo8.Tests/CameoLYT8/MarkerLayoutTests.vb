@@ -8,7 +8,7 @@ Namespace Global.CameoLYT8.Tests
 
         Public Sub New()
             MarkerLayoutStart.Start()
-            udtGlobal.BodyType = 0
+            udtGlobal.BodyType = BodyTypeNum.Women
         End Sub
 
         ' Start: no Cameo8.ini, so the program runs in evaluation mode and opens its welcome screen
@@ -72,7 +72,7 @@ Namespace Global.CameoLYT8.Tests
         ' The style tree of a new layout lists the styles with pieces under their garment type
         <Fact>
         Public Sub NewLayoutStyleTreeListsStylesWithPieces()
-            udtShow.ShowBodyType = 0
+            udtShow.ShowBodyType = BodyTypeNum.Women
             udtShow.ShowGarmentType = "All"
             udtShow.ShowSeason = "All"
             udtShow.ShowView = SHOW_BY_ALL
@@ -89,7 +89,7 @@ Namespace Global.CameoLYT8.Tests
         ' A graded layout lists only graded styles (MTF100 is not graded)
         <Fact>
         Public Sub GradedLayoutTreeLeavesOutUngradedStyles()
-            udtShow.ShowBodyType = 0
+            udtShow.ShowBodyType = BodyTypeNum.Women
             udtShow.ShowGarmentType = "All"
             udtShow.ShowSeason = "All"
             udtShow.ShowView = SHOW_BY_ALL
@@ -421,7 +421,7 @@ Namespace Global.CameoLYT8.Tests
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
-            udtGlobal.PatternType = 6
+            udtGlobal.PatternType = PatternTypeNum.Layout
             GetPatternFilePath()
             Dim sFile As String = gsFilePath & udtLayout.Name & gsFileExt
             MarkerLayoutStart.NewMarkerWithPiece().SaveLAS(sFile)
@@ -452,7 +452,7 @@ Namespace Global.CameoLYT8.Tests
             udtGlobal.PatternType = EnumPatternType.Layout
             GetPatternFilePath()
             Dim sPreview As String = gsFilePath & gsFileExt
-            udtGlobal.PatternType = 6
+            udtGlobal.PatternType = PatternTypeNum.Layout
             GetPatternFilePath()
             Assert.Equal(sPreview, gsFilePath & gsFileExt)
             Assert.EndsWith("\Styles\Layouts\Women\.lyt", sPreview)
