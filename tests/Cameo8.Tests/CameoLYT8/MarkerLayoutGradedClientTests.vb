@@ -181,7 +181,7 @@ Namespace Global.CameoLYT8.Tests
         ' and lists them in the pattern tree
         <Fact>
         Public Sub GradedEditorLaysSizesByQuantity()
-            NewLayoutOfSample("P009 Graded", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Graded", GRADED_OPTION, PatternTypeNum.Nests)
             giSizesQty(0, 1) = 2
             giSizesQty(0, 2) = 1
             Dim frm = OpenEditor()
@@ -203,7 +203,7 @@ Namespace Global.CameoLYT8.Tests
         ' style's once for each client
         <Fact>
         Public Sub ReviewCountsGradedAndClientPieces()
-            NewLayoutOfSample("P009 Review", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Review", GRADED_OPTION, PatternTypeNum.Nests)
             udtLayout.StyleCount = 2
             udtLayout.StylesList(1) = "LYT100"
             udtLayout.ModuleList(1) = PatternTypeNum.MTf
@@ -225,7 +225,7 @@ Namespace Global.CameoLYT8.Tests
         ' Select by size lists the sizes laid of each graded style
         <Fact>
         Public Sub SelectBySizeListsLaidSizes()
-            NewLayoutOfSample("P009 Sizes", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Sizes", GRADED_OPTION, PatternTypeNum.Nests)
             giSizesQty(0, 1) = 2
             giSizesQty(0, 2) = 1
             Dim frm = OpenEditor()
@@ -251,7 +251,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub SelectByStyleSelectsItsPieces()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Styles"
+            udtLayout.Name = "LYT Styles"
             udtLayout.LayoutType = BASE_OPTION
             udtLayout.FWidth = 45
             udtLayout.FLength = 36
@@ -294,7 +294,7 @@ Namespace Global.CameoLYT8.Tests
         ' Select by size selects the pieces of the style and size picked, and no others
         <Fact>
         Public Sub SelectBySizeSelectsThatSizesPieces()
-            NewLayoutOfSample("P009 Size Pick", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Size Pick", GRADED_OPTION, PatternTypeNum.Nests)
             giSizesQty(0, 1) = 2
             giSizesQty(0, 2) = 1
             Dim frm = OpenEditor()
@@ -308,7 +308,7 @@ Namespace Global.CameoLYT8.Tests
         ' Select by client selects the pieces of the client picked, and no others
         <Fact>
         Public Sub SelectByClientSelectsThatClientsPieces()
-            NewLayoutOfSample("P009 Client Pick", CLIENT_OPTION, PatternTypeNum.MTf)
+            NewLayoutOfSample("LYT Client Pick", CLIENT_OPTION, PatternTypeNum.MTf)
             udtLayout.StyleCount = 2
             udtLayout.StylesList(1) = "LYT100"
             udtLayout.ModuleList(1) = PatternTypeNum.MTf
@@ -351,7 +351,7 @@ Namespace Global.CameoLYT8.Tests
         ' A client layout lays the client's altered pieces; select by client lists the client
         <Fact>
         Public Sub ClientEditorLaysClientPieces()
-            NewLayoutOfSample("P009 Client", CLIENT_OPTION, PatternTypeNum.MTf)
+            NewLayoutOfSample("LYT Client", CLIENT_OPTION, PatternTypeNum.MTf)
             gsClientList(0, 0) = "LYT100_Jane Doe"
             giClientCount(0, 0) = 1
             Dim frm = OpenEditor()
@@ -381,7 +381,7 @@ Namespace Global.CameoLYT8.Tests
         ' Marry joins the selected pieces into one piece; unmarry parts them again
         <Fact>
         Public Sub MarryThenUnmarryPieces()
-            NewLayoutOfSample("P009 Marry", CLIENT_OPTION, PatternTypeNum.MTf)
+            NewLayoutOfSample("LYT Marry", CLIENT_OPTION, PatternTypeNum.MTf)
             gsClientList(0, 0) = "LYT100_Jane Doe"
             giClientCount(0, 0) = 1
             Dim frm = OpenEditor()
@@ -422,7 +422,7 @@ Namespace Global.CameoLYT8.Tests
         ''' (x from 0, y from 0 to -dWidth) and none overlaps another.</summary>
         Private Sub ExplodeOnFabric(ByVal sSpread As String, ByVal dWidth As Double, ByVal qty As Integer(), ByVal bBase As Boolean)
             MarkerLayoutStart.ClearSetupLists()
-            NewLayoutOfSample("P009 Explode", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Explode", GRADED_OPTION, PatternTypeNum.Nests)
             udtLayout.SpreadType = sSpread
             udtLayout.FWidth = dWidth
             For i As Integer = 0 To 5
@@ -452,7 +452,7 @@ Namespace Global.CameoLYT8.Tests
         ' Change Setup (Setup menu) takes a new fabric width, and the status bar shows it
         <Fact>
         Public Sub ChangeSetupWidthShownOnStatusBar()
-            NewLayoutOfSample("P009 Change", GRADED_OPTION, PatternTypeNum.Nests)
+            NewLayoutOfSample("LYT Change", GRADED_OPTION, PatternTypeNum.Nests)
             udtLayout.DisplayWidth = 45
             giSizesQty(0, 1) = 1
             Dim frm = OpenEditor()

@@ -38,7 +38,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub LayoutRecordSavedListedAndDeleted()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Test Layout"
+            udtLayout.Name = "LYT Test Layout"
             udtLayout.FWidth = 45
             udtLayout.FLength = 3.5
             udtLayout.MaterialName = "Muslin"
@@ -63,7 +63,7 @@ Namespace Global.CameoLYT8.Tests
 
             udtShow.ShowView = EnumShowView.ShowView_All
             LoadLayoutsListBox()
-            Assert.NotNull(My.Forms.frmLayoutEdit.tvLayouts.Nodes("Muslin").Nodes("P009 Test Layout"))
+            Assert.NotNull(My.Forms.frmLayoutEdit.tvLayouts.Nodes("Muslin").Nodes("LYT Test Layout"))
 
             DeleteLayoutRecord()
             Assert.False(CheckForLayoutRecord())
@@ -254,7 +254,7 @@ Namespace Global.CameoLYT8.Tests
             ReDim udtLayout.StylesList(100)
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.SizesList(100)
-            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Layout.docx")
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "LYT_Layout.docx")
             If IO.File.Exists(sFile) Then IO.File.Delete(sFile)
             YardageTable(sFile)
             Assert.True(IO.File.Exists(sFile))
@@ -271,7 +271,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub NewLayoutMaterialReviewThenEditor()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Chain"
+            udtLayout.Name = "LYT Chain"
             udtLayout.LayoutType = BASE_OPTION
             udtLayout.StyleCount = 1
             ReDim udtLayout.StylesList(100)
@@ -327,7 +327,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub EditLayoutsUpdateKeepsNotes()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Notes"
+            udtLayout.Name = "LYT Notes"
             udtLayout.MaterialName = "Muslin"
             udtLayout.FWidth = 45
             udtLayout.StyleCount = 1
@@ -345,9 +345,9 @@ Namespace Global.CameoLYT8.Tests
             Application.DoEvents()
             Dim frm = My.Forms.frmLayoutEdit
             Assert.True(frm.Visible)
-            Dim node As TreeNode = frm.tvLayouts.Nodes("Muslin").Nodes("P009 Notes")
+            Dim node As TreeNode = frm.tvLayouts.Nodes("Muslin").Nodes("LYT Notes")
             GetType(TreeView).GetMethod("OnNodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.tvLayouts, New Object() {New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
-            Assert.Equal("P009 Notes", udtLayout.Name)
+            Assert.Equal("LYT Notes", udtLayout.Name)
             frm.txtNotes.Text = "cut on the bias"
             frm.btnUpdate.PerformClick()
             udtLayout.Notes = ""
@@ -362,7 +362,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub EditLayoutsInactiveListedUnderAllNotActive()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Inactive"
+            udtLayout.Name = "LYT Inactive"
             udtLayout.MaterialName = "Muslin"
             udtLayout.FWidth = 45
             udtLayout.StyleCount = 1
@@ -378,10 +378,10 @@ Namespace Global.CameoLYT8.Tests
             MarkerLayoutStart.Click(My.Forms.frmWelcome.btnEdit)
             Application.DoEvents()
             Dim frm = My.Forms.frmLayoutEdit
-            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("P009 Inactive"))
+            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("LYT Inactive"))
             frm.chkLayoutActive.Checked = False
             frm.btnUpdate.PerformClick()
-            Dim bListedUnderAll As Boolean = Listed(frm.tvLayouts, "P009 Inactive")
+            Dim bListedUnderAll As Boolean = Listed(frm.tvLayouts, "LYT Inactive")
             ' a date filter that opens instead is cancelled, as the user would
             Dim t As New Timer With {.Interval = 300}
             AddHandler t.Tick, Sub()
@@ -391,7 +391,7 @@ Namespace Global.CameoLYT8.Tests
             frm.cboShowView.SelectedIndex = 1
             t.Dispose()
             Dim sView As String = frm.cboShowView.Text
-            Dim bListedUnderActive As Boolean = Listed(frm.tvLayouts, "P009 Inactive")
+            Dim bListedUnderActive As Boolean = Listed(frm.tvLayouts, "LYT Inactive")
             frm.Dispose()
             DeleteLayoutRecord()
             Assert.True(bListedUnderAll)
@@ -404,7 +404,7 @@ Namespace Global.CameoLYT8.Tests
         <Fact>
         Public Sub EditLayoutsUpgradedLayoutListsItsPieces()
             udtLayout = New modStructures.NewLayout
-            udtLayout.Name = "P009 Upgraded"
+            udtLayout.Name = "LYT Upgraded"
             udtLayout.MaterialName = "Muslin"
             udtLayout.FWidth = 45
             udtLayout.StyleCount = 1
@@ -417,7 +417,7 @@ Namespace Global.CameoLYT8.Tests
             SaveLayoutRecord()
             Using cn As New System.Data.SqlServerCe.SqlCeConnection(gsStylesData)
                 cn.Open()
-                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Layouts SET Upgraded = 1 WHERE Name = 'P009 Upgraded'", cn)
+                Using cmd As New System.Data.SqlServerCe.SqlCeCommand("UPDATE Layouts SET Upgraded = 1 WHERE Name = 'LYT Upgraded'", cn)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -430,7 +430,7 @@ Namespace Global.CameoLYT8.Tests
             MarkerLayoutStart.Click(My.Forms.frmWelcome.btnEdit)
             Application.DoEvents()
             Dim frm = My.Forms.frmLayoutEdit
-            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("P009 Upgraded"))
+            MarkerLayoutStart.ClickNode(frm.tvLayouts, frm.tvLayouts.Nodes("Muslin").Nodes("LYT Upgraded"))
             frm.btnEdit.PerformClick()
             Application.DoEvents()
             Dim pieces = My.Forms.frmYardage.tvPatterns.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray()
@@ -467,8 +467,8 @@ Namespace Global.CameoLYT8.Tests
             ReDim udtLayout.StylesList(100)
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.SizesList(100)
-            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Report.docx")
-            Dim sSaved As String = IO.Path.Combine(IO.Path.GetTempPath(), "p009_Report_Saved.docx")
+            Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "LYT_Report.docx")
+            Dim sSaved As String = IO.Path.Combine(IO.Path.GetTempPath(), "LYT_Report_Saved.docx")
             If IO.File.Exists(sSaved) Then IO.File.Delete(sSaved)
             YardageTable(sFile)
             gsReportDocLoad = sFile
@@ -498,21 +498,21 @@ Namespace Global.CameoLYT8.Tests
             ReDim udtLayout.ModuleList(100)
             ReDim udtLayout.SizesList(100)
             Dim sFolder As String = IO.Path.Combine(gsSystemPath, "Styles", "Reports", "Patterns")
-            YardageTable(IO.Path.Combine(sFolder, "p009_After.docx"))
+            YardageTable(IO.Path.Combine(sFolder, "LYT_After.docx"))
             ' the file as shipped (data/), which the libraries rewrite in bin/ as they run
-            IO.File.Copy(IO.Path.Combine(gsSystemPath, "..", "data", "Contents", "Summary", "summary.docx"), IO.Path.Combine(sFolder, "p009_Summary.docx"), True)
+            IO.File.Copy(IO.Path.Combine(gsSystemPath, "..", "data", "Contents", "Summary", "summary.docx"), IO.Path.Combine(sFolder, "LYT_Summary.docx"), True)
             gsReportDocLoad = ""
             gsFormFlag = "frmWelcome"
             ShowForm()
             MarkerLayoutStart.Click(My.Forms.frmWelcome.btnReports)
             Application.DoEvents()
             Dim frm = My.Forms.frmReport
-            Dim summaryTops As Integer() = OpenReport(frm, "p009_Summary.docx")
-            Dim reportTops As Integer() = OpenReport(frm, "p009_After.docx")
+            Dim summaryTops As Integer() = OpenReport(frm, "LYT_Summary.docx")
+            Dim reportTops As Integer() = OpenReport(frm, "LYT_After.docx")
             Dim sText As String = frm.rtfEdit.Text
             frm.Dispose()
-            IO.File.Delete(IO.Path.Combine(sFolder, "p009_Summary.docx"))
-            IO.File.Delete(IO.Path.Combine(sFolder, "p009_After.docx"))
+            IO.File.Delete(IO.Path.Combine(sFolder, "LYT_Summary.docx"))
+            IO.File.Delete(IO.Path.Combine(sFolder, "LYT_After.docx"))
             Assert.Contains("Layout Summary", sText)
             For Each tops In {summaryTops, reportTops}
                 For i As Integer = 1 To tops.Length - 1
