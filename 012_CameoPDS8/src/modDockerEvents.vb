@@ -1040,7 +1040,7 @@ NextChangeSymbolObject:
 
         Try
 
-            If Not IsNumeric(CType(frmDocker.txtSL, TextBox).Text) Then
+            If Not IsNumeric(frmDocker.txtSL.Text) Then
                 sMsg = "Please enter the seam allowance."
                 CustomBox(sMsg, 1)
                 Exit Sub
