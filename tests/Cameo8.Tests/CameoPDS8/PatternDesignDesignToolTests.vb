@@ -14,7 +14,7 @@ Public Class PatternDesignDesignToolTests
     Private ReadOnly cad As CADEngine.NET.CADControl
 
     Public Sub New()
-        cad = PatternDesignScreenTests.ToolDrafting()
+        cad = PatternDesignHomeAndDraftingTests.ToolDrafting()
         cad.SetRelativeMode(False)
     End Sub
 
@@ -25,7 +25,7 @@ Public Class PatternDesignDesignToolTests
     End Sub
 
     Private Shared Sub Tool(ByVal lTool As Integer)
-        PatternDesignScreenTests.Tool(lTool)
+        PatternDesignHomeAndDraftingTests.Tool(lTool)
     End Sub
 
     Private Shared ReadOnly Property Dock As CameoPDS8.frmDocker
@@ -35,7 +35,7 @@ Public Class PatternDesignDesignToolTests
     End Property
 
     Private Sub Clicks(ByVal ParamArray xy() As Double)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                      For i As Integer = 0 To xy.Length - 1 Step 2
                                                          cad.SetXYPoint(xy(i), xy(i + 1))
                                                      Next
@@ -49,7 +49,7 @@ Public Class PatternDesignDesignToolTests
 
     ' the boxes a panel's Apply brings up
     Private Shared Function Apply(ByVal btn As Button) As List(Of String)
-        Return PatternDesignScreenTests.Boxes(Sub() btn.PerformClick())
+        Return PatternDesignHomeAndDraftingTests.Boxes(Sub() btn.PerformClick())
     End Function
 
     ' the selection panel (which the tool opens once its points are taken): a crossing box or a

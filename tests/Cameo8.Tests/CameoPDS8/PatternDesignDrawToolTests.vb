@@ -11,7 +11,7 @@ Public Class PatternDesignDrawToolTests
     Private ReadOnly cad As CADEngine.NET.CADControl
 
     Public Sub New()
-        cad = PatternDesignScreenTests.ToolDrafting()
+        cad = PatternDesignHomeAndDraftingTests.ToolDrafting()
         ' a fresh drawing (New asks nothing for an unchanged one)
         CameoPDS8.modGlobals.gbDrawingHasChanged = False
         Tool(2054)
@@ -24,7 +24,7 @@ Public Class PatternDesignDrawToolTests
     End Sub
 
     Private Shared Sub Tool(ByVal lTool As Integer)
-        PatternDesignScreenTests.Tool(lTool)
+        PatternDesignHomeAndDraftingTests.Tool(lTool)
     End Sub
 
     ' the last object drawn and its kind
@@ -37,7 +37,7 @@ Public Class PatternDesignDrawToolTests
     <Fact>
     Public Sub ArcThroughThreePoints()
         Tool(2004)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(0, 0)
                                                       cad.SetXYPoint(4, 0)
                                                       cad.SetXYPoint(2, 2)
@@ -54,7 +54,7 @@ Public Class PatternDesignDrawToolTests
     Public Sub CircleFromCentreAndPoint()
         Tool(2033)
         Dim sPrompt As String = String.Empty
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(5, 5)
                                                       ' the message event a mouse move raises
                                                       cad.FireOnNewMessage()
@@ -74,7 +74,7 @@ Public Class PatternDesignDrawToolTests
     Public Sub LineLengthFromKeypad()
         Dim frm = CameoPDS8.My.MyProject.Forms.frmPatterns
         Tool(2120)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(1, 1)
                                                       frm.btn3.PerformClick() : frm.btnDec.PerformClick() : frm.btn5.PerformClick()
                                                       Assert.Equal("3.5", frm.lblCmd.Text)
@@ -92,7 +92,7 @@ Public Class PatternDesignDrawToolTests
     <Fact>
     Public Sub CurveThroughClickedPoints()
         Tool(2031)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(0, 0)
                                                       cad.SetXYPoint(3, 2)
                                                       cad.SetXYPoint(6, 0)
@@ -100,7 +100,7 @@ Public Class PatternDesignDrawToolTests
         cad.AbortTool()
         Dim lHandle As Long
         cad.Last(lHandle)
-        Assert.Equal(1, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(1, PatternDesignHomeAndDraftingTests.Count(cad))
         Dim x, y As Double
         cad.GetPoint(lHandle, 2, x, y)
         Assert.Equal(6.0, x, 6) : Assert.Equal(0.0, y, 6)
@@ -110,7 +110,7 @@ Public Class PatternDesignDrawToolTests
     <Fact>
     Public Sub TextPlacedAtClick()
         Tool(2241)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(2, 3)
                                                   End Sub))
         Dim ed = CameoPDS8.My.MyProject.Forms.frmTextEditor

@@ -13,7 +13,7 @@ Public Class PatternDesignEditToolTests
     Private ReadOnly dock As CameoPDS8.frmDocker
 
     Public Sub New()
-        cad = PatternDesignScreenTests.ToolDrafting()
+        cad = PatternDesignHomeAndDraftingTests.ToolDrafting()
         ' a fresh drawing (New asks nothing for an unchanged one)
         CameoPDS8.modGlobals.gbDrawingHasChanged = False
         Tool(2054)
@@ -28,7 +28,7 @@ Public Class PatternDesignEditToolTests
     End Sub
 
     Private Shared Sub Tool(ByVal lTool As Integer)
-        PatternDesignScreenTests.Tool(lTool)
+        PatternDesignHomeAndDraftingTests.Tool(lTool)
     End Sub
 
     ' a line, selected
@@ -55,11 +55,11 @@ Public Class PatternDesignEditToolTests
         Assert.True(dock.fraCO.Visible)
         dock.txtCO.Text = "2"
         dock.cmdCOApply.PerformClick()
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(0, 0)
                                                       cad.SetXYPoint(0, 1)
                                                   End Sub))
-        Assert.Equal(3, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(3, PatternDesignHomeAndDraftingTests.Count(cad))
     End Sub
 
     ' Rotate: about the first point, to the direction of the second
@@ -67,7 +67,7 @@ Public Class PatternDesignEditToolTests
     Public Sub RotateTurnsSelectionToSecondPoint()
         Dim lHandle = SelectedLine(0, 0, 4, 0)
         Tool(2194)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(0, 0)
                                                       cad.SetXYPoint(0, 5)
                                                   End Sub))
@@ -98,7 +98,7 @@ Public Class PatternDesignEditToolTests
         Tool(1072)
         Dim calc = CameoPDS8.My.MyProject.Forms.frmCalcScale
         calc.txtScaleFrom.Text = "0" : calc.txtScaleTo.Text = "5"
-        Assert.Equal({"Please enter a non-zero length to scale from."}, PatternDesignScreenTests.Boxes(Sub() calc.cmdCalcScaleApply.PerformClick()))
+        Assert.Equal({"Please enter a non-zero length to scale from."}, PatternDesignHomeAndDraftingTests.Boxes(Sub() calc.cmdCalcScaleApply.PerformClick()))
         Assert.Equal(4.0, Length(lHandle), 6)
         calc.Close()
     End Sub
@@ -113,10 +113,10 @@ Public Class PatternDesignEditToolTests
             cad.SetDoNotExplodeDef(sName, True)
         Next
         cad.SelectAll()
-        PatternDesignScreenTests.Scripted(Sub() Tool(1075), Sub(f As Form) DirectCast(f, CameoPDS8.frmDialog).btn2.PerformClick())
+        PatternDesignHomeAndDraftingTests.Scripted(Sub() Tool(1075), Sub(f As Form) DirectCast(f, CameoPDS8.frmDialog).btn2.PerformClick())
         Assert.Equal(0, cad.GetSymbolPlacementCount("Slit1"))
         Assert.Equal(0, cad.GetSymbolPlacementCount("Slit2"))
-        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
     End Sub
 
     ' Offset: the offset panel's distance; the object picked is copied to the side clicked
@@ -128,11 +128,11 @@ Public Class PatternDesignEditToolTests
         dock.txtOF.Text = "1"
         ' the tool's button again applies the panel
         Tool(2160)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(2, 0)
                                                       cad.SetXYPoint(2, 3)
                                                   End Sub))
-        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
         Dim lHandle As Long
         cad.Last(lHandle)
         Dim x, y As Double
@@ -149,11 +149,11 @@ Public Class PatternDesignEditToolTests
         cad.AddLine(4, 0, 4, 3)
         Tool(2210)
         Tool(2224)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(3, -1)
                                                       cad.SetXYPoint(5, 4)
                                                   End Sub))
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(4, 0)
                                                       cad.SetXYPoint(6, 0)
                                                   End Sub))
@@ -177,7 +177,7 @@ Public Class PatternDesignEditToolTests
         cad.AddLine(0, 0, 10, 0)
         cad.AddLine(5, -2, 5, 2)
         Tool(2110)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                       cad.SetXYPoint(8, 0)
                                                       cad.SetXYPoint(5, 1)
                                                   End Sub))
@@ -201,7 +201,7 @@ Public Class PatternDesignEditToolTests
         Tool(2001)
         ' the tool stays current for its four clicks
         Assert.Equal(2001L, CameoPDS8.modGlobals.glCurrUserTool)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                      cad.SetXYPoint(0, 0)
                                                      cad.SetXYPoint(4, 0)
                                                      cad.SetXYPoint(10, 10)
@@ -223,7 +223,7 @@ Public Class PatternDesignEditToolTests
         Assert.True(dock.fraSG.Visible)
         dock.txtSG.Text = "4"
         dock.cmdSGApply.PerformClick()
-        Assert.Equal(4, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(4, PatternDesignHomeAndDraftingTests.Count(cad))
     End Sub
 
     ' Selection filter tools 4001 and 4002: all objects of the selected one's line type, then width

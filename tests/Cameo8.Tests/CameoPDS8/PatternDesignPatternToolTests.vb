@@ -12,7 +12,7 @@ Public Class PatternDesignPatternToolTests
     Private ReadOnly cad As CADEngine.NET.CADControl
 
     Public Sub New()
-        cad = PatternDesignScreenTests.ToolDrafting()
+        cad = PatternDesignHomeAndDraftingTests.ToolDrafting()
         ' a fresh drawing (New asks nothing for an unchanged one)
         CameoPDS8.modGlobals.gbDrawingHasChanged = False
         Tool(2054)
@@ -26,11 +26,11 @@ Public Class PatternDesignPatternToolTests
     End Sub
 
     Private Shared Sub Tool(ByVal lTool As Integer)
-        PatternDesignScreenTests.Tool(lTool)
+        PatternDesignHomeAndDraftingTests.Tool(lTool)
     End Sub
 
     Private Sub Clicks(ByVal ParamArray xy() As Double)
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub()
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub()
                                                      For i As Integer = 0 To xy.Length - 1 Step 2
                                                          cad.SetXYPoint(xy(i), xy(i + 1))
                                                      Next
@@ -73,15 +73,15 @@ Public Class PatternDesignPatternToolTests
         cad.AddLine(0, 0, 0, 10)
         cad.AddLine(0, 10, 5, 10)
         cad.AddLine(0, 0, 5, 0)
-        Dim n As Integer = PatternDesignScreenTests.Count(cad)
+        Dim n As Integer = PatternDesignHomeAndDraftingTests.Count(cad)
         Tool(2082)
         Clicks(0, 5, 2, 10, 2, 0)
         Dim dock = CameoPDS8.My.MyProject.Forms.frmDocker
         Assert.True(dock.fraFD.Visible)
         dock.txtFD.Text = "2"
         dock.optFD0.PerformClick()
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() dock.cmdFDApply.PerformClick()))
-        Assert.True(PatternDesignScreenTests.Count(cad) > n)
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() dock.cmdFDApply.PerformClick()))
+        Assert.True(PatternDesignHomeAndDraftingTests.Count(cad) > n)
         Assert.False(CameoPDS8.modGlobals.gbShowDocker)
     End Sub
 
@@ -94,8 +94,8 @@ Public Class PatternDesignPatternToolTests
         Dim dock = CameoPDS8.My.MyProject.Forms.frmDocker
         Assert.True(dock.fraSL.Visible)
         dock.txtSL.Text = "1"
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() dock.cmdSLApply.PerformClick()))
-        Assert.True(PatternDesignScreenTests.Count(cad) > 4)
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() dock.cmdSLApply.PerformClick()))
+        Assert.True(PatternDesignHomeAndDraftingTests.Count(cad) > 4)
         Assert.False(CameoPDS8.modGlobals.gbShowDocker)
     End Sub
 
@@ -107,7 +107,7 @@ Public Class PatternDesignPatternToolTests
         ' no grid yet: View Grid opens the grid panel
         Assert.True(dock.fraGR.Visible)
         dock.txtGRHeight.Text = "2" : dock.txtGRWidth.Text = "3" : dock.txtGRRows.Text = "2" : dock.txtGRSts.Text = "2"
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() dock.cmdGRApply.PerformClick()))
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() dock.cmdGRApply.PerformClick()))
         Assert.True(cad.GetLayerHasData(CameoPDS8.modLayerConstants.lyGrid))
         Assert.True(cad.GetLayerDisplay(CameoPDS8.modLayerConstants.lyGrid))
         Tool(1076)
@@ -127,10 +127,10 @@ Public Class PatternDesignPatternToolTests
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ob.optYPDirection0, New Object() {EventArgs.Empty})
         ob.txtYPCopies.Text = "1"
         ob.txtYPDiam.Text = "0.5"
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
         Assert.Equal("Select where to place the symbol.", CameoPDS8.modControlArrays.lblCmd.Text)
         Clicks(3, 3)
-        Assert.True(PatternDesignScreenTests.Count(cad) > 0)
+        Assert.True(PatternDesignHomeAndDraftingTests.Count(cad) > 0)
     End Sub
 
     ' Symbols: crosses placed as several copies are a symbol each, not one symbol of all
@@ -143,9 +143,9 @@ Public Class PatternDesignPatternToolTests
         ob.txtYPCopies.Text = "2"
         ob.txtYPLength.Text = "0.5"
         ob.txtYPOffset.Text = "1"
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
         Clicks(3, 3)
-        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
     End Sub
 
     ' Escape on a panel closes it as its close button does, so the next panel's tool opens its
@@ -191,7 +191,7 @@ Public Class PatternDesignPatternToolTests
         cad.Select(lHandle)
         tm.btnTM1.PerformClick()
         cad.DeSelectAll()
-        Assert.Empty(PatternDesignScreenTests.Boxes(Sub() tm.TMSign0.PerformClick()))
+        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() tm.TMSign0.PerformClick()))
         Assert.Equal("7", tm.lblTM0.Text)
         tm.Close()
     End Sub

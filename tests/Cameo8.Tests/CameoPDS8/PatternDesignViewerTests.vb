@@ -33,7 +33,7 @@ Public Class PatternDesignViewerTests
     Private Shared Function OpenInViewer(ByVal frm As CameoPDS8.frmPatterns, ByVal pick As Action(Of CameoPDS8.frmPatternViewer), Optional ByVal bYes As Boolean = True) As List(Of String)
         Dim asked As New List(Of String)
         Dim shown As CameoPDS8.frmPatternViewer = Nothing
-        PatternDesignScreenTests.Scripted(Sub() frm.btnViewer.PerformClick(),
+        PatternDesignHomeAndDraftingTests.Scripted(Sub() frm.btnViewer.PerformClick(),
                                        Sub(dlg As Form)
                                            Dim viewer = TryCast(dlg, CameoPDS8.frmPatternViewer)
                                            If viewer IsNot Nothing Then
@@ -58,11 +58,11 @@ Public Class PatternDesignViewerTests
     ' clearing it, with the style's base pattern
     <Fact>
     Public Sub ViewerOpensStylePattern()
-        Dim frm = PatternDesignScreenTests.Drafting()
+        Dim frm = PatternDesignHomeAndDraftingTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Assert.Equal({"Clear the drawing screen before opening file?"}, OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100")))
         ' MTF100's base pattern, its two pieces, in place of the sample bodice
-        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
         cad.SelectSymbolsByName("BACK")
         Assert.True(cad.IsAnythingSelected())
         cad.DeSelectAll()
@@ -73,12 +73,12 @@ Public Class PatternDesignViewerTests
     ' beside it
     <Fact>
     Public Sub ViewerMergesStylePatternIntoDrawing()
-        Dim frm = PatternDesignScreenTests.Drafting()
+        Dim frm = PatternDesignHomeAndDraftingTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
-        Dim n As Integer = PatternDesignScreenTests.Count(cad)
+        Dim n As Integer = PatternDesignHomeAndDraftingTests.Count(cad)
         Assert.Equal({"Clear the drawing screen before opening file?"}, OpenInViewer(frm, Sub(viewer) ClickStyle(viewer, "MTF100"), False))
         ' the sample bodice and MTF100's two pieces
-        Assert.Equal(n + 2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(n + 2, PatternDesignHomeAndDraftingTests.Count(cad))
         Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
     End Sub
 
@@ -86,7 +86,7 @@ Public Class PatternDesignViewerTests
     ' and size
     <Fact>
     Public Sub ViewerOpensGradedNest()
-        Dim frm = PatternDesignScreenTests.Drafting()
+        Dim frm = PatternDesignHomeAndDraftingTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim asked = OpenInViewer(frm, Sub(viewer)
                                           ClickKind(viewer.optPatternType2)
@@ -102,7 +102,7 @@ Public Class PatternDesignViewerTests
     ' under it and opens
     <Fact>
     Public Sub ViewerOpensClientPattern()
-        Dim frm = PatternDesignScreenTests.Drafting()
+        Dim frm = PatternDesignHomeAndDraftingTests.Drafting()
         Dim cad = CameoPDS8.modGlobals.gActiveCAD
         Dim sListed As String = Nothing
         Dim asked = OpenInViewer(frm, Sub(viewer)
@@ -113,7 +113,7 @@ Public Class PatternDesignViewerTests
                                       End Sub)
         Assert.Equal("LYT100_Jane Doe", sListed)
         Assert.Equal({"Clear the drawing screen before opening file?"}, asked)
-        Assert.Equal(2, PatternDesignScreenTests.Count(cad))
+        Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
         cad.SelectSymbolsByName("FRONT")
         Assert.True(cad.IsAnythingSelected())
         cad.DeSelectAll()

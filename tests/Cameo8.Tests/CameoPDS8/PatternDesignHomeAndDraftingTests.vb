@@ -6,7 +6,7 @@ Imports Xunit
 ''' (no Cameo8.ini: evaluation mode).
 ''' </summary>
 <Collection("CameoPDS8")>
-Public Class PatternDesignScreenTests
+Public Class PatternDesignHomeAndDraftingTests
 
     Public Sub New()
         CameoPDS8.modGlobals.gsSystemPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("\"c, "/"c)
