@@ -92,7 +92,7 @@ Module modStripesDBRecords
                     dBase += udtStripe.StripeRepeatLength
                 Loop
             End If
-            gActiveCAD.SetLayer(-1, 0)
+            gActiveCAD.SetLayer(-1, eLayers.DEFAULT)
             gActiveCAD.SetLayerLock(lyStripes, True)
             gActiveCAD.RedrawTool()
         Catch ex As Exception
