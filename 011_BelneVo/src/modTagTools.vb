@@ -108,7 +108,7 @@ Module modTagTools
         gActiveCAD.DeSelectAll()
         Dim bRet As Boolean = gActiveCAD.First(lHandle)
         Do While bRet
-            Dim lData As Long = gActiveCAD.GetXData(lHandle, 0)
+            Dim lData As Long = gActiveCAD.GetXData(lHandle, EXtendedData.XDataLayer)
             If lData > 0 AndAlso Len(CStr(lData)) >= 2 AndAlso CInt(Mid(CStr(lData), 1, 2)) = giPieceCounter + 10 Then
                 gActiveCAD.SetSelected(lHandle, True)
             End If
@@ -200,7 +200,7 @@ Module modTagTools
         ReDim glTempHandle(0)
         Dim bRet As Boolean = gActiveCAD.First(lHandle)
         Do While bRet
-            If gActiveCAD.GetLayer(lHandle) <> lyRules AndAlso gActiveCAD.GetXData(lHandle, 0) > 0 Then
+            If gActiveCAD.GetLayer(lHandle) <> lyRules AndAlso gActiveCAD.GetXData(lHandle, EXtendedData.XDataLayer) > 0 Then
                 ReDim Preserve glTempHandle(iCount)
                 glTempHandle(iCount) = lHandle
                 iCount += 1
