@@ -116,7 +116,6 @@ Partial Module modLoadControls
       ' send the whole load to the Catch.
       If chkBWaistPleats IsNot Nothing Then chkBWaistPleats.Checked = udtStyle.BWaistPleats
 
-      '02/23/2023 Work Request #37
       cmbFTorsoDartPosition.Text = RoundNum(udtSetting.FTorsoDartPosition * udtGlobal.dUnits).ToString
       cmbBTorsoDartPosition.Text = RoundNum(udtSetting.BTorsoDartPosition * udtGlobal.dUnits).ToString
       cmbFLDartLength.Text = RoundNum(udtSetting.LFDartLength * udtGlobal.dUnits).ToString

@@ -369,7 +369,7 @@ Module modSYSMeasuresForm
                     udtMeas.ChartName = Trim(frmMeasure.txtChartName.Text)
                     udtMeas.DateEntered = CStr(Today)
 
-                    ' Defect #25 -- To save sample measurements.
+                    ' To save sample measurements.
                     If InstrCount(udtMeas.ChartName, "Sample") > 0 And gbReleaseMode Then
                         ' Any chart name containing Sample is refused here, but only in release
                         ' mode.
@@ -503,7 +503,7 @@ Module modSYSMeasuresForm
                     ' selected name even when either of them stops the delete.
                     udtMeas.ChartName = sChartName
 
-                    ' Defect #25 - Check that it is not the Sample Measurement Chart
+                    ' Check that it is not the Sample Measurement Chart
                     If InstrCount(udtMeas.ChartName, "Sample") > 0 Then
                         ' Names containing Sample are refused in every mode here.
                         sMsg = "The sample measurement chart cannot be deleted."

@@ -961,7 +961,7 @@ Module modCollectionsSleevesNavigation
                         Case 1, 2
                             EnableSleeveHemShape(True)
                             modGlobalControls.cmbSleeveLength.Enabled = True
-                            '#117 2 piece sleeve - taper or side, show and enable sleeve hem
+                            '2 piece sleeve - taper or side, show and enable sleeve hem
                             modGlobalControls.cmbSleeveHemCir.Enabled = True
                         Case 3
                             EnableSleeveHemShape(True)
