@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.SolsaNix.Tests
 
-    ''' <summary>Values the drafts and the summary record (issue 84).</summary>
+    ''' <summary>Values the drafts and the summary record.</summary>
     <Collection("p004")>
     Public Class BodywearNecklineTests
 

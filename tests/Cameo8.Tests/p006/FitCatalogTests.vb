@@ -4,7 +4,7 @@ Imports System.Data.SqlServerCe
 Namespace Global.DrameTo.Tests
 
     ''' <summary>
-    ''' The style catalog (job 5). Evaluation mode saves no style, so the test puts a women's
+    ''' The style catalog. Evaluation mode saves no style, so the test puts a women's
     ''' "Knit Skirt" fit garment into the style library as a licensed copy's save leaves it
     ''' (StyleOptions and StyleText rows of ProgramFlag 2, BodyType 0, GarmentType 1).
     ''' </summary>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.DrameTo.Tests
 
     ''' <summary>
-    ''' Job 6: the reminders dialog and the selection tools of the full screen (select -> length of
+    ''' The reminders dialog and the selection tools of the full screen (select -> length of
     ''' the selection in its command line, flip), each through the program's code.
     ''' </summary>
     <Collection("p006")>

@@ -2,7 +2,7 @@ Imports Xunit
 
 Namespace Global.DrameTo.Tests
 
-    ''' <summary>The sloper screen's tool bar (job 4): each button through its ItemClick, as a click does.</summary>
+    ''' <summary>The sloper screen's tool bar: each button through its ItemClick, as a click does.</summary>
     <Collection("p006")>
     Public Class FitToolbarTests
 
