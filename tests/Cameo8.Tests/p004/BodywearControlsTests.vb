@@ -7,7 +7,7 @@ Namespace Global.SolsaNix.Tests
     ''' on the screen's Bodywear page, and a click or a combo pick sets the style or setting as the
     ''' screen's other controls do.
     ''' </summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearControlsTests
 
         Private Shared Sub Click(ByVal ctl As Control)

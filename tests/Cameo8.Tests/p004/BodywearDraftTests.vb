@@ -6,7 +6,7 @@ Namespace Global.SolsaNix.Tests
     ''' The Fitting Leotard and the Activewear tops draft closed pieces, whatever was drafted before;
     ''' the Bra Stretch lists take their stretch; the Tankini offers only the bodices 004 drafts.
     ''' </summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearDraftTests
 
         Private Shared dBackRight As Double

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.SolsaNix.Tests
 
     ''' <summary>One test per job of the Women's Bodywear Library, through the program's own code.</summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearJobTests
 
         <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.SolsaNix.Tests
 
     ''' <summary>Values the drafts and the summary record.</summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearNecklineTests
 
         ''' <summary>A raglan front's scoop keeps the neck length the scoop measured.</summary>

@@ -6,7 +6,7 @@ Namespace Global.SolsaNix.Tests
     ''' An option button clicked as a user's click arrives: on the round button drawn inside it, whose
     ''' own click handling turns its look over and hands the click on to the option's.
     ''' </summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearOptionClickTests
 
         Private Shared Function Drawn(ByVal opt As DevExpress.XtraEditors.CheckEdit) As RadioButton

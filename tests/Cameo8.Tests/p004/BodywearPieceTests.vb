@@ -7,7 +7,7 @@ Namespace Global.SolsaNix.Tests
     ''' line end on a piece, no stray line across the pane), picked in their screens' style lists, on
     ''' the sample women's chart and on a bigger one without design defaults of its own.
     ''' </summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class BodywearPieceTests
 
         ''' <summary>A click on a style in the open screen's style list.</summary>

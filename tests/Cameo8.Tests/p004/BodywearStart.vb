@@ -3,7 +3,7 @@ Namespace Global.SolsaNix.Tests
     ''' <summary>
     ''' Sets the Women's Bodywear Library up as its start does (My.MyApplication's Startup) from the
     ''' install folder that holds SolsaNix.exe: no Cameo8.ini, so StartProgram leaves it in evaluation
-    ''' mode with the sample chart, frmMain and the welcome screen. All p004 tests run in one
+    ''' mode with the sample chart, frmMain and the welcome screen. All the bodywear tests run in one
     ''' collection on one thread, because the program's forms and globals are shared.
     ''' </summary>
     Friend Module BodywearStart
@@ -149,7 +149,7 @@ Namespace Global.SolsaNix.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p004", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("SolsaNix", DisableParallelization:=True)>
     Public Class BodywearCollection
     End Class
 

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.SolsaNix.Tests
 
     ''' <summary>Rules the bodywear pants rest on.</summary>
-    <Collection("p004")>
+    <Collection("SolsaNix")>
     Public Class PantRuleTests
 
         <Fact>

@@ -7,7 +7,7 @@ Namespace Global.DrameTo.Tests
     ''' free line end on a piece, no stray line across the pane) on the sample chart and on a bigger
     ''' one.
     ''' </summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitBraTests
 
         <Theory>

@@ -8,11 +8,11 @@ Namespace Global.DrameTo.Tests
     ''' "Knit Skirt" fit garment into the style library as a licensed copy's save leaves it
     ''' (StyleOptions and StyleText rows of ProgramFlag 2, BodyType 0, GarmentType 1).
     ''' </summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitCatalogTests
         Implements IDisposable
 
-        Private Const StyleName As String = "p006 Test Knit Skirt"
+        Private Const StyleName As String = "Test Knit Skirt"
 
         ''' <summary>The test style leaves the library after each test.</summary>
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -168,7 +168,7 @@ Namespace Global.DrameTo.Tests
             ' the catalog keeps photos in FitGarments\Photos\ of the install folder
             Dim sDir As String = gsSystemPath & "/FitGarments/Photos/"
             IO.Directory.CreateDirectory(sDir)
-            Dim sSource As String = IO.Path.Combine(IO.Path.GetTempPath(), "p006_front_" & Guid.NewGuid.ToString("N") & ".png")
+            Dim sSource As String = IO.Path.Combine(IO.Path.GetTempPath(), "fit_front_" & Guid.NewGuid.ToString("N") & ".png")
             Using bm As New Drawing.Bitmap(480, 360)
                 bm.Save(sSource, Drawing.Imaging.ImageFormat.Png)
             End Using

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.DrameTo.Tests
 
     ''' <summary>One test per job of Fit Garments, through the program's own code, from its start.</summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitJobTests
 
         <Fact>

@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.DrameTo.Tests
 
     ''' <summary>Rules the jobs rest on: which screen a body type opens, the women's measurements, finished lengths.</summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitRuleTests
 
         <Theory>
@@ -81,7 +81,7 @@ Namespace Global.DrameTo.Tests
         Public Sub ErrorBox_NamesTheGarmentType()
             FitStart.Start()
             FitStart.Boxes.Clear()
-            GeneralError("p006Test", New InvalidOperationException("test error"))
+            GeneralError("FitRuleTests", New InvalidOperationException("test error"))
             Application.DoEvents()
             Assert.Single(FitStart.Boxes)
             Assert.Contains("Garment Type: Fit Garment", FitStart.Boxes(0))

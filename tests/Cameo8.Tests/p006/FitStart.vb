@@ -5,7 +5,7 @@ Namespace Global.DrameTo.Tests
     ''' that holds CameoFG8.exe: no Cameo8.ini, so StartProgram leaves it in evaluation mode with the
     ''' sample chart of the body type, frmMain and the welcome screen. Message boxes the program
     ''' raises (CustomBox -> frmDialog) are answered and their text kept in Boxes; other modal
-    ''' dialogs are closed and kept as "form:name". All p006 tests run in one collection.
+    ''' dialogs are closed and kept as "form:name". All the Fit Garments tests run in one collection.
     ''' </summary>
     Friend Module FitStart
         Private bStarted As Boolean
@@ -174,7 +174,7 @@ Namespace Global.DrameTo.Tests
         End Function
     End Module
 
-    <Xunit.CollectionDefinition("p006", DisableParallelization:=True)>
+    <Xunit.CollectionDefinition("DrameTo", DisableParallelization:=True)>
     Public Class FitCollection
     End Class
 

@@ -6,7 +6,7 @@ Namespace Global.DrameTo.Tests
     ''' The reminders dialog and the selection tools of the full screen (select -> length of
     ''' the selection in its command line, flip), each through the program's code.
     ''' </summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitToolTests
 
         Private Shared Function OpenFullScreen() As frmFullScreen

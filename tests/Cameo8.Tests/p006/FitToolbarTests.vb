@@ -3,7 +3,7 @@ Imports Xunit
 Namespace Global.DrameTo.Tests
 
     ''' <summary>The sloper screen's tool bar: each button through its ItemClick, as a click does.</summary>
-    <Collection("p006")>
+    <Collection("DrameTo")>
     Public Class FitToolbarTests
 
         Private Function Click(ByVal sButton As String) As frmWSlopers
