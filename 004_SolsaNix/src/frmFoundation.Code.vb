@@ -24,7 +24,7 @@ Partial Public Class frmFoundation
                     LoadDesignDefaultsRecord(udtDefault.GarmentType)
                     LoadBodywearDefaultsRecord(udtDefault.GarmentType)
                     If lstMainStyles.ItemCount > 0 Then
-                        udtStyleText.UStyle = CStr(lstMainStyles.GetItemText(0))
+                        udtStyleText.UStyle = lstMainStyles.GetItemText(0)
                         GetMainStyleTag(udtStyleText.UStyle, udtStyle.UStyle)
                     End If
                 End If

@@ -227,7 +227,7 @@ Friend Module modDraw
         Catch ex As Exception
             ' Any failure in drafting is reported under this method's name, and the rest of the
             ' update is skipped.
-            Dim strMethodName As String = CStr(System.Reflection.MethodBase.GetCurrentMethod.Name())
+            Dim strMethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name()
             GeneralError(strMethodName, ex)
         End Try
     End Sub
@@ -273,7 +273,7 @@ Friend Module modDraw
                 ' Runs on the exploded drawing, after the text scan.
                 CreateBlocks(frmPrint.CADAll) 'Create blocks from imported PatScan
             Catch ex As Exception
-                Dim strMethodName As String = CStr(System.Reflection.MethodBase.GetCurrentMethod.Name())
+                Dim strMethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name()
                 GeneralError(strMethodName, ex)
             End Try
         End With

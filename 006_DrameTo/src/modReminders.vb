@@ -5,7 +5,7 @@ Module modReminders
     ''' </summary>
     Function Reminders(bStyle As Integer) As Integer
         Dim szMsg As String = ""
-        Dim garment As String = CStr(modStartUp.GetGarmentType(giGarmentType))
+        Dim garment As String = modStartUp.GetGarmentType(giGarmentType)
 
         ' A pending system message takes precedence over udtReminders.Reminder. A code with no
         ' matching case leaves the label empty.
