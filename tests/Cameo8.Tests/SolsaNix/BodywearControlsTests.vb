@@ -38,7 +38,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Slopers_BraCupWaistFitAndSideseamControlsAreUsable()
-            BodywearStart.OpenGarmentType(1)
+            BodywearStart.OpenGarmentType(SLOPER)
             Dim frm As frmSlopers = My.MyProject.Forms.frmSlopers
             Assert.Equal("Bra Cup Shape", GroupOf(frm.optBraShape2))
             Assert.Equal("Waist Fit", GroupOf(frm.optWaistFit2))
@@ -75,7 +75,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Foundation_TheBraHeightAndWidthCombosSetTheirSettingsAndRedraftTheBra()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             Dim frm = My.MyProject.Forms.frmFoundation
             For Each c In {(frm.cmbCbHeight, "BraCbHeight"), (frm.cmbCfHeight, "BraCfHeight"), (frm.cmbCfWidth, "BraCfWidth"), (frm.cmbUnderarmHeight, "BraUnderarmHeight")}
@@ -88,7 +88,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Pants_PantyLegAndCrotchWidthAreUsable()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             Dim frm As frmPants = My.MyProject.Forms.frmPants
             Assert.Equal("Panty Leg Style", GroupOf(frm.optPantyLeg3))
             Assert.Equal("Settings", GroupOf(frm.cmbCrotchWidth))
@@ -101,7 +101,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Pants_TheDartStyleNoneJoinsItsSiblingsAndIsTheStylesStart()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             Dim frm As frmPants = My.MyProject.Forms.frmPants
             Assert.Same(frm.optLDarts1.Parent, frm.optLDarts0.Parent)
             Assert.Equal("Dart Style", frm.GroupControl8.Text)
@@ -114,7 +114,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Pants_EachWaistlineButtonDraftsTheWaistlineItNames()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             BodywearStart.PickStyle("Classic")
             Dim frm As frmPants = My.MyProject.Forms.frmPants
             ' the waist piece each waistline drafts (the casings are drawn on the front and back)
@@ -138,7 +138,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Skirts_LengthAndPanelWidthArePlaced()
-            BodywearStart.OpenGarmentType(8)
+            BodywearStart.OpenGarmentType(SKIRTS)
             Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
             Assert.Equal("Settings", GroupOf(frm.cmbLength))
             Assert.Equal("Settings", GroupOf(frm.cmbPanelWidth))
@@ -150,7 +150,7 @@ Namespace Global.SolsaNix.Tests
         ''' </summary>
         <Fact>
         Public Sub Skirts_TheHemSweepButtonsChangeTheHemWidth()
-            BodywearStart.OpenGarmentType(8)
+            BodywearStart.OpenGarmentType(SKIRTS)
             Dim frm As frmSkirts = My.MyProject.Forms.frmSkirts
             BodywearStart.PickStyle("Classic")
             Click(frm.optHemSweep1)
@@ -170,7 +170,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Swimwear_LegStyleAndNecklineSettingsAreUsable()
-            BodywearStart.OpenGarmentType(12)
+            BodywearStart.OpenGarmentType(SWIMWEAR)
             Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
             Assert.Equal("Leg Style", GroupOf(frm.optLeotardLegStyle2))
             Assert.Equal("Front Neck", GroupOf(frm.lstFNeckStyles))
@@ -186,7 +186,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Swimwear_ThePantyStretchListSetsThePantiesStretch()
-            BodywearStart.OpenGarmentType(12)
+            BodywearStart.OpenGarmentType(SWIMWEAR)
             BodywearStart.PickStyle("Bikini")
             Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
             Assert.Equal("Panty Stretch", GroupOf(frm.cmbPantyStretch))
@@ -201,7 +201,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Defaults_BraSettingsAndSleeveLengthsAreOnTheScreenAndReadBySave()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             gsPrevFormLoadedFlag = gsFormFlag
             gsFormFlag = "frmDefaults"
             ShowForm()

@@ -31,12 +31,12 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub FittingLeotardAndActivewearTops_DraftClosedPiecesWhateverTheDraftBefore()
-            BodywearStart.OpenGarmentType(1)
+            BodywearStart.OpenGarmentType(SLOPER)
             BodywearStart.PickStyle("Fitting Leotard")
             Assert.Equal(1, udtStyle.WaistFit)
             ' its side seams close the back (the front's centre line runs on into the allowances)
             AssertClosedOutline(gActiveCAD, "Fitting Leotard", 104, colSeams)
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             For Each sShirt In {"Classic", "Tee Shirt", "Tank"}
                 BodywearStart.PickStyle(sShirt)
                 ' the front closes at its hem; the back's hem stays on the back, short of half the body width from centre back
@@ -51,7 +51,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub BraStretch_APickTakesItsStretchIntoTheDraftAndTheSummary()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
             Dim sCup As String = LayerShapes(100)
@@ -67,7 +67,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub BikeShirt_FrontNeckTakesTheChartsNeck()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Bike Shirt")
             ' the front's Jewel neck is a curve from the chart's neck point, not a half circle at centre front
             AssertClosedPieces(gActiveCAD, "Bike Shirt", 100)
@@ -75,7 +75,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Leggings_DraftAHemmedLegAtTheirSlimCut()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             BodywearStart.PickStyle("Leggings")
             Assert.Equal(1, udtStyle.PantLegStyle)
             AssertClosedPieces(gActiveCAD, "Leggings", 108)
@@ -84,11 +84,11 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>The Pasties draft the same whether or not the Seamless Bra (of their module) was drafted before on another chart.</summary>
         <Fact>
         Public Sub Pasties_DraftTheSameAfterTheSeamlessBraOnAnotherChart()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Seamless Bra")
             BodywearStart.SaveAndLoadChart("Bodywear Chest 42", 42, 36, 46, 42)
             Try
-                BodywearStart.OpenGarmentType(10)
+                BodywearStart.OpenGarmentType(FOUNDATIONS)
                 BodywearStart.PickStyle("Pasties")
                 Dim sPasties As String = LayerShapes(100)
                 BodywearStart.PickStyle("Seamless Bra")
@@ -101,7 +101,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub EighteenthCorset_StrapStaysAsWideAsItsBase()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("18th Corset")
             Dim dLeft As Double = Double.MaxValue, dRight As Double = Double.MinValue
             Dim lHandle As Long
@@ -121,7 +121,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Tankini_OffersNoFlouncedBodice()
-            BodywearStart.OpenGarmentType(12)
+            BodywearStart.OpenGarmentType(SWIMWEAR)
             BodywearStart.PickStyle("Tankini")
             Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
             Assert.Equal("Flounced", frm.optBodiceStyle4.Text)
@@ -132,7 +132,7 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>A spaghetti strap bodice offers the back's Armscye Princess, which drafts the side back (layer 105).</summary>
         <Fact>
         Public Sub SpaghettiStrap_TheArmscyePrincessBackDraftsTheSideBack()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Classic")
             udtStyleText.BodiceStyle = "Spaghetti Strap"
             GetBodiceStyleTag()

@@ -17,13 +17,13 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Theory>
-        <InlineData(1, "frmSlopers", "FitGarments")>
-        <InlineData(6, "frmPants", "Pants")>
-        <InlineData(8, "frmSkirts", "Skirts")>
-        <InlineData(9, "frmAccessories", "Accessories")>
-        <InlineData(10, "frmFoundation", "Foundation")>
-        <InlineData(11, "frmActivewear", "Activewear")>
-        <InlineData(12, "frmSwimwear", "Swimwear")>
+        <InlineData(SLOPER, "frmSlopers", "FitGarments")>
+        <InlineData(PANTS, "frmPants", "Pants")>
+        <InlineData(SKIRTS, "frmSkirts", "Skirts")>
+        <InlineData(ACCESSORIES, "frmAccessories", "Accessories")>
+        <InlineData(FOUNDATIONS, "frmFoundation", "Foundation")>
+        <InlineData(ACTIVEWEAR, "frmActivewear", "Activewear")>
+        <InlineData(SWIMWEAR, "frmSwimwear", "Swimwear")>
         Public Sub Welcome_OpensEachFamilyScreenWithItsStyles(iType As Integer, sForm As String, sColumn As String)
             BodywearStart.OpenGarmentType(iType)
             Assert.Equal(sForm, gsFormFlag)
@@ -35,7 +35,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Components_BraTopCorsetIsStraplessWithAStraightStylelineAndBackClosures()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Bra Top Corset")
             Assert.False(StrapBtns(1).Enabled)
             Assert.False(StrapBtns(2).Enabled)
@@ -49,14 +49,14 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Theory>
-        <InlineData(1, "Fitting Top")>
-        <InlineData(6, "Classic")>
-        <InlineData(8, "Classic")>
-        <InlineData(9, "Sun Hat")>
-        <InlineData(10, "Underwire Bra")>
-        <InlineData(11, "Leotard")>
-        <InlineData(11, "Tank")>
-        <InlineData(12, "Maillot")>
+        <InlineData(SLOPER, "Fitting Top")>
+        <InlineData(PANTS, "Classic")>
+        <InlineData(SKIRTS, "Classic")>
+        <InlineData(ACCESSORIES, "Sun Hat")>
+        <InlineData(FOUNDATIONS, "Underwire Bra")>
+        <InlineData(ACTIVEWEAR, "Leotard")>
+        <InlineData(ACTIVEWEAR, "Tank")>
+        <InlineData(SWIMWEAR, "Maillot")>
         Public Sub Draft_EachFamilyDraftsItsStyleIntoCAD1(iType As Integer, sStyle As String)
             BodywearStart.OpenGarmentType(iType)
             gActiveCAD.ClearDrawing()
@@ -66,7 +66,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Combo_ChangingTheSeamAllowanceRedraftsThePattern()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             Dim frm = My.MyProject.Forms.frmFoundation
             frm.cmbSeams.SelectedIndex = 0
@@ -81,7 +81,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Summaries_StyleSummaryAndDimensionsAreWrittenAsDocxAndShown()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             IO.File.Delete(gsSummaryRTF)
             IO.File.Delete(gsDimensionsRTF)
             BodywearStart.PickStyle("Classic")
@@ -95,7 +95,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Print_OpensThePatternOnThePrintScreenAndPrintsNothingInEvaluation()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             BodywearStart.PickStyle("Classic")
             gsPrevFormLoadedFlag = gsFormFlag
             HideForm()
@@ -114,7 +114,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Print_BehindTheLicenceCheckGoesToThePrintDialog()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             BodywearStart.PickStyle("Classic")
             gsPrevFormLoadedFlag = gsFormFlag
             HideForm()
@@ -133,7 +133,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Defaults_DesignDefaultsSavedForAGarmentTypeLoadBack()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             gsPrevFormLoadedFlag = gsFormFlag
             gsFormFlag = "frmDefaults"
             ShowForm()
@@ -150,7 +150,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Defaults_BodywearDesignDefaultsSavedAndLoadedBack()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             gsPrevFormLoadedFlag = gsFormFlag
             gsFormFlag = "frmDefaults"
             ShowForm()
@@ -165,17 +165,17 @@ Namespace Global.SolsaNix.Tests
             udtDefault.BraHeight = 0 : udtSetting.BraHeight = 0
             udtDefault.StrapWidth = 0 : udtSetting.StrapWidth = 0
             ' the foundation screen loads the chart's defaults for its garment type
-            BodywearStart.WatchPrintDialog(Sub() BodywearStart.OpenGarmentType(10))
+            BodywearStart.WatchPrintDialog(Sub() BodywearStart.OpenGarmentType(FOUNDATIONS))
             Assert.Equal(Math.Round(3.5 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.BraHeight, 6)
             Assert.Equal(udtDefault.BraHeight, udtSetting.BraHeight, 6)
             Assert.Equal(Math.Round(0.75 / udtGlobal.dUnits, udtGlobal.RoundUnits), udtDefault.StrapWidth, 6)
         End Sub
 
         <Theory>
-        <InlineData(1)>
-        <InlineData(6)>
-        <InlineData(8)>
-        <InlineData(12)>
+        <InlineData(SLOPER)>
+        <InlineData(PANTS)>
+        <InlineData(SKIRTS)>
+        <InlineData(SWIMWEAR)>
         Public Sub Defaults_BodywearDefaultsLoadBackOnTheBorrowedScreens(iType As Integer)
             BodywearStart.OpenGarmentType(iType)
             udtDefault.GarmentType = iType
@@ -194,7 +194,7 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>Reset then Done (no Save): the Underwire Bra drafts with the strap, crotch and cup the screen shows.</summary>
         <Fact>
         Public Sub Defaults_ResetThenDoneDraftsTheBraWithTheSettingsTheScreenShows()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             gsPrevFormLoadedFlag = gsFormFlag
             gsFormFlag = "frmDefaults"
@@ -215,7 +215,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Defaults_TheBraCombosAreFilledWhenTheScreenOpens()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             udtSetting.BraHeight = 2.5
             gsPrevFormLoadedFlag = gsFormFlag
             gsFormFlag = "frmDefaults"
@@ -231,7 +231,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Slopers_TheFittingBraDraftsIntoCAD1()
-            BodywearStart.OpenGarmentType(1)
+            BodywearStart.OpenGarmentType(SLOPER)
             gActiveCAD.ClearDrawing()
             BodywearStart.PickStyle("Fitting Bra")
             Assert.True(BodywearStart.EntityCount(gActiveCAD) > 0)
@@ -239,7 +239,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Measure_SelectedEntitiesShowTheirLengthInTheStatusBar()
-            BodywearStart.OpenGarmentType(9)
+            BodywearStart.OpenGarmentType(ACCESSORIES)
             gActiveCAD.ClearDrawing()
             Dim P0, P1 As Point2d
             P0.X = 0 : P0.Y = 0 : P1.X = 4 : P1.Y = 0
@@ -252,9 +252,9 @@ Namespace Global.SolsaNix.Tests
         End Sub
 
         <Theory>
-        <InlineData(10, "Underwire Bra")>
-        <InlineData(11, "Leotard")>
-        <InlineData(12, "Bikini")>
+        <InlineData(FOUNDATIONS, "Underwire Bra")>
+        <InlineData(ACTIVEWEAR, "Leotard")>
+        <InlineData(SWIMWEAR, "Bikini")>
         Public Sub Draft_TheFrontAndBackSketchesGoIntoCAD2AndCAD3(iType As Integer, sStyle As String)
             BodywearStart.OpenGarmentType(iType)
             BodywearStart.PickStyle(sStyle)
@@ -265,7 +265,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Components_DemiCupRulesOutNursingAndMastectomy()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             Dim frm = My.MyProject.Forms.frmFoundation
             frm.chkMastectomy.Checked = True
@@ -281,7 +281,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Components_SwimwearStylesEnableTheirStylelineAndBodiceButtonsWithNoError()
-            BodywearStart.OpenGarmentType(12)
+            BodywearStart.OpenGarmentType(SWIMWEAR)
             Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
             Dim sLog As String = gsSystemPath & "\messages.txt"
             If IO.File.Exists(sLog) Then IO.File.Delete(sLog)

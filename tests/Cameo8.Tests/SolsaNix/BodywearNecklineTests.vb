@@ -9,7 +9,7 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>A raglan front's scoop keeps the neck length the scoop measured.</summary>
         <Fact>
         Public Sub RaglanScoopFront_RecordsTheScoopsNeckLength()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Bike Shirt")
             udtStyle.FNeckline = 3
             DrawRaglanFrontNeckline(0, 0)

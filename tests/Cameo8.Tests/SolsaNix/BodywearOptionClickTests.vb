@@ -20,7 +20,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Pants_ASecondClickOnTheCheckedCrotchCutLeavesItShownChecked()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             Dim frm As frmPants = My.MyProject.Forms.frmPants
             BodywearStart.PickStyle("Classic")
             UserClick(frm.optPantCut2)
@@ -64,7 +64,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Activewear_TheTabsAndTheSkirtAndNecklineListsTakeTheirPick()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Leotard")
             Dim frm As frmActivewear = My.MyProject.Forms.frmActivewear
             Dim PickIn = Sub(lst As DevExpress.XtraEditors.ImageListBoxControl, sItem As String)
@@ -105,7 +105,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Foundation_TheSeamsListRedraftsTheBra()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Underwire Bra")
             Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
             Dim iCount As Integer = BodywearStart.EntityCount(gActiveCAD)

@@ -42,7 +42,7 @@ Namespace Global.SolsaNix.Tests
             If bBigChart Then BodywearStart.SaveAndLoadChart("Bodywear Chest 42", 42, 36, 46, 42)
             Try
                 ' Foundation: the bras (band, cups, centre piece and strap of the Underwire and Unwired)
-                BodywearStart.OpenGarmentType(10)
+                BodywearStart.OpenGarmentType(FOUNDATIONS)
                 Dim frm As Form = My.MyProject.Forms.frmFoundation
                 For Each sBra In {"Underwire Bra", "Unwired Bra", "Full Coverage Bra", "Longline Bra", "Seamless Bra", "Decollete"}
                     ClickStyle(frm, sBra)
@@ -51,11 +51,11 @@ Namespace Global.SolsaNix.Tests
                 ClickStyle(frm, "Underwire Bra")
                 AssertClosedPieces(gActiveCAD, "Underwire Bra", 39, 100, 101, 102, 104)
                 ' Slopers: the Fitting Bra
-                BodywearStart.OpenGarmentType(1)
+                BodywearStart.OpenGarmentType(SLOPER)
                 ClickStyle(My.MyProject.Forms.frmSlopers, "Fitting Bra")
                 AssertClosedPieces(gActiveCAD, "Fitting Bra", 39, 100, 101, 102, 104)
                 ' Swimwear: the screen's first style, the Maillot (front, back, crotch panel), then the Bikini
-                BodywearStart.OpenGarmentType(12)
+                BodywearStart.OpenGarmentType(SWIMWEAR)
                 Assert.Equal("Maillot", udtStyleText.UStyle)
                 AssertClosedPieces(gActiveCAD, "Maillot", 100, 104, 107)
                 ClickStyle(My.MyProject.Forms.frmSwimwear, "Bikini")

@@ -26,7 +26,7 @@ Namespace Global.SolsaNix.Tests
         ''' </summary>
         <Fact>
         Public Sub Measurements_AScreenKeepsTheChartsBustPointAndDepth()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             Assert.Equal("Cameo_Sample_Client_Women", udtMeas.ChartName)
             Assert.Equal(7.5, udtMeas.BustPoint)
             Assert.Equal(10.0, udtMeas.BustDepth)
@@ -36,10 +36,10 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub GarmentTypes_TheBodywearScreensAndTheirDesignerColumns()
-            Assert.Equal("frmFoundation", BodywearStart.FormFor(10))
-            Assert.Equal("frmActivewear", BodywearStart.FormFor(11))
-            Assert.Equal("Foundation", GetGarmentTypeName(10))
-            Assert.Equal("Activewear", GetGarmentTypeName(11))
+            Assert.Equal("frmFoundation", BodywearStart.FormFor(FOUNDATIONS))
+            Assert.Equal("frmActivewear", BodywearStart.FormFor(ACTIVEWEAR))
+            Assert.Equal("Foundation", GetGarmentTypeName(FOUNDATIONS))
+            Assert.Equal("Activewear", GetGarmentTypeName(ACTIVEWEAR))
         End Sub
 
         <Fact>
@@ -55,7 +55,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub PantLength_DisablingTheLengthsOutsideALoadGoesBackToTheFullPant()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Leotard")
             udtStyle.PantLenOption = 2
             gbLoadStyle = False
@@ -68,7 +68,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Closures_TheResetCodesAreTheButtonsOfTheirNames()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Bodysuit")
             ResetFrontClosureOption()
             Assert.Equal(udtStyleText.UClosure, UClosureBtns(udtStyle.UClosure).Text)
@@ -81,7 +81,7 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>A closure the waist allows stays when the closures are offered again; a fitted waist moves only "No Closure" to the back zipper.</summary>
         <Fact>
         Public Sub Closures_APantClosureTheWaistAllowsStays()
-            BodywearStart.OpenGarmentType(6)
+            BodywearStart.OpenGarmentType(PANTS)
             BodywearStart.PickStyle("Classic")
             gbLoadStyle = False
             udtStyle.LWaist = 2
@@ -102,7 +102,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub Closures_TheFittingLeotardClosesWithTheBackZipper()
-            BodywearStart.OpenGarmentType(1)
+            BodywearStart.OpenGarmentType(SLOPER)
             udtStyle.BClosure = 0
             udtStyleText.BClosure = "No Closure"
             BodywearStart.PickStyle("Fitting Leotard")
@@ -113,7 +113,7 @@ Namespace Global.SolsaNix.Tests
         ''' <summary>A wrist-only sleeve hem stores the wrist length in inches and shows it in the screen's units.</summary>
         <Fact>
         Public Sub SleeveLength_AWristOnlyHemKeepsTheLengthInInchesWhateverTheUnits()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Classic")
             Dim dUnits As Double = udtGlobal.dUnits
             Try
@@ -129,7 +129,7 @@ Namespace Global.SolsaNix.Tests
 
         <Fact>
         Public Sub DressWaistLength_FollowsTheBodiceLengthButtonsAndTheGarmentType()
-            BodywearStart.OpenGarmentType(11)
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
             BodywearStart.PickStyle("Leotard")
             udtSetting.RaiseWaist = 1.5
             udtSetting.SeamAll = 0.5
@@ -144,16 +144,16 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(0.0, dFront)
             Assert.Equal(0.0, dHem)
             ' the sloper's Fitting Leotard has its own case, not the pants'
-            giGarmentType = 1
+            giGarmentType = SLOPER
             udtStyleText.UStyle = "Fitting Leotard"
             GetDressWaistLength(dFront, dBack, dHem)
             Assert.Equal(0.0, dHem)
-            giGarmentType = 11
+            giGarmentType = ACTIVEWEAR
         End Sub
 
         <Fact>
         Public Sub CrotchPanel_IsDrawnOnTheCrotchPanelLayer()
-            BodywearStart.OpenGarmentType(10)
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
             BodywearStart.PickStyle("Body Shaper")
             udtStyle.CrotchPanel = True
             UpdateStyle()

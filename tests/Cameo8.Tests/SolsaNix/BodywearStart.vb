@@ -60,7 +60,7 @@ Namespace Global.SolsaNix.Tests
         ''' upper style, or the lower one on the pants and skirts screens; SetStyleOptions redraws.
         ''' </summary>
         Friend Sub PickStyle(ByVal sStyle As String)
-            If giGarmentType = 6 Or giGarmentType = 8 Then
+            If giGarmentType = PANTS Or giGarmentType = SKIRTS Then
                 udtStyleText.LStyle = sStyle
                 GetMainStyleTag(udtStyleText.LStyle, udtStyle.LStyle)
             Else

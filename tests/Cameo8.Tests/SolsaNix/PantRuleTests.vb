@@ -12,7 +12,7 @@ Namespace Global.SolsaNix.Tests
             Dim dReduction As Double = udtSetting.StretchReduction, iType As Integer = giGarmentType
             Try
                 udtSetting.StretchReduction = 0.9
-                giGarmentType = 6
+                giGarmentType = PANTS
                 Dim CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, CrotchPt, BCrotchPt, FMidCrotch, BMidCrotch As Point2d
                 Dim FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt As Double
                 GetPantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FMidHip, BMidHip, FSideHip, BSideHip, CrotchPt, BCrotchPt,
