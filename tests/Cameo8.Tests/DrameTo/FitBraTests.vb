@@ -14,7 +14,7 @@ Namespace Global.DrameTo.Tests
         <InlineData(False)>
         <InlineData(True)>
         Public Sub Bra_DraftsClosedBandCupAndCentrePiecesOnTheSampleAndABiggerChart(bBigChart As Boolean)
-            If bBigChart Then FitStart.SaveAndLoadChart("Fit Chest 42", 42, 36, 46, 42) Else FitStart.Home(0)
+            If bBigChart Then FitStart.SaveAndLoadChart("Fit Chest 42", 42, 36, 46, 42) Else FitStart.Home(eBodyType.Women)
             Try
                 My.MyProject.Forms.frmWelcome.btnFitGarments.PerformClick()
                 Application.DoEvents()

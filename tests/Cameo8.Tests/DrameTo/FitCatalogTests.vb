@@ -48,7 +48,7 @@ Namespace Global.DrameTo.Tests
         End Sub
 
         Private Shared Function OpenCatalog() As frmCatalog
-            FitStart.Home(0)
+            FitStart.Home(eBodyType.Women)
             AddTestStyle()
             My.MyProject.Forms.frmWelcome.btnStyleCatalog.PerformClick()
             FitStart.Pump()

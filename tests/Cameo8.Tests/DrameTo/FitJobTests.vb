@@ -55,7 +55,7 @@ Namespace Global.DrameTo.Tests
         <Theory>
         <InlineData("Sheath")> <InlineData("Dress")>
         Public Sub WomenSheath_BackArmholeMatchesTheFrontAndTheCapDifferenceIsANumber(sStyle As String)
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             FitStart.PickStyle(sStyle)
             ' the bust point comes from the chart's bust depth, not 0 (above the shoulder)
             Assert.Equal(udtMeas.BustDepth, udtSetting.DartPtVert)
@@ -137,7 +137,7 @@ Namespace Global.DrameTo.Tests
         ''' </summary>
         <Fact>
         Public Sub Slopers_AreFittedAtTheWaist()
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             FitStart.PickStyle("Sheath")
             Dim lstPts = PieceOutline(gActiveCAD, 0, colUFront).SelectMany(Function(sg) {sg.Item1, sg.Item2}).ToList()
             Dim dHem As Double = lstPts.Min(Function(pt) pt.Item2)
@@ -168,7 +168,7 @@ Namespace Global.DrameTo.Tests
         ''' </summary>
         <Fact>
         Public Sub Bodysuit_SemiFittedStaysClosedAtTheSideWaist()
-            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Women), frmWSlopers)
             FitStart.PickStyle("Bodysuit")
             frm.optWaistFit2.Checked = True
             AssertClosedOutline(gActiveCAD, "Bodysuit Semi-Fitted", 0, colSeams)
@@ -183,7 +183,7 @@ Namespace Global.DrameTo.Tests
         ''' </summary>
         <Fact>
         Public Sub MenJumpsuit_BodyEndsWhereItsPantsBegin()
-            FitStart.OpenSloperScreen(1)
+            FitStart.OpenSloperScreen(eBodyType.Men)
             FitStart.PickStyle("Jumpsuit")
             Dim dStart As Double = -udtSetting.HipDepth / 2
             For Each piece In {(0, colUFront), (1, colUBack), (0, colSeams), (1, colSeams)}
@@ -197,7 +197,7 @@ Namespace Global.DrameTo.Tests
         ''' <summary>The Unfitted men's Jumpsuit on a chart whose chest is over its hip: the body's side seam ends where the pants' starts.</summary>
         <Fact>
         Public Sub MenJumpsuit_UnfittedOnAFullChestHasOneSideSeam()
-            Dim frm = CType(FitStart.OpenSloperScreen(1), frmMSlopers)
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Men), frmMSlopers)
             Try
                 udtMeas.ChestCir = 48 : udtMeas.HipCir = 47
                 SetInitialMeasurements()
@@ -207,14 +207,14 @@ Namespace Global.DrameTo.Tests
                 AssertClosedPieces(gActiveCAD, "Unfitted men's Jumpsuit", 0, 1)
                 Assert.Empty(FitStart.Boxes)
             Finally
-                FitStart.Home(1)
+                FitStart.Home(eBodyType.Men)
             End Try
         End Sub
 
         ''' <summary>The men's Shirt (and the Jumpsuit's top) takes the men's chest: its front is a quarter of the body, not the rest of a women's underbust back.</summary>
         <Fact>
         Public Sub MenShirt_FrontIsAQuarterOfTheChest()
-            FitStart.OpenSloperScreen(1)
+            FitStart.OpenSloperScreen(eBodyType.Men)
             FitStart.PickStyle("Shirt")
             Dim lstX = PieceOutline(gActiveCAD, 0, colUFront).SelectMany(Function(sg) {sg.Item1.Item1, sg.Item2.Item1}).ToList()
             Dim dQuarter As Double = Math.Max(udtMeas.ChestCir + udtSetting.ChestEase, udtMeas.HipCir + udtSetting.HipEase) / 4
@@ -225,7 +225,7 @@ Namespace Global.DrameTo.Tests
         ''' <summary>Slacks: the back, whose waist darts 005's routines draw on their layer 112, takes its seam allowance as the front does.</summary>
         <Fact>
         Public Sub Slacks_FrontAndBackTakeTheirSeamAllowance()
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             FitStart.PickStyle("Slacks")
             Dim lstSeamLayers As New List(Of Long)
             Dim lHandle As Long
@@ -248,7 +248,7 @@ Namespace Global.DrameTo.Tests
         ''' </summary>
         <Fact>
         Public Sub SloperScreen_ListsAndOptionsRedraftTheSloper()
-            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Women), frmWSlopers)
             Assert.True(frm.optWaistFit1.Checked)
             frm.cmbArmhole.SelectedIndex = frm.cmbArmhole.Properties.Items.IndexOf(1.5)
             Assert.Equal(1.5, udtSetting.ArmDropSetting)
@@ -273,7 +273,7 @@ Namespace Global.DrameTo.Tests
         ''' <summary>The Skirt's "Place On Fold" label stands upright along its centre-front fold: the engine takes the angle in radians.</summary>
         <Fact>
         Public Sub Skirt_PlaceOnFoldLabelStandsUpright()
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             FitStart.PickStyle("Skirt")
             Dim lstAngles As New List(Of Double)
             Dim lHandle As Long
@@ -289,7 +289,7 @@ Namespace Global.DrameTo.Tests
 
         <Fact>
         Public Sub Summary_TheStyleSummaryDocumentShowsTheSloper()
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             IO.File.Delete(gsSummaryRTF.Replace("\", "/"))
             FitStart.PickStyle("Knit Skirt")
             Assert.True(IO.File.Exists(gsSummaryRTF.Replace("\", "/")))

@@ -41,7 +41,7 @@ Namespace Global.DrameTo.Tests
 
         <Fact>
         Public Sub Women_FrontLengthAndCrotchDepthComeFromTheChart()
-            FitStart.Home(0)
+            FitStart.Home(eBodyType.Women)
             Dim m = udtMeas
             Try
                 udtMeas.Cb = 16 : udtMeas.CrotchLength = 28 : udtMeas.HipCir = 40 : udtMeas.Height = 64

@@ -142,7 +142,7 @@ Namespace Global.DrameTo.Tests
         ''' (SaveMeasurementChart), loads it and works out its measurements as a chart picked does.
         ''' </summary>
         Friend Sub SaveAndLoadChart(ByVal sName As String, ByVal dChest As Double, ByVal dWaist As Double, ByVal dHip As Double, ByVal dBraBust As Double)
-            Home(0)
+            Home(eBodyType.Women)
             udtMeas.ChartName = sName
             udtMeas.ChestCir = dChest
             udtMeas.WaistCir = dWaist
@@ -158,7 +158,7 @@ Namespace Global.DrameTo.Tests
             udtMeas.ChartName = sName
             DeleteMeasurementRecord()
             My.MyProject.Forms.frmMeasure.Dispose()
-            Home(0)
+            Home(eBodyType.Women)
         End Sub
 
         ''' <summary>Number of entities in a drawing.</summary>

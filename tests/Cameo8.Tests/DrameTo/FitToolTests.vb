@@ -10,7 +10,7 @@ Namespace Global.DrameTo.Tests
     Public Class FitToolTests
 
         Private Shared Function OpenFullScreen() As frmFullScreen
-            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Women), frmWSlopers)
             FitStart.PickStyle("Skirt")
             frm.tbFullScreen.PerformClick()
             FitStart.Pump()
@@ -59,7 +59,7 @@ Namespace Global.DrameTo.Tests
 
         <Fact>
         Public Sub Reminders_PrintingWithoutSeamAllowancesAsksFirst()
-            FitStart.OpenSloperScreen(0)
+            FitStart.OpenSloperScreen(eBodyType.Women)
             Dim dSeams As Double = udtSetting.SeamAll
             Try
                 udtSetting.SeamAll = 0
@@ -77,7 +77,7 @@ Namespace Global.DrameTo.Tests
         ''' <summary>The reminder's Yes and No answer as its callers read them (PrintStyle and frmPrint print on 2).</summary>
         <Fact>
         Public Sub Reminders_YesAndNoAnswerAsThePrintRoutinesRead()
-            FitStart.Home(0)
+            FitStart.Home(eBodyType.Women)
             udtReminders.Reminder = eReminders.SEAMALLOWANCE
             FitStart.ReminderAnswer = "Yes"
             Assert.Equal(2, Reminders(2))

@@ -7,7 +7,7 @@ Namespace Global.DrameTo.Tests
     Public Class FitToolbarTests
 
         Private Function Click(ByVal sButton As String) As frmWSlopers
-            Dim frm = CType(FitStart.OpenSloperScreen(0), frmWSlopers)
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Women), frmWSlopers)
             FitStart.PickStyle("Sheath")
             FitStart.Boxes.Clear()
             CType(frm.barTools.Items(sButton), DevExpress.XtraBars.BarButtonItem).PerformClick()
