@@ -23,15 +23,15 @@ Module modAccessories
         gActiveCAD.SetLayer(-1, 100)
         gActiveCAD.SetColor(-1, colUFront)
 
-        ' Diameter holds Circum / 2π, and it is used as the radius of the head opening. For
+        ' Radius is Circum / 2π, the radius of the head opening. For
         ' example, Circum 22 gives ≈ 3.5.
-        Dim Diameter As Double = udtAccess.Circum / 6.28318530717958
+        Dim Radius As Double = udtAccess.Circum / 6.28318530717958
 
-        dpP0.X = udtAccess.Depth - Diameter
+        dpP0.X = udtAccess.Depth - Radius
         dpP0.Y = udtAccess.Depth
         dpP1.X = udtAccess.Depth
-        dpP1.Y = udtAccess.Depth - Diameter
-        dpP2.X = udtAccess.Depth + Diameter
+        dpP1.Y = udtAccess.Depth - Radius
+        dpP2.X = udtAccess.Depth + Radius
         dpP2.Y = udtAccess.Depth
         ' The inner arc is centred on (Depth, Depth) and is flagged for 3 copies.
         Call AddArcBP(dpP0, dpP1, dpP2)
@@ -45,30 +45,30 @@ Module modAccessories
         ' drawn below.
         LocatePtArc(dpP0, dpP1, dpP2, LegLength / 2, P0)
 
-        dpP0.X = -Diameter
+        dpP0.X = -Radius
         dpP0.Y = udtAccess.Depth
-        dpP1.X = udtAccess.Depth - Diameter
+        dpP1.X = udtAccess.Depth - Radius
         dpP1.Y = udtAccess.Depth
         Call AddLineBP(dpP0, dpP1)
         Call CircleMarking(dpP1)
         Call FilledCircleMarking(dpP0)
 
         ' Each straight end of the brim is Depth long, matching the brim width.
-        dpP0.X = udtAccess.Depth + Diameter
+        dpP0.X = udtAccess.Depth + Radius
         dpP0.Y = udtAccess.Depth
-        dpP1.X = udtAccess.Depth + Diameter + udtAccess.Depth
+        dpP1.X = udtAccess.Depth + Radius + udtAccess.Depth
         dpP1.Y = udtAccess.Depth
         Call AddLineBP(dpP0, dpP1)
         Call CircleMarking(dpP0)
         Call FilledCircleMarking(dpP1)
 
         ' The outer edge sits Depth outside the inner arc at both ends, and its lowest point is
-        ' (Depth, -Diameter).
-        dpP0.X = -Diameter
+        ' (Depth, -Radius).
+        dpP0.X = -Radius
         dpP0.Y = udtAccess.Depth
         dpP1.X = udtAccess.Depth
-        dpP1.Y = -Diameter
-        dpP2.X = udtAccess.Depth + Diameter + udtAccess.Depth
+        dpP1.Y = -Radius
+        dpP2.X = udtAccess.Depth + Radius + udtAccess.Depth
         dpP2.Y = udtAccess.Depth
         Call AddArcBP(dpP0, dpP1, dpP2)
 
@@ -77,7 +77,7 @@ Module modAccessories
         Call DrawCF(P0, dpP1)
 
         dpP0.X = udtAccess.Depth + 4
-        dpP0.Y = udtAccess.Depth - Diameter / 2
+        dpP0.Y = udtAccess.Depth - Radius / 2
         gsPieceName = "Sun Hat Brim"
         Call DrawAccessoryText(dpP0, 100)
 
@@ -135,7 +135,7 @@ Module modAccessories
         dpP0.X = 0
         dpP0.Y = 0
         dpP1.X = 0
-        dpP1.Y = Diameter
+        dpP1.Y = Radius
         Call AddCircleBP(dpP0, dpP1)
         bReturnVal = gActiveCAD.Last(glEHandle0)
         If bReturnVal Then
@@ -144,18 +144,18 @@ Module modAccessories
         Call FilledRectangleMarking(dpP1)
 
         ' The crown is not passed to AddSeams. Its seam allowance is this second circle of radius
-        ' Diameter + SeamAll, coloured as a seam.
+        ' Radius + SeamAll, coloured as a seam.
         If udtSetting.SeamAll > 0 Then
             dpP0.X = 0
             dpP0.Y = 0
             dpP1.X = 0
-            dpP1.Y = Diameter + udtSetting.SeamAll
+            dpP1.Y = Radius + udtSetting.SeamAll
             Call AddCircleBP(dpP0, dpP1)
             bReturnVal = gActiveCAD.Last(glEHandle0)
             gActiveCAD.SetColor(glEHandle0, colSeams)
         End If
 
-        dpP0.X = -(Diameter / 2)
+        dpP0.X = -(Radius / 2)
         dpP0.Y = 2
         gsPieceName = "Sun Hat Crown"
         Call DrawAccessoryText(dpP0, 102)
