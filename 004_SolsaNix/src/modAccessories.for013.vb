@@ -5,11 +5,11 @@ Partial Module modAccessories
 
     Friend Sub SpaWrap()
 
-        Dim dummy As Double
+        Dim BodyLength As Double
 
         ' The body is drafted 2 longer than the measured length. For example, Length 30 gives
-        ' dummy 32, so the markings fall at 24 and 22.
-        dummy = udtAccess.Length + 2
+        ' BodyLength 32, so the markings fall at 24 and 22.
+        BodyLength = udtAccess.Length + 2
 
         gActiveCAD.SetLayer(-1, 100)
         gActiveCAD.SetColor(-1, colUFront)
@@ -17,53 +17,53 @@ Partial Module modAccessories
         dpP0.X = udtAccess.Width / 2
         dpP0.Y = 0
         dpP1.X = udtAccess.Width / 2
-        dpP1.Y = dummy - 4
+        dpP1.Y = BodyLength - 4
         ' The front lies at positive X. Its centre front is at Width/2, and the extension runs 4
         ' beyond it.
         Call DrawCF(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2 + 4
-        dpP0.Y = dummy - 4
+        dpP0.Y = BodyLength - 4
         dpP1.X = udtAccess.Width / 2 + 4
         dpP1.Y = 0
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2 * 0.5
-        dpP0.Y = dummy + 4
+        dpP0.Y = BodyLength + 4
         dpP1.X = 0.25
-        dpP1.Y = dummy
+        dpP1.Y = BodyLength
         dpP2.X = 0
-        dpP2.Y = dummy
+        dpP2.Y = BodyLength
         Call AddArcBP(dpP0, dpP1, dpP2)
 
         dpP0.X = udtAccess.Width / 2 * 0.5
-        dpP0.Y = dummy + 4
+        dpP0.Y = BodyLength + 4
         dpP1.X = udtAccess.Width / 2 * 0.5 + 2
-        dpP1.Y = dummy + 4
+        dpP1.Y = BodyLength + 4
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2 + 4
-        dpP0.Y = dummy - 4
+        dpP0.Y = BodyLength - 4
         dpP1.X = udtAccess.Width / 2 * 0.5 + 2
-        dpP1.Y = dummy + 4
+        dpP1.Y = BodyLength + 4
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = 0
-        dpP0.Y = dummy
+        dpP0.Y = BodyLength
         dpP1.X = 0
         dpP1.Y = 0
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2
-        dpP0.Y = dummy - dummy * 0.25
+        dpP0.Y = BodyLength - BodyLength * 0.25
         dpP1.X = 0
-        dpP1.Y = dummy - dummy * 0.25
+        dpP1.Y = BodyLength - BodyLength * 0.25
         Call DrawMarkings(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2
-        dpP0.Y = dummy - (dummy * 0.25 + 2)
+        dpP0.Y = BodyLength - (BodyLength * 0.25 + 2)
         dpP1.X = 0
-        dpP1.Y = dummy - (dummy * 0.25 + 2)
+        dpP1.Y = BodyLength - (BodyLength * 0.25 + 2)
         Call DrawMarkings(dpP0, dpP1)
 
         dpP0.X = udtAccess.Width / 2 + 4
@@ -91,7 +91,7 @@ Partial Module modAccessories
         dpP0.X = -(udtAccess.Width / 2)
         dpP0.Y = -udtSetting.SeamAll
         dpP1.X = -(udtAccess.Width / 2)
-        dpP1.Y = dummy
+        dpP1.Y = BodyLength
         Call DrawCB(dpP0, dpP1)
         ' XData is attached only when Last returns a handle.
         bReturnVal = gActiveCAD.Last(EHandle)
@@ -100,44 +100,44 @@ Partial Module modAccessories
         End If
 
         dpP0.X = -(udtAccess.Width / 2)
-        dpP0.Y = dummy
+        dpP0.Y = BodyLength
         dpP1.X = 0
-        dpP1.Y = dummy
+        dpP1.Y = BodyLength
         Call DrawMarkings(dpP0, dpP1)
 
         ' The hem extension is 2.125 deep above the body.
         dpP0.X = -(udtAccess.Width / 2)
-        dpP0.Y = dummy
+        dpP0.Y = BodyLength
         dpP1.X = -(udtAccess.Width / 2)
-        dpP1.Y = dummy + 2.125
+        dpP1.Y = BodyLength + 2.125
         Call DrawCB(dpP0, dpP1)
 
         dpP0.X = -(udtAccess.Width / 2)
-        dpP0.Y = dummy + 2.125
+        dpP0.Y = BodyLength + 2.125
         dpP1.X = 0
-        dpP1.Y = dummy + 2.125
+        dpP1.Y = BodyLength + 2.125
         Call DrawHemlineSeam(dpP0, dpP1)
 
         ' These hem seam lines are drawn by hand at X = SeamAll, and only when a seam allowance is
         ' set.
         If udtSetting.SeamAll > 0 Then
             dpP0.X = udtSetting.SeamAll
-            dpP0.Y = dummy
+            dpP0.Y = BodyLength
             dpP1.X = udtSetting.SeamAll
-            dpP1.Y = dummy + 2.125
+            dpP1.Y = BodyLength + 2.125
             Call DrawHemlineSeam(dpP0, dpP1)
 
             dpP0.X = 0
-            dpP0.Y = dummy + 2.125
+            dpP0.Y = BodyLength + 2.125
             dpP1.X = udtSetting.SeamAll
-            dpP1.Y = dummy + 2.125
+            dpP1.Y = BodyLength + 2.125
             Call DrawHemlineSeam(dpP0, dpP1)
         End If
 
         dpP0.X = 0
         dpP0.Y = 0
         dpP1.X = 0
-        dpP1.Y = dummy
+        dpP1.Y = BodyLength
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = -(udtAccess.Width / 2)
@@ -147,19 +147,19 @@ Partial Module modAccessories
         Call AddLineBP(dpP0, dpP1)
 
         dpP0.X = -(udtAccess.Width / 2)
-        dpP0.Y = dummy - dummy * 0.25
+        dpP0.Y = BodyLength - BodyLength * 0.25
         dpP1.X = 0
-        dpP1.Y = dummy - dummy * 0.25
+        dpP1.Y = BodyLength - BodyLength * 0.25
         Call DrawMarkings(dpP0, dpP1)
 
         dpP0.X = -(udtAccess.Width / 2)
-        dpP0.Y = dummy - (dummy * 0.25 + 2)
+        dpP0.Y = BodyLength - (BodyLength * 0.25 + 2)
         dpP1.X = 0
-        dpP1.Y = dummy - (dummy * 0.25 + 2)
+        dpP1.Y = BodyLength - (BodyLength * 0.25 + 2)
         Call DrawMarkings(dpP0, dpP1)
 
         dpP0.X = -(udtAccess.Width / 2 - 2)
-        dpP0.Y = dummy - 4
+        dpP0.Y = BodyLength - 4
         gsPieceName = "Back"
         Call DrawAccessoryText(dpP0, 104)
         If udtSetting.SeamAll > 0 Then Call AddSeams(104, colUBack, True)
