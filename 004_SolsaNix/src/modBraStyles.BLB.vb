@@ -7,7 +7,7 @@ Partial Module modBraStyles
         Dim P0, P1 As Point2d
         Dim dWidth As Double = udtSetting.StrapWidth
 
-        gActiveCAD.SetLayer(-1, 39)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
         ' A dStrapLength long strap, StrapWidth wide, from X -dStrapLength to 0, moved up by yOffset.
         P0.X = 0 : P0.Y = 0 : P1.X = 0 : P1.Y = dWidth
@@ -29,7 +29,7 @@ Partial Module modBraStyles
         Dim dWidth As Double = udtSetting.StrapWidth
         Const StrapLength As Double = 25
 
-        gActiveCAD.SetLayer(-1, 39)
+        gActiveCAD.SetLayer(-1, lyStraps)
         gActiveCAD.SetColor(-1, colStraps)
         ' Straight at the back end (StrapWidth), widening to twice StrapWidth at the front end, the
         ' lower edge curved through the middle of the strap.

@@ -32,7 +32,7 @@ Module modClassicShirtStyles
     Friend Sub ClassicShirtFront()
         Try
             giFBodySide = 0
-            gActiveCAD.SetLayer(-1, 0)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
 
             GetSkirtFinLength(FrontFinLength, BackFinLength)
@@ -50,7 +50,7 @@ Module modClassicShirtStyles
 
             'Draw Necklines (front and back, each on its own layer)
             ShirtNecklines(FrontFinLength, HemAllowance)
-            gActiveCAD.SetLayer(-1, 0)
+            gActiveCAD.SetLayer(-1, lyUFront)
             gActiveCAD.SetColor(-1, colUFront)
             NeckPt.X = gdpFNeckPt.X
             NeckPt.Y = gdpFNeckPt.Y
@@ -83,7 +83,7 @@ Module modClassicShirtStyles
 
     Friend Sub ClassicShirtBack()
         giBBodySide = 0
-        gActiveCAD.SetLayer(-1, 1)
+        gActiveCAD.SetLayer(-1, lyUBack)
         gActiveCAD.SetColor(-1, colUBack)
 
         GetSkirtFinLength(FrontFinLength, BackFinLength)
