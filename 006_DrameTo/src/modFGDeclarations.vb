@@ -62,9 +62,9 @@ Module modFGDeclarations
 
     ' Corset pieces share the upper-side layers of the bodice (lyUFront .. lyUSSBack).
     Friend Const LayerUFront As Integer = lyUFront
-    Friend Const LayerUBack As Integer = lyUFront + 1
+    Friend Const LayerUBack As Integer = lyUBack
     Friend Const LayerUSFront As Integer = lyUSFront
-    Friend Const LayerUSBack As Integer = lyUSFront + 1
+    Friend Const LayerUSBack As Integer = lyUSBack
     Friend Const LayerUSSFront As Integer = lyUSSFront
     Friend Const LayerUSSBack As Integer = lyUSSBack
 
