@@ -41,8 +41,7 @@ Partial Module modDesignDefaultsDBRecords
             DBCmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(st, ex)
+            GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             DBCnn.Close()
         End Try
@@ -118,8 +117,7 @@ Partial Module modDesignDefaultsDBRecords
             If gbLoadStyle = False Then SetNewGlobals()
 
         Catch ex As Exception
-            Dim st As String = Reflection.MethodBase.GetCurrentMethod.Name
-            GeneralError(st, ex)
+            GeneralError(Reflection.MethodBase.GetCurrentMethod.Name, ex)
         Finally
             DBds.Dispose()
         End Try

@@ -76,8 +76,7 @@ Module modClassicShirtStyles
             gsPieceName = "Front"
             Call DrawStyleText(dpP0, 0)
         Catch ex As Exception
-            Dim st = System.Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            GeneralError(System.Reflection.MethodBase.GetCurrentMethod().Name, ex)
         End Try
     End Sub
 
