@@ -25,7 +25,7 @@ Namespace Global.DrameTo.Tests
             Assert.Equal(sForm, frm.Name)
             Assert.True(frm.Visible)
             Assert.Equal(sForm, gsFormFlag)
-            Assert.Equal(iStyles, CType(lstMainStyles, DevExpress.XtraEditors.ImageListBoxControl).ItemCount)
+            Assert.Equal(iStyles, lstMainStyles.ItemCount)
             Assert.Same(CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl), gActiveCAD)
             ' the first sloper of the body type is drafted at once
             Assert.Equal(GetSloperStyles(iBodyType)(0), udtStyleText.UStyle)
@@ -293,7 +293,7 @@ Namespace Global.DrameTo.Tests
             IO.File.Delete(gsSummaryRTF.Replace("\", "/"))
             FitStart.PickStyle("Knit Skirt")
             Assert.True(IO.File.Exists(gsSummaryRTF.Replace("\", "/")))
-            Dim sText As String = CType(rtfSummary, DevExpress.XtraRichEdit.RichEditControl).Document.Text
+            Dim sText As String = rtfSummary.Document.Text
             Assert.Contains("Fit Garment", sText)
             Assert.Contains("Knit Skirt", sText)
             Assert.Empty(FitStart.Boxes)
@@ -308,7 +308,7 @@ Namespace Global.DrameTo.Tests
             FitStart.OpenSloperScreen(iBodyType)
             FitStart.PickStyle(sStyle)
             Assert.False(udtStyle.WildCut OrElse udtStyle.Mastectomy OrElse udtStyle.CrotchPanel)
-            Dim sText As String = CType(rtfSummary, DevExpress.XtraRichEdit.RichEditControl).Document.Text
+            Dim sText As String = rtfSummary.Document.Text
             Assert.Single(Text.RegularExpressions.Regex.Matches(sText, Text.RegularExpressions.Regex.Escape(sLabel)))
             Assert.Empty(FitStart.Boxes)
         End Sub

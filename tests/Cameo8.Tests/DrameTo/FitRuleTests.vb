@@ -28,7 +28,7 @@ Namespace Global.DrameTo.Tests
         <InlineData(0)> <InlineData(1)> <InlineData(2)>
         Public Sub SloperScreen_EveryOptionIsCaptioned(iBodyType As Integer)
             FitStart.OpenSloperScreen(iBodyType)
-            Dim lstControls = CType(lstMainStyles, Control).Parent.Controls.Cast(Of Control)().ToList()
+            Dim lstControls = lstMainStyles.Parent.Controls.Cast(Of Control)().ToList()
             For i = 1 To lstControls.Count - 1
                 Dim ctl = lstControls(i)
                 If TypeOf ctl Is DevExpress.XtraEditors.ComboBoxEdit OrElse TypeOf ctl Is DevExpress.XtraEditors.SpinEdit Then

@@ -130,7 +130,7 @@ Namespace Global.DrameTo.Tests
 
         ''' <summary>A click on a style in the screen's style list.</summary>
         Friend Sub PickStyle(ByVal sStyle As String)
-            Dim lst = CType(lstMainStyles, DevExpress.XtraEditors.ImageListBoxControl)
+            Dim lst = lstMainStyles
             lst.SelectedIndex = Array.IndexOf(GetSloperStyles(udtGlobal.BodyType), sStyle)
             SloperStyleClick(lst)
             Application.DoEvents()
