@@ -1,6 +1,6 @@
 Imports Xunit
 
-Namespace Global.Cameo8.P002Tests
+Namespace Global.Cameo8.HomeTests
 
     ''' <summary>One test per job of Cameo8, through the program's own code.</summary>
     <Collection("Cameo8")>

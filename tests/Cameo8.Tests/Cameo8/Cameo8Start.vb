@@ -1,4 +1,4 @@
-Namespace Global.Cameo8.P002Tests
+Namespace Global.Cameo8.HomeTests
 
     ''' <summary>
     ''' Sets Cameo8 up as its start does (My.MyApplication's Startup) from the install folder that
