@@ -35,39 +35,39 @@ Module modStartUp
         Case "frmWelcome"
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
         Case "frmMeasure"
           frmMeasure.MdiParent = frmMain
           frmMeasure.WindowState = FormWindowState.Maximized
-          CType(frmMeasure, Control).Show()
+          frmMeasure.Show()
 
         Case "frmReport"
           frmReport.MdiParent = frmMain
           frmReport.WindowState = FormWindowState.Maximized
-          CType(frmReport, Control).Show()
+          frmReport.Show()
 
         Case "frmDefaults"
           frmDefaults.MdiParent = frmMain
           frmDefaults.WindowState = FormWindowState.Maximized
-          CType(frmDefaults, Control).Show()
+          frmDefaults.Show()
 
         Case "frmSave"
           frmSave.MdiParent = frmMain
-          CType(frmSave, Control).Show()
+          frmSave.Show()
 
         Case "frmStyleName"
           frmStyleName.MdiParent = frmMain
-          CType(frmStyleName, Control).Show()
+          frmStyleName.Show()
 
         Case "frmFullScreen"
           frmFullScreen.MdiParent = frmMain
           frmFullScreen.WindowState = FormWindowState.Maximized
-          CType(frmFullScreen, Control).Show()
+          frmFullScreen.Show()
 
         Case "frmReprint"
           frmReprint.MdiParent = frmMain
-          CType(frmReprint, Control).Show()
+          frmReprint.Show()
 
         Case "frmCatalog"
           ' The catalog draws on its own CAD2 and CAD3, so the front and back drawing targets are
@@ -76,7 +76,7 @@ Module modStartUp
           gsDrawBackCAD = frmCatalog.CAD3
           frmCatalog.MdiParent = frmMain
           frmCatalog.WindowState = FormWindowState.Maximized
-          CType(frmCatalog, Control).Show()
+          frmCatalog.Show()
 
         Case "frmPrint"
           ' Print points the active drawing target at CADAll and the module-level CAD2 and CAD3 at
@@ -89,7 +89,7 @@ Module modStartUp
           CAD3 = frmPrint.CAD3
           frmPrint.MdiParent = frmMain
           frmPrint.WindowState = FormWindowState.Maximized
-          CType(frmPrint, Control).Show()
+          frmPrint.Show()
 
         Case "frmSlopers"
           gsFormFlag = "frmSlopers"
@@ -100,7 +100,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSlopers.MdiParent = frmMain
           frmSlopers.WindowState = FormWindowState.Maximized
-          CType(frmSlopers, Control).Show()
+          frmSlopers.Show()
 
         Case "frmFoundation"
           gsFormFlag = "frmFoundation"
@@ -108,7 +108,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmFoundation.MdiParent = frmMain
           frmFoundation.WindowState = FormWindowState.Maximized
-          CType(frmFoundation, Control).Show()
+          frmFoundation.Show()
 
         Case "frmActivewear"
           gsFormFlag = "frmActivewear"
@@ -116,7 +116,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmActivewear.MdiParent = frmMain
           frmActivewear.WindowState = FormWindowState.Maximized
-          CType(frmActivewear, Control).Show()
+          frmActivewear.Show()
 
         Case "frmPants"
           gsFormFlag = "frmPants"
@@ -124,7 +124,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmPants.MdiParent = frmMain
           frmPants.WindowState = FormWindowState.Maximized
-          CType(frmPants, Control).Show()
+          frmPants.Show()
 
 
         Case "frmSwimwear"
@@ -133,7 +133,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSwimwear.MdiParent = frmMain
           frmSwimwear.WindowState = FormWindowState.Maximized
-          CType(frmSwimwear, Control).Show()
+          frmSwimwear.Show()
 
 
         Case "frmSkirts"
@@ -142,7 +142,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSkirts.MdiParent = frmMain
           frmSkirts.WindowState = FormWindowState.Maximized
-          CType(frmSkirts, Control).Show()
+          frmSkirts.Show()
 
 
         Case "frmAccessories"
@@ -151,7 +151,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmAccessories.MdiParent = frmMain
           frmAccessories.WindowState = FormWindowState.Maximized
-          CType(frmAccessories, Control).Show()
+          frmAccessories.Show()
 
 
         Case Else
@@ -159,7 +159,7 @@ Module modStartUp
           ' RefreshForms and HideForm still act on the old value.
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
       End Select
 
@@ -189,31 +189,31 @@ Module modStartUp
     ' frmReprint and any unknown flag do nothing.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Refresh()
+        frmWelcome.Refresh()
       Case "frmReport"
-        CType(frmReport, Control).Refresh()
+        frmReport.Refresh()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Refresh()
+        frmMeasure.Refresh()
       Case "frmPrint"
-        CType(frmPrint, Control).Refresh()
+        frmPrint.Refresh()
       Case "frmSave"
-        CType(frmSave, Control).Refresh()
+        frmSave.Refresh()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Refresh()
+        frmCatalog.Refresh()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Refresh()
+        frmSlopers.Refresh()
       Case "frmFoundation"
-        CType(frmFoundation, Control).Refresh()
+        frmFoundation.Refresh()
       Case "frmActivewear"
-        CType(frmActivewear, Control).Refresh()
+        frmActivewear.Refresh()
       Case "frmPants"
-        CType(frmPants, Control).Refresh()
+        frmPants.Refresh()
       Case "frmSkirts"
-        CType(frmSkirts, Control).Refresh()
+        frmSkirts.Refresh()
       Case "frmSwimwear"
-        CType(frmSwimwear, Control).Refresh()
+        frmSwimwear.Refresh()
       Case "frmAccessories"
-        CType(frmAccessories, Control).Refresh()
+        frmAccessories.Refresh()
     End Select
   End Sub
 
@@ -281,37 +281,37 @@ Module modStartUp
     ' gbHideForm.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Hide()
+        frmWelcome.Hide()
       Case "frmReport"
-        CType(frmReport, Control).Hide()
+        frmReport.Hide()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Hide()
+        frmMeasure.Hide()
       Case "frmPrint"
-        CType(frmPrint, Control).Hide()
+        frmPrint.Hide()
       Case "frmSave"
-        CType(frmSave, Control).Hide()
+        frmSave.Hide()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Hide()
+        frmCatalog.Hide()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Hide()
+        frmSlopers.Hide()
         gbHideForm = True
       Case "frmFoundation"
-        CType(frmFoundation, Control).Hide()
+        frmFoundation.Hide()
         gbHideForm = True
       Case "frmActivewear"
-        CType(frmActivewear, Control).Hide()
+        frmActivewear.Hide()
         gbHideForm = True
       Case "frmPants"
-        CType(frmPants, Control).Hide()
+        frmPants.Hide()
         gbHideForm = True
       Case "frmSkirts"
-        CType(frmSkirts, Control).Hide()
+        frmSkirts.Hide()
         gbHideForm = True
       Case "frmSwimwear"
-        CType(frmSwimwear, Control).Hide()
+        frmSwimwear.Hide()
         gbHideForm = True
       Case "frmAccessories"
-        CType(frmAccessories, Control).Hide()
+        frmAccessories.Hide()
         gbHideForm = True
     End Select
   End Sub
@@ -330,29 +330,29 @@ Module modStartUp
     ' frmReport has no case and is not disposed here.
     Select Case gsPrevFormLoadedFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmFoundation"
-        CType(frmFoundation, Component).Dispose()
+        frmFoundation.Dispose()
       Case "frmActivewear"
-        CType(frmActivewear, Component).Dispose()
+        frmActivewear.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmSkirts"
-        CType(frmSkirts, Component).Dispose()
+        frmSkirts.Dispose()
       Case "frmSwimwear"
-        CType(frmSwimwear, Component).Dispose()
+        frmSwimwear.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
   End Sub
 
@@ -375,29 +375,29 @@ Module modStartUp
     ' including an unknown value.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmFoundation"
-        CType(frmFoundation, Component).Dispose()
+        frmFoundation.Dispose()
       Case "frmActivewear"
-        CType(frmActivewear, Component).Dispose()
+        frmActivewear.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmSkirts"
-        CType(frmSkirts, Component).Dispose()
+        frmSkirts.Dispose()
       Case "frmSwimwear"
-        CType(frmSwimwear, Component).Dispose()
+        frmSwimwear.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
 
     'next line is required

@@ -34,39 +34,39 @@ Module modStartUp
         Case "frmWelcome"
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
         Case "frmMeasure"
           frmMeasure.MdiParent = frmMain
           frmMeasure.WindowState = FormWindowState.Maximized
-          CType(frmMeasure, Control).Show()
+          frmMeasure.Show()
 
         Case "frmReport"
           frmReport.MdiParent = frmMain
           frmReport.WindowState = FormWindowState.Maximized
-          CType(frmReport, Control).Show()
+          frmReport.Show()
 
         Case "frmDefaults"
           frmDefaults.MdiParent = frmMain
           frmDefaults.WindowState = FormWindowState.Maximized
-          CType(frmDefaults, Control).Show()
+          frmDefaults.Show()
 
         Case "frmSave"
           frmSave.MdiParent = frmMain
-          CType(frmSave, Control).Show()
+          frmSave.Show()
 
         Case "frmStyleName"
           frmStyleName.MdiParent = frmMain
-          CType(frmStyleName, Control).Show()
+          frmStyleName.Show()
 
         Case "frmFullScreen"
           frmFullScreen.MdiParent = frmMain
           frmFullScreen.WindowState = FormWindowState.Maximized
-          CType(frmFullScreen, Control).Show()
+          frmFullScreen.Show()
 
         Case "frmReprint"
           frmReprint.MdiParent = frmMain
-          CType(frmReprint, Control).Show()
+          frmReprint.Show()
 
         Case "frmCatalog"
           ' The catalog draws on its own CAD2 and CAD3, so the front and back drawing targets are
@@ -75,7 +75,7 @@ Module modStartUp
           gsDrawBackCAD = frmCatalog.CAD3
           frmCatalog.MdiParent = frmMain
           frmCatalog.WindowState = FormWindowState.Maximized
-          CType(frmCatalog, Control).Show()
+          frmCatalog.Show()
 
         Case "frmPrint"
           ' Print points the active drawing target at CADAll and the module-level CAD2 and CAD3 at
@@ -88,7 +88,7 @@ Module modStartUp
           CAD3 = frmPrint.CAD3
           frmPrint.MdiParent = frmMain
           frmPrint.WindowState = FormWindowState.Maximized
-          CType(frmPrint, Control).Show()
+          frmPrint.Show()
 
         Case "frmSlopers"
           gsFormFlag = "frmSlopers"
@@ -99,7 +99,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSlopers.MdiParent = frmMain
           frmSlopers.WindowState = FormWindowState.Maximized
-          CType(frmSlopers, Control).Show()
+          frmSlopers.Show()
 
         Case "frmJackets"
           gsFormFlag = "frmJackets"
@@ -107,7 +107,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmJackets.MdiParent = frmMain
           frmJackets.WindowState = FormWindowState.Maximized
-          CType(frmJackets, Control).Show()
+          frmJackets.Show()
 
         Case "frmShirts"
           gsFormFlag = "frmShirts"
@@ -115,7 +115,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmShirts.MdiParent = frmMain
           frmShirts.WindowState = FormWindowState.Maximized
-          CType(frmShirts, Control).Show()
+          frmShirts.Show()
 
         Case "frmJumpsuits"
           gsFormFlag = "frmJumpsuits"
@@ -123,7 +123,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmJumpsuits.MdiParent = frmMain
           frmJumpsuits.WindowState = FormWindowState.Maximized
-          CType(frmJumpsuits, Control).Show()
+          frmJumpsuits.Show()
 
         Case "frmPants"
           gsFormFlag = "frmPants"
@@ -131,7 +131,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmPants.MdiParent = frmMain
           frmPants.WindowState = FormWindowState.Maximized
-          CType(frmPants, Control).Show()
+          frmPants.Show()
 
 
         Case "frmAccessories"
@@ -140,7 +140,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmAccessories.MdiParent = frmMain
           frmAccessories.WindowState = FormWindowState.Maximized
-          CType(frmAccessories, Control).Show()
+          frmAccessories.Show()
 
 
         Case Else
@@ -148,7 +148,7 @@ Module modStartUp
           ' RefreshForms and HideForm still act on the old value.
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
       End Select
 
@@ -178,29 +178,29 @@ Module modStartUp
     ' frmReprint and any unknown flag do nothing.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Refresh()
+        frmWelcome.Refresh()
       Case "frmReport"
-        CType(frmReport, Control).Refresh()
+        frmReport.Refresh()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Refresh()
+        frmMeasure.Refresh()
       Case "frmPrint"
-        CType(frmPrint, Control).Refresh()
+        frmPrint.Refresh()
       Case "frmSave"
-        CType(frmSave, Control).Refresh()
+        frmSave.Refresh()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Refresh()
+        frmCatalog.Refresh()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Refresh()
+        frmSlopers.Refresh()
       Case "frmJackets"
-        CType(frmJackets, Control).Refresh()
+        frmJackets.Refresh()
       Case "frmShirts"
-        CType(frmShirts, Control).Refresh()
+        frmShirts.Refresh()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Control).Refresh()
+        frmJumpsuits.Refresh()
       Case "frmPants"
-        CType(frmPants, Control).Refresh()
+        frmPants.Refresh()
       Case "frmAccessories"
-        CType(frmAccessories, Control).Refresh()
+        frmAccessories.Refresh()
     End Select
   End Sub
 
@@ -265,34 +265,34 @@ Module modStartUp
     ' gbHideForm.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Hide()
+        frmWelcome.Hide()
       Case "frmReport"
-        CType(frmReport, Control).Hide()
+        frmReport.Hide()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Hide()
+        frmMeasure.Hide()
       Case "frmPrint"
-        CType(frmPrint, Control).Hide()
+        frmPrint.Hide()
       Case "frmSave"
-        CType(frmSave, Control).Hide()
+        frmSave.Hide()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Hide()
+        frmCatalog.Hide()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Hide()
+        frmSlopers.Hide()
         gbHideForm = True
       Case "frmJackets"
-        CType(frmJackets, Control).Hide()
+        frmJackets.Hide()
         gbHideForm = True
       Case "frmShirts"
-        CType(frmShirts, Control).Hide()
+        frmShirts.Hide()
         gbHideForm = True
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Control).Hide()
+        frmJumpsuits.Hide()
         gbHideForm = True
       Case "frmPants"
-        CType(frmPants, Control).Hide()
+        frmPants.Hide()
         gbHideForm = True
       Case "frmAccessories"
-        CType(frmAccessories, Control).Hide()
+        frmAccessories.Hide()
         gbHideForm = True
     End Select
   End Sub
@@ -311,27 +311,27 @@ Module modStartUp
     ' frmReport has no case and is not disposed here.
     Select Case gsPrevFormLoadedFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmJackets"
-        CType(frmJackets, Component).Dispose()
+        frmJackets.Dispose()
       Case "frmShirts"
-        CType(frmShirts, Component).Dispose()
+        frmShirts.Dispose()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Component).Dispose()
+        frmJumpsuits.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
   End Sub
 
@@ -354,27 +354,27 @@ Module modStartUp
     ' including an unknown value.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmJackets"
-        CType(frmJackets, Component).Dispose()
+        frmJackets.Dispose()
       Case "frmShirts"
-        CType(frmShirts, Component).Dispose()
+        frmShirts.Dispose()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Component).Dispose()
+        frmJumpsuits.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
 
     'next line is required
