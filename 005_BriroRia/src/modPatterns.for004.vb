@@ -1,7 +1,7 @@
 ' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
 ' A front routine that drafts its own back (in each part that compiles this file) is called alone.
 ' 005's DressShirtFront (004 links it) drafts its back; 013's (VELROVEX) drafts none.
-' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) each adds its sloper as 004's first-commit
+' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) each adds its sloper as 004's
 ' dispatchers do: the bodice sloper at its arm drop (GetSloperArmDrop), and the pants sloper under a jumpsuit's legs.
 
 Partial Module modPatterns
@@ -184,7 +184,7 @@ Partial Module modPatterns
                 Call BlouseBack()
         End Select
         ' The other tops (the children's bib top too, which stops at the hip) are joined to the pants below them, as 010's
-        ' first-commit jumpsuit draft joins its tops.
+        ' jumpsuit draft joins its tops.
         Select Case udtStyleText.UStyle
             Case "Overalls", "Coveralls", "Leotard", "Bodysuit"
 #If VELROVEX Then

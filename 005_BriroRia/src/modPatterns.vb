@@ -6,7 +6,7 @@
 ''' basic pieces; a front routine that drafts its own back is called alone. The facing dispatcher
 ''' uses the toddler screen's neckline facing; the sloper, accessory, collar, sleeve, cuff and pocket
 ''' dispatchers are in modPatterns.components.vb (005's own). With the overlay on (udtGlobal.ShowSloper)
-''' the skirt and pants add their sloper, as 004's first-commit dispatchers do.
+''' the skirt and pants add their sloper, as 004's dispatchers do.
 ''' </summary>
 Module modPatterns
 
@@ -156,7 +156,7 @@ Module modPatterns
 
     ''' <summary>
     ''' The skirt of a waisted dress, by its lower style (the skirt tab): its own front and back pieces,
-    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs. Each style takes its first-commit
+    ''' drawn alone as the sleeve, collar and pocket tabs draw theirs. Each style takes its own
     ''' routine (the dress one where there is one); 004 drafts no dress skirt. 013 has no draped one, and its
     ''' eight panel, asymmetrical and yoked routines draw stray pieces under its waisted dress: it keeps the straight skirt.
     ''' </summary>

@@ -428,7 +428,7 @@ End Enum
 Friend Enum eUpperTorsoLength
     ShortTorso = 0
 End Enum
-' modCollars.3's hoods and collars: the layers their first-commit twins (013's modCollars.3) draw them on, the
+' modCollars.3's hoods and collars: the layers their twins (013's modCollars.3) draw them on, the
 ' under collar 116 (colUCollar), the center 117 (colLCollar), the brim 177 (colLtCollar), so CreateBlocks makes pieces of them.
 Friend Enum Layers
     UCenter = 117
@@ -1470,7 +1470,7 @@ Module modVELSANIAConstants
     Friend Const taBiasZip As Integer = 156
     Friend Const taZipper As Integer = 157
     ' The darted slacks' waist, dart, fit and closure numbers (modSlackStyles.for004_013): the Pants' buttons' Tags, as
-    ' the first-commit twin of the same rules (modSlackStyles.9.for013) writes them: Darts/Elastic 8, Full Elastic 3
+    ' the twin of the same rules (modSlackStyles.9.for013) writes them: Darts/Elastic 8, Full Elastic 3
     ' and Drawstring 10 (casing), Faced/Elastic 11, 0-3 darts, Unfitted 3 (straight side), Side Button 15.
     Friend Const ELASTICWAIST As Integer = 8
     Friend Const DRAWSTRING As Integer = 10
