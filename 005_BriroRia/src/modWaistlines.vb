@@ -2014,7 +2014,7 @@ Module modWaistlines
 	Friend Sub TieWaistband()
 
 		Dim dLen, dW As Double
-		Dim iHalfcir As Double
+		Dim dHalfCir As Double
 
 		dW = 1
 
@@ -2025,7 +2025,7 @@ Module modWaistlines
 		dLen = modStructures.udtMeas.WaistCir + 20
 
 		' The centre is half the tie length: a 49 tie gives 24.5, the true middle.
-		iHalfcir = dLen / 2
+		dHalfCir = dLen / 2
 		dpP0.X = 0
 		dpP0.Y = 0
 		dpP1.X = dLen
@@ -2034,18 +2034,18 @@ Module modWaistlines
 		bReturnVal = gActiveCAD.Last(glEHandle0)
 		If bReturnVal = True Then Call SetDoNotCopyXData(glEHandle0)
 
-		dpP0.X = iHalfcir
+		dpP0.X = dHalfCir
 		dpP0.Y = 0
-		dpP1.X = iHalfcir
+		dpP1.X = dHalfCir
 		dpP1.Y = dW * 2
 		DrawMarkings(dpP0, dpP1)
 
 		' The circles sit a quarter waist either side of the centre. With a waist of 28 and a
 		' centre of 24 they fall at 31 and 17, so between them they span half the waist.
-		dpP0.X = iHalfcir + modStructures.udtMeas.WaistCir / 4
+		dpP0.X = dHalfCir + modStructures.udtMeas.WaistCir / 4
 		dpP0.Y = 0
 		CircleMarking(dpP0)
-		dpP0.X = iHalfcir - modStructures.udtMeas.WaistCir / 4
+		dpP0.X = dHalfCir - modStructures.udtMeas.WaistCir / 4
 		dpP0.Y = 0
 		CircleMarking(dpP0)
 
@@ -2055,10 +2055,10 @@ Module modWaistlines
 		dpP1.Y = dW * 2
 		AddLineBP(dpP0, dpP1)
 
-		dpP0.X = iHalfcir + modStructures.udtMeas.WaistCir / 4
+		dpP0.X = dHalfCir + modStructures.udtMeas.WaistCir / 4
 		dpP0.Y = dW * 2
 		CircleMarking(dpP0)
-		dpP0.X = iHalfcir - modStructures.udtMeas.WaistCir / 4
+		dpP0.X = dHalfCir - modStructures.udtMeas.WaistCir / 4
 		dpP0.Y = dW * 2
 		CircleMarking(dpP0)
 
