@@ -451,7 +451,7 @@ Partial Module modSlackStyles
             RDart1.X = DartPt1.X
             LDart1.X = DartPt1.X
             ' Style 3 sets center back to minus gdBodyWidth, matching the front reset to 0.
-            CbWaistPt.X = -CDbl(gdBodyWidth)
+            CbWaistPt.X = -gdBodyWidth
         End If
 
         BMidSideHip.X = BSideHip.X

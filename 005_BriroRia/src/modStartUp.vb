@@ -33,39 +33,39 @@ Module modStartUp
         Case "frmWelcome"
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
         Case "frmMeasure"
           frmMeasure.MdiParent = frmMain
           frmMeasure.WindowState = FormWindowState.Maximized
-          CType(frmMeasure, Control).Show()
+          frmMeasure.Show()
 
         Case "frmReport"
           frmReport.MdiParent = frmMain
           frmReport.WindowState = FormWindowState.Maximized
-          CType(frmReport, Control).Show()
+          frmReport.Show()
 
         Case "frmDefaults"
           frmDefaults.MdiParent = frmMain
           frmDefaults.WindowState = FormWindowState.Maximized
-          CType(frmDefaults, Control).Show()
+          frmDefaults.Show()
 
         Case "frmSave"
           frmSave.MdiParent = frmMain
-          CType(frmSave, Control).Show()
+          frmSave.Show()
 
         Case "frmStyleName"
           frmStyleName.MdiParent = frmMain
-          CType(frmStyleName, Control).Show()
+          frmStyleName.Show()
 
         Case "frmFullScreen"
           frmFullScreen.MdiParent = frmMain
           frmFullScreen.WindowState = FormWindowState.Maximized
-          CType(frmFullScreen, Control).Show()
+          frmFullScreen.Show()
 
         Case "frmReprint"
           frmReprint.MdiParent = frmMain
-          CType(frmReprint, Control).Show()
+          frmReprint.Show()
 
         Case "frmCatalog"
           ' The catalog draws on its own CAD2 and CAD3, so the front and back drawing targets are
@@ -74,7 +74,7 @@ Module modStartUp
           gsDrawBackCAD = frmCatalog.CAD3
           frmCatalog.MdiParent = frmMain
           frmCatalog.WindowState = FormWindowState.Maximized
-          CType(frmCatalog, Control).Show()
+          frmCatalog.Show()
 
         Case "frmPrint"
           ' Print points the active drawing target at CADAll and the module-level CAD2 and CAD3 at
@@ -87,7 +87,7 @@ Module modStartUp
           CAD3 = frmPrint.CAD3
           frmPrint.MdiParent = frmMain
           frmPrint.WindowState = FormWindowState.Maximized
-          CType(frmPrint, Control).Show()
+          frmPrint.Show()
 
         Case "frmSlopers"
           gsFormFlag = "frmSlopers"
@@ -98,7 +98,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSlopers.MdiParent = frmMain
           frmSlopers.WindowState = FormWindowState.Maximized
-          CType(frmSlopers, Control).Show()
+          frmSlopers.Show()
 
         Case "frmBlouses"
           gsFormFlag = "frmBlouses"
@@ -106,7 +106,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmBlouses.MdiParent = frmMain
           frmBlouses.WindowState = FormWindowState.Maximized
-          CType(frmBlouses, Control).Show()
+          frmBlouses.Show()
 
         Case "frmDresses"
           gsFormFlag = "frmDresses"
@@ -114,7 +114,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmDresses.MdiParent = frmMain
           frmDresses.WindowState = FormWindowState.Maximized
-          CType(frmDresses, Control).Show()
+          frmDresses.Show()
 
         Case "frmJackets"
           gsFormFlag = "frmJackets"
@@ -122,7 +122,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmJackets.MdiParent = frmMain
           frmJackets.WindowState = FormWindowState.Maximized
-          CType(frmJackets, Control).Show()
+          frmJackets.Show()
 
         Case "frmJumpsuits"
           gsFormFlag = "frmJumpsuits"
@@ -130,7 +130,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmJumpsuits.MdiParent = frmMain
           frmJumpsuits.WindowState = FormWindowState.Maximized
-          CType(frmJumpsuits, Control).Show()
+          frmJumpsuits.Show()
 
         Case "frmPants"
           gsFormFlag = "frmPants"
@@ -138,7 +138,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmPants.MdiParent = frmMain
           frmPants.WindowState = FormWindowState.Maximized
-          CType(frmPants, Control).Show()
+          frmPants.Show()
 
 
         Case "frmSwimwear"
@@ -147,7 +147,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSwimwear.MdiParent = frmMain
           frmSwimwear.WindowState = FormWindowState.Maximized
-          CType(frmSwimwear, Control).Show()
+          frmSwimwear.Show()
 
 
         Case "frmSkirts"
@@ -156,7 +156,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmSkirts.MdiParent = frmMain
           frmSkirts.WindowState = FormWindowState.Maximized
-          CType(frmSkirts, Control).Show()
+          frmSkirts.Show()
 
 
         Case "frmAccessories"
@@ -165,7 +165,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmAccessories.MdiParent = frmMain
           frmAccessories.WindowState = FormWindowState.Maximized
-          CType(frmAccessories, Control).Show()
+          frmAccessories.Show()
 
 
         Case "frmInfants"
@@ -174,7 +174,7 @@ Module modStartUp
           LoadFormControlArrays()
           frmInfants.WindowState = FormWindowState.Maximized
           frmInfants.MdiParent = frmMain
-          CType(frmInfants, Control).Show()
+          frmInfants.Show()
 
 
         Case "frmToddlers"
@@ -183,14 +183,14 @@ Module modStartUp
           LoadFormControlArrays()
           frmToddlers.WindowState = FormWindowState.Maximized
           frmToddlers.MdiParent = frmMain
-          CType(frmToddlers, Control).Show()
+          frmToddlers.Show()
 
         Case Else
           ' An unrecognised flag opens the welcome screen but leaves gsFormFlag unchanged, so
           ' RefreshForms and HideForm still act on the old value.
           frmWelcome.MdiParent = frmMain
           frmWelcome.WindowState = FormWindowState.Maximized
-          CType(frmWelcome, Control).Show()
+          frmWelcome.Show()
 
       End Select
 
@@ -220,39 +220,39 @@ Module modStartUp
     ' frmReprint and any unknown flag do nothing.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Refresh()
+        frmWelcome.Refresh()
       Case "frmReport"
-        CType(frmReport, Control).Refresh()
+        frmReport.Refresh()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Refresh()
+        frmMeasure.Refresh()
       Case "frmPrint"
-        CType(frmPrint, Control).Refresh()
+        frmPrint.Refresh()
       Case "frmSave"
-        CType(frmSave, Control).Refresh()
+        frmSave.Refresh()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Refresh()
+        frmCatalog.Refresh()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Refresh()
+        frmSlopers.Refresh()
       Case "frmBlouses"
-        CType(frmBlouses, Control).Refresh()
+        frmBlouses.Refresh()
       Case "frmDresses"
-        CType(frmDresses, Control).Refresh()
+        frmDresses.Refresh()
       Case "frmJackets"
-        CType(frmJackets, Control).Refresh()
+        frmJackets.Refresh()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Control).Refresh()
+        frmJumpsuits.Refresh()
       Case "frmPants"
-        CType(frmPants, Control).Refresh()
+        frmPants.Refresh()
       Case "frmSkirts"
-        CType(frmSkirts, Control).Refresh()
+        frmSkirts.Refresh()
       Case "frmSwimwear"
-        CType(frmSwimwear, Control).Refresh()
+        frmSwimwear.Refresh()
       Case "frmInfants"
-        CType(frmInfants, Control).Refresh()
+        frmInfants.Refresh()
       Case "frmToddlers"
-        CType(frmToddlers, Control).Refresh()
+        frmToddlers.Refresh()
       Case "frmAccessories"
-        CType(frmAccessories, Control).Refresh()
+        frmAccessories.Refresh()
     End Select
   End Sub
 
@@ -332,49 +332,49 @@ Module modStartUp
     ' gbHideForm.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Control).Hide()
+        frmWelcome.Hide()
       Case "frmReport"
-        CType(frmReport, Control).Hide()
+        frmReport.Hide()
       Case "frmMeasure"
-        CType(frmMeasure, Control).Hide()
+        frmMeasure.Hide()
       Case "frmPrint"
-        CType(frmPrint, Control).Hide()
+        frmPrint.Hide()
       Case "frmSave"
-        CType(frmSave, Control).Hide()
+        frmSave.Hide()
       Case "frmCatalog"
-        CType(frmCatalog, Control).Hide()
+        frmCatalog.Hide()
       Case "frmSlopers"
-        CType(frmSlopers, Control).Hide()
+        frmSlopers.Hide()
         gbHideForm = True
       Case "frmBlouses"
-        CType(frmBlouses, Control).Hide()
+        frmBlouses.Hide()
         gbHideForm = True
       Case "frmDresses"
-        CType(frmDresses, Control).Hide()
+        frmDresses.Hide()
         gbHideForm = True
       Case "frmJackets"
-        CType(frmJackets, Control).Hide()
+        frmJackets.Hide()
         gbHideForm = True
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Control).Hide()
+        frmJumpsuits.Hide()
         gbHideForm = True
       Case "frmPants"
-        CType(frmPants, Control).Hide()
+        frmPants.Hide()
         gbHideForm = True
       Case "frmSkirts"
-        CType(frmSkirts, Control).Hide()
+        frmSkirts.Hide()
         gbHideForm = True
       Case "frmSwimwear"
-        CType(frmSwimwear, Control).Hide()
+        frmSwimwear.Hide()
         gbHideForm = True
       Case "frmInfants"
-        CType(frmInfants, Control).Hide()
+        frmInfants.Hide()
         gbHideForm = True
       Case "frmToddlers"
-        CType(frmToddlers, Control).Hide()
+        frmToddlers.Hide()
         gbHideForm = True
       Case "frmAccessories"
-        CType(frmAccessories, Control).Hide()
+        frmAccessories.Hide()
         gbHideForm = True
     End Select
   End Sub
@@ -393,37 +393,37 @@ Module modStartUp
     ' frmReport has no case and is not disposed here.
     Select Case gsPrevFormLoadedFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmBlouses"
-        CType(frmBlouses, Component).Dispose()
+        frmBlouses.Dispose()
       Case "frmDresses"
-        CType(frmDresses, Component).Dispose()
+        frmDresses.Dispose()
       Case "frmJackets"
-        CType(frmJackets, Component).Dispose()
+        frmJackets.Dispose()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Component).Dispose()
+        frmJumpsuits.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmSkirts"
-        CType(frmSkirts, Component).Dispose()
+        frmSkirts.Dispose()
       Case "frmSwimwear"
-        CType(frmSwimwear, Component).Dispose()
+        frmSwimwear.Dispose()
       Case "frmInfants"
-        CType(frmInfants, Component).Dispose()
+        frmInfants.Dispose()
       Case "frmToddlers"
-        CType(frmToddlers, Component).Dispose()
+        frmToddlers.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
   End Sub
 
@@ -446,37 +446,37 @@ Module modStartUp
     ' including an unknown value.
     Select Case gsFormFlag
       Case "frmWelcome"
-        CType(frmWelcome, Component).Dispose()
+        frmWelcome.Dispose()
       Case "frmMeasure"
-        CType(frmMeasure, Component).Dispose()
+        frmMeasure.Dispose()
       Case "frmPrint"
-        CType(frmPrint, Component).Dispose()
+        frmPrint.Dispose()
       Case "frmSave"
-        CType(frmSave, Component).Dispose()
+        frmSave.Dispose()
       Case "frmCatalog"
-        CType(frmCatalog, Component).Dispose()
+        frmCatalog.Dispose()
       Case "frmSlopers"
-        CType(frmSlopers, Component).Dispose()
+        frmSlopers.Dispose()
       Case "frmBlouses"
-        CType(frmBlouses, Component).Dispose()
+        frmBlouses.Dispose()
       Case "frmDresses"
-        CType(frmDresses, Component).Dispose()
+        frmDresses.Dispose()
       Case "frmJackets"
-        CType(frmJackets, Component).Dispose()
+        frmJackets.Dispose()
       Case "frmJumpsuits"
-        CType(frmJumpsuits, Component).Dispose()
+        frmJumpsuits.Dispose()
       Case "frmPants"
-        CType(frmPants, Component).Dispose()
+        frmPants.Dispose()
       Case "frmSkirts"
-        CType(frmSkirts, Component).Dispose()
+        frmSkirts.Dispose()
       Case "frmSwimwear"
-        CType(frmSwimwear, Component).Dispose()
+        frmSwimwear.Dispose()
       Case "frmInfants"
-        CType(frmInfants, Component).Dispose()
+        frmInfants.Dispose()
       Case "frmToddlers"
-        CType(frmToddlers, Component).Dispose()
+        frmToddlers.Dispose()
       Case "frmAccessories"
-        CType(frmAccessories, Component).Dispose()
+        frmAccessories.Dispose()
     End Select
 
     'next line is required
