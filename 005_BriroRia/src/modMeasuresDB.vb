@@ -358,8 +358,8 @@ Module modMeasuresDB
                 'check if photo is new
                 If picMeasPhoto(1).Image IsNot Nothing Then
                     'save the bitmap file to the specified folder
-                    If udtMeas.Photo1 <> "" And FileInUse(CStr(sPhotoDir & udtMeas.Photo1)) = False Then
-                        picMeasPhoto(1).Image.Save(CStr(sPhotoDir & udtMeas.Photo1), Imaging.ImageFormat.Png)
+                    If udtMeas.Photo1 <> "" And FileInUse(sPhotoDir & udtMeas.Photo1) = False Then
+                        picMeasPhoto(1).Image.Save(sPhotoDir & udtMeas.Photo1, Imaging.ImageFormat.Png)
                         'save image to database
                         SaveMeasImageToDB("Image1Data", udtMeas.Photo1)
                     End If
@@ -372,8 +372,8 @@ Module modMeasuresDB
                 'check if photo is new
                 If picMeasPhoto(2).Image IsNot Nothing Then
                     'save the bitmap file to the specified folder
-                    If udtMeas.Photo2 <> "" And FileInUse(CStr(sPhotoDir & udtMeas.Photo2)) = False Then
-                        picMeasPhoto(2).Image.Save(CStr(sPhotoDir & udtMeas.Photo2), Imaging.ImageFormat.Png)
+                    If udtMeas.Photo2 <> "" And FileInUse(sPhotoDir & udtMeas.Photo2) = False Then
+                        picMeasPhoto(2).Image.Save(sPhotoDir & udtMeas.Photo2, Imaging.ImageFormat.Png)
                         'save image to database
                         SaveMeasImageToDB("Image2Data", udtMeas.Photo2)
                     End If
@@ -386,8 +386,8 @@ Module modMeasuresDB
                 'check if photo is new
                 If picMeasPhoto(3).Image IsNot Nothing Then
                     'save the bitmap file to the specified folder
-                    If udtMeas.Photo3 <> "" And FileInUse(CStr(sPhotoDir & udtMeas.Photo3)) = False Then
-                        picMeasPhoto(3).Image.Save(CStr(sPhotoDir & udtMeas.Photo3), Imaging.ImageFormat.Png)
+                    If udtMeas.Photo3 <> "" And FileInUse(sPhotoDir & udtMeas.Photo3) = False Then
+                        picMeasPhoto(3).Image.Save(sPhotoDir & udtMeas.Photo3, Imaging.ImageFormat.Png)
                         'save image to database
                         SaveMeasImageToDB("Image3Data", udtMeas.Photo3)
                     End If
@@ -472,17 +472,17 @@ Module modMeasuresDB
 
         'look for the first photo
         sPhotoName = sChartName & "_Photo1" & ".png"
-        If File.Exists(CStr(sPhotoDir & sPhotoName)) = False Then
+        If File.Exists(sPhotoDir & sPhotoName) = False Then
             udtMeas.Photo1 = ""
         End If
         'look for the second photo
         sPhotoName = sChartName & "_Photo2" & ".png"
-        If File.Exists(CStr(sPhotoDir & sPhotoName)) = False Then
+        If File.Exists(sPhotoDir & sPhotoName) = False Then
             udtMeas.Photo2 = ""
         End If
         'look for the third photo
         sPhotoName = sChartName & "_Photo3" & ".png"
-        If File.Exists(CStr(sPhotoDir & sPhotoName)) = False Then
+        If File.Exists(sPhotoDir & sPhotoName) = False Then
             udtMeas.Photo3 = ""
         End If
 

@@ -33,7 +33,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             ' The table is created at the document end, so it is the last table and its index
             ' equals the count taken just before.
@@ -199,7 +199,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             T1 = doc.Tables.Create(doc.Range.End, 1, 1)
             C1 = Nothing
@@ -536,7 +536,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             T1 = doc.Tables.Create(doc.Range.End, 1, 1)
             C1 = Nothing
@@ -990,7 +990,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             X1 = doc.Tables.Create(doc.Range.End, 1, 1)
             C1 = Nothing
@@ -1150,7 +1150,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             X1 = doc.Tables.Create(doc.Range.End, 1, 1)
             C1 = Nothing
@@ -1212,7 +1212,7 @@ Module modPMCInfantsTables
 
         Try
             'create new table
-            TCount = CInt(doc.Tables.Count)
+            TCount = doc.Tables.Count
             RCount = 0
             X1 = doc.Tables.Create(doc.Range.End, 1, 1)
             C1 = Nothing

@@ -69,8 +69,8 @@ Partial Module modSleeves
     Friend Sub CalcSleeveCapDiff(ByVal FUarmPt As modStructures.Point2d, ByVal BUarmPt As modStructures.Point2d, ByVal SlvLength As Double, ByRef CapDiff As Double)
         ' The parameters hide the module fields of the same names, so those fields are not written
         ' here.
-        gdFCapDiff = CDbl((gdFCapLength - gdFArmLength) * udtGlobal.dUnits)
-        gdBCapDiff = CDbl((gdBCapLength - gdBArmLength) * udtGlobal.dUnits)
+        gdFCapDiff = (gdFCapLength - gdFArmLength) * udtGlobal.dUnits
+        gdBCapDiff = (gdBCapLength - gdBArmLength) * udtGlobal.dUnits
 
         gdCapDiff = RoundNum(gdFCapDiff + gdBCapDiff)
         ' The back difference cancels, leaving about half the front one: front 1.0, back 0.6 gives
