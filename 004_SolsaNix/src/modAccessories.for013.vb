@@ -1,4 +1,4 @@
-' modAccessories routines of modAccessories.vb that 013 also compiles (linked): moved here as they stand.
+' modAccessories routines of modAccessories.vb that 013 also compiles (linked).
 Option Explicit On
 
 Partial Module modAccessories

@@ -1,4 +1,4 @@
-' modContantsTables routines of modContantsTables.vb that 013 also compiles (linked): moved here as they stand.
+' modContantsTables routines of modContantsTables.vb that 013 also compiles (linked).
 ' Their sleeve, cuff and collar numbers are the ones 004's DrawSleeve, DrawSleeveCuff and DrawCollar read.
 
 Partial Module modContantsTables

@@ -1,5 +1,5 @@
 ' modPatterns component dispatchers (collar, sleeve, cuff, pocket) and the accessories dispatcher of
-' modPatterns.vb (with YogaBag, which it calls, from modPatterns.BLB.vb): moved here as they stand, so 013
+' modPatterns.vb (with YogaBag, which it calls, from modPatterns.BLB.vb); 013
 ' (women's daywear) links them for its own screens.
 
 Partial Module modPatterns

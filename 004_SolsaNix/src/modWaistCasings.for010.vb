@@ -1,4 +1,4 @@
-' modWaistCasings routines of modWaistCasings.vb that 010 also compile (linked): moved here as they stand.
+' modWaistCasings routines of modWaistCasings.vb that 010 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports System.Math

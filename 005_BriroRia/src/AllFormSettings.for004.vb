@@ -1,4 +1,4 @@
-' AllFormSettings routines of AllFormSettings.vb that 004 also compile (linked): moved here as they stand.
+' AllFormSettings routines of AllFormSettings.vb that 004 also compile (linked).
 
 Partial Module AllFormSettings
 

@@ -1,4 +1,4 @@
-' AllFormSettings routines of AllFormSettings.vb that 004, 007, 013 also compile each (linked): moved here as they stand.
+' AllFormSettings routines of AllFormSettings.vb that 004, 007, 013 also compile each (linked).
 
 Partial Module AllFormSettings
 

@@ -1,4 +1,4 @@
-' modShawlCollars routines of ModShawlCollars.vb that 013 also compile (linked): moved here as they stand.
+' modShawlCollars routines of ModShawlCollars.vb that 013 also compile (linked).
 
 Partial Module modShawlCollars
 

@@ -1,4 +1,4 @@
-' modAccessories routines of modAccessories.vb that 004 also compile (linked): moved here as they stand.
+' modAccessories routines of modAccessories.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports CADEngineCameo

@@ -1,4 +1,4 @@
-' modArmholeCalculations routines of modArmholeCalculations.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modArmholeCalculations routines of modArmholeCalculations.vb that 004, 013 also compile each (linked).
 
 Partial Module modArmholeCalculations
 

@@ -1,4 +1,4 @@
-' modArmholeCalculations routines of modArmholeCalculations.vb that 007 and 013 also compile (linked): moved here as they stand.
+' modArmholeCalculations routines of modArmholeCalculations.vb that 007 and 013 also compile (linked).
 
 Partial Module modArmholeCalculations
 

@@ -1,4 +1,4 @@
-' modBags routines of modBags.vb that 013 also compile (linked): moved here as they stand.
+' modBags routines of modBags.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' modCalcPantDarts routines of modCalcPantDarts.vb that 004 also compile (linked): moved here as they stand.
+' modCalcPantDarts routines of modCalcPantDarts.vb that 004 also compile (linked).
 
 Partial Module modCalcPantDarts
 

@@ -1,4 +1,4 @@
-' modCalcSheathHemlineInt routines of modCalcSheathHemlineInt.vb that 013 also compile (linked): moved here as they stand.
+' modCalcSheathHemlineInt routines of modCalcSheathHemlineInt.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' modCalcSkirtDarts routines of modCalcSkirtDarts.vb that 004 also compile (linked): moved here as they stand.
+' modCalcSkirtDarts routines of modCalcSkirtDarts.vb that 004 also compile (linked).
 
 Partial Module modCalcSkirtDarts
 

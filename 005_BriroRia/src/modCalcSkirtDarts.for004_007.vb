@@ -1,4 +1,4 @@
-' modCalcSkirtDarts routines of modCalcSkirtDarts.vb that 004, 007 also compile each (linked): moved here as they stand.
+' modCalcSkirtDarts routines of modCalcSkirtDarts.vb that 004, 007 also compile each (linked).
 
 Partial Module modCalcSkirtDarts
 

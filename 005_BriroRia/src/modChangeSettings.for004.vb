@@ -1,4 +1,4 @@
-' modChangeSettings routines of modChangeSettings.vb that 004 also compile (linked): moved here as they stand.
+' modChangeSettings routines of modChangeSettings.vb that 004 also compile (linked).
 
 Partial Module modChangeSettings
 

@@ -1,4 +1,4 @@
-' modChildrenDrawings routines of modChildrenDrawings.vb that 013 also compile (linked): moved here as they stand.
+' modChildrenDrawings routines of modChildrenDrawings.vb that 013 also compile (linked).
 
 Partial Module modChildrenDrawings
 

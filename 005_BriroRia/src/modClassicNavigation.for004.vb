@@ -1,4 +1,4 @@
-' modClassicNavigation routines of modClassicNavigation.vb that 004 also compile (linked): moved here as they stand.
+' modClassicNavigation routines of modClassicNavigation.vb that 004 also compile (linked).
 
 Partial Module modClassicNavigation
 

@@ -1,4 +1,4 @@
-' modCollarsNavigation routines of modCollarsNavigation.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modCollarsNavigation routines of modCollarsNavigation.vb that 004, 013 also compile each (linked).
 
 Partial Module modCollarsNavigation
 

@@ -1,4 +1,4 @@
-' modComboBoxes routines of modComboBoxes.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modComboBoxes routines of modComboBoxes.vb that 004, 013 also compile each (linked).
 Imports System.Math
 Imports System.Reflection
 Imports DevExpress.XtraEditors

@@ -1,4 +1,4 @@
-' modComboBoxes routines of modComboBoxes.vb that 013 also compile (linked): moved here as they stand.
+' modComboBoxes routines of modComboBoxes.vb that 013 also compile (linked).
 Imports System.Math
 Imports System.Reflection
 Imports DevExpress.XtraEditors

@@ -1,4 +1,4 @@
-' modComboSettings routines of modComboSettings.vb that 004 also compile (linked): moved here as they stand.
+' modComboSettings routines of modComboSettings.vb that 004 also compile (linked).
 Option Explicit On
 Imports BriroRia.modGlobalControls
 Imports BriroRia.modStructures

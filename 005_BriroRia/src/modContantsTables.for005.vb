@@ -3,7 +3,7 @@ Option Strict On
 Option Infer On
 
 ' modContantsTables routines of modContantsTables.vb that only 005 compiles (013 links modContantsTables.vb and takes
-' its sleeve, cuff and collar tags from 004's piece, the numbers of the dispatchers it drafts with): moved here as they stand.
+' its sleeve, cuff and collar tags from 004's piece, the numbers of the dispatchers it drafts with).
 
 Partial Module modContantsTables
     ''' <summary>

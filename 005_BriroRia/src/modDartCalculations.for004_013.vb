@@ -1,4 +1,4 @@
-' modDartCalculations routines of modDartCalculations.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modDartCalculations routines of modDartCalculations.vb that 004, 013 also compile each (linked).
 
 Partial Module modDartCalculations
 

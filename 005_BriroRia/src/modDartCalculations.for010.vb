@@ -1,4 +1,4 @@
-' modDartCalculations routines of modDartCalculations.vb that 010 also compile (linked): moved here as they stand.
+' modDartCalculations routines of modDartCalculations.vb that 010 also compile (linked).
 
 Partial Module modDartCalculations
 

@@ -1,4 +1,4 @@
-' modDartsNavigation routines of modDartsNavigation.vb that 004, 007 also compile each (linked): moved here as they stand.
+' modDartsNavigation routines of modDartsNavigation.vb that 004, 007 also compile each (linked).
 Imports System.Reflection
 Imports BriroRia.modGlobalControls
 Imports BriroRia.modStructures

@@ -1,4 +1,4 @@
-' modDesignDefaultSaveGlobals routines of modDesignDefaultSaveGlobals.vb that 007 also compile (linked): moved here as they stand.
+' modDesignDefaultSaveGlobals routines of modDesignDefaultSaveGlobals.vb that 007 also compile (linked).
 
 Partial Module modDesignDefaultSaveGlobals
 

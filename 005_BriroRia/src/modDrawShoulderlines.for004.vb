@@ -1,4 +1,4 @@
-' modDrawShoulderlines routines of modDrawShoulderlines.vb that 004 also compile (linked): moved here as they stand.
+' modDrawShoulderlines routines of modDrawShoulderlines.vb that 004 also compile (linked).
 
 Partial Module modDrawShoulderlines
 

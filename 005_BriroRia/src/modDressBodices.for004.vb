@@ -1,4 +1,4 @@
-' modDressBodices routines of modDressBodices.vb that 004 also compile (linked): moved here as they stand.
+' modDressBodices routines of modDressBodices.vb that 004 also compile (linked).
 
 Partial Module modDressBodices
 

@@ -1,4 +1,4 @@
-' modEmpireSkirts routines of modEmpireSkirts.vb that 013 also compile (linked): moved here as they stand.
+' modEmpireSkirts routines of modEmpireSkirts.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 

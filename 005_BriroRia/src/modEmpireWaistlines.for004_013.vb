@@ -1,4 +1,4 @@
-' modEmpireWaistlines routines of modEmpireWaistlines.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modEmpireWaistlines routines of modEmpireWaistlines.vb that 004, 013 also compile each (linked).
 Imports CADENGINENETLib
 Imports BriroRia.modStructures
 Imports BriroRia.modCalculations

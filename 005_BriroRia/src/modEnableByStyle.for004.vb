@@ -1,4 +1,4 @@
-' modEnableByStyle routines of modEnableByStyle.vb that 004 also compile (linked): moved here as they stand.
+' modEnableByStyle routines of modEnableByStyle.vb that 004 also compile (linked).
 Imports System.Windows.Forms
 Imports DevExpress.XtraEditors
 

@@ -1,4 +1,4 @@
-' modEnableGarmentTypes routines of modEnableGarmentTypes.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modEnableGarmentTypes routines of modEnableGarmentTypes.vb that 004, 013 also compile each (linked).
 Option Explicit On
 
 Partial Module modEnableGarmentTypes

@@ -1,4 +1,4 @@
-' modEnableGarmentTypes routines of modEnableGarmentTypes.vb that 006 also compile (linked): moved here as they stand.
+' modEnableGarmentTypes routines of modEnableGarmentTypes.vb that 006 also compile (linked).
 Option Explicit On
 
 Partial Module modEnableGarmentTypes

@@ -1,4 +1,4 @@
-' modGarmentLengths routines of modGarmentLengths.vb that 006 also compile (linked): moved here as they stand.
+' modGarmentLengths routines of modGarmentLengths.vb that 006 also compile (linked).
 
 Partial Module modGarmentLengths
 

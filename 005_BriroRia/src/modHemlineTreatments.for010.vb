@@ -1,4 +1,4 @@
-' modHemlineTreatments routines of modHemlineTreatments.vb that 010 also compile (linked): moved here as they stand.
+' modHemlineTreatments routines of modHemlineTreatments.vb that 010 also compile (linked).
 Option Strict Off
 Option Explicit On
 

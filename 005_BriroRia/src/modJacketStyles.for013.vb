@@ -1,4 +1,4 @@
-' modJacketStyles routines of modJacketStyles.vb that 013 also compile (linked): moved here as they stand.
+' modJacketStyles routines of modJacketStyles.vb that 013 also compile (linked).
 Imports System
 Imports CADEngineCameo.NET
 Imports PLUSManaged

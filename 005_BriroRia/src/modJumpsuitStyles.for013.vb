@@ -1,4 +1,4 @@
-' modJumpsuitStyles routines of modJumpsuitStyles.vb that 013 also compile (linked): moved here as they stand.
+' modJumpsuitStyles routines of modJumpsuitStyles.vb that 013 also compile (linked).
 
 Partial Module modJumpsuitStyles
 

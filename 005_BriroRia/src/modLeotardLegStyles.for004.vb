@@ -1,4 +1,4 @@
-' modLeotardLegStyles routines of modLeotardLegStyles.vb that 004 also compile (linked): moved here as they stand.
+' modLeotardLegStyles routines of modLeotardLegStyles.vb that 004 also compile (linked).
 Option Explicit On
 
 Partial Module modLeotardLegStyles

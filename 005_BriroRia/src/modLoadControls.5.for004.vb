@@ -1,4 +1,4 @@
-' modLoadControls routines of modLoadControls.5.vb that 004 also compile (linked): moved here as they stand.
+' modLoadControls routines of modLoadControls.5.vb that 004 also compile (linked).
 Imports System.Reflection
 
 Partial Module modLoadControls

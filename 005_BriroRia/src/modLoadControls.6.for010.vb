@@ -1,4 +1,4 @@
-' modLoadControls routines of modLoadControls.6.vb that 010 also compile (linked): moved here as they stand.
+' modLoadControls routines of modLoadControls.6.vb that 010 also compile (linked).
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraNavBar

@@ -1,4 +1,4 @@
-' modLoadListBoxes routines of modLoadListBoxes.2.vb that 004 also compile (linked): moved here as they stand.
+' modLoadListBoxes routines of modLoadListBoxes.2.vb that 004 also compile (linked).
 Imports DevExpress.XtraEditors
 Imports System.Reflection
 

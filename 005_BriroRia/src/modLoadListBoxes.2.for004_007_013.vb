@@ -1,4 +1,4 @@
-' modLoadListBoxes routines of modLoadListBoxes.2.vb that 004, 007, 013 also compile each (linked): moved here as they stand.
+' modLoadListBoxes routines of modLoadListBoxes.2.vb that 004, 007, 013 also compile each (linked).
 Imports DevExpress.XtraEditors
 Imports System.Reflection
 

@@ -1,4 +1,4 @@
-' modNeckineBackFacings routines of modNeckineBackFacings.vb that 004 also compile (linked): moved here as they stand.
+' modNeckineBackFacings routines of modNeckineBackFacings.vb that 004 also compile (linked).
 
 Partial Module modNeckineBackFacings
 

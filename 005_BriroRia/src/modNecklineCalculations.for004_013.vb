@@ -1,4 +1,4 @@
-' modNecklineCalculations routines of modNecklineCalculations.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklineCalculations routines of modNecklineCalculations.vb that 004, 013 also compile each (linked).
 
 Partial Module modNecklineCalculations
 

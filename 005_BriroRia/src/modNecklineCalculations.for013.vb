@@ -1,4 +1,4 @@
-' modNecklineCalculations routines of modNecklineCalculations.vb that 013 also compile (linked): moved here as they stand.
+' modNecklineCalculations routines of modNecklineCalculations.vb that 013 also compile (linked).
 
 Partial Module modNecklineCalculations
 

@@ -1,4 +1,4 @@
-' modNecklineClosuresBack routines of modNecklineClosuresBack.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklineClosuresBack routines of modNecklineClosuresBack.vb that 004, 013 also compile each (linked).
 Option Strict Off
 Option Explicit On
 Imports System.Math

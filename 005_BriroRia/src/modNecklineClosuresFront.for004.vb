@@ -1,4 +1,4 @@
-' modNecklineClosuresFront routines of modNecklineClosuresFront.vb that 004 also compile (linked): moved here as they stand.
+' modNecklineClosuresFront routines of modNecklineClosuresFront.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 

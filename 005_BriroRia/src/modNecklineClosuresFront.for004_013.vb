@@ -1,4 +1,4 @@
-' modNecklineClosuresFront routines of modNecklineClosuresFront.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklineClosuresFront routines of modNecklineClosuresFront.vb that 004, 013 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' modNecklineNavigation routines of modNecklineNavigation.vb that 007 also compile (linked): moved here as they stand.
+' modNecklineNavigation routines of modNecklineNavigation.vb that 007 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports DevExpress.XtraEditors

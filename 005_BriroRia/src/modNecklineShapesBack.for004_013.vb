@@ -1,4 +1,4 @@
-' modNecklineShapesBack routines of modNecklineShapesBack.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklineShapesBack routines of modNecklineShapesBack.vb that 004, 013 also compile each (linked).
 Option Strict Off
 Option Explicit On
 Imports BriroRia.GeneralizedCurve

@@ -1,4 +1,4 @@
-' modNecklineShapesFront routines of modNecklineShapesFront.vb that 004 also compile (linked): moved here as they stand.
+' modNecklineShapesFront routines of modNecklineShapesFront.vb that 004 also compile (linked).
 
 Partial Module modNecklineShapesFront
 

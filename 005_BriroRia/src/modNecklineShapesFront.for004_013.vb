@@ -1,4 +1,4 @@
-' modNecklineShapesFront routines of modNecklineShapesFront.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklineShapesFront routines of modNecklineShapesFront.vb that 004, 013 also compile each (linked).
 
 Partial Module modNecklineShapesFront
 

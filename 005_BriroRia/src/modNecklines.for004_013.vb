@@ -1,4 +1,4 @@
-' modNecklines routines of modNecklines.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modNecklines routines of modNecklines.vb that 004, 013 also compile each (linked).
 
 Partial Module modNecklines
 

@@ -1,4 +1,4 @@
-' modNecklines routines of modNecklines.vb that 013 also compile (linked): moved here as they stand.
+' modNecklines routines of modNecklines.vb that 013 also compile (linked).
 
 Partial Module modNecklines
 

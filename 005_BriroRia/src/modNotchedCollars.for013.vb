@@ -1,4 +1,4 @@
-' modNotchedCollars routines of modNotchedCollars.vb that 013 also compile (linked): moved here as they stand.
+' modNotchedCollars routines of modNotchedCollars.vb that 013 also compile (linked).
 
 Partial Module modNotchedCollars
 

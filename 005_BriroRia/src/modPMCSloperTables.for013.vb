@@ -1,4 +1,4 @@
-' modPMCSloperTables routines of modPMCSloperTables.vb that 013 also compile (linked): moved here as they stand.
+' modPMCSloperTables routines of modPMCSloperTables.vb that 013 also compile (linked).
 Imports DevExpress.XtraRichEdit.API.Native
 Imports System.Reflection.MethodBase
 Imports BriroRia.modStructures

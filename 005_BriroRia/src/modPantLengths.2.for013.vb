@@ -1,4 +1,4 @@
-' modPantLengths routines of modPantLengths.2.vb that 013 also compile (linked): moved here as they stand.
+' modPantLengths routines of modPantLengths.2.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic

@@ -1,4 +1,4 @@
-' modPantLengths routines of modPantLengths.4.vb that 006, 010 also compile each (linked): moved here as they stand.
+' modPantLengths routines of modPantLengths.4.vb that 006, 010 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

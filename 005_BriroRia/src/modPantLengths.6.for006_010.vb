@@ -1,4 +1,4 @@
-' modPantLengths routines of modPantLengths.6.vb that 006, 010 also compile each (linked): moved here as they stand.
+' modPantLengths routines of modPantLengths.6.vb that 006, 010 also compile each (linked).
 
 Partial Module modPantLengths
 

@@ -1,4 +1,4 @@
-' modPantStyles routines of modPantStyles.vb that 013 also compile (linked): moved here as they stand.
+' modPantStyles routines of modPantStyles.vb that 013 also compile (linked).
 Imports System.Reflection
 
 Partial Module modPantStyles

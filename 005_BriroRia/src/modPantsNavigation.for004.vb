@@ -1,4 +1,4 @@
-' modPantsNavigation routines of modPantsNavigation.vb that 004 also compile (linked): moved here as they stand.
+' modPantsNavigation routines of modPantsNavigation.vb that 004 also compile (linked).
 
 Partial Module modPantsNavigation
 

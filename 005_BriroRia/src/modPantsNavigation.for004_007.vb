@@ -1,4 +1,4 @@
-' modPantsNavigation routines of modPantsNavigation.vb that 004, 007 also compile each (linked): moved here as they stand.
+' modPantsNavigation routines of modPantsNavigation.vb that 004, 007 also compile each (linked).
 
 Partial Module modPantsNavigation
 

@@ -1,5 +1,5 @@
 ' modPatterns component dispatchers of modPatterns.vb that 005 and 007 compile (013 links
-' modPatterns.vb and drafts its components with 004's): moved here as they stand. They use the
+' modPatterns.vb and drafts its components with 004's). They use the
 ' same component routines as the toddler screen (DrawCollar, DrawSleeve and DrawSleeveCuff add the classic ones), in the
 ' numbers of 005's GetSleeveTag, GetSleeveCuffTag and GetCollarTag, which 007 compiles too. 005's DrawSlopers and
 ' DrawAccessories are in modPatterns.for005.vb (013 drafts its own fitting garments, modPatterns.013.vb, and 004's

@@ -1,4 +1,4 @@
-' modPatterns routines of modPatterns.vb that 004 also compile (linked): moved here as they stand.
+' modPatterns routines of modPatterns.vb that 004 also compile (linked).
 ' A front routine that drafts its own back (in each part that compiles this file) is called alone.
 ' 005's DressShirtFront (004 links it) drafts its back; 013's (VELROVEX) drafts none.
 ' With the overlay on (udtGlobal.ShowSloper, the toolbar's Show Overlay) each adds its sloper as 004's

@@ -1,5 +1,5 @@
 ' DrawAccessories and DrawSlopers of modPatterns.components.vb, which 007 links for its component dispatchers
-' while it drafts its own accessories and slopers (007's modPatterns.vb): moved here as they stand; only 005
+' while it drafts its own accessories and slopers (007's modPatterns.vb); only 005
 ' compiles them.
 
 Partial Module modPatterns

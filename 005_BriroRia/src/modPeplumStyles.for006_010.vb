@@ -1,4 +1,4 @@
-' modPeplumStyles routines of modPeplumStyles.vb that 006, 010 also compile each (linked): moved here as they stand.
+' modPeplumStyles routines of modPeplumStyles.vb that 006, 010 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

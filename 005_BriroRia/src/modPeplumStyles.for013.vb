@@ -1,4 +1,4 @@
-' modPeplumStyles routines of modPeplumStyles.vb that 013 also compile (linked): moved here as they stand.
+' modPeplumStyles routines of modPeplumStyles.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 

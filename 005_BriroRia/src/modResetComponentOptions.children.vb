@@ -1,6 +1,6 @@
 ' ResetFrontDartOption, ResetFrontNecklineOption and ResetBackNecklineOption of modResetComponentOptions.vb, the children's rules,
 ' that only 005 compiles (007 links modResetComponentOptions.vb and takes the women's rules of 013's routines, in
-' 013_GarviNia/src/modResetComponentOptions.for007.vb): moved here as they stand.
+' 013_GarviNia/src/modResetComponentOptions.for007.vb).
 
 Partial Module modResetComponentOptions
 

@@ -1,4 +1,4 @@
-' modSetComponentOptions routines of modSetComponentOptions.vb that 007, 013 also compile each (linked): moved here as they stand.
+' modSetComponentOptions routines of modSetComponentOptions.vb that 007, 013 also compile each (linked).
 Imports System.Reflection
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors

@@ -1,4 +1,4 @@
-' modSetComponentOptions routines of modSetComponentOptions.vb that 013 also compile (linked): moved here as they stand.
+' modSetComponentOptions routines of modSetComponentOptions.vb that 013 also compile (linked).
 Imports System.Reflection
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraEditors

@@ -1,4 +1,4 @@
-' modSheathHemlineShapes routines of modSheathHemlineShapes.vb that 010 also compile (linked): moved here as they stand.
+' modSheathHemlineShapes routines of modSheathHemlineShapes.vb that 010 also compile (linked).
 Imports System.Math
 Imports CADEngineCameo.NET
 

@@ -1,4 +1,4 @@
-' modSheathHemlineShapes routines of modSheathHemlineShapes.vb that 010, 013 also compile each (linked): moved here as they stand.
+' modSheathHemlineShapes routines of modSheathHemlineShapes.vb that 010, 013 also compile each (linked).
 Imports System.Math
 Imports CADEngineCameo.NET
 

@@ -1,4 +1,4 @@
-' modSheathRaglan routines of modSheathRaglan.vb that 004 also compile (linked): moved here as they stand.
+' modSheathRaglan routines of modSheathRaglan.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports DevExpress.XtraBars

@@ -1,4 +1,4 @@
-' modSheathSkirts routines of modSheathSkirts.vb that 010 also compile (linked): moved here as they stand.
+' modSheathSkirts routines of modSheathSkirts.vb that 010 also compile (linked).
 
 Partial Module modSheathSkirts
 

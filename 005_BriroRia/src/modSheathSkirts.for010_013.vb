@@ -1,4 +1,4 @@
-' modSheathSkirts routines of modSheathSkirts.vb that 010, 013 also compile each (linked): moved here as they stand.
+' modSheathSkirts routines of modSheathSkirts.vb that 010, 013 also compile each (linked).
 
 Partial Module modSheathSkirts
 

@@ -1,4 +1,4 @@
-' modSheathWaistDarts routines of modSheathWaistDarts.vb that 004 also compile (linked): moved here as they stand.
+' modSheathWaistDarts routines of modSheathWaistDarts.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 

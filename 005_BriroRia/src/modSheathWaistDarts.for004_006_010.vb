@@ -1,4 +1,4 @@
-' modSheathWaistDarts routines of modSheathWaistDarts.vb that 004, 006, 010 also compile each (linked): moved here as they stand.
+' modSheathWaistDarts routines of modSheathWaistDarts.vb that 004, 006, 010 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

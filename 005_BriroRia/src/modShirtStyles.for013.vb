@@ -1,4 +1,4 @@
-' modShirtStyles routines of modShirtStyles.vb that 013 also compile (linked): moved here as they stand.
+' modShirtStyles routines of modShirtStyles.vb that 013 also compile (linked).
 Imports CADEngineCameo.NET
 Imports DevExpress.Utils
 Imports System.Reflection

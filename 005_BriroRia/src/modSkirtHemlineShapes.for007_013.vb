@@ -1,4 +1,4 @@
-' modSkirtHemlineShapes routines of modSkirtHemlineShapes.vb that 007, 013 also compile each (linked): moved here as they stand.
+' modSkirtHemlineShapes routines of modSkirtHemlineShapes.vb that 007, 013 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

@@ -1,4 +1,4 @@
-' modSkirtLengths routines of modSkirtLengths.vb that 010 also compile (linked): moved here as they stand.
+' modSkirtLengths routines of modSkirtLengths.vb that 010 also compile (linked).
 Option Strict Off
 Option Explicit On
 

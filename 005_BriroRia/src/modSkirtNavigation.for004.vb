@@ -1,4 +1,4 @@
-' modSkirtNavigation routines of modSkirtNavigation.vb that 004 also compile (linked): moved here as they stand.
+' modSkirtNavigation routines of modSkirtNavigation.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports CADEngineCameo.NET

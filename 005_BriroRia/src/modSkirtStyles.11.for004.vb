@@ -1,4 +1,4 @@
-' modSkirtStyles routines of modSkirtStyles.11.vb that 004 also compile (linked): moved here as they stand.
+' modSkirtStyles routines of modSkirtStyles.11.vb that 004 also compile (linked).
 
 Partial Module modSkirtStyles
 

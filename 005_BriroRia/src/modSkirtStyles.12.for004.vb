@@ -1,4 +1,4 @@
-' modSkirtStyles routines of modSkirtStyles.12.vb that 004 also compile (linked): moved here as they stand.
+' modSkirtStyles routines of modSkirtStyles.12.vb that 004 also compile (linked).
 Imports System.Math
 Imports CADEngineCameo.NET
 

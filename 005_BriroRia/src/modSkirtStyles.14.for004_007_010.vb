@@ -1,4 +1,4 @@
-' modSkirtStyles routines of modSkirtStyles.14.vb that 004, 007, 010 also compile each (linked): moved here as they stand.
+' modSkirtStyles routines of modSkirtStyles.14.vb that 004, 007, 010 also compile each (linked).
 Option Strict Off
 Option Explicit On
 Imports PLU2007.LIBApplication

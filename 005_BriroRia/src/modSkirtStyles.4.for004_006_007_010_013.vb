@@ -1,4 +1,4 @@
-' modSkirtStyles routines of modSkirtStyles.4.vb that 004, 006, 007, 010, 013 also compile each (linked): moved here as they stand.
+' modSkirtStyles routines of modSkirtStyles.4.vb that 004, 006, 007, 010, 013 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

@@ -1,5 +1,5 @@
 ' modSkirtStyles routines of modSkirtStyles.5.vb that 004 also compile (linked), and the two module fields of
-' modSkirtStyles.vb that StraightPleatedSkirtFront uses and 004 lacks: moved here as they stand.
+' modSkirtStyles.vb that StraightPleatedSkirtFront uses and 004 lacks.
 
 Partial Module modSkirtStyles
 

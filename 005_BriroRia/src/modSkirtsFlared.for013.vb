@@ -1,4 +1,4 @@
-' modSkirtsFlared routines of modSkirtsFlared.vb that 013 also compile (linked): moved here as they stand.
+' modSkirtsFlared routines of modSkirtsFlared.vb that 013 also compile (linked).
 Imports System.Math
 
 Partial Module modSkirtsFlared

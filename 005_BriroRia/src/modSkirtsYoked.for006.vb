@@ -1,4 +1,4 @@
-' modSkirtsYoked routines of modSkirtsYoked.vb that 006 also compile (linked): moved here as they stand.
+' modSkirtsYoked routines of modSkirtsYoked.vb that 006 also compile (linked).
 
 Partial Module modSkirtsYoked
 

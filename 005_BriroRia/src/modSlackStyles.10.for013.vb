@@ -1,4 +1,4 @@
-' modSlackStyles routines of modSlackStyles.10.vb that 013 also compile (linked): moved here as they stand.
+' modSlackStyles routines of modSlackStyles.10.vb that 013 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports CADEngineCameo.NET

@@ -1,4 +1,4 @@
-' modSlackStyles routines of modSlackStyles.11.vb that 004 also compile (linked): moved here as they stand.
+' modSlackStyles routines of modSlackStyles.11.vb that 004 also compile (linked).
 Imports CADEngineCameo.NET
 
 Partial Module modSlackStyles

@@ -1,4 +1,4 @@
-' modSlackStyles routines of modSlackStyles.3.vb that 004 also compile (linked): moved here as they stand.
+' modSlackStyles routines of modSlackStyles.3.vb that 004 also compile (linked).
 
 Partial Module modSlackStyles
 

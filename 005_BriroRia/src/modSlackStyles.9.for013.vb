@@ -1,4 +1,4 @@
-' modSlackStyles routines of modSlackStyles.9.vb that 013 also compile (linked): moved here as they stand.
+' modSlackStyles routines of modSlackStyles.9.vb that 013 also compile (linked).
 
 Partial Module modSlackStyles
 

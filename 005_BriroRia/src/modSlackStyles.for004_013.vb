@@ -1,4 +1,4 @@
-' modSlackStyles routines of modSlackStyles.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modSlackStyles routines of modSlackStyles.vb that 004, 013 also compile each (linked).
 
 Partial Module modSlackStyles
 

@@ -1,4 +1,4 @@
-' modSloperStyles routines of modSloperStyles.vb that 004 also compile (linked): moved here as they stand.
+' modSloperStyles routines of modSloperStyles.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 

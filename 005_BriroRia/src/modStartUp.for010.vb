@@ -1,4 +1,4 @@
-' modStartUp routines of modStartUp.vb that 010 also compile (linked): moved here as they stand.
+' modStartUp routines of modStartUp.vb that 010 also compile (linked).
 Option Explicit On
 Imports System.ComponentModel
 Imports DevExpress.XtraBars

@@ -1,4 +1,4 @@
-' modSwimwearNavigation routines of modSwimwearNavigation.vb that 004 also compile (linked): moved here as they stand.
+' modSwimwearNavigation routines of modSwimwearNavigation.vb that 004 also compile (linked).
 
 Partial Module modSwimwearNavigation
 

@@ -1,4 +1,4 @@
-' modVELSANIAControlArrays routines of modVELSANIAControlArrays.vb that 006 also compile (linked): moved here as they stand.
+' modVELSANIAControlArrays routines of modVELSANIAControlArrays.vb that 006 also compile (linked).
 
 Partial Module modVELSANIAControlArrays
 

@@ -1,4 +1,4 @@
-' modVests routines of modVests.vb that 013 also compile (linked): moved here as they stand.
+' modVests routines of modVests.vb that 013 also compile (linked).
 Imports System.Reflection
 
 Partial Module modVests

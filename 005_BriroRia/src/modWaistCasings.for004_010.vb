@@ -1,4 +1,4 @@
-' modWaistCasings routines of modWaistCasings.vb that 004, 010 also compile each (linked): moved here as they stand.
+' modWaistCasings routines of modWaistCasings.vb that 004, 010 also compile each (linked).
 Option Strict Off
 Option Explicit On
 

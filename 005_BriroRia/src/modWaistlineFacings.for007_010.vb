@@ -1,4 +1,4 @@
-' modWaistlineFacings routines of modWaistlineFacings.vb that 007, 010 also compile each (linked): moved here as they stand.
+' modWaistlineFacings routines of modWaistlineFacings.vb that 007, 010 also compile each (linked).
 Imports CADEngineCameo
 
 Partial Module modWaistlineFacings

@@ -1,4 +1,4 @@
-' modWaistlineFacings routines of modWaistlineFacings.vb that 013 also compile (linked): moved here as they stand.
+' modWaistlineFacings routines of modWaistlineFacings.vb that 013 also compile (linked).
 Imports CADEngineCameo
 
 Partial Module modWaistlineFacings

@@ -1,4 +1,4 @@
-' modWaistlines routines of modWaistlines.vb that 004 also compile (linked): moved here as they stand.
+' modWaistlines routines of modWaistlines.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 

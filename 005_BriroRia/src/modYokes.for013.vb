@@ -1,4 +1,4 @@
-' modYokes routines of modYokes.vb that 013 also compile (linked): moved here as they stand.
+' modYokes routines of modYokes.vb that 013 also compile (linked).
 Option Explicit On
 
 Partial Module modYokes

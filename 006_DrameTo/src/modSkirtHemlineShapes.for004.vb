@@ -1,4 +1,4 @@
-' modSkirtHemlineShapes routines of modSkirtHemlineShapes.vb that 004 also compile (linked): moved here as they stand.
+' modSkirtHemlineShapes routines of modSkirtHemlineShapes.vb that 004 also compile (linked).
 
 Partial Module modSkirtHemlineShapes
 

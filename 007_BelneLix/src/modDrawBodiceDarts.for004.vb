@@ -1,4 +1,4 @@
-' modDrawBodiceDarts routines of modDrawBodiceDarts.vb that 004 also compile (linked): moved here as they stand.
+' modDrawBodiceDarts routines of modDrawBodiceDarts.vb that 004 also compile (linked).
 Imports System.Math
 
 Partial Module modDrawBodiceDarts

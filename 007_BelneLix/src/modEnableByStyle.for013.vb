@@ -1,4 +1,4 @@
-' modEnableByStyle routines of modEnableByStyle.vb that 013 also compile (linked): moved here as they stand.
+' modEnableByStyle routines of modEnableByStyle.vb that 013 also compile (linked).
 
 Partial Module modEnableByStyle
 

@@ -1,4 +1,4 @@
-' modFacings routines of modFacings.vb that 004, 013 also compile each (linked): moved here as they stand.
+' modFacings routines of modFacings.vb that 004, 013 also compile each (linked).
 Option Explicit On
 Imports System.Drawing
 

@@ -1,4 +1,4 @@
-' modPMKSummaryTables routines of modPMKSummaryTables.vb that 013 also compile (linked): moved here as they stand.
+' modPMKSummaryTables routines of modPMKSummaryTables.vb that 013 also compile (linked).
 Imports DevExpress.XtraRichEdit.API.Native
 
 Partial Module modPMKSummaryTables

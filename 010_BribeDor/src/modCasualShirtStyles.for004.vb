@@ -1,4 +1,4 @@
-' modCasualShirtStyles routines of modCasualShirtStyles.vb that 004 also compile (linked): moved here as they stand.
+' modCasualShirtStyles routines of modCasualShirtStyles.vb that 004 also compile (linked).
 
 Partial Module modCasualShirtStyles
 

@@ -1,4 +1,4 @@
-' modGarmentLengths routines of modGarmentLengths.vb that 004 also compile (linked): moved here as they stand.
+' modGarmentLengths routines of modGarmentLengths.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports CADEngineCameo.NET

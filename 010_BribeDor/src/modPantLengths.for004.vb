@@ -1,4 +1,4 @@
-' modPantLengths routines of modPantLengths.vb that 004 also compile (linked): moved here as they stand.
+' modPantLengths routines of modPantLengths.vb that 004 also compile (linked).
 
 Partial Module modPantLengths
 

@@ -1,4 +1,4 @@
-' modPockets routines of modPockets.vb that 004 also compile (linked): moved here as they stand.
+' modPockets routines of modPockets.vb that 004 also compile (linked).
 
 Partial Module modPockets
 

@@ -1,4 +1,4 @@
-' modTagTools routines of modTagTools.vb that 008 also compiles (linked): moved here as they stand.
+' modTagTools routines of modTagTools.vb that 008 also compiles (linked).
 Partial Module modTagTools
 
     ''' <summary>Saves the tool settings (tape measure, object properties) with the program settings.</summary>

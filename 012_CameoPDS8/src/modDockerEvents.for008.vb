@@ -1,4 +1,4 @@
-' modDockerEvents routines of modDockerEvents.vb that 008 also compiles (linked): moved here as they stand.
+' modDockerEvents routines of modDockerEvents.vb that 008 also compiles (linked).
 Partial Module modDockerEvents
 
     Friend Sub MitreEvent()

@@ -1,4 +1,4 @@
-' modPDSDefinitions names of modPDSDefinitions.vb that 008 also compiles (linked): moved here as they stand.
+' modPDSDefinitions names of modPDSDefinitions.vb that 008 also compiles (linked).
 Partial Module modPDSDefinitions
 
     Friend Enum enumUserTool

@@ -1,4 +1,4 @@
-' modUtilities routines of modUtilities.vb that 008 also compiles (linked): moved here as they stand.
+' modUtilities routines of modUtilities.vb that 008 also compiles (linked).
 Partial Module modUtilities
 
     Friend Function RoundNum(ByVal number As Double) As Double

@@ -1,4 +1,4 @@
-' modDraw routines of modDraw.vb that 004 and 007 also compile (linked): moved here as they stand.
+' modDraw routines of modDraw.vb that 004 and 007 also compile (linked).
 Imports CADEngine.NET
 
 Partial Module modDraw

@@ -1,4 +1,4 @@
-' modDrawHemShapes routines of modDrawHemShapes.vb that 007 also compile (linked): moved here as they stand.
+' modDrawHemShapes routines of modDrawHemShapes.vb that 007 also compile (linked).
 
 Partial Module modDrawHemShapes
 

@@ -1,4 +1,4 @@
-' modNecklineShapesFront routines of modNecklineShapesFront.vb that 007 also compile (linked): moved here as they stand.
+' modNecklineShapesFront routines of modNecklineShapesFront.vb that 007 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports CADEngineCameo.NET

@@ -1,4 +1,4 @@
-' modPMBSloperTables routines of modPMBSloperTables.vb that 004 also compile (linked): moved here as they stand.
+' modPMBSloperTables routines of modPMBSloperTables.vb that 004 also compile (linked).
 
 Partial Module modPMBSloperTables
 

@@ -1,5 +1,5 @@
 ' ResetFrontDartOption, ResetFrontNecklineOption and ResetBackNecklineOption of modResetComponentOptions.vb, the women's rules,
-' that 007 also compiles (linked; it takes the rest of its modResetComponentOptions from 005): moved here as they stand;
+' that 007 also compiles (linked; it takes the rest of its modResetComponentOptions from 005);
 ' 007's Single Breasted is its own 3.
 
 Partial Module modResetComponentOptions

@@ -1,4 +1,4 @@
-' modShawlCollars routines of modShawlCollars.vb that 004 also compile (linked): moved here as they stand.
+' modShawlCollars routines of modShawlCollars.vb that 004 also compile (linked).
 
 Partial Module modShawlCollars
 

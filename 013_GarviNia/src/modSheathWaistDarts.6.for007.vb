@@ -1,4 +1,4 @@
-' modSheathWaistDarts routines of modSheathWaistDarts.6.vb that 007 also compile (linked): moved here as they stand.
+' modSheathWaistDarts routines of modSheathWaistDarts.6.vb that 007 also compile (linked).
 Imports CADEngineCameo.NET
 
 Partial Module modSheathWaistDarts

@@ -1,4 +1,4 @@
-' modSleeves routines of modSleeves.19.vb that 004 also compile (linked): moved here as they stand.
+' modSleeves routines of modSleeves.19.vb that 004 also compile (linked).
 
 Partial Module modSleeves
 

@@ -1,4 +1,4 @@
-' modSleeves routines of modSleeves.3.vb that 004 also compile (linked): moved here as they stand.
+' modSleeves routines of modSleeves.3.vb that 004 also compile (linked).
 Option Strict Off
 Option Explicit On
 Imports System.Math

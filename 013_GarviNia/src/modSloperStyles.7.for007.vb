@@ -1,4 +1,4 @@
-' modSloperStyles routines of modSloperStyles.7.vb that 007 also compile (linked): moved here as they stand.
+' modSloperStyles routines of modSloperStyles.7.vb that 007 also compile (linked).
 
 Partial Module modSloperStyles
 
