@@ -331,7 +331,6 @@ Partial Module modLoadControls
       'Update the PantsHemline Array of radio buttons
       If HemBtns(udtStyle.PantsHemline) IsNot Nothing Then HemBtns(udtStyle.PantsHemline).Checked = True
 
-      ' Pants Hemline
       'Update the PantsLength Array of radio buttons
       If PantLengthBtns(udtStyle.PantLenOption) IsNot Nothing Then PantLengthBtns(udtStyle.PantLenOption).Checked = True
 
