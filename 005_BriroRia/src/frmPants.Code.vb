@@ -39,8 +39,7 @@ Partial Public Class frmPants
                 tbSloper.Glyph = My.Resources.HideSloper
             End If
         Catch ex As Exception
-            Dim st As String = Reflection.MethodBase.GetCurrentMethod().Name
-            GeneralError(st, ex)
+            GeneralError(Reflection.MethodBase.GetCurrentMethod().Name, ex)
         Finally
             Me.Cursor = Cursors.Default
             frmMain.Cursor = Cursors.Default
