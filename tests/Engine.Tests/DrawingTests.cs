@@ -95,5 +95,17 @@ namespace Engine.Tests
             Assert.Equal(3, xs.Count);
             Assert.True(xs[1] - xs[0] >= 1 && xs[2] - xs[1] >= 1, "the pieces stand at " + string.Join(", ", xs));
         }
+
+        [Fact]
+        public void ScrollBarsAskedForStayShown()
+        {
+            // a form shows the bars, then asks for them once more as it loads again
+            CAD.ShowScrollBars(true);
+            CAD.ShowScrollBars(true);
+            Assert.True(CAD.AutoScroll);
+            CAD.ShowScrollBars(false);
+            CAD.ShowScrollBars(false);
+            Assert.False(CAD.AutoScroll);
+        }
     }
 }

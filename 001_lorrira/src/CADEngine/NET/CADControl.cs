@@ -1793,7 +1793,7 @@ namespace CADEngine.NET
         }
         public void ShowScrollBars(bool Show)
         {
-            m_ShowScrollbars = !m_ShowScrollbars;
+            m_ShowScrollbars = Show;
             AutoScroll = m_ShowScrollbars;
             if (m_ShowScrollbars)
                 ResetScrollBars();
