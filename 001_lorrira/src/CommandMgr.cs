@@ -144,8 +144,8 @@ namespace lorrira
       this.Add(2246, "T2", "ToolTiltMinus");
       this.Add(2020, "BR", "ToolBreak");
       this.Add(2004, "AR", "ToolArc");
-      // "TR" is already registered as 2244 above, so name lookup returns 2244 and the empty tool
-      // name; this entry is reachable only by scanning the list.
+      // "TR" is already registered as 2244 above, so the id lookup returns 2244; the tool name
+      // lookup skips entries without a tool and finds this one.
       this.Add(2247, "TR", "ToolTrim");
       this.Add(2072, "XT", "ToolExtend");
       this.Add(2039, "CV", "ToolParabola");
@@ -190,8 +190,8 @@ namespace lorrira
       CR.m_ID = ID;
       CR.m_CmdName = CmdName;
       CR.m_ToolName = ToolName;
-      // Order matters: lookups take the first match, so appending never overrides an earlier entry
-      // with the same name.
+      // Order matters: lookups take the first match (the tool-name lookup the first with a tool), so
+      // appending never overrides an earlier match with the same name.
       m_CmdList.Add(CR); // Append to end.
     }
 
@@ -221,10 +221,8 @@ namespace lorrira
       String Result = "";
       foreach (CommandRec CR in m_CmdList)
       {
-        if (CR.m_CmdName.Equals(CmdName))
+        if (CR.m_CmdName.Equals(CmdName) && CR.m_ToolName != "")
         {
-          // Returns the empty string for commands added without a tool name, the same value as not
-          // found.
           return CR.m_ToolName;
         }
       }

@@ -66,6 +66,15 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void TypingTRStartsTheTrimTool()
+        {
+            var started = new List<int>();
+            CAD.ToolInit += (id, nested) => started.Add(id);
+            Type("TR");
+            Assert.Equal(new[] { Defines.CMD_TrimTool }, started);
+        }
+
+        [Fact]
         public void SnapsGiveTheMidPointAndTheFootOfThePerpendicular()
         {
             CAD.AddLine(0, 0, 10, 0);
