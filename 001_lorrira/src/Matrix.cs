@@ -117,8 +117,7 @@ namespace lorrira
 			// identity matrix, not an error.
 			if(Math.Abs(d) > 1e-15)
 			{
-				// The adjoint is a new matrix, so the in-place division below leaves the argument
-				// m untouched.
+				// The division returns a new matrix, so the argument m is left untouched.
 				M = m.Adjoint() / d;
 			}
 
@@ -133,11 +132,12 @@ namespace lorrira
 		public static Matrix operator / (Matrix M, double d)
 		{
 			Matrix	S = new Matrix();
-			// S is an alias of M, not a copy: the division changes the caller's matrix and the new
-			// Matrix above is discarded.
-			S = M;
+			// S takes a copy of M's rows, so the division leaves the caller's matrix untouched.
+			for (int i = 0; i < 4; i++)
+				S.m[i] = (double[])M.m[i].Clone();
+			S.identity = M.identity;
 
-			// Dividing by a value at or below 1e-15 is skipped, and M comes back unscaled.
+			// Dividing by a value at or below 1e-15 is skipped, and a copy of M comes back unscaled.
 			if(Math.Abs(d) > 1e-15)
 			{
 				S.m[0][0] /= d;

@@ -50,5 +50,15 @@ namespace Engine.Tests
             Assert.Equal(3, a.x, 6);
             Assert.Equal(4, System.Math.Abs(a.y), 6);
         }
+
+        [Fact]
+        public void ScalingAMatrixLeavesTheMatrixScaled()
+        {
+            Matrix m = new Matrix();
+            m.ConcatScale(4, 4);
+            Matrix half = m / 2;
+            Assert.Equal(2.0, half.m[0][0], 6);
+            Assert.Equal(4.0, m.m[0][0], 6);
+        }
     }
 }
