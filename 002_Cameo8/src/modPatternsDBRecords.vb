@@ -290,7 +290,7 @@ Module modPatternsDBRecords
          DBCommand.Parameters.AddWithValue("@StyleNum", If(udtStyle.StyleNum, ""))
 
          ' Create the SQL statement to update rulesdone flag
-         sSQLCommand = "UPDATE Styles SET RulesDone = " & giChangeTagsDone & "WHERE " & "StyleNum = @StyleNum AND " & "BodyType = " & udtGlobal.BodyType
+         sSQLCommand = "UPDATE Styles SET RulesDone = " & udtPatterns.RulesDone & "WHERE " & "StyleNum = @StyleNum AND " & "BodyType = " & udtGlobal.BodyType
 
          DBCommand.CommandText = sSQLCommand
          DBCommand.ExecuteNonQuery()
