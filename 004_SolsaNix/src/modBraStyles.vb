@@ -327,7 +327,8 @@ Module modBraStyles
             End Select
 
             '- Lower Cup Pattern
-            Select Case udtStyle.BraCupSeam
+            ' The nursing upper cup is cut across whatever the seam, so its lower cup is too.
+            Select Case If(udtStyle.NursingStyle, 1, udtStyle.BraCupSeam)
                 Case 2
                     DrawBraLowerCupDiagonal()
                 Case Else

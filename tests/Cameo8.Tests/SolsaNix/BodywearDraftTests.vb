@@ -147,6 +147,34 @@ Namespace Global.SolsaNix.Tests
             Assert.True(gActiveCAD.GetLayerHasData(105))
         End Sub
 
+        ''' <summary>An option of the Foundations screen as a user's click picks it.</summary>
+        Private Shared Sub PickOption(ByVal opt As DevExpress.XtraEditors.CheckEdit)
+            Assert.True(opt.Enabled, opt.Name & " is disabled")
+            opt.Checked = True
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(opt, {EventArgs.Empty})
+            Application.DoEvents()
+        End Sub
+
+        ''' <summary>The nursing upper cup is cut across, so on the diagonal seam its lower cup is the one cut across too.</summary>
+        <Fact>
+        Public Sub NursingBra_OnTheDiagonalSeamDraftsTheLowerCupOfItsUpperCup()
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
+            PickOption(frm.optUpperCup2)
+            frm.chkNursing.Checked = True
+            Application.DoEvents()
+            Dim sLowerCup As String = LayerShapes(102)
+            PickOption(frm.optBraSeam2)
+            PickOption(frm.optUpperCup2)
+            Assert.True(frm.chkNursing.Enabled)
+            frm.chkNursing.Checked = True
+            Application.DoEvents()
+            Assert.Equal(2, udtStyle.BraCupSeam)
+            Assert.Equal(sLowerCup, LayerShapes(102))
+            frm.chkNursing.Checked = False
+        End Sub
+
     End Class
 
 End Namespace
