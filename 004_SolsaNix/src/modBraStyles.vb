@@ -1011,6 +1011,7 @@ Module modBraStyles
         AddLineBP(P7, P9)
         Locate(FUDartPoint, CFUpperMid, dpBust, MidBustCurve)
 
+        dBraCupSeamLen = LENGTHOFARC(CFUpperMid, MidBustCurve, UFSSMid)
         AddArcBP(CFUpperMid, MidBustCurve, UFSSMid)
 
         '****Draw Seam Marking Dogs (2)******
@@ -1122,7 +1123,8 @@ Module modBraStyles
 
         Locate(FUDartPoint, CFLowerMid, dpBust, MidRtBustCurve) 'get RtBP
         ' Slides CFLowerMid along the seam arc so this seam's length equals dBraCupSeamLen, the
-        ' upper cup seam length saved in DrawBraUpperCup. The two cups then sew edge to edge.
+        ' upper cup seam length saved in DrawBraUpperCup or DrawBraUpperCupNursingStyle. The two
+        ' cups then sew edge to edge.
         LocatePtArc(LFSSMid, MidRtBustCurve, CFLowerMid, dBraCupSeamLen, CFLowerMid)
         AddArcBP(LFSSMid, MidRtBustCurve, CFLowerMid)
         CircleMarking(CFLowerMid)

@@ -155,6 +155,25 @@ Namespace Global.SolsaNix.Tests
             Application.DoEvents()
         End Sub
 
+        ''' <summary>The nursing bra's lower cup takes the seam of the cup shape drafted now, as the bra without nursing does (its lines and arcs; the texts left out).</summary>
+        <Fact>
+        Public Sub NursingBra_LowerCupFitsTheCupShapePickedLast()
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
+            BodywearStart.PickStyle("Underwire Bra")
+            Dim frm As frmFoundation = My.MyProject.Forms.frmFoundation
+            Dim LowerCupLines = Function() String.Join(";", LayerShapes(102).Split(";"c).Where(Function(s) Not s.StartsWith("7:")))
+            PickOption(frm.optUpperCup2)
+            PickOption(frm.optBraShape4)
+            Dim sLowerCup As String = LowerCupLines()
+            PickOption(frm.optBraShape0)
+            Assert.True(frm.chkNursing.Enabled)
+            frm.chkNursing.Checked = True
+            Application.DoEvents()
+            PickOption(frm.optBraShape4)
+            Assert.Equal(sLowerCup, LowerCupLines())
+            frm.chkNursing.Checked = False
+        End Sub
+
         ''' <summary>The nursing upper cup is cut across, so on the diagonal seam its lower cup is the one cut across too.</summary>
         <Fact>
         Public Sub NursingBra_OnTheDiagonalSeamDraftsTheLowerCupOfItsUpperCup()
