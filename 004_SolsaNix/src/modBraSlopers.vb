@@ -680,7 +680,10 @@ Module modBraSlopers
 
             CurveLength4 = CurveLength1 + CurveLength2 + CurveLength3 + udtSetting.BraCfHeight
             If CurveLength4 - udtMeas.BustCurve < 0.25 Then
-
+                UFSSMid.X = FSSMid.X
+                UFSSMid.Y = FSSMid.Y
+                LFSSMid.X = FSSMid.X
+                LFSSMid.Y = FSSMid.Y
             ElseIf CurveLength4 - udtMeas.BustCurve >= 0.25 Then
                 'this is an adjustment for the bust curve
                 CurveAdj = (CurveLength4 - udtMeas.BustCurve) / 6
