@@ -1358,14 +1358,11 @@ Friend Sub SheathArmscyePrincessFront()
 
         Call DrawLowerBackArmhole(ArmscyeTop, BArmDepth)
 
-        ' With WaistFit 3, BSideWaist becomes BArmDepth itself and no bodice side line is drawn.
-        ' The skirt call then gets that point as its side waist.
+        ' With WaistFit 3, BSideWaist takes BArmDepth's X, so the side seam is vertical.
         If udtStyle.WaistFit = 3 Then
             BSideWaist.X = BArmDepth.X
-            BSideWaist.Y = BArmDepth.Y
-        Else
-            Call AddLineBP(BArmDepth, BSideWaist)
         End If
+        Call AddLineBP(BArmDepth, BSideWaist)
 
         dpP0.X = BArmDepth.X - 2
         dpP0.Y = BArmDepth.Y - 2

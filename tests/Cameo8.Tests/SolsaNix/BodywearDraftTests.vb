@@ -194,6 +194,37 @@ Namespace Global.SolsaNix.Tests
             frm.chkNursing.Checked = False
         End Sub
 
+        ''' <summary>
+        ''' The princess panel back of an unfitted, flared top: the side back's side seam runs straight down
+        ''' from the armhole to the waist, and the skirt flares from there.
+        ''' </summary>
+        <Fact>
+        Public Sub PrincessPanelBack_AnUnfittedFlaredSideBackFlaresFromTheWaist()
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
+            BodywearStart.PickStyle("Classic")
+            udtStyle.BDarts = 4
+            udtStyleText.BDarts = UBDartBtns(4).Text
+            SetStyleOptions("BDarts")
+            udtStyle.HemlineSweep = 2
+            SetStyleOptions("HemSweep")
+            udtStyle.WaistFit = 3
+            udtStyleText.WaistFit = WaistFitBtns(3).Text
+            SetStyleOptions("WaistFit")
+            Application.DoEvents()
+            Dim bSideSeam As Boolean = False
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = LayerBackSideSideStyle AndAlso gActiveCAD.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetEntityExtents(lHandle, x0, y0, x1, y1)
+                    If Math.Abs(x1 - x0) < 0.01 AndAlso Math.Abs(y1 - y0 - gdpBArmDepth.Y) < 0.01 Then bSideSeam = True
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(bSideSeam, "the side back has no side seam from the armhole to the waist")
+        End Sub
+
     End Class
 
 End Namespace
