@@ -136,7 +136,7 @@ Module modClosuresNavigation
                     Select Case udtStyle.ULength
                         Case 1, 2
                             udtStyle.LClosure = 3
-                            udtStyleText.LClosure = "Back Button"
+                            udtStyleText.LClosure = "Back Zipper"
                     End Select
 
                 Case 1, 5

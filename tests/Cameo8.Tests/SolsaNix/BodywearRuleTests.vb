@@ -78,6 +78,25 @@ Namespace Global.SolsaNix.Tests
             Assert.True(BClosureBtns(udtStyle.BClosure).Checked)
         End Sub
 
+        ''' <summary>
+        ''' A back placket on a top with a waistline carries a back opening into the skirt: the lower
+        ''' closure's name is the one its number's button on the pants screen shows.
+        ''' </summary>
+        <Fact>
+        Public Sub Closures_ABackPlacketGivesTheSkirtTheBackClosureItsNumberNames()
+            BodywearStart.OpenGarmentType(PANTS)
+            Dim sBackOpening As String = LClosureBtns(3).Text
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
+            BodywearStart.PickStyle("Classic")
+            udtStyle.ULength = 1
+            udtStyle.BClosure = 3
+            udtStyleText.BClosure = BClosureBtns(3).Text
+            SetStyleOptions("BClosure")
+            Application.DoEvents()
+            Assert.Equal(3, udtStyle.LClosure)
+            Assert.Equal(sBackOpening, udtStyleText.LClosure)
+        End Sub
+
         ''' <summary>A closure the waist allows stays when the closures are offered again; a fitted waist moves only "No Closure" to the back zipper.</summary>
         <Fact>
         Public Sub Closures_APantClosureTheWaistAllowsStays()
