@@ -386,10 +386,10 @@ Module modArmholeCalculations
 
     End Sub
 
-    Friend Sub GetFrontLowerArmholePoint(ByVal ArmscyeTop As Point2d, ByVal FArmDepth As Point2d, ByRef LArmMid As Point2d)
+    Friend Sub GetFrontLowerArmholePoint(ByVal ArmscyeTop As Point2d, ByRef FArmDepth As Point2d, ByRef LArmMid As Point2d)
 
-        ' This receives ArmscyeBottom from the front. FArmDepth is ByVal here, so the adjusted
-        ' depth point never reaches the caller.
+        ' This receives ArmscyeBottom from the front. The tummy adjustment turns FArmDepth about
+        ' it, and the caller's depth point, where the lower curve ends, turns with it.
         If udtSetting.TummyAdj > 0 Then
             dpP0.X = ArmscyeTop.X
             dpP0.Y = -udtSetting.FinLength

@@ -222,6 +222,26 @@ Namespace Global.DrameTo.Tests
             Assert.Empty(FitStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The men's Shirt with a Tummy Adjustment: the front's armhole depth swings out about the armhole's top, and the
+        ''' lower armhole ends there, where the side seam starts, so the front stays one closed piece.
+        ''' </summary>
+        <Fact>
+        Public Sub MenShirt_TummyAdjustmentSwingsTheFrontArmholeDepthOut()
+            Dim frm = CType(FitStart.OpenSloperScreen(eBodyType.Men), frmMSlopers)
+            Try
+                FitStart.PickStyle("Shirt")
+                Dim dpPlain As Point2d = gdpFArmDepth
+                frm.cmbTummyAdj.SelectedIndex = frm.cmbTummyAdj.Properties.Items.IndexOf(2.0)
+                Assert.Equal(2.0, udtSetting.TummyAdj)
+                Assert.True(gdpFArmDepth.X < dpPlain.X - 0.05, "depth X " & gdpFArmDepth.X & ", without the adjustment " & dpPlain.X)
+                AssertClosedPieces(gActiveCAD, "men's Shirt with a tummy adjustment", 0)
+                Assert.Empty(FitStart.Boxes)
+            Finally
+                frm.cmbTummyAdj.SelectedIndex = 0
+            End Try
+        End Sub
+
         ''' <summary>Slacks: the back, whose waist darts 005's routines draw on their layer 112, takes its seam allowance as the front does.</summary>
         <Fact>
         Public Sub Slacks_FrontAndBackTakeTheirSeamAllowance()
