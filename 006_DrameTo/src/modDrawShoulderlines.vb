@@ -48,7 +48,7 @@ Module modDrawShoulderlines
                 'Calculating Backline dart legs.
                 CalcBackShoulderDarts()
 
-                ' With back neckline 4 or 15 a straight line is drawn even when the back shoulder
+                ' With front neckline 4 or 15 a straight line is drawn even when the back shoulder
                 ' dart flag is set.
                 If Not (gbBackShoulderDart) Or (udtStyle.FNeckline = 4) Or (udtStyle.FNeckline = 15) Then
                     AddLineBP(NeckPt, ShoulderPt)
