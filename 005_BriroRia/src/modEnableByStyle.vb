@@ -18,9 +18,9 @@ Module modEnableByStyle
 
         Try
 
-            ' Every call restarts the armhole drop from the default before the style rules run. A
-            ' drop typed earlier carries into the new style only if a case below sets it again.
-            udtSetting.ArmDropSetting = udtDefault.ArmDrop
+            ' Every fresh selection restarts the armhole drop from the default before the style
+            ' rules run; a saved style being loaded keeps its own drop.
+            If gbLoadStyle = False Then udtSetting.ArmDropSetting = udtDefault.ArmDrop
 
             Select Case udtStyleText.UStyle
 

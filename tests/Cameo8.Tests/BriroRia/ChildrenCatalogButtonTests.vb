@@ -89,6 +89,26 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         <Fact>
+        Public Sub Catalog_OpenedStyleKeepsItsSavedArmholeDrop()
+            ChildrenStart.OpenFromWelcome("btnBlouses")
+            Dim dDrop As Double = udtDefault.ArmDrop + 0.5
+            udtSetting.ArmDropSetting = dDrop
+            ChildrenStart.SaveTestStyle("Kids_Drop_Top")
+            Try
+                udtSetting.ArmDropSetting = udtDefault.ArmDrop
+                OpenCatalog().GetOpenStyleName("Kids_Drop_Top", 2)
+                Application.DoEvents()
+                CatalogOpenBtn()
+                Application.DoEvents()
+                Assert.Equal(dDrop, udtSetting.ArmDropSetting)
+                Assert.Equal(RoundNum(dDrop * udtGlobal.dUnits).ToString, cmbArmhole.Text)
+            Finally
+                udtStyle.StyleName = "Kids_Drop_Top"
+                DeleteStyleRecord()
+            End Try
+        End Sub
+
+        <Fact>
         Public Sub Catalog_PrintSummaryAndReprintAreRefusedInEvaluation()
             OpenCatalog()
             ChildrenStart.Boxes.Clear()
