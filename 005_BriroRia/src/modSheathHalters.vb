@@ -349,6 +349,7 @@ Module modSheathHalters
 
             Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
             LegLength = LINELENGTH(FUDartPoint, ArmscyeTop)
+            LinePt(FUDartPoint, ArmscyeTop, LegLength, 0, ArmscyeBottom)
             LegLength = LINELENGTH(FUDartPoint, LArmMid)
             LegLength = LINELENGTH(FUDartPoint, FArmDepth)
 
