@@ -35,9 +35,9 @@ Partial Module modPantLengths
             Inseam.Y = P0.Y
             Ss.X = Inseam.X - FHem
             Ss.Y = Inseam.Y
-            ' Same point as dpP1 above, so the stored side seam length runs from the knee to the
-            ' hem.
-            dpP0.X = -(FHip - FGrain - FHem / 2 - udtSetting.KneeCir)
+            ' The side seam's knee point, the first dpP0 above, so the stored side seam length runs
+            ' from the knee to the hem.
+            dpP0.X = -(FHip - FGrain + FHem / 2 + udtSetting.KneeCir)
             dpP0.Y = -udtSetting.KneeDepth
             gdPantSsLength = LINELENGTH(dpP0, Ss)
         Else
