@@ -2817,7 +2817,7 @@ Module modPantLengths
             Inseam.Y = P0.Y
             Ss.X = Inseam.X - FHem
             Ss.Y = Inseam.Y
-            dpP0.X = -(FHip - FGrain - FHem / 2 - udtSetting.KneeCir)
+            dpP0.X = -(FHip - FGrain + FHem / 2 + udtSetting.KneeCir)
             dpP0.Y = -udtSetting.KneeDepth
             ' The sideseam length is measured from the knee sideseam point to Ss.
             gdPantSsLength = LINELENGTH(dpP0, Ss)
