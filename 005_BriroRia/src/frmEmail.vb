@@ -141,7 +141,7 @@ Public Class frmEmail
                 ' server answers or fails.
                 Dim SmtpServer As New SmtpClient("mail.supportdesk.example")
                 SmtpServer.EnableSsl = True
-                SmtpServer.Credentials = New System.Net.NetworkCredential("SMTP_USERNAME", "SMTP_PASSWORD")
+                ' The server's login comes from the mailSettings of the program's .config file.
                 With SmtpServer
                     .Send(Mail)
                 End With
@@ -219,7 +219,7 @@ Public Class frmEmail
                 End If
                 Using SmtpServer As New SmtpClient("mail.supportdesk.example")
                 SmtpServer.EnableSsl = True
-                SmtpServer.Credentials = New System.Net.NetworkCredential("SMTP_USERNAME", "SMTP_PASSWORD")
+                ' The server's login comes from the mailSettings of the program's .config file.
                 With SmtpServer
                     .Send(Mail)
                 End With
