@@ -343,7 +343,8 @@ Partial Module modVELSANIAControlArrays
             CrotchCutBtns(1) = frmJumpsuits.optPantCut1
             CrotchCutBtns(2) = frmJumpsuits.optPantCut2
             CrotchCutBtns(3) = frmJumpsuits.optPantCut3
-            CrotchCutBtns(4) = frmJumpsuits.optPStyle4
+            ' The screen offers three crotch cuts, so slot 4 (Culotte Cut) holds no button.
+            CrotchCutBtns(4) = Nothing
 
             chkPantGusset = frmJumpsuits.chkPantGusset
 

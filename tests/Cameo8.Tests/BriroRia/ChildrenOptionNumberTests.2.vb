@@ -123,6 +123,22 @@ Namespace Global.BriroRia.Tests
             Next
         End Sub
 
+        ''' <summary>A Culotte Cut crotch default (4, which the jumpsuit screen has no button for) leaves its pant style buttons as they are.</summary>
+        <Fact>
+        Public Sub Jumpsuits_ACulotteCutDefaultLeavesThePantStyleAsItIs()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnJumpsuits"), frmJumpsuits)
+            Try
+                Assert.True(frm.optPStyle1.Checked)
+                udtDefault.PantCrotchCut = 4
+                LoadJumpsuitComboBoxes()
+                Assert.False(frm.optPStyle4.Checked, "the Culottes style button was ticked")
+                Assert.True(frm.optPStyle1.Checked)
+            Finally
+                udtDefault.PantCrotchCut = 1
+                CloseGarmentForms()
+            End Try
+        End Sub
+
         ''' <summary>The Jumpsuits' Pleats and Casing hem buttons give their own hemline numbers (11 and 14).</summary>
         <Fact>
         Public Sub Jumpsuits_PleatsAndCasingHemsGiveTheirOwnNumbers()
