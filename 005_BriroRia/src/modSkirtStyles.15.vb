@@ -266,7 +266,7 @@ Partial Module modSkirtStyles
 
             dpP0.X = T2.X
             dpP0.Y = T2.Y - 3
-            gsPieceName = "Section 6"
+            gsPieceName = "Section 5"
             Call modText.DrawText(dpP0, 113)
 
             dpP0.X = T3.X + 1
