@@ -613,7 +613,7 @@ Module modSkirtsKnits
             DrawText(dpP0, lFSSFrontLeft)
             dpP0.X = DpFNPoint.X
             dpP0.Y = DpFNPoint.Y - 3
-            gsPieceName = "Section 6"
+            gsPieceName = "Section 5"
             DrawText(dpP0, lSSSkirtBack)
             dpP0.X = DpFNHemPoint.X + 1
             dpP0.Y = DpFNHemPoint.Y + 1

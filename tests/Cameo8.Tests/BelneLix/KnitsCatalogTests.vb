@@ -96,6 +96,28 @@ Namespace Global.BelneLix.Tests
             Application.DoEvents()
         End Sub
 
+        ' The Knit Puzzle Skirt names each of its six sections once (the two back sections were both Section 6 and none Section 5)
+        <Fact>
+        Public Sub Catalogue_ThePuzzleSkirtNamesEachSectionOnce()
+            KnitsStart.OpenCatalogue()
+            My.MyProject.Forms.frmCatalog.GetOpenStyleName("Knit Puzzle Skirt", 8)
+            Application.DoEvents()
+            CatalogOpenBtn()
+            Application.DoEvents()
+            Assert.Equal("Puzzle", udtStyleText.LStyle)
+            Dim sTexts As New List(Of String)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetKind(lHandle) = 7 Then sTexts.Add(gActiveCAD.GetTextString(lHandle))
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            For i As Integer = 1 To 6
+                Dim sSection As String = "Pattern: Section " & i
+                Assert.True(sTexts.Where(Function(t) t = sSection).Count() = 1, sSection & " in " & String.Join(" | ", sTexts))
+            Next
+        End Sub
+
         ' The shipped knit samples open from the catalogue drafted as their names say (the pocket lists'
         ' fill during the load was taken for a pocket pick and the Cowl, with no text row, opened as the Classic)
         <Fact>
