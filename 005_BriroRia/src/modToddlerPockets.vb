@@ -816,7 +816,9 @@ Module modToddlerPockets
 
         dpP0.X = FSideHip.X + 0.125
         dpP0.Y = FSideHip.Y - 2
-        AddArcBP(dpP0, MidPocketHem, RPocketBottom)
+        dpP1.X = dpP0.X + 0.25
+        dpP1.Y = dpP0.Y
+        AddArcBP(dpP0, dpP1, RPocketBottom)
 
         AddLineBP(RPocketWaist, RPocketBottom)
         AddLineBP(FSideWaist, RPocketWaist)
