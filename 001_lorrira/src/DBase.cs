@@ -1539,12 +1539,15 @@ namespace lorrira
             }
             m_PixelSearchTolerance = PixelTol;
             Boolean retval = false;
-            // If nothing was found, mindist is still MaxValue when it is converted to pixels here,
-            // and FoundPoint is left at p.
-            int pixels = m_Pipeline.WorldToScreen(mindist);
-            if (pixels < m_PixelSearchTolerance)
+            // If nothing was found, mindist is still MaxValue and no pixel conversion is done, so
+            // the search fails and FoundPoint is left at p.
+            if (mindist < double.MaxValue)
             {
-                retval = true;
+                int pixels = m_Pipeline.WorldToScreen(mindist);
+                if (pixels < m_PixelSearchTolerance)
+                {
+                    retval = true;
+                }
             }
             m_EntList.m_CurrentIndex = save;
             return retval;

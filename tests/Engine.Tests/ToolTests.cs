@@ -111,6 +111,29 @@ namespace Engine.Tests
             Assert.Equal(Defines.CMD_LineTool, CAD.IsTool());
         }
 
+        /// <summary>
+        /// Right-clicks at a screen point, as the mouse reaches the control.
+        /// </summary>
+        private void RightClick(Point2D world)
+        {
+            System.Drawing.Point sp = CAD.m_DB.m_Pipeline.WorldToScreen(world);
+            foreach (string handler in new[] { "OnMouseDown", "OnMouseUp" })
+                typeof(CADControl).GetMethod(handler, System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)
+                    .Invoke(CAD, new object[] { new MouseEventArgs(MouseButtons.Right, 1, sp.X, sp.Y, 0) });
+        }
+
+        [Fact]
+        public void RightClickWithNoPointToSnapToGivesTheToolNoPoint()
+        {
+            // a right click snaps to the nearest point of the drawing; on an empty drawing there
+            // is none, so the line tool is given no points and still waits for its start
+            CAD.LineTool();
+            RightClick(new Point2D(3, 5));
+            RightClick(new Point2D(8, 1));
+            Assert.Empty(Handles(CAD));
+            Assert.Equal(Defines.CMD_LineTool, CAD.IsTool());
+        }
+
         [Fact]
         public void TiltTurnsTheSelectionOneDegreeAboutItsCentre()
         {
