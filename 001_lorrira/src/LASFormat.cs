@@ -312,6 +312,11 @@ namespace lorrira
 
             // Create Entity
             pe = NewEntityFromKind(Kind);
+            // A kind with no entity here is still read, into a point that is then dropped, so the
+            // records after it stay in step.
+            bool bKnownKind = (pe != null);
+            if (!bKnownKind)
+                pe = new PointObject2D();
 
             // Color
             nTempColor = binReader.ReadInt16();
@@ -398,7 +403,7 @@ namespace lorrira
                 pe.ReadLASEntityData(ref binReader, VarDataCount);
             }
 
-            return pe;
+            return bKnownKind ? pe : null;
         }
 
         /// <summary>
@@ -756,6 +761,8 @@ namespace lorrira
                                     for (int j = 0; j < PrimCount; j++)
                                     {
                                         Entity e = LoadLASEntity(ref binReader);
+                                        if (e == null)
+                                            continue;
 
                                         // Inserts inside a definition can refer only to
                                         // definitions renamed earlier in the file, since NameArray
@@ -779,6 +786,8 @@ namespace lorrira
                             for (int i = 0; i < PrimCount2; i++)
                             {
                                 Entity e = LoadLASEntity(ref binReader);
+                                if (e == null)
+                                    continue;
                                 if (e.GetKind() == INSERT2D)
                                 {
                                     Insert2D  e2 = (Insert2D)e;

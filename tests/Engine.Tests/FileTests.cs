@@ -69,6 +69,39 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void LasFileWithAKindTheEngineDoesNotDrawLoadsTheRest()
+        {
+            CAD.AddLine(0, 0, 4, 0);
+            CAD.AddCircle(10, 10, 13, 14);
+            string file = Path.Combine(Dir, "knit.las");
+            Assert.True(CAD.SaveLAS(file));
+            // the first entity record (after the two ids and the definition and entity counts)
+            // is of the knit kind, as an older program wrote it
+            byte[] bytes = File.ReadAllBytes(file);
+            bytes[16] = (byte)Entity.KIND_KNIT;
+            File.WriteAllBytes(file, bytes);
+
+            // the user answers the boxes the load shows
+            int boxes = 0;
+            var answer = new System.Windows.Forms.Timer { Interval = 200 };
+            answer.Tick += (s, e) =>
+            {
+                foreach (System.Windows.Forms.Form f in System.Windows.Forms.Application.OpenForms)
+                    if (f.Modal) { boxes++; f.Close(); break; }
+            };
+            answer.Start();
+            var loaded = NewControl();
+            bool ok = loaded.LoadLAS(file);
+            answer.Dispose();
+
+            Assert.True(ok);
+            Assert.Equal(1, boxes);
+            var h = Handles(loaded);
+            Assert.Single(h);
+            Assert.Equal(Entity.KIND_CIRCLE, loaded.GetKind(h[0]));
+        }
+
+        [Fact]
         public void DxfNumbersAreWrittenWithAPointUnderACommaCulture()
         {
             CultureInfo culture = Thread.CurrentThread.CurrentCulture;
