@@ -437,7 +437,7 @@ namespace lorrira
             // The entity count before loading marks where the new entities start in m_EntList.
             int nStartIndex = DB.GetCount();
             var FMap = new HashSet<string>();
-            bool success = LoadLAS(ref DB, fileName, false);
+            bool success = Path.GetExtension(fileName).ToLower() == ".dxf" ? DXFRead.LoadDXF(ref DB, fileName) : LoadLAS(ref DB, fileName, false);
             if (success)
             {
                 EntList ents = DB.m_EntList;

@@ -192,6 +192,60 @@ Public Class PatternDesignHomeAndDraftingTests
         IO.Directory.Delete(sDir, True)
     End Sub
 
+    ' Behind the evaluation check: Merge adds the DXF drawing picked in frmOpen beside the
+    ' drawing on the drafting screen (the file is listed and previewed as DXF)
+    <Fact>
+    Public Sub MergeAddsTheDxfPickedInFrmOpenBesideTheDrawing()
+        Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "p012_merge_" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(sDir)
+        Dim lines As New CADEngine.NET.CADControl()
+        lines.AddLine(0, 0, 4, 0) : lines.AddLine(4, 0, 4, 3) : lines.AddLine(4, 3, 0, 0)
+        Assert.True(lines.SaveDXF(IO.Path.Combine(sDir, "p012_merge.dxf")))
+        Dim frm = Drafting()
+        Dim n As Integer = Count(frm.CAD1)
+        Dim xUR As Double = Double.MinValue
+        Dim lHandle As Long
+        If frm.CAD1.FirstValid(lHandle) Then
+            Do
+                Dim xLL, yLL, xR, yUR As Double
+                frm.CAD1.GetEntityExtents(lHandle, xLL, yLL, xR, yUR)
+                xUR = Math.Max(xUR, xR)
+            Loop While frm.CAD1.NextValid(lHandle)
+        End If
+        Dim sListed As String = ""
+        CameoPDS8.modGlobals.gbRetailMode = True
+        Try
+            Scripted(Sub() Tool(2084),
+                     Sub(f As Form)
+                         Dim dlg = TryCast(f, CameoPDS8.frmOpen)
+                         If dlg Is Nothing Then f.Close() : Exit Sub
+                         Try
+                             Dim node = dlg.tvOpenFiles.Nodes.Cast(Of TreeNode).First(Function(nd) nd.Text = "Computer")
+                             For Each sName As String In {"/"}.Concat(sDir.Trim("/"c).Split("/"c))
+                                 dlg.tvOpenFiles.SelectedNode = node.Nodes.Cast(Of TreeNode).First(Function(nd) nd.Text = sName)
+                                 node = dlg.tvOpenFiles.SelectedNode
+                             Next
+                             sListed = String.Join(",", dlg.lvwFiles.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                             dlg.lvwFiles.Items(0).Selected = True
+                             dlg.btnOpen.PerformClick()
+                         Finally
+                             If Not dlg.IsDisposed AndAlso dlg.Visible Then dlg.btnCancel.PerformClick()
+                         End Try
+                     End Sub)
+            Application.DoEvents()
+        Finally
+            CameoPDS8.modGlobals.gbRetailMode = False
+        End Try
+        Assert.Equal("p012_merge.dxf", sListed)
+        Assert.Equal(n + 3, Count(frm.CAD1))
+        ' the three lines are placed right of what was drawn
+        frm.CAD1.Last(lHandle)
+        Dim x, y As Double
+        frm.CAD1.GetPoint(lHandle, 0, x, y)
+        Assert.True(x > xUR)
+        IO.Directory.Delete(sDir, True)
+    End Sub
+
     ' Draw: Line and Rectangle take their points and add objects; Undo takes the last back
     <Fact>
     Public Sub DrawToolsAddObjectsAndUndo()

@@ -2998,12 +2998,12 @@ namespace CADEngine.NET
             LoadFile(fileName);
         }
         /// <summary>
-        /// Only LAS files are merged, placed at the given point. Other files are ignored.
+        /// LAS and .dxf files are merged, placed at the given point. Other files are ignored.
         /// </summary>
         public void MergeDXFWithPoint(string fileName, double x, double y)
         {
             Point2D P = new Point2D(x, y);
-            if (Path.GetExtension(fileName).ToLower() == ".las" || LASFormat.IsLAS(fileName))
+            if (Path.GetExtension(fileName).ToLower() == ".las" || Path.GetExtension(fileName).ToLower() == ".dxf" || LASFormat.IsLAS(fileName))
             {
                 LASFormat.LoadLASWithPoint(ref m_DB, fileName, P);
             }
