@@ -1586,17 +1586,17 @@ Friend Module modPDSHelp
                 EndNumberedListRowHTML(sBodyText)
 
             Case "Square Line (SQ)"
-                sImage = sImagePath & "PDS\Tools\specification.png"
+                sImage = sImagePath & "PDS\Tools\squareline.png"
                 sCaption = sHelpItem
 
-                InsertHelpRow("Specification (SK) is used to measure and add dimensions to objects.", sBodyText)
+                InsertHelpRow("Square Line (SQ) draws a line perpendicular to an existing line or arc at the end point selected.", sBodyText)
 
                 CreateNumberedListRowHTML(True, sColSpan, sBodyText)
-                AppendNumberedListItemHTML("Choose Specification (SK) from the Create menu.", sBodyText)
-                AppendNumberedListItemHTML("SNAP to one end point of the object and SNAP to the other end point of the object.", sBodyText)
-                AppendNumberedListItemHTML("Change the measurement text, if desired.", sBodyText)
-                AppendNumberedListItemHTML("Enter the desired text height.", sBodyText)
-                AppendNumberedListItemHTML("Press Apply to add the specification.", sBodyText)
+                AppendNumberedListItemHTML("Select the line or arc to square.", sBodyText)
+                AppendNumberedListItemHTML("Choose Square Line (SQ).", sBodyText)
+                AppendNumberedListItemHTML("SNAP to the end point of the line from which to square the new line.  Enter the length of the squared line from the point selected in step 2.", sBodyText)
+                AppendNumberedListItemHTML("Press the Apply button to draw the squared line.", sBodyText)
+                AppendNumberedListItemHTML("Press the Flip button to change the direction of the squared line, if necessary.", sBodyText)
                 EndNumberedListRowHTML(sBodyText)
 
             Case "Stretch (ST)"

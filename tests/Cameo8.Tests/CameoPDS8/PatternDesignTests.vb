@@ -235,4 +235,22 @@ Public Class PatternDesignTests
         Assert.Equal("Shirts", CameoPDS8.modUtilities.FileNodes(2))
     End Sub
 
+    ' Help, Index tab: the Square Line (SQ) topic opens its own page, not the Specification (SK) one
+    <Fact>
+    Public Sub HelpIndexSquareLineShowsItsOwnPage()
+        CameoPDS8.modStructures.udtGlobal.CameoModule = CameoPDS8.modPDSDefinitions.CameoModule.Cameo
+        CameoPDS8.My.MyProject.Forms.frmHelp = Nothing
+        Dim frm = CameoPDS8.My.MyProject.Forms.frmHelp
+        frm.Show()
+        frm.tabAll.SelectedTabPage = frm.tabAll.TabPages(2)
+        System.Windows.Forms.Application.DoEvents()
+        Dim node = frm.tvIndex.Nodes.Cast(Of System.Windows.Forms.TreeNode)().SelectMany(Function(n) n.Nodes.Cast(Of System.Windows.Forms.TreeNode)()).First(Function(n) n.Text.Trim() = "Square Line (SQ)")
+        frm.tvIndex.SelectedNode = node
+        Dim sPage As String = System.IO.File.ReadAllText(CameoPDS8.modHelp.gsHelpHTML)
+        Assert.Contains("Square Line (SQ) draws a line perpendicular", sPage)
+        Assert.DoesNotContain("Specification (SK) is used", sPage)
+        frm.Close()
+        CameoPDS8.My.MyProject.Forms.frmHelp = Nothing
+    End Sub
+
 End Class
