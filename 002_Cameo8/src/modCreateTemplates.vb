@@ -175,9 +175,9 @@ Module modCreateTemplates
 
             For Each drTemplateNames In dsTemplateNames.Rows
                 drTemplateNames = dsTemplateNames.Rows(n)
-                ' Only master rows whose Type equals the current sheet's Type are listed. All rows
-                ' are read and filtered here.
-                If CInt(drTemplateNames.Item("Type")) = udtSpecSheet.Type Then
+                ' Only master rows whose Type equals the current body type, which the insert
+                ' writes there, are listed. All rows are read and filtered here.
+                If CInt(drTemplateNames.Item("Type")) = udtGlobal.BodyType Then
                     lstTemplates.Items.Add(CStr(drTemplateNames.Item("TemplateName")))
                 End If
                 n += 1

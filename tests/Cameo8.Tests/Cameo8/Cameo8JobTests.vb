@@ -485,6 +485,28 @@ Namespace Global.Cameo8.HomeTests
         End Sub
 
         <Fact>
+        Public Sub SpecTemplate_SavedTemplateIsListedForASewingSpecification()
+            ' a template is kept under the body type; the setup lists it for a sewing sheet too
+            Cameo8Start.OpenForm("frmSpecs")
+            udtGlobal.BodyType = eBodyType.Women
+            My.MyProject.Forms.frmSpecSetup.btnTemplate.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test_Sewing_Basic"
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnNext.PerformClick())
+            My.MyProject.Forms.frmSpecTemplate.txtDescriptions.Lines = {"Seams", "Hem"}
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() My.MyProject.Forms.frmSpecTemplate.btnSave.PerformClick()))
+            My.MyProject.Forms.frmSpecTemplate.btnDone.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.btnBack.PerformClick()
+            Application.DoEvents()
+            Dim setup = My.MyProject.Forms.frmSpecSetup
+            Cameo8Start.Click(setup.optSpecSheet1)
+            Assert.Contains("Test_Sewing_Basic", setup.lstTemplates.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+            setup.btnTemplate.PerformClick()
+            My.MyProject.Forms.frmSpecTemplateSetup.txtTemplateName.Text = "Test_Sewing_Basic"
+            Cameo8Start.Answering(CustomBoxReturns.Yes, Sub() My.MyProject.Forms.frmSpecTemplateSetup.btnDelete.PerformClick())
+            My.MyProject.Forms.frmSpecTemplateSetup.Close()
+        End Sub
+
+        <Fact>
         Public Sub SpecTemplate_BlankLinesAreLeftOut()
             frmSpecTemplate.SetDescriptions({"Chest", " ", "Waist  ", ""})
             Assert.Equal(2, udtSpecTemplate.SpecDescCount)
