@@ -577,7 +577,6 @@ Module modEnableByStyle
                 Case "Criss Cross", "Twist", "Ballerina"
                     EnableDressWaistLengths(True)
                     If giGarmentType = 5 Then ULengthBtns(0).Enabled = False
-                    If giGarmentType = 5 Then ULengthBtns(1).Enabled = False
                     ULengthBtns(3).Enabled = False
                     ULengthBtns(2).Enabled = False
                     Select Case udtStyle.ULength
