@@ -1276,7 +1276,7 @@ Module modPMVSummaryTables
                 rw = tbl.Rows.InsertAfter(i)
                 i += 1
                 sLabel = "Opening Height:"
-                sData = RoundNum(udtAccess.Length * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenHeight * udtGlobal.dUnits).ToString
                 AddTableCells(tbl, i, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
@@ -1284,7 +1284,7 @@ Module modPMVSummaryTables
                 rw = tbl.Rows.InsertAfter(i)
                 i += 1
                 sLabel = "Opening Width:"
-                sData = RoundNum(udtAccess.Width * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenWidth * udtGlobal.dUnits).ToString
                 AddTableCells(tbl, i, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 

@@ -2048,7 +2048,7 @@ Friend Module modPMCSummaryTables
                 intI = intI + 1
                 sLabel = "Opening Height:"
                 '   11 Mar 2009
-                sData = RoundNum(udtAccess.Length * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenHeight * udtGlobal.dUnits).ToString
 
                 Call AddTableCells(tblTable, intI, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
@@ -2057,7 +2057,7 @@ Friend Module modPMCSummaryTables
                 trRow = tblTable.Rows.InsertAfter(intI)
                 intI = intI + 1
                 sLabel = "Opening Width:"
-                sData = RoundNum(udtAccess.Width * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenWidth * udtGlobal.dUnits).ToString
 
                 Call AddTableCells(tblTable, intI, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If

@@ -1711,7 +1711,7 @@ Module modPMKSummaryTables
                 otempTableRow = oTable.Rows.InsertAfter(iRow)
                 iRow += 1
                 sLabel = "Opening Height:"
-                sData = RoundNum(udtAccess.Length * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenHeight * udtGlobal.dUnits).ToString
                 AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
@@ -1719,7 +1719,7 @@ Module modPMKSummaryTables
                 otempTableRow = oTable.Rows.InsertAfter(iRow)
                 iRow += 1
                 sLabel = "Opening Width:"
-                sData = RoundNum(udtAccess.Width * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenWidth * udtGlobal.dUnits).ToString
                 AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 

@@ -1550,7 +1550,7 @@ Module modPMTSummaryTables
                 newRow = NewTable.Rows.InsertAfter(x)
                 x += 1
                 sLabel = "Opening Height:"
-                sData = RoundNum(udtAccess.Length * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenHeight * udtGlobal.dUnits).ToString
                 AddTableCells(NewTable, x, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 
@@ -1558,7 +1558,7 @@ Module modPMTSummaryTables
                 newRow = NewTable.Rows.InsertAfter(x)
                 x += 1
                 sLabel = "Opening Width:"
-                sData = RoundNum(udtAccess.Width * udtGlobal.dUnits).ToString
+                sData = RoundNum(udtAccess.OpenWidth * udtGlobal.dUnits).ToString
                 AddTableCells(NewTable, x, "StepLabel", "TableBodyStyle", sLabel, sData)
             End If
 

@@ -43,6 +43,24 @@ Namespace Global.BribeDor.Tests
             Assert.Equal({"Front Neck Length:" & vbTab, sValue}, DrawnRuns(box, "Front Neck Length:"))
         End Sub
 
+        ' The Armband Case's style summary gives its opening as drafted: height 4 and width 3, not a
+        ' length the case does not use (the Neck Tie's, left from the screen's first style) and the
+        ' case's width (4).
+        <Fact>
+        Public Sub Summary_TheArmbandCasesOpeningRowsShowTheOpeningHeightAndWidth()
+            MensStart.OpenGarmentForm("frmAccessories")
+            Dim frm = My.MyProject.Forms.frmAccessories
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Armband Case")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Assert.Equal("Armband Case", udtStyleText.UStyle)
+            frm.tabPatterns.SelectedTabPage = frm.tabSummary
+            Application.DoEvents()
+            Assert.Contains("Opening Height:" & vbCrLf & "4" & vbCrLf, frm.rtfSummary.Text)
+            Assert.Contains("Opening Width:" & vbCrLf & "3" & vbCrLf, frm.rtfSummary.Text)
+            frm.tabPatterns.SelectedTabPage = frm.tabPatt
+            Application.DoEvents()
+        End Sub
+
     End Class
 
 End Namespace
