@@ -455,7 +455,7 @@ Partial Friend Class frmPatterns
 #End Region
 
 #Region "Canvas Navigation"
-    Private Sub DeleteKeyButton_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnErase.ItemClick
+    Private Sub DeleteKeyButton_ItemClick(sender As Object, e As ItemClickEventArgs)
         ' Forwards the on-screen key to the same routine that the keyboard Delete key uses.
         CAD1_DeleteKey()
     End Sub
