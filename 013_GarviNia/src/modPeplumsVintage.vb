@@ -972,7 +972,7 @@ Module modPeplumsVintage
 
         dpP0.X = 10
         dpP0.Y = udtAccess.Length / 2
-        gsPieceName = "Pocket Peplum - Front"
+        gsPieceName = "Pocket Peplum - Back"
         DrawText(dpP0, UBLayer)
 
         'Pocket Facing
@@ -1008,7 +1008,7 @@ Module modPeplumsVintage
 
         dpP0.X = 1
         dpP0.Y = udtAccess.Length / 2
-        gsPieceName = "Pocket Peplum - Back"
+        gsPieceName = "Pocket Peplum - Pocket Facing"
         DrawText(dpP0, USFLayer)
 
         If udtSetting.SeamAll > 0 Then AddSeams(UFLayer, colUFront, True)

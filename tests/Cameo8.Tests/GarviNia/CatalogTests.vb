@@ -138,6 +138,38 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(udtSetting.WaistEase * udtGlobal.dUnits, CDbl(frm.cmbWaistEase.Text))
         End Sub
 
+        ''' <summary>
+        ''' The pocket peplum drafts a front (layer 100), a back (104) and a pocket facing (102): each piece is
+        ''' labelled with its own name, so no two pieces share one.
+        ''' </summary>
+        <Fact>
+        Public Sub PocketPeplum_EachPieceIsLabelledWithItsOwnName()
+            PickHistoricStyle("PMB03", "Wheel Farthingale")
+            Dim udtSaved = udtAccess
+            Try
+                udtAccess.Circum = 70
+                udtAccess.Length = 10
+                CAD1.ClearDrawing()
+                PocketPeplum()
+                Dim labels As New List(Of String)
+                Dim lHandle As Long
+                Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+                While bOK
+                    If CAD1.GetKind(lHandle) = 7 AndAlso CAD1.GetTextString(lHandle).StartsWith("Pattern: ") Then
+                        labels.Add(CAD1.GetTextString(lHandle) & "@" & CAD1.GetLayer(lHandle))
+                    End If
+                    bOK = CAD1.NextValid(lHandle)
+                End While
+                Dim sWhat = String.Join(", ", labels)
+                Assert.Contains("Pattern: Pocket Peplum - Front@100", labels)
+                Assert.Contains("Pattern: Pocket Peplum - Back@104", labels)
+                Assert.True(labels.Count = 3 AndAlso labels.Select(Function(s) s.Split("@"c)(0)).Distinct().Count() = 3, sWhat)
+            Finally
+                udtAccess = udtSaved
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
