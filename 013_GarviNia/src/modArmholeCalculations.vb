@@ -313,10 +313,6 @@ Module modArmholeCalculations
 
             End Select
 
-            ' gdCapIncrement is taken off twice, once in the case above and once here. With an
-            ' increment of 0.02, a type 1 armhole gets 0.7 - 0.02 - 0.02 = 0.66.
-            dCapReduce -= gdCapIncrement
-
             ' Cap height is scaled from the longer of the two lengths. When they are equal neither
             ' line runs and dCapHeight stays 0, so C and D become the full lengths.
             If BLength > FLength Then dCapHeight = (BLength * dCapReduce) + udtSetting.SleeveCapHeight

@@ -99,6 +99,28 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' The fitting dress for an arm an inch larger than the sample client's: the armhole is lowered until the sleeve
+        ''' drafted with it passes the fit check (CalcArmhole), whose sleeve width, moved a fifth of the way toward the hem,
+        ''' holds the bicep plus 0.75. The check takes the cap increment off once, as the sleeve draft does.
+        ''' </summary>
+        <Fact>
+        Public Sub FittingDress_TheArmholeDropsUntilTheDraftedSleeveHoldsTheBicep()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnFitGarments, "frmSlopers")
+            Dim dBicep = udtMeas.Bicep
+            Try
+                udtMeas.Bicep = dBicep + 1
+                DispatcherTests.PickStyle(frm, "Strapless Fitting Dress")
+                DispatcherTests.PickStyle(frm, "Fitting Dress")
+                Assert.True(udtSetting.Armdrop > udtSetting.ArmDropSetting, "the armhole was not lowered")
+                Dim dWidth = gdBicepWidth - (gdBicepWidth - udtSetting.SleeveHemCir) / 5
+                Assert.True(dWidth >= udtMeas.Bicep + 0.75, "armhole drop " & udtSetting.Armdrop & ": sleeve bicep " & gdBicepWidth & " (" & dWidth & ") for a bicep of " & udtMeas.Bicep)
+            Finally
+                udtMeas.Bicep = dBicep
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
