@@ -36,10 +36,10 @@ Module modHistoricNecklineFacings
         CalcNeckline()
 
         DrawFrontNeckline(BustAdj, 0, FHelp, 129, colFacingFront)
-        DrawCenterFrontFacing(CfNeckPt)
-        ' Must run before DrawUpperOutsideEdge, because it sets FShldPt, where the front outer
-        ' edge starts.
+        ' Must run before DrawCenterFrontFacing and DrawUpperOutsideEdge, because it sets the
+        ' FacingWidth they draw with and FShldPt, where the front outer edge starts.
         DrawShoulderLine()
+        DrawCenterFrontFacing(CfNeckPt)
         DrawUpperOutsideEdge(CfNeckPt)
 
         'draw the facings
