@@ -360,10 +360,8 @@ Module modArmholeCalculations
                     CapPtAdjust = 0.85 - gdCapIncrement
             End Select
 
-            ' gdCapIncrement is taken off twice: once in the case above and once here. It also
-            ' grows by 0.01 at the end of each call, so each call lowers the factor by 0.02. For
-            ' Standard the factor is 0.5 with a zero increment and 0.44 after three calls.
-            CapPtAdjust = CapPtAdjust - gdCapIncrement
+            ' gdCapIncrement grows by 0.01 at the end of each call, so each call lowers the factor
+            ' by 0.01. For Standard the factor is 0.5 with a zero increment and 0.47 after three calls.
 
             ' When BArm equals FArm the front branch sets CapDepth.
             If BArm > FArm Then     ' Back Armhole is larger

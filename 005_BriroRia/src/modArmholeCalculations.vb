@@ -113,9 +113,6 @@ Module modArmholeCalculations
             End Select
 
             dCapHeight = (BSleeveCap + FSleeveCap) / 2 * dDelta + udtSetting.SleeveCapHeight
-            ' The increment is taken off a second time, so the ratio used below is the base value
-            ' minus twice gdCapIncrement.
-            dDelta = dDelta - gdCapIncrement
             ' When the caps differ, the longer cap times dDelta replaces the height from the line
             ' above. SleeveCapHeight only counts when both caps are equal.
             If BSleeveCap > FSleeveCap Then dCapHeight = BSleeveCap * dDelta
@@ -141,8 +138,8 @@ Module modArmholeCalculations
             ' - 2 this is always 0.4 less, for example 17.88 to 17.48.
             dSleeveHemCir = dHemCir - (dHemCir - dHemTarget) / 5
 
-            ' Each call raises gdCapIncrement by 0.01. Because the increment is subtracted twice,
-            ' the cap ratio on the next call is 0.02 lower.
+            ' Each call raises gdCapIncrement by 0.01, so the cap ratio on the next call is 0.01
+            ' lower.
             gdCapIncrement = gdCapIncrement + 0.01
 
             If dSleeveHemCir < (udtMeas.Bicep + 0.75) Then
