@@ -225,6 +225,27 @@ Namespace Global.SolsaNix.Tests
             Assert.True(bSideSeam, "the side back has no side seam from the armhole to the waist")
         End Sub
 
+        ''' <summary>
+        ''' The Fitting Top for an arm three inches larger than the sample client's: the armhole is lowered until the sleeve
+        ''' drafted with it passes the fit check (CalcArmhole), whose sleeve width, moved a fifth of the way toward the hem,
+        ''' holds the bicep. The check takes the cap increment off once, as the sleeve draft does.
+        ''' </summary>
+        <Fact>
+        Public Sub FittingTop_TheArmholeDropsUntilTheDraftedSleeveHoldsTheBicep()
+            BodywearStart.OpenGarmentType(SLOPER)
+            Dim dBicep = udtMeas.Bicep
+            Try
+                udtMeas.Bicep = dBicep + 3
+                BodywearStart.PickStyle("Fitting Leotard")
+                BodywearStart.PickStyle("Fitting Top")
+                Assert.True(udtSetting.Armdrop > udtSetting.ArmDropSetting, "the armhole was not lowered")
+                Dim dWidth = gdBicepWidth - (gdBicepWidth - If(gdBicepWidth > udtSetting.SleeveHemCir, udtSetting.SleeveHemCir, gdBicepWidth - 2)) / 5
+                Assert.True(dWidth >= udtMeas.Bicep, "armhole drop " & udtSetting.Armdrop & ": sleeve bicep " & gdBicepWidth & " (" & dWidth & ") for a bicep of " & udtMeas.Bicep)
+            Finally
+                udtMeas.Bicep = dBicep
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
