@@ -233,9 +233,11 @@ Module modActivewearNavigation
 
                 Case Is = "Sports Top"
 
-                    ' Sports Top always sets the waistline length to 2, whatever was chosen
-                    ' before.
+                    ' Sports Top always sets the waistline length to 2, "Empire", whatever was
+                    ' chosen before, and checks its button.
                     udtStyle.ULength = 2
+                    udtStyleText.ULength = "Empire"
+                    ULengthBtns(udtStyle.ULength).Checked = True
 
                     cmbRaiseWaist.Enabled = True
                     cmbHipDepth.Enabled = False

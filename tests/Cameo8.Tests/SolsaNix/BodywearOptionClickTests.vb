@@ -94,6 +94,20 @@ Namespace Global.SolsaNix.Tests
             frm.tabAll.SelectedTabPage = frm.tabStyle
         End Sub
 
+        ''' <summary>The Sports Top takes the Empire waist with its text and button, whatever waist was picked before.</summary>
+        <Fact>
+        Public Sub Activewear_TheSportsTopShowsTheEmpireWaistItTakes()
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
+            BodywearStart.PickStyle("Classic")
+            Dim frm As frmActivewear = My.MyProject.Forms.frmActivewear
+            UserClick(frm.optBodLength1)
+            Assert.Equal("Waist", udtStyleText.ULength)
+            BodywearStart.PickStyle("Sports Top")
+            Assert.Equal(2, udtStyle.ULength)
+            Assert.Equal("Empire", udtStyleText.ULength)
+            Assert.True(frm.optBodLength2.Checked)
+        End Sub
+
         <Fact>
         Public Sub Skirts_TheHemShapeButtonsSetTheHemShape()
             BodywearStart.OpenGarmentType(8)
