@@ -98,7 +98,7 @@ Module modResetComponentOptions
 
         Select Case sGarmentCut
             Case "Spaghetti Strap"
-                udtStyle.BNeckline = gciJEWEL
+                udtStyle.BNeckline = 2 ' the back neckline's Scoop (GetBackNeckTag)
                 udtStyleText.BNeckline = "Scoop"
             Case Else
                 udtStyle.BNeckline = gciJEWEL

@@ -18,6 +18,20 @@ Namespace Global.SolsaNix.Tests
             Assert.Equal(gdFNeckLength, dRaglan, 6)
         End Sub
 
+        ''' <summary>A spaghetti strap bodice resets the back neckline to the Scoop its list and summary show.</summary>
+        <Fact>
+        Public Sub SpaghettiStrapBodice_TheBackNecklineIsTheScoopItShows()
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
+            BodywearStart.PickStyle("Classic")
+            Dim frm As frmActivewear = My.MyProject.Forms.frmActivewear
+            frm.lstBodiceStyle.SelectedIndex = frm.lstBodiceStyle.FindStringExact("Spaghetti Strap")
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lstBodiceStyle, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal("Spaghetti Strap", udtStyleText.BodiceStyle)
+            Assert.Equal("Scoop", udtStyleText.BNeckline)
+            Assert.Equal(2, udtStyle.BNeckline)
+        End Sub
+
         ''' <summary>The summary's collar table shows the notch and lapel angles in degrees, in metric too.</summary>
         <Fact>
         Public Sub CollarSettingsTable_ShowsTheAnglesInDegrees()
