@@ -36,6 +36,9 @@ Module modSwimwearNavigation
                 udtStyle.LStyle = 0
                 udtStyleText.LStyle = "No Skirt"
                 LeotardLegCutBtns(5).Enabled = True
+                ' A Maillot kept on double bust darts (its princess front) loses leg cuts 3 and 5
+                ' again, as when the darts were picked.
+                Call SetSwimwearDarts()
 
                 Select Case udtStyleText.BodiceStyle
                     Case "Tank", "Bandeau", "Halter", "One Shoulder", "Spaghetti Strap"

@@ -108,6 +108,22 @@ Namespace Global.SolsaNix.Tests
             Assert.True(frm.optBodLength2.Checked)
         End Sub
 
+        ''' <summary>A Maillot picked again on its princess front (double bust darts) keeps the Little Boy leg cut, which that front can't draft, shut.</summary>
+        <Fact>
+        Public Sub Swimwear_TheMaillotPickedAgainOnItsPrincessFrontKeepsLegCutFiveShut()
+            BodywearStart.OpenGarmentType(12)
+            BodywearStart.PickStyle("Maillot")
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            ClickAnswered(frm.optFDarts1)
+            Assert.Equal(1, udtStyle.FDarts)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+            BodywearStart.PickStyle("Maillot")
+            Assert.Equal(1, udtStyle.FDarts)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+            ClickAnswered(frm.optFDarts0)
+            Assert.True(frm.optLeotardLegStyle5.Enabled)
+        End Sub
+
         <Fact>
         Public Sub Skirts_TheHemShapeButtonsSetTheHemShape()
             BodywearStart.OpenGarmentType(8)
