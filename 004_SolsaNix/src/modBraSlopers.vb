@@ -234,14 +234,12 @@ Module modBraSlopers
             CurveLength1 = LINELENGTH(FSSTop, FSSMid)
 
             ' The wire arcs are bent through a point 0.25 along from the waist end. These lengths
-            ' use the points before any bust curve adjustment.
+            ' use the points before any bust curve adjustment; the arcs are drawn after it.
             Locate(WaistLeft, FSSBottom, 0.25, MidLtWireCurve) 'The .3 was for diag part so leaving it just in case
             CurveLength2 = LENGTHOFARC(WaistLeft, MidLtWireCurve, FSSMid)
-            AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
 
             Locate(WaistRight, CFBottom, 0.25, MidRtWireCurve) 'The -.3 was for diag part so leaving it just in case
             CurveLength3 = LENGTHOFARC(WaistRight, MidRtWireCurve, CFLowerMid)
-            AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
 
 
             ' The bust curve total is the upper side leg, both wire arcs and the full centre front
@@ -280,6 +278,13 @@ Module modBraSlopers
                 Locate(FUDartPoint, WaistRight, udtMeas.BustRadius, WaistRight)
 
             End If
+
+            ' The wire arcs run from the waist points the adjustment left, bent as above, so they
+            ' meet the dart and waist lines below.
+            Locate(WaistLeft, FSSBottom, 0.25, MidLtWireCurve)
+            AddArcBP(WaistLeft, MidLtWireCurve, FSSMid)
+            Locate(WaistRight, CFBottom, 0.25, MidRtWireCurve)
+            AddArcBP(WaistRight, MidRtWireCurve, CFLowerMid)
 
             'Front CenterLine
             AddLineBP(CfTop, CFBottom)
