@@ -37,6 +37,10 @@ Partial Module modSkirtStyles
             ' side waist.
             FMidHip.Y = FSideHip.Y + 0.25
 
+            ' Waist style 7 adds the dart width to the side waist instead of a dart. It moves here,
+            ' before CD and T and the points after them are placed from it.
+            If udtStyle.LWaist = 7 Then FSideWaist.X = -(FWaist + FDart)
+
             '-- front --'
             With CD
                 .X = -FSideWaist.X
@@ -106,12 +110,7 @@ Partial Module modSkirtStyles
                 Case 3, 10
                     Call DrawSkirtFrontCasing(CfWaistPt, FSideWaist, FSideHip)
                 Case 7
-                    ' This overwrites the module field FSideWaist. T, and everything derived from
-                    ' it, was located from the original side waist, while later lines use the
-                    ' moved point.
-                    With FSideWaist
-                        .X = -(FWaist + FDart)
-                    End With
+                    ' FSideWaist was moved out by the dart width above.
                     AddLineBP(CfWaistPt, FSideWaist)
                     gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
                 Case Else
