@@ -723,6 +723,12 @@ Module modActivewearNavigation
             If gbSetBackNeck = False Then EnableBackNecklinesByStyle()
             If gbSetFrontDarts = False Then EnableFrontDartsByStyle()
             If gbSetBackDarts = False Then EnableBackDartsByStyle()
+            ' A leotard keeps cuts 5 and 6 shut while the darts kept above are on, as when they
+            ' were picked (SetFrontDartStyles, SetBackDartStyles).
+            If udtStyleText.UStyle = "Leotard" And (udtStyle.FDarts > 0 Or udtStyle.BDarts > 0) Then
+                LeotardLegCutBtns(5).Enabled = False
+                LeotardLegCutBtns(6).Enabled = False
+            End If
             If giGarmentType <> 12 And gbSetFrontClosure = False Then EnableFrontClosuresByStyle()
             If giGarmentType <> 12 And gbSetBackClosure = False Then EnableBackClosuresByStyle()
             EnableArmShapeByStyle()

@@ -124,6 +124,31 @@ Namespace Global.SolsaNix.Tests
             Assert.True(frm.optLeotardLegStyle5.Enabled)
         End Sub
 
+        ''' <summary>A Leotard bodice picked again on its front darts (a princess front) keeps the Little Boy leg cut, which that front can't draft, shut.</summary>
+        <Fact>
+        Public Sub Activewear_TheLeotardBodicePickedAgainOnItsFrontDartsKeepsLegCutFiveShut()
+            BodywearStart.OpenGarmentType(ACTIVEWEAR)
+            BodywearStart.PickStyle("Leotard")
+            Dim frm As frmActivewear = My.MyProject.Forms.frmActivewear
+            Dim PickBodice = Sub(sBodice As String)
+                                 frm.lstBodiceStyle.SelectedIndex = frm.lstBodiceStyle.FindStringExact(sBodice)
+                                 GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lstBodiceStyle, {EventArgs.Empty})
+                                 Application.DoEvents()
+                             End Sub
+            PickBodice("Classic")
+            ClickAnswered(frm.optFDarts1)
+            Assert.Equal(1, udtStyle.FDarts)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+            PickBodice("Bandeau")
+            PickBodice("Classic")
+            Assert.Equal("Classic", udtStyleText.BodiceStyle)
+            Assert.Equal(1, udtStyle.FDarts)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+            Assert.False(frm.optLeotardLegCut6.Enabled)
+            ClickAnswered(frm.optFDarts0)
+            Assert.True(frm.optLeotardLegStyle5.Enabled)
+        End Sub
+
         <Fact>
         Public Sub Skirts_TheHemShapeButtonsSetTheHemShape()
             BodywearStart.OpenGarmentType(8)
