@@ -481,6 +481,31 @@ Namespace Global.BelneLix.Tests
             Assert.Equal(sChart, udtMeas.ChartName)
         End Sub
 
+        ''' <summary>
+        ''' The Darted Cap sleeve of the Tops for an arm three inches larger than the sample client's: the armhole is lowered
+        ''' until the fit check (005's CalcArmhole) passes, whose sleeve width, moved a fifth of the way toward the hem, holds
+        ''' the bicep plus 0.75; the sleeve drafted after it holds that too. The check takes the cap increment off once, as
+        ''' the sleeve drafts do.
+        ''' </summary>
+        <Fact>
+        Public Sub TopsDartedCapSleeve_TheArmholeDropsUntilTheDraftedSleeveHoldsTheBicep()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim frm = My.MyProject.Forms.frmBlouses
+            frm.tabAll.SelectedTabPage = frm.tabSleeve
+            Application.DoEvents()
+            Dim dBicep = udtMeas.Bicep
+            Try
+                udtMeas.Bicep = dBicep + 3
+                PickFromList(frm.lstSleeveStyles, "Darted Cap")
+                Assert.True(udtSetting.Armdrop > udtSetting.ArmDropSetting, "the armhole was not lowered")
+                Dim dWidth = gdBicepWidth - (gdBicepWidth - If(gdBicepWidth > udtSetting.SleeveHemCir, udtSetting.SleeveHemCir, gdBicepWidth - 2)) / 5
+                Assert.True(dWidth >= udtMeas.Bicep + 0.75, "armhole drop " & udtSetting.Armdrop & ": sleeve bicep " & gdBicepWidth & " (" & dWidth & ") for a bicep of " & udtMeas.Bicep)
+            Finally
+                udtMeas.Bicep = dBicep
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
