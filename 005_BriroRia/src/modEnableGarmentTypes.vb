@@ -137,11 +137,18 @@ Friend Module modEnableGarmentTypes
                             udtStyleText.Styleline = "None"
                             UFDartBtns(udtStyle.Styleline).Checked = True
                         ' Other type 12 styles re-enable the same buttons but leave the
-                        ' current selections as they are.
+                        ' current selections as they are, except leg cut 5: the Princess
+                        ' Maillot drafts a princess front (DrawSwimwear), which keeps it shut,
+                        ' and a 5 selected there falls back to 1 as above.
                         Case Else
                             AllFormSettings.EnablePantyStyles(False)
                             BodiceStyleBtns(4).Enabled = True
-                            LeotardLegCutBtns(5).Enabled = True
+                            LeotardLegCutBtns(5).Enabled = udtStyleText.UStyle <> "Princess Maillot"
+                            If udtStyle.LeotardLegStyle = 5 AndAlso udtStyleText.UStyle = "Princess Maillot" Then
+                                udtStyle.LeotardLegStyle = 1
+                                udtStyleText.LeotardLegStyle = "Hip Cut"
+                                LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True
+                            End If
                             UFDartBtns(1).Enabled = True
                             UFDartBtns(2).Enabled = True
                             UFDartBtns(3).Enabled = True

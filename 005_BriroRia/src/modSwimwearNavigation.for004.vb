@@ -31,7 +31,9 @@ Partial Module modSwimwearNavigation
                 udtStyleText.LeotardLegStyle = "Hip Cut"
                 LeotardLegCutBtns(udtStyle.LeotardLegStyle).Checked = True
             Case Else
-                LeotardLegCutBtns(5).Enabled = True
+                ' A princess front keeps leg cut 5 shut: 004's Shoulder Princess (FDarts 1, as
+                ' SetSwimwearDarts does) and 005's Princess Maillot (any styleline, DrawSwimwear).
+                LeotardLegCutBtns(5).Enabled = udtStyle.FDarts = 0 AndAlso udtStyleText.UStyle <> "Princess Maillot"
         End Select
 
 

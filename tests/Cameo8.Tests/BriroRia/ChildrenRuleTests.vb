@@ -82,6 +82,34 @@ Namespace Global.BriroRia.Tests
             Assert.Equal(iBefore, ChildrenStart.EntityCount(My.MyProject.Forms.frmPrint.CADAll))
         End Sub
 
+        ''' <summary>The Princess Maillot's princess front takes no Little Boy leg cut, which its leg cut drafts no curve for: picked from the list after it, or with the Style Line None; another leg cut picked before stays.</summary>
+        <Fact>
+        Public Sub SwimwearRules_ThePrincessMaillotKeepsLegCutFiveShut()
+            ChildrenStart.OpenGarmentForm("frmSwimwear")
+            Dim frm = My.MyProject.Forms.frmSwimwear
+            Dim Click = Sub(c As Control)
+                            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+                            Application.DoEvents()
+                        End Sub
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Tank Maillot")
+            Click(frm.lstMainStyles)
+            Click(frm.optLegCut5)
+            Assert.Equal(5, udtStyle.LeotardLegStyle)
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Princess Maillot")
+            Click(frm.lstMainStyles)
+            Assert.Equal("Princess Maillot", udtStyleText.UStyle)
+            Assert.Equal(1, udtStyle.LeotardLegStyle)
+            Assert.False(frm.optLegCut5.Enabled)
+            Click(frm.optStyleline1)
+            Assert.False(frm.optLegCut5.Enabled)
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Tank Maillot")
+            Click(frm.lstMainStyles)
+            Click(frm.optLegCut3)
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Princess Maillot")
+            Click(frm.lstMainStyles)
+            Assert.Equal(3, udtStyle.LeotardLegStyle)
+        End Sub
+
     End Class
 
 End Namespace

@@ -124,6 +124,20 @@ Namespace Global.SolsaNix.Tests
             Assert.True(frm.optLeotardLegStyle5.Enabled)
         End Sub
 
+        ''' <summary>The screen's Style Line None picked on the Maillot's princess front (double bust darts) keeps the Little Boy leg cut, which that front can't draft, shut.</summary>
+        <Fact>
+        Public Sub Swimwear_TheStylelineNonePickedOnThePrincessFrontKeepsLegCutFiveShut()
+            BodywearStart.OpenGarmentType(12)
+            BodywearStart.PickStyle("Maillot")
+            Dim frm As frmSwimwear = My.MyProject.Forms.frmSwimwear
+            ClickAnswered(frm.optFDarts1)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+            Assert.True(frm.optStyleline1.Enabled)
+            ClickAnswered(frm.optStyleline1)
+            Assert.Equal(1, udtStyle.FDarts)
+            Assert.False(frm.optLeotardLegStyle5.Enabled)
+        End Sub
+
         ''' <summary>A Leotard bodice picked again on its front darts (a princess front) keeps the Little Boy leg cut, which that front can't draft, shut.</summary>
         <Fact>
         Public Sub Activewear_TheLeotardBodicePickedAgainOnItsFrontDartsKeepsLegCutFiveShut()
