@@ -366,7 +366,7 @@ Partial Module modCollars
         DrawCF(dpP0, dpP1)
 
         bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
+        If bReturnVal = True Then SetDoNotCopyXData(glEHandle0)
 
         dpP0.X = 0
         dpP0.Y = Width

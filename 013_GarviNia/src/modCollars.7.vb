@@ -421,8 +421,8 @@ Partial Module modCollars
         gActiveCAD.SetColor(-1, colUCollar)
 
 
-        ' x = 0 is centre front and is tagged as the mirror line. The width therefore covers neck
-        ' and armhole tops on both sides, doubled. For example, front 4.5, back 3.5 and arm tops 2
+        ' x = 0 is centre front. The width covers neck and armhole tops on both sides, doubled, so
+        ' the piece is whole and is cut once. For example, front 4.5, back 3.5 and arm tops 2
         ' and 2 give 24.
         dWidth = (gdFNeckLength + gdBNeckLength + (gdFArmTop + gdBArmTop)) * 2
         Dim dBth As Double = udtSetting.CollarWidth * 2
@@ -433,7 +433,7 @@ Partial Module modCollars
         dpP1.Y = dBth + udtSetting.SeamAll
         DrawCF(dpP0, dpP1)
         bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal = True Then SetMirrorLineXData(glEHandle0)
+        If bReturnVal = True Then SetDoNotCopyXData(glEHandle0)
 
         'lower edge 
         dpP0.X = 0

@@ -129,6 +129,22 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The Off Shoulder collar (004's DrawCollar, style 15, draws this one) is drafted whole, neck and arm tops of
+        ''' both sides: its centre front is no mirror line, so the band is not doubled again; it is cut once.
+        ''' </summary>
+        <Fact>
+        Public Sub OffShoulderCollar_TheWholeBandIsNoHalfToMirror()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            frm.CAD1.ClearDrawing()
+            OffShoulderCollar()
+            Assert.False(CheckForMirrorLine(116), "the whole Off Shoulder collar has a mirror line at x " & gdpP0.X)
+            Assert.True(CheckForDoNotCopy(116), "the Off Shoulder collar is not cut once")
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace

@@ -193,6 +193,34 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>
+        ''' The Off Shoulder collar (004's DrawCollar, style 15) is drafted whole: neck and arm tops of both sides, with
+        ''' the marks of both halves. Its centre front is no mirror line, so the band is not doubled again; it is cut once.
+        ''' </summary>
+        <Fact>
+        Public Sub OffShoulderCollar_TheWholeBandIsNoHalfToMirror()
+            OpenFromHome(Function(w) w.btnBlouses)
+            Dim sCollar As String = udtStyleText.CollarStyle
+            giComponentFlag = 2
+            Try
+                udtStyleText.CollarStyle = "Off Shoulder"
+                GetCollarTag()
+                Assert.Equal(15, udtStyle.CollarStyle)
+                UpdateStyle()
+                Application.DoEvents()
+                Dim lstCollar = DaywearStart.Entities(CAD1).Where(Function(e) e.Layer = 116 AndAlso e.Kind = KIND_LINE AndAlso e.YUR - e.YLL < 0.001).ToList()
+                Dim dWidth As Double = (gdFNeckLength + gdBNeckLength + gdFArmTop + gdBArmTop) * 2
+                Assert.Contains(lstCollar, Function(e) Math.Abs(e.XLL) < 0.001 AndAlso Math.Abs(e.XUR - dWidth) < 0.001)
+                Assert.False(CheckForMirrorLine(116), "the whole Off Shoulder collar has a mirror line at x " & gdpP0.X)
+                Assert.True(CheckForDoNotCopy(116), "the Off Shoulder collar is not cut once")
+            Finally
+                giComponentFlag = 1
+                udtStyleText.CollarStyle = sCollar
+                GetCollarTag()
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             If Not My.MyProject.Forms.frmMeasure.Visible Then My.MyProject.Forms.frmMeasure.Dispose()
