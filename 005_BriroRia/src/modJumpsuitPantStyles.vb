@@ -1687,6 +1687,8 @@ Module modJumpsuitPantStyles
             'Get the dimensions
             GetCulottePantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCrotchPt, BCrotchPt,
                 FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
+            FMidHip.X = udtSetting.FCrotchWidth
+            FMidHip.Y = CfWaistPt.Y - (gdCrotchDepth + udtSetting.CrotchEase) / 2 + udtSetting.FCrotchHeight
             'calculate the dart point
             CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
             'Get Extensions

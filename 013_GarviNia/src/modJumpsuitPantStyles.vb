@@ -2011,6 +2011,8 @@ Module modJumpsuitPantStyles
             gActiveCAD.SetColor(-1, colLFront)
 
             GetCulottePantDimensions(CfWaistPt, CbWaistPt, FSideWaist, BSideWaist, FSideHip, BSideHip, FCrotchPt, BCrotchPt, FWaist, BWaist, FGrain, BGrain, FHem, BHem, FCrotchExt, BCrotchExt, FDart, BDart, SDart)
+            FMidHip.X = udtSetting.FCrotchWidth
+            FMidHip.Y = CfWaistPt.Y - (gdCrotchDepth + udtSetting.CrotchEase) / 2 + udtSetting.FCrotchHeight
 
             CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
             'Find extensions on front center lines

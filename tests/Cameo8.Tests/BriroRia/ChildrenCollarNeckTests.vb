@@ -145,6 +145,54 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The jumpsuit's culotte front for a waist, drafted after the culotte jumpsuit front of another size: its centre
+        ''' front runs from the CF waist down to the culottes' mid hip (the front crotch width over, half the crotch depth
+        ''' less the crotch height down), where the crotch curve starts.
+        ''' </summary>
+        <Fact>
+        Public Sub JumpsuitCulottesFrontForWaist_TheCentreFrontEndsAtTheCulottesMidHip()
+            Dim frm = ChildrenStart.OpenFromWelcome("btnJumpsuits")
+            Application.DoEvents()
+            ChildrenStart.Boxes.Clear()
+            Dim dCrotchWidth As Double = udtSetting.FCrotchWidth
+            Try
+                udtSetting.FCrotchWidth = dCrotchWidth + 1
+                JumpsuitCulottesFront()
+            Finally
+                udtSetting.FCrotchWidth = dCrotchWidth
+            End Try
+            gActiveCAD.ClearDrawing()
+            JumpsuitCulottesFrontForWaist()
+            ' The piece is moved down by its CF waist height (the side seam) and 5, so its CF waist stands at (0, -5).
+            Dim dX As Double = udtSetting.FCrotchWidth
+            Dim dY As Double = -5 - (gdCrotchDepth + udtSetting.CrotchEase) / 2 + udtSetting.FCrotchHeight
+            Dim lstEnds As New List(Of String)
+            Dim bCF, bArc As Boolean
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = uLFront AndAlso (gActiveCAD.GetKind(lHandle) = KIND_LINE OrElse gActiveCAD.GetKind(lHandle) = KIND_ARC) Then
+                    Dim pts(1) As PointF
+                    For i As Integer = 0 To 1
+                        Dim x, y As Double
+                        gActiveCAD.GetPoint(lHandle, If(i = 0, 0, gActiveCAD.GetPointCount(lHandle) - 1), x, y)
+                        pts(i) = New PointF(CSng(x), CSng(y))
+                    Next
+                    Dim bEndsAtMidHip As Boolean = pts.Any(Function(p) Math.Abs(p.X - dX) < 0.001 AndAlso Math.Abs(p.Y - dY) < 0.001)
+                    If gActiveCAD.GetKind(lHandle) = KIND_LINE AndAlso pts.Any(Function(p) Math.Abs(p.X) < 0.001 AndAlso Math.Abs(p.Y + 5) < 0.001) Then
+                        lstEnds.Add(String.Format("({0:F3}, {1:F3})-({2:F3}, {3:F3})", pts(0).X, pts(0).Y, pts(1).X, pts(1).Y))
+                        If bEndsAtMidHip Then bCF = True
+                    End If
+                    If gActiveCAD.GetKind(lHandle) = KIND_ARC AndAlso bEndsAtMidHip Then bArc = True
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Assert.True(bCF, String.Format("mid hip ({0:F3}, {1:F3}); lines from the CF waist: {2}", dX, dY, String.Join(", ", lstEnds)))
+            Assert.True(bArc, "no crotch curve from the mid hip")
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
