@@ -341,7 +341,7 @@ Partial Module modCollars
     End Sub
 
     ''' <summary>
-    ''' Symmetric strip that starts on the CF line and is tagged as a mirror line.
+    ''' Symmetric strip that starts on the CF line, drafted whole and tagged do-not-copy (cut once).
     ''' </summary>
     Friend Sub OffShoulderCollar()
         'INPUT: gdBNeckLength, gdFNeckLength, gdBArmtop,gdFArmtop
