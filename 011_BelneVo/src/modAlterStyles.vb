@@ -8,7 +8,8 @@ Module modAlterStyles
     ''' chart and the base-size chart, alters every piece, labels the result and saves it as
     ''' StyleNum_ClientName. It then reloads the base pattern. Otherwise it alters the drawing
     ''' once, with no labels or save. Any exception stops the rest of the run, including the
-    ''' remaining clients, and goes to GeneralError.
+    ''' remaining clients, and goes to GeneralError. A batch client with no chart for this body
+    ''' is skipped.
     ''' </summary>
     Friend Sub StartAlterations()
 
@@ -38,7 +39,11 @@ Module modAlterStyles
 
                     'Chart Type
                     udtMeas.ChartType = 1
-                    ' ChartType is part of the chart query, so it is set before each load.
+                    ' ChartType is part of the chart query, so it is set before each load. A
+                    ' client with no chart for this body is skipped: nothing is altered or saved
+                    ' under that name.
+                    udtMeas.ChartName = gsClientNames(giClientCounter)
+                    If Not CheckforMeasurementRecord() Then Continue For
                     GetClientMeasurementData()
 
                     'Base Chart Type

@@ -276,6 +276,21 @@ Public Class MadeToFitTests
         Assert.Equal("Client: " & sLast, sCaption)
     End Sub
 
+    ' A batch run for Jane Doe and the men's sample client, whose chart is for another body,
+    ' saves Jane's altered pattern and none under the men's client's name
+    <Fact>
+    Public Sub BatchAlterationSavesNothingForAClientWithoutAChartForTheBody()
+        Try
+            Dim frm = OpenAlterMTF100("Cameo_Sample_Client_Men", "Jane Doe")
+            Answering(Sub() frm.btnGrade.PerformClick())
+            frm.Dispose()
+            Dim saved = IO.Directory.GetFiles(BelneVo.modGlobals.gsSystemPath & "/Styles/Patterns/Clients/Women", "MTF100_*").Select(Function(s) IO.Path.GetFileNameWithoutExtension(s)).ToArray()
+            Assert.Equal({"MTF100_Jane Doe"}, saved)
+        Finally
+            RestoreSampleData()
+        End Try
+    End Sub
+
     ' Alter Patterns starts from the base size chosen under Settings
     <Fact>
     Public Sub AlterSetupStartsFromTheSettingsBaseSize()
