@@ -185,6 +185,7 @@ Module modGradeCGRStyles
         Dim vArc2 As Point2d
         Dim vArc3 As Point2d
         Dim lColor As Color
+        Dim lRed, lGreen, lBlue As Long
         Dim ltype As Long
         Dim lHandle As Long
         Dim lEHandle As Long
@@ -211,6 +212,9 @@ Module modGradeCGRStyles
                 lSpotColor = gActiveCAD.GetXData(lEHandle, 0)
                 lKind = gActiveCAD.GetKind(lEHandle)
                 lLayer = gActiveCAD.GetLayer(lEHandle)
+                gActiveCAD.GetColorRGB(lEHandle, lRed, lGreen, lBlue)
+                lColor = Color.FromArgb(CInt(lRed), CInt(lGreen), CInt(lBlue))
+                ltype = gActiveCAD.GetLineType(lEHandle)
                 lPieceNum = gActiveCAD.GetXData(lEHandle, 5)
                 ' Points are cleared each pass so a kind that reads fewer points does not carry
                 ' coordinates over from the previous entity.

@@ -538,6 +538,39 @@ Public Class MadeToFitTests
         Assert.Contains("12,-9", starts)
     End Sub
 
+    ' CGR grading draws each graded line in its source line's colour and line type
+    <Fact>
+    Public Sub CGRGradeCopiesKeepTheSourcesColourAndLineType()
+        AlterMTF100("Jane Doe").Dispose()
+        Dim cad = NewCAD()
+        Assert.True(cad.LoadLAS(BelneVo.modGlobals.gsSystemPath & "\Styles\Patterns\Tags\Women\MTF100.tag"))
+        Dim lHandle As Long
+        Dim bRet As Boolean = cad.First(lHandle)
+        Do While bRet
+            If cad.GetKind(lHandle) = 1 Then
+                cad.SetColor(lHandle, Color.FromArgb(200, 0, 0))
+                cad.SetLineType(lHandle, 2)
+            End If
+            bRet = cad.Next(lHandle)
+        Loop
+        BelneVo.modStructures.udtMeas.ChartName = "Jane Doe"
+        BelneVo.modGlobals.giPieceCounter = 0
+        BelneVo.modGradeCGRStyles.StartCGRGrade()
+
+        Dim copies As New List(Of String)
+        bRet = cad.First(lHandle)
+        Do While bRet
+            If cad.GetKind(lHandle) = 1 AndAlso (cad.GetXData(lHandle, 0) = 1043 Or cad.GetXData(lHandle, 0) = 1143) Then
+                Dim lR, lG, lB As Long
+                cad.GetColorRGB(lHandle, lR, lG, lB)
+                copies.Add(lR & "," & lG & "," & lB & " " & cad.GetLineType(lHandle))
+            End If
+            bRet = cad.Next(lHandle)
+        Loop
+        Assert.NotEmpty(copies)
+        Assert.All(copies, Sub(s) Assert.Equal("200,0,0 2", s))
+    End Sub
+
     ' Change Tags lists the tagged sample style and opens its tagged pattern, its pieces
     ' listed and its tags on layer 47
     <Fact>
