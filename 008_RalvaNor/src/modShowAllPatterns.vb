@@ -1181,6 +1181,10 @@ Module modShowAllPatterns
                     ' ***** Accessories Symbols **** 
                     sSymbolFile = gsMDrawingsPath & "Historic\AccessoriesSymbols.las"
                     RetVal = CAD2.LoadDXFDefs(sSymbolFile)
+                    RetVal = CAD3.LoadDXFDefs(sSymbolFile)
+
+                    ' Get the historic drawing
+                    PlaceStyleDrawing("Historic")
 
                 ' Shirt and jacket load the same ten libraries. The men's set has no skirt or
                 ' sideseam library for them.

@@ -44,6 +44,38 @@ Namespace Global.RalvaNor.Tests
             Assert.Equal("SkirtStyle2", StyleSymbolNames("Skirt")(0))
         End Sub
 
+        ''' <summary>
+        ''' The men's designer draws a historic style in the front and the back view from the
+        ''' historic libraries, here its accessories library holding the style's two symbols.
+        ''' </summary>
+        <Fact>
+        Public Sub MensHistoricStyleIsDrawnFrontAndBack()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmMDesigner"
+                    GarmentToolbars("tbHome")
+                    LflStart.Forms.frmWelcome.btnMen.PerformClick()
+                    Application.DoEvents()
+                    Dim frm As frmDesigner = LflStart.Forms.frmMDesigner
+                    frm.mnuGarment.LinksPersistInfo.Select(Function(l) l.Item).First(Function(i) CInt(i.Tag) = gnHISTORIC).PerformClick()
+                    Dim sLib As String = gsMDrawingsPath & "Historic\AccessoriesSymbols.las"
+                    Dim abLib As Byte() = IO.File.ReadAllBytes(sLib)
+                    Try
+                        Dim sStyle As String = StyleSymbolNames("Historic")(0)
+                        Dim cad As New CADEngine.NET.CADControl With {.Size = New Size(400, 300)}
+                        Dim lHandle As Long
+                        cad.AddLine(0, 0, 10, 0) : cad.Last(lHandle) : cad.SetSelected(lHandle, True) : cad.SymbolCreate(sStyle & "Front", 0, 0) : cad.DeSelectAll()
+                        cad.AddLine(0, 0, 0, 10) : cad.Last(lHandle) : cad.SetSelected(lHandle, True) : cad.SymbolCreate(sStyle & "Back", 0, 0) : cad.DeSelectAll()
+                        Assert.True(cad.SaveLAS(sLib))
+                        frm.DrawStyle()
+                        Assert.Equal(1, LflStart.EntityCount(frm.CAD2))
+                        Assert.Equal(1, LflStart.EntityCount(frm.CAD3))
+                    Finally
+                        IO.File.WriteAllBytes(sLib, abLib)
+                    End Try
+                End Sub)
+        End Sub
+
         ''' <summary>frmOpenCAD's column sort: numbers as numbers, then the other way on a second click.</summary>
         <Fact>
         Public Sub FileListSortsNumbersThenInverts()
