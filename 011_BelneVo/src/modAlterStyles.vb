@@ -17,6 +17,7 @@ Module modAlterStyles
         Dim bStat As Boolean
         Dim sFile As String
         Dim lew As Integer
+        Dim iAltered As Integer
         Dim sMsg As String
 
         Try
@@ -82,6 +83,7 @@ Module modAlterStyles
                     'Save LAS
                     gsSaveFile = gsFilePath + udtStyle.StyleNum + "_" & gsClientNames(giClientCounter) + gsFileExt
                     bStat = gActiveCAD.SaveLAS(gsSaveFile)
+                    iAltered = iAltered + 1
 
                     'Pattern type
                     If i < giClientCount Then
@@ -99,7 +101,7 @@ Module modAlterStyles
 
                 gActiveCAD.ClearDrawing()
                 gActiveCAD.RedrawTool()
-                sMsg = "Alterations complete for " & giClientCount & " clients.  View altered patterns in the Pattern Viewer."
+                sMsg = "Alterations complete for " & iAltered & " clients.  View altered patterns in the Pattern Viewer."
                 ' i is reused to hold the message result; the client loop is finished.
                 i = CustomBox(sMsg, modEnumerations.MessageBoxOptions.btnOKOnly) 'Message Box
 

@@ -277,13 +277,14 @@ Public Class MadeToFitTests
     End Sub
 
     ' A batch run for Jane Doe and the men's sample client, whose chart is for another body,
-    ' saves Jane's altered pattern and none under the men's client's name
+    ' saves Jane's altered pattern and none under the men's client's name, and says so
     <Fact>
     Public Sub BatchAlterationSavesNothingForAClientWithoutAChartForTheBody()
         Try
             Dim frm = OpenAlterMTF100("Cameo_Sample_Client_Men", "Jane Doe")
-            Answering(Sub() frm.btnGrade.PerformClick())
+            Dim shown = Answering(Sub() frm.btnGrade.PerformClick())
             frm.Dispose()
+            Assert.Contains(shown, Function(s) s.StartsWith("Alterations complete for 1 clients."))
             Dim saved = IO.Directory.GetFiles(BelneVo.modGlobals.gsSystemPath & "/Styles/Patterns/Clients/Women", "MTF100_*").Select(Function(s) IO.Path.GetFileNameWithoutExtension(s)).ToArray()
             Assert.Equal({"MTF100_Jane Doe"}, saved)
         Finally
