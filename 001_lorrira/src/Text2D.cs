@@ -313,6 +313,8 @@ namespace lorrira
             G.Restore(saveState);
             font.Dispose();
             brush.Dispose();
+            format.Dispose();
+            matrix.Dispose();
         }
 
         System.Drawing.SizeF MeasureDisplayString(ref System.Drawing.Graphics G, String text, ref System.Drawing.Font font)
