@@ -213,8 +213,8 @@ Public Class frmTextEditor
             If chkDefault.Checked Then
                 udtText.TextColor = cboColorEdit.Color
                 udtText.FontName = cboFont.Text
-                udtText.TextHeight = cboHeight.Text
-                udtText.TextAngle = txtRotation.Text
+                udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
+                udtText.TextAngle = gActiveCAD.ToRadians(CDbl(txtRotation.Text))
 
                 UpdateTDRSettings()
             End If
@@ -230,7 +230,7 @@ Public Class frmTextEditor
 
             If Not bIsLoading Then
                 ' CDbl throws on non-numeric text, and GeneralError reports it.
-                udtText.TextHeight = CDbl(cboHeight.Text)
+                udtText.TextHeight = CDbl(cboHeight.Text) / udtGlobal.dUnits
                 rtfEdit.Appearance.Text.Font = New System.Drawing.Font(udtText.FontName, CSng(udtText.TextHeight * iPointSize))
                 rtfEdit.ActiveView.ZoomFactor = 0.85
             End If

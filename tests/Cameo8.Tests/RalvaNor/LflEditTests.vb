@@ -79,6 +79,88 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>
+        ''' Default ticked in centimetres with a rotation: the next start's text editor shows the height
+        ''' and rotation as they were typed (stored in inches and radians, as Apply stores them).
+        ''' </summary>
+        <Fact>
+        Public Sub TextDefaultShowsTypedHeightAndRotationAgain()
+            LflStart.Ui(
+                Sub()
+                    Dim udtOld As NewTextSetting = udtText
+                    Dim dOldUnits As Double = udtGlobal.dUnits
+                    Dim iOldRound As Integer = udtGlobal.RoundUnits
+                    Try
+                        OpenEditor()
+                        udtGlobal.dUnits = 2.54
+                        udtGlobal.RoundUnits = 1
+                        LflStart.Forms.frmEditor.btnText.PerformClick()
+                        Clicks({5, 6})
+                        Application.DoEvents()
+                        Dim f = LflStart.Forms.frmTextEditor
+                        f.cboHeight.Text = "2.5"
+                        f.txtRotation.Text = "90"
+                        f.chkDefault.Checked = True
+                        f.btnCancel.PerformClick()
+
+                        udtText = New NewTextSetting
+                        LoadTDRSettings()
+                        LflStart.Forms.frmEditor.btnText.PerformClick()
+                        Clicks({5, 6})
+                        Application.DoEvents()
+                        f = LflStart.Forms.frmTextEditor
+                        Assert.Equal("2.5", f.cboHeight.Text)
+                        Assert.Equal("90", f.txtRotation.Text)
+                        f.btnCancel.PerformClick()
+                    Finally
+                        udtGlobal.dUnits = dOldUnits
+                        udtGlobal.RoundUnits = iOldRound
+                        udtText = udtOld
+                        UpdateTDRSettings()
+                    End Try
+                End Sub)
+        End Sub
+
+        ''' <summary>
+        ''' A height picked from the list in centimetres, then Cancel: the next text shows the height
+        ''' picked.
+        ''' </summary>
+        <Fact>
+        Public Sub TextHeightPickedThenCancelledShowsAgain()
+            LflStart.Ui(
+                Sub()
+                    Dim udtOld As NewTextSetting = udtText
+                    Dim iOldUnits As Integer = udtGlobal.iUnits
+                    Dim dOldUnits As Double = udtGlobal.dUnits
+                    Dim iOldRound As Integer = udtGlobal.RoundUnits
+                    Try
+                        OpenEditor()
+                        udtGlobal.iUnits = 1
+                        udtGlobal.dUnits = 2.54
+                        udtGlobal.RoundUnits = 1
+                        LflStart.Forms.frmEditor.btnText.PerformClick()
+                        Clicks({5, 6})
+                        Application.DoEvents()
+                        Dim f = LflStart.Forms.frmTextEditor
+                        f.cboHeight.SelectedIndex = f.cboHeight.Properties.Items.IndexOf(5.0)
+                        f.btnCancel.PerformClick()
+
+                        LflStart.Forms.frmEditor.btnText.PerformClick()
+                        Clicks({5, 6})
+                        Application.DoEvents()
+                        f = LflStart.Forms.frmTextEditor
+                        Assert.Equal("5", f.cboHeight.Text)
+                        f.btnCancel.PerformClick()
+                    Finally
+                        udtGlobal.iUnits = iOldUnits
+                        udtGlobal.dUnits = dOldUnits
+                        udtGlobal.RoundUnits = iOldRound
+                        udtText = udtOld
+                        UpdateTDRSettings()
+                    End Try
+                End Sub)
+        End Sub
+
         ''' <summary>Offset: the panel's distance, Apply, then the circle picked and the side clicked.</summary>
         <Fact>
         Public Sub OffsetDrawsCircleAtPanelDistance()
