@@ -1006,6 +1006,10 @@ Partial Friend Class frmEditor
                         bReturnVal = gActiveCAD.SaveLAS(udtFilePaths.CurrPath & gsDrawingName)
                         If bReturnVal = True Then gbDrawingHasChanged = False
                     End If
+                    If gbDrawingHasChanged Then
+                        glCurrUserTool = 0
+                        Exit Sub
+                    End If
                     frmWelcome.MdiParent = frmMain
                     frmWelcome.WindowState = FormWindowState.Maximized
                     frmWelcome.Show()

@@ -42,6 +42,47 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>
+        ''' Home with an unsaved new drawing, Yes to saving it, and Save As closed without a name: the
+        ''' editor stays open with the drawing, still marked unsaved.
+        ''' </summary>
+        <Fact>
+        Public Sub HomeKeepsTheDrawingWhenSaveAsIsCancelled()
+            LflStart.Ui(
+                Sub()
+                    gsFormFlag = "frmEditor"
+                    ShowForm()
+                    Application.DoEvents()
+                    Dim f = LflStart.Forms.frmEditor
+                    f.CAD1.ClearDrawing()
+                    f.CAD1.AddText(2, 3, "Unsaved")
+                    gsDrawingName = "Drawing 1"
+                    gbDrawingHasChanged = True
+
+                    ' Yes in the message box, then the file dialog closed as Cancel closes it.
+                    Dim tmr As New Timer With {.Interval = 200}
+                    AddHandler tmr.Tick, Sub()
+                                             For Each frm In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Modal).ToList()
+                                                 If TypeOf frm Is frmDialog Then
+                                                     Dim dlg = CType(frm, frmDialog)
+                                                     Call {dlg.btn0, dlg.btn1, dlg.btn2, dlg.btn3}.First(Function(b) b.Visible AndAlso b.Text = "Yes").PerformClick()
+                                                 Else
+                                                     frm.Close()
+                                                 End If
+                                             Next
+                                         End Sub
+                    tmr.Start()
+                    f.btnHome.PerformClick()
+                    tmr.Stop()
+                    Application.DoEvents()
+
+                    Assert.False(f.IsDisposed)
+                    Assert.True(gbDrawingHasChanged)
+                    Assert.Equal(1, LflStart.EntityCount(f.CAD1))
+                    gbDrawingHasChanged = False
+                End Sub)
+        End Sub
+
         ''' <summary>Erasing is undone from the undo file TrackUndo saved first.</summary>
         <Fact>
         Public Sub EraseIsUndone()
