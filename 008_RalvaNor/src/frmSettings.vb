@@ -50,7 +50,7 @@ Public Class frmSettings
             End If
             If udtText.TextHeight <> 0.0# Then
                 Me.cboHeight.Text = (CDbl(udtText.TextHeight * udtGlobal.dUnits)).ToString
-                Me.cboHeight.Text = udtText.TextHeight.ToString
+                Me.cboHeight.Text = Math.Round(udtText.TextHeight * udtGlobal.dUnits, udtGlobal.RoundUnits).ToString
             Else
                 Select Case udtGlobal.iUnits
                     Case Is = 0
@@ -68,7 +68,7 @@ Public Class frmSettings
             Else
                 Me.cboTEColorEdit.Color = udtText.TextColor
             End If
-            Me.txtRotation.Text = udtText.TextAngle.ToString
+            Me.txtRotation.Text = Math.Round(udtText.TextAngle * 180 / Math.PI, 2).ToString
             Me.chkShowSuperTips.Checked = udtGlobal.ShowSuperTips
 
         Catch ex As Exception
@@ -90,8 +90,8 @@ Public Class frmSettings
         End If
         udtText.TextColor = Me.cboTEColorEdit.Color
         udtText.FontName = Me.cboFont.Text
-        udtText.TextHeight = dHeight
-        udtText.TextAngle = dAngle
+        udtText.TextHeight = dHeight / udtGlobal.dUnits
+        udtText.TextAngle = dAngle * Math.PI / 180
         UpdateTDRSettings()
         UpdateSettings()
         sMsg = "Settings have been saved."

@@ -161,6 +161,63 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>
+        ''' Settings saved in centimetres with a rotation: the Settings screen and the text editor show
+        ''' the height and rotation as they were typed.
+        ''' </summary>
+        <Fact>
+        Public Sub SettingsTextHeightAndRotationShowAgain()
+            LflStart.Ui(
+                Sub()
+                    Dim udtOld As NewTextSetting = udtText
+                    Dim udtPaths As NewFilePath = udtFilePaths
+                    Dim iOldUnits As Integer = udtGlobal.iUnits
+                    Dim dOldUnits As Double = udtGlobal.dUnits
+                    Dim iOldRound As Integer = udtGlobal.RoundUnits
+                    Try
+                        ' Save also writes the shared FilePaths row: keep the stored paths as they are.
+                        udtFilePaths = New NewFilePath
+                        LoadFilePaths()
+                        udtGlobal.iUnits = 1
+                        udtGlobal.dUnits = 2.54
+                        udtGlobal.RoundUnits = 1
+                        Dim s = LflStart.Forms.frmSettings
+                        s.MdiParent = LflStart.Forms.frmMain
+                        s.Show()
+                        Application.DoEvents()
+                        s.cboHeight.Text = "2.5"
+                        s.txtRotation.Text = "90"
+                        LflHelpTests.RunAnsweringDialogs(Sub() s.btnSave.PerformClick())
+                        s.Dispose()
+
+                        udtText = New NewTextSetting
+                        LoadTDRSettings()
+                        s = LflStart.Forms.frmSettings
+                        s.Show()
+                        Application.DoEvents()
+                        Assert.Equal("2.5", s.cboHeight.Text)
+                        Assert.Equal("90", s.txtRotation.Text)
+                        s.Dispose()
+
+                        OpenEditor()
+                        LflStart.Forms.frmEditor.btnText.PerformClick()
+                        Clicks({5, 6})
+                        Application.DoEvents()
+                        Dim f = LflStart.Forms.frmTextEditor
+                        Assert.Equal("2.5", f.cboHeight.Text)
+                        Assert.Equal("90", f.txtRotation.Text)
+                        f.btnCancel.PerformClick()
+                    Finally
+                        udtGlobal.iUnits = iOldUnits
+                        udtGlobal.dUnits = dOldUnits
+                        udtGlobal.RoundUnits = iOldRound
+                        udtText = udtOld
+                        UpdateTDRSettings()
+                        udtFilePaths = udtPaths
+                    End Try
+                End Sub)
+        End Sub
+
         ''' <summary>Offset: the panel's distance, Apply, then the circle picked and the side clicked.</summary>
         <Fact>
         Public Sub OffsetDrawsCircleAtPanelDistance()
