@@ -409,8 +409,8 @@ Partial Friend Class frmPatterns
         Else
             'drawing is changed
             sMsg = "Save drawing before returning to the Home screen?"
-            ' A reply of 2 saves and leaves, 1 leaves without saving, and any other reply keeps
-            ' the drawing open.
+            ' A reply of 2 saves and leaves (or stays while the drawing is still unsaved), 1 leaves
+            ' without saving, and any other reply keeps the drawing open.
             iResponse = CustomBox(sMsg, 3)
             Select Case iResponse
                 Case 2
@@ -430,6 +430,10 @@ Partial Friend Class frmPatterns
                         If bReturnVal Then
                             gbDrawingHasChanged = False
                         End If
+                    End If
+                    If gbDrawingHasChanged = True Then
+                        glCurrUserTool = gFunctionValue.KEY_NULL
+                        Exit Sub
                     End If
 
                     'close the active form

@@ -412,6 +412,29 @@ Public Class PatternDesignHomeAndDraftingTests
         Assert.False(System.IO.File.Exists(CameoPDS8.modGlobals.gsBackUpPath & "p012backup.pat"))
     End Sub
 
+    ' Home with an unsaved new drawing, Yes to saving it, and Save As closed without a name: the
+    ' drafting screen stays open with the drawing, still marked unsaved
+    <Fact>
+    Public Sub HomeKeepsTheDrawingWhenSaveAsIsCancelled()
+        Dim frm = Drafting()
+        frm.CAD1.ClearDrawing()
+        frm.CAD1.AddLine(0, 0, 1, 1)
+        CameoPDS8.modGlobals.gsDrawingName = "Drawing 1"
+        CameoPDS8.modGlobals.gbDrawingHasChanged = True
+        ' Yes in the message box, then the file dialog closed as Cancel closes it
+        Scripted(Sub() frm.btnHome.PerformClick(),
+                 Sub(f As Form)
+                     Dim box = TryCast(f, CameoPDS8.frmDialog)
+                     If box Is Nothing Then f.Close() : Exit Sub
+                     Call {box.btn0, box.btn1, box.btn2, box.btn3}.First(Function(b) b.Visible AndAlso b.Text = "Yes").PerformClick()
+                 End Sub)
+        Application.DoEvents()
+        Assert.False(frm.IsDisposed)
+        Assert.True(CameoPDS8.modGlobals.gbDrawingHasChanged)
+        Assert.Equal(1, Count(frm.CAD1))
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
+    End Sub
+
     ' Utilities: Object Info opens on the selected object; the scale calculator opens
     <Fact>
     Public Sub ObjectInfoOpensOnSelection()
