@@ -3244,8 +3244,7 @@ namespace CADEngine.NET
         }
         public bool SaveLAS(string Filename)
         {
-            LASFormat.SaveLAS(ref m_DB, Filename);
-            return true;
+            return LASFormat.SaveLAS(ref m_DB, Filename);
         }
         public long GetHardDriveID()
         {
