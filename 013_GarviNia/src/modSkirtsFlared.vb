@@ -678,7 +678,7 @@ cntn:
         Call DrawHemline(dpP0, dpP1)
         dpP0.X = RDart1.X + dSideMove
         dpP0.Y = RDart1.Y
-        Call Locate(dpP0, BSideWaist, BWaist - FCwd, BSideWaist)
+        Call Locate(dpP0, BSideWaist, BWaist - BCwd, BSideWaist)
         Call AddLineBP(dpP0, BSideWaist)
         ' The back hem lies FinLength less SsDrop from the side waist.
         Call Locate(BSideWaist, BSideHem, udtSetting.FinLength - udtSetting.SsDrop, BSideHem)
