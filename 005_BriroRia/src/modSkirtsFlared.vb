@@ -874,10 +874,10 @@ Module modSkirtsFlared
         DrawHemline(dpP0, dpP1)
         dpP0.X = RDart1.X + ptop
         dpP0.Y = RDart1.Y
-        ' The side waist is re-placed so the run from the moved dart leg measures BWaist - FCwd.
-        Locate(dpP0, BSideWaist, BWaist - FCwd, BSideWaist)
+        ' The side waist is re-placed so the run from the moved dart leg measures BWaist - BCwd.
+        Locate(dpP0, BSideWaist, BWaist - BCwd, BSideWaist)
         AddLineBP(dpP0, BSideWaist)
-        gdBWaistLength = FCwd + LINELENGTH(dpP0, BSideWaist)
+        gdBWaistLength = BCwd + LINELENGTH(dpP0, BSideWaist)
 
         Locate(BSideWaist, BSideHem, udtSetting.SkirtFinLength - udtSetting.SsDrop, BSideHem)
         AddLineBP(BSideWaist, BSideHem)
