@@ -222,17 +222,17 @@ Partial Module modSkirtStyles
 			Case 1
 				bReturnVal = gActiveCAD.Last(glEHandle0)
 				If bReturnVal = True Then
-					Call SetNumCopiesXData(glEHandle0, 5)
+					Call SetNumCopiesXData(glEHandle0, 2)
 				End If
 			Case 2
 				bReturnVal = gActiveCAD.Last(glEHandle0)
 				If bReturnVal = True Then
-					Call SetNumCopiesXData(glEHandle0, 6)
+					Call SetNumCopiesXData(glEHandle0, 3)
 				End If
 			Case 3
 				bReturnVal = gActiveCAD.Last(glEHandle0)
 				If bReturnVal = True Then
-					Call SetNumCopiesXData(glEHandle0, 7)
+					Call SetNumCopiesXData(glEHandle0, 4)
 				End If
 		End Select
 		
@@ -248,8 +248,8 @@ Partial Module modSkirtStyles
 		gsPieceName = "Skirt Back"
 		
 		DrawText(dpP0, 112)
-		' Copy counts are set in XData as 2, 3 or 4 on the front and 5, 6 or 7 on the back, while
-		' the labels say Cut 3, 4 or 5.
+		' Copy counts are set in XData as 2, 3 or 4 on the front and the back, as the labels say Cut
+		' 3, 4 or 5.
 		dpP0.Y = dpP0.Y - 1.5
 		Select Case udtStyle.NumTiers
 			Case 1
