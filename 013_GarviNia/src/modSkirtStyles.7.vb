@@ -655,19 +655,19 @@ Partial Module modSkirtStyles
 
     AddLineBP(BSideWaist, CbWaistPt)
 
-    ' Back copy counts are 5, 6 or 7 for one to three tiers.
+    ' Back copy counts are 2, 3 or 4 for one to three tiers, as the front's.
     Select Case udtStyle.NumTiers
       Case 1
         bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal Then SetNumCopiesXData(glEHandle0, 5)
+        If bReturnVal Then SetNumCopiesXData(glEHandle0, 2)
 
       Case 2
         bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal Then SetNumCopiesXData(glEHandle0, 6)
+        If bReturnVal Then SetNumCopiesXData(glEHandle0, 3)
 
       Case 3
         bReturnVal = gActiveCAD.Last(glEHandle0)
-        If bReturnVal Then SetNumCopiesXData(glEHandle0, 7)
+        If bReturnVal Then SetNumCopiesXData(glEHandle0, 4)
     End Select
 
     AddLineBP(BSideWaist, Tier3SeamLen)
