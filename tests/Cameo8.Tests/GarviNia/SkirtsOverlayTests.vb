@@ -65,6 +65,82 @@ Namespace Global.GarviNia.Tests
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
+        ''' <summary>The lines of a layer, each as its two ends (x0, y0, x1, y1).</summary>
+        Private Shared Function LayerLines(iLayer As Integer) As List(Of Double())
+            Dim lst As New List(Of Double())
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = iLayer AndAlso gActiveCAD.GetKind(lHandle) = KIND_LINE Then
+                    Dim x0, y0, x1, y1 As Double
+                    gActiveCAD.GetPoint(lHandle, 0, x0, y0)
+                    gActiveCAD.GetPoint(lHandle, 1, x1, y1)
+                    lst.Add({x0, y0, x1, y1})
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ''' <summary>
+        ''' The flared pleated skirt's back (modSkirtsFlared) with its dart placed apart from the front's: the waist
+        ''' seam, centre back to the dart and on from the pleat to the side, measures the back waist.
+        ''' </summary>
+        <Fact>
+        Public Sub FlaredPleatedSkirtBack_TheWaistSeamMeasuresTheBackWaist()
+            DaywearStart.OpenForm("frmSkirts")
+            Dim oldSetting = udtSetting
+            Try
+                udtSetting.SeamAll = 0
+                udtSetting.BDartPosition = udtSetting.FDartPosition + 1
+                gActiveCAD.ClearDrawing()
+                modSkirtsFlared.FlaredPleatedSkirtBack()
+                ' The waist seam is the lines across the top of the piece, level with the centre back waist (the top of the
+                ' leftmost line) or above it; the dart legs and the pleat reach down from it.
+                Dim lines = LayerLines(SkirtBack)
+                Dim dCb As Double = lines.Min(Function(l) Math.Min(l(0), l(2)))
+                Dim dTop As Double = lines.Where(Function(l) Math.Min(l(0), l(2)) = dCb).Max(Function(l) Math.Max(l(1), l(3)))
+                Dim dWaist As Double = lines.Where(Function(l) Math.Min(l(1), l(3)) > dTop - 1 AndAlso Math.Abs(l(2) - l(0)) > Math.Abs(l(3) - l(1))).Sum(Function(l) Math.Sqrt((l(2) - l(0)) ^ 2 + (l(3) - l(1)) ^ 2))
+                Assert.Equal(gdBWaistLength, dWaist, 3)
+            Finally
+                udtSetting = oldSetting
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        ''' <summary>
+        ''' The chevron skirt (modSkirtStyles) of one to three tiers: the back is labelled Cut 3, 4 or 5 as the front,
+        ''' and its waist line carries the front's copy count (the copies beside the drawn piece).
+        ''' </summary>
+        <Fact>
+        Public Sub ChevronSkirt_TheBackIsCopiedAsOftenAsItsLabelSays()
+            DaywearStart.OpenForm("frmSkirts")
+            Dim iTiers As Integer = udtStyle.NumTiers, dSeam As Double = udtSetting.SeamAll
+            Try
+                udtSetting.SeamAll = 0
+                For i As Integer = 1 To 3
+                    udtStyle.NumTiers = i
+                    gActiveCAD.ClearDrawing()
+                    modSkirtStyles.ChevronSkirtFront()
+                    Dim lstLabels As New List(Of String)
+                    Dim lstCopies As New List(Of Integer)
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+                    While bOK
+                        lstLabels.Add(gActiveCAD.GetTextString(lHandle))
+                        If gActiveCAD.GetXData(lHandle, XDataGradeRefLine) = XDataNumCopies Then lstCopies.Add(CInt(gActiveCAD.GetXData(lHandle, 4)))
+                        bOK = gActiveCAD.NextValid(lHandle)
+                    End While
+                    ' Front and back: "Cut 3" for one tier, and the drawn piece with 2 copies.
+                    Assert.Equal(2, lstLabels.Where(Function(s) s IsNot Nothing AndAlso s.StartsWith("Cut " & (i + 2))).Count())
+                    Assert.Equal({i + 1, i + 1}, lstCopies)
+                Next
+            Finally
+                udtStyle.NumTiers = iTiers : udtSetting.SeamAll = dSeam
+            End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
     End Class
 
 End Namespace
