@@ -2793,22 +2793,22 @@ Module modDecoDressSkirts
         modFunctionCalls.AddLineBP(BSideWaist, CbWaistPt)
 
         ' The copy count goes onto the waist line drawn just above. It must stay directly after
-        ' AddLineBP. Stored values are 5, 6 and 7, that is NumTiers + 4.
+        ' AddLineBP. Stored values are 2, 3 and 4, as the front's.
         Select Case udtStyle.NumTiers
             Case 1
                 bReturnVal = gActiveCAD.Last(glEHandle0)
                 If bReturnVal = True Then
-                    SetNumCopiesXData(glEHandle0, 5)
+                    SetNumCopiesXData(glEHandle0, 2)
                 End If
             Case 2
                 bReturnVal = gActiveCAD.Last(glEHandle0)
                 If bReturnVal = True Then
-                    SetNumCopiesXData(glEHandle0, 6)
+                    SetNumCopiesXData(glEHandle0, 3)
                 End If
             Case 3
                 bReturnVal = gActiveCAD.Last(glEHandle0)
                 If bReturnVal = True Then
-                    SetNumCopiesXData(glEHandle0, 7)
+                    SetNumCopiesXData(glEHandle0, 4)
                 End If
         End Select
 
