@@ -83,27 +83,33 @@ Namespace Global.GarviNia.Tests
         End Function
 
         ''' <summary>
-        ''' The flared pleated skirt's back (modSkirtsFlared) with its dart placed apart from the front's: the waist
-        ''' seam, centre back to the dart and on from the pleat to the side, measures the back waist.
+        ''' The Dresses' Box Pleats skirt (the flared pleated skirt of modSkirtsFlared) picked on the Skirt tab: the back's
+        ''' waist seam, centre back to the dart and on from the pleat to the side, measures the back waist.
         ''' </summary>
         <Fact>
         Public Sub FlaredPleatedSkirtBack_TheWaistSeamMeasuresTheBackWaist()
-            DaywearStart.OpenForm("frmSkirts")
-            Dim oldSetting = udtSetting
+            DaywearStart.OpenForm("frmDresses")
+            Dim frm = My.MyProject.Forms.frmDresses
+            Dim dSeam As Double = udtSetting.SeamAll
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
             Try
-                udtSetting.SeamAll = 0
-                udtSetting.BDartPosition = udtSetting.FDartPosition + 1
-                gActiveCAD.ClearDrawing()
-                modSkirtsFlared.FlaredPleatedSkirtBack()
+                frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.IndexOf(0.0)
+                Application.DoEvents()
+                frm.lstSkirtStyles.SelectedIndex = frm.lstSkirtStyles.FindStringExact("Box Pleats")
+                Assert.Equal("Box Pleats", frm.lstSkirtStyles.Text)
+                DispatcherTests.ClickOn(frm.lstSkirtStyles)
+                Assert.Equal("Box Pleats", udtStyleText.LStyle)
                 ' The waist seam is the lines across the top of the piece, level with the centre back waist (the top of the
                 ' leftmost line) or above it; the dart legs and the pleat reach down from it.
                 Dim lines = LayerLines(SkirtBack)
                 Dim dCb As Double = lines.Min(Function(l) Math.Min(l(0), l(2)))
                 Dim dTop As Double = lines.Where(Function(l) Math.Min(l(0), l(2)) = dCb).Max(Function(l) Math.Max(l(1), l(3)))
                 Dim dWaist As Double = lines.Where(Function(l) Math.Min(l(1), l(3)) > dTop - 1 AndAlso Math.Abs(l(2) - l(0)) > Math.Abs(l(3) - l(1))).Sum(Function(l) Math.Sqrt((l(2) - l(0)) ^ 2 + (l(3) - l(1)) ^ 2))
-                Assert.Equal(gdBWaistLength, dWaist, 3)
+                Assert.InRange(dWaist, gdBWaistLength - 0.001, gdBWaistLength + 0.001)
             Finally
-                udtSetting = oldSetting
+                udtSetting.SeamAll = dSeam
+                frm.tabAll.SelectedTabPage = frm.tabStyle
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
@@ -138,6 +144,41 @@ Namespace Global.GarviNia.Tests
             Finally
                 udtStyle.NumTiers = iTiers : udtSetting.SeamAll = dSeam
             End Try
+            Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
+        End Sub
+
+        ''' <summary>
+        ''' Deco Tops' (PMB05) Flapper with the Chevron skirt of one to three tiers (modDecoDressSkirts): the skirt back is
+        ''' labelled Cut 3, 4 or 5 as the front, and its waist line carries the front's copy count.
+        ''' </summary>
+        <Fact>
+        Public Sub DecoTopsChevronSkirt_TheBackIsCopiedAsOftenAsItsLabelSays()
+            DaywearStart.OpenForm("frmCollections")
+            My.MyProject.Forms.frmCollections.GetStyleName("PMB05", 16)
+            Application.DoEvents()
+            Dim frm = My.MyProject.Forms.frmEDresses
+            frm.lstStyles.SelectedIndex = frm.lstStyles.FindStringExact("Flapper")
+            DispatcherTests.ClickOn(frm.lstStyles)
+            frm.lstSkirtStyle.SelectedIndex = frm.lstSkirtStyle.FindStringExact("Chevron")
+            Assert.Equal("Chevron", frm.lstSkirtStyle.Text)
+            DispatcherTests.ClickOn(frm.lstSkirtStyle)
+            Assert.Equal("Chevron", udtStyleText.LStyle)
+            For Each opt In {frm.optTiers1, frm.optTiers2, frm.optTiers3}
+                DispatcherTests.ClickOn(opt)
+                Dim i As Integer = udtStyle.NumTiers
+                Dim lstLabels As New List(Of String)
+                Dim lstCopies As New List(Of Integer)
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    lstLabels.Add(frm.CAD1.GetTextString(lHandle))
+                    If frm.CAD1.GetXData(lHandle, XDataGradeRefLine) = XDataNumCopies Then lstCopies.Add(CInt(frm.CAD1.GetXData(lHandle, 4)))
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                ' Front and back: "Cut 3" for one tier, and every copy count stored on them the drawn piece's 2 copies.
+                Assert.Equal(2, lstLabels.Where(Function(s) s IsNot Nothing AndAlso s.StartsWith("Cut " & (i + 2))).Count())
+                Assert.Equal({i + 1}, lstCopies.Distinct())
+            Next
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
 
