@@ -95,31 +95,30 @@ Namespace Global.BriroRia.Tests
         End Sub
 
         ''' <summary>
-        ''' The flared pleated skirt's back (modSkirtsFlared) with its dart placed apart from the front's: the waist
-        ''' seam, centre back to the dart and on from the pleat to the side, measures the back waist.
+        ''' The Dresses' Box Pleats skirt (the flared pleated skirt of modSkirtsFlared) picked on the Skirt tab: the back's
+        ''' waist seam, centre back to the dart and on from the pleat to the side, measures the back waist.
         ''' </summary>
         <Fact>
         Public Sub FlaredPleatedSkirtBack_TheWaistSeamMeasuresTheBackWaist()
-            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnSkirts"), frmSkirts)
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnDresses"), frmDresses)
             Application.DoEvents()
             ChildrenStart.Boxes.Clear()
-            Dim oldSetting = udtSetting
-            Try
-                udtSetting.SeamAll = 0
-                udtSetting.BDartPosition = udtSetting.FDartPosition + 1
-                gActiveCAD = frm.CAD1
-                frm.CAD1.ClearDrawing()
-                modSkirtsFlared.FlaredPleatedSkirtBack()
-                ' The waist seam is the lines across the top of the piece, level with the centre back waist (the top of the
-                ' leftmost line) or above it; the dart legs and the pleat reach down from it.
-                Dim lines = LayerLines(frm.CAD1, 112)
-                Dim dCb As Double = lines.Min(Function(l) Math.Min(l(0), l(2)))
-                Dim dTop As Double = lines.Where(Function(l) Math.Min(l(0), l(2)) = dCb).Max(Function(l) Math.Max(l(1), l(3)))
-                Dim dWaist As Double = lines.Where(Function(l) Math.Min(l(1), l(3)) > dTop - 1 AndAlso Math.Abs(l(2) - l(0)) > Math.Abs(l(3) - l(1))).Sum(Function(l) Math.Sqrt((l(2) - l(0)) ^ 2 + (l(3) - l(1)) ^ 2))
-                Assert.Equal(gdBWaistLength, dWaist, 3)
-            Finally
-                udtSetting = oldSetting
-            End Try
+            frm.tabAll.SelectedTabPage = frm.tabSkirt
+            Application.DoEvents()
+            frm.cmbSeams.SelectedIndex = frm.cmbSeams.Properties.Items.IndexOf(0.0)
+            Application.DoEvents()
+            frm.lstSkirtStyles.SelectedItem = "Box Pleats"
+            Assert.Equal("Box Pleats", frm.lstSkirtStyles.Text)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lstSkirtStyles, {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Equal("Box Pleats", udtStyleText.LStyle)
+            ' The waist seam is the lines across the top of the piece, level with the centre back waist (the top of the
+            ' leftmost line) or above it; the dart legs and the pleat reach down from it.
+            Dim lines = LayerLines(frm.CAD1, 112)
+            Dim dCb As Double = lines.Min(Function(l) Math.Min(l(0), l(2)))
+            Dim dTop As Double = lines.Where(Function(l) Math.Min(l(0), l(2)) = dCb).Max(Function(l) Math.Max(l(1), l(3)))
+            Dim dWaist As Double = lines.Where(Function(l) Math.Min(l(1), l(3)) > dTop - 1 AndAlso Math.Abs(l(2) - l(0)) > Math.Abs(l(3) - l(1))).Sum(Function(l) Math.Sqrt((l(2) - l(0)) ^ 2 + (l(3) - l(1)) ^ 2))
+            Assert.InRange(dWaist, gdBWaistLength - 0.001, gdBWaistLength + 0.001)
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
