@@ -75,6 +75,7 @@ Module modCorsets
         LocatePtArc(ArmTopPt, dpP0, CfNeckPt, udtSetting.StrapWidth, FUDartPoint)
         dpP0.x = FSideWaist.x + 0.25
         dpP0.y = FSideWaist.y
+        Cwd = 0
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
 
         gActiveCAD.SetLayer(-1, 101)
@@ -323,6 +324,7 @@ Module modCorsets
         LocatePtArc(ArmTopPt, dpP0, CfNeckPt, udtSetting.StrapWidth, FUDartPoint)
         dpP0.x = FSideWaist.x + 0.25
         dpP0.y = FSideWaist.y
+        Cwd = 0
         LocatePtArc(CfHem, dpP0, FSideWaist, Cwd + udtSetting.CfWaistDepth, FWaistRightDt)
 
         gActiveCAD.SetLayer(-1, 101)

@@ -99,6 +99,26 @@ Namespace Global.SolsaNix.Tests
             End Try
         End Sub
 
+        ''' <summary>The 16th-century corset fronts draft the same whether or not the 17th Corset 1 was drafted before on another chart.</summary>
+        <Fact>
+        Public Sub SixteenthCorsetFronts_DraftTheSameAfterTheSeventeenthOnAnotherChart()
+            BodywearStart.OpenGarmentType(FOUNDATIONS)
+            BodywearStart.PickStyle("17th Corset 1")
+            BodywearStart.SaveAndLoadChart("Bodywear Chest 42", 42, 36, 46, 42)
+            Try
+                BodywearStart.OpenGarmentType(FOUNDATIONS)
+                For Each sCorset In {"16th Early Corset 1", "16th Early Corset 2"}
+                    BodywearStart.PickStyle(sCorset)
+                    Dim sFront As String = LayerShapes(101)
+                    BodywearStart.PickStyle("17th Corset 1")
+                    BodywearStart.PickStyle(sCorset)
+                    Assert.Equal(sFront, LayerShapes(101))
+                Next
+            Finally
+                BodywearStart.DropChart("Bodywear Chest 42")
+            End Try
+        End Sub
+
         <Fact>
         Public Sub EighteenthCorset_StrapStaysAsWideAsItsBase()
             BodywearStart.OpenGarmentType(FOUNDATIONS)
