@@ -141,6 +141,9 @@ Partial Module modDrawShoulderlines
     ' ******************************************************************************************************
     Friend Sub DrawBackShoulderLinePlacket(ByVal NeckPt As Point2d, ByRef ShoulderPt As Point2d, ByVal ShoulderRight As Point2d, ByVal ShoulderLeft As Point2d)
         Const bOdd As Boolean = True
+        ' DrawBackShoulderLine passes its shoulder point as both split points: its backs have no
+        ' shoulder split, so they take the whole seam whatever BDarts says.
+        Dim iBDarts As Integer = If(ShoulderLeft.X = ShoulderPt.X And ShoulderLeft.Y = ShoulderPt.Y, eBackDart.NO_DART, udtStyle.BDarts)
 
         ' The back placket is the button width plus 0.25; with ButtonWidth 0.5 it is 0.75.
         Dim dPlacket As Double = udtSetting.ButtonWidth + 0.25
@@ -159,7 +162,7 @@ Partial Module modDrawShoulderlines
         If udtSetting.ShoulderLength <> 0 Or (udtStyle.ShoulderPlacket And udtStyleText.UStyle <> "Dolman") Then
             Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         End If
-        Select Case udtStyle.BDarts
+        Select Case iBDarts
             Case StyleConstants.YesNo.Yes
                 ' The combined back length keeps three places, like the gdFShLth it is compared
                 ' with below.

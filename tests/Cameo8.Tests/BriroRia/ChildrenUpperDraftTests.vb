@@ -175,6 +175,41 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The Classic's back has no shoulder split, so with a shoulder placket and the Shoulder Princess back picked it
+        ''' draws its shoulder seam whole: no line of no length (the side back's half of a split at the shoulder point).
+        ''' </summary>
+        <Fact>
+        Public Sub ClassicWithAShoulderPlacketAndPrincessBack_DrawsNoLineOfNoLength()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnBlouses"), frmBlouses)
+            PickStyle(frm, "Classic")
+            Try
+                frm.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optBDarts1, {EventArgs.Empty})
+                Application.DoEvents()
+                Assert.True(udtStyle.ShoulderPlacket)
+                Assert.Equal(1, udtStyle.BDarts)
+                Dim lstNone As New List(Of Long)
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    If frm.CAD1.GetKind(lHandle) = KIND_LINE Then
+                        Dim x0, y0, x1, y1 As Double
+                        frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                        frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                        If Math.Abs(x1 - x0) + Math.Abs(y1 - y0) < 0.0001 Then lstNone.Add(frm.CAD1.GetLayer(lHandle))
+                    End If
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.Empty(lstNone)
+            Finally
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.optBDarts0, {EventArgs.Empty})
+                frm.chkShoulderPlacket.Checked = False
+                Application.DoEvents()
+            End Try
+        End Sub
+
         ''' <summary>The texts drawn on the screen's drawing.</summary>
         Private Shared Function Labels(frm As Form) As List(Of String)
             Dim cad = CType(frm.Controls.Find("CAD1", True)(0), CADEngine.NET.CADControl)
