@@ -337,8 +337,8 @@ Module modConvertPatterns
     End Sub
 
     ''' <summary>
-    ''' A symbol counts as empty when both corners of its extents have the same absolute X and the
-    ''' same absolute Y, as with extents (0,0)-(0,0).
+    ''' A symbol counts as empty when both corners of its extents are the same point, as with extents
+    ''' (0,0)-(0,0); one whose extents run from (-2,-3) to (2,3) does not.
     ''' </summary>
     Friend Sub DeleteEmptySymbolDefinitions()
         Dim bFound As Boolean
