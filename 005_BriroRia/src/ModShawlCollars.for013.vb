@@ -628,8 +628,8 @@ Partial Module modShawlCollars
         ' The leg gets an extra 0.125 here, so P6 is gdBNeckLength + 0.125 past the neck point.
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
         LegLength = gdBNeckLength + 0.125
-        ' dRollAmount is not set in this routine. The roll therefore comes from the last routine
-        ' in this module that set it, or is 0.0 if none has run yet.
+        ' The band has no roll, whatever an earlier shawl or Shelley routine left in dRollAmount.
+        dRollAmount = 0.0#
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
         ' A single Locate pulls CbNeckPt back to gdBNeckLength from the neck point, so the extra

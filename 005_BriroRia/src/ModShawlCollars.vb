@@ -2,8 +2,7 @@ Module modShawlCollars
     ''' <summary>
     ''' Every point and length here is a module-level field that all routines share, so values
     ''' survive from one call to the next. A routine that reads a field it does not set gets
-    ''' whatever the last routine left there. BandNeckline and BandNeckFacing read dRollAmount that
-    ''' way.
+    ''' whatever the last routine left there.
     ''' </summary>
     Dim FHip, BHip As Double, CfNeckPt, CbNeckPt, CbStylePt As Point2d, dRollAmount, LegLength, dAngle As Double,
         FExtension, BExtension, FrontFinLength, HemAllowance, Distance As Double, FSideHem, CfHem, dpP0, dpP1, dpP2,
@@ -777,8 +776,8 @@ Module modShawlCollars
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
 
         LegLength = gdBNeckLength + 0.125
-        ' As in BandNeckline, dRollAmount is not set here, so the angle depends on whichever
-        ' routine in this module ran last.
+        ' As in BandNeckline, the band has no roll, whatever an earlier routine left in dRollAmount.
+        dRollAmount = 0.0#
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
 
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)

@@ -17,8 +17,7 @@ Module modShawlCollars
     ''' <summary>
     ''' dRollAmount keeps its value between calls. The CollarRollType selects cover only 1 to 4, so
     ''' any other type keeps the roll left by the previous routine. BandNeckline and BandNeckFacing
-    ''' never assign it, so they use whatever was left, including the -0.5 set by the Shelley
-    ''' routines.
+    ''' set it to 0 (no roll) themselves, whatever an earlier shawl or Shelley routine left.
     ''' </summary>
     Private dRollAmount As Double
     Private LegLength, dAngle As Double
@@ -1119,6 +1118,7 @@ Module modShawlCollars
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
 
         LegLength = gdBNeckLength + 0.125
+        dRollAmount = 0
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
 
@@ -1245,6 +1245,7 @@ Module modShawlCollars
         LegLength = LINELENGTH(dpP0, gdpFNeckPt)
         Locate(dpP0, gdpFNeckPt, LegLength + gdBNeckLength + 0.125, P6)
         LegLength = gdBNeckLength + 0.125
+        dRollAmount = 0
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
 

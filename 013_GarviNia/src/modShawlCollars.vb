@@ -1385,8 +1385,8 @@ Module modShawlCollars
 
         'Find CB Neck
         LegLength = gdBNeckLength + 0.125
-        ' dRollAmount is not set in this routine. It keeps the module value from the last routine
-        ' that set it, or 0 if none has.
+        ' The band has no roll, whatever an earlier shawl or Shelley routine left in dRollAmount.
+        dRollAmount = 0
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
         Locate(gdpFNeckPt, CbNeckPt, gdBNeckLength, CbNeckPt)
@@ -1524,6 +1524,7 @@ Module modShawlCollars
 
         'Find CB Neck
         LegLength = gdBNeckLength + 0.125
+        dRollAmount = 0
         dAngle = INCHtoRAD(gdpFNeckPt, P6, dRollAmount)
         LinePt(gdpFNeckPt, P6, LegLength, dAngle, CbNeckPt)
         Locate(gdpFNeckPt, CbNeckPt, gdBNeckLength, CbNeckPt)

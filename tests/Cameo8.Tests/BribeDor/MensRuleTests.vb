@@ -520,6 +520,57 @@ Namespace Global.BribeDor.Tests
             Assert.Equal(1, udtStyle.CollarStyleLine)
         End Sub
 
+        ''' <summary>
+        ''' The turn, in radians, of the band's back neck line (from the neck point, gdBNeckLength long) off the line
+        ''' from the centre front neck at the extension through the neck point.
+        ''' </summary>
+        Private Shared Function BandBackNeckTurn(cad As CADEngine.NET.CADControl) As Double
+            Dim dFExt, dBExt As Double
+            GetExtensions(dFExt, dBExt)
+            Dim dx0 As Double = gdpFNeckPt.X - dFExt, dy0 As Double = gdpFNeckPt.Y - (udtMeas.Cf - udtSetting.FNeckDepth)
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double
+                If cad.GetKind(lHandle) = 1 AndAlso cad.GetPoint(lHandle, 0, x0, y0) AndAlso cad.GetPoint(lHandle, 1, x1, y1) Then
+                    ' A piece's outline may hold the line either way round.
+                    If Math.Abs(x1 - gdpFNeckPt.X) < 0.0001 AndAlso Math.Abs(y1 - gdpFNeckPt.Y) < 0.0001 Then
+                        x1 = x0 : y1 = y0
+                    ElseIf Math.Abs(x0 - gdpFNeckPt.X) >= 0.0001 OrElse Math.Abs(y0 - gdpFNeckPt.Y) >= 0.0001 Then
+                        x1 = Double.NaN
+                    End If
+                    x1 -= gdpFNeckPt.X : y1 -= gdpFNeckPt.Y
+                    If Math.Abs(Math.Sqrt(x1 ^ 2 + y1 ^ 2) - gdBNeckLength) < 0.0001 Then Return Math.Atan2(dx0 * y1 - dy0 * x1, dx0 * x1 + dy0 * y1)
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return Double.NaN
+        End Function
+
+        ''' <summary>
+        ''' The jacket's band neckline and its facing have no roll: after a Shelley neckline (whose roll is -0.5) their
+        ''' back neck line still runs straight on from the centre front neck through the neck point.
+        ''' </summary>
+        <Fact>
+        Public Sub Collar_TheBandNecklineTakesNoRollLeftByAShelleyNeckline()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim cad = My.MyProject.Forms.frmJackets.CAD1
+            gActiveCAD = cad
+            Try
+                cad.ClearDrawing()
+                modShawlCollars.ShelleyNeckline(100, colUFront)
+                cad.ClearDrawing()
+                modShawlCollars.BandNeckline(udtSetting.FinLength)
+                Assert.Equal(0.0, BandBackNeckTurn(cad), 4)
+                modShawlCollars.ShelleyNecklineFacing()
+                cad.ClearDrawing()
+                modShawlCollars.BandNeckFacing()
+                Assert.Equal(0.0, BandBackNeckTurn(cad), 4)
+            Finally
+                cad.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
