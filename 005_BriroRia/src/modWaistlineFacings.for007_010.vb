@@ -59,7 +59,8 @@ Partial Module modWaistlineFacings
         SeparatePieces(129, dpP0)
         gActiveCAD.SetLayer(-1, 139)
         gActiveCAD.SetColor(-1, colFacingBack)
-        CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
+        ' RDart1 takes the back dart's CB leg, so the angle below turns the back side as the front's does.
+        CalcOneBackPantDartPoint(LDart1, RDart1, DartPt1)
         BSideWaist.X = BSideWaist.X - 0.5
         dpP0.X = CbWaistPt.X
         dpP0.Y = CbWaistPt.Y - dYokeLength

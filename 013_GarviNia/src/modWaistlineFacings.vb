@@ -1470,7 +1470,7 @@ Module modWaistlineFacings
 
         'BACK DART LEG -- Use dart template points.
         GetLayer(iLayerNum, colLayerColor, 10)
-        CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)          '<--New.
+        CalcOneBackPantDartPoint(LDart1, RDart1, DartPt1)           '<--New. RDart1 is the CB leg, as in the skirt back.
 
         'PANT FRONT AND WAISTLINE CORNER
         BSideWaist.X = BSideWaist.X - 0.5

@@ -622,6 +622,52 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>How far the waist of a yoke piece (its lines and arcs on the layer) rises at the side above the centre waist.</summary>
+        Private Shared Function YokeWaistRise(cad As CADEngine.NET.CADControl, lLayer As Long) As Double
+            Dim dMinY As Double = Double.MaxValue, dMaxY As Double = Double.MinValue
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                Dim k As Long = cad.GetKind(lHandle)
+                If cad.GetLayer(lHandle) = lLayer AndAlso (k = 1 OrElse k = 8) Then
+                    For i = 0 To 2
+                        Dim x, y As Double
+                        If cad.GetPoint(lHandle, i, x, y) Then dMinY = Math.Min(dMinY, y) : dMaxY = Math.Max(dMaxY, y)
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            ' The centre edge runs the yoke depth down from the waist to the lowest point.
+            Return dMaxY - (dMinY + udtSetting.LYokeDepth)
+        End Function
+
+        ''' <summary>
+        ''' The yoked pants' back yoke and facing (layer 139) closes the back dart: its waist rises at the side by a
+        ''' fraction of an inch, and with a back dart twice as long (half the angle) about half as much.
+        ''' </summary>
+        <Fact>
+        Public Sub Pants_TheBackYokeClosesTheBackDart()
+            Dim frm = CType(ChildrenStart.OpenFromWelcome("btnPants"), frmPants)
+            gActiveCAD = frm.CAD1
+            Dim dSeam As Double = udtSetting.SeamAll, dLength As Double = udtSetting.LBDartLength
+            Try
+                udtSetting.SeamAll = 0
+                frm.CAD1.ClearDrawing()
+                StraightDartedYokePantFront()
+                StraightDartedYokePantBack()
+                Dim dBack As Double = YokeWaistRise(frm.CAD1, 139)
+                Assert.InRange(dBack, 0.25, 1.0)
+                udtSetting.LBDartLength = 2 * dLength
+                frm.CAD1.ClearDrawing()
+                StraightDartedYokePantFront()
+                StraightDartedYokePantBack()
+                Assert.InRange(YokeWaistRise(frm.CAD1, 139), 0.4 * dBack, 0.6 * dBack)
+            Finally
+                udtSetting.SeamAll = dSeam : udtSetting.LBDartLength = dLength
+                frm.CAD1.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace

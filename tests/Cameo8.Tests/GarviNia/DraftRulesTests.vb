@@ -143,6 +143,56 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>How far the waist of a yoke piece (its lines and arcs on the layer) rises at the side above the centre waist.</summary>
+        Private Shared Function YokeWaistRise(lLayer As Long) As Double
+            Dim dMinY As Double = Double.MaxValue, dMaxY As Double = Double.MinValue
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                Dim k As Long = CAD1.GetKind(lHandle)
+                If CAD1.GetLayer(lHandle) = lLayer AndAlso (k = 1 OrElse k = 8) Then
+                    For i = 0 To 2
+                        Dim x, y As Double
+                        If CAD1.GetPoint(lHandle, i, x, y) Then dMinY = Math.Min(dMinY, y) : dMaxY = Math.Max(dMaxY, y)
+                    Next
+                End If
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            ' The centre edge runs the yoke depth down from the waist to the lowest point.
+            Return dMaxY - (dMinY + udtSetting.LYokeDepth)
+        End Function
+
+        ''' <summary>
+        ''' The yoked pants' back yoke and facing (layer 132) closes the back dart: with the back dart placed and as long
+        ''' as the front's, its waist rises at the side as the front yoke's (131) does, and with a back dart twice as long
+        ''' (half the angle) about half as much.
+        ''' </summary>
+        <Fact>
+        Public Sub YokedPants_TheBackYokeClosesTheBackDart()
+            DaywearStart.OpenForm("frmPants")
+            gActiveCAD = CAD1
+            Dim dSeam As Double = udtSetting.SeamAll, dPos As Double = udtSetting.BDartPosition, dLength As Double = udtSetting.LBDartLength
+            Try
+                udtSetting.SeamAll = 0
+                udtSetting.BDartPosition = udtSetting.FDartPosition
+                udtSetting.LBDartLength = udtSetting.LFDartLength
+                CAD1.ClearDrawing()
+                StraightDartedYokePantFront()
+                StraightDartedYokePantBack()
+                Dim dFront As Double = YokeWaistRise(131)
+                Assert.True(dFront > 0.25, dFront.ToString())
+                Assert.InRange(YokeWaistRise(132), dFront - 0.05, dFront + 0.05)
+                udtSetting.LBDartLength = 2 * udtSetting.LFDartLength
+                CAD1.ClearDrawing()
+                StraightDartedYokePantFront()
+                StraightDartedYokePantBack()
+                Assert.InRange(YokeWaistRise(132), 0.4 * dFront, 0.6 * dFront)
+            Finally
+                udtSetting.SeamAll = dSeam : udtSetting.BDartPosition = dPos : udtSetting.LBDartLength = dLength
+                CAD1.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
