@@ -143,6 +143,32 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The band neckline's facing (layer 129) with the Round Front hem: its round front corner (the facing's arcs) sits at
+        ''' the facing's end, the hem FinLength below the neck line's zero, where the hem line it joins starts, not up by the zero.
+        ''' </summary>
+        <Fact>
+        Public Sub BandNeckFacing_TheRoundFrontTurnsItsCornerAtTheHem()
+            DaywearStart.OpenForm("frmJackets")
+            gActiveCAD = CAD1
+            Dim iHemShape As Integer = udtStyle.HemShape
+            Try
+                udtStyle.HemShape = 6
+                CAD1.ClearDrawing()
+                modShawlCollars.BandNeckFacing()
+                Dim iArcs As Integer = 0
+                For Each e In DaywearStart.Entities(CAD1).Where(Function(x) x.Layer = 129 AndAlso x.Kind = KIND_ARC)
+                    iArcs += 1
+                    Assert.InRange(e.YLL, -udtSetting.FinLength - 1, -udtSetting.FinLength + 0.5)
+                    Assert.InRange(e.YUR, -udtSetting.FinLength + 2, -udtSetting.FinLength + 4)
+                Next
+                Assert.True(iArcs > 0)
+            Finally
+                udtStyle.HemShape = iHemShape
+                CAD1.ClearDrawing()
+            End Try
+        End Sub
+
         ''' <summary>How far the waist of a yoke piece (its lines and arcs on the layer) rises at the side above the centre waist.</summary>
         Private Shared Function YokeWaistRise(lLayer As Long) As Double
             Dim dMinY As Double = Double.MaxValue, dMaxY As Double = Double.MinValue
