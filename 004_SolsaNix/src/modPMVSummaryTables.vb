@@ -1819,7 +1819,7 @@ Module modPMVSummaryTables
                     rw = tbl.Rows.InsertAfter(i)
                     i += 1
                     sLabel = "Belt Width:"
-                    sData = RoundNum(udtSetting.KickPleatHeight * udtGlobal.dUnits).ToString
+                    sData = RoundNum(udtSetting.BeltWidth * udtGlobal.dUnits).ToString
                     AddTableCells(tbl, i, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
 

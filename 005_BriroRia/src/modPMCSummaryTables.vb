@@ -2674,7 +2674,7 @@ Friend Module modPMCSummaryTables
                     trRow = tblTable.Rows.InsertAfter(intI)
                     intI = intI + 1
                     sLabel = "Belt Width:"
-                    sData = RoundNum(udtSetting.KickPleatHeight * udtGlobal.dUnits).ToString
+                    sData = RoundNum(udtSetting.BeltWidth * udtGlobal.dUnits).ToString
 
                     Call AddTableCells(tblTable, intI, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If

@@ -2263,7 +2263,7 @@ Module modPMKSummaryTables
                     otempTableRowA = oTable.Rows.InsertAfter(iRow)
                     iRow += 1
                     sLabel = "Belt Width:"
-                    sData = RoundNum(udtSetting.KickPleatHeight * udtGlobal.dUnits).ToString
+                    sData = RoundNum(udtSetting.BeltWidth * udtGlobal.dUnits).ToString
                     AddTableCells(oTable, iRow, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
 

@@ -1182,7 +1182,7 @@ Module modPMTSummaryTables
                     newRow2 = NewTable.Rows.InsertAfter(x)
                     x += 1
                     sLabel = "Belt Width:"
-                    sData = RoundNum(udtSetting.KickPleatHeight * udtGlobal.dUnits).ToString
+                    sData = RoundNum(udtSetting.BeltWidth * udtGlobal.dUnits).ToString
                     AddTableCells(NewTable, x, "StepLabel", "TableBodyStyle", sLabel, sData)
                 End If
 

@@ -61,6 +61,30 @@ Namespace Global.BribeDor.Tests
             Application.DoEvents()
         End Sub
 
+        ' A belted Peplum jacket's summary gives the belt width the belt is drafted to (2), not the
+        ' kick pleat height (7).
+        <Fact>
+        Public Sub Summary_ABeltedPeplumsBeltWidthRowShowsTheBeltWidth()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.chkBeltFront.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.BeltedFront)
+                Assert.NotEqual(udtSetting.KickPleatHeight, udtSetting.BeltWidth)
+                frm.tabPatterns.SelectedTabPage = frm.tabSummary
+                Application.DoEvents()
+                Assert.Contains("Belt Width:" & vbCrLf & RoundNum(udtSetting.BeltWidth * udtGlobal.dUnits).ToString & vbCrLf, frm.rtfSummary.Text)
+            Finally
+                frm.tabPatterns.SelectedTabPage = frm.tabPatt
+                frm.chkBeltFront.Checked = False
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
