@@ -545,7 +545,8 @@ Module modWaistDarts
         BWDart = Math.Abs(WaistLeftDart.X - WaistRightDart.X) / 1
         If BWDart >= 1 / 8 Then
             BUDartPoint.X = -(gdBodyWidth - udtSetting.BTorsoDartPosition)
-            BUDartPoint.Y = BUDartPoint.Y - udtSetting.UBDartLength
+            BUDartPoint.Y = udtSetting.UBDartLength
+            BLDartPoint.X = BUDartPoint.X
             BLDartPoint.Y = FinLength
 
             WaistRightDart.X = BUDartPoint.X - BWDart / 2

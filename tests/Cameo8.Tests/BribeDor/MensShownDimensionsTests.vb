@@ -85,6 +85,56 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ' A Peplum jacket lined (Lining and Facings) with a back dart: the lining back's first dart tip
+        ' stands UBDartLength above the waist, as the lining back places it, and its centre runs
+        ' straight down from there to the fin length, on every draft (not from the waist, nor slanting
+        ' to the foot of the last draft's second dart).
+        <Fact>
+        Public Sub Draft_APeplumLiningsBackDartTipStandsTheDartLengthAboveTheWaist()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                MensStart.ClickOption(frm.optBTorsoDarts1)
+                Assert.Equal(1, udtStyle.NumBTorsoDarts)
+                frm.tabAll.SelectedTabPage = frm.tabCollar
+                Application.DoEvents()
+                MensStart.ClickOption(frm.optLining2)
+                Assert.Equal(2, udtStyle.Lining)
+                Dim dFin, dHem As Double
+                GetShirtFinLength(dFin, dHem)
+                For iDraft As Integer = 1 To 2
+                    If iDraft = 2 Then MensStart.ClickOption(frm.optLining2)
+                    ' the longest dart centre: an upright line whose top two other lines (the legs) meet
+                    Dim lines As New List(Of Double())
+                    Dim lHandle As Long
+                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                    While bOK
+                        If frm.CAD1.GetLayer(lHandle) = LayerList.FacingBackLayer AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                            Dim x0, y0, x1, y1 As Double
+                            frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                            frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                            lines.Add({x0, y0, x1, y1})
+                        End If
+                        bOK = frm.CAD1.NextValid(lHandle)
+                    End While
+                    Dim dCentre As Double = 0
+                    For Each c In lines.Where(Function(l) Math.Abs(l(0) - l(2)) < 0.0001)
+                        Dim tx As Double = c(0), ty As Double = Math.Max(c(1), c(3))
+                        Dim iLegs As Integer = lines.Where(Function(l) l IsNot c AndAlso ((Math.Abs(l(0) - tx) < 0.0001 AndAlso Math.Abs(l(1) - ty) < 0.0001) OrElse (Math.Abs(l(2) - tx) < 0.0001 AndAlso Math.Abs(l(3) - ty) < 0.0001))).Count()
+                        If iLegs >= 2 Then dCentre = Math.Max(dCentre, Math.Abs(c(1) - c(3)))
+                    Next
+                    Assert.Equal(udtSetting.UBDartLength - dFin, dCentre, 6)
+                Next
+            Finally
+                MensStart.ClickOption(frm.optLining1)
+                frm.tabAll.SelectedTabPage = frm.tabStyle
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
