@@ -13,8 +13,8 @@ Module modWaistDarts
     Private FinLength, dDartWidth As Double
     Private FLDartPoint, BUDartPoint, BLDartPoint As Point2d
     ''' <summary>
-    ''' BWDart is assigned only in PeplumLiningBackWaistDarts. PeplumBackWaistDarts reads whatever
-    ''' width that sub last stored, which is 0 if it has not run.
+    ''' BWDart is the width of the caller's back waist dart, taken from its two waist points by
+    ''' PeplumBackWaistDarts and PeplumLiningBackWaistDarts.
     ''' </summary>
     Private BWDart, FHip, BHip, FWaist, BWaist As Double
 
@@ -492,6 +492,7 @@ Module modWaistDarts
         BUDartPoint.Y = udtSetting.UBDartLength
         BLDartPoint.X = BUDartPoint.X
         BLDartPoint.Y = WaistRightDart.Y
+        BWDart = Math.Abs(WaistLeftDart.X - WaistRightDart.X)
 
         ' BDarts 5 and 6 skip the first dart only.
         Select Case udtStyle.BDarts

@@ -85,6 +85,33 @@ Namespace Global.BribeDor.Tests
             End Try
         End Sub
 
+        ''' <summary>The darts drawn on a layer: for each upright line whose top two other lines (the legs) meet, running down
+        ''' to its foot's level, its length and the spread of the legs' feet.</summary>
+        Private Shared Function Darts(cad As CADEngine.NET.CADControl, lLayer As Long) As List(Of Double())
+            Dim lines As New List(Of Double())
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = lLayer AndAlso cad.GetKind(lHandle) = 1 Then
+                    Dim x0, y0, x1, y1 As Double
+                    cad.GetPoint(lHandle, 0, x0, y0)
+                    cad.GetPoint(lHandle, 1, x1, y1)
+                    lines.Add({x0, y0, x1, y1})
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Dim found As New List(Of Double())
+            For Each c In lines.Where(Function(l) Math.Abs(l(0) - l(2)) < 0.0001)
+                Dim tx As Double = c(0), ty As Double = Math.Max(c(1), c(3)), by As Double = Math.Min(c(1), c(3))
+                ' the legs run from the top to the level of the centre's foot
+                Dim feet = lines.Where(Function(l) l IsNot c).Select(Function(l) If(Math.Abs(l(0) - tx) < 0.0001 AndAlso Math.Abs(l(1) - ty) < 0.0001 AndAlso Math.Abs(l(3) - by) < 0.0001, l(2),
+                                                                                 If(Math.Abs(l(2) - tx) < 0.0001 AndAlso Math.Abs(l(3) - ty) < 0.0001 AndAlso Math.Abs(l(1) - by) < 0.0001, l(0), Double.NaN))).
+                                 Where(Function(x) Not Double.IsNaN(x)).ToList()
+                If feet.Count = 2 Then found.Add({ty - by, Math.Abs(feet(0) - feet(1))})
+            Next
+            Return found
+        End Function
+
         ' A Peplum jacket lined (Lining and Facings) with a back dart: the lining back's first dart tip
         ' stands UBDartLength above the waist, as the lining back places it, and its centre runs
         ' straight down from there to the fin length, on every draft (not from the waist, nor slanting
@@ -95,6 +122,7 @@ Namespace Global.BribeDor.Tests
             Dim frm = My.MyProject.Forms.frmJackets
             frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
             MensStart.ClickOption(frm.lstMainStyles)
+            Dim iDarts As Integer = udtStyle.NumBTorsoDarts
             Try
                 MensStart.ClickOption(frm.optBTorsoDarts1)
                 Assert.Equal(1, udtStyle.NumBTorsoDarts)
@@ -106,30 +134,34 @@ Namespace Global.BribeDor.Tests
                 GetShirtFinLength(dFin, dHem)
                 For iDraft As Integer = 1 To 2
                     If iDraft = 2 Then MensStart.ClickOption(frm.optLining2)
-                    ' the longest dart centre: an upright line whose top two other lines (the legs) meet
-                    Dim lines As New List(Of Double())
-                    Dim lHandle As Long
-                    Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
-                    While bOK
-                        If frm.CAD1.GetLayer(lHandle) = LayerList.FacingBackLayer AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
-                            Dim x0, y0, x1, y1 As Double
-                            frm.CAD1.GetPoint(lHandle, 0, x0, y0)
-                            frm.CAD1.GetPoint(lHandle, 1, x1, y1)
-                            lines.Add({x0, y0, x1, y1})
-                        End If
-                        bOK = frm.CAD1.NextValid(lHandle)
-                    End While
-                    Dim dCentre As Double = 0
-                    For Each c In lines.Where(Function(l) Math.Abs(l(0) - l(2)) < 0.0001)
-                        Dim tx As Double = c(0), ty As Double = Math.Max(c(1), c(3))
-                        Dim iLegs As Integer = lines.Where(Function(l) l IsNot c AndAlso ((Math.Abs(l(0) - tx) < 0.0001 AndAlso Math.Abs(l(1) - ty) < 0.0001) OrElse (Math.Abs(l(2) - tx) < 0.0001 AndAlso Math.Abs(l(3) - ty) < 0.0001))).Count()
-                        If iLegs >= 2 Then dCentre = Math.Max(dCentre, Math.Abs(c(1) - c(3)))
-                    Next
-                    Assert.Equal(udtSetting.UBDartLength - dFin, dCentre, 6)
+                    Assert.Equal(udtSetting.UBDartLength - dFin, Darts(frm.CAD1, LayerList.FacingBackLayer).Max(Function(d) d(0)), 6)
                 Next
             Finally
                 MensStart.ClickOption(frm.optLining1)
                 frm.tabAll.SelectedTabPage = frm.tabStyle
+                MensStart.ClickOption(frm.Controls.Find("optBTorsoDarts" & iDarts, True)(0))
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
+        ' A Peplum jacket with two back torso darts drafts both darts of its back (104) as wide as the
+        ' back's dart width (a quarter of the dart width setting), the second as the first: not 0 before
+        ' any lining was drafted, nor the width a lining drafted before left.
+        <Fact>
+        Public Sub Draft_APeplumsSecondBackDartIsAsWideAsTheFirst()
+            MensStart.OpenGarmentForm("frmJackets")
+            Dim frm = My.MyProject.Forms.frmJackets
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Dim iDarts As Integer = udtStyle.NumBTorsoDarts
+            Try
+                MensStart.ClickOption(frm.optBTorsoDarts2)
+                Assert.Equal(2, udtStyle.NumBTorsoDarts)
+                Dim dWidth As Double = Math.Round(udtSetting.DartWidth / 4, 6)
+                Assert.Equal({dWidth, dWidth}, Darts(frm.CAD1, 104).Select(Function(d) Math.Round(d(1), 6)).ToArray())
+            Finally
+                MensStart.ClickOption(frm.Controls.Find("optBTorsoDarts" & iDarts, True)(0))
                 frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
                 MensStart.ClickOption(frm.lstMainStyles)
             End Try
