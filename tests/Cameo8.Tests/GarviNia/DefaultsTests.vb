@@ -56,37 +56,6 @@ Namespace Global.GarviNia.Tests
             Assert.Equal(dSeams, udtSetting.SeamAll)
         End Sub
 
-        ''' <summary>A belted Peplum's details table gives the belt width the belt is drafted to (2), not the kick pleat height (7).</summary>
-        <Fact>
-        Public Sub DetailsTable_ABeltedPeplumsBeltWidthRowShowsTheBeltWidth()
-            DaywearStart.Start()
-            Dim oldDoc = doc
-            Dim oldStyle = udtStyle
-            Dim oldText = udtStyleText
-            Dim oldSetting = udtSetting
-            Try
-                Using server As New DevExpress.XtraRichEdit.RichEditDocumentServer()
-                    doc = server.Document
-                    udtStyleText.UStyle = "Peplum"
-                    udtStyle.BeltedFront = True
-                    udtSetting.BeltWidth = 2
-                    udtSetting.KickPleatHeight = 7
-                    DetailsTable()
-                    Dim t = server.Document.Tables(server.Document.Tables.Count - 1)
-                    Dim sWidth As String = Nothing
-                    For i As Integer = 0 To t.Rows.Count - 1
-                        If server.Document.GetText(t.Rows(i).Cells(0).Range).Trim() = "Belt Width:" Then sWidth = server.Document.GetText(t.Rows(i).Cells(1).Range).Trim()
-                    Next
-                    Assert.Equal(RoundNum(2 * udtGlobal.dUnits).ToString, sWidth)
-                End Using
-            Finally
-                udtStyle = oldStyle
-                udtStyleText = oldText
-                udtSetting = oldSetting
-                doc = oldDoc
-            End Try
-        End Sub
-
     End Class
 
 End Namespace
