@@ -105,7 +105,7 @@ Module modPeplumStyles
 
             If udtStyle.NumFTorsoDarts > 0 Then
                 PeplumFrontWaistDarts(FUDartPoint, WaistRightDart, WaistLeftDart)
-                gdFWaistLength -= FWDart
+                gdFWaistLength -= FWDart * udtStyle.NumFTorsoDarts
             End If
 
             dpP0.X = FArmDepth.X + 4
@@ -211,7 +211,7 @@ Module modPeplumStyles
 
         If udtStyle.NumBTorsoDarts > 0 Then
             PeplumBackWaistDarts(WaistRightDart, WaistLeftDart)
-            gdBWaistLength -= BWDart
+            gdBWaistLength -= BWDart * udtStyle.NumBTorsoDarts
         End If
 
         dpP0.X = -(gdBodyWidth - 3)

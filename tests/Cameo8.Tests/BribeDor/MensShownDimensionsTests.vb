@@ -86,7 +86,7 @@ Namespace Global.BribeDor.Tests
         End Sub
 
         ''' <summary>The darts drawn on a layer: for each upright line whose top two other lines (the legs) meet, running down
-        ''' to its foot's level, its length and the spread of the legs' feet.</summary>
+        ''' to its foot's level, its length, the spread of the legs' feet and its foot's level.</summary>
         Private Shared Function Darts(cad As CADEngine.NET.CADControl, lLayer As Long) As List(Of Double())
             Dim lines As New List(Of Double())
             Dim lHandle As Long
@@ -107,7 +107,7 @@ Namespace Global.BribeDor.Tests
                 Dim feet = lines.Where(Function(l) l IsNot c).Select(Function(l) If(Math.Abs(l(0) - tx) < 0.0001 AndAlso Math.Abs(l(1) - ty) < 0.0001 AndAlso Math.Abs(l(3) - by) < 0.0001, l(2),
                                                                                  If(Math.Abs(l(2) - tx) < 0.0001 AndAlso Math.Abs(l(3) - ty) < 0.0001 AndAlso Math.Abs(l(1) - by) < 0.0001, l(0), Double.NaN))).
                                  Where(Function(x) Not Double.IsNaN(x)).ToList()
-                If feet.Count = 2 Then found.Add({ty - by, Math.Abs(feet(0) - feet(1))})
+                If feet.Count = 2 Then found.Add({ty - by, Math.Abs(feet(0) - feet(1)), by})
             Next
             Return found
         End Function
@@ -147,7 +147,9 @@ Namespace Global.BribeDor.Tests
 
         ' A Peplum jacket with two back torso darts drafts both darts of its back (104) as wide as the
         ' back's dart width (a quarter of the dart width setting), the second as the first: not 0 before
-        ' any lining was drafted, nor the width a lining drafted before left.
+        ' any lining was drafted, nor the width a lining drafted before left. The waist lengths it records
+        ' for the peplum and belt, back and (with two front torso darts) front, are the drawn waists less
+        ' both darts.
         <Fact>
         Public Sub Draft_APeplumsSecondBackDartIsAsWideAsTheFirst()
             MensStart.OpenGarmentForm("frmJackets")
@@ -155,12 +157,37 @@ Namespace Global.BribeDor.Tests
             frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Peplum")
             MensStart.ClickOption(frm.lstMainStyles)
             Dim iDarts As Integer = udtStyle.NumBTorsoDarts
+            Dim iFDarts As Integer = udtStyle.NumFTorsoDarts
             Try
+                MensStart.ClickOption(frm.optFTorsoDarts2)
                 MensStart.ClickOption(frm.optBTorsoDarts2)
                 Assert.Equal(2, udtStyle.NumBTorsoDarts)
+                Assert.Equal(2, udtStyle.NumFTorsoDarts)
                 Dim dWidth As Double = Math.Round(udtSetting.DartWidth / 4, 6)
-                Assert.Equal({dWidth, dWidth}, Darts(frm.CAD1, 104).Select(Function(d) Math.Round(d(1), 6)).ToArray())
+                Dim found = Darts(frm.CAD1, 104)
+                Assert.Equal({dWidth, dWidth}, found.Select(Function(d) Math.Round(d(1), 6)).ToArray())
+                ' the drawn waist: the longest level line of the piece at its darts' feet, less the darts
+                Dim Waist = Function(lLayer As Long) As Double
+                                Dim onLayer = Darts(frm.CAD1, lLayer)
+                                Dim dWaist As Double = 0
+                                Dim lHandle As Long
+                                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                                While bOK
+                                    If frm.CAD1.GetLayer(lHandle) = lLayer AndAlso frm.CAD1.GetKind(lHandle) = 1 Then
+                                        Dim x0, y0, x1, y1 As Double
+                                        frm.CAD1.GetPoint(lHandle, 0, x0, y0)
+                                        frm.CAD1.GetPoint(lHandle, 1, x1, y1)
+                                        If Math.Abs(y0 - onLayer(0)(2)) < 0.0001 AndAlso Math.Abs(y1 - onLayer(0)(2)) < 0.0001 Then dWaist = Math.Max(dWaist, Math.Abs(x1 - x0))
+                                    End If
+                                    bOK = frm.CAD1.NextValid(lHandle)
+                                End While
+                                Return dWaist - onLayer.Sum(Function(d) d(1))
+                            End Function
+                Assert.Equal(2, Darts(frm.CAD1, 100).Count)
+                Assert.Equal(Waist(104), gdBWaistLength, 6)
+                Assert.Equal(Waist(100), gdFWaistLength, 6)
             Finally
+                MensStart.ClickOption(frm.Controls.Find("optFTorsoDarts" & iFDarts, True)(0))
                 MensStart.ClickOption(frm.Controls.Find("optBTorsoDarts" & iDarts, True)(0))
                 frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
                 MensStart.ClickOption(frm.lstMainStyles)
