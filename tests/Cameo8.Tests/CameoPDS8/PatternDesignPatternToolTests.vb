@@ -170,6 +170,8 @@ Public Class PatternDesignPatternToolTests
         Dim iCount As Integer = PatternDesignHomeAndDraftingTests.Count(cad)
         Assert.DoesNotContain("1 empty symbols were erased.", PatternDesignHomeAndDraftingTests.Boxes(Sub() Tool(1071)))
         Assert.Equal(iCount, PatternDesignHomeAndDraftingTests.Count(cad))
+        ' Erase Invalid marks the drawing changed; the next tests start as after a start
+        CameoPDS8.modGlobals.gbDrawingHasChanged = False
     End Sub
 
     ' Escape on a panel closes it as its close button does, so the next panel's tool opens its
