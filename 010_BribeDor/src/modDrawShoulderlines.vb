@@ -309,6 +309,9 @@ Friend Module modDrawShoulderlines
     Friend Sub DrawBackShoulderLinePlacket(ByVal NeckPt As Point2d, ByRef ShoulderPt As Point2d, _
     ByVal ShoulderRight As Point2d, ByVal ShoulderLeft As Point2d)
         Const placketOn As Boolean = True : Dim btnWidth As Double
+        ' DrawBackShoulderLine passes its shoulder point as both split points: its backs have no
+        ' shoulder split, so they take the whole seam whatever BDarts says.
+        Dim iBDarts As Integer = If(ShoulderLeft.X = ShoulderPt.X And ShoulderLeft.Y = ShoulderPt.Y, enumBDarts.NoDarts, udtStyle.BDarts)
         ' The back tab depth is narrower than the front one: ButtonWidth 0.5 gives 0.75" here
         ' against 1.375" on the front.
         btnWidth = udtSetting.ButtonWidth + 0.25                 ' Yoke Depth
@@ -326,7 +329,7 @@ Friend Module modDrawShoulderlines
             ' or for any style but Dolman when there is a placket.
             Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         End If
-        Select Case udtStyle.BDarts
+        Select Case iBDarts
             Case 5      ' Front Waist/Shoulder darts = Wide back Neb/Back Waist Darts
                 ' Total of both back pieces, to 3 places like the gdFShLth it is compared with
                 ' below.

@@ -516,6 +516,49 @@ Namespace Global.BribeDor.Tests
             Next
         End Sub
 
+        ''' <summary>
+        ''' A yoked Classic shirt with the Crew neckline keeps the Shoulder Gore back button on (EnableBackDarts leaves
+        ''' 0, 5 and 6 on for necklines 3, 7 and 8). Its yoke back has no shoulder split, so with a shoulder placket it
+        ''' draws its shoulder seam whole: no line of no length.
+        ''' </summary>
+        <Fact>
+        Public Sub Draft_AYokedShirtWithACrewNeckShoulderGoreAndShoulderPlacketDrawsNoLineOfNoLength()
+            MensStart.OpenGarmentForm("frmShirts")
+            Dim frm = My.MyProject.Forms.frmShirts
+            frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+            MensStart.ClickOption(frm.lstMainStyles)
+            Try
+                frm.chkFYoke.Checked = True
+                frm.chkBYoke.Checked = True
+                Application.DoEvents()
+                frm.lstFNeckStyles.SelectedIndex = frm.lstFNeckStyles.FindStringExact("Crew")
+                MensStart.ClickOption(frm.lstFNeckStyles)
+                Assert.True(frm.optBDarts5.Enabled)
+                MensStart.ClickOption(frm.optBDarts5)
+                frm.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                Assert.True(udtStyle.FYoke And udtStyle.BYoke And udtStyle.ShoulderPlacket)
+                Assert.Equal(3, udtStyle.FNeckline)
+                Assert.Equal(5, udtStyle.BDarts)
+                Dim lstNone As New List(Of Long)
+                Dim lHandle As Long
+                Dim bOK As Boolean = frm.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    If frm.CAD1.GetKind(lHandle) = 1 AndAlso frm.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso frm.CAD1.GetPoint(lHandle, 1, x1, y1) AndAlso
+                       Math.Abs(x1 - x0) + Math.Abs(y1 - y0) < 0.0001 Then lstNone.Add(frm.CAD1.GetLayer(lHandle))
+                    bOK = frm.CAD1.NextValid(lHandle)
+                End While
+                Assert.Empty(lstNone)
+            Finally
+                frm.chkShoulderPlacket.Checked = False
+                frm.chkFYoke.Checked = False
+                frm.chkBYoke.Checked = False
+                frm.lstMainStyles.SelectedIndex = frm.lstMainStyles.FindStringExact("Classic")
+                MensStart.ClickOption(frm.lstMainStyles)
+            End Try
+        End Sub
+
         <Fact>
         Public Sub Draft_AClassicJacketTakesItsSleeveFromTheSleeveTab()
             MensStart.OpenGarmentForm("frmJackets")
