@@ -706,6 +706,9 @@ Module modDrawShoulderlines
     ''' </summary>
     Friend Sub DrawBackShoulderLinePlacket(NeckPt As Point2d, ByRef ShoulderPt As Point2d, ShoulderRight As Point2d, ShoulderLeft As Point2d)
         Dim ShoulderLth As Boolean = True
+        ' DrawBackShoulderLine passes its shoulder point as both split points: its backs have no
+        ' shoulder split, so they take the whole seam (Case Else, no back darts) whatever BDarts says.
+        Dim iBDarts As Integer = If(ShoulderLeft.X = ShoulderPt.X And ShoulderLeft.Y = ShoulderPt.Y, 0, udtStyle.BDarts)
         Dim ButtonOffset As Double = udtSetting.ButtonWidth + 1 / 4
         If NeckPt.X = 0 Then NeckPt.X = gdpBNeckPt.X
         If NeckPt.Y = 0 Then NeckPt.Y = gdpBNeckPt.Y
@@ -721,7 +724,7 @@ Module modDrawShoulderlines
             Locate(NeckPt, ShoulderPt, gdFShLth, ShoulderPt)
         End If
 
-        Select Case udtStyle.BDarts
+        Select Case iBDarts
 
             Case 5
                 ' Kept to three places, like gdFShLth above.

@@ -120,6 +120,39 @@ Namespace Global.GarviNia.Tests
             End Try
             Assert.True(DaywearStart.Messages.Count = 0, String.Join(" || ", DaywearStart.Messages))
         End Sub
+        ''' <summary>
+        ''' The Criss Cross sheath draws SheathBack whatever back darts are picked, and SheathBack has no shoulder split,
+        ''' so with a shoulder placket and the Shoulder Princess back it draws its shoulder seam whole on the back: no
+        ''' line (lengths in thousandths listed) on the side back layer 105.
+        ''' </summary>
+        <Fact>
+        Public Sub CrissCrossSheathWithAShoulderPlacketAndShoulderPrincessBack_DrawsNoSideBackShoulder()
+            Dim frm = OpenFromHome(My.MyProject.Forms.frmWelcome.btnToddlers, "frmSheaths")
+            DispatcherTests.PickStyle(frm, "Criss Cross")
+            Dim sheaths = My.MyProject.Forms.frmSheaths
+            Try
+                Assert.True(sheaths.chkShoulderPlacket.Enabled AndAlso sheaths.optBDarts5.Enabled)
+                sheaths.chkShoulderPlacket.Checked = True
+                Application.DoEvents()
+                DispatcherTests.ClickOn(sheaths.optBDarts5)
+                Assert.True(udtStyle.ShoulderPlacket)
+                Assert.Equal(5, udtStyle.BDarts)
+                Dim lstSideBack As New List(Of Long)
+                Dim lHandle As Long
+                Dim bOK As Boolean = sheaths.CAD1.FirstValid(lHandle)
+                While bOK
+                    Dim x0, y0, x1, y1 As Double
+                    If sheaths.CAD1.GetKind(lHandle) = 1 AndAlso sheaths.CAD1.GetLayer(lHandle) = 105 AndAlso sheaths.CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso
+                       sheaths.CAD1.GetPoint(lHandle, 1, x1, y1) Then lstSideBack.Add(CLng(Math.Round(Math.Sqrt((x1 - x0) ^ 2 + (y1 - y0) ^ 2) * 1000)))
+                    bOK = sheaths.CAD1.NextValid(lHandle)
+                End While
+                Assert.Empty(lstSideBack)
+            Finally
+                DispatcherTests.ClickOn(sheaths.optBDarts0)
+                sheaths.chkShoulderPlacket.Checked = False
+                Application.DoEvents()
+            End Try
+        End Sub
 
     End Class
 
