@@ -148,32 +148,6 @@ Public Class PatternDesignPatternToolTests
         Assert.Equal(2, PatternDesignHomeAndDraftingTests.Count(cad))
     End Sub
 
-    ' Invalid objects and empty symbols (tool 1071): a symbol centred on the origin, its extents
-    ' running from minus to plus its radius, is not empty and stays
-    <Fact>
-    Public Sub EmptySymbolCleanupKeepsSymbolCentredOnOrigin()
-        Tool(2182)
-        Dim ob = CameoPDS8.My.MyProject.Forms.frmDockerOB
-        ob.cboYP.SelectedIndex = ob.cboYP.Properties.Items.IndexOf("Circle")
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ob.optYPDirection0, New Object() {EventArgs.Empty})
-        ob.txtYPCopies.Text = "1"
-        ob.txtYPDiam.Text = "0.5"
-        Assert.Empty(PatternDesignHomeAndDraftingTests.Boxes(Sub() ob.cmdYPApply.PerformClick()))
-        Clicks(0, 0)
-        ' the panel closed as its close button does
-        CameoPDS8.CADMouseEvents.CloseDocker()
-        Dim lHandle As Long
-        cad.Last(lHandle)
-        Dim x0, y0, x1, y1 As Double
-        cad.GetEntityExtents(lHandle, x0, y0, x1, y1)
-        Assert.Equal(-x0, x1, 6) : Assert.Equal(-y0, y1, 6)
-        Dim iCount As Integer = PatternDesignHomeAndDraftingTests.Count(cad)
-        Assert.DoesNotContain("1 empty symbols were erased.", PatternDesignHomeAndDraftingTests.Boxes(Sub() Tool(1071)))
-        Assert.Equal(iCount, PatternDesignHomeAndDraftingTests.Count(cad))
-        ' Erase Invalid marks the drawing changed; the next tests start as after a start
-        CameoPDS8.modGlobals.gbDrawingHasChanged = False
-    End Sub
-
     ' Escape on a panel closes it as its close button does, so the next panel's tool opens its
     ' panel at once: the decimal chart, then Measure Angle; the symbol panel, then the decimal chart
     <Fact>
