@@ -578,9 +578,9 @@ Public Class frmSpecSheet
         Dim sOutputFile As String = ""
 
         GetReportsFilePath("Spec", udtFilePaths.ReportCurrPath, sOutputFile)
-        ' This is the same path btnSave and btnReport write the merged summary to. The grid-only
-        ' export replaces that file.
-        sFileName = udtFilePaths.ReportCurrPath & udtSpecSheet.Name & ".docx"
+        ' btnSave and btnReport write the merged summary to the sheet's name with .docx, so the
+        ' grid-only export takes a name of its own.
+        sFileName = udtFilePaths.ReportCurrPath & udtSpecSheet.Name & "_Table.docx"
         GridView1.ExportToDocx(sFileName)
 
         If IO.File.Exists(sFileName) Then Process.Start(sFileName)

@@ -321,8 +321,36 @@ Namespace Global.Cameo8.HomeTests
             Dim sBase As String = IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & udtSpecSheet.Name)
             Dim sCsv As String = IO.File.ReadAllText(sBase & ".csv")
             Assert.Contains(udtSpecSheet.Sizes(1), sCsv)
-            Assert.StartsWith("PK", IO.File.ReadAllText(sBase & ".docx"))
+            Assert.StartsWith("PK", IO.File.ReadAllText(sBase & "_Table.docx"))
             Assert.StartsWith("%PDF", IO.File.ReadAllText(sBase & ".pdf"))
+            frm.Dispose()
+        End Sub
+
+        <Fact>
+        Public Sub SpecSheet_DocxExportOfTheGridKeepsTheSavedReport()
+            Cameo8Start.OpenForm("frmSpecs")
+            Dim setup = My.MyProject.Forms.frmSpecSetup
+            udtGlobal.BodyType = eBodyType.Women
+            Cameo8Start.Click(setup.optSpecSheet0)
+            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
+            GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+            setup.cboSizeRange.SelectedIndex = 0
+            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
+            Dim frm = My.MyProject.Forms.frmSpecSheet
+            ' Save writes the merged report, behind the evaluation check
+            gbRetailMode = True
+            Try
+                Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() frm.btnSave.PerformClick()))
+            Finally
+                gbRetailMode = False
+            End Try
+            Dim sReport As String = IO.Path.GetFullPath(udtFilePaths.ReportCurrPath & udtSpecSheet.Name & ".docx")
+            Dim saved() As Byte = IO.File.ReadAllBytes(sReport)
+            Try
+                frm.btnExportDOCX.PerformClick()
+            Catch ex As System.ComponentModel.Win32Exception
+            End Try
+            Assert.Equal(saved, IO.File.ReadAllBytes(sReport))
             frm.Dispose()
         End Sub
 
