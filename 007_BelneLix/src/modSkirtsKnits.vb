@@ -337,7 +337,12 @@ Module modSkirtsKnits
 
         FilledRectangleMarking(BSideHip)
 
-        Call SkirtBackHemShapes(CbHem, BSideHem)
+        Select Case udtStyleText.TrainStyle
+            Case "Cut On"
+                Call CutOnTrainStraightBack(CbHem, BSideHem)
+            Case Else
+                Call SkirtBackHemShapes(CbHem, BSideHem)
+        End Select
 
         Select Case udtStyle.LWaist
             Case 1, 3, 5, 7

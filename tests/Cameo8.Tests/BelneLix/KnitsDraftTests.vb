@@ -469,6 +469,35 @@ Namespace Global.BelneLix.Tests
             Next
         End Sub
 
+        ' The Skirts' Cut On train drafts the Classic skirt's back with the train hem on both halves (the first half took
+        ' the plain hem and only the mirrored half the train)
+        <Fact>
+        Public Sub Skirts_CutOnTrainDraftsTheTrainHemOnBothBackHalves()
+            KnitsStart.LoadWomensChart()
+            OpenFromHome(Function(w) w.btnSkirts)
+            KnitsStart.ClickOn(My.MyProject.Forms.frmSkirts.optTrain1)
+            Assert.Equal("Cut On", udtStyleText.TrainStyle)
+            Dim lstSides = FrontLines(lSkirtBack).Where(Function(l) l.Colour = colLBack.ToArgb() AndAlso Math.Abs(l.A.X - l.B.X) < 0.01 AndAlso Math.Abs(l.A.Y - l.B.Y) > 1).ToList()
+            Dim dHem As Double = lstSides.Min(Function(l) Math.Min(l.A.Y, l.B.Y))
+            ' the arcs of the back's outline that end at each side's hem
+            Dim lstEnds As New List(Of Double)
+            Dim lHandle As Long
+            Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+            While bOK
+                If gActiveCAD.GetLayer(lHandle) = lSkirtBack AndAlso gActiveCAD.GetKind(lHandle) = 8 Then
+                    Dim cx, cy, dRadius, dStart, dSpan As Double
+                    gActiveCAD.GetArcData(lHandle, cx, cy, dRadius, dStart, dSpan)
+                    For Each dAngle In {dStart, dStart + dSpan}
+                        If Math.Abs(cy + dRadius * Math.Sin(dAngle) - dHem) < 0.01 Then lstEnds.Add(cx + dRadius * Math.Cos(dAngle))
+                    Next
+                End If
+                bOK = gActiveCAD.NextValid(lHandle)
+            End While
+            For Each dSide In {lstSides.Min(Function(l) l.A.X), lstSides.Max(Function(l) l.A.X)}
+                Assert.True(lstEnds.Any(Function(x) Math.Abs(x - dSide) < 0.01), String.Format("no train hem ends at the side at {0:F2}", dSide))
+            Next
+        End Sub
+
         ''' <summary>Charts on the toolbar, the chart picked in the list, Open, Done.</summary>
         Private Shared Sub PickChart(sChart As String)
             GarmentToolbars("tbCharts")
