@@ -542,7 +542,7 @@ namespace lorrira
             double height = m_TS.m_Height; // base height
             double height2 = 0.0; // obsolete
             double angle = m_TS.m_Angle;
-            int attr0 = 0; // = text attribute (see manual 4.24.5.4)
+            int attr0 = (m_TS.m_Bold ? 1 : 0) | (m_TS.m_Italic ? 2 : 0); // = text attribute (see manual 4.24.5.4)
             // = 0 = normal
             // = 1 = bold
             // = 2 = italic
@@ -616,6 +616,8 @@ namespace lorrira
             m_TS.m_Angle = binReader.ReadDouble();
 
             int attr0 = binReader.ReadInt32();
+            m_TS.m_Bold = (attr0 & 1) != 0;
+            m_TS.m_Italic = (attr0 & 2) != 0;
             int attr1 = binReader.ReadInt32();
             int attr2 = binReader.ReadInt32();
             int attr3 = binReader.ReadInt32();

@@ -52,6 +52,30 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void LasFileKeepsBoldAndItalicText()
+        {
+            CAD.AddText(0, 0, "PLAIN");
+            CAD.m_DB.m_Vars.m_TS.m_Bold = true;
+            CAD.AddText(0, 2, "BOLD");
+            CAD.m_DB.m_Vars.m_TS.m_Italic = true;
+            CAD.AddText(0, 4, "BOLD ITALIC");
+            string file = Path.Combine(Dir, "styled.las");
+            Assert.True(CAD.SaveLAS(file));
+
+            var loaded = NewControl();
+            Assert.True(loaded.LoadLAS(file));
+            var styles = new System.Collections.Generic.List<string>();
+            foreach (long h in Handles(loaded))
+            {
+                Entity e;
+                loaded.m_DB.GetEntityByHandle(out e, (int)h);
+                var ts = (TextSettings)e.GetType().GetMethod("GetTextSettings").Invoke(e, null);
+                styles.Add(loaded.GetTextString(h) + ":" + ts.m_Bold + ":" + ts.m_Italic);
+            }
+            Assert.Equal(new[] { "PLAIN:False:False", "BOLD:True:False", "BOLD ITALIC:True:True" }, styles);
+        }
+
+        [Fact]
         public void LasFileOpenForReadingElsewhereIsLoaded()
         {
             DrawSample();
