@@ -996,7 +996,8 @@ namespace lorrira
         /// Sorts the outline, then places each notch symbol found among the unsorted entities into
         /// the chain. Notches go where one of their exploded start points lies on a line or arc.
         /// Other unsorted entities are returned unchanged. It returns false only when the outline
-        /// sort fails, and then both output lists are empty.
+        /// sort fails, and then sortList holds the lines and arcs as far as they chained and
+        /// noSortList every other entity, notches included.
         /// </summary>
         public bool SortEntList(ref EntList list, double epsilon, Point2D sortStartPoint, bool clockwise, ref HashSet<int> layers, out EntList noSortList, out EntList sortList)
         {
@@ -1008,6 +1009,7 @@ namespace lorrira
                 bool success = SortEntListCore(ref list, epsilon, sortStartPoint, clockwise, ref layers, out localSortList, out sortList);
                 if (!success)
                 {
+                    noSortList = localSortList;
                     return false;
                 }
 

@@ -73,6 +73,26 @@ namespace Engine.Tests
         }
 
         [Fact]
+        public void SortedSymbolOfAnOpenOutlineKeepsItsText()
+        {
+            // an outline with a gap in it, and the piece's name
+            CAD.SetLayer(-1, 1);
+            CAD.AddLine(0, 0, 4, 0);
+            CAD.AddLine(4, 0, 4, 3);
+            CAD.AddLine(3, 3, 0, 3);
+            CAD.AddText(1, 1, "CUFF");
+            CAD.SelectAll();
+            bool sortOK;
+            CAD.SymbolCreateSortedAutoRefPoint("CUFF", 0, 0, true, new[] { 1 }, out sortOK);
+
+            Assert.False(sortOK);
+            EntList def;
+            Assert.True(CAD.m_DB.GetSymEntList(out def, "CUFF"));
+            Assert.Equal(4, def.Count);
+            Assert.Contains(def, e => e.GetKind() == Entity.KIND_TEXT);
+        }
+
+        [Fact]
         public void OverlappingSymbolsAreSpreadApart()
         {
             CAD.AddLine(0, 0, 1, 0);
