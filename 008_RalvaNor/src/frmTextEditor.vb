@@ -411,6 +411,7 @@ Public Class frmTextEditor
 
         ' This must pair with BeginUpdateParagraphs, or the paragraph changes are not committed.
         doc.EndUpdateParagraphs(properties)
+        range.EndUpdateDocument(doc)
 
         rtfEdit.DeselectAll()
     End Sub

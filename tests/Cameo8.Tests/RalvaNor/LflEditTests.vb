@@ -50,6 +50,34 @@ Namespace Global.RalvaNor.Tests
                 End Sub)
         End Sub
 
+        ''' <summary>Centre clicked in frmTextEditor on a text being edited: the editor shows the text centred.</summary>
+        <Fact>
+        Public Sub TextEditorShowsTheJustificationClicked()
+            LflStart.Ui(
+                Sub()
+                    Dim udtOld As NewTextSetting = udtText
+                    Try
+                        OpenEditor()
+                        gActiveCAD.AddText(2, 3, "Old")
+                        gActiveCAD.SelectAll()
+                        glCurrUserTool = 2241
+                        TrackUndo()
+                        Application.DoEvents()
+
+                        Dim f = LflStart.Forms.frmTextEditor
+                        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.optJustify2, {EventArgs.Empty})
+                        Application.DoEvents()
+                        Dim box = CType(f.rtfEdit.Controls(0), RichTextBox)
+                        box.SelectAll()
+                        Assert.Equal(HorizontalAlignment.Center, box.SelectionAlignment)
+                        f.btnCancel.PerformClick()
+                    Finally
+                        udtText = udtOld
+                        UpdateTDRSettings()
+                    End Try
+                End Sub)
+        End Sub
+
         ''' <summary>
         ''' Text button with nothing selected: a click on the drawing opens frmTextEditor there, and
         ''' Apply places the new text at the click.
