@@ -996,8 +996,8 @@ namespace lorrira
         /// Sorts the outline, then places each notch symbol found among the unsorted entities into
         /// the chain. Notches go where one of their exploded start points lies on a line or arc.
         /// Other unsorted entities are returned unchanged. It returns false only when the outline
-        /// sort fails, and then sortList holds the lines and arcs as far as they chained and
-        /// noSortList every other entity, notches included.
+        /// sort fails, and then sortList holds every line and arc on the layers, chained as far as
+        /// they linked, and noSortList every other entity, notches included.
         /// </summary>
         public bool SortEntList(ref EntList list, double epsilon, Point2D sortStartPoint, bool clockwise, ref HashSet<int> layers, out EntList noSortList, out EntList sortList)
         {
