@@ -282,6 +282,10 @@ Module modInfantJackets
             dpP1.X = -FSw
             dpP1.Y = ShHt
             Locate(dpP0, dpP1, udtSetting.NeckWidth, gdpFNeckPt)
+            ' InfantShrugBack starts the back sleeve from the back neck point: it mirrors the front's
+            ' from center back, level with it.
+            gdpBNeckPt.X = -(gdBodyWidth + gdpFNeckPt.X)
+            gdpBNeckPt.Y = gdpFNeckPt.Y
             SleHem = udtSetting.SleeveHemCir / 2
             If udtSetting.SleeveLength = 0 Then udtSetting.SleeveLength = gdShWrist
             SleLenth = udtSetting.SleeveLength

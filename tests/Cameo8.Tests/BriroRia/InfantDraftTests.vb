@@ -46,6 +46,49 @@ Namespace Global.BriroRia.Tests
             End Try
         End Sub
 
+        ''' <summary>The least and greatest X of the ends of a layer's lines and arcs.</summary>
+        Private Shared Function XRange(cad As CADEngine.NET.CADControl, iLayer As Integer) As (Min As Double, Max As Double)
+            Dim dMin As Double = Double.MaxValue, dMax As Double = Double.MinValue
+            Dim lHandle As Long
+            Dim bOK As Boolean = cad.FirstValid(lHandle)
+            While bOK
+                If cad.GetLayer(lHandle) = iLayer AndAlso (cad.GetKind(lHandle) = KIND_LINE OrElse cad.GetKind(lHandle) = KIND_ARC) Then
+                    For Each i In {0, cad.GetPointCount(lHandle) - 1}
+                        Dim x, y As Double
+                        cad.GetPoint(lHandle, i, x, y)
+                        dMin = Math.Min(dMin, x) : dMax = Math.Max(dMax, x)
+                    Next
+                End If
+                bOK = cad.NextValid(lHandle)
+            End While
+            Return (dMin, dMax)
+        End Function
+
+        ''' <summary>
+        ''' The overlap shrug drafted after the shrug: its back sleeve reaches as far from centre back as the front's
+        ''' from centre front, the back neck point mirroring the front's.
+        ''' </summary>
+        <Fact>
+        Public Sub Infants_TheOverlapShrugsBackSleeveMirrorsTheFront()
+            ChildrenStart.SaveAndLoadChart("Kids Baby", "12 mo", 19, 19, 19)
+            Dim dSeam As Double = udtSetting.SeamAll
+            Try
+                Dim frm = CType(ChildrenStart.OpenFromWelcome("btnInfants"), frmInfants)
+                ClickItem(frm.lstMainStyles, "Shrug")
+                udtSetting.SeamAll = 0
+                frm.CAD1.ClearDrawing()
+                InfantOverlapShrugFront()
+                Dim front = XRange(frm.CAD1, 100), back = XRange(frm.CAD1, 104)
+                Assert.Equal(-front.Min, back.Max - back.Min, 3)
+            Finally
+                udtSetting.SeamAll = dSeam
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("Kids Baby")
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
