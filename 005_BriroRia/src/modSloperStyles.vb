@@ -286,9 +286,13 @@ Module modSloperStyles
         gdSloperFArmBot = LENGTHOFARC(ArmscyeTop, LArmMid, FArmDepth)
         gdSloperFArmLength = gdSloperFArmTop + gdSloperFArmBot
         'Side Seam Length Correction
+        ' The children's sloper has no side dart: its side seam runs straight down from the
+        ' underarm to the side waist, where SideTop and SideBottom both stand.
+        FSideWaist.X = FArmDepth.X
+        FSideWaist.Y = 0.0#
+        SideTop = FSideWaist
+        SideBottom = FSideWaist
         LegLength = LINELENGTH(FArmDepth, SideTop)
-        ' SideTop, SideBottom and FSideWaist are read as the earlier routines left them; this sub
-        ' does not set them.
         dSloperFSideseamLength = LegLength + LINELENGTH(SideBottom, FSideWaist)
         BodiceSloperBackArmhole()
     End Sub

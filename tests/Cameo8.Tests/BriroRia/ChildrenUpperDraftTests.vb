@@ -236,6 +236,24 @@ Namespace Global.BriroRia.Tests
             Assert.DoesNotContain("Pattern: Midriff Front", Labels(frm))
         End Sub
 
+        ''' <summary>
+        ''' The bodice sloper's armhole drop test measures the back armhole with the back side seam as long as the
+        ''' front's, underarm to waist: the same after the skirt sloper as after the pants sloper.
+        ''' </summary>
+        <Fact>
+        Public Sub BodiceSloperArmholeTest_TheBackArmholeIsTheSameAfterASkirtOrPantsSloper()
+            ChildrenStart.OpenFromWelcome("btnJumpsuits")
+            Dim lstBack As New List(Of Double)
+            For Each drafted As Action In New Action() {AddressOf SkirtSloperFront, AddressOf PantsSloperFront}
+                gActiveCAD.ClearDrawing()
+                drafted()
+                BodiceSloperFrontArmhole()
+                lstBack.Add(gdSloperBArmLength)
+            Next
+            Assert.InRange(lstBack(0), udtMeas.ChestCir / 5, udtMeas.ChestCir / 3)
+            Assert.Equal(lstBack(0), lstBack(1), 6)
+        End Sub
+
     End Class
 
 End Namespace
