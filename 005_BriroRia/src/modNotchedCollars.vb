@@ -543,7 +543,7 @@ Module modNotchedCollars
         CfNeckPt.X = dpRollBot.X : CfNeckPt.Y = dpRollBot.Y
 
         'Find the Beginning of the Front Neckline
-        FNeckPt.X = FNeckPt.X : FNeckPt.Y = FNeckPt.Y
+        FNeckPt.X = gdpFNeckPt.X : FNeckPt.Y = gdpFNeckPt.Y
         'Caclulate the Notch and Lapel Pts
 
         dAngle = DEG2RAD(udtSetting.LapelAngle)

@@ -193,6 +193,54 @@ Namespace Global.BriroRia.Tests
             Assert.Empty(ChildrenStart.Boxes)
         End Sub
 
+        ''' <summary>
+        ''' The toddler's revere facing with the peak lapel, drafted after a revere front of another neck width: its roll
+        ''' line and notch edge start at the front's neck point, where its shoulder edge starts.
+        ''' </summary>
+        <Fact>
+        Public Sub Toddlers_ThePeakedRevereFacingStartsAtTheFrontNeckPoint()
+            ChildrenStart.SaveAndLoadChart("Kids Little", "3 T", 22, 21, 22)
+            Dim iCollar As Integer = udtStyle.CollarStyle, iLapel As Integer = udtStyle.LapelStyle, dNeck As Double = udtSetting.NeckWidth
+            Try
+                ChildrenStart.OpenFromWelcome("btnToddlers")
+                Application.DoEvents()
+                ChildrenStart.Boxes.Clear()
+                udtStyle.CollarStyle = cCReverse
+                udtStyle.LapelStyle = 2
+                udtSetting.NeckWidth = dNeck + 0.5
+                DrawToddlers()
+                RevereNeckline(100, colUFront)
+                udtSetting.NeckWidth = dNeck
+                DrawToddlers()
+                gActiveCAD.ClearDrawing()
+                RevereNecklineFacing()
+                ' The roll line, the notch edge and the shoulder edge.
+                Dim iAtNeck As Integer
+                Dim lHandle As Long
+                Dim bOK As Boolean = gActiveCAD.FirstValid(lHandle)
+                While bOK
+                    If gActiveCAD.GetLayer(lHandle) = 129 AndAlso gActiveCAD.GetKind(lHandle) = KIND_LINE Then
+                        For Each i In {0, 1}
+                            Dim x, y As Double
+                            gActiveCAD.GetPoint(lHandle, i, x, y)
+                            If Math.Abs(x - gdpFNeckPt.X) + Math.Abs(y - gdpFNeckPt.Y) < 0.001 Then iAtNeck += 1
+                        Next
+                    End If
+                    bOK = gActiveCAD.NextValid(lHandle)
+                End While
+                Assert.Equal(3, iAtNeck)
+            Finally
+                udtStyle.CollarStyle = iCollar
+                udtStyle.LapelStyle = iLapel
+                udtSetting.NeckWidth = dNeck
+                For Each f As Form In My.MyProject.Forms.frmMain.MdiChildren
+                    If f.Name <> "frmWelcome" Then f.Close()
+                Next
+                ChildrenStart.DropChart("Kids Little")
+            End Try
+            Assert.Empty(ChildrenStart.Boxes)
+        End Sub
+
     End Class
 
 End Namespace
