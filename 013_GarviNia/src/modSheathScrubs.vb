@@ -697,6 +697,10 @@ Module modSheathScrubs
 			' Draw the armhole
 			CalcFrontShoulderPt(NeckPt, ShoulderPt)
 			CalcFrontArmhole(FArmDepth, UarmMid, ArmscyeTop, LArmMid, ArmscyeBottom)
+			' The panel seam meets the shoulder at half its length plus ShoulderDartPos, before
+			' ShoulderPt is turned below.
+			LegLength = LINELENGTH(NeckPt, ShoulderPt) / 2 + udtSetting.ShoulderDartPos
+			Locate(NeckPt, ShoulderPt, LegLength, ShoulderRight)
 			' Adjust pattern according to the new side dart
 			LegLength = LINELENGTH(FUDartPoint, ArmscyeTop)
 			' ArmscyeBottom holds the moved point and is copied into ArmscyeTop once the other

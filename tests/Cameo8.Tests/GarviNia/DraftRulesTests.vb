@@ -219,6 +219,48 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>The lines (kind 1) on a layer of CAD1: their end points and colour (r,g,b).</summary>
+        Private Shared Function LinesOn(lLayer As Long) As List(Of (X0 As Double, Y0 As Double, X1 As Double, Y1 As Double, RGB As String))
+            Dim lst As New List(Of (X0 As Double, Y0 As Double, X1 As Double, Y1 As Double, RGB As String))
+            Dim lHandle As Long
+            Dim bOK As Boolean = CAD1.FirstValid(lHandle)
+            While bOK
+                Dim x0, y0, x1, y1 As Double, r, g, b As Long
+                If CAD1.GetKind(lHandle) = 1 AndAlso CAD1.GetLayer(lHandle) = lLayer AndAlso CAD1.GetPoint(lHandle, 0, x0, y0) AndAlso CAD1.GetPoint(lHandle, 1, x1, y1) Then
+                    CAD1.GetColorRGB(lHandle, r, g, b)
+                    lst.Add((x0, y0, x1, y1, r & "," & g & "," & b))
+                End If
+                bOK = CAD1.NextValid(lHandle)
+            End While
+            Return lst
+        End Function
+
+        ''' <summary>
+        ''' The cross panel sheath front drafted after another routine of its module (the action pleat back): the front
+        ''' panel's shoulder runs from the neck point along the shoulder, half its length plus the dart position.
+        ''' </summary>
+        <Fact>
+        Public Sub CrossPanelSheathFront_ThePanelShoulderRunsAlongTheShoulderAfterAnotherRoutine()
+            DaywearStart.OpenForm("frmSheaths")
+            gActiveCAD = CAD1
+            Dim dLength As Double = udtSetting.ShoulderLength
+            Try
+                udtSetting.ShoulderLength = 0
+                CAD1.ClearDrawing()
+                modSheathScrubs.SheathActionPleatBack()
+                CAD1.ClearDrawing()
+                modSheathScrubs.SheathCrossPanelFront()
+                Dim Nk As Point2d = gdpFNeckPt, Sh As Point2d = gdpFShldPt
+                Dim dAlong As Double = (LINELENGTH(Nk, Sh) / 2 + udtSetting.ShoulderDartPos) / LINELENGTH(Nk, Sh)
+                Dim sPanel As String = Math.Round(Nk.X + (Sh.X - Nk.X) * dAlong, 4) & "," & Math.Round(Nk.Y + (Sh.Y - Nk.Y) * dAlong, 4)
+                Dim sNeck As String = Math.Round(Nk.X, 4) & "," & Math.Round(Nk.Y, 4)
+                Assert.True(LinesOn(100).Any(Function(l) {Math.Round(l.X0, 4) & "," & Math.Round(l.Y0, 4), Math.Round(l.X1, 4) & "," & Math.Round(l.Y1, 4)}.OrderBy(Function(s) s).SequenceEqual({sNeck, sPanel}.OrderBy(Function(s) s))), "no line " & sNeck & " - " & sPanel)
+            Finally
+                udtSetting.ShoulderLength = dLength
+                CAD1.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
