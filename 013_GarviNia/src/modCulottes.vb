@@ -820,6 +820,7 @@ Module modCulottes
 
 		Select Case udtStyle.NumFWaistDarts
 			Case 0
+				CalcOneFrontPantDartPoint(RDart1, LDart1, DartPt1)
 				AddLineBP(CfWaistPt, FSideWaist)
 				gdFWaistLength = LINELENGTH(CfWaistPt, FSideWaist)
 			Case 1

@@ -261,6 +261,32 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The skort side panel (straight wrap, seam allowance, no front waist darts): the hem allowance line at the skort hem
+        ''' (the marking starting left of the side) ends in the same place whether the darted culottes' front or back ran before.
+        ''' </summary>
+        <Fact>
+        Public Sub SkortSidePanelWithNoFrontDarts_TheHemAllowanceEndsAloneOfTheRoutineBefore()
+            DaywearStart.OpenForm("frmPants")
+            gActiveCAD = CAD1
+            Dim iDarts As Integer = udtStyle.NumFWaistDarts, iWrap As Integer = udtStyle.SkirtWrapShape, dSeam As Double = udtSetting.SeamAll
+            Dim HemAllowanceEnd = Function(before As Action)
+                                      CAD1.ClearDrawing()
+                                      before()
+                                      CAD1.ClearDrawing()
+                                      modCulottes.SkortFrontPanel()
+                                      Return LinesOn(111).Where(Function(l) l.RGB = "0,0,0" AndAlso l.Y0 = l.Y1 AndAlso Math.Abs(l.X1 - l.X0) > 0.3).
+                                          OrderBy(Function(l) Math.Min(l.X0, l.X1)).Select(Function(l) Math.Max(l.X0, l.X1)).First()
+                                  End Function
+            Try
+                udtStyle.NumFWaistDarts = 0 : udtStyle.SkirtWrapShape = 1 : udtSetting.SeamAll = 0.625
+                Assert.Equal(HemAllowanceEnd(AddressOf modCulottes.DartedCulottes), HemAllowanceEnd(AddressOf modCulottes.DartedCulottesBack), 4)
+            Finally
+                udtStyle.NumFWaistDarts = iDarts : udtStyle.SkirtWrapShape = iWrap : udtSetting.SeamAll = dSeam
+                CAD1.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
