@@ -466,7 +466,7 @@ Partial Module modSheathSkirts
         dpP0.Y = dpBLHemEnd.Y
 
         'Draw hemline
-        If modStructures.udtStyle.HemlineTreatment = 0 And modStructures.udtStyle.HemShape = 1 Or modStructures.udtStyle.HemShape = 4 Or modStructures.udtStyle.HemShape = 6 And modStructures.udtSetting.CbExtension = 0 Then
+        If modStructures.udtStyle.HemlineTreatment = 0 And (modStructures.udtStyle.HemShape = 1 Or modStructures.udtStyle.HemShape = 4 Or modStructures.udtStyle.HemShape = 6) And modStructures.udtSetting.CbExtension = 0 Then
             modMarkings.DrawHemline(dpBLHemEnd, dpP0)
         Else
             modFunctionCalls.AddLineBP(dpBLHemEnd, dpP0) 'draw the actual hemline

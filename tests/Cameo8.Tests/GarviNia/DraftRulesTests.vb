@@ -287,6 +287,28 @@ Namespace Global.GarviNia.Tests
             End Try
         End Sub
 
+        ''' <summary>
+        ''' The side placket back skirt with the V-Center hem (4) and a hem treatment: the hem across the underlap is cut in
+        ''' the back's colour, as the front's is with a treated hem, not drawn as a hemline marking.
+        ''' </summary>
+        <Fact>
+        Public Sub SidePlacketBackSkirt_ATreatedVCenterHemIsCutAcrossTheUnderlap()
+            DaywearStart.OpenForm("frmSheaths")
+            gActiveCAD = CAD1
+            Dim sStyle As String = udtStyleText.UStyle, iShape As Integer = udtStyle.HemShape, iHem As Integer = udtStyle.HemlineTreatment
+            Try
+                udtStyleText.UStyle = "Side Placket" : udtStyle.HemShape = 4 : udtStyle.HemlineTreatment = 1
+                CAD1.ClearDrawing()
+                modSheathSkirts.SheathStraightSkirtBack(gdpBSideWaist, 104, colUBack)
+                Dim dWidth As Double = udtSetting.ButtonWidth + 0.375 + udtSetting.SeamAll
+                Assert.Equal({colUBack.R & "," & colUBack.G & "," & colUBack.B},
+                             LinesOn(104).Where(Function(l) Math.Abs(l.Y1 - l.Y0) < 0.0001 AndAlso Math.Abs(Math.Abs(l.X1 - l.X0) - dWidth) < 0.0001).Select(Function(l) l.RGB))
+            Finally
+                udtStyleText.UStyle = sStyle : udtStyle.HemShape = iShape : udtStyle.HemlineTreatment = iHem
+                CAD1.ClearDrawing()
+            End Try
+        End Sub
+
     End Class
 
 End Namespace
