@@ -326,8 +326,8 @@ Namespace Global.Cameo8.HomeTests
             frm.Dispose()
         End Sub
 
-        <Fact>
-        Public Sub SpecSheet_DocxExportOfTheGridKeepsTheSavedReport()
+        ''' <summary>Garment Specification Sheet, women's style ST100 and its first size range, through Next: the sheet.</summary>
+        Private Shared Function GarmentSpecSheetOfST100() As frmSpecSheet
             Cameo8Start.OpenForm("frmSpecs")
             Dim setup = My.MyProject.Forms.frmSpecSetup
             udtGlobal.BodyType = eBodyType.Women
@@ -336,7 +336,12 @@ Namespace Global.Cameo8.HomeTests
             GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
             setup.cboSizeRange.SelectedIndex = 0
             Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
-            Dim frm = My.MyProject.Forms.frmSpecSheet
+            Return My.MyProject.Forms.frmSpecSheet
+        End Function
+
+        <Fact>
+        Public Sub SpecSheet_DocxExportOfTheGridKeepsTheSavedReport()
+            Dim frm = GarmentSpecSheetOfST100()
             ' Save writes the merged report, behind the evaluation check
             gbRetailMode = True
             Try
@@ -644,15 +649,7 @@ Namespace Global.Cameo8.HomeTests
 
         <Fact>
         Public Sub SpecSheet_RowAddedAfterADeleteGetsAnIdOfItsOwnAndIsSaved()
-            Cameo8Start.OpenForm("frmSpecs")
-            Dim setup = My.MyProject.Forms.frmSpecSetup
-            udtGlobal.BodyType = eBodyType.Women
-            Cameo8Start.Click(setup.optSpecSheet0)
-            Dim node As TreeNode = setup.tvStyles.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = "ST100")
-            GetType(frmSpecSetup).GetMethod("tvStyles_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(setup, {setup.tvStyles, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
-            setup.cboSizeRange.SelectedIndex = 0
-            Assert.Empty(Cameo8Start.Answering(CustomBoxReturns.OK, Sub() setup.btnNext.PerformClick()))
-            Dim frm = My.MyProject.Forms.frmSpecSheet
+            Dim frm = GarmentSpecSheetOfST100()
             Dim tbl = CType(frm.tblSpecs.DataSource, DataTable)
             Dim save As Action = Sub() GetType(frmSpecSheet).GetMethod("SaveGrid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, Nothing)
             ' two descriptions are added and saved (what Save does behind the evaluation check)

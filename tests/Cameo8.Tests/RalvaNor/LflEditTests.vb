@@ -23,6 +23,14 @@ Namespace Global.RalvaNor.Tests
             gActiveCAD.ClearDrawing()
         End Sub
 
+        ''' <summary>The Text tool clicked at (5, 6): the text editor it opens.</summary>
+        Private Shared Function TextEditorAtClick() As frmTextEditor
+            LflStart.Forms.frmEditor.btnText.PerformClick()
+            Clicks({5, 6})
+            Application.DoEvents()
+            Return LflStart.Forms.frmTextEditor
+        End Function
+
         ''' <summary>Text tool 2241 on one selected text opens frmTextEditor with it; Apply replaces it.</summary>
         <Fact>
         Public Sub TextToolEditsSelectedText()
@@ -87,11 +95,7 @@ Namespace Global.RalvaNor.Tests
             LflStart.Ui(
                 Sub()
                     OpenEditor()
-                    LflStart.Forms.frmEditor.btnText.PerformClick()
-                    Clicks({5, 6})
-                    Application.DoEvents()
-
-                    Dim f = LflStart.Forms.frmTextEditor
+                    Dim f = TextEditorAtClick()
                     Assert.True(f.Visible)
                     f.rtfEdit.Text = "New"
                     f.btnApply.PerformClick()
@@ -122,10 +126,7 @@ Namespace Global.RalvaNor.Tests
                         OpenEditor()
                         udtGlobal.dUnits = 2.54
                         udtGlobal.RoundUnits = 1
-                        LflStart.Forms.frmEditor.btnText.PerformClick()
-                        Clicks({5, 6})
-                        Application.DoEvents()
-                        Dim f = LflStart.Forms.frmTextEditor
+                        Dim f = TextEditorAtClick()
                         f.cboHeight.Text = "2.5"
                         f.txtRotation.Text = "90"
                         f.chkDefault.Checked = True
@@ -133,10 +134,7 @@ Namespace Global.RalvaNor.Tests
 
                         udtText = New NewTextSetting
                         LoadTDRSettings()
-                        LflStart.Forms.frmEditor.btnText.PerformClick()
-                        Clicks({5, 6})
-                        Application.DoEvents()
-                        f = LflStart.Forms.frmTextEditor
+                        f = TextEditorAtClick()
                         Assert.Equal("2.5", f.cboHeight.Text)
                         Assert.Equal("90", f.txtRotation.Text)
                         f.btnCancel.PerformClick()
@@ -166,17 +164,11 @@ Namespace Global.RalvaNor.Tests
                         udtGlobal.iUnits = 1
                         udtGlobal.dUnits = 2.54
                         udtGlobal.RoundUnits = 1
-                        LflStart.Forms.frmEditor.btnText.PerformClick()
-                        Clicks({5, 6})
-                        Application.DoEvents()
-                        Dim f = LflStart.Forms.frmTextEditor
+                        Dim f = TextEditorAtClick()
                         f.cboHeight.SelectedIndex = f.cboHeight.Properties.Items.IndexOf(5.0)
                         f.btnCancel.PerformClick()
 
-                        LflStart.Forms.frmEditor.btnText.PerformClick()
-                        Clicks({5, 6})
-                        Application.DoEvents()
-                        f = LflStart.Forms.frmTextEditor
+                        f = TextEditorAtClick()
                         Assert.Equal("5", f.cboHeight.Text)
                         f.btnCancel.PerformClick()
                     Finally
@@ -228,10 +220,7 @@ Namespace Global.RalvaNor.Tests
                         s.Dispose()
 
                         OpenEditor()
-                        LflStart.Forms.frmEditor.btnText.PerformClick()
-                        Clicks({5, 6})
-                        Application.DoEvents()
-                        Dim f = LflStart.Forms.frmTextEditor
+                        Dim f = TextEditorAtClick()
                         Assert.Equal("2.5", f.cboHeight.Text)
                         Assert.Equal("90", f.txtRotation.Text)
                         f.btnCancel.PerformClick()
